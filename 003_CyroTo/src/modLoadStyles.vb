@@ -1,0 +1,490 @@
+Imports System.Data.SqlServerCe
+Imports System.Reflection
+Module modLoadStyles
+    ''' <summary>
+    ''' Reads every row of Styles into the shared style structures and saves each style that has no
+    ''' matching record yet.
+    ''' </summary>
+    Friend Sub LoadStyles(ByVal sSourceDB As String)
+        ' Fill opens this connection itself and closes it again when done, so no Open call is
+        ' needed. sSourceDB is used as the connection string.
+        Dim myConnect As New SqlCeConnection(sSourceDB)
+        Dim SQLstring = ""
+        Dim myTable As New DataTable 'stores records from database query
+        'Local datatable for current row
+        Dim myRow As DataRow 'temp datarow 
+        'Temp integer for current row number
+        Dim RowNum As Integer = 0
+        Dim myDataAdaptor As SqlCeDataAdapter
+
+        Try
+            'SQL string for matching records
+            SQLstring = "SELECT * FROM Styles"
+            'connect up SQL
+            myDataAdaptor = New SqlCeDataAdapter(SQLstring, myConnect)
+            'get records
+            myDataAdaptor.Fill(myTable)
+
+            For Each myRow In myTable.Rows
+                ' RowNum rises once per pass, so this fetches the same row that For Each already
+                ' supplies.
+                myRow = myTable.Rows.Item(RowNum)
+                ' A DBNull column skips the assignment, so the field keeps what the shared
+                ' structure already holds, which may be the previous row's value. Column lookup by
+                ' name ignores case when only one column matches, so "Stylenum" reads the StyleNum
+                ' column.
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum")
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
+                If Not System.DBNull.Value.Equals(myRow("StyleName")) Then modStructures.udtStyle.StyleName = myRow("StyleName")
+                If Not System.DBNull.Value.Equals(myRow("Season")) Then modStructures.udtStyle.Season = myRow("Season")
+                If Not System.DBNull.Value.Equals(myRow("GarmentType")) Then modStructures.udtStyle.sGarmentType = myRow("GarmentType")
+                ' Trim turns the value into a string and drops leading and trailing spaces before
+                ' it is stored.
+                If Not System.DBNull.Value.Equals(myRow("DateCreated")) Then modStructures.udtStyle.DateCreated = Trim(myRow("DateCreated"))
+                If Not System.DBNull.Value.Equals(myRow("StyleActive")) Then modStructures.udtStyle.StyleActive = myRow("StyleActive")
+                If Not System.DBNull.Value.Equals(myRow("SizeRange")) Then modStructures.udtStyle.SizeRange = myRow("SizeRange")
+                If Not System.DBNull.Value.Equals(myRow("CALRAFENTableName")) Then modStructures.udtStyle.CALRAFENTableName = myRow("CALRAFENTableName")
+                If Not System.DBNull.Value.Equals(myRow("MGRTableName")) Then modStructures.udtStyle.MGRTableName = myRow("MGRTableName")
+                If Not System.DBNull.Value.Equals(myRow("CALRAFENGradingDone")) Then modStructures.udtStyle.CALRAFENGradingDone = myRow("CALRAFENGradingDone")
+                If Not System.DBNull.Value.Equals(myRow("MGRGradingDone")) Then modStructures.udtStyle.MGRGradingDone = myRow("MGRGradingDone")
+                If Not System.DBNull.Value.Equals(myRow("CALRAFENGradeMethod")) Then modStructures.udtStyle.CALRAFENGradeMethod = myRow("CALRAFENGradeMethod")
+                If Not System.DBNull.Value.Equals(myRow("MGRGradeMethod")) Then modStructures.udtStyle.MGRGradeMethod = myRow("MGRGradeMethod")
+                If Not System.DBNull.Value.Equals(myRow("MTFDone")) Then modStructures.udtStyle.MTFDone = myRow("MTFDone")
+                If Not System.DBNull.Value.Equals(myRow("Description")) Then modStructures.udtStyle.Description = myRow("Description")
+                If Not System.DBNull.Value.Equals(myRow("Sketch")) Then modStructures.udtStyle.Sketch = myRow("Sketch")
+                If Not System.DBNull.Value.Equals(myRow("TechDrawing")) Then modStructures.udtStyle.TechDrawing = myRow("TechDrawing")
+                If Not System.DBNull.Value.Equals(myRow("PatternSheet")) Then modStructures.udtStyle.PatternSheet = myRow("PatternSheet")
+                If Not System.DBNull.Value.Equals(myRow("SpecSheet")) Then modStructures.udtStyle.SpecSheet = myRow("SpecSheet")
+                If Not System.DBNull.Value.Equals(myRow("SewingSpecSheet")) Then modStructures.udtStyle.SewingSpecSheet = myRow("SewingSpecSheet")
+                If Not System.DBNull.Value.Equals(myRow("CostSheet")) Then modStructures.udtStyle.CostSheet = myRow("CostSheet")
+                If Not System.DBNull.Value.Equals(myRow("Schedule")) Then modStructures.udtStyle.Schedule = myRow("Schedule")
+                If Not System.DBNull.Value.Equals(myRow("Colors")) Then modStructures.udtStyle.Colors = myRow("Colors")
+                If Not System.DBNull.Value.Equals(myRow("ColorPalette")) Then modStructures.udtStyle.ColorPaletteName = myRow("ColorPalette")
+                If Not System.DBNull.Value.Equals(myRow("Upgraded")) Then modStructures.udtStyle.Upgraded = myRow("Upgraded")
+                If Not System.DBNull.Value.Equals(myRow("StyleType")) Then modStructures.udtStyle.StyleType = myRow("StyleType")
+
+                ' The save runs only when CheckForStyleRecord returns False, so a style already in
+                ' the target is not written again. Neither call takes arguments, so this step must
+                ' follow the assignments above.
+                If modSaveStyles.CheckForStyleRecord = False Then modSaveStyles.SaveStyleRecord()
+
+                RowNum = RowNum + 1
+            Next
+        Catch ex As Exception
+            ' Any exception ends the loop, and rows saved before it are not undone here.
+            Dim st As String = MethodBase.GetCurrentMethod().Name
+            Call GeneralError(st, ex)
+        Finally
+            myTable.Dispose()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Reads every row of StyleSchedules, twelve milestones each with Target, Actual, By and
+    ''' UseDate values, and saves each schedule not yet present.
+    ''' </summary>
+    Friend Sub LoadDates(ByVal sSourceDB As String)
+        Dim myConnect As New SqlCeConnection(sSourceDB)
+        Dim SQLstring = ""
+        Dim myTable As New DataTable 'stores records from database query
+        'Local datatable for current row
+        Dim myRow As DataRow 'temp datarow 
+        'Temp integer for current row number
+        Dim RowNum As Integer = 0
+        Dim myDataAdaptor As SqlCeDataAdapter
+
+        Try
+            'SQL string for matching records
+            SQLstring = "SELECT * FROM StyleSchedules"
+            'connect up SQL
+            myDataAdaptor = New SqlCeDataAdapter(SQLstring, myConnect)
+            'get records
+            myDataAdaptor.Fill(myTable)
+
+            For Each myRow In myTable.Rows
+                RowNum = 0
+                ' Do...Loop While runs the body before the test, so RowNum takes 0 to 11. That
+                ' covers twelve columns, Milestone0 to Milestone11, and each schedule array needs
+                ' an upper bound of at least 11.
+                Do
+                    ' A null column leaves that slot as it was, which may be the value from the
+                    ' previous schedule row.
+                    If Not System.DBNull.Value.Equals(myRow("Milestone" & RowNum)) Then modStructures.udtStyleSchedule.Milestone(RowNum) = myRow("Milestone" & RowNum)
+                    RowNum = RowNum + 1
+                Loop While RowNum <= 11
+
+                ' The loop above leaves RowNum at 12, so it goes back to 0 before the Target
+                ' columns are read.
+                RowNum = 0
+                Do
+                    If Not System.DBNull.Value.Equals(myRow("Target" & RowNum)) Then modStructures.udtStyleSchedule.Target(RowNum) = myRow("Target" & RowNum)
+                    RowNum = RowNum + 1
+                Loop While RowNum <= 11
+
+                RowNum = 0
+                Do
+                    If Not System.DBNull.Value.Equals(myRow("Actual" & RowNum)) Then modStructures.udtStyleSchedule.Actual(RowNum) = myRow("Actual" & RowNum)
+                    RowNum = RowNum + 1
+                Loop While RowNum <= 11
+
+                RowNum = 0
+                Do
+                    If Not System.DBNull.Value.Equals(myRow("By" & RowNum)) Then modStructures.udtStyleSchedule.By(RowNum) = myRow("By" & RowNum)
+                    RowNum = RowNum + 1
+                Loop While RowNum <= 11
+
+                RowNum = 0
+                Do
+                    If Not System.DBNull.Value.Equals(myRow("UseDate" & RowNum)) Then modStructures.udtStyleSchedule.UseDate(RowNum) = myRow("UseDate" & RowNum)
+                    RowNum = RowNum + 1
+                Loop While RowNum <= 11
+
+                ' The schedule is saved only when CheckForStyleScheduleRecord returns False, so an
+                ' existing schedule is not written again.
+                If modSaveDates.CheckForStyleScheduleRecord = False Then modSaveDates.SaveStyleScheduleRecord()
+
+                RowNum = RowNum + 1
+            Next
+        Catch ex As Exception
+            Dim st As String = MethodBase.GetCurrentMethod().Name
+            Call GeneralError(st, ex)
+        Finally
+            myTable.Dispose()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Reads the Styles table again but takes only StyleNum, BodyType and the pattern columns, then
+    ''' updates existing pattern records.
+    ''' </summary>
+    Friend Sub LoadStylesPatterns(ByVal sSourceDB As String)
+        Dim myConnect As New SqlCeConnection(sSourceDB)
+        Dim SQLstring = ""
+        Dim myTable As New DataTable 'stores records from database query
+        'Local datatable for current row
+        Dim myRow As DataRow 'temp datarow 
+        'Temp integer for current row number
+        Dim RowNum As Integer = 0
+        Dim myDataAdaptor As SqlCeDataAdapter
+
+        Try
+            'SQL string for matching records
+            SQLstring = "SELECT * FROM Styles"
+            'connect up SQL
+            myDataAdaptor = New SqlCeDataAdapter(SQLstring, myConnect)
+            'get records
+            myDataAdaptor.Fill(myTable)
+
+            For Each myRow In myTable.Rows
+                myRow = myTable.Rows.Item(RowNum)
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum")
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
+                If Not System.DBNull.Value.Equals(myRow("NumPieces")) Then modStructures.udtPatterns.NumPieces = myRow("NumPieces")
+                If Not System.DBNull.Value.Equals(myRow("TagsDone")) Then modStructures.udtPatterns.TagsDone = myRow("TagsDone")
+                If Not System.DBNull.Value.Equals(myRow("RulesDone")) Then modStructures.udtPatterns.RulesDone = myRow("RulesDone")
+                ' ToString stores the text form of the column, whatever its type.
+                If Not System.DBNull.Value.Equals(myRow("PieceNames")) Then modStructures.udtPatterns.sPieceNames = myRow("PieceNames").ToString
+                If Not System.DBNull.Value.Equals(myRow("PieceTypes")) Then modStructures.udtPatterns.sPieceTypes = myRow("PieceTypes").ToString
+                If Not System.DBNull.Value.Equals(myRow("BodySide")) Then modStructures.udtPatterns.sBodySide = myRow("BodySide")
+
+                ' Here the test is reversed. A row is written only when a pattern record already
+                ' exists, and rows without one are skipped.
+                If modSaveStyles.CheckForPatternRecord = True Then modSaveStyles.UpdatePatternRecords()
+
+                RowNum = RowNum + 1
+            Next
+        Catch ex As Exception
+            Dim st As String = MethodBase.GetCurrentMethod().Name
+            Call GeneralErrorNoDialog(st, ex)
+        Finally
+            myTable.Dispose()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Copies the dart columns of each style as whole strings and updates the matching pattern
+    ''' record.
+    ''' </summary>
+    Friend Sub LoadStylesDarts(ByVal sSourceDB As String)
+        Dim myConnect As New SqlCeConnection(sSourceDB)
+        Dim SQLstring = ""
+        Dim myTable As New DataTable 'stores records from database query
+        'Local datatable for current row
+        Dim myRow As DataRow 'temp datarow 
+        'Temp integer for current row number
+        Dim RowNum As Integer = 0
+        Dim myDataAdaptor As SqlCeDataAdapter
+
+        Try
+            'SQL string for matching records
+            SQLstring = "SELECT * FROM Styles"
+            'connect up SQL
+            myDataAdaptor = New SqlCeDataAdapter(SQLstring, myConnect)
+            'get records
+            myDataAdaptor.Fill(myTable)
+
+            For Each myRow In myTable.Rows
+                myRow = myTable.Rows.Item(RowNum)
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum")
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
+
+                ' Each dart column is copied whole as text; nothing here splits it per piece.
+                If Not System.DBNull.Value.Equals(myRow("NumDarts")) Then modStructures.udtPatterns.sNumDarts = myRow("NumDarts").ToString
+                If Not System.DBNull.Value.Equals(myRow("CenterDart")) Then modStructures.udtPatterns.sCenterDart = myRow("CenterDart").ToString
+                If Not System.DBNull.Value.Equals(myRow("NeckDart")) Then modStructures.udtPatterns.sNeckDart = myRow("NeckDart").ToString
+                If Not System.DBNull.Value.Equals(myRow("ShoulderDart")) Then modStructures.udtPatterns.sShoulderDart = myRow("ShoulderDart").ToString
+                If Not System.DBNull.Value.Equals(myRow("ArmscyeDart")) Then modStructures.udtPatterns.sArmscyeDart = myRow("ArmscyeDart").ToString
+                If Not System.DBNull.Value.Equals(myRow("SideDart")) Then modStructures.udtPatterns.sSideDart = myRow("SideDart").ToString
+                If Not System.DBNull.Value.Equals(myRow("AboveWaistDart")) Then modStructures.udtPatterns.sAboveWaistDart = myRow("AboveWaistDart").ToString
+                If Not System.DBNull.Value.Equals(myRow("BelowWaistDart")) Then modStructures.udtPatterns.sBelowWaistDart = myRow("BelowWaistDart").ToString
+
+                ' Dart values are written only when CheckForPatternRecord returns True; styles
+                ' without a pattern record are skipped.
+                If modSaveStyles.CheckForPatternRecord = True Then modSaveStyles.UpdateDartTypesRecord()
+
+                RowNum = RowNum + 1
+            Next
+        Catch ex As Exception
+            Dim st As String = MethodBase.GetCurrentMethod().Name
+            Call GeneralErrorNoDialog(st, ex)
+        Finally
+            myTable.Dispose()
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Splits each comma-separated dart column into one string per pattern piece, then updates the
+    ''' dart record.
+    ''' </summary>
+    Friend Sub LoadStylesDartsOLD(ByVal sSourceDB As String)
+        Dim myConnect As New SqlCeConnection(sSourceDB)
+        Dim SQLstring = ""
+        Dim myTable As New DataTable 'stores records from database query
+        'Local datatable for current row
+        Dim myRow As DataRow 'temp datarow 
+        'Temp integer for current row number
+        Dim RowNum As Integer = 0
+        Dim iNumRecords As Integer = 0 ' holds the current database record number used to find a rows numdart string
+        Dim iCommaLocation As Integer ' holds the location of a comma found in a numdart string
+        Dim sTemp As String = "" 'temp variable used to store the numdarts text from the query
+        Dim sTemp2 As String = "" 'temp variable used to store the individual number of darts per piece 
+        Dim iCurrentLocation As Integer 'temp variable used to store the current location in the numdarts string
+        Dim myDataAdaptor As SqlCeDataAdapter
+
+        Try
+            'SQL string for matching records
+            SQLstring = "SELECT * FROM Styles"
+            'connect up SQL
+            myDataAdaptor = New SqlCeDataAdapter(SQLstring, myConnect)
+            'get records
+            myDataAdaptor.Fill(myTable)
+
+            For Each myRow In myTable.Rows
+                ' iNumRecords counts the rows handled so far, so this fetches the row that For
+                ' Each already supplies.
+                myRow = myTable.Rows.Item(iNumRecords)
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum")
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
+
+
+                If Not System.DBNull.Value.Equals(myRow("NumDarts")) Then sTemp = myRow("NumDarts").ToString
+                ' ReDim without Preserve clears the array and gives NumPieces + 1 slots, 0 to
+                ' NumPieces, while the loop below fills only 0 to NumPieces - 1. NumPieces is not
+                ' read from this row, so it holds whatever udtPatterns last received.
+                ReDim modStructures.udtPatterns.NumDarts(modStructures.udtPatterns.NumPieces) ' holds the number of darts for each pattern piece
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    ' Zero marks the first piece of a column, which starts at character 1. Each
+                    ' later piece starts one past the comma found for the piece before it.
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    ' Once the start passes the end of the text, every remaining piece is given
+                    ' "0".
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.NumDarts(RowNum) = 0.ToString
+                    Else
+                        ' Worked example: sTemp = "2,0,1," with three pieces. Start 1 finds the
+                        ' comma at 2 and takes "2"; start 3 finds the comma at 4 and takes "0";
+                        ' start 5 finds the comma at 6 and takes "1".
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            ' Mid counts from 1, and the length iCommaLocation - iCurrentLocation
+                            ' stops just before the comma. When no comma is found, sTemp2 is not
+                            ' changed here.
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        ' An empty piece between two commas gives an empty sTemp2, so that slot
+                        ' keeps the Nothing that ReDim left in it.
+                        If sTemp2 <> "" Then modStructures.udtPatterns.NumDarts(RowNum) = sTemp2
+                    End If
+                Next
+                ' Resetting the position and both strings lets the next column start at its first
+                ' character. Without this, the next parse would begin past the old comma.
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
+
+                ReDim modStructures.udtPatterns.CenterDart(modStructures.udtPatterns.NumPieces)
+                ' A null column leaves sTemp empty from the reset above, so every piece becomes
+                ' "0".
+                If Not System.DBNull.Value.Equals(myRow("CenterDart")) Then sTemp = myRow("CenterDart").ToString
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.CenterDart(RowNum) = 0.ToString
+                    Else
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        If sTemp2 <> "" Then modStructures.udtPatterns.CenterDart(RowNum) = sTemp2
+                    End If
+                Next
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
+
+                ReDim modStructures.udtPatterns.NeckDart(modStructures.udtPatterns.NumPieces)
+                If Not System.DBNull.Value.Equals(myRow("NeckDart")) Then sTemp = myRow("NeckDart").ToString
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.NeckDart(RowNum) = 0.ToString
+                    Else
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        If sTemp2 <> "" Then modStructures.udtPatterns.NeckDart(RowNum) = sTemp2
+                    End If
+                Next
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
+
+                ReDim modStructures.udtPatterns.ShoulderDart(modStructures.udtPatterns.NumPieces)
+                If Not System.DBNull.Value.Equals(myRow("ShoulderDart")) Then sTemp = myRow("ShoulderDart").ToString
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.ShoulderDart(RowNum) = 0.ToString
+                    Else
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        If sTemp2 <> "" Then modStructures.udtPatterns.ShoulderDart(RowNum) = sTemp2
+                    End If
+                Next
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
+
+                ReDim modStructures.udtPatterns.ArmscyeDart(modStructures.udtPatterns.NumPieces)
+                If Not System.DBNull.Value.Equals(myRow("ArmscyeDart")) Then sTemp = myRow("ArmscyeDart").ToString
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.ArmscyeDart(RowNum) = 0.ToString
+                    Else
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        If sTemp2 <> "" Then modStructures.udtPatterns.ArmscyeDart(RowNum) = sTemp2
+                    End If
+                Next
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
+
+                ReDim modStructures.udtPatterns.SideDart(modStructures.udtPatterns.NumPieces)
+                If Not System.DBNull.Value.Equals(myRow("SideDart")) Then sTemp = myRow("SideDart").ToString
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.SideDart(RowNum) = 0.ToString
+                    Else
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        If sTemp2 <> "" Then modStructures.udtPatterns.SideDart(RowNum) = sTemp2
+                    End If
+                Next
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
+
+                ReDim modStructures.udtPatterns.AboveWaistDart(modStructures.udtPatterns.NumPieces)
+                If Not System.DBNull.Value.Equals(myRow("AboveWaistDart")) Then sTemp = myRow("AboveWaistDart").ToString
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.AboveWaistDart(RowNum) = 0.ToString
+                    Else
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        If sTemp2 <> "" Then modStructures.udtPatterns.AboveWaistDart(RowNum) = sTemp2
+                    End If
+                Next
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
+
+                ReDim modStructures.udtPatterns.BelowWaistDart(modStructures.udtPatterns.NumPieces)
+                If Not System.DBNull.Value.Equals(myRow("BelowWaistDart")) Then sTemp = myRow("BelowWaistDart").ToString
+                For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
+                    If iCurrentLocation = 0 Then 'finds current location in numdarts string
+                        iCurrentLocation = 1
+                    Else
+                        iCurrentLocation = iCommaLocation + 1
+                    End If
+                    If iCurrentLocation > Len(sTemp) Then
+                        modStructures.udtPatterns.BelowWaistDart(RowNum) = 0.ToString
+                    Else
+                        iCommaLocation = InStr(iCurrentLocation, sTemp, ",") 'finds the next comma location in the string
+                        If iCommaLocation > 0 Then 'grabs the text of the next numdarts used later to split up current pattern piece numdarts
+                            sTemp2 = Mid(sTemp, iCurrentLocation, iCommaLocation - iCurrentLocation)
+                        End If
+                        If sTemp2 <> "" Then modStructures.udtPatterns.BelowWaistDart(RowNum) = sTemp2
+                    End If
+                Next
+
+                ' The parsed dart arrays are written only when CheckForPatternRecord returns True.
+                If modSaveStyles.CheckForPatternRecord = True Then modSaveStyles.UpdateDartTypesRecord()
+
+                iNumRecords = iNumRecords + 1
+            Next
+        Catch ex As Exception
+            Dim st As String = MethodBase.GetCurrentMethod().Name
+            Call GeneralErrorNoDialog(st, ex)
+        Finally
+            myTable.Dispose()
+        End Try
+    End Sub
+End Module

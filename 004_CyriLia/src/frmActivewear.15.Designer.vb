@@ -1,0 +1,54 @@
+Partial Class frmActivewear
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabStyle As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optStyle11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBNeck As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents optBNeck4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBNeck7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBNeck6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBNeck5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBNeck3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBNeck2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBNeck1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpHemSweep As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl10 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBodLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUBDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUFDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts14 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabSleeve As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpSlvCuff As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl17 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSlvCuff19 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff18 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff17 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmActivewear
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optSlvCuff16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveCuffWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCuffLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optSlvCuff15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff13 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff14 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvCuff1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvSettings As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSleevePleatWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbow As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grpSlvGodet As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl21 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSleeveGodet3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveGodet2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveGodet1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvLength As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl19 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSlvLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength3 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmActivewear
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optSlvLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvHemShape As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSleeveHemShape7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvUnderarm As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl14 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optUnderarmSeam6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabCollar As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpCollarStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl31 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbCollar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optCollarLine1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCollarSpread As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCollarPoints As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optCollarLine3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optCollarLine2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabPocket As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl33 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl32 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbLPocketHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl28 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl32 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktBag As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl30 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktOpen As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl31 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLPocketWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl27 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tabPants As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmbPointDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl74 As DevExpress.XtraEditors.LabelControl
+End Class

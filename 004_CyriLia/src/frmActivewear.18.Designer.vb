@@ -1,0 +1,56 @@
+Partial Class frmActivewear
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents XtraScrollableControl13 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbCuffWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl53 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbGodetWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbGodetHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbRuffleGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl51 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl52 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl55 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbRuffleWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl12 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl59 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPantLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPantLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpLegCut1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpLegCut As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optLegCut5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLegCut4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLegCut3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLegCut2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLegCut1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl40 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl39 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGodetStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl49 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbPantFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbKneeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbKneeWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHemCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl96 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl98 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl99 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl100 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPantLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tabSettings As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl41 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl40 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHemShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbCbExtension As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfExtension As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl44 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl43 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbCrotchEase As DevExpress.XtraEditors.ComboBoxEdit
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmActivewear
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optFNeck5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl76 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optStyle8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl51 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbShoulderPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl78 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl88 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl89 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSkirt3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optBDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl45 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSideHipPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideWaistPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl46 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl77 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSideArmPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optFNeck15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl20 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbDartOverride As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optStyle10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl37 As DevExpress.XtraEditors.GroupControl
+End Class

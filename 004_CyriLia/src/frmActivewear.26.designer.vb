@@ -1,0 +1,54 @@
+Partial Class frmActivewear
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents LabelControl24 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPantHemMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl27 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl94 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl108 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl11 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl48 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl91 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl92 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl93 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents GroupControl39 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl38 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHem0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl28 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSkirtLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl24 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl33 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSheathLength6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSheathLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSheathLength4 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmFoundation
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmSwimwear
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optBNeck1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSkirt7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirt1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl89 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl78 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl88 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbArmhole As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl80 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl82 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbNeckPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbNeckWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl57 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl58 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbRaiseWaistline As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblRaise As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optLDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl20 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl53 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCbExtension As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfExtension As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents XtraScrollableControl17 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbPantyStretch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmAccessories
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

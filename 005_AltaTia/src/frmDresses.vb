@@ -1,0 +1,739 @@
+Partial Public Class frmDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart7()
+        ' optSleeveHemShape3
+        Me.optSleeveHemShape3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeveHemShape3.Properties.RadioGroupIndex = 1
+        Me.optSleeveHemShape3.Size = New System.Drawing.Size(90, 19)
+        Me.optSleeveHemShape3.TabIndex = 2
+        Me.optSleeveHemShape3.TabStop = False
+        Me.optSleeveHemShape3.Tag = "3"
+        ' optSleeveHemShape2
+        Me.optSleeveHemShape2.Enabled = False
+        Me.optSleeveHemShape2.Location = New System.Drawing.Point(8, 33)
+        Me.optSleeveHemShape2.Name = "optSleeveHemShape2"
+        Me.optSleeveHemShape2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeveHemShape2.Properties.Appearance.Options.UseFont = True
+        Me.optSleeveHemShape2.Properties.Caption = "Curved"
+        Me.optSleeveHemShape2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeveHemShape2.Properties.RadioGroupIndex = 1
+        Me.optSleeveHemShape2.Size = New System.Drawing.Size(90, 19)
+        Me.optSleeveHemShape2.TabIndex = 1
+        Me.optSleeveHemShape2.TabStop = False
+        Me.optSleeveHemShape2.Tag = "2"
+        ' optSleeveHemShape1
+        Me.optSleeveHemShape1.EditValue = True
+        Me.optSleeveHemShape1.Enabled = False
+        Me.optSleeveHemShape1.Location = New System.Drawing.Point(8, 8)
+        Me.optSleeveHemShape1.Name = "optSleeveHemShape1"
+        Me.optSleeveHemShape1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeveHemShape1.Properties.Appearance.Options.UseFont = True
+        Me.optSleeveHemShape1.Properties.Caption = "Straight"
+        Me.optSleeveHemShape1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeveHemShape1.Properties.RadioGroupIndex = 1
+        Me.optSleeveHemShape1.Size = New System.Drawing.Size(90, 19)
+        Me.optSleeveHemShape1.TabIndex = 0
+        Me.optSleeveHemShape1.Tag = "1"
+        '
+        'grpSlvCuff
+        '
+        Me.grpSlvCuff.Appearance.BackColor = System.Drawing.Color.White
+        Me.grpSlvCuff.Appearance.Options.UseBackColor = True
+        Me.grpSlvCuff.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpSlvCuff.AppearanceCaption.Options.UseFont = True
+        Me.grpSlvCuff.Controls.Add(Me.XtraScrollableControl17)
+        Me.grpSlvCuff.Location = New System.Drawing.Point(423, 13)
+        Me.grpSlvCuff.Name = "grpSlvCuff"
+        Me.grpSlvCuff.Size = New System.Drawing.Size(130, 657)
+        Me.grpSlvCuff.TabIndex = 25
+        Me.grpSlvCuff.Text = "Cuffs"
+        '
+        'XtraScrollableControl17
+        '
+        Me.XtraScrollableControl17.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl17.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff19)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff18)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff17)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff16)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff8)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff0)
+        Me.XtraScrollableControl17.Controls.Add(Me.LabelControl3)
+        Me.XtraScrollableControl17.Controls.Add(Me.LabelControl2)
+        Me.XtraScrollableControl17.Controls.Add(Me.cmbSleeveCuffWidth)
+        Me.XtraScrollableControl17.Controls.Add(Me.cmbSleeveCuffLength)
+        Me.XtraScrollableControl17.Controls.Add(Me.LabelControl34)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff15)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff13)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff12)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff11)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff10)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff5)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff4)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff3)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff9)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff7)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff6)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff14)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff2)
+        Me.XtraScrollableControl17.Controls.Add(Me.optSlvCuff1)
+        Me.XtraScrollableControl17.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl17.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl17.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl17.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl17.Name = "XtraScrollableControl17"
+        Me.XtraScrollableControl17.Size = New System.Drawing.Size(126, 633)
+        Me.XtraScrollableControl17.TabIndex = 0
+        '
+        'optSlvCuff19
+        '
+        Me.optSlvCuff19.Enabled = False
+        Me.optSlvCuff19.Location = New System.Drawing.Point(10, 58)
+        Me.optSlvCuff19.Name = "optSlvCuff19"
+        Me.optSlvCuff19.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff19.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff19.Properties.Caption = "Shirt"
+        Me.optSlvCuff19.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff19.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff19.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff19.TabIndex = 23
+        Me.optSlvCuff19.TabStop = False
+        Me.optSlvCuff19.Tag = "19"
+        '
+        'optSlvCuff18
+        '
+        Me.optSlvCuff18.Enabled = False
+        Me.optSlvCuff18.Location = New System.Drawing.Point(10, 333)
+        Me.optSlvCuff18.Name = "optSlvCuff18"
+        Me.optSlvCuff18.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff18.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff18.Properties.Caption = "Pleated"
+        Me.optSlvCuff18.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff18.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff18.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff18.TabIndex = 23
+        Me.optSlvCuff18.TabStop = False
+        Me.optSlvCuff18.Tag = "18"
+        '
+        'optSlvCuff17
+        '
+        Me.optSlvCuff17.Enabled = False
+        Me.optSlvCuff17.Location = New System.Drawing.Point(10, 308)
+        Me.optSlvCuff17.Name = "optSlvCuff17"
+        Me.optSlvCuff17.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff17.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff17.Properties.Caption = "Tie"
+        Me.optSlvCuff17.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff17.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff17.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff17.TabIndex = 23
+        Me.optSlvCuff17.TabStop = False
+        Me.optSlvCuff17.Tag = "17"
+        '
+        'optSlvCuff16
+        '
+        Me.optSlvCuff16.Enabled = False
+        Me.optSlvCuff16.Location = New System.Drawing.Point(10, 283)
+        Me.optSlvCuff16.Name = "optSlvCuff16"
+        Me.optSlvCuff16.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff16.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff16.Properties.Caption = "Ruffle"
+        Me.optSlvCuff16.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff16.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff16.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff16.TabIndex = 23
+        Me.optSlvCuff16.TabStop = False
+        Me.optSlvCuff16.Tag = "16"
+        '
+        'optSlvCuff8
+        '
+        Me.optSlvCuff8.Enabled = False
+        Me.optSlvCuff8.Location = New System.Drawing.Point(10, 383)
+        Me.optSlvCuff8.Name = "optSlvCuff8"
+        Me.optSlvCuff8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff8.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff8.Properties.Caption = "Ribbing"
+        Me.optSlvCuff8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff8.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff8.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff8.TabIndex = 23
+        Me.optSlvCuff8.TabStop = False
+        Me.optSlvCuff8.Tag = "8"
+        '
+        'optSlvCuff0
+        '
+        Me.optSlvCuff0.EditValue = True
+        Me.optSlvCuff0.Location = New System.Drawing.Point(10, 8)
+        Me.optSlvCuff0.Name = "optSlvCuff0"
+        Me.optSlvCuff0.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff0.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff0.Properties.Caption = "No Cuff"
+        Me.optSlvCuff0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff0.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff0.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff0.TabIndex = 22
+        Me.optSlvCuff0.Tag = "0"
+        '
+        'LabelControl3
+        '
+        Me.LabelControl3.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl3.Appearance.Options.UseFont = True
+        Me.LabelControl3.Location = New System.Drawing.Point(26, 525)
+        Me.LabelControl3.Name = "LabelControl3"
+        Me.LabelControl3.Size = New System.Drawing.Size(71, 13)
+        Me.LabelControl3.TabIndex = 21
+        Me.LabelControl3.Text = "Cuff Length:"
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl2.Appearance.Options.UseFont = True
+        Me.LabelControl2.Location = New System.Drawing.Point(29, 573)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(65, 13)
+        Me.LabelControl2.TabIndex = 20
+        Me.LabelControl2.Text = "Cuff Width:"
+        '
+        'cmbSleeveCuffWidth
+        '
+        Me.cmbSleeveCuffWidth.Enabled = False
+        Me.cmbSleeveCuffWidth.Location = New System.Drawing.Point(26, 593)
+        Me.cmbSleeveCuffWidth.Name = "cmbSleeveCuffWidth"
+        Me.cmbSleeveCuffWidth.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbSleeveCuffWidth.Properties.Appearance.Options.UseFont = True
+        Me.cmbSleeveCuffWidth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbSleeveCuffWidth.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbSleeveCuffWidth.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbSleeveCuffWidth.Size = New System.Drawing.Size(78, 20)
+        Me.cmbSleeveCuffWidth.TabIndex = 19
+        '
+        'cmbSleeveCuffLength
+        '
+        Me.cmbSleeveCuffLength.Enabled = False
+        Me.cmbSleeveCuffLength.Location = New System.Drawing.Point(24, 544)
+        Me.cmbSleeveCuffLength.Name = "cmbSleeveCuffLength"
+        Me.cmbSleeveCuffLength.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbSleeveCuffLength.Properties.Appearance.Options.UseFont = True
+        Me.cmbSleeveCuffLength.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbSleeveCuffLength.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbSleeveCuffLength.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbSleeveCuffLength.Size = New System.Drawing.Size(78, 20)
+        Me.cmbSleeveCuffLength.TabIndex = 18
+        '
+        'LabelControl34
+        '
+        Me.LabelControl34.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl34.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl34.Appearance.Options.UseBackColor = True
+        Me.LabelControl34.Appearance.Options.UseFont = True
+        Me.LabelControl34.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl34.Location = New System.Drawing.Point(18, 513)
+        Me.LabelControl34.Name = "LabelControl34"
+        Me.LabelControl34.Size = New System.Drawing.Size(87, 2)
+        Me.LabelControl34.TabIndex = 17
+        '
+        'optSlvCuff15
+        '
+        Me.optSlvCuff15.Enabled = False
+        Me.optSlvCuff15.Location = New System.Drawing.Point(10, 258)
+        Me.optSlvCuff15.Name = "optSlvCuff15"
+        Me.optSlvCuff15.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff15.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff15.Properties.Caption = "Petal"
+        Me.optSlvCuff15.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff15.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff15.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff15.TabIndex = 16
+        Me.optSlvCuff15.TabStop = False
+        Me.optSlvCuff15.Tag = "15"
+        '
+        'optSlvCuff13
+        '
+        Me.optSlvCuff13.Enabled = False
+        Me.optSlvCuff13.Location = New System.Drawing.Point(10, 208)
+        Me.optSlvCuff13.Name = "optSlvCuff13"
+        Me.optSlvCuff13.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff13.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff13.Properties.Caption = "Tab"
+        Me.optSlvCuff13.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff13.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff13.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff13.TabIndex = 15
+        Me.optSlvCuff13.TabStop = False
+        Me.optSlvCuff13.Tag = "13"
+        '
+        'optSlvCuff12
+        '
+        Me.optSlvCuff12.Enabled = False
+        Me.optSlvCuff12.Location = New System.Drawing.Point(10, 183)
+        Me.optSlvCuff12.Name = "optSlvCuff12"
+        Me.optSlvCuff12.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff12.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff12.Properties.Caption = "Angled"
+        Me.optSlvCuff12.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff12.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff12.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff12.TabIndex = 14
+        Me.optSlvCuff12.TabStop = False
+        Me.optSlvCuff12.Tag = "12"
+        '
+        'optSlvCuff11
+        '
+        Me.optSlvCuff11.Enabled = False
+        Me.optSlvCuff11.Location = New System.Drawing.Point(10, 233)
+        Me.optSlvCuff11.Name = "optSlvCuff11"
+        Me.optSlvCuff11.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff11.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff11.Properties.Caption = "Stand Out"
+        Me.optSlvCuff11.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff11.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff11.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff11.TabIndex = 10
+        Me.optSlvCuff11.TabStop = False
+        Me.optSlvCuff11.Tag = "11"
+        '
+        'optSlvCuff10
+        '
+        Me.optSlvCuff10.Enabled = False
+        Me.optSlvCuff10.Location = New System.Drawing.Point(10, 458)
+        Me.optSlvCuff10.Name = "optSlvCuff10"
+        Me.optSlvCuff10.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff10.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff10.Properties.Caption = "Handkerchief"
+        Me.optSlvCuff10.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff10.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff10.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff10.TabIndex = 9
+        Me.optSlvCuff10.TabStop = False
+        Me.optSlvCuff10.Tag = "10"
+        '
+        'optSlvCuff5
+        '
+        Me.optSlvCuff5.Enabled = False
+        Me.optSlvCuff5.Location = New System.Drawing.Point(10, 408)
+        Me.optSlvCuff5.Name = "optSlvCuff5"
+        Me.optSlvCuff5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff5.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff5.Properties.Caption = "Flounce"
+        Me.optSlvCuff5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff5.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff5.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff5.TabIndex = 8
+        Me.optSlvCuff5.TabStop = False
+        Me.optSlvCuff5.Tag = "5"
+        '
+        'optSlvCuff4
+        '
+        Me.optSlvCuff4.Enabled = False
+        Me.optSlvCuff4.Location = New System.Drawing.Point(10, 133)
+        Me.optSlvCuff4.Name = "optSlvCuff4"
+        Me.optSlvCuff4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff4.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff4.Properties.Caption = "Western"
+        Me.optSlvCuff4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff4.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff4.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff4.TabIndex = 7
+        Me.optSlvCuff4.TabStop = False
+        Me.optSlvCuff4.Tag = "4"
+        '
+        'optSlvCuff3
+        '
+        Me.optSlvCuff3.Enabled = False
+        Me.optSlvCuff3.Location = New System.Drawing.Point(10, 358)
+        Me.optSlvCuff3.Name = "optSlvCuff3"
+        Me.optSlvCuff3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff3.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff3.Properties.Caption = "Band"
+        Me.optSlvCuff3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff3.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff3.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff3.TabIndex = 6
+        Me.optSlvCuff3.TabStop = False
+        Me.optSlvCuff3.Tag = "3"
+        '
+        'optSlvCuff9
+        '
+        Me.optSlvCuff9.Enabled = False
+        Me.optSlvCuff9.Location = New System.Drawing.Point(10, 158)
+        Me.optSlvCuff9.Name = "optSlvCuff9"
+        Me.optSlvCuff9.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff9.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff9.Properties.Caption = "Wing"
+        Me.optSlvCuff9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff9.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff9.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff9.TabIndex = 5
+        Me.optSlvCuff9.TabStop = False
+        Me.optSlvCuff9.Tag = "9"
+        '
+        'optSlvCuff7
+        '
+        Me.optSlvCuff7.Enabled = False
+        Me.optSlvCuff7.Location = New System.Drawing.Point(10, 483)
+        Me.optSlvCuff7.Name = "optSlvCuff7"
+        Me.optSlvCuff7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff7.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff7.Properties.Caption = "Roll Up"
+        Me.optSlvCuff7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff7.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff7.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff7.TabIndex = 4
+        Me.optSlvCuff7.TabStop = False
+        Me.optSlvCuff7.Tag = "7"
+        '
+        'optSlvCuff6
+        '
+        Me.optSlvCuff6.Enabled = False
+        Me.optSlvCuff6.Location = New System.Drawing.Point(10, 433)
+        Me.optSlvCuff6.Name = "optSlvCuff6"
+        Me.optSlvCuff6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff6.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff6.Properties.Caption = "Offset"
+        Me.optSlvCuff6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff6.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff6.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff6.TabIndex = 3
+        Me.optSlvCuff6.TabStop = False
+        Me.optSlvCuff6.Tag = "6"
+        '
+        'optSlvCuff14
+        '
+        Me.optSlvCuff14.Enabled = False
+        Me.optSlvCuff14.Location = New System.Drawing.Point(10, 108)
+        Me.optSlvCuff14.Name = "optSlvCuff14"
+        Me.optSlvCuff14.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff14.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff14.Properties.Caption = "Mock French"
+        Me.optSlvCuff14.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff14.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff14.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff14.TabIndex = 2
+        Me.optSlvCuff14.TabStop = False
+        Me.optSlvCuff14.Tag = "14"
+        '
+        'optSlvCuff2
+        '
+        Me.optSlvCuff2.Enabled = False
+        Me.optSlvCuff2.Location = New System.Drawing.Point(10, 83)
+        Me.optSlvCuff2.Name = "optSlvCuff2"
+        Me.optSlvCuff2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff2.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff2.Properties.Caption = "French"
+        Me.optSlvCuff2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff2.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff2.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff2.TabIndex = 1
+        Me.optSlvCuff2.TabStop = False
+        Me.optSlvCuff2.Tag = "2"
+        '
+        'optSlvCuff1
+        '
+        Me.optSlvCuff1.Enabled = False
+        Me.optSlvCuff1.Location = New System.Drawing.Point(10, 33)
+        Me.optSlvCuff1.Name = "optSlvCuff1"
+        Me.optSlvCuff1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSlvCuff1.Properties.Appearance.Options.UseFont = True
+        Me.optSlvCuff1.Properties.Caption = "Barrel"
+        Me.optSlvCuff1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvCuff1.Properties.RadioGroupIndex = 1
+        Me.optSlvCuff1.Size = New System.Drawing.Size(105, 19)
+        Me.optSlvCuff1.TabIndex = 0
+        Me.optSlvCuff1.TabStop = False
+        Me.optSlvCuff1.Tag = "1"
+        '
+        'grpSlvUnderarm
+        '
+        Me.grpSlvUnderarm.Appearance.BackColor = System.Drawing.Color.White
+        Me.grpSlvUnderarm.Appearance.Options.UseBackColor = True
+        Me.grpSlvUnderarm.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpSlvUnderarm.AppearanceCaption.Options.UseFont = True
+        Me.grpSlvUnderarm.Controls.Add(Me.XtraScrollableControl14)
+        Me.grpSlvUnderarm.Location = New System.Drawing.Point(294, 13)
+        Me.grpSlvUnderarm.Name = "grpSlvUnderarm"
+        Me.grpSlvUnderarm.Size = New System.Drawing.Size(116, 235)
+        Me.grpSlvUnderarm.TabIndex = 24
+        Me.grpSlvUnderarm.Text = "Underarm"
+        '
+        'XtraScrollableControl14
+        '
+        Me.XtraScrollableControl14.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl14.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl14.Controls.Add(Me.chkSleeveGusset)
+        Me.XtraScrollableControl14.Controls.Add(Me.LabelControl35)
+        Me.XtraScrollableControl14.Controls.Add(Me.optUnderarmSeam6)
+        Me.XtraScrollableControl14.Controls.Add(Me.optUnderarmSeam5)
+        Me.XtraScrollableControl14.Controls.Add(Me.optUnderarmSeam4)
+        Me.XtraScrollableControl14.Controls.Add(Me.optUnderarmSeam3)
+        Me.XtraScrollableControl14.Controls.Add(Me.optUnderarmSeam2)
+        Me.XtraScrollableControl14.Controls.Add(Me.optUnderarmSeam1)
+        Me.XtraScrollableControl14.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl14.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl14.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl14.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl14.Name = "XtraScrollableControl14"
+        Me.XtraScrollableControl14.Size = New System.Drawing.Size(112, 211)
+        Me.XtraScrollableControl14.TabIndex = 0
+        '
+        'chkSleeveGusset
+        '
+        Me.chkSleeveGusset.Location = New System.Drawing.Point(10, 177)
+        Me.chkSleeveGusset.Name = "chkSleeveGusset"
+        Me.chkSleeveGusset.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkSleeveGusset.Properties.Appearance.Options.UseFont = True
+        Me.chkSleeveGusset.Properties.Caption = "Gusset"
+        Me.chkSleeveGusset.Size = New System.Drawing.Size(90, 19)
+        Me.chkSleeveGusset.TabIndex = 18
+        '
+        'LabelControl35
+        '
+        Me.LabelControl35.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl35.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl35.Appearance.Options.UseBackColor = True
+        Me.LabelControl35.Appearance.Options.UseFont = True
+        Me.LabelControl35.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl35.Location = New System.Drawing.Point(5, 166)
+        Me.LabelControl35.Name = "LabelControl35"
+        Me.LabelControl35.Size = New System.Drawing.Size(87, 2)
+        Me.LabelControl35.TabIndex = 19
+        '
+        'optUnderarmSeam6
+        '
+        Me.optUnderarmSeam6.Enabled = False
+        Me.optUnderarmSeam6.Location = New System.Drawing.Point(8, 135)
+        Me.optUnderarmSeam6.Name = "optUnderarmSeam6"
+        Me.optUnderarmSeam6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optUnderarmSeam6.Properties.Appearance.Options.UseFont = True
+        Me.optUnderarmSeam6.Properties.Caption = "Flared"
+        Me.optUnderarmSeam6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optUnderarmSeam6.Properties.RadioGroupIndex = 1
+        Me.optUnderarmSeam6.Size = New System.Drawing.Size(90, 19)
+        Me.optUnderarmSeam6.TabIndex = 8
+        Me.optUnderarmSeam6.TabStop = False
+        Me.optUnderarmSeam6.Tag = "6"
+        '
+        'optUnderarmSeam5
+        '
+        Me.optUnderarmSeam5.Enabled = False
+        Me.optUnderarmSeam5.Location = New System.Drawing.Point(8, 110)
+        Me.optUnderarmSeam5.Name = "optUnderarmSeam5"
+        Me.optUnderarmSeam5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optUnderarmSeam5.Properties.Appearance.Options.UseFont = True
+        Me.optUnderarmSeam5.Properties.Caption = "Elbow Dart"
+        Me.optUnderarmSeam5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optUnderarmSeam5.Properties.RadioGroupIndex = 1
+        Me.optUnderarmSeam5.Size = New System.Drawing.Size(90, 19)
+        Me.optUnderarmSeam5.TabIndex = 7
+        Me.optUnderarmSeam5.TabStop = False
+        Me.optUnderarmSeam5.Tag = "5"
+        '
+        'optUnderarmSeam4
+        '
+        Me.optUnderarmSeam4.Enabled = False
+        Me.optUnderarmSeam4.Location = New System.Drawing.Point(8, 85)
+        Me.optUnderarmSeam4.Name = "optUnderarmSeam4"
+        Me.optUnderarmSeam4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optUnderarmSeam4.Properties.Appearance.Options.UseFont = True
+        Me.optUnderarmSeam4.Properties.Caption = "Wrist Dart"
+        Me.optUnderarmSeam4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optUnderarmSeam4.Properties.RadioGroupIndex = 1
+        Me.optUnderarmSeam4.Size = New System.Drawing.Size(90, 19)
+        Me.optUnderarmSeam4.TabIndex = 6
+        Me.optUnderarmSeam4.TabStop = False
+        Me.optUnderarmSeam4.Tag = "4"
+        '
+        'optUnderarmSeam3
+        '
+        Me.optUnderarmSeam3.Enabled = False
+        Me.optUnderarmSeam3.Location = New System.Drawing.Point(8, 60)
+        Me.optUnderarmSeam3.Name = "optUnderarmSeam3"
+        Me.optUnderarmSeam3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optUnderarmSeam3.Properties.Appearance.Options.UseFont = True
+        Me.optUnderarmSeam3.Properties.Caption = "Curved"
+        Me.optUnderarmSeam3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optUnderarmSeam3.Properties.RadioGroupIndex = 1
+        Me.optUnderarmSeam3.Size = New System.Drawing.Size(90, 19)
+        Me.optUnderarmSeam3.TabIndex = 2
+        Me.optUnderarmSeam3.TabStop = False
+        Me.optUnderarmSeam3.Tag = "3"
+        '
+        'optUnderarmSeam2
+        '
+        Me.optUnderarmSeam2.Enabled = False
+        Me.optUnderarmSeam2.Location = New System.Drawing.Point(8, 35)
+        Me.optUnderarmSeam2.Name = "optUnderarmSeam2"
+        Me.optUnderarmSeam2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optUnderarmSeam2.Properties.Appearance.Options.UseFont = True
+        Me.optUnderarmSeam2.Properties.Caption = "Straight"
+        Me.optUnderarmSeam2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optUnderarmSeam2.Properties.RadioGroupIndex = 1
+        Me.optUnderarmSeam2.Size = New System.Drawing.Size(90, 19)
+        Me.optUnderarmSeam2.TabIndex = 1
+        Me.optUnderarmSeam2.TabStop = False
+        Me.optUnderarmSeam2.Tag = "2"
+        '
+        'optUnderarmSeam1
+        '
+        Me.optUnderarmSeam1.EditValue = True
+        Me.optUnderarmSeam1.Enabled = False
+        Me.optUnderarmSeam1.Location = New System.Drawing.Point(8, 10)
+        Me.optUnderarmSeam1.Name = "optUnderarmSeam1"
+        Me.optUnderarmSeam1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optUnderarmSeam1.Properties.Appearance.Options.UseFont = True
+        Me.optUnderarmSeam1.Properties.Caption = "Tapered"
+        Me.optUnderarmSeam1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optUnderarmSeam1.Properties.RadioGroupIndex = 1
+        Me.optUnderarmSeam1.Size = New System.Drawing.Size(90, 19)
+        Me.optUnderarmSeam1.TabIndex = 0
+        Me.optUnderarmSeam1.Tag = "1"
+        '
+        'grpSleeve
+        '
+        Me.grpSleeve.Appearance.BackColor = System.Drawing.Color.White
+        Me.grpSleeve.Appearance.Options.UseBackColor = True
+        Me.grpSleeve.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpSleeve.AppearanceCaption.Options.UseFont = True
+        Me.grpSleeve.Controls.Add(Me.XtraScrollableControl12)
+        Me.grpSleeve.Location = New System.Drawing.Point(13, 13)
+        Me.grpSleeve.Name = "grpSleeve"
+        Me.grpSleeve.Size = New System.Drawing.Size(270, 447)
+        Me.grpSleeve.TabIndex = 23
+        Me.grpSleeve.Text = "Sleeve Style"
+        '
+        'XtraScrollableControl12
+        '
+        Me.XtraScrollableControl12.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl12.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl12.Controls.Add(Me.LabelControl4)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve34)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve35)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve29)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve24)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve27)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve22)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve28)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve26)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve19)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve18)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve0)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve17)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve25)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve23)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve15)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve11)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve10)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve14)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve13)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve8)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve20)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve21)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve12)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve5)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve4)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve16)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve7)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve6)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve3)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve2)
+        Me.XtraScrollableControl12.Controls.Add(Me.optSleeve1)
+        Me.XtraScrollableControl12.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl12.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl12.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl12.Name = "XtraScrollableControl12"
+        Me.XtraScrollableControl12.Size = New System.Drawing.Size(266, 423)
+        Me.XtraScrollableControl12.TabIndex = 0
+        '
+        'LabelControl4
+        '
+        Me.LabelControl4.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl4.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl4.Appearance.Options.UseBackColor = True
+        Me.LabelControl4.Appearance.Options.UseFont = True
+        Me.LabelControl4.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl4.Location = New System.Drawing.Point(127, 9)
+        Me.LabelControl4.Name = "LabelControl4"
+        Me.LabelControl4.Size = New System.Drawing.Size(2, 385)
+        Me.LabelControl4.TabIndex = 45
+        '
+        'optSleeve34
+        '
+        Me.optSleeve34.Location = New System.Drawing.Point(10, 336)
+        Me.optSleeve34.Name = "optSleeve34"
+        Me.optSleeve34.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve34.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve34.Properties.Caption = "Puffed Cap"
+        Me.optSleeve34.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeve34.Properties.RadioGroupIndex = 1
+        Me.optSleeve34.Size = New System.Drawing.Size(105, 19)
+        Me.optSleeve34.TabIndex = 33
+        Me.optSleeve34.TabStop = False
+        Me.optSleeve34.Tag = "34"
+        '
+        'optSleeve35
+        '
+        Me.optSleeve35.Location = New System.Drawing.Point(10, 386)
+        Me.optSleeve35.Name = "optSleeve35"
+        Me.optSleeve35.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve35.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve35.Properties.Caption = "Center Placket"
+        Me.optSleeve35.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeve35.Properties.RadioGroupIndex = 1
+        Me.optSleeve35.Size = New System.Drawing.Size(115, 19)
+        Me.optSleeve35.TabIndex = 33
+        Me.optSleeve35.TabStop = False
+        Me.optSleeve35.Tag = "35"
+        '
+        'optSleeve29
+        '
+        Me.optSleeve29.Location = New System.Drawing.Point(144, 361)
+        Me.optSleeve29.Name = "optSleeve29"
+        Me.optSleeve29.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve29.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve29.Properties.Caption = "Flange"
+        Me.optSleeve29.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeve29.Properties.RadioGroupIndex = 1
+        Me.optSleeve29.Size = New System.Drawing.Size(115, 19)
+        Me.optSleeve29.TabIndex = 33
+        Me.optSleeve29.TabStop = False
+        Me.optSleeve29.Tag = "29"
+        '
+        'optSleeve24
+        '
+        Me.optSleeve24.Location = New System.Drawing.Point(144, 286)
+        Me.optSleeve24.Name = "optSleeve24"
+        Me.optSleeve24.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve24.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve24.Properties.Caption = "Fit/Flare"
+        Me.optSleeve24.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeve24.Properties.RadioGroupIndex = 1
+        Me.optSleeve24.Size = New System.Drawing.Size(115, 19)
+        Me.optSleeve24.TabIndex = 31
+        Me.optSleeve24.TabStop = False
+        Me.optSleeve24.Tag = "24"
+        '
+        'optSleeve27
+        '
+        Me.optSleeve27.Location = New System.Drawing.Point(144, 336)
+        Me.optSleeve27.Name = "optSleeve27"
+        Me.optSleeve27.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve27.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve27.Properties.Caption = "Short Flange"
+        Me.optSleeve27.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSleeve27.Properties.RadioGroupIndex = 1
+        Me.optSleeve27.Size = New System.Drawing.Size(115, 19)
+        Me.optSleeve27.TabIndex = 30
+        Me.optSleeve27.TabStop = False
+        Me.optSleeve27.Tag = "27"
+        '
+        'optSleeve22
+        '
+        Me.optSleeve22.Location = New System.Drawing.Point(144, 111)
+        Me.optSleeve22.Name = "optSleeve22"
+        Me.optSleeve22.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve22.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve22.Properties.Caption = "Slit"
+    End Sub
+
+End Class

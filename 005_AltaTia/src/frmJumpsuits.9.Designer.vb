@@ -1,0 +1,607 @@
+Partial Class frmJumpsuits
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart9()
+        cmbCollarSpread.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        cmbCollarSpread.Properties.Appearance.Options.UseFont = True
+        cmbCollarSpread.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        cmbCollarSpread.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        cmbCollarSpread.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        cmbCollarSpread.Size = New System.Drawing.Size(63, 20)
+        cmbCollarSpread.TabIndex = 19
+        LabelControl20.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        LabelControl20.Appearance.Options.UseFont = True
+        LabelControl20.Location = New System.Drawing.Point(17, 285)
+        LabelControl20.Name = "LabelControl20"
+        LabelControl20.Size = New System.Drawing.Size(75, 13)
+        LabelControl20.TabIndex = 24
+        LabelControl20.Text = "Notch Depth:"
+        cmbCollarPoints.Location = New System.Drawing.Point(121, 13)
+        cmbCollarPoints.Name = "cmbCollarPoints"
+        cmbCollarPoints.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        cmbCollarPoints.Properties.Appearance.Options.UseFont = True
+        cmbCollarPoints.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        cmbCollarPoints.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        cmbCollarPoints.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        cmbCollarPoints.Size = New System.Drawing.Size(63, 20)
+        cmbCollarPoints.TabIndex = 18
+        LabelControl21.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        LabelControl21.Appearance.Options.UseFont = True
+        LabelControl21.Location = New System.Drawing.Point(17, 259)
+        LabelControl21.Name = "LabelControl21"
+        LabelControl21.Size = New System.Drawing.Size(73, 13)
+        LabelControl21.TabIndex = 23
+        LabelControl21.Text = "Notch Width:"
+        LabelControl24.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        LabelControl24.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        LabelControl24.Appearance.Options.UseBackColor = True
+        LabelControl24.Appearance.Options.UseFont = True
+        LabelControl24.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        LabelControl24.Location = New System.Drawing.Point(32, 240)
+        LabelControl24.Name = "LabelControl24"
+        LabelControl24.Size = New System.Drawing.Size(140, 2)
+        LabelControl24.TabIndex = 17
+        cmbNotchWidth.Location = New System.Drawing.Point(123, 255)
+        cmbNotchWidth.Name = "cmbNotchWidth"
+        cmbNotchWidth.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        cmbNotchWidth.Properties.Appearance.Options.UseFont = True
+        cmbNotchWidth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        cmbNotchWidth.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        cmbNotchWidth.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        cmbNotchWidth.Size = New System.Drawing.Size(63, 20)
+        cmbNotchWidth.TabIndex = 22
+        grpCollar.Appearance.BackColor = System.Drawing.Color.White
+        grpCollar.Appearance.Options.UseBackColor = True
+        grpCollar.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        grpCollar.AppearanceCaption.Options.UseFont = True
+        grpCollar.Controls.Add(Me.XtraScrollableControl12)
+        grpCollar.Location = New System.Drawing.Point(15, 19)
+        grpCollar.Name = "grpCollar"
+        grpCollar.Size = New System.Drawing.Size(270, 567)
+        grpCollar.TabIndex = 49
+        grpCollar.Text = "Collar Style"
+        XtraScrollableControl12.Appearance.BackColor = System.Drawing.Color.White
+        XtraScrollableControl12.Appearance.Options.UseBackColor = True
+        XtraScrollableControl12.Controls.Add(Me.optCollar41)
+        XtraScrollableControl12.Controls.Add(Me.LabelControl102)
+        XtraScrollableControl12.Controls.Add(Me.optCollar25)
+        XtraScrollableControl12.Controls.Add(Me.optCollar31)
+        XtraScrollableControl12.Controls.Add(Me.optCollar24)
+        XtraScrollableControl12.Controls.Add(Me.optCollar38)
+        XtraScrollableControl12.Controls.Add(Me.optCollar37)
+        XtraScrollableControl12.Controls.Add(Me.optCollar23)
+        XtraScrollableControl12.Controls.Add(Me.optCollar27)
+        XtraScrollableControl12.Controls.Add(Me.optCollar28)
+        XtraScrollableControl12.Controls.Add(Me.optCollar26)
+        XtraScrollableControl12.Controls.Add(Me.optCollar3)
+        XtraScrollableControl12.Controls.Add(Me.optCollar22)
+        XtraScrollableControl12.Controls.Add(Me.optCollar21)
+        XtraScrollableControl12.Controls.Add(Me.optCollar20)
+        XtraScrollableControl12.Controls.Add(Me.optCollar19)
+        XtraScrollableControl12.Controls.Add(Me.optCollar0)
+        XtraScrollableControl12.Controls.Add(Me.optCollar36)
+        XtraScrollableControl12.Controls.Add(Me.optCollar35)
+        XtraScrollableControl12.Controls.Add(Me.optCollar32)
+        XtraScrollableControl12.Controls.Add(Me.optCollar18)
+        XtraScrollableControl12.Controls.Add(Me.optCollar34)
+        XtraScrollableControl12.Controls.Add(Me.optCollar33)
+        XtraScrollableControl12.Controls.Add(Me.optCollar30)
+        XtraScrollableControl12.Controls.Add(Me.optCollar29)
+        XtraScrollableControl12.Controls.Add(Me.optCollar14)
+        XtraScrollableControl12.Controls.Add(Me.optCollar13)
+        XtraScrollableControl12.Controls.Add(Me.optCollar12)
+        XtraScrollableControl12.Controls.Add(Me.optCollar39)
+        XtraScrollableControl12.Controls.Add(Me.optCollar17)
+        XtraScrollableControl12.Controls.Add(Me.optCollar16)
+        XtraScrollableControl12.Controls.Add(Me.optCollar15)
+        XtraScrollableControl12.Controls.Add(Me.optCollar10)
+        XtraScrollableControl12.Controls.Add(Me.optCollar6)
+        XtraScrollableControl12.Controls.Add(Me.optCollar5)
+        XtraScrollableControl12.Controls.Add(Me.optCollar4)
+        XtraScrollableControl12.Controls.Add(Me.optCollar9)
+        XtraScrollableControl12.Controls.Add(Me.optCollar8)
+        XtraScrollableControl12.Controls.Add(Me.optCollar7)
+        XtraScrollableControl12.Controls.Add(Me.optCollar2)
+        XtraScrollableControl12.Controls.Add(Me.optCollar1)
+        XtraScrollableControl12.Dock = System.Windows.Forms.DockStyle.Fill
+        XtraScrollableControl12.Location = New System.Drawing.Point(2, 22)
+        XtraScrollableControl12.LookAndFeel.UseDefaultLookAndFeel = False
+        XtraScrollableControl12.Name = "XtraScrollableControl12"
+        XtraScrollableControl12.Size = New System.Drawing.Size(266, 543)
+        XtraScrollableControl12.TabIndex = 0
+        optCollar41.Location = New System.Drawing.Point(10, 336)
+        optCollar41.Name = "optCollar41"
+        optCollar41.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar41.Properties.Appearance.Options.UseFont = True
+        optCollar41.Properties.Caption = "Mock Turtleneck"
+        optCollar41.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar41.Properties.RadioGroupIndex = 1
+        optCollar41.Size = New System.Drawing.Size(120, 19)
+        optCollar41.TabIndex = 45
+        optCollar41.TabStop = False
+        optCollar41.Tag = "41"
+        LabelControl102.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        LabelControl102.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        LabelControl102.Appearance.Options.UseBackColor = True
+        LabelControl102.Appearance.Options.UseFont = True
+        LabelControl102.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        LabelControl102.Location = New System.Drawing.Point(135, 24)
+        LabelControl102.Name = "LabelControl102"
+        LabelControl102.Size = New System.Drawing.Size(2, 500)
+        LabelControl102.TabIndex = 44
+        optCollar25.Location = New System.Drawing.Point(154, 286)
+        optCollar25.Name = "optCollar25"
+        optCollar25.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar25.Properties.Appearance.Options.UseFont = True
+        optCollar25.Properties.Caption = "Square Neck"
+        optCollar25.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar25.Properties.RadioGroupIndex = 1
+        optCollar25.Size = New System.Drawing.Size(105, 19)
+        optCollar25.TabIndex = 35
+        optCollar25.TabStop = False
+        optCollar25.Tag = "25"
+        optCollar31.Location = New System.Drawing.Point(154, 486)
+        optCollar31.Name = "optCollar31"
+        optCollar31.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar31.Properties.Appearance.Options.UseFont = True
+        optCollar31.Properties.Caption = "Inset Cowl"
+        optCollar31.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar31.Properties.RadioGroupIndex = 1
+        optCollar31.Size = New System.Drawing.Size(105, 19)
+        optCollar31.TabIndex = 36
+        optCollar31.TabStop = False
+        optCollar31.Tag = "31"
+        optCollar24.Location = New System.Drawing.Point(154, 261)
+        optCollar24.Name = "optCollar24"
+        optCollar24.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar24.Properties.Appearance.Options.UseFont = True
+        optCollar24.Properties.Caption = "Scoop Neck"
+        optCollar24.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar24.Properties.RadioGroupIndex = 1
+        optCollar24.Size = New System.Drawing.Size(105, 19)
+        optCollar24.TabIndex = 34
+        optCollar24.TabStop = False
+        optCollar24.Tag = "24"
+        optCollar38.Location = New System.Drawing.Point(10, 36)
+        optCollar38.Name = "optCollar38"
+        optCollar38.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar38.Properties.Appearance.Options.UseFont = True
+        optCollar38.Properties.Caption = "Binding"
+        optCollar38.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar38.Properties.RadioGroupIndex = 1
+        optCollar38.Size = New System.Drawing.Size(100, 19)
+        optCollar38.TabIndex = 33
+        optCollar38.TabStop = False
+        optCollar38.Tag = "38"
+        optCollar37.Location = New System.Drawing.Point(10, 361)
+        optCollar37.Name = "optCollar37"
+        optCollar37.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar37.Properties.Appearance.Options.UseFont = True
+        optCollar37.Properties.Caption = "Sport"
+        optCollar37.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar37.Properties.RadioGroupIndex = 1
+        optCollar37.Size = New System.Drawing.Size(100, 19)
+        optCollar37.TabIndex = 33
+        optCollar37.TabStop = False
+        optCollar37.Tag = "37"
+        optCollar23.Location = New System.Drawing.Point(10, 411)
+        optCollar23.Name = "optCollar23"
+        optCollar23.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar23.Properties.Appearance.Options.UseFont = True
+        optCollar23.Properties.Caption = "Vee Ribbing"
+        optCollar23.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar23.Properties.RadioGroupIndex = 1
+        optCollar23.Size = New System.Drawing.Size(100, 19)
+        optCollar23.TabIndex = 33
+        optCollar23.TabStop = False
+        optCollar23.Tag = "23"
+        optCollar27.Location = New System.Drawing.Point(154, 236)
+        optCollar27.Name = "optCollar27"
+        optCollar27.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar27.Properties.Appearance.Options.UseFont = True
+        optCollar27.Properties.Caption = "Shawl"
+        optCollar27.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar27.Properties.RadioGroupIndex = 1
+        optCollar27.Size = New System.Drawing.Size(105, 19)
+        optCollar27.TabIndex = 32
+        optCollar27.TabStop = False
+        optCollar27.Tag = "27"
+        optCollar28.Location = New System.Drawing.Point(154, 211)
+        optCollar28.Name = "optCollar28"
+        optCollar28.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar28.Properties.Appearance.Options.UseFont = True
+        optCollar28.Properties.Caption = "Revere"
+        optCollar28.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar28.Properties.RadioGroupIndex = 1
+        optCollar28.Size = New System.Drawing.Size(105, 19)
+        optCollar28.TabIndex = 31
+        optCollar28.TabStop = False
+        optCollar28.Tag = "28"
+        optCollar26.Location = New System.Drawing.Point(154, 186)
+        optCollar26.Name = "optCollar26"
+        optCollar26.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar26.Properties.Appearance.Options.UseFont = True
+        optCollar26.Properties.Caption = "Notched"
+        optCollar26.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar26.Properties.RadioGroupIndex = 1
+        optCollar26.Size = New System.Drawing.Size(105, 19)
+        optCollar26.TabIndex = 30
+        optCollar26.TabStop = False
+        optCollar26.Tag = "26"
+        optCollar3.Location = New System.Drawing.Point(154, 336)
+        optCollar3.Name = "optCollar3"
+        optCollar3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar3.Properties.Appearance.Options.UseFont = True
+        optCollar3.Properties.Caption = "Crossover"
+        optCollar3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar3.Properties.RadioGroupIndex = 1
+        optCollar3.Size = New System.Drawing.Size(105, 19)
+        optCollar3.TabIndex = 2
+        optCollar3.TabStop = False
+        optCollar3.Tag = "3"
+        optCollar22.Location = New System.Drawing.Point(154, 11)
+        optCollar22.Name = "optCollar22"
+        optCollar22.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar22.Properties.Appearance.Options.UseFont = True
+        optCollar22.Properties.Caption = "Flounce"
+        optCollar22.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar22.Properties.RadioGroupIndex = 1
+        optCollar22.Size = New System.Drawing.Size(105, 19)
+        optCollar22.TabIndex = 29
+        optCollar22.TabStop = False
+        optCollar22.Tag = "22"
+        optCollar21.Location = New System.Drawing.Point(154, 461)
+        optCollar21.Name = "optCollar21"
+        optCollar21.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar21.Properties.Appearance.Options.UseFont = True
+        optCollar21.Properties.Caption = "Italian"
+        optCollar21.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar21.Properties.RadioGroupIndex = 1
+        optCollar21.Size = New System.Drawing.Size(105, 19)
+        optCollar21.TabIndex = 28
+        optCollar21.TabStop = False
+        optCollar21.Tag = "21"
+        optCollar20.Location = New System.Drawing.Point(154, 436)
+        optCollar20.Name = "optCollar20"
+        optCollar20.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar20.Properties.Appearance.Options.UseFont = True
+        optCollar20.Properties.Caption = "Inset Sailor"
+        optCollar20.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar20.Properties.RadioGroupIndex = 1
+        optCollar20.Size = New System.Drawing.Size(105, 19)
+        optCollar20.TabIndex = 27
+        optCollar20.TabStop = False
+        optCollar20.Tag = "20"
+        optCollar19.Location = New System.Drawing.Point(154, 411)
+        optCollar19.Name = "optCollar19"
+        optCollar19.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar19.Properties.Appearance.Options.UseFont = True
+        optCollar19.Properties.Caption = "Sailor"
+        optCollar19.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar19.Properties.RadioGroupIndex = 1
+        optCollar19.Size = New System.Drawing.Size(105, 19)
+        optCollar19.TabIndex = 26
+        optCollar19.TabStop = False
+        optCollar19.Tag = "19"
+        optCollar0.EditValue = True
+        optCollar0.Location = New System.Drawing.Point(10, 11)
+        optCollar0.Name = "optCollar0"
+        optCollar0.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar0.Properties.Appearance.Options.UseFont = True
+        optCollar0.Properties.Caption = "No Collar"
+        optCollar0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar0.Properties.RadioGroupIndex = 1
+        optCollar0.Size = New System.Drawing.Size(100, 19)
+        optCollar0.TabIndex = 25
+        optCollar0.Tag = "0"
+        optCollar36.Location = New System.Drawing.Point(10, 211)
+        optCollar36.Name = "optCollar36"
+        optCollar36.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar36.Properties.Appearance.Options.UseFont = True
+        optCollar36.Properties.Caption = "Stand/Fall"
+        optCollar36.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar36.Properties.RadioGroupIndex = 1
+        optCollar36.Size = New System.Drawing.Size(100, 19)
+        optCollar36.TabIndex = 24
+        optCollar36.TabStop = False
+        optCollar36.Tag = "36"
+        optCollar35.Location = New System.Drawing.Point(10, 261)
+        optCollar35.Name = "optCollar35"
+        optCollar35.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar35.Properties.Appearance.Options.UseFont = True
+        optCollar35.Properties.Caption = "Gathered"
+        optCollar35.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar35.Properties.RadioGroupIndex = 1
+        optCollar35.Size = New System.Drawing.Size(100, 19)
+        optCollar35.TabIndex = 23
+        optCollar35.TabStop = False
+        optCollar35.Tag = "35"
+        optCollar32.Location = New System.Drawing.Point(10, 461)
+        optCollar32.Name = "optCollar32"
+        optCollar32.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar32.Properties.Appearance.Options.UseFont = True
+        optCollar32.Properties.Caption = "Wrapped Tie"
+        optCollar32.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar32.Properties.RadioGroupIndex = 1
+        optCollar32.Size = New System.Drawing.Size(100, 19)
+        optCollar32.TabIndex = 22
+        optCollar32.TabStop = False
+        optCollar32.Tag = "32"
+        optCollar18.Location = New System.Drawing.Point(154, 361)
+        optCollar18.Name = "optCollar18"
+        optCollar18.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar18.Properties.Appearance.Options.UseFont = True
+        optCollar18.Properties.Caption = "Vee Neck"
+        optCollar18.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar18.Properties.RadioGroupIndex = 1
+        optCollar18.Size = New System.Drawing.Size(105, 19)
+        optCollar18.TabIndex = 21
+        optCollar18.TabStop = False
+        optCollar18.Tag = "18"
+        optCollar34.Location = New System.Drawing.Point(154, 311)
+        optCollar34.Name = "optCollar34"
+        optCollar34.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar34.Properties.Appearance.Options.UseFont = True
+        optCollar34.Properties.Caption = "Boat Neck"
+        optCollar34.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar34.Properties.RadioGroupIndex = 1
+        optCollar34.Size = New System.Drawing.Size(105, 19)
+        optCollar34.TabIndex = 20
+        optCollar34.TabStop = False
+        optCollar34.Tag = "34"
+        optCollar33.Location = New System.Drawing.Point(154, 386)
+        optCollar33.Name = "optCollar33"
+        optCollar33.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar33.Properties.Appearance.Options.UseFont = True
+        optCollar33.Properties.Caption = "Draped"
+        optCollar33.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar33.Properties.RadioGroupIndex = 1
+        optCollar33.Size = New System.Drawing.Size(105, 19)
+        optCollar33.TabIndex = 19
+        optCollar33.TabStop = False
+        optCollar33.Tag = "33"
+        optCollar30.Location = New System.Drawing.Point(10, 236)
+        optCollar30.Name = "optCollar30"
+        optCollar30.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar30.Properties.Appearance.Options.UseFont = True
+        optCollar30.Properties.Caption = "Darted"
+        optCollar30.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar30.Properties.RadioGroupIndex = 1
+        optCollar30.Size = New System.Drawing.Size(100, 19)
+        optCollar30.TabIndex = 18
+        optCollar30.TabStop = False
+        optCollar30.Tag = "30"
+        optCollar29.Location = New System.Drawing.Point(10, 386)
+        optCollar29.Name = "optCollar29"
+        optCollar29.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar29.Properties.Appearance.Options.UseFont = True
+        optCollar29.Properties.Caption = "Ribbing"
+        optCollar29.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar29.Properties.RadioGroupIndex = 1
+        optCollar29.Size = New System.Drawing.Size(100, 19)
+        optCollar29.TabIndex = 17
+        optCollar29.TabStop = False
+        optCollar29.Tag = "29"
+        optCollar14.Location = New System.Drawing.Point(154, 61)
+        optCollar14.Name = "optCollar14"
+        optCollar14.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar14.Properties.Appearance.Options.UseFont = True
+        optCollar14.Properties.Caption = "Peter Pan"
+        optCollar14.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar14.Properties.RadioGroupIndex = 1
+        optCollar14.Size = New System.Drawing.Size(100, 19)
+        optCollar14.TabIndex = 16
+        optCollar14.TabStop = False
+        optCollar14.Tag = "14"
+        optCollar13.Location = New System.Drawing.Point(154, 36)
+        optCollar13.Name = "optCollar13"
+        optCollar13.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar13.Properties.Appearance.Options.UseFont = True
+        optCollar13.Properties.Caption = "Flat"
+        optCollar13.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar13.Properties.RadioGroupIndex = 1
+        optCollar13.Size = New System.Drawing.Size(100, 19)
+        optCollar13.TabIndex = 15
+        optCollar13.TabStop = False
+        optCollar13.Tag = "13"
+        optCollar12.Location = New System.Drawing.Point(10, 486)
+        optCollar12.Name = "optCollar12"
+        optCollar12.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar12.Properties.Appearance.Options.UseFont = True
+        optCollar12.Properties.Caption = "Ruffle"
+        optCollar12.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar12.Properties.RadioGroupIndex = 1
+        optCollar12.Size = New System.Drawing.Size(100, 19)
+        optCollar12.TabIndex = 14
+        optCollar12.TabStop = False
+        optCollar12.Tag = "12"
+        optCollar39.Location = New System.Drawing.Point(154, 161)
+        optCollar39.Name = "optCollar39"
+        optCollar39.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar39.Properties.Appearance.Options.UseFont = True
+        optCollar39.Properties.Caption = "Sport Hood"
+        optCollar39.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar39.Properties.RadioGroupIndex = 1
+        optCollar39.Size = New System.Drawing.Size(105, 19)
+        optCollar39.TabIndex = 13
+        optCollar39.TabStop = False
+        optCollar39.Tag = "39"
+        optCollar17.Location = New System.Drawing.Point(154, 136)
+        optCollar17.Name = "optCollar17"
+        optCollar17.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar17.Properties.Appearance.Options.UseFont = True
+        optCollar17.Properties.Caption = "Loose Hood"
+        optCollar17.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar17.Properties.RadioGroupIndex = 1
+        optCollar17.Size = New System.Drawing.Size(105, 19)
+        optCollar17.TabIndex = 13
+        optCollar17.TabStop = False
+        optCollar17.Tag = "17"
+        optCollar16.Location = New System.Drawing.Point(154, 111)
+        optCollar16.Name = "optCollar16"
+        optCollar16.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar16.Properties.Appearance.Options.UseFont = True
+        optCollar16.Properties.Caption = "Fitted Hood"
+        optCollar16.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar16.Properties.RadioGroupIndex = 1
+        optCollar16.Size = New System.Drawing.Size(105, 19)
+        optCollar16.TabIndex = 12
+        optCollar16.TabStop = False
+        optCollar16.Tag = "16"
+        optCollar15.Location = New System.Drawing.Point(154, 86)
+        optCollar15.Name = "optCollar15"
+        optCollar15.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar15.Properties.Appearance.Options.UseFont = True
+        optCollar15.Properties.Caption = "Square"
+        optCollar15.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar15.Properties.RadioGroupIndex = 1
+        optCollar15.Size = New System.Drawing.Size(100, 19)
+        optCollar15.TabIndex = 11
+        optCollar15.TabStop = False
+        optCollar15.Tag = "15"
+        optCollar10.Location = New System.Drawing.Point(10, 436)
+        optCollar10.Name = "optCollar10"
+        optCollar10.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar10.Properties.Appearance.Options.UseFont = True
+        optCollar10.Properties.Caption = "Bow Tie"
+        optCollar10.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar10.Properties.RadioGroupIndex = 1
+        optCollar10.Size = New System.Drawing.Size(100, 19)
+        optCollar10.TabIndex = 9
+        optCollar10.TabStop = False
+        optCollar10.Tag = "10"
+        optCollar6.Location = New System.Drawing.Point(10, 161)
+        optCollar6.Name = "optCollar6"
+        optCollar6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar6.Properties.Appearance.Options.UseFont = True
+        optCollar6.Properties.Caption = "Nehru"
+        optCollar6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar6.Properties.RadioGroupIndex = 1
+        optCollar6.Size = New System.Drawing.Size(100, 19)
+        optCollar6.TabIndex = 8
+        optCollar6.TabStop = False
+        optCollar6.Tag = "6"
+        optCollar5.Location = New System.Drawing.Point(10, 136)
+        optCollar5.Name = "optCollar5"
+        optCollar5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar5.Properties.Appearance.Options.UseFont = True
+        optCollar5.Properties.Caption = "Band"
+        optCollar5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar5.Properties.RadioGroupIndex = 1
+        optCollar5.Size = New System.Drawing.Size(100, 19)
+        optCollar5.TabIndex = 7
+        optCollar5.TabStop = False
+        optCollar5.Tag = "5"
+        optCollar4.Location = New System.Drawing.Point(10, 111)
+        optCollar4.Name = "optCollar4"
+        optCollar4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar4.Properties.Appearance.Options.UseFont = True
+        optCollar4.Properties.Caption = "Mandarin"
+        optCollar4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar4.Properties.RadioGroupIndex = 1
+        optCollar4.Size = New System.Drawing.Size(100, 19)
+        optCollar4.TabIndex = 6
+        optCollar4.TabStop = False
+        optCollar4.Tag = "4"
+        optCollar9.Location = New System.Drawing.Point(10, 311)
+        optCollar9.Name = "optCollar9"
+        optCollar9.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar9.Properties.Appearance.Options.UseFont = True
+        optCollar9.Properties.Caption = "Turtleneck"
+        optCollar9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar9.Properties.RadioGroupIndex = 1
+        optCollar9.Size = New System.Drawing.Size(100, 19)
+        optCollar9.TabIndex = 5
+        optCollar9.TabStop = False
+        optCollar9.Tag = "9"
+        optCollar8.Location = New System.Drawing.Point(10, 286)
+        optCollar8.Name = "optCollar8"
+        optCollar8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar8.Properties.Appearance.Options.UseFont = True
+        optCollar8.Properties.Caption = "Knit Band"
+        optCollar8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar8.Properties.RadioGroupIndex = 1
+        optCollar8.Size = New System.Drawing.Size(100, 19)
+        optCollar8.TabIndex = 4
+        optCollar8.TabStop = False
+        optCollar8.Tag = "8"
+        optCollar7.Location = New System.Drawing.Point(10, 186)
+        optCollar7.Name = "optCollar7"
+        optCollar7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar7.Properties.Appearance.Options.UseFont = True
+        optCollar7.Properties.Caption = "Wing Tip"
+        optCollar7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar7.Properties.RadioGroupIndex = 1
+        optCollar7.Size = New System.Drawing.Size(100, 19)
+        optCollar7.TabIndex = 3
+        optCollar7.TabStop = False
+        optCollar7.Tag = "7"
+        optCollar2.Location = New System.Drawing.Point(10, 86)
+        optCollar2.Name = "optCollar2"
+        optCollar2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar2.Properties.Appearance.Options.UseFont = True
+        optCollar2.Properties.Caption = "Shirt"
+        optCollar2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar2.Properties.RadioGroupIndex = 1
+        optCollar2.Size = New System.Drawing.Size(100, 19)
+        optCollar2.TabIndex = 1
+        optCollar2.TabStop = False
+        optCollar2.Tag = "2"
+        optCollar1.Location = New System.Drawing.Point(10, 61)
+        optCollar1.Name = "optCollar1"
+        optCollar1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optCollar1.Properties.Appearance.Options.UseFont = True
+        optCollar1.Properties.Caption = "Convertible"
+        optCollar1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optCollar1.Properties.RadioGroupIndex = 1
+        optCollar1.Size = New System.Drawing.Size(100, 19)
+        optCollar1.TabIndex = 0
+        optCollar1.TabStop = False
+        optCollar1.Tag = "1"
+        GroupControl24.Appearance.BackColor = System.Drawing.Color.White
+        GroupControl24.Appearance.Options.UseBackColor = True
+        GroupControl24.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        GroupControl24.AppearanceCaption.Options.UseFont = True
+        GroupControl24.Controls.Add(Me.XtraScrollableControl56)
+        GroupControl24.Location = New System.Drawing.Point(562, 508)
+        GroupControl24.Name = "GroupControl24"
+        GroupControl24.Size = New System.Drawing.Size(108, 118)
+        GroupControl24.TabIndex = 48
+        GroupControl24.Text = "Lapel Shape"
+        XtraScrollableControl56.Appearance.BackColor = System.Drawing.Color.White
+        XtraScrollableControl56.Appearance.Options.UseBackColor = True
+        XtraScrollableControl56.Controls.Add(Me.optLapelShape2)
+        XtraScrollableControl56.Controls.Add(Me.optLapelShape1)
+        XtraScrollableControl56.Dock = System.Windows.Forms.DockStyle.Fill
+        XtraScrollableControl56.Location = New System.Drawing.Point(2, 22)
+        XtraScrollableControl56.LookAndFeel.UseDefaultLookAndFeel = False
+        XtraScrollableControl56.Name = "XtraScrollableControl56"
+        XtraScrollableControl56.Size = New System.Drawing.Size(104, 94)
+        XtraScrollableControl56.TabIndex = 0
+        optLapelShape2.Location = New System.Drawing.Point(8, 48)
+        optLapelShape2.Name = "optLapelShape2"
+        optLapelShape2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optLapelShape2.Properties.Appearance.Options.UseFont = True
+        optLapelShape2.Properties.Caption = "Clover"
+        optLapelShape2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optLapelShape2.Properties.RadioGroupIndex = 1
+        optLapelShape2.Size = New System.Drawing.Size(88, 19)
+        optLapelShape2.TabIndex = 1
+        optLapelShape2.TabStop = False
+        optLapelShape2.Tag = "2"
+        optLapelShape1.EditValue = True
+        optLapelShape1.Location = New System.Drawing.Point(8, 18)
+        optLapelShape1.Name = "optLapelShape1"
+        optLapelShape1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        optLapelShape1.Properties.Appearance.Options.UseFont = True
+        optLapelShape1.Properties.Caption = "Straight"
+        optLapelShape1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optLapelShape1.Properties.RadioGroupIndex = 1
+        optLapelShape1.Size = New System.Drawing.Size(88, 19)
+    End Sub
+
+End Class

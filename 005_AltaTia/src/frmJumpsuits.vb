@@ -1,0 +1,568 @@
+Imports System.ComponentModel
+Imports DevExpress.XtraEditors
+Imports System.Data.SqlServerCe
+Imports DevExpress.XtraRichEdit.API.Native
+Imports DevExpress.XtraRichEdit
+Imports DevExpress.Office.Utils
+Imports System.String
+Imports System.Math
+Imports System.Drawing.Printing
+Imports DevExpress.Utils
+
+Partial Public Class frmJumpsuits
+    Inherits DevExpress.XtraEditors.XtraForm
+
+#Region " Windows Form Designer generated code "
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart11()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmJumpsuits))
+        Me.cmbPktHeight3.TabIndex = 37
+        Me.cmbPktHeight3.Tag = "3"
+        Me.cmbPktWidth8.Enabled = False
+        Me.cmbPktWidth8.Location = New System.Drawing.Point(248, 551)
+        Me.cmbPktWidth8.Name = "cmbPktWidth8"
+        Me.cmbPktWidth8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth8.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth8.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth8.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth8.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth8.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktWidth8.TabIndex = 58
+        Me.cmbPktWidth8.Tag = "8"
+        Me.LabelControl118.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl118.Appearance.Options.UseFont = True
+        Me.LabelControl118.Location = New System.Drawing.Point(18, 182)
+        Me.LabelControl118.Name = "LabelControl118"
+        Me.LabelControl118.Size = New System.Drawing.Size(54, 13)
+        Me.LabelControl118.TabIndex = 39
+        Me.LabelControl118.Text = "Pocket 3:"
+        Me.cmbPocket7.Location = New System.Drawing.Point(18, 481)
+        Me.cmbPocket7.Name = "cmbPocket7"
+        Me.cmbPocket7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket7.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket7.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket7.Properties.DropDownRows = 25
+        Me.cmbPocket7.Size = New System.Drawing.Size(126, 20)
+        Me.cmbPocket7.TabIndex = 52
+        Me.cmbPocket7.Tag = "7"
+        Me.cmbPocket3.Location = New System.Drawing.Point(18, 201)
+        Me.cmbPocket3.Name = "cmbPocket3"
+        Me.cmbPocket3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket3.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket3.Properties.DropDownRows = 25
+        Me.cmbPocket3.Size = New System.Drawing.Size(126, 20)
+        Me.cmbPocket3.TabIndex = 36
+        Me.cmbPocket3.Tag = "3"
+        Me.LabelControl119.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl119.Appearance.Options.UseFont = True
+        Me.LabelControl119.Location = New System.Drawing.Point(18, 462)
+        Me.LabelControl119.Name = "LabelControl119"
+        Me.LabelControl119.Size = New System.Drawing.Size(39, 13)
+        Me.LabelControl119.TabIndex = 55
+        Me.LabelControl119.Text = "Flap 3:"
+        Me.cmbPktWidth4.Enabled = False
+        Me.cmbPktWidth4.Location = New System.Drawing.Point(248, 271)
+        Me.cmbPktWidth4.Name = "cmbPktWidth4"
+        Me.cmbPktWidth4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth4.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth4.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth4.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth4.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktWidth4.TabIndex = 42
+        Me.cmbPktWidth4.Tag = "4"
+        Me.cmbPktHeight7.Enabled = False
+        Me.cmbPktHeight7.Location = New System.Drawing.Point(172, 481)
+        Me.cmbPktHeight7.Name = "cmbPktHeight7"
+        Me.cmbPktHeight7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight7.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight7.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight7.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight7.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight7.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktHeight7.TabIndex = 53
+        Me.cmbPktHeight7.Tag = "7"
+        Me.cmbPktHeight4.Enabled = False
+        Me.cmbPktHeight4.Location = New System.Drawing.Point(172, 271)
+        Me.cmbPktHeight4.Name = "cmbPktHeight4"
+        Me.cmbPktHeight4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight4.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight4.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight4.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight4.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktHeight4.TabIndex = 41
+        Me.cmbPktHeight4.Tag = "4"
+        Me.cmbPktWidth7.Enabled = False
+        Me.cmbPktWidth7.Location = New System.Drawing.Point(248, 481)
+        Me.cmbPktWidth7.Name = "cmbPktWidth7"
+        Me.cmbPktWidth7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth7.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth7.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth7.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth7.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth7.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktWidth7.TabIndex = 54
+        Me.cmbPktWidth7.Tag = "7"
+        Me.LabelControl120.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl120.Appearance.Options.UseFont = True
+        Me.LabelControl120.Location = New System.Drawing.Point(18, 252)
+        Me.LabelControl120.Name = "LabelControl120"
+        Me.LabelControl120.Size = New System.Drawing.Size(54, 13)
+        Me.LabelControl120.TabIndex = 43
+        Me.LabelControl120.Text = "Pocket 4:"
+        Me.cmbPocket6.Location = New System.Drawing.Point(18, 411)
+        Me.cmbPocket6.Name = "cmbPocket6"
+        Me.cmbPocket6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket6.Properties.DropDownRows = 25
+        Me.cmbPocket6.Size = New System.Drawing.Size(126, 20)
+        Me.cmbPocket6.TabIndex = 48
+        Me.cmbPocket6.Tag = "6"
+        Me.cmbPocket4.Location = New System.Drawing.Point(18, 271)
+        Me.cmbPocket4.Name = "cmbPocket4"
+        Me.cmbPocket4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket4.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket4.Properties.DropDownRows = 25
+        Me.cmbPocket4.Size = New System.Drawing.Size(126, 20)
+        Me.cmbPocket4.TabIndex = 40
+        Me.cmbPocket4.Tag = "4"
+        Me.LabelControl121.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl121.Appearance.Options.UseFont = True
+        Me.LabelControl121.Location = New System.Drawing.Point(18, 392)
+        Me.LabelControl121.Name = "LabelControl121"
+        Me.LabelControl121.Size = New System.Drawing.Size(39, 13)
+        Me.LabelControl121.TabIndex = 51
+        Me.LabelControl121.Text = "Flap 2:"
+        Me.cmbPktWidth5.Enabled = False
+        Me.cmbPktWidth5.Location = New System.Drawing.Point(248, 341)
+        Me.cmbPktWidth5.Name = "cmbPktWidth5"
+        Me.cmbPktWidth5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth5.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth5.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth5.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktWidth5.TabIndex = 46
+        Me.cmbPktWidth5.Tag = "5"
+        Me.cmbPktHeight6.Enabled = False
+        Me.cmbPktHeight6.Location = New System.Drawing.Point(172, 411)
+        Me.cmbPktHeight6.Name = "cmbPktHeight6"
+        Me.cmbPktHeight6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight6.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight6.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight6.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktHeight6.TabIndex = 49
+        Me.cmbPktHeight6.Tag = "6"
+        Me.cmbPktHeight5.Enabled = False
+        Me.cmbPktHeight5.Location = New System.Drawing.Point(172, 341)
+        Me.cmbPktHeight5.Name = "cmbPktHeight5"
+        Me.cmbPktHeight5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight5.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight5.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight5.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktHeight5.TabIndex = 45
+        Me.cmbPktHeight5.Tag = "5"
+        Me.cmbPktWidth6.Enabled = False
+        Me.cmbPktWidth6.Location = New System.Drawing.Point(248, 411)
+        Me.cmbPktWidth6.Name = "cmbPktWidth6"
+        Me.cmbPktWidth6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth6.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth6.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth6.Size = New System.Drawing.Size(63, 20)
+        Me.cmbPktWidth6.TabIndex = 50
+        Me.cmbPktWidth6.Tag = "6"
+        Me.LabelControl122.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl122.Appearance.Options.UseFont = True
+        Me.LabelControl122.Location = New System.Drawing.Point(18, 322)
+        Me.LabelControl122.Name = "LabelControl122"
+        Me.LabelControl122.Size = New System.Drawing.Size(39, 13)
+        Me.LabelControl122.TabIndex = 47
+        Me.LabelControl122.Text = "Flap 1:"
+        Me.cmbPocket5.Location = New System.Drawing.Point(18, 341)
+        Me.cmbPocket5.Name = "cmbPocket5"
+        Me.cmbPocket5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket5.Properties.DropDownRows = 25
+        Me.cmbPocket5.Size = New System.Drawing.Size(126, 20)
+        Me.cmbPocket5.TabIndex = 44
+        Me.cmbPocket5.Tag = "5"
+        Me.cmbLPocketWidth.Location = New System.Drawing.Point(454, 605)
+        Me.cmbLPocketWidth.Name = "cmbLPocketWidth"
+        Me.cmbLPocketWidth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbLPocketWidth.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbLPocketWidth.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbLPocketWidth.Size = New System.Drawing.Size(56, 20)
+        Me.cmbLPocketWidth.TabIndex = 24
+        Me.cmbLPocketWidth.Visible = False
+        Me.LabelControl27.Location = New System.Drawing.Point(379, 608)
+        Me.LabelControl27.Name = "LabelControl27"
+        Me.LabelControl27.Size = New System.Drawing.Size(32, 13)
+        Me.LabelControl27.TabIndex = 25
+        Me.LabelControl27.Text = "Width:"
+        Me.LabelControl27.Visible = False
+        Me.GroupControl33.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl33.Appearance.Options.UseBackColor = True
+        Me.GroupControl33.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl33.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl33.Controls.Add(Me.XtraScrollableControl32)
+        Me.GroupControl33.Location = New System.Drawing.Point(366, 11)
+        Me.GroupControl33.Name = "GroupControl33"
+        Me.GroupControl33.Size = New System.Drawing.Size(166, 482)
+        Me.GroupControl33.TabIndex = 16
+        Me.GroupControl33.Text = "Integrated Pocket"
+        Me.XtraScrollableControl32.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl32.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket9)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket8)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket4)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket5)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket3)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket7)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket10)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket6)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket2)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket1)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket0)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbLPocketHeight)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl28)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl32)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktBag)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl25)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl29)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl30)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktDepth)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktOpen)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl31)
+        Me.XtraScrollableControl32.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl32.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl32.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl32.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl32.Name = "XtraScrollableControl32"
+        Me.XtraScrollableControl32.Size = New System.Drawing.Size(162, 458)
+        Me.XtraScrollableControl32.TabIndex = 0
+        Me.optLPocket9.Location = New System.Drawing.Point(13, 190)
+        Me.optLPocket9.Name = "optLPocket9"
+        Me.optLPocket9.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket9.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket9.Properties.Caption = "Jeans"
+        Me.optLPocket9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket9.Properties.RadioGroupIndex = 1
+        Me.optLPocket9.Size = New System.Drawing.Size(75, 19)
+        Me.optLPocket9.TabIndex = 55
+        Me.optLPocket9.TabStop = False
+        Me.optLPocket9.Tag = "9"
+        Me.optLPocket8.Location = New System.Drawing.Point(13, 90)
+        Me.optLPocket8.Name = "optLPocket8"
+        Me.optLPocket8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket8.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket8.Properties.Caption = "Slash"
+        Me.optLPocket8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket8.Properties.RadioGroupIndex = 1
+        Me.optLPocket8.Size = New System.Drawing.Size(75, 19)
+        Me.optLPocket8.TabIndex = 56
+        Me.optLPocket8.TabStop = False
+        Me.optLPocket8.Tag = "8"
+        Me.optLPocket4.Location = New System.Drawing.Point(14, 265)
+        Me.optLPocket4.Name = "optLPocket4"
+        Me.optLPocket4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket4.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket4.Properties.Caption = "Control"
+        Me.optLPocket4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket4.Properties.RadioGroupIndex = 1
+        Me.optLPocket4.Size = New System.Drawing.Size(87, 19)
+        Me.optLPocket4.TabIndex = 53
+        Me.optLPocket4.TabStop = False
+        Me.optLPocket4.Tag = "4"
+        Me.optLPocket4.Visible = False
+        Me.optLPocket5.Location = New System.Drawing.Point(13, 140)
+        Me.optLPocket5.Name = "optLPocket5"
+        Me.optLPocket5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket5.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket5.Properties.Caption = "Trouser"
+        Me.optLPocket5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket5.Properties.RadioGroupIndex = 1
+        Me.optLPocket5.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket5.TabIndex = 54
+        Me.optLPocket5.TabStop = False
+        Me.optLPocket5.Tag = "5"
+        Me.optLPocket3.Location = New System.Drawing.Point(13, 115)
+        Me.optLPocket3.Name = "optLPocket3"
+        Me.optLPocket3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket3.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket3.Properties.Caption = "Inseam"
+        Me.optLPocket3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket3.Properties.RadioGroupIndex = 1
+        Me.optLPocket3.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket3.TabIndex = 52
+        Me.optLPocket3.TabStop = False
+        Me.optLPocket3.Tag = "3"
+        Me.optLPocket7.Location = New System.Drawing.Point(13, 165)
+        Me.optLPocket7.Name = "optLPocket7"
+        Me.optLPocket7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket7.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket7.Properties.Caption = "Scoop"
+        Me.optLPocket7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket7.Properties.RadioGroupIndex = 1
+        Me.optLPocket7.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket7.TabIndex = 51
+        Me.optLPocket7.TabStop = False
+        Me.optLPocket7.Tag = "7"
+        Me.optLPocket10.Location = New System.Drawing.Point(13, 240)
+        Me.optLPocket10.Name = "optLPocket10"
+        Me.optLPocket10.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket10.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket10.Properties.Caption = "Front Hip"
+        Me.optLPocket10.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket10.Properties.RadioGroupIndex = 1
+        Me.optLPocket10.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket10.TabIndex = 49
+        Me.optLPocket10.TabStop = False
+        Me.optLPocket10.Tag = "10"
+        Me.optLPocket6.Location = New System.Drawing.Point(13, 215)
+        Me.optLPocket6.Name = "optLPocket6"
+        Me.optLPocket6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket6.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket6.Properties.Caption = "Western"
+        Me.optLPocket6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket6.Properties.RadioGroupIndex = 1
+        Me.optLPocket6.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket6.TabIndex = 50
+        Me.optLPocket6.TabStop = False
+        Me.optLPocket6.Tag = "6"
+        Me.optLPocket2.Location = New System.Drawing.Point(13, 65)
+        Me.optLPocket2.Name = "optLPocket2"
+        Me.optLPocket2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket2.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket2.Properties.Caption = "Welt"
+        Me.optLPocket2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket2.Properties.RadioGroupIndex = 1
+        Me.optLPocket2.Size = New System.Drawing.Size(87, 19)
+        Me.optLPocket2.TabIndex = 48
+        Me.optLPocket2.TabStop = False
+        Me.optLPocket2.Tag = "2"
+        Me.optLPocket1.Location = New System.Drawing.Point(13, 40)
+        Me.optLPocket1.Name = "optLPocket1"
+        Me.optLPocket1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket1.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket1.Properties.Caption = "Zip Pouch"
+        Me.optLPocket1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket1.Properties.RadioGroupIndex = 1
+        Me.optLPocket1.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket1.TabIndex = 47
+        Me.optLPocket1.TabStop = False
+        Me.optLPocket1.Tag = "1"
+        Me.optLPocket0.EditValue = True
+        Me.optLPocket0.Location = New System.Drawing.Point(13, 15)
+        Me.optLPocket0.Name = "optLPocket0"
+        Me.optLPocket0.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket0.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket0.Properties.Caption = "No Pocket"
+        Me.optLPocket0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket0.Properties.RadioGroupIndex = 1
+        Me.optLPocket0.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket0.TabIndex = 46
+        Me.optLPocket0.Tag = "0"
+        Me.cmbLPocketHeight.Enabled = False
+        Me.cmbLPocketHeight.Location = New System.Drawing.Point(86, 319)
+        Me.cmbLPocketHeight.Name = "cmbLPocketHeight"
+        Me.cmbLPocketHeight.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbLPocketHeight.Properties.Appearance.Options.UseFont = True
+        Me.cmbLPocketHeight.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbLPocketHeight.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbLPocketHeight.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbLPocketHeight.Size = New System.Drawing.Size(56, 20)
+        Me.cmbLPocketHeight.TabIndex = 23
+        Me.LabelControl28.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl28.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl28.Appearance.Options.UseBackColor = True
+        Me.LabelControl28.Appearance.Options.UseFont = True
+        Me.LabelControl28.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl28.Location = New System.Drawing.Point(15, 302)
+        Me.LabelControl28.Name = "LabelControl28"
+        Me.LabelControl28.Size = New System.Drawing.Size(117, 2)
+        Me.LabelControl28.TabIndex = 22
+        Me.LabelControl32.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl32.Appearance.Options.UseFont = True
+        Me.LabelControl32.Location = New System.Drawing.Point(12, 425)
+        Me.LabelControl32.Name = "LabelControl32"
+        Me.LabelControl32.Size = New System.Drawing.Size(65, 13)
+        Me.LabelControl32.TabIndex = 33
+        Me.LabelControl32.Text = "Bag Depth:"
+        Me.cmbPktBag.Enabled = False
+        Me.cmbPktBag.Location = New System.Drawing.Point(86, 422)
+        Me.cmbPktBag.Name = "cmbPktBag"
+        Me.cmbPktBag.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktBag.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktBag.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktBag.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktBag.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktBag.Size = New System.Drawing.Size(56, 20)
+        Me.cmbPktBag.TabIndex = 32
+        Me.LabelControl25.Location = New System.Drawing.Point(12, 322)
+        Me.LabelControl25.Name = "LabelControl25"
+        Me.LabelControl25.Size = New System.Drawing.Size(35, 13)
+        Me.LabelControl25.TabIndex = 26
+        Me.LabelControl25.Text = "Height:"
+        Me.LabelControl29.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl29.Appearance.Options.UseFont = True
+        Me.LabelControl29.Location = New System.Drawing.Point(12, 373)
+        Me.LabelControl29.Name = "LabelControl29"
+        Me.LabelControl29.Size = New System.Drawing.Size(52, 13)
+        Me.LabelControl29.TabIndex = 31
+        Me.LabelControl29.Text = "Opening:"
+        Me.LabelControl30.Location = New System.Drawing.Point(12, 399)
+        Me.LabelControl30.Name = "LabelControl30"
+        Me.LabelControl30.Size = New System.Drawing.Size(33, 13)
+        Me.LabelControl30.TabIndex = 30
+        Me.LabelControl30.Text = "Depth:"
+        Me.cmbPktDepth.Enabled = False
+        Me.cmbPktDepth.Location = New System.Drawing.Point(86, 396)
+        Me.cmbPktDepth.Name = "cmbPktDepth"
+        Me.cmbPktDepth.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktDepth.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktDepth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktDepth.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktDepth.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktDepth.Size = New System.Drawing.Size(56, 20)
+        Me.cmbPktDepth.TabIndex = 29
+        Me.cmbPktOpen.Enabled = False
+        Me.cmbPktOpen.Location = New System.Drawing.Point(86, 370)
+        Me.cmbPktOpen.Name = "cmbPktOpen"
+        Me.cmbPktOpen.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktOpen.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktOpen.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktOpen.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktOpen.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktOpen.Size = New System.Drawing.Size(56, 20)
+        Me.cmbPktOpen.TabIndex = 28
+        Me.LabelControl31.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl31.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl31.Appearance.Options.UseBackColor = True
+        Me.LabelControl31.Appearance.Options.UseFont = True
+        Me.LabelControl31.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl31.Location = New System.Drawing.Point(15, 353)
+        Me.LabelControl31.Name = "LabelControl31"
+        Me.LabelControl31.Size = New System.Drawing.Size(117, 2)
+        Me.LabelControl31.TabIndex = 27
+        Me.tabPants.Controls.Add(Me.GroupControl6)
+        Me.tabPants.Controls.Add(Me.GroupControl15)
+        Me.tabPants.Controls.Add(Me.GroupControl10)
+        Me.tabPants.Controls.Add(Me.GroupControl39)
+        Me.tabPants.Controls.Add(Me.GroupControl12)
+        Me.tabPants.Controls.Add(Me.grpLegCut1)
+        Me.tabPants.Controls.Add(Me.GroupControl4)
+        Me.tabPants.Controls.Add(Me.GroupControl40)
+        Me.tabPants.Controls.Add(Me.optHem12)
+        Me.tabPants.Controls.Add(Me.GroupControl1)
+        Me.tabPants.Controls.Add(Me.GroupControl2)
+        Me.tabPants.ImageOptions.Image = CType(resources.GetObject("tabPants.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabPants.Name = "tabPants"
+        Me.tabPants.Size = New System.Drawing.Size(836, 723)
+        Me.tabPants.Text = "Pants"
+        Me.GroupControl6.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl6.Appearance.Options.UseBackColor = True
+        Me.GroupControl6.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl6.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl6.Controls.Add(Me.XtraScrollableControl51)
+        Me.GroupControl6.Location = New System.Drawing.Point(657, 193)
+        Me.GroupControl6.Name = "GroupControl6"
+        Me.GroupControl6.Size = New System.Drawing.Size(120, 165)
+        Me.GroupControl6.TabIndex = 56
+        Me.GroupControl6.Text = "Back Darts"
+        Me.GroupControl6.Visible = False
+        Me.XtraScrollableControl51.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl51.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl51.Controls.Add(Me.optBWaistDarts4)
+        Me.XtraScrollableControl51.Controls.Add(Me.optBWaistDarts3)
+        Me.XtraScrollableControl51.Controls.Add(Me.optBWaistDarts2)
+        Me.XtraScrollableControl51.Controls.Add(Me.optBWaistDarts1)
+        Me.XtraScrollableControl51.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl51.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl51.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl51.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl51.Name = "XtraScrollableControl51"
+        Me.XtraScrollableControl51.Size = New System.Drawing.Size(116, 141)
+        Me.XtraScrollableControl51.TabIndex = 0
+        Me.optBWaistDarts4.Enabled = False
+        Me.optBWaistDarts4.Location = New System.Drawing.Point(7, 102)
+        Me.optBWaistDarts4.Name = "optBWaistDarts4"
+        Me.optBWaistDarts4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optBWaistDarts4.Properties.Appearance.Options.UseFont = True
+        Me.optBWaistDarts4.Properties.Caption = "4 Darts"
+        Me.optBWaistDarts4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBWaistDarts4.Properties.RadioGroupIndex = 1
+        Me.optBWaistDarts4.Size = New System.Drawing.Size(67, 19)
+        Me.optBWaistDarts4.TabIndex = 2
+        Me.optBWaistDarts4.TabStop = False
+        Me.optBWaistDarts4.Tag = "4"
+        Me.optBWaistDarts3.Enabled = False
+        Me.optBWaistDarts3.Location = New System.Drawing.Point(7, 72)
+        Me.optBWaistDarts3.Name = "optBWaistDarts3"
+        Me.optBWaistDarts3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optBWaistDarts3.Properties.Appearance.Options.UseFont = True
+        Me.optBWaistDarts3.Properties.Caption = "3 Darts"
+        Me.optBWaistDarts3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBWaistDarts3.Properties.RadioGroupIndex = 1
+        Me.optBWaistDarts3.Size = New System.Drawing.Size(67, 19)
+        Me.optBWaistDarts3.TabIndex = 2
+        Me.optBWaistDarts3.TabStop = False
+        Me.optBWaistDarts3.Tag = "3"
+        Me.optBWaistDarts2.Enabled = False
+        Me.optBWaistDarts2.Location = New System.Drawing.Point(7, 41)
+        Me.optBWaistDarts2.Name = "optBWaistDarts2"
+        Me.optBWaistDarts2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optBWaistDarts2.Properties.Appearance.Options.UseFont = True
+        Me.optBWaistDarts2.Properties.Caption = "2 Darts"
+        Me.optBWaistDarts2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBWaistDarts2.Properties.RadioGroupIndex = 1
+        Me.optBWaistDarts2.Size = New System.Drawing.Size(67, 19)
+        Me.optBWaistDarts2.TabIndex = 1
+        Me.optBWaistDarts2.TabStop = False
+        Me.optBWaistDarts2.Tag = "2"
+        Me.optBWaistDarts1.EditValue = True
+        Me.optBWaistDarts1.Enabled = False
+        Me.optBWaistDarts1.Location = New System.Drawing.Point(7, 10)
+        Me.optBWaistDarts1.Name = "optBWaistDarts1"
+        Me.optBWaistDarts1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optBWaistDarts1.Properties.Appearance.Options.UseFont = True
+        Me.optBWaistDarts1.Properties.Caption = "1 Dart"
+        Me.optBWaistDarts1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBWaistDarts1.Properties.RadioGroupIndex = 1
+        Me.optBWaistDarts1.Size = New System.Drawing.Size(67, 19)
+        Me.optBWaistDarts1.TabIndex = 0
+        Me.optBWaistDarts1.Tag = "1"
+        Me.GroupControl15.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl15.Appearance.Options.UseBackColor = True
+        Me.GroupControl15.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl15.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl15.Controls.Add(Me.XtraScrollableControl52)
+        Me.GroupControl15.Location = New System.Drawing.Point(657, 27)
+        Me.GroupControl15.Name = "GroupControl15"
+        Me.GroupControl15.Size = New System.Drawing.Size(120, 155)
+        Me.GroupControl15.TabIndex = 55
+        Me.GroupControl15.Text = "Front Darts"
+        Me.GroupControl15.Visible = False
+        Me.XtraScrollableControl52.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl52.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl52.Controls.Add(Me.optFWaistDarts4)
+        Me.XtraScrollableControl52.Controls.Add(Me.optFWaistDarts3)
+        Me.XtraScrollableControl52.Controls.Add(Me.optFWaistDarts2)
+        Me.XtraScrollableControl52.Controls.Add(Me.optFWaistDarts1)
+        Me.XtraScrollableControl52.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl52.Location = New System.Drawing.Point(2, 22)
+    End Sub
+
+#End Region
+
+End Class

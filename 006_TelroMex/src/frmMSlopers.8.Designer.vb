@@ -1,0 +1,59 @@
+Partial Class frmMSlopers
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optWaistFit2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl17 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl16 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBCrotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkWildCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl16 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUBDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkCrotchPanel As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl20 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl53 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl13 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl22 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbStretch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl21 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl61 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbCrotchWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHipDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl79 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbInseamLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl73 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLowWaist As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grpStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle2 As DevExpress.XtraEditors.CheckEdit
+
+End Class

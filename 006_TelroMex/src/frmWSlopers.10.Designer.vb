@@ -1,0 +1,55 @@
+Partial Class frmWSlopers
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optFWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUBDarts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkCrotchPanel As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl20 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl53 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optStyle9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBras As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkMastectomy As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBraShape0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBraShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBraShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBraShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBraShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl13 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl22 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbStretch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl21 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl61 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbCrotchWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl17 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmWSlopers
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl24 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCalc As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents optBDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl17 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl16 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBCrotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkWildCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl16 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+End Class

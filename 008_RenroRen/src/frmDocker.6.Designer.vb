@@ -1,0 +1,55 @@
+Partial Class frmDocker
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chbtnSFWidth3 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth2 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth1 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth0 As DevExpress.XtraEditors.CheckButton
+    Public WithEvents _Label3_3 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnCHApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPRReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPRApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboOFStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboOFColorEdit As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnSQFlip As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents fraRA As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl28 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmdRAApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents optRA6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRA5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRA3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRA4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRA2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtRA As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox51 As System.Windows.Forms.PictureBox
+    Friend WithEvents optRA1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRA0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl31 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraSE As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl40 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmdSEApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSE3 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents cmdSE2 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents cmdSE1 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents cmdSE0 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraSZ As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl26 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmdSZApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents optScale2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optScale1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmdSZDown1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSZUp1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSZDown0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSZUp0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkSZ As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,222 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSizeSelect
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSizeSelect))
+        Me.lstSizes = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.ImageList2 = New System.Windows.Forms.ImageList(Me.components)
+        Me.barTools = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
+        Me.lblScreen = New DevExpress.XtraBars.BarStaticItem()
+        Me.btnSelect = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnHelp = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnDone = New DevExpress.XtraBars.BarButtonItem()
+        Me.BarDockControl1 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl2 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl3 = New DevExpress.XtraBars.BarDockControl()
+        Me.BarDockControl4 = New DevExpress.XtraBars.BarDockControl()
+        Me.RepositoryItemCalcEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        CType(Me.lstSizes, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.barTools, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lstSizes
+        '
+        Me.lstSizes.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lstSizes.Appearance.Options.UseFont = True
+        Me.lstSizes.Location = New System.Drawing.Point(30, 68)
+        Me.lstSizes.Name = "lstSizes"
+        Me.lstSizes.Size = New System.Drawing.Size(372, 424)
+        Me.lstSizes.TabIndex = 196
+        '
+        'ImageList2
+        '
+        Me.ImageList2.ImageStream = CType(resources.GetObject("ImageList2.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.ImageList2.TransparentColor = System.Drawing.Color.Transparent
+        Me.ImageList2.Images.SetKeyName(0, "01.png")
+        Me.ImageList2.Images.SetKeyName(1, "02.png")
+        Me.ImageList2.Images.SetKeyName(2, "03.png")
+        Me.ImageList2.Images.SetKeyName(3, "04.png")
+        Me.ImageList2.Images.SetKeyName(4, "05.png")
+        Me.ImageList2.Images.SetKeyName(5, "06.png")
+        Me.ImageList2.Images.SetKeyName(6, "07.png")
+        Me.ImageList2.Images.SetKeyName(7, "08.png")
+        Me.ImageList2.Images.SetKeyName(8, "09.png")
+        Me.ImageList2.Images.SetKeyName(9, "10.png")
+        Me.ImageList2.Images.SetKeyName(10, "11.png")
+        Me.ImageList2.Images.SetKeyName(11, "12.png")
+        Me.ImageList2.Images.SetKeyName(12, "13.png")
+        Me.ImageList2.Images.SetKeyName(13, "14.png")
+        Me.ImageList2.Images.SetKeyName(14, "15.png")
+        Me.ImageList2.Images.SetKeyName(15, "16.png")
+        Me.ImageList2.Images.SetKeyName(16, "17.png")
+        Me.ImageList2.Images.SetKeyName(17, "18.png")
+        Me.ImageList2.Images.SetKeyName(18, "19.png")
+        Me.ImageList2.Images.SetKeyName(19, "20.png")
+        '
+        'barTools
+        '
+        Me.barTools.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
+        Me.barTools.Categories.AddRange(New DevExpress.XtraBars.BarManagerCategory() {New DevExpress.XtraBars.BarManagerCategory("Tools", New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce"))})
+        Me.barTools.DockControls.Add(Me.BarDockControl1)
+        Me.barTools.DockControls.Add(Me.BarDockControl2)
+        Me.barTools.DockControls.Add(Me.BarDockControl3)
+        Me.barTools.DockControls.Add(Me.BarDockControl4)
+        Me.barTools.Form = Me
+        Me.barTools.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnSelect, Me.btnDone, Me.btnHelp, Me.lblScreen})
+        Me.barTools.MaxItemId = 21
+        Me.barTools.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit1})
+        '
+        'Bar1
+        '
+        Me.Bar1.BarName = "barTools"
+        Me.Bar1.DockCol = 0
+        Me.Bar1.DockRow = 0
+        Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.lblScreen, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.btnSelect, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.btnHelp, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.btnDone, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph)})
+        Me.Bar1.OptionsBar.AllowQuickCustomization = False
+        Me.Bar1.OptionsBar.DisableClose = True
+        Me.Bar1.OptionsBar.DisableCustomization = True
+        Me.Bar1.OptionsBar.DrawDragBorder = False
+        Me.Bar1.OptionsBar.UseWholeRow = True
+        Me.Bar1.Text = "Tools"
+        '
+        'lblScreen
+        '
+        Me.lblScreen.Caption = "Select"
+        Me.lblScreen.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.lblScreen.Id = 16
+        Me.lblScreen.ImageOptions.Image = CType(resources.GetObject("lblScreen.ImageOptions.Image"), System.Drawing.Image)
+        Me.lblScreen.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblScreen.ItemAppearance.Normal.Options.UseFont = True
+        Me.lblScreen.Name = "lblScreen"
+        '
+        'btnSelect
+        '
+        Me.btnSelect.Caption = "Select"
+        Me.btnSelect.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.btnSelect.Id = 10
+        Me.btnSelect.ImageOptions.Image = CType(resources.GetObject("btnSelect.ImageOptions.Image"), System.Drawing.Image)
+        Me.btnSelect.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.btnSelect.ItemAppearance.Normal.Options.UseFont = True
+        Me.btnSelect.Name = "btnSelect"
+        Me.btnSelect.Tag = ""
+        '
+        'btnHelp
+        '
+        Me.btnHelp.Caption = "Help"
+        Me.btnHelp.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.btnHelp.Id = 13
+        Me.btnHelp.ImageOptions.Image = CType(resources.GetObject("btnHelp.ImageOptions.Image"), System.Drawing.Image)
+        Me.btnHelp.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnHelp.ItemAppearance.Normal.Options.UseFont = True
+        Me.btnHelp.Name = "btnHelp"
+        Me.btnHelp.Tag = ""
+        '
+        'btnDone
+        '
+        Me.btnDone.Caption = "Done"
+        Me.btnDone.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.btnDone.Id = 12
+        Me.btnDone.ImageOptions.Image = CType(resources.GetObject("btnDone.ImageOptions.Image"), System.Drawing.Image)
+        Me.btnDone.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.btnDone.ItemAppearance.Normal.Options.UseFont = True
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Tag = ""
+        '
+        'BarDockControl1
+        '
+        Me.BarDockControl1.CausesValidation = False
+        Me.BarDockControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.BarDockControl1.Location = New System.Drawing.Point(0, 0)
+        Me.BarDockControl1.Manager = Me.barTools
+        Me.BarDockControl1.Size = New System.Drawing.Size(435, 47)
+        '
+        'BarDockControl2
+        '
+        Me.BarDockControl2.CausesValidation = False
+        Me.BarDockControl2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.BarDockControl2.Location = New System.Drawing.Point(0, 534)
+        Me.BarDockControl2.Manager = Me.barTools
+        Me.BarDockControl2.Size = New System.Drawing.Size(435, 0)
+        '
+        'BarDockControl3
+        '
+        Me.BarDockControl3.CausesValidation = False
+        Me.BarDockControl3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.BarDockControl3.Location = New System.Drawing.Point(0, 47)
+        Me.BarDockControl3.Manager = Me.barTools
+        Me.BarDockControl3.Size = New System.Drawing.Size(0, 487)
+        '
+        'BarDockControl4
+        '
+        Me.BarDockControl4.CausesValidation = False
+        Me.BarDockControl4.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BarDockControl4.Location = New System.Drawing.Point(435, 47)
+        Me.BarDockControl4.Manager = Me.barTools
+        Me.BarDockControl4.Size = New System.Drawing.Size(0, 487)
+        '
+        'RepositoryItemCalcEdit1
+        '
+        Me.RepositoryItemCalcEdit1.AutoHeight = False
+        Me.RepositoryItemCalcEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit1.Name = "RepositoryItemCalcEdit1"
+        '
+        'frmSizeSelect
+        '
+        Me.Appearance.BackColor = System.Drawing.Color.White
+        Me.Appearance.Options.UseBackColor = True
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(435, 534)
+        Me.Controls.Add(Me.lstSizes)
+        Me.Controls.Add(Me.BarDockControl3)
+        Me.Controls.Add(Me.BarDockControl4)
+        Me.Controls.Add(Me.BarDockControl2)
+        Me.Controls.Add(Me.BarDockControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Name = "frmSizeSelect"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Select All"
+        CType(Me.lstSizes, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.barTools, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lstSizes As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents ImageList2 As ImageList
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents lblScreen As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnSelect As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDone As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+End Class

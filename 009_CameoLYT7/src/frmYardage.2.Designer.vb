@@ -1,0 +1,50 @@
+Partial Class frmYardage
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarAndDockingController1 As DevExpress.XtraBars.BarAndDockingController
+    Friend WithEvents mnuFile As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuEdit As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuTools As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuZooms As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuHelp As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDone As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUndo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSelectAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCopy As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFlipH As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFlipV As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRotate As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnScaleUp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomWindow As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomSelected As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCalculate As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUnits As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CAD1 As CADEngine.NET.CADControl
+    Friend WithEvents Bar4 As DevExpress.XtraBars.Bar
+    Friend WithEvents sbStyleNum As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblCurrLengthIns As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblCurrWidth As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblSpreadType As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnSnapMid2Pts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuSetup As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnConstraints As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnShowStripes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTiltPlus As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTiltMinus As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnShowConstraints As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents CADPatterns As CADEngine.NET.CADControl
+    Friend WithEvents tvPatterns As TreeView
+End Class

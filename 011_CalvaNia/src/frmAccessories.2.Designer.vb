@@ -1,0 +1,61 @@
+Partial Class frmAccessories
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optStyle6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optStyle7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle13 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle14 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents tabPatterns As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabPatt As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabSummary As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl51 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents webSummary As WebBrowser
+    Friend WithEvents webPrint As WebBrowser
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CAD1 As CADEngine.NET.CADControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CAD3 As CADEngine.NET.CADControl
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CAD2 As CADEngine.NET.CADControl
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+
+    Friend WithEvents tabStyle As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents scrollGarments As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents picStylePicFront As PictureBox
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents cmbDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents cmbWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCircum As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl67 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSeams As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optStyle19 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle18 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmAccessories
+	Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optStyle17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle21 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle20 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle22 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle23 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbPocket1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl18 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl61 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl114 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl115 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbOpenWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cmbOpenHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cmbDiameter As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblSepHorz As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents mnuGarments As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFitGarments As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBlouses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDresses As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnJackets As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnJumpsuits As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPants As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSheaths As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSkirts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAccessories As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+End Class

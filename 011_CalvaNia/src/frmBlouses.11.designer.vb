@@ -1,0 +1,701 @@
+Partial Class frmBlouses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart13()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmBlouses))
+        Me.cmbPktHeight4.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktHeight4.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight4.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight4.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight4.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight4.TabIndex = 41
+        Me.cmbPktHeight4.Tag = "4"
+        '
+        'cmbPktWidth7
+        '
+        Me.cmbPktWidth7.Enabled = False
+        Me.cmbPktWidth7.Location = New System.Drawing.Point(268, 481)
+        Me.cmbPktWidth7.Name = "cmbPktWidth7"
+        Me.cmbPktWidth7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktWidth7.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth7.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktWidth7.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth7.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth7.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth7.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth7.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth7.TabIndex = 54
+        Me.cmbPktWidth7.Tag = "7"
+        '
+        'LabelControl120
+        '
+        Me.LabelControl120.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.LabelControl120.Appearance.Options.UseFont = True
+        Me.LabelControl120.Location = New System.Drawing.Point(18, 252)
+        Me.LabelControl120.Name = "LabelControl120"
+        Me.LabelControl120.Size = New System.Drawing.Size(64, 16)
+        Me.LabelControl120.TabIndex = 43
+        Me.LabelControl120.Text = "Pocket 4:"
+        '
+        'cmbPocket6
+        '
+        Me.cmbPocket6.Location = New System.Drawing.Point(18, 411)
+        Me.cmbPocket6.Name = "cmbPocket6"
+        Me.cmbPocket6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPocket6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket6.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPocket6.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket6.Properties.DropDownRows = 25
+        Me.cmbPocket6.Size = New System.Drawing.Size(148, 22)
+        Me.cmbPocket6.TabIndex = 48
+        Me.cmbPocket6.Tag = "6"
+        '
+        'cmbPocket4
+        '
+        Me.cmbPocket4.Location = New System.Drawing.Point(18, 271)
+        Me.cmbPocket4.Name = "cmbPocket4"
+        Me.cmbPocket4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPocket4.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket4.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPocket4.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket4.Properties.DropDownRows = 25
+        Me.cmbPocket4.Size = New System.Drawing.Size(148, 22)
+        Me.cmbPocket4.TabIndex = 40
+        Me.cmbPocket4.Tag = "4"
+        '
+        'LabelControl121
+        '
+        Me.LabelControl121.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.LabelControl121.Appearance.Options.UseFont = True
+        Me.LabelControl121.Location = New System.Drawing.Point(18, 392)
+        Me.LabelControl121.Name = "LabelControl121"
+        Me.LabelControl121.Size = New System.Drawing.Size(46, 16)
+        Me.LabelControl121.TabIndex = 51
+        Me.LabelControl121.Text = "Flap 2:"
+        '
+        'cmbPktWidth5
+        '
+        Me.cmbPktWidth5.Enabled = False
+        Me.cmbPktWidth5.Location = New System.Drawing.Point(268, 341)
+        Me.cmbPktWidth5.Name = "cmbPktWidth5"
+        Me.cmbPktWidth5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktWidth5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth5.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktWidth5.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth5.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth5.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth5.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth5.TabIndex = 46
+        Me.cmbPktWidth5.Tag = "5"
+        '
+        'cmbPktHeight6
+        '
+        Me.cmbPktHeight6.Enabled = False
+        Me.cmbPktHeight6.Location = New System.Drawing.Point(192, 411)
+        Me.cmbPktHeight6.Name = "cmbPktHeight6"
+        Me.cmbPktHeight6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktHeight6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight6.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktHeight6.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight6.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight6.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight6.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight6.TabIndex = 49
+        Me.cmbPktHeight6.Tag = "6"
+        '
+        'cmbPktHeight5
+        '
+        Me.cmbPktHeight5.Enabled = False
+        Me.cmbPktHeight5.Location = New System.Drawing.Point(192, 341)
+        Me.cmbPktHeight5.Name = "cmbPktHeight5"
+        Me.cmbPktHeight5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktHeight5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight5.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktHeight5.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight5.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight5.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight5.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight5.TabIndex = 45
+        Me.cmbPktHeight5.Tag = "5"
+        '
+        'cmbPktWidth6
+        '
+        Me.cmbPktWidth6.Enabled = False
+        Me.cmbPktWidth6.Location = New System.Drawing.Point(268, 411)
+        Me.cmbPktWidth6.Name = "cmbPktWidth6"
+        Me.cmbPktWidth6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktWidth6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth6.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktWidth6.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth6.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth6.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth6.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth6.TabIndex = 50
+        Me.cmbPktWidth6.Tag = "6"
+        '
+        'LabelControl122
+        '
+        Me.LabelControl122.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.LabelControl122.Appearance.Options.UseFont = True
+        Me.LabelControl122.Location = New System.Drawing.Point(18, 322)
+        Me.LabelControl122.Name = "LabelControl122"
+        Me.LabelControl122.Size = New System.Drawing.Size(46, 16)
+        Me.LabelControl122.TabIndex = 47
+        Me.LabelControl122.Text = "Flap 1:"
+        '
+        'cmbPocket5
+        '
+        Me.cmbPocket5.Location = New System.Drawing.Point(18, 341)
+        Me.cmbPocket5.Name = "cmbPocket5"
+        Me.cmbPocket5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPocket5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket5.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPocket5.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket5.Properties.DropDownRows = 25
+        Me.cmbPocket5.Size = New System.Drawing.Size(148, 22)
+        Me.cmbPocket5.TabIndex = 44
+        Me.cmbPocket5.Tag = "5"
+        '
+        'cmbLPocketWidth
+        '
+        Me.cmbLPocketWidth.Location = New System.Drawing.Point(496, 619)
+        Me.cmbLPocketWidth.Name = "cmbLPocketWidth"
+        Me.cmbLPocketWidth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbLPocketWidth.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbLPocketWidth.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbLPocketWidth.Size = New System.Drawing.Size(56, 20)
+        Me.cmbLPocketWidth.TabIndex = 24
+        Me.cmbLPocketWidth.Visible = False
+        '
+        'LabelControl27
+        '
+        Me.LabelControl27.Location = New System.Drawing.Point(421, 622)
+        Me.LabelControl27.Name = "LabelControl27"
+        Me.LabelControl27.Size = New System.Drawing.Size(32, 13)
+        Me.LabelControl27.TabIndex = 25
+        Me.LabelControl27.Text = "Width:"
+        Me.LabelControl27.Visible = False
+        '
+        'GroupControl33
+        '
+        Me.GroupControl33.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl33.Appearance.Options.UseBackColor = True
+        Me.GroupControl33.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl33.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl33.Controls.Add(Me.XtraScrollableControl32)
+        Me.GroupControl33.Location = New System.Drawing.Point(384, 21)
+        Me.GroupControl33.Name = "GroupControl33"
+        Me.GroupControl33.Size = New System.Drawing.Size(168, 500)
+        Me.GroupControl33.TabIndex = 16
+        Me.GroupControl33.Text = "Integrated Pocket"
+        '
+        'XtraScrollableControl32
+        '
+        Me.XtraScrollableControl32.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl32.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket9)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket8)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket5)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket4)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket10)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket3)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket7)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket6)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket2)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket1)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket0)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbLPocketHeight)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl30)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktOpen)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktDepth)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl29)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl28)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl32)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl25)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl31)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktBag)
+        Me.XtraScrollableControl32.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl32.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl32.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl32.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl32.Name = "XtraScrollableControl32"
+        Me.XtraScrollableControl32.Size = New System.Drawing.Size(164, 476)
+        Me.XtraScrollableControl32.TabIndex = 0
+        '
+        'optLPocket9
+        '
+        Me.optLPocket9.Location = New System.Drawing.Point(13, 241)
+        Me.optLPocket9.Name = "optLPocket9"
+        Me.optLPocket9.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket9.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket9.Properties.Caption = "Jeans"
+        Me.optLPocket9.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket9.Properties.RadioGroupIndex = 1
+        Me.optLPocket9.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket9.TabIndex = 44
+        Me.optLPocket9.TabStop = False
+        Me.optLPocket9.Tag = "9"
+        Me.optLPocket9.Visible = False
+        '
+        'optLPocket8
+        '
+        Me.optLPocket8.Location = New System.Drawing.Point(13, 90)
+        Me.optLPocket8.Name = "optLPocket8"
+        Me.optLPocket8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket8.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket8.Properties.Caption = "Slash"
+        Me.optLPocket8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket8.Properties.RadioGroupIndex = 1
+        Me.optLPocket8.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket8.TabIndex = 45
+        Me.optLPocket8.TabStop = False
+        Me.optLPocket8.Tag = "8"
+        '
+        'optLPocket5
+        '
+        Me.optLPocket5.Location = New System.Drawing.Point(13, 191)
+        Me.optLPocket5.Name = "optLPocket5"
+        Me.optLPocket5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket5.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket5.Properties.Caption = "Trouser"
+        Me.optLPocket5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket5.Properties.RadioGroupIndex = 1
+        Me.optLPocket5.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket5.TabIndex = 43
+        Me.optLPocket5.TabStop = False
+        Me.optLPocket5.Tag = "5"
+        Me.optLPocket5.Visible = False
+        '
+        'optLPocket4
+        '
+        Me.optLPocket4.Location = New System.Drawing.Point(13, 166)
+        Me.optLPocket4.Name = "optLPocket4"
+        Me.optLPocket4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket4.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket4.Properties.Caption = "Control"
+        Me.optLPocket4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket4.Properties.RadioGroupIndex = 1
+        Me.optLPocket4.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket4.TabIndex = 42
+        Me.optLPocket4.TabStop = False
+        Me.optLPocket4.Tag = "4"
+        Me.optLPocket4.Visible = False
+        '
+        'optLPocket10
+        '
+        Me.optLPocket10.Location = New System.Drawing.Point(13, 141)
+        Me.optLPocket10.Name = "optLPocket10"
+        Me.optLPocket10.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket10.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket10.Properties.Caption = "Front Hip"
+        Me.optLPocket10.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket10.Properties.RadioGroupIndex = 1
+        Me.optLPocket10.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket10.TabIndex = 38
+        Me.optLPocket10.TabStop = False
+        Me.optLPocket10.Tag = "10"
+        Me.optLPocket10.Visible = False
+        '
+        'optLPocket3
+        '
+        Me.optLPocket3.Location = New System.Drawing.Point(13, 115)
+        Me.optLPocket3.Name = "optLPocket3"
+        Me.optLPocket3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket3.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket3.Properties.Caption = "Inseam"
+        Me.optLPocket3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket3.Properties.RadioGroupIndex = 1
+        Me.optLPocket3.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket3.TabIndex = 41
+        Me.optLPocket3.TabStop = False
+        Me.optLPocket3.Tag = "3"
+        '
+        'optLPocket7
+        '
+        Me.optLPocket7.Location = New System.Drawing.Point(13, 216)
+        Me.optLPocket7.Name = "optLPocket7"
+        Me.optLPocket7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket7.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket7.Properties.Caption = "Scoop"
+        Me.optLPocket7.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket7.Properties.RadioGroupIndex = 1
+        Me.optLPocket7.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket7.TabIndex = 40
+        Me.optLPocket7.TabStop = False
+        Me.optLPocket7.Tag = "7"
+        Me.optLPocket7.Visible = False
+        '
+        'optLPocket6
+        '
+        Me.optLPocket6.Location = New System.Drawing.Point(13, 266)
+        Me.optLPocket6.Name = "optLPocket6"
+        Me.optLPocket6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket6.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket6.Properties.Caption = "Western"
+        Me.optLPocket6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket6.Properties.RadioGroupIndex = 1
+        Me.optLPocket6.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket6.TabIndex = 39
+        Me.optLPocket6.TabStop = False
+        Me.optLPocket6.Tag = "6"
+        Me.optLPocket6.Visible = False
+        '
+        'optLPocket2
+        '
+        Me.optLPocket2.Location = New System.Drawing.Point(13, 65)
+        Me.optLPocket2.Name = "optLPocket2"
+        Me.optLPocket2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket2.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket2.Properties.Caption = "Welt"
+        Me.optLPocket2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket2.Properties.RadioGroupIndex = 1
+        Me.optLPocket2.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket2.TabIndex = 37
+        Me.optLPocket2.TabStop = False
+        Me.optLPocket2.Tag = "2"
+        '
+        'optLPocket1
+        '
+        Me.optLPocket1.Location = New System.Drawing.Point(13, 40)
+        Me.optLPocket1.Name = "optLPocket1"
+        Me.optLPocket1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket1.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket1.Properties.Caption = "Zip Pouch"
+        Me.optLPocket1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket1.Properties.RadioGroupIndex = 1
+        Me.optLPocket1.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket1.TabIndex = 36
+        Me.optLPocket1.TabStop = False
+        Me.optLPocket1.Tag = "1"
+        '
+        'optLPocket0
+        '
+        Me.optLPocket0.EditValue = True
+        Me.optLPocket0.Location = New System.Drawing.Point(13, 15)
+        Me.optLPocket0.Name = "optLPocket0"
+        Me.optLPocket0.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket0.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket0.Properties.Caption = "No Pocket"
+        Me.optLPocket0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket0.Properties.RadioGroupIndex = 1
+        Me.optLPocket0.Size = New System.Drawing.Size(105, 19)
+        Me.optLPocket0.TabIndex = 35
+        Me.optLPocket0.Tag = "0"
+        '
+        'cmbLPocketHeight
+        '
+        Me.cmbLPocketHeight.Enabled = False
+        Me.cmbLPocketHeight.Location = New System.Drawing.Point(86, 319)
+        Me.cmbLPocketHeight.Name = "cmbLPocketHeight"
+        Me.cmbLPocketHeight.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbLPocketHeight.Properties.Appearance.Options.UseFont = True
+        Me.cmbLPocketHeight.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbLPocketHeight.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbLPocketHeight.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbLPocketHeight.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbLPocketHeight.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbLPocketHeight.Size = New System.Drawing.Size(63, 22)
+        Me.cmbLPocketHeight.TabIndex = 23
+        '
+        'LabelControl30
+        '
+        Me.LabelControl30.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl30.Appearance.Options.UseFont = True
+        Me.LabelControl30.Location = New System.Drawing.Point(13, 402)
+        Me.LabelControl30.Name = "LabelControl30"
+        Me.LabelControl30.Size = New System.Drawing.Size(39, 13)
+        Me.LabelControl30.TabIndex = 30
+        Me.LabelControl30.Text = "Depth:"
+        '
+        'cmbPktOpen
+        '
+        Me.cmbPktOpen.Enabled = False
+        Me.cmbPktOpen.Location = New System.Drawing.Point(87, 369)
+        Me.cmbPktOpen.Name = "cmbPktOpen"
+        Me.cmbPktOpen.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktOpen.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktOpen.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktOpen.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktOpen.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktOpen.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktOpen.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktOpen.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktOpen.TabIndex = 28
+        '
+        'cmbPktDepth
+        '
+        Me.cmbPktDepth.Enabled = False
+        Me.cmbPktDepth.Location = New System.Drawing.Point(87, 399)
+        Me.cmbPktDepth.Name = "cmbPktDepth"
+        Me.cmbPktDepth.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktDepth.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktDepth.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktDepth.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktDepth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktDepth.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktDepth.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktDepth.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktDepth.TabIndex = 29
+        '
+        'LabelControl29
+        '
+        Me.LabelControl29.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl29.Appearance.Options.UseFont = True
+        Me.LabelControl29.Location = New System.Drawing.Point(13, 372)
+        Me.LabelControl29.Name = "LabelControl29"
+        Me.LabelControl29.Size = New System.Drawing.Size(52, 13)
+        Me.LabelControl29.TabIndex = 31
+        Me.LabelControl29.Text = "Opening:"
+        '
+        'LabelControl28
+        '
+        Me.LabelControl28.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl28.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl28.Appearance.Options.UseBackColor = True
+        Me.LabelControl28.Appearance.Options.UseFont = True
+        Me.LabelControl28.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl28.Location = New System.Drawing.Point(15, 304)
+        Me.LabelControl28.Name = "LabelControl28"
+        Me.LabelControl28.Size = New System.Drawing.Size(117, 2)
+        Me.LabelControl28.TabIndex = 22
+        '
+        'LabelControl32
+        '
+        Me.LabelControl32.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl32.Appearance.Options.UseFont = True
+        Me.LabelControl32.Location = New System.Drawing.Point(13, 432)
+        Me.LabelControl32.Name = "LabelControl32"
+        Me.LabelControl32.Size = New System.Drawing.Size(65, 13)
+        Me.LabelControl32.TabIndex = 33
+        Me.LabelControl32.Text = "Bag Depth:"
+        '
+        'LabelControl25
+        '
+        Me.LabelControl25.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl25.Appearance.Options.UseFont = True
+        Me.LabelControl25.Location = New System.Drawing.Point(12, 322)
+        Me.LabelControl25.Name = "LabelControl25"
+        Me.LabelControl25.Size = New System.Drawing.Size(41, 13)
+        Me.LabelControl25.TabIndex = 26
+        Me.LabelControl25.Text = "Height:"
+        '
+        'LabelControl31
+        '
+        Me.LabelControl31.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl31.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl31.Appearance.Options.UseBackColor = True
+        Me.LabelControl31.Appearance.Options.UseFont = True
+        Me.LabelControl31.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl31.Location = New System.Drawing.Point(15, 354)
+        Me.LabelControl31.Name = "LabelControl31"
+        Me.LabelControl31.Size = New System.Drawing.Size(117, 2)
+        Me.LabelControl31.TabIndex = 27
+        '
+        'cmbPktBag
+        '
+        Me.cmbPktBag.Enabled = False
+        Me.cmbPktBag.Location = New System.Drawing.Point(87, 429)
+        Me.cmbPktBag.Name = "cmbPktBag"
+        Me.cmbPktBag.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktBag.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktBag.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbPktBag.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktBag.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktBag.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktBag.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktBag.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktBag.TabIndex = 32
+        '
+        'tabDetails
+        '
+        Me.tabDetails.Controls.Add(Me.cmbKickPleat)
+        Me.tabDetails.Controls.Add(Me.optPeplum10)
+        Me.tabDetails.Controls.Add(Me.grpPleats)
+        Me.tabDetails.Controls.Add(Me.GroupControl38)
+        Me.tabDetails.Controls.Add(Me.optHemShape8)
+        Me.tabDetails.Controls.Add(Me.GroupControl23)
+        Me.tabDetails.Controls.Add(Me.GroupControl5)
+        Me.tabDetails.Controls.Add(Me.GroupControl41)
+        Me.tabDetails.Controls.Add(Me.GroupControl40)
+        Me.tabDetails.Controls.Add(Me.GroupControl39)
+        Me.tabDetails.ImageOptions.Image = CType(resources.GetObject("tabDetails.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabDetails.Name = "tabDetails"
+        Me.tabDetails.Size = New System.Drawing.Size(1061, 808)
+        Me.tabDetails.Text = "Details"
+        '
+        'cmbKickPleat
+        '
+        Me.cmbKickPleat.Enabled = False
+        Me.cmbKickPleat.Location = New System.Drawing.Point(620, 391)
+        Me.cmbKickPleat.Name = "cmbKickPleat"
+        Me.cmbKickPleat.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbKickPleat.Properties.Appearance.Options.UseFont = True
+        Me.cmbKickPleat.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbKickPleat.Properties.EditFormat.FormatType = Global.DevExpress.Utils.FormatType.Numeric
+        Me.cmbKickPleat.Properties.TextEditStyle = Global.DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbKickPleat.Size = New System.Drawing.Size(63, 20)
+        Me.cmbKickPleat.TabIndex = 43
+        Me.cmbKickPleat.Visible = False
+        '
+        'optPeplum10
+        '
+        Me.optPeplum10.Enabled = False
+        Me.optPeplum10.Location = New System.Drawing.Point(609, 472)
+        Me.optPeplum10.Name = "optPeplum10"
+        Me.optPeplum10.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optPeplum10.Properties.Appearance.Options.UseFont = True
+        Me.optPeplum10.Properties.Caption = "Scarf Hem"
+        Me.optPeplum10.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optPeplum10.Properties.RadioGroupIndex = 1
+        Me.optPeplum10.Size = New System.Drawing.Size(110, 19)
+        Me.optPeplum10.TabIndex = 52
+        Me.optPeplum10.TabStop = False
+        Me.optPeplum10.Tag = "10"
+        Me.optPeplum10.Visible = False
+        '
+        'grpPleats
+        '
+        Me.grpPleats.Appearance.BackColor = System.Drawing.Color.White
+        Me.grpPleats.Appearance.Options.UseBackColor = True
+        Me.grpPleats.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpPleats.AppearanceCaption.Options.UseFont = True
+        Me.grpPleats.Controls.Add(Me.XtraScrollableControl11)
+        Me.grpPleats.Location = New System.Drawing.Point(341, 356)
+        Me.grpPleats.Name = "grpPleats"
+        Me.grpPleats.Size = New System.Drawing.Size(163, 169)
+        Me.grpPleats.TabIndex = 11
+        Me.grpPleats.Text = "Pleats/Plackets"
+        '
+        'XtraScrollableControl11
+        '
+        Me.XtraScrollableControl11.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl11.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl11.Controls.Add(Me.LabelControl35)
+        Me.XtraScrollableControl11.Controls.Add(Me.chkShoulderPlacket)
+        Me.XtraScrollableControl11.Controls.Add(Me.chkCbBoxPleat)
+        Me.XtraScrollableControl11.Controls.Add(Me.chkSFPleat)
+        Me.XtraScrollableControl11.Controls.Add(Me.chkCfBoxPleat)
+        Me.XtraScrollableControl11.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl11.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl11.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl11.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl11.Name = "XtraScrollableControl11"
+        Me.XtraScrollableControl11.Size = New System.Drawing.Size(159, 145)
+        Me.XtraScrollableControl11.TabIndex = 0
+        '
+        'LabelControl35
+        '
+        Me.LabelControl35.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl35.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl35.Appearance.Options.UseBackColor = True
+        Me.LabelControl35.Appearance.Options.UseFont = True
+        Me.LabelControl35.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl35.Location = New System.Drawing.Point(26, 96)
+        Me.LabelControl35.Name = "LabelControl35"
+        Me.LabelControl35.Size = New System.Drawing.Size(87, 2)
+        Me.LabelControl35.TabIndex = 20
+        '
+        'chkShoulderPlacket
+        '
+        Me.chkShoulderPlacket.Location = New System.Drawing.Point(13, 106)
+        Me.chkShoulderPlacket.Name = "chkShoulderPlacket"
+        Me.chkShoulderPlacket.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkShoulderPlacket.Properties.Appearance.Options.UseFont = True
+        Me.chkShoulderPlacket.Properties.Caption = "Shoulder Placket"
+        Me.chkShoulderPlacket.Size = New System.Drawing.Size(140, 19)
+        Me.chkShoulderPlacket.TabIndex = 19
+        '
+        'chkCbBoxPleat
+        '
+        Me.chkCbBoxPleat.Location = New System.Drawing.Point(13, 39)
+        Me.chkCbBoxPleat.Name = "chkCbBoxPleat"
+        Me.chkCbBoxPleat.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkCbBoxPleat.Properties.Appearance.Options.UseFont = True
+        Me.chkCbBoxPleat.Properties.Caption = "Center Back Pleat"
+        Me.chkCbBoxPleat.Size = New System.Drawing.Size(140, 19)
+        Me.chkCbBoxPleat.TabIndex = 1
+        '
+        'chkSFPleat
+        '
+        Me.chkSFPleat.Location = New System.Drawing.Point(13, 64)
+        Me.chkSFPleat.Name = "chkSFPleat"
+        Me.chkSFPleat.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkSFPleat.Properties.Appearance.Options.UseFont = True
+        Me.chkSFPleat.Properties.Caption = "Sideseam Pleat"
+        Me.chkSFPleat.Size = New System.Drawing.Size(140, 19)
+        Me.chkSFPleat.TabIndex = 0
+        '
+        'chkCfBoxPleat
+        '
+        Me.chkCfBoxPleat.Enabled = False
+        Me.chkCfBoxPleat.Location = New System.Drawing.Point(13, 14)
+        Me.chkCfBoxPleat.Name = "chkCfBoxPleat"
+        Me.chkCfBoxPleat.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkCfBoxPleat.Properties.Appearance.Options.UseFont = True
+        Me.chkCfBoxPleat.Properties.Caption = "Center Front Pleat"
+        Me.chkCfBoxPleat.Size = New System.Drawing.Size(140, 19)
+        Me.chkCfBoxPleat.TabIndex = 0
+        '
+        'GroupControl38
+        '
+        Me.GroupControl38.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl38.Appearance.Options.UseBackColor = True
+        Me.GroupControl38.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl38.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl38.Controls.Add(Me.XtraScrollableControl37)
+        Me.GroupControl38.Location = New System.Drawing.Point(341, 11)
+        Me.GroupControl38.Name = "GroupControl38"
+        Me.GroupControl38.Size = New System.Drawing.Size(223, 292)
+        Me.GroupControl38.TabIndex = 12
+        Me.GroupControl38.Text = "Settings"
+        '
+        'XtraScrollableControl37
+        '
+        Me.XtraScrollableControl37.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl37.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl37.Controls.Add(Me.cmbPleatWidth)
+        Me.XtraScrollableControl37.Controls.Add(Me.cmbBeltWidth)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl90)
+        Me.XtraScrollableControl37.Controls.Add(Me.lblBackVent)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl99)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl85)
+        Me.XtraScrollableControl37.Controls.Add(Me.cmbFHemDepth)
+        Me.XtraScrollableControl37.Controls.Add(Me.cmbGodetWidth)
+        Me.XtraScrollableControl37.Controls.Add(Me.cmbGodetHeight)
+        Me.XtraScrollableControl37.Controls.Add(Me.cmbRuffleGathers)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl73)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl51)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl52)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl54)
+        Me.XtraScrollableControl37.Controls.Add(Me.LabelControl55)
+        Me.XtraScrollableControl37.Controls.Add(Me.cmbRuffleWidth)
+        Me.XtraScrollableControl37.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl37.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl37.Location = New System.Drawing.Point(2, 22)
+        Me.XtraScrollableControl37.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl37.Name = "XtraScrollableControl37"
+        Me.XtraScrollableControl37.Size = New System.Drawing.Size(219, 268)
+        Me.XtraScrollableControl37.TabIndex = 0
+        '
+        'cmbPleatWidth
+        '
+        Me.cmbPleatWidth.Enabled = False
+        Me.cmbPleatWidth.Location = New System.Drawing.Point(138, 234)
+        Me.cmbPleatWidth.Name = "cmbPleatWidth"
+        Me.cmbPleatWidth.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPleatWidth.Properties.Appearance.Options.UseFont = True
+    End Sub
+
+End Class

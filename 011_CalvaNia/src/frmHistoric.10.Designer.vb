@@ -1,0 +1,55 @@
+Partial Class frmHistoric
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl25 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl49 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl94 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl108 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents scrollHeader As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents mnuGarments As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnPMB03 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPMB04 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPMB01 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPMB02 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents cmbSleeveGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCapHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optClosure18 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl33 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure20 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemSweep11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFacing0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFacing2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFacing1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFacing3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSkirtGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbBodiceGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSkirtLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents grpCorsetTabs As DevExpress.XtraEditors.GroupControl
+End Class

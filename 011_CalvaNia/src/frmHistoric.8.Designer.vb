@@ -1,0 +1,64 @@
+Partial Class frmHistoric
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbCollar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl38 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl37 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbRaiseWaistline As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl97 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbGodetWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbGodetHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl51 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl52 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tabSettings As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl44 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl43 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHipEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbWaistEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl68 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl69 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl70 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbChestEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl43 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl42 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbCrotchEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl65 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl66 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl67 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSeams As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl46 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl45 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl72 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl71 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbArmhole As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl80 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl81 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl82 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl83 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblLength As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbBodiceLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl42 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl41 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbNeckWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl58 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl59 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl60 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents picBack As System.Windows.Forms.PictureBox
+    Friend WithEvents picFront As System.Windows.Forms.PictureBox
+    Friend WithEvents picStylePicFront As System.Windows.Forms.PictureBox
+    Friend WithEvents picStylePicBack As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelControl86 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tabPatterns As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabPatt As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabSummary As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl51 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents webSummary As System.Windows.Forms.WebBrowser
+
+End Class

@@ -1,0 +1,775 @@
+Partial Class frmHistoric
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim SlideFadeTransition1 As DevExpress.Utils.Animation.SlideFadeTransition = New DevExpress.Utils.Animation.SlideFadeTransition()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmHistoric))
+        Dim SlideFadeTransition2 As DevExpress.Utils.Animation.SlideFadeTransition = New DevExpress.Utils.Animation.SlideFadeTransition()
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.tabPatterns = New DevExpress.XtraTab.XtraTabControl()
+        Me.tabPatt = New DevExpress.XtraTab.XtraTabPage()
+        Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl()
+        Me.CAD1 = New CADEngine.NET.CADControl()
+        Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl()
+        Me.CAD3 = New CADEngine.NET.CADControl()
+        Me.PanelControl3 = New DevExpress.XtraEditors.PanelControl()
+        Me.CAD2 = New CADEngine.NET.CADControl()
+        Me.tabSummary = New DevExpress.XtraTab.XtraTabPage()
+        Me.GroupControl51 = New DevExpress.XtraEditors.GroupControl()
+        Me.webSummary = New System.Windows.Forms.WebBrowser()
+        Me.webPrint = New System.Windows.Forms.WebBrowser()
+        Me.tabDefaults = New DevExpress.XtraTab.XtraTabPage()
+        Me.GroupControl9 = New DevExpress.XtraEditors.GroupControl()
+        Me.webFitDefaults = New System.Windows.Forms.WebBrowser()
+        Me.tabDimensions = New DevExpress.XtraTab.XtraTabPage()
+        Me.GroupControl10 = New DevExpress.XtraEditors.GroupControl()
+        Me.webDimensions = New System.Windows.Forms.WebBrowser()
+        Me.XtraScrollableControl1 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.tabAll = New DevExpress.XtraTab.XtraTabControl()
+        Me.tabStyle = New DevExpress.XtraTab.XtraTabPage()
+        Me.optBClosure5 = New DevExpress.XtraEditors.CheckEdit()
+        Me.GroupControl8 = New DevExpress.XtraEditors.GroupControl()
+        Me.lstCollarStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.imgStyles = New System.Windows.Forms.ImageList(Me.components)
+        Me.GroupControl11 = New DevExpress.XtraEditors.GroupControl()
+        Me.lstSleeveCuffs = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.GroupControl5 = New DevExpress.XtraEditors.GroupControl()
+        Me.lstSleeveStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.grpPic = New DevExpress.XtraEditors.GroupControl()
+        Me.picStyle = New System.Windows.Forms.PictureBox()
+        Me.GroupControl4 = New DevExpress.XtraEditors.GroupControl()
+        Me.lstStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.grpCorsetTabs = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl14 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.LabelControl21 = New DevExpress.XtraEditors.LabelControl()
+        Me.optTabs1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkLacing = New DevExpress.XtraEditors.CheckEdit()
+        Me.optTabs2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpSleeveSeam = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl20 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.optSleeveSeam9 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optSleeveSeam8 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optSleeveSeam7 = New DevExpress.XtraEditors.CheckEdit()
+        Me.GroupControl1 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl2 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.optFacing0 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFacing3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFacing2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFacing1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpBClosure = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl33 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.optBClosure2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure0 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure16 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure20 = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpHemSweep = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl10 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.optHemSweep2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optHemSweep11 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optHemSweep1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpUClosure = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl5 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.optClosure15 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure17 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure18 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure0 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.grpFNeck = New DevExpress.XtraEditors.GroupControl()
+        Me.scrollFNeck = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.optFNeck1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck37 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck5 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck6 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck28 = New DevExpress.XtraEditors.CheckEdit()
+        Me.ToolTipController1 = New DevExpress.Utils.ToolTipController(Me.components)
+        Me.tabSettings = New DevExpress.XtraTab.XtraTabPage()
+        Me.grpPadSettings = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl8 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.cmbRuffleGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl20 = New DevExpress.XtraEditors.LabelControl()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.LabelControl15 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbMiscLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.cmbRuffleWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl96 = New DevExpress.XtraEditors.LabelControl()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.cmbMiscWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscCircum = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.picFront = New System.Windows.Forms.PictureBox()
+        Me.GroupControl6 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl7 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.txtTrainLength = New FocusedTextBox.FocusedTextBox()
+        Me.cmbBodiceLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.lblLength = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl6 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSkirtLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl10 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbCfLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl66 = New DevExpress.XtraEditors.LabelControl()
+        Me.picStylePicBack = New System.Windows.Forms.PictureBox()
+        Me.picStylePicFront = New System.Windows.Forms.PictureBox()
+        Me.picBack = New System.Windows.Forms.PictureBox()
+        Me.grpDartLengths = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl35 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbFLDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl47 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl48 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbFUDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.GroupControl37 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl36 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbDartPtHorz = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbDartPtVert = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl49 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl50 = New DevExpress.XtraEditors.LabelControl()
+        Me.GroupControl3 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl3 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbShoulderHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl86 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl81 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbShoulderPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl80 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbShoulderLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.GroupControl38 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl37 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbFlare = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbGodetWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl83 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl71 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbGodetHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl51 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl52 = New DevExpress.XtraEditors.LabelControl()
+        Me.grpSlvSettings = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl24 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.txtSleeveHem = New FocusedTextBox.FocusedTextBox()
+        Me.txtSleeveLength = New FocusedTextBox.FocusedTextBox()
+        Me.cmbSleeveFlare = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveCuffLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSleeveElbowCir = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSleeveElbowDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveCuffWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl9 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl8 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl7 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSleeveGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl5 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSleeveCapHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl12 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl11 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl4 = New DevExpress.XtraEditors.LabelControl()
+        Me.GroupControl25 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl49 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.seBNeckLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFNeckLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.LabelControl94 = New DevExpress.XtraEditors.LabelControl()
+        Me.btnBNeckReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnFNeckReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.LabelControl108 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl123 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl124 = New DevExpress.XtraEditors.LabelControl()
+        Me.seBNeckUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFNeckUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.barTools = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
+        Me.mnuGarments = New DevExpress.XtraBars.BarSubItem()
+        Me.btnPMB01 = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnPMB02 = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnPMB03 = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnPMB04 = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbHome = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbCharts = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbDefaults = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbGuideSheet = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbSloper = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbView = New DevExpress.XtraBars.BarSubItem()
+        Me.tbZoomAll = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbZoomWin = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbFullScreen = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbDecimal = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbEase = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbSave = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbPrint = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbHelp = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbCalc = New DevExpress.XtraBars.BarEditItem()
+        Me.RepositoryItemCalcEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
+        Me.btnRefresh = New DevExpress.XtraBars.BarButtonItem()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.GroupControl2 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl48 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.seBArmLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFArmLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.LabelControl88 = New DevExpress.XtraEditors.LabelControl()
+        Me.btnBArmReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnFArmReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.LabelControl91 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl92 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl93 = New DevExpress.XtraEditors.LabelControl()
+        Me.seBArmUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFArmUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.grpWaistDepth = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl69 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbCbWaistDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl110 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl111 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbCfWaistDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.GroupControl44 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl43 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.LabelControl65 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbCrotchEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbHipEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbWaistEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl68 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl69 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl70 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbChestEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.GroupControl43 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl42 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.LabelControl67 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSeams = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.GroupControl46 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl45 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbZipperType = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl27 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbBodiceGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl13 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSkirtGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl14 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbButton = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl19 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbRaiseWaistline = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl97 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbArmhole = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl82 = New DevExpress.XtraEditors.LabelControl()
+        Me.GroupControl42 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl41 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbNeckWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl58 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl72 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl59 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl60 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbFNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.cmbCollar = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.XtraTabPage1 = New DevExpress.XtraTab.XtraTabPage()
+        Me.GroupControl45 = New DevExpress.XtraEditors.GroupControl()
+        Me.XtraScrollableControl44 = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.cmbSideHipPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSideWaistPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl75 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl76 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl77 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbSideArmPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBustCupAdj = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBLDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.lblBraSize = New System.Windows.Forms.Label()
+        Me.cmbBUDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbHem = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl104 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbFacings = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbDartOverride = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl45 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl40 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl16 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl46 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl17 = New DevExpress.XtraEditors.LabelControl()
+        Me.cmbTorsoCirc = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.LabelControl61 = New DevExpress.XtraEditors.LabelControl()
+        Me.scrollHeader = New DevExpress.XtraEditors.XtraScrollableControl()
+        Me.lblSepHorz = New DevExpress.XtraEditors.LabelControl()
+        Me.TableLayoutPanel1.SuspendLayout()
+        CType(Me.tabPatterns, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tabPatterns.SuspendLayout()
+        Me.tabPatt.SuspendLayout()
+        Me.TableLayoutPanel2.SuspendLayout()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl2.SuspendLayout()
+        CType(Me.PanelControl3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl3.SuspendLayout()
+        Me.tabSummary.SuspendLayout()
+        CType(Me.GroupControl51, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl51.SuspendLayout()
+        Me.tabDefaults.SuspendLayout()
+        CType(Me.GroupControl9, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl9.SuspendLayout()
+        Me.tabDimensions.SuspendLayout()
+        CType(Me.GroupControl10, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl10.SuspendLayout()
+        Me.XtraScrollableControl1.SuspendLayout()
+        CType(Me.tabAll, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tabAll.SuspendLayout()
+        Me.tabStyle.SuspendLayout()
+        CType(Me.optBClosure5.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl8, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl8.SuspendLayout()
+        CType(Me.lstCollarStyles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl11, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl11.SuspendLayout()
+        CType(Me.lstSleeveCuffs, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl5, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl5.SuspendLayout()
+        CType(Me.lstSleeveStyles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpPic, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpPic.SuspendLayout()
+        CType(Me.picStyle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl4, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl4.SuspendLayout()
+        CType(Me.lstStyles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpCorsetTabs, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpCorsetTabs.SuspendLayout()
+        Me.XtraScrollableControl14.SuspendLayout()
+        CType(Me.optTabs1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkLacing.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optTabs2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpSleeveSeam, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpSleeveSeam.SuspendLayout()
+        Me.XtraScrollableControl20.SuspendLayout()
+        CType(Me.optSleeveSeam9.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optSleeveSeam8.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optSleeveSeam7.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl1.SuspendLayout()
+        Me.XtraScrollableControl2.SuspendLayout()
+        CType(Me.optFacing0.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFacing3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFacing2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFacing1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpBClosure, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpBClosure.SuspendLayout()
+        Me.XtraScrollableControl33.SuspendLayout()
+        CType(Me.optBClosure2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optBClosure0.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optBClosure3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optBClosure1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optBClosure16.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optBClosure20.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpHemSweep, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpHemSweep.SuspendLayout()
+        Me.XtraScrollableControl10.SuspendLayout()
+        CType(Me.optHemSweep2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHemSweep11.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHemSweep1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpUClosure, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpUClosure.SuspendLayout()
+        Me.XtraScrollableControl5.SuspendLayout()
+        CType(Me.optClosure15.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optClosure17.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optClosure18.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optClosure0.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optClosure1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optClosure3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpFNeck, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpFNeck.SuspendLayout()
+        Me.scrollFNeck.SuspendLayout()
+        CType(Me.optFNeck1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFNeck37.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFNeck5.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFNeck3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFNeck6.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFNeck2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optFNeck28.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tabSettings.SuspendLayout()
+        CType(Me.grpPadSettings, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpPadSettings.SuspendLayout()
+        Me.XtraScrollableControl8.SuspendLayout()
+        CType(Me.cmbRuffleGathers.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbMiscHeight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbMiscDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbMiscLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbRuffleWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbMiscWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbMiscCircum.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFront, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl6, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl6.SuspendLayout()
+        Me.XtraScrollableControl7.SuspendLayout()
+        CType(Me.cmbBodiceLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSkirtLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCfLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picStylePicBack, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picStylePicFront, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBack, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpDartLengths, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpDartLengths.SuspendLayout()
+        Me.XtraScrollableControl35.SuspendLayout()
+        CType(Me.cmbFLDartLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFUDartLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl37, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl37.SuspendLayout()
+        Me.XtraScrollableControl36.SuspendLayout()
+        CType(Me.cmbDartPtHorz.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbDartPtVert.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl3.SuspendLayout()
+        Me.XtraScrollableControl3.SuspendLayout()
+        CType(Me.cmbShoulderHeight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbShoulderPoint.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbShoulderLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl38, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl38.SuspendLayout()
+        Me.XtraScrollableControl37.SuspendLayout()
+        CType(Me.cmbFlare.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbGodetWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbGodetHeight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpSlvSettings, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpSlvSettings.SuspendLayout()
+        Me.XtraScrollableControl24.SuspendLayout()
+        CType(Me.cmbSleeveFlare.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSleeveCuffLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSleeveElbowCir.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSleeveElbowDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSleeveCuffWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSleeveGathers.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSleeveCapHeight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl25, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl25.SuspendLayout()
+        Me.XtraScrollableControl49.SuspendLayout()
+        CType(Me.seBNeckLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFNeckLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seBNeckUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFNeckUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.barTools, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemCalcEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl2.SuspendLayout()
+        Me.XtraScrollableControl48.SuspendLayout()
+        CType(Me.seBArmLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFArmLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seBArmUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFArmUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpWaistDepth, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpWaistDepth.SuspendLayout()
+        Me.XtraScrollableControl69.SuspendLayout()
+        CType(Me.cmbCbWaistDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCfWaistDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl44, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl44.SuspendLayout()
+        Me.XtraScrollableControl43.SuspendLayout()
+        CType(Me.cmbCrotchEase.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbHipEase.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbWaistEase.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbChestEase.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl43, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl43.SuspendLayout()
+        Me.XtraScrollableControl42.SuspendLayout()
+        CType(Me.cmbSeams.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl46, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl46.SuspendLayout()
+        Me.XtraScrollableControl45.SuspendLayout()
+        CType(Me.cmbZipperType.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbBodiceGathers.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSkirtGathers.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbButton.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbRaiseWaistline.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbArmhole.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl42, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl42.SuspendLayout()
+        Me.XtraScrollableControl41.SuspendLayout()
+        CType(Me.cmbNeckWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbBNeckDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFNeckDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCollar.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.XtraTabPage1.SuspendLayout()
+        CType(Me.GroupControl45, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl45.SuspendLayout()
+        Me.XtraScrollableControl44.SuspendLayout()
+        CType(Me.cmbSideHipPoint.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSideWaistPoint.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSideArmPoint.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbBustCupAdj.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbBLDartLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbBUDartLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbHem.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFacings.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbDartOverride.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbTorsoCirc.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.scrollHeader.SuspendLayout()
+        Me.SuspendLayout()
+        'TableLayoutPanel1
+        Me.TableLayoutPanel1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.TableLayoutPanel1.BackColor = System.Drawing.Color.White
+        Me.TableLayoutPanel1.ColumnCount = 2
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 40.42553!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 59.57447!))
+        Me.TableLayoutPanel1.Controls.Add(Me.tabPatterns, 0, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.XtraScrollableControl1, 1, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.scrollHeader, 0, 0)
+        Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 50)
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel1.RowCount = 2
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(1927, 1076)
+        Me.TableLayoutPanel1.TabIndex = 0
+        'tabPatterns
+        Me.tabPatterns.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabPatterns.Appearance.Options.UseFont = True
+        Me.tabPatterns.AppearancePage.Header.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabPatterns.AppearancePage.Header.Options.UseFont = True
+        Me.tabPatterns.Location = New System.Drawing.Point(3, 23)
+        Me.tabPatterns.Name = "tabPatterns"
+        Me.tabPatterns.SelectedTabPage = Me.tabPatt
+        Me.tabPatterns.Size = New System.Drawing.Size(767, 931)
+        Me.tabPatterns.TabIndex = 18
+        Me.tabPatterns.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.tabPatt, Me.tabSummary, Me.tabDefaults, Me.tabDimensions})
+        Me.tabPatterns.Transition.AllowTransition = DevExpress.Utils.DefaultBoolean.[True]
+        Me.tabPatterns.Transition.TransitionType = SlideFadeTransition1
+        'tabPatt
+        Me.tabPatt.Controls.Add(Me.TableLayoutPanel2)
+        Me.tabPatt.ImageOptions.Image = CType(resources.GetObject("tabPatt.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabPatt.Name = "tabPatt"
+        Me.tabPatt.Size = New System.Drawing.Size(765, 887)
+        Me.tabPatt.Text = "Patterns"
+        'TableLayoutPanel2
+        Me.TableLayoutPanel2.ColumnCount = 2
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.TableLayoutPanel2.Controls.Add(Me.PanelControl1, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.PanelControl2, 1, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.PanelControl3, 0, 1)
+        Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel2.Location = New System.Drawing.Point(0, 0)
+        Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
+        Me.TableLayoutPanel2.RowCount = 2
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 61.07692!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 38.92308!))
+        Me.TableLayoutPanel2.Size = New System.Drawing.Size(765, 887)
+        Me.TableLayoutPanel2.TabIndex = 5
+        'PanelControl1
+        Me.TableLayoutPanel2.SetColumnSpan(Me.PanelControl1, 2)
+        Me.PanelControl1.Controls.Add(Me.CAD1)
+        Me.PanelControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl1.Location = New System.Drawing.Point(3, 3)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(759, 535)
+        Me.PanelControl1.TabIndex = 1
+        'CAD1
+        Me.CAD1.BackColor = System.Drawing.Color.White
+        Me.CAD1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CAD1.Location = New System.Drawing.Point(2, 2)
+        Me.CAD1.Margin = New System.Windows.Forms.Padding(4)
+        Me.CAD1.Name = "CAD1"
+        Me.CAD1.Size = New System.Drawing.Size(755, 531)
+        Me.CAD1.TabIndex = 0
+        'PanelControl2
+        Me.PanelControl2.Controls.Add(Me.CAD3)
+        Me.PanelControl2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl2.Location = New System.Drawing.Point(385, 544)
+        Me.PanelControl2.Name = "PanelControl2"
+        Me.PanelControl2.Size = New System.Drawing.Size(377, 340)
+        Me.PanelControl2.TabIndex = 2
+        'CAD3
+        Me.CAD3.BackColor = System.Drawing.Color.White
+        Me.CAD3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CAD3.Location = New System.Drawing.Point(2, 2)
+        Me.CAD3.Margin = New System.Windows.Forms.Padding(4)
+        Me.CAD3.Name = "CAD3"
+        Me.CAD3.Size = New System.Drawing.Size(373, 336)
+        Me.CAD3.TabIndex = 0
+        'PanelControl3
+        Me.PanelControl3.Controls.Add(Me.CAD2)
+        Me.PanelControl3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl3.Location = New System.Drawing.Point(3, 544)
+        Me.PanelControl3.Name = "PanelControl3"
+        Me.PanelControl3.Size = New System.Drawing.Size(376, 340)
+        Me.PanelControl3.TabIndex = 3
+        'CAD2
+        Me.CAD2.BackColor = System.Drawing.Color.White
+        Me.CAD2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CAD2.Location = New System.Drawing.Point(2, 2)
+        Me.CAD2.Margin = New System.Windows.Forms.Padding(4)
+        Me.CAD2.Name = "CAD2"
+        Me.CAD2.Size = New System.Drawing.Size(372, 336)
+        Me.CAD2.TabIndex = 0
+        'tabSummary
+        Me.tabSummary.Controls.Add(Me.GroupControl51)
+        Me.tabSummary.Controls.Add(Me.webPrint)
+        Me.tabSummary.ImageOptions.Image = CType(resources.GetObject("tabSummary.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabSummary.Name = "tabSummary"
+        Me.tabSummary.Size = New System.Drawing.Size(765, 887)
+        Me.tabSummary.Text = "Style Summary"
+        'GroupControl51
+        Me.GroupControl51.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl51.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl51.Appearance.Options.UseBackColor = True
+        Me.GroupControl51.Appearance.Options.UseFont = True
+        Me.GroupControl51.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl51.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl51.Controls.Add(Me.webSummary)
+        Me.GroupControl51.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl51.Location = New System.Drawing.Point(0, 0)
+        Me.GroupControl51.Name = "GroupControl51"
+        Me.GroupControl51.Size = New System.Drawing.Size(765, 887)
+        Me.GroupControl51.TabIndex = 117
+        'webSummary
+        Me.webSummary.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.webSummary.IsWebBrowserContextMenuEnabled = False
+        Me.webSummary.Location = New System.Drawing.Point(2, 22)
+        Me.webSummary.MinimumSize = New System.Drawing.Size(23, 20)
+        Me.webSummary.Name = "webSummary"
+        Me.webSummary.Size = New System.Drawing.Size(761, 863)
+        Me.webSummary.TabIndex = 1
+        'webPrint
+        Me.webPrint.Location = New System.Drawing.Point(1053, 61)
+        Me.webPrint.MinimumSize = New System.Drawing.Size(23, 20)
+        Me.webPrint.Name = "webPrint"
+        Me.webPrint.Size = New System.Drawing.Size(83, 48)
+        Me.webPrint.TabIndex = 116
+        Me.webPrint.Visible = False
+        'tabDefaults
+        Me.tabDefaults.Controls.Add(Me.GroupControl9)
+        Me.tabDefaults.ImageOptions.Image = CType(resources.GetObject("tabDefaults.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabDefaults.Name = "tabDefaults"
+        Me.tabDefaults.Size = New System.Drawing.Size(765, 887)
+        Me.tabDefaults.Text = "Defaults"
+        'GroupControl9
+        Me.GroupControl9.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl9.Appearance.Options.UseBackColor = True
+        Me.GroupControl9.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl9.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl9.Controls.Add(Me.webFitDefaults)
+        Me.GroupControl9.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl9.Location = New System.Drawing.Point(0, 0)
+        Me.GroupControl9.Name = "GroupControl9"
+        Me.GroupControl9.Size = New System.Drawing.Size(765, 887)
+        Me.GroupControl9.TabIndex = 10
+        'webFitDefaults
+        Me.webFitDefaults.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.webFitDefaults.IsWebBrowserContextMenuEnabled = False
+        Me.webFitDefaults.Location = New System.Drawing.Point(2, 22)
+        Me.webFitDefaults.MinimumSize = New System.Drawing.Size(23, 20)
+        Me.webFitDefaults.Name = "webFitDefaults"
+        Me.webFitDefaults.Size = New System.Drawing.Size(761, 863)
+        Me.webFitDefaults.TabIndex = 3
+        'tabDimensions
+        Me.tabDimensions.Controls.Add(Me.GroupControl10)
+        Me.tabDimensions.ImageOptions.Image = CType(resources.GetObject("tabDimensions.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabDimensions.Name = "tabDimensions"
+        Me.tabDimensions.Size = New System.Drawing.Size(765, 887)
+        Me.tabDimensions.Text = "Dimensions"
+        'GroupControl10
+        Me.GroupControl10.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl10.Appearance.Options.UseBackColor = True
+        Me.GroupControl10.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl10.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl10.Controls.Add(Me.webDimensions)
+        Me.GroupControl10.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl10.Location = New System.Drawing.Point(0, 0)
+        Me.GroupControl10.Name = "GroupControl10"
+        Me.GroupControl10.Size = New System.Drawing.Size(765, 887)
+        Me.GroupControl10.TabIndex = 10
+        'webDimensions
+        Me.webDimensions.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.webDimensions.IsWebBrowserContextMenuEnabled = False
+        Me.webDimensions.Location = New System.Drawing.Point(2, 22)
+        Me.webDimensions.MinimumSize = New System.Drawing.Size(23, 20)
+        Me.webDimensions.Name = "webDimensions"
+        Me.webDimensions.Size = New System.Drawing.Size(761, 863)
+        Me.webDimensions.TabIndex = 3
+        'XtraScrollableControl1
+        Me.XtraScrollableControl1.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl1.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl1.Controls.Add(Me.tabAll)
+        Me.XtraScrollableControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl1.Location = New System.Drawing.Point(781, 23)
+        Me.XtraScrollableControl1.Name = "XtraScrollableControl1"
+        Me.XtraScrollableControl1.Size = New System.Drawing.Size(1143, 1050)
+        Me.XtraScrollableControl1.TabIndex = 1
+        'tabAll
+        Me.tabAll.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabAll.Appearance.Options.UseFont = True
+        Me.tabAll.AppearancePage.Header.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabAll.AppearancePage.Header.Options.UseFont = True
+        Me.tabAll.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabAll.Location = New System.Drawing.Point(0, 0)
+        Me.tabAll.Name = "tabAll"
+        Me.tabAll.SelectedTabPage = Me.tabStyle
+        Me.tabAll.Size = New System.Drawing.Size(1143, 1050)
+        Me.tabAll.TabIndex = 16
+        Me.tabAll.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.tabStyle, Me.tabSettings, Me.XtraTabPage1})
+        Me.tabAll.Transition.AllowTransition = DevExpress.Utils.DefaultBoolean.[True]
+        Me.tabAll.Transition.TransitionType = SlideFadeTransition2
+        'tabStyle
+        Me.tabStyle.AutoScroll = True
+        Me.tabStyle.Controls.Add(Me.optBClosure5)
+        Me.tabStyle.Controls.Add(Me.GroupControl8)
+        Me.tabStyle.Controls.Add(Me.GroupControl11)
+        Me.tabStyle.Controls.Add(Me.GroupControl5)
+        Me.tabStyle.Controls.Add(Me.grpPic)
+        Me.tabStyle.Controls.Add(Me.GroupControl4)
+        Me.tabStyle.Controls.Add(Me.grpCorsetTabs)
+        Me.tabStyle.Controls.Add(Me.grpSleeveSeam)
+        Me.tabStyle.Controls.Add(Me.GroupControl1)
+        Me.tabStyle.Controls.Add(Me.grpBClosure)
+        Me.tabStyle.Controls.Add(Me.grpHemSweep)
+        Me.tabStyle.Controls.Add(Me.grpUClosure)
+        Me.tabStyle.Controls.Add(Me.grpFNeck)
+        Me.tabStyle.ImageOptions.Image = CType(resources.GetObject("tabStyle.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabStyle.Name = "tabStyle"
+        Me.tabStyle.Size = New System.Drawing.Size(1141, 1006)
+        Me.tabStyle.Text = "Style"
+        'optBClosure5
+        Me.optBClosure5.Location = New System.Drawing.Point(726, 710)
+        Me.optBClosure5.Name = "optBClosure5"
+        Me.optBClosure5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optBClosure5.Properties.Appearance.Options.UseFont = True
+        Me.optBClosure5.Properties.Caption = "Back Opening"
+        Me.optBClosure5.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optBClosure5.Properties.RadioGroupIndex = 1
+        Me.optBClosure5.Size = New System.Drawing.Size(131, 19)
+        Me.optBClosure5.TabIndex = 393
+        Me.optBClosure5.TabStop = False
+        Me.optBClosure5.Tag = "5"
+        Me.optBClosure5.Visible = False
+        'GroupControl8
+        Me.GroupControl8.Appearance.Options.UseFont = True
+        Me.GroupControl8.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl8.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl8.Controls.Add(Me.lstCollarStyles)
+        Me.GroupControl8.Location = New System.Drawing.Point(671, 438)
+        Me.GroupControl8.Name = "GroupControl8"
+        Me.GroupControl8.Size = New System.Drawing.Size(167, 203)
+        Me.GroupControl8.TabIndex = 367
+        Me.GroupControl8.Text = "Collar Style"
+        'lstCollarStyles
+        Me.lstCollarStyles.Appearance.BackColor = System.Drawing.Color.White
+        Me.lstCollarStyles.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lstCollarStyles.Appearance.Options.UseBackColor = True
+        Me.lstCollarStyles.Appearance.Options.UseFont = True
+        Me.lstCollarStyles.AppearanceHighlight.BackColor = System.Drawing.Color.Transparent
+        Me.lstCollarStyles.AppearanceHighlight.Options.UseBackColor = True
+        Me.lstCollarStyles.AppearanceHighlight.Options.UseFont = True
+        Me.lstCollarStyles.AppearanceSelected.BackColor = System.Drawing.Color.Transparent
+        InitializeComponentPart2()
+        InitializeComponentPart3()
+        InitializeComponentPart4()
+        InitializeComponentPart5()
+        InitializeComponentPart6()
+        InitializeComponentPart7()
+    End Sub
+
+End Class

@@ -1,0 +1,721 @@
+Partial Class frmJackets
+  Inherits DevExpress.XtraEditors.XtraForm
+
+  'NOTE: The following procedure is required by the Windows Form Designer
+  'It can be modified using the Windows Form Designer.  
+  'Do not modify it using the code editor.
+  <System.Diagnostics.DebuggerStepThrough()> _
+  Private Sub InitializeComponentPart12()
+    Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmJackets))
+    Me.grpCollarStyle.TabIndex = 47
+    Me.grpCollarStyle.Text = "Style Line"
+    Me.XtraScrollableControl31.Appearance.BackColor = System.Drawing.Color.White
+    Me.XtraScrollableControl31.Appearance.Options.UseBackColor = True
+    Me.XtraScrollableControl31.Controls.Add(Me.optCollarLine1)
+    Me.XtraScrollableControl31.Controls.Add(Me.optCollarLine3)
+    Me.XtraScrollableControl31.Controls.Add(Me.optCollarLine2)
+    Me.XtraScrollableControl31.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.XtraScrollableControl31.Location = New System.Drawing.Point(2, 34)
+    Me.XtraScrollableControl31.LookAndFeel.UseDefaultLookAndFeel = False
+    Me.XtraScrollableControl31.Name = "XtraScrollableControl31"
+    Me.XtraScrollableControl31.Size = New System.Drawing.Size(127, 73)
+    Me.XtraScrollableControl31.TabIndex = 0
+    '
+    'optCollarLine1
+    '
+    Me.optCollarLine1.EditValue = True
+    Me.optCollarLine1.Enabled = False
+    Me.optCollarLine1.Location = New System.Drawing.Point(8, 9)
+    Me.optCollarLine1.Name = "optCollarLine1"
+    Me.optCollarLine1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optCollarLine1.Properties.Appearance.Options.UseFont = True
+    Me.optCollarLine1.Properties.Caption = "Straight"
+    Me.optCollarLine1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optCollarLine1.Properties.RadioGroupIndex = 1
+    Me.optCollarLine1.Size = New System.Drawing.Size(86, 27)
+    Me.optCollarLine1.TabIndex = 22
+    Me.optCollarLine1.Tag = "1"
+    '
+    'optCollarLine3
+    '
+    Me.optCollarLine3.Enabled = False
+    Me.optCollarLine3.Location = New System.Drawing.Point(8, 59)
+    Me.optCollarLine3.Name = "optCollarLine3"
+    Me.optCollarLine3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optCollarLine3.Properties.Appearance.Options.UseFont = True
+    Me.optCollarLine3.Properties.Caption = "Scalloped"
+    Me.optCollarLine3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optCollarLine3.Properties.RadioGroupIndex = 1
+    Me.optCollarLine3.Size = New System.Drawing.Size(86, 27)
+    Me.optCollarLine3.TabIndex = 1
+    Me.optCollarLine3.TabStop = False
+    Me.optCollarLine3.Tag = "3"
+    '
+    'optCollarLine2
+    '
+    Me.optCollarLine2.Enabled = False
+    Me.optCollarLine2.Location = New System.Drawing.Point(8, 34)
+    Me.optCollarLine2.Name = "optCollarLine2"
+    Me.optCollarLine2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optCollarLine2.Properties.Appearance.Options.UseFont = True
+    Me.optCollarLine2.Properties.Caption = "Curved"
+    Me.optCollarLine2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optCollarLine2.Properties.RadioGroupIndex = 1
+    Me.optCollarLine2.Size = New System.Drawing.Size(86, 27)
+    Me.optCollarLine2.TabIndex = 0
+    Me.optCollarLine2.TabStop = False
+    Me.optCollarLine2.Tag = "2"
+    '
+    'grpCollarRoll
+    '
+    Me.grpCollarRoll.Appearance.BackColor = System.Drawing.Color.White
+    Me.grpCollarRoll.Appearance.Options.UseBackColor = True
+    Me.grpCollarRoll.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.grpCollarRoll.AppearanceCaption.Options.UseFont = True
+    Me.grpCollarRoll.Controls.Add(Me.XtraScrollableControl29)
+    Me.grpCollarRoll.Location = New System.Drawing.Point(299, 404)
+    Me.grpCollarRoll.Name = "grpCollarRoll"
+    Me.grpCollarRoll.Size = New System.Drawing.Size(131, 135)
+    Me.grpCollarRoll.TabIndex = 45
+    Me.grpCollarRoll.Text = "Roll Type"
+    '
+    'XtraScrollableControl29
+    '
+    Me.XtraScrollableControl29.Appearance.BackColor = System.Drawing.Color.White
+    Me.XtraScrollableControl29.Appearance.Options.UseBackColor = True
+    Me.XtraScrollableControl29.Controls.Add(Me.optRollType4)
+    Me.XtraScrollableControl29.Controls.Add(Me.optRollType3)
+    Me.XtraScrollableControl29.Controls.Add(Me.optRollType2)
+    Me.XtraScrollableControl29.Controls.Add(Me.optRollType1)
+    Me.XtraScrollableControl29.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.XtraScrollableControl29.Location = New System.Drawing.Point(2, 34)
+    Me.XtraScrollableControl29.LookAndFeel.UseDefaultLookAndFeel = False
+    Me.XtraScrollableControl29.Name = "XtraScrollableControl29"
+    Me.XtraScrollableControl29.Size = New System.Drawing.Size(127, 99)
+    Me.XtraScrollableControl29.TabIndex = 0
+    '
+    'optRollType4
+    '
+    Me.optRollType4.Enabled = False
+    Me.optRollType4.Location = New System.Drawing.Point(8, 82)
+    Me.optRollType4.Name = "optRollType4"
+    Me.optRollType4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optRollType4.Properties.Appearance.Options.UseFont = True
+    Me.optRollType4.Properties.Caption = "Flat"
+    Me.optRollType4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optRollType4.Properties.RadioGroupIndex = 1
+    Me.optRollType4.Size = New System.Drawing.Size(77, 27)
+    Me.optRollType4.TabIndex = 6
+    Me.optRollType4.TabStop = False
+    Me.optRollType4.Tag = "4"
+    '
+    'optRollType3
+    '
+    Me.optRollType3.EditValue = True
+    Me.optRollType3.Enabled = False
+    Me.optRollType3.Location = New System.Drawing.Point(8, 57)
+    Me.optRollType3.Name = "optRollType3"
+    Me.optRollType3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optRollType3.Properties.Appearance.Options.UseFont = True
+    Me.optRollType3.Properties.Caption = "Roll"
+    Me.optRollType3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optRollType3.Properties.RadioGroupIndex = 1
+    Me.optRollType3.Size = New System.Drawing.Size(77, 27)
+    Me.optRollType3.TabIndex = 2
+    Me.optRollType3.Tag = "3"
+    '
+    'optRollType2
+    '
+    Me.optRollType2.Enabled = False
+    Me.optRollType2.Location = New System.Drawing.Point(8, 32)
+    Me.optRollType2.Name = "optRollType2"
+    Me.optRollType2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optRollType2.Properties.Appearance.Options.UseFont = True
+    Me.optRollType2.Properties.Caption = "Stand"
+    Me.optRollType2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optRollType2.Properties.RadioGroupIndex = 1
+    Me.optRollType2.Size = New System.Drawing.Size(77, 27)
+    Me.optRollType2.TabIndex = 1
+    Me.optRollType2.TabStop = False
+    Me.optRollType2.Tag = "2"
+    '
+    'optRollType1
+    '
+    Me.optRollType1.Enabled = False
+    Me.optRollType1.Location = New System.Drawing.Point(8, 7)
+    Me.optRollType1.Name = "optRollType1"
+    Me.optRollType1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optRollType1.Properties.Appearance.Options.UseFont = True
+    Me.optRollType1.Properties.Caption = "Built Up"
+    Me.optRollType1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optRollType1.Properties.RadioGroupIndex = 1
+    Me.optRollType1.Size = New System.Drawing.Size(77, 27)
+    Me.optRollType1.TabIndex = 0
+    Me.optRollType1.TabStop = False
+    Me.optRollType1.Tag = "1"
+    '
+    'grpCollarShawlNotch
+    '
+    Me.grpCollarShawlNotch.Appearance.BackColor = System.Drawing.Color.White
+    Me.grpCollarShawlNotch.Appearance.Options.UseBackColor = True
+    Me.grpCollarShawlNotch.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.grpCollarShawlNotch.AppearanceCaption.Options.UseFont = True
+    Me.grpCollarShawlNotch.Controls.Add(Me.XtraScrollableControl26)
+    Me.grpCollarShawlNotch.Location = New System.Drawing.Point(299, 287)
+    Me.grpCollarShawlNotch.Name = "grpCollarShawlNotch"
+    Me.grpCollarShawlNotch.Size = New System.Drawing.Size(131, 111)
+    Me.grpCollarShawlNotch.TabIndex = 44
+    Me.grpCollarShawlNotch.Text = "Shawl Notch"
+    '
+    'XtraScrollableControl26
+    '
+    Me.XtraScrollableControl26.Appearance.BackColor = System.Drawing.Color.White
+    Me.XtraScrollableControl26.Appearance.Options.UseBackColor = True
+    Me.XtraScrollableControl26.Controls.Add(Me.optShawlNotchType3)
+    Me.XtraScrollableControl26.Controls.Add(Me.optShawlNotchType2)
+    Me.XtraScrollableControl26.Controls.Add(Me.optShawlNotchType1)
+    Me.XtraScrollableControl26.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.XtraScrollableControl26.Location = New System.Drawing.Point(2, 34)
+    Me.XtraScrollableControl26.LookAndFeel.UseDefaultLookAndFeel = False
+    Me.XtraScrollableControl26.Name = "XtraScrollableControl26"
+    Me.XtraScrollableControl26.Size = New System.Drawing.Size(127, 75)
+    Me.XtraScrollableControl26.TabIndex = 0
+    '
+    'optShawlNotchType3
+    '
+    Me.optShawlNotchType3.Location = New System.Drawing.Point(8, 57)
+    Me.optShawlNotchType3.Name = "optShawlNotchType3"
+    Me.optShawlNotchType3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optShawlNotchType3.Properties.Appearance.Options.UseFont = True
+    Me.optShawlNotchType3.Properties.Caption = "Round"
+    Me.optShawlNotchType3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optShawlNotchType3.Properties.RadioGroupIndex = 1
+    Me.optShawlNotchType3.Size = New System.Drawing.Size(86, 27)
+    Me.optShawlNotchType3.TabIndex = 2
+    Me.optShawlNotchType3.TabStop = False
+    Me.optShawlNotchType3.Tag = "3"
+    '
+    'optShawlNotchType2
+    '
+    Me.optShawlNotchType2.Location = New System.Drawing.Point(8, 32)
+    Me.optShawlNotchType2.Name = "optShawlNotchType2"
+    Me.optShawlNotchType2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optShawlNotchType2.Properties.Appearance.Options.UseFont = True
+    Me.optShawlNotchType2.Properties.Caption = "Square"
+    Me.optShawlNotchType2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optShawlNotchType2.Properties.RadioGroupIndex = 1
+    Me.optShawlNotchType2.Size = New System.Drawing.Size(86, 27)
+    Me.optShawlNotchType2.TabIndex = 1
+    Me.optShawlNotchType2.TabStop = False
+    Me.optShawlNotchType2.Tag = "2"
+    '
+    'optShawlNotchType1
+    '
+    Me.optShawlNotchType1.EditValue = True
+    Me.optShawlNotchType1.Location = New System.Drawing.Point(8, 7)
+    Me.optShawlNotchType1.Name = "optShawlNotchType1"
+    Me.optShawlNotchType1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optShawlNotchType1.Properties.Appearance.Options.UseFont = True
+    Me.optShawlNotchType1.Properties.Caption = "V-Notch"
+    Me.optShawlNotchType1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optShawlNotchType1.Properties.RadioGroupIndex = 1
+    Me.optShawlNotchType1.Size = New System.Drawing.Size(86, 27)
+    Me.optShawlNotchType1.TabIndex = 0
+    Me.optShawlNotchType1.Tag = "1"
+    '
+    'grpCollarNotch
+    '
+    Me.grpCollarNotch.Appearance.BackColor = System.Drawing.Color.White
+    Me.grpCollarNotch.Appearance.Options.UseBackColor = True
+    Me.grpCollarNotch.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.grpCollarNotch.AppearanceCaption.Options.UseFont = True
+    Me.grpCollarNotch.Controls.Add(Me.XtraScrollableControl27)
+    Me.grpCollarNotch.Location = New System.Drawing.Point(299, 545)
+    Me.grpCollarNotch.Name = "grpCollarNotch"
+    Me.grpCollarNotch.Size = New System.Drawing.Size(131, 88)
+    Me.grpCollarNotch.TabIndex = 43
+    Me.grpCollarNotch.Text = "Notch Shape"
+    '
+    'XtraScrollableControl27
+    '
+    Me.XtraScrollableControl27.Appearance.BackColor = System.Drawing.Color.White
+    Me.XtraScrollableControl27.Appearance.Options.UseBackColor = True
+    Me.XtraScrollableControl27.Controls.Add(Me.optNotchType2)
+    Me.XtraScrollableControl27.Controls.Add(Me.optNotchType1)
+    Me.XtraScrollableControl27.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.XtraScrollableControl27.Location = New System.Drawing.Point(2, 34)
+    Me.XtraScrollableControl27.LookAndFeel.UseDefaultLookAndFeel = False
+    Me.XtraScrollableControl27.Name = "XtraScrollableControl27"
+    Me.XtraScrollableControl27.Size = New System.Drawing.Size(127, 52)
+    Me.XtraScrollableControl27.TabIndex = 0
+    '
+    'optNotchType2
+    '
+    Me.optNotchType2.Location = New System.Drawing.Point(8, 30)
+    Me.optNotchType2.Name = "optNotchType2"
+    Me.optNotchType2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optNotchType2.Properties.Appearance.Options.UseFont = True
+    Me.optNotchType2.Properties.Caption = "Clover"
+    Me.optNotchType2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optNotchType2.Properties.RadioGroupIndex = 1
+    Me.optNotchType2.Size = New System.Drawing.Size(86, 27)
+    Me.optNotchType2.TabIndex = 1
+    Me.optNotchType2.TabStop = False
+    Me.optNotchType2.Tag = "2"
+    '
+    'optNotchType1
+    '
+    Me.optNotchType1.EditValue = True
+    Me.optNotchType1.Location = New System.Drawing.Point(8, 5)
+    Me.optNotchType1.Name = "optNotchType1"
+    Me.optNotchType1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optNotchType1.Properties.Appearance.Options.UseFont = True
+    Me.optNotchType1.Properties.Caption = "Straight"
+    Me.optNotchType1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optNotchType1.Properties.RadioGroupIndex = 1
+    Me.optNotchType1.Size = New System.Drawing.Size(86, 27)
+    Me.optNotchType1.TabIndex = 0
+    Me.optNotchType1.Tag = "1"
+    '
+    'grpCollarShawl
+    '
+    Me.grpCollarShawl.Appearance.BackColor = System.Drawing.Color.White
+    Me.grpCollarShawl.Appearance.Options.UseBackColor = True
+    Me.grpCollarShawl.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.grpCollarShawl.AppearanceCaption.Options.UseFont = True
+    Me.grpCollarShawl.Controls.Add(Me.XtraScrollableControl28)
+    Me.grpCollarShawl.Location = New System.Drawing.Point(299, 140)
+    Me.grpCollarShawl.Name = "grpCollarShawl"
+    Me.grpCollarShawl.Size = New System.Drawing.Size(131, 141)
+    Me.grpCollarShawl.TabIndex = 42
+    Me.grpCollarShawl.Text = "Shawl Collar"
+    '
+    'XtraScrollableControl28
+    '
+    Me.XtraScrollableControl28.Appearance.BackColor = System.Drawing.Color.White
+    Me.XtraScrollableControl28.Appearance.Options.UseBackColor = True
+    Me.XtraScrollableControl28.Controls.Add(Me.optShawl4)
+    Me.XtraScrollableControl28.Controls.Add(Me.optShawl3)
+    Me.XtraScrollableControl28.Controls.Add(Me.optShawl2)
+    Me.XtraScrollableControl28.Controls.Add(Me.optShawl1)
+    Me.XtraScrollableControl28.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.XtraScrollableControl28.Location = New System.Drawing.Point(2, 34)
+    Me.XtraScrollableControl28.LookAndFeel.UseDefaultLookAndFeel = False
+    Me.XtraScrollableControl28.Name = "XtraScrollableControl28"
+    Me.XtraScrollableControl28.Size = New System.Drawing.Size(127, 105)
+    Me.XtraScrollableControl28.TabIndex = 0
+    '
+    'optShawl4
+    '
+    Me.optShawl4.Location = New System.Drawing.Point(8, 83)
+    Me.optShawl4.Name = "optShawl4"
+    Me.optShawl4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optShawl4.Properties.Appearance.Options.UseFont = True
+    Me.optShawl4.Properties.Caption = "Scalloped"
+    Me.optShawl4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optShawl4.Properties.RadioGroupIndex = 1
+    Me.optShawl4.Size = New System.Drawing.Size(86, 27)
+    Me.optShawl4.TabIndex = 6
+    Me.optShawl4.TabStop = False
+    Me.optShawl4.Tag = "4"
+    '
+    'optShawl3
+    '
+    Me.optShawl3.Location = New System.Drawing.Point(8, 58)
+    Me.optShawl3.Name = "optShawl3"
+    Me.optShawl3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optShawl3.Properties.Appearance.Options.UseFont = True
+    Me.optShawl3.Properties.Caption = "Notched"
+    Me.optShawl3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optShawl3.Properties.RadioGroupIndex = 1
+    Me.optShawl3.Size = New System.Drawing.Size(86, 27)
+    Me.optShawl3.TabIndex = 2
+    Me.optShawl3.TabStop = False
+    Me.optShawl3.Tag = "3"
+    '
+    'optShawl2
+    '
+    Me.optShawl2.Location = New System.Drawing.Point(8, 33)
+    Me.optShawl2.Name = "optShawl2"
+    Me.optShawl2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optShawl2.Properties.Appearance.Options.UseFont = True
+    Me.optShawl2.Properties.Caption = "Wing"
+    Me.optShawl2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optShawl2.Properties.RadioGroupIndex = 1
+    Me.optShawl2.Size = New System.Drawing.Size(86, 27)
+    Me.optShawl2.TabIndex = 1
+    Me.optShawl2.TabStop = False
+    Me.optShawl2.Tag = "2"
+    '
+    'optShawl1
+    '
+    Me.optShawl1.EditValue = True
+    Me.optShawl1.Location = New System.Drawing.Point(8, 8)
+    Me.optShawl1.Name = "optShawl1"
+    Me.optShawl1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optShawl1.Properties.Appearance.Options.UseFont = True
+    Me.optShawl1.Properties.Caption = "Standard"
+    Me.optShawl1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optShawl1.Properties.RadioGroupIndex = 1
+    Me.optShawl1.Size = New System.Drawing.Size(86, 27)
+    Me.optShawl1.TabIndex = 0
+    Me.optShawl1.Tag = "1"
+    '
+    'GroupControl5
+    '
+    Me.GroupControl5.Appearance.BackColor = System.Drawing.Color.White
+    Me.GroupControl5.Appearance.Options.UseBackColor = True
+    Me.GroupControl5.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.GroupControl5.AppearanceCaption.Options.UseFont = True
+    Me.GroupControl5.Controls.Add(Me.XtraScrollableControl51)
+    Me.GroupControl5.Location = New System.Drawing.Point(15, 639)
+    Me.GroupControl5.Name = "GroupControl5"
+    Me.GroupControl5.Size = New System.Drawing.Size(268, 93)
+    Me.GroupControl5.TabIndex = 41
+    Me.GroupControl5.Text = "Jacket Lining"
+    '
+    'XtraScrollableControl51
+    '
+    Me.XtraScrollableControl51.Appearance.BackColor = System.Drawing.Color.White
+    Me.XtraScrollableControl51.Appearance.Options.UseBackColor = True
+    Me.XtraScrollableControl51.Controls.Add(Me.optLining1)
+    Me.XtraScrollableControl51.Controls.Add(Me.optLining2)
+    Me.XtraScrollableControl51.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.XtraScrollableControl51.Location = New System.Drawing.Point(2, 34)
+    Me.XtraScrollableControl51.LookAndFeel.UseDefaultLookAndFeel = False
+    Me.XtraScrollableControl51.Name = "XtraScrollableControl51"
+    Me.XtraScrollableControl51.Size = New System.Drawing.Size(264, 57)
+    Me.XtraScrollableControl51.TabIndex = 0
+    '
+    'optLining1
+    '
+    Me.optLining1.EditValue = True
+    Me.optLining1.Location = New System.Drawing.Point(15, 11)
+    Me.optLining1.Name = "optLining1"
+    Me.optLining1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optLining1.Properties.Appearance.Options.UseFont = True
+    Me.optLining1.Properties.Caption = "Facings Only"
+    Me.optLining1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optLining1.Properties.RadioGroupIndex = 1
+    Me.optLining1.Size = New System.Drawing.Size(124, 27)
+    Me.optLining1.TabIndex = 1
+    Me.optLining1.Tag = "1"
+    '
+    'optLining2
+    '
+    Me.optLining2.Location = New System.Drawing.Point(15, 37)
+    Me.optLining2.Name = "optLining2"
+    Me.optLining2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optLining2.Properties.Appearance.Options.UseFont = True
+    Me.optLining2.Properties.Caption = "Lining and Facings"
+    Me.optLining2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optLining2.Properties.RadioGroupIndex = 1
+    Me.optLining2.Size = New System.Drawing.Size(159, 27)
+    Me.optLining2.TabIndex = 0
+    Me.optLining2.TabStop = False
+    Me.optLining2.Tag = "2"
+    '
+    'tabPocket
+    '
+    Me.tabPocket.Controls.Add(Me.optLPocket11)
+    Me.tabPocket.Controls.Add(Me.GroupControl1)
+    Me.tabPocket.Controls.Add(Me.cmbLPocketWidth)
+    Me.tabPocket.Controls.Add(Me.LabelControl27)
+    Me.tabPocket.Controls.Add(Me.GroupControl33)
+    Me.tabPocket.ImageOptions.Image = CType(resources.GetObject("tabPocket.ImageOptions.Image"), System.Drawing.Image)
+    Me.tabPocket.Name = "tabPocket"
+    Me.tabPocket.Size = New System.Drawing.Size(825, 762)
+    Me.tabPocket.Text = "Pocket"
+    '
+    'optLPocket11
+    '
+    Me.optLPocket11.Location = New System.Drawing.Point(383, 606)
+    Me.optLPocket11.Name = "optLPocket11"
+    Me.optLPocket11.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.optLPocket11.Properties.Appearance.Options.UseFont = True
+    Me.optLPocket11.Properties.Caption = "Inset"
+    Me.optLPocket11.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+    Me.optLPocket11.Properties.RadioGroupIndex = 1
+    Me.optLPocket11.Size = New System.Drawing.Size(105, 27)
+    Me.optLPocket11.TabIndex = 145
+    Me.optLPocket11.TabStop = False
+    Me.optLPocket11.Tag = "11"
+    Me.optLPocket11.Visible = False
+    '
+    'GroupControl1
+    '
+    Me.GroupControl1.Appearance.BackColor = System.Drawing.Color.White
+    Me.GroupControl1.Appearance.Options.UseBackColor = True
+    Me.GroupControl1.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.GroupControl1.AppearanceCaption.Options.UseFont = True
+    Me.GroupControl1.Controls.Add(Me.XtraScrollableControl61)
+    Me.GroupControl1.Location = New System.Drawing.Point(16, 21)
+    Me.GroupControl1.Name = "GroupControl1"
+    Me.GroupControl1.Size = New System.Drawing.Size(346, 616)
+    Me.GroupControl1.TabIndex = 144
+    Me.GroupControl1.Text = "Applied Pockets"
+    '
+    'XtraScrollableControl61
+    '
+    Me.XtraScrollableControl61.Appearance.BackColor = System.Drawing.Color.White
+    Me.XtraScrollableControl61.Appearance.Options.UseBackColor = True
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl113)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth1)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight1)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl114)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl115)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket1)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth2)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight2)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl116)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket8)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket2)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl117)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth3)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight8)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight3)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth8)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl118)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket7)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket3)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl119)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth4)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight7)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight4)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth7)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl120)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket6)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket4)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl121)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth5)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight6)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktHeight5)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPktWidth6)
+    Me.XtraScrollableControl61.Controls.Add(Me.LabelControl122)
+    Me.XtraScrollableControl61.Controls.Add(Me.cmbPocket5)
+    Me.XtraScrollableControl61.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.XtraScrollableControl61.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.XtraScrollableControl61.Location = New System.Drawing.Point(2, 34)
+    Me.XtraScrollableControl61.LookAndFeel.UseDefaultLookAndFeel = False
+    Me.XtraScrollableControl61.Name = "XtraScrollableControl61"
+    Me.XtraScrollableControl61.Size = New System.Drawing.Size(342, 580)
+    Me.XtraScrollableControl61.TabIndex = 0
+    '
+    'LabelControl113
+    '
+    Me.LabelControl113.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.LabelControl113.Appearance.Options.UseFont = True
+    Me.LabelControl113.Location = New System.Drawing.Point(18, 42)
+    Me.LabelControl113.Name = "LabelControl113"
+    Me.LabelControl113.Size = New System.Drawing.Size(95, 25)
+    Me.LabelControl113.TabIndex = 31
+    Me.LabelControl113.Text = "Pocket 1:"
+    '
+    'cmbPktWidth1
+    '
+    Me.cmbPktWidth1.Enabled = False
+    Me.cmbPktWidth1.Location = New System.Drawing.Point(256, 61)
+    Me.cmbPktWidth1.Name = "cmbPktWidth1"
+    Me.cmbPktWidth1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth1.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktWidth1.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth1.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktWidth1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktWidth1.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+    Me.cmbPktWidth1.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    Me.cmbPktWidth1.Size = New System.Drawing.Size(63, 32)
+    Me.cmbPktWidth1.TabIndex = 29
+    Me.cmbPktWidth1.Tag = "1"
+    '
+    'cmbPktHeight1
+    '
+    Me.cmbPktHeight1.Enabled = False
+    Me.cmbPktHeight1.Location = New System.Drawing.Point(180, 61)
+    Me.cmbPktHeight1.Name = "cmbPktHeight1"
+    Me.cmbPktHeight1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight1.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktHeight1.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight1.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktHeight1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktHeight1.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+    Me.cmbPktHeight1.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    Me.cmbPktHeight1.Size = New System.Drawing.Size(63, 32)
+    Me.cmbPktHeight1.TabIndex = 28
+    Me.cmbPktHeight1.Tag = "1"
+    '
+    'LabelControl114
+    '
+    Me.LabelControl114.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.LabelControl114.Appearance.Options.UseFont = True
+    Me.LabelControl114.Location = New System.Drawing.Point(269, 17)
+    Me.LabelControl114.Name = "LabelControl114"
+    Me.LabelControl114.Size = New System.Drawing.Size(68, 25)
+    Me.LabelControl114.TabIndex = 30
+    Me.LabelControl114.Text = "Width:"
+    '
+    'LabelControl115
+    '
+    Me.LabelControl115.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.LabelControl115.Appearance.Options.UseFont = True
+    Me.LabelControl115.Location = New System.Drawing.Point(189, 17)
+    Me.LabelControl115.Name = "LabelControl115"
+    Me.LabelControl115.Size = New System.Drawing.Size(75, 25)
+    Me.LabelControl115.TabIndex = 31
+    Me.LabelControl115.Text = "Height:"
+    '
+    'cmbPocket1
+    '
+    Me.cmbPocket1.Location = New System.Drawing.Point(18, 61)
+    Me.cmbPocket1.Name = "cmbPocket1"
+    Me.cmbPocket1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPocket1.Properties.Appearance.Options.UseFont = True
+    Me.cmbPocket1.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPocket1.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPocket1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPocket1.Properties.DropDownRows = 25
+    Me.cmbPocket1.Size = New System.Drawing.Size(148, 32)
+    Me.cmbPocket1.TabIndex = 20
+    Me.cmbPocket1.Tag = "1"
+    '
+    'cmbPktWidth2
+    '
+    Me.cmbPktWidth2.Enabled = False
+    Me.cmbPktWidth2.Location = New System.Drawing.Point(256, 131)
+    Me.cmbPktWidth2.Name = "cmbPktWidth2"
+    Me.cmbPktWidth2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth2.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktWidth2.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth2.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktWidth2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktWidth2.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+    Me.cmbPktWidth2.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    Me.cmbPktWidth2.Size = New System.Drawing.Size(63, 32)
+    Me.cmbPktWidth2.TabIndex = 34
+    Me.cmbPktWidth2.Tag = "2"
+    '
+    'cmbPktHeight2
+    '
+    Me.cmbPktHeight2.Enabled = False
+    Me.cmbPktHeight2.Location = New System.Drawing.Point(180, 131)
+    Me.cmbPktHeight2.Name = "cmbPktHeight2"
+    Me.cmbPktHeight2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight2.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktHeight2.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight2.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktHeight2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktHeight2.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+    Me.cmbPktHeight2.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    Me.cmbPktHeight2.Size = New System.Drawing.Size(63, 32)
+    Me.cmbPktHeight2.TabIndex = 33
+    Me.cmbPktHeight2.Tag = "2"
+    '
+    'LabelControl116
+    '
+    Me.LabelControl116.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.LabelControl116.Appearance.Options.UseFont = True
+    Me.LabelControl116.Location = New System.Drawing.Point(18, 112)
+    Me.LabelControl116.Name = "LabelControl116"
+    Me.LabelControl116.Size = New System.Drawing.Size(95, 25)
+    Me.LabelControl116.TabIndex = 35
+    Me.LabelControl116.Text = "Pocket 2:"
+    '
+    'cmbPocket8
+    '
+    Me.cmbPocket8.Location = New System.Drawing.Point(18, 551)
+    Me.cmbPocket8.Name = "cmbPocket8"
+    Me.cmbPocket8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPocket8.Properties.Appearance.Options.UseFont = True
+    Me.cmbPocket8.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPocket8.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPocket8.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPocket8.Properties.DropDownRows = 25
+    Me.cmbPocket8.Size = New System.Drawing.Size(148, 32)
+    Me.cmbPocket8.TabIndex = 56
+    Me.cmbPocket8.Tag = "8"
+    '
+    'cmbPocket2
+    '
+    Me.cmbPocket2.Location = New System.Drawing.Point(18, 131)
+    Me.cmbPocket2.Name = "cmbPocket2"
+    Me.cmbPocket2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPocket2.Properties.Appearance.Options.UseFont = True
+    Me.cmbPocket2.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPocket2.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPocket2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPocket2.Properties.DropDownRows = 25
+    Me.cmbPocket2.Size = New System.Drawing.Size(148, 32)
+    Me.cmbPocket2.TabIndex = 32
+    Me.cmbPocket2.Tag = "2"
+    '
+    'LabelControl117
+    '
+    Me.LabelControl117.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.LabelControl117.Appearance.Options.UseFont = True
+    Me.LabelControl117.Location = New System.Drawing.Point(18, 532)
+    Me.LabelControl117.Name = "LabelControl117"
+    Me.LabelControl117.Size = New System.Drawing.Size(71, 25)
+    Me.LabelControl117.TabIndex = 59
+    Me.LabelControl117.Text = "Flap 4:"
+    '
+    'cmbPktWidth3
+    '
+    Me.cmbPktWidth3.Enabled = False
+    Me.cmbPktWidth3.Location = New System.Drawing.Point(256, 201)
+    Me.cmbPktWidth3.Name = "cmbPktWidth3"
+    Me.cmbPktWidth3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth3.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktWidth3.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth3.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktWidth3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktWidth3.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+    Me.cmbPktWidth3.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    Me.cmbPktWidth3.Size = New System.Drawing.Size(63, 32)
+    Me.cmbPktWidth3.TabIndex = 38
+    Me.cmbPktWidth3.Tag = "3"
+    '
+    'cmbPktHeight8
+    '
+    Me.cmbPktHeight8.Enabled = False
+    Me.cmbPktHeight8.Location = New System.Drawing.Point(180, 551)
+    Me.cmbPktHeight8.Name = "cmbPktHeight8"
+    Me.cmbPktHeight8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight8.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktHeight8.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight8.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktHeight8.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktHeight8.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+    Me.cmbPktHeight8.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    Me.cmbPktHeight8.Size = New System.Drawing.Size(63, 32)
+    Me.cmbPktHeight8.TabIndex = 57
+    Me.cmbPktHeight8.Tag = "8"
+    '
+    'cmbPktHeight3
+    '
+    Me.cmbPktHeight3.Enabled = False
+    Me.cmbPktHeight3.Location = New System.Drawing.Point(180, 201)
+    Me.cmbPktHeight3.Name = "cmbPktHeight3"
+    Me.cmbPktHeight3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight3.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktHeight3.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktHeight3.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktHeight3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktHeight3.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+    Me.cmbPktHeight3.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+    Me.cmbPktHeight3.Size = New System.Drawing.Size(63, 32)
+    Me.cmbPktHeight3.TabIndex = 37
+    Me.cmbPktHeight3.Tag = "3"
+    '
+    'cmbPktWidth8
+    '
+    Me.cmbPktWidth8.Enabled = False
+    Me.cmbPktWidth8.Location = New System.Drawing.Point(256, 551)
+    Me.cmbPktWidth8.Name = "cmbPktWidth8"
+    Me.cmbPktWidth8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth8.Properties.Appearance.Options.UseFont = True
+    Me.cmbPktWidth8.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 9.75!)
+    Me.cmbPktWidth8.Properties.AppearanceDropDown.Options.UseFont = True
+    Me.cmbPktWidth8.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+    Me.cmbPktWidth8.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+  End Sub
+
+End Class

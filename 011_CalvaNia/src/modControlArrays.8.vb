@@ -1,0 +1,239 @@
+Partial Module modControlArrays
+
+
+    ''' <summary>
+    ''' Copies each control of frmPants into its matching field or array slot. The array index
+    ''' equals the number at the end of the control's name, so optStyle5 becomes StyleBtns(5). Call
+    ''' this again whenever the form instance is replaced, or the fields keep pointing at the old
+    ''' controls.
+    ''' </summary>
+    Friend Sub LoadPantsControlArrays()
+        tbHome = frmPants.tbHome
+        tbCharts = frmPants.tbCharts
+        tbDefaults = frmPants.tbDefaults
+        tbSave = frmPants.tbSave
+        tbPrint = frmPants.tbPrint
+        tbSloper = frmPants.tbSloper
+        tbHelp = frmPants.tbHelp
+        tbZoomAll = frmPants.tbZoomAll
+        tbZoomWin = frmPants.tbZoomWin
+        tbFullScreen = frmPants.tbFullScreen
+        tbEase = frmPants.tbEase
+        tbDecimal = frmPants.tbEase
+        webSummary = frmPants.webSummary
+        webDimensions = frmPants.webDimensions
+
+        CAD1 = frmPants.CAD1
+        CAD2 = frmPants.CAD2
+        CAD3 = frmPants.CAD3
+        ' Some fields have a different name from the form control they hold, as here and for
+        ' cmbPantFlare, cmbHemWidth and chkSkortPanel. Search the form by the name on the
+        ' right-hand side.
+        picStyleFront = frmPants.picStylePicFront
+        picStyleBack = frmPants.picStylePicBack
+
+
+        cmbFLDartLength = frmPants.cmbFLDartLength
+        cmbBLDartLength = frmPants.cmbBLDartLength
+        cmbLYokeDepth = frmPants.cmbLYokeDepth
+        cmbLength = frmPants.cmbLength
+        cmbHipDepth = frmPants.cmbHipDepth
+        cmbHipShape = frmPants.cmbHipShape
+
+        cmbLPocketWidth = frmPants.cmbLPocketWidth
+        cmbLPocketHeight = frmPants.cmbLPocketHeight
+        cmbPktDepth = frmPants.cmbPktDepth
+        cmbPktOpen = frmPants.cmbPktOpen
+        cmbPktBag = frmPants.cmbPktBag
+        cmbCuffWidth = frmPants.cmbCuffWidth
+
+        cmbRuffleWidth = frmPants.cmbRuffleWidth
+        cmbGodetHeight = frmPants.cmbGodetHeight
+        cmbGodetWidth = frmPants.cmbGodetWidth
+        cmbRuffleGathers = frmPants.cmbRuffleGathers
+
+        cmbFDartPosition = frmPants.cmbFDartPosition
+        cmbBDartPosition = frmPants.cmbBDartPosition
+
+        cmbSsMove = frmPants.cmbSsMove
+        cmbPantHemMove = frmPants.cmbPantHemMove
+        cmbCfDrop = frmPants.cmbCfDrop
+        cmbCbDrop = frmPants.cmbCbDrop
+        cmbSsDrop = frmPants.cmbSsDrop
+
+        cmbFCrotchExt = frmPants.cmbFCrotchExt
+        cmbBCrotchExt = frmPants.cmbBCrotchExt
+        cmbLowWaist = frmPants.cmbLowWaist
+        cmbWaistband = frmPants.cmbWaistband
+        cmbHemCir = frmPants.cmbHemCir
+        cmbKneeWidth = frmPants.cmbKneeWidth
+        cmbKneeDepth = frmPants.cmbKneeDepth
+
+        cmbPleatWidth = frmPants.cmbPleatWidth
+        cmbPanelWidth = frmPants.cmbPanelWidth
+        cmbPantFlare = frmPants.cmbFlare
+
+        cmbChestEase = frmPants.cmbChestEase
+        cmbWaistEase = frmPants.cmbWaistEase
+        cmbHipEase = frmPants.cmbHipEase
+        cmbCrotchEase = frmPants.cmbCrotchEase
+
+        cmbSeams = frmPants.cmbSeams
+        cmbFacings = frmPants.cmbFacings
+        cmbHemWidth = frmPants.cmbHem
+
+        ' Style buttons start at index 1, and slot 0 is never set here, so it stays Nothing. Loops
+        ' over these arrays must start at 1 or test for Nothing. The same holds for the leg-cut,
+        ' wrap-shape, waist, back waist dart, godet, crotch-cut and pant-length groups.
+        StyleBtns(1) = frmPants.optStyle1
+        StyleBtns(2) = frmPants.optStyle2
+        StyleBtns(3) = frmPants.optStyle3
+        StyleBtns(4) = frmPants.optStyle4
+        StyleBtns(5) = frmPants.optStyle5
+        StyleBtns(6) = frmPants.optStyle6
+        StyleBtns(7) = frmPants.optStyle7
+        StyleBtns(8) = frmPants.optStyle8
+        StyleBtns(9) = frmPants.optStyle9
+        StyleBtns(10) = frmPants.optStyle10
+        StyleBtns(11) = frmPants.optStyle11
+        StyleBtns(12) = frmPants.optStyle12
+        StyleBtns(13) = frmPants.optStyle13
+        StyleBtns(14) = frmPants.optStyle14
+        StyleBtns(15) = frmPants.optStyle15
+        StyleBtns(16) = frmPants.optStyle16
+        StyleBtns(17) = frmPants.optStyle17
+        StyleBtns(18) = frmPants.optStyle18
+        StyleBtns(19) = frmPants.optStyle19
+        StyleBtns(20) = frmPants.optStyle20
+        StyleBtns(21) = frmPants.optStyle21
+        PantLegStyleBtns(1) = frmPants.optLegCut1
+        PantLegStyleBtns(2) = frmPants.optLegCut2
+        PantLegStyleBtns(3) = frmPants.optLegCut3
+        PantLegStyleBtns(4) = frmPants.optLegCut4
+        PantLegStyleBtns(5) = frmPants.optLegCut5
+
+        LDartBtns(1) = frmPants.optLDarts1
+        LDartBtns(2) = frmPants.optLDarts2
+        LDartBtns(3) = frmPants.optLDarts3
+        LDartBtns(4) = frmPants.optLDarts4
+
+        WrapShapeBtns(1) = frmPants.optWrapShape1
+        WrapShapeBtns(2) = frmPants.optWrapShape2
+        WrapShapeBtns(3) = frmPants.optWrapShape3
+        WrapShapeBtns(4) = frmPants.optWrapShape4
+        WrapShapeBtns(5) = frmPants.optWrapShape5
+        WrapShapeBtns(6) = frmPants.optWrapShape6
+        WaistBtns(1) = frmPants.optWaist1
+        WaistBtns(2) = frmPants.optWaist2
+        WaistBtns(3) = frmPants.optWaist3
+        WaistBtns(4) = frmPants.optWaist4
+        WaistBtns(5) = frmPants.optWaist5
+        WaistBtns(6) = frmPants.optWaist6
+        WaistBtns(7) = frmPants.optWaist7
+        WaistBtns(8) = frmPants.optWaist8
+        WaistBtns(9) = frmPants.optWaist9
+        WaistBtns(10) = frmPants.optWaist10
+        WaistBtns(11) = frmPants.optWaist11
+        ' Closure buttons fill indexes 0 to 10 and then 21 and 22. Slots 11 to 20 are never filled
+        ' here, so a loop across the whole range meets Nothing there. LClosureBtns needs room for
+        ' index 22.
+        LClosureBtns(0) = frmPants.optClosure0
+        LClosureBtns(1) = frmPants.optClosure1
+        LClosureBtns(2) = frmPants.optClosure2
+        LClosureBtns(3) = frmPants.optClosure3
+        LClosureBtns(4) = frmPants.optClosure4
+        LClosureBtns(5) = frmPants.optClosure5
+        LClosureBtns(6) = frmPants.optClosure6
+        LClosureBtns(7) = frmPants.optClosure7
+        LClosureBtns(8) = frmPants.optClosure8
+        LClosureBtns(9) = frmPants.optClosure9
+        LClosureBtns(10) = frmPants.optClosure10
+        LClosureBtns(21) = frmPants.optClosure21
+        LClosureBtns(22) = frmPants.optClosure22
+
+        ' Pocket and hem options start at index 0, unlike most other groups, and run to 11.
+        LPockets(0) = frmPants.optLPocket0
+        LPockets(1) = frmPants.optLPocket1
+        LPockets(2) = frmPants.optLPocket2
+        LPockets(3) = frmPants.optLPocket3
+        LPockets(4) = frmPants.optLPocket4
+        LPockets(5) = frmPants.optLPocket5
+        LPockets(6) = frmPants.optLPocket6
+        LPockets(7) = frmPants.optLPocket7
+        LPockets(8) = frmPants.optLPocket8
+        LPockets(9) = frmPants.optLPocket9
+        LPockets(10) = frmPants.optLPocket10
+        LPockets(11) = frmPants.optLPocket11
+
+        ' Front waist darts start at index 0 but back waist darts start at 1, so index 0 exists
+        ' only on the front side.
+        FWaistDartBtns(0) = frmPants.optFWaistDarts0
+        FWaistDartBtns(1) = frmPants.optFWaistDarts1
+        FWaistDartBtns(2) = frmPants.optFWaistDarts2
+        FWaistDartBtns(3) = frmPants.optFWaistDarts3
+        BWaistDartBtns(1) = frmPants.optBWaistDarts1
+        BWaistDartBtns(2) = frmPants.optBWaistDarts2
+        BWaistDartBtns(3) = frmPants.optBWaistDarts3
+        PantHemBtns(0) = frmPants.optHem0
+        PantHemBtns(1) = frmPants.optHem1
+        PantHemBtns(2) = frmPants.optHem2
+        PantHemBtns(3) = frmPants.optHem3
+        PantHemBtns(4) = frmPants.optHem4
+        PantHemBtns(5) = frmPants.optHem5
+        PantHemBtns(6) = frmPants.optHem6
+        PantHemBtns(7) = frmPants.optHem7
+        PantHemBtns(8) = frmPants.optHem8
+        PantHemBtns(9) = frmPants.optHem9
+        PantHemBtns(10) = frmPants.optHem10
+        PantHemBtns(11) = frmPants.optHem11
+        GodetStyleBtns(1) = frmPants.optGodetStyle1
+        GodetStyleBtns(2) = frmPants.optGodetStyle2
+        GodetStyleBtns(3) = frmPants.optGodetStyle3
+
+        chkPantGusset = frmPants.chkPantGusset
+        chkWildCut = frmPants.chkWildCut
+        chkSkortPanel = frmPants.chkSkort
+        chkBeltLoops = frmPants.chkBeltLoops
+        CrotchCutBtns(1) = frmPants.optPantCut1
+        CrotchCutBtns(2) = frmPants.optPantCut2
+        CrotchCutBtns(3) = frmPants.optPantCut3
+        PantLengthBtns(1) = frmPants.optPantLength1
+        PantLengthBtns(2) = frmPants.optPantLength2
+        PantLengthBtns(3) = frmPants.optPantLength3
+        PantLengthBtns(4) = frmPants.optPantLength4
+        PantLengthBtns(5) = frmPants.optPantLength5
+        seBPantUpDown = frmPants.seBPantUpDown
+        seBPantLeftRight = frmPants.seBPantLeftRight
+        seFPantUpDown = frmPants.seFPantUpDown
+        seFPantLeftRight = frmPants.seFPantLeftRight
+
+        btnFPantReset = frmPants.btnFPantReset
+        btnBPantReset = frmPants.btnBPantReset
+
+        cmbPocket(1) = frmPants.cmbPocket1
+        cmbPocket(2) = frmPants.cmbPocket2
+        cmbPocket(3) = frmPants.cmbPocket3
+        cmbPocket(4) = frmPants.cmbPocket4
+        cmbPocket(5) = frmPants.cmbPocket5
+        cmbPocket(6) = frmPants.cmbPocket6
+        cmbPocket(7) = frmPants.cmbPocket7
+        cmbPocket(8) = frmPants.cmbPocket8
+
+        cmbPocketWidth(1) = frmPants.cmbPktWidth1
+        cmbPocketHeight(1) = frmPants.cmbPktHeight1
+        cmbPocketWidth(2) = frmPants.cmbPktWidth2
+        cmbPocketHeight(2) = frmPants.cmbPktHeight2
+        cmbPocketWidth(3) = frmPants.cmbPktWidth3
+        cmbPocketHeight(3) = frmPants.cmbPktHeight3
+        cmbPocketWidth(4) = frmPants.cmbPktWidth4
+        cmbPocketHeight(4) = frmPants.cmbPktHeight4
+        cmbPocketWidth(5) = frmPants.cmbPktWidth5
+        cmbPocketHeight(5) = frmPants.cmbPktHeight5
+        cmbPocketWidth(6) = frmPants.cmbPktWidth6
+        cmbPocketHeight(6) = frmPants.cmbPktHeight6
+        cmbPocketWidth(7) = frmPants.cmbPktWidth7
+        cmbPocketHeight(7) = frmPants.cmbPktHeight7
+        cmbPocketWidth(8) = frmPants.cmbPktWidth8
+        cmbPocketHeight(8) = frmPants.cmbPktHeight8
+    End Sub
+End Module
