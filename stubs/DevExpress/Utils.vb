@@ -1,0 +1,3 @@
+' Stand-in for the DevExpress WinForms controls: plain controls built on Windows Forms.
+Namespace DevExpress.Utils
+End Namespace

@@ -1,0 +1,3 @@
+' Replacement for the FocusedTextBox control, on a TextBox.
+Namespace FocusedTextBox
+End Namespace
