@@ -12,7 +12,7 @@ Partial Public Class frmPointGrade
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Events"
-    Private Sub frmPointGrade_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmPointGrade_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim i As Integer = 0
         Dim p As Integer = 0

@@ -138,25 +138,25 @@ Module modCameoCommands
                         End If
                     End If
                     glCurrUserTool = udtToolTypes.USER_TOOL_0
-                    frmEdit.lblCmdLine.Text = ""
+                    lblCmdLine.Text = ""
                 Case udtCAMEOCustomTools.UTL_ERASE_SELECTED
                     If gActiveCAD.IsAnythingSelected = True Then
                         gActiveCAD.EraseTool()
                         gActiveCAD.RedrawTool()
                     End If
                     glCurrUserTool = udtToolTypes.USER_TOOL_0
-                    frmEdit.lblCmdLine.Text = ""
+                    lblCmdLine.Text = ""
                 Case udtCAMEOCustomTools.UTL_SELECT_ALL
                     bReturnVal = gActiveCAD.SelectAll()
                     glCurrUserTool = udtToolTypes.USER_TOOL_0
                 Case udtToolTypes.XTD_LINE
                     gActiveCAD.LineTool()
                     glToolID = gActiveCAD.GetCurrentToolId()
-                    frmEdit.lblCmdLine.Text = My.Resources.str700
+                    lblCmdLine.Text = My.Resources.str700
                 Case udtToolTypes.XTD_ARC
                     gActiveCAD.ArcTool()
                     glToolID = gActiveCAD.GetCurrentToolId()
-                    frmEdit.lblCmdLine.Text = My.Resources.str120
+                    lblCmdLine.Text = My.Resources.str120
                 Case udtCAMEOCustomTools.UTL_TEXT
                     ' False covers both cases of nothing selected and a selection with no text, so
                     ' a new text is started by picking its insertion point.
@@ -165,7 +165,7 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(udtToolTypes.INPUT_POINT)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = My.Resources.str1405
+                        lblCmdLine.Text = My.Resources.str1405
                     Else
                         'If a text entity is selected, then pass
                         If CheckForSelectedText(sTextToChange) = True Then
@@ -195,7 +195,7 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(udtToolTypes.INPUT_POINT)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = "Notches: Snap to the end point to measure from."
+                        lblCmdLine.Text = "Notches: Snap to the end point to measure from."
                     End If
 
                 Case udtCAMEOCustomTools.UTL_FLIP_Y
@@ -209,7 +209,7 @@ Module modCameoCommands
                         gdpP0.X = gdpP0.X
                         gdpP0.Y = gdpP0.Y
                         ShowDocker()
-                        frmEdit.lblCmdLine.Text = "Scale: Enter Horz. and Vert. scale factors and press Apply."
+                        lblCmdLine.Text = "Scale: Enter Horz. and Vert. scale factors and press Apply."
                     End If
                 Case udtToolTypes.XTD_AUTO_DIMENSION
                     gActiveCAD.BreakEntityTool()
@@ -219,7 +219,7 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(udtToolTypes.INPUT_POINT)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = "Mirror: CLICK on the mirror line."
+                        lblCmdLine.Text = "Mirror: CLICK on the mirror line."
                     End If
                 Case udtToolTypes.XTD_MOVE_RELATIVE
                     gActiveCAD.MovePointTool()
@@ -227,7 +227,7 @@ Module modCameoCommands
                 Case udtToolTypes.XTD_COPY
                     If CheckForSelected() = True Then
                         ShowDocker()
-                        frmEdit.lblCmdLine.Text = "Copy Objects: Enter the number of copies and press Apply."
+                        lblCmdLine.Text = "Copy Objects: Enter the number of copies and press Apply."
                     End If
                 Case udtToolTypes.XTD_ROTATE
                     If CheckForSelected() = True Then
@@ -240,12 +240,12 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(udtToolTypes.INPUT_POINT)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = "Rotate by Angle: SNAP to the pivot point."
+                        lblCmdLine.Text = "Rotate by Angle: SNAP to the pivot point."
                     End If
                 Case udtToolTypes.TRIM
                     gActiveCAD.TrimTool()
                     glToolID = gActiveCAD.GetCurrentToolId()
-                    frmEdit.lblCmdLine.Text = My.Resources.str500
+                    lblCmdLine.Text = My.Resources.str500
                 Case udtToolTypes.XTD_NOTCHES
                     glCurrUserTool = udtToolTypes.XTD_NOTCHES
                     ShowDocker()

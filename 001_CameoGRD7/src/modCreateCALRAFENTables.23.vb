@@ -4,17 +4,7 @@ Imports FocusedTextBox
 Imports DevExpress.XtraGrid.Views.Grid
 Imports System.Data.SqlServerCe
 Imports DevExpress.XtraRichEdit.Fields
-''' <summary>
-''' Fields shared by both routines below. Their values persist between calls, so each rule sets
-''' sDesc and sCoor before building its row.
-''' </summary>
-Module modCreateCALRAFENTables
-    Dim sDesc As String
-    Dim iRule As Integer
-    Dim sCoor As String
-    Dim dIncrement As Double
-    Dim sSizes As String
-    Dim iCoor As Integer
+Partial Module modCreateCALRAFENTables
 
     ''' <summary>
     ''' Adds the right and left shoulder dart rules when DartTypes(0) is set. Each rule gets an X

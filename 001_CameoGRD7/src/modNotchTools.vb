@@ -7,7 +7,7 @@ Module modNotchTools
         ' Layer and colour are set before anything is drawn, so the entities added below are
         ' created with them.
         gActiveCAD.SetLayer(CLng(-1), 4)
-        gActiveCAD.SetColor(-1, CShort(udtSizeRange.Colors(giEditSizeLayer)))
+        gActiveCAD.SetColor(-1, udtSizeRange.Colors(giEditSizeLayer))
 
         '--- Ntch, Centered vertical ---
 
@@ -77,7 +77,7 @@ Module modNotchTools
     Friend Sub DrawTNotch(ByRef NDepth As Double, ByRef NWidth As Double, ByRef NtDist As Double)
 
         gActiveCAD.SetLayer(CLng(-1), 4)
-        gActiveCAD.SetColor(-1, CShort(udtSizeRange.Colors(giEditSizeLayer)))
+        gActiveCAD.SetColor(-1, udtSizeRange.Colors(giEditSizeLayer))
 
         Dim P1 As Point2d
         Dim P2 As Point2d
@@ -148,7 +148,7 @@ Module modNotchTools
     Friend Sub DrawVNotch(ByRef NDepth As Double, ByRef NWidth As Double, ByRef NtDist As Double)
 
         gActiveCAD.SetLayer(CLng(-1), 4)
-        gActiveCAD.SetColor(-1, CShort(udtSizeRange.Colors(giEditSizeLayer)))
+        gActiveCAD.SetColor(-1, udtSizeRange.Colors(giEditSizeLayer))
 
         Dim P1 As Point2d
         Dim P2 As Point2d
@@ -219,7 +219,7 @@ Module modNotchTools
     Friend Sub DrawUNotch(ByRef NDepth As Double, ByRef NWidth As Double, ByRef NtDist As Double)
 
         gActiveCAD.SetLayer(CLng(-1), 4)
-        gActiveCAD.SetColor(-1, CShort(udtSizeRange.Colors(giEditSizeLayer)))
+        gActiveCAD.SetColor(-1, udtSizeRange.Colors(giEditSizeLayer))
 
         Dim P1 As Point2d
         Dim P2 As Point2d
@@ -308,7 +308,7 @@ Module modNotchTools
     Friend Sub DrawCastleNotch(ByVal NDepth As Double, ByVal NWidth As Double, ByVal NtDist As Double)
 
         gActiveCAD.SetLayer(CLng(-1), 4)
-        gActiveCAD.SetColor(-1, CShort(udtSizeRange.Colors(giEditSizeLayer)))
+        gActiveCAD.SetColor(-1, udtSizeRange.Colors(giEditSizeLayer))
 
         Dim P1 As Point2d
         Dim P2 As Point2d

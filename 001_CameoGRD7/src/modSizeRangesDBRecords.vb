@@ -200,7 +200,7 @@ Module modSizeRangesDBRecords
 			' Each field is updated with its own statement on one open connection. If no row
 			' matches the name and body type, each statement affects nothing and no error is
 			' raised.
-			strSQL = "UPDATE SizeRanges SET SizeCount = " & udtSizeRange.SizeCount & "WHERE SizeRangeName = @SizeRangeName " & "AND BodyType = " & udtGlobal.BodyType
+			strSQL = "UPDATE SizeRanges SET SizeCount = " & udtSizeRange.SizeCount & " WHERE SizeRangeName = @SizeRangeName " & "AND BodyType = " & udtGlobal.BodyType
 			ocm.CommandText = strSQL
 			ocm.Parameters.Clear()
 			ocm.Parameters.AddWithValue("@SizeRangeName", If(udtSizeRange.SizeRangeName, ""))
@@ -213,7 +213,7 @@ Module modSizeRangesDBRecords
 			ocm.Parameters.AddWithValue("@SizeRangeName", If(udtSizeRange.SizeRangeName, ""))
 			ocm.ExecuteNonQuery()
 
-			strSQL = "UPDATE SizeRanges SET iBaseSize = " & udtSizeRange.iBaseSize & "" & "WHERE SizeRangeName = @SizeRangeName " & "AND BodyType = " & udtGlobal.BodyType
+			strSQL = "UPDATE SizeRanges SET iBaseSize = " & udtSizeRange.iBaseSize & "" & " WHERE SizeRangeName = @SizeRangeName " & "AND BodyType = " & udtGlobal.BodyType
 			ocm.CommandText = strSQL
 			ocm.Parameters.Clear()
 			ocm.Parameters.AddWithValue("@SizeRangeName", If(udtSizeRange.SizeRangeName, ""))

@@ -228,7 +228,7 @@ Partial Public Class frmCosting
         bSaveCostSheet = True
     End Sub
 
-    Private Sub btnBack_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.ItemClick
+    Private Sub btnBack_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.ItemClick, btnNew.Click
         ' Back leaves without the unsaved-sheet prompt that Done gives.
         Me.Dispose()
         frmSpecSetup.MdiParent = frmMain

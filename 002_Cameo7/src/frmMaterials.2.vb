@@ -31,7 +31,7 @@ Partial Public Class frmMaterials
     Dim sImagePath As String = ""
     Dim sHTMLName As String = ""
     Dim bMaterialSaved As Boolean = False
-    Dim newImage As New Classes.Photo
+    Dim newImage As New Photo
 
     Public Sub New()
         InitializeComponent()

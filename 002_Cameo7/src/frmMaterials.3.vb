@@ -165,15 +165,14 @@ Partial Public Class frmMaterials
         udtMaterial.Active = chkMaterialActive.Checked
     End Sub
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.ItemClick
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.ItemClick, btnBack.Click
         'CLEAR THE MATERIALS STYLE SCREEN AND RECORD
 
         sMsg = "This command CANNOT be undone.  Clear the materials sheet?"
         iResponse = CustomBox(sMsg, 2)
 
-        ' Only Cancel stops the clear; any other response from CustomBox goes on to wipe the
-        ' record.
-        If iResponse = vbCancel Then
+        ' Only Yes (2) goes on to wipe the record; No stops the clear.
+        If iResponse <> 2 Then
             Exit Sub
         End If
 

@@ -76,7 +76,7 @@ Partial Public Class frmMaterials
             Else
                 'Set colors to white
                 For i As Integer = 0 To 9
-                    picColors(i).BackColor = Drawing.Color.White
+                    picColors(i).BackColor = System.Drawing.Color.White
                 Next i
                 udtColor.Name = ""
                 udtColor.NumColors = 0
@@ -472,7 +472,7 @@ Partial Public Class frmMaterials
             'Loop through color controls in spec and erase each picture box
             For i As Integer = 0 To 9
                 'Set to white
-                picColors(i).BackColor = Drawing.Color.White
+                picColors(i).BackColor = System.Drawing.Color.White
                 ' Color is a structure, so Nothing stores its default, Color.Empty, not white.
                 udtColor.Color(i) = Nothing
             Next i
@@ -616,7 +616,7 @@ Partial Public Class frmMaterials
 
             'Erase colors
             For i As Integer = 0 To 9
-                picColors(i).BackColor = Drawing.Color.White
+                picColors(i).BackColor = System.Drawing.Color.White
             Next i
 
             'Erase CAD drawing

@@ -1,12 +1,7 @@
 Partial Public Class frmMaterials
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private sMsg As String,
-            iResponse As Integer
-
-    Private sReportPath As String,
-            sImagePath As String,
-            sHTMLName As String
+    Private sMsg As String
 
 #Region "Event Handlers"
     Private Sub btnEditor_ItemClick(sender As Object, e As EventArgs) Handles btnEditor.ItemClick

@@ -155,7 +155,7 @@ Public Class frmModules
         LockMoveProgram()
     End Sub
 
-    Private Sub btnUnlock(sender As Object, e As EventArgs) Handles btnUnlockOnline.Click
+    Private Sub btnUnlock(sender As Object, e As EventArgs) Handles btnUnlockOnline.Click, btnUnlockPhone.Click
         Dim btn As DevExpress.XtraEditors.SimpleButton = DirectCast(sender, DevExpress.XtraEditors.SimpleButton)
         ' The designer sets Tag to "1" for the online button and "2" for the phone button. A
         ' non-numeric Tag makes CInt throw.
@@ -188,8 +188,8 @@ Public Class frmModules
         Dim j As Integer = 0
         Dim bActive As Boolean = False
         Try
-            ' The key sent is the one in udtGlobal, not the text in txtLicenseID and txtLicensePW.
-            bActive = ActivateOnline(udtGlobal.LicenseID, udtGlobal.LicensePW, iSessionCode, iCompNo)
+            ' The key sent is the one typed in txtLicenseID and txtLicensePW.
+            bActive = ActivateOnline(CInt(Val(txtLicenseID.Text)), txtLicensePW.Text, iSessionCode, iCompNo)
             ' PDS takes the result before anything else, so a failed activation clears it.
             udtModules.PDS = bActive
 

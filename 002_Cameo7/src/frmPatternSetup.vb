@@ -187,7 +187,7 @@ Public Class frmPatternSetup
         End Try
     End Sub
 
-    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.ItemClick
         'OPEN HELP FORM
         My.Forms.frmHelp.Show()
     End Sub

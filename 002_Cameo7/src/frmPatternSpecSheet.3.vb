@@ -587,7 +587,7 @@ Partial Public Class frmPatternSpecSheet
 
     End Sub
 
-    Private Sub btnBack_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.ItemClick
+    Private Sub btnBack_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.ItemClick, btnNew.Click
         Me.Dispose()
 
         My.Forms.frmSpecSetup.MdiParent = My.Forms.frmMain

@@ -78,6 +78,8 @@ Public Class frmReport
 
 		Try
 			gsFormFlag = gsPrevFormLoadedFlag
+			' Used once: later Done clicks elsewhere fall back to the welcome screen.
+			gsPrevFormLoadedFlag = ""
 			' Fall back to the welcome screen when there is no previous form, or when it is this
 			' form, so Back never reopens the editor.
 			If gsFormFlag = "" Or gsFormFlag = Name Then
@@ -97,6 +99,8 @@ Public Class frmReport
 
 		Try
 			gsFormFlag = gsPrevFormLoadedFlag
+			' Used once: later Done clicks elsewhere fall back to the welcome screen.
+			gsPrevFormLoadedFlag = ""
 			If gsFormFlag = "" Or gsFormFlag = Name Then
 				gsFormFlag = "frmWelcome"
 			End If

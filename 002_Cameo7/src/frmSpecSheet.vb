@@ -508,7 +508,7 @@ Public Class frmSpecSheet
 
     End Sub
 
-    Private Sub btnBack_ItemClick(sender As Object, e As EventArgs) Handles btnBack.ItemClick
+    Private Sub btnBack_ItemClick(sender As Object, e As EventArgs) Handles btnBack.ItemClick, btnNew.Click
         Me.Dispose()
         frmSpecSetup.MdiParent = frmMain
         frmSpecSetup.Show()

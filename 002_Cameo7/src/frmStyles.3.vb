@@ -134,7 +134,7 @@ Partial Public Class frmStyles
 
 #Region "NEW STYLE"
 
-    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.ItemClick
+    Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.ItemClick, SimpleButton4.Click
         sMsg = "This command CANNOT be undone.  Clear style sheet?"
         iResponse = CustomBox(sMsg, 2)
         ' The sheet, pattern tree and drawing are cleared only when CustomBox returns 2.

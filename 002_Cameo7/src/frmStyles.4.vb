@@ -318,11 +318,10 @@ Partial Public Class frmStyles
         sMsg = "This command cannot be undone.  Clear colors?"
         iResponse = CustomBox(sMsg, 2)
         If iResponse = 2 Then
-            txtNumColors.Text = ""
+            txtColors.Text = ""
             udtColor.NumColors = 0
             For i = 0 To 9
-                cboColor(i).Enabled = False
-                cboColor(i).EditValue = Color.Transparent
+                picColors(i).BackColor = Drawing.Color.White
                 ' Nothing on a Color structure gives its default value, Color.Empty.
                 udtColor.Color(i) = Nothing
             Next i
@@ -433,7 +432,7 @@ Partial Public Class frmStyles
     End Sub
     Private Sub btnClear2_Click(ByVal sender As System.Object, ByVal e As EventArgs) Handles btnClearPic2.Click
         picPhoto2.Image = Nothing
-        GetReportsFilePath("TechDrawing", sReportPath, sImagePath)
+        GetReportsFilePath("Tech Drawing", sReportPath, sImagePath)
         If File.Exists(sImagePath & udtStyle.TechDrawing) And Not FileInUse(sImagePath & udtStyle.TechDrawing) Then
             Kill(sImagePath & udtStyle.TechDrawing)
         End If

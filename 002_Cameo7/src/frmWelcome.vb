@@ -83,13 +83,16 @@ Public Class frmWelcome
 
     Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings.Click
         gsFormFlag = "frmSettings"
-        ' The settings screen opens as an MDI child of frmMain only when no admin password is set.
-        ' The home screen is disposed in either case.
+        ' The settings screen opens as an MDI child of frmMain when no admin password is set;
+        ' otherwise frmPassword asks for it first and opens gsFormFlag on success. The home screen
+        ' is disposed in either case.
         Select Case udtGlobal.AdminPassword
             Case ""
                 frmSettings.MdiParent = frmMain
                 frmSettings.Show()
             Case Else
+                frmPassword.MdiParent = frmMain
+                frmPassword.Show()
         End Select
 
         Me.Dispose()
@@ -113,12 +116,12 @@ Public Class frmWelcome
 
         ' When the program file is missing, nothing happens and the suite stays open with no
         ' message.
-        If File.Exists(gsSystemPath & "\CameoFENTEVEX7.exe") Then
+        If File.Exists(gsSystemPath & "\ElriRio.exe") Then
             ' The End in the Finally ends the suite whether the start succeeded or threw. Help and
             ' global settings are dealt with first because End stops the process at once, without
             ' closing forms or running other cleanup code.
             Try
-                Process.Start(gsSystemPath & "\CameoFENTEVEX7.exe")
+                Process.Start(gsSystemPath & "\ElriRio.exe")
                 If gbShowHelp Then frmHelp.Close()
                 ' If Process.Start throws, this line is skipped, so settings are not saved. The
                 ' error is logged without a dialog.
@@ -139,9 +142,9 @@ Public Class frmWelcome
             Exit Sub
         End If
 
-        If File.Exists(gsSystemPath & "\CameoVELROVEX7.exe") Then
+        If File.Exists(gsSystemPath & "\CalvaNia.exe") Then
             Try
-                Process.Start(gsSystemPath & "\CameoVELROVEX7.exe")
+                Process.Start(gsSystemPath & "\CalvaNia.exe")
                 If gbShowHelp Then frmHelp.Close()
                 UpdateGlobalSettings()
             Catch ex As Exception
@@ -202,9 +205,9 @@ Public Class frmWelcome
             Exit Sub
         End If
 
-        If File.Exists(gsSystemPath & "\CameoVELSANIA7.exe") Then
+        If File.Exists(gsSystemPath & "\AltaTia.exe") Then
             Try
-                Process.Start(gsSystemPath & "\CameoVELSANIA7.exe")
+                Process.Start(gsSystemPath & "\AltaTia.exe")
                 If gbShowHelp Then frmHelp.Close()
                 UpdateGlobalSettings()
             Catch ex As Exception
@@ -281,9 +284,9 @@ Public Class frmWelcome
             Exit Sub
         End If
 
-        If File.Exists(gsSystemPath & "\CameoBRITELOR7.exe") Then
+        If File.Exists(gsSystemPath & "\RenroRen.exe") Then
             Try
-                Process.Start(gsSystemPath & "\CameoBRITELOR7.exe")
+                Process.Start(gsSystemPath & "\RenroRen.exe")
                 If gbShowHelp Then frmHelp.Close()
                 UpdateGlobalSettings()
             Catch ex As Exception

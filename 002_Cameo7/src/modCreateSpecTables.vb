@@ -36,7 +36,7 @@ Module modCreateSpecTables
             ' Only types 0 and 3 store a base size and per-size columns. Other types leave these
             ' SpecTables columns unset.
             If udtSpecSheet.Type = 0 Or udtSpecSheet.Type = 3 Then 'If Standard Spec sheet add base size
-                sql = "UPDATE SpecTables SET BaseSize = @BaseSize, SizeCount = " & udtSpecSheet.SizeCount & ", iBaseSize = " & udtSpecSheet.iBaseSize & "WHERE TableName = @TableName AND BodyType = " & udtGlobal.BodyType & " AND SpecType = " & udtSpecSheet.Type
+                sql = "UPDATE SpecTables SET BaseSize = @BaseSize, SizeCount = " & udtSpecSheet.SizeCount & ", iBaseSize = " & udtSpecSheet.iBaseSize & " WHERE TableName = @TableName AND BodyType = " & udtGlobal.BodyType & " AND SpecType = " & udtSpecSheet.Type
                 cmd.CommandText = sql
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@BaseSize", If(udtSpecSheet.BaseSize, ""))

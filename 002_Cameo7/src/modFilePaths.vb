@@ -158,13 +158,17 @@ Module modFilePaths
                 sReportPath = gsSystemPath & "\Charts\"
                 sImagePath = gsSystemPath & "\Charts\Photos\"
 
+            ' Costing sheets have no images, so only the report path is set.
+            Case Is = "Costing"
+                sReportPath = gsSystemPath & "\Styles\Reports\Costing\"
+
         End Select
 
     End Sub
 
     ''' <summary>
     ''' Returns a full help file path, not a folder. An unmatched type leaves sHTMLName unchanged.
-    ''' Some types here, such as Measure, Costing and Setting, have no case in GetReportsFilePath,
+    ''' Some types here, such as Measure and Setting, have no case in GetReportsFilePath,
     ''' and Patterns, MTF, Nests and Tables have no help page here.
     ''' </summary>
     Friend Sub GetHTMLPath(ByVal sReportType As String, ByRef sHTMLName As String)

@@ -1354,4 +1354,61 @@ Module modPDSHelp
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Appends the image, with its caption below it, to sBodyText as two table rows under a
+    ''' divider. A missing image file adds nothing.
+    ''' </summary>
+    Friend Sub PlaceHelpImageBelow(sImageName As String, sCaption As String)
+
+        If System.IO.File.Exists(sImageName) Then
+
+            Dim oImage As System.Drawing.Bitmap = New Bitmap(sImageName)
+
+            sBodyText = sBodyText & "<tr>" & vbCrLf
+            sBodyText = sBodyText & "<td colspan=""3"">" & vbCrLf
+            sBodyText = sBodyText & "<div><img src=""images/grdGreenLg.png""class=""center""alt="""""" /></div>" & vbCrLf
+            sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
+            sBodyText = sBodyText & "</td>" & vbCrLf
+            sBodyText = sBodyText & "</tr>" & vbCrLf
+            sBodyText = sBodyText & "<tr>" & vbCrLf
+            sBodyText = sBodyText & "<td colspan=""3"">" & vbCrLf
+            sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & oImage.Width & """ height=""" & oImage.Height & """ /></div>" & vbCrLf
+            If sCaption <> "" Then
+                sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
+                sBodyText = sBodyText & "<div class=""textCenter txt-lg textBold"">" & sCaption & "</div>" & vbCrLf
+            End If
+            sBodyText = sBodyText & "</td>" & vbCrLf
+            sBodyText = sBodyText & "</tr>" & vbCrLf
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes the help page for one index topic to gsHelpHTML. The module field sBodyText is passed
+    ''' to GetPDSHelpItem, so its text and the image PlaceHelpImageBelow adds land in one page.
+    ''' </summary>
+    Friend Sub GenerateIndexHelpHTML(ByVal sHelpItem As String)
+        sBodyText = ""
+        sBodyText &= "<!doctype html>" & vbCrLf
+        sBodyText &= "<html>" & vbCrLf
+        sBodyText &= "<head>" & vbCrLf
+        sBodyText &= "<title>Cameo Help</title>" & vbCrLf
+        sBodyText &= "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbCrLf
+        sBodyText &= "<link href=style.css rel=""stylesheet"" type=""text/css"">" & vbCrLf
+        sBodyText &= "</head>" & vbCrLf
+        sBodyText &= "<body>" & vbCrLf
+        sBodyText &= "<table>" & vbCrLf
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td class=""textStepBody"" colspan=""2"">" & vbCrLf
+        GetPDSHelpItem(sHelpItem, sBodyText)
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+        sBodyText &= "</table>" & vbCrLf
+        sBodyText &= "</body>" & vbCrLf
+        sBodyText &= "</html>"
+        Using objWriter = New System.IO.StreamWriter(gsHelpHTML, False)
+            objWriter.WriteLine(sBodyText)
+        End Using
+    End Sub
+
 End Module

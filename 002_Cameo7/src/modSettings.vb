@@ -43,6 +43,14 @@ Module modSettings
                     udtGlobal.Telephone = dr("Telephone")
                 End If
 
+                ' load administrator login and encrypted password
+                If Not DBNull.Value.Equals(dr("AdminName")) Then
+                    udtGlobal.AdminName = dr("AdminName")
+                End If
+                If Not DBNull.Value.Equals(dr("AdminPassword")) Then
+                    udtGlobal.AdminPassword = dr("AdminPassword")
+                End If
+
                 ' load session code
                 If Not DBNull.Value.Equals(dr("SessionCode")) Then
                     udtGlobal.SessionCode = dr("SessionCode")
@@ -487,7 +495,7 @@ Module modSettings
             "formHelpY = " & udtGlobal.formHelpPt.Y & ", " & _
             "formHelpWidth = " & udtGlobal.formHelpWidth & ", " & _
             "formHelpHeight = " & udtGlobal.formHelpHeight & _
-            "WHERE ID = " & 0
+            " WHERE ID = " & 0
 
             cmd.CommandText = sSQL
             ' If(x, "") turns a Nothing string into an empty one, so these columns get "" rather
@@ -549,6 +557,8 @@ Module modSettings
             "Telephone = @Telephone, " & _
             "LastUpdate = @LastUpdate, " & _
             "SessionCode = @SessionCode, " & _
+            "AdminName = @AdminName, " & _
+            "AdminPassword = @AdminPassword, " & _
             "LastSavePath = @LastSavePath, " & _
             "LastOpenPath = @LastOpenPath, " & _
             "SkinName = @SkinName, " & _
@@ -564,13 +574,15 @@ Module modSettings
             "TouchMode = '" & udtGlobal.TouchMode & "', " & _
             "OptionalData = '" & udtGlobal.OptionalDataFlag & "', " & _
             "ExpandNav = '" & udtGlobal.HomeNavExpand & "'" & _
-            "WHERE ID = " & 0
+            " WHERE ID = " & 0
             cmd.CommandText = sSQL
             cmd.Parameters.AddWithValue("@Name", If(udtGlobal.Name, ""))
             cmd.Parameters.AddWithValue("@Email", If(udtGlobal.Email, ""))
             cmd.Parameters.AddWithValue("@Telephone", If(udtGlobal.Telephone, ""))
             cmd.Parameters.AddWithValue("@LastUpdate", If(udtGlobal.LastUpdate, ""))
             cmd.Parameters.AddWithValue("@SessionCode", If(udtGlobal.SessionCode, ""))
+            cmd.Parameters.AddWithValue("@AdminName", If(udtGlobal.AdminName, ""))
+            cmd.Parameters.AddWithValue("@AdminPassword", If(udtGlobal.AdminPassword, ""))
             cmd.Parameters.AddWithValue("@LastSavePath", If(udtGlobal.LastSavePath, ""))
             cmd.Parameters.AddWithValue("@LastOpenPath", If(udtGlobal.LastOpenPath, ""))
             cmd.Parameters.AddWithValue("@SkinName", If(udtGlobal.SkinName, ""))

@@ -56,6 +56,22 @@ Module modStart
                 Case "frmSpecs"
                     frmSpecSetup.MdiParent = frmMain
                     frmSpecSetup.Show()
+                ' The report editor returns to the screen that opened it (gsPrevFormLoadedFlag).
+                Case "frmVendors"
+                    frmVendors.MdiParent = frmMain
+                    frmVendors.Show()
+                Case "frmSpecSheet"
+                    frmSpecSheet.MdiParent = frmMain
+                    frmSpecSheet.Show()
+                Case "frmSewingSpecSheet"
+                    frmSewingSpecSheet.MdiParent = frmMain
+                    frmSewingSpecSheet.Show()
+                Case "frmPatternSpecSheet"
+                    frmPatternSpecSheet.MdiParent = frmMain
+                    frmPatternSpecSheet.Show()
+                Case "frmCosting"
+                    frmCosting.MdiParent = frmMain
+                    frmCosting.Show()
             End Select
         Catch ex As System.Exception
             Dim sProcedure As String = System.Reflection.MethodBase.GetCurrentMethod().Name

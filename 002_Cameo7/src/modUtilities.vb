@@ -41,10 +41,11 @@ Module modUtilities
     End Function
 
     ''' <summary>
-    ''' Takes the process name without ".exe" and checks the local machine only.
+    ''' Takes the program file name (its ".exe" is dropped) and checks the local machine only.
     ''' </summary>
     Public Function CheckIfRunning(ByVal sProcess As String) As Boolean
-        Dim procname As Process() = Process.GetProcessesByName(sProcess)
+        ' Process names carry no extension, so "ElriRio.exe" is looked up as "ElriRio".
+        Dim procname As Process() = Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(sProcess))
         If procname.Length > 0 Then
             Return True
         Else

@@ -100,8 +100,8 @@ Public Class frmBrowse
             Next i
             ' This must follow the drive loop, since selecting C:\ above has already set
             ' gsCameoPrevPath to "C:\".
-            If Directory.Exists("C:\Cameo 6.0") Then
-                gsCameoPrevPath = "C:\Cameo 6.0"
+            If Directory.Exists(gsCameo6Path) Then
+                gsCameoPrevPath = gsCameo6Path
                 gbCameo6 = True
             End If
             SubNodes = GetSubNodes()
@@ -211,7 +211,7 @@ Public Class frmBrowse
         'Cameo 6.0 directory in C:
         'if C:\cameo 6.0 exists then don't allow the user to browse for it just use it
 
-        If gsCameoPrevPath = "C:\Cameo 6.0" Then
+        If gsCameoPrevPath = gsCameo6Path Then
         Else
             sMsg = "The Cameo v6 files are not located in this folder.  Please browse to the location of the Cameo v6 files."
             iResponse = CustomBox(sMsg, 1)

@@ -12,8 +12,8 @@ Public Class frmUpgrade
       Me.Width = Me.Width + 25
       Me.StartPosition = FormStartPosition.CenterParent
       'check for v6 folder existence
-      If Directory.Exists("C:\Cameo 6.0") Then
-         gsCameoPrevPath = "C:\Cameo 6.0"
+      If Directory.Exists(gsCameo6Path) Then
+         gsCameoPrevPath = gsCameo6Path
          gbCameo6 = True
       End If
 
@@ -42,8 +42,8 @@ Public Class frmUpgrade
       gsCameoPrevPath = txtFolder.Text
       ' When the fixed folder exists, it replaces whatever path txtFolder holds, including one
       ' picked through Browse.
-      If Directory.Exists("C:\Cameo 6.0") Then
-         gsCameoPrevPath = "C:\Cameo 6.0"
+      If Directory.Exists(gsCameo6Path) Then
+         gsCameoPrevPath = gsCameo6Path
          gbCameo6 = True
       End If
       'if Cameo v6 is expected, check if file exists

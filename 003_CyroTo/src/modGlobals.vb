@@ -17,6 +17,11 @@ Module modGlobals
     ''' source folder from this value only once.
     ''' </summary>
     Friend gsCameoPrevPath As String = ""
+    ''' <summary>
+    ''' The one folder the wizard takes the Cameo v6 files from; CAMEO6_PATH names it on a machine
+    ''' without C:\Cameo 6.0.
+    ''' </summary>
+    Friend gsCameo6Path As String = If(Environment.GetEnvironmentVariable("CAMEO6_PATH"), "C:\Cameo 6.0")
     Friend gsNewDBPath As String = ""
     Friend gbCameo5 As Boolean = False
     Friend gbCameo6 As Boolean = False
@@ -70,6 +75,12 @@ Module modGlobals
     Friend Const figWomen As Integer = 0
     Friend Const figMen As Integer = 1
     Friend Const figChildren As Integer = 2
+
+    Friend Enum Book
+        Women = figWomen
+        Men = figMen
+        Children = figChildren
+    End Enum
 
     Friend Const chartClient As Integer = 1
     Friend Const chartBase As Integer = 2

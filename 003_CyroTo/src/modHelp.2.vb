@@ -16,6 +16,11 @@ Module modHelp
     ''' </summary>
     Friend Sub GenerateIndexHelpHTML()
 
+        ' Create the HTML Directory if it does not exist.
+        If System.IO.Directory.Exists(gsSystemPath & "\Contents\HTML") = False Then
+            System.IO.Directory.CreateDirectory(gsSystemPath & "\Contents\HTML")
+        End If
+
         sBorderImage = "images/grdBlueLg.png"
         sBodyText = ""
         'Top of web page

@@ -329,12 +329,12 @@ Module modLoadLayouts
 
     End Sub
     ''' <summary>
-    ''' Reads global settings from the first row of LayoutSettings in the database named by
-    ''' gsStylesData, not by a parameter, and hands them to UpdateLayoutSettings.
+    ''' Reads global settings from the first row of LayoutSettings in sSourceDB and hands them to
+    ''' UpdateLayoutSettings.
     ''' </summary>
-    Friend Sub LoadLayoutSettings()
+    Friend Sub LoadLayoutSettings(ByVal sSourceDB As String)
         'this table holds global settings
-        Dim cnnDB As New SqlServerCe.SqlCeConnection(gsStylesData)
+        Dim cnnDB As New SqlServerCe.SqlCeConnection(sSourceDB)
         Dim sSQL As String = ""
         Dim drSettings As DataRow = Nothing
         Dim daSettings As SqlServerCe.SqlCeDataAdapter = Nothing

@@ -188,13 +188,12 @@ Module modLoadSettings
     End Sub
 
     ''' <summary>
-    ''' Reads gsStylesData rather than a source path passed in, and uses only the first MTFSettings
-    ''' row.
+    ''' Uses only the first MTFSettings row.
     ''' </summary>
-    Friend Sub LoadMTFSettings()
+    Friend Sub LoadMTFSettings(ByVal sSourceDB As String)
 
         Dim dtTable As New DataTable
-        Dim srcCon As New SqlCeConnection(gsStylesData)
+        Dim srcCon As New SqlCeConnection(sSourceDB)
         Dim sSQL As String = ""
 
         ' Runs before the Try, so the window state is reset even when the table is empty or the
@@ -245,12 +244,12 @@ Module modLoadSettings
         End Try
     End Sub
     ''' <summary>
-    ''' Reads the first PDSSettings row from gsStylesData.
+    ''' Reads the first PDSSettings row.
     ''' </summary>
-    Friend Sub LoadPDSSettings()
+    Friend Sub LoadPDSSettings(ByVal sSourceDB As String)
 
         Dim dtTable As New DataTable
-        Dim srcCon As New SqlCeConnection(gsStylesData)
+        Dim srcCon As New SqlCeConnection(sSourceDB)
         Dim sSQL As String = ""
 
         udtGlobal.WindowState = FormWindowState.Normal
@@ -349,12 +348,11 @@ Module modLoadSettings
     End Sub
 
     ''' <summary>
-    ''' Reads the first ReportData row from gsStylesData. A null column leaves the current report
-    ''' flag unchanged.
+    ''' Reads the first ReportData row. A null column leaves the current report flag unchanged.
     ''' </summary>
-    Friend Sub LoadReportDataSettings()
+    Friend Sub LoadReportDataSettings(ByVal sSourceDB As String)
         Dim dtTable As New DataTable
-        Dim srcCon As New SqlCeConnection(gsStylesData)
+        Dim srcCon As New SqlCeConnection(sSourceDB)
         Dim sSQL As String = ""
 
         Try

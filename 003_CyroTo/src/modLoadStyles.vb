@@ -101,6 +101,8 @@ Module modLoadStyles
             myDataAdaptor.Fill(myTable)
 
             For Each myRow In myTable.Rows
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("StyleNum")
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
                 RowNum = 0
                 ' Do...Loop While runs the body before the test, so RowNum takes 0 to 11. That
                 ' covers twelve columns, Milestone0 to Milestone11, and each schedule array needs

@@ -42,6 +42,7 @@ Module modUpgrade
         frmUpgrade.ProgressBar1.PerformStep()
         frmUpgrade.ProgressBar1.Update()
         UpgradeStyles()
+        UpgradeStyleSchedules()
         frmUpgrade.ProgressBar1.PerformStep()
         frmUpgrade.ProgressBar1.Update()
         ' Photo data is migrated only from v6 sources.
@@ -62,6 +63,7 @@ Module modUpgrade
         Else
             UpgradeLibStylesFromV6()
         End If
+        UpdateDefaults()
         
         frmUpgrade.ProgressBar1.PerformStep()
         frmUpgrade.ProgressBar1.Update()
@@ -78,8 +80,8 @@ Module modUpgrade
     
     ''' <summary>
     ''' Copies the previous install's Databases folder to BackUp\Databases under the system path.
-    ''' Later steps upgrade and read that copy, so the previous install's files are not modified. If
-    ''' the BackUp folder does not exist, nothing is copied.
+    ''' Later steps upgrade and read that copy, so the previous install's files are not modified. The
+    ''' BackUp folder is made when it does not exist.
     ''' </summary>
     Friend Sub BackupDatabases()
         'backup databases first
@@ -88,6 +90,7 @@ Module modUpgrade
         Try
             sTargetFolder = gsCameoPrevPath & "\Databases\"
             sFolder = gsSystemPath & "\BackUp\"
+            If Not Directory.Exists(sFolder) Then Directory.CreateDirectory(sFolder)
 
             If Directory.Exists(sFolder) Then
                 ' The target folder takes the source folder's name, Databases.
@@ -260,8 +263,7 @@ Module modUpgrade
 
 
     ''' <summary>
-    ''' On Error Resume Next lets the remaining loaders run when one fails. The last three loaders
-    ''' take no connection string.
+    ''' On Error Resume Next lets the remaining loaders run when one fails.
     ''' </summary>
     Friend Sub UpgradeSettings()
         On Error Resume Next
@@ -277,9 +279,9 @@ Module modUpgrade
         LoadGarmentTypes(sSourceDB)
         LoadSeasons(sSourceDB)
         LoadConfigSettings(sSourceDB)
-        LoadMTFSettings()
-        LoadPDSSettings()
-        LoadReportDataSettings()
+        LoadMTFSettings(sSourceDB)
+        LoadPDSSettings(sSourceDB)
+        LoadReportDataSettings(sSourceDB)
 
     End Sub
     
@@ -318,7 +320,7 @@ Module modUpgrade
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoStyles.sdf;Password=" & sPassword & ";"
         End If
         LoadLayouts(sSourceDB)
-        LoadLayoutSettings()
+        LoadLayoutSettings(sSourceDB)
     End Sub
     Friend Sub UpgradeStylePhotos()
         If gbCameo6 = True Then

@@ -3,6 +3,7 @@ Imports DevExpress.XtraEditors
 Imports System.Threading
 Imports System.Globalization
 Imports System.IO
+Imports System.Data.SqlServerCe
 
 Module modUtilities
 
@@ -187,6 +188,63 @@ Module modUtilities
       Dim strSrcFunc As String = System.Reflection.MethodBase.GetCurrentMethod().Name
       GeneralError(strSrcFunc, excep)
 
+    End Try
+
+  End Sub
+
+  ''' <summary>
+  ''' Adds to sTable in sTargetDB each row of the same table in sSourceDB whose key columns match no
+  ''' target row, with every column both tables have except the ID the target numbers itself.
+  ''' Values go in as parameters.
+  ''' </summary>
+  Friend Sub CopyMissingRows(ByVal sSourceDB As String, ByVal sTargetDB As String, ByVal sTable As String, ByVal sKeys() As String)
+
+    Dim dtSource As New DataTable
+    Dim dtTarget As New DataTable
+    Dim cn As New SqlCeConnection(sTargetDB)
+    Dim cmd As New SqlCeCommand
+    Dim sColumns As New List(Of String)
+    Dim i As Integer
+
+    Try
+      Dim daSource As New SqlCeDataAdapter("SELECT * FROM " & sTable, New SqlCeConnection(sSourceDB))
+      daSource.Fill(dtSource)
+      Dim daTarget As New SqlCeDataAdapter("SELECT * FROM " & sTable & " WHERE 1 = 0", cn)
+      daTarget.Fill(dtTarget)
+
+      For Each col As DataColumn In dtSource.Columns
+        If dtTarget.Columns.Contains(col.ColumnName) And col.ColumnName.ToUpper <> "ID" Then sColumns.Add(col.ColumnName)
+      Next
+
+      cmd.Connection = cn
+      cn.Open()
+
+      For Each dr As DataRow In dtSource.Rows
+        cmd.Parameters.Clear()
+        cmd.CommandText = "SELECT COUNT(*) FROM " & sTable & " WHERE "
+        For i = 0 To sKeys.Length - 1
+          cmd.CommandText &= If(i > 0, " AND ", "") & sKeys(i) & " = @k" & i
+          cmd.Parameters.AddWithValue("@k" & i, dr(sKeys(i)))
+        Next
+        If CInt(cmd.ExecuteScalar()) = 0 Then
+          cmd.Parameters.Clear()
+          cmd.CommandText = "INSERT INTO " & sTable & "(" & String.Join(", ", sColumns) & ") VALUES ("
+          For i = 0 To sColumns.Count - 1
+            cmd.CommandText &= If(i > 0, ", ", "") & "@p" & i
+            cmd.Parameters.AddWithValue("@p" & i, dr(sColumns(i)))
+          Next
+          cmd.CommandText &= ")"
+          cmd.ExecuteNonQuery()
+        End If
+      Next
+
+    Catch ex As Exception
+      Dim sProcName As String = sTable & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
+      GeneralError(sProcName, ex)
+    Finally
+      cn.Close()
+      dtSource.Dispose()
+      dtTarget.Dispose()
     End Try
 
   End Sub

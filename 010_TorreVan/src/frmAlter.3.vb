@@ -148,7 +148,7 @@ Partial Public Class frmAlter
         bReturnVal = gActiveCAD.FirstSelected(lObj)
         Do While bReturnVal
             lObjType = gActiveCAD.GetKind(lObj)
-            If lObjType = SYMBOL_KIND Then
+            If lObjType = objSymbols Then
                 dObjAngle = gActiveCAD.GetSymAngle(lObj)
                 ' Adding 180 degrees turns each selected symbol around, so a second flip restores
                 ' the original angle.
@@ -179,7 +179,7 @@ Partial Public Class frmAlter
             If gbSave Then
 
                 AlterDone()
-                udtGlobal.ModuleType = ALTER_SAVE       '5 
+                udtGlobal.ModuleType = modClients       '5 
 
                 'SEND        gsSaveFile        file path & name w/o the ".las" extension
                 GetPatternFilePath()        '"LasFiles" ..subdir for style, creates subdir
@@ -344,7 +344,7 @@ Partial Public Class frmAlter
             End If
 
             udtGlobal.StyleType = 1
-            udtGlobal.ModuleType = ALTER
+            udtGlobal.ModuleType = modTags
             GetPatternFilePath()  'set gsFilePath
             sFileName = gsFilePath & udtStyle.StyleNum & gsFileExt
 
@@ -429,7 +429,7 @@ Partial Public Class frmAlter
         Try
             If giClientCount > 1 Then
                 'set usertype to base plus pattern
-                udtGlobal.ModuleType = ALTER      '2 - 
+                udtGlobal.ModuleType = modTags      '2 - 
 
                 'SEND        gstStyleNum         for retrieving the pattern file
 

@@ -4,6 +4,9 @@ Imports DevExpress.XtraBars.Forms
 Partial Public Class frmDocker
    Inherits DevExpress.XtraEditors.XtraForm
 
+   ' Working values of the scale and one-foot up/down buttons.
+   Private h, j, k, l, m As Double
+
    Private Sub frmDocker_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
       CloseDocker()
@@ -40,9 +43,9 @@ Partial Public Class frmDocker
          chkYP.Checked = bScaleProportional
 
          Select Case udtGlobal.iUnits
-            Case eUnitsType.Inches
+            Case GarmentChartsUnitsMeasure.Standard
                lblOFUnits.Text = "ins"
-            Case eUnitsType.Centimeters
+            Case GarmentChartsUnitsMeasure.Metric
                lblOFUnits.Text = "cms"
          End Select
 
@@ -173,7 +176,7 @@ Partial Public Class frmDocker
 
       Select Case udtGlobal.iUnits
 
-         Case eUnitsType.Inches
+         Case GarmentChartsUnitsMeasure.Standard
 
             ' Inches offer heights from 0.1 to 3 in steps of 0.1.
             For iHeight As Double = 0.1 To 3 Step 0.1
@@ -182,7 +185,7 @@ Partial Public Class frmDocker
 
             Next iHeight
 
-         Case eUnitsType.Centimeters
+         Case GarmentChartsUnitsMeasure.Metric
 
             ' Centimetres offer 15 heights, from 0.5 to 7.5 in steps of 0.5.
             For iHeight As Double = 0.5 To 7.5 Step 0.5
@@ -534,7 +537,7 @@ Partial Public Class frmDocker
 
          ' Only entities of kind csSYMBOL14 are turned. Other selected entities are skipped, but
          ' the walk still passes over them.
-         If lFrom = CADLib.eEntType.csSYMBOL14 Then
+         If lFrom = objSymbols Then
 
             dAngle = gActiveCAD.GetSymAngle(lTo)
             ' Each selected symbol turns a half turn, so pressing the button twice brings it back

@@ -41,9 +41,9 @@ Public Class frmLabels
                 cboHeight.Text = udtText.TextHeight * udtGlobal.dUnits
             Else
                 Select Case udtGlobal.iUnits
-                    Case UnitsOfMeasure.Inches
+                    Case GarmentChartsUnitsMeasure.Standard
                         cboHeight.Text = ".5"
-                    Case UnitsOfMeasure.Meters
+                    Case GarmentChartsUnitsMeasure.Metric
                         cboHeight.Text = "1"
                 End Select
                 udtText.TextHeight = 0.5
@@ -195,7 +195,7 @@ Public Class frmLabels
         cboHeight.Properties.Items.Clear()
 
         Select Case udtGlobal.iUnits
-            Case UnitsOfMeasure.Inches
+            Case GarmentChartsUnitsMeasure.Standard
                 dSize = 0.1#
                 Do
                     ' The rounding hides the drift from adding 0.1 over and over; for example, 0.1
@@ -204,7 +204,7 @@ Public Class frmLabels
                     dSize = dSize + 0.1#
                 Loop Until dSize > 3.0#
                 cboHeight.Text = "0.5"
-            Case UnitsOfMeasure.Meters
+            Case GarmentChartsUnitsMeasure.Metric
                 ' The metric list runs from 0.5 to 7.5 in steps of 0.5, which is 15 items, and
                 ' each of these sums is exact in binary.
                 dSize = 0.5#

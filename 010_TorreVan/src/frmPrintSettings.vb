@@ -36,9 +36,9 @@ Public Class frmPrintSettings
                 ' Units other than inch or millimetre leave the height box blank. Apply later
                 ' fills it with 0.5.
                 Select Case udtGlobal.iUnits
-                    Case enmUnits.inch
+                    Case GarmentChartsUnitsMeasure.Standard
                         cboHeight.Text = ".5"
-                    Case enmUnits.millimeter
+                    Case GarmentChartsUnitsMeasure.Metric
                         cboHeight.Text = "1"
                 End Select
                 udtText.TextHeight = 0.5
@@ -185,13 +185,13 @@ Public Class frmPrintSettings
         Dim dHgt As Double = 0
         cboHeight.Properties.Items.Clear()
         Select Case udtGlobal.iUnits
-            Case enmUnits.inch
+            Case GarmentChartsUnitsMeasure.Standard
                 dHgt = 0.1
                 While dHgt <= 5
                     cboHeight.Properties.Items.Add(dHgt)
                     dHgt += 0.1
                 End While
-            Case enmUnits.millimeter
+            Case GarmentChartsUnitsMeasure.Metric
                 dHgt = 0.5
                 While dHgt <= 7.5
                     cboHeight.Properties.Items.Add(dHgt)

@@ -228,7 +228,7 @@ Public Class frmTags
             While bSuccess
                 ' The first two digits of the group data give the piece number plus 10. Data 1234
                 ' gives "12", which is piece index 2.
-                lgXData = gActiveCAD.GetXData(lgID, k_GroupDataIndex)
+                lgXData = gActiveCAD.GetXData(lgID, XIndex0)
                 If lgXData > 0 Then
                     iPieceNum = Mid(lgXData, 1, 2)
                     If iPieceNum = giPieceCounter + 10 Then            'check for first n-1 point of piece
@@ -236,7 +236,7 @@ Public Class frmTags
                     End If
                 End If
                 lgKind = gActiveCAD.GetKind(lgID)
-                If lgKind = eKind.BlockInstanceKind Then
+                If lgKind = objSymbols Then
                     sSymbolName = gActiveCAD.GetSymbolName(lgID)
                 End If
                 bSuccess = gActiveCAD.Next(lgID)

@@ -83,7 +83,7 @@ Module modBodiceStylesClient
 
             GetChest(ChestCir, UnderBust, FChest, BChest)
             GetWaist(WaistCir, FWaist, BWaist)
-            GetHip(HipCir, FHip)
+            GetHip(HipCir, FHip, 0)
             ' These lines replace the front widths returned by the three calls above. With a side
             ' panel each circumference is split into eighths, otherwise into quarters. Example:
             ' ChestCir 36 gives FChest 4.5 with a side panel and 9 without. BChest and BWaist
@@ -324,7 +324,7 @@ Module modBodiceStylesClient
 
             GetChest(ChestCir, UnderBust, FChest, BChest)
             GetWaist(WaistCir, FWaist, BWaist)
-            GetHip(HipCir, FHip)
+            GetHip(HipCir, FHip, 0)
             If SidePanelFlag = 1 Then
                 FChest = ChestCir / 8 : FWaist = WaistCir / 8 : FHip = HipCir / 8
             Else
@@ -540,7 +540,7 @@ Module modBodiceStylesClient
             End Select
 
             GetWaist(WaistCir, FWaist, BWaist)
-            GetHip(HipCir, FHip)
+            GetHip(HipCir, FHip, 0)
             If SidePanelFlag = 1 Then
                 FChest = ChestCir / 8 : FWaist = WaistCir / 8 : FHip = HipCir / 8
             Else
@@ -665,7 +665,7 @@ Module modBodiceStylesClient
             ' After pivoting, CenterAtNeck.x is generally not zero. Slot 3 is therefore placed on
             ' the side of the centre line chosen for this piece instead of being mirrored like the
             ' other slots.
-            If udtPatterns.BodySide(giPieceCounter) = BodySides.RightSide Then  ' place on right side of zero line
+            If udtPatterns.BodySide(giPieceCounter) = 0 Then  ' place on right side of zero line
                 ClientX(3) = CenterAtNeck.x : ClientY(3) = CenterAtNeck.y
             Else
                 ClientX(3) = -CenterAtNeck.x : ClientY(3) = CenterAtNeck.y
@@ -791,7 +791,7 @@ Module modBodiceStylesClient
 
             GetChest(ChestCir, UnderBust, FChest, BChest)
             GetWaist(WaistCir, FWaist, BWaist)
-            GetHip(HipCir, FHip)
+            GetHip(HipCir, FHip, 0)
             If SidePanelFlag = 1 Then
                 FChest = ChestCir / 8 : FWaist = WaistCir / 8 : FHip = HipCir / 8
             Else
@@ -1071,7 +1071,7 @@ Module modBodiceStylesClient
 
             GetChest(ChestCir, UnderBust, FChest, BChest)
             GetWaist(WaistCir, FWaist, BWaist)
-            GetHip(HipCir, FHip)
+            GetHip(HipCir, FHip, 0)
             If SidePanelFlag = 1 Then
                 FChest = ChestCir / 8 : FWaist = WaistCir / 8 : FHip = HipCir / 8
             Else

@@ -210,6 +210,16 @@ Module modConstants
     Friend Const formTagsSetUp = 8
     Friend Const formSelectStyle = 9
 
+    'User tool numbers (glCurrUserTool), as ShowDocker and the escape handlers use them
+    Friend Const TEXT_CHANGE_TOOL = 1048
+    Friend Const COPY_TOOL = 2035
+    Friend Const NOTCHES_TOOL = 2150
+    Friend Const ONE_FOOT_TOOL = 2160
+    Friend Const ROTATE_TOOL = 2190
+    Friend Const SCALE_TOOL = 2229
+    Friend Const RUBBERB_TOOL = 2241
+    Friend Const TAPE_MEASURE_TOOL = 2242
+
     'Marker frame bar numbers
     Friend Const frameCollar = 0
     Friend Const frameKimono = 1

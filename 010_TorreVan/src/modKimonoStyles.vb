@@ -187,17 +187,17 @@ Module modKimonoStyles
             ' three cases fills nothing, and the calculation then runs on values left from an
             ' earlier call.
             Select Case udtGlobal.BodyType
-                Case GarmentTypes.BODY_WOMEN
+                Case BodyTypes.Women
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_MEN
+                Case BodyTypes.Men
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_CHILDREN
+                Case BodyTypes.Children
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
@@ -416,7 +416,7 @@ Module modKimonoStyles
             ' Coats move the hem point in from FHip to FHip - Grain + Fhem / 2. With HipCir 40
             ' that is 10 - 6.25 + 3.84375 = 7.59375. Other garments hang straight down from the
             ' hip.
-            If udtStyle.iGarmentType = GarmentTypes.TYPE_COAT Then
+            If udtStyle.iGarmentType = 6 Then
                 BaseX(24) = FHip - Grain + (Fhem / 2)
                 BaseY(24) = -Outseam
                 BaseX(25) = -(FHip - Grain + (Fhem / 2))
@@ -598,17 +598,17 @@ Module modKimonoStyles
             ReDim BaseY(68)
 
             Select Case udtGlobal.BodyType
-                Case GarmentTypes.BODY_WOMEN
+                Case BodyTypes.Women
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_MEN
+                Case BodyTypes.Men
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_CHILDREN
+                Case BodyTypes.Children
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
@@ -809,7 +809,7 @@ Module modKimonoStyles
             BaseX(23) = -FHip
             BaseY(23) = -HipDepth
 
-            If udtStyle.iGarmentType = GarmentTypes.TYPE_COAT Then
+            If udtStyle.iGarmentType = 6 Then
                 BaseX(24) = FHip - Grain + (Fhem / 2)
                 BaseY(24) = -Outseam
                 BaseX(25) = -(FHip - Grain + (Fhem / 2))
@@ -963,17 +963,17 @@ Module modKimonoStyles
             ReDim BaseY(68)
 
             Select Case udtGlobal.BodyType
-                Case GarmentTypes.BODY_WOMEN
+                Case BodyTypes.Women
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_MEN
+                Case BodyTypes.Men
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_CHILDREN
+                Case BodyTypes.Children
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
@@ -1155,7 +1155,7 @@ Module modKimonoStyles
             BaseX(23) = -FHip
             BaseY(23) = -HipDepth
 
-            If udtStyle.iGarmentType = GarmentTypes.TYPE_COAT Then
+            If udtStyle.iGarmentType = 6 Then
                 BaseX(24) = FHip - Grain + (Fhem / 2)
                 BaseY(24) = -Outseam
                 BaseX(25) = -(FHip - Grain + (Fhem / 2))
@@ -1278,17 +1278,17 @@ Module modKimonoStyles
             ReDim BaseY(68)
 
             Select Case udtGlobal.BodyType
-                Case GarmentTypes.BODY_WOMEN
+                Case BodyTypes.Women
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_MEN
+                Case BodyTypes.Men
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_CHILDREN
+                Case BodyTypes.Children
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
@@ -1410,7 +1410,7 @@ Module modKimonoStyles
             BaseX(23) = -FHip
             BaseY(23) = -HipDepth
 
-            If udtStyle.iGarmentType = GarmentTypes.TYPE_COAT Then
+            If udtStyle.iGarmentType = 6 Then
                 BaseX(24) = FHip - Grain + (Fhem / 2)
                 BaseY(24) = -Outseam
                 BaseX(25) = -(FHip - Grain + (Fhem / 2))
@@ -1508,17 +1508,17 @@ Module modKimonoStyles
             ReDim BaseY(68)
 
             Select Case udtGlobal.BodyType
-                Case GarmentTypes.BODY_WOMEN
+                Case BodyTypes.Women
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_MEN
+                Case BodyTypes.Men
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 
-                Case GarmentTypes.BODY_CHILDREN
+                Case BodyTypes.Children
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex,
                                 Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch,
                                 ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
@@ -1681,7 +1681,7 @@ Module modKimonoStyles
 
             ' Coats narrow the back hem to half of BHem on each side. Other garments keep the full
             ' BHip width down to the hem.
-            If udtStyle.iGarmentType = GarmentTypes.TYPE_COAT Then
+            If udtStyle.iGarmentType = 6 Then
                 BaseX(24) = -(BHem / 2)
                 BaseY(24) = -Outseam
                 BaseX(25) = BHem / 2

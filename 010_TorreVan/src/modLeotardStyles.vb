@@ -62,17 +62,17 @@ Module modLeotardStyles
 			' For a body type outside these three cases, nothing is reloaded and every measurement
 			' keeps what the previous call left in it.
 			Select Case udtGlobal.BodyType
-				Case enumBodyType.WOMEN 'BodyType
+				Case BodyTypes.Women 'BodyType
 					GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 					' INSEAMLENGTH reads HipCir, so it has to run after the base values are
 					' loaded.
 					LeotardInseam = INSEAMLENGTH(HipCir)
 					
-				Case enumBodyType.MEN 'BodyType
+				Case BodyTypes.Men 'BodyType
 					GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 					LeotardInseam = INSEAMLENGTH(HipCir)
 					
-				Case enumBodyType.CHILDREN 'BodyType
+				Case BodyTypes.Children 'BodyType
 					GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 					LeotardInseam = INSEAMLENGTH(HipCir)
 			End Select 'BodyType
@@ -222,15 +222,15 @@ Module modLeotardStyles
         Try
 
             Select Case udtGlobal.BodyType
-                Case enumBodyType.WOMEN 'BodyType
+                Case BodyTypes.Women 'BodyType
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     LeotardInseam = INSEAMLENGTH(HipCir)
 
-                Case enumBodyType.MEN 'BodyType
+                Case BodyTypes.Men 'BodyType
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     LeotardInseam = INSEAMLENGTH(HipCir)
 
-                Case enumBodyType.CHILDREN 'BodyType
+                Case BodyTypes.Children 'BodyType
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     LeotardInseam = INSEAMLENGTH(HipCir)
             End Select 'BodyType
@@ -386,15 +386,15 @@ Module modLeotardStyles
 		Try
 			
 			Select Case udtGlobal.BodyType
-				Case enumBodyType.WOMEN 'BodyType
+				Case BodyTypes.Women 'BodyType
 					GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 					LeotardInseam = INSEAMLENGTH(HipCir)
 					
-				Case enumBodyType.MEN 'BodyType
+				Case BodyTypes.Men 'BodyType
 					GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 					LeotardInseam = INSEAMLENGTH(HipCir)
 					
-				Case enumBodyType.CHILDREN 'BodyType
+				Case BodyTypes.Children 'BodyType
 					GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 					LeotardInseam = INSEAMLENGTH(HipCir)
 			End Select 'BodyType
@@ -454,15 +454,15 @@ Module modLeotardStyles
         Try
 
             Select Case udtGlobal.BodyType
-                Case enumBodyType.WOMEN 'BodyType
+                Case BodyTypes.Women 'BodyType
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     ' The ankle is not a separate measurement here; it is always a fifth of the
                     ' hip.
                     AnkleCir = HipCir / 5
-                Case enumBodyType.MEN 'BodyType
+                Case BodyTypes.Men 'BodyType
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     AnkleCir = HipCir / 5
-                Case enumBodyType.CHILDREN 'BodyType
+                Case BodyTypes.Children 'BodyType
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     AnkleCir = HipCir / 5
             End Select 'BodyType
@@ -633,13 +633,13 @@ Module modLeotardStyles
         Try
 
             Select Case udtGlobal.BodyType
-                Case enumBodyType.WOMEN 'BodyType
+                Case BodyTypes.Women 'BodyType
                     GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     AnkleCir = HipCir / 5
-                Case enumBodyType.MEN 'BodyType
+                Case BodyTypes.Men 'BodyType
                     GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     AnkleCir = HipCir / 5
-                Case enumBodyType.CHILDREN 'BodyType
+                Case BodyTypes.Children 'BodyType
                     GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
                     AnkleCir = HipCir / 5
             End Select 'BodyType

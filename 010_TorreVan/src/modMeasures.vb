@@ -39,7 +39,7 @@ Module modMeasures
          If txtMeasure(10).Text <> "" Then udtMeas.Bicep = Math.Round(CDbl(txtMeasure(10).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
          If txtMeasure(11).Text <> "" Then udtMeas.Height = Math.Round(CDbl(txtMeasure(11).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
 
-         If udtGlobal.BodyType = enumBodyType.Female Then
+         If udtGlobal.BodyType = BodyTypes.Women Then
             If txtMeasure(12).Text <> "" Then udtMeas.BustDepth = Math.Round(CDbl(txtMeasure(12).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             If txtMeasure(13).Text <> "" Then udtMeas.BustPoint = Math.Round(CDbl(txtMeasure(13).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtMeas.BraCupSize = Trim(cmbBraSize.Text)
@@ -52,7 +52,7 @@ Module modMeasures
 
          ' Age is read only for children and the bra cup only for female. For other body types
          ' those udtMeas fields keep their earlier values.
-         If udtGlobal.BodyType = enumBodyType.ChildGarment Then
+         If udtGlobal.BodyType = BodyTypes.Children Then
             udtMeas.Age = Trim(cmbAge.Text)
          End If
 
@@ -85,11 +85,11 @@ Module modMeasures
          txtMeasure(11).Text = Math.Round(udtMeas.Height * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
          chkSeatedFigure.Checked = udtMeas.SeatedFigure
 
-         If udtGlobal.BodyType = enumBodyType.ChildGarment Then
+         If udtGlobal.BodyType = BodyTypes.Children Then
             cmbAge.Text = udtMeas.Age
          End If
 
-         If udtGlobal.BodyType = enumBodyType.Female Then
+         If udtGlobal.BodyType = BodyTypes.Women Then
             cmbBraSize.Text = udtMeas.BraCupSize
             txtMeasure(12).Text = Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             txtMeasure(13).Text = Math.Round(udtMeas.BustPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -403,10 +403,10 @@ Module modMeasures
       ' For children, only the age is needed beyond fields 1 to 11, and Exit Function keeps the
       ' True set at the top. For female, the bra cup and fields 12 to 18 are also required. Any
       ' other body type passes on fields 1 to 11 alone.
-      If udtGlobal.BodyType = enumBodyType.ChildGarment Then
+      If udtGlobal.BodyType = BodyTypes.Children Then
          If cmbAge.Text = "" Or cmbAge.Text = "0" Then Return False
          Exit Function
-      ElseIf udtGlobal.BodyType = enumBodyType.Female Then
+      ElseIf udtGlobal.BodyType = BodyTypes.Women Then
          If cmbBraSize.Text = "" Or cmbBraSize.Text = "0" Then
             Return False
          ElseIf txtMeasure(12).Text = "" Or txtMeasure(12).Text = "0" Then
@@ -511,7 +511,7 @@ Module modMeasures
          udtMeas.Photo3 = ""
          udtMeas.DateEntered = ""
          udtMeas.Notes = ""
-         udtMeas.Units = enumUnits.Standard
+         udtMeas.Units = GarmentChartsUnitsMeasure.Standard
          udtMeas.SeatedFigure = False
 
          ' LoadMeasurementChart has to run before SetMeasures, which copies udtMeas into the
@@ -606,7 +606,7 @@ Module modMeasures
          udtMeas.Photo3 = ""
          udtMeas.DateEntered = ""
          udtMeas.Notes = ""
-         udtMeas.Units = enumUnits.Standard
+         udtMeas.Units = GarmentChartsUnitsMeasure.Standard
          udtMeas.SeatedFigure = False
 
       Catch ex As Exception
@@ -839,7 +839,7 @@ Module modMeasures
          If txtMeasure(10).Text <> "" Then udtMeas.Bicep = Math.Round(CDbl(txtMeasure(10).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
          If txtMeasure(11).Text <> "" Then udtMeas.Height = Math.Round(CDbl(txtMeasure(11).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
 
-         If udtGlobal.BodyType = enumBodyType.Female Then
+         If udtGlobal.BodyType = BodyTypes.Women Then
             If txtMeasure(12).Text <> "" Then udtMeas.BustDepth = Math.Round(CDbl(txtMeasure(12).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             If txtMeasure(13).Text <> "" Then udtMeas.BustPoint = Math.Round(CDbl(txtMeasure(13).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtMeas.BraCupSize = Trim(cmbBraSize.Text)
@@ -880,7 +880,7 @@ Module modMeasures
          txtMeasure(10).Text = Math.Round(udtMeas.Bicep * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
          txtMeasure(11).Text = Math.Round(udtMeas.Height * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
-         If udtGlobal.BodyType = enumBodyType.Female Then
+         If udtGlobal.BodyType = BodyTypes.Women Then
             cmbBraSize.Text = udtMeas.BraCupSize
             txtMeasure(12).Text = Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             txtMeasure(13).Text = Math.Round(udtMeas.BustPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -952,7 +952,7 @@ Module modMeasures
          txtBMeasure(10).Text = Math.Round(udtMeas.Bicep * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
          txtBMeasure(11).Text = Math.Round(udtMeas.Height * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
-         If udtGlobal.BodyType = enumBodyType.Female Then
+         If udtGlobal.BodyType = BodyTypes.Women Then
             cmbBraSize.Text = udtMeas.BraCupSize
             txtBMeasure(12).Text = Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             txtBMeasure(13).Text = Math.Round(udtMeas.BustPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString

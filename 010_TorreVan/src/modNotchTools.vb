@@ -33,8 +33,8 @@ Module modNotchTools
             Dim MaxLen As Integer
 
             ' Every notch routine draws on layer 4 in colNotches.
-            gActiveCAD.SetLayer(eLayerId.ecCurrentLayerId, 4)
-            gActiveCAD.SetColor(eLayerId.ecCurrentLayerId, colNotches)
+            gActiveCAD.SetLayer(-1, 4)
+            gActiveCAD.SetColor(-1, colNotches)
 
             LocatePt(glEHandle0, gdpP0, NtDist, pt1)
             LocatePt(glEHandle0, gdpP0, NtDist + NDepth, pt2)
@@ -51,7 +51,7 @@ Module modNotchTools
             ' Only the first line of a notch gets the ecAppName value 1. Later lines of the same
             ' notch are not given it here.
             a = 1
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecAppName, a)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex1, a)
 
             'get count of symbol definitions
             count = gActiveCAD.GetSymbolDefinitionCount()
@@ -84,7 +84,7 @@ Module modNotchTools
             ' + binds tighter than &, so the piece number plus 10 is joined with the text 43 and
             ' then converted back. Piece 2 gives "12" & "43" = 1243.
             Dim appName As Long = giEditPieceNum + 10 & 43
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecpEntityName, appName)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex0, appName)
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
         Catch ex As Exception
@@ -116,8 +116,8 @@ Module modNotchTools
             Dim li As Integer
             Dim MaxLen As Integer
 
-            gActiveCAD.SetLayer(eLayerId.ecCurrentLayerId, 4)
-            gActiveCAD.SetColor(eLayerId.ecCurrentLayerId, colNotches)
+            gActiveCAD.SetLayer(-1, 4)
+            gActiveCAD.SetColor(-1, colNotches)
 
             LocatePt(glEHandle0, gdpP0, NtDist, pt3)
             LocatePt(glEHandle0, gdpP0, NtDist + NDepth, pt4)
@@ -129,7 +129,7 @@ Module modNotchTools
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
             a = 1
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecAppName, a)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex1, a)
 
             ' pt1 first gets a point off pt4 along gdRAngle. The crossbar ends are then set
             ' NWidth/2 from pt4 (pt2) and NWidth from pt2 through pt4 (pt1), which centres the bar
@@ -169,7 +169,7 @@ Module modNotchTools
             gActiveCAD.Last(hEntity)
             gActiveCAD.SetCurrentEntity(hEntity)
             Dim appName As Long = giEditPieceNum + 10 & 43
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecpEntityName, appName)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex0, appName)
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
         Catch ex As Exception
@@ -201,8 +201,8 @@ Module modNotchTools
             Dim li As Integer
             Dim MaxLen As Integer
 
-            gActiveCAD.SetLayer(eLayerId.ecCurrentLayerId, 4)
-            gActiveCAD.SetColor(eLayerId.ecCurrentLayerId, colNotches)
+            gActiveCAD.SetLayer(-1, 4)
+            gActiveCAD.SetColor(-1, colNotches)
 
             LocatePt(glEHandle0, gdpP0, NtDist, pt2)
             LocatePt(glEHandle0, gdpP0, NtDist + NDepth, pt3)
@@ -220,7 +220,7 @@ Module modNotchTools
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
             a = 1
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecAppName, a)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex1, a)
 
             AddLineBP(pt0, pt3)
 
@@ -256,7 +256,7 @@ Module modNotchTools
             gActiveCAD.SetCurrentEntity(hEntity)
 
             Dim appName As Long = giEditPieceNum + 10 & 43
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecpEntityName, appName)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex0, appName)
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
         Catch ex As Exception
@@ -292,8 +292,8 @@ Module modNotchTools
             Dim li As Integer
             Dim MaxLen As Integer
 
-            gActiveCAD.SetLayer(eLayerId.ecCurrentLayerId, 4)
-            gActiveCAD.SetColor(eLayerId.ecCurrentLayerId, colNotches)
+            gActiveCAD.SetLayer(-1, 4)
+            gActiveCAD.SetColor(-1, colNotches)
 
             LocatePt(glEHandle0, gdpP0, NtDist, pt4)
             LocatePt(glEHandle0, gdpP0, NtDist + NDepth, pt5)
@@ -317,7 +317,7 @@ Module modNotchTools
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
             a = 1
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecAppName, a)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex1, a)
 
             AddLineBP(pt6, pt2)
 
@@ -357,7 +357,7 @@ Module modNotchTools
             gActiveCAD.SetCurrentEntity(hEntity)
 
             Dim appName As Long = giEditPieceNum + 10 & 43
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecpEntityName, appName)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex0, appName)
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
         Catch ex As Exception
@@ -392,8 +392,8 @@ Module modNotchTools
             Dim li As Integer
             Dim MaxLen As Integer
 
-            gActiveCAD.SetLayer(eLayerId.ecCurrentLayerId, 4)
-            gActiveCAD.SetColor(eLayerId.ecCurrentLayerId, colNotches)
+            gActiveCAD.SetLayer(-1, 4)
+            gActiveCAD.SetColor(-1, colNotches)
 
             LocatePt(glEHandle0, gdpP0, NtDist, pt5)
             LocatePt(glEHandle0, gdpP0, NtDist + NDepth, pt6)
@@ -413,7 +413,7 @@ Module modNotchTools
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
             a = 1
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecAppName, a)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex1, a)
 
             AddLineBP(pt2, pt3)
 
@@ -452,7 +452,7 @@ Module modNotchTools
             gActiveCAD.Last(hEntity)
             gActiveCAD.SetCurrentEntity(hEntity)
             Dim appName As Long = giEditPieceNum + 10 & 43
-            Okay = gActiveCAD.SetXData(hEntity, eXDataCodes.ecpEntityName, appName)
+            Okay = gActiveCAD.SetXData(hEntity, XIndex0, appName)
             Okay = gActiveCAD.SetSelected(hEntity, True)
 
             ' Here the redraw comes after the symbol is tagged and selected; the other notch

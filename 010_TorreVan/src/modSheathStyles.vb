@@ -102,11 +102,11 @@ Module modSheathStyles
 			' Only WOMEN, MEN and CHILDREN load measurements. Any other BodyType leaves the values
 			' from the previous call in the module variables.
 			Select Case udtGlobal.BodyType
-				Case UserBody.WOMEN
+				Case BodyTypes.Women
 					modAlterStyles.GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.MEN
+				Case BodyTypes.Men
 					modAlterStyles.GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.CHILDREN
+				Case BodyTypes.Children
 					modAlterStyles.GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 			End Select
 
@@ -374,11 +374,11 @@ Module modSheathStyles
 			iNumBelowDarts = udtPatterns.BelowWaistDart(giPieceCounter)
 			iNumAboveWaistDarts = udtPatterns.AboveWaistDart(giPieceCounter)
 			Select Case udtGlobal.BodyType
-				Case UserBody.WOMEN
+				Case BodyTypes.Women
 					modAlterStyles.GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.MEN
+				Case BodyTypes.Men
 					modAlterStyles.GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.CHILDREN
+				Case BodyTypes.Children
 					modAlterStyles.GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 			End Select
 
@@ -630,11 +630,11 @@ Module modSheathStyles
 			iNumBelowDarts = udtPatterns.BelowWaistDart(giPieceCounter)
 			iNumAboveWaistDarts = udtPatterns.AboveWaistDart(giPieceCounter)
 			Select Case udtGlobal.BodyType
-				Case UserBody.WOMEN
+				Case BodyTypes.Women
 					modAlterStyles.GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.MEN
+				Case BodyTypes.Men
 					modAlterStyles.GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.CHILDREN
+				Case BodyTypes.Children
 					modAlterStyles.GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 			End Select
 
@@ -914,11 +914,11 @@ Module modSheathStyles
 			iNumBelowDarts = udtPatterns.BelowWaistDart(giPieceCounter)
 			iNumAboveWaistDarts = udtPatterns.AboveWaistDart(giPieceCounter)
 			Select Case udtGlobal.BodyType
-				Case UserBody.WOMEN
+				Case BodyTypes.Women
 					modAlterStyles.GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.MEN
+				Case BodyTypes.Men
 					modAlterStyles.GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.CHILDREN
+				Case BodyTypes.Children
 					modAlterStyles.GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 			End Select
 
@@ -1071,11 +1071,11 @@ Module modSheathStyles
 			iNumBelowDarts = udtPatterns.BelowWaistDart(giPieceCounter)
 			iNumAboveWaistDarts = udtPatterns.AboveWaistDart(giPieceCounter)
 			Select Case udtGlobal.BodyType
-				Case UserBody.WOMEN
+				Case BodyTypes.Women
 					modAlterStyles.GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.MEN
+				Case BodyTypes.Men
 					modAlterStyles.GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.CHILDREN
+				Case BodyTypes.Children
 					modAlterStyles.GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 			End Select
 
@@ -1253,11 +1253,11 @@ Module modSheathStyles
 			iNumBelowDarts = udtPatterns.BelowWaistDart(giPieceCounter)
 			iNumAboveWaistDarts = udtPatterns.AboveWaistDart(giPieceCounter)
 			Select Case udtGlobal.BodyType
-				Case UserBody.WOMEN
+				Case BodyTypes.Women
 					modAlterStyles.GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.MEN
+				Case BodyTypes.Men
 					modAlterStyles.GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.CHILDREN
+				Case BodyTypes.Children
 					modAlterStyles.GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 			End Select
 
@@ -1470,11 +1470,11 @@ Module modSheathStyles
 			iNumBelowDarts = udtPatterns.BelowWaistDart(giPieceCounter)
 			iNumAboveWaistDarts = udtPatterns.AboveWaistDart(giPieceCounter)
 			Select Case udtGlobal.BodyType
-				Case UserBody.WOMEN
+				Case BodyTypes.Women
 					modAlterStyles.GetWomenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.MEN
+				Case BodyTypes.Men
 					modAlterStyles.GetMenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
-				Case UserBody.CHILDREN
+				Case BodyTypes.Children
 					modAlterStyles.GetChildrenBaseValues(Cf, FrntShwd, FSlope, ShLth, ChestCir, UnderBust, BustDepth, BustApex, Cb, BackShwd, BSlope, NeckCir, WaistCir, Outseam, HipCir, HipDepth, KneeDepth, Crotch, ShWrist, BicepCir, WristCir, FShHt, BShHt, Ff, FSW, FShrise, Depth, CbWaist, CrotchLength)
 			End Select
 

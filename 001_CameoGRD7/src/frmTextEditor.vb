@@ -1,0 +1,33 @@
+''' <summary>
+''' Edits the string of the one selected text entity (glEHandle0, read by CheckForSelectedText).
+''' </summary>
+Public Class frmTextEditor
+
+    Private Sub frmTextEditor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+    End Sub
+
+    Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
+        Try
+            ' The old text is replaced by a new one at the same base point with the settings read
+            ' from it.
+            gActiveCAD.SetSelected(glEHandle0, True)
+            gActiveCAD.EraseSelected()
+            AddTextBP(gdpP0, txtText.Text)
+            gActiveCAD.SetTextFont(-1, udtText.FontName)
+            gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
+            gActiveCAD.SetTextAngle(-1, udtText.TextAngle)
+            gActiveCAD.RedrawTool()
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        End Try
+        glCurrUserTool = 0
+        Me.Dispose()
+    End Sub
+
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        glCurrUserTool = 0
+        Me.Dispose()
+    End Sub
+
+End Class

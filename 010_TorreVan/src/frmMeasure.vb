@@ -1,0 +1,56 @@
+''' <summary>
+''' The measurement charts: pick a client or base-size chart, see and change its measurements.
+''' </summary>
+Public Class frmMeasure
+
+    Private bIsLoading As Boolean = False
+
+    Private Sub frmMeasure_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        bIsLoading = True
+        LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+        gsHelpFlag = Me.Name
+        LoadMeasurementControlArrays()
+        LoadBraSizeCombo()
+        LoadAgeCombo()
+        SetMeasureControls()
+        udtMeas.ChartType = 1
+        LoadChartList()
+        bIsLoading = False
+    End Sub
+
+    Private Sub LoadChartList()
+        lstCharts.Items.Clear()
+        For Each sName As String In GetChartNames(udtMeas.ChartType)
+            lstCharts.Items.Add(sName)
+        Next
+    End Sub
+
+    Private Sub optChartType_CheckedChanged(sender As Object, e As EventArgs) Handles optChartType0.CheckedChanged, optChartType1.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtMeas.ChartType = If(optChartType1.Checked, 2, 1)
+        ClearChart()
+        LoadChartList()
+    End Sub
+
+    Private Sub lstCharts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstCharts.SelectedIndexChanged
+        If lstCharts.SelectedIndex < 0 Then Exit Sub
+        udtMeas.ChartName = lstCharts.Text
+        OpenMeasurementChart()
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        GetMeasures()
+        UpdateMeasurementChart()
+    End Sub
+
+    Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
+        ClearChart()
+    End Sub
+
+    Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
+        Me.Dispose()
+        gsFormFlag = "frmWelcome"
+        Call ShowForm()
+    End Sub
+
+End Class

@@ -1,0 +1,70 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmTextEditor
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.txtText = New System.Windows.Forms.TextBox()
+        Me.btnOK = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
+        Me.SuspendLayout()
+        '
+        'txtText
+        '
+        Me.txtText.Location = New System.Drawing.Point(12, 12)
+        Me.txtText.Name = "txtText"
+        Me.txtText.Multiline = True
+        Me.txtText.Size = New System.Drawing.Size(360, 80)
+        Me.txtText.TabIndex = 0
+        '
+        'btnOK
+        '
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Location = New System.Drawing.Point(200, 100)
+        Me.btnOK.Size = New System.Drawing.Size(80, 28)
+        Me.btnOK.Text = "OK"
+        Me.btnOK.TabIndex = 1
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Location = New System.Drawing.Point(292, 100)
+        Me.btnCancel.Size = New System.Drawing.Size(80, 28)
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.TabIndex = 2
+        '
+        'frmTextEditor
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(384, 140)
+        Me.Controls.Add(Me.txtText)
+        Me.Controls.Add(Me.btnOK)
+        Me.Controls.Add(Me.btnCancel)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.TopMost = True
+        Me.Name = "frmTextEditor"
+        Me.Text = "Text Editor"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents txtText As System.Windows.Forms.TextBox
+    Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
+End Class

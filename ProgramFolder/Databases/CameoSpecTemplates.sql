@@ -1,0 +1,1 @@
+CREATE TABLE SpecTemplates (ID INTEGER PRIMARY KEY, TemplateName nvarchar(100), Type int);

@@ -1,0 +1,61 @@
+Imports CameoGRD7
+Imports System.Data.SqlServerCe
+
+''' <summary>
+''' J2: a size range typed into frmSizeRanges and saved.
+''' </summary>
+Public Class SizeRangeTests
+
+    Private Shared Function Forms() As CameoGRD7.My.MyProject.MyForms
+        Return Global.CameoGRD7.My.MyProject.Forms
+    End Function
+
+    Friend Shared Function Scalar(sConn As String, sSql As String) As Object
+        Using cn As New SqlCeConnection(sConn)
+            cn.Open()
+            Using cmd As New SqlCeCommand(sSql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private Shared Sub FillRange(frm As frmSizeRanges)
+        frm.txtSizeRangeName.Text = "Misses"
+        frm.txtNumSizes.Text = "3"
+        frm.txtBaseSize.Text = "10"
+        frm.txtSize0.Text = "8"
+        frm.txtSize1.Text = "10"
+        frm.txtSize2.Text = "12"
+        frm.btnSave.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SaveIsRefusedInEvaluationMode()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = False
+        Dim frm As frmSizeRanges = Forms.frmSizeRanges
+        frm.Show()
+        FillRange(frm)
+        Assert.Equal(0L, CLng(Scalar(modGlobals.gsGradingData, "SELECT COUNT(*) FROM SizeRanges")))
+        Assert.Contains("evaluation mode", Forms.frmDialog.lblInfo.Text)
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheSizeRange()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        Dim frm As frmSizeRanges = Forms.frmSizeRanges
+        frm.Show()
+        FillRange(frm)
+        Assert.Equal("12", CStr(Scalar(modGlobals.gsGradingData, "SELECT Size2 FROM SizeRanges WHERE SizeRangeName = 'Misses'")))
+        Assert.Equal(1L, CLng(Scalar(modGlobals.gsGradingData, "SELECT iBaseSize FROM SizeRanges WHERE SizeRangeName = 'Misses'")))
+        frm.txtNumSizes.Text = "2"
+        frm.btnSave.PerformClick()
+        Assert.Equal(2L, CLng(Scalar(modGlobals.gsGradingData, "SELECT SizeCount FROM SizeRanges WHERE SizeRangeName = 'Misses'")))
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
+End Class

@@ -1,0 +1,48 @@
+Imports Cameo7
+
+''' <summary>
+''' The program's start as My.MyApplication runs it, on a fresh copy of the program folder.
+''' </summary>
+Public Class StartTests
+
+    ''' <summary>
+    ''' Sets what the Startup handler sets before FieldUpdate, LoadSettings and StartProgram.
+    ''' </summary>
+    Friend Shared Sub StartUp()
+        Dim sKey As String = ""
+        Dim iActivationKey As Integer = 0
+        modGlobals.gsSystemPath = FreshProgramFolder()
+        modStructures.udtGlobal.Program = "Cameo7"
+        modStructures.udtGlobal.CameoModule = ENUM_CAMEO_MODULE.CAMEO_DATABASE
+        modLicenseNET.GetCodes(sKey, iActivationKey)
+        modGlobals.gsStylesData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoStyles" & modGlobals.gsChartsExt & ";Password=" & sKey & ";"
+        modGlobals.gsGradingData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoGrading" & modGlobals.gsChartsExt & ";Password=" & sKey & ";"
+        modGlobals.gsSpecsData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoSpecs" & modGlobals.gsChartsExt
+        modGlobals.gsMaterialsData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoMaterials" & modGlobals.gsChartsExt
+        modGlobals.gsSpecTemplatesData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoSpecTemplates" & modGlobals.gsChartsExt
+        modFieldUpdate.FieldUpdate()
+        modUtilities.GetCurrentCulture()
+        modSettings.LoadSettings()
+    End Sub
+
+    <Fact>
+    Public Sub StartShowsLicenseScreenInEvaluationMode()
+        StartUp()
+        modLicense.StartProgram()
+
+        Dim oForms = Global.Cameo7.My.MyProject.Forms
+        Assert.False(modGlobals.gbRetailMode)
+        Assert.Equal("Cameo v7 Apparel Software System Evaluation", oForms.frmMain.Text)
+        Assert.True(oForms.frmLicense1.Visible)
+        Assert.Same(oForms.frmMain, oForms.frmLicense1.MdiParent)
+
+        ' From the licence screen the user goes on to the home screen in evaluation mode.
+        oForms.frmLicense1.btnContinue.PerformClick()
+        Assert.True(oForms.frmWelcome.Visible)
+        Assert.Same(oForms.frmMain, oForms.frmWelcome.MdiParent)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmWelcome.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+End Class

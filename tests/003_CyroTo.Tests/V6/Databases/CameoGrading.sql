@@ -1,0 +1,2 @@
+CREATE TABLE V6Grading (ID INTEGER PRIMARY KEY, Name nvarchar(50));
+INSERT INTO V6Grading (Name) VALUES ('v6');

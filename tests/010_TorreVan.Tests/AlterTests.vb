@@ -1,0 +1,52 @@
+Imports System.Windows.Forms
+Imports TorreVan
+Imports Forms = TorreVan.My.MyProject.Forms
+
+''' <summary>
+''' J4/J5: alter setup (style, client chart, base size), then the alteration of the tagged base
+''' pattern to the client, through the forms as frmWelcome opens them.
+''' </summary>
+Public Class AlterTests
+
+    Private Shared Sub OpenAlterSetup(ParamArray sClients() As String)
+        StartTests.StartUp()
+        Sample.AddSample()
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnGrade.PerformClick()
+        Dim f As frmAlterSetup = Forms.frmAlterSetup
+        Dim oNode As TreeNode = Nothing
+        For Each n As TreeNode In AllNodes(f.tvStyles.Nodes)
+            If CStr(n.Tag) = "SK100" Then oNode = n
+        Next
+        Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(oNode, MouseButtons.Left, 1, 0, 0))
+        For Each sClient As String In sClients
+            f.lstCharts.SetSelected(f.lstCharts.Items.IndexOf(sClient), True)
+        Next
+        f.cboBaseSize.SelectedIndex = f.cboBaseSize.Properties.Items.IndexOf("Size 10")
+    End Sub
+
+    Private Shared Iterator Function AllNodes(ByVal oNodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        For Each n As TreeNode In oNodes
+            Yield n
+            For Each c As TreeNode In AllNodes(n.Nodes)
+                Yield c
+            Next
+        Next
+    End Function
+
+    <Fact>
+    Public Sub AlterOneClientMovesPointsByClientDifference()
+        OpenAlterSetup("Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane: Hip 41, Height 66 -> FHip 10.25, Outseam 58, hip line at 58 - 9.16.
+        Dim oLines As List(Of String) = Sample.LinesOnLayer(43)
+        Assert.Equal(10, oLines.Count)
+        Assert.Contains("0,58 10.25,58", oLines)
+        Assert.Contains("10.25,58 10.25,48.84", oLines)
+        Assert.Contains("0,58 -10.25,58", oLines)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+End Class

@@ -1,0 +1,79 @@
+Imports System.Data.SqlServerCe
+Imports TorreVan
+
+''' <summary>
+''' A made-to-fit sample in the test's program folder: style SK100 (a women's two-piece skirt, tags
+''' attached), the base-size chart "Size 10" and the client charts "Jane" and "Mary".
+''' </summary>
+Friend Module Sample
+
+    Friend Const BaseOutseam As Double = 56        ' Height 64 - (Cb 16 - 8)
+    Friend Const BaseHipY As Double = 47.16        ' Outseam - Round(Outseam / 3.8 * 0.6, 2)
+    Friend Const BaseFHip As Double = 9.5          ' Hip 38 / 4
+
+    Private Sub Exec(ByVal sSQL As String, ParamArray oValues() As Object)
+        Using cn As New SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Using cmd As New SqlCeCommand(sSQL, cn)
+                For i As Integer = 0 To oValues.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, oValues(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Sub AddChart(ByVal sName As String, ByVal iType As Integer, ByVal dWaist As Double, ByVal dHip As Double, ByVal dHeight As Double)
+        Exec("INSERT INTO Charts (ChartName, BodyType, ChartType, Chest, Cb, BWidth, BSlope, Neck, Waist, Hip, CrotchLength, ShWrist, Bicep, Height, BustDepth, BustPt, Units, ChartActive) " &
+             "VALUES (@p0, 0, @p1, 36, 16, 15, 17.25, 14, @p2, @p3, 27, 23, 11, @p4, 9.5, 7.5, 0, 1)", sName, iType, dWaist, dHip, dHeight)
+    End Sub
+
+    ''' <summary>The base pattern's skirt pieces: front on the right of X 0, back on the left.</summary>
+    Friend Function SkirtLas(ByVal bTags As Boolean) As String
+        Dim sb As New System.Text.StringBuilder("CADLAS 1" & vbLf)
+        Dim iPts() As Integer = {0, 2, 11, 13, 15, 0}
+        For iPiece As Integer = 0 To 1
+            Dim dX As Double = If(iPiece = 0, BaseFHip, -BaseFHip)
+            Dim dPt(,) As Double = {{0, 0}, {0, BaseOutseam}, {dX, BaseOutseam}, {dX, BaseHipY}, {dX, 0}, {0, 0}}
+            For i As Integer = 0 To 4
+                sb.AppendFormat(Globalization.CultureInfo.InvariantCulture, "E 1 1 -16777216 0 0 0 0 0 0 0 1 1 2 {0} {1} {2} {3}" & vbLf, dPt(i, 0), dPt(i, 1), dPt(i + 1, 0), dPt(i + 1, 1))
+                sb.Append("X 0 1" & iPiece & "01" & vbLf)
+                If bTags Then sb.Append("X 1 " & iPts(i) & vbLf & "X 2 " & iPts(i + 1) & vbLf)
+            Next
+        Next
+        Return sb.ToString()
+    End Function
+
+    Friend Sub AddSample()
+        Exec("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, StyleActive, GarmentType, TagsDone, NumPieces, NumDarts, PieceNames, PieceTypes, BodySide, MTFDone, Upgraded) " &
+             "VALUES ('SK100', 0, 2, 'Straight Skirt', 1, 'Skirt', 1, 2, '0,0,', 'Front,Back,', 'Front,Back,', '2,2,', 0, 1)")
+        AddChart("Size 10", 2, 28, 38, 64)
+        AddChart("Jane", 1, 30, 41, 66)
+        AddChart("Mary", 1, 26, 36, 62)
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Base/Women/SK100.gst"), SkirtLas(False))
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), SkirtLas(True))
+    End Sub
+
+    ''' <summary>Runs a private event handler of a form, as the control's event would.</summary>
+    Friend Sub Raise(ByVal oForm As Object, ByVal sHandler As String, ByVal oSender As Object, ByVal oArgs As EventArgs)
+        oForm.GetType().GetMethod(sHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm, New Object() {oSender, oArgs})
+    End Sub
+
+    ''' <summary>The end points of the lines on one layer, as "x1,y1 x2,y2" text.</summary>
+    Friend Function LinesOnLayer(ByVal iLayer As Integer) As List(Of String)
+        Dim lHandle As Long
+        Dim dpP0, dpP1 As Point2d
+        Dim oLines As New List(Of String)
+        Dim bMore As Boolean = modGlobals.gActiveCAD.First(lHandle)
+        Do While bMore
+            If modGlobals.gActiveCAD.GetKind(lHandle) = 1 AndAlso modGlobals.gActiveCAD.GetLayer(lHandle) = iLayer Then
+                modFunctionCalls.GetPointBP(lHandle, 0, dpP0)
+                modFunctionCalls.GetPointBP(lHandle, 1, dpP1)
+                oLines.Add(String.Format(Globalization.CultureInfo.InvariantCulture, "{0},{1} {2},{3}", dpP0.X, dpP0.Y, dpP1.X, dpP1.Y))
+            End If
+            bMore = modGlobals.gActiveCAD.Next(lHandle)
+        Loop
+        Return oLines
+    End Function
+
+End Module

@@ -1,0 +1,38 @@
+Imports TorreVan
+
+''' <summary>
+''' The program's start as My.MyApplication runs it, on a fresh copy of the program folder.
+''' </summary>
+Public Class StartTests
+
+    ''' <summary>
+    ''' Sets what the Startup handler sets before LoadSettings and StartProgram.
+    ''' </summary>
+    Friend Shared Sub StartUp()
+        Dim sPassword As String = ""
+        Dim nCode As Integer = 0
+        modGlobals.gsSystemPath = FreshProgramFolder()
+        modStructures.udtGlobal.Program = "Cameo7"
+        modStructures.udtGlobal.CameoModule = 2
+        modLicenseNET.GetCodes(sPassword, nCode)
+        modGlobals.gsStylesData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoStyles" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
+        modGlobals.gsGradingData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoGrading" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
+        modUtilities.GetCurrentCulture()
+        modSettings.LoadSettings()
+    End Sub
+
+    <Fact>
+    Public Sub StartShowsWelcomeInEvaluationMode()
+        StartUp()
+        modLicense.StartProgram()
+
+        Assert.False(modGlobals.gbRetailMode)
+        Assert.Contains("Made To Fit Evaluation", Global.TorreVan.My.MyProject.Forms.frmMain.Text)
+        Assert.True(Global.TorreVan.My.MyProject.Forms.frmWelcome.Visible)
+        Assert.Same(Global.TorreVan.My.MyProject.Forms.frmMain, Global.TorreVan.My.MyProject.Forms.frmWelcome.MdiParent)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        Global.TorreVan.My.MyProject.Forms.frmWelcome.Dispose()
+        Global.TorreVan.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+End Class
