@@ -11,11 +11,12 @@ Public Class frmDialog
 
     Private Sub cmdButton0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn0.Click, btn1.Click, btn2.Click, btn3.Click
         Dim intIndex As Integer
-        Me.Hide()
 
         intIndex = CType(sender, DevExpress.XtraEditors.SimpleButton).Tag
         intMsgReturn = intIndex
-        Me.Dispose()
+        ' Close ends ShowDialog and gives the focus back to the screen behind; disposing the form
+        ' from its own button would leave that screen disabled.
+        Me.Close()
 
     End Sub
 End Class

@@ -28,17 +28,26 @@ Public Class frmFilter
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        Me.Dispose()
+        Me.Close()
         udtShow.ShowView = 0
         cboShowView.SelectedIndex = 0
     End Sub
 
     Private Sub btnSelect_Click(sender As Object, e As EventArgs) Handles btnSelect.Click
-        Me.Dispose()
-        Select Case udtRuleTable.GradeMethod
-            Case 1 : LoadTagsSetupListBox()
-            Case Else : LoadRulesSetupListBox()
-        End Select
+        Me.Close()
+        ' The style list of the screen that opened the filter is loaded again.
+        If Application.OpenForms("frmGradeSetup") IsNot Nothing Then
+            Select Case udtRuleTable.GradeMethod
+                Case eGradeMethod.ePointGrade : LoadMGRStylesToGrade()
+                Case eGradeMethod.eCategoryGrade : LoadCALRAFENStylesToGrade()
+                Case Else : LoadPGRStylesToGrade()
+            End Select
+        Else
+            Select Case udtRuleTable.GradeMethod
+                Case eGradeMethod.gdeGradeRule : LoadTagsSetupListBox()
+                Case Else : LoadRulesSetupListBox()
+            End Select
+        End If
     End Sub
 
 End Class

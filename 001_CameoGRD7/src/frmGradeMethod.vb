@@ -32,7 +32,9 @@ Public Class frmGradeMethod
                 Exit Sub
             End If
             udtRuleTable.GradeMethod = CInt(srcChkEdit.Tag)
-            Me.Dispose()
+            ' Close ends the dialog; disposing it from its own button would end ShowDialog on a
+            ' disposed form.
+            Me.Close()
 
             Select Case giWelcomeFlag
                 Case 0
@@ -56,7 +58,7 @@ Public Class frmGradeMethod
     End Sub
 
     Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click
-        Me.Dispose()
+        Me.Close()
         gsFormFlag = "frmWelcome"
         ShowForm()
     End Sub

@@ -50,7 +50,7 @@ Partial Class frmMeasure
         Me.webChartSummary = New System.Windows.Forms.WebBrowser()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
-        Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
+        Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
         Me.SuspendLayout()
         '
         'picPhoto1

@@ -25,7 +25,7 @@ Public Class frmObjectInfo
     End Sub
 
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

@@ -50,7 +50,7 @@ Public Class frmPrintSettings
     End Sub
 
     Private Sub btnDone_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDone.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

@@ -91,6 +91,8 @@ Module modEnumerations
     Friend Const gXDATAInfoType As Integer = 0          'piece index + 10
     Friend Const gXDATAGradingInfoType As Integer = 5   'line type flag
     Friend Const gXDATAGradingLine As Integer = 2       'grade reference line
+    Friend Const XIndex0 As Integer = 0                 'XData slot 0
+    Friend Const objSymbols As Integer = 14             'GetKind of a symbol insert
     'point indexes for GetPointBP
     Friend Const ipP0 As Integer = 0
     Friend Const ipP1 As Integer = 1

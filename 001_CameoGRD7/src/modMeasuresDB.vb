@@ -17,8 +17,9 @@ Module modMeasuresDB
         Try
 
 
-            ' Find measurement charts based on the body type
-            sSQL = "SELECT * FROM Charts WHERE ChartName = @ChartName AND BodyType = " & CStr(udtGlobal.BodyType) & " AND ChartType = " & CStr(udtMeas.ChartType)
+            ' Find the base measurement chart (ChartType 2, as LoadBaseMeasurementsComboBox lists
+            ' them) based on the body type
+            sSQL = "SELECT * FROM Charts WHERE ChartName = @ChartName AND BodyType = " & CStr(udtGlobal.BodyType) & " AND ChartType = 2"
 
             ' Load the dataset to reflect the changes
             Dim da As New SqlCeDataAdapter(sSQL, ConADO)

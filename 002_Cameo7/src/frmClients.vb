@@ -372,6 +372,8 @@ Public Class frmClients
             RTFAddPaginationFooter(udtClient.FirstName & " " & udtClient.LastName, True)
             sClientFile = gsSystemPath & "\Charts\" & udtClient.FirstName & "_" & udtClient.LastName & "_Client.pdf"
             rtfEdit.ExportToPdf(sClientFile)
+            ' A saved record can be reported, as the Report prompt says.
+            bSaveClient = True
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sProcName, ex)

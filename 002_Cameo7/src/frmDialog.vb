@@ -7,13 +7,19 @@ Public Class frmDialog
 
     Private Sub cmdButton0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn0.Click, btn1.Click, btn2.Click, btn3.Click
         Dim intIndex As Integer
-        Me.Hide()
 
         ' Tag strings "0" to "3" mean OK, NO, YES, CANCEL; callers read that index from
         ' intMsgReturn.
         intIndex = CType(sender, DevExpress.XtraEditors.SimpleButton).Tag
         intMsgReturn = intIndex
-        Me.Dispose()
+
+        ' Shown with ShowDialog, setting DialogResult closes the dialog and ends the modal loop;
+        ' shown with Show (frmMain hidden), the dialog is just hidden.
+        If Me.Modal Then
+            Me.DialogResult = DialogResult.OK
+        Else
+            Me.Hide()
+        End If
 
     End Sub
 End Class

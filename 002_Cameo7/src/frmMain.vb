@@ -36,11 +36,13 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuPassword_Click(sender As System.Object, e As System.EventArgs) Handles mnuPassword.Click
-        frmCreatePassword.ShowDialog()
+        frmCreatePassword.MdiParent = Me
+        frmCreatePassword.Show()
     End Sub
 
     Private Sub mnuReportData_Click(sender As System.Object, e As System.EventArgs) Handles mnuReportData.Click
-        frmReportData.ShowDialog()
+        frmReportData.MdiParent = Me
+        frmReportData.Show()
     End Sub
 
 End Class

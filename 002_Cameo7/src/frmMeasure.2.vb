@@ -569,4 +569,88 @@ Partial Public Class frmMeasure
         End With
     End Sub
 
+    Private Sub btnNew_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNew.ItemClick
+        Call ClearChart()
+        bChartSaved = False
+    End Sub
+
+    Private Sub btnOpen_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpen.ItemClick
+        Call lstCharts_DoubleClick(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the screen into udtMeas and writes the chart row (a new row for a new name).
+    ''' </summary>
+    Private Sub btnSave_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.ItemClick
+        Try
+            Call GetMeasures()
+            If udtMeas.ChartName(0) = "" Then
+                txtChartName.Focus()
+                Exit Sub
+            End If
+            udtMeas.DateEntered = txtDate.Text
+            udtMeas.Notes = rtfNotes.Text
+            udtMeas.ChartActive = chkChartActive.Checked
+            udtMeas.Units = udtGlobal.iUnits
+
+            If CheckforMeasurementRecord() = True Then
+                Call UpdateMeasurementChart()
+            Else
+                Call SaveMeasurementChart()
+            End If
+
+            gbChartLoadedFlag = True
+            bChartSaved = True
+            Call LoadMeasurementChartListBox()
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub btnDelete_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.ItemClick
+        Call DeleteMeasurementRecord()
+        Call ClearChart()
+        bChartSaved = False
+    End Sub
+
+    ''' <summary>
+    ''' Prints the chart summary (Chart.htm) through the RTF print module.
+    ''' </summary>
+    Private Sub btnPrint_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.ItemClick
+        Try
+            Call GetHTMLPath("Chart", sHTMLName)
+            Call PrintMeasurementsHTML(sHTMLName)
+            If File.Exists(sHTMLName) Then
+                Call LoadMeasurementControlArrays()
+                Call RTFLoadDocument(sHTMLName)
+                Call SetRTFPageStyle()
+                Call RTFAddPaginationFooter(udtMeas.ChartName(0), True)
+                Call PrintRTFDocument(True)
+            End If
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub btnEditor_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditor.ItemClick
+        Call GetHTMLPath("Chart", sHTMLName)
+        Call PrintMeasurementsHTML(sHTMLName)
+        Call GetReportsFilePath("Chart", sReportPath, sImagePath)
+        gsReportDocLoad = sHTMLName
+        gsReportDocSave = sReportPath & udtMeas.ChartName(0)
+        gsPrevFormLoadedFlag = Me.Name
+        frmReport.MdiParent = frmMain
+        frmReport.Show()
+    End Sub
+
+    Private Sub btnHelp_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.ItemClick
+        frmHelp.Show()
+    End Sub
+
+    Private Sub btnDone_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDone.ItemClick, btnHome.ItemClick
+        Me.Dispose()
+        gsFormFlag = "frmWelcome"
+        ShowForm()
+    End Sub
+
 End Class

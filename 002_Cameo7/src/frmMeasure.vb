@@ -69,4 +69,12 @@ Partial Public Class frmMeasure
 
 #End Region
 
+    Public Sub New()
+        ' The designer's initial values must not run the change handlers, which save the chart.
+        bIsLoading = True
+        ' The chart name is kept in element 0 of udtMeas.ChartName.
+        If udtMeas.ChartName Is Nothing Then ReDim udtMeas.ChartName(0)
+        InitializeComponent()
+    End Sub
+
 End Class

@@ -1,22 +1,63 @@
 Module modStructures
 
     Friend Structure NewGlobalSetting
+        Dim AutoBackup As Boolean
+        Dim BackUpInt As Integer
         Dim BodyType As Integer
+        Dim Borders As Boolean
         Dim CameoModule As Integer
         Dim ComputerID As Integer
+        Dim DefaultFolder As String
         Dim dUnits As Double
+        Dim Email As String
+        Dim formHelpHeight As Integer
+        Dim formHelpWidth As Integer
+        Dim formHelpX As Integer
+        Dim formHelpY As Integer
+        Dim formMainHeight As Integer
+        Dim formMainPt As Point
+        Dim formMainSize As Size
+        Dim formMainWidth As Integer
+        Dim formMainX As Integer
+        Dim formMainY As Integer
+        Dim HomeNavExpand As Boolean
         Dim InterfaceStyle As Integer
         Dim iUnits As Integer
+        Dim LabelDefaults As Boolean
+        Dim LastOpenPath As String
+        Dim LastSavePath As String
         Dim LastUpdate As String
         Dim LicenseID As Integer
         Dim LicensePW As String
+        Dim MeasLabelDefaults As Boolean
+        Dim Name As String
+        Dim OpenDesignDefaultsFlag As Boolean
+        Dim OpenExpand As Boolean
+        Dim OpenFitDefaultsFlag As Boolean
+        Dim OpenStyleName As String
+        Dim OptionalDataFlag As Boolean
         Dim Program As String
         Dim ProgramFlag As Integer
         Dim ProgramTitle As String
         Dim RoundUnits As Integer
+        Dim SaveExpand As Boolean
+        Dim ShowAllCharts As Boolean
+        Dim ShowSloper As Boolean
         Dim SkinName As String
         Dim sUnits As String
+        Dim sUnitsAbr As String
+        Dim sYdUnits As String
+        Dim Telephone As String
+        Dim TouchMode As Boolean
         Dim WindowState As Integer
+        Dim WomensChartName As String
+    End Structure
+
+    Friend Structure NewPrintSettings
+        Public AllToBlack As Boolean
+        Public LineWidth As Integer
+        Public PrintMarks As Boolean
+        Public PrintMarkStyle As Short
     End Structure
 
     Friend Structure NewStyleSetting
@@ -63,11 +104,14 @@ Module modStructures
         Dim HipEase As Double
         Dim KickPleatHeight As Double
         Dim KneeDepth As Double
+        Dim LapelAngle As Double
+        Dim LapelWidth As Double
         Dim LFDartLength As Double
         Dim NeckPoint As Double
         Dim NeckWidth As Double
         Dim NotchDepth As Double
         Dim NotchWidth As Double
+        Dim PeakDepth As Double
         Dim PleatWidth As Double
         Dim RaiseWaist As Double
         Dim RuffleWidth As Double
@@ -76,7 +120,6 @@ Module modStructures
         Dim ShoulderLength As Double
         Dim SideArmPoint As Double
         Dim SideHipPoint As Double
-        Dim SkirtFinLength As Double
         Dim SleeveCapHeight As Double
         Dim SleeveElbowDepth As Double
         Dim SleeveHemCir As Double
@@ -84,9 +127,9 @@ Module modStructures
         Dim SsDrop As Double
         Dim SSMove As Double
         Dim StretchReduction As Double
+        Dim TrainLength As Integer
         Dim TummyAdj As Double
         Dim UFDartLength As Double
-        Dim WaistbandWidth As Double
     End Structure
 
     Friend Structure NewStyle
@@ -102,7 +145,6 @@ Module modStructures
         Dim BWaistPleats As Boolean
         Dim BWaistStyle As Integer
         Dim BYoke As Boolean
-        Dim Casing As Boolean
         Dim CbBackStyle As Integer
         Dim CbBoxPleat As Boolean
         Dim CFBoxPleat As Boolean
@@ -124,6 +166,8 @@ Module modStructures
         Dim HemShape As Integer
         Dim InsetPanel As Integer
         Dim KimonoStyle As Integer
+        Dim LapelShape As Integer
+        Dim LapelStyle As Integer
         Dim LClosure As Integer
         Dim Lining As Integer
         Dim LPocket As Integer
@@ -204,13 +248,44 @@ Module modStructures
     End Structure
 
     Friend Structure NewTextSetting
+        Dim FontName As String
         Dim PrintText As Boolean
         Dim TextHeight As Double
+    End Structure
+
+    Friend Structure NewReminders
+        Dim PrintMarks As Boolean
+        Dim PrintNoSeams As Boolean
+        Dim PrintPDF As Boolean
+        Dim TakeMeas As Boolean
     End Structure
 
     Friend Structure NewDisplayRes
         Dim Height As Integer
         Dim Width As Integer
+    End Structure
+
+    Friend Structure NewOptionalChart
+        Dim DMeasText1 As String
+        Dim DMeasText10 As String
+        Dim DMeasText2 As String
+        Dim DMeasText3 As String
+        Dim DMeasText4 As String
+        Dim DMeasText5 As String
+        Dim DMeasText6 As String
+        Dim DMeasText7 As String
+        Dim DMeasText8 As String
+        Dim DMeasText9 As String
+        Dim MeasText1 As String
+        Dim MeasText10 As String
+        Dim MeasText2 As String
+        Dim MeasText3 As String
+        Dim MeasText4 As String
+        Dim MeasText5 As String
+        Dim MeasText6 As String
+        Dim MeasText7 As String
+        Dim MeasText8 As String
+        Dim MeasText9 As String
     End Structure
 
     Friend Structure NewInstalledModules
@@ -224,6 +299,21 @@ Module modStructures
         Dim VELSANIA As Boolean
     End Structure
 
+    Friend Structure NewImagePath
+        Dim ChartPhotos As String
+        Dim Measurements As String
+        Dim Settings As String
+        Dim Temp As String
+    End Structure
+
+    Friend Structure MeasCalculations
+        Dim BraBustCir As Boolean
+        Dim BraBustPt As Boolean
+        Dim BustCurve As Boolean
+        Dim BustMound As Boolean
+        Dim BustRadius As Boolean
+    End Structure
+
     Friend Structure Measures
         Dim Bicep As Double
         Dim BraCupSize As String
@@ -233,6 +323,7 @@ Module modStructures
         Dim Cb As Double
         Dim Cf As Double
         Dim ChartName As String
+        Dim ChartType As Integer
         Dim ChestCir As Double
         Dim FWidth As Double
         Dim Height As Double
@@ -400,12 +491,17 @@ Module modStructures
     End Structure
 
     Friend udtGlobal As NewGlobalSetting
+    Friend udtPrint As NewPrintSettings
     Friend udtSetting As NewStyleSetting
     Friend udtStyle As NewStyle
     Friend udtStyleText As NewStyleText
     Friend udtText As NewTextSetting
+    Friend udtReminders As NewReminders
     Friend udtDisplay As NewDisplayRes
+    Friend udtOptionalChart As NewOptionalChart
     Friend udtModules As NewInstalledModules
+    Friend udtImagePath As NewImagePath
+    Friend Calc As MeasCalculations
     Friend udtMeas As Measures
     Friend udtDefault As Defaults
     Friend udtShell As Shell

@@ -18,7 +18,7 @@ Partial Class frmHelp
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem(Me.components)
-        Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
+        Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
         Me.tabAll = New System.Windows.Forms.TabControl()
         Me.tabContents = New System.Windows.Forms.TabPage()
         Me.cmbContents = New DevExpress.XtraEditors.ComboBoxEdit()

@@ -18,7 +18,7 @@ Partial Class frmMeasure
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem(Me.components)
-        Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
+        Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
         Me.lstCharts = New System.Windows.Forms.ListBox()
         Me.optChartType0 = New DevExpress.XtraEditors.CheckEdit()
         Me.optChartType1 = New DevExpress.XtraEditors.CheckEdit()
@@ -96,7 +96,6 @@ Partial Class frmMeasure
         Me.optChartType0.Text = "Client Charts"
         Me.optChartType0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optChartType0.Properties.RadioGroupIndex = 1
-        Me.optChartType0.Checked = True
         Me.optChartType0.TabIndex = 3
         '
         'optChartType1

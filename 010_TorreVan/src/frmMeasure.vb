@@ -14,6 +14,7 @@ Public Class frmMeasure
         LoadAgeCombo()
         SetMeasureControls()
         udtMeas.ChartType = 1
+        optChartType0.Checked = True
         LoadChartList()
         bIsLoading = False
     End Sub

@@ -694,6 +694,7 @@ Namespace DevExpress.XtraBars
                 Case Else : Strip = New ToolStrip With {.GripStyle = ToolStripGripStyle.Hidden}
             End Select
             Strip.Text = mText
+            Strip.Tag = Me
             Strip.Visible = mVisible
             For Each l In LinksPersistInfo
                 If l.Item Is Nothing Then Continue For
@@ -749,7 +750,8 @@ Namespace DevExpress.XtraBars
         Friend Sub Fit()
             Dim total = 0
             For Each c As Control In Controls
-                If Not c.Visible Then Continue For
+                Dim b = TryCast(c.Tag, Bar)
+                If b IsNot Nothing AndAlso Not b.Visible Then Continue For
                 total += If(Dock = DockStyle.Left OrElse Dock = DockStyle.Right, c.PreferredSize.Width, c.PreferredSize.Height)
             Next
             If Dock = DockStyle.Left OrElse Dock = DockStyle.Right Then Width = total Else Height = total

@@ -540,10 +540,12 @@ Namespace DevExpress.XtraEditors
             Properties.Items.Changed = AddressOf ItemsChanged
             mArrow.Dock = DockStyle.Right
             mArrow.Width = 17
-            mArrow.FlatStyle = FlatStyle.Flat
-            mArrow.FlatAppearance.BorderSize = 0
-            mArrow.Text = "v"
+            mArrow.BackColor = SystemColors.Control
             mArrow.TabStop = False
+            AddHandler mArrow.Paint, Sub(s, e)
+                                         Dim cx = mArrow.Width \ 2, cy = mArrow.Height \ 2
+                                         e.Graphics.FillPolygon(If(Enabled, Brushes.Black, Brushes.Gray), {New Point(cx - 4, cy - 2), New Point(cx + 4, cy - 2), New Point(cx, cy + 2)})
+                                     End Sub
             mArrow.Cursor = Cursors.Default
             AddHandler mArrow.Click, Sub() ShowPopup()
             Controls.Add(mArrow)

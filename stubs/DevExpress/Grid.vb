@@ -588,7 +588,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim cm = g.CurrencyManager
             If cm IsNot Nothing Then
                 cm.AddNew()
-                cm.EndCurrentEdit()
             Else
                 g.Rows.Add()
             End If
@@ -617,7 +616,15 @@ Namespace DevExpress.XtraGrid.Views.Base
             If g Is Nothing Then Return True
             g.EndEdit()
             Dim cm = g.CurrencyManager
-            If cm IsNot Nothing Then cm.EndCurrentEdit()
+            If cm IsNot Nothing Then
+                Dim pos = cm.Position
+                cm.EndCurrentEdit()
+                ' Some runtimes add the committed row to the grid a second time: rebind when the counts differ.
+                If g.Rows.Count <> cm.Count Then
+                    cm.Refresh()
+                    If pos >= 0 AndAlso pos < g.Rows.Count Then FocusedRowHandle = pos
+                End If
+            End If
             Return True
         End Function
 

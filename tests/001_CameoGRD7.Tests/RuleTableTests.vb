@@ -10,17 +10,13 @@ Public Class RuleTableTests
     End Function
 
     ''' <summary>
-    ''' A Women's range 8, 10, 12 (base 10) saved through the size range records.
+    ''' A Women's range 8, 10, 12 (base 10) saved on frmSizeRanges.
     ''' </summary>
     Friend Shared Sub AddSizeRange()
-        udtGlobal.BodyType = 0
-        udtSizeRange.SizeRangeName = "Misses"
-        udtSizeRange.BaseSizeName = "10"
-        udtSizeRange.iBaseSize = 1
-        udtSizeRange.SizeCount = 3
-        udtSizeRange.Sizes = {"8", "10", "12", ""}
-        udtSizeRange.Colors = {System.Drawing.Color.Red, System.Drawing.Color.Green, System.Drawing.Color.Blue, System.Drawing.Color.Black}
-        modSizeRangesDBRecords.SaveSizeRangeRecord()
+        Dim frm As frmSizeRanges = Forms.frmSizeRanges
+        frm.Show()
+        SizeRangeTests.FillRange(frm, "Misses")
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -53,6 +49,36 @@ Public Class RuleTableTests
         Assert.Equal(0.0, CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT MAX(ABS([Size_10])) FROM [SkirtRules]")))
         StartTests.AssertNoErrors()
         frm.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J4: Next opens the table in frmGridCALRAFEN; the ASTM export writes the D6673 text file.
+    ''' </summary>
+    <Fact>
+    Public Sub GridExportsTableAsASTM()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        AddSizeRange()
+        Dim frm = CreateTable("PantsRules", "Pants")
+        frm.btnNext.PerformClick()
+        Dim grid As frmGridCALRAFEN = Forms.frmGridCALRAFEN
+        ' The export then opens the file with Process.Start, which fails where no program is
+        ' associated with .txt files.
+        Record.Exception(Sub() grid.btnExportASTM.PerformClick())
+
+        Dim sFile As String = Path.Combine(gsSystemPath, "Styles", "Reports", "Rule Tables", "PantsRules_ASTM.txt")
+        Assert.True(File.Exists(sFile))
+        Dim sText As String = File.ReadAllText(sFile)
+        Assert.StartsWith("ASTM VERSION: ASTM/D13: D 6673 - 01", sText)
+        Assert.Contains("SAMPLE SIZE: 10", sText)
+
+        ' Print shows the preview of the table (the stand-in writes its pages as PNG files)
+        Dim sPrintDir As String = Path.Combine(gsSystemPath, "PrintedTables")
+        Directory.CreateDirectory(sPrintDir)
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
+        grid.btnPrint.PerformClick()
+        Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
+        grid.Dispose()
     End Sub
 
 End Class

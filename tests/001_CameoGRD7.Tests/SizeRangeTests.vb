@@ -19,8 +19,8 @@ Public Class SizeRangeTests
         End Using
     End Function
 
-    Private Shared Sub FillRange(frm As frmSizeRanges)
-        frm.txtSizeRangeName.Text = "Misses"
+    Friend Shared Sub FillRange(frm As frmSizeRanges, sName As String)
+        frm.txtSizeRangeName.Text = sName
         frm.txtNumSizes.Text = "3"
         frm.txtBaseSize.Text = "10"
         frm.txtSize0.Text = "8"
@@ -35,8 +35,8 @@ Public Class SizeRangeTests
         modGlobals.gbRetailMode = False
         Dim frm As frmSizeRanges = Forms.frmSizeRanges
         frm.Show()
-        FillRange(frm)
-        Assert.Equal(0L, CLng(Scalar(modGlobals.gsGradingData, "SELECT COUNT(*) FROM SizeRanges")))
+        FillRange(frm, "Talls")
+        Assert.Equal(0L, CLng(Scalar(modGlobals.gsGradingData, "SELECT COUNT(*) FROM SizeRanges WHERE SizeRangeName = 'Talls'")))
         Assert.Contains("evaluation mode", Forms.frmDialog.lblInfo.Text)
         StartTests.AssertNoErrors()
         frm.Dispose()
@@ -48,12 +48,12 @@ Public Class SizeRangeTests
         modGlobals.gbRetailMode = True
         Dim frm As frmSizeRanges = Forms.frmSizeRanges
         frm.Show()
-        FillRange(frm)
-        Assert.Equal("12", CStr(Scalar(modGlobals.gsGradingData, "SELECT Size2 FROM SizeRanges WHERE SizeRangeName = 'Misses'")))
-        Assert.Equal(1L, CLng(Scalar(modGlobals.gsGradingData, "SELECT iBaseSize FROM SizeRanges WHERE SizeRangeName = 'Misses'")))
+        FillRange(frm, "Petites")
+        Assert.Equal("12", CStr(Scalar(modGlobals.gsGradingData, "SELECT Size2 FROM SizeRanges WHERE SizeRangeName = 'Petites'")))
+        Assert.Equal(1L, CLng(Scalar(modGlobals.gsGradingData, "SELECT iBaseSize FROM SizeRanges WHERE SizeRangeName = 'Petites'")))
         frm.txtNumSizes.Text = "2"
         frm.btnSave.PerformClick()
-        Assert.Equal(2L, CLng(Scalar(modGlobals.gsGradingData, "SELECT SizeCount FROM SizeRanges WHERE SizeRangeName = 'Misses'")))
+        Assert.Equal(2L, CLng(Scalar(modGlobals.gsGradingData, "SELECT SizeCount FROM SizeRanges WHERE SizeRangeName = 'Petites'")))
         StartTests.AssertNoErrors()
         frm.Dispose()
     End Sub

@@ -9,14 +9,34 @@ Public Class StartTests
     ''' <summary>
     ''' Sets what the Startup handler sets before LoadSettings and StartProgram.
     ''' </summary>
+    Private Shared sFolder As String = ""
+
     Friend Shared Sub StartUp()
         Dim sPassword As String = ""
         Dim nCode As Integer = 0
-        modGlobals.gsSystemPath = FreshProgramFolder()
+        ' a fresh start: no window of an earlier test stays open
+        If tmrAnswer IsNot Nothing Then tmrAnswer.Stop()
+        For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
+            f.Dispose()
+        Next
+        Global.CameoGRD7.My.MyProject.Forms.frmMain.Dispose()
+        modStructures.udtShow = New modStructures.NewShowSetting()
+        modStructures.udtPatterns = New modStructures.NewPattern()
+        modStructures.udtStyle = New modStructures.NewStyle()
+        ' one program folder for the run, as one started program has: the modules keep the
+        ' connections they were first built with
+        If sFolder = "" Then sFolder = FreshProgramFolder()
+        modGlobals.gsSystemPath = sFolder
+        ' the paths modGlobals builds from gsSystemPath when it first loads
+        modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
+        modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\GRD\"
         modStructures.udtGlobal.Program = "Cameo7"
         modLicenseNET.GetCodes(sPassword, nCode)
         modGlobals.gsStylesData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoStyles" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
         modGlobals.gsGradingData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoGrading" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
+        File.Delete(Path.Combine(sFolder, "error.txt"))
         modUtilities.GetCurrentCulture()
         modSettings.LoadSettings()
     End Sub
@@ -26,6 +46,41 @@ Public Class StartTests
     ''' </summary>
     Friend Shared Sub Click(c As System.Windows.Forms.Control)
         GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared WithEvents tmrAnswer As System.Windows.Forms.Timer
+    ''' <summary>The dialog texts answered while frmMain is shown.</summary>
+    Friend Shared Messages As New List(Of String)
+
+    ''' <summary>
+    ''' Shows frmMain as the start does, so screens open as its MDI children and CustomBox waits
+    ''' for an answer; the answer is given by pressing Yes (or OK) on each message.
+    ''' </summary>
+    Friend Shared Sub ShowMain()
+        Messages.Clear()
+        Global.CameoGRD7.My.MyProject.Forms.frmMain.Show()
+        tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 50}
+        tmrAnswer.Start()
+    End Sub
+
+    ''' <summary>What the user does on the next modal screen (other than a message) that opens.</summary>
+    Friend Shared OnDialog As Action(Of System.Windows.Forms.Form)
+
+    Private Shared Sub tmrAnswer_Tick(sender As Object, e As EventArgs) Handles tmrAnswer.Tick
+        For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+            If OnDialog IsNot Nothing AndAlso f.Modal AndAlso f.Visible AndAlso TryCast(f, frmDialog) Is Nothing Then
+                Dim act = OnDialog
+                OnDialog = Nothing
+                act(f)
+                Exit For
+            End If
+            Dim dlg As frmDialog = TryCast(f, frmDialog)
+            If dlg IsNot Nothing AndAlso dlg.Visible Then
+                Messages.Add(dlg.lblInfo.Text)
+                Click(If(dlg.btn2.Visible, dlg.btn2, dlg.btn0))
+                Exit For
+            End If
+        Next
     End Sub
 
     Friend Shared Sub AssertNoErrors()
@@ -45,6 +100,30 @@ Public Class StartTests
         AssertNoErrors()
         Global.CameoGRD7.My.MyProject.Forms.frmWelcome.Dispose()
         Global.CameoGRD7.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J1: each button of the welcome screen opens its screen inside frmMain.
+    ''' </summary>
+    <Fact>
+    Public Sub WelcomeButtonsOpenTheirScreens()
+        Dim f = Global.CameoGRD7.My.MyProject.Forms
+        Dim buttons As New Dictionary(Of String, Func(Of frmWelcome, System.Windows.Forms.Control)) From {
+            {"frmSizeRanges", Function(w) w.btnSizeRanges},
+            {"frmEditSetup", Function(w) w.btnEdit},
+            {"frmMeasure", Function(w) w.btnMeasurements},
+            {"frmReport", Function(w) w.btnReport}}
+        For Each kv In buttons
+            StartUp()
+            modLicense.StartProgram()
+            Click(kv.Value(f.frmWelcome))
+            Assert.Contains(System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form), Function(x) x.Name = kv.Key AndAlso x.MdiParent Is f.frmMain)
+        Next
+        StartUp()
+        modLicense.StartProgram()
+        Click(f.frmWelcome.btnHelp)
+        Assert.True(f.frmHelp.Visible)
+        AssertNoErrors()
     End Sub
 
 End Class

@@ -1,5 +1,8 @@
 Imports Cameo7
 
+' The program keeps its state in globals, so its tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The program's start as My.MyApplication runs it, on a fresh copy of the program folder.
 ''' </summary>
@@ -40,7 +43,12 @@ Public Class StartTests
         oForms.frmLicense1.btnContinue.PerformClick()
         Assert.True(oForms.frmWelcome.Visible)
         Assert.Same(oForms.frmMain, oForms.frmWelcome.MdiParent)
-        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        ' Offline, the ping in IsConnectionAvailable fails and the code logs it; nothing else is logged.
+        Dim sLog As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        If File.Exists(sLog) Then
+            Assert.All(File.ReadAllLines(sLog).Where(Function(l) l.Contains(" Error ") AndAlso l.Contains(": ")),
+                       Sub(l) Assert.EndsWith(": IsConnectionAvailable", l))
+        End If
         oForms.frmWelcome.Dispose()
         oForms.frmMain.Dispose()
     End Sub

@@ -1,6 +1,5 @@
 Imports System.Windows.Forms
 Imports TorreVan
-Imports Forms = TorreVan.My.MyProject.Forms
 
 ''' <summary>
 ''' J4/J5: alter setup (style, client chart, base size), then the alteration of the tagged base
@@ -46,6 +45,34 @@ Public Class AlterTests
         Assert.Contains("0,58 10.25,58", oLines)
         Assert.Contains("10.25,58 10.25,48.84", oLines)
         Assert.Contains("0,58 -10.25,58", oLines)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub BatchAlterationSavesEachClientFile()
+        OpenAlterSetup("Jane", "Mary")
+        Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Sample.AnswerDialog(0)
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Batch mode saves every client file, evaluation mode or not.
+        Dim sClients As String = Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/")
+        Assert.Contains("E 1 43 -16777216 0 0 0 0 0 0 0 1 1 2 10.25 58 10.25 48.84", File.ReadAllText(sClients & "SK100_Jane.mtf"))
+        Assert.Contains("E 1 43 -16777216 0 0 0 0 0 0 0 1 1 2 9 54 9 45.47", File.ReadAllText(sClients & "SK100_Mary.mtf"))
+    End Sub
+
+    <Fact>
+    Public Sub LicensedSaveWritesClientPatternAndPicture()
+        OpenAlterSetup("Jane")
+        modGlobals.gbRetailMode = True
+        modStructures.udtModules.MTF = True
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+        Forms.frmAlter.btnSave.PerformClick()
+
+        Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/SK100_Jane.mtf")))
+        Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Styles/Images/MTF/Women/SK100_Jane.png")))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 

@@ -1,11 +1,20 @@
 Imports System.Data.SqlServerCe
+Imports System.Windows.Forms
 Imports TorreVan
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' A made-to-fit sample in the test's program folder: style SK100 (a women's two-piece skirt, tags
 ''' attached), the base-size chart "Size 10" and the client charts "Jane" and "Mary".
 ''' </summary>
 Friend Module Sample
+
+    Friend ReadOnly Property Forms As Global.TorreVan.My.MyProject.MyForms
+        Get
+            Return Global.TorreVan.My.MyProject.Forms
+        End Get
+    End Property
 
     Friend Const BaseOutseam As Double = 56        ' Height 64 - (Cb 16 - 8)
     Friend Const BaseHipY As Double = 47.16        ' Outseam - Round(Outseam / 3.8 * 0.6, 2)
@@ -45,13 +54,25 @@ Friend Module Sample
     End Function
 
     Friend Sub AddSample()
-        Exec("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, StyleActive, GarmentType, TagsDone, NumPieces, NumDarts, PieceNames, PieceTypes, BodySide, MTFDone, Upgraded) " &
-             "VALUES ('SK100', 0, 2, 'Straight Skirt', 1, 'Skirt', 1, 2, '0,0,', 'Front,Back,', 'Front,Back,', '2,2,', 0, 1)")
+        Exec("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, Season, DateCreated, StyleActive, GarmentType, TagsDone, NumPieces, NumDarts, PieceNames, PieceTypes, BodySide, MTFDone, Upgraded) " &
+             "VALUES ('SK100', 0, 2, 'Straight Skirt', 'Spring', '12/14/2026', 1, 'Skirt', 2, 2, '0,0,', 'Front,Back,', 'Front,Back,', '2,2,', 0, 1)")
         AddChart("Size 10", 2, 28, 38, 64)
         AddChart("Jane", 1, 30, 41, 66)
         AddChart("Mary", 1, 26, 36, 62)
         File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Base/Women/SK100.gst"), SkirtLas(False))
         File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), SkirtLas(True))
+    End Sub
+
+    ''' <summary>Answers the next CustomBox dialog with the button of that Tag (0 OK, 1 NO, 2 YES).</summary>
+    Friend Sub AnswerDialog(ByVal iButton As Integer)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmDialog.Visible Then
+                                   t.Stop()
+                                   CType(Forms.frmDialog.Controls("btn" & iButton), Button).PerformClick()
+                               End If
+                           End Sub
+        t.Start()
     End Sub
 
     ''' <summary>Runs a private event handler of a form, as the control's event would.</summary>

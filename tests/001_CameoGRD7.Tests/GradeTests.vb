@@ -1,0 +1,375 @@
+Imports CameoGRD7
+Imports System.Data.SqlServerCe
+Imports System.Windows.Forms
+
+''' <summary>
+''' J8/J9 attach coordinate rules to a style, J11/J12 grade it, on a one-piece base pattern.
+''' </summary>
+Public Class GradeTests
+
+    Private Shared Function Forms() As CameoGRD7.My.MyProject.MyForms
+        Return Global.CameoGRD7.My.MyProject.Forms
+    End Function
+
+    ''' <summary>
+    ''' The style row and base pattern file as the pattern program leaves them: one
+    ''' piece FRONT, a 10 x 20 rectangle whose lines carry the piece tag (index + 10) in XData 0.
+    ''' </summary>
+    Friend Shared Sub AddStyle(sStyle As String, Optional sPieceType As String = "PLT")
+        Using cn As New SqlCeConnection(gsStylesData)
+            cn.Open()
+            Using cmd As New SqlCeCommand("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, Season, StyleActive, GarmentType, DateCreated, SizeRange, NumPieces, PieceNames, PieceTypes, BodySide, NumDarts, TagsDone, RulesDone, PatternSheet, CALRAFENGradingDone, MGRGradingDone, CALRAFENTableName, MGRTableName, Upgraded) VALUES ('" & sStyle & "', 0, 0, 'Skirt', 'Spring', 1, 'Skirt', '12/14/2026', 'Misses', 1, 'FRONT,', '" & sPieceType & ",', '0,', '0,', 0, -1, 1, 0, 0, '', '', 0)", cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim cad As New CADEngine.NET.CADControl()
+        Dim h As Integer = 0
+        Dim pts(,) As Double = {{0, 0, 10, 0}, {10, 0, 10, 20}, {10, 20, 0, 20}, {0, 20, 0, 0}}
+        For i As Integer = 0 To 3
+            cad.AddLine(pts(i, 0), pts(i, 1), pts(i, 2), pts(i, 3))
+            cad.Last(h)
+            cad.SetXData(h, 0, 10)
+        Next
+        cad.SaveLAS(Path.Combine(gsSystemPath, "Styles", "Patterns", "Base", "Women", sStyle & ".gst"))
+        cad.Dispose()
+    End Sub
+
+    Friend Shared Sub PickStyle(tv As TreeView, sStyle As String)
+        Dim node As TreeNode = tv.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = sStyle)
+        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tv, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+    End Sub
+
+    ''' <summary>
+    ''' Welcome screen, Attach Tags/Rules, Coordinate Grading, the style and its table, then one
+    ''' rule on every point of the piece and Save.
+    ''' </summary>
+    Friend Shared Function AttachRules(iRule As Integer, sStyle As String) As frmRules
+        RuleTableTests.CreateTable("SkirtRules", "Skirt").Dispose()
+        AddStyle(sStyle)
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod2.Checked = True
+        StartTests.Click(gm.btnNext)
+
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags1.Checked = True
+        PickStyle(ts.tvStyles, sStyle)
+        ts.cboRuleTable.SelectedIndex = ts.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        ts.btnNext.PerformClick()
+
+        Dim fr As frmRules = Forms.frmRules
+        fr.lstRules.SelectedIndex = fr.lstRules.Items.Cast(Of Object).ToList.FindIndex(Function(o) CStr(o).StartsWith(iRule & " "))
+        For i As Integer = 1 To 8
+            fr.btnAttach.PerformClick()
+        Next
+        fr.btnSave.PerformClick()
+        Return fr
+    End Function
+
+    ''' <summary>
+    ''' Welcome screen, Grade Patterns, Coordinate Grading, the ruled style and its table, Next.
+    ''' </summary>
+    Friend Shared Function OpenGradeStyle(sStyle As String) As frmGradeStyle
+        giWelcomeFlag = 4
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod2.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim gs As frmGradeSetup = Forms.frmGradeSetup
+        PickStyle(gs.tvStyles, sStyle)
+        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        gs.btnNext.PerformClick()
+
+        Return Forms.frmGradeStyle
+    End Function
+
+    <Fact>
+    Public Sub AttachRulesSavesRulePattern()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        Dim fr = AttachRules(1, "ST101")
+
+        Dim sFile As String = Path.Combine(gsSystemPath, "Styles", "Patterns", "Rules", "Women", "ST101.rul")
+        Assert.True(File.Exists(sFile))
+        Assert.Equal(1L, CLng(SizeRangeTests.Scalar(gsStylesData, "SELECT RulesDone FROM Styles WHERE StyleNum = 'ST101'")))
+        Assert.Equal("SkirtRules", CStr(SizeRangeTests.Scalar(gsStylesData, "SELECT CALRAFENTableName FROM Styles WHERE StyleNum = 'ST101'")))
+        StartTests.AssertNoErrors()
+        fr.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J11/J12: Grade Patterns, Coordinate Grading, the ruled style and its table; Grade puts one
+    ''' copy of the piece per size on the size layers 50+, Save writes the nest, its picture and
+    ''' the style's grading flag.
+    ''' </summary>
+    <Fact>
+    Public Sub GradeSavesGradedNest()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST102").Dispose()
+
+        Dim st As frmGradeStyle = OpenGradeStyle("ST102")
+        st.btnGrade.PerformClick()
+        ' four graded lines carry each size's layer number in XData 4
+        Dim h As Integer = 0
+        Dim iCount(2) As Integer
+        Dim bOK As Boolean = st.CAD1.First(h)
+        Do While bOK
+            Dim iSize As Integer = st.CAD1.GetXData(h, 4) - 50
+            If iSize >= 0 And iSize <= 2 And st.CAD1.GetKind(h) = 1 Then iCount(iSize) += 1
+            bOK = st.CAD1.Next(h)
+        Loop
+        Assert.Equal({4, 4, 4}, iCount)
+        st.btnSave.PerformClick()
+
+        Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST102.grd")))
+        Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Images", "Nests", "Women", "ST102_Nest.png")))
+        Assert.True(CBool(SizeRangeTests.Scalar(gsStylesData, "SELECT CALRAFENGradingDone FROM Styles WHERE StyleNum = 'ST102'")))
+        StartTests.AssertNoErrors()
+        st.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J15/J16: the graded nest opened from the welcome screen's Edit and Print buttons; Edit saves
+    ''' it back as LAS and DXF, Print sends it to the printer (the stand-in writes a PNG page).
+    ''' </summary>
+    <Fact>
+    Public Sub EditAndPrintGradedNest()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST103").Dispose()
+        Dim st As frmGradeStyle = OpenGradeStyle("ST103")
+        st.btnGrade.PerformClick()
+        st.btnSave.PerformClick()
+        st.Dispose()
+
+        Dim sNest As String = Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST103")
+        Dim es As frmEditSetup = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST103")
+        StartTests.Click(es.btnEdit)
+        Dim ed As frmEdit = Forms.frmEdit
+        Assert.Equal(3, ed.lstSizes.Items.Count)
+        File.Delete(sNest & ".grd")
+        ed.btnSave.PerformClick()
+        Dim cad As New CADEngine.NET.CADControl()
+        Assert.True(cad.LoadLAS(sNest & ".grd"))
+        Assert.True(cad.GetLayerHasData(50) And cad.GetLayerHasData(52))
+        cad.Dispose()
+        ed.Dispose()
+
+        ' the DXF export from a freshly opened editor
+        es = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST103")
+        StartTests.Click(es.btnEdit)
+        ed = Forms.frmEdit
+        ed.btnDXF.PerformClick()
+        Assert.True(File.Exists(sNest & ".dxf"))
+        ed.Dispose()
+
+        Dim sPrintDir As String = Path.Combine(gsSystemPath, "Printed")
+        Directory.CreateDirectory(sPrintDir)
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
+        es = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST103")
+        StartTests.Click(es.btnPrint)
+        Dim pr As frmPrint = Forms.frmPrint
+        pr.btnPrint.PerformClick()
+        Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
+        StartTests.AssertNoErrors()
+        pr.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J14: Labels on the edit screen writes the label text on the piece once per size, each copy
+    ''' on its size layer.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelsWriteTextOnEverySize()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST104").Dispose()
+        Dim st As frmGradeStyle = OpenGradeStyle("ST104")
+        st.btnGrade.PerformClick()
+        st.btnSave.PerformClick()
+        st.Dispose()
+        Dim es As frmEditSetup = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST104")
+        StartTests.Click(es.btnEdit)
+        Dim ed As frmEdit = Forms.frmEdit
+
+        StartTests.OnDialog = Sub(f)
+                                  Dim lb As frmLabels = CType(f, frmLabels)
+                                  lb.txtLabel0.Text = "CUT 2"
+                                  lb.lstPatterns.SetSelected(0, True)
+                                  lb.btnApply.PerformClick()
+                                  lb.btnDone.PerformClick()
+                              End Sub
+        ed.btnLabels.PerformClick()
+
+        ' the labels go into the graded blocks of each size
+        ed.CAD1.SelectAll()
+        ed.CAD1.ExplodeTool()
+        Dim h As Integer = 0
+        Dim sizes As New List(Of Integer)
+        Dim bOK As Boolean = ed.CAD1.First(h)
+        Do While bOK
+            If ed.CAD1.GetKind(h) = 7 AndAlso ed.CAD1.GetTextString(h) = "CUT 2" Then sizes.Add(ed.CAD1.GetLayer(h))
+            bOK = ed.CAD1.Next(h)
+        Loop
+        Assert.Equal({50, 51, 52}, sizes.OrderBy(Function(x) x).ToArray())
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J13: Grade Patterns, Point Grading: one line of the base pattern picked, its offsets per
+    ''' size typed in (X 0/0/0, Y -1/0/1), Attach, Grade and Save give a graded nest.
+    ''' </summary>
+    <Fact>
+    Public Sub PointGradeSavesGradedNest()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        RuleTableTests.CreateTable("SkirtRules", "Skirt").Dispose()
+        AddStyle("ST105")
+
+        giWelcomeFlag = 4
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod3.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim gs As frmGradeSetup = Forms.frmGradeSetup
+        PickStyle(gs.tvStyles, "ST105")
+        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        gs.btnNext.PerformClick()
+
+        Dim pg As frmPointGrade = Forms.frmPointGrade
+        Dim h As Integer = 0
+        pg.CAD1.First(h)
+        pg.CAD1.SetSelected(h, True)
+        pg.btnStart.PerformClick()
+        Dim dY() As String = {"-1", "0", "1"}
+        For i As Integer = 0 To 2
+            modControlArrays.txtXCoor(i).Text = "0"
+            modControlArrays.txtYCoor(i).Text = dY(i)
+        Next
+        ' the offsets go on both ends of the line
+        pg.btnAttach.PerformClick()
+        pg.btnAttach.PerformClick()
+        pg.btnGrade.PerformClick()
+        pg.btnSave.PerformClick()
+
+        Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST105.grd")))
+        Assert.True(CBool(SizeRangeTests.Scalar(gsStylesData, "SELECT CALRAFENGradingDone FROM Styles WHERE StyleNum = 'ST105'")))
+        StartTests.AssertNoErrors()
+        pg.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J10: Attach Tags/Rules, Measurement Grading: tag 1 (Center at Hem) on every point of a skirt
+    ''' front, Save writes the tagged pattern and the style's TagsDone.
+    ''' </summary>
+    ''' <summary>
+    ''' Welcome screen, Attach Tags/Rules, Measurement Grading, the style, one tag on every point, Save.
+    ''' </summary>
+    Friend Shared Function AttachTags(sStyle As String, sTag As String) As frmTags
+        AddStyle(sStyle, "Skirt Front")
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod1.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags1.Checked = True
+        PickStyle(ts.tvStyles, sStyle)
+        ts.btnNext.PerformClick()
+
+        Dim tg As frmTags = Forms.frmTags
+        Dim node As TreeNode = tg.tvTags.Nodes.Cast(Of TreeNode).First(Function(n) n.Text.EndsWith(sTag))
+        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tg.tvTags, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        For i As Integer = 1 To 8
+            tg.btnAttach.PerformClick()
+        Next
+        tg.btnSave.PerformClick()
+
+        Return tg
+    End Function
+
+    <Fact>
+    Public Sub AttachTagsSavesTaggedPattern()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        StartTests.ShowMain()
+        Dim tg As frmTags = AttachTags("ST106", "Center at Hem")
+
+        Dim sFile As String = Path.Combine(gsSystemPath, "Styles", "Patterns", "Tags", "Women", "ST106.tag")
+        Assert.True(File.Exists(sFile))
+        Assert.Equal(1L, CLng(SizeRangeTests.Scalar(gsStylesData, "SELECT TagsDone FROM Styles WHERE StyleNum = 'ST106'")))
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.LoadLAS(sFile)
+        Dim h As Integer = 0
+        Dim iTagged As Integer = 0
+        Dim bOK As Boolean = cad.First(h)
+        Do While bOK
+            If cad.GetKind(h) = 1 AndAlso cad.GetXData(h, 1) = 1 Then iTagged += 1
+            bOK = cad.Next(h)
+        Loop
+        Assert.True(iTagged > 0)
+        StartTests.AssertNoErrors()
+        tg.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J11/J12 by measurements: the tagged skirt graded with an MGR size table made from the base
+    ''' chart gives one copy of the piece per size.
+    ''' </summary>
+    <Fact>
+    Public Sub MeasurementGradeSavesGradedNest()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        MGRTableTests.AddBaseChart()
+        StartTests.ShowMain()
+        Dim mg As frmCreateMGRTable = Forms.frmCreateMGRTable
+        mg.Show()
+        mg.cboSizeRange.SelectedIndex = mg.cboSizeRange.Properties.Items.IndexOf("Misses")
+        mg.cboBaseChart.SelectedIndex = mg.cboBaseChart.Properties.Items.IndexOf("Base10")
+        mg.txtTableName.Text = "GradeMGR"
+        mg.btnSave.PerformClick()
+        mg.Dispose()
+        AttachTags("ST107", "Sideseam at Hip").Dispose()
+
+        giWelcomeFlag = 4
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod1.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim gs As frmGradeSetup = Forms.frmGradeSetup
+        PickStyle(gs.tvStyles, "ST107")
+        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf("GradeMGR")
+        gs.btnNext.PerformClick()
+        Dim st As frmGradeStyle = Forms.frmGradeStyle
+        st.btnGrade.PerformClick()
+        st.btnSave.PerformClick()
+
+        Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST107.grd")))
+        Assert.True(CBool(SizeRangeTests.Scalar(gsStylesData, "SELECT MGRGradingDone FROM Styles WHERE StyleNum = 'ST107'")))
+        StartTests.AssertNoErrors()
+        st.Dispose()
+    End Sub
+
+End Class

@@ -1,0 +1,57 @@
+Imports CameoLYT7
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The program's start as My.MyApplication runs it, on a fresh copy of the program folder.
+''' </summary>
+Public Class StartTests
+
+    Private Shared sFolder As String = ""
+
+    ''' <summary>
+    ''' What the Startup handler does before StartProgram.
+    ''' </summary>
+    Friend Shared Sub StartUp()
+        Dim sPassword As String = ""
+        Dim nCode As Integer = 0
+        For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
+            f.Dispose()
+        Next
+        ' one program folder for the run, as one started program has
+        If sFolder = "" Then sFolder = FreshProgramFolder()
+        modGlobals.gsSystemPath = sFolder
+        modGlobals.gsPrintHelpHTML = sFolder & "\Contents\HTML\CameoPrintHelp.htm"
+        modGlobals.gsHelpHTML = sFolder & "\Contents\HTML\CameoHelp.htm"
+        modGlobals.gsReprintPath = sFolder & "\Contents\Reprints\LYT\"
+        modStructures.udtGlobal.Program = "Cameo7"
+        modStructures.udtGlobal.CameoModule = modGlobals.ModType.glLYT
+        modLicenseNET.GetCodes(sPassword, nCode)
+        modGlobals.gsStylesData = "Data Source=" & sFolder & "\Databases\CameoStyles" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
+        modGlobals.gsGradingData = "Data Source=" & sFolder & "\Databases\CameoGrading" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
+        modGlobals.gsMaterialsData = "Data Source=" & sFolder & "\Databases\CameoMaterials" & modGlobals.gsChartsExt
+        File.Delete(Path.Combine(sFolder, "error.txt"))
+        modUtilities.GetCurrentCulture()
+        modSettings.LoadSettings()
+        modLoadLayouts.LoadLayoutSettings(modGlobals.gsStylesData)
+    End Sub
+
+    Friend Shared Sub AssertNoErrors()
+        Dim sLog As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        Assert.False(File.Exists(sLog), If(File.Exists(sLog), File.ReadAllText(sLog), ""))
+    End Sub
+
+    <Fact>
+    Public Sub StartShowsWelcomeInEvaluationMode()
+        StartUp()
+        modLicense.StartProgram()
+
+        Dim f = Global.CameoLYT7.My.MyProject.Forms
+        Assert.False(modGlobals.gbRetailMode)
+        Assert.Equal("Cameo© v7 Apparel Software System - Marker Layout Evaluation", modStructures.udtGlobal.ProgramTitle)
+        Assert.True(f.frmWelcome.Visible)
+        Assert.Same(f.frmMain, f.frmWelcome.MdiParent)
+        AssertNoErrors()
+        f.frmMain.Dispose()
+    End Sub
+
+End Class
