@@ -65,5 +65,6 @@ Partial Class frmCreateCALRAFENTable
     Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnDelete As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnRenumber As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImport As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnCopy As DevExpress.XtraBars.BarButtonItem
 End Class

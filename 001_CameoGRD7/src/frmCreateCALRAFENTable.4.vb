@@ -419,7 +419,7 @@ Partial Public Class frmCreateCALRAFENTable
     ''' Reads only the first line to check the version, then closes the file; ImportGradeRuleTable
     ''' opens it again by name.
     ''' </summary>
-    Private Sub btnImport_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnImport_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnImport.ItemClick
 
         Dim sFileContents As String = ""
 

@@ -91,7 +91,18 @@ Module modEnumerations
     Friend Const gXDATAInfoType As Integer = 0          'piece index + 10
     Friend Const gXDATAGradingInfoType As Integer = 5   'line type flag
     Friend Const gXDATAGradingLine As Integer = 2       'grade reference line
-    Friend Const XIndex0 As Integer = 0                 'XData slot 0
+    Friend Const XIndex0 As Integer = 0                 'XData slots 0 to 3
+    Friend Const XIndex1 As Integer = 1
+    Friend Const XIndex2 As Integer = 2
+    Friend Const XIndex3 As Integer = 3
+    Friend Const objText As Integer = 7                 'GetKind of a text
+    'layers of the grain line, the point circle and the rule/tag numbers
+    Friend Const lyGrainline As Integer = 7
+    Friend Const lyCircle As Integer = 45
+    Friend Const lyRules As Integer = 47
+    'CustomBox style and answer as the change screens name them
+    Friend Const MsgBoxYesNo As Integer = 2
+    Friend Const MsgYes As Integer = 2
     Friend Const objSymbols As Integer = 14             'GetKind of a symbol insert
     'point indexes for GetPointBP
     Friend Const ipP0 As Integer = 0

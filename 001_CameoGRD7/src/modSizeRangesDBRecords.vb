@@ -26,6 +26,10 @@ Module modSizeRangesDBRecords
 		intRow = 0
 
 		Try
+			' The ASTM import saves its size range through SaveSizeRangeRecord with no size range
+			' screen open; then there is no list to refill.
+			If modControlArrays.lstSizeRanges Is Nothing Then Exit Sub
+
 			strSQL = "SELECT * FROM SizeRanges"
 
 			Dim da As New SqlCeDataAdapter(strSQL, ocn)

@@ -319,7 +319,7 @@ Module modPatternSpecsDBRecords
                     "DateCreated = '" & SqlText(udtPatternSpecSheet.DateCreated) & "', " &
                     "PatternCount = " & udtPatternSpecSheet.PatternCount & ", " &
                     "TrimCount = " & udtPatternSpecSheet.TrimCount &
-                    "WHERE TableName = '" & SqlText(udtPatternSpecSheet.Name) & "'" &
+                    " WHERE TableName = '" & SqlText(udtPatternSpecSheet.Name) & "'" &
                     " AND BodyType = " & udtGlobal.BodyType
 
             mySqlCmd.CommandText = sSql

@@ -398,7 +398,7 @@ Module modStripesDBRecords
             " ,LengthColor7 = " & udtStripe.LengthColor(7).ToArgb() &
             " ,LengthColor8 = " & udtStripe.LengthColor(8).ToArgb() &
             " ,LengthColor9 = " & udtStripe.LengthColor(9).ToArgb() &
-            "WHERE StripeName = @StripeName"
+            " WHERE StripeName = @StripeName"
 
             cmdADO.CommandText = sSQL
             cmdADO.Parameters.AddWithValue("@StripeName", If(udtStripe.StripePlaidName, ""))

@@ -219,11 +219,14 @@ Public Class frmBrowse
         End If
 
         frmUpgrade.txtFolder.Text = gsCameoPrevPath
+        ' Hidden first, as frmDialog does, so ShowDialog ends before the form is disposed.
+        Me.Hide()
         Me.Dispose()
 
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        Me.Hide()
         Me.Dispose()
     End Sub
 

@@ -3,6 +3,102 @@ Imports DevExpress.XtraBars
 Partial Public Class frmYardage
     Inherits DevExpress.XtraEditors.XtraForm
 
+    ''' <summary>
+    ''' Opens the layout: the pieces of every style of the layout are loaded into the layout (new
+    ''' layouts) or the saved layout is opened (edit), the pieces are listed in tvPatterns, and the
+    ''' fabric is drawn.
+    ''' </summary>
+    Private Sub frmYardage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim i As Integer = 0
+        Dim j As Integer = 0
+        Dim h As Integer = 0
+
+        Try
+            bIsLoading = True
+            LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+
+            gActiveCAD = CAD1
+            gPatternsCAD = CADPatterns
+            modControlArrays.tvPatterns = tvPatterns
+            gActiveCAD.ClearDrawing()
+            gPatternsCAD.ClearDrawing()
+            tvPatterns.Nodes.Clear()
+
+            ' An existing layout is opened from its .lyt file, as frmLayoutEdit previews it.
+            If udtLayout.LayoutEditFlag Then
+                udtGlobal.ModuleType = ModType.glLYT
+                GetPatternFilePath()
+                bReturnVal = gActiveCAD.LoadLAS(gsFilePath & udtLayout.Name & gsFileExt)
+            End If
+
+            For i = 0 To udtLayout.StyleCount - 1
+                If udtLayout.StylesList(i) <> "Deleted" Then
+                    udtStyle.StyleNum = udtLayout.StylesList(i)
+                    udtGlobal.ModuleType = udtLayout.ModuleList(i)
+                    LoadStyleRecord()
+                    LoadPatternRecord()
+                    GetPatternFilePath()
+                    RootNode = tvPatterns.Nodes.Add(udtStyle.StyleNum)
+
+                    Select Case udtGlobal.ModuleType
+                        Case 4 'Graded
+                            LoadSizeRangeRecord()
+                            If udtLayout.LayoutEditFlag Then EditGradedPatternsMarker(i) Else LoadNewGradedPatternsMarker(i)
+                            For j = 0 To udtPatterns.NumPieces - 1
+                                If gbPatternList(i, j) Then
+                                    For h = 0 To udtSizeRange.SizeCount - 1
+                                        If giSizesQty(i, h) > 0 Then
+                                            Nodx = RootNode.Nodes.Add(udtPatterns.PieceNames(j) & " " & udtSizeRange.Sizes(h))
+                                            Nodx.Tag = udtPatterns.PieceNames(j) & "_" & udtSizeRange.Sizes(h) & "_" & CStr(i + 1)
+                                        End If
+                                    Next h
+                                End If
+                            Next j
+                        Case 5 'Client
+                            If udtLayout.LayoutEditFlag Then EditClientPatternsMarker(i) Else LoadNewClientPatternsMarker(i)
+                            For h = 0 To giClientCount(i, i)
+                                For j = 0 To udtPatterns.NumPieces - 1
+                                    If gbPatternList(i, j) Then
+                                        Nodx = RootNode.Nodes.Add(udtPatterns.PieceNames(j) & " " & gsClientList(i, h))
+                                        Nodx.Tag = udtPatterns.PieceNames(j) & "_" & gsClientList(i, h) & CStr(i + 1)
+                                    End If
+                                Next j
+                            Next h
+                        Case Else 'Base
+                            If udtLayout.LayoutEditFlag Then EditBasePatternsMarker(i) Else LoadNewBasePatternsMarker(i)
+                            For j = 0 To udtPatterns.NumPieces - 1
+                                If gbPatternList(i, j) Then
+                                    Nodx = RootNode.Nodes.Add(udtPatterns.PieceNames(j))
+                                    Nodx.Tag = udtPatterns.PieceNames(j) & "_" & CStr(i + 1)
+                                End If
+                            Next j
+                    End Select
+                End If
+            Next i
+            tvPatterns.ExpandAll()
+
+            ' A new layout gets its fabric; a saved one brought its own.
+            If Not udtLayout.LayoutEditFlag Then
+                If gbRotateAllPatterns Then RotatePatternsOnYardage()
+                DrawRectangle()
+                AddSpreadText()
+            End If
+
+            sbStyleNum.Caption = "Layout Name: " & udtLayout.Name
+            lblCurrWidth.Caption = "Width: " & udtLayout.DisplayWidth & " " & udtGlobal.sUnits
+            lblSpreadType.Caption = "Spread Type: " & udtLayout.SpreadType
+            gActiveCAD.SetConstructionPoint(False)
+            gActiveCAD.ZoomAllTool()
+            EnableToolbox(True)
+
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            bIsLoading = False
+        End Try
+
+    End Sub
+
     Private Sub CAD1_SelectObject() Handles CAD1.SelectObjectEvent
         '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         'Description:

@@ -43,7 +43,7 @@ Module modSheathSundress
     Dim BSideWaist As modStructures.Point2d
     Dim dpP0, dpP1, dpP2 As modStructures.Point2d
     Dim FChest#, BChest#, Depth#
-    Dim FWaist#, FSideWaist As modStructures.Point2d
+    Dim FWaist As Double, FSideWaist As modStructures.Point2d
     Dim FUDartPoint As modStructures.Point2d
     Dim LegLength#
     Dim Cb#

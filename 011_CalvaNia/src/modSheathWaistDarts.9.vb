@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 ''' Shared module state: the width functions below also store their result in FWDart or BWDart, so a
 ''' later draw reads whatever width was last computed.
 ''' </summary>
-Module modSheathWaistDarts
+Partial Module modSheathWaistDarts
 
     ' *******************************************************
     ' *  NAME:                Waist Dart Module (Cameo)    *

@@ -2,50 +2,25 @@
 ''' Module fields are shared by everything in this module and keep their values between calls, so
 ''' each drafting pass works on whatever the previous pass left unless it resets them.
 ''' </summary>
-Module modSheathWaistDarts
+Partial Module modSheathWaistDarts
 
     ''' <summary>
     ''' Dim at module level makes these Private to this module; the lengths read as zero until
     ''' assigned.
     ''' </summary>
     Dim HemAllowance As Double = 0
-    Dim FrontFinLength As Double = 0
-    Dim BackFinLength As Double = 0
-    Dim SideFrontFinLength As Double = 0
-    Dim SideBackFinLength As Double = 0
     ''' <summary>
     ''' Each point is created up front, so none is Nothing when first read.
     ''' </summary>
-    Dim FSideHem As New modStructures.Point2d
     Dim BSideHem As New modStructures.Point2d
     Dim CbNeckPt As New modStructures.Point2d
     Dim CbHem As New modStructures.Point2d
-    Dim CfHem As New modStructures.Point2d
-    Dim FSideWaist As New modStructures.Point2d
-    Dim FSideHip As New modStructures.Point2d
-    Dim dpP0 As New modStructures.Point2d
     Dim dpP1 As New modStructures.Point2d
     Dim dpP2 As New modStructures.Point2d
-    Dim FWaist As Double = 0.0
-    Dim BWaist As Double = 0.0
-    Dim FHip As Double = 0.0
-    Dim BHip As Double = 0.0
-    Dim BustAdj As Double = 0.0
-    Dim LegLength As Double = 0.0
-    Dim FWDart As Double = 0.0
-    Dim BWDart As Double = 0.0
     Dim Int2 As New modStructures.Point2d
     Dim Int3 As New modStructures.Point2d
     Dim Int4 As New modStructures.Point2d
-    Dim WaistLeftDart As New modStructures.Point2d
-    Dim WaistRightDart As New modStructures.Point2d
-    Dim WaistDartCenter As New modStructures.Point2d
-    Dim FDartPt As New modStructures.Point2d
     Dim BDartPt As New modStructures.Point2d
-    Dim FLDartPoint As New modStructures.Point2d
-    Dim FUDartPoint As New modStructures.Point2d
-    Dim BLDartPoint As New modStructures.Point2d
-    Dim BUDartPoint As New modStructures.Point2d
     Dim P0 As New modStructures.Point2d
     Dim P1 As New modStructures.Point2d
     Dim P2 As New modStructures.Point2d

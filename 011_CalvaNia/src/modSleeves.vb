@@ -4,7 +4,6 @@ Partial Module modSleeves
 
     Dim bReturnVal As Boolean = False        'Official Point
 
-    Dim TopCap As modStructures.Point2d
     Dim XOffset As Double
 
     'Draw lines
@@ -34,9 +33,6 @@ Partial Module modSleeves
     Dim UpperBCap1 As Double
     Dim UpperBCap2 As Double
 
-    Dim dpP1 As modStructures.Point2d
-    Dim dpP2 As modStructures.Point2d
-    Dim dpEasePt As modStructures.Point2d
     Dim ScalePoint As modStructures.Point2d
 
 
@@ -46,41 +42,13 @@ Partial Module modSleeves
     Dim DartPoint As modStructures.Point2d
     Dim DartBottom As modStructures.Point2d
 
-    Dim FUarmPt As modStructures.Point2d
-    Dim BUArmPt As modStructures.Point2d
-    Dim FElbowPt As modStructures.Point2d
-    Dim BElbowPt As modStructures.Point2d
-    Dim FWristPt As modStructures.Point2d
-    Dim BWristPt As modStructures.Point2d
     Dim MidHem As modStructures.Point2d
 
-    Dim Cap0 As modStructures.Point2d
-    Dim BCap2 As Double
-    Dim BCap3 As Double
-    Dim FCap1 As Double
-    Dim FCap2 As Double
-    Dim FCap3 As Double
-    Dim UArmLength As Double
 
     Dim CapLength As Double
-    Dim CapDiff As Double
     Dim ArmLength As Double
     Dim FVOffset As Double
     Dim dAngle As Double
-    Dim SlvLength As Double
-    Dim Distance As Double
-    Dim BCapline As Double
-    Dim FCapline As Double
-    Dim FBicep As Double
-    Dim BBicep As Double
-    Dim Bicep As Double
-    Dim Cap As Double
-    Dim BElbow As Double
-    Dim FElbow As Double
-    Dim dHalfWrist As Double
-    Dim Elbow As Double
-    Dim ShldElbow As Double
-    Dim CenterBicep As Double
 
     Dim PtA As modStructures.Point2d
     Dim PtB As modStructures.Point2d

@@ -405,8 +405,9 @@ Namespace CADEngine.NET
             If w <= 0 Then w = Math.Max(1, ClientSize.Width)
             If h <= 0 Then h = Math.Max(1, ClientSize.Height)
             Try
-                Using bmp As Bitmap = RenderImage(w, h, DrawingExtents(), False, 1)
-                    bmp.Save(path, ImageFormat.Png)
+                ' Through a FileStream, so the code's backslash paths go through MONO_IOMAP as every other file.
+                Using bmp As Bitmap = RenderImage(w, h, DrawingExtents(), False, 1), fs As New IO.FileStream(path, IO.FileMode.Create)
+                    bmp.Save(fs, ImageFormat.Png)
                 End Using
                 Return True
             Catch ex As Exception

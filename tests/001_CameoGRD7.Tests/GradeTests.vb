@@ -372,4 +372,51 @@ Public Class GradeTests
         st.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' J10: on a style whose rules are all attached, Attach Tags/Rules opens frmChangeRules; the
+    ''' rule number picked on the drawing is changed to rule 2 and saved.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangeRulesSavesNewRuleNumber()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST108").Dispose()
+
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod2.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags0.Checked = True
+        PickStyle(ts.tvStyles, "ST108")
+        ts.cboRuleTable.SelectedIndex = ts.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        ts.btnNext.PerformClick()
+
+        Dim cr As frmChangeRules = Forms.frmChangeRules
+        Dim h As Integer = 0
+        Dim bOK As Boolean = cr.CAD1.First(h)
+        Do Until cr.CAD1.GetKind(h) = 7
+            bOK = cr.CAD1.Next(h)
+        Loop
+        cr.CAD1.SetSelected(h, True)
+        cr.lstRules.SelectedIndex = 2
+        cr.btnChange.PerformClick()
+        cr.btnSave.PerformClick()
+
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.LoadLAS(Path.Combine(gsSystemPath, "Styles", "Patterns", "Rules", "Women", "ST108.rul"))
+        Dim iRule2 As Integer = 0
+        bOK = cad.First(h)
+        Do While bOK
+            If cad.GetKind(h) = 1 AndAlso (cad.GetXData(h, 1) = 2 Or cad.GetXData(h, 2) = 2) Then iRule2 += 1
+            bOK = cad.Next(h)
+        Loop
+        Assert.True(iRule2 > 0)
+        StartTests.AssertNoErrors()
+        cr.Dispose()
+    End Sub
+
 End Class

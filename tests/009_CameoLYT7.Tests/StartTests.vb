@@ -35,6 +35,13 @@ Public Class StartTests
         modLoadLayouts.LoadLayoutSettings(modGlobals.gsStylesData)
     End Sub
 
+    ''' <summary>
+    ''' A mouse click on a control (its Click event, as the user raises it).
+    ''' </summary>
+    Friend Shared Sub Click(c As System.Windows.Forms.Control)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Friend Shared Sub AssertNoErrors()
         Dim sLog As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
         Assert.False(File.Exists(sLog), If(File.Exists(sLog), File.ReadAllText(sLog), ""))
