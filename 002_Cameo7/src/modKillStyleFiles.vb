@@ -161,7 +161,7 @@ Module modKillStyleFiles
         If File.Exists(FilePath) Then Kill(FilePath)
 
         'Now Delete Images
-        ImagePath = gsSystemPath & "\Styles\Images\Specs\"
+        GetReportsFilePath("Spec", FolderPath, ImagePath)
 
         ' The spec sheet has three image slots, and each one is removed only if its file is
         ' present.
@@ -185,7 +185,7 @@ Module modKillStyleFiles
         If File.Exists(FilePath) Then Kill(FilePath)
 
         'Now Delete Images
-        ImagePath = gsSystemPath & "\Styles\Images\SewingSpecs\"
+        GetReportsFilePath("Sewing Spec", FolderPath, ImagePath)
 
         ' The same Image1 to Image3 file names are deleted again from the SewingSpecs image
         ' folder. Sewing spec images are stored under the spec sheet's image names, not names of

@@ -219,15 +219,13 @@ Public Class frmBrowse
         End If
 
         frmUpgrade.txtFolder.Text = gsCameoPrevPath
-        ' Hidden first, as frmDialog does, so ShowDialog ends before the form is disposed.
-        Me.Hide()
-        Me.Dispose()
+        ' Closed, not disposed, as frmDialog: Mono does not end ShowDialog cleanly on Dispose.
+        Me.Close()
 
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        Me.Hide()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

@@ -88,6 +88,8 @@ Partial Public Class frmYardage
             lblCurrWidth.Caption = "Width: " & udtLayout.DisplayWidth & " " & udtGlobal.sUnits
             lblSpreadType.Caption = "Spread Type: " & udtLayout.SpreadType
             gActiveCAD.SetConstructionPoint(False)
+            btnShowStripes.Enabled = True
+            btnCalculate.Enabled = True
             gActiveCAD.ZoomAllTool()
             EnableToolbox(True)
 
@@ -763,8 +765,138 @@ Partial Public Class frmYardage
         gActiveCAD.SetAddToSelection(bChecked)
     End Sub
 
-    Private Sub btnPan_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub btnPan_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnPan.ItemClick
         glCurrUserTool = 2005
         TrackUndo()
     End Sub
+    Private Sub ZoomCommand(ByVal id As Integer)
+        glCurrZoomTool = id
+        ProcessZoomCommands()
+    End Sub
+
+    Private Sub btnZoomAll_ItemClick(sender As Object, e As EventArgs) Handles btnZoomAll.ItemClick
+        ZoomCommand(2270)
+    End Sub
+
+    Private Sub btnZoomIn_ItemClick(sender As Object, e As EventArgs) Handles btnZoomIn.ItemClick
+        ZoomCommand(2271)
+    End Sub
+
+    Private Sub btnZoomOut_ItemClick(sender As Object, e As EventArgs) Handles btnZoomOut.ItemClick
+        ZoomCommand(2272)
+    End Sub
+
+    Private Sub btnZoomWindow_ItemClick(sender As Object, e As EventArgs) Handles btnZoomWindow.ItemClick
+        ZoomCommand(2273)
+    End Sub
+
+    Private Sub btnZoomSelected_ItemClick(sender As Object, e As EventArgs) Handles btnZoomSelected.ItemClick
+        ZoomCommand(2277)
+    End Sub
+
+    ''' <summary>
+    ''' The layout tools run through TrackUndo, so each one can be undone.
+    ''' </summary>
+    Private Sub ToolCommand(ByVal id As Integer)
+        glCurrUserTool = id
+        TrackUndo()
+    End Sub
+
+    Private Sub btnSelectAll_ItemClick(sender As Object, e As EventArgs) Handles btnSelectAll.ItemClick
+        ToolCommand(2210)
+    End Sub
+
+    Private Sub btnUndo_ItemClick(sender As Object, e As EventArgs) Handles btnUndo.ItemClick
+        ToolCommand(2163)
+    End Sub
+
+    Private Sub btnRotate_ItemClick(sender As Object, e As EventArgs) Handles btnRotate.ItemClick
+        ToolCommand(1085)
+    End Sub
+
+    Private Sub btnFlipH_ItemClick(sender As Object, e As EventArgs) Handles btnFlipH.ItemClick
+        ToolCommand(1086)
+    End Sub
+
+    Private Sub btnFlipV_ItemClick(sender As Object, e As EventArgs) Handles btnFlipV.ItemClick
+        ToolCommand(1087)
+    End Sub
+
+    Private Sub btnCopy_ItemClick(sender As Object, e As EventArgs) Handles btnCopy.ItemClick
+        ToolCommand(1088)
+    End Sub
+
+    Private Sub btnScaleUp_ItemClick(sender As Object, e As EventArgs) Handles btnScaleUp.ItemClick
+        giScaleDirection = 2
+        ToolCommand(1089)
+    End Sub
+
+    Private Sub btnScaleDown_ItemClick(sender As Object, e As EventArgs) Handles btnScaleDown.ItemClick
+        giScaleDirection = 1
+        ToolCommand(1089)
+    End Sub
+
+    Private Sub btnReverseSelect_ItemClick(sender As Object, e As EventArgs) Handles btnReverseSelect.ItemClick
+        Dim lHandle As Long = -1
+        Dim colSelected As New List(Of Long)
+        Dim bContinue As Boolean = gActiveCAD.FirstSelected(lHandle)
+        Do While bContinue
+            colSelected.Add(lHandle)
+            bContinue = gActiveCAD.NextSelected(lHandle)
+        Loop
+        ' Only the pattern pieces (symbol inserts) change their selection.
+        bContinue = gActiveCAD.First(lHandle)
+        Do While bContinue
+            If gActiveCAD.GetKind(lHandle) = 14 Then gActiveCAD.SetSelected(lHandle, Not colSelected.Contains(lHandle))
+            bContinue = gActiveCAD.Next(lHandle)
+        Loop
+        gActiveCAD.RedrawTool()
+    End Sub
+
+    Private Sub btnSave_ItemClick(sender As Object, e As EventArgs) Handles btnSave.ItemClick
+        SaveLayout()
+    End Sub
+
+    Private Sub btnDone_ItemClick(sender As Object, e As EventArgs) Handles btnDone.ItemClick
+        btnBack_ItemClick(sender, e)
+    End Sub
+
+    Private Sub btnHelp_ItemClick(sender As Object, e As EventArgs) Handles btnHelp.ItemClick
+        frmHelp.Show()
+    End Sub
+
+    Private Sub btnOI_ItemClick(sender As Object, e As EventArgs) Handles btnOI.ItemClick
+        frmObjectInfo.ShowDialog()
+    End Sub
+
+    Private Sub SelectBy(ByVal lTool As Long)
+        glPrevUserTool = glCurrUserTool
+        glCurrUserTool = lTool
+        frmSizeSelect.ShowDialog()
+    End Sub
+
+    Private Sub btnSizeSelect_ItemClick(sender As Object, e As EventArgs) Handles btnSizeSelect.ItemClick
+        SelectBy(enCmOptions.ctSelect)
+    End Sub
+
+    Private Sub btnStyleSelect_ItemClick(sender As Object, e As EventArgs) Handles btnStyleSelect.ItemClick
+        SelectBy(enCmOptions.ctSelectByStyle)
+    End Sub
+
+    Private Sub btnClientSelect_ItemClick(sender As Object, e As EventArgs) Handles btnClientSelect.ItemClick
+        SelectBy(enCmOptions.ctSelectByClient)
+    End Sub
+
+    Private Sub btnEnter_ItemClick(sender As Object, e As EventArgs) Handles btnEnter.ItemClick
+        gActiveCAD.ProcessEnterKey()
+    End Sub
+
+    Private Sub btnEscape_ItemClick(sender As Object, e As EventArgs) Handles btnEscape.ItemClick
+        CAD1_EscapeKey()
+    End Sub
+
+    Private Sub btnSpace_ItemClick(sender As Object, e As EventArgs) Handles btnSpace.ItemClick
+        CAD1_SpaceBar()
+    End Sub
+
 End Class

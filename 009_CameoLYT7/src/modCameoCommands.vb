@@ -82,6 +82,12 @@ Module modCameoCommands
 
                 Case 2133 : If CheckForSelected() Then MirrorPatterns()
 
+                Case 1085 : If CheckForSelected() Then RotatePattern(udtConstraint.RotateAngle)
+                Case 1086 : If CheckForSelected() Then FlipHorizontal()
+                Case 1087 : If CheckForSelected() Then FlipVertical()
+                Case 1088 : If CheckForSelected() Then CopyPattern()
+                Case 1089 : If CheckForSelected() Then ScaleSymbols()
+
                 Case 2080 : SaveAsDXF()
 
             End Select

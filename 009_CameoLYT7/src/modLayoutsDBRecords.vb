@@ -671,8 +671,8 @@ Module modLayoutsDBRecords
             ' Writes the LayoutSaved flag into the Styles table for the current udtStyle.StyleNum
             ' and body type.
             sSQL = "UPDATE Styles SET " &
-                    "LayoutSaved = '" & udtLayout.LayoutSaved & "'" &
-                    "WHERE StyleNum = @StyleNum AND BodyType = " & udtGlobal.BodyType
+                    "LayoutSaved = '" & udtStyle.LayoutSaved & "'" &
+                    " WHERE StyleNum = @StyleNum AND BodyType = " & udtGlobal.BodyType
             cmDB.CommandText = sSQL
             cmDB.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
             cmDB.ExecuteNonQuery()
@@ -736,8 +736,8 @@ Module modLayoutsDBRecords
             ' Rows are matched by udtStyle.StyleNum, not by LayoutName, so every Layouts row with
             ' that style number in the current body type gets the flag.
             sSQL = "UPDATE Layouts SET " &
-                    "LayoutSaved = '" & udtLayout.LayoutSaved & "'" &
-                    "WHERE StyleNum = @StyleNum AND BodyType = " & udtGlobal.BodyType
+                    "LayoutSaved = '" & udtStyle.LayoutSaved & "'" &
+                    " WHERE StyleNum = @StyleNum AND BodyType = " & udtGlobal.BodyType
             cmDB.CommandText = sSQL
             cmDB.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
             cmDB.ExecuteNonQuery()

@@ -96,7 +96,7 @@ Partial Public Class frmDocker
 
          gActiveCAD.SelectionTool()
 
-         frmEdit.lblCmdLine.Text = ""
+         lblCmdLine.Text = ""
 
          Me.Dispose()
 
@@ -141,7 +141,7 @@ Partial Public Class frmDocker
          Case Chr(27)	'Esc
 
             gActiveCAD.SelectionTool()
-            frmEdit.lblCmdLine.Text = ""
+            lblCmdLine.Text = ""
 
             Me.Dispose()
 

@@ -270,10 +270,9 @@ Public Class frmEdit
 
                     Call GetPatternFilePath()
 
-                    ' The name is StyleNum_Client plus the extension, for example "101_C1.ext".
-                    ' Load reads a file named from the client alone, so saving doesn't overwrite
-                    ' the loaded file.
-                    gsSaveFile = gsFilePath & udtStyle.StyleNum & "_" & gsClientNames(0) & gsFileExt
+                    ' gsClientNames(0) already holds the file name StyleNum_Client, so the pattern is
+                    ' saved back to the file Load read.
+                    gsSaveFile = gsFilePath & gsClientNames(0) & gsFileExt
 
                     Call gActiveCAD.SaveLAS(gsSaveFile)
 
@@ -317,7 +316,7 @@ Public Class frmEdit
 
                     Call GetPatternFilePath()
 
-                    gsSaveFile = gsFilePath & udtStyle.StyleNum & "_" & gsClientNames(0) & ".dxf"
+                    gsSaveFile = gsFilePath & gsClientNames(0) & ".dxf"
 
                     Call gActiveCAD.SaveDXF(gsSaveFile)
 

@@ -376,9 +376,8 @@ Public Class frmPrint
                     ' next load take the client-name path.
                     udtGlobal.ModuleType = 5
                     Call GetPatternFilePath()
-                    ' The file name joins the style number and the current client's name with an
-                    ' underscore.
-                    gsSaveFile = gsFilePath & udtStyle.StyleNum & "_" & gsClientNames(giClientCounter) & gsFileExt
+                    ' gsClientNames(0) holds the file name StyleNum_Client that Load read.
+                    gsSaveFile = gsFilePath & gsClientNames(0) & gsFileExt
                     gActiveCAD.SaveLAS(gsSaveFile)
                     sMsg = "Style " & udtStyle.StyleNum & " has been saved."
                     iResponse = CustomBox(sMsg, 1)
@@ -401,7 +400,7 @@ Public Class frmPrint
                     gActiveCAD.RedrawTool()
                     udtGlobal.ModuleType = 5
                     Call GetPatternFilePath()
-                    gsSaveFile = gsFilePath & udtStyle.StyleNum & "_" & gsClientNames(giClientCounter) & ".dxf"
+                    gsSaveFile = gsFilePath & gsClientNames(0) & ".dxf"
                     gActiveCAD.SaveDXF(gsSaveFile)
                     sMsg = "Style " & udtStyle.StyleNum & " has been saved as a .DXF formatted file."
                     iResponse = CustomBox(sMsg, 1)

@@ -45,7 +45,7 @@ Module modCADMouseEvents
                     gdpP0.Y = Y
                     gActiveCAD.FirstSelected(glEHandle0)
                     giClickCount = 1
-                    frmEdit.lblCmdLine.Text = "Notches (NT): Select the object on which to place the notch."
+                    lblCmdLine.Text = "Notches (NT): Select the object on which to place the notch."
                     ShowDocker()
                 ElseIf giClickCount = 1 Then
                     giClickCount = 0
@@ -57,7 +57,7 @@ Module modCADMouseEvents
                     gdpP0.X = X
                     gdpP0.Y = Y
                     giClickCount = 1
-                    frmEdit.lblCmdLine.Text = "Rotate by Angle (RA): Enter degrees to rotate and press Apply"
+                    lblCmdLine.Text = "Rotate by Angle (RA): Enter degrees to rotate and press Apply"
                     ShowDocker()
                 ElseIf giClickCount = 1 Then
                     giClickCount = 0
@@ -72,7 +72,7 @@ Module modCADMouseEvents
                     gdpP0.Y = Y
                     frmTextEditor.Show()
                     giClickCount = 1
-                    frmEdit.lblCmdLine.Text = ""
+                    lblCmdLine.Text = ""
                 End If
             Case 2182 'Draw Point
                 If giClickCount = 0 Then
@@ -80,7 +80,7 @@ Module modCADMouseEvents
                     gdpP0.Y = Y
                     DrawSymbols()
                     giClickCount = 1
-                    frmEdit.lblCmdLine.Text = ""
+                    lblCmdLine.Text = ""
                 ElseIf giClickCount = 1 Then
                     giClickCount = 0
                 End If
@@ -205,36 +205,36 @@ Module modCADMouseEvents
                 Case 2004
                     Select Case lState
                         Case 1
-                            frmEdit.lblCmdLine.Text = "Arc (AR): CLICK or SNAP to place the end point of the arc."
+                            lblCmdLine.Text = "Arc (AR): CLICK or SNAP to place the end point of the arc."
                         Case 2
-                            frmEdit.lblCmdLine.Text = "Arc (AR): CLICK or SNAP to place the mid point of the arc."
+                            lblCmdLine.Text = "Arc (AR): CLICK or SNAP to place the mid point of the arc."
                     End Select
                 Case 2035
                     If lState = 1 Then
-                        frmEdit.lblCmdLine.Text = "Copy Objects (CO): CLICK or SNAP to place the end point for offset of copy."
+                        lblCmdLine.Text = "Copy Objects (CO): CLICK or SNAP to place the end point for offset of copy."
                     End If
                 Case 2110
                     If lState = 1 Then
-                        frmEdit.lblCmdLine.Text = "Intersect (IN): CLICK or SNAP to a point on target object."
+                        lblCmdLine.Text = "Intersect (IN): CLICK or SNAP to a point on target object."
                     End If
                 Case 2120
                     If lState = 1 Then
-                        frmEdit.lblCmdLine.Text = "Line: CLICK, SNAP, OR ENTER distance to place second point."
+                        lblCmdLine.Text = "Line: CLICK, SNAP, OR ENTER distance to place second point."
                     End If
                 Case 2133
                     If lState = 1 Then
-                        frmEdit.lblCmdLine.Text = "Mirror: CLICK or SNAP to the second point of the mirror line."
+                        lblCmdLine.Text = "Mirror: CLICK or SNAP to the second point of the mirror line."
                     End If
                 Case 2135
                     Select Case lState
                         Case 1
-                            frmEdit.lblCmdLine.Text = "Move Point (MP): CLICK on the object containing the point to be moved."
+                            lblCmdLine.Text = "Move Point (MP): CLICK on the object containing the point to be moved."
                         Case 2
-                            frmEdit.lblCmdLine.Text = "Move Point (MP): CLICK or SNAP to set the new location for the point."
+                            lblCmdLine.Text = "Move Point (MP): CLICK or SNAP to set the new location for the point."
                     End Select
                 Case 2273
                     If lState = 1 Then
-                        frmEdit.lblCmdLine.Text = "Zoom Window (ZW): CLICK to place opposite corner of zoom window."
+                        lblCmdLine.Text = "Zoom Window (ZW): CLICK to place opposite corner of zoom window."
                     End If
             End Select
         End If
@@ -265,7 +265,7 @@ Module modCADMouseEvents
                 Select Case glCurrZoomTool
                     Case 2273
                         If CmdID = glCurrZoomTool Then
-                            frmEdit.lblCmdLine.Text = ""
+                            lblCmdLine.Text = ""
                             glCurrZoomTool = 0
                         End If
                 End Select
@@ -281,7 +281,7 @@ Module modCADMouseEvents
                         If CmdID = glToolID Then
                             frmDocker.Dispose()
                             frmDocker = Nothing
-                            frmEdit.lblCmdLine.Text = ""
+                            lblCmdLine.Text = ""
                             gActiveCAD.RedrawTool()
                             glCurrUserTool = 0
                         End If

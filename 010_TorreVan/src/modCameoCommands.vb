@@ -140,7 +140,7 @@ Module modCameoCommands
                         End If
                     End If
                     glCurrUserTool = 0
-                    frmEdit.lblCmdLine.Text = ""
+                    lblCmdLine.Text = ""
 
                 Case 2070
                     If gActiveCAD.IsAnythingSelected() Then
@@ -148,19 +148,19 @@ Module modCameoCommands
                         gActiveCAD.RedrawTool()
                     End If
                     glCurrUserTool = 0
-                    frmEdit.lblCmdLine.Text = ""
+                    lblCmdLine.Text = ""
 
                 Case 2210 : bReturnVal = gActiveCAD.SelectAll() : glCurrUserTool = 0
 
                 Case 2120
                     gActiveCAD.LineTool()
                     glToolID = gActiveCAD.GetCurrentToolId()
-                    frmEdit.lblCmdLine.Text = My.Resources.str700
+                    lblCmdLine.Text = My.Resources.str700
 
                 Case 2004
                     gActiveCAD.ArcTool()
                     glToolID = gActiveCAD.GetCurrentToolId()
-                    frmEdit.lblCmdLine.Text = My.Resources.str120
+                    lblCmdLine.Text = My.Resources.str120
 
                 Case 2241
                     ' With no text selected, the user places new text. With exactly one text
@@ -171,7 +171,7 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(1)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = My.Resources.str1405
+                        lblCmdLine.Text = My.Resources.str1405
                     ElseIf CheckForSelectedText(sTextToChange) Then
                         If sTextToChange <> "" Then
                             glCurrUserTool = 1048
@@ -194,7 +194,7 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(1)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = "Notches: Snap to the end point to measure from."
+                        lblCmdLine.Text = "Notches: Snap to the end point to measure from."
                     End If
 
                 ' Both codes run the same flip on the selection.
@@ -210,7 +210,7 @@ Module modCameoCommands
                         gdpP0.X = gdpP0.X
                         gdpP0.Y = gdpP0.Y
                         ShowDocker()
-                        frmEdit.lblCmdLine.Text = "Scale: Enter Horz. and Vert. scale factors and press Apply."
+                        lblCmdLine.Text = "Scale: Enter Horz. and Vert. scale factors and press Apply."
                     End If
 
                 Case 2020 : gActiveCAD.BreakEntityTool() : glToolID = gActiveCAD.GetCurrentToolId()
@@ -220,7 +220,7 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(1)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = "Mirror: CLICK on the mirror line."
+                        lblCmdLine.Text = "Mirror: CLICK on the mirror line."
                     End If
 
                 Case 2135 : gActiveCAD.MovePointTool() : glToolID = gActiveCAD.GetCurrentToolId()
@@ -228,7 +228,7 @@ Module modCameoCommands
                 Case 2035
                     If CheckForSelected() Then
                         ShowDocker()
-                        frmEdit.lblCmdLine.Text = "Copy Objects: Enter the number of copies and press Apply."
+                        lblCmdLine.Text = "Copy Objects: Enter the number of copies and press Apply."
                     End If
 
                 Case 2194
@@ -244,13 +244,13 @@ Module modCameoCommands
                         giClickCount = 0
                         gActiveCAD.UserTool(1)
                         glToolID = gActiveCAD.GetCurrentToolId()
-                        frmEdit.lblCmdLine.Text = "Rotate by Angle: SNAP to the pivot point."
+                        lblCmdLine.Text = "Rotate by Angle: SNAP to the pivot point."
                     End If
 
                 Case 2110
                     gActiveCAD.TrimTool()
                     glToolID = gActiveCAD.GetCurrentToolId()
-                    frmEdit.lblCmdLine.Text = My.Resources.str500
+                    lblCmdLine.Text = My.Resources.str500
 
                 Case 2242
                     glCurrUserTool = 2242
@@ -370,14 +370,14 @@ Module modCameoCommands
             Select Case glCurrZoomTool
                 ' The command line is cleared only when no user tool is active, so a running
                 ' tool's prompt stays visible.
-                Case 2270 : gActiveCAD.ZoomAllTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then frmEdit.lblCmdLine.Text = ""
+                Case 2270 : gActiveCAD.ZoomAllTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then lblCmdLine.Text = ""
                 ' Zoom Window keeps glCurrZoomTool set because it waits for the user to drag the
                 ' window. The other zooms finish at once and reset it.
-                Case 2273 : gActiveCAD.ZoomWindowTool() : frmEdit.lblCmdLine.Text = "Zoom Window (ZW): CLICK and drag the mouse to place first corner of zoom window."
-                Case 2271 : gActiveCAD.ZoomInTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then frmEdit.lblCmdLine.Text = ""
-                Case 2272 : gActiveCAD.ZoomOutTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then frmEdit.lblCmdLine.Text = ""
-                Case 2274 : gActiveCAD.ZoomPreviousTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then frmEdit.lblCmdLine.Text = ""
-                Case 2277 : gActiveCAD.ZoomSelectedTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then frmEdit.lblCmdLine.Text = ""
+                Case 2273 : gActiveCAD.ZoomWindowTool() : lblCmdLine.Text = "Zoom Window (ZW): CLICK and drag the mouse to place first corner of zoom window."
+                Case 2271 : gActiveCAD.ZoomInTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then lblCmdLine.Text = ""
+                Case 2272 : gActiveCAD.ZoomOutTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then lblCmdLine.Text = ""
+                Case 2274 : gActiveCAD.ZoomPreviousTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then lblCmdLine.Text = ""
+                Case 2277 : gActiveCAD.ZoomSelectedTool() : gActiveCAD.RedrawTool() : glCurrZoomTool = 0 : If glCurrUserTool = 0 Then lblCmdLine.Text = ""
             End Select
 
             gActiveCAD.RedrawTool()
@@ -401,7 +401,7 @@ Module modCameoCommands
         CheckForSelected = True
         If gActiveCAD.IsAnythingSelected() = False Then
             CheckForSelected = False
-            frmEdit.lblCmdLine.Text = "Please select object(s) first and then choose the tool."
+            lblCmdLine.Text = "Please select object(s) first and then choose the tool."
             glCurrUserTool = 0
         End If
 
@@ -450,7 +450,7 @@ Module modCameoCommands
                             ' Shows the absolute value rounded to udtGlobal.RoundUnits decimals.
                             sLength = "Length: " & CStr(Abs(Round(dVal, udtGlobal.RoundUnits)))
                             sTotalLength = sTotalLength & sMsg & sLength
-                            frmEdit.lblCmdLine.Text = sTotalLength
+                            lblCmdLine.Text = sTotalLength
                         Case 8
                             'get arc parms
                             sObj = "Arc"
@@ -463,7 +463,7 @@ Module modCameoCommands
                             sMsg = "Object: " & sObj & ", "
                             sLength = "Length: " & CStr(Abs(Round(dVal, udtGlobal.RoundUnits)))
                             sTotalLength = sTotalLength & sMsg & sLength
-                            frmEdit.lblCmdLine.Text = sTotalLength
+                            lblCmdLine.Text = sTotalLength
                         Case 3
                             'get circle parms
                             sObj = "Circle"
@@ -476,19 +476,19 @@ Module modCameoCommands
                             sMsg = "Object: " & sObj & ", "
                             sLength = "Circumference: " & CStr(Abs(Round(dVal, udtGlobal.RoundUnits)))
                             sTotalLength = sTotalLength & sMsg & sLength
-                            frmEdit.lblCmdLine.Text = sTotalLength
+                            lblCmdLine.Text = sTotalLength
                         Case 2
                             sObj = "Point"
                             sMsg = "Object: " & sObj
                             sTotalLength = sTotalLength & sMsg
-                            frmEdit.lblCmdLine.Text = sTotalLength
+                            lblCmdLine.Text = sTotalLength
                         Case 7
                             'get text parms
                             sObj = "Text"
                             sMsg = "Object: " & sObj
                             ' Text replaces the message rather than appending to it.
                             sTotalLength = sMsg
-                            frmEdit.lblCmdLine.Text = sTotalLength
+                            lblCmdLine.Text = sTotalLength
                         Case 14
                     End Select
 
@@ -526,12 +526,12 @@ Module modCameoCommands
                     'Convert Metric units to inches for the dimension value
                     dTotalLength = dTotalLength * udtGlobal.dUnits
                 End If
-                frmEdit.lblCmdLine.Text = "Length of selected objects = " & Round(dTotalLength, 3)
+                lblCmdLine.Text = "Length of selected objects = " & Round(dTotalLength, 3)
 
             ElseIf lNumSelected = 0 Then
                 'i'm assuming they deselected all selected items 
                 'therefore, blank the message line
-                frmEdit.lblCmdLine.Text = ""
+                lblCmdLine.Text = ""
             End If
 
         Catch ex As Exception

@@ -24,7 +24,7 @@ Module modDockerEvents
         ' GET LAUNCH ID
         glToolID = gActiveCAD.GetCurrentToolId()
         frmDocker.Hide()
-        frmEdit.lblCmdLine.Text = "Copy Objects (CO): CLICK or SNAP to place start point for offset of copy."
+        lblCmdLine.Text = "Copy Objects (CO): CLICK or SNAP to place start point for offset of copy."
     End Sub
 
     Friend Sub RotateByAngleEvent(ByVal iRotateDirection As Integer)
@@ -66,7 +66,7 @@ Module modDockerEvents
             End If
             gActiveCAD.RedrawTool()
             Call CloseDocker()
-            frmEdit.lblCmdLine.Text = ""
+            lblCmdLine.Text = ""
             glCurrUserTool = 0
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -184,7 +184,7 @@ Module modDockerEvents
             glToolID = 0
             glCurrUserTool = 0
             Call CloseDocker()
-            frmEdit.lblCmdLine.Text = ""
+            lblCmdLine.Text = ""
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
@@ -220,7 +220,7 @@ Module modDockerEvents
             gActiveCAD.UserTool(1)
 
             glToolID = gActiveCAD.GetCurrentToolId
-            frmEdit.lblCmdLine.Text = "Place Symbols (PS):  CLICK or SNAP to place the symbol."
+            lblCmdLine.Text = "Place Symbols (PS):  CLICK or SNAP to place the symbol."
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
@@ -286,7 +286,7 @@ Module modDockerEvents
         End Select
         gActiveCAD.RedrawTool()
         frmDocker.cmdNTApply.Enabled = False
-        frmEdit.lblCmdLine.Text = ""
+        lblCmdLine.Text = ""
     End Sub
 
     Friend Sub LocatePointOnMultipleObjects(ByVal iCount As Integer, ByVal dDistance As Double, ByRef dpReturn As Point2d)
@@ -402,7 +402,7 @@ Module modDockerEvents
 
         glPrevUserTool = glCurrUserTool
         glCurrUserTool = 0
-        frmEdit.lblCmdLine.Text = ""
+        lblCmdLine.Text = ""
     End Sub
 
     Friend Function GetEntityLength() As Double
@@ -453,7 +453,7 @@ Module modDockerEvents
                 gActiveCAD.RedrawTool()
             End If
             Call CloseDocker()
-            frmEdit.lblCmdLine.Text = ""
+            lblCmdLine.Text = ""
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -472,7 +472,7 @@ Module modMTFMiscellaneous
         bRet = gActiveCAD.SetSelectionFilter(-1, -1, -1, -1, -1)
         gActiveCAD.SetSelectionFilterActive(False)
         gActiveCAD.RedrawTool()
-        frmEdit.lblCmdLine.Text = ""
+        lblCmdLine.Text = ""
 
     End Sub
     ''' <summary>
@@ -506,7 +506,7 @@ Module modMTFMiscellaneous
         bRet = gActiveCAD.SetSelectionFilter(-1, -1, -1, -1, -1)
         gActiveCAD.SetSelectionFilterActive(False)
         gActiveCAD.RedrawTool()
-        frmEdit.lblCmdLine.Text = ""
+        lblCmdLine.Text = ""
 
     End Sub
 End Module

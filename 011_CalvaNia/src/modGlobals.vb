@@ -4,7 +4,7 @@ Imports CADEngine.NET
 ''' nothing here resets them, so anything that must start fresh has to be cleared by the code that
 ''' uses it.
 ''' </summary>
-Module modGlobals
+Partial Module modGlobals
 
     ''' <summary>
     ''' Numbering starts at 1, so glPDS = 1, glMTF = 2, and so on up to glFG = 11. A ModType

@@ -84,9 +84,9 @@ Namespace CADEngine.NET
 
 #Region "Entities"
 
-        Private Function Find(ByVal h As Integer) As CadEntity
+        Private Function Find(ByVal h As Long) As CadEntity
             Dim e As CadEntity = Nothing
-            If mAll.TryGetValue(h, e) Then Return e
+            If h > 0 AndAlso h <= Integer.MaxValue AndAlso mAll.TryGetValue(CInt(h), e) Then Return e
             Return Nothing
         End Function
 
@@ -182,7 +182,7 @@ Namespace CADEngine.NET
             Return list.FindAll(Function(e) Not e.Erased)
         End Function
 
-        Public Function First(ByRef h As Integer) As Boolean
+        Public Function First(ByRef h As Long) As Boolean
             mWalk = mSection.FindIndex(Function(e) Not e.Erased)
             If mWalk < 0 Then Return False
             h = mSection(mWalk).Handle
@@ -190,7 +190,7 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function [Next](ByRef h As Integer) As Boolean
+        Public Function [Next](ByRef h As Long) As Boolean
             If mWalk < 0 Then Return False
             mWalk = mSection.FindIndex(mWalk + 1, Function(e) Not e.Erased)
             If mWalk < 0 Then Return False
@@ -199,7 +199,7 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function Last(ByRef h As Integer) As Boolean
+        Public Function Last(ByRef h As Long) As Boolean
             Dim i As Integer = mSection.FindLastIndex(Function(e) Not e.Erased)
             If i < 0 Then Return False
             h = mSection(i).Handle
@@ -211,23 +211,23 @@ Namespace CADEngine.NET
             Return mLastHandle
         End Function
 
-        Public Function SetCurrentEntity(ByVal h As Integer) As Boolean
+        Public Function SetCurrentEntity(ByVal h As Long) As Boolean
             If Find(h) Is Nothing Then Return False
             mCurrent = h
             Return True
         End Function
 
-        Public Function GetCurrentEntity(ByRef h As Integer) As Boolean
+        Public Function GetCurrentEntity(ByRef h As Long) As Boolean
             h = mCurrent
             Return Find(h) IsNot Nothing
         End Function
 
-        Public Function IsValid(ByVal h As Integer) As Boolean
+        Public Function IsValid(ByVal h As Long) As Boolean
             Dim e As CadEntity = Find(h)
             Return e IsNot Nothing AndAlso Not e.Erased
         End Function
 
-        Public Function GetKind(ByVal h As Integer) As Integer
+        Public Function GetKind(ByVal h As Long) As Integer
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, 0, e.Kind)
         End Function
@@ -252,7 +252,7 @@ Namespace CADEngine.NET
             Invalidate()
         End Sub
 
-        Public Function GetPoint(ByVal h As Integer, ByVal index As Integer, ByRef x As Double, ByRef y As Double) As Boolean
+        Public Function GetPoint(ByVal h As Long, ByVal index As Integer, ByRef x As Double, ByRef y As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse index < 0 OrElse index >= e.P.Count Then Return False
             x = e.P(index).X : y = e.P(index).Y
@@ -260,7 +260,7 @@ Namespace CADEngine.NET
         End Function
 
         ''' <summary>Moves one point of an entity; an arc keeps passing through its old middle point.</summary>
-        Public Function SetPoint(ByVal h As Integer, ByVal index As Integer, ByVal x As Double, ByVal y As Double) As Boolean
+        Public Function SetPoint(ByVal h As Long, ByVal index As Integer, ByVal x As Double, ByVal y As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse index < 0 OrElse index >= e.P.Count Then Return False
             If e.Kind = 8 Then
@@ -278,7 +278,7 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function GetArcData(ByVal h As Integer, ByRef cx As Double, ByRef cy As Double, ByRef radius As Double, ByRef startAngle As Double, ByRef spanAngle As Double) As Boolean
+        Public Function GetArcData(ByVal h As Long, ByRef cx As Double, ByRef cy As Double, ByRef radius As Double, ByRef startAngle As Double, ByRef spanAngle As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse (e.Kind <> 8 AndAlso e.Kind <> 3) Then Return False
             If e.Kind = 3 Then
@@ -289,12 +289,12 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function GetTextString(ByVal h As Integer) As String
+        Public Function GetTextString(ByVal h As Long) As String
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing OrElse e.Kind <> 7, "", e.Str)
         End Function
 
-        Public Function SetErased(ByVal h As Integer, ByVal erased As Boolean) As Boolean
+        Public Function SetErased(ByVal h As Long, ByVal erased As Boolean) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing Then Return False
             e.Erased = erased
@@ -323,21 +323,21 @@ Namespace CADEngine.NET
             Return r
         End Function
 
-        Public Function SetXData(ByVal h As Integer, ByVal slot As Integer, ByVal value As Integer) As Boolean
+        Public Function SetXData(ByVal h As Long, ByVal slot As Integer, ByVal value As Integer) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing Then Return False
             e.XData(slot) = value
             Return True
         End Function
 
-        Public Function GetXData(ByVal h As Integer, ByVal slot As Integer) As Integer
+        Public Function GetXData(ByVal h As Long, ByVal slot As Integer) As Integer
             Dim e As CadEntity = Find(h)
             Dim v As Integer = 0
             If e IsNot Nothing Then e.XData.TryGetValue(slot, v)
             Return v
         End Function
 
-        Public Function Draw(ByVal h As Integer) As Boolean
+        Public Function Draw(ByVal h As Long) As Boolean
             Invalidate()
             Return Find(h) IsNot Nothing
         End Function
@@ -347,14 +347,14 @@ Namespace CADEngine.NET
 #Region "Properties of entities and defaults (handle -1)"
 
         Friend Shared Function ToColor(ByVal c As Object) As Color
-            If TypeOf c Is Color Then Return DirectCast(c, Color)
+            If TypeOf c Is Color Then Return Color.FromArgb(255, DirectCast(c, Color))
             If c Is Nothing Then Return Color.Black
             Dim n As Integer = CInt(c)
             Return Color.FromArgb(n And &HFF, (n >> 8) And &HFF, (n >> 16) And &HFF)
         End Function
 
         ''' <summary>Runs the setter on the entity h, or on the defaults when h is -1.</summary>
-        Private Function SetProp(ByVal h As Integer, ByVal onEntity As Action(Of CadEntity), ByVal onDefault As Action) As Boolean
+        Private Function SetProp(ByVal h As Long, ByVal onEntity As Action(Of CadEntity), ByVal onDefault As Action) As Boolean
             If h = -1 Then
                 onDefault()
                 Return True
@@ -366,49 +366,64 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function SetColor(ByVal h As Integer, ByVal c As Object) As Boolean
-            Dim col As Color = ToColor(c)
-            Return SetProp(h, Sub(e) e.Color = col, Sub() mColor = col)
+        Public Function SetColor(Optional ByVal LayNumber As Long = -1, Optional ByVal Color As Object = Nothing) As Boolean
+            Dim col As System.Drawing.Color = ToColor(Color)
+            Return SetProp(LayNumber, Sub(e) e.Color = col, Sub() mColor = col)
         End Function
 
-        Public Function SetColorRGB(ByVal h As Integer, ByVal c As Object) As Boolean
+        ''' <summary>Sets the colour for new entities.</summary>
+        Public Function SetColor(ByVal lColor As System.Drawing.Color) As Boolean
+            Return SetColor(-1, lColor)
+        End Function
+
+        ''' <summary>Sets the colour for new entities.</summary>
+        Public Function SetColor(ByVal CADColour As Object) As Boolean
+            Return SetColor(-1, CADColour)
+        End Function
+
+        Public Function SetColorRGB(ByVal h As Long, ByVal c As Object) As Boolean
             Return SetColor(h, c)
         End Function
 
-        Public Function GetColorRGB(ByVal h As Integer, ByRef r As Integer, ByRef g As Integer, ByRef b As Integer) As Boolean
+        Public Function GetColorRGB(ByVal h As Long, ByRef r As Integer, ByRef g As Integer, ByRef b As Integer) As Boolean
             Dim e As CadEntity = Find(h)
             Dim c As Color = If(e Is Nothing, mColor, e.Color)
             r = c.R : g = c.G : b = c.B
             Return e IsNot Nothing
         End Function
 
-        Public Function SetLayer(ByVal h As Integer, ByVal layer As Integer) As Boolean
-            Return SetProp(h, Sub(e) e.Layer = layer, Sub() mLayer = layer)
+        Public Function SetLayer(Optional ByVal LayNumber As Long = -1, Optional ByVal lLayer As Integer = 0) As Boolean
+            Return SetProp(LayNumber, Sub(e) e.Layer = lLayer, Sub() mLayer = lLayer)
         End Function
 
-        Public Function GetLayer(ByVal h As Integer) As Integer
+        ''' <summary>Sets the layer for new entities.</summary>
+        Public Function SetLayer(ByVal CADLayer As Long) As Boolean
+            Return SetLayer(-1, CInt(CADLayer))
+        End Function
+
+        Public Function GetLayer(ByVal h As Long) As Integer
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, mLayer, e.Layer)
         End Function
 
-        Public Function GetLayerIndex(ByVal h As Integer) As Integer
+        Public Function GetLayerIndex(ByVal h As Long) As Integer
             Return GetLayer(h)
         End Function
 
-        Public Function SetLineType(ByVal h As Integer, ByVal lt As Integer) As Boolean
+        Public Function SetLineType(ByVal h As Long, ByVal lt As Integer) As Boolean
             Return SetProp(h, Sub(e) e.LineType = lt, Sub() mLineType = lt)
         End Function
 
-        Public Function GetLineType(ByVal h As Integer) As Integer
+        Public Function GetLineType(ByVal h As Long) As Integer
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, mLineType, e.LineType)
         End Function
 
-        Public Function SetLineWidth(ByVal h As Integer, ByVal w As Integer) As Boolean
+        Public Function SetLineWidth(ByVal h As Long, ByVal w As Integer) As Boolean
             Return SetProp(h, Sub(e) e.LineWidth = w, Sub() mLineWidth = w)
         End Function
 
-        Public Function GetLineWidth(ByVal h As Integer) As Integer
+        Public Function GetLineWidth(ByVal h As Long) As Integer
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, mLineWidth, e.LineWidth)
         End Function
@@ -420,58 +435,58 @@ Namespace CADEngine.NET
             Return LineTypeNames(lt Mod LineTypeNames.Length)
         End Function
 
-        Public Function SetTextHeight(ByVal h As Integer, ByVal v As Double) As Boolean
+        Public Function SetTextHeight(ByVal h As Long, ByVal v As Double) As Boolean
             Return SetProp(h, Sub(e) e.Height = v, Sub() mTextHeight = v)
         End Function
 
-        Public Function SetFontSize(ByVal h As Integer, ByVal v As Double) As Boolean
+        Public Function SetFontSize(ByVal h As Long, ByVal v As Double) As Boolean
             Return SetTextHeight(h, v)
         End Function
 
-        Public Function SetTextFont(ByVal h As Integer, ByVal f As String) As Boolean
+        Public Function SetTextFont(ByVal h As Long, ByVal f As String) As Boolean
             Return SetProp(h, Sub(e) e.Font = f, Sub() mTextFont = f)
         End Function
 
-        Public Function SetTextAngle(ByVal h As Integer, ByVal a As Double) As Boolean
+        Public Function SetTextAngle(ByVal h As Long, ByVal a As Double) As Boolean
             Return SetProp(h, Sub(e) e.Angle = a, Sub() mTextAngle = a)
         End Function
 
         ''' <summary>Justification as a letter code: 76 (L) left, 67 (C) centre, 82 (R) right.</summary>
-        Public Function SetTextJustification(ByVal h As Integer, ByVal j As Integer) As Boolean
+        Public Function SetTextJustification(ByVal h As Long, ByVal j As Integer) As Boolean
             Return SetProp(h, Sub(e) e.Just = j, Sub() mTextJust = j)
         End Function
 
-        Public Function GetTextHeight(ByVal h As Integer) As Double
+        Public Function GetTextHeight(ByVal h As Long) As Double
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, mTextHeight, e.Height)
         End Function
 
-        Public Function GetTextFont(ByVal h As Integer) As String
+        Public Function GetTextFont(ByVal h As Long) As String
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, mTextFont, e.Font)
         End Function
 
-        Public Function GetTextAngle(ByVal h As Integer) As Double
+        Public Function GetTextAngle(ByVal h As Long) As Double
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, mTextAngle, e.Angle)
         End Function
 
-        Public Function GetTextJustification(ByVal h As Integer) As Integer
+        Public Function GetTextJustification(ByVal h As Long) As Integer
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, mTextJust, e.Just)
         End Function
 
-        Public Function SetDimTextHeight(ByVal h As Integer, ByVal v As Double) As Boolean
+        Public Function SetDimTextHeight(ByVal h As Long, ByVal v As Double) As Boolean
             mDimTextHeight = v
             Return True
         End Function
 
-        Public Function SetDimOverwriteString(ByVal h As Integer, ByVal s As String) As Boolean
+        Public Function SetDimOverwriteString(ByVal h As Long, ByVal s As String) As Boolean
             mDimOverwrite = If(s, "")
             Return True
         End Function
 
-        Public Function SetEntityFillFlag(ByVal h As Integer, ByVal fill As Boolean) As Boolean
+        Public Function SetEntityFillFlag(ByVal h As Long, ByVal fill As Boolean) As Boolean
             Return SetProp(h, Sub(e) e.Filled = fill, Sub()
                                                         End Sub)
         End Function
@@ -493,7 +508,17 @@ Namespace CADEngine.NET
 
 #Region "Layers"
 
+        Private Shared ReadOnly DefaultLayer As New LayerInfo
+
+        ''' <summary>The layer's settings (those of a plain layer when none were made).</summary>
         Private Function LayerOf(ByVal n As Integer) As LayerInfo
+            Dim l As LayerInfo = Nothing
+            If mLayers.TryGetValue(n, l) Then Return l
+            Return DefaultLayer
+        End Function
+
+        ''' <summary>The layer's settings, made when missing, to be changed.</summary>
+        Private Function EditLayer(ByVal n As Integer) As LayerInfo
             Dim l As LayerInfo = Nothing
             If Not mLayers.TryGetValue(n, l) Then
                 l = New LayerInfo
@@ -503,12 +528,12 @@ Namespace CADEngine.NET
         End Function
 
         Public Function SetLayerName(ByVal n As Integer, ByVal name As String) As Boolean
-            LayerOf(n).Name = If(name, "")
+            EditLayer(n).Name = If(name, "")
             Return True
         End Function
 
         Public Function SetLayerDisplay(ByVal n As Integer, ByVal show As Boolean) As Boolean
-            LayerOf(n).Display = show
+            EditLayer(n).Display = show
             Invalidate()
             Return True
         End Function
@@ -518,7 +543,7 @@ Namespace CADEngine.NET
         End Function
 
         Public Function SetLayerLock(ByVal n As Integer, ByVal locked As Boolean) As Boolean
-            LayerOf(n).Locked = locked
+            EditLayer(n).Locked = locked
             Return True
         End Function
 
@@ -550,7 +575,7 @@ Namespace CADEngine.NET
         End Function
 
         ''' <summary>Filter on kind, layer, colour, line type and width; -1 matches any.</summary>
-        Public Function SetSelectionFilter(ByVal kind As Integer, ByVal layer As Integer, Optional ByVal color As Object = -1, Optional ByVal style As Integer = -1, Optional ByVal width As Integer = -1) As Boolean
+        Public Function SetSelectionFilter(ByVal kind As Integer, Optional ByVal layer As Integer = -1, Optional ByVal color As Object = -1, Optional ByVal style As Integer = -1, Optional ByVal width As Integer = -1) As Boolean
             mFilterKind = kind : mFilterLayer = layer : mFilterStyle = style : mFilterWidth = width
             mFilterColor = If(TypeOf color Is Color, color, If(color Is Nothing OrElse CInt(color) = -1, Nothing, color))
             Return True
@@ -598,7 +623,7 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function SetSelected(ByVal h As Integer, ByVal sel As Boolean) As Boolean
+        Public Function SetSelected(ByVal h As Long, ByVal sel As Boolean) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse e.Erased Then Return False
             e.Selected = sel
@@ -614,7 +639,7 @@ Namespace CADEngine.NET
             Return Selection().Count
         End Function
 
-        Public Function FirstSelected(ByRef h As Integer) As Boolean
+        Public Function FirstSelected(ByRef h As Long) As Boolean
             mSelWalk = Selection()
             mSelIndex = 0
             If mSelWalk.Count = 0 Then Return False
@@ -623,7 +648,7 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function NextSelected(ByRef h As Integer) As Boolean
+        Public Function NextSelected(ByRef h As Long) As Boolean
             mSelIndex += 1
             If mSelIndex >= mSelWalk.Count Then Return False
             h = mSelWalk(mSelIndex).Handle
@@ -632,7 +657,7 @@ Namespace CADEngine.NET
         End Function
 
         ''' <summary>The selected handles as a chain, each entity followed by the one touching its free end; n gets the count.</summary>
-        Public Function SortSelected(ByRef n As Integer) As ArrayList
+        Public Function SortSelected(ByRef n As Long) As ArrayList
             Dim rest As List(Of CadEntity) = Selection()
             Dim r As New ArrayList
             If rest.Count > 0 Then
@@ -821,7 +846,7 @@ Namespace CADEngine.NET
         End Function
 
         ''' <summary>A copy of h scaled by (sx,sy) and turned by rot about the origin, then moved by (tx,ty); returns its handle.</summary>
-        Public Function DuplicateEntityWithTransform(ByVal h As Integer, ByVal tx As Double, ByVal ty As Double, ByVal sx As Double, ByVal sy As Double, ByVal rot As Double) As Integer
+        Public Function DuplicateEntityWithTransform(ByVal h As Long, ByVal tx As Double, ByVal ty As Double, ByVal sx As Double, ByVal sy As Double, ByVal rot As Double) As Integer
             Dim e As CadEntity = Find(h)
             If e Is Nothing Then Return -1
             Dim c As Double = Math.Cos(rot), s As Double = Math.Sin(rot)
@@ -833,7 +858,7 @@ Namespace CADEngine.NET
         End Function
 
         ''' <summary>Cuts the part of a line or arc between the two points out of it.</summary>
-        Public Function BreakEntity(ByVal h As Integer, ByVal x0 As Double, ByVal y0 As Double, ByVal x1 As Double, ByVal y1 As Double) As Boolean
+        Public Function BreakEntity(ByVal h As Long, ByVal x0 As Double, ByVal y0 As Double, ByVal x1 As Double, ByVal y1 As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse (e.Kind <> 1 AndAlso e.Kind <> 8) Then Return False
             Dim t0 As Double = ParamOf(e, New DPt(x0, y0)), t1 As Double = ParamOf(e, New DPt(x1, y1))
@@ -946,7 +971,7 @@ Namespace CADEngine.NET
             Return "SYM" & i
         End Function
 
-        Public Function GetSymbolName(ByVal h As Integer) As String
+        Public Function GetSymbolName(ByVal h As Long) As String
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing OrElse e.Kind <> 14, "", e.Str)
         End Function
@@ -1033,12 +1058,12 @@ Namespace CADEngine.NET
             Next
         End Sub
 
-        Public Function GetSymAngle(ByVal h As Integer) As Double
+        Public Function GetSymAngle(ByVal h As Long) As Double
             Dim e As CadEntity = Find(h)
             Return If(e Is Nothing, 0, e.Angle)
         End Function
 
-        Public Function SetSymAngle(ByVal h As Integer, ByVal a As Double) As Boolean
+        Public Function SetSymAngle(ByVal h As Long, ByVal a As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse e.Kind <> 14 Then Return False
             e.Angle = a
@@ -1046,14 +1071,14 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function GetSymScale(ByVal h As Integer, ByRef sx As Double, ByRef sy As Double) As Boolean
+        Public Function GetSymScale(ByVal h As Long, ByRef sx As Double, ByRef sy As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse e.Kind <> 14 Then Return False
             sx = e.ScaleX : sy = e.ScaleY
             Return True
         End Function
 
-        Public Function SetSymScale(ByVal h As Integer, ByVal sx As Double, ByVal sy As Double) As Boolean
+        Public Function SetSymScale(ByVal h As Long, ByVal sx As Double, ByVal sy As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing OrElse e.Kind <> 14 Then Return False
             e.ScaleX = sx : e.ScaleY = sy
@@ -1191,7 +1216,7 @@ Namespace CADEngine.NET
             Return ex
         End Function
 
-        Public Function GetEntityExtents(ByVal h As Integer, ByRef minX As Double, ByRef minY As Double, ByRef maxX As Double, ByRef maxY As Double) As Boolean
+        Public Function GetEntityExtents(ByVal h As Long, ByRef minX As Double, ByRef minY As Double, ByRef maxX As Double, ByRef maxY As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing Then Return False
             Dim ex() As Double = Extents(e)
@@ -1199,7 +1224,7 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        Public Function EntityLength(ByVal h As Integer, ByRef length As Double) As Boolean
+        Public Function EntityLength(ByVal h As Long, ByRef length As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing Then Return False
             length = e.Length()
@@ -1207,7 +1232,7 @@ Namespace CADEngine.NET
         End Function
 
         ''' <summary>Centre of an arc or circle; of the extents for anything else.</summary>
-        Public Function ComputeCenter(ByVal h As Integer, ByRef x As Double, ByRef y As Double) As Boolean
+        Public Function ComputeCenter(ByVal h As Long, ByRef x As Double, ByRef y As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing Then Return False
             If e.Kind = 8 Then
@@ -1225,7 +1250,7 @@ Namespace CADEngine.NET
         ''' The point dist along a line, arc or parabola, measured from whichever end is nearer
         ''' (sx,sy) towards the other end (past the end for a line).
         ''' </summary>
-        Public Function LocatePointAlongAnEntity(ByVal h As Integer, ByVal sx As Double, ByVal sy As Double, ByVal dist As Double, ByRef rx As Double, ByRef ry As Double) As Boolean
+        Public Function LocatePointAlongAnEntity(ByVal h As Long, ByVal sx As Double, ByVal sy As Double, ByVal dist As Double, ByRef rx As Double, ByRef ry As Double) As Boolean
             Dim e As CadEntity = Find(h)
             If e Is Nothing Then Return False
             Dim s As New DPt(sx, sy)

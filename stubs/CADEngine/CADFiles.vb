@@ -52,7 +52,7 @@ Namespace CADEngine.NET
         ''' <summary>Writes the whole drawing, its layers and symbol definitions.</summary>
         Public Function SaveLAS(ByVal path As String) As Boolean
             Try
-                Using w As New StreamWriter(path, False, System.Text.Encoding.UTF8)
+                Using w As New StreamWriter(path, False, New System.Text.UTF8Encoding(False))
                     w.WriteLine("CADLAS 1")
                     For Each kv As KeyValuePair(Of Integer, LayerInfo) In mLayers
                         w.WriteLine("LAYER " & kv.Key & If(kv.Value.Display, " 1", " 0") & If(kv.Value.Locked, " 1 ", " 0 ") & kv.Value.Name)
@@ -77,7 +77,7 @@ Namespace CADEngine.NET
             End Using
         End Function
 
-        ''' <summary>Reads a LAS file: its definitions are added (replacing same-named ones), its entities returned.</summary>
+        ''' <summary>Reads a LAS file: its definitions are added (replacing same-named ones), its entities returned; layers unless defsOnly.</summary>
         Private Function ReadLas(ByVal path As String, ByVal defsOnly As Boolean) As List(Of CadEntity)
             Dim drawing As New List(Of CadEntity)
             Dim target As List(Of CadEntity) = drawing
@@ -88,7 +88,7 @@ Namespace CADEngine.NET
                 Select Case t(0)
                     Case "LAYER"
                         If Not defsOnly Then
-                            Dim l As LayerInfo = LayerOf(CInt(t(1)))
+                            Dim l As LayerInfo = EditLayer(CInt(t(1)))
                             l.Display = t(2) = "1" : l.Locked = t(3) = "1" : l.Name = String.Join(" ", t, 4, t.Length - 4)
                         End If
                     Case "DEF"
@@ -109,11 +109,7 @@ Namespace CADEngine.NET
                             e.P.Add(New DPt(D(t(14 + 2 * i)), D(t(15 + 2 * i))))
                         Next
                         last = e
-                        If target IsNot drawing Then
-                            Append(e, target)
-                        ElseIf Not defsOnly Then
-                            drawing.Add(e)
-                        End If
+                        If target IsNot drawing Then Append(e, target) Else drawing.Add(e)
                     Case "S"
                         If last IsNot Nothing Then last.Str = line.Substring(2)
                     Case "F"
@@ -139,7 +135,7 @@ Namespace CADEngine.NET
         Public Function LoadLAS(ByVal path As String) As Boolean
             If String.IsNullOrEmpty(path) OrElse Not File.Exists(path) Then Return False
             Try
-                Dim ents As List(Of CadEntity) = If(IsLas(path), ReadLas(path, False), ReadDxf(path, False))
+                Dim ents As List(Of CadEntity) = If(IsLas(path), ReadLas(path, False), ReadDxf(path))
                 ClearDrawing()
                 ents.ForEach(Sub(e) Append(e, mDrawing))
                 ZoomAllTool()
@@ -153,22 +149,18 @@ Namespace CADEngine.NET
             Return LoadLAS(path)
         End Function
 
-        ''' <summary>Adds the symbol definitions of a LAS or DXF file (a DXF without blocks gives one named after the file).</summary>
+        ''' <summary>Adds the symbol definitions of a LAS or DXF file (a file without any gives one named after the file).</summary>
         Public Function LoadDXFDefs(ByVal path As String) As Boolean
             If String.IsNullOrEmpty(path) OrElse Not File.Exists(path) Then Return False
             Try
-                If IsLas(path) Then
-                    ReadLas(path, True)
-                Else
-                    Dim before As Integer = mDefs.Count
-                    Dim ents As List(Of CadEntity) = ReadDxf(path, True)
-                    If mDefs.Count = before AndAlso ents.Count > 0 Then
-                        Dim df As New SymbolDef With {.Name = IO.Path.GetFileNameWithoutExtension(path)}
-                        Dim old As SymbolDef = DefOf(df.Name)
-                        If old IsNot Nothing Then mDefs.Remove(old)
-                        ents.ForEach(Sub(e) Append(e, df.Items))
-                        mDefs.Add(df)
-                    End If
+                Dim before As Integer = mDefs.Count
+                Dim ents As List(Of CadEntity) = If(IsLas(path), ReadLas(path, True), ReadDxf(path))
+                If mDefs.Count = before AndAlso ents.Count > 0 Then
+                    Dim df As New SymbolDef With {.Name = IO.Path.GetFileNameWithoutExtension(path)}
+                    Dim old As SymbolDef = DefOf(df.Name)
+                    If old IsNot Nothing Then mDefs.Remove(old)
+                    ents.ForEach(Sub(e) Append(e, df.Items))
+                    mDefs.Add(df)
                 End If
                 Return True
             Catch ex As Exception
@@ -180,7 +172,7 @@ Namespace CADEngine.NET
         Public Function MergeDXFWithPoint(ByVal path As String, ByVal x As Double, ByVal y As Double) As Boolean
             If String.IsNullOrEmpty(path) OrElse Not File.Exists(path) Then Return False
             Try
-                Dim ents As List(Of CadEntity) = If(IsLas(path), ReadLas(path, False), ReadDxf(path, False))
+                Dim ents As List(Of CadEntity) = If(IsLas(path), ReadLas(path, False), ReadDxf(path))
                 DeSelectAll()
                 Dim ex() As Double = ExtentsOf(ents)
                 For Each e As CadEntity In ents
@@ -268,7 +260,7 @@ Namespace CADEngine.NET
         ''' Reads the LINE, ARC, CIRCLE, POINT, TEXT/MTEXT, LWPOLYLINE, POLYLINE and INSERT entities of a
         ''' DXF file. Its blocks become symbol definitions; the ENTITIES section is returned.
         ''' </summary>
-        Private Function ReadDxf(ByVal path As String, ByVal defsOnly As Boolean) As List(Of CadEntity)
+        Private Function ReadDxf(ByVal path As String) As List(Of CadEntity)
             Dim lines() As String = File.ReadAllLines(path)
             Dim pairs As New List(Of KeyValuePair(Of Integer, String))
             For i As Integer = 0 To lines.Length - 2 Step 2
@@ -303,7 +295,7 @@ Namespace CADEngine.NET
                 End If
                 Dim add As Action(Of CadEntity) = Sub(e)
                                                       e.Layer = layer : e.Color = col
-                                                      If target IsNot drawing Then Append(e, target) Else If Not defsOnly Then drawing.Add(e)
+                                                      If target IsNot drawing Then Append(e, target) Else drawing.Add(e)
                                                   End Sub
                 Select Case kind
                     Case "BLOCK"
@@ -400,14 +392,20 @@ Namespace CADEngine.NET
             Return bmp
         End Function
 
+        ''' <summary>Through a FileStream, so the code's backslash paths go through MONO_IOMAP as every other file.</summary>
+        Private Shared Sub SavePng(ByVal bmp As Bitmap, ByVal path As String)
+            Using fs As New FileStream(path, FileMode.Create)
+                bmp.Save(fs, ImageFormat.Png)
+            End Using
+        End Sub
+
         ''' <summary>Writes a PNG of the whole drawing; w and h give the size (the control's when 0) and get the size written.</summary>
         Public Function SaveBitmap(ByVal path As String, Optional ByRef w As Integer = 0, Optional ByRef h As Integer = 0) As Boolean
             If w <= 0 Then w = Math.Max(1, ClientSize.Width)
             If h <= 0 Then h = Math.Max(1, ClientSize.Height)
             Try
-                ' Through a FileStream, so the code's backslash paths go through MONO_IOMAP as every other file.
-                Using bmp As Bitmap = RenderImage(w, h, DrawingExtents(), False, 1), fs As New IO.FileStream(path, IO.FileMode.Create)
-                    bmp.Save(fs, ImageFormat.Png)
+                Using bmp As Bitmap = RenderImage(w, h, DrawingExtents(), False, 1)
+                    SavePng(bmp, path)
                 End Using
                 Return True
             Catch ex As Exception
@@ -456,8 +454,9 @@ Namespace CADEngine.NET
         ''' <summary>
         ''' Prints a saved drawing (LAS or DXF). Printing is a device here: each page is written as a
         ''' PNG (letter size at 100 pixels an inch) into the folder named by SUITE_PRINT_DIR (default
-        ''' the temp folder) and its path is written to standard output. Print scale 1 prints full
-        ''' size over as many pages as it takes; any other scale fits the drawing on one page. A copy
+        ''' the temp folder) and its path is written to standard output. Print scale 0 (PrintScaleNone)
+        ''' prints full size (a drawing unit an inch) over as many pages as it takes; any other scale
+        ''' fits the drawing on one page. A copy
         ''' of the drawing goes into the restore-print folder when one is set.
         ''' </summary>
         Public Function PrintFile(ByVal path As String) As Boolean
@@ -470,7 +469,7 @@ Namespace CADEngine.NET
             If ex Is Nothing Then Return False
             Const pw As Integer = 850, ph As Integer = 1100, dpi As Double = 100
             Dim pages As New List(Of Double())
-            If mPrintScale = 1 Then
+            If mPrintScale = ePrintScale.PrintScaleNone Then
                 Dim stepX As Double = (pw - 50) / dpi, stepY As Double = (ph - 50) / dpi
                 Dim y As Double = ex(1)
                 Do
@@ -488,7 +487,7 @@ Namespace CADEngine.NET
             For i As Integer = 0 To pages.Count - 1
                 Dim file As String = IO.Path.Combine(dir, stamp & "_p" & (i + 1) & ".png")
                 Dim win() As Double = pages(i)
-                If mPrintScale = 1 Then
+                If mPrintScale = ePrintScale.PrintScaleNone Then
                     src.mWindow = win
                     Using bmp As New Bitmap(pw, ph)
                         Using g As Graphics = Graphics.FromImage(bmp)
@@ -501,11 +500,11 @@ Namespace CADEngine.NET
                                 Next
                             End If
                         End Using
-                        bmp.Save(file, ImageFormat.Png)
+                        SavePng(bmp, file)
                     End Using
                 Else
                     Using bmp As Bitmap = src.RenderImage(pw, ph, win, mPrintAllToBlack, mPrintLineWidth)
-                        bmp.Save(file, ImageFormat.Png)
+                        SavePng(bmp, file)
                     End Using
                 End If
                 Console.WriteLine(file)

@@ -180,8 +180,9 @@ Namespace CADEngine.NET
                     Case 1, 102
                         g.DrawLines(pen, e.Sample().ConvertAll(Function(q) ToScreen(q, w, h)).ToArray())
                     Case 2
+                        If Not mConstructionPoint Then Exit Select
                         Dim s As PointF = ToScreen(e.P(0), w, h)
-                        Dim r As Single = If(mConstructionPoint, 4, 2)
+                        Dim r As Single = 3
                         g.DrawLine(pen, s.X - r, s.Y, s.X + r, s.Y) : g.DrawLine(pen, s.X, s.Y - r, s.X, s.Y + r)
                     Case 3, 8
                         Dim c As PointF = ToScreen(If(e.Kind = 3, e.P(0), e.P(2)), w, h)
@@ -723,7 +724,10 @@ Namespace CADEngine.NET
             Return True
         End Function
 
-        ''' <summary>Enter, Escape, Delete and Space raise their events; a typed number and Enter give DirectDistance.</summary>
+        ''' <summary>
+        ''' Enter, Escape, Delete and Space raise their events; a typed number and Enter give
+        ''' DirectDistance (DimDistInput in the dimension tool, where Escape gives it -1).
+        ''' </summary>
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
             Select Case e.KeyCode
@@ -732,12 +736,13 @@ Namespace CADEngine.NET
                     If mCommandLine <> "" AndAlso Double.TryParse(mCommandLine, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, d) Then
                         mCommandLine = ""
                         RaiseEvent NewCommandLine()
-                        RaiseEvent DirectDistance(d)
+                        If mToolId = 2218 Then RaiseEvent DimDistInput(d) Else RaiseEvent DirectDistance(d)
                         Exit Sub
                     End If
                     ProcessEnterKey()
                     RaiseEvent EnterKey()
                 Case Keys.Escape
+                    If mToolId = 2218 Then RaiseEvent DimDistInput(-1)
                     StartTool(0)
                     RaiseEvent EscapeKey()
                 Case Keys.Delete

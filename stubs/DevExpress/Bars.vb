@@ -228,7 +228,6 @@ Namespace DevExpress.XtraBars
         Public Property Category As BarManagerCategory
         Public Property ShortcutKeyDisplayString As String = ""
         Public Property ShowItemShortcut As DefaultBoolean
-        Public Property ItemShortcut As Object
         Public Property SuperTip As SuperToolTip
         Public Property Alignment As BarItemLinkAlignment
         Public Property PaintStyle As BarItemPaintStyle
@@ -236,9 +235,6 @@ Namespace DevExpress.XtraBars
         Public Property Width As Integer
         Public Property AllowHtmlText As DefaultBoolean
         Public Property CaptionAlignment As BarItemCaptionAlignment
-        Public Property LargeWidth As Integer
-        Public Property MergeType As Integer
-        Public Property MergeOrder As Integer
         Public Property Description As String = ""
         Public ReadOnly Property ImageOptions As New ImageOptions
         Public ReadOnly Property ItemAppearance As New StateAppearances
@@ -246,7 +242,6 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Appearance As New AppearanceObject
 
         Public Event ItemClick As ItemClickEventHandler
-        Public Event ItemPress As ItemClickEventHandler
 
         Public Property Caption As String
             Get
@@ -365,14 +360,10 @@ Namespace DevExpress.XtraBars
 
         Protected Overridable Sub OnClick()
             Dim e As New ItemClickEventArgs(Me, Nothing)
-            RaiseEvent ItemPress(Me, e)
             RaiseEvent ItemClick(Me, e)
             If Manager IsNot Nothing Then Manager.RaiseItemClick(Me, e)
         End Sub
 
-        Public Sub ResetSuperTip()
-            SuperTip = Nothing
-        End Sub
     End Class
 
     Public Class BarButtonItem
@@ -391,10 +382,6 @@ Namespace DevExpress.XtraBars
 
         Public Property ButtonStyle As BarButtonStyle
         Public Property GroupIndex As Integer
-        Public Property AllowAllUp As Boolean
-        Public Property ActAsDropDown As Boolean
-        Public Property DropDownControl As Object
-        Public Property DropDownEnabled As Boolean = True
 
         Public Property Down As Boolean
             Get
@@ -461,9 +448,7 @@ Namespace DevExpress.XtraBars
         Inherits BarItem
 
         Public Property AutoSize As BarStaticItemSize = BarStaticItemSize.Content
-        Public Property TextAlignment As StringAlignment
         Public Property LeftIndent As Integer
-        Public Property RightIndent As Integer
 
         Friend Overrides Function CreateStripItem(inMenu As Boolean, style As BarItemPaintStyle) As ToolStripItem
             Dim s As New ToolStripStatusLabel
@@ -490,17 +475,6 @@ Namespace DevExpress.XtraBars
 
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
         Public ReadOnly Property MenuAppearance As New MenuAppearance
-        Public Property MenuDrawMode As Integer
-
-        Public Sub AddItem(item As BarItem)
-            LinksPersistInfo.Add(New LinkPersistInfo(item))
-        End Sub
-
-        Public Sub AddItems(items As BarItem())
-            For Each i In items
-                AddItem(i)
-            Next
-        End Sub
 
         Friend Overrides Function CreateStripItem(inMenu As Boolean, style As BarItemPaintStyle) As ToolStripItem
             Dim s As ToolStripDropDownItem
@@ -535,8 +509,6 @@ Namespace DevExpress.XtraBars
 
         Public Property Edit As RepositoryItem
         Public Property EditWidth As Integer = 100
-        Public Property EditHeight As Integer
-        Public Property CaptionAlignment2 As Integer
 
         Public Event EditValueChanged As EventHandler
 
@@ -597,8 +569,6 @@ Namespace DevExpress.XtraBars
         Public Property MultiLine As Boolean
         Public Property RotateWhenVertical As Boolean = True
         Public Property UseWholeRow As Boolean
-        Public Property AllowRename As Boolean
-        Public Property AllowCollapse As Boolean
         Public Property IsMain As Boolean
     End Class
 
@@ -634,9 +604,7 @@ Namespace DevExpress.XtraBars
         Public Property DockStyle As BarDockStyle = BarDockStyle.Top
         Public Property CanDockStyle As BarCanDockStyle = BarCanDockStyle.All
         Public Property FloatLocation As Point
-        Public Property FloatSize As Size
         Public Property Offset As Integer
-        Public Property StandaloneBarDockControl As Control
         Public ReadOnly Property OptionsBar As New BarOptions
         Public ReadOnly Property BarAppearance As New BarAppearances
         Public ReadOnly Property LinksPersistInfo As New LinksInfo
@@ -673,18 +641,6 @@ Namespace DevExpress.XtraBars
                 Return links
             End Get
         End Property
-
-        Public Sub AddItem(item As BarItem)
-            LinksPersistInfo.Add(New LinkPersistInfo(item))
-            If Manager IsNot Nothing Then Manager.Rebuild()
-        End Sub
-
-        Public Sub AddItems(items As BarItem())
-            For Each i In items
-                LinksPersistInfo.Add(New LinkPersistInfo(i))
-            Next
-            If Manager IsNot Nothing Then Manager.Rebuild()
-        End Sub
 
         Friend Function BuildStrip(kind As Integer) As ToolStrip
             Dim inMenu = (kind = 1)
@@ -758,10 +714,6 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    Public Class StandaloneBarDockControl
-        Inherits BarDockControl
-    End Class
-
     Public Class BarAndDockingControllerAppearances
         Public ReadOnly Property BarAppearance As New StateAppearances
         Public ReadOnly Property MainMenuAppearance As New StateAppearances
@@ -774,10 +726,6 @@ Namespace DevExpress.XtraBars
     Public Class RibbonAppearances
         Public ReadOnly Property Item As New AppearanceObject
         Public ReadOnly Property ItemPressed As New AppearanceObject
-        Public ReadOnly Property ItemHovered As New AppearanceObject
-        Public ReadOnly Property ItemDisabled As New AppearanceObject
-        Public ReadOnly Property PageHeader As New AppearanceObject
-        Public ReadOnly Property PageGroupCaption As New AppearanceObject
     End Class
 
     Public Class BarPropertiesOptions
@@ -835,12 +783,8 @@ Namespace DevExpress.XtraBars
         Public Property HideBarsWhenMerging As Boolean = True
         Public Property Images As Object
         Public Property LargeImages As Object
-        Public Property AllowCustomization As Boolean = True
         Public Property AllowQuickCustomization As Boolean = True
-        Public Property ShowFullMenus As Boolean
         Public Property ToolTipController As ToolTipController
-        Public Property TransparentEditors As Boolean
-        Public Property MdiMenuMergeStyle As Integer
 
         Public Event ItemClick As ItemClickEventHandler
 
@@ -907,7 +851,6 @@ Namespace DevExpress.XtraBars
                 If dock = DockStyle.Left OrElse dock = DockStyle.Right Then strip.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
                 strip.Dock = dock
                 Dim host As Control = DockControls.FirstOrDefault(Function(d) d.Dock = dock)
-                If b.DockStyle = BarDockStyle.Standalone AndAlso b.StandaloneBarDockControl IsNot Nothing Then host = b.StandaloneBarDockControl
                 If host Is Nothing Then host = mForm
                 host.Controls.Add(strip)
                 mStrips.Add(strip)
@@ -918,28 +861,6 @@ Namespace DevExpress.XtraBars
             For Each dc In used
                 dc.Fit()
             Next
-        End Sub
-    End Class
-
-    Public Class PopupMenu
-        Inherits ComponentBase
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(container As IContainer)
-            MyBase.New(container)
-        End Sub
-
-        Public Property Manager As BarManager
-        Public ReadOnly Property LinksPersistInfo As New LinksInfo
-
-        Public Sub ShowPopup(position As Point)
-            Dim menu As New ContextMenuStrip
-            For Each l In LinksPersistInfo
-                If l.Item IsNot Nothing Then menu.Items.Add(l.Item.MakeStripItem(True, l.PaintStyle))
-            Next
-            menu.Show(position)
         End Sub
     End Class
 
@@ -963,7 +884,6 @@ Namespace DevExpress.XtraBars.Navigation
         End Sub
 
         Public Property Caption As String = ""
-        Public Property PageText As String = ""
     End Class
 
     Public Class NavigationPage
@@ -989,7 +909,6 @@ Namespace DevExpress.XtraBars.Navigation
 
     Public Class TransitionAnimationProperties
         Public Property FrameInterval As Integer
-        Public Property FrameCount As Integer
     End Class
 
     ''' <summary>A panel that shows one of its pages at a time.</summary>

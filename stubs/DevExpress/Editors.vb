@@ -68,8 +68,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property AllowFormSkin As Boolean = True
-        Public Property FormBorderEffect As Integer
-        Public Property ShowMdiChildCaptionInParentTitle As Boolean
     End Class
 
     Public Class XtraScrollableControl
@@ -83,7 +81,6 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
-        Public Property FireScrollEventOnMouseWheel As Boolean
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -130,8 +127,6 @@ Namespace DevExpress.XtraEditors
         Public Property ContentImage As Image
         Public Property ContentImageAlignment As ContentAlignment
         Public Property ToolTipController As ToolTipController
-        Public Property ShowCaption As Boolean = True
-        Public Property CaptionLocation As Integer
         Public Property BorderStyle As BorderStyles
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -153,9 +148,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property ImageOptions As New ImageOptions
-        Public Property AllowHtmlString As Boolean
-        Public Property LineVisible As Boolean
-        Public Property ShowLineShadow As Boolean
         Public Shadows Property BorderStyle As BorderStyles
 
         Public Property AutoSizeMode As LabelAutoSizeMode
@@ -177,12 +169,6 @@ Namespace DevExpress.XtraEditors
             ForeColor = Color.Blue
         End Sub
 
-        Public Event HyperlinkClick As EventHandler
-
-        Protected Overrides Sub OnClick(e As EventArgs)
-            MyBase.OnClick(e)
-            RaiseEvent HyperlinkClick(Me, e)
-        End Sub
     End Class
 
     Public Class SimpleButton
@@ -203,9 +189,25 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property ImageOptions As New ImageOptions
-        Public Property ButtonStyle As BorderStyles
         Public Property AllowFocus As Boolean = True
-        Public Property ShowFocusRectangle As DefaultBoolean
+
+        Private mButtonStyle As BorderStyles = BorderStyles.Default
+        Public Property ButtonStyle As BorderStyles
+            Get
+                Return mButtonStyle
+            End Get
+            Set(value As BorderStyles)
+                mButtonStyle = value
+                Select Case value
+                    Case BorderStyles.Default, BorderStyles.Style3D, BorderStyles.Office2003
+                        FlatStyle = FlatStyle.Standard
+                    Case Else
+                        FlatStyle = FlatStyle.Flat
+                        FlatAppearance.BorderSize = If(value = BorderStyles.NoBorder, 0, 1)
+                        FlatAppearance.BorderColor = SystemColors.ControlDark
+                End Select
+            End Set
+        End Property
         Public Property SuperTip As SuperToolTip
         Public Property AllowHtmlDraw As DefaultBoolean
 
@@ -254,7 +256,6 @@ Namespace DevExpress.XtraEditors
         Private mChecked As Boolean
 
         Public Property GroupIndex As Integer = -1
-        Public Property AllowAllUnchecked As Boolean
 
         Public Event CheckedChanged As EventHandler
 
@@ -277,7 +278,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Protected Overrides Sub OnClick(e As EventArgs)
-            If Not (mChecked AndAlso GroupIndex >= 0 AndAlso Not AllowAllUnchecked) Then Checked = Not mChecked
+            If Not (mChecked AndAlso GroupIndex >= 0) Then Checked = Not mChecked
             MyBase.OnClick(e)
         End Sub
 
@@ -370,7 +371,6 @@ Namespace DevExpress.XtraEditors
 
         Public Property MenuManager As Object
         Public Property EnterMoveNextControl As Boolean
-        Public Property ErrorText As String = ""
         Public ReadOnly Property LookAndFeel As UserLookAndFeel
             Get
                 Return mProperties.LookAndFeel
@@ -562,7 +562,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Event SelectedIndexChanged As EventHandler
-        Public Event SelectedValueChanged As EventHandler
 
         Protected Overridable Function ItemText(item As Object) As String
             Return If(item Is Nothing, "", item.ToString)
@@ -612,7 +611,6 @@ Namespace DevExpress.XtraEditors
             If value = mSelectedIndex Then Return
             mSelectedIndex = value
             RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
-            RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
         End Sub
 
         Private Sub ItemsChanged()
@@ -668,12 +666,6 @@ Namespace DevExpress.XtraEditors
                 mPopup = Nothing
             End If
         End Sub
-
-        Public ReadOnly Property IsPopupOpen As Boolean
-            Get
-                Return mPopup IsNot Nothing AndAlso mPopup.Visible
-            End Get
-        End Property
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             MyBase.OnKeyDown(e)
@@ -939,7 +931,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property AppearanceSelected As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Property ImageList As Object
-        Public Property HotTrackItems As Boolean
 
         Public Sub SelectAll()
             If SelectionMode = SelectionMode.One OrElse SelectionMode = SelectionMode.None Then Return
@@ -948,10 +939,6 @@ Namespace DevExpress.XtraEditors
                 SetSelected(i, True)
             Next
             EndUpdate()
-        End Sub
-
-        Public Sub UnSelectAll()
-            ClearSelected()
         End Sub
 
         Public Property SortOrder As SortOrder
@@ -1001,12 +988,6 @@ Namespace DevExpress.XtraEditors
             Set(value As String)
                 Dialog.FileName = value
             End Set
-        End Property
-
-        Public ReadOnly Property FileNames As String()
-            Get
-                Return Dialog.FileNames
-            End Get
         End Property
 
         Public Property Filter As String
@@ -1096,34 +1077,6 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Boolean)
                 mDialog.OverwritePrompt = value
-            End Set
-        End Property
-    End Class
-
-    Public Class XtraOpenFileDialog
-        Inherits XtraFileDialogBase
-
-        Private ReadOnly mDialog As New OpenFileDialog
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(container As IContainer)
-            container.Add(Me)
-        End Sub
-
-        Protected Overrides ReadOnly Property Dialog As FileDialog
-            Get
-                Return mDialog
-            End Get
-        End Property
-
-        Public Property Multiselect As Boolean
-            Get
-                Return mDialog.Multiselect
-            End Get
-            Set(value As Boolean)
-                mDialog.Multiselect = value
             End Set
         End Property
     End Class

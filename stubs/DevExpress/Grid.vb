@@ -46,7 +46,6 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property RepositoryItems As New DevExpress.XtraEditors.Repository.RepositoryItemCollection
         Public ReadOnly Property EmbeddedNavigator As New EmbeddedNavigator
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
-        Public Property UseEmbeddedNavigator As Boolean
         Public Property MenuManager As Object
 
         Public Property MainView As DevExpress.XtraGrid.Views.Base.BaseView
@@ -60,12 +59,6 @@ Namespace DevExpress.XtraGrid
         End Property
 
         Public ReadOnly Property FocusedView As DevExpress.XtraGrid.Views.Base.BaseView
-            Get
-                Return mMainView
-            End Get
-        End Property
-
-        Public ReadOnly Property DefaultView As DevExpress.XtraGrid.Views.Base.BaseView
             Get
                 Return mMainView
             End Get
@@ -148,9 +141,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property AllowFocus As Boolean = True
         Public Property [ReadOnly] As Boolean
         Public Property AllowSort As DefaultBoolean
-        Public Property AllowSize As Boolean = True
         Public Property AllowMove As Boolean = True
-        Public Property FixedWidth As Boolean
     End Class
 
     ''' <summary>A column of the view, tied to the grid column of the same field.</summary>
@@ -173,28 +164,12 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String = ""
         Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem
         Public Property Tag As Object
-        Public Property UnboundType As Integer
         Public Property ToolTip As String = ""
 
         Public ReadOnly Property AbsoluteIndex As Integer
             Get
                 Return If(GridColumn Is Nothing, -1, GridColumn.Index)
             End Get
-        End Property
-
-        Public Property VisibleIndex As Integer
-            Get
-                Return If(GridColumn Is Nothing OrElse Not GridColumn.Visible, -1, GridColumn.DisplayIndex)
-            End Get
-            Set(value As Integer)
-                If GridColumn Is Nothing Then Return
-                If value < 0 Then
-                    Visible = False
-                Else
-                    Visible = True
-                    GridColumn.DisplayIndex = Math.Min(value, GridColumn.DataGridView.Columns.Count - 1)
-                End If
-            End Set
         End Property
 
         Public Property Caption As String
@@ -244,10 +219,6 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
-        Public Sub BestFit()
-            If GridColumn IsNot Nothing Then GridColumn.DataGridView.AutoResizeColumn(GridColumn.Index)
-        End Sub
-
         Friend Sub Attach(c As DataGridViewColumn)
             GridColumn = c
             If mCaption IsNot Nothing Then c.HeaderText = mCaption
@@ -276,15 +247,6 @@ Namespace DevExpress.XtraGrid.Columns
             Return Me.FirstOrDefault(Function(c) String.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase))
         End Function
 
-        Public Function ColumnByName(name As String) As GridColumn
-            Return Me.FirstOrDefault(Function(c) c.Name = name)
-        End Function
-
-        Public Function AddField(fieldName As String) As GridColumn
-            Dim c As New GridColumn With {.FieldName = fieldName, .Name = "col" & fieldName}
-            Add(c)
-            Return c
-        End Function
     End Class
 
 End Namespace
@@ -324,9 +286,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        Public Sub RefreshData()
-            If mGrid IsNot Nothing Then mGrid.RefreshDataSource()
-        End Sub
     End Class
 
     Public Class ColumnViewOptionsView
@@ -334,12 +293,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property ColumnAutoWidth As Boolean = True
         Public Property ShowGroupPanel As Boolean = True
         Public Property EnableAppearanceEvenRow As Boolean
-        Public Property EnableAppearanceOddRow As Boolean
-        Public Property ShowIndicator As Boolean = True
-        Public Property ShowFooter As Boolean
-        Public Property ShowAutoFilterRow As Boolean
-        Public Property RowAutoHeight As Boolean
-        Public Property NewItemRowPosition As Integer
     End Class
 
     Public Class ColumnViewOptionsCustomization
@@ -347,41 +300,28 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property AllowColumnResizing As Boolean = True
         Public Property AllowFilter As Boolean = True
         Public Property AllowSort As Boolean = True
-        Public Property AllowGroup As Boolean = True
-        Public Property AllowQuickHideColumns As Boolean = True
     End Class
 
     Public Class ColumnViewOptionsBehavior
         Public Property EditorShowMode As EditorShowMode
         Public Property Editable As Boolean = True
         Public Property [ReadOnly] As Boolean
-        Public Property AllowAddRows As DefaultBoolean
-        Public Property AllowDeleteRows As DefaultBoolean
     End Class
 
     Public Class ColumnViewOptionsPrint
         Public Property AutoWidth As Boolean = True
-        Public Property PrintHeader As Boolean = True
         Public Property EnableAppearanceEvenRow As Boolean
     End Class
 
     Public Class ColumnViewOptionsSelection
-        Public Property MultiSelect As Boolean
-        Public Property EnableAppearanceFocusedCell As Boolean = True
-        Public Property EnableAppearanceFocusedRow As Boolean = True
     End Class
 
     Public Class ViewAppearances
         Public ReadOnly Property EvenRow As New AppearanceObject
-        Public ReadOnly Property OddRow As New AppearanceObject
         Public ReadOnly Property FocusedCell As New AppearanceObject
-        Public ReadOnly Property FocusedRow As New AppearanceObject
         Public ReadOnly Property HeaderPanel As New AppearanceObject
         Public ReadOnly Property ViewCaption As New AppearanceObject
         Public ReadOnly Property Row As New AppearanceObject
-        Public ReadOnly Property SelectedRow As New AppearanceObject
-        Public ReadOnly Property FooterPanel As New AppearanceObject
-        Public ReadOnly Property GroupPanel As New AppearanceObject
     End Class
 
     Public Class CellValueChangedEventArgs
@@ -425,7 +365,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property OptionsCustomization As New ColumnViewOptionsCustomization
         Public ReadOnly Property OptionsBehavior As New ColumnViewOptionsBehavior
         Public ReadOnly Property OptionsPrint As New ColumnViewOptionsPrint
-        Public ReadOnly Property OptionsSelection As New ColumnViewOptionsSelection
         Public ReadOnly Property Appearance As New ViewAppearances
         Public Property ViewCaption As String = ""
         Public Property ViewCaptionHeight As Integer
@@ -494,12 +433,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        Public ReadOnly Property DataRowCount As Integer
-            Get
-                Return RowCount
-            End Get
-        End Property
-
         Public Property FocusedRowHandle As Integer
             Get
                 If GridControl Is Nothing OrElse GridControl.CurrentCell Is Nothing Then Return mFocused
@@ -522,28 +455,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Set
         End Property
 
-        Public Property FocusedColumn As DevExpress.XtraGrid.Columns.GridColumn
-            Get
-                If GridControl Is Nothing OrElse GridControl.CurrentCell Is Nothing Then Return Nothing
-                Dim c = GridControl.Columns(GridControl.CurrentCell.ColumnIndex)
-                Return Columns.FirstOrDefault(Function(x) x.GridColumn Is c)
-            End Get
-            Set(value As DevExpress.XtraGrid.Columns.GridColumn)
-                Dim c = GridColumnOf(value)
-                Dim r = FocusedRowHandle
-                If c IsNot Nothing AndAlso ValidRow(r) Then GridControl.CurrentCell = GridControl.Rows(r).Cells(c.Index)
-            End Set
-        End Property
-
         Public Function GetRowCellValue(rowHandle As Integer, column As Object) As Object
             Dim c = GridColumnOf(column)
             If c Is Nothing OrElse Not ValidRow(rowHandle) Then Return Nothing
             Return GridControl.Rows(rowHandle).Cells(c.Index).Value
-        End Function
-
-        Public Function GetRowCellDisplayText(rowHandle As Integer, column As Object) As String
-            Dim v = GetRowCellValue(rowHandle, column)
-            Return If(v Is Nothing, "", v.ToString)
         End Function
 
         Public Sub SetRowCellValue(rowHandle As Integer, column As Object, value As Object)
@@ -558,27 +473,10 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
         End Sub
 
-        Public Function GetFocusedRowCellValue(column As Object) As Object
-            Return GetRowCellValue(FocusedRowHandle, column)
-        End Function
-
-        Public Sub SetFocusedRowCellValue(column As Object, value As Object)
-            SetRowCellValue(FocusedRowHandle, column, value)
-        End Sub
-
         Public Function GetDataRow(rowHandle As Integer) As DataRow
             If Not ValidRow(rowHandle) Then Return Nothing
             Dim rv = TryCast(GridControl.Rows(rowHandle).DataBoundItem, DataRowView)
             Return If(rv Is Nothing, Nothing, rv.Row)
-        End Function
-
-        Public Function GetFocusedDataRow() As DataRow
-            Return GetDataRow(FocusedRowHandle)
-        End Function
-
-        Public Function GetRow(rowHandle As Integer) As Object
-            If Not ValidRow(rowHandle) Then Return Nothing
-            Return GridControl.Rows(rowHandle).DataBoundItem
         End Function
 
         ''' <summary>Adds a row to the data source, focuses it and raises InitNewRow for it.</summary>
@@ -607,10 +505,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
         End Sub
 
-        Public Sub DeleteSelectedRows()
-            DeleteRow(FocusedRowHandle)
-        End Sub
-
         Public Function UpdateCurrentRow() As Boolean
             Dim g = GridControl
             If g Is Nothing Then Return True
@@ -628,14 +522,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return True
         End Function
 
-        Public Function CloseEditor() As Boolean
-            Return PostEditor()
-        End Function
-
-        Public Sub ShowEditor()
-            If GridControl IsNot Nothing Then GridControl.BeginEdit(True)
-        End Sub
-
         Public Sub MoveFirst()
             FocusedRowHandle = 0
         End Sub
@@ -644,28 +530,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             FocusedRowHandle = RowCount - 1
         End Sub
 
-        Public Sub MoveNext()
-            FocusedRowHandle = Math.Min(FocusedRowHandle + 1, RowCount - 1)
-        End Sub
-
-        Public Sub MovePrev()
-            FocusedRowHandle = Math.Max(FocusedRowHandle - 1, 0)
-        End Sub
-
         Public Sub ClearSelection()
             If GridControl IsNot Nothing Then GridControl.ClearSelection()
         End Sub
 
-        Public Sub SelectRow(rowHandle As Integer)
-            If ValidRow(rowHandle) Then GridControl.Rows(rowHandle).Selected = True
-        End Sub
-
         Public Sub BestFitColumns()
             If GridControl IsNot Nothing Then GridControl.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
-        End Sub
-
-        Public Sub PopulateColumns()
-            SyncColumns()
         End Sub
 
         ''' <summary>The visible columns' captions and the rows' cell texts, as the exports write them.</summary>
@@ -685,10 +555,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Sub ExportToText(filePath As String)
             IO.File.WriteAllLines(filePath, Table().Select(Function(r) String.Join(vbTab, r)))
-        End Sub
-
-        Public Sub ExportToCsv(filePath As String)
-            IO.File.WriteAllLines(filePath, Table().Select(Function(r) String.Join(",", r.Select(Function(s) """" & s.Replace("""", """""") & """"))))
         End Sub
 
         Public Sub ExportToHtml(filePath As String)

@@ -6,7 +6,6 @@ Imports DevExpress.Utils
 Namespace DevExpress.Utils
     Public Class FormatInfo
         Public Property FormatType As FormatType
-        Public Property FormatString As String = ""
     End Class
 End Namespace
 
@@ -25,13 +24,7 @@ Namespace DevExpress.XtraEditors.Mask
     Public Class MaskProperties
         Public Property EditMask As String = ""
         Public Property MaskType As MaskType
-        Public Property UseMaskAsDisplayFormat As Boolean
-        Public Property IgnoreMaskBlank As Boolean = True
-        Public Property SaveLiteral As Boolean = True
-        Public Property ShowPlaceHolders As Boolean = True
-        Public Property PlaceHolder As Char = "_"c
         Public Property AutoComplete As Integer
-        Public Property BeepOnError As Boolean
     End Class
 End Namespace
 
@@ -157,7 +150,6 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Tag As Object
         Public Property Width As Integer = -1
         Public Property ToolTip As String = ""
-        Public Property IsLeft As Boolean
         Public ReadOnly Property ImageOptions As New ImageOptions
         Public ReadOnly Property Appearance As New AppearanceObject
     End Class
@@ -370,10 +362,6 @@ Namespace DevExpress.XtraEditors.Controls
             Return mList.Items.Contains(value)
         End Function
 
-        Public Function GetImageIndex(index As Integer) As Integer
-            Return If(index < mImages.Count, mImages(index), -1)
-        End Function
-
         Public Sub BeginUpdate()
             mList.BeginUpdate()
         End Sub
@@ -401,18 +389,14 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject
         Public ReadOnly Property AppearanceFocused As New AppearanceObject
-        Public ReadOnly Property AppearanceReadOnly As New AppearanceObject
         Public ReadOnly Property EditFormat As New FormatInfo
         Public ReadOnly Property DisplayFormat As New FormatInfo
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property Name As String = ""
         Public Property AutoHeight As Boolean = True
         Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
-        Public Property AllowFocused As Boolean = True
-        Public Property NullText As String = ""
         Public Property Tag As Object
         Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
-        Public Property ExportMode As Integer
 
         Private mReadOnly As Boolean
         Public Property [ReadOnly] As Boolean
@@ -446,9 +430,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public ReadOnly Property Mask As New DevExpress.XtraEditors.Mask.MaskProperties
         Public Property CharacterCasing As CharacterCasing
-        Public Property PasswordChar As Char
-        Public Property UseSystemPasswordChar As Boolean
-        Public Property ValidateOnEnterKey As Boolean
         Public Property HideSelection As Boolean = True
 
         Private mMaxLength As Integer
@@ -469,7 +450,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public ReadOnly Property Buttons As New DevExpress.XtraEditors.Controls.EditorButtonCollection
         Public Property TextEditStyle As DevExpress.XtraEditors.Controls.TextEditStyles
-        Public Property ButtonsStyle As DevExpress.XtraEditors.Controls.BorderStyles
     End Class
 
     Public Class RepositoryItemComboBox
@@ -480,9 +460,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property AppearanceItemSelected As New AppearanceObject
         Public Property Sorted As Boolean
         Public Property AutoComplete As Boolean = True
-        Public Property CaseSensitiveSearch As Boolean
-        Public Property ImmediatePopup As Boolean
-        Public Property PopupSizeable As Boolean
 
         Public Property DropDownRows As Integer = 7
     End Class
@@ -500,7 +477,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property ScrollBars As ScrollBars
         Public Property WordWrap As Boolean = True
-        Public Property AcceptsTab As Boolean
         Public Property AcceptsReturn As Boolean = True
     End Class
 
@@ -508,7 +484,6 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemButtonEdit
 
         Public Property SpinStyle As DevExpress.XtraEditors.Controls.SpinStyles
-        Public Property AllowNullInput As DefaultBoolean
     End Class
 
     Public Class RepositoryItemSpinEdit
@@ -566,7 +541,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemCalcEdit
         Inherits RepositoryItemButtonEdit
 
-        Public Property Precision As Integer = 6
         Public Property ShowCloseButton As Boolean
     End Class
 
@@ -578,12 +552,8 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemButtonEdit
 
         Public ReadOnly Property CalendarTimeProperties As New RepositoryItemTimeEdit
-        Public Property ShowToday As Boolean = True
-        Public Property ShowClear As Boolean = True
         Public Property MinValue As DateTime
         Public Property MaxValue As DateTime
-        Public Property VistaDisplayMode As DefaultBoolean
-        Public Property VistaEditTime As DefaultBoolean
     End Class
 
     Public Class RepositoryItemColorEdit
@@ -592,9 +562,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property AppearanceDropDown As New AppearanceObject
         Public Property ShowCustomColors As Boolean = True
         Public Property ShowSystemColors As Boolean = True
-        Public Property ShowWebColors As Boolean = True
-        Public Property StoreColorAsInteger As Boolean
-        Public Property ColorAlignment As HorzAlignment
     End Class
 
     Public Class RepositoryItemFontEdit
@@ -612,9 +579,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property CheckStyle As DevExpress.XtraEditors.Controls.CheckStyles
         Public Property RadioGroupIndex As Integer = -1
         Public Property GlyphAlignment As HorzAlignment
-        Public Property AllowGrayed As Boolean
-        Public Property ValueChecked As Object = True
-        Public Property ValueUnchecked As Object = False
         Public Property ImageOptions As New ImageOptions
 
         Public Property Caption As String
@@ -633,9 +597,6 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
 
         Public Property ShowCameraMenuItem As DevExpress.XtraEditors.Controls.CameraMenuItemVisibility
-        Public Property ShowMenu As Boolean = True
-        Public Property PictureAlignment As ContentAlignment = ContentAlignment.MiddleCenter
-        Public Property ZoomAccelerationFactor As Double = 1
 
         Private mSizeMode As DevExpress.XtraEditors.Controls.PictureSizeMode
         Public Property SizeMode As DevExpress.XtraEditors.Controls.PictureSizeMode

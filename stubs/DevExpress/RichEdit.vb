@@ -133,8 +133,6 @@ Namespace DevExpress.XtraRichEdit
         Public ReadOnly Property Appearance As New RichEditAppearance
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property MenuManager As Object
-        Public Property ActiveViewType As Integer
-        Public Property ShowCaretInReadOnly As Boolean
 
         Public ReadOnly Property Document As Document
             Get
@@ -256,10 +254,6 @@ Namespace DevExpress.XtraRichEdit
             PrintPages()
         End Sub
 
-        Public Sub ShowPrintDialog()
-            PrintPages()
-        End Sub
-
         Public Sub BeginUpdate()
             SuspendLayout()
         End Sub
@@ -268,10 +262,6 @@ Namespace DevExpress.XtraRichEdit
             ResumeLayout()
         End Sub
 
-        Public Sub CreateNewDocument()
-            mHtml = Nothing
-            Clear()
-        End Sub
     End Class
 
     ''' <summary>A document without a window: a rich edit control that is never shown, with its text laid out in pages of lines.</summary>
@@ -411,9 +401,6 @@ Namespace DevExpress.XtraRichEdit.API.Layout
             Return New LayoutPage(pageIndex, p(pageIndex))
         End Function
 
-        Public Function GetPageCount() As Integer
-            Return Pages().Count
-        End Function
     End Class
 
 End Namespace
@@ -546,10 +533,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
             Return New DocumentRange(Math.Min(position.Position, Content.Length - text.Length), text.Length)
         End Function
 
-        Public Function AppendText(text As String) As DocumentRange
-            Return InsertText(New DocumentPosition(Content.Length), text)
-        End Function
-
         Public Sub Delete(range As DocumentRange)
             Replace(range.Start.Position, range.Length, "")
         End Sub
@@ -595,8 +578,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
         Public Property Right As Single
         Public Property Top As Single
         Public Property Bottom As Single
-        Public Property HeaderOffset As Single
-        Public Property FooterOffset As Single
     End Class
 
     Public Class SectionPage
@@ -608,7 +589,6 @@ Namespace DevExpress.XtraRichEdit.API.Native
 
     Public Class Section
         Private ReadOnly mFooter As New TextSubDocument
-        Private ReadOnly mHeader As New TextSubDocument
 
         Public ReadOnly Property Margins As New SectionMargins
         Public ReadOnly Property Page As New SectionPage
@@ -621,18 +601,9 @@ Namespace DevExpress.XtraRichEdit.API.Native
         Public Sub EndUpdateFooter(document As SubDocument)
         End Sub
 
-        Public Function BeginUpdateHeader() As SubDocument
-            Return mHeader
-        End Function
-
-        Public Sub EndUpdateHeader(document As SubDocument)
-        End Sub
-
         Public Sub LinkFooterToPrevious()
         End Sub
 
-        Public Sub LinkHeaderToPrevious()
-        End Sub
     End Class
 
     Public Class SectionCollection

@@ -99,14 +99,11 @@ Namespace DevExpress.Utils
         Public Property UseFont As Boolean
         Public Property UseForeColor As Boolean
         Public Property UseBackColor As Boolean
-        Public Property UseBorderColor As Boolean
         Public Property UseTextOptions As Boolean
-        Public Property UseImage As Boolean
     End Class
 
     Public Class TextOptions
         Public Property HAlignment As HorzAlignment
-        Public Property VAlignment As VertAlignment
         Public Property WordWrap As WordWrap
         Public Property Trimming As Trimming
     End Class
@@ -130,7 +127,6 @@ Namespace DevExpress.Utils
         Public Property BackColor2 As Color
         Public Property BorderColor As Color
         Public Property Image As Image
-        Public Property GradientMode As Drawing2D.LinearGradientMode
 
         Public Property Font As Font
             Get
@@ -222,9 +218,7 @@ Namespace DevExpress.Utils
         Public Property LargeImageIndex As Integer = -1
         Public Property Images As Object
         Public Property Location As DevExpress.XtraEditors.ImageLocation
-        Public Property ImageToTextAlignment As Integer
         Public Property SvgImage As Object
-        Public Property AllowGlyphSkinning As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     ''' <summary>Components that only keep their settings.</summary>
@@ -249,8 +243,6 @@ Namespace DevExpress.Utils
     Public Class ToolTipController
         Inherits ComponentBase
 
-        Private ReadOnly mTips As New ToolTip
-
         Public Sub New()
         End Sub
 
@@ -258,26 +250,14 @@ Namespace DevExpress.Utils
             MyBase.New(container)
         End Sub
 
-        Public Shared ReadOnly Property DefaultController As New ToolTipController
         Public ReadOnly Property Appearance As New AppearanceObject
-        Public ReadOnly Property AppearanceTitle As New AppearanceObject
         Public Property ToolTipAnchor As ToolTipAnchor
         Public Property ToolTipLocation As ToolTipLocation
         Public Property ToolTipStyle As ToolTipStyle
         Public Property ToolTipType As ToolTipType
         Public Property AllowHtmlText As Boolean
         Public Property Rounded As Boolean
-        Public Property ShowBeak As Boolean
-        Public Property InitialDelay As Integer = 500
-        Public Property AutoPopDelay As Integer = 5000
 
-        Public Sub SetToolTip(control As Control, text As String)
-            mTips.SetToolTip(control, text)
-        End Sub
-
-        Public Function GetToolTip(control As Control) As String
-            Return mTips.GetToolTip(control)
-        End Function
     End Class
 
     Public MustInherit Class BaseToolTipItem
@@ -345,9 +325,6 @@ Namespace DevExpress.Utils
         Public ReadOnly Property Images As New ImageCollectionImages
         Public Property ImageSize As Size = New Size(16, 16)
 
-        Public Sub AddImage(image As Image)
-            Images.Add(image)
-        End Sub
     End Class
 
 End Namespace
@@ -398,31 +375,11 @@ Namespace DevExpress.Utils.Animation
     Public Class Transition
         Public Property Control As Control
         Public Property TransitionType As BaseTransition
-        Public Property ShowWaitingIndicator As DevExpress.Utils.DefaultBoolean
         Public Property AllowTransition As DevExpress.Utils.DefaultBoolean
     End Class
 
     Public Class ControlTransition
         Inherits Transition
-    End Class
-
-    Public Class TransitionManager
-        Inherits DevExpress.Utils.ComponentBase
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(container As IContainer)
-            MyBase.New(container)
-        End Sub
-
-        Public ReadOnly Property Transitions As New List(Of Transition)
-
-        Public Sub StartTransition(control As Control)
-        End Sub
-
-        Public Sub EndTransition()
-        End Sub
     End Class
 
 End Namespace
@@ -442,32 +399,12 @@ Namespace DevExpress.LookAndFeel
         Public Shared ReadOnly Property [Default] As New UserLookAndFeel
         Public Property SkinName As String = ""
         Public Property UseDefaultLookAndFeel As Boolean = True
-        Public Property UseWindowsXPTheme As Boolean
         Public Property Style As LookAndFeelStyle = LookAndFeelStyle.Skin
-        Public Property SkinMaskColor As Color
-        Public Property SkinMaskColor2 As Color
-
-        Public ReadOnly Property ActiveSkinName As String
-            Get
-                Return SkinName
-            End Get
-        End Property
 
         Public Sub SetSkinStyle(skinName As String)
             Me.SkinName = skinName
         End Sub
 
-        Public Sub SetDefaultStyle()
-        End Sub
-
-        Public Sub SetFlatStyle()
-        End Sub
-
-        Public Sub SetUltraFlatStyle()
-        End Sub
-
-        Public Sub SetStyle3D()
-        End Sub
     End Class
 
     Public Class DefaultLookAndFeel
@@ -501,9 +438,6 @@ Namespace DevExpress.Skins
         End Sub
 
         Public Shared Sub EnableMdiFormSkins()
-        End Sub
-
-        Public Shared Sub DisableFormSkins()
         End Sub
 
         Public Sub RegisterAssembly(assembly As System.Reflection.Assembly)

@@ -19,7 +19,6 @@ Namespace DevExpress.XtraBars.Ribbon.Gallery
         Public ReadOnly Property FilterPanelCaption As New AppearanceObject
         Public ReadOnly Property GroupCaption As New AppearanceObject
         Public ReadOnly Property ItemCaptionAppearance As New StateAppearances
-        Public ReadOnly Property ItemDescriptionAppearance As New StateAppearances
     End Class
 
     ''' <summary>The groups and items of a gallery, their check rules and the item events.</summary>
@@ -37,10 +36,7 @@ Namespace DevExpress.XtraBars.Ribbon.Gallery
         Public Property ShowItemText As Boolean
         Public Property ItemImageLayout As DevExpress.Utils.Drawing.ImageLayoutMode
         Public Property ShowGroupCaption As Boolean = True
-        Public Property AllowHoverImages As Boolean
         Public Property ColumnCount As Integer
-        Public Property FixedImageSize As Boolean = True
-        Public Property ShowScrollBar As Integer
 
         Public Event ItemClick As DevExpress.XtraBars.Ribbon.GalleryItemClickEventHandler
         Public Event ItemCheckedChanged As DevExpress.XtraBars.Ribbon.GalleryItemEventHandler
@@ -52,20 +48,6 @@ Namespace DevExpress.XtraBars.Ribbon.Gallery
         Public Function GetAllItems() As List(Of DevExpress.XtraBars.Ribbon.GalleryItem)
             Return Groups.SelectMany(Function(g) g.Items).ToList
         End Function
-
-        Public Function GetCheckedItem() As DevExpress.XtraBars.Ribbon.GalleryItem
-            Return GetAllItems().FirstOrDefault(Function(i) i.Checked)
-        End Function
-
-        Public Sub SetItemCheck(item As DevExpress.XtraBars.Ribbon.GalleryItem, checkState As Boolean)
-            item.Checked = checkState
-        End Sub
-
-        Public Sub ClearSelection()
-            For Each i In GetAllItems()
-                i.Checked = False
-            Next
-        End Sub
 
         Public Sub BeginUpdate()
         End Sub
@@ -176,7 +158,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property Tag As Object
         Public Property Value As Object
         Public Property Hint As String = ""
-        Public Property HoverImage As Image
         Public ReadOnly Property AppearanceCaption As New StateAppearances
         Public ReadOnly Property ImageOptions As New ImageOptions
 
@@ -463,9 +444,6 @@ Namespace DevExpress.XtraTab
     Public Class PageAppearance
         Public ReadOnly Property Header As New AppearanceObject
         Public ReadOnly Property HeaderActive As New AppearanceObject
-        Public ReadOnly Property HeaderDisabled As New AppearanceObject
-        Public ReadOnly Property HeaderHotTracked As New AppearanceObject
-        Public ReadOnly Property PageClient As New AppearanceObject
     End Class
 
     Public Class TabPageChangedEventArgs
@@ -507,11 +485,7 @@ Namespace DevExpress.XtraTab
         Public ReadOnly Property AppearancePage As New PageAppearance
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public ReadOnly Property Transition As New DevExpress.Utils.Animation.Transition
-        Public Property ShowTabHeader As DefaultBoolean
-        Public Property HeaderLocation As Integer
-        Public Property HeaderOrientation As Integer
         Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
-        Public Property ClosePageButtonShowMode As Integer
         Public Property MultiLine As DefaultBoolean
 
         Public Event SelectedPageChanged As TabPageChangedEventHandler
@@ -567,7 +541,6 @@ Namespace DevExpress.XtraTab
 
         Public ReadOnly Property Appearance As New PageAppearance
         Public ReadOnly Property ImageOptions As New ImageOptions
-        Public Property Tooltip As String = ""
         Public Property ShowCloseButton As DefaultBoolean
 
         Public Property PageEnabled As Boolean
@@ -715,7 +688,6 @@ Namespace DevExpress.XtraNavBar
         Public Property Name As String = ""
         Public Property Tag As Object
         Public Property Visible As Boolean = True
-        Public Property GroupStyle As Integer
         Public Property SmallImageIndex As Integer = -1
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property ImageOptions As New ImageOptions
@@ -802,8 +774,6 @@ Namespace DevExpress.XtraNavBar
         Public Property SmallImages As Object
         Public Property LargeImages As Object
         Public Property View As Object
-        Public Property PaintStyleKind As Integer
-        Public Property OptionsNavPane As Object
 
         Public Event LinkClicked As NavBarLinkEventHandler
 

@@ -183,10 +183,14 @@ Namespace System.Data.SqlServerCe
         ''' following PRIMARY KEY numbers its rows), and the literals 'True' / 'False' written into bit columns become
         ''' 1 / 0, as SQL CE converts them. Everything else passes through.
         ''' </summary>
+        Private Shared ReadOnly GluedNumber As New Regex("'(?:[^']|'')*'|\[[^\]]*\]|(?<![\w.])(\d+(?:\.\d+)?)(?=[A-Za-z_])")
+
         Friend Shared Function Translate(ByVal sql As String) As String
             If sql.IndexOf("IDENTITY", StringComparison.OrdinalIgnoreCase) >= 0 Then
                 sql = Regex.Replace(sql, "\[?\bINT(EGER)?\b\]?\s+IDENTITY\s*\(\s*\d+\s*,\s*\d+\s*\)", "INTEGER", RegexOptions.IgnoreCase)
             End If
+            ' SQL CE reads a number written against the next keyword ("... = 2WHERE ID = 0"); SQLite wants a space.
+            sql = GluedNumber.Replace(sql, Function(m) If(m.Groups(1).Success, m.Value & " ", m.Value))
             If sql.IndexOf("'True'", StringComparison.OrdinalIgnoreCase) < 0 AndAlso sql.IndexOf("'False'", StringComparison.OrdinalIgnoreCase) < 0 Then
                 Return sql
             End If
@@ -214,9 +218,9 @@ Namespace System.Data.SqlServerCe
                     If j >= sql.Length Then j = sql.Length - 1
                     Dim sLiteral As String = sql.Substring(i, j - i + 1)
                     If String.Equals(sLiteral, "'True'", StringComparison.OrdinalIgnoreCase) Then
-                        sb.Append("1")
+                        sb.Append(" 1 ")
                     ElseIf String.Equals(sLiteral, "'False'", StringComparison.OrdinalIgnoreCase) Then
-                        sb.Append("0")
+                        sb.Append(" 0 ")
                     Else
                         sb.Append(sLiteral)
                     End If

@@ -151,10 +151,9 @@ Public Class WizardTests
                 Sub(b)
                     iTry += 1
                     If iTry = 1 Then
-                        ' The folder first selected is not the v6 one.
+                        ' The folder first listed is not the v6 one.
                         b.TreeView.SelectedNode = b.TreeView.Nodes(0)
-                        b.btnOk.PerformClick()
-                    ElseIf iTry = 2 Then
+                    Else
                         ' As a user would: My Computer, then each folder down to the v6 folder.
                         Dim nodes As TreeNodeCollection = b.TreeView.Nodes(2).Nodes
                         Dim sPath As String = "/"
@@ -164,11 +163,12 @@ Public Class WizardTests
                             b.TreeView.SelectedNode = n
                             nodes = n.Nodes
                         Next
-                        b.btnOk.PerformClick()
                     End If
+                    b.btnOk.PerformClick()
                 End Sub)
             Assert.Equal({"The Cameo v6 files are not located in this folder.  Please browse to the location of the Cameo v6 files."}, seen)
             Assert.Equal(sV6, Forms.frmUpgrade.txtFolder.Text)
+            Assert.True(Forms.frmUpgrade.btnUpgrade.CanSelect)
             NoErrors()
         Finally
             Finish()
@@ -183,7 +183,8 @@ Public Class WizardTests
             Forms.frmHelp.btnNext.PerformClick()
             Dim seen As List(Of String) = Answering(Sub() Forms.frmUpgrade.btnUpgrade.PerformClick())
 
-            Assert.Equal(2, seen.Count)
+            ' The question and the closing message; any error message would come between them.
+            Assert.True(seen.Count = 2, String.Join(vbLf, seen))
             Assert.StartsWith("The upgrade to Cameo v7 has been completed.", seen(1))
             Assert.True(File.Exists(Path.Combine(sV7, "BackUp", "Databases", "CameoStyles.sdf")))
             Assert.Equal("Six Co", Query("CameoStyles", "SELECT Company FROM CompanyInfo WHERE ID = 0"))
@@ -202,7 +203,8 @@ Public Class WizardTests
             Assert.Equal(70, CInt(Query("CameoPhotos", "SELECT length(Image1Data) FROM ChartPhotos WHERE ChartName = 'Ann Lee'")))
             Assert.True(File.Exists(Path.Combine(sV7, "Patterns", "Women", "S100.txt")))
             Assert.True(File.Exists(Path.Combine(sV7, "TechDrawings", "S100.txt")))
-            Assert.Equal(1, CInt(Query("CameoStyles", "SELECT Upgraded FROM Settings WHERE ID = 0")))
+            Assert.True(CBool(Query("CameoStyles", "SELECT Upgraded FROM Settings WHERE ID = 0")))
+            Assert.True(Forms.frmUpgrade.btnDone.CanSelect)
             NoErrors()
         Finally
             Finish()

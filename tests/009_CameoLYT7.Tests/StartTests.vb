@@ -30,6 +30,9 @@ Public Class StartTests
         modGlobals.gsGradingData = "Data Source=" & sFolder & "\Databases\CameoGrading" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
         modGlobals.gsMaterialsData = "Data Source=" & sFolder & "\Databases\CameoMaterials" & modGlobals.gsChartsExt
         File.Delete(Path.Combine(sFolder, "error.txt"))
+        Messages.Clear()
+        If tmrAnswer Is Nothing Then tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 50}
+        tmrAnswer.Start()
         modUtilities.GetCurrentCulture()
         modSettings.LoadSettings()
         modLoadLayouts.LoadLayoutSettings(modGlobals.gsStylesData)
@@ -40,6 +43,21 @@ Public Class StartTests
     ''' </summary>
     Friend Shared Sub Click(c As System.Windows.Forms.Control)
         GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared WithEvents tmrAnswer As System.Windows.Forms.Timer
+    ''' <summary>The dialog texts answered (Yes, or OK) while the program runs.</summary>
+    Friend Shared Messages As New List(Of String)
+
+    Private Shared Sub tmrAnswer_Tick(sender As Object, e As EventArgs) Handles tmrAnswer.Tick
+        For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+            Dim dlg As frmDialog = TryCast(f, frmDialog)
+            If dlg IsNot Nothing AndAlso dlg.Visible Then
+                Messages.Add(dlg.lblInfo.Text)
+                Click(If(dlg.btn2.Visible, dlg.btn2, dlg.btn0))
+                Exit For
+            End If
+        Next
     End Sub
 
     Friend Shared Sub AssertNoErrors()

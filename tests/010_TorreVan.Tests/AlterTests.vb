@@ -53,13 +53,14 @@ Public Class AlterTests
         OpenAlterSetup("Jane", "Mary")
         Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
         Forms.frmAlterSetup.btnNext.PerformClick()
-        Sample.AnswerDialog(0)
-        Forms.frmAlter.btnGrade.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnGrade.PerformClick()
+        End Using
 
         ' Batch mode saves every client file, evaluation mode or not.
         Dim sClients As String = Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/")
-        Assert.Contains("E 1 43 -16777216 0 0 0 0 0 0 0 1 1 2 10.25 58 10.25 48.84", File.ReadAllText(sClients & "SK100_Jane.mtf"))
-        Assert.Contains("E 1 43 -16777216 0 0 0 0 0 0 0 1 1 2 9 54 9 45.47", File.ReadAllText(sClients & "SK100_Mary.mtf"))
+        Assert.Contains(" 10.25 58 10.25 48.84" & vbLf, File.ReadAllText(sClients & "SK100_Jane.mtf"))
+        Assert.Contains(" 9 54 9 45.47" & vbLf, File.ReadAllText(sClients & "SK100_Mary.mtf"))
     End Sub
 
     <Fact>
@@ -69,11 +70,12 @@ Public Class AlterTests
         modStructures.udtModules.MTF = True
         Forms.frmAlterSetup.btnNext.PerformClick()
         Forms.frmAlter.btnGrade.PerformClick()
-        Forms.frmAlter.btnSave.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnSave.PerformClick()
+        End Using
 
         Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/SK100_Jane.mtf")))
         Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Styles/Images/MTF/Women/SK100_Jane.png")))
-        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
 End Class

@@ -63,17 +63,31 @@ Friend Module Sample
         File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), SkirtLas(True))
     End Sub
 
-    ''' <summary>Answers the next CustomBox dialog with the button of that Tag (0 OK, 1 NO, 2 YES).</summary>
-    Friend Sub AnswerDialog(ByVal iButton As Integer)
+    ''' <summary>Marks SK100 altered and its pattern sheet made, as the edit/print list asks.</summary>
+    Friend Sub MarkAltered()
+        Exec("UPDATE Styles SET MTFDone = 1, PatternSheet = 1 WHERE StyleNum = 'SK100'")
+    End Sub
+
+    ''' <summary>Sets SK100 back to no tags done, with its pattern sheet made, as the tag setup lists it.</summary>
+    Friend Sub MarkUntagged()
+        Exec("UPDATE Styles SET TagsDone = 0, PatternSheet = 1 WHERE StyleNum = 'SK100'")
+    End Sub
+
+    ''' <summary>
+    ''' While the returned timer runs, every CustomBox dialog is answered with the button of that Tag
+    ''' (0 OK, 1 NO, 2 YES), as a user would click it.
+    ''' </summary>
+    Friend Function AnswerDialogs(ByVal iButton As Integer) As Timer
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                If Forms.frmDialog.Visible Then
-                                   t.Stop()
-                                   CType(Forms.frmDialog.Controls("btn" & iButton), Button).PerformClick()
+                                   Dim b() As Button = {Forms.frmDialog.btn0, Forms.frmDialog.btn1, Forms.frmDialog.btn2}
+                                   b(iButton).PerformClick()
                                End If
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     ''' <summary>Runs a private event handler of a form, as the control's event would.</summary>
     Friend Sub Raise(ByVal oForm As Object, ByVal sHandler As String, ByVal oSender As Object, ByVal oArgs As EventArgs)

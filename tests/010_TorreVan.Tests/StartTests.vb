@@ -11,7 +11,15 @@ Public Class StartTests
     Friend Shared Sub StartUp()
         Dim sPassword As String = ""
         Dim nCode As Integer = 0
+        ' A fresh start: no form of an earlier test stays open.
+        For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
+            f.Dispose()
+        Next
         modGlobals.gsSystemPath = FreshProgramFolder()
+        modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
+        modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\MTF\"
         modStructures.udtGlobal.Program = "Cameo7"
         modStructures.udtGlobal.CameoModule = 2
         modLicenseNET.GetCodes(sPassword, nCode)

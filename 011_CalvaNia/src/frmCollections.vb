@@ -1,0 +1,3 @@
+Public Class frmCollections
+
+End Class

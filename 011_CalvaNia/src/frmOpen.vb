@@ -1,0 +1,3 @@
+Public Class frmOpen
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmTouchMode
+
+End Class

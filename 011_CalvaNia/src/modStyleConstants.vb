@@ -1,0 +1,237 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' Constants the drafting modules name without a module: piece, layer, garment and option codes
+''' (numbered in the order each caller group first names them) and the fractions of an inch.
+''' </summary>
+Module modStyleConstants
+
+    ' AllFormSettings.vb
+    Friend Const MENS_PANT As Integer = 1
+    Friend Const DRESS As Integer = 2
+    Friend Const NURSING_TOP As Integer = 3
+    Friend Const LADIES_PANT As Integer = 4
+    Friend Const KIDS_PANT As Integer = 5
+    Friend Const GATHERED As Integer = 6
+    Friend Const CBZIPPER As Integer = 7
+    Friend Const GARTER As Integer = 8
+    Friend Const LINEAR As Integer = 9
+    Friend Const FITTED As Integer = 10
+    Friend Const UNFITTED As Integer = 11
+    Friend Const SEMIFITTED As Integer = 12
+    Friend Const STRAIGHT As Integer = 13
+    Friend Const NO_TRAIN As Integer = 14
+    Friend Const SKIRT As Integer = 15
+    Friend Const TRAINHEM_CONSTANT As Integer = 16
+    Friend Const TRAINHEM_CONTOURED As Integer = 17
+    Friend Const TRAINHEM_SHAPED As Integer = 18
+    Friend Const TRAINWAIST_CONSTANT As Integer = 19
+    Friend Const TRAINWAIST_SHAPED As Integer = 20
+    Friend Const TRAINWAIST_CONSTSHAPED As Integer = 21
+    Friend Const BUSTLE_TRAIN As Integer = 22
+    Friend Const EVENING_TRAIN As Integer = 23
+    Friend Const TAPERED As Integer = 24
+    Friend Const FLARED As Integer = 25
+    Friend Const OVAL As Integer = 26
+    Friend Const NODART As Integer = 27
+    Friend Const BACKNODART As Integer = 28
+
+    ' modSheathsBothSides.vb
+    Friend Const FIT_FITTED As Integer = 1
+    Friend Const RIGHT_PATTERN_NUM As Integer = 2
+    Friend Const FIT_SEMI_FITTED As Integer = 3
+    Friend Const PIECE_BODICE_FRONT As Integer = 4
+    Friend Const PIECE_SKIRT_FRONT As Integer = 5
+    Friend Const LEFT_PATTERN_NUM As Integer = 6
+    Friend Const PIECE_BODICE_BACK As Integer = 7
+    Friend Const PIECE_SKIRT_BACK As Integer = 8
+    Friend Const PIECE_SKIRT_FRONT_GODET As Integer = 9
+    Friend Const PIECE_YOKE_FRONT_RIGHT As Integer = 10
+    Friend Const PIECE_YOKE_FRONT_LEFT As Integer = 11
+    Friend Const BRIDAL As Integer = 12
+
+    ' modStrappedSheaths.vb
+    Friend Const FrontBodice As Integer = 1
+    Friend Const FittedBodice As Integer = 2
+    Friend Const DUSTER As Integer = 3
+    Friend Const UNDERWEAR As Integer = 4
+    Friend Const BackBodice As Integer = 5
+    Friend Const FullHemline As Integer = 6
+    Friend Const SideFrontBodice As Integer = 7
+    Friend Const SideBackBodice As Integer = 8
+
+    ' modJacketStyles.vb
+    Friend Const Wide As Integer = 1
+    Friend Const BackPanel As Integer = 2
+    Friend Const DoubleFlare As Integer = 3
+    Friend Const SingleSnaps As Integer = 4
+    Friend Const DoubleSnaps As Integer = 5
+
+    ' modSkirtsYoked.vb
+    Friend Const COLUMN_YOKE_FRONT As Integer = 1
+    Friend Const COLUMN_YOKE_BACK As Integer = 2
+    Friend Const COLUMN_YOKE_SS_F As Integer = 3
+    Friend Const COLUMN_YOKE_SS_B As Integer = 4
+
+    ' modSheathHalters.vb
+    Friend Const CONST_LAYER_PIECE As Integer = 1
+    Friend Const CONST_STRAIGHT_WAIST As Integer = 2
+    Friend Const CONST_FRONT_PIECE As Integer = 3
+    Friend Const CONST_GOWN As Integer = 4
+    Friend Const CONST_SHOULDER_PRINCESS_DART As Integer = 5
+    Friend Const CONST_Scoop As Integer = 6
+    Friend Const CONST_HALTER As Integer = 7
+    Friend Const CONST_CURVED_WAIST As Integer = 8
+    Friend Const CONST_FLARE As Integer = 9
+    Friend Const CONST_LAYER_LINING As Integer = 10
+    Friend Const CONST_BACK_PIECE As Integer = 11
+    Friend Const CONST_TEXT_HEIGHT As Double = 0.25
+    Friend Const CONST_LAYER_STRAPS As Integer = 12
+    Friend Const CONST_STRAPS As Integer = 13
+    Friend Const CONST_DRESS As Integer = 14
+    Friend Const CONST_SHORT As Integer = 15
+    Friend Const CONST_TO_FLOOR As Integer = 16
+    Friend Const CONST_SIDE_FRONT_PIECE As Integer = 17
+    Friend Const CONST_SIDE_BACK_PIECE As Integer = 18
+
+    ' modDrawBodiceDarts.vb
+    Friend Const CURVED As Integer = 1
+
+    ' modDecoSheaths.vb
+    Friend Const SPECIAL_LENGTH As Integer = 1
+    Friend Const DeepVN As Integer = 2
+    Friend Const CircleYokeShape As Integer = 3
+    Friend Const TwoCenterDarts As Integer = 4
+
+    ' modCollectionsHemTreatments.vb
+    Friend Const UCFrontNum As Integer = 1
+    Friend Const UCBackNum As Integer = 2
+    Friend Const USFrontNum As Integer = 3
+    Friend Const QUARTER_INCH As Double = 0.25
+    Friend Const EIGHTH_INCH As Double = 0.125
+
+    ' modSlackStyles.vb
+    Friend Const QTR_INCH As Double = 0.25
+    Friend Const PANTS_LOW_WAIST As Integer = 1
+    Friend Const PULL_ON_WAIST As Integer = 2
+    Friend Const ELASTIC_WAISTLINE As Integer = 3
+    Friend Const ZERO_DARTS As Integer = 4
+    Friend Const FACED_WAIST As Integer = 5
+    Friend Const ONE_DART As Integer = 6
+    Friend Const TWO_DARTS As Integer = 7
+    Friend Const THREE_DARTS As Integer = 8
+    Friend Const UEST_FITTED As Integer = 9
+    Friend Const SMALLBUTTON As Integer = 10
+    Friend Const FINISHED_LENGTH As Integer = 11
+    Friend Const ROLLED_BOTTOM As Integer = 12
+    Friend Const TROUSERS As Integer = 13
+    Friend Const THREE_QUARTER_PANTS As Integer = 14
+    Friend Const FOUR_FIFTHS_PANTS As Integer = 15
+
+    ' modSlackStyles.8.vb
+    Friend Const ENUMLayers As Integer = 1
+
+    ' modJacketLinings.vb
+    Friend Const Facing_F_LAYER As Integer = 1
+    Friend Const Facing_SIDE_F_LAYER As Integer = 2
+    Friend Const FULL_CIRCLE As Integer = 3
+    Friend Const NO_FULLNESS As Integer = 4
+    Friend Const Facing_SIDE_B_LAYER As Integer = 5
+    Friend Const Facing_B_LAYER As Integer = 6
+    Friend Const UCLOSURE_CF_WRAP As Integer = 7
+
+    ' modCollectionsFacings.vb
+    Friend Const HALF_INCH As Double = 0.5
+
+    ' modShirtStyles.vb
+    Friend Const LAYCOLOR As Integer = 1
+    Friend Const HEM_BLOUSE_US As Integer = 2
+    Friend Const NAME_TEXT As Integer = 3
+    Friend Const LAYCOLORBACK As Integer = 4
+    Friend Const HIP_FIT As Integer = 5
+    Friend Const PEPLUM As Integer = 6
+    Friend Const LAYWAISTBAND As Integer = 7
+
+    ' modNecklineClosuresBack.vb
+    Friend Const INCH_EIGHT As Double = 0.125
+    Friend Const ONE_INCH As Double = 1.0
+    Friend Const POINT_ONE As Double = 0.1
+
+    ' modNotchedCollars.vb
+    Friend Const LAY_FRONTFACING As Integer = 1
+    Friend Const LAY_BACKFACING As Integer = 2
+    Friend Const LAY_UCOLLAR As Integer = 3
+    Friend Const LAY_UNDERCOLLAR As Integer = 4
+    Friend Const LAY_UFRONT As Integer = 5
+
+    ' modSkirtStyles.4.vb
+    Friend Const LNFrontLayer As Integer = 1
+    Friend Const LNBackLayer As Integer = 2
+
+    ' modStrapStyles.vb
+    Friend Const LayEx1 As Integer = 1
+
+    ' modSheathSkirts.7.vb
+    Friend Const POINTTWOFIVE As Double = 0.25
+
+    ' modSlackStyles.10.vb
+    Friend Const PantStyles As Integer = 1
+    Friend Const WaistStyleIn As Integer = 2
+    Friend Const PantHemlineStyle As Integer = 3
+
+    ' modPantLengths.vb
+    Friend Const Pant_Tapered As Integer = 1
+
+    ' modDrawShoulderlines.vb
+    Friend Const brRoundNeck As Integer = 1
+    Friend Const nrClosedFrontNeck As Integer = 2
+    Friend Const nrFPleatsFoldUpNeck As Integer = 3
+    Friend Const brIShaped As Integer = 4
+    Friend Const brOvalNeck As Integer = 5
+    Friend Const brTabBack As Integer = 6
+
+    ' modDesignSettingsHTML.10.vb
+    Friend Const cTuxedo As Integer = 1
+    Friend Const cChinese As Integer = 2
+    Friend Const cMandarin As Integer = 3
+    Friend Const cMitteDblErect As Integer = 4
+    Friend Const cDifference As Integer = 5
+    Friend Const cNDCollar As Integer = 6
+    Friend Const cClergy As Integer = 7
+    Friend Const cJacketBody As Integer = 8
+    Friend Const cShawl As Integer = 9
+
+    ' modPeplumPrincessStyles.vb
+    Friend Const cnUFL As Integer = 1
+    Friend Const cnUFront As Integer = 2
+    Friend Const cnUSFR As Integer = 3
+    Friend Const cnUBL As Integer = 4
+    Friend Const cnUBack As Integer = 5
+    Friend Const cnUSBL As Integer = 6
+    Friend Const cnUSBack As Integer = 7
+    Friend Const cnUSSFL As Integer = 8
+    Friend Const cnUSSBL As Integer = 9
+
+    ' modDrawHemAllowances.vb
+    Friend Const eFrontSection As Integer = 1
+    Friend Const eFrontFourthSection As Integer = 2
+    Friend Const eBackSection As Integer = 3
+    Friend Const eBackFifthSection As Integer = 4
+    Friend Const eFrontFifthSection As Integer = 5
+    Friend Const eBackSixthSection As Integer = 6
+
+    ' modJacketDolmanLinings.vb
+    Friend Const idFacingFront As Integer = 1
+    Friend Const idFacingSideFront As Integer = 2
+    Friend Const idFacingSideBack As Integer = 3
+    Friend Const idFacingBack As Integer = 4
+
+    ' modSkirtStyles.9.vb
+    Friend Const sewLeftFront As Integer = 1
+    Friend Const layerFrontFacings As Integer = 2
+    Friend Const sewRightFront As Integer = 3
+    Friend Const sewWrapFacingFront As Integer = 4
+    Friend Const sewLeftBack As Integer = 5
+
+End Module

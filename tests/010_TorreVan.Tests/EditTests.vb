@@ -1,0 +1,61 @@
+Imports System.Windows.Forms
+Imports TorreVan
+
+''' <summary>
+''' J6/J6a/J6b: the altered client pattern chosen in the edit/print setup, edited, saved and printed.
+''' </summary>
+Public Class EditTests
+
+    Private Shared ReadOnly Property ClientFile As String
+        Get
+            Return Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/SK100_Jane.mtf")
+        End Get
+    End Property
+
+    ''' <summary>Start, a client pattern SK100_Jane already altered, and the setup with it chosen.</summary>
+    Private Shared Sub OpenEditSetup()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.MarkAltered()
+        File.WriteAllText(ClientFile, Sample.SkirtLas(False))
+        modLicense.StartProgram()
+        modGlobals.gbRetailMode = True
+        modStructures.udtModules.MTF = True
+        Forms.frmWelcome.btnEdit.PerformClick()
+        Dim f As frmEditSetup = Forms.frmEditSetup
+        For Each n As TreeNode In f.tvStyles.Nodes
+            If CStr(n.Tag) = "SK100" Then Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Next
+        f.lstCharts.SelectedIndex = f.lstCharts.Items.IndexOf("SK100_Jane")
+    End Sub
+
+    <Fact>
+    Public Sub EditSavesClientPatternBackToItsFile()
+        OpenEditSetup()
+        Forms.frmEditSetup.btnEdit.PerformClick()
+        Assert.True(Sample.LinesOnLayer(1).Contains("9.5,56 9.5,47.16"))
+        File.SetLastWriteTime(ClientFile, New Date(2020, 1, 1))
+        Using Sample.AnswerDialogs(0)
+            Forms.frmEdit.btnSave.PerformClick()
+        End Using
+
+        Assert.True(File.GetLastWriteTime(ClientFile) > New Date(2020, 1, 2))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/SK100_SK100_Jane.mtf")))
+    End Sub
+
+    <Fact>
+    Public Sub PrintWritesPagesOfClientPattern()
+        Dim sPages As String = Path.Combine(Path.GetTempPath(), "p010-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPages)
+        OpenEditSetup()
+        modStructures.udtPrint.PrintMarks = True
+        Forms.frmEditSetup.btnPrint.PerformClick()
+        Forms.frmPrint.btnPrint.PerformClick()
+
+        Assert.NotEmpty(Directory.GetFiles(sPages, "*.png"))
+        Assert.True(File.Exists(modGlobals.gsPrintHelpHTML))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents/SK100.mtf")))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+End Class
