@@ -37,7 +37,7 @@ Partial Public Class frmCSlopers
                 LoadCSloperControlArrays()
 
                 'load default settings
-                LoadChildrenFactoryDefaultSettings()
+                LoadFactoryFitDefaultsSettings()
 
                 'load combo boxes
                 LoadChildrenSloperComboBoxes()

@@ -35,7 +35,7 @@ Partial Public Class frmMSlopers
 
                 Call LoadMSloperControlArrays()
 
-                Call LoadMenFactoryDefaultSettings()
+                Call LoadFactoryFitDefaultsSettings()
                 Call LoadMenSloperComboBoxes()
 
                 Call EnableSloperControls()

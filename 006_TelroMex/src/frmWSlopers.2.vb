@@ -47,7 +47,7 @@ Partial Public Class frmWSlopers
 
                 LoadWSloperControlArrays()
 
-                LoadWomenFactoryDefaultSettings()
+                LoadFactoryFitDefaultsSettings()
 
                 'Check if we are only loading a style
                 If gbLoadStyle = False Then

@@ -228,9 +228,9 @@ Partial Module modDesignSettingsHTML
         ' The chart is loaded every time, even when optional data is switched off, before the flag
         ' test and before PrintOptionalMeasurements reads udtOptionalChart.
         LoadOptionalMeasurementChart()
-        ' VB And does not short-circuit, so CheckForOptionalData runs even when OptionalDataFlag
+        ' VB And does not short-circuit, so CheckForOptionalMeasurementRecord runs even when OptionalDataFlag
         ' is False. Use AndAlso if that call should be skipped.
-        If udtGlobal.OptionalDataFlag = True And CheckForOptionalData() = True Then
+        If udtGlobal.OptionalDataFlag = True And CheckForOptionalMeasurementRecord() = True Then
 
             ' Optional rows are wrapped in their own table element, which is opened and closed
             ' around the call.

@@ -327,4 +327,24 @@ NextPage:
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
     End Sub
+    ''' <summary>
+    ''' Adds a row to the catalog for each style saved for the current body type: the .pat files that
+    ''' modSaveFiles writes under Patterns\<Women|Men|Children>\FitGarments\.
+    ''' </summary>
+    Friend Sub LoadStyleCatalog(ByRef sBody As String)
+        Dim sBodyFolder As String = "Women"
+        Select Case udtGlobal.BodyType
+            Case 1
+                sBodyFolder = "Men"
+            Case 2
+                sBodyFolder = "Children"
+        End Select
+        Dim sFolder As String = gsSystemPath & "\Patterns\" & sBodyFolder & "\" & GetGarmentTypeForSave(giGarmentType) & "\"
+        If Not Directory.Exists(sFolder) Then Exit Sub
+        For Each sFile As String In Directory.GetFiles(sFolder, "*.pat")
+            sBody = sBody & "<tr>" & vbNewLine
+            sBody = sBody & "<td class=""text"" colspan=""4"">" & Path.GetFileNameWithoutExtension(sFile) & "</td>" & vbNewLine
+            sBody = sBody & "</tr>" & vbNewLine
+        Next
+    End Sub
 End Module

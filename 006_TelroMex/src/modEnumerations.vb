@@ -36,8 +36,9 @@ Module modEnumerations
 
     Friend Enum BodyTypes
         WOMAN = 0
-        MAN = 1
-        CHILD = 2
+        Women = 0
+        Men = 1
+        Children = 2
     End Enum
 
     Friend Enum eUnit

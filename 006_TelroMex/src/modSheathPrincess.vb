@@ -3,7 +3,7 @@ Module modSheathPrincess
     ''' Module-level state shared by the front and back drafts. gdFSideseamLength written by the
     ''' front is read by the back, so the front should be drafted first.
     ''' </summary>
-    Private ArmShelf, NewShoulder As Point2d, FExtension, Cb As Double
+    Private NewShoulder As Point2d, ArmShelf, FExtension, Cb As Double
     Private FSideHem, BSideHem, BArmscyeTop As Point2d, SideFrontFinLength, SideBackFinLength As Double
     Private BLDartPoint, FUDartPoint, BArmDepth, NeckInt1, NeckInt2, OldShoulderPt As Point2d
     Private lReturnVal As Integer, BackFinLength As Double

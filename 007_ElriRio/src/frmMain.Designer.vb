@@ -22,6 +22,10 @@ Partial Class frmMain
         Me.components = New System.ComponentModel.Container()
         Me.BarManager1 = New DevExpress.XtraBars.BarManager(Me.components)
         Me.StatusBar = New DevExpress.XtraBars.Bar()
+        Me.TopBar = New DevExpress.XtraBars.Bar()
+        Me.btnFitDefaults = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnSketch = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnDraft = New DevExpress.XtraBars.BarButtonItem()
         Me.sbStyleName = New DevExpress.XtraBars.BarStaticItem()
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
@@ -36,15 +40,42 @@ Partial Class frmMain
         '
         'BarManager1
         '
-        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.StatusBar})
+        Me.BarManager1.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.TopBar, Me.StatusBar})
         Me.BarManager1.DockControls.Add(Me.barDockControlTop)
         Me.BarManager1.DockControls.Add(Me.barDockControlBottom)
         Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
-        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.sbStyleName})
-        Me.BarManager1.MaxItemId = 1
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.sbStyleName, Me.btnFitDefaults, Me.btnSketch, Me.btnDraft})
+        Me.BarManager1.MaxItemId = 4
         Me.BarManager1.StatusBar = Me.StatusBar
+        '
+        'TopBar
+        '
+        Me.TopBar.BarName = "TopBar"
+        Me.TopBar.DockCol = 0
+        Me.TopBar.DockRow = 0
+        Me.TopBar.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.TopBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnFitDefaults), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSketch), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDraft)})
+        Me.TopBar.Text = "TopBar"
+        '
+        'btnFitDefaults
+        '
+        Me.btnFitDefaults.Caption = "Fit Defaults"
+        Me.btnFitDefaults.Id = 1
+        Me.btnFitDefaults.Name = "btnFitDefaults"
+        '
+        'btnSketch
+        '
+        Me.btnSketch.Caption = "Sketch"
+        Me.btnSketch.Id = 2
+        Me.btnSketch.Name = "btnSketch"
+        '
+        'btnDraft
+        '
+        Me.btnDraft.Caption = "Draft"
+        Me.btnDraft.Id = 3
+        Me.btnDraft.Name = "btnDraft"
         '
         'StatusBar
         '
@@ -106,6 +137,10 @@ Partial Class frmMain
 
     Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
     Friend WithEvents StatusBar As DevExpress.XtraBars.Bar
+    Friend WithEvents TopBar As DevExpress.XtraBars.Bar
+    Friend WithEvents btnFitDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSketch As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDraft As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents sbStyleName As DevExpress.XtraBars.BarStaticItem
     Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl

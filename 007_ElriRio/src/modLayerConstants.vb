@@ -4,15 +4,13 @@ Imports Color = System.Drawing.Color
 
 Module modLayerConstants
 
-	''' <summary>
-	''' Piece layers start at 0, so layer 0 is a real piece layer (lyUFront) and cannot stand for
-	''' "no layer".
-	''' </summary>
-	Friend Const lyUFront As Integer = 0
-
-	Friend Const lyUCollar As Integer = 16
-
     Friend colMarking As System.Drawing.Color = System.Drawing.Color.Black
+
+    Friend Const lyUFront As Int32 = 100
+
+    Friend Const lyUBack As Int32 = 104
+
+    Friend Const lyUCollar As Int32 = 116
 
     Friend colText As Color = Color.Black
 

@@ -40,24 +40,17 @@ Partial Public Class frmDocker
     ''' unset colour with IsEmpty and not with ToArgb or a comparison to a built colour.
     ''' </summary>
     Dim FillColor As System.Drawing.Color
-	Dim iCHStyle As Integer
-	Dim iCHLayer As Integer
 	''' <summary>
 	''' iCHColor is a System.Drawing.Color, unlike the Integer fields around it. Even with Option
 	''' Strict Off, an Integer cannot be assigned to it directly; it has to go through
 	''' Color.FromArgb or a similar factory. It starts as Color.Empty.
 	''' </summary>
 	Dim iCHColor As System.Drawing.Color
-	Dim iOFStyle As Integer
-	Dim iOFLayer As Integer
 	''' <summary>
 	''' iOFColor follows the same rule as iCHColor: it is a Color structure, not an Integer, and it
 	''' is Color.Empty until assigned.
 	''' </summary>
 	Dim iOFColor As System.Drawing.Color
-	Dim bChangeWidth As Boolean
-	Dim bChangeStyle As Boolean
-	Dim bChangeType As Boolean
 
 	Dim dpMaxWin As Point2d
 	Dim dpMinWin As Point2d

@@ -29,7 +29,7 @@ Module modBLBSetStylesVisible
         Try
 
             ' Runs first for every section, before any branch reads the style data.
-            Call BLBSetGarmentArmType()
+            Call PELNETOSetGarmentArmType()
 
             Select Case gsCurrentNav
                 Case "Bodice Style"
@@ -41,16 +41,16 @@ Module modBLBSetStylesVisible
                         SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                     End If
                 Case "Front Darts"
-                    Call modBLBSetUpperGarmentsVisible.BLBSetFrontDartsVisible()
+                    Call modPELNETOSetUpperGarmentsVisible.PELNETOSetFrontDartsVisible()
                 Case "Back Darts"
-                    Call modBLBSetUpperGarmentsVisible.BLBSetBackDartsVisible()
+                    Call modPELNETOSetUpperGarmentsVisible.PELNETOSetBackDartsVisible()
                 Case "Front Neckline"
                     Call modBLBSetNecklinesVisible.BLBSetFrontNecklinesVisible()
                 Case "Back Neckline"
                     Call modBLBSetNecklinesVisible.BLBSetBackNecklinesVisible()
                 ' Both section names get the same closure handling.
                 Case "Front Closure", "Closure"
-                    Call modBLBSetUpperGarmentsVisible.BLBSetFrontClosuresVisible()
+                    Call modPELNETOSetUpperGarmentsVisible.PELNETOSetFrontClosuresVisible()
                 Case "SleeveStyle"
                     Call modBLBSetSleevesVisible.BLBSetSleeveStylesVisible()
                 Case "CollarStyle"

@@ -309,7 +309,7 @@ Module modResetComponentOptions
                 udtStyle.UStyle = CameoStyleType.CLASSIC
                 udtStyleText.UStyle = "Underwire Bra"
 
-                udtStyle.Styleline = frmStyle.Stylelines.STRAIGHT
+                udtStyle.Styleline = Stylelines.STRAIGHT
                 udtStyleText.Styleline = "Straight"
 
                 udtStyle.BraLowerBand = UnderwireBraLowerBandType.FULL_BAND
@@ -854,10 +854,10 @@ Module modResetComponentOptions
                     "Deco Cape", "Pleated Capelet", "Petal Capelet",
                     "Camisole", "Empire Peasant", "Empire Sundress", "Chemise",
                     "Mock Wrap", "Corset 1", "Corset 2", "Corset 3", "Corset 4", "Corset 5", "Corset 6"
-                    udtStyle.UClosure = frmStyle.CloseOpen.NO_CLOSURE
+                    udtStyle.UClosure = CloseOpen.NO_CLOSURE
                     udtStyleText.UClosure = "No Closure"
                 Case "One Shoulder"
-                    udtStyle.UClosure = frmStyle.CloseOpen.SIDE_ZIPPER
+                    udtStyle.UClosure = CloseOpen.SIDE_ZIPPER
                     udtStyleText.UClosure = "Side Zipper"
                 Case "Dress Shirt"
                     '
@@ -947,12 +947,12 @@ Module modResetComponentOptions
                         udtStyleText.UClosure = "Single Breasted"
                     End If
                 Case CloseOpen.BUTTON_PLACKET
-                    If Not udtStyle.FNeckline = frmStyle.NC.GENTLEMANS_COLLAR Then
+                    If Not udtStyle.FNeckline = FrontNecklineStyle.GENTLEMANS_COLLAR Then
                         udtStyle.UClosure = CloseOpen_Renamed.CF_ZIPPER
                         udtStyleText.UClosure = "Single Breasted"
                     End If
                 Case CloseOpen.HOOK_EYE
-                    If Not udtStyle.FNeckline = frmStyle.NC.BILLOW_COLLAR Then
+                    If Not udtStyle.FNeckline = FrontNecklineStyle.BILLOW_COLLAR Then
                         udtStyle.UClosure = CloseOpen_Renamed.CF_ZIPPER
                         udtStyleText.UClosure = "Single Breasted"
                     End If
@@ -979,7 +979,7 @@ Module modResetComponentOptions
             ' no closure before the hem and train checks.
             Select Case udtStyleText.UStyle
                 Case "Victorian", "Bustier"
-                    udtStyle.BClosure = frmStyle.ClosureType.BACK_ZIPPER
+                    udtStyle.BClosure = ClosureType.BACK_ZIPPER
                     udtStyleText.BClosure = "Back Zipper"
                 Case Else
                     udtStyle.BClosure = ClosureType.NO_CLOSURE

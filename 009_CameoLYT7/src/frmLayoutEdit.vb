@@ -24,8 +24,6 @@ Public Class frmLayoutEdit
             gActiveCAD = CAD1
             udtLayout.LayoutType = 0
 
-            giWelcomeFlag = 1
-
             udtShow.ShowGarmentType = "All"
             udtShow.ShowSeason = "All"
             udtShow.ShowView = 0

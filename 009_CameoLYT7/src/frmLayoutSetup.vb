@@ -373,9 +373,8 @@ Public Class frmLayoutSetup
     End Sub
 
     ''' <summary>
-    ''' Checks run in order: a name is present, the name is not already used, spaces are replaced,
-    ''' and at least one style is added. The existence check sees the name before spaces become
-    ''' underscores.
+    ''' Checks run in order: a name is present, spaces are replaced, the name is not already used,
+    ''' and at least one style is added.
     ''' </summary>
     Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles btnNext.ItemClick
         Try
@@ -390,13 +389,13 @@ Public Class frmLayoutSetup
                 txtLayoutName.Focus()
                 Exit Sub
             End If
+            udtLayout.Name = ReplaceSpace(udtLayout.Name, "_")
             If CheckForLayoutRecord() Then
                 sMsg = "Layout name already exists.  Please enter a new layout name."
                 iResponse = CustomBox(sMsg, eMB.OKOnly)
                 txtLayoutName.Focus()
                 Exit Sub
             End If
-            udtLayout.Name = ReplaceSpace(udtLayout.Name, "_")
             If udtLayout.StyleCount < 1 Then
                 sMsg = "Please select at least one style."
                 iResponse = CustomBox(sMsg, eMB.OKOnly)

@@ -137,6 +137,7 @@ Public Class frmPieceContraints
             End If
         End If
 
+        udtConstraint.AllowFlip = chkAllowFlip.Checked
         udtConstraint.AllowHFlip = chkAllowFlipH.Checked
         udtConstraint.AllowVFlip = chkAllowFlipV.Checked
 

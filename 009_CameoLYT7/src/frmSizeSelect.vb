@@ -100,7 +100,7 @@ Public Class frmSizeSelect
 
         For iStyles = 0 To udtLayout.StyleCount - 1
             For iClients = 0 To giClientCount(iStyles, iStyles)
-                lstSizes.Items.Add(giClientCount(iStyles, iClients))
+                lstSizes.Items.Add(gsClientList(iStyles, iClients))
             Next
 
         Next iStyles

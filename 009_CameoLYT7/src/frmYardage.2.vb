@@ -520,9 +520,9 @@ Partial Public Class frmYardage
         KillTempFiles()
         Me.Dispose()
 
-        ' giWelcomeFlag chooses the next form. A value other than 0 or 1 opens no form.
+        ' giWelcomeFlag chooses the next form: Edit (1) and Print (2) return to the layout list.
         Select Case giWelcomeFlag
-            Case 1
+            Case 1, 2
                 frmLayoutEdit.MdiParent = frmMain
                 frmLayoutEdit.Show()
 

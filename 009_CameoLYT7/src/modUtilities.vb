@@ -354,13 +354,7 @@ Module modUtilities
         frmDialog.lblInfo.Text = sInfo
         ' ShowDialog on a form that is already visible throws, so the dialog is hidden first.
         If frmDialog.Visible Then frmDialog.Visible = False
-        If frmMain.Visible = False Then
-            ' Show is modeless and returns at once. In that case intMsgReturn is returned before
-            ' the user picks a button.
-            frmDialog.Show()
-        Else
-            frmDialog.ShowDialog()
-        End If
+        frmDialog.ShowDialog()
 
         Return intMsgReturn
 

@@ -5,7 +5,7 @@ Imports System.Drawing
 ''' copies its fields. Only writes made through the module fields at the bottom reach the shared
 ''' values.
 ''' </summary>
-Module modStructures
+Partial Module modStructures
     ''' <summary>
     ''' Until assigned, strings here are Nothing, numbers are 0, Booleans are False, and Size and
     ''' Point are (0,0).

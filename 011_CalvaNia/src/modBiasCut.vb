@@ -215,11 +215,11 @@ Module modBiasCut
             DrawText(dpP0, 102)
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(100, colUFront)
+                AddSeams(100, colUFront, True)
             End If
 
             If udtSetting.SeamAll > 0 Then
-                AddSeams(102, colUSFront)
+                AddSeams(102, colUSFront, True)
             End If
 
             ' The back is drawn after the front seams and before piece 102 is separated.
@@ -350,11 +350,11 @@ Module modBiasCut
         DrawText(dpP0, 105)
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(104, colUBack)
+            AddSeams(104, colUBack, True)
         End If
 
         If udtSetting.SeamAll > 0 Then
-            AddSeams(105, colUSBack)
+            AddSeams(105, colUSBack, True)
         End If
 
         ' Both back pieces share the X offset; the upper back is lifted 4 and the lower back is

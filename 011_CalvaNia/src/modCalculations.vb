@@ -88,7 +88,7 @@ Module modCalculations
             ' short arc, so the long arc 2*pi - angle is used. Example: a quarter circle of radius
             ' 4 gives pi/2 * 4, about 6.28.
             If Math.Abs(lArcAngle - Angle(u1, u2, V1, V2) - Angle(V1, V2, W1, W2)) > 0.005 Then lArcAngle = 6.28318530717958 - lArcAngle
-            LENGTHOFARC = lArcAngle * Length(u1, u2)
+            LENGTHOFARC = lArcAngle * VectorLength(u1, u2)
         End If
 
     End Function
@@ -108,7 +108,7 @@ Module modCalculations
         Dim theAngle As Double
         Dim Temp As Double
 
-        Temp = DOTPROD(u1, u2, V1, V2) / Length(u1, u2) / Length(V1, V2)
+        Temp = DOTPROD(u1, u2, V1, V2) / VectorLength(u1, u2) / VectorLength(V1, V2)
         theAngle = ARCCOS(Temp)
         Angle = theAngle
 
@@ -196,9 +196,9 @@ Module modCalculations
 
     End Function
 
-    Friend Function Length(ByRef u1 As Double, ByRef u2 As Double) As Double
+    Friend Function VectorLength(ByRef u1 As Double, ByRef u2 As Double) As Double
 
-        Length = Math.Sqrt(Math.Pow(u1, 2) + Math.Pow(u2, 2))
+        VectorLength = Math.Sqrt(Math.Pow(u1, 2) + Math.Pow(u2, 2))
 
     End Function
 

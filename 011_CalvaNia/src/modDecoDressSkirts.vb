@@ -170,9 +170,9 @@ Module modDecoDressSkirts
             Call AddLineBP(SsYokePt, FCenterHem)
             Call DrawHemline(FCenterHem, CfHem)
             If udtSetting.SeamAll > 0 Then Call DrawStraightFrontHemAllowance(False, CfHem, FCenterHem) 'draw hem allowance
-            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, True)
+            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, True, 1)
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront, True)
             dpP0.X = -3
             dpP0.Y = CfYokePt.Y - 2
             gsPieceName = "Skirt Front Inset Panel"
@@ -246,7 +246,7 @@ Module modDecoDressSkirts
             Call AddLineBP(P2L, P3R)
             Call AddLineBP(P3R, PivotPt)
             Call AddLineBP(gdpFSideWaist, PivotPt)
-            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, False)
+            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, False, 1)
 
             'Draw the inside of the yoke
             Call GetLayer(iLayerNum, colLayerColor, udtPView.FInside)
@@ -289,8 +289,8 @@ Module modDecoDressSkirts
             Select Case udtStyle.UClosure
                 Case CConstants.CClosure_ZipperWithWaistbandOnFold, CConstants.CClosure_NoCenterSeamOnFold
                     Call DrawCF(LeftBot, P0R) 'Center Front
-                    If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, True)
-                    If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, False)
+                    If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, True, 1)
+                    If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, False, 1)
                 Case Else
                     Call AddLineBP(LeftBot, P0R) 'Center Front
             End Select
@@ -319,9 +319,9 @@ Module modDecoDressSkirts
             Call SkirtFrontHemShapes(CfHem, FSideHem)
             giComponentFlag = 1
 
-            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, True)
-            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront)
-            If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront)
+            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, True, 1)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
 
             dpP0.X = -4
             dpP0.Y = LeftBot.Y - 2
@@ -397,7 +397,7 @@ Module modDecoDressSkirts
         Call AddLineBP(P2L, P3R)
         Call AddLineBP(P3R, PivotPt)
         Call AddLineBP(gdpBSideWaist, PivotPt)
-        If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, False)
+        If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, False, 1)
 
         'Draw the inside of the yoke
         Call GetLayer(iLayerNum, colLayerColor, udtPView.BInside)
@@ -438,8 +438,8 @@ Module modDecoDressSkirts
         Select Case udtStyle.BClosure
             Case CConstants.CClosure_ZipperWithWaistbandOnFold
                 Call DrawCB(LeftBot, P0R) 'Center Back
-                If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, True)
-                If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, False)
+                If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(LeftBot, udtSetting.SeamAll, True, 1)
+                If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(P0R, udtSetting.SeamAll, False, 1)
             Case Else
                 Call AddLineBP(LeftBot, P0R) 'Center Back
         End Select
@@ -465,8 +465,8 @@ Module modDecoDressSkirts
         Call SkirtBackHemShapes(CbHem, BSideHem)
         giComponentFlag = 1
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(107, colUCBack)
-        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(107, colUCBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = P0R.Y + 6
         gsPieceName = "Yoke Back"
@@ -587,8 +587,8 @@ Module modDecoDressSkirts
         Call AddLineBP(FSideHem, P0L)
         Call AddLineBP(P0R, P0L)
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(109, colLSFront)
-        If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(109, colLSFront, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack, True)
 
         dpP0.X = -4
         dpP0.Y = FSideHip.Y - 3
@@ -990,8 +990,8 @@ Module modDecoDressSkirts
             dpP0.Y = D1.Y
             Call AddArcBP(D1, dpP0, C1)
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront)
-            If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront, True)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
 
             dpP0.X = -6
             dpP0.Y = FSideWaist.Y - 1
@@ -1103,8 +1103,8 @@ Module modDecoDressSkirts
         dpP0.Y = D1.Y
         Call AddArcBP(D1, dpP0, C1)
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(107, colUCBack)
-        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(107, colUCBack, True)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = BSideWaist.Y - 1
         gsPieceName = "Skirt Back"
@@ -1171,7 +1171,7 @@ Module modDecoDressSkirts
             End Select
 
             Call AddLineBP(CfYokePt, SsYokePt)
-            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, False)
+            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, False, 1)
 
             ' The pleat fold lines sit at a quarter, the middle and three quarters of the
             ' CF-to-side yoke line.
@@ -1267,7 +1267,7 @@ Module modDecoDressSkirts
             ' The hemline length is measured on the widened hem, plus the global extension.
             gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(101, colUCFront, True)
             dpP0.X = -4
             dpP0.Y = CfYokePt.Y - 2
             gsPieceName = "Skirt Front"
@@ -1333,7 +1333,7 @@ Module modDecoDressSkirts
         dpP1.Y = CbYokePt.Y
         Call AddArcBP(CbYokePt, dpP1, SsYokePt)
 
-        If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, False)
+        If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, False, 1)
 
         Call GetLayer(iLayerNum, colLayerColor, udtPView.BInside)
         Call DressDropSkirtBackSeams(CbYokePt, CbHem, iLayerNum, colLayerColor)
@@ -1355,7 +1355,7 @@ Module modDecoDressSkirts
         If udtSetting.SeamAll > 0 Then
             ' The flared hem allowance takes the fin length negated.
             Call DrawSheathFlaredBackHemline(BSideHip, BSideHem, -udtSetting.FinLength)
-            Call AddSeams(107, colUCBack)
+            Call AddSeams(107, colUCBack, True)
         End If
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbYokePt.Y - 2
@@ -1456,8 +1456,8 @@ Module modDecoDressSkirts
             End Select
 
             If udtSetting.SeamAll > 0 Then
-                Call DrawVerticalCenterSeams(CfWaistPt, udtSetting.SeamAll, True)
-                Call DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, False)
+                Call DrawVerticalCenterSeams(CfWaistPt, udtSetting.SeamAll, True, 1)
+                Call DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, False, 1)
             End If
 
             SideHemPt0.X = P0.X
@@ -1548,8 +1548,8 @@ Module modDecoDressSkirts
         End Select
 
         If udtSetting.SeamAll > 0 Then
-            Call DrawVerticalCenterSeams(CbWaistPt, udtSetting.SeamAll, True)
-            Call DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, False)
+            Call DrawVerticalCenterSeams(CbWaistPt, udtSetting.SeamAll, True, 1)
+            Call DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, False, 1)
         End If
     End Sub
 
@@ -1591,7 +1591,7 @@ Module modDecoDressSkirts
             dpP0.Y = SsYokePt.Y
             Call AddArcBP(SsYokePt, dpP0, P0Center)
 
-            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, False)
+            If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, False, 1)
 
             ' DecoSideTrainFront reads CfYokePt, CfHem, P0Center and LegLength from the module
             ' fields set above.
@@ -1631,7 +1631,7 @@ Module modDecoDressSkirts
         dpP0.Y = SsYokePt.Y
         Call AddArcBP(SsYokePt, dpP0, P0Center)
 
-        If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, False)
+        If udtSetting.SeamAll > 0 Then Call DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, False, 1)
 
         Call DecoSideTrainBack(SsYokePt, BSideHem)
     End Sub
@@ -1674,7 +1674,7 @@ Module modDecoDressSkirts
         dpP0.Y = FSideHem.Y
         Call AddArcBP(FSideHem, dpP0, P1Center)
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
 
         dpP0.X = CfWaistPt.X - 2
         dpP0.Y = CbYokePt.Y - 4
@@ -1718,7 +1718,7 @@ Module modDecoDressSkirts
         dpP0.Y = BSideHem.Y
         Call AddArcBP(BSideHem, dpP0, P1Center)
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbYokePt.Y - 4
@@ -2467,7 +2467,7 @@ Module modDecoDressSkirts
             Call SkirtFrontHemShapes(CfHem, FSideHem)
             giComponentFlag = 1
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(102, colLSFront)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(102, colLSFront, True)
 
             dpP0.X = -3
             dpP0.Y = P0R.Y - 3
@@ -2547,7 +2547,7 @@ Module modDecoDressSkirts
         Call SkirtBackHemShapes(CbHem, BSideHem)
         giComponentFlag = 1
 
-        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack)
+        If udtSetting.SeamAll > 0 Then Call AddSeams(105, colUSBack, True)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = P0L.Y - 3
@@ -2606,7 +2606,7 @@ Module modDecoDressSkirts
                 dpP0.Y = CfWaistPt.Y - 4
                 gsPieceName = "Skirt Front"
                 Call DrawText(dpP0, 108)
-                If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront)
+                If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
                 ' The separation on layer 108 is applied only for garment type 16.
                 Select Case giGarmentType
                     Case 16
@@ -2663,7 +2663,7 @@ Module modDecoDressSkirts
 
         Call SkirtBackHemShapes(CbHem, BSideHem)
         If udtStyle.ULength = 4 Then
-            If udtSetting.SeamAll > 0 Then Call AddSeams(iLayerNum, colLayerColor)
+            If udtSetting.SeamAll > 0 Then Call AddSeams(iLayerNum, colLayerColor, True)
             gsPieceName = "Skirt Back"
             dpP0.X = -(gdBodyWidth - 2)
             dpP0.Y = CbWaistPt.Y - 4

@@ -188,8 +188,8 @@ Partial Module modDecoSkirts
 		If udtSetting.SeamAll > 0 Then AddSeams(111, colLCFront, True)
 		' Seams are added along the fold edge only when a seam allowance is set. The hem end is
 		' passed False.
-		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(FSideHip, udtSetting.SeamAll)
-		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(FSideHem, udtSetting.SeamAll, False)
+		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(FSideHip, udtSetting.SeamAll, True, 1)
+		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(FSideHem, udtSetting.SeamAll, False, 1)
 		gsPieceName = "Side Panel"
 		dpP0.X = FSideHip.X + 1
 		dpP0.Y = P0R.Y - 3 ' Label
@@ -459,8 +459,8 @@ Partial Module modDecoSkirts
 		RectangleMarking(CenterPt1)
 		RectangleMarking(P0)
 		If udtSetting.SeamAll > 0 Then AddSeams(111, colLCFront, True)
-		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CenterPt0, udtSetting.SeamAll)
-		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfHem, udtSetting.SeamAll, False)
+		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CenterPt0, udtSetting.SeamAll, True, 1)
+		If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfHem, udtSetting.SeamAll, False, 1)
 		gsPieceName = "Center Godet"
 		dpP0.X = CenterPt0.X - 2
 		dpP0.Y = CenterHemPt0.Y + 2 ' Label

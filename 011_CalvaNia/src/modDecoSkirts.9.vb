@@ -464,7 +464,7 @@ Partial Module modDecoSkirts
             dpP0.Y = SsYokePt.Y
             AddArcBP(SsYokePt, dpP0, P0R)
             AddLineBP(FSideWaist, SsYokePt)
-            If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfWaistPt, udtSetting.SeamAll, True)
+            If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfWaistPt, udtSetting.SeamAll, True, 1)
             If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, False, 2)
 
             GetLayer(iLayerNum, colLayerColor, 7)
@@ -487,13 +487,13 @@ Partial Module modDecoSkirts
             If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
             If udtSetting.SeamAll > 0 Then AddSeams(109, colLSFront, True)
 
-            If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, True)
-            If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfHem, udtSetting.HemWidth, False)
+            If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfYokePt, udtSetting.SeamAll, True, 1)
+            If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CfHem, udtSetting.HemWidth, False, 1)
 
             dpP0.X = CfYokePt.X
             ' The horizontal seam mark sits one seam allowance above the CF yoke point.
             dpP0.Y = CfYokePt.Y + udtSetting.SeamAll
-            If udtSetting.SeamAll > 0 Then DrawHorzCenterSeams(dpP0, udtSetting.SeamAll)
+            If udtSetting.SeamAll > 0 Then DrawHorzCenterSeams(dpP0, udtSetting.SeamAll, True, 1)
 
             dpP0.X = -3.0
             dpP0.Y = CfWaistPt.Y - 2.0
@@ -567,7 +567,7 @@ Partial Module modDecoSkirts
         dpP0.Y = SsYokePt.Y
         AddArcBP(SsYokePt, dpP0, P0R)
         AddLineBP(BSideWaist, SsYokePt)
-        If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CbWaistPt, udtSetting.SeamAll, True)
+        If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CbWaistPt, udtSetting.SeamAll, True, 1)
         If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, False, 2)
 
         ' The lower back skirt repeats the yoke seam on layer 8 so both pieces are closed.
@@ -588,12 +588,12 @@ Partial Module modDecoSkirts
         If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
         If udtSetting.SeamAll > 0 Then AddSeams(113, colLSBack, True)
 
-        If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, True)
-        If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CbHem, udtSetting.HemWidth, False)
+        If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CbYokePt, udtSetting.SeamAll, True, 1)
+        If udtSetting.SeamAll > 0 Then DrawVerticalCenterSeams(CbHem, udtSetting.HemWidth, False, 1)
 
         dpP0.X = CbYokePt.X
         dpP0.Y = CbYokePt.Y + udtSetting.SeamAll
-        If udtSetting.SeamAll > 0 Then DrawHorzCenterSeams(dpP0, udtSetting.SeamAll, True)
+        If udtSetting.SeamAll > 0 Then DrawHorzCenterSeams(dpP0, udtSetting.SeamAll, True, 1)
 
         dpP0.X = -(gdBodyWidth - 2.0)
         dpP0.Y = CbWaistPt.Y - 2

@@ -55,7 +55,7 @@ Partial Module modDecoSkirts
     Private FWaist As Double = 0
     Private BWaist As Double = 0
     Private LegLength As Double = 0
-    Private DartAngle As Double = 0
+    Friend DartAngle As Double = 0
     Private dAngle As Double = 0
     Private LeftBot As Point2d
     Private dYokeDepth As Double = 0

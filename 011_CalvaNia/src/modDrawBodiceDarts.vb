@@ -119,7 +119,7 @@ Module modDrawBodiceDarts
         UDart = New Point2d
         Dim SectionNumber As Integer
         Select Case giFBodySide
-            Case RIGHT
+            Case 2 'RIGHT
                 ' For RIGHT the whole sum is negated, not only the offset: FUDartPoint.X 2 with
                 ' UFDartLength 3 gives -5 on RIGHT and 5 otherwise.
                 UDart.X = -(FUDartPoint.X + udtSetting.UFDartLength)
@@ -142,7 +142,7 @@ Module modDrawBodiceDarts
         Select Case udtStyleText.UStyle
             Case "Sari Blouse One Shoulder"
                 Select Case giFBodySide
-                    Case LEFT
+                    Case 0 'LEFT
                         ' In a one shoulder sari blouse only LEFT gets the armscye dart. RIGHT
                         ' gets only the horizontal dart drawn above.
                         SectionNumber = udtStyle.FDarts

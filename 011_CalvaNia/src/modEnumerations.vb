@@ -5,7 +5,7 @@ Option Explicit On
 ''' The enumerations the drafting, navigation and marking modules compare style settings and layers with.
 ''' Values follow the order the code first names them in (a None-like member is 0).
 ''' </summary>
-Module modEnumerations
+Partial Module modEnumerations
 
     Friend Enum ArmHoleType
         HiArmHole = 0

@@ -7,7 +7,7 @@ Imports DevExpress.XtraEditors
 ''' dependent buttons in step. Lengths are kept in internal units and shown multiplied by
 ''' udtGlobal.dUnits.
 ''' </summary>
-Module modGarmentLengths
+Partial Module modGarmentLengths
     
     ''' <summary>
     ''' Types 7, 4, 8 and 5 or 6 each have their own button set. Other types change nothing. Sheath

@@ -182,7 +182,7 @@ Module modHistoricSleevesDolman
                 gsPieceName = "Sleeve"
                 DrawText(dpP0, 119)
 
-                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor)
+                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor, True)
 
                 dpP0.X = -5
                 dpP0.Y = 0
@@ -255,7 +255,7 @@ Module modHistoricSleevesDolman
                 gsPieceName = "Sleeve"
                 DrawText(dpP0, 119)
 
-                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor)
+                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor, True)
 
                 dpP0.X = -5
                 dpP0.Y = 0
@@ -333,7 +333,7 @@ Module modHistoricSleevesDolman
                 gsPieceName = "Sleeve"
                 DrawText(dpP0, 119)
 
-                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor)
+                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor, True)
 
                 dpP0.X = -5
                 dpP0.Y = 0
@@ -425,7 +425,7 @@ Module modHistoricSleevesDolman
                 gsPieceName = "Sleeve"
                 DrawText(dpP0, 119)
 
-                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor)
+                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor, True)
 
                 dpP0.X = -5
                 dpP0.Y = 0
@@ -494,7 +494,7 @@ Module modHistoricSleevesDolman
                 gsPieceName = "Sleeve"
                 DrawText(dpP0, 119)
 
-                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor)
+                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor, True)
 
                 dpP0.X = -5
                 dpP0.Y = 0
@@ -583,7 +583,7 @@ Module modHistoricSleevesDolman
                 gsPieceName = "Sleeve"
                 DrawText(dpP0, 119)
 
-                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor)
+                If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor, True)
 
                 dpP0.X = -5
                 dpP0.Y = 0
@@ -647,7 +647,7 @@ Module modHistoricSleevesDolman
         gsPieceName = "Sleeve"
         DrawText(dpP0, 119)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor)
+        If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, LayerColor, True)
 
 
         dpP0.X = -8
@@ -973,11 +973,11 @@ Module modHistoricSleevesDolman
             DrawText(dpP0, 121)
 
             ' Seam allowances are added per layer only after every piece is drawn.
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(123, colRtSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(122, colLtSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(123, colRtSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(122, colLtSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve, True)
 
 
             ' These values are recorded for later pieces. The Y offset is the cap top height, the
@@ -988,7 +988,7 @@ Module modHistoricSleevesDolman
             gdSleeveOverarmLength = SlvLength - BWristPt.Y
 
             gsPieceName = "Cut Out Facing"
-            GeneralFacing()
+            GeneralFacing(True, False)
 
         Catch ex As Exception
             ' The exception is reported with this routine's name and not rethrown, so anything
@@ -1299,7 +1299,7 @@ Module modHistoricSleevesDolman
             gsPieceName = "Sleeve"
             DrawText(dpP0, 120)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
 
             gdSleeveOverarmLength = SlvLength - BWristPt.Y
 
@@ -1488,8 +1488,8 @@ Module modHistoricSleevesDolman
             gsPieceName = "Lower Sleeve"
             DrawText(dpP0, 120)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
 
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
@@ -1715,8 +1715,8 @@ Module modHistoricSleevesDolman
             gsPieceName = "Lower Sleeve"
             DrawText(dpP0, 121)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve, True)
 
         Catch ex As Exception
             Dim strName = Reflection.MethodBase.GetCurrentMethod().Name
@@ -2064,9 +2064,9 @@ Module modHistoricSleevesDolman
             gsPieceName = "Lower Right Sleeve"
             DrawText(dpP0, 123)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(123, colRtSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(122, colLtSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(123, colRtSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(122, colLtSleeve, True)
 
         Catch ex As Exception
             Dim strName = Reflection.MethodBase.GetCurrentMethod().Name
@@ -2316,7 +2316,7 @@ Module modHistoricSleevesDolman
             gsPieceName = "Sleeve"
             DrawText(dpP0, 120)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
 
             gdSleeveOverarmLength = SlvLength - BWristPt.Y
         Catch ex As Exception
@@ -2575,7 +2575,7 @@ Module modHistoricSleevesDolman
             gsPieceName = "Sleeve"
             DrawText(dpP0, 119)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
 
             LappetsFacing(BotArmHt, FWristPt)
 
@@ -2858,7 +2858,7 @@ Module modHistoricSleevesDolman
             gsPieceName = "Sleeve"
             DrawText(dpP0, 119)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
 
 
         Catch ex As Exception
@@ -3112,8 +3112,8 @@ Module modHistoricSleevesDolman
             gsPieceName = "Lower Sleeve"
             DrawText(dpP0, 120)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
 
 
         Catch ex As Exception
@@ -3348,8 +3348,8 @@ Module modHistoricSleevesDolman
             gsPieceName = "Lower Sleeve"
             DrawText(dpP0, 120)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
 
 
         Catch ex As Exception
@@ -3463,7 +3463,7 @@ Module modHistoricSleevesDolman
             dpP1.Y = SlvLength + udtSetting.SeamAll
             DrawMarkings(dpP0, dpP1)
 
-            AddSeams(121, colLSleeve)
+            AddSeams(121, colLSleeve, True)
         End If
 
     End Sub
@@ -3514,7 +3514,7 @@ Module modHistoricSleevesDolman
         gsPieceName = "Hanging Sleeve"
         DrawText(dpP0, 121)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve)
+        If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve, True)
 
 
     End Sub
@@ -3580,7 +3580,7 @@ Module modHistoricSleevesDolman
         gsPieceName = "Sleeve Roll"
         DrawText(dpP0, 121)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve)
+        If udtSetting.SeamAll > 0 Then AddSeams(121, colLSleeve, True)
 
 
     End Sub
@@ -3720,7 +3720,7 @@ Module modHistoricSleevesDolman
 
         gdSleeveOverarmLength = P2.Y
 
-        If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
+        If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
 
     End Sub
 
@@ -3767,7 +3767,7 @@ Module modHistoricSleevesDolman
 
         gdSleeveOverarmLength = P2.Y
 
-        If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
+        If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
 
 
     End Sub
@@ -4022,15 +4022,15 @@ Module modHistoricSleevesDolman
             gsPieceName = "Lower Sleeve"
             DrawText(dpP0, 120)
 
-            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve)
-            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve)
+            If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
+            If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
 
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             gdSleeveOverarmLength = SlvLength - BWristPt.Y
 
             gsPieceName = "Cut Out Facing"
-            GeneralFacing()
+            GeneralFacing(True, False)
 
         Catch ex As Exception
             Dim strName = Reflection.MethodBase.GetCurrentMethod().Name

@@ -1281,7 +1281,7 @@ Module modPeplumStyles
         dpP1.Y = FrontFinLength
         AddLineBP(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront, True)
 
         Select Case udtStyleText.MidriffStyle
             Case "Cummerbund"
@@ -1318,7 +1318,7 @@ Module modPeplumStyles
         dpP1.Y = FrontFinLength
         AddLineBP(dpP0, dpP1)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack, True)
 
         Select Case udtStyleText.MidriffStyle
             Case "Cummerbund"
@@ -1849,7 +1849,7 @@ Module modPeplumStyles
             dPleatOffset = dPleatOffset + (TotalWidth / (nPleats + 1))
         Next i
 
-        AddSeams(108, colLFront)
+        AddSeams(108, colLFront, True)
 
         dpP0.X = 10
         dpP0.Y = (dDepth) - 2
@@ -2193,7 +2193,7 @@ Module modPeplumStyles
         dpP0.X = -(dTorsoWaist / 2)
         dpP0.Y = dTorsoRise / 2
         DrawText(dpP0, 144)
-        If udtSetting.SeamAll > 0 Then AddSeams(144, colFBelt)
+        If udtSetting.SeamAll > 0 Then AddSeams(144, colFBelt, True)
         dpP0.X = 0
         dpP0.Y = -dTorsoRise
         SeparatePieces(144, dpP0)
@@ -2387,7 +2387,7 @@ Module modPeplumStyles
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = dTorsoRise / 2
         DrawText(dpP0, 145)
-        If udtSetting.SeamAll > 0 Then AddSeams(145, colBPeplum)
+        If udtSetting.SeamAll > 0 Then AddSeams(145, colBPeplum, True)
         Select Case udtStyleText.MidriffStyle
             Case "Gathered", "Pleated"
                 ' Gathered and pleated back belts are placed by their own width; all others follow
@@ -2601,7 +2601,7 @@ Module modPeplumStyles
         dpP0.X = pt2.X / 2
         dpP0.Y = pt2.Y - 0.25
         DrawText(dpP0, 144)
-        If udtSetting.SeamAll > 0 Then AddSeams(144, colFBelt)
+        If udtSetting.SeamAll > 0 Then AddSeams(144, colFBelt, True)
 
         dpP0.X = 0
         dpP0.Y = -3
@@ -2687,7 +2687,7 @@ Module modPeplumStyles
         dpP0.X = pt0.X + 3
         dpP0.Y = pt2.Y - 0.25
         DrawText(dpP0, 145)
-        If udtSetting.SeamAll > 0 Then AddSeams(145, colBPeplum)
+        If udtSetting.SeamAll > 0 Then AddSeams(145, colBPeplum, True)
 
         dpP0.X = gdBackXOffset
         dpP0.Y = -3

@@ -493,10 +493,11 @@ Module modResetComponentOptions
 
     End Sub
 
-    Friend Sub ResetCollarOption()
+    Friend Function ResetCollarOption() As Boolean
 
-        ' While a style is being loaded, its saved collar is kept.
+        ' While a style is being loaded, its saved collar is kept. Returns True when the collar was reset.
         If gbLoadStyle = False Then
+            ResetCollarOption = True
             udtStyle.CollarStyle = 0
             udtStyleText.CollarStyle = "No Collar"
             If udtGlobal.InterfaceStyle = 1 Then
@@ -504,7 +505,7 @@ Module modResetComponentOptions
             End If
         End If
 
-    End Sub
+    End Function
 
     Friend Sub ResetSleeveOption()
 

@@ -551,7 +551,7 @@ Module modSheathsPleated
 
         If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, True)
         ' The front belt is moved apart by the chest measure plus 4 in X.
-        dpP0.X = (udtMeas.Chest + 4)
+        dpP0.X = (udtMeas.ChestCir + 4)
         dpP0.Y = 0
         SeparatePieces(143, dpP0)
 

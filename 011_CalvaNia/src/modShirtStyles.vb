@@ -601,7 +601,7 @@ Module modShirtStyles
 
             Call GetExtensions(dFExtension, BExtension)
             Call CalcNeckline()
-            Call CalcNeckShoulderPoints()
+            Call CalcNeckShoulderPoints(BustAdj)
 
             ' Depth = Cf - Cb / 3 - 1. For example Cf 17 and Cb 16.5 give 10.5, and the arm depth
             ' is 10.5 - Armdrop.
@@ -972,7 +972,7 @@ Module modShirtStyles
 
             Call GetExtensions(dFExtension, BExtension)
             Call CalcNeckline()
-            Call CalcNeckShoulderPoints()
+            Call CalcNeckShoulderPoints(BustAdj)
 
             ''' sleeve and waist settings
             Depth = udtMeas.Cf - udtMeas.Cb / 3 - 1
@@ -1342,7 +1342,7 @@ Module modShirtStyles
 
             Call GetExtensions(dFExtension, BExtension)
             Call CalcNeckline()
-            Call CalcNeckShoulderPoints()
+            Call CalcNeckShoulderPoints(BustAdj)
 
             Depth = udtMeas.Cf - udtMeas.Cb / 3 - 1
             '' sleeve settings
@@ -2171,7 +2171,7 @@ Module modShirtStyles
 
             Call CalcFrontShoulderPt(NeckPt, ShoulderPt)
             Call CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
-            Call DrawBustPt()
+            Call DrawBustPt(BustAdj)
             Call DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
             Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
             Call AddLineBP(FArmDepth, FSideHem)
@@ -2519,7 +2519,7 @@ Module modShirtStyles
 
             Call CalcFrontShoulderPt(NeckPt, ShoulderPt)
             Call CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
-            Call DrawBustPt()
+            Call DrawBustPt(BustAdj)
             Call DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
 
             Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)

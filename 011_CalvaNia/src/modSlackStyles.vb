@@ -9,6 +9,7 @@ Partial Module modSlackStyles
     Dim bReturnVal As Boolean
     Dim lLayer As Long
     Dim EHandle As Long
+    Const FLYFRONT As Integer = 9 ' LClosure of the front fly, as the other pant styles test it
 
     ''' <summary>
     ''' These points and widths are module-level and shared by all four drawing routines. Each
@@ -352,7 +353,7 @@ Partial Module modSlackStyles
             If udtSetting.SeamAll > 0 Then
                 ' Add a seam allowance to the front pattern piece.
                 ' Draw the top and bottom of each piece first.
-                AddSeams(108, colLFront)
+                AddSeams(108, colLFront, True)
             End If
 
             ' Locate the text FRONT PANTS STYLE
@@ -601,7 +602,7 @@ Partial Module modSlackStyles
         If udtSetting.SeamAll > 0 Then
             ' Add a seam allowance to the back pattern piece.
             ' Draw the top and bottom of each piece first.
-            AddSeams(layer:=112, Col:=colLBack)
+            AddSeams(112, colLBack, True)
         End If
 
         ' Locate the text BACK PANTS STYLE
@@ -743,7 +744,7 @@ Partial Module modSlackStyles
             If udtSetting.SeamAll > 0 Then
                 ' Add a seam allowance to the front pattern piece.
                 ' Draw the top and bottom of each piece first.
-                AddSeams(layer:=108, Col:=colLFront)
+                AddSeams(108, colLFront, True)
             End If
 
             ' Locate the text FRONT PANTS STYLE
@@ -859,7 +860,7 @@ Partial Module modSlackStyles
         If udtSetting.SeamAll > 0 Then
             ' Add a seam allowance to the back pattern piece.
             ' Draw the top and bottom of each piece first.
-            AddSeams(layer:=112, Col:=colLBack)
+            AddSeams(112, colLBack, True)
         End If
 
         ' Locate the text BACK PANTS STYLE

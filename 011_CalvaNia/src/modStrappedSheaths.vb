@@ -73,7 +73,7 @@ Module modStrappedSheaths
 
     Friend Sub StrappedSheathFront()
         Try
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
                               SideBackFinLength)
             BustCupAdjustment(BustAdj)
@@ -91,9 +91,9 @@ Module modStrappedSheaths
             ' dart.
             If udtStyle.WaistFit = FittedBodice Then FSideWaist.X = SideBottom.X
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, iLayerNum, colLayerColor)
 
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
             DrawBustPt(BustAdj)
 
@@ -128,7 +128,7 @@ Module modStrappedSheaths
                 Case DUSTER  'Duster
                     Select Case udtStyle.ULength
                         Case 4
-                            DrawSheathFrontSkirt(FSideWaist, FHip)
+                            DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
                         Case Else
                             dpP0.X = 0
                             dpP0.Y = FSideWaist.Y
@@ -141,10 +141,10 @@ Module modStrappedSheaths
                         AddLineBP(dpP0, FSideWaist)
                     End If
                 Case Else
-                    DrawSheathFrontSkirt(FSideWaist, FHip)
+                    DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
             End Select
             ' Seam allowances are added only when SeamAll is positive and never for underwear.
-            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront)
+            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront, True)
 
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FUDartPoint.Y
@@ -159,7 +159,7 @@ Module modStrappedSheaths
 
     Friend Sub StrappedSheathFrontDarts()
         Try
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
                               SideBackFinLength)
             BustCupAdjustment(BustAdj)
@@ -171,9 +171,9 @@ Module modStrappedSheaths
             SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, iLayerNum, colLayerColor)
 
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             CalcFrontShoulderPt(NeckPt, ShoulderPt)
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
             ' Each point is pivoted about the bust point by SideDartAngle with its own distance as
@@ -211,7 +211,7 @@ Module modStrappedSheaths
                 Case DUSTER  'Duster
                     Select Case udtStyle.ULength
                         Case 4
-                            DrawSheathFrontSkirt(FSideWaist, FHip)
+                            DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
                         Case Else
                             dpP0.X = 0
                             dpP0.Y = FSideWaist.Y
@@ -224,9 +224,9 @@ Module modStrappedSheaths
                         AddLineBP(dpP0, FSideWaist)
                     End If
                 Case Else
-                    DrawSheathFrontSkirt(FSideWaist, FHip)
+                    DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
             End Select
-            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront)
+            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront, True)
 
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FUDartPoint.Y
@@ -243,7 +243,7 @@ Module modStrappedSheaths
     ''' Has no Try block, so an error here reaches the caller instead of GeneralError.
     ''' </summary>
     Friend Sub StrappedSheathBack()
-        GetLayer(iLayerNum, colLayerColor)
+        GetLayer(iLayerNum, colLayerColor, 2)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
                           SideBackFinLength)
         GetChest(FChest, BChest)
@@ -262,7 +262,7 @@ Module modStrappedSheaths
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
         BSideWaist.Y = 0
 
-        StrappedBackNecklines(BackFinLength)
+        StrappedBackNecklines(BackFinLength, iLayerNum, colLayerColor)
         CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
@@ -288,7 +288,7 @@ Module modStrappedSheaths
             Case DUSTER  'Duster
                 Select Case udtStyle.ULength
                     Case 4
-                        DrawSheathBackSkirt(BSideWaist, BHip)
+                        DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
                     Case Else
                         dpP0.X = -gdBodyWidth
                         dpP0.Y = BSideWaist.Y
@@ -301,7 +301,7 @@ Module modStrappedSheaths
                     AddLineBP(dpP0, BSideWaist)
                 End If
             Case Else
-                DrawSheathBackSkirt(BSideWaist, BHip)
+                DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
         End Select
 
         dpP0.X = -(gdBodyWidth - 3)
@@ -309,7 +309,7 @@ Module modStrappedSheaths
         gsPieceName = "Back"
         DrawText(dpP0, BackBodice)
         If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then
-            AddSeams(BackBodice, colUBack)
+            AddSeams(BackBodice, colUBack, True)
         End If
         GetSeparatePiecesBackOffset(dpP0)
         SeparatePieces(BackBodice, dpP0)
@@ -318,7 +318,7 @@ Module modStrappedSheaths
 
     Friend Sub StrappedSheathWaistFront()
         Try
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
                               SideBackFinLength)
             BustCupAdjustment(BustAdj)
@@ -331,9 +331,9 @@ Module modStrappedSheaths
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, iLayerNum, colLayerColor)
 
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             Depth = (udtMeas.Cf / 3) * 2
             CalcFrontShoulderPt(NeckPt, ShoulderPt)
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
@@ -374,7 +374,7 @@ Module modStrappedSheaths
                 SheathStraightSkirtForWaist(FUDartPoint, SideDartAngle, FSideWaist)
             End If
 
-            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront)
+            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront, True)
 
             dpP0.X = FArmDepth.X + 2
             dpP0.Y = FUDartPoint.Y
@@ -388,7 +388,7 @@ Module modStrappedSheaths
 
     Friend Sub StrappedSheathArmscyePrincessFront()
         Try
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
                               SideBackFinLength)
 
@@ -412,9 +412,9 @@ Module modStrappedSheaths
             ' For a fitted bodice the side waist lies straight below the arm depth.
             If udtStyle.WaistFit = FittedBodice Then FSideWaist.X = FArmDepth.X
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, iLayerNum, colLayerColor)
 
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             CalcFrontShoulderPt(NeckPt, ShoulderPt)
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
             LegLength = LINELENGTH(FUDartPoint, ArmscyeTop)
@@ -488,8 +488,8 @@ Module modStrappedSheaths
             dpP0.Y = FArmDepth.Y - 1
             gsPieceName = "Side Front"
             DrawText(dpP0, SideFrontBodice)
-            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront)
-            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(SideFrontBodice, colUSFront)
+            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront, True)
+            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(SideFrontBodice, colUSFront, True)
 
             GetSeparatePiecesFrontOffset(dpP0)
             SeparatePieces(SideFrontBodice, dpP0)
@@ -526,7 +526,7 @@ Module modStrappedSheaths
         ' X changes here.
         BArmDepth.X = -(gdBodyWidth - (BChest + 0.25))
 
-        StrappedBackNecklines(BackFinLength)
+        StrappedBackNecklines(BackFinLength, iLayerNum, colLayerColor)
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
@@ -581,9 +581,9 @@ Module modStrappedSheaths
         gsPieceName = "Side Back"
         DrawText(dpP0, SideBackBodice)
         If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then
-            AddSeams(BackBodice, colUBack)
+            AddSeams(BackBodice, colUBack, True)
         End If
-        If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(SideBackBodice, colUSBack)
+        If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(SideBackBodice, colUSBack, True)
         ' The side back is separated first and its offset kept. The back is then placed 6 further
         ' along X, at Y = 0, from that same offset.
         GetSeparatePiecesBackOffset(dpP0)
@@ -597,7 +597,7 @@ Module modStrappedSheaths
 
     Friend Sub StrappedSheathGathersFront()
         Try
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
                               SideBackFinLength)
             BustCupAdjustment(BustAdj)
@@ -608,9 +608,9 @@ Module modStrappedSheaths
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
-            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj)
+            StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, iLayerNum, colLayerColor)
 
-            GetLayer(iLayerNum, colLayerColor)
+            GetLayer(iLayerNum, colLayerColor, 1)
             Depth = (udtMeas.Cf / 3) * 2
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
             CalcFrontShoulderPt(NeckPt, ShoulderPt)
@@ -665,7 +665,7 @@ Module modStrappedSheaths
             ' ends at the side hem. The stored hemline adds gdFHemlineExt to the arc length.
             DrawHemlineCurve(dpP0, dpP1, FSideHem)
             gdFHemline = LENGTHOFARC(dpP0, dpP1, FSideHem) + gdFHemlineExt
-            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront)
+            If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then AddSeams(FrontBodice, colUFront, True)
             ' The hem allowance follows SeamAll alone and is drawn for underwear too, unlike
             ' AddSeams above.
             If udtSetting.SeamAll > 0 Then DrawSheathFlaredFrontHemline(FArmDepth, FSideHem, FrontFinLength)
@@ -712,7 +712,7 @@ Module modStrappedSheaths
         ' first.
         Locate(BArmDepth, BSideHem, gdFSideseamLength, BSideHem)
 
-        StrappedBackNecklines(BackFinLength)
+        StrappedBackNecklines(BackFinLength, iLayerNum, colLayerColor)
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
@@ -741,7 +741,7 @@ Module modStrappedSheaths
         gsPieceName = "Back"
         DrawText(dpP0, BackBodice)
         If giGarmentType <> UNDERWEAR And udtSetting.SeamAll > 0 Then
-            AddSeams(BackBodice, colUBack)
+            AddSeams(BackBodice, colUBack, True)
         End If
         If udtSetting.SeamAll > 0 Then DrawSheathFlaredBackHemline(BArmDepth, BSideHem, BackFinLength)
         GetSeparatePiecesBackOffset(dpP0)

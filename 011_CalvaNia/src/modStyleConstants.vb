@@ -130,7 +130,6 @@ Module modStyleConstants
     Friend Const FOUR_FIFTHS_PANTS As Integer = 15
 
     ' modSlackStyles.8.vb
-    Friend Const ENUMLayers As Integer = 1
 
     ' modJacketLinings.vb
     Friend Const Facing_F_LAYER As Integer = 1
@@ -176,9 +175,6 @@ Module modStyleConstants
     Friend Const POINTTWOFIVE As Double = 0.25
 
     ' modSlackStyles.10.vb
-    Friend Const PantStyles As Integer = 1
-    Friend Const WaistStyleIn As Integer = 2
-    Friend Const PantHemlineStyle As Integer = 3
 
     ' modPantLengths.vb
     Friend Const Pant_Tapered As Integer = 1

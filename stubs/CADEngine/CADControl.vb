@@ -70,11 +70,9 @@ Namespace CADEngine.NET
         Private mConstructionPoint As Boolean
         Private mHandlePoint As Boolean
         Private mPreviewMode As Boolean
-        Private mScrollBars As Boolean
         Private mAutoFocus As Boolean
         Private mFillDisplay As Boolean
         Private mInterceptCommand As Boolean
-        Private mUseToolDialogs As Boolean = True
 
         Public Sub New()
             mSection = mDrawing
@@ -729,7 +727,7 @@ Namespace CADEngine.NET
         End Function
 
         Private Function PickTolerance() As Double
-            Return Math.Max(0.02, 6 / mScale)
+            Return Math.Max(0.02, Math.Min(0.5, 6 / mScale))
         End Function
 
         Private Function Nearest(ByVal x As Double, ByVal y As Double, ByVal tol As Double) As CadEntity
@@ -744,9 +742,10 @@ Namespace CADEngine.NET
         End Function
 
         Private Function DistanceTo(ByVal e As CadEntity, ByVal q As DPt) As Double
-            If e.Kind = 7 OrElse e.Kind = 20 Then
+            If e.Kind = 7 OrElse e.Kind = 20 OrElse e.Kind = 14 Then
+                ' Text, images and symbols are hit anywhere in their box.
                 Dim ex() As Double = Extents(e)
-                If q.X >= ex(0) AndAlso q.X <= ex(2) AndAlso q.Y >= ex(1) AndAlso q.Y <= ex(3) Then Return 0
+                Return Math.Sqrt(Math.Max(0, Math.Max(ex(0) - q.X, q.X - ex(2))) ^ 2 + Math.Max(0, Math.Max(ex(1) - q.Y, q.Y - ex(3))) ^ 2)
             End If
             Dim pts As List(Of DPt) = Sampled(e)
             If pts.Count = 1 Then Return CadEntity.Dist(pts(0), q)
@@ -1129,7 +1128,6 @@ Namespace CADEngine.NET
             For Each ins As CadEntity In Selection().FindAll(Function(e) e.Kind = 14)
                 Dim d As SymbolDef = DefOf(ins.Str)
                 If d Is Nothing OrElse d.NoExplode Then Continue For
-                Dim i As Integer = mDrawing.IndexOf(ins)
                 For Each c As CadEntity In Exploded(ins)
                     c.Selected = True
                     Append(c, mDrawing)

@@ -433,6 +433,7 @@ Namespace CADEngine.NET
             mRestorePrintFolder = If(folder, "")
         End Sub
 
+        ' Accepted: these set up the engine's own print dialog, which printing to PNG pages does not show.
         Public Sub SetPrintSetup(ByVal b As Boolean)
         End Sub
 

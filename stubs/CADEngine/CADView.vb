@@ -128,8 +128,8 @@ Namespace CADEngine.NET
             Invalidate()
         End Sub
 
+        ''' <summary>Accepted: the view has no scroll bars (the wheel zooms, AutoPanTool pans).</summary>
         Public Sub ShowScrollBars(ByVal b As Boolean)
-            mScrollBars = b
         End Sub
 
         Public Sub SetAutoFocus(ByVal b As Boolean)
@@ -160,7 +160,11 @@ Namespace CADEngine.NET
         Private Sub Render(ByVal g As Graphics, ByVal w As Integer, ByVal h As Integer, ByVal allBlack As Boolean, ByVal penScale As Double, ByVal marks As Boolean)
             g.SmoothingMode = SmoothingMode.AntiAlias
             For Each ent As CadEntity In mDrawing
-                If Shown(ent) Then DrawEntity(g, ent, w, h, allBlack, penScale, marks AndAlso ent.Selected, 0)
+                Try
+                    If Shown(ent) Then DrawEntity(g, ent, w, h, allBlack, penScale, marks AndAlso ent.Selected, 0)
+                Catch ex As Exception
+                    ' An entity GDI+ cannot draw (out of range at this zoom) is left out of this paint.
+                End Try
             Next
             If marks AndAlso mHandlePoint Then
                 For Each ent As CadEntity In Selection()
@@ -189,7 +193,9 @@ Namespace CADEngine.NET
                         Dim r As Single = CSng(e.Radius * mScale)
                         If r < 0.5 Then Exit Select
                         Dim rect As New RectangleF(c.X - r, c.Y - r, 2 * r, 2 * r)
-                        If e.Kind = 3 Then
+                        If e.Kind = 8 AndAlso r > 20000 Then
+                            g.DrawLines(pen, e.Sample().ConvertAll(Function(q) ToScreen(q, w, h)).ToArray())
+                        ElseIf e.Kind = 3 Then
                             If mFillDisplay AndAlso e.Filled Then
                                 Using b As New SolidBrush(col)
                                     g.FillEllipse(b, rect)
@@ -370,6 +376,7 @@ Namespace CADEngine.NET
             StartTool(0)
         End Sub
 
+        ' Accepted: the stand-in keeps no undo steps (the programs keep their own LAS snapshots).
         Public Sub BeginOperation()
         End Sub
 
@@ -380,8 +387,8 @@ Namespace CADEngine.NET
             mInterceptCommand = b
         End Sub
 
+        ''' <summary>Accepted: the tools here have no dialogs.</summary>
         Public Sub SetUseToolDialogs(ByVal b As Boolean)
-            mUseToolDialogs = b
         End Sub
 
         Public Sub SetToolNumCopies(ByVal n As Integer)

@@ -625,7 +625,10 @@ Namespace DevExpress.XtraBars
             End Get
             Set(value As Boolean)
                 mVisible = value
-                If Strip IsNot Nothing Then Strip.Visible = value
+                If Strip Is Nothing Then Return
+                Strip.Visible = value
+                Dim dc = TryCast(Strip.Parent, BarDockControl)
+                If dc IsNot Nothing Then dc.Fit()
             End Set
         End Property
 

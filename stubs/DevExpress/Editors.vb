@@ -346,6 +346,19 @@ Namespace DevExpress.XtraEditors
             If Not mProperties.ReadOnly AndAlso Not (Checked AndAlso mProperties.RadioGroupIndex >= 0) Then Checked = Not Checked
             MyBase.OnClick(e)
         End Sub
+
+        ''' <summary>Members of a radio group show a round glyph over the box.</summary>
+        Protected Overrides Sub OnPaint(pevent As PaintEventArgs)
+            MyBase.OnPaint(pevent)
+            If mProperties.RadioGroupIndex < 0 AndAlso mProperties.CheckStyle <> CheckStyles.Radio Then Return
+            Const size = 13
+            Dim y = (Height - size) \ 2
+            Dim back = If(BackColor.A < 255 AndAlso Parent IsNot Nothing, Parent.BackColor, BackColor)
+            Using b As New SolidBrush(back)
+                pevent.Graphics.FillRectangle(b, 0, y - 1, size + 3, size + 2)
+            End Using
+            ControlPaint.DrawRadioButton(pevent.Graphics, 1, y, size, size, If(Checked, ButtonState.Checked, ButtonState.Normal) Or If(Enabled, ButtonState.Normal, ButtonState.Inactive))
+        End Sub
     End Class
 
     ''' <summary>A text box editor.</summary>

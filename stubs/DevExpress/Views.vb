@@ -528,6 +528,9 @@ Namespace DevExpress.XtraTab
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            For Each p In TabPages.OfType(Of XtraTabPage).Where(Function(x) Not x.PageVisible).ToList
+                p.Detach()
+            Next
         End Sub
     End Class
 
@@ -560,17 +563,22 @@ Namespace DevExpress.XtraTab
                 If value = mPageVisible Then Return
                 mPageVisible = value
                 If Not value Then
-                    mOwner = TryCast(Parent, TabControl)
-                    If mOwner IsNot Nothing Then
-                        mIndex = mOwner.TabPages.IndexOf(Me)
-                        mOwner.TabPages.Remove(Me)
-                    End If
+                    Detach()
                 ElseIf mOwner IsNot Nothing AndAlso Not mOwner.TabPages.Contains(Me) Then
                     Dim at = Math.Min(mIndex, mOwner.TabPages.Count)
                     mOwner.TabPages.Insert(at, Me)
                 End If
             End Set
         End Property
+
+        ''' <summary>Takes a hidden page out of its tab control (also when it was hidden before it was added).</summary>
+        Friend Sub Detach()
+            Dim owner = TryCast(Parent, TabControl)
+            If owner Is Nothing Then Return
+            mOwner = owner
+            mIndex = owner.TabPages.IndexOf(Me)
+            owner.TabPages.Remove(Me)
+        End Sub
     End Class
 
 End Namespace
@@ -687,10 +695,21 @@ Namespace DevExpress.XtraNavBar
         Public Property Caption As String = ""
         Public Property Name As String = ""
         Public Property Tag As Object
-        Public Property Visible As Boolean = True
         Public Property SmallImageIndex As Integer = -1
+        Public Property LargeImageIndex As Integer = -1
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property ImageOptions As New ImageOptions
+
+        Private mVisible As Boolean = True
+        Public Property Visible As Boolean
+            Get
+                Return mVisible
+            End Get
+            Set(value As Boolean)
+                mVisible = value
+                Changed()
+            End Set
+        End Property
 
         Public Property Expanded As Boolean
             Get

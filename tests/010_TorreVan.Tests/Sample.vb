@@ -75,14 +75,16 @@ Friend Module Sample
 
     ''' <summary>
     ''' While the returned timer runs, every CustomBox dialog is answered with the button of that Tag
-    ''' (0 OK, 1 NO, 2 YES), as a user would click it.
+    ''' (0 OK, 1 NO, 2 YES; OK where that one is not shown), as a user would click it.
     ''' </summary>
     Friend Function AnswerDialogs(ByVal iButton As Integer) As Timer
         Dim t As New Timer With {.Interval = 200}
+        Dim iAnswer As Integer
         AddHandler t.Tick, Sub()
                                If Forms.frmDialog.Visible Then
                                    Dim b() As Button = {Forms.frmDialog.btn0, Forms.frmDialog.btn1, Forms.frmDialog.btn2}
-                                   b(iButton).PerformClick()
+                                   If Not b(iButton).Visible Then iAnswer = 0 Else iAnswer = iButton
+                                   b(iAnswer).PerformClick()
                                End If
                            End Sub
         t.Start()
