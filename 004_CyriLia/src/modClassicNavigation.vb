@@ -5,7 +5,7 @@ Module modClassicNavigation
     ''' exactly and case-sensitively. An unmatched name changes nothing here, and UpdateStyle still
     ''' runs at the end.
     ''' </summary>
-    Friend Sub SetStyleOptions(sStyleGroup As String)
+    Friend Sub SetStyleOptions(Optional sStyleGroup As String = "")
 
         Select Case sStyleGroup
 
@@ -273,7 +273,7 @@ Module modClassicNavigation
     ''' Handles combo setting groups. NeckPoint and SleeveLength are also names in SetStyleOptions,
     ''' but here they go to the combo setters instead.
     ''' </summary>
-    Friend Sub EnableSettingsByStyle(sStyleGroup As String)
+    Friend Sub EnableSettingsByStyle(Optional sStyleGroup As String = "")
 
         Select Case sStyleGroup
 

@@ -14,8 +14,8 @@ Module modPatterns
     ''' </summary>
     Friend Sub DrawSlopers()
 
-        giFBodySide = gFRight
-        giBBodySide = gBRight
+        giFBodySide = bodRight
+        giBBodySide = bodRight
         ' The canvas stays hidden while pieces are added. At the end it is shown again only for
         ' the old interface or outside release mode; otherwise it is left hidden on return.
         gActiveCAD.Visible = False
@@ -66,7 +66,7 @@ Module modPatterns
 
         ' ZoomAllTool also runs when nothing was drawn because the style matched no case.
         gActiveCAD.ZoomAllTool()
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
     End Sub
 
     ''' <summary>
@@ -171,7 +171,7 @@ Module modPatterns
         ' Reset so that the Body Shaper indent of 1 does not carry into later drawing.
         gdCbIndent = 0
         gActiveCAD.ZoomAllTool()
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
     End Sub
 
     ''' <summary>
@@ -522,7 +522,7 @@ Module modPatterns
                 End If
 
                 gActiveCAD.ZoomAllTool()
-                If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+                If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
         End Select
 
@@ -782,7 +782,7 @@ Module modPatterns
         If udtGlobal.ShowSloper = True Then SloperLeotardFront()
 
         gActiveCAD.ZoomAllTool()
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
     End Sub
 
@@ -1082,7 +1082,7 @@ Module modPatterns
         End If
 
         gActiveCAD.ZoomAllTool()
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
 
     End Sub
@@ -1094,8 +1094,8 @@ Module modPatterns
     ''' </summary>
     Friend Sub DrawPants()
 
-        giFBodySide = gFRight
-        giBBodySide = gBRight
+        giFBodySide = bodRight
+        giBBodySide = bodRight
         gdCbIndent = 0
         gActiveCAD.Visible = False
         gActiveCAD.ClearDrawing()
@@ -1213,7 +1213,7 @@ Module modPatterns
         If udtGlobal.ShowSloper = True Then PantsSloperFront()
 
         gActiveCAD.ZoomAllTool()
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
     End Sub
 
@@ -1223,8 +1223,8 @@ Module modPatterns
     ''' </summary>
     Friend Sub DrawSkirt()
 
-        giFBodySide = gFRight
-        giBBodySide = gBRight
+        giFBodySide = bodRight
+        giBBodySide = bodRight
         gdCbIndent = 0
         gActiveCAD.Visible = False
         gActiveCAD.ClearDrawing()
@@ -1311,7 +1311,7 @@ Module modPatterns
         If udtGlobal.ShowSloper = True Then SkirtSloperFront()
 
         gActiveCAD.ZoomAllTool()
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
     End Sub
 
@@ -1761,7 +1761,7 @@ Module modPatterns
         If udtGlobal.ShowSloper = True Then SloperLeotardFront()
 
         gActiveCAD.ZoomAllTool()
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
     End Sub
 
@@ -1772,8 +1772,8 @@ Module modPatterns
     ''' </summary>
     Friend Sub DrawCollar()
 
-        giFBodySide = gFRight
-        giBBodySide = gBRight
+        giFBodySide = bodRight
+        giBBodySide = bodRight
         gActiveCAD.Visible = False
         gActiveCAD.ClearDrawing()
         Select Case udtStyle.BNeckline
@@ -1909,7 +1909,7 @@ Module modPatterns
 
                 End Select
         End Select
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
     End Sub
 
@@ -1918,8 +1918,8 @@ Module modPatterns
     ''' </summary>
     Friend Sub DrawSleeve()
 
-        giFBodySide = gFRight
-        giBBodySide = gBRight
+        giFBodySide = bodRight
+        giBBodySide = bodRight
         gActiveCAD.Visible = False
         gActiveCAD.ClearDrawing()
         Select Case udtStyle.SleeveStyle
@@ -2036,7 +2036,7 @@ Module modPatterns
                 End Select
             End If
         End If
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
         ' DrawSleeveCuff does not clear the canvas, so cuff and placket pieces are added to the
         ' sleeve drawing above. It runs after the visibility check and hides the canvas again
         ' while it draws.
@@ -2120,7 +2120,7 @@ Module modPatterns
             End Select
         End If
 
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
     End Sub
 
@@ -2267,7 +2267,7 @@ Module modPatterns
 
         ' In the wizard interface the lower pocket's default height and width are fetched first.
         ' The lower pocket itself is chosen by the numeric LPocket below.
-        If udtGlobal.InterfaceStyle = WIZARD_INTERFACE Then GetDefaultPocketSizes(udtStyleText.LPocket, udtSetting.LPocketHeight, udtSetting.LPocketWidth)
+        If udtGlobal.InterfaceStyle = giInterfaceDesigner Then GetDefaultPocketSizes(udtStyleText.LPocket, udtSetting.LPocketHeight, udtSetting.LPocketWidth)
 
         Select Case udtStyle.LPocket
             Case ZIP_POUCH
@@ -2309,7 +2309,7 @@ Module modPatterns
             gActiveCAD.NonOverlapSymbols(fSymbolScale)
         End If
 
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
  
     End Sub
 
@@ -2367,7 +2367,7 @@ Module modPatterns
                 MuffReticule()
         End Select
 
-        If (udtGlobal.InterfaceStyle = OLD_INTERFACE) Or gbReleaseMode = False Then gActiveCAD.Visible = True
+        If (udtGlobal.InterfaceStyle = giInterfaceClassic) Or gbReleaseMode = False Then gActiveCAD.Visible = True
 
     End Sub
 

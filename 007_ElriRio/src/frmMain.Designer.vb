@@ -35,6 +35,7 @@ Partial Class frmMain
         Me.CADPattern = New CADEngine.NET.CADControl()
         Me.CADFront = New CADEngine.NET.CADControl()
         Me.CADBack = New CADEngine.NET.CADControl()
+        Me.pnlOptions = New System.Windows.Forms.FlowLayoutPanel()
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -115,11 +116,20 @@ Partial Class frmMain
         Me.CADBack.Size = New System.Drawing.Size(260, 520)
         Me.CADBack.TabIndex = 2
         '
+        'pnlOptions
+        '
+        Me.pnlOptions.AutoScroll = True
+        Me.pnlOptions.Location = New System.Drawing.Point(12, 544)
+        Me.pnlOptions.Name = "pnlOptions"
+        Me.pnlOptions.Size = New System.Drawing.Size(1104, 200)
+        Me.pnlOptions.TabIndex = 3
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1128, 570)
+        Me.ClientSize = New System.Drawing.Size(1128, 776)
+        Me.Controls.Add(Me.pnlOptions)
         Me.Controls.Add(Me.CADBack)
         Me.Controls.Add(Me.CADFront)
         Me.Controls.Add(Me.CADPattern)
@@ -150,5 +160,6 @@ Partial Class frmMain
     Friend WithEvents CADPattern As CADEngine.NET.CADControl
     Friend WithEvents CADFront As CADEngine.NET.CADControl
     Friend WithEvents CADBack As CADEngine.NET.CADControl
+    Friend WithEvents pnlOptions As System.Windows.Forms.FlowLayoutPanel
 
 End Class

@@ -254,6 +254,7 @@ Partial Friend Class frmEditor
 
             'Reset the Last Open Path to the last Save Path
             udtGlobal.LastOpenPath = udtGlobal.LastSavePath
+            udtGlobal.CurrPath = udtGlobal.LastSavePath
 
             'Now Update the Drawing Name for the Window
             gsDrawingName = udtGlobal.OpenFileName + ".tdr"

@@ -329,7 +329,7 @@ Partial Friend Class frmEditor
         End Try
 
     End Sub
-    Private Sub CAD1_DeleteKey() Handles CAD1.DeleteKey, btnErase.ItemClick
+    Private Sub CAD1_DeleteKey() Handles CAD1.DeleteKey
         'This event is fired when the delete key is fired
 
         If CAD1.IsAnythingSelected Then

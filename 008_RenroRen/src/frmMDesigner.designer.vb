@@ -619,6 +619,7 @@ Partial Class frmMDesigner
         'btnPrint
         '
         Me.btnPrint.Caption = "Print"
+        Me.btnPrint.Tag = "tbPrint"
         Me.btnPrint.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
         Me.btnPrint.Id = 33
         Me.btnPrint.ImageOptions.Image = CType(resources.GetObject("btnPrint.ImageOptions.Image"), System.Drawing.Image)

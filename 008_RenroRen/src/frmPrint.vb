@@ -98,14 +98,14 @@ Public Class frmPrint
         Dim sFile As String = "", Point1 As Point2d, Point2 As Point2d, PtTemp As Point2d
 
 
-        ' Garment type 9 merges only the front and does not write TempPrint.las.
+        ' Garment type 9 merges only the front and does not write TempPrint.pat.
         If giGarmentType = 9 Then
-            sFile = gsSystemPath & "\Contents\Front.las"
+            sFile = gsSystemPath & "\Contents\Front.pat"
             CADAll.MergeDXFWithPoint(sFile, PtTemp.X, PtTemp.Y)
 
         Else
             ' Merge the front
-            sFile = gsSystemPath & "\Contents\Front.las"
+            sFile = gsSystemPath & "\Contents\Front.pat"
             CADAll.MergeDXFWithPoint(sFile, PtTemp.X, PtTemp.Y)
 
             ' Get the length of the already opened CAD
@@ -117,13 +117,13 @@ Public Class frmPrint
             ' Its Y stays at PtTemp.Y.
             Point2.X = Point2.X + 1
             PtTemp.X = Point2.X
-            sFile = gsSystemPath & "\Contents\Back.las"
+            sFile = gsSystemPath & "\Contents\Back.pat"
             CADAll.MergeDXFWithPoint(sFile, PtTemp.X, PtTemp.Y)
             bReturn = CADAll.DeSelectAll()
 
             'Save DXF then reopen file
             CADAll.ZoomAllTool()
-            sFile = gsSystemPath & "\Contents\TempPrint.las"
+            sFile = gsSystemPath & "\Contents\TempPrint.pat"
             bReturn = CADAll.SaveLAS(sFile)
 
         End If

@@ -438,7 +438,7 @@ Module modBLBDesignerDB
         ' Unlike the loaders, no ".png" is appended here, so the caller passes the full file name
         ' with its extension. A missing file leaves the current image in place.
         If System.IO.File.Exists(sFilePath & sImageName) Then
-            Dim newImage As Image = Image.FromFile(sFilePath & sImageName)
+            Dim newImage As Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName)))
             If System.IO.File.Exists(sFilePath & sImageName) Then
                 GalleryGrp.Items(iGalIndex).ImageOptions.Image = newImage
             End If
@@ -1720,9 +1720,8 @@ Module modBLBDesignerDB
 
         'Validate existence of image before adding it to the control
         If File.Exists(sFilePath & sImageName & ".png") Then
-            ' Image.FromFile keeps the png open for as long as the image exists, so the file
-            ' cannot be replaced while the gallery shows it.
-            imgImage = Image.FromFile(sFilePath & sImageName & ".png")
+            ' The picture is read into memory (the native image loader does not follow MONO_IOMAP paths), so the file stays free.
+            imgImage = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName & ".png")))
 
             'Create gallery item
             itemGal = New GalleryItem(imgImage, sImageTitle, sImageToolTip)

@@ -487,8 +487,8 @@ Module modCYVERADesignerDB
 
         ' When the file is missing, the item keeps its current picture.
         If File.Exists(sFilePath & sImageName) Then
-            ' Image.FromFile keeps the file open until the image is disposed.
-            Dim ImageFromFile As System.Drawing.Image = System.Drawing.Image.FromFile(sFilePath & sImageName)
+            ' The picture is read into memory (the native image loader does not follow MONO_IOMAP paths), so the file stays free.
+            Dim ImageFromFile As System.Drawing.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName)))
 
             If File.Exists(sFilePath & sImageName) Then
                 GalleryGrp.Items(iSelectedItem).ImageOptions.Image = ImageFromFile
@@ -786,7 +786,7 @@ Module modCYVERADesignerDB
         ' This reads the module-level sFilePath, so the caller must set it first, and ".png" is
         ' appended here. When the file is missing, nothing is added and no error is raised.
         If File.Exists(sFilePath & sImageName & ".png") Then
-            FileImage = System.Drawing.Image.FromFile(sFilePath & sImageName & ".png")
+            FileImage = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName & ".png")))
             itmArrived = New DevExpress.XtraBars.Ribbon.GalleryItem(FileImage, sImageTitle, sFileName)
             itmArrived.Tag = iTag
             GalleryGrp.Items.Add(New DevExpress.XtraBars.Ribbon.GalleryItem(itmArrived))

@@ -861,8 +861,8 @@ Module modConstants
     Friend Const LineStyle6 = 37
     Friend Const LineStyle7 = 26
 
-    'See modBOPC(BRITELOR7) for initial setting of values
-    Friend LineStyleArray(8) As Integer
+    'Line style codes in the order of the style combos (LineStyle0 to LineStyle7)
+    Friend LineStyleArray() As Integer = {LineStyle0, LineStyle1, LineStyle2, LineStyle3, LineStyle4, LineStyle5, LineStyle6, LineStyle7}
 
     'Women,Men,Infant constants from Youth VELSANIA5 ***********
     Friend Const mChest = 1

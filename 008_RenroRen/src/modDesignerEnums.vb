@@ -268,14 +268,14 @@ Module modDesignerEnums
     End Enum
 
     Friend Enum gEnumGarmentType
-        Topstype = 0
-        DressType = 1
-        JacketType = 2
-        JumpsuitType = 3
-        SwimwearType = 4
-        ToddlerType = 5
-        InfantType = 6
-        FitType = 7
+        Topstype = 2
+        DressType = 3
+        JacketType = 4
+        JumpsuitType = 5
+        SwimwearType = 12
+        ToddlerType = 15
+        InfantType = 13
+        FitType = 1
     End Enum
 
     Friend Enum eFDarts
@@ -611,7 +611,7 @@ Module modDesignerEnums
 
     Friend Enum enumGarmentWType
         Formal = gtSkirt
-        Default = gtPants
+        [Default] = gtPants
     End Enum
 
     Friend Enum enumCollarStyleLine
@@ -803,7 +803,7 @@ Module modDesignerEnums
     End Enum
 
     Friend Enum eSheathLenOption
-        Short = 0
+        [Short] = 0
     End Enum
 
     Friend Enum eShawlType

@@ -248,7 +248,7 @@ Module modEditorLocateTools
 
 ErrorHandler:
         Dim sProcedure = System.Reflection.MethodBase.GetCurrentMethod().Name
-        Call GeneralError(sProcedure)
+        Call GeneralError(sProcedure, Err.GetException())
     End Sub
     ''' <summary>
     ''' Finds the point dDistance along a chain of iCount entities, starting from whichever chain

@@ -4,6 +4,22 @@
 ''' Place...DrawingSymbolBP routines act on the designer's front and back controls.
 ''' </summary>
 Module modFunctionCalls
+    Friend Sub LocatePtArc(dpP0 As modStructures.Point2d, dpP1 As modStructures.Point2d, dpP2 As modStructures.Point2d, Distance As Double, ByRef ReturnPt As modStructures.Point2d)
+
+        Dim lStatus As Long
+
+        Try
+            ' dpP0 fills both the first arc-point slot and the slot just ahead of Distance, so the
+            ' arc's first point also serves as the point the distance is measured from.
+            lStatus = CADEngine.NET.CADControl.LocatePointAlongAnArc(dpP0.X, dpP0.Y, dpP1.X, dpP1.Y, dpP2.X, dpP2.Y, dpP0.X, dpP0.Y, Distance, ReturnPt.X, ReturnPt.Y)
+        Catch ex As Exception
+            ' The exception is reported through GeneralError under this method's name and not
+            ' rethrown, so the caller carries on with ReturnPt as the engine left it.
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+
+    End Sub
 
     Friend Sub AddLineBP(dpP0 As modStructures.Point2d, dpP1 As modStructures.Point2d)
 

@@ -212,8 +212,8 @@ Module modGalleryItems
     End Sub
 
     ''' <summary>
-    ''' Nothing is added when the image file is missing. Image.FromFile keeps the file locked while
-    ''' the image is alive.
+    ''' Nothing is added when the image file is missing. The picture is read into memory, so the
+    ''' file is not kept locked.
     ''' </summary>
     Private Sub AddItemToGroup(ByVal GalleryGrp As GalleryItemGroup,
                           ByVal sImageName As String,
@@ -229,7 +229,7 @@ Module modGalleryItems
 
         If Not File.Exists(sFilePath & sImageName & ".png") Then Exit Sub
 
-        GalleryImage = Image.FromFile(sFilePath & sImageName & ".png")
+        GalleryImage = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName & ".png")))
 
         'create item
         GalleryItem = New GalleryItem(GalleryImage, sImageTitle, sNotes)

@@ -112,6 +112,13 @@ Module modUtilities
     End Function
 
     ''' <summary>
+    ''' Replaces each apostrophe in sOldText with sNewChar.
+    ''' </summary>
+    Friend Function ReplaceApostrophe(ByVal sOldText As String, ByVal sNewChar As String) As String
+        Return sOldText.Replace("'", sNewChar)
+    End Function
+
+    ''' <summary>
     ''' True when the file name ends in one of the drawing extensions the open screen lists.
     ''' </summary>
     Friend Function IsFileExtensionValid(ByVal FileName As String) As Boolean

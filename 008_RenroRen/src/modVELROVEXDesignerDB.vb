@@ -554,7 +554,7 @@ Module modVELROVEXDesignerDB
         Dim iItemIndex As Integer = GetGalleryItemIndex(GalleryGrp, iItemTag)
 
         If IO.File.Exists(sFilePath & sImageName) Then
-            Dim Img As System.Drawing.Image = System.Drawing.Image.FromFile(sFilePath & sImageName)
+            Dim Img As System.Drawing.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName)))
 
             If System.IO.File.Exists(sFilePath & sImageName) = True Then
                 GalleryGrp.Items(iItemIndex).ImageOptions.Image = Img
@@ -1252,7 +1252,7 @@ Module modVELROVEXDesignerDB
     ''' current nav before adding items. sImageName comes without the ".png" extension, which is
     ''' added here. If the file is missing, even Blank.png, no item is added. The group can then
     ''' hold fewer items than rows or options, and the index of every later item moves down by one.
-    ''' Image.FromFile keeps the file open for as long as the image lives.
+    ''' The picture is read into memory, so the file is not kept open.
     ''' </summary>
     Private Sub AddItemToGroup(ByVal GalleryGrp As GalleryItemGroup, ByVal sImageName As String, ByVal sImageTitle As String, ByVal iTag As Integer, ByVal bEnabled As Boolean)
 
@@ -1261,7 +1261,7 @@ Module modVELROVEXDesignerDB
 
 
         If System.IO.File.Exists(sFilePath & sImageName & ".png") = True Then
-            Img = System.Drawing.Image.FromFile(sFilePath & sImageName & ".png")
+            Img = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName & ".png")))
             itmStyleGrp = New GalleryItem(Img, sImageTitle, sDescription)
             ' The tag is the option number from the table or loader. Preselection and the caption
             ' and picture changes find items by this tag, not by position.

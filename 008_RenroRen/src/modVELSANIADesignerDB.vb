@@ -661,8 +661,8 @@ Module modVELSANIADesignerDB
 
 
         If File.Exists(sFilePath & sImageName) Then
-            ' Image.FromFile keeps the file open until the image is disposed.
-            Dim imgImage As Image = Image.FromFile(sFilePath & sImageName)
+            ' The picture is read into memory (the native image loader does not follow MONO_IOMAP paths), so the file stays free.
+            Dim imgImage As Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName)))
 
 
             If File.Exists(sFilePath & sImageName) Then
@@ -1448,7 +1448,7 @@ Module modVELSANIADesignerDB
         Dim sDescription As String = ""
 
         If File.Exists(sFilePath & sImageName & ".png") Then
-            bImage = Image.FromFile(sFilePath & sImageName & ".png")
+            bImage = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName & ".png")))
             ' The description is empty, so only the caption shows under the image.
             Gallery = New Ribbon.GalleryItem(bImage, sImageTitle, sDescription)
             Gallery.Tag = iTag

@@ -38,7 +38,8 @@ Public Class frmReprint
             Exit Sub
         End If
         If lstPrintFiles.SelectedIndex < 0 Then Exit Sub
-        CADReprint.PrintFile(gsReprintPath & lstPrintFiles.Text)
+        gActiveCAD = CADReprint
+        RePrintStyle(gsReprintPath & lstPrintFiles.Text)
     End Sub
 
     Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click

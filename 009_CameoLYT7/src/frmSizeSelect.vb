@@ -99,7 +99,7 @@ Public Class frmSizeSelect
         lstSizes.Items.Clear()
 
         For iStyles = 0 To udtLayout.StyleCount - 1
-            For iClients = 0 To giClientCount(iStyles, iStyles)
+            For iClients = 0 To giClientCount(iStyles, iStyles) - 1
                 lstSizes.Items.Add(gsClientList(iStyles, iClients))
             Next
 

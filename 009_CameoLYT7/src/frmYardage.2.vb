@@ -56,7 +56,7 @@ Partial Public Class frmYardage
                             Next j
                         Case 5 'Client
                             If udtLayout.LayoutEditFlag Then EditClientPatternsMarker(i) Else LoadNewClientPatternsMarker(i)
-                            For h = 0 To giClientCount(i, i)
+                            For h = 0 To giClientCount(i, i) - 1
                                 For j = 0 To udtPatterns.NumPieces - 1
                                     If gbPatternList(i, j) Then
                                         Nodx = RootNode.Nodes.Add(udtPatterns.PieceNames(j) & " " & gsClientList(i, h))
@@ -92,6 +92,10 @@ Partial Public Class frmYardage
             btnCalculate.Enabled = True
             gActiveCAD.ZoomAllTool()
             EnableToolbox(True)
+
+            ' The layout just opened has not been saved yet.
+            gbLayoutSet = True
+            gbLayoutSaved = False
 
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)

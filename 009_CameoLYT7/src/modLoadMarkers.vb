@@ -58,8 +58,7 @@ Module modLoadMarkers
         Dim h As Integer = 0
         Dim i As Integer = 0
 
-        ' The upper bound is inclusive, so h runs from 0 through the stored count.
-        For h = 0 To giClientCount(iStyleNum, iStyleNum)
+        For h = 0 To giClientCount(iStyleNum, iStyleNum) - 1
             sPatternFile = gsFilePath & gsClientList(iStyleNum, h) & gsFileExt
             bReturnVal = gPatternsCAD.LoadDXFDefs(sPatternFile)
             bReturnVal = gActiveCAD.LoadDXFDefs(sPatternFile)
@@ -177,7 +176,7 @@ Module modLoadMarkers
         Dim i As Integer = 0
         Dim j As Integer = 0
 
-        For h = 0 To giClientCount(iStyleNum, iStyleNum)
+        For h = 0 To giClientCount(iStyleNum, iStyleNum) - 1
 
             Select Case udtLayout.Upgraded
 

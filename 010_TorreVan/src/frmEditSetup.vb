@@ -209,7 +209,7 @@ Public Class frmEditSetup
 
     End Sub
 
-    Private Sub cboShowGarment_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboShowGarment_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboShowGarment.SelectedIndexChanged
 
         If bIsLoading = False Then
             udtShow.ShowGarmentType = Me.cboShowGarment.SelectedItem.ToString

@@ -133,6 +133,7 @@ Public Class frmPrintSettings
 
             udtPrint.PrintMarks = chkPrintMarks.Checked
             udtPrintInfo.PrintData = chkPrintData.Checked
+            udtPrintInfo.StyleNum = chkPrintStyle.Checked
             udtPrintInfo.StyleName = chkPrintStyleName.Checked
             udtPrintInfo.StyleDate = chkPrintDate.Checked
             udtPrintInfo.ClientName = chkPrintClient.Checked

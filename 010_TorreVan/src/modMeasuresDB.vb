@@ -250,12 +250,6 @@ Module modMeasuresDB
             ' Open connection to database
             ConADO.Open()
 
-            ' Create link to database
-            myCmd.Connection = ConADO
-
-            ' Open connection to database
-            ConADO.Open()
-
             ' Create update command
             sSQL = "UPDATE Charts SET Chest = " & udtMeas.ChestCir.ToString(CultureInfo.InvariantCulture) & " ," & _
                                      "Cb = " & udtMeas.Cb.ToString(CultureInfo.InvariantCulture) & " ," & _

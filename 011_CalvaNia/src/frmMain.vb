@@ -36,6 +36,10 @@ Public Class frmMain
     End Sub
 
 
+    Private Sub TimerSave_Tick(sender As System.Object, e As System.EventArgs) Handles TimerSave.Tick
+        If gbRetailMode Then Call AutoBackupFiles()
+    End Sub
+
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Try

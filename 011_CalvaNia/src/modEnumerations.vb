@@ -208,9 +208,9 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumFormDarts
-        ShoulderSide = 0
-        Diagonal = 1
-        RotateToArmhole = 2
+        ShoulderSide = 1
+        Diagonal = 2
+        RotateToArmhole = 3
     End Enum
 
     Friend Enum EnumFormWaistStyle
@@ -703,14 +703,14 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum Sloper
-        Front = 0
-        Back = 1
-        FrontSide = 2
-        BackSide = 3
-        FrontCenter = 4
-        BackCenter = 5
-        FrontSubSide = 6
-        BackSubSide = 7
+        Front = 1
+        Back = 2
+        FrontSide = 7
+        BackSide = 8
+        FrontCenter = 3
+        BackCenter = 4
+        FrontSubSide = 5
+        BackSubSide = 6
     End Enum
 
     Friend Enum StretchMeasType
@@ -992,14 +992,14 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum eGarmentTypes
-        CombinationsComponents = 0
+        CombinationsComponents = 9
         Sloper = 1
-        Skirt = 2
-        Pants = 3
-        Dress = 4
-        Jacket = 5
-        Sheath = 6
-        Jumpsuit = 7
+        Skirt = 8
+        Pants = 6
+        Dress = 3
+        Jacket = 4
+        Sheath = 7
+        Jumpsuit = 5
     End Enum
 
     Friend Enum eGarments
@@ -1151,8 +1151,8 @@ Partial Module modEnumerations
     Friend Enum ePieceType
         Front = 0
         Back = 1
-        FacingFront = 2
-        FacingBack = 3
+        FacingFront = 13
+        FacingBack = 15
     End Enum
 
     Friend Enum ePieces
@@ -1276,31 +1276,31 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum eaLayers
-        PRINT_RECTANGLE = 0
-        U_FRONT = 1
-        L_FRONT = 2
-        U_BACK = 3
-        L_BACK = 4
-        FACING_FRONT = 5
-        U_FRONT_SIDE = 6
-        FACING_SIDE_FRONT = 7
-        L_FRONT_SIDE = 8
-        U_BACK_SIDE = 9
-        L_BACK_SIDE = 10
-        U_FRONT_CENTER = 11
-        L_FRONT_CENTER = 12
-        U_BACK_CENTER = 13
-        L_BACK_CENTER = 14
-        L_FRONT_SUBSIDE = 15
-        U_FRONT_SUBSIDE = 16
-        L_BACK_SUBSIDE = 17
-        U_BACK_SUBSIDE = 18
-        U_YOKE_FRONT = 19
-        U_YOKE_BACK = 20
-        U_YOKE_FSIDE = 21
-        U_YOKE_BSIDE = 22
-        FACING_BACK = 23
-        FACING_SIDE_BACK = 24
+        PRINT_RECTANGLE = 214
+        U_FRONT = 100
+        L_FRONT = 108
+        U_BACK = 104
+        L_BACK = 112
+        FACING_FRONT = 129
+        U_FRONT_SIDE = 102
+        FACING_SIDE_FRONT = 177
+        L_FRONT_SIDE = 109
+        U_BACK_SIDE = 105
+        L_BACK_SIDE = 113
+        U_FRONT_CENTER = 101
+        L_FRONT_CENTER = 111
+        U_BACK_CENTER = 107
+        L_BACK_CENTER = 115
+        L_FRONT_SUBSIDE = 110
+        U_FRONT_SUBSIDE = 103
+        L_BACK_SUBSIDE = 114
+        U_BACK_SUBSIDE = 106
+        U_YOKE_FRONT = 131
+        U_YOKE_BACK = 132
+        U_YOKE_FSIDE = 133
+        U_YOKE_BSIDE = 134
+        FACING_BACK = 139
+        FACING_SIDE_BACK = 178
     End Enum
 
     Friend Enum enuArmholeTypes

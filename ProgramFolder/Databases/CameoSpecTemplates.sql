@@ -1,1 +1,1 @@
-CREATE TABLE SpecTemplates (ID INTEGER PRIMARY KEY, TemplateName nvarchar(100), Type int);
+CREATE TABLE SpecTemplates (ID INTEGER PRIMARY KEY, TemplateName nvarchar(100) COLLATE NOCASE, Type int);

@@ -103,7 +103,7 @@ Namespace CADEngine.NET
             If list Is Nothing Then list = mSection
             list.Add(e)
             If list Is mDrawing Then mLastHandle = e.Handle
-            mCurrent = e.Handle
+            If list Is mSection Then mCurrent = e.Handle
             Invalidate()
             Return e
         End Function
@@ -1111,6 +1111,7 @@ Namespace CADEngine.NET
         Private Function Exploded(ByVal ins As CadEntity) As List(Of CadEntity)
             Dim r As New List(Of CadEntity)
             Dim d As SymbolDef = DefOf(ins.Str)
+            If d Is Nothing AndAlso ins.Str <> "" Then d = PlaceholderDef(ins.Str)
             If d Is Nothing Then Return r
             Dim m As Double() = InsertMatrix(ins, d)
             For Each e As CadEntity In d.Items

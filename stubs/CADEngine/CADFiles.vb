@@ -153,9 +153,9 @@ Namespace CADEngine.NET
         Public Function LoadDXFDefs(ByVal path As String) As Boolean
             If String.IsNullOrEmpty(path) OrElse Not File.Exists(path) Then Return False
             Try
-                Dim before As Integer = mDefs.Count
+                Dim before As New List(Of SymbolDef)(mDefs)
                 Dim ents As List(Of CadEntity) = If(IsLas(path), ReadLas(path, True), ReadDxf(path))
-                If mDefs.Count = before AndAlso ents.Count > 0 Then
+                If mDefs.TrueForAll(Function(d) before.Contains(d)) AndAlso ents.Count > 0 Then
                     Dim df As New SymbolDef With {.Name = IO.Path.GetFileNameWithoutExtension(path)}
                     Dim old As SymbolDef = DefOf(df.Name)
                     If old IsNot Nothing Then mDefs.Remove(old)

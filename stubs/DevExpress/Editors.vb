@@ -68,6 +68,13 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property AllowFormSkin As Boolean = True
+
+        ' A dialog that disposes itself from its own button ends its ShowDialog first, as on .NET;
+        ' under Mono the form that opened it would otherwise stay disabled.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible Then DialogResult = DialogResult.Cancel
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Public Class XtraScrollableControl

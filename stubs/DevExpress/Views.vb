@@ -484,7 +484,7 @@ Namespace DevExpress.XtraTab
         Public Shadows ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearancePage As New PageAppearance
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
-        Public ReadOnly Property Transition As New DevExpress.Utils.Animation.Transition
+        Public ReadOnly Property Transition As DevExpress.Utils.Animation.Transition = New DevExpress.Utils.Animation.ControlTransition
         Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
         Public Property MultiLine As DefaultBoolean
 

@@ -23,10 +23,6 @@ Namespace System.Data.SqlServerCe
         Public Sub New()
         End Sub
 
-        Public Sub New(ByVal commandText As String)
-            msCommandText = If(commandText, "")
-        End Sub
-
         Public Sub New(ByVal commandText As String, ByVal connection As SqlCeConnection)
             msCommandText = If(commandText, "")
             mConnection = connection
@@ -95,10 +91,6 @@ Namespace System.Data.SqlServerCe
             End Get
         End Property
 
-        Public Shadows Function CreateParameter() As SqlCeParameter
-            Return New SqlCeParameter
-        End Function
-
         Protected Overrides Function CreateDbParameter() As DbParameter
             Return New SqlCeParameter
         End Function
@@ -120,17 +112,13 @@ Namespace System.Data.SqlServerCe
         End Function
 
         Public Overrides Function ExecuteScalar() As Object
-            Using rdr As SqlCeDataReader = ExecuteReader()
+            Using rdr As SqlCeDataReader = OpenReader(CommandBehavior.Default)
                 If rdr.Read() AndAlso rdr.FieldCount > 0 Then Return rdr.GetValue(0)
                 Return Nothing
             End Using
         End Function
 
-        Public Shadows Function ExecuteReader() As SqlCeDataReader
-            Return ExecuteReader(CommandBehavior.Default)
-        End Function
-
-        Public Shadows Function ExecuteReader(ByVal behavior As CommandBehavior) As SqlCeDataReader
+        Private Function OpenReader(ByVal behavior As CommandBehavior) As SqlCeDataReader
             Dim cmd As SqliteCommand = MakeInner()
             Try
                 Return New SqlCeDataReader(cmd.ExecuteReader(behavior), cmd)
@@ -141,7 +129,7 @@ Namespace System.Data.SqlServerCe
         End Function
 
         Protected Overrides Function ExecuteDbDataReader(behavior As CommandBehavior) As DbDataReader
-            Return ExecuteReader(behavior)
+            Return OpenReader(behavior)
         End Function
 
         ''' <summary>The SQLite command for this one execution: translated text, bound parameters.</summary>
@@ -178,13 +166,14 @@ Namespace System.Data.SqlServerCe
             Return Convert.ToString(value, CultureInfo.InvariantCulture)
         End Function
 
-        ''' <summary>
-        ''' The SQL CE forms the programs send that SQLite takes otherwise: "int IDENTITY(1,1)" becomes "INTEGER" (so the
-        ''' following PRIMARY KEY numbers its rows), and the literals 'True' / 'False' written into bit columns become
-        ''' 1 / 0, as SQL CE converts them. Everything else passes through.
-        ''' </summary>
         Private Shared ReadOnly GluedNumber As New Regex("'(?:[^']|'')*'|\[[^\]]*\]|(?<![\w.])(\d+(?:\.\d+)?)(?=[A-Za-z_])")
 
+        ''' <summary>
+        ''' The SQL CE forms the programs send that SQLite takes otherwise: "int IDENTITY(1,1)" becomes "INTEGER" (so the
+        ''' following PRIMARY KEY numbers its rows), a number written against the next keyword gets a space, and the
+        ''' literals 'True' / 'False' written into bit columns become 1 / 0, as SQL CE converts them. Everything else
+        ''' passes through.
+        ''' </summary>
         Friend Shared Function Translate(ByVal sql As String) As String
             If sql.IndexOf("IDENTITY", StringComparison.OrdinalIgnoreCase) >= 0 Then
                 sql = Regex.Replace(sql, "\[?\bINT(EGER)?\b\]?\s+IDENTITY\s*\(\s*\d+\s*,\s*\d+\s*\)", "INTEGER", RegexOptions.IgnoreCase)

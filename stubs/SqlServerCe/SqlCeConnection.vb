@@ -15,9 +15,6 @@ Namespace System.Data.SqlServerCe
         Private msConnectionString As String = ""
         Private mInner As SqliteConnection
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal connectionString As String)
             msConnectionString = If(connectionString, "")
         End Sub
@@ -96,12 +93,8 @@ Namespace System.Data.SqlServerCe
             Throw New NotSupportedException()
         End Sub
 
-        Public Shadows Function CreateCommand() As SqlCeCommand
-            Return New SqlCeCommand With {.Connection = Me}
-        End Function
-
         Protected Overrides Function CreateDbCommand() As DbCommand
-            Return CreateCommand()
+            Return New SqlCeCommand With {.Connection = Me}
         End Function
 
         Protected Overrides Function BeginDbTransaction(isolationLevel As IsolationLevel) As DbTransaction

@@ -7,21 +7,9 @@ Namespace System.Data.SqlServerCe
         Inherits DbDataAdapter
 
         Public Event RowUpdating As EventHandler(Of RowUpdatingEventArgs)
-        Public Event RowUpdated As EventHandler(Of RowUpdatedEventArgs)
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal selectCommand As SqlCeCommand)
-            Me.SelectCommand = selectCommand
-        End Sub
 
         Public Sub New(ByVal selectCommandText As String, ByVal selectConnection As SqlCeConnection)
             Me.SelectCommand = New SqlCeCommand(selectCommandText, selectConnection)
-        End Sub
-
-        Public Sub New(ByVal selectCommandText As String, ByVal selectConnectionString As String)
-            Me.SelectCommand = New SqlCeCommand(selectCommandText, New SqlCeConnection(selectConnectionString))
         End Sub
 
         Public Shadows Property SelectCommand As SqlCeCommand
@@ -33,39 +21,8 @@ Namespace System.Data.SqlServerCe
             End Set
         End Property
 
-        Public Shadows Property InsertCommand As SqlCeCommand
-            Get
-                Return DirectCast(MyBase.InsertCommand, SqlCeCommand)
-            End Get
-            Set(value As SqlCeCommand)
-                MyBase.InsertCommand = value
-            End Set
-        End Property
-
-        Public Shadows Property UpdateCommand As SqlCeCommand
-            Get
-                Return DirectCast(MyBase.UpdateCommand, SqlCeCommand)
-            End Get
-            Set(value As SqlCeCommand)
-                MyBase.UpdateCommand = value
-            End Set
-        End Property
-
-        Public Shadows Property DeleteCommand As SqlCeCommand
-            Get
-                Return DirectCast(MyBase.DeleteCommand, SqlCeCommand)
-            End Get
-            Set(value As SqlCeCommand)
-                MyBase.DeleteCommand = value
-            End Set
-        End Property
-
         Protected Overrides Sub OnRowUpdating(value As RowUpdatingEventArgs)
             RaiseEvent RowUpdating(Me, value)
-        End Sub
-
-        Protected Overrides Sub OnRowUpdated(value As RowUpdatedEventArgs)
-            RaiseEvent RowUpdated(Me, value)
         End Sub
     End Class
 
@@ -77,37 +34,12 @@ Namespace System.Data.SqlServerCe
     Public Class SqlCeCommandBuilder
         Inherits DbCommandBuilder
 
-        Public Sub New()
+        Public Sub New(ByVal adapter As SqlCeDataAdapter)
             QuotePrefix = "["
             QuoteSuffix = "]"
             ConflictOption = ConflictOption.OverwriteChanges
-        End Sub
-
-        Public Sub New(ByVal adapter As SqlCeDataAdapter)
-            Me.New()
             DataAdapter = adapter
         End Sub
-
-        Public Shadows Property DataAdapter As SqlCeDataAdapter
-            Get
-                Return DirectCast(MyBase.DataAdapter, SqlCeDataAdapter)
-            End Get
-            Set(value As SqlCeDataAdapter)
-                MyBase.DataAdapter = value
-            End Set
-        End Property
-
-        Public Shadows Function GetInsertCommand() As SqlCeCommand
-            Return DirectCast(MyBase.GetInsertCommand(), SqlCeCommand)
-        End Function
-
-        Public Shadows Function GetUpdateCommand() As SqlCeCommand
-            Return DirectCast(MyBase.GetUpdateCommand(), SqlCeCommand)
-        End Function
-
-        Public Shadows Function GetDeleteCommand() As SqlCeCommand
-            Return DirectCast(MyBase.GetDeleteCommand(), SqlCeCommand)
-        End Function
 
         Public Overrides Function QuoteIdentifier(unquotedIdentifier As String) As String
             Return "[" & unquotedIdentifier.Replace("]", "]]") & "]"

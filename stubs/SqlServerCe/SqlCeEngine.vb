@@ -7,13 +7,10 @@ Namespace System.Data.SqlServerCe
 
     Public Class SqlCeEngine
 
-        Public Property LocalConnectionString As String = ""
-
-        Public Sub New()
-        End Sub
+        Private ReadOnly msConnectionString As String
 
         Public Sub New(ByVal connectionString As String)
-            LocalConnectionString = If(connectionString, "")
+            msConnectionString = If(connectionString, "")
         End Sub
 
         ''' <summary>
@@ -21,7 +18,7 @@ Namespace System.Data.SqlServerCe
         ''' so a missing or unreadable file still raises SqlCeException. The destination is the same file here.
         ''' </summary>
         Public Sub Upgrade(ByVal destConnectionString As String)
-            Using cn As New SqlCeConnection(LocalConnectionString)
+            Using cn As New SqlCeConnection(msConnectionString)
                 cn.Open()
                 Using cmd As New SqlCeCommand("PRAGMA schema_version", cn)
                     cmd.ExecuteScalar()
@@ -35,7 +32,7 @@ Namespace System.Data.SqlServerCe
         ''' </summary>
         Public Sub Compact(ByVal destConnectionString As String)
             Dim sDest As String = SqlCeConnection.GetDataSource(destConnectionString)
-            Using cn As New SqlCeConnection(LocalConnectionString)
+            Using cn As New SqlCeConnection(msConnectionString)
                 cn.Open()
                 If sDest = "" Then
                     Using cmd As New SqlCeCommand("VACUUM", cn)

@@ -22,6 +22,8 @@ Public Class DraftTests
 
         f.btnDraft.PerformClick()
 
+        ' shoulder length from the front width and neck: (14 - 14 / pi) / 2 - 5/8
+        Assert.Equal(4.15, modStructures.udtMeas.ShLth)
         ' the front neck point lies on the shoulder line, the width of the neck away from it
         Assert.NotEqual(0.0, modGlobals.gdpFNeckPt.X)
         Dim h As Long = 0, n As Integer = 0

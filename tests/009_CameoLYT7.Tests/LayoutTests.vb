@@ -56,7 +56,7 @@ Public Class LayoutTests
     ''' Welcome, Create: the style and both pieces, the material at 60 x 100, every piece laid,
     ''' then Calculate.
     ''' </summary>
-    Friend Shared Function NewLayout(sName As String, sStyle As String) As frmYardage
+    Friend Shared Function NewLayout(sName As String, sStyle As String, Optional sSpread As String = "") As frmYardage
         StartTests.StartUp()
         ' the constraints saved with the program: pieces may be moved, 10 in a step, and turned 90
         Exec(gsStylesData, "UPDATE LayoutSettings SET AllowMove = 1, MoveIncrement = 10, AllowRotate = 1, RotateAngle = 90 WHERE ID = 0")
@@ -76,6 +76,7 @@ Public Class LayoutTests
         ms.cboGroup.SelectedIndex = ms.cboGroup.Properties.Items.IndexOf("Cotton")
         ClickNode(ms.tvMaterials, "DENIM")
         ms.txtFLength.Text = "100"
+        If sSpread <> "" Then ms.cboSpreadType.Text = sSpread
         ms.btnNext.PerformClick()
 
         Dim mk As frmMarkerSetup = Forms.frmMarkerSetup
@@ -134,6 +135,218 @@ Public Class LayoutTests
         Assert.Equal(Math.PI / 2, y.CAD1.GetSymAngle(Piece(y, "FRONT_1")), 6)
         y.btnUndo.PerformClick()
         Assert.Equal(0.0, y.CAD1.GetSymAngle(Piece(y, "FRONT_1")), 6)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J9 and J10, behind the licence check: Save As writes the layout as DXF, Print sends it to
+    ''' the printer (a PNG per page in SUITE_PRINT_DIR).
+    ''' </summary>
+    <Fact>
+    Public Sub SaveAsDxfAndPrint()
+        Dim sPrintDir As String = Path.Combine(Path.GetTempPath(), "lytprint-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sPrintDir)
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
+        Dim y As frmYardage = NewLayout("LAYOUT4", "S400")
+        gbRetailMode = True
+
+        y.btnSaveAs.PerformClick()
+        Dim sDxf As String = Path.Combine(gsSystemPath, "Styles", "Layouts", "Women", "LAYOUT4.dxf")
+        Assert.True(File.Exists(sDxf))
+        Assert.Contains("FRONT_1", File.ReadAllText(sDxf))
+
+        y.btnPrint.PerformClick()
+        Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
+        StartTests.AssertNoErrors()
+        gbRetailMode = False
+    End Sub
+
+    ''' <summary>
+    ''' J6: Piece Constraints, flipping allowed (both ways) and applied: the editor's flip tools
+    ''' come on and the constraints are kept in LayoutSettings.
+    ''' </summary>
+    <Fact>
+    Public Sub ConstraintsAllowFlipping()
+        Dim y As frmYardage = NewLayout("LAYOUT5", "S500")
+        StartTests.OnDialog = Sub(f)
+                                  Dim pc As frmPieceContraints = CType(f, frmPieceContraints)
+                                  pc.chkAllowFlip.Checked = True
+                                  pc.chkAllowFlipH.Checked = True
+                                  pc.chkAllowFlipV.Checked = True
+                                  pc.btnApply.PerformClick()
+                                  pc.btnDone.PerformClick()
+                              End Sub
+        y.btnConstraints.PerformClick()
+
+        Assert.True(udtConstraint.AllowFlip)
+        Assert.True(y.btnFlipH.Enabled)
+        Assert.True(CBool(Scalar(gsStylesData, "SELECT AllowFlip FROM LayoutSettings WHERE ID = 0")))
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' A folded spread lays the pieces on half the fabric width, and the fold is labelled.
+    ''' </summary>
+    <Fact>
+    Public Sub FoldedSpreadHalvesTheWidth()
+        Dim y As frmYardage = NewLayout("LAYOUT6", "S600", "Folded")
+        Assert.Equal(30.0, udtLayout.FWidth)
+        Assert.Equal(60.0, udtLayout.DisplayWidth)
+        Dim h As Long = 0, bFold As Boolean = False
+        Dim bMore As Boolean = y.CAD1.First(h)
+        Do While bMore
+            If y.CAD1.GetKind(h) = 7 AndAlso y.CAD1.GetLayer(h) = 20 Then bFold = True
+            bMore = y.CAD1.Next(h)
+        Loop
+        Assert.True(bFold)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J2/J5 graded: a graded style in sizes S, M, L (one of each) lays six pieces, each named
+    ''' piece_size_style, from the style's nest file; J6 selects them by size.
+    ''' </summary>
+    <Fact>
+    Public Sub GradedLayoutLaysEverySize()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        Exec(gsGradingData, "INSERT INTO SizeRanges (SizeRangeName, BodyType, SizeCount, Size0, Size1, Size2, BaseSize, iBaseSize) VALUES ('Misses', 0, 3, 'S', 'M', 'L', 'M', 1)")
+        AddStyle("S700")
+        Exec(gsStylesData, "UPDATE Styles SET CALRAFENGradingDone = 1 WHERE StyleNum = 'S700'")
+        Dim cad As New CADEngine.NET.CADControl()
+        For Each sPiece As String In {"FRONTS", "FRONTM", "FRONTL", "BACKS", "BACKM", "BACKL"}
+            cad.AddLine(0, 0, 10, 0) : cad.AddLine(10, 0, 10, -20)
+            cad.SelectAll()
+            cad.SymbolCreate(sPiece, 0, 0)
+            cad.ClearDrawing()
+        Next
+        cad.SaveLAS(Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "S700.grd"))
+        cad.Dispose()
+
+        StartTests.Click(Forms.frmWelcome.btnCreate)
+        Dim ls As frmLayoutSetup = Forms.frmLayoutSetup
+        ls.txtLayoutName.Text = "LAYOUT7"
+        StartTests.Click(ls.optLayoutType2)
+        ClickNode(ls.tvStyles, "S700")
+        Assert.Equal(3, ls.lstSizes.Items.Count)
+        ls.chkSelectAll.Checked = True
+        ls.btnAdd.PerformClick()
+        ls.btnNext.PerformClick()
+        Dim ms As frmMaterialSetup = Forms.frmMaterialSetup
+        ms.cboGroup.SelectedIndex = ms.cboGroup.Properties.Items.IndexOf("Cotton")
+        ClickNode(ms.tvMaterials, "DENIM")
+        ms.btnNext.PerformClick()
+        Dim mk As frmMarkerSetup = Forms.frmMarkerSetup
+        mk.chkLayAll.Checked = True
+        mk.btnNext.PerformClick()
+
+        Dim y As frmYardage = Forms.frmYardage
+        Assert.True(Piece(y, "BACK_L_1") <> -1)
+        GetSymbolCount()
+        Assert.Equal(6, udtLayout.TotalPlaced)
+
+        ' J6 Select All by Size: size M selects its two pieces
+        StartTests.OnDialog = Sub(f)
+                                  Dim ss As frmSizeSelect = CType(f, frmSizeSelect)
+                                  ss.lstSizes.SelectedIndex = 1
+                                  ss.btnSelect.PerformClick()
+                                  ss.btnDone.PerformClick()
+                              End Sub
+        y.btnSizeSelect.PerformClick()
+        Dim n As Integer = 0, h As Long = 0
+        Dim bSel As Boolean = y.CAD1.FirstSelected(h)
+        Do While bSel
+            Assert.Contains("_M_", y.CAD1.GetSymbolName(h))
+            n += 1
+            bSel = y.CAD1.NextSelected(h)
+        Loop
+        Assert.Equal(2, n)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J6: Change Setup to a 45 in fabric under a new name redraws the fabric and the status bar.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangeSetupRedrawsTheFabric()
+        Dim y As frmYardage = NewLayout("LAYOUT8", "S800")
+        StartTests.OnDialog = Sub(f)
+                                  Dim cs As frmChangeSetup = CType(f, frmChangeSetup)
+                                  cs.txtLayoutName.Text = "LAYOUT8B"
+                                  cs.txtFWidth.Text = "45"
+                                  cs.btnApply.PerformClick()
+                              End Sub
+        y.btnChange.PerformClick()
+
+        Assert.Equal(45.0, udtLayout.FWidth)
+        Assert.Equal("Width: 45 Inches", y.lblCurrWidth.Caption)
+        Assert.Equal("Layout Name: LAYOUT8B", y.sbStyleNum.Caption)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J6: Marker Guides, a horizontal guide 12 in down: one line across the fabric on layer 22.
+    ''' </summary>
+    <Fact>
+    Public Sub MarkerGuideIsDrawn()
+        Dim y As frmYardage = NewLayout("LAYOUT9", "S900")
+        StartTests.OnDialog = Sub(f)
+                                  Dim mg As frmMarkerGuides = CType(f, frmMarkerGuides)
+                                  mg.txtXGuide.Text = "12"
+                                  mg.txtYGuide.Text = "0"
+                                  StartTests.Click(mg.btnApplyGuide)
+                                  StartTests.Click(mg.btnDone)
+                              End Sub
+        y.btnGuides.PerformClick()
+
+        Dim h As Long = 0, n As Integer = 0, dY As Double = 0
+        Dim bMore As Boolean = y.CAD1.First(h)
+        Do While bMore
+            If y.CAD1.GetLayer(h) = 22 Then
+                n += 1
+                Dim p As New Point2d
+                GetPointBP(h, 0, p)
+                dY = p.Y
+            End If
+            bMore = y.CAD1.Next(h)
+        Loop
+        Assert.Equal(1, n)
+        Assert.Equal(-12.0, dY)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J2/J5 client: the client's made-to-fit file of the style lays each piece once for her.
+    ''' </summary>
+    <Fact>
+    Public Sub ClientLayoutLaysTheClientsPieces()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        AddStyle("S1000")
+        Exec(gsStylesData, "UPDATE Styles SET MTFDone = 1 WHERE StyleNum = 'S1000'")
+        File.Copy(Path.Combine(gsSystemPath, "Styles", "Patterns", "Base", "Women", "S1000.gst"), Path.Combine(gsSystemPath, "Styles", "Patterns", "Clients", "Women", "S1000_Ann.mtf"))
+
+        StartTests.Click(Forms.frmWelcome.btnCreate)
+        Dim ls As frmLayoutSetup = Forms.frmLayoutSetup
+        ls.txtLayoutName.Text = "LAYOUT10"
+        StartTests.Click(ls.optLayoutType1)
+        ClickNode(ls.tvStyles, "S1000")
+        ls.lstClients.SelectedIndex = 0
+        ls.chkSelectAll.Checked = True
+        ls.btnAdd.PerformClick()
+        ls.btnNext.PerformClick()
+        Dim ms As frmMaterialSetup = Forms.frmMaterialSetup
+        ms.cboGroup.SelectedIndex = ms.cboGroup.Properties.Items.IndexOf("Cotton")
+        ClickNode(ms.tvMaterials, "DENIM")
+        ms.btnNext.PerformClick()
+        Dim mk As frmMarkerSetup = Forms.frmMarkerSetup
+        mk.chkLayAll.Checked = True
+        mk.btnNext.PerformClick()
+
+        Dim y As frmYardage = Forms.frmYardage
+        Assert.True(Piece(y, "FRONT_S1000_Ann1") <> -1)
+        GetSymbolCount()
+        Assert.Equal(2, udtLayout.TotalPlaced)
         StartTests.AssertNoErrors()
     End Sub
 

@@ -49,8 +49,17 @@ Public Class StartTests
     ''' <summary>The dialog texts answered (Yes, or OK) while the program runs.</summary>
     Friend Shared Messages As New List(Of String)
 
+    ''' <summary>What the user does on the next modal screen (other than a message) that opens.</summary>
+    Friend Shared OnDialog As Action(Of System.Windows.Forms.Form)
+
     Private Shared Sub tmrAnswer_Tick(sender As Object, e As EventArgs) Handles tmrAnswer.Tick
         For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+            If OnDialog IsNot Nothing AndAlso f.Modal AndAlso f.Visible AndAlso TryCast(f, frmDialog) Is Nothing Then
+                Dim act = OnDialog
+                OnDialog = Nothing
+                act(f)
+                Exit For
+            End If
             Dim dlg As frmDialog = TryCast(f, frmDialog)
             If dlg IsNot Nothing AndAlso dlg.Visible Then
                 Messages.Add(dlg.lblInfo.Text)
@@ -77,6 +86,35 @@ Public Class StartTests
         Assert.Same(f.frmMain, f.frmWelcome.MdiParent)
         AssertNoErrors()
         f.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J1: each button of the home screen opens its screen inside frmMain.
+    ''' </summary>
+    <Fact>
+    Public Sub HomeButtonsOpenTheirScreens()
+        Dim f = Global.CameoLYT7.My.MyProject.Forms
+        Dim buttons As New Dictionary(Of String, Func(Of frmWelcome, System.Windows.Forms.Control)) From {
+            {"frmLayoutSetup", Function(w) w.btnCreate},
+            {"frmLayoutEdit", Function(w) w.btnEdit},
+            {"frmReport", Function(w) w.btnEditor}}
+        For Each kv In buttons
+            StartUp()
+            modLicense.StartProgram()
+            Click(kv.Value(f.frmWelcome))
+            Assert.Contains(System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form), Function(x) x.Name = kv.Key AndAlso x.MdiParent Is f.frmMain)
+        Next
+        ' Print opens the layout list too, and the program still knows it is printing
+        StartUp()
+        modLicense.StartProgram()
+        Click(f.frmWelcome.btnPrint)
+        Assert.True(f.frmLayoutEdit.Visible)
+        Assert.Equal(2, modGlobals.giWelcomeFlag)
+        StartUp()
+        modLicense.StartProgram()
+        Click(f.frmWelcome.btnHelp)
+        Assert.True(f.frmHelp.Visible)
+        AssertNoErrors()
     End Sub
 
 End Class

@@ -61,6 +61,7 @@ Public Class AlterTests
         Dim sClients As String = Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/")
         Assert.Contains(" 10.25 58 10.25 48.84" & vbLf, File.ReadAllText(sClients & "SK100_Jane.mtf"))
         Assert.Contains(" 9 54 9 45.47" & vbLf, File.ReadAllText(sClients & "SK100_Mary.mtf"))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
     <Fact>
@@ -76,6 +77,32 @@ Public Class AlterTests
 
         Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Clients/Women/SK100_Jane.mtf")))
         Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Styles/Images/MTF/Women/SK100_Jane.png")))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub LabelsAreAddedToAlteredPieces()
+        OpenAlterSetup("Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        ' J7: in the labels dialog the user picks the front, types a label, applies and closes.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmLabels.Visible Then
+                                   t.Stop()
+                                   Forms.frmLabels.lstPatterns.SetSelected(0, True)
+                                   Forms.frmLabels.txtLabel0.Text = "FRONT - CUT 1"
+                                   Forms.frmLabels.btnApply.PerformClick()
+                                   Forms.frmLabels.btnDone.PerformClick()
+                               End If
+                           End Sub
+        Using Sample.AnswerDialogs(0)
+            t.Start()
+            Forms.frmAlter.btnLabels.PerformClick()
+        End Using
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        Assert.Contains("FRONT - CUT 1", Sample.Texts())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
 End Class

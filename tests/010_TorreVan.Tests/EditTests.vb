@@ -58,4 +58,28 @@ Public Class EditTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub PrintSettingsAddLayoutText()
+        OpenEditSetup()
+        Forms.frmEditSetup.btnEdit.PerformClick()
+        ' J7b: in the print settings dialog the user ticks style data and style number, applies and closes.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmPrintSettings.Visible Then
+                                   t.Stop()
+                                   Forms.frmPrintSettings.chkPrintData.Checked = True
+                                   Forms.frmPrintSettings.chkPrintStyle.Checked = True
+                                   Forms.frmPrintSettings.btnApply.PerformClick()
+                                   Forms.frmPrintSettings.btnDone.PerformClick()
+                               End If
+                           End Sub
+        Using Sample.AnswerDialogs(0)
+            t.Start()
+            Forms.frmEdit.btnStyleText.PerformClick()
+        End Using
+
+        Assert.Contains("Style Number: SK100", Sample.Texts())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class

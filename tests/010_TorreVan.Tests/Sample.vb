@@ -113,4 +113,16 @@ Friend Module Sample
         Return oLines
     End Function
 
+    ''' <summary>The strings of the text entities of the drawing.</summary>
+    Friend Function Texts() As List(Of String)
+        Dim lHandle As Long
+        Dim oTexts As New List(Of String)
+        Dim bMore As Boolean = modGlobals.gActiveCAD.First(lHandle)
+        Do While bMore
+            If modGlobals.gActiveCAD.GetKind(lHandle) = 7 Then oTexts.Add(modGlobals.gActiveCAD.GetTextString(lHandle))
+            bMore = modGlobals.gActiveCAD.Next(lHandle)
+        Loop
+        Return oTexts
+    End Function
+
 End Module

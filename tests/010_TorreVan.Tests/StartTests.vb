@@ -11,10 +11,15 @@ Public Class StartTests
     Friend Shared Sub StartUp()
         Dim sPassword As String = ""
         Dim nCode As Integer = 0
-        ' A fresh start: no form of an earlier test stays open.
+        ' A fresh start: no form of an earlier test stays open,
         For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
             f.Dispose()
         Next
+        ' and the shared state holds no choice of an earlier test, as in a new process.
+        modStructures.udtShow = New NewShowSetting()
+        modStructures.udtStyle = New NewStyle()
+        modStructures.udtPatterns = New NewPattern()
+        modStructures.udtModules = New NewInstalledModules()
         modGlobals.gsSystemPath = FreshProgramFolder()
         modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
         modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"

@@ -34,4 +34,44 @@ Public Class TagsTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub ChangeTagOfSelectedPointAndSave()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.MarkAltered()
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnAttach.PerformClick()
+        Dim f As frmTagsSetup = Forms.frmTagsSetup
+        f.chkShowTags0.Checked = True
+        For Each n As TreeNode In f.tvStyles.Nodes
+            If CStr(n.Tag) = "SK100" Then Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Next
+        f.btnNext.PerformClick()
+
+        ' J3b: the user picks the front's side-waist point (the line from it), the right side and tag 13.
+        Dim c As frmChangeTags = Forms.frmChangeTags
+        Raise(c, "tvPatterns_NodeMouseClick", c.tvPatterns, New TreeNodeMouseClickEventArgs(c.tvPatterns.Nodes(0), MouseButtons.Left, 1, 0, 0))
+        Raise(c, "BodySideBtns_CheckedChanged", c.optBodySide0, EventArgs.Empty)
+        Dim lHandle As Long
+        Dim dpP0 As Point2d
+        Dim bMore As Boolean = c.CAD1.First(lHandle)
+        Do While bMore
+            modFunctionCalls.GetPointBP(lHandle, 0, dpP0)
+            If dpP0.X = Sample.BaseFHip And dpP0.Y = Sample.BaseOutseam Then c.CAD1.SetSelected(lHandle, True)
+            bMore = c.CAD1.Next(lHandle)
+        Loop
+        For Each n As TreeNode In c.tvTags.Nodes
+            If CStr(n.Tag) = "13" Then Raise(c, "tvTags_NodeMouseClick", c.tvTags, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Next
+        Assert.Equal(13, modGlobals.giRuleNum)
+        Using Sample.AnswerDialogs(2)
+            c.btnChange.PerformClick()
+            c.btnSave.PerformClick()
+        End Using
+
+        Dim sTag As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"))
+        Assert.Contains(" 9.5 56 9.5 47.16" & vbLf & "X 0 1001" & vbLf & "X 1 13" & vbLf, sTag)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class

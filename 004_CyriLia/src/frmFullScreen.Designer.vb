@@ -1,0 +1,100 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmFullScreen
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.CADAll = New CADEngine.NET.CADControl()
+        Me.CADCollar = New CADEngine.NET.CADControl()
+        Me.CADFacing = New CADEngine.NET.CADControl()
+        Me.CADLower = New CADEngine.NET.CADControl()
+        Me.CADPocket = New CADEngine.NET.CADControl()
+        Me.CADSleeve = New CADEngine.NET.CADControl()
+        Me.CADTorso = New CADEngine.NET.CADControl()
+        Me.SuspendLayout()
+        '
+        'CADAll
+        '
+        Me.CADAll.Location = New System.Drawing.Point(12, 12)
+        Me.CADAll.Name = "CADAll"
+        Me.CADAll.Size = New System.Drawing.Size(300, 200)
+        '
+        'CADCollar
+        '
+        Me.CADCollar.Location = New System.Drawing.Point(324, 12)
+        Me.CADCollar.Name = "CADCollar"
+        Me.CADCollar.Size = New System.Drawing.Size(300, 200)
+        '
+        'CADFacing
+        '
+        Me.CADFacing.Location = New System.Drawing.Point(636, 12)
+        Me.CADFacing.Name = "CADFacing"
+        Me.CADFacing.Size = New System.Drawing.Size(300, 200)
+        '
+        'CADLower
+        '
+        Me.CADLower.Location = New System.Drawing.Point(12, 224)
+        Me.CADLower.Name = "CADLower"
+        Me.CADLower.Size = New System.Drawing.Size(300, 200)
+        '
+        'CADPocket
+        '
+        Me.CADPocket.Location = New System.Drawing.Point(324, 224)
+        Me.CADPocket.Name = "CADPocket"
+        Me.CADPocket.Size = New System.Drawing.Size(300, 200)
+        '
+        'CADSleeve
+        '
+        Me.CADSleeve.Location = New System.Drawing.Point(636, 224)
+        Me.CADSleeve.Name = "CADSleeve"
+        Me.CADSleeve.Size = New System.Drawing.Size(300, 200)
+        '
+        'CADTorso
+        '
+        Me.CADTorso.Location = New System.Drawing.Point(12, 436)
+        Me.CADTorso.Name = "CADTorso"
+        Me.CADTorso.Size = New System.Drawing.Size(300, 200)
+        '
+        'frmFullScreen
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 676)
+        Me.Controls.Add(Me.CADTorso)
+        Me.Controls.Add(Me.CADSleeve)
+        Me.Controls.Add(Me.CADPocket)
+        Me.Controls.Add(Me.CADLower)
+        Me.Controls.Add(Me.CADFacing)
+        Me.Controls.Add(Me.CADCollar)
+        Me.Controls.Add(Me.CADAll)
+        Me.Name = "frmFullScreen"
+        Me.Text = ""
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents CADAll As CADEngine.NET.CADControl
+    Friend WithEvents CADCollar As CADEngine.NET.CADControl
+    Friend WithEvents CADFacing As CADEngine.NET.CADControl
+    Friend WithEvents CADLower As CADEngine.NET.CADControl
+    Friend WithEvents CADPocket As CADEngine.NET.CADControl
+    Friend WithEvents CADSleeve As CADEngine.NET.CADControl
+    Friend WithEvents CADTorso As CADEngine.NET.CADControl
+
+End Class

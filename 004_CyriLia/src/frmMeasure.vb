@@ -1,0 +1,7 @@
+Public Class frmMeasure
+
+    Private Sub frmMeasure_Load(sender As Object, e As EventArgs) Handles Me.Load
+        LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+    End Sub
+
+End Class

@@ -1,0 +1,276 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSkirts
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tabPatterns As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabPatt As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CAD1 As CADEngine.NET.CADControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CAD3 As CADEngine.NET.CADControl
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CAD2 As CADEngine.NET.CADControl
+    Friend WithEvents tabSummary As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl51 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents webSummary As System.Windows.Forms.WebBrowser
+    Friend WithEvents webPrint As System.Windows.Forms.WebBrowser
+    Friend WithEvents tabDefaults As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl17 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents webFitDefaults As System.Windows.Forms.WebBrowser
+    Friend WithEvents tabDimensions As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl20 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents webDimensions As System.Windows.Forms.WebBrowser
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl39 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl38 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHem0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl40 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl39 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGodetStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl13 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl16 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl15 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaist4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaist1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl12 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl59 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSkirtLength5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSkirtLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optStyle11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents XtraTabPage4 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl61 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl113 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl114 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl115 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl116 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl117 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl118 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl119 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl120 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl121 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbLPocketWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl27 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optLPocket4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl33 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl32 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optLPocket9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbLPocketHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl28 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl32 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktBag As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl30 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktOpen As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl31 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents XtraTabPage7 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents cmbFHemDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents picFront As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupControl38 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl37 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbGodetWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbGodetHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbRuffleGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl51 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl52 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl55 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbRuffleWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl15 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl19 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbStretch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optHem5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents picBack As System.Windows.Forms.PictureBox
+    Friend WithEvents cmbSkirtGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents picStylePicFront As System.Windows.Forms.PictureBox
+    Friend WithEvents picStylePicBack As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBDartPosition As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFDartPosition As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl75 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl49 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbHipDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl79 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSsDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbLowWaist As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCbDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl74 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl80 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl86 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl87 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl88 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSsMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl47 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl46 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl56 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLYokeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl44 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl43 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHipEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbWaistEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl68 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl69 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl43 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl42 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl65 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl67 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSeams As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl46 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl45 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbPanelWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl59 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl83 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbWaistband As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl100 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl61 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbButton As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFlareDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl63 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents mnuGarments As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnFitGarments As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFoundation As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnActivewear As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPants As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSkirts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSwimwear As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAccessories As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCalc As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+
+End Class

@@ -1,0 +1,28 @@
+' p005 added: members copied from sibling programs for callers in AltaTia
+Option Strict Off
+Option Explicit On
+
+
+Partial Module modArmholeCalculations
+
+    '*******************************************************************************************
+    Friend Sub CalcFrontShoulderPt(ByRef NeckPt As Point2d, ByRef ShoulderPt As Point2d)
+        NeckPt.X = gdpFNeckPt.X
+        NeckPt.Y = gdpFNeckPt.Y
+        ShoulderPt.X = gdpFShldPt.X
+        ShoulderPt.Y = gdpFShldPt.Y
+        ' The 0.25 lift is applied before the shoulder is lengthened, so gdFShLth measures the
+        ' lifted line.
+        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = gdpFShldPt.Y + 0.25 'keep the shoulder pt 0.25 displaced from the neckpt
+        Locate(ShoulderPt, NeckPt, -udtSetting.ShoulderLength, ShoulderPt) '- because wanted to make shoulder longer
+        ' CalcBackShoulderPt and the back Case 5 use gdFShLth, so the front shoulder must be
+        ' calculated before the back.
+        gdFShLth = LINELENGTH(NeckPt, ShoulderPt) 'estimate of FshLth
+        Select Case udtStyleText.UStyle
+            Case "Jumper"
+                Locate(ShoulderPt, NeckPt, 1, ShoulderPt)
+                gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
+        End Select
+    End Sub
+
+End Module

@@ -1,0 +1,449 @@
+' p005 added: members copied from sibling programs for callers in AltaTia
+Option Strict Off
+Option Explicit On
+Imports System.IO
+
+Partial Module modPrintMeasuresHTML
+
+    Private sBorderImage As String = ""
+    Private sBodyText As String = ""
+    Private sImageName As String = ""
+    Private sHTMLName As String = ""
+    Private sImageTitle As String = ""
+
+    ''' <summary>
+    ''' Builds the filled measurement chart from udtMeas, udtGlobal and udtOptionalChart, adds
+    ''' notes, photos and the footer, and writes the result to sHTMLName. The parameter hides the
+    ''' module field of the same name. With an empty name the page is built in sBodyText but not
+    ''' written. The footer uses udtCompany as it already stands, because this routine does not call
+    ''' LoadCompanyInfo.
+    ''' </summary>
+    Friend Sub PrintMeasurementsHTML(ByVal sHTMLName As String)
+        Dim bPlaceImages As Boolean = True
+        Dim sStyleSheet As String = "clients.css"
+
+        ' Clearing the shared text here keeps the previous page from carrying over into this one.
+        sBodyText = ""
+        'build the web page
+        sBodyText &= "<!doctype html>" & vbCrLf
+        sBodyText &= "<html>" & vbCrLf
+        sBodyText &= "<head>" & vbCrLf
+        sBodyText &= "<title>Body Measurements: " & udtMeas.ChartName & "</title>" & vbCrLf
+        sBodyText &= "<meta http-equiv=""X-UA-Compatible"" content=""IE=edge,chrome=1"">" & vbCrLf
+        sBodyText &= "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbCrLf
+        ' The stylesheet and the images/ border files are relative links. A browser resolves them
+        ' against the folder the HTML file is written to, so they must exist there.
+        sBodyText &= "<link href= " & sStyleSheet & " rel=""stylesheet"" type=""text/css"">" & vbCrLf
+        sBodyText &= "</head>" & vbCrLf
+
+        sBodyText &= "<body>" & vbCrLf
+
+        sBorderImage = "images/grdBlueLg.png"
+
+        sBodyText &= "<table>" & vbCrLf
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td  colspan=""3"">" & vbCrLf
+        sBodyText &= "<div class=""textHeader"">Body Measurements: " & udtMeas.ChartName & "</div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Program:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">Cameo v7</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        ' The date row is skipped when no date is stored, and DateEntered is printed as the text
+        ' it holds.
+        If udtMeas.DateEntered <> "" Then
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Date Saved:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & udtMeas.DateEntered & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+        End If
+
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Units:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        ' Only 0 and 1 are handled. Any other iUnits value leaves this cell empty, while the
+        ' numbers below are still scaled by dUnits.
+        Select Case udtGlobal.iUnits
+            Case 0      'Inches
+                sBodyText &= "<div class=""textMeasData"">Inches</div>" & vbCrLf
+            Case 1      'Centimeters
+                sBodyText &= "<div class=""textMeasData"">Centimeters</div>" & vbCrLf
+        End Select
+
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        ' bPlaceImages never changes from True, so this row appears only when SeatedFigure is
+        ' True. No row is written for a standing figure.
+        If udtMeas.SeatedFigure = bPlaceImages Then
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Seated Figure:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">Yes</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+        End If
+
+        sBorderImage = "images/grdGreenLg.png"
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td colspan=""3"">" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Chest Circumference:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        ' Each length is the stored value times udtGlobal.dUnits, rounded by Math.Round to
+        ' udtGlobal.RoundUnits decimals. A midpoint goes to the even digit, so 10.25 with dUnits 1
+        ' and RoundUnits 1 prints 10.2. RoundUnits must lie between 0 and 15, or Math.Round
+        ' throws.
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.ChestCir * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Center Back Length:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.Cb * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Back Shoulder Width:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BWidth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Back Shoulder Slope:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BSlope * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Neck Circumference:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.NeckCir * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Natural Waist:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.WaistCir * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Hip Circumference:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.HipCir * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Crotch Length:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.CrotchLength * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Shoulder to Wrist:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.ShWrist * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Bicep Circumference:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.Bicep * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasLabel"">Height:</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "<td>" & vbCrLf
+        sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.Height * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+
+        ' BodyType 2 adds the Age row and BodyType 0 adds the bust rows; any other value shows
+        ' neither block. The blank chart applies the same rule.
+        If udtGlobal.BodyType = 2 Then
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Age:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            ' Age is printed as stored, not scaled by dUnits or rounded.
+            sBodyText &= "<div class=""textMeasData"">" & udtMeas.Age & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+        End If
+
+        If udtGlobal.BodyType = 0 Then
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bust Depth:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bust Point:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BustPoint * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bra Cup Size:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            ' Cup size is printed as stored, without scaling.
+            sBodyText &= "<div class=""textMeasData"">" & udtMeas.BraCupSize & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bra Bust Circumference:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BraBustCir * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bra Bust Point:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BraBustPt * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bust Mound:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BustMound * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bust Curve:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BustCurve * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasLabel"">Bust Radius:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & Math.Round(udtMeas.BustRadius * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+
+        End If
+
+        'optional data
+        LoadOptionalMeasurementChart()
+        ' Keep the LoadOptionalMeasurementChart call ahead of this test, because the rows in
+        ' PrintOptionalMeasurements read udtOptionalChart. That call runs on every print, even
+        ' with the flag off. VB's And does not short-circuit, so CheckForOptionalData also runs
+        ' when the flag is False.
+        If udtGlobal.OptionalDataFlag = True And CheckForOptionalData() = True Then
+            PrintOptionalMeasurements()
+        Else
+            ' The main table is closed here only when no optional rows follow; otherwise
+            ' PrintOptionalMeasurements closes it. Exactly one of the two branches must write this
+            ' tag.
+            sBodyText &= "</table>" & vbCrLf
+        End If
+
+        'notes
+        If udtMeas.Notes <> "" Then
+            ' Notes and photos each go into a table of their own, after the main table has been
+            ' closed.
+            sBodyText &= "<table>" & vbCrLf
+            sBodyText &= "<tr>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div  class=""textMeasLabel"">Notes:</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "<td>" & vbCrLf
+            sBodyText &= "<div class=""textMeasData"">" & udtMeas.Notes & "</div>" & vbCrLf
+            sBodyText &= "</td>" & vbCrLf
+            sBodyText &= "</tr>" & vbCrLf
+            sBodyText &= "</table>" & vbCrLf
+        End If
+        'body photos
+        If udtMeas.Photo1 <> "" Or udtMeas.Photo2 <> "" Or udtMeas.Photo3 <> "" Then
+            ' These table tags are written only when at least one photo name is set. LoadMeasPics
+            ' tests the same three names again before adding any rows.
+            sBodyText &= "<table>" & vbCrLf
+            LoadMeasPics()
+            sBodyText &= "</table>" & vbCrLf
+        End If
+
+        ' The footer is appended through a ByRef parameter. It must come after every chart row and
+        ' before the closing body tag.
+        PrintCompanyInfo(sBodyText)
+
+        sBodyText &= "</body>" & vbCrLf
+        sBodyText &= "</html>" & vbCrLf
+
+        If sHTMLName <> "" Then
+
+            ' False overwrites any existing file. StreamWriter writes UTF-8 without a byte order
+            ' mark by default, which matches the charset declared in the head.
+            Using outfile As New StreamWriter(sHTMLName, False)
+                Dim sText As String = sBodyText
+                outfile.WriteLine(sText)
+            End Using
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Appends the footer to the string passed by reference. Callers pass the module's sBodyText,
+    ''' so the footer lands in the page being built. gbLandscapeMode picks the wider gray border and
+    ''' the landscape footer class. sBorderImage is always set here, so whatever a caller chose just
+    ''' before is replaced.
+    ''' </summary>
+    Friend Sub PrintCompanyInfo(ByRef sBodyText As String)
+        Dim iX As Double = 1
+        Dim iY As Double = 1
+        Dim sFooterClass As String = ""
+
+        If gbLandscapeMode Then
+            sBorderImage = "images/grdGrayXLg.png"
+            sFooterClass = "class=""textStyleFooterLandscape"""
+        Else
+            sBorderImage = "images/grdGrayLg.png"
+            sFooterClass = "class=""textStyleFooter"""
+        End If
+
+        sBodyText &= "<table>" & vbCrLf
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td " & "colspan=""4"">" & vbCrLf
+        sBodyText &= "<div>&nbsp;</div>"
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+        sBodyText &= "</tr>" & vbCrLf
+        sBodyText &= "</table>" & vbCrLf
+
+        'now account info
+        sBodyText &= "<table>" & vbCrLf
+        sBodyText &= "<tr>" & vbCrLf
+        sBodyText &= "<td " & sFooterClass & ">" & vbCrLf
+
+        sBodyText &= "<div>&nbsp;</div>" & vbCrLf
+        sBodyText &= "<div>" & udtCompany.Name & "</div>" & vbCrLf
+        ' Address2 prints only when Address1 is set, State and ZipCode only with City, and Fax
+        ' only with Phone.
+        If udtCompany.Address1 <> "" Then
+            sBodyText &= "<div>" & udtCompany.Address1 & "&nbsp;" & udtCompany.Address2 & "</div>" & vbCrLf
+        End If
+        If udtCompany.City <> "" Then
+            sBodyText &= "<div>" & udtCompany.City & "&nbsp;" & udtCompany.State & "&nbsp;" & udtCompany.ZipCode & "</div>" & vbCrLf
+        End If
+        If udtCompany.Phone <> "" Then
+            sBodyText &= "<div>" & udtCompany.Phone & "&nbsp;" & udtCompany.Fax & "</div>" & vbCrLf
+        End If
+        ' Email and website are written even when both are empty, which leaves a lone slash in the
+        ' footer.
+        sBodyText &= "<div>" & udtCompany.Email & "&nbsp;" & "/" & "&nbsp;" & udtCompany.Website & "</div>" & vbCrLf
+        sBodyText &= "<div>&nbsp;</div>" & vbCrLf
+        sBodyText &= "</td>" & vbCrLf
+
+        If udtCompany.Logo <> "" Then
+            ' The logo is read from Styles\Reports under gsSystemPath and linked by that full
+            ' local path. If no such file exists, the logo cell is left out and the row holds only
+            ' the text cell.
+            sImageName = gsSystemPath & "\Styles\Reports\" & udtCompany.Logo
+            If File.Exists(sImageName) Then
+                ' The bitmap is opened only to read its pixel size for the width and height
+                ' attributes.
+                Dim bPicture As New Bitmap(sImageName)
+                iY = 1
+                iX = 1
+
+                ' Each side is scaled on its own so that neither goes past 75 pixels. (H - 75) /
+                ' 75 + 1 is simply H / 75, so a 300 by 150 logo gets iX 4 and iY 2 and is written
+                ' as 75 by 75. A side of 75 or less keeps its factor of 1 and prints at its own
+                ' size.
+                If bPicture.Height > 75 Then
+                    iY = (bPicture.Height - 75) / 75 + 1
+                End If
+
+                If bPicture.Width > 75 Then
+                    iX = (bPicture.Width - 75) / 75 + 1
+                End If
+
+                sBodyText &= "<td " & sFooterClass & "colspan=""3""" & " align=""center"">" & vbCrLf
+                sBodyText &= "<div>" & "<img src=" & """" & sImageName & """" & "alt=""vendor.example"" " & "width=" & """" & bPicture.Width / iX & """" & " height=" & """" & bPicture.Height / iY & """" & " /></div>" & vbCrLf
+                sBodyText &= "</td>" & vbCrLf
+            End If
+        End If
+        sBodyText &= "</tr>" & vbCrLf
+        sBodyText &= "</table>" & vbCrLf
+    End Sub
+
+End Module

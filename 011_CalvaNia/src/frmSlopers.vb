@@ -1,0 +1,110 @@
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraEditors
+
+''' <summary>
+''' The fitting garments screen: the sloper drafted from the chart in CAD1, the front and back
+''' sketches in CAD2 and CAD3.
+''' </summary>
+Partial Public Class frmSlopers
+
+    Private bIsLoading As Boolean = True
+
+    Private Sub frmSlopers_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        Try
+            ' When gbHideForm is set, the whole setup is skipped.
+            If Not gbHideForm Then
+                ' Every handler checks bIsLoading, so the setup below does not redraw part way.
+                bIsLoading = True
+
+                Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+                udtGlobal.InterfaceStyle = 1
+                gsFormFlag = Me.Name
+                gsHelpFlag = Me.Name
+                gbPatternsSaved = False
+
+                ' Initialize global variables
+                gActiveCAD = CAD1
+                gsDrawFrontCAD = CAD2
+                gsDrawBackCAD = CAD3
+                ' The garment type must be set before the defaults records are read, because they
+                ' are loaded by udtDefault.GarmentType.
+                giGarmentType = modGlobals.Garment.eSlopers
+                udtDefault.GarmentType = modGlobals.Garment.eSlopers
+                giComponentFlag = 1
+
+                LoadSloperControlArrays()
+
+                ' A loaded style keeps its own settings instead of the defaults.
+                If Not gbLoadStyle Then
+                    ResetStructures()
+                    LoadFitDefaultsRecord(udtDefault.GarmentType)
+                    LoadDesignDefaultsRecord(udtDefault.GarmentType)
+                End If
+
+                ' The style button of the current style is checked.
+                For Each opt As CheckEdit In New CheckEdit() {optStyle1, optStyle2, optStyle3, optStyle4}
+                    If opt.Text = udtStyleText.UStyle Then opt.Checked = True
+                Next
+
+                frmMain.sbChartName.Caption = "Chart Name:  " & udtMeas.ChartName
+
+                LoadDrawingSymbolFiles()
+
+                CAD1.SetTextHeight(-1, udtText.TextHeight)
+                CAD1.SetPreviewMode(True)
+                CAD2.SetPreviewMode(True)
+                CAD3.SetPreviewMode(True)
+
+                ' Sets the controls of the style and draws it.
+                SetStyleOptions("Style")
+            End If
+
+            ' The status bar names the style.
+            frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
+            frmMain.sbStyleName.Visibility = BarItemVisibility.Always
+        Catch ex As Exception
+            Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+            GeneralError(ProcName, ex)
+        Finally
+            Me.Cursor = Cursors.Default
+            frmMain.Cursor = Cursors.Default
+            CAD1.DelayZoomAllTool(50)
+            CAD2.DelayZoomAllTool(50)
+            CAD3.DelayZoomAllTool(50)
+            gbLoadStyle = False
+            gbHideForm = False
+            bIsLoading = False
+        End Try
+    End Sub
+
+    Private Sub frmSlopers_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        CAD1.DelayZoomAllTool(50)
+        CAD2.DelayZoomAllTool(50)
+        CAD3.DelayZoomAllTool(50)
+    End Sub
+
+    Private Sub optStyleBtns(sender As Object, e As EventArgs) Handles optStyle1.Click, optStyle2.Click, optStyle3.Click, optStyle4.Click
+        If bIsLoading Then Exit Sub
+        gActiveCAD = CAD1
+        ' The Tag is the style number and the caption the style name.
+        udtStyle.UStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.UStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("Style")
+        frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
+    End Sub
+
+    Private Sub tabPatterns_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabPatterns.SelectedPageChanged
+        Dim sFilePath As String = gsSystemPath & "\Contents\HTML\Summary.htm"
+        Try
+            ' Only the summary tab is built when shown.
+            If e.Page Is tabSummary Then
+                HTMLDesignSettings()
+                If IO.File.Exists(sFilePath) Then webSummary.Navigate(sFilePath)
+            End If
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        End Try
+    End Sub
+
+End Class

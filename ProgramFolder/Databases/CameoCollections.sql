@@ -1,0 +1,2 @@
+CREATE TABLE Collections (ID INTEGER PRIMARY KEY, Name nvarchar(100) COLLATE NOCASE, Collection nvarchar(100) COLLATE NOCASE, GarmentType int, ImageName nvarchar(255) COLLATE NOCASE, StyleName nvarchar(100) COLLATE NOCASE);
+CREATE TABLE Styles (ID INTEGER PRIMARY KEY, StyleName nvarchar(100) COLLATE NOCASE, Collection nvarchar(100) COLLATE NOCASE, GarmentType int, ImageName nvarchar(255) COLLATE NOCASE);

@@ -1,0 +1,25 @@
+Imports TorreVan
+
+''' <summary>
+''' J10/J11: the report editor and the help screen open from frmWelcome; Done returns home.
+''' </summary>
+Public Class ScreenTests
+
+    <Fact>
+    Public Sub ReportAndHelpOpenFromHome()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnHelp.PerformClick()
+        Assert.True(Forms.frmHelp.Visible)
+        Assert.True(modGlobals.gbShowHelp)
+        Forms.frmHelp.Close()
+        Assert.False(modGlobals.gbShowHelp)
+
+        Forms.frmWelcome.btnReport.PerformClick()
+        Assert.True(Forms.frmReport.Visible)
+        Forms.frmReport.btnDone.PerformClick()
+        Assert.True(Forms.frmWelcome.Visible)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+End Class
