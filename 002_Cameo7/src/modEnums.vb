@@ -2,7 +2,7 @@ Module modEnums
     'Purpose: Enumerations named by the program's modules and forms
 
     ''' <summary>
-    ''' The Cameo module that is running (udtGlobal.CameoModule).
+    ''' The module that is running (udtGlobal.CameoModule).
     ''' </summary>
     Friend Enum ENUM_CAMEO_MODULE
         CAMEO_DATABASE = 0

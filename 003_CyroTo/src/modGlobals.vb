@@ -18,10 +18,10 @@ Module modGlobals
     ''' </summary>
     Friend gsCameoPrevPath As String = ""
     ''' <summary>
-    ''' The one folder the wizard takes the Cameo v6 files from; CAMEO6_PATH names it on a machine
-    ''' without C:\Cameo 6.0.
+    ''' The one folder the wizard takes the v6 files from; SUITE_V6_FOLDER names it on a machine
+    ''' without the Windows path below.
     ''' </summary>
-    Friend gsCameo6Path As String = If(Environment.GetEnvironmentVariable("CAMEO6_PATH"), "C:\Cameo 6.0")
+    Friend gsCameo6Path As String = If(Environment.GetEnvironmentVariable("SUITE_V6_FOLDER"), "C:\Cameo 6.0")
     Friend gsNewDBPath As String = ""
     Friend gbCameo5 As Boolean = False
     Friend gbCameo6 As Boolean = False

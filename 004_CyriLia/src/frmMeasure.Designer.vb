@@ -47,6 +47,9 @@ Partial Class frmMeasure
         Me.txtShWrist = New FocusedTextBox.FocusedTextBox()
         Me.txtWaist = New FocusedTextBox.FocusedTextBox()
         Me.webChartSummary = New System.Windows.Forms.WebBrowser()
+        Me.txtChartName = New FocusedTextBox.FocusedTextBox()
+        Me.txtDate = New FocusedTextBox.FocusedTextBox()
+        Me.rtfNotes = New System.Windows.Forms.RichTextBox()
         Me.SuspendLayout()
         '
         'chkSeated
@@ -199,11 +202,32 @@ Partial Class frmMeasure
         Me.webChartSummary.Name = "webChartSummary"
         Me.webChartSummary.Size = New System.Drawing.Size(300, 200)
         '
+        'txtChartName
+        '
+        Me.txtChartName.Location = New System.Drawing.Point(324, 860)
+        Me.txtChartName.Name = "txtChartName"
+        Me.txtChartName.Size = New System.Drawing.Size(140, 22)
+        '
+        'txtDate
+        '
+        Me.txtDate.Location = New System.Drawing.Point(476, 860)
+        Me.txtDate.Name = "txtDate"
+        Me.txtDate.Size = New System.Drawing.Size(140, 22)
+        '
+        'rtfNotes
+        '
+        Me.rtfNotes.Location = New System.Drawing.Point(628, 860)
+        Me.rtfNotes.Name = "rtfNotes"
+        Me.rtfNotes.Size = New System.Drawing.Size(300, 200)
+        '
         'frmMeasure
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 1100)
+        Me.ClientSize = New System.Drawing.Size(1000, 1312)
+        Me.Controls.Add(Me.rtfNotes)
+        Me.Controls.Add(Me.txtDate)
+        Me.Controls.Add(Me.txtChartName)
         Me.Controls.Add(Me.webChartSummary)
         Me.Controls.Add(Me.txtWaist)
         Me.Controls.Add(Me.txtShWrist)
@@ -262,5 +286,8 @@ Partial Class frmMeasure
     Friend WithEvents txtShWrist As FocusedTextBox.FocusedTextBox
     Friend WithEvents txtWaist As FocusedTextBox.FocusedTextBox
     Friend WithEvents webChartSummary As System.Windows.Forms.WebBrowser
+    Friend WithEvents txtChartName As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtDate As FocusedTextBox.FocusedTextBox
+    Friend WithEvents rtfNotes As System.Windows.Forms.RichTextBox
 
 End Class

@@ -32,4 +32,12 @@ Partial Module modLayerConstants
     Friend Const glPNTFRT As Int32 = lyUFront
     Friend Const glPNTBMD As Int32 = lyUBack
 
+    ' The tool-box layers the ruffle, cuff and collar-placket pieces go on (drawn in colRuffle,
+    ' colCuff and colCollarPlacket).
+    Friend Enum gToolBoxLayerList
+        CollarPlacket = lyCollarPlacket
+        Cuffs = lyCuff
+        Ruffles = lyRuffle
+    End Enum
+
 End Module

@@ -19,216 +19,30 @@ Module modStartUp
 
     End Sub
 
-    ''' <summary>
-    ''' Uses the same list as GetPreviousStyleScreenFlag; the two must be kept in step.
-    ''' "frmAccessories" is not in the list and returns False.
-    ''' </summary>
-    Friend Function GetStyleScreenFlag() As Boolean
-        ' True when the current form is a style creation screen
-
-        Dim bStyleScreen As Boolean = False
-
-        Select Case gsFormFlag
-            Case "frmBlouses", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric"
-                bStyleScreen = True
-        End Select
-
-        Return bStyleScreen
-
-    End Function
-
-    ''' <summary>
-    ''' Same test as GetStyleScreenFlag, applied to gsPrevFormLoadedFlag.
-    ''' </summary>
-    Friend Function GetPreviousStyleScreenFlag() As Boolean
-        ' True when the previously loaded form is a style creation screen
-
-        Dim bStyleScreen As Boolean = False
-
-        Select Case gsPrevFormLoadedFlag
-            Case "frmBlouses", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric"
-                bStyleScreen = True
-        End Select
-
-        Return bStyleScreen
-
-    End Function
-
-    Friend Sub OpenPatterns()
-
-        ' Track if pattern is open with style - style will open it's GarmentType value on close. Need to restore GarmentType
-        If giGarmentType = 0 And gbOpenWithStyle = True Then giGarmentType = udtGlobal.LastSavedGarmentType
-
-        ' Computed after the restore above, so it reflects LastSavedGarmentType when that was
-        ' applied. A value with no Case below, such as eCollection, still sets gsFormFlag to
-        ' "frmSlopers" but shows no form and loads no controls.
-        gsFormFlag = GetFormNameForCreateStyle()
-
-        Select Case giGarmentType
-            Case modGlobals.Garment.eSlopers
-                ' ShowForm runs before each Load call, so the shared CAD, picture and web
-                ' references already point at this form. Every branch follows this order.
-                ShowForm(gsFormFlag)
-                LoadSloperControls()
-
-            Case modGlobals.Garment.eBlouses
-                ShowForm(gsFormFlag)
-                LoadBlouseControls()
-
-            Case modGlobals.Garment.eDresses
-                ShowForm(gsFormFlag)
-                LoadDressControls()
-
-            Case modGlobals.Garment.eJackets
-                ShowForm(gsFormFlag)
-                LoadJacketControls()
-
-            Case modGlobals.Garment.eJumpsuits
-                ShowForm(gsFormFlag)
-                LoadJumpsuitControls()
-
-            Case modGlobals.Garment.ePants
-                ShowForm(gsFormFlag)
-                LoadPantControls()
-
-            Case modGlobals.Garment.eSheaths
-                ShowForm(gsFormFlag)
-                LoadSheathControls()
-
-            Case modGlobals.Garment.eSkirts
-                ShowForm(gsFormFlag)
-                LoadSkirtControls()
-
-            Case modGlobals.Garment.eAccessory
-                ShowForm(gsFormFlag)
-                LoadAccessoriesControls()
-
-            Case modGlobals.Garment.eHistoric
-                ShowForm(gsFormFlag)
-                LoadHistoricStyleControls()
-        End Select
-
-    End Sub
-
-    ''' <summary>
-    ''' Maps plural category labels to Garment values, matching the whole string. There is no
-    ''' "Jumpsuits" label, so it returns eVoid, as do empty and unknown text. The singular "Fit
-    ''' Garment" also gives eVoid.
-    ''' </summary>
-    Friend Function GetGarmentTypeForWildStyles(ByVal sGarmentType As String) As Integer
-
-        Select Case sGarmentType
-            Case ""
-                Return modGlobals.Garment.eVoid
-            Case "Fit Garments"
-                Return modGlobals.Garment.eSlopers
-            Case "Blouses"
-                Return modGlobals.Garment.eBlouses
-            Case "Dresses"
-                Return modGlobals.Garment.eDresses
-            Case "Jackets"
-                Return modGlobals.Garment.eJackets
-            Case "Pants"
-                Return modGlobals.Garment.ePants
-            Case "Sheaths"
-                Return modGlobals.Garment.eSheaths
-            Case "Skirts"
-                Return modGlobals.Garment.eSkirts
-            Case "Accessories"
-                Return modGlobals.Garment.eAccessory
-            Case "Historic"
-                Return modGlobals.Garment.eHistoric
-            Case Else
-                Return modGlobals.Garment.eVoid
-        End Select
-
-    End Function
-
-    ''' <summary>
-    ''' Singular names with a space, so eSlopers gives "Fit Garment". Any unlisted value,
-    ''' eCollection included, falls back to "Fit Garment" rather than failing.
-    ''' </summary>
-    Friend Function GetGarmentType(ByVal iGarmentType As Integer) As String
-        ' Provides a valid string match for database measurements and styles.
-
-        Select Case iGarmentType
-            Case modGlobals.Garment.eSlopers
-                Return "Fit Garment"
-
-            Case modGlobals.Garment.eBlouses
-                Return "Blouse"
-
-            Case modGlobals.Garment.eDresses
-                Return "Dress"
-
-            Case modGlobals.Garment.eJackets
-                Return "Jacket"
-
-            Case modGlobals.Garment.eJumpsuits
-                Return "Jumpsuit"
-
-            Case modGlobals.Garment.ePants
-                Return "Pants"
-
-            Case modGlobals.Garment.eSheaths
-                Return "Sheath"
-
-            Case modGlobals.Garment.eSkirts
-                Return "Skirt"
-
-            Case modGlobals.Garment.eAccessory
-                Return "Accessory"
-
-            Case modGlobals.Garment.eHistoric
-                Return "Historic"
-
-            Case Else
-                Return "Fit Garment"
-
-        End Select
-
-    End Function
-
     ' Provides a valid string for Save as Directory names.
     Friend Function GetGarmentTypeForSave(ByVal iGarmentType As Integer) As String
 
-        ' Folder names are plural with no space ("FitGarments"), unlike GetGarmentType ("Fit
-        ' Garment") and GetGarmentTypeForStyleName ("Fit_Garment"). A changed spelling no longer
-        ' matches folders created under the old one. This is the only mapping that handles
-        ' eCollection.
         Select Case iGarmentType
-            Case modGlobals.Garment.eSlopers
+            Case gtSloper
                 Return "FitGarments"
 
-            Case modGlobals.Garment.eBlouses
-                Return "Blouses"
+            Case gtFoundation
+                Return "Foundation"
 
-            Case modGlobals.Garment.eDresses
-                Return "Dresses"
+            Case gtActivewear
+                Return "Activewear"
 
-            Case modGlobals.Garment.eJackets
-                Return "Jackets"
-
-            Case modGlobals.Garment.eJumpsuits
-                Return "Jumpsuits"
-
-            Case modGlobals.Garment.ePants
+            Case gtPants
                 Return "Pants"
 
-            Case modGlobals.Garment.eSheaths
-                Return "Sheaths"
-
-            Case modGlobals.Garment.eSkirts
+            Case gtSkirt
                 Return "Skirts"
 
-            Case modGlobals.Garment.eAccessory
+            Case gtSwimwear
+                Return "Swimwear"
+
+            Case gtAccessories
                 Return "Accessories"
-
-            Case modGlobals.Garment.eHistoric
-                Return "Historic"  ' Keep own directory to identify styles
-
-            Case modGlobals.Garment.eCollection
-                Return "Collections"
 
             Case Else
                 Return "FitGarments"
@@ -237,43 +51,30 @@ Module modStartUp
 
     End Function
 
-    ''' <summary>
-    ''' Reads the global giGarmentType instead of taking a parameter. Slopers map to "Fit_Garment"
-    ''' with an underscore, so the three mapping functions cannot share one table.
-    ''' </summary>
+    ' Provides a valid string match database styles file
     Friend Function GetGarmentTypeForStyleName() As String
-        ' Provides a valid string match database styles file
 
         Select Case giGarmentType
-            Case modGlobals.Garment.eSlopers
+            Case gtSloper
                 Return "Fit_Garment"
 
-            Case modGlobals.Garment.eBlouses
-                Return "Blouse"
+            Case gtFoundation
+                Return "Foundation"
 
-            Case modGlobals.Garment.eDresses
-                Return "Dress"
+            Case gtActivewear
+                Return "Activewear"
 
-            Case modGlobals.Garment.eJackets
-                Return "Jacket"
-
-            Case modGlobals.Garment.eJumpsuits
-                Return "Jumpsuit"
-
-            Case modGlobals.Garment.ePants
+            Case gtPants
                 Return "Pants"
 
-            Case modGlobals.Garment.eSheaths
-                Return "Sheath"
-
-            Case modGlobals.Garment.eSkirts
+            Case gtSkirt
                 Return "Skirt"
 
-            Case modGlobals.Garment.eAccessory
-                Return "Accessory"
+            Case gtSwimwear
+                Return "Swimwear"
 
-            Case modGlobals.Garment.eHistoric
-                Return "Historic"
+            Case gtAccessories
+                Return "Accessory"
 
             Case Else
                 Return "Fit_Garment"
@@ -282,43 +83,30 @@ Module modStartUp
 
     End Function
 
-    ''' <summary>
-    ''' Returned names must match the Case labels in ShowForm exactly. Unknown types, eCollection
-    ''' included, give "frmSlopers".
-    ''' </summary>
+    ' Return formname to show for creating styles
     Friend Function GetFormNameForCreateStyle() As String
-        ' Return formname to show for creating styles
 
         Select Case giGarmentType
-            Case modGlobals.Garment.eSlopers
+            Case gtSloper
                 Return "frmSlopers"
 
-            Case modGlobals.Garment.eBlouses
-                Return "frmBlouses"
+            Case gtFoundation
+                Return "frmFoundation"
 
-            Case modGlobals.Garment.eDresses
-                Return "frmDresses"
+            Case gtActivewear
+                Return "frmActivewear"
 
-            Case modGlobals.Garment.eJackets
-                Return "frmJackets"
-
-            Case modGlobals.Garment.eJumpsuits
-                Return "frmJumpsuits"
-
-            Case modGlobals.Garment.ePants
+            Case gtPants
                 Return "frmPants"
 
-            Case modGlobals.Garment.eSheaths
-                Return "frmSheaths"
-
-            Case modGlobals.Garment.eSkirts
+            Case gtSkirt
                 Return "frmSkirts"
 
-            Case modGlobals.Garment.eAccessory
-                Return "frmAccessories"
+            Case gtSwimwear
+                Return "frmSwimwear"
 
-            Case modGlobals.Garment.eHistoric
-                Return "frmHistoric"
+            Case gtAccessories
+                Return "frmAccessories"
 
             Case Else
                 Return "frmSlopers"
@@ -390,12 +178,6 @@ Module modStartUp
                         .Show()
                     End With
 
-                Case "frmReprint"
-                    With frmReprint
-                        .MdiParent = frmMain
-                        .Show()
-                    End With
-
                 Case "frmCatalog"
                     ' Only the front and back draw targets move to frmCatalog. gActiveCAD, CAD2
                     ' and CAD3 keep whatever the previous design form set.
@@ -409,32 +191,6 @@ Module modStartUp
 
                 Case "frmCollections"
                     With frmCollections
-                        .MdiParent = frmMain
-                        .WindowState = FormWindowState.Maximized
-                        .Show()
-                    End With
-
-                Case "frmHistoric"    ' Multiple Design
-                    ' Referencing a default form instance creates it again if it was disposed.
-                    ' These reads therefore bring back a design form that UnloadPrevFormLoaded
-                    ' disposed, with fresh state.
-                    gActiveCAD = frmHistoric.CAD1
-
-                    gsDrawFrontCAD = frmHistoric.CAD2
-                    gsDrawBackCAD = frmHistoric.CAD3
-
-                    CAD2 = frmHistoric.CAD2
-                    CAD3 = frmHistoric.CAD3
-                    picStyleFront = frmHistoric.picStylePicFront
-                    picStyleBack = frmHistoric.picStylePicBack
-
-                    webSummary = frmHistoric.webSummary
-                    webDimensions = frmHistoric.webDimensions
-
-                    gsFormFlag = "frmHistoric"
-                    giGarmentType = modGlobals.Garment.eHistoric
-
-                    With frmHistoric
                         .MdiParent = frmMain
                         .WindowState = FormWindowState.Maximized
                         .Show()
@@ -473,97 +229,8 @@ Module modStartUp
                     webDimensions = frmSlopers.webDimensions
 
                     gsFormFlag = "frmSlopers"
-                    giGarmentType = modGlobals.Garment.eSlopers
+                    giGarmentType = gtSloper
                     With frmSlopers
-                        .MdiParent = frmMain
-                        .WindowState = FormWindowState.Maximized
-                        .Show()
-                    End With
-
-                Case "frmBlouses"
-                    gActiveCAD = frmBlouses.CAD1
-
-                    gsDrawFrontCAD = frmBlouses.CAD2
-                    gsDrawBackCAD = frmBlouses.CAD3
-
-                    CAD2 = frmBlouses.CAD2
-                    CAD3 = frmBlouses.CAD3
-                    picStyleFront = frmBlouses.picStylePicFront
-                    picStyleBack = frmBlouses.picStylePicBack
-
-                    webSummary = frmBlouses.webSummary
-                    webDimensions = frmBlouses.webDimensions
-
-                    gsFormFlag = "frmBlouses"
-                    giGarmentType = modGlobals.Garment.eBlouses
-                    With frmBlouses
-                        .MdiParent = frmMain
-                        .WindowState = FormWindowState.Maximized
-                        .Show()
-                    End With
-
-                Case "frmDresses"
-                    gActiveCAD = frmDresses.CAD1
-
-                    gsDrawFrontCAD = frmDresses.CAD2
-                    gsDrawBackCAD = frmDresses.CAD3
-
-                    CAD2 = frmDresses.CAD2
-                    CAD3 = frmDresses.CAD3
-                    picStyleFront = frmDresses.picStylePicFront
-                    picStyleBack = frmDresses.picStylePicBack
-
-                    webSummary = frmDresses.webSummary
-                    webDimensions = frmDresses.webDimensions
-
-                    gsFormFlag = "frmDresses"
-                    giGarmentType = modGlobals.Garment.eDresses
-                    With frmDresses
-                        .MdiParent = frmMain
-                        .WindowState = FormWindowState.Maximized
-                        .Show()
-                    End With
-
-                Case "frmJackets"
-                    gActiveCAD = frmJackets.CAD1
-
-                    gsDrawFrontCAD = frmJackets.CAD2
-                    gsDrawBackCAD = frmJackets.CAD3
-
-                    CAD2 = frmJackets.CAD2
-                    CAD3 = frmJackets.CAD3
-                    picStyleFront = frmJackets.picStylePicFront
-                    picStyleBack = frmJackets.picStylePicBack
-
-                    webSummary = frmJackets.webSummary
-                    webDimensions = frmJackets.webDimensions
-
-                    gsFormFlag = "frmJackets"
-                    giGarmentType = modGlobals.Garment.eJackets
-
-                    With frmJackets
-                        .MdiParent = frmMain
-                        .WindowState = FormWindowState.Maximized
-                        .Show()
-                    End With
-
-                Case "frmJumpsuits"
-                    gActiveCAD = frmJumpsuits.CAD1
-                    gsDrawFrontCAD = frmJumpsuits.CAD2
-                    gsDrawBackCAD = frmJumpsuits.CAD3
-
-                    CAD2 = frmJumpsuits.CAD2
-                    CAD3 = frmJumpsuits.CAD3
-                    picStyleFront = frmJumpsuits.picStylePicFront
-                    picStyleBack = frmJumpsuits.picStylePicBack
-
-                    webSummary = frmJumpsuits.webSummary
-                    webDimensions = frmJumpsuits.webDimensions
-
-                    gsFormFlag = "frmJumpsuits"
-                    giGarmentType = modGlobals.Garment.eJumpsuits
-
-                    With frmJumpsuits
                         .MdiParent = frmMain
                         .WindowState = FormWindowState.Maximized
                         .Show()
@@ -583,7 +250,7 @@ Module modStartUp
                     webDimensions = frmPants.webDimensions
 
                     gsFormFlag = "frmPants"
-                    giGarmentType = modGlobals.Garment.ePants
+                    giGarmentType = gtPants
 
                     With frmPants
                         .MdiParent = frmMain
@@ -591,22 +258,67 @@ Module modStartUp
                         .Show()
                     End With
 
-                Case "frmSheaths"
-                    gActiveCAD = frmSheaths.CAD1
-                    gsDrawFrontCAD = frmSheaths.CAD2
-                    gsDrawBackCAD = frmSheaths.CAD3
+                Case "frmFoundation"
+                    gActiveCAD = frmFoundation.CAD1
+                    gsDrawFrontCAD = frmFoundation.CAD2
+                    gsDrawBackCAD = frmFoundation.CAD3
 
-                    CAD2 = frmSheaths.CAD2
-                    CAD3 = frmSheaths.CAD3
-                    picStyleFront = frmSheaths.picStylePicFront
-                    picStyleBack = frmSheaths.picStylePicBack
+                    CAD2 = frmFoundation.CAD2
+                    CAD3 = frmFoundation.CAD3
+                    picStyleFront = frmFoundation.picStylePicFront
+                    picStyleBack = frmFoundation.picStylePicBack
 
-                    webSummary = frmSheaths.webSummary
-                    webDimensions = frmSheaths.webDimensions
+                    webSummary = frmFoundation.webSummary
+                    webDimensions = frmFoundation.webDimensions
 
-                    gsFormFlag = "frmSheaths"
-                    giGarmentType = modGlobals.Garment.eSheaths
-                    With frmSheaths
+                    gsFormFlag = "frmFoundation"
+                    giGarmentType = gtFoundation
+
+                    With frmFoundation
+                        .MdiParent = frmMain
+                        .WindowState = FormWindowState.Maximized
+                        .Show()
+                    End With
+
+                Case "frmActivewear"
+                    gActiveCAD = frmActivewear.CAD1
+                    gsDrawFrontCAD = frmActivewear.CAD2
+                    gsDrawBackCAD = frmActivewear.CAD3
+
+                    CAD2 = frmActivewear.CAD2
+                    CAD3 = frmActivewear.CAD3
+                    picStyleFront = frmActivewear.picStylePicFront
+                    picStyleBack = frmActivewear.picStylePicBack
+
+                    webSummary = frmActivewear.webSummary
+                    webDimensions = frmActivewear.webDimensions
+
+                    gsFormFlag = "frmActivewear"
+                    giGarmentType = gtActivewear
+
+                    With frmActivewear
+                        .MdiParent = frmMain
+                        .WindowState = FormWindowState.Maximized
+                        .Show()
+                    End With
+
+                Case "frmSwimwear"
+                    gActiveCAD = frmSwimwear.CAD1
+                    gsDrawFrontCAD = frmSwimwear.CAD2
+                    gsDrawBackCAD = frmSwimwear.CAD3
+
+                    CAD2 = frmSwimwear.CAD2
+                    CAD3 = frmSwimwear.CAD3
+                    picStyleFront = frmSwimwear.picStylePicFront
+                    picStyleBack = frmSwimwear.picStylePicBack
+
+                    webSummary = frmSwimwear.webSummary
+                    webDimensions = frmSwimwear.webDimensions
+
+                    gsFormFlag = "frmSwimwear"
+                    giGarmentType = gtSwimwear
+
+                    With frmSwimwear
                         .MdiParent = frmMain
                         .WindowState = FormWindowState.Maximized
                         .Show()
@@ -626,7 +338,7 @@ Module modStartUp
                     webDimensions = frmSkirts.webDimensions
 
                     gsFormFlag = "frmSkirts"
-                    giGarmentType = modGlobals.Garment.eSkirts
+                    giGarmentType = gtSkirt
                     With frmSkirts
                         .MdiParent = frmMain
                         .WindowState = FormWindowState.Maximized
@@ -647,7 +359,7 @@ Module modStartUp
                     webSummary = frmAccessories.webSummary
 
                     gsFormFlag = "frmAccessories"
-                    giGarmentType = modGlobals.Garment.eAccessory
+                    giGarmentType = gtAccessories
                     With frmAccessories
                         .MdiParent = frmMain
                         .WindowState = FormWindowState.Maximized
@@ -657,7 +369,7 @@ Module modStartUp
                 ' Any unmatched name, such as a misspelled flag or "frmGuideSheet", opens
                 ' frmSlopers and sets giGarmentType to eSlopers.
                 Case Else
-                    ' This form should not show. Shows default form = first modGlobals.Garment.Sloper
+                    ' This form should not show. Shows default form = first Garment Sloper
                     gActiveCAD = frmSlopers.CAD1
                     gsDrawFrontCAD = frmSlopers.CAD2
                     gsDrawBackCAD = frmSlopers.CAD3
@@ -671,7 +383,7 @@ Module modStartUp
                     webDimensions = frmSlopers.webDimensions
 
                     gsFormFlag = "frmSlopers"
-                    giGarmentType = modGlobals.Garment.eSlopers
+                    giGarmentType = gtSloper
 
                     With frmSlopers
                         .MdiParent = frmMain
@@ -730,28 +442,20 @@ Module modStartUp
                 ' ShowForm sets this back to False on the next show.
                 gbHideForm = True   ' Transition disabled
 
-            Case "frmBlouses" ' Blouses
-                frmBlouses.Hide()
-                gbHideForm = True   ' Transition disabled
-
-            Case "frmDresses" ' Dresses
-                frmDresses.Hide()
-                gbHideForm = True   ' Transition disabled
-
-            Case "frmJackets" ' Jackets
-                frmJackets.Hide()
-                gbHideForm = True   ' Transition disabled
-
-            Case "frmJumpsuits" ' Jumpsuits
-                frmJumpsuits.Hide()
-                gbHideForm = True   ' Transition disabled
-
             Case "frmPants" ' Pants
                 frmPants.Hide()
                 gbHideForm = True   ' Transition disabled
 
-            Case "frmSheaths" ' Sheaths
-                frmSheaths.Hide()
+            Case "frmFoundation" ' Foundation
+                frmFoundation.Hide()
+                gbHideForm = True   ' Transition disabled
+
+            Case "frmActivewear" ' Activewear
+                frmActivewear.Hide()
+                gbHideForm = True   ' Transition disabled
+
+            Case "frmSwimwear" ' Swimwear
+                frmSwimwear.Hide()
                 gbHideForm = True   ' Transition disabled
 
             Case "frmSkirts" ' Skirts
@@ -760,10 +464,6 @@ Module modStartUp
 
             Case "frmAccessories" ' Accessories
                 frmAccessories.Hide()
-                gbHideForm = True   ' Transition disabled
-
-            Case "frmHistoric" ' Historic Styles
-                frmHistoric.Hide()
                 gbHideForm = True   ' Transition disabled
 
         End Select
@@ -798,32 +498,23 @@ Module modStartUp
             Case "frmSlopers" ' Slopers
                 frmSlopers.Dispose()
 
-            Case "frmBlouses" ' Blouses
-                frmBlouses.Dispose()
-
-            Case "frmDresses" ' Dresses
-                frmDresses.Dispose()
-
-            Case "frmJackets" ' Jackets
-                frmJackets.Dispose()
-
-            Case "frmJumpsuits" ' Jumpsuits
-                frmJumpsuits.Dispose()
-
             Case "frmPants" ' Pants
                 frmPants.Dispose()
 
-            Case "frmSheaths" ' Sheaths
-                frmSheaths.Dispose()
+            Case "frmFoundation" ' Foundation
+                frmFoundation.Dispose()
+
+            Case "frmActivewear" ' Activewear
+                frmActivewear.Dispose()
+
+            Case "frmSwimwear" ' Swimwear
+                frmSwimwear.Dispose()
 
             Case "frmSkirts" ' Skirts
                 frmSkirts.Dispose()
 
             Case "frmAccessories" ' Accessories
                 frmAccessories.Dispose()
-
-            Case "frmHistoric" ' Historic Styles
-                frmHistoric.Dispose()
 
         End Select
 
@@ -862,32 +553,23 @@ Module modStartUp
             Case "frmSlopers" ' Slopers
                 frmSlopers.Dispose()
 
-            Case "frmBlouses" ' Blouses
-                frmBlouses.Dispose()
-
-            Case "frmDresses" ' Dresses
-                frmDresses.Dispose()
-
-            Case "frmJackets" ' Jackets
-                frmJackets.Dispose()
-
-            Case "frmJumpsuits" ' Jumpsuits
-                frmJumpsuits.Dispose()
-
             Case "frmPants" ' Pants
                 frmPants.Dispose()
 
-            Case "frmSheaths" ' Sheaths
-                frmSheaths.Dispose()
+            Case "frmFoundation" ' Foundation
+                frmFoundation.Dispose()
+
+            Case "frmActivewear" ' Activewear
+                frmActivewear.Dispose()
+
+            Case "frmSwimwear" ' Swimwear
+                frmSwimwear.Dispose()
 
             Case "frmSkirts" ' Skirts
                 frmSkirts.Dispose()
 
             Case "frmAccessories" ' Accessories
                 frmAccessories.Dispose()
-
-            Case "frmHistoric" ' Historic Styles
-                frmHistoric.Dispose()
 
         End Select
 
@@ -914,24 +596,24 @@ Module modStartUp
             sPath = gsSystemPath & "\Contents\"
 
             ' gsSystemPath is joined without a separator check. "C:\App" gives
-            ' "C:\App\Contents\torso.pat", and a trailing backslash on gsSystemPath would double
+            ' "C:\App\Contents\Torso.las", and a trailing backslash on gsSystemPath would double
             ' it.
-            sFullPathName = sPath & "torso.pat"
+            sFullPathName = sPath & "Torso.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "collar.pat"
+            sFullPathName = sPath & "Collar.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "sleeve.pat"
+            sFullPathName = sPath & "Sleeve.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "lower.pat"
+            sFullPathName = sPath & "Lower.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "pocket.pat"
+            sFullPathName = sPath & "Pocket.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "facing.pat"
+            sFullPathName = sPath & "Facing.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
             sFullPathName = sPath & "patterns.pat"

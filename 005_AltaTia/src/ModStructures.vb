@@ -351,6 +351,8 @@ Partial Module modStructures
         Dim SleeveTreatment As Integer
         Dim TrimType As Integer
 
+        Dim BodiceStyle As Integer
+        Dim DartStyle As Integer
     End Structure
 
     ''' <summary>

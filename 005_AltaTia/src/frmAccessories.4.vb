@@ -177,56 +177,56 @@ Partial Public Class frmAccessories
         ' Combo text is divided by dUnits before storing. For example, 12.7 with dUnits 2.54
         ' stores 5. CDbl raises an exception if the text is not a number.
         udtAccess.Length = CDbl(cmbLength.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbHeight_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbHeight.SelectedIndexChanged
         If bIsLoading = True Then Exit Sub
 
         udtAccess.Height = CDbl(cmbHeight.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbDepth_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbDepth.SelectedIndexChanged
         If bIsLoading = True Then Exit Sub
 
         udtAccess.Depth = CDbl(cmbDepth.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbWidth_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbWidth.SelectedIndexChanged
         If bIsLoading = True Then Exit Sub
 
         udtAccess.Width = CDbl(cmbWidth.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbDiameter_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbDiameter.SelectedIndexChanged
         If bIsLoading = True Then Exit Sub
 
         udtAccess.Diameter = CDbl(cmbDiameter.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbCircum_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbCircum.SelectedIndexChanged
         If bIsLoading = True Then Exit Sub
 
         udtAccess.Circum = CDbl(cmbCircum.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbOpenHeight_SelectedIndexChanged(sender As Object, e As System.EventArgs)
         If bIsLoading = True Then Exit Sub
 
         udtAccess.OpenHeight = CDbl(cmbOpenHeight.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbOpenWidth_SelectedIndexChanged(sender As Object, e As System.EventArgs)
         If bIsLoading = True Then Exit Sub
 
         udtAccess.OpenWidth = CDbl(cmbOpenWidth.Text) / udtGlobal.dUnits
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
     End Sub
 
 #Region "Style Buttons"
@@ -294,7 +294,7 @@ Partial Public Class frmAccessories
 
         ' --- Changed from ENTER 2/26/2009 to allow CHANGE
         giComponentFlag = pComponentFlag.Pockets
-        Call SetStyleOptions()
+        Call SetStyleOptions("")
         ' ---
 
     End Sub
@@ -341,7 +341,7 @@ Partial Public Class frmAccessories
 
         ' --- Changed from ENTER 2/26/2009 to allow CHANGE
         giComponentFlag = pComponentFlag.Pockets
-        Call SetStyleOptions()
+        Call SetStyleOptions("")
         ' ---
 
     End Sub
@@ -360,7 +360,7 @@ Partial Public Class frmAccessories
         udtSetting.PktWidth1 = CDbl(cmbPocketWidth(1).Text) / udtGlobal.dUnits
 
         giComponentFlag = pComponentFlag.Pockets
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
 
     End Sub
 
@@ -376,7 +376,7 @@ Partial Public Class frmAccessories
         udtSetting.PktWidth5 = CDbl(cmbPocketWidth(5).Text) / udtGlobal.dUnits
 
         giComponentFlag = pComponentFlag.Pockets
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
 
     End Sub
 
@@ -391,7 +391,7 @@ Partial Public Class frmAccessories
         udtSetting.PktWidth1 = CDbl(cmbPocketWidth(1).Text) / udtGlobal.dUnits
 
         giComponentFlag = pComponentFlag.Pockets
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
 
     End Sub
 
@@ -406,7 +406,7 @@ Partial Public Class frmAccessories
         udtSetting.PktWidth5 = CDbl(cmbPocketWidth(5).Text) / udtGlobal.dUnits
 
         giComponentFlag = pComponentFlag.Pockets
-        Call EnableSettingsByStyle()
+        Call EnableSettingsByStyle("")
 
     End Sub
 

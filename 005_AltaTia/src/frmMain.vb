@@ -84,10 +84,6 @@ Public Class frmMain
             If gbShowHelp = True Then
                 frmHelp.Close()
             End If
-
-            If frmTouchMode.Visible = True Then
-                frmTouchMode.Dispose()
-            End If
         End If
 
     End Sub

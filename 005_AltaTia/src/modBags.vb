@@ -182,11 +182,11 @@ Module modBags
         ' Allowance is added only when SeamAll is positive; with 0 the pieces keep their finished
         ' outline. Seams are added before the pieces are separated, while every layer still sits
         ' at the origin.
-        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(LF, colLFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps)
+        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(LF, colLFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps, True)
 
         'draw text
         'put text in the middle of front
@@ -320,9 +320,9 @@ Module modBags
         gsPieceName = "Tote Bag Straps"
         DrawText(dpP0, S)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps)
+        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps, True)
 
         ' The band and the strap are moved down by multiples of Depth.
         dpP0.X = 0 : dpP0.Y = -(udtAccess.Depth * 2)
@@ -475,10 +475,10 @@ Module modBags
         DrawText(dpP0, S)
 
 
-        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps)
+        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps, True)
 
         dpP0.X = 0 : dpP0.Y = -udtAccess.Depth
         SeparatePieces(SF, dpP0)
@@ -552,8 +552,8 @@ Module modBags
         gsPieceName = "Ruffle"
         DrawText(dpP0, S)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps)
+        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps, True)
 
         dpP0.X = 0 : dpP0.Y = -3
         SeparatePieces(S, dpP0)
@@ -651,9 +651,9 @@ Module modBags
         gsPieceName = "Drawstring"
         DrawText(dpP0, C)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront, True)
 
         dpP0.X = 0
         dpP0.Y = -3
@@ -928,7 +928,7 @@ Module modBags
         gdFacingLength = 20
         gdFacingWidth = 2
         gsPieceName = "Strap"
-        GeneralFacing(True)
+        GeneralFacing(True, False)
 
         dpP0.X = -5
         dpP0.Y = 0
@@ -1207,10 +1207,10 @@ Module modBags
         gsPieceName = "Bow Top Bag - Knot"
         DrawText(dpP0, W)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(W, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront, True)
 
         dpP0.X = 2
         dpP0.Y = -5
@@ -1500,10 +1500,10 @@ Module modBags
         gsPieceName = "Belt Loop"
         DrawText(dpP0, C)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps)
-        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(S, colStraps, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront, True)
 
         dpP0.X = udtAccess.Width * 1.5 : dpP0.Y = 0
         SeparatePieces(SF, dpP0)
@@ -1666,8 +1666,8 @@ Module modBags
 
         ' Only the front is passed True here.
         If udtSetting.SeamAll > 0 Then AddSeams(F, colUFront, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(C, colUCFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(SF, colUSFront, True)
 
         dpP0.X = udtAccess.Width * 1.5 : dpP0.Y = udtAccess.Height * 1.5
         SeparatePieces(C, dpP0)

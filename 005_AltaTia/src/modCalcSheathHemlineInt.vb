@@ -34,7 +34,7 @@ Partial Module modCalcSheathHemlineInt
         Else
             Dim none As Double = 0
             ' Only the third value is used here as the front side drop.
-            GetSkirtFinLength(none, none, FSideDrop, none)
+            GetSkirtFinLength(none, none, FSideDrop, none, 0)
         End If
 
         Dim pt2 As Point2d
@@ -65,7 +65,7 @@ Partial Module modCalcSheathHemlineInt
             BSideDrop = udtSetting.FYokeDepth
         Else
             Dim none As Double = 0
-            GetSkirtFinLength(none, none, none, BSideDrop)
+            GetSkirtFinLength(none, none, none, BSideDrop, 0)
         End If
 
         Dim pt2 As Point2d

@@ -53,4 +53,8 @@ Partial Module modControlArrays
 
     Friend chkCrotchPanel As DevExpress.XtraEditors.CheckEdit
 
+    Friend DTopLengthBtns(5) As CheckEdit
+
+    Friend cmbTummyAdj As ComboBoxEdit
+
 End Module

@@ -88,6 +88,20 @@ Module modDefaultsStructures
         Friend StretchType As Integer
         Friend StretchReduction As Double
         Friend ZeroEase As Boolean
+        Friend BNeckSplit As Double
+        Friend BShoulderPoint As Double
+        Friend BraCupSize As String
+        Friend BustApex As Double
+        Friend DartOverride As Double
+        Friend FNeckSplit As Double
+        Friend FShoulderPoint As Double
+        Friend NeckSplit As Double
+        Friend PantHemMove As Double
+        Friend ShldBust As Double
+        Friend SideHipPoint As Double
+        Friend SideWaistPoint As Double
+        Friend TummyAdj As Double
+        Friend UnderBust As Double
     End Structure
 
     Friend Structure Defaults
@@ -264,6 +278,27 @@ Module modDefaultsStructures
         Friend ZeroEase As Boolean
         Friend StretchType As Integer
         Friend StretchReduction As Double
+        Friend BDarts As Integer
+        Friend BShoulderDartLength As Double
+        Friend BShoulderPoint As Double
+        Friend BackShoulderDartName As String
+        Friend BustApex As Double
+        Friend DartOverride As Double
+        Friend FShoulderPoint As Double
+        Friend NeckSplit As Double
+        Friend PantHemMove As Double
+        Friend PantKneeDepth As Double
+        Friend PantKneeWidth As Double
+        Friend ShldBust As Double
+        Friend SideHipPoint As Double
+        Friend SideWaistPoint As Double
+        Friend TopHighHipLen As Integer
+        Friend TopHipLen As Integer
+        Friend TopKneeLen As Integer
+        Friend TopLenOption As Integer
+        Friend TopMidThighLen As Integer
+        Friend TopWaistLen As Integer
+        Friend TummyAdj As Double
     End Structure
 
 End Module

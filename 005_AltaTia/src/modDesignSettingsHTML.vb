@@ -7723,4 +7723,651 @@ IgnoreFinLength4:
 
     End Sub
 
+    ''' <summary>
+    ''' Adds the front and back sketch images, at their pixel size divided by d, for the catalog,
+    ''' print and save forms only. Other values of gsFormFlag add nothing.
+    ''' </summary>
+    Friend Sub LoadTechDrawings()
+
+        ' Divisor for the img width and height. A value of 1 keeps the natural size; 2 would turn
+        ' a 640 × 480 sketch into 320 × 240.
+        Dim d As Double = 1
+        Dim sReportImagesFolder As String = ""
+        Dim sImageFilePath As String
+        Dim sLocalRepPath As String = ""
+
+        ' A style opened from disk keeps its sketches under the garment type's Images folder,
+        ' named after the style. Otherwise the Temp_ files in the temporary folder are used.
+        If gbOpenStyle = True Then
+            GetReportsFilePath("Summary", sLocalRepPath, sReportImagesFolder)
+            sImageFilePath = sLocalRepPath & GetGarmentTypeForSave(giGarmentType) & "\Images\"
+        Else
+            sImageFilePath = udtImagePath.Temp
+        End If
+
+        ' Any exception is logged without a dialog. Rows already appended to sBodyText stay there,
+        ' so the report is still produced, only shorter.
+        Try
+            Select Case gsFormFlag
+                Case "frmCatalog", "frmPrint", "frmSave"
+                    If gbOpenStyle Then
+                        sImageName = sImageFilePath & udtStyle.StyleName & "_Front.png"
+                    Else
+                        sImageName = sImageFilePath & "Temp_Front.png"
+                    End If
+
+                    ' A missing front sketch means no header row and no front cell are written.
+                    If File.Exists(sImageName) Then
+                        sBodyText = sBodyText & "<tr>" & vbCrLf
+                        sBodyText = sBodyText & "<td>" & vbCrLf
+                        ' Uses the fixed gold border, not sBorderImage, so this header looks the
+                        ' same whichever routine ran before.
+                        sBodyText = sBodyText & "<div><img src=""images/grdGold.png""class=""center""alt="""""" />" & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "<div class=""textHeader"">Style Sketches</div>" & vbCrLf
+                        sBodyText = sBodyText & "<div><img src=""images/grdGold.png""class=""center""alt="""""" />" & "</div>" & vbCrLf
+
+                        sBodyText = sBodyText & "</td>" & vbCrLf
+                        sBodyText = sBodyText & "</tr>" & vbCrLf
+
+                        ' The bitmap is loaded only to read its width and height for the img tag.
+                        ' The src written is the local file path itself.
+                        Dim k As New Bitmap(sImageName)
+                        sImageTitle = "Front View"
+
+                        sBodyText = sBodyText & "<tr>" & vbCrLf
+                        sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
+                        sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & k.Width / d & """ height=""" & k.Height / d & """ /></div>" & vbCrLf
+                        sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "</td>" & vbCrLf
+                    End If
+
+                    If gbOpenStyle Then
+                        sImageName = sImageFilePath & udtStyle.StyleName & "_Back.png"
+                    Else
+                        sImageName = sImageFilePath & "Temp_Back.png"
+                    End If
+
+                    If File.Exists(sImageName) Then
+                        Dim t As New Bitmap(sImageName)
+                        sImageTitle = "Back View"
+                        sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
+                        sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & t.Width / d & """ height=""" & t.Height / d & """ /></div>" & vbCrLf
+                        sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
+                    End If
+                    sBodyText = sBodyText & "</td>" & vbCrLf
+                    sBodyText = sBodyText & "</tr>" & vbCrLf
+
+            End Select
+
+        Catch ex As Exception
+            Dim sProcName As String = CStr(System.Reflection.MethodInfo.GetCurrentMethod().Name)
+            Call GeneralErrorNoDialog(sProcName, ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds the style photos named in udtStyle from the garment type's Photos folder. The header
+    ''' row appears when any photo name is set, even if none of the files exist.
+    ''' </summary>
+    Friend Sub LoadStylePics()
+        Dim s As String = GetGarmentTypeForSave(giGarmentType)
+        Dim sFileName As String = ""
+        Dim sReportImagesFolder As String = ""
+
+        Call GetReportsFilePath("Summary", sReportImagesFolder, sImagePath)
+        sFileName = sReportImagesFolder & GetGarmentTypeForSave(giGarmentType) & "\Photos\"
+
+        Try
+            If udtStyle.FrontView <> "" Or udtStyle.BackView <> "" Or udtStyle.SideView <> "" Then
+                sBodyText = sBodyText & "<tr>" & vbCrLf
+                sBodyText = sBodyText & "<td>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""images/grdGold.png""class=""center""alt="""""" />" & "</div>" & vbCrLf
+                sBodyText = sBodyText & "<div class=""textHeader"">Style Images</div>" & vbCrLf
+                sBodyText = sBodyText & "</td>" & vbCrLf
+                sBodyText = sBodyText & "</tr>" & vbCrLf
+
+                If udtStyle.FrontView <> "" Then
+                    sImageName = sFileName & udtStyle.FrontView
+                    sImageTitle = "Front View"
+                    ' sImageTitle is assigned before each PlaceImageBelow call. A file that is
+                    ' named but missing is skipped without any message.
+                    If File.Exists(sImageName) Then Call PlaceImageBelow(sImageName)
+                End If
+
+                If udtStyle.BackView <> "" Then
+                    sImageName = sFileName & udtStyle.BackView
+                    sImageTitle = "Side View"
+                    If File.Exists(sImageName) Then Call PlaceImageBelow(sImageName)
+                End If
+
+                If udtStyle.SideView <> "" Then
+                    sImageName = sFileName & udtStyle.SideView
+                    sImageTitle = "Back View"
+                    If File.Exists(sImageName) Then Call PlaceImageBelow(sImageName)
+                End If
+            End If
+
+        Catch ex As Exception
+            Dim sProcName As String = CStr(System.Reflection.MethodInfo.GetCurrentMethod().Name)
+            Call GeneralErrorNoDialog(sProcName, ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Appends the "Body Measurements" section: a header row, then one label and value row per
+    ''' measurement. Values are read from udtMeas, and most are converted and rounded the same way.
+    ''' After that, an optional-measurements table is appended if the test below passes. Like the
+    ''' hemline sub, it writes rows only, so an enclosing table must already be open.
+    ''' </summary>
+    Friend Sub PrintSummaryMeasurementsHTML()
+
+        ' Basic Measurements
+        '************************************************************************************************************************************
+        sBorderImage = "images/grdGreen.png"
+
+        ' The header cell spans both columns with colspan 2. The header text sits between two
+        ' copies of the divider image.
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""""" & " /></div>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textHeader"" colspan=""2"">Body Measurements</div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""""" & " /></div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Chest Circumference:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        ' When a rounded number is joined to a string with &, VB formats it using the current
+        ' culture. The decimal separator in the output therefore follows the user's regional
+        ' settings. For example, 3.8 may appear as 3,8.
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.ChestCir * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Center Back Length:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.Cb * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Back Shoulder Width:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BWidth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Back Shoulder Slope:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BSlope * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Neck Circumference:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.NeckCir * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Natural Waist:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.WaistCir * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Hip Circumference:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.HipCir * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Crotch Length:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.CrotchLength * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Shoulder to Wrist:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        ' This value is appended exactly as stored in udtMeas. Unlike the rows around it, it gets
+        ' no dUnits conversion and no rounding.
+        sBodyText = sBodyText & "<div class=""textData"">" & udtMeas.ShWrist & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bicep Circumference:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.Bicep * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Height:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.Height * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bra Cup Size:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        ' The cup size is also written as stored, with no conversion or rounding.
+        sBodyText = sBodyText & "<div class=""textData"">" & udtMeas.BraCupSize & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Circumference:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BraBustCir * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point: "
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BraBustPt * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth: "
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustDepth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Point:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustPoint * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Mound:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustMound * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Curve:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustCurve * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        sBodyText = sBodyText & "<tr>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Radius:</div>" & vbNewLine
+        sBodyText = sBodyText & "</td>" & vbNewLine
+        sBodyText = sBodyText & "<td>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustRadius * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
+        sBodyText = sBodyText & "</tr>" & vbNewLine
+
+        '************************************************************************************************************************************
+
+        LoadOptionalMeasurementChart()
+
+        ' LoadOptionalMeasurementChart is called on every run, whether or not the optional section
+        ' is printed. This test uses And, not AndAlso, so CheckForOptionalData is always evaluated
+        ' too, even when OptionalDataFlag is False. Any side effects of that call happen either
+        ' way.
+        If udtGlobal.OptionalDataFlag = True And CheckForOptionalData() Then
+            ' The opening and closing table tags are written only when the test passes, so no
+            ' empty table is produced when there is no optional data. The new table sits inside
+            ' the current output, after the last body measurement row.
+            sBodyText = sBodyText & "<table>" & vbNewLine
+            PrintOptionalMeasurements()
+            sBodyText = sBodyText & "</table>" & vbNewLine
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds the body measurement photos from the Charts\Photos folder under gsSystemPath. As with
+    ''' the style photos, the header is written when any name is set, and missing files are skipped.
+    ''' </summary>
+    Friend Sub LoadMeasPics()
+        Try
+            If udtMeas.Photo1 <> "" Or udtMeas.Photo2 <> "" Or udtMeas.Photo3 <> "" Then
+                ' Left set to blue after this routine. Later rows that read sBorderImage get blue
+                ' unless they reset it, as DartStylesHTML does.
+                sBorderImage = "images/grdBlue.png"
+                ' Overwrites the sImagePath set by LoadStylePics, so code after this call sees the
+                ' Charts path.
+                sImagePath = gsSystemPath & "\Charts\Photos\"
+                sBodyText = sBodyText & "<tr>" & vbCrLf
+                sBodyText = sBodyText & "<td>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt="""""" />" & "</div>" & vbCrLf
+                sBodyText = sBodyText & "<div class=""textHeader"">Body Photos</div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt="""""" />" & "</div>" & vbCrLf
+                sBodyText = sBodyText & "</td>" & vbCrLf
+                sBodyText = sBodyText & "</tr>" & vbCrLf
+
+                If udtMeas.Photo1 <> "" Then
+                    sImageName = sImagePath & udtMeas.Photo1
+                    sImageTitle = "Front View"
+                    If File.Exists(sImageName) Then Call PlaceImageBelow(sImageName)
+
+                End If
+                If udtMeas.Photo2 <> "" Then
+                    sImageName = sImagePath & udtMeas.Photo2
+                    sImageTitle = "Side View"
+                    If File.Exists(sImageName) Then Call PlaceImageBelow(sImageName)
+                End If
+                If udtMeas.Photo3 <> "" Then
+                    sImageName = sImagePath & udtMeas.Photo3
+                    sImageTitle = "Back View"
+                    If File.Exists(sImageName) Then Call PlaceImageBelow(sImageName)
+                End If
+
+            End If
+        Catch ex As Exception
+            Dim sProcName As String = CStr(System.Reflection.MethodInfo.GetCurrentMethod().Name)
+            Call GeneralErrorNoDialog(sProcName, ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Appends the "Optional Data" section to the report table. This is a header framed by the
+    ''' border image, then a row for each optional measurement that is nonzero, then the ten
+    ''' user-named measurements. Spacer rows separate the groups. The rows assume the surrounding
+    ''' table has two columns: a label cell and a data cell.
+    ''' </summary>
+    Friend Sub PrintOptionalMeasurements()
+
+        ' The border image is set on every call, before the header is built. The path is relative,
+        ' so the browser resolves it against the folder the HTML report is opened from.
+        sBorderImage = "images/grdGreen.png"
+
+        sBodyText += "<tr>" & vbCrLf
+        sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
+        ' The same border image is drawn above and below the section title, framing it.
+        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
+        sBodyText += "<div class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "2" & Chr(34) & ">" & "Optional Data" & "</div>" & vbCrLf
+        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
+        sBodyText += "</td>" & vbCrLf
+        sBodyText += "</tr>" & vbCrLf
+
+        ' This spacer row holds a single cell, whereas the data rows hold two.
+        sBodyText += "<tr>" & vbCrLf
+        sBodyText += "<td>"
+        sBodyText += "&nbsp;"
+        sBodyText += "</td>" & vbCrLf 'Empty cell 1 
+        sBodyText += "</tr>" & vbCrLf
+
+        ' A zero measurement counts as not entered and gets no row. Every nonzero value, including
+        ' a negative one, is converted and listed. Each row is independent, so the rows that do
+        ' appear close up with no gaps between them.
+        If udtOptionalChart.ShortLength Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Center Back/Top Length:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            ' The stored value is multiplied by the unit factor, then rounded to RoundUnits
+            ' digits. For example, 10 × 2.54 with RoundUnits = 1 gives 25.4. Math.Round rounds
+            ' halves to the even digit by default, so 2.25 at one digit becomes 2.2, not 2.3. A
+            ' negative RoundUnits makes Math.Round throw.
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.ShortLength * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.KneeLength Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Center Back/Knee Length:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.KneeLength * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.FloorLength Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Center Back/Floor Length:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.FloorLength * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.InseamLength Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Pant Inseam Length:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.InseamLength * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.KneeDepth Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Knee Depth:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.KneeDepth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.SideseamFloor Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Sideseam to Floor:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.SideseamFloor * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.DartPtVert Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Underbust Circumference:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.UnderBust * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurement 44
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.HighHipCir Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Low Waist Circumference:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.HighHipCir * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 46
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.ElbowLength Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Underarm to Elbow:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.ElbowLength * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 48
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.WristLength Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Underarm to Wrist:" & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.WristLength * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 50
+            sBodyText += "</tr>" & vbCrLf
+        End If
+
+        ' This spacer always separates the fixed measurements from the user-named ones. It is
+        ' written even when neither group produced any rows.
+        sBodyText += "<tr>" & vbCrLf
+        sBodyText += "<td>"
+        sBodyText += "&nbsp;"
+        sBodyText += "</td>" & vbCrLf 'Empty cell 1
+        sBodyText += "</tr>" & vbCrLf
+
+        ' The label text comes from the user-entered MeasText field and is inserted into the HTML
+        ' exactly as stored. The value goes through the same unit conversion and rounding as the
+        ' fixed measurements above.
+        If udtOptionalChart.Meas1 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText1 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas1 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 51
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas2 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText2 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas2 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 52
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas3 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText3 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas3 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 53
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas4 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText4 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas4 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 54
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas5 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText5 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas5 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 55
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas6 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText6 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas6 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 56
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas7 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText7 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas7 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 57
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas8 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText8 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas8 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 58
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas9 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText9 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas9 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 59
+            sBodyText += "</tr>" & vbCrLf
+        End If
+        If udtOptionalChart.Meas10 Then
+            sBodyText += "<tr>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;" & udtOptionalChart.MeasText10 & ": " & "</div>" & vbCrLf
+            sBodyText += "</td>" & vbCrLf
+            sBodyText += "<td>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.Meas10 * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 60
+            sBodyText += "</tr>" & vbCrLf
+        End If
+
+        ' This closing spacer is always written, so the next section starts after a blank row even
+        ' when no optional measurements were entered.
+        sBodyText += "<tr>" & vbCrLf
+        sBodyText += "<td>" & vbCrLf
+        sBodyText += "<div>" & "&nbsp;" & "</div>" & vbCrLf
+        sBodyText += "</td>" & vbCrLf
+        sBodyText += "</tr>" & vbCrLf
+
+    End Sub
+
+    ''' <summary>
+    ''' Adds a separator row and a centered picture row for the given file. If the file does not
+    ''' exist, nothing is appended. The path is written into src as given, so it must be usable by
+    ''' the page.
+    ''' </summary>
+    Friend Sub PlaceImageBelow(ByVal sImageName As String)
+        Dim ImgPnt As Bitmap
+        Dim iRatio As Double = 1
+        If File.Exists(sImageName) = True Then
+            ImgPnt = New Bitmap(sImageName)
+            sBodyText = sBodyText + "<tr>" + vbCrLf
+            sBodyText = sBodyText + "<td colspan=" + Chr(34) + "3" + Chr(34) + ">" + vbCrLf
+            sBodyText = sBodyText + "<div><img src=" + Chr(34) + "images/grdGreen.png" + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+            sBodyText = sBodyText + "</td>" + vbCrLf
+            sBodyText = sBodyText + "</tr>" & vbCrLf
+            sBodyText = sBodyText + "<tr>" + vbCrLf
+            ' The scale factor works out to Width / 500, so any picture wider than 500 pixels is
+            ' shown exactly 500 wide with its height scaled by the same factor. For example, an
+            ' 800 x 600 image gives a ratio of 1.6 and is written as 500 x 375. Narrower images
+            ' keep a ratio of 1 and their own size.
+            If ImgPnt.Width > 500 Then
+                iRatio = ((ImgPnt.Width - 500) / 500) + 1
+            End If
+            sBodyText = sBodyText + "<td align=" + Chr(34) + "center" + Chr(34) + ">" + vbCrLf
+            ' Width and height are both divided by the same ratio, so the aspect ratio is kept.
+            ' CInt rounds the result to a whole pixel count for the attributes.
+            sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & " width=" + Chr(34) & CStr(CInt(ImgPnt.Width / iRatio)) & Chr(34) & " height=" + Chr(34) & CStr(CInt(ImgPnt.Height / iRatio)) & Chr(34) + " /></div>" & vbCrLf
+            sBodyText = sBodyText + "</td>" + vbCrLf
+            sBodyText = sBodyText + "</tr>" + vbCrLf
+        End If
+    End Sub
+
 End Module

@@ -257,7 +257,7 @@ Module modEmpireWaistDarts
 
 		gActiveCAD.SetLayer(-1, 108)
 		gActiveCAD.SetColor(-1, colLFront)
-		GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+		GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 		GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
 		Dim dRDart As modStructures.Point2d
@@ -319,7 +319,7 @@ Module modEmpireWaistDarts
 		dXPos = udtMeas.Cb * 0.44
 
 		gbBDartHemInt = False
-		GetSkirtFinLength(BackFinLength, BackFinLength, SideBackFinLength, SideBackFinLength)
+		GetSkirtFinLength(BackFinLength, BackFinLength, SideBackFinLength, SideBackFinLength, HemAllowance)
 		GetBackDartPoint(BUDartPoint, BLDartPoint)
 
 		dpR.X = RWDart.X

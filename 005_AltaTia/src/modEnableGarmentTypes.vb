@@ -137,26 +137,26 @@ Module modEnableGarmentTypes
         End If
 
         'Enable or disable the required buttons
-        DressSkirtBtns.Item(1).Enabled = bEnable
-        DressSkirtBtns.Item(2).Enabled = bEnable
-        DressSkirtBtns.Item(19).Enabled = bEnable
-        DressSkirtBtns.Item(7).Enabled = bEnable
-        DressSkirtBtns.Item(4).Enabled = bEnable
-        DressSkirtBtns.Item(5).Enabled = bEnable
-        DressSkirtBtns.Item(3).Enabled = bEnable
-        DressSkirtBtns.Item(6).Enabled = bEnable
-        DressSkirtBtns.Item(8).Enabled = bEnable
-        DressSkirtBtns.Item(9).Enabled = bEnable
-        DressSkirtBtns.Item(10).Enabled = bEnable
-        DressSkirtBtns.Item(20).Enabled = bEnable
-        DressSkirtBtns.Item(11).Enabled = bEnable
-        DressSkirtBtns.Item(12).Enabled = bEnable
-        DressSkirtBtns.Item(16).Enabled = bEnable
-        DressSkirtBtns.Item(13).Enabled = bEnable
-        DressSkirtBtns.Item(14).Enabled = bEnable
-        DressSkirtBtns.Item(15).Enabled = bEnable
-        DressSkirtBtns.Item(17).Enabled = bEnable
-        DressSkirtBtns.Item(18).Enabled = bEnable
+        DressSkirtBtns(1).Enabled = bEnable
+        DressSkirtBtns(2).Enabled = bEnable
+        DressSkirtBtns(19).Enabled = bEnable
+        DressSkirtBtns(7).Enabled = bEnable
+        DressSkirtBtns(4).Enabled = bEnable
+        DressSkirtBtns(5).Enabled = bEnable
+        DressSkirtBtns(3).Enabled = bEnable
+        DressSkirtBtns(6).Enabled = bEnable
+        DressSkirtBtns(8).Enabled = bEnable
+        DressSkirtBtns(9).Enabled = bEnable
+        DressSkirtBtns(10).Enabled = bEnable
+        DressSkirtBtns(20).Enabled = bEnable
+        DressSkirtBtns(11).Enabled = bEnable
+        DressSkirtBtns(12).Enabled = bEnable
+        DressSkirtBtns(16).Enabled = bEnable
+        DressSkirtBtns(13).Enabled = bEnable
+        DressSkirtBtns(14).Enabled = bEnable
+        DressSkirtBtns(15).Enabled = bEnable
+        DressSkirtBtns(17).Enabled = bEnable
+        DressSkirtBtns(18).Enabled = bEnable
 
         ' Lengths 1 and 2 share one set of rules; 3 and 4 have their own. Any other value leaves
         ' the buttons as the loop above set them.
@@ -172,29 +172,29 @@ Module modEnableGarmentTypes
                         Call SetDressWaistSkirtDarts()
                         'set the front waist
                         If udtStyle.LStyle = 2 Then
-                            HemSweepBtns.Item(2).Enabled = False
+                            HemSweepBtns(2).Enabled = False
                             If udtStyle.HemlineSweep = 2 Then
                                 udtStyle.HemlineSweep = 1
                                 udtStyleText.HemlineSweep = "Straight"
-                                HemSweepBtns.Item(udtStyle.HemlineSweep).Checked = True
+                                HemSweepBtns(udtStyle.HemlineSweep).Checked = True
                             End If
                         End If
                         ' With waist fit 3 and no front torso darts, lower style 2 is unavailable.
                         If udtStyle.NumFTorsoDarts = 0 Then
-                            DressSkirtBtns.Item(2).Enabled = False
+                            DressSkirtBtns(2).Enabled = False
                         End If
-                        DressSkirtBtns.Item(19).Enabled = False
-                        DressSkirtBtns.Item(8).Enabled = False
-                        DressSkirtBtns.Item(9).Enabled = False
-                        DressSkirtBtns.Item(13).Enabled = False
-                        DressSkirtBtns.Item(16).Enabled = False
-                        DressSkirtBtns.Item(14).Enabled = False
-                        DressSkirtBtns.Item(20).Enabled = False
+                        DressSkirtBtns(19).Enabled = False
+                        DressSkirtBtns(8).Enabled = False
+                        DressSkirtBtns(9).Enabled = False
+                        DressSkirtBtns(13).Enabled = False
+                        DressSkirtBtns(16).Enabled = False
+                        DressSkirtBtns(14).Enabled = False
+                        DressSkirtBtns(20).Enabled = False
                         ' A lower style in this list is reset to Classic; any other value is kept
                         ' as it is.
                         Select Case udtStyle.LStyle
                             Case 6, 8, 9, 10, 12, 13, 14, 16, 19, 20
-                                DressSkirtBtns.Item(1).Checked = True
+                                DressSkirtBtns(1).Checked = True
                                 udtStyle.LStyle = 1
                                 udtStyleText.LStyle = "Classic"
                         End Select
@@ -203,11 +203,11 @@ Module modEnableGarmentTypes
 
                         'set only the front
                         If udtStyle.LStyle = 2 Then
-                            HemSweepBtns.Item(2).Enabled = False
+                            HemSweepBtns(2).Enabled = False
                             If udtStyle.HemlineSweep = 2 Then
                                 udtStyle.HemlineSweep = 1
                                 udtStyleText.HemlineSweep = "Straight"
-                                HemSweepBtns.Item(udtStyle.HemlineSweep).Checked = True
+                                HemSweepBtns(udtStyle.HemlineSweep).Checked = True
                             End If
                         End If
                         'set the back waist style
@@ -219,34 +219,34 @@ Module modEnableGarmentTypes
                             ' removes 7, 8 and 12 to 18.
                             Case 3
                                 'enable abdart possibilities
-                                DressSkirtBtns.Item(16).Enabled = False
-                                DressSkirtBtns.Item(14).Enabled = False
-                                DressSkirtBtns.Item(17).Enabled = False
-                                DressSkirtBtns.Item(18).Enabled = False
+                                DressSkirtBtns(16).Enabled = False
+                                DressSkirtBtns(14).Enabled = False
+                                DressSkirtBtns(17).Enabled = False
+                                DressSkirtBtns(18).Enabled = False
                                 Select Case udtStyle.LStyle
                                     Case 14, 16, 17, 18
-                                        DressSkirtBtns.Item(1).Checked = True
+                                        DressSkirtBtns(1).Checked = True
                                         udtStyle.LStyle = 1
                                         udtStyleText.LStyle = "Classic"
                                 End Select
 
                             Case Else
                                 'disable abdart possibilities
-                                DressSkirtBtns.Item(7).Enabled = False
-                                DressSkirtBtns.Item(8).Enabled = False
-                                DressSkirtBtns.Item(12).Enabled = False
-                                DressSkirtBtns.Item(13).Enabled = False
-                                DressSkirtBtns.Item(16).Enabled = False
-                                DressSkirtBtns.Item(14).Enabled = False
-                                DressSkirtBtns.Item(15).Enabled = False
-                                DressSkirtBtns.Item(17).Enabled = False
-                                DressSkirtBtns.Item(18).Enabled = False
+                                DressSkirtBtns(7).Enabled = False
+                                DressSkirtBtns(8).Enabled = False
+                                DressSkirtBtns(12).Enabled = False
+                                DressSkirtBtns(13).Enabled = False
+                                DressSkirtBtns(16).Enabled = False
+                                DressSkirtBtns(14).Enabled = False
+                                DressSkirtBtns(15).Enabled = False
+                                DressSkirtBtns(17).Enabled = False
+                                DressSkirtBtns(18).Enabled = False
                                 'if an ab dart style selected change to classic
                                 Select Case udtStyle.LStyle
                                     Case 7, 8, 12, 13, 14, 15, 16, 17, 18
                                         udtStyle.LStyle = 1
                                         udtStyleText.LStyle = "Classic"
-                                        DressSkirtBtns.Item(udtStyle.LStyle).Checked = True
+                                        DressSkirtBtns(udtStyle.LStyle).Checked = True
                                 End Select
                         End Select
 
@@ -256,34 +256,34 @@ Module modEnableGarmentTypes
 
             Case 3
                 'disable the shorten length hemline options
-                DressSkirtBtns.Item(19).Enabled = False
+                DressSkirtBtns(19).Enabled = False
                 'Disable the waist styles
-                DressSkirtBtns.Item(8).Enabled = False
-                DressSkirtBtns.Item(9).Enabled = False
-                DressSkirtBtns.Item(10).Enabled = False
-                DressSkirtBtns.Item(12).Enabled = False
-                DressSkirtBtns.Item(13).Enabled = False
-                DressSkirtBtns.Item(14).Enabled = False
+                DressSkirtBtns(8).Enabled = False
+                DressSkirtBtns(9).Enabled = False
+                DressSkirtBtns(10).Enabled = False
+                DressSkirtBtns(12).Enabled = False
+                DressSkirtBtns(13).Enabled = False
+                DressSkirtBtns(14).Enabled = False
                 Select Case udtStyle.LStyle
                     Case 8, 9, 10, 12, 13, 14, 19
                         udtStyle.LStyle = 1
                         udtStyleText.LStyle = "Classic"
-                        DressSkirtBtns.Item(udtStyle.LStyle).Checked = True
+                        DressSkirtBtns(udtStyle.LStyle).Checked = True
 
                 End Select
                 'disable the waistbands
                 If udtStyle.FWaistStyle > 1 Or udtStyle.BWaistStyle > 1 Then
-                    DressSkirtBtns.Item(3).Enabled = False
-                    DressSkirtBtns.Item(7).Enabled = False
-                    DressSkirtBtns.Item(11).Enabled = False
-                    DressSkirtBtns.Item(15).Enabled = False
-                    DressSkirtBtns.Item(16).Enabled = False
-                    DressSkirtBtns.Item(17).Enabled = False
+                    DressSkirtBtns(3).Enabled = False
+                    DressSkirtBtns(7).Enabled = False
+                    DressSkirtBtns(11).Enabled = False
+                    DressSkirtBtns(15).Enabled = False
+                    DressSkirtBtns(16).Enabled = False
+                    DressSkirtBtns(17).Enabled = False
                     Select Case udtStyle.LStyle
                         Case 3, 7, 11, 15, 16, 17
                             udtStyle.LStyle = 1
                             udtStyleText.LStyle = "Classic"
-                            DressSkirtBtns.Item(udtStyle.LStyle).Checked = True
+                            DressSkirtBtns(udtStyle.LStyle).Checked = True
                     End Select
                 End If
                 'Check the clsoure not straight to ensure no ab dart style chosen
@@ -292,13 +292,13 @@ Module modEnableGarmentTypes
 
                     Case 3
                         'disable the peplum style dart options
-                        DressSkirtBtns.Item(16).Enabled = False
-                        DressSkirtBtns.Item(14).Enabled = False
-                        DressSkirtBtns.Item(17).Enabled = False
-                        DressSkirtBtns.Item(18).Enabled = False
+                        DressSkirtBtns(16).Enabled = False
+                        DressSkirtBtns(14).Enabled = False
+                        DressSkirtBtns(17).Enabled = False
+                        DressSkirtBtns(18).Enabled = False
                         Select Case udtStyle.LStyle
                             Case 14, 16, 17, 18
-                                DressSkirtBtns.Item(1).Checked = True
+                                DressSkirtBtns(1).Checked = True
                                 udtStyle.LStyle = 1
                                 udtStyleText.LStyle = "Classic"
                         End Select
@@ -306,18 +306,18 @@ Module modEnableGarmentTypes
                     Case Else
                         'set the back waist style
                         'disable abdart possibilities
-                        DressSkirtBtns.Item(7).Enabled = False
-                        DressSkirtBtns.Item(8).Enabled = False
-                        DressSkirtBtns.Item(12).Enabled = False
-                        DressSkirtBtns.Item(13).Enabled = False
-                        DressSkirtBtns.Item(16).Enabled = False
-                        DressSkirtBtns.Item(14).Enabled = False
-                        DressSkirtBtns.Item(15).Enabled = False
-                        DressSkirtBtns.Item(17).Enabled = False
-                        DressSkirtBtns.Item(18).Enabled = False
+                        DressSkirtBtns(7).Enabled = False
+                        DressSkirtBtns(8).Enabled = False
+                        DressSkirtBtns(12).Enabled = False
+                        DressSkirtBtns(13).Enabled = False
+                        DressSkirtBtns(16).Enabled = False
+                        DressSkirtBtns(14).Enabled = False
+                        DressSkirtBtns(15).Enabled = False
+                        DressSkirtBtns(17).Enabled = False
+                        DressSkirtBtns(18).Enabled = False
                         Select Case udtStyle.LStyle
                             Case 7, 8, 12, 13, 14, 15, 16, 17, 18
-                                DressSkirtBtns.Item(1).Checked = True
+                                DressSkirtBtns(1).Checked = True
                                 udtStyle.LStyle = 1
                                 udtStyleText.LStyle = "Classic"
                         End Select
@@ -329,23 +329,23 @@ Module modEnableGarmentTypes
                 Call EnableUpperBackWaistDarts(False)
 
             Case 4
-                DressSkirtBtns.Item(2).Enabled = False 'Disable the tulip waist
-                DressSkirtBtns.Item(6).Enabled = False 'Disable the tulip waist
-                DressSkirtBtns.Item(8).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(9).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(10).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(12).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(13).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(16).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(14).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(15).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(19).Enabled = False 'Disable the knee treatments
-                DressSkirtBtns.Item(20).Enabled = False 'Disable the train treatments
+                DressSkirtBtns(2).Enabled = False 'Disable the tulip waist
+                DressSkirtBtns(6).Enabled = False 'Disable the tulip waist
+                DressSkirtBtns(8).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(9).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(10).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(12).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(13).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(16).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(14).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(15).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(19).Enabled = False 'Disable the knee treatments
+                DressSkirtBtns(20).Enabled = False 'Disable the train treatments
                 Select Case udtStyle.LStyle
                     Case 2, 6, 8, 9, 10, 12, 13, 14, 15, 16, 20
                         udtStyle.LStyle = 1
                         udtStyleText.LStyle = "Classic"
-                        DressSkirtBtns.Item(udtStyle.LStyle).Checked = True
+                        DressSkirtBtns(udtStyle.LStyle).Checked = True
                 End Select
                 Call EnableUpperFrontWaistDarts(False)
                 Call EnableUpperBackWaistDarts(False)
@@ -353,16 +353,16 @@ Module modEnableGarmentTypes
                 udtStyle.NumFWaistDarts = udtStyle.NumFTorsoDarts
                 udtStyle.NumBWaistDarts = udtStyle.NumBTorsoDarts
                 If udtStyle.FWaistStyle > 1 Or udtStyle.BWaistStyle > 1 Then
-                    DressSkirtBtns.Item(17).Enabled = False
-                    DressSkirtBtns.Item(7).Enabled = False
-                    DressSkirtBtns.Item(11).Enabled = False
-                    DressSkirtBtns.Item(18).Enabled = False 'Disable the partial pleats
-                    DressSkirtBtns.Item(3).Enabled = False
+                    DressSkirtBtns(17).Enabled = False
+                    DressSkirtBtns(7).Enabled = False
+                    DressSkirtBtns(11).Enabled = False
+                    DressSkirtBtns(18).Enabled = False 'Disable the partial pleats
+                    DressSkirtBtns(3).Enabled = False
                     Select Case udtStyle.LStyle
                         Case 3, 7, 11, 17, 18
                             udtStyle.LStyle = 1
                             udtStyleText.LStyle = "Classic"
-                            DressSkirtBtns.Item(udtStyle.LStyle).Checked = True
+                            DressSkirtBtns(udtStyle.LStyle).Checked = True
                     End Select
                 End If
 
@@ -371,25 +371,25 @@ Module modEnableGarmentTypes
         ' Runs after the ULength branches, so it wins over them. Buttons 1 and 5 are re-enabled
         ' even when ULength 0 switched every button off.
         If udtStyleText.UStyle = "Wrap Dress" Then
-            DressSkirtBtns.Item(1).Enabled = True
-            DressSkirtBtns.Item(5).Enabled = True
+            DressSkirtBtns(1).Enabled = True
+            DressSkirtBtns(5).Enabled = True
             ' The wrap dress cannot use hem sweep 3. If it is selected, it falls back to 1
             ' "Straight".
-            HemSweepBtns.Item(3).Enabled = False
+            HemSweepBtns(3).Enabled = False
             If udtStyle.HemlineSweep = 3 Then
                 udtStyle.HemlineSweep = 1
                 udtStyleText.HemlineSweep = "Straight"
-                HemSweepBtns.Item(udtStyle.HemlineSweep).Checked = True
+                HemSweepBtns(udtStyle.HemlineSweep).Checked = True
             End If
             ' Every hem shape is switched off first, then only shapes 1 and 6 are switched back
             ' on. Any other current shape falls back to 1 "Straight".
             AllFormSettings.EnableHemShape(False)
-            HemShapeBtns.Item(1).Enabled = True
-            HemShapeBtns.Item(6).Enabled = True
+            HemShapeBtns(1).Enabled = True
+            HemShapeBtns(6).Enabled = True
             If udtStyle.HemShape <> 1 And udtStyle.HemShape <> 6 Then
                 udtStyle.HemShape = 1
                 udtStyleText.HemShape = ("Straight")
-                HemShapeBtns.Item(udtStyle.HemShape).Checked = True
+                HemShapeBtns(udtStyle.HemShape).Checked = True
             End If
         End If
 
@@ -408,26 +408,26 @@ Module modEnableGarmentTypes
         End If
 
         'Enable or disable the required buttons
-        DressSkirtBtns.Item(1).Enabled = bEnable
-        DressSkirtBtns.Item(2).Enabled = bEnable
-        DressSkirtBtns.Item(19).Enabled = bEnable
-        DressSkirtBtns.Item(7).Enabled = bEnable
-        DressSkirtBtns.Item(4).Enabled = bEnable
-        DressSkirtBtns.Item(5).Enabled = bEnable
-        DressSkirtBtns.Item(3).Enabled = bEnable
-        DressSkirtBtns.Item(6).Enabled = bEnable
-        DressSkirtBtns.Item(8).Enabled = bEnable
-        DressSkirtBtns.Item(9).Enabled = bEnable
-        DressSkirtBtns.Item(10).Enabled = bEnable
-        DressSkirtBtns.Item(20).Enabled = bEnable
-        DressSkirtBtns.Item(11).Enabled = bEnable
-        DressSkirtBtns.Item(12).Enabled = bEnable
-        DressSkirtBtns.Item(16).Enabled = bEnable
-        DressSkirtBtns.Item(13).Enabled = bEnable
-        DressSkirtBtns.Item(14).Enabled = bEnable
-        DressSkirtBtns.Item(15).Enabled = bEnable
-        DressSkirtBtns.Item(17).Enabled = bEnable
-        DressSkirtBtns.Item(18).Enabled = bEnable
+        DressSkirtBtns(1).Enabled = bEnable
+        DressSkirtBtns(2).Enabled = bEnable
+        DressSkirtBtns(19).Enabled = bEnable
+        DressSkirtBtns(7).Enabled = bEnable
+        DressSkirtBtns(4).Enabled = bEnable
+        DressSkirtBtns(5).Enabled = bEnable
+        DressSkirtBtns(3).Enabled = bEnable
+        DressSkirtBtns(6).Enabled = bEnable
+        DressSkirtBtns(8).Enabled = bEnable
+        DressSkirtBtns(9).Enabled = bEnable
+        DressSkirtBtns(10).Enabled = bEnable
+        DressSkirtBtns(20).Enabled = bEnable
+        DressSkirtBtns(11).Enabled = bEnable
+        DressSkirtBtns(12).Enabled = bEnable
+        DressSkirtBtns(16).Enabled = bEnable
+        DressSkirtBtns(13).Enabled = bEnable
+        DressSkirtBtns(14).Enabled = bEnable
+        DressSkirtBtns(15).Enabled = bEnable
+        DressSkirtBtns(17).Enabled = bEnable
+        DressSkirtBtns(18).Enabled = bEnable
         ' The skirt length combo starts disabled, and each length from 1 to 4 re-enables it.
         cmbSkirtLength.Enabled = False 'Can't use short waist length
 
@@ -452,29 +452,29 @@ Module modEnableGarmentTypes
                         Call SetDressWaistSkirtDarts()
                         'set the front waist
                         If udtStyle.LStyle = 2 Then
-                            HemSweepBtns.Item(2).Enabled = False
+                            HemSweepBtns(2).Enabled = False
                             If udtStyle.HemlineSweep = 2 Then
                                 udtStyle.HemlineSweep = 1
                                 udtStyleText.HemlineSweep = "Straight"
-                                HemSweepBtns.Item(udtStyle.HemlineSweep).Checked = True
+                                HemSweepBtns(udtStyle.HemlineSweep).Checked = True
                             End If
                         End If
                         If udtStyle.NumFTorsoDarts = 0 Then
-                            DressSkirtBtns.Item(2).Enabled = False
+                            DressSkirtBtns(2).Enabled = False
                         End If
-                        DressSkirtBtns.Item(19).Enabled = False
-                        DressSkirtBtns.Item(6).Enabled = False
-                        DressSkirtBtns.Item(8).Enabled = False
-                        DressSkirtBtns.Item(9).Enabled = False
-                        DressSkirtBtns.Item(10).Enabled = False
-                        DressSkirtBtns.Item(12).Enabled = False
-                        DressSkirtBtns.Item(13).Enabled = False
-                        DressSkirtBtns.Item(16).Enabled = False
-                        DressSkirtBtns.Item(14).Enabled = False
-                        DressSkirtBtns.Item(20).Enabled = False
+                        DressSkirtBtns(19).Enabled = False
+                        DressSkirtBtns(6).Enabled = False
+                        DressSkirtBtns(8).Enabled = False
+                        DressSkirtBtns(9).Enabled = False
+                        DressSkirtBtns(10).Enabled = False
+                        DressSkirtBtns(12).Enabled = False
+                        DressSkirtBtns(13).Enabled = False
+                        DressSkirtBtns(16).Enabled = False
+                        DressSkirtBtns(14).Enabled = False
+                        DressSkirtBtns(20).Enabled = False
                         Select Case udtStyle.LStyle
                             Case 6, 8, 9, 10, 12, 13, 14, 16, 19, 20
-                                DressSkirtBtns.Item(1).Checked = True
+                                DressSkirtBtns(1).Checked = True
                                 udtStyle.LStyle = 1
                                 udtStyleText.LStyle = "Classic"
                         End Select
@@ -483,11 +483,11 @@ Module modEnableGarmentTypes
 
                         'set only the front
                         If udtStyle.LStyle = 2 Then
-                            HemSweepBtns.Item(2).Enabled = False
+                            HemSweepBtns(2).Enabled = False
                             If udtStyle.HemlineSweep = 2 Then
                                 udtStyle.HemlineSweep = 1
                                 udtStyleText.HemlineSweep = "Straight"
-                                HemSweepBtns.Item(udtStyle.HemlineSweep).Checked = True
+                                HemSweepBtns(udtStyle.HemlineSweep).Checked = True
                             End If
                         End If
                         'set the back waist style
@@ -496,32 +496,32 @@ Module modEnableGarmentTypes
 
                             Case 3
                                 'enable abdart possibilities
-                                DressSkirtBtns.Item(16).Enabled = False
-                                DressSkirtBtns.Item(14).Enabled = False
-                                DressSkirtBtns.Item(17).Enabled = False
-                                DressSkirtBtns.Item(18).Enabled = False
+                                DressSkirtBtns(16).Enabled = False
+                                DressSkirtBtns(14).Enabled = False
+                                DressSkirtBtns(17).Enabled = False
+                                DressSkirtBtns(18).Enabled = False
                                 Select Case udtStyle.LStyle
                                     Case 14, 16, 17, 18
-                                        DressSkirtBtns.Item(1).Checked = True
+                                        DressSkirtBtns(1).Checked = True
                                         udtStyle.LStyle = 1
                                         udtStyleText.LStyle = "Classic"
                                 End Select
 
                             Case Else
                                 'disable abdart possibilities
-                                DressSkirtBtns.Item(7).Enabled = False
-                                DressSkirtBtns.Item(8).Enabled = False
-                                DressSkirtBtns.Item(12).Enabled = False
-                                DressSkirtBtns.Item(13).Enabled = False
-                                DressSkirtBtns.Item(16).Enabled = False
-                                DressSkirtBtns.Item(14).Enabled = False
-                                DressSkirtBtns.Item(15).Enabled = False
-                                DressSkirtBtns.Item(17).Enabled = False
-                                DressSkirtBtns.Item(18).Enabled = False
+                                DressSkirtBtns(7).Enabled = False
+                                DressSkirtBtns(8).Enabled = False
+                                DressSkirtBtns(12).Enabled = False
+                                DressSkirtBtns(13).Enabled = False
+                                DressSkirtBtns(16).Enabled = False
+                                DressSkirtBtns(14).Enabled = False
+                                DressSkirtBtns(15).Enabled = False
+                                DressSkirtBtns(17).Enabled = False
+                                DressSkirtBtns(18).Enabled = False
                                 'if an ab dart style selected change to classic
                                 Select Case udtStyle.LStyle
                                     Case 7, 8, 12, 13, 14, 15, 16, 17, 18
-                                        DressSkirtBtns.Item(1).Checked = True
+                                        DressSkirtBtns(1).Checked = True
                                         udtStyle.LStyle = 1
                                         udtStyleText.LStyle = "Classic"
                                 End Select
@@ -533,17 +533,17 @@ Module modEnableGarmentTypes
 
             Case 3
                 cmbSkirtLength.Enabled = True 'Can use short waist length
-                DressSkirtBtns.Item(19).Enabled = False 'Disable the knee treatments
+                DressSkirtBtns(19).Enabled = False 'Disable the knee treatments
                 'disable the tulip and peplum buttons
-                DressSkirtBtns.Item(6).Enabled = False
-                DressSkirtBtns.Item(9).Enabled = False
-                DressSkirtBtns.Item(10).Enabled = False
-                DressSkirtBtns.Item(12).Enabled = False
-                DressSkirtBtns.Item(13).Enabled = False
-                DressSkirtBtns.Item(14).Enabled = False
+                DressSkirtBtns(6).Enabled = False
+                DressSkirtBtns(9).Enabled = False
+                DressSkirtBtns(10).Enabled = False
+                DressSkirtBtns(12).Enabled = False
+                DressSkirtBtns(13).Enabled = False
+                DressSkirtBtns(14).Enabled = False
                 Select Case udtStyle.LStyle
                     Case 6, 9, 10, 12, 13, 14, 19
-                        DressSkirtBtns.Item(1).Checked = True
+                        DressSkirtBtns(1).Checked = True
                         udtStyle.LStyle = 1
                         udtStyleText.LStyle = "Classic"
                     ' Styles 7, 8 and 11 keep their value at this point. Only the waistband check
@@ -557,14 +557,14 @@ Module modEnableGarmentTypes
                 End Select
                 'disable the waistbands
                 If udtStyle.FWaistStyle > 1 Or udtStyle.BWaistStyle > 1 Then
-                    DressSkirtBtns.Item(3).Enabled = False
-                    DressSkirtBtns.Item(7).Enabled = False
-                    DressSkirtBtns.Item(11).Enabled = False
-                    DressSkirtBtns.Item(15).Enabled = False
-                    DressSkirtBtns.Item(16).Enabled = False
+                    DressSkirtBtns(3).Enabled = False
+                    DressSkirtBtns(7).Enabled = False
+                    DressSkirtBtns(11).Enabled = False
+                    DressSkirtBtns(15).Enabled = False
+                    DressSkirtBtns(16).Enabled = False
                     Select Case udtStyle.LStyle
                         Case 3, 7, 11, 15, 16
-                            DressSkirtBtns.Item(1).Checked = True
+                            DressSkirtBtns(1).Checked = True
                             udtStyle.LStyle = 1
                             udtStyleText.LStyle = "Classic"
                     End Select
@@ -574,21 +574,21 @@ Module modEnableGarmentTypes
 
             Case 4
                 cmbSkirtLength.Enabled = True 'Can use short waist length
-                DressSkirtBtns.Item(2).Enabled = False 'Disable the tulip waist
-                DressSkirtBtns.Item(6).Enabled = False 'Disable the tulip waist
-                DressSkirtBtns.Item(8).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(9).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(10).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(12).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(13).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(16).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(14).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(15).Enabled = False 'Disable the peplum styles
-                DressSkirtBtns.Item(19).Enabled = False 'Disable the knee treatments
-                DressSkirtBtns.Item(20).Enabled = False 'Disable the train treatments
+                DressSkirtBtns(2).Enabled = False 'Disable the tulip waist
+                DressSkirtBtns(6).Enabled = False 'Disable the tulip waist
+                DressSkirtBtns(8).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(9).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(10).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(12).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(13).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(16).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(14).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(15).Enabled = False 'Disable the peplum styles
+                DressSkirtBtns(19).Enabled = False 'Disable the knee treatments
+                DressSkirtBtns(20).Enabled = False 'Disable the train treatments
                 Select Case udtStyle.LStyle
                     Case 2, 6, 8, 9, 10, 12, 13, 14, 15, 16, 20
-                        DressSkirtBtns.Item(1).Checked = True
+                        DressSkirtBtns(1).Checked = True
                         udtStyle.LStyle = 1
                         udtStyleText.LStyle = "Classic"
                 End Select
@@ -598,13 +598,13 @@ Module modEnableGarmentTypes
                 udtStyle.NumFWaistDarts = udtStyle.NumFTorsoDarts
                 udtStyle.NumBWaistDarts = udtStyle.NumBTorsoDarts
                 If udtStyle.FWaistStyle > 1 Or udtStyle.BWaistStyle > 1 Then
-                    DressSkirtBtns.Item(7).Enabled = False
-                    DressSkirtBtns.Item(11).Enabled = False
-                    DressSkirtBtns.Item(18).Enabled = False 'Disable the partial pleats
+                    DressSkirtBtns(7).Enabled = False
+                    DressSkirtBtns(11).Enabled = False
+                    DressSkirtBtns(18).Enabled = False 'Disable the partial pleats
                     ' This fallback compares the style's display text, not its index.
                     Select Case udtStyleText.LStyle
                         Case "Knife Pleats", "Handkerchief", "Draped"
-                            DressSkirtBtns.Item(1).Checked = True
+                            DressSkirtBtns(1).Checked = True
                             udtStyle.LStyle = 1
                             udtStyleText.LStyle = "Classic"
                     End Select
@@ -627,7 +627,7 @@ Module modEnableGarmentTypes
             If udtStyle.UStyle <> 1 Then
                 udtStyle.Styleline = 1
                 udtStyleText.Styleline = "None"
-                UFDartBtns.Item(udtStyle.Styleline).Checked = True
+                UFDartBtns(udtStyle.Styleline).Checked = True
             End If
             ' Waist ease is forced to zero on every call.
             udtSetting.WaistEase = 0
@@ -645,48 +645,48 @@ Module modEnableGarmentTypes
                 Case "Maillot"
                     Call AllFormSettings.EnablePantyStyles(False)
                     'disable the tankini bodice styles
-                    BodiceStyleBtns.Item(3).Enabled = True
-                    BodiceStyleBtns.Item(4).Enabled = True
-                    LeotardLegCutBtns.Item(5).Enabled = True
+                    BodiceStyleBtns(3).Enabled = True
+                    BodiceStyleBtns(4).Enabled = True
+                    LeotardLegCutBtns(5).Enabled = True
                     ' The bodice style is always reset to 1 "Tank" for all three swimwear styles.
                     udtStyle.BodiceStyle = 1
                     udtStyleText.BodiceStyle = "Tank"
-                    BodiceStyleBtns.Item(udtStyle.BodiceStyle).Checked = True
-                    UFDartBtns.Item(1).Enabled = True
-                    UFDartBtns.Item(2).Enabled = True
-                    UFDartBtns.Item(3).Enabled = True
+                    BodiceStyleBtns(udtStyle.BodiceStyle).Checked = True
+                    UFDartBtns(1).Enabled = True
+                    UFDartBtns(2).Enabled = True
+                    UFDartBtns(3).Enabled = True
 
                 Case "Tankini"
                     Call AllFormSettings.EnablePantyStyles(True)
                     udtStyle.BodiceStyle = 1
                     udtStyleText.BodiceStyle = "Tank"
-                    BodiceStyleBtns.Item(udtStyle.BodiceStyle).Checked = True
-                    UFDartBtns.Item(1).Enabled = False
-                    UFDartBtns.Item(2).Enabled = False
-                    UFDartBtns.Item(3).Enabled = False
-                    BodiceStyleBtns.Item(4).Enabled = False
+                    BodiceStyleBtns(udtStyle.BodiceStyle).Checked = True
+                    UFDartBtns(1).Enabled = False
+                    UFDartBtns(2).Enabled = False
+                    UFDartBtns(3).Enabled = False
+                    BodiceStyleBtns(4).Enabled = False
                     ' Tankini and Bikini both lose leg cut 5. The leg style is forced to 1 so no
                     ' disabled button stays checked.
-                    LeotardLegCutBtns.Item(5).Enabled = False 'can't select high cut leg
+                    LeotardLegCutBtns(5).Enabled = False 'can't select high cut leg
                     udtStyle.LeotardLegStyle = 1 'therefore defaults to hip cut
                     udtStyleText.LeotardLegStyle = "Hip Cut"
-                    LeotardLegCutBtns.Item(udtStyle.LeotardLegStyle).Checked = True 'changes the button
+                    LeotardLegCutBtns(udtStyle.LeotardLegStyle).Checked = True 'changes the button
 
                 Case "Bikini"
                     Call AllFormSettings.EnablePantyStyles(True)
                     udtStyle.BodiceStyle = 1
                     udtStyleText.BodiceStyle = "Tank"
-                    BodiceStyleBtns.Item(udtStyle.BodiceStyle).Checked = True
-                    UFDartBtns.Item(1).Enabled = False
-                    UFDartBtns.Item(2).Enabled = False
-                    UFDartBtns.Item(3).Enabled = False
+                    BodiceStyleBtns(udtStyle.BodiceStyle).Checked = True
+                    UFDartBtns(1).Enabled = False
+                    UFDartBtns(2).Enabled = False
+                    UFDartBtns(3).Enabled = False
                     ' Bikini also loses bodice style 3, which Tankini keeps.
-                    BodiceStyleBtns.Item(3).Enabled = False
-                    BodiceStyleBtns.Item(4).Enabled = False
-                    LeotardLegCutBtns.Item(5).Enabled = False 'can't select high cut leg
+                    BodiceStyleBtns(3).Enabled = False
+                    BodiceStyleBtns(4).Enabled = False
+                    LeotardLegCutBtns(5).Enabled = False 'can't select high cut leg
                     udtStyle.LeotardLegStyle = 1 'therefore defaults to hip cut
                     udtStyleText.LeotardLegStyle = "Hip Cut"
-                    LeotardLegCutBtns.Item(udtStyle.LeotardLegStyle).Checked = True 'changes the button
+                    LeotardLegCutBtns(udtStyle.LeotardLegStyle).Checked = True 'changes the button
 
             End Select
 

@@ -523,4 +523,19 @@ Partial Module modEnumerations
         FROG_CLOSURE = 3
     End Enum
 
+    Friend Enum eYokeSeam
+        Neckline = 0
+    End Enum
+
+    Friend Enum eCustomBoxButtons
+        btOKOnly = 1
+    End Enum
+
+    Friend Enum BodyTypes
+        WOMAN = 0
+        Women = 0
+        Men = 1
+        Children = 2
+    End Enum
+
 End Module

@@ -6,42 +6,6 @@ Imports System.IO
 Partial Module modFormRoutines
 
     ''' <summary>
-    ''' Default pocket height and width for a pocket style (inches).
-    ''' </summary>
-    Friend Sub GetDefaultPocketSizes(ByVal sPocket As String, ByRef dHeight As Double, ByRef dWidth As Double)
-        Select Case sPocket
-            Case "Jeans", "Baseball"
-                dHeight = 6 : dWidth = 5.5
-            Case "Cargo", "Bellows", "Box", "Accordion"
-                dHeight = 7.5 : dWidth = 6.5
-            Case Else
-                dHeight = 7 : dWidth = 6
-        End Select
-    End Sub
-
-    ''' <summary>
-    ''' Default flap height and width for a flap style (inches).
-    ''' </summary>
-    Friend Sub GetDefaultFlapSizes(ByVal sFlap As String, ByRef dHeight As Double, ByRef dWidth As Double)
-        Select Case sFlap
-            Case "Pointed", "Chevron", "Diamond", "Triangle"
-                dHeight = 3 : dWidth = 6
-            Case Else
-                dHeight = 2.5 : dWidth = 6
-        End Select
-    End Sub
-
-    ''' <summary>
-    ''' Fills the accessories' pocket and flap combos with the styles the pocket routines draw.
-    ''' </summary>
-    Friend Sub LoadAccessoriesComboBoxes()
-        frmAccessories.cmbPocket1.Properties.Items.Clear()
-        frmAccessories.cmbPocket1.Properties.Items.AddRange(New String() {"No Pocket", "Accordion", "Angled", "Banded", "Baseball", "Bellows", "Box", "Cargo", "Chevron", "Diamond", "Gathered", "Gusset", "Jeans", "Patch", "Vee Patch", "Zip Patch"})
-        frmAccessories.cmbPocket5.Properties.Items.Clear()
-        frmAccessories.cmbPocket5.Properties.Items.AddRange(New String() {"No Flap", "Bellows", "Chevron", "Diamond", "Pleated", "Pointed", "Rectangle", "Round", "Scalloped", "Slant", "Tab", "Triangle", "Tucked", "Tulip"})
-    End Sub
-
-    ''' <summary>
     ''' Mirrors the entities of one layer about the line dpP0-dpP1, keeping the original.
     ''' </summary>
     Friend Sub MirrorPiece(ByVal lLayerNum As Integer, ByVal dpP0 As Point2d, ByVal dpP1 As Point2d)
@@ -109,16 +73,79 @@ Partial Module modFormRoutines
     End Function
 
     ''' <summary>
-    ''' Fills the historic screen's ease combos with 0 to 4 in eighths.
+    ''' Fills the current garment screen's ease combos with 0 to 4 in eighths.
     ''' </summary>
     Friend Sub LoadEaseComboBoxes()
         Dim d As Double
-        For Each cmb As DevExpress.XtraEditors.ComboBoxEdit In New DevExpress.XtraEditors.ComboBoxEdit() {frmHistoric.cmbChestEase, frmHistoric.cmbWaistEase, frmHistoric.cmbHipEase, frmHistoric.cmbCrotchEase}
+        For Each cmb As DevExpress.XtraEditors.ComboBoxEdit In New DevExpress.XtraEditors.ComboBoxEdit() {cmbChestEase, cmbWaistEase, cmbHipEase, cmbCrotchEase}
+            If cmb Is Nothing Then Continue For
             cmb.Properties.Items.Clear()
             For d = 0 To 4 Step 0.125
                 cmb.Properties.Items.Add(Format(d * udtGlobal.dUnits, "0.000"))
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes Contents\HTML\Settings.htm for one style setting: its name and, where the help holds
+    ''' one, its picture from Help\Images\StyleSettings.
+    ''' </summary>
+    Friend Sub GenerateSettingsHTML(ByVal sSetting As String)
+        Dim sBodyText As String = ""
+        Dim sImage As String = gsSystemPath & "\Help\Images\StyleSettings\" & sSetting & ".png"
+
+        Try
+            sBodyText &= "<!doctype html>" & vbNewLine
+            sBodyText &= "<html>" & vbNewLine
+            sBodyText &= "<head>" & vbNewLine
+            sBodyText &= "<title>" & sSetting & "</title>" & vbNewLine
+            sBodyText &= "<meta http-equiv=" & Chr(34) & "Content-Type" & Chr(34) & " content=" & Chr(34) & "text/html; charset=utf-8" & Chr(34) & ">" & vbNewLine
+            sBodyText &= "</head>" & vbNewLine
+            sBodyText &= "<body>" & vbNewLine
+            sBodyText &= "<h3>" & sSetting & "</h3>" & vbNewLine
+            If File.Exists(sImage) Then sBodyText &= "<img src=" & Chr(34) & sImage & Chr(34) & ">" & vbNewLine
+            sBodyText &= "</body>" & vbNewLine
+            sBodyText &= "</html>" & vbNewLine
+            File.WriteAllText(gsSystemPath & "\Contents\HTML\Settings.htm", sBodyText)
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralErrorNoDialog(sProcName, ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the measurements help page for the measurement in giMeasIndex.
+    ''' </summary>
+    Friend Sub GetMeasuresHelp()
+        GenerateMeasuresHelpHTML()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the optional measurements of the current chart when it has any.
+    ''' </summary>
+    Friend Sub OpenOptionalMeasurementChart()
+        If CheckForOptionalMeasurementRecord() Then LoadOptionalMeasurementChart()
+    End Sub
+
+    ''' <summary>
+    ''' Puts the default labels (Config DMeasText1-10) on the ten extra measurement boxes.
+    ''' </summary>
+    Friend Sub SetDefaultMeasurementLabels()
+        Try
+            frmMeasure.lblMeas1.Text = udtOptionalChart.DMeasText1
+            frmMeasure.lblMeas2.Text = udtOptionalChart.DMeasText2
+            frmMeasure.lblMeas3.Text = udtOptionalChart.DMeasText3
+            frmMeasure.lblMeas4.Text = udtOptionalChart.DMeasText4
+            frmMeasure.lblMeas5.Text = udtOptionalChart.DMeasText5
+            frmMeasure.lblMeas6.Text = udtOptionalChart.DMeasText6
+            frmMeasure.lblMeas7.Text = udtOptionalChart.DMeasText7
+            frmMeasure.lblMeas8.Text = udtOptionalChart.DMeasText8
+            frmMeasure.lblMeas9.Text = udtOptionalChart.DMeasText9
+            frmMeasure.lblMeas10.Text = udtOptionalChart.DMeasText10
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
     End Sub
 
 End Module

@@ -19,4 +19,10 @@ Partial Module modGlobals
 
     Friend gdFBottomBand As Double 'Back Left Bottom of ankle band
 
+
+
+
+
+
+
 End Module

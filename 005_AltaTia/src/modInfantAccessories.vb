@@ -134,7 +134,7 @@ Module modInfantAccessories
         SetMirrorLineXData(glEHandle0) 'set
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
 
         ' Width / 2 / 2 is a quarter of Width, the middle of the half piece.
         dpP0.X = udtAccess.Width / 2 / 2
@@ -215,7 +215,7 @@ Module modInfantAccessories
         AddLineBP(dpP0, dpP1)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
 
         dpP0.X = udtAccess.Width / 3
         dpP0.Y = udtAccess.Length / 2
@@ -388,8 +388,8 @@ Module modInfantAccessories
 
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height / 2
@@ -518,9 +518,9 @@ Module modInfantAccessories
         AddTextBP(dpP0, gsPieceName)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2
@@ -788,17 +788,17 @@ Module modInfantAccessories
         AddTextBP(dpP0, gsPieceName)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
         ' There is one AddSeams call per layer drawn above, each with the colour that layer was
         ' drawn in. A new piece needs its own call.
-        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack, True)
 
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps)
-        If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(131, colYFront, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Height / 2
@@ -1551,10 +1551,10 @@ Module modInfantAccessories
         DrawText(dpP0, 102)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(143, colStraps, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2
@@ -1746,7 +1746,7 @@ Module modInfantAccessories
         AddLineBP(dpP0, dpP1)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2
@@ -1834,7 +1834,7 @@ Module modInfantAccessories
         AddLineBP(dpP0, dpP1)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = ((udtAccess.Length / 2) + udtAccess.Depth) / 2
@@ -1969,8 +1969,8 @@ Module modInfantAccessories
         AddLineBP(dpP0, dpP1)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
 
         dpP0.X = udtAccess.Width / 3
         dpP0.Y = udtAccess.Length / 2
@@ -2031,7 +2031,7 @@ Module modInfantAccessories
 
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2
@@ -2103,7 +2103,7 @@ Module modInfantAccessories
         AddLineBP(dpP0, dpP1)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2
@@ -2331,8 +2331,8 @@ Module modInfantAccessories
         'Add seams if given
         If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
         If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
-        If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack)
-        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront)
+        If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
 
         'Separate the pieces
         dpP0.X = iHeight / 2 + (iDepth / 2 * 3)
@@ -2513,9 +2513,9 @@ Module modInfantAccessories
         RectangleMarking(dpP0)
 
         'Add seams if given
-        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront)
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
+        If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, True)
+        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2

@@ -37,7 +37,7 @@ Partial Module modJacketDolmanLinings
 
             gActiveCAD.SetLayer(-1, idFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
-            GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+            GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             BustCupAdjustment(BustAdj)
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
@@ -238,7 +238,7 @@ Partial Module modJacketDolmanLinings
 
             gActiveCAD.SetLayer(-1, idFacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
-            GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+            GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             BustCupAdjustment(BustAdj)
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
@@ -404,7 +404,7 @@ Partial Module modJacketDolmanLinings
         ' These locals share names with module fields and hide them inside this routine.
         Dim ArmscyeTop As Point2d, ArmscyeBottom As Point2d, TempPt As Point2d, PlacketPt As Point2d
 
-        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         BChest = (udtMeas.ChestCir + udtSetting.ChestEase) / 4
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
@@ -603,7 +603,7 @@ Partial Module modJacketDolmanLinings
     Friend Sub LiningKimonoBack()
         Dim ArmscyeTop As Point2d, ArmscyeBottom As Point2d, TempPt As Point2d, PlacketPt As Point2d
 
-        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         BChest = (udtMeas.ChestCir + udtSetting.ChestEase) / 4
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)

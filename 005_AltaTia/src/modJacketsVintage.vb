@@ -26,7 +26,7 @@ Partial Module modJacketsVintage
         Dim iFinLength As Integer
 
         gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
-        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
         dFrontNeck = udtMeas.NeckCir / 6.28318530717958
         iFinLength = CInt(Math.Abs(FrontFinLength))
@@ -259,7 +259,7 @@ Partial Module modJacketsVintage
     Friend Sub PleatedShrug()
 
         gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
-        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetChest(FChest, BChest)
 
         Dim iNumPleats As Integer, iPleatWidth As Double, iBandWidth As Double
@@ -375,7 +375,7 @@ Partial Module modJacketsVintage
         Dim dArcLength As Double
 
         gActiveCAD.SetLayer(-1, 100) : gActiveCAD.SetColor(-1, colUFront)
-        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         GetChest(FChest, BChest)
 
         dFrontNeck = udtMeas.NeckCir / 6.28318530717958

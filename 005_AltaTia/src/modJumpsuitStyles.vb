@@ -166,7 +166,7 @@ Module modJumpsuitStyles
       DrawText(dpP2, 132)
       ' Seam allowances are added only when SeamAll is positive; zero leaves the strap without
       ' them.
-      If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack)
+      If udtSetting.SeamAll > 0 Then AddSeams(132, colYBack, True)
       gActiveCAD.SetLayer(-1, 104)
       gActiveCAD.SetColor(-1, colUBack)
       'create back bodice from the style variables
@@ -336,7 +336,7 @@ Module modJumpsuitStyles
          dpP0.y = udtMeas.Cf - 5
          gsPieceName = "Front"
          DrawStyleText(dpP0, 100)
-         If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+         If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
          DressBibTopBack()
          ' This overwrites the client's strap style, and the value stays 1 after the draft
          ' returns.
@@ -390,7 +390,7 @@ Module modJumpsuitStyles
       dpP0.y = udtMeas.Cb - 7
       gsPieceName = "Bib Back"
       DrawText(dpP0, 104)
-      If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
+      If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
       GetSeparatePiecesBackOffset(dpP0)
       SeparatePieces(104, dpP0)
    End Sub
@@ -438,7 +438,7 @@ Module modJumpsuitStyles
                DrawSheathFrontSkirt(FSideWaist, FHip)
          End Select
          If udtStyle.Casing = True Then DrawFrontWaistCasing(FChest)
-         If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront)
+         If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, True)
          dpP0.X = -3
          dpP0.y = udtMeas.Cf - 5
          gsPieceName = "Front"
@@ -494,7 +494,7 @@ Module modJumpsuitStyles
             DrawSheathBackSkirt(BSideWaist, BHip)
       End Select
       If udtStyle.Casing = True Then DrawBackWaistCasing(BChest)
-      If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(104, colUBack)
+      If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
       GetSeparatePiecesBackOffset(dpP0)
       SeparatePieces(104, dpP0)
    End Sub

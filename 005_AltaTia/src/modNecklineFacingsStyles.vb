@@ -315,7 +315,7 @@ Partial Module modNecklineFacingsStyles
             GetLayer(iLayerNum, colLayerColor, 13)
 
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
-                      SideBackFinLength)
+                      SideBackFinLength, HemAllowance)
 
             GetChest(FChest, BChest)
             GetHip(FHip, BHip)
@@ -564,7 +564,7 @@ Partial Module modNecklineFacingsStyles
         GetLayer(iLayerNum, colLayerColor, 15)
 
         Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
-                  SideBackFinLength)
+                  SideBackFinLength, HemAllowance)
 
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)

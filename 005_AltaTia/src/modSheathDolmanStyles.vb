@@ -471,7 +471,7 @@ Partial Module modSheathDolmanStyles
 
             Call GetLayer(iLayerNum, colLayerColor, 1)
 
-            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             Call BustCupAdjustment(BustAdj)
             Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Call GetChest(FChest, BChest)
@@ -621,7 +621,7 @@ Partial Module modSheathDolmanStyles
 
             Call GetLayer(iLayerNum, colLayerColor, 1)
 
-            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             Call BustCupAdjustment(BustAdj)
             Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Call GetChest(FChest, BChest)
@@ -715,7 +715,7 @@ Partial Module modSheathDolmanStyles
 
         Dim BtnWidth As Double = udtSetting.ButtonWidth + (0.25)
         Call GetLayer(iLayerNum, colLayerColor, 2)
-        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         Call GetBackDartPoint(BUDartPoint, BLDartPoint)
         Call GetChest(FChest, BChest)
         Call GetWaist(FWaist, BWaist)
@@ -837,7 +837,7 @@ Partial Module modSheathDolmanStyles
 
         Dim BtnWidth As Double = udtSetting.ButtonWidth + (0.25)
         Call GetLayer(iLayerNum, colLayerColor, 2)
-        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
         Call GetChest(FChest, BChest)
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)

@@ -106,7 +106,7 @@ Partial Module modSheathHalters
 
             Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_PIECE)
 
-            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
             Call BustCupAdjustment(BustAdj)
             Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Call GetChest(FChest, BChest)
@@ -299,7 +299,7 @@ Partial Module modSheathHalters
         Try
 
             Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_PIECE)
-            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
             Call BustCupAdjustment(BustAdj)
             Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Call GetChest(FChest, BChest)
@@ -395,7 +395,7 @@ Partial Module modSheathHalters
 
         Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_LINING)
 
-        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
         Call GetChest(FChest, BChest)
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
@@ -510,7 +510,7 @@ Partial Module modSheathHalters
     End Sub
 
     Friend Sub HalterSheathScoopBack()
-        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
         Call GetExtensions(FExtension, BExtension)
 
         Call GetChest(FChest, BChest)
@@ -565,7 +565,7 @@ Partial Module modSheathHalters
 
     Friend Sub HalterSheathBack()
 
-        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
         Call GetExtensions(FExtension, BExtension)
 
         Call GetChest(FChest, BChest)

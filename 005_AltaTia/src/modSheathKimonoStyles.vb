@@ -146,7 +146,7 @@ Partial Module modSheathKimonoStyles
 
 			Call GetLayer(iLayerNum, colLayerColor, 1)
 
-			Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+			Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
 			Call BustCupAdjustment(BustAdj)
 			Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -298,7 +298,7 @@ Partial Module modSheathKimonoStyles
 
 			Call GetLayer(iLayerNum, colLayerColor, 1)
 
-			Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+			Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
 			Call BustCupAdjustment(BustAdj)
 			Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -407,7 +407,7 @@ Partial Module modSheathKimonoStyles
 		'*** constructs sheath shoulder princess back with kimono sleeve & H-Line or A-Line skirt
 
 		Call GetLayer(iLayerNum, colLayerColor, 2)
-		Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+		Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 		Call GetBackDartPoint(BUDartPoint, BLDartPoint)
 		Call GetChest(FChest, BChest)
 		Call GetWaist(FWaist, BWaist)
@@ -532,7 +532,7 @@ Partial Module modSheathKimonoStyles
 
 		'*** Constructs sheath back with kimono sleeves and A-Line or H-Line skirt
 
-		Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+		Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
 
 		Call GetChest(FChest, BChest)
 		Call GetWaist(FWaist, BWaist)

@@ -37,7 +37,7 @@ Partial Module modSheathWaistDarts
         ' FLDartPoint moves.
         gbFDartHemInt = False 'INITIALIZE STARTING POINT INTERSECTION
         'FIND TOP AND BOTTOM SKIRT WIDTHS
-        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
 
         'FIND TOP AND BOTTOM FRONT DART POINTS
         GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -300,7 +300,7 @@ Partial Module modSheathWaistDarts
         End Select
 
         'FIND TOP AND BOTTOM SKIRT WIDTHS
-        GetSkirtFinLength(BackFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+        GetSkirtFinLength(BackFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
 
         GetBackDartPoint(BUDartPoint, BLDartPoint)
 

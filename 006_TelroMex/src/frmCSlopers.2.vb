@@ -6,7 +6,7 @@ Imports CADEngineCameo.NET
 Partial Public Class frmCSlopers
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmCSlopers_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmCSlopers_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         Dim sFile As String = ""
         Dim bln As Boolean = False
@@ -200,19 +200,19 @@ Partial Public Class frmCSlopers
     ''' <summary>
     ''' Each resize refits all three views.
     ''' </summary>
-    Private Sub frmSlopers_Resize(sender As Object, e As System.EventArgs)
+    Private Sub frmSlopers_Resize(sender As Object, e As System.EventArgs) Handles MyBase.Resize
         CAD1.DelayZoomAllTool(50)
         CAD2.DelayZoomAllTool(50)
         CAD3.DelayZoomAllTool(50)
     End Sub
-    Private Sub CAD1_DeSelectAllEvent()
+    Private Sub CAD1_DeSelectAllEvent() Handles CAD1.DeSelectAllEvent
         frmMain.sbShowMeas.Caption = ""
     End Sub
 
     ''' <summary>
     ''' The measurement text is cleared before GetSelectedLengths runs for the new selection.
     ''' </summary>
-    Private Sub CAD1_SelectObjectEvent()
+    Private Sub CAD1_SelectObjectEvent() Handles CAD1.SelectObjectEvent
         frmMain.sbShowMeas.Caption = ""
         Call GetSelectedLengths()
     End Sub

@@ -4,7 +4,7 @@ Imports DevExpress.XtraTab
 Partial Public Class frmMSlopers
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmMSlopers_Load(sender As Object, e As EventArgs)
+    Private Sub frmMSlopers_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
             ' When gbHideForm is set, setup and redraw are skipped; only the display-size check
@@ -174,7 +174,7 @@ Partial Public Class frmMSlopers
     ''' <summary>
     ''' All three views are refit whenever the form is resized.
     ''' </summary>
-    Private Sub frmSlopers_Resize(sender As Object, e As EventArgs)
+    Private Sub frmSlopers_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 
         Me.CAD1.DelayZoomAllTool(50)
         Me.CAD2.DelayZoomAllTool(50)
@@ -182,13 +182,13 @@ Partial Public Class frmMSlopers
 
     End Sub
 
-    Private Sub CAD1_DeSelectAllEvent()
+    Private Sub CAD1_DeSelectAllEvent() Handles CAD1.DeSelectAllEvent
 
         frmMain.sbShowMeas.Caption = ""
 
     End Sub
 
-    Private Sub CAD1_SelectObjectEvent()
+    Private Sub CAD1_SelectObjectEvent() Handles CAD1.SelectObjectEvent
 
         frmMain.sbShowMeas.Caption = ""
         Call GetSelectedLengths()

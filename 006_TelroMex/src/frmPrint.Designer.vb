@@ -38,6 +38,8 @@ Partial Class frmPrint
         Me.picStylePicBack = New System.Windows.Forms.PictureBox()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
+        Me.btnPrint = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CADAll
@@ -141,6 +143,22 @@ Partial Class frmPrint
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 1100)
+        '
+        'btnPrint
+        '
+        Me.btnPrint.Location = New System.Drawing.Point(640, 12)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(100, 30)
+        Me.btnPrint.Text = "Print"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(750, 12)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(100, 30)
+        Me.btnDone.Text = "Done"
+        Me.Controls.Add(Me.btnDone)
+        Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.picStylePicBack)
         Me.Controls.Add(Me.picStylePicFront)
         Me.Controls.Add(Me.picSwatch)
@@ -163,6 +181,8 @@ Partial Class frmPrint
 
     End Sub
 
+    Friend WithEvents btnPrint As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents CADAll As CADEngine.NET.CADControl
     Friend WithEvents CAD2 As CADEngine.NET.CADControl
     Friend WithEvents CAD3 As CADEngine.NET.CADControl

@@ -31,6 +31,8 @@ Partial Class frmSave
         Me.CADFacing = New CADEngine.NET.CADControl()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.lstStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CADAll
@@ -104,6 +106,22 @@ Partial Class frmSave
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 888)
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(640, 12)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(100, 30)
+        Me.btnSave.Text = "Save"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(750, 12)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(100, 30)
+        Me.btnDone.Text = "Done"
+        Me.Controls.Add(Me.btnDone)
+        Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.lstStyles)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.CADFacing)
@@ -121,6 +139,8 @@ Partial Class frmSave
 
     End Sub
 
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents CADAll As CADEngine.NET.CADControl
     Friend WithEvents CAD2 As CADEngine.NET.CADControl
     Friend WithEvents CAD3 As CADEngine.NET.CADControl

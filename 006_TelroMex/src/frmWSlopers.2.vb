@@ -4,7 +4,7 @@ Partial Public Class frmWSlopers
 #Region " Form Events "
 
     Private Sub frmSlopers_Load(ByVal sender As System.Object,
-                                ByVal e As System.EventArgs)
+                                ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' When gbHideForm is True the whole setup is skipped and only the window size and zoom
             ' steps below run; the flag is cleared again further down and in Finally.
@@ -148,7 +148,7 @@ Partial Public Class frmWSlopers
 
     End Sub
     Private Sub frmSlopers_Resize(ByVal sender As Object,
-                                  ByVal e As System.EventArgs)
+                                  ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Every resize refits all three drawings to their new size.
         CAD1.DelayZoomAllTool(50)
         CAD2.DelayZoomAllTool(50)
@@ -159,11 +159,11 @@ Partial Public Class frmWSlopers
 
 #Region " CAD Events "
 
-    Private Sub CAD1_DeSelectAllEvent()
+    Private Sub CAD1_DeSelectAllEvent() Handles CAD1.DeSelectAllEvent
         frmMain.sbShowMeas.Caption = ""
     End Sub
 
-    Private Sub CAD1_SelectObjectEvent()
+    Private Sub CAD1_SelectObjectEvent() Handles CAD1.SelectObjectEvent
         frmMain.sbShowMeas.Caption = ""
         GetSelectedLengths()
     End Sub

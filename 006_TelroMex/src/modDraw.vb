@@ -34,9 +34,7 @@ Module modDraw
 				gActiveCAD = frmWSlopers.CAD1
 				gsDrawFrontCAD = frmWSlopers.CAD2
 				gsDrawBackCAD = frmWSlopers.CAD3
-				' The women's form uses the flag "frmSlopers", unlike the men's and children's
-				' names.
-				gsFormFlag = "frmSlopers"
+				gsFormFlag = "frmWSlopers"
 				giGarmentType = 1
 				frmWSlopers.MdiParent = frmMain
 				frmWSlopers.Show()

@@ -107,6 +107,7 @@ Public Class frmSettings
         ' Text settings reach udtText only here, but print options are written to udtPrint as each
         ' control changes, so both are current before they are persisted.
         UpdateTDRSettings()
+        UpdatePrintSettings()
         UpdateConfigSettings()
         sMsg = "Settings have been saved."
         iResponse = CustomBox(sMsg, eMessageType.Information)

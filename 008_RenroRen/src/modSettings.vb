@@ -377,6 +377,7 @@ Module modSettings
               "LastSavePath = @LastSavePath, " &
               "LastOpenPath = @LastOpenPath, " &
               "OpenFileName = @OpenFileName, " &
+              "FontName = @FontName, " &
               "formDockerX = " & udtGlobal.formDockerPt.X & ", " &
               "formDockerY = " & udtGlobal.formDockerPt.Y & ", " &
               "formTextX = " & udtGlobal.formTextX & ", " &
@@ -397,6 +398,7 @@ Module modSettings
             CMD.Parameters.AddWithValue("@LastSavePath", If(udtGlobal.LastSavePath, ""))
             CMD.Parameters.AddWithValue("@LastOpenPath", If(udtGlobal.LastOpenPath, ""))
             CMD.Parameters.AddWithValue("@OpenFileName", If(udtGlobal.OpenFileName, ""))
+            CMD.Parameters.AddWithValue("@FontName", If(udtText.FontName, ""))
             CMD.ExecuteNonQuery()
 
         Catch ex As Exception
@@ -409,6 +411,30 @@ Module modSettings
             ' Close connection
             sqlCon.Close()
 
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes the print choices of the settings screen (udtPrint) into the Settings row ID 0 that
+    ''' LoadSettings reads them from.
+    ''' </summary>
+    Friend Sub UpdatePrintSettings()
+
+        Dim sqlCon As New SqlCeConnection(gsSettingsData)
+
+        Try
+            sqlCon.Open()
+            Dim CMD As New SqlCeCommand("UPDATE Settings SET AllToBlack = @AllToBlack, PrintMarks = @PrintMarks, PrintMarkStyle = @PrintMarkStyle, LineWidth = @LineWidth WHERE ID = 0", sqlCon)
+            CMD.Parameters.AddWithValue("@AllToBlack", udtPrint.AllToBlack)
+            CMD.Parameters.AddWithValue("@PrintMarks", udtPrint.PrintMarks)
+            CMD.Parameters.AddWithValue("@PrintMarkStyle", udtPrint.PrintMarkStyle)
+            CMD.Parameters.AddWithValue("@LineWidth", udtPrint.LineWidth)
+            CMD.ExecuteNonQuery()
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        Finally
+            sqlCon.Close()
         End Try
 
     End Sub

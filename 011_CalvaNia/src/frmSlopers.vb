@@ -107,4 +107,15 @@ Partial Public Class frmSlopers
         End Try
     End Sub
 
+    Private Sub ToolbarButtons(sender As Object, e As ItemClickEventArgs) Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, tbFullScreen.ItemClick, tbDecimal.ItemClick, tbEase.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbHelp.ItemClick
+        GarmentToolbars(CType(e.Item.Tag, String))
+    End Sub
+
+    Private Sub mnuGarments_ItemClick(sender As Object, e As ItemClickEventArgs) _
+        Handles btnFitGarments.ItemClick, btnBlouses.ItemClick, btnDresses.ItemClick, btnJackets.ItemClick, btnJumpsuits.ItemClick, btnPants.ItemClick, btnSheaths.ItemClick, btnSkirts.ItemClick, btnAccessories.ItemClick
+        giGarmentType = CInt(e.Item.Tag)
+        ' Picking Fitting Garments (1) again keeps this form.
+        If giGarmentType <> modGlobals.Garment.eSlopers Then GarmentChanged()
+    End Sub
+
 End Class

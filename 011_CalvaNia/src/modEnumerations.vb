@@ -974,7 +974,7 @@ Partial Module modEnumerations
         Trouser = 2
         Shorts = 3
         PrincessSeam = 4
-        Dress = 5
+        Dress = 1
         Jumpsuit = 6
         Pants = 7
         Romper = 8

@@ -46,6 +46,28 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub TextToolPlacesTypedTextAtClick()
+        OpenEditor()
+        Editor.btnText.PerformClick()
+        Editor.CAD1.SetXYPoint(2, 3)
+        Assert.True(StartTests.Forms.frmTextEditor.Visible)
+
+        StartTests.Forms.frmTextEditor.txtText.Text = "FRONT"
+        StartTests.Forms.frmTextEditor.btnOK.PerformClick()
+
+        Dim h As Long = 0
+        Dim d(1) As Double
+        Assert.True(Editor.CAD1.Last(h))
+        Assert.Equal(7, Editor.CAD1.GetKind(h))
+        Assert.Equal("FRONT", Editor.CAD1.GetTextString(h))
+        Editor.CAD1.GetPoint(h, 0, d(0), d(1))
+        Assert.Equal({2.0, 3.0}, d)
+        Assert.Equal(modStructures.udtText.FontName, Editor.CAD1.GetTextFont(h))
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub FlipMirrorsSelectionAboutItsCentre()
         OpenEditor()
         Editor.CAD1.SelectAll()

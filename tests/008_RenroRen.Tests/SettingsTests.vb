@@ -2,12 +2,12 @@ Imports System.Data.SqlServerCe
 Imports RenroRen
 
 ''' <summary>
-''' The settings screen takes the text defaults and saves the height into TDRSettings.
+''' The settings screen saves the text defaults into TDRSettings and the print choices into Settings.
 ''' </summary>
 Public Class SettingsTests
 
     <Fact>
-    Public Sub SettingsSaveWritesTextDefaults()
+    Public Sub SettingsSaveWritesTextAndPrintDefaults()
         StartTests.StartUp()
         StartTests.Forms.frmMain.Show()
         StartTests.Forms.frmWelcome.btnSettings.PerformClick()
@@ -20,14 +20,16 @@ Public Class SettingsTests
         f.cboFont.Text = "Arial"
         f.cboHeight.Text = "0.25"
         f.txtRotation.Text = "0"
+        f.chkAllToBlack.Checked = Not f.chkAllToBlack.Checked
         f.btnSave.PerformClick()
 
         Using cn As New SqlCeConnection(modGlobals.gsSettingsData)
             Dim dt As New DataTable
-            Call New SqlCeDataAdapter("SELECT TextHeight FROM TDRSettings WHERE ID = 0", cn).Fill(dt)
+            Call New SqlCeDataAdapter("SELECT FontName, TextHeight, AllToBlack FROM TDRSettings, Settings WHERE TDRSettings.ID = 0 AND Settings.ID = 0", cn).Fill(dt)
+            Assert.Equal("Arial", dt.Rows(0)("FontName"))
+            Assert.Equal(f.chkAllToBlack.Checked, CBool(dt.Rows(0)("AllToBlack")))
             Assert.Equal(0.25, CDbl(dt.Rows(0)("TextHeight")))
         End Using
-        Assert.Equal("Arial", modStructures.udtText.FontName)
         Assert.Equal("Settings have been saved.", StartTests.Forms.frmDialog.lblInfo.Text)
         StartTests.AssertNoErrors()
         StartTests.Forms.frmMain.Dispose()

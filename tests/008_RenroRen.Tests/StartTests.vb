@@ -41,6 +41,12 @@ Public Class StartTests
         modGlobals.gsWDrawingsPath = modGlobals.gsSystemPath & "\Drawings\Tech\Women\"
         modGlobals.gsWDesignerImagesPath = modGlobals.gsSystemPath & "\Drawings\Designer\Women\"
         modGlobals.gsWImagesSavePath = modGlobals.gsSystemPath & "\TechDrawings\Women\"
+        modGlobals.gsMDrawingsPath = modGlobals.gsSystemPath & "\Drawings\Tech\Men\"
+        modGlobals.gsMDesignerImagesPath = modGlobals.gsSystemPath & "\Drawings\Designer\Men\"
+        modGlobals.gsMImagesSavePath = modGlobals.gsSystemPath & "\TechDrawings\Men\"
+        modGlobals.gsCDrawingsPath = modGlobals.gsSystemPath & "\Drawings\Tech\Children\"
+        modGlobals.gsCDesignerImagesPath = modGlobals.gsSystemPath & "\Drawings\Designer\Children\"
+        modGlobals.gsCImagesSavePath = modGlobals.gsSystemPath & "\TechDrawings\Children\"
         modUtilities.GetCurrentCulture()
         modSettings.LoadSettings()
         modLicense.StartProgram()

@@ -1,7 +1,8 @@
+Imports System.Reflection
 Imports CalvaNia
 
 ''' <summary>
-''' Designing a fitting garment: the sloper drafted from a measurement chart into the CAD view.
+''' Designing a fitting garment (sloper): drafted from a measurement chart into the CAD view.
 ''' </summary>
 Public Class SloperTests
 
@@ -17,37 +18,47 @@ Public Class SloperTests
         Return oForms
     End Function
 
+    ''' <summary>The number of entities on each layer of a CAD view.</summary>
+    Private Shared Function LayerCounts(cad As CADEngine.NET.CADControl) As Dictionary(Of Integer, Integer)
+        Dim counts As New Dictionary(Of Integer, Integer)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim l As Integer = cad.GetLayer(h)
+            counts(l) = If(counts.ContainsKey(l), counts(l), 0) + 1
+            bMore = cad.Next(h)
+        Loop
+        Return counts
+    End Function
+
     <Fact>
-    Public Sub FittingDressIsDraftedFromTheChart()
+    Public Sub FittingGarmentsDraftsTheChartAndRedraftsOnAnotherStyle()
         Dim oForms = OpenChart()
         Assert.True(modGlobals.gbChartLoadedFlag)
 
+        ' Home screen: Fitting Garments opens the sloper screen, which drafts its first style.
         oForms.frmWelcome.btnSlopers.PerformClick()
-
         Dim cad = oForms.frmSlopers.CAD1
         Assert.Same(cad, modGlobals.gActiveCAD)
         Assert.Equal("Fitting Dress", modStructures.udtStyleText.UStyle)
-        Dim counts As New Dictionary(Of Integer, Integer)
-        Dim h As Long = -1
-        Dim b As Boolean = cad.First(h)
-        Do While b
-            Dim l = cad.GetLayer(h)
-            counts(l) = If(counts.ContainsKey(l), counts(l), 0) + 1
-            b = cad.Next(h)
-        Loop
-        cad.ZoomAllTool() : cad.SaveBitmap("/tmp/p011b/sloper.png") : cad.SaveLAS("/tmp/p011b/sloper.las")
-        Console.WriteLine(String.Join(" ", counts.Select(Function(kv) kv.Key & ":" & kv.Value)))
-        With modStructures.udtSetting
-            Console.WriteLine("SET ChestEase={0} WaistEase={1} HipEase={2} HipDepth={3} FinLength={4} SheathFinLength={5} ShoulderLength={6} SeamAll={7} Armdrop={8} SideArmPoint={9} BustCupAdj={10} FNeckDepth={11} NeckWidth={12}", .ChestEase, .WaistEase, .HipEase, .HipDepth, .FinLength, .SheathFinLength, .ShoulderLength, .SeamAll, .Armdrop, .SideArmPoint, .BustCupAdj, .FNeckDepth, .NeckWidth)
-        End With
-        With modStructures.udtMeas
-            Console.WriteLine("MEAS Chest={0} Waist={1} Hip={2} Cb={3} Cf={4} Height={5} BWidth={6} BSlope={7} Neck={8} ShWrist={9} Bicep={10}", .ChestCir, .WaistCir, .HipCir, .Cb, .Cf, .Height, .BWidth, .BSlope, .NeckCir, .ShWrist, .Bicep)
-        End With
-        Dim sLog As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
-        If File.Exists(sLog) Then Console.WriteLine(File.ReadAllText(sLog))
-        Dim sMsg As String = Path.Combine(modGlobals.gsSystemPath, "messages.txt")
-        If File.Exists(sMsg) Then Console.WriteLine(File.ReadAllText(sMsg))
-        Assert.False(File.Exists(sLog))
+        ' Half the chest plus ease: (36 + 2.5) / 2.
+        Assert.Equal((36 + modStructures.udtSetting.ChestEase) / 2, modGlobals.gdBodyWidth)
+        ' The armhole refit raises the drop from the setting and stops past 4.
+        Assert.InRange(modStructures.udtSetting.Armdrop, modStructures.udtSetting.ArmDropSetting, 4.125)
+        Dim dress = LayerCounts(cad)
+        ' Each piece is drawn on its upper layer: front, back, sleeve.
+        Assert.Equal({lyUFront, lyUBack, lySleeve}, dress.Keys.OrderBy(Function(k) k))
+
+        ' The Fitting Skirt button redrafts on the lower layers: front, back and waistband.
+        Dim opt = oForms.frmSlopers.optStyle3
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+        Assert.Equal("Fitting Skirt", modStructures.udtStyleText.UStyle)
+        Dim skirt = LayerCounts(cad)
+        Assert.Equal({lyLFront, lyLBack, lyWaistband}, skirt.Keys.OrderBy(Function(k) k))
+
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmSlopers.Dispose()
+        oForms.frmMain.Dispose()
     End Sub
 
 End Class

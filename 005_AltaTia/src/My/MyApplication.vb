@@ -10,11 +10,11 @@ Partial Friend Class MyApplication
 
         Try
             With udtGlobal
-                .ProgramTitle = "Cameo Women's Daywear Library v7"
+                .ProgramTitle = "Cameo Children's Library"
                 .Program = "Cameo7"
                 .ProgramFlag = 1
                 .CameoModule = 4
-                .BodyType = 0
+                .BodyType = 2
             End With
 
             ' GetCodes fills sCode by reference, and sCode becomes the password in both style

@@ -9,10 +9,8 @@ Partial Friend Class MyApplication
         Dim iHole As Integer = 0
 
         Try
-            With udtGlobal
-                .ProgramTitle = "Cameo Fit Garments v7"
-                .Program = "Cameo7"
-            End With
+            ' The licence record is looked up under the program name; StatusChanged sets the title.
+            udtGlobal.Program = "Cameo7"
 
             ' GetCodes fills sCode, the password of both style connection strings, so it comes first.
             Call GetCodes(sCode, iHole)

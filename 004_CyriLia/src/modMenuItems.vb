@@ -1,0 +1,80 @@
+Option Strict Off
+Option Explicit On
+
+Module modMenuItems
+    Private sMsg As String = ""
+    Private iResponse As Integer = 0
+
+    ''' <summary>
+    ''' The design screens' toolbar buttons, by the Tag each carries.
+    ''' </summary>
+    Friend Sub GarmentToolbars(ByVal sButton As String)
+
+        Try
+            Select Case sButton
+                Case "tbHome"
+                    gsPrevFormLoadedFlag = gsFormFlag
+                    UnloadPrevFormLoaded()
+                    gsFormFlag = "frmWelcome"
+                    ShowForm(gsFormFlag)
+
+                Case "tbCharts"
+                    gsPrevFormLoadedFlag = gsFormFlag
+                    UnloadPrevFormLoaded()
+                    gsFormFlag = "frmMeasure"
+                    ShowForm(gsFormFlag)
+
+                Case "tbDefaults"
+                    gsPrevFormLoadedFlag = gsFormFlag
+                    UnloadPrevFormLoaded()
+                    gsFormFlag = "frmDefaults"
+                    ShowForm(gsFormFlag)
+
+                Case "tbSloper"
+                    udtGlobal.ShowSloper = Not udtGlobal.ShowSloper
+                    DrawWomen()
+
+                Case "tbZoomAll"
+                    gActiveCAD.ZoomAllTool()
+
+                Case "tbZoomWin"
+                    gActiveCAD.ZoomWindowTool()
+
+                Case "tbFullScreen"
+                    HideForm()
+                    gsPrevFormLoadedFlag = gsFormFlag
+                    gsFormFlag = "frmFullScreen"
+                    ShowForm(gsFormFlag)
+
+                Case "tbSave"
+                    HideForm()
+                    gsPrevFormLoadedFlag = gsFormFlag
+                    gsFormFlag = "frmSave"
+                    ShowForm(gsFormFlag)
+
+                Case "tbPrint"
+                    Application.DoEvents()
+                    HideForm()
+                    gsPrevFormLoadedFlag = gsFormFlag
+                    gsFormFlag = "frmPrint"
+                    ShowForm(gsFormFlag)
+
+                Case "tbHelp"
+                    frmHelp.Show()
+
+            End Select
+        Catch ex As Exception
+            Dim sMethod As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
+            Call GeneralError(sMethod, ex)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' The garment menu of the design screens: ChangeGarmentType does the switch.
+    ''' </summary>
+    Friend Sub GarmentChanged()
+        ChangeGarmentType()
+    End Sub
+
+End Module

@@ -1,0 +1,3 @@
+Public Class frmCatalog
+
+End Class

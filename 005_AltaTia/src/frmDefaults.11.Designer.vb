@@ -1,0 +1,57 @@
+Partial Class frmDefaults
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optBDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl13 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl51 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl15 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl52 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFWaistDarts0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lblChart As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents scrollGarments As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSetDefaults2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSetDefaults1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl18 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmbBTorsoDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents webDefault As System.Windows.Forms.WebBrowser
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShoulderPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbTummyAdj As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl107 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbShellSleeveHemCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbShellSleeveLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShellKneeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShellKneeWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl96 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl98 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbShellPantHemCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShellPantLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tabNotes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents rtfNotes As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblGarmentType As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents webDefaults As System.Windows.Forms.WebBrowser
+    Friend WithEvents chkGarment6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGarment5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGarment4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGarment8 As DevExpress.XtraEditors.CheckEdit
+End Class

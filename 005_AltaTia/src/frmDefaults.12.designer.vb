@@ -1,0 +1,61 @@
+Partial Class frmDefaults
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chkGarment7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGarment3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGarment2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkGarment1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbGarmentType As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tabOverlay As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents cmbShellLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tabPref As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabPreferences As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabDesc As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents webPrint As System.Windows.Forms.WebBrowser
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkSquareCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbNeckSplit As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPantHemMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents lblScreen As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnReset As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDone As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents lblSepHorz As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tabHemline As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSlvLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label7 As Label
+    Friend WithEvents optSlvLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label8 As Label
+    Friend WithEvents optSlvLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbSleeveThreeHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveShortHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveWristHem As DevExpress.XtraEditors.ComboBoxEdit
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmFullScreen
+
+End Class

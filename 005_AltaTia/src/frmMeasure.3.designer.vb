@@ -1,0 +1,55 @@
+Partial Class frmMeasure
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnOpen1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents tabData As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpNotes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents t As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtInseamLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtWristLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtShortLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas10 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas9 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents txtMeas8 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas10 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas6 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas9 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas7 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas8 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas6 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas5 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas5 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas4 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas7 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas3 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas3 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtMeas2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas4 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas2 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblMeas1 As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents txtUnderBust As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents txtKneeDepth As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents txtElbowLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label29 As Label
+    Friend WithEvents txtHighHipCir As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents txtSideseamFloor As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents txtKneeLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label35 As Label
+    Friend WithEvents txtFloorLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents webOptional As WebBrowser
+End Class

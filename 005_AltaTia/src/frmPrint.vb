@@ -1,0 +1,3 @@
+Public Class frmPrint
+
+End Class

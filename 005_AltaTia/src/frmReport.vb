@@ -1,0 +1,3 @@
+Public Class frmReport
+
+End Class

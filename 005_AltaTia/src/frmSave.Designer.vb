@@ -1,0 +1,136 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSave
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.lstStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.CADAll = New CADEngine.NET.CADControl()
+        Me.CADTorso = New CADEngine.NET.CADControl()
+        Me.CADCollar = New CADEngine.NET.CADControl()
+        Me.CADSleeve = New CADEngine.NET.CADControl()
+        Me.CADPocket = New CADEngine.NET.CADControl()
+        Me.CADLower = New CADEngine.NET.CADControl()
+        Me.CADFacing = New CADEngine.NET.CADControl()
+        Me.CAD2 = New CADEngine.NET.CADControl()
+        Me.CAD3 = New CADEngine.NET.CADControl()
+        Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.SuspendLayout()
+        '
+        'lstStyles
+        '
+        Me.lstStyles.Location = New System.Drawing.Point(10, 10)
+        Me.lstStyles.Name = "lstStyles"
+        Me.lstStyles.Size = New System.Drawing.Size(200, 150)
+        '
+        'CADAll
+        '
+        Me.CADAll.Location = New System.Drawing.Point(220, 10)
+        Me.CADAll.Name = "CADAll"
+        Me.CADAll.Size = New System.Drawing.Size(200, 150)
+        '
+        'CADTorso
+        '
+        Me.CADTorso.Location = New System.Drawing.Point(430, 10)
+        Me.CADTorso.Name = "CADTorso"
+        Me.CADTorso.Size = New System.Drawing.Size(200, 150)
+        '
+        'CADCollar
+        '
+        Me.CADCollar.Location = New System.Drawing.Point(640, 10)
+        Me.CADCollar.Name = "CADCollar"
+        Me.CADCollar.Size = New System.Drawing.Size(200, 150)
+        '
+        'CADSleeve
+        '
+        Me.CADSleeve.Location = New System.Drawing.Point(10, 170)
+        Me.CADSleeve.Name = "CADSleeve"
+        Me.CADSleeve.Size = New System.Drawing.Size(200, 150)
+        '
+        'CADPocket
+        '
+        Me.CADPocket.Location = New System.Drawing.Point(220, 170)
+        Me.CADPocket.Name = "CADPocket"
+        Me.CADPocket.Size = New System.Drawing.Size(200, 150)
+        '
+        'CADLower
+        '
+        Me.CADLower.Location = New System.Drawing.Point(430, 170)
+        Me.CADLower.Name = "CADLower"
+        Me.CADLower.Size = New System.Drawing.Size(200, 150)
+        '
+        'CADFacing
+        '
+        Me.CADFacing.Location = New System.Drawing.Point(640, 170)
+        Me.CADFacing.Name = "CADFacing"
+        Me.CADFacing.Size = New System.Drawing.Size(200, 150)
+        '
+        'CAD2
+        '
+        Me.CAD2.Location = New System.Drawing.Point(10, 330)
+        Me.CAD2.Name = "CAD2"
+        Me.CAD2.Size = New System.Drawing.Size(200, 150)
+        '
+        'CAD3
+        '
+        Me.CAD3.Location = New System.Drawing.Point(220, 330)
+        Me.CAD3.Name = "CAD3"
+        Me.CAD3.Size = New System.Drawing.Size(200, 150)
+        '
+        'rtfEdit
+        '
+        Me.rtfEdit.Location = New System.Drawing.Point(430, 330)
+        Me.rtfEdit.Name = "rtfEdit"
+        Me.rtfEdit.Size = New System.Drawing.Size(200, 150)
+        '
+        'frmSave
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(900, 530)
+        Me.Controls.Add(Me.lstStyles)
+        Me.Controls.Add(Me.CADAll)
+        Me.Controls.Add(Me.CADTorso)
+        Me.Controls.Add(Me.CADCollar)
+        Me.Controls.Add(Me.CADSleeve)
+        Me.Controls.Add(Me.CADPocket)
+        Me.Controls.Add(Me.CADLower)
+        Me.Controls.Add(Me.CADFacing)
+        Me.Controls.Add(Me.CAD2)
+        Me.Controls.Add(Me.CAD3)
+        Me.Controls.Add(Me.rtfEdit)
+        Me.Name = "frmSave"
+        Me.Text = "Save Style"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents lstStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents CADAll As CADEngine.NET.CADControl
+    Friend WithEvents CADTorso As CADEngine.NET.CADControl
+    Friend WithEvents CADCollar As CADEngine.NET.CADControl
+    Friend WithEvents CADSleeve As CADEngine.NET.CADControl
+    Friend WithEvents CADPocket As CADEngine.NET.CADControl
+    Friend WithEvents CADLower As CADEngine.NET.CADControl
+    Friend WithEvents CADFacing As CADEngine.NET.CADControl
+    Friend WithEvents CAD2 As CADEngine.NET.CADControl
+    Friend WithEvents CAD3 As CADEngine.NET.CADControl
+    Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmSave
+
+End Class

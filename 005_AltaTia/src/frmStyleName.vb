@@ -1,0 +1,3 @@
+Public Class frmStyleName
+
+End Class

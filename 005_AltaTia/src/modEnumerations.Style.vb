@@ -1,0 +1,792 @@
+' The enumerations the drafting and navigation modules compare style codes with. Where the
+' garment screens' option buttons carry a code (Tag) under a caption of the member's name, the
+' member has that code; a None-like member is 0; members no option names are numbered past the
+' known codes so they match no option.
+Option Strict Off
+Option Explicit On
+
+Partial Module modEnumerations
+
+    ' no stored code compares with it
+    Friend Enum pComponentFlag
+        Pockets = 1
+        Styles = 2
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum LayerConstants
+        BackLayer = 104
+        FrontLayer = 100
+        OverlineLayer = 120
+        StrapsLayer = 143
+        UnderlineLayer = 119
+    End Enum
+
+    ' compared with udtStyle.LWaist
+    Friend Enum LWaistCode
+        cButtonFlyCasing = 1
+        cCasing = 2
+        cContour = 3
+        cElasticBack = 4
+        cElasticCasing = 5
+        cFoldedOverElastic = 6
+        cPants = 7
+        cPleated = 8
+        cPulledUp = 9
+        cTwastyPants = 10
+    End Enum
+
+    ' compared with udtStyle.SkirtWrapShape
+    Friend Enum SkirtWrapShapeCode
+        cCurved = 1
+        cStraight = 2
+    End Enum
+
+    ' compared with udtStyle.LClosure
+    Friend Enum LClosureCode
+        cFrontZipper = 1
+        cSideButton = 2
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum LineTypes
+        cLTCenterLine = 1
+        cLTDashed = 2
+        cLTFold = 3
+    End Enum
+
+    ' compared with udtStyle.HemlineSweep
+    Friend Enum Sweep
+        Flare = 1
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum enumGarmentHalf
+        Blouses = 2
+        Dresses = 3
+        Jackets = 4
+        Jeans = 4
+        Outwear = 4
+        Pants = 6
+        Skirts = 8
+        ToddlerPants = 8
+    End Enum
+
+    ' compared with udtStyle.HemShape, codes from the optHemShape option tags
+    Friend Enum HemSliceAngle
+        AtKneeLevel = 100
+        LeftAndRight = 101
+    End Enum
+
+    ' compared with udtStyle.SkirtLenOption
+    Friend Enum SkirtLen
+        Floor = 1
+        Knee = 2
+        Maxi = 3
+        Midi = 4
+        Mini = 5
+    End Enum
+
+    ' compared with udtStyle.PantLenOption
+    Friend Enum PantLen
+        Ankle = 1
+        Bermuda = 2
+        Capri = 3
+        Knee = 4
+        Shorts = 5
+    End Enum
+
+    ' compared with udtStyleText.LStyle
+    Friend Enum PantsLegStyle
+        ContourInset = 1
+        ContourSeam = 2
+        InsetSeam = 3
+        Straight = 4
+        Tapered = 5
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum PantsHemline
+        CuffedNoInset = 1
+        NoHem = 0
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum HemlineTreatment
+        CuffedNoInset = 1
+        NoHem = 0
+    End Enum
+
+    ' compared with udtStyle.SleeveLenOption
+    Friend Enum SleeveLen
+        Elbow = 1
+        [Short] = 2
+        ThreeQtr = 3
+        Wrist = 4
+    End Enum
+
+    ' compared with udtStyle.SleeveLenOption
+    Friend Enum SleeveSeam
+        ContouredSleeves = 1
+        DoubleEnd = 2
+        FoldBinding = 3
+        Tapered = 4
+    End Enum
+
+    ' compared with udtStyle.SleeveStyle, codes from the optSleeve option tags
+    Friend Enum SleeveStyleName
+        DetachablePuff = 100
+        DetachableStraight = 101
+        RiderJacket = 102
+        Shirtsleeve = 103
+    End Enum
+
+    ' compared with udtStyle.SheathLenOption
+    Friend Enum SheathLen
+        Floor = 1
+        Knee = 2
+        Maxi = 3
+        Midi = 4
+        Mini = 5
+        [Short] = 6
+    End Enum
+
+    ' compared with udtStyle.ULength
+    Friend Enum GarmentConstants
+        BC_BUTTON = 100
+        BC_BUTTONHOLE = 101
+        BC_OPEN = 102
+        BC_ZIPPER = 103
+        HL_EXTENDED = 104
+        LG_FLATSHAPED = 105
+        LG_SQUARE = 106
+        LG_TALL = 107
+        LL_ROUNDED = 108
+        LL_STRAIGHT = 109
+        LT_BLOUSE = 110
+        LT_CAPE = 111
+        LT_JACKET = 112
+        LT_ONEPIECEDRESS = 113
+        LT_PONCHO = 114
+        RT_3QUARTER = 115
+        RT_DOUBLE = 116
+        RT_FULL = 117
+        RT_HALF = 118
+        SN_ROUNDED = 119
+        SN_SQUARE = 120
+        SN_TRIANGLE = 121
+        UC_BUTTONHOLE = 122
+        UL_HIGHWAIST = 123
+        UL_HIP = 124
+        UL_KNEELENGTH = 125
+        UL_RAISEDWAIST = 126
+        UL_THIGH = 127
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum GL
+        BACK = 1
+        FRONT = 2
+        MARKINGS = 3
+        YBACK = 4
+    End Enum
+
+    ' compared with udtGlobal.InterfaceStyle
+    Friend Enum eInterfaceStyle
+        Buttons = 1
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum E_BODYSIDE
+        BODYSIDEBOTH = 1
+    End Enum
+
+    ' compared with udtStyle.CollarStyle, codes from the optCollar option tags
+    Friend Enum E_ECOLLAR
+        COLLARBAREBACK = 100
+        COLLARBINDING = 101
+        COLLARBOWTIE = 102
+        COLLARCONVERTIBLE = 103
+        COLLARCROSSOVER = 104
+        COLLARDARTED = 105
+        COLLARDRAPE = 106
+        COLLARDRAPEHOOD = 107
+        COLLARFITTEDHOOD = 108
+        COLLARFLAT = 109
+        COLLARFLOUNCE = 110
+        COLLARGATHERED = 111
+        COLLARHOOD = 112
+        COLLARINSET = 113
+        COLLARITALIAN = 114
+        COLLARKNITBAND = 115
+        COLLARMANDARIN = 116
+        COLLARMOCKFLAT = 117
+        COLLARMOCKTURTLE = 118
+        COLLARNEHRU = 119
+        COLLARNONE = 0
+        COLLARPETERPAN = 120
+        COLLARREVERE = 121
+        COLLARRIBBING = 122
+        COLLARRUFFLE = 123
+        COLLARSAILOR = 124
+        COLLARSAILORINSET = 125
+        COLLARSHAWL = 126
+        COLLARSHAWLPEAKED = 127
+        COLLARSHIRT = 128
+        COLLARSQUARE = 129
+        COLLARSTAND = 130
+        COLLARSTANDFALL = 131
+        COLLARTAB = 132
+        COLLARTABBINDING = 133
+        COLLARTIE = 134
+        COLLARTURTLENECK = 135
+        COLLARTURTLENECK45 = 136
+        COLLARTURTLENECK930 = 137
+        COLLARVEERIBBING = 138
+        COLLARVNECK = 139
+        COLLARWING = 140
+    End Enum
+
+    ' compared with udtStyle.LapelStyle, codes from the optLapel option tags
+    Friend Enum E_NOTCH
+        NOTCHSQUARE = 100
+    End Enum
+
+    ' compared with udtStyle.Lining, codes from the optLining option tags
+    Friend Enum E_LINING
+        LININGNO = 100
+        LININGYES = 101
+    End Enum
+
+    ' compared with udtStyle.Lining, codes from the optLining option tags
+    Friend Enum E_DARTS
+        DARTONE = 100
+        DARTTWO = 101
+    End Enum
+
+    ' compared with udtStyleText.UStyle
+    Friend Enum E_COLLAR
+        COLLARSHAWL = 1
+        COLLARSHAWLNOTCH = 2
+        COLLARSHAWLSCALLOP = 3
+        COLLARSHAWLWING = 4
+    End Enum
+
+    ' compared with udtStyle.FNeckline
+    Friend Enum E_NECKLINE
+        CIRCLESPLIT = 1
+        NECKBAND = 2
+        NECKSPLIT = 3
+        OFFSHOULDEROFF = 4
+        OFFSHOULDERON = 5
+    End Enum
+
+    ' compared with udtGlobal.InterfaceStyle
+    Friend Enum E_INTERFACE
+        INTERFACEEXPLORER = 1
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum BlouStyle
+        BlouseCowl = 1
+        BlouseJVC = 2
+        ButtonBackBl = 3
+        CCBlouse = 4
+        CamiscoleVELSANIA = 5
+        ElastBackBl = 6
+        ElastSHBl1 = 7
+        ElastSHBl2 = 8
+        ElastTopBl = 9
+        MadrasBl = 10
+        NearUAug98 = 11
+        NearUFeb99 = 12
+        NearUNov98 = 13
+        PolyJerseyBlouse = 14
+        QuiltJacket = 15
+        ShadowVest = 16
+        ShirtTypeCWLam = 17
+        ShirtTypeKW = 18
+        ShirtTypeLam = 19
+        TradBlouse = 20
+        TradCamisole = 21
+        VestShadow = 22
+        WaistLinkBl = 23
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum DressStyle
+        ChemiseBasic = 1
+        ChemiseMadras = 2
+        CorsetDress = 3
+        GownSmock = 4
+        GownSuit = 5
+        Peignoir2pc = 6
+        PrincessSlip = 7
+        ShadowPrincess = 8
+        Sundress = 9
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum JacStyle
+        Blazer = 1
+        CameoJrJk = 2
+        DoubleBreastFantasy = 3
+        JNApr98 = 4
+        JNAug98 = 5
+        JNFeb99 = 6
+        JNMay98 = 7
+        JNNov98 = 8
+        KimonoStyleJk = 9
+        LongJacket = 10
+        SingBreastFantasy = 11
+        SingBreastFantasyRev = 12
+        SingleBJk = 13
+        Torero = 14
+        TradJamaicanJk = 15
+        TwoPJkScooped = 16
+        VectonBasic = 17
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum JumpsuitStyle
+        ArmsInVest = 1
+        BaggyPants = 2
+        FullJumpsuit = 3
+        GownWestern = 4
+        JPSCowl = 5
+        JacketJP = 6
+        JoggerHood = 7
+        JumpsuitCowl = 8
+        MadrasJumpsuit = 9
+        MarBelleJPS = 10
+        Palazza = 11
+        Sare = 12
+        TradJumpsuit = 13
+    End Enum
+
+    ' compared with udtStyle.HemlineSweep
+    Friend Enum ENM_Garment
+        gbShorts = 1
+        gbSlip = 2
+        gnDress = 3
+        gnPants = 6
+        gnSkirt = 8
+    End Enum
+
+    ' compared with udtStyle.YokeSeam, codes from the optYokeSeam option tags
+    Friend Enum ENM_Seam
+        gnArmscye = 100
+        gnDart = 101
+    End Enum
+
+    ' compared with udtStyle.HemlineTreatment
+    Friend Enum ENM_Hemline
+        gnRuffle = 1
+    End Enum
+
+    ' compared with udtStyle.HemlineSweep
+    Friend Enum ENM_Sweep
+        gnStraight = 1
+    End Enum
+
+    ' compared with udtStyle.NumFTorsoDarts
+    Friend Enum eNumFTorsoDarts
+        Four = 1
+        Three = 2
+        Two = 3
+    End Enum
+
+    ' compared with udtStyle.NumBTorsoDarts
+    Friend Enum eNumBTorsoDarts
+        Four = 1
+        Three = 2
+        Two = 3
+    End Enum
+
+    ' compared with udtStyle.FWaistStyle, codes from the optFWaistStyle option tags
+    Friend Enum ePanelStyle
+        SShape = 100
+        SingleCurve = 101
+        Straight = 1
+    End Enum
+
+    ' compared with udtReminders.Reminder
+    Friend Enum enumReminders
+        NoSeams = 0
+    End Enum
+
+    ' compared with udtStyle.HemShape, codes from the optHemShape option tags
+    Friend Enum ModbSloper
+        Bodice = 100
+        Curved = 101
+        DoubleHip = 102
+        FittedBodice = 103
+        High = 104
+        None = 0
+        PartCircular = 105
+        Shaped = 106
+        Side = 107
+        SkirtTrouser = 108
+        SkirtWrap = 109
+        Square = 110
+        Triangular = 111
+        Uyoke = 112
+        Vee = 113
+    End Enum
+
+    ' compared with udtStyle.SleeveStyle, codes from the optSleeve option tags
+    Friend Enum eSleeveStyleType
+        Bell = 100
+        Belled = 101
+        BishopSleeve = 12
+        Bolero = 102
+        Brocade = 103
+        BubbleSleeve = 104
+        CapSleeve = 105
+        ChadoraMantle = 106
+        Dolman = 22
+        DoubleBell = 107
+        DoubleBubble = 108
+        DoubleFlared = 109
+        DoubleGodet = 110
+        DoubleHourGlass = 111
+        Facing = 1
+        Flared = 5
+        Gathered = 112
+        GodetSleeve = 113
+        HourGlass = 114
+        Kimono = 23
+        Leg_of_Mutton = 18
+        LotusSleeve = 115
+        MutliTucks = 116
+        Mutton = 117
+        NoSleeve = 0
+        OffShoulder = 118
+        Off_the_ShoulderSleeve = 119
+        OneShoulder = 120
+        [Open] = 121
+        Peasant = 24
+        Petal = 122
+        Poncho = 123
+        Raglan = 21
+        RollupSleeve = 124
+        ShirredCap = 125
+        SplitSleeve = 6
+        Straight = 126
+        StraightShirt = 127
+        TShaped = 128
+        TShirt = 129
+        ThreeQuarterBell = 130
+        ThreeQuarterBubbleSleeve = 131
+        ThreeQuarterLotusSleeve = 132
+        TriangleSleeve = 133
+        UShaped = 134
+        UnderarmBell = 135
+        Watteau = 136
+    End Enum
+
+    ' compared with udtStyle.ArmholeType
+    Friend Enum eArmholeClass
+        ArmUnderarmType = 1
+    End Enum
+
+    ' compared with udtStyle.SleeveCuff
+    Friend Enum eSleeveCuffType
+        BasicCuffs = 100
+        BoxPleatCuff = 101
+        CuffWCircularWaistline = 102
+        CuffsWEyelets = 103
+        CuffsWSplit = 104
+        DoubleBreastedCuffs = 105
+        FitCuffsWThreeEyelets = 106
+        FittedCuffs = 107
+        FittedHourGlass = 108
+        FittedHourGlassWEyelets = 109
+        FoldUpCuff = 110
+        HourGlassCuffs = 111
+        LongTapered = 112
+        MilitaryCuffs = 113
+        NoCuff = 0
+        NoFitCuffs = 0
+        RibKnitCuffs = 114
+        Sweatband = 115
+        ThreeQuarterCuff = 116
+        ZigzagCuffs = 117
+    End Enum
+
+    ' compared with udtStyle.FNeckline
+    Friend Enum eNecklineType
+        Strapless = 1
+        V_Neck = 2
+    End Enum
+
+    ' compared with udtStyle.SleeveLenOption
+    Friend Enum eSleeveLengthType
+        Elbow = 100
+        [Short] = 101
+        VeryShort = 102
+        Wrist = 103
+    End Enum
+
+    ' compared with udtStyle.SleeveHemShape, codes from the optSleeveHemShape option tags
+    Friend Enum eSleeveHemType
+        AsymmetricHem = 100
+        Draped = 101
+        Gathered = 3
+        Godet = 7
+        HighLowHem = 102
+        Pointed = 6
+        Squared = 103
+        Straight = 1
+    End Enum
+
+    ' compared with udtStyle.SleeveCuff
+    Friend Enum eSleevePlacketType
+        LongPlacket = 1
+        NoPlacket = 0
+        Tailored = 2
+    End Enum
+
+    ' compared with udtStyle.SleeveSeam
+    Friend Enum eSleeveSeamType
+        ElbowDart = 1
+        Flared = 2
+        Tapered = 3
+        TaperedWithYoke = 4
+        VentedYoke = 5
+        WristDart = 6
+    End Enum
+
+    ' no stored code compares with it
+    Friend Enum eGodetType
+        One = 1
+        Three = 2
+        Two = 3
+    End Enum
+
+    ' compared with udtStyle.RaglanStyle, codes from the optRaglan option tags
+    Friend Enum eRaglanType
+        Curved = 100
+        Dolman = 101
+        Flat = 102
+    End Enum
+
+    ' compared with udtStyleText.LStyle
+    Friend Enum HemlineSweep
+        LittleSweep = 1
+        ModerateSweep = 2
+        NoSweep = 0
+    End Enum
+
+    ' compared with udtStyleText.LStyle
+    Friend Enum WaistTreatment
+        Casing = 1
+        FaceFinished = 2
+        PanelYoke = 3
+        Ribbing = 4
+        Smocking = 5
+    End Enum
+
+    ' compared with udtStyle.HemlineTreatment
+    Friend Enum HemlineFinishes
+        Footies = 1
+        NoHem = 0
+    End Enum
+
+    ' compared with udtGlobal.InterfaceStyle
+    Friend Enum InterfaceType
+        Advanced = 1
+        Learning = 0
+    End Enum
+
+    ' compared with udtStyle.CollarStyle, codes from the optCollar option tags
+    Friend Enum CollarTypes
+        CollarStand = 100
+        FittedHood = 16
+        FlatCollar = 101
+        Flounce = 22
+        FrenchFacing = 102
+        GatheredCollar = 103
+        KnitBand = 8
+        LapelCollar = 104
+        NoCollar = 0
+        PeterPanCollar = 105
+        Ribbing = 29
+        Ruffle = 12
+        SailorCollar = 106
+        ShirtCollar = 107
+        SquareCollar = 108
+        TurtleNeck = 9
+    End Enum
+
+    ' compared with udtStyle.FNeckline
+    Friend Enum NecklineTreatment
+        BandNeckline = 1
+        BateauNeckline = 2
+        DeepScoop = 3
+        FittedNeckline = 4
+        ModifiedScoop = 5
+        NoNeckline = 0
+        SquaredScoop = 6
+    End Enum
+
+    ' compared with udtStyle.LPocket, codes from the optLPocket option tags
+    Friend Enum PocketTypes
+        InseamPocket = 100
+        LowerPocket = 101
+        ShoulderPocket = 102
+        SideFrontPocket = 103
+        SlashPocket = 104
+        WaistFrontPocket = 105
+        WaistHipPocket = 106
+        WeltPocket = 107
+        Zipper = 108
+    End Enum
+
+    ' compared with udtStyle.UClosure
+    Friend Enum MCLOSURES
+        cButtonFly = 1
+        cClosed = 2
+        cLapover = 3
+        cMetalZipper = 4
+        cRaglan = 5
+        cSnap = 6
+    End Enum
+
+    ' compared with udtStyle.HemlineSweep
+    Friend Enum MSWEEPDIRECTION
+        cStoF = 1
+    End Enum
+
+    ' compared with udtStyle.WaistFit, codes from the optWaistFit option tags
+    Friend Enum MFIT
+        cSWayed = 100
+        cStraight = 101
+    End Enum
+
+    ' compared with udtStyle.LWaist
+    Friend Enum MWAISTBAND
+        cContour = 1
+        cSaddle = 2
+    End Enum
+
+End Module
+
+Friend NotInheritable Class modEnumerators
+    ' no stored code compares with it
+    Friend Enum eUnits
+        Imperial = 0
+        Metric = 1
+    End Enum
+
+End Class
+
+Friend NotInheritable Class Enums
+    ' compared with udtStyle.SleeveCuff
+    Friend Enum udtSleeveCuff
+        None = 0
+    End Enum
+
+    ' compared with udtStyle.SleeveHemShape, codes from the optSleeveHemShape option tags
+    Friend Enum udtSleeveHemShape
+        AShapedGodet = 100
+    End Enum
+
+    ' compared with udtStyle.SleeveSeam
+    Friend Enum udtSleeveSeam
+        Bell = 1
+    End Enum
+
+    ' compared with udtStyle.SleeveStyle, codes from the optSleeve option tags
+    Friend Enum udtSleeveStyle
+        Bishop = 12
+        Butterfly = 100
+        CShapedPanel = 101
+        Cap = 102
+        Corset = 103
+        ElbowHighASeam = 104
+        ElbowLowASeam = 105
+        Extended = 106
+        ExtensionPiece = 107
+        Flutter = 108
+        GShapedPanel = 109
+        Juliet = 14
+        Lantern = 19
+        LegOMutton = 110
+        LongBasic = 111
+        LongBottomBell = 112
+        LongFLSeam = 113
+        LongFeathered = 114
+        LongPinTucked = 115
+        LongRounded = 116
+        LongTopBell = 117
+        Petal = 4
+        Puff = 8
+        ShortBasicFlared = 118
+        ShortBasicRounded = 119
+        ShortFeathered = 120
+        ShortGathered = 121
+        ShortPinTucked = 122
+        ShortRaglan = 123
+        SideSeamPuff = 124
+        ThreeQtrFeathered = 125
+        ThreeQtrPinTuck = 126
+        ThreeQtrRaglan = 127
+        Tulip = 128
+    End Enum
+
+End Class
+
+Friend NotInheritable Class Functions
+    ' no stored code compares with it
+    Friend Enum Layers
+        UBack = 104
+        UFront = 100
+        USBack = 105
+        USFront = 102
+    End Enum
+
+End Class
+
+Friend NotInheritable Class modEnumeratedTypes
+    ' no stored code compares with it
+    Friend Enum GarmentType
+        Coats = 4
+        Dresses = 3
+    End Enum
+
+    ' compared with udtStyle.FNeckline
+    Friend Enum Necklines
+        UnfinishedSweetheart = 1
+    End Enum
+
+    ' compared with udtStyle.ULength
+    Friend Enum ULengthAdjustmentEffects
+        TopBottomBoth = 1
+        TopBottomNeckEffect = 2
+    End Enum
+
+End Class
+
+Friend NotInheritable Class Enumerations
+    ' no stored code compares with it
+    Friend Enum GarmentTypes
+        ToddlerShirt = 1
+    End Enum
+
+    ' compared with udtGlobal.iUnits
+    Friend Enum enUnits
+        Centimeters = 1
+        Inches = 0
+    End Enum
+
+End Class
+
+Friend NotInheritable Class modArmholeTypes
+    ' compared with udtStyle.ArmholeType
+    Friend Enum ArmType
+        FromSnipStraps = 1
+        SetProximity = 2
+    End Enum
+
+End Class

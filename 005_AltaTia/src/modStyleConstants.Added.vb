@@ -1,0 +1,106 @@
+' p005 added: members copied from sibling programs for callers in AltaTia
+Option Strict Off
+Option Explicit On
+
+
+Partial Module modStyleConstants
+
+    Friend Const cTuxedo As Integer = 1
+
+    Friend Const cChinese As Integer = 2
+
+    Friend Const cMandarin As Integer = 3
+
+    Friend Const cMitteDblErect As Integer = 4
+
+    Friend Const cDifference As Integer = 5
+
+    Friend Const cNDCollar As Integer = 6
+
+    Friend Const cClergy As Integer = 7
+
+    Friend Const cJacketBody As Integer = 8
+
+    Friend Const cShawl As Integer = 9
+
+    Friend Const CURVED As Integer = 1
+
+    Friend Const STRAIGHT As Integer = 13
+
+    Friend Const brRoundNeck As Integer = 1
+
+    Friend Const nrClosedFrontNeck As Integer = 2
+
+    Friend Const nrFPleatsFoldUpNeck As Integer = 3
+
+    Friend Const brIShaped As Integer = 4
+
+    Friend Const brOvalNeck As Integer = 5
+
+    Friend Const brTabBack As Integer = 6
+
+    Friend Const idFacingSideFront As Integer = 2
+
+    Friend Const idFacingFront As Integer = 1
+
+    Friend Const idFacingSideBack As Integer = 3
+
+    Friend Const idFacingBack As Integer = 4
+
+    Friend Const Pant_Tapered As Integer = 1
+
+    Friend Const CONST_LAYER_PIECE As Integer = 1
+
+    Friend Const CONST_STRAIGHT_WAIST As Integer = 2
+
+    Friend Const CONST_FRONT_PIECE As Integer = 3
+
+    Friend Const CONST_DRESS As Integer = 14
+
+    Friend Const CONST_SHORT As Integer = 15
+
+    Friend Const CONST_GOWN As Integer = 4
+
+    Friend Const CONST_TO_FLOOR As Integer = 16
+
+    Friend Const CONST_SIDE_FRONT_PIECE As Integer = 17
+
+    Friend Const CONST_SHOULDER_PRINCESS_DART As Integer = 5
+
+    Friend Const CONST_Scoop As Integer = 6
+
+    Friend Const CONST_LAYER_LINING As Integer = 10
+
+    Friend Const CONST_BACK_PIECE As Integer = 11
+
+    Friend Const CONST_TEXT_HEIGHT As Double = 0.25
+
+    Friend Const CONST_SIDE_BACK_PIECE As Integer = 18
+
+    Friend Const CONST_LAYER_STRAPS As Integer = 12
+
+    Friend Const CONST_STRAPS As Integer = 13
+
+    Friend Const LNFrontLayer As Integer = 1
+
+    Friend Const sewLeftFront As Integer = 1
+
+    Friend Const sewLeftBack As Integer = 5
+
+    Friend Const layerFrontFacings As Integer = 2
+
+    Friend Const sewRightFront As Integer = 3
+
+    Friend Const sewWrapFacingFront As Integer = 4
+
+    Friend Const LNBackLayer As Integer = 2
+
+    Friend Const QTR_INCH As Double = 0.25
+
+    Friend Const TROUSERS As Integer = 13
+
+    Friend Const THREE_QUARTER_PANTS As Integer = 14
+
+    Friend Const FOUR_FIFTHS_PANTS As Integer = 15
+
+End Module
