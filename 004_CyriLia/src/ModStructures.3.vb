@@ -49,4 +49,14 @@ Partial Module modStructures
         HIGHCUTSR = 1
     End Enum
 
+    ' The enable state modNecklineNavigation's EnableFront/BackNecklines routines hold for the
+    ' neckline buttons.
+    Friend Structure udtFrontNeckEnable
+        Dim Enabled As Boolean
+    End Structure
+
+    Friend Structure udtBackNeckEnable
+        Dim Enabled As Boolean
+    End Structure
+
 End Module

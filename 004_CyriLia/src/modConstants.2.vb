@@ -113,4 +113,137 @@ Partial Module modConstants
     ' "Flared").
     Friend Const CIRCLE_SWEEP As Integer = 2
 
+    ' udtStyle.SleeveStyle, continued (optSleeve Tags: Binding 1, Set In 2, Darted Cap 3, Full Cap 7,
+    ' Circle 13, Juliet 14, Slit 22, Ruffle 25, Center Placket 40; the raglan sleeve is 32 as
+    ' modEnableByStyle sets it). Sleeves with no button take codes no button uses.
+    Friend Const BOUND_ARMHOLE As Integer = 1
+    Friend Const FITTED_SLEEVE As Integer = 2
+    Friend Const DARTED_CAPSLEEVE As Integer = 3
+    Friend Const CAP_SLEEVE As Integer = 7
+    Friend Const COLUMN_SLEEVE As Integer = 13
+    Friend Const KIMONO_SLEEVE As Integer = 14
+    Friend Const TWO_PC_SLIT_SLEEVE As Integer = 22
+    Friend Const BEND_RUFFLE_SLEEVE As Integer = 25
+    Friend Const NEW_FITTED_SLEEVE As Integer = 30
+    Friend Const TWO_PC_CURVED_SEAM_SLEEVE As Integer = 31
+    Friend Const RAGLAN_SLEEVE As Integer = 32
+    Friend Const CURVED_SEAM_SLEEVE As Integer = 33
+    Friend Const PUFF_CAP_SLEEVE As Integer = 34
+    Friend Const FULCHETTE_SLEEVE As Integer = 35
+    Friend Const HOODED_SLEEVE As Integer = 36
+    Friend Const WARM_UP_BAND As Integer = 37
+    Friend Const FITTED_SLEEVE_ZIP As Integer = 38
+    Friend Const TWO_PIECE_BUTTERFLY_SLEEVE As Integer = 39
+    Friend Const SLEEVE_PLACKET As Integer = 40
+    Friend Const TUNIC_SLEEVE As Integer = 41
+
+    ' udtStyle.SleeveCuff, continued (optSlvCuff Tags: Barrel 1, French 2, Band 3, Western 4,
+    ' Flounce 5, Offset 6, Roll Up 7, Ribbing 8, Wing 9, Handkerchief 10, Stand Out 11, Angled 12,
+    ' Tab 13, Mock French 14, Ruffle 16); the facings have no button.
+    Friend Const BARREL_CUFF As Integer = 1
+    Friend Const FRENCH_CUFF As Integer = 2
+    Friend Const KNIT_CUFF As Integer = 3
+    Friend Const WESTERN_CUFF As Integer = 4
+    Friend Const FLOUNCED_CUFF As Integer = 5
+    Friend Const OFFSET_FLOUNCED_CUFF As Integer = 6
+    Friend Const HOLLYWOOD_FACING As Integer = 7
+    Friend Const DRAWSTRING_CUFF As Integer = 8
+    Friend Const WING_OFF_CUFF As Integer = 9
+    Friend Const HANDKERCHIEF_CUFF As Integer = 10
+    Friend Const STANDOUT_CUFF As Integer = 11
+    Friend Const ANGLED_CUFF As Integer = 12
+    Friend Const TABBED_CUFF As Integer = 13
+    Friend Const MOCK_FRENCH_CUFF As Integer = 14
+    Friend Const RUFFLE_CUFF_FACING As Integer = 16
+    Friend Const SLEEVE_CUFF_FACING As Integer = 21
+    Friend Const SELVAGE_SLEEVE_FACING As Integer = 22
+    Friend Const NONE_SPORT_BAND As Integer = 23
+
+    ' udtStyle.SleevePlacket.
+    Friend Const PLACKET_TAILORED As Integer = 1
+    Friend Const PLACKET_BIASBOUND As Integer = 2
+    Friend Const PLACKET_FACED As Integer = 3
+
+    ' udtStyle.CollarStyle, continued (optCollar Tags: No Collar 0, Wing Tip 7, Bow Tie 10, Loose
+    ' Hood 17, Vee Neck 18, Inset Sailor 20, Square Neck 25, Ribbing 29, Draped 33, Gathered 35,
+    ' Binding 38, Henley 40); collars with no button take codes no button uses.
+    Friend Const EMPTY_COLLAR As Integer = 0
+    Friend Const WING_COLLAR As Integer = 7
+    Friend Const TIE_COLLAR As Integer = 10
+    Friend Const DRAPED_HOOD As Integer = 17
+    Friend Const VNECK_COLLAR As Integer = 18
+    Friend Const SAILOR_INSET_COLLAR As Integer = 20
+    Friend Const SQUARE_NECK As Integer = 25
+    Friend Const RIBBING_NECKLINE As Integer = 29
+    Friend Const COWL_DRAPE As Integer = 33
+    Friend Const GATHERED_NECK_FACING As Integer = 35
+    Friend Const SELVAGE_FACING As Integer = 38
+    Friend Const TAB_SELVAGE_FACING As Integer = 40
+    Friend Const CUT_ON_BAND_COLLAR As Integer = 42
+    Friend Const MOCK_FLAT_COLLAR As Integer = 43
+    Friend Const PLEATED_COLLAR As Integer = 44
+    Friend Const SQUARE_TAB_COLLAR As Integer = 45
+    Friend Const TRIANGLE_DRAPE_COLLAR As Integer = 46
+    Friend Const VEE_NOTCHED_COLLAR As Integer = 47
+    Friend Const VEE_STAR_COLLAR As Integer = 48
+    Friend Const VEE_WING_COLLAR As Integer = 50
+    Friend Const VEE_CLOVER_COLLAR As Integer = 51
+
+    ' udtStyle.LPocket, continued: Control 4; the bagged pockets (Trouser 5, Western 6, Scoop 7,
+    ' Jeans 9) all draw the pocket bag.
+    Friend Const CONTROL_BAG As Integer = 4
+    Friend Const PADDED_BAG As Integer = 5
+    Friend Const LINED_BAG As Integer = 6
+    Friend Const UNLINED_BAG As Integer = 7
+    Friend Const FLAP_BAG As Integer = 9
+
+    ' udtStyle.HemlineTreatment, continued (optHem Tags: Ruffles 3, Flounce 4).
+    Friend Const STRAIGHT_RUFFLES As Integer = 3
+    Friend Const CIRCULAR_RUFFLES As Integer = 4
+
+    ' udtStyle.Styleline (optBraStyleline Tags: Straight 1, Vee Front 2, Bra Top 3).
+    Friend Const PRINCESS_STYLE As Integer = 1
+    Friend Const V_STYLE As Integer = 2
+    Friend Const BRA_TOP_STYLE As Integer = 3
+
+    ' udtStyle.UClosure (optClosure0 "No Closure") and udtStyle.BClosure: the zipped back is
+    ' fastened, the plain back unfastened, the back opening (optBClosure5) split.
+    Friend Const UCLOSED_NONE As Integer = 0
+    Friend Const Aunfastened As Integer = 0
+    Friend Const Afastened As Integer = 1
+    Friend Const SPLIT_CLOSURE As Integer = 5
+
+    ' giComponentFlag while body and lower (panty) pieces are drafted: PatternOptions body 1 and
+    ' lower pieces 5.
+    Friend Const BODY_DART As Integer = 1
+    Friend Const PANTY_DART As Integer = 5
+
+    ' giGarmentType of a bottom piece (pants).
+    Friend Const BOTTOM_PIECE As Integer = gtPants
+
+    ' Layers SeparatePieces moves: the sleeve (lySleeve) and the facing (lyFacingFront, where
+    ' GeneralFacing draws).
+    Friend Const SEPARATE_SLEEVE As Integer = 119
+    Friend Const SEPARATE_FACING As Integer = 129
+
+    ' udtStyle.BNeckline, continued (optBNeck1 "Jewel"); the others have no button.
+    Friend Const BNjewel As Integer = 1
+    Friend Const BNcrew As Integer = 10
+    Friend Const BNstraight As Integer = 11
+    Friend Const BNsabrina As Integer = 12
+
+    ' udtStyle.BDarts of the open (zipped) back, udtStyle.FNeckline of the tuxedo front and
+    ' udtStyle.LeotardLegStyle of the maillot leg: no button sets them.
+    Friend Const BZopenback As Integer = 3
+    Friend Const FNTuxedoBC As Integer = 36
+    Friend Const LLSmaillot As Integer = 7
+
+    ' GetDrawingLength's length categories (1 short, 2 knee, 3 long) and udtStyle.ULength of the
+    ' full-length (0, sheath) and beach-length leotard.
+    Friend Const ALoshort As Integer = 1
+    Friend Const ALoknee As Integer = 2
+    Friend Const ALolong As Integer = 3
+    Friend Const AFullLength As Integer = 0
+    Friend Const ALombeach As Integer = 1
+
 End Module

@@ -52,7 +52,7 @@ Module modDraw
             udtMeas.BustRadius = 3.5 + (udtMeas.ChestCir - udtMeas.UnderBust) * 0.125
         End If
 
-        udtMeas.UnderBust = GetUnderbustMeasurement()
+        udtMeas.UnderBust = GetUnderbustMeasurement(udtMeas.ChestCir)
         ' Front and slope values are always derived from Cb and BWidth here, so any entered Cf,
         ' FSlope or FWidth is overwritten.
         udtMeas.Cf = udtMeas.Cb - 2.0

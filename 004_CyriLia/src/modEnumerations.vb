@@ -295,6 +295,7 @@ Partial Module modEnumerations
 
     Friend Enum EnumNeckline
         Jewel = 0
+        SympathyScye = 1
     End Enum
 
     Friend Enum EnumNotchShape
@@ -398,6 +399,7 @@ Partial Module modEnumerations
     Friend Enum EnumWaistFit
         Fitted = 0
         FirmWaistFit = 1
+        Contoured = 1
     End Enum
 
     Friend Enum EnumYokeSeam
@@ -522,6 +524,7 @@ Partial Module modEnumerations
 
     Friend Enum HemlineStyles
         Hemlined = 0
+        Straight = 1
     End Enum
 
     Friend Enum InterfaceStyleType
@@ -691,6 +694,8 @@ Partial Module modEnumerations
         ShelfSleeve = 3
         Treby = 4
         Damaris = 5
+        Cap = 16
+        Flared = 20
     End Enum
 
     Friend Enum SleeveType
@@ -938,6 +943,14 @@ Partial Module modEnumerations
     Friend Enum eFNeckline
         NotchedLapel = 0
         ShawlLapel = 1
+        VNeck = 4
+        Sweetheart = 8
+        SquareNeck = 9
+        Straight48 = 48
+        Straight54 = 54
+        Cowl = 60
+        Reverse = 61
+        IllusionNet = 62
     End Enum
 
     Friend Enum eFitStyle
@@ -989,6 +1002,8 @@ Partial Module modEnumerations
         DressJumper = 17
         Vest = 18
         Tunic = 19
+        FullLengthSkirt = 20
+        Blazer = 21
     End Enum
 
     Friend Enum eGarmentTypes
@@ -1075,6 +1090,16 @@ Partial Module modEnumerations
         ePoints = 6
         eRibbing = 7
         eScallops = 8
+        NoneSelected = 0
+        Ruffle = 3
+        Flounce = 4
+        PantCuff = 5
+        Godet = 6
+        Piping = 9
+        SkirtRuffle = 10
+        BodyEdgeOnly = 11
+        HemSeparately = 12
+        InsetTA = 13
     End Enum
 
     Friend Enum eLYoke
@@ -1232,6 +1257,9 @@ Partial Module modEnumerations
         ePantyhoseLength = 1
         eKneeLength = 2
         eTopLength = 3
+        NoWaistline = 0
+        Full = 1
+        Demi = 2
     End Enum
 
     Friend Enum eUnits
@@ -1376,6 +1404,8 @@ Partial Module modEnumerations
         GARMENT_CLOAK = 0
         GARMENT_DRESS = 1
         GARMENT_SKIRT = 2
+        Swimwear = gtSwimwear
+        Hoodie = gtActivewear
     End Enum
 
     Friend Enum enumHemlineSweep

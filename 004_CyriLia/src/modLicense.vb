@@ -42,6 +42,19 @@ Module modLicense
             If Not (gbRetailMode And udtModules.VELROVEX) Then
                 udtGlobal.ProgramTitle = udtGlobal.ProgramTitle & " Evaluation"
             End If
+
+            ' The women's chart saved in the settings is opened; the sample chart replaces it in
+            ' evaluation mode, when none was saved or when its record is gone.
+            udtMeas.ChartType = 1
+            If udtGlobal.WomensChartName <> "" Then
+                udtMeas.ChartName = udtGlobal.WomensChartName
+            End If
+            If gbRetailMode = False Or udtGlobal.WomensChartName = "" Or CheckforMeasurementRecord() = False Then
+                udtGlobal.WomensChartName = "Cameo_Sample_Client_Women"
+                udtMeas.ChartName = udtGlobal.WomensChartName
+            End If
+            LoadMeasurementChart()
+            frmMain.sbChartName.Caption = "Chart: " & udtMeas.ChartName
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

@@ -715,7 +715,7 @@ Module modMarkings
 
     ''***************************************************************************
     ''***************************************************************************
-    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As System.Drawing.Color, ByVal Mitre As Boolean)
+    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As System.Drawing.Color, Optional ByVal Mitre As Boolean = True)
         Dim lNewLayerNum As Integer = -1
         Dim lNewLayerColor As Drawing.Color
         Dim dArea As Double = 0.0

@@ -164,7 +164,9 @@ Module modSkirtHemlineShapes
                     If udtSetting.SeamAll > 0 Then
                         If udtStyleText.HemlineTreatment = "None" Then
                             If udtSetting.CbExtension = 0 Then
-                                DrawStraightBackHemline(CbHem, BSideHem)
+                                ' The hem allowance runs to the centre back hem the routine reads from gdpCbHem.
+                                gdpCbHem = CbHem
+                                DrawStraightBackHemline(BSideHem)
                             End If
                         End If
                     End If

@@ -233,7 +233,7 @@ Module modSlackStyles
 
             gdFCrotchLength = LINELENGTH(CfWaistPt, FMidHip) + LegLength
 
-            DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam)
+            DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
 
             ' This front tests the hemline treatment by its text. The other fronts and the backs
             ' test udtStyle.HemlineTreatment = 5 instead.
@@ -380,7 +380,7 @@ Module modSlackStyles
         AddLineBP(BMidHip, CbWaistPt)
         gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
 
-        DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
+        DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
 
         ' For leg style 2 the cuff starts at the hip drop point, HipDepth + 1 below the waist, and
         ' ends at the crotch point.
@@ -1092,7 +1092,7 @@ Module modSlackStyles
             AddLineBP(CfWaistPt, FMidHip)
             gdFCrotchLength = LINELENGTH(CfWaistPt, FMidHip) + LegLength
 
-            DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam)
+            DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
 
 
             ' Then it adds the hip drop and the leg: straight to the hem for leg styles 2 and 4,
@@ -1242,7 +1242,7 @@ Module modSlackStyles
 
         AddLineBP(BMidHip, CbWaistPt)
         gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
-        DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
+        DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
 
         If udtStyle.HemlineTreatment = 5 Then 'rolled cuff
             Select Case udtStyle.PantLegStyle
@@ -1457,7 +1457,7 @@ Module modSlackStyles
 
             gdFCrotchLength = LINELENGTH(CfWaistPt, FMidHip) + LegLength
 
-            DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam)
+            DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
 
             If udtStyle.HemlineTreatment = 5 Then 'rolled cuff
                 Select Case udtStyle.PantLegStyle
@@ -1543,7 +1543,7 @@ Module modSlackStyles
         AddLineBP(BMidHip, CbWaistPt)
         gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
 
-        DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
+        DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
         If udtStyle.HemlineTreatment = 5 Then 'rolled cuff
             Select Case udtStyle.PantLegStyle
                 Case 2
@@ -1796,14 +1796,14 @@ Module modSlackStyles
             dpP1.Y = Ss.Y + 2
             DrawGrainline(dpP0, dpP1)
 
-            DrawPrincessPantsFrontSSInseam(FCenterHem, FCenterHem, FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
+            DrawPrincessPantsFrontSSInseam(FCenterHem, FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
 
 
             Select Case udtStyle.PantLegStyle
                 Case 1, 2, 5
                     ' The princess hemline is drawn only when SeamAll is positive.
                     If udtSetting.SeamAll > 0 Then
-                        DrawPrincessPantsFrontHemline(FCenterHem, FCenterHem, Ss, FSideHip, Inseam, FCrotchExt, CfWaistPt, FCrotchPt)
+                        DrawPrincessPantsFrontHemline(FCenterHem, Ss, FSideHip, Inseam, FCrotchExt, CfWaistPt, FCrotchPt)
                     End If
             End Select
 
@@ -2012,11 +2012,11 @@ Module modSlackStyles
         dpP1.Y = Ss.Y + 2
         DrawGrainline(dpP0, dpP1)
 
-        DrawPrincessPantsBackSSInseam(BCenterHem, BCenterHem, BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
+        DrawPrincessPantsBackSSInseam(BCenterHem, BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
         Select Case udtStyle.PantLegStyle
             Case 1, 2, 5
                 If udtSetting.SeamAll > 0 Then
-                    DrawPrincessPantsBackHemline(BCenterHem, BCenterHem, Ss, Inseam, BSideHip)
+                    DrawPrincessPantsBackHemline(BCenterHem, Ss, Inseam, BSideHip)
                 End If
         End Select
 

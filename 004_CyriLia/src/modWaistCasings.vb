@@ -13,8 +13,8 @@ Friend Module modWaistCasings
     ''' Scratch endpoints. dpP0, dpP1 and dpP2 are reassigned before nearly every draw call, so a
     ''' value only holds until the next assignment.
     ''' </summary>
-    Private dpP0, dpP1, dpP2, FMidHip, BMidHip, FCrotchPt, BCrotchPt As modStructures.Point2d
-    Private FCrotchExt, BCrotchExt, FMidCrotch, BMidCrotch, FHem, BHem, FGrain, BGrain As Double
+    Private dpP0, dpP1, dpP2, FMidHip, BMidHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch As modStructures.Point2d
+    Private FCrotchExt, BCrotchExt, FHem, BHem, FGrain, BGrain As Double
     ''' <summary>
     ''' Many casing routines take parameters with these same names. Inside those routines the
     ''' parameter shadows the field, so the field is neither read nor changed there.

@@ -1295,4 +1295,8 @@ Partial Module modStructures
     ''' </summary>
     Friend udtBaseMeas As Measures
 
+    ''' <summary>Type of the unused WaistDartCalcs local in GetSkirtSloperDimensions.</summary>
+    Friend Class WaistDartUptake
+    End Class
+
 End Module

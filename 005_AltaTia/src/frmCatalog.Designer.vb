@@ -30,6 +30,9 @@ Partial Class frmCatalog
         Me.barSheaths = New DevExpress.XtraNavBar.NavBarGroup()
         Me.barSkirts = New DevExpress.XtraNavBar.NavBarGroup()
         Me.barAccessory = New DevExpress.XtraNavBar.NavBarGroup()
+        Me.barToddlers = New DevExpress.XtraNavBar.NavBarGroup()
+        Me.barInfants = New DevExpress.XtraNavBar.NavBarGroup()
+        Me.barSwimwear = New DevExpress.XtraNavBar.NavBarGroup()
         Me.barHistoric = New DevExpress.XtraNavBar.NavBarGroup()
         Me.CAD1 = New CADEngine.NET.CADControl()
         Me.CAD2 = New CADEngine.NET.CADControl()
@@ -47,7 +50,7 @@ Partial Class frmCatalog
         Me.navbarGarments.Location = New System.Drawing.Point(10, 10)
         Me.navbarGarments.Name = "navbarGarments"
         Me.navbarGarments.Size = New System.Drawing.Size(180, 400)
-        Me.navbarGarments.Groups.AddRange(New DevExpress.XtraNavBar.NavBarGroup() {Me.barSlopers, Me.barBlouses, Me.barDresses, Me.barJackets, Me.barJumpsuits, Me.barPants, Me.barSheaths, Me.barSkirts, Me.barAccessory, Me.barHistoric})
+        Me.navbarGarments.Groups.AddRange(New DevExpress.XtraNavBar.NavBarGroup() {Me.barSlopers, Me.barBlouses, Me.barDresses, Me.barJackets, Me.barJumpsuits, Me.barPants, Me.barSheaths, Me.barSkirts, Me.barAccessory, Me.barToddlers, Me.barInfants, Me.barSwimwear, Me.barHistoric})
         '
         'barSlopers
         '
@@ -90,9 +93,18 @@ Partial Class frmCatalog
         Me.barSkirts.Name = "barSkirts"
         '
         'barAccessory
+        'barToddlers
+        'barInfants
+        'barSwimwear
         '
         Me.barAccessory.Caption = "Accessory"
+        Me.barToddlers.Caption = "Toddlers"
+        Me.barInfants.Caption = "Infants"
+        Me.barSwimwear.Caption = "Swimwear"
         Me.barAccessory.Name = "barAccessory"
+        Me.barToddlers.Name = "barToddlers"
+        Me.barInfants.Name = "barInfants"
+        Me.barSwimwear.Name = "barSwimwear"
         '
         'barHistoric
         '
@@ -173,6 +185,9 @@ Partial Class frmCatalog
     Friend WithEvents barSheaths As DevExpress.XtraNavBar.NavBarGroup
     Friend WithEvents barSkirts As DevExpress.XtraNavBar.NavBarGroup
     Friend WithEvents barAccessory As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents barToddlers As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents barInfants As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents barSwimwear As DevExpress.XtraNavBar.NavBarGroup
     Friend WithEvents barHistoric As DevExpress.XtraNavBar.NavBarGroup
     Friend WithEvents CAD1 As CADEngine.NET.CADControl
     Friend WithEvents CAD2 As CADEngine.NET.CADControl

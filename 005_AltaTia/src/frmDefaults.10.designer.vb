@@ -40,6 +40,7 @@ Partial Class frmDefaults
     Friend WithEvents grpBCrotch As DevExpress.XtraEditors.GroupControl
     Friend WithEvents XtraScrollableControl10 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents chkWildCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkZeroEase As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents GroupControl10 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents XtraScrollableControl12 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents optBTorsoDarts2 As DevExpress.XtraEditors.CheckEdit

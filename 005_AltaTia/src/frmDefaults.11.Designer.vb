@@ -21,6 +21,7 @@ Partial Class frmDefaults
     Friend WithEvents optSetDefaults1 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents GroupControl18 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents cmbBTorsoDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFTorsoDartPos As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents webDefault As System.Windows.Forms.WebBrowser
     Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl

@@ -19,6 +19,7 @@ Partial Class frmDefaults
     Friend WithEvents optSheathLength1 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents cmbSheathKnee As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cmbSheathMini As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSheathBlouse As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents optPantLength5 As DevExpress.XtraEditors.CheckEdit

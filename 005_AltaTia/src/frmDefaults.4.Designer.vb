@@ -251,6 +251,7 @@ Partial Class frmDefaults
         Me.XtraScrollableControl36.Appearance.BackColor = System.Drawing.Color.White
         Me.XtraScrollableControl36.Appearance.Options.UseBackColor = True
         Me.XtraScrollableControl36.Controls.Add(Me.cmbBTorsoDartPos)
+        Me.XtraScrollableControl36.Controls.Add(Me.cmbFTorsoDartPos)
         Me.XtraScrollableControl36.Controls.Add(Me.LabelControl38)
         Me.XtraScrollableControl36.Controls.Add(Me.cmbDartPtHorz)
         Me.XtraScrollableControl36.Controls.Add(Me.cmbDartPtVert)
@@ -265,16 +266,26 @@ Partial Class frmDefaults
         Me.XtraScrollableControl36.TabIndex = 0
         '
         'cmbBTorsoDartPos
+        'cmbFTorsoDartPos
         '
         Me.cmbBTorsoDartPos.Location = New System.Drawing.Point(117, 87)
+        Me.cmbFTorsoDartPos.Location = New System.Drawing.Point(117, 111)
         Me.cmbBTorsoDartPos.Name = "cmbBTorsoDartPos"
+        Me.cmbFTorsoDartPos.Name = "cmbFTorsoDartPos"
         Me.cmbBTorsoDartPos.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbFTorsoDartPos.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbBTorsoDartPos.Properties.Appearance.Options.UseFont = True
+        Me.cmbFTorsoDartPos.Properties.Appearance.Options.UseFont = True
         Me.cmbBTorsoDartPos.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbFTorsoDartPos.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.cmbBTorsoDartPos.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbFTorsoDartPos.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.cmbBTorsoDartPos.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
+        Me.cmbFTorsoDartPos.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
         Me.cmbBTorsoDartPos.Size = New System.Drawing.Size(71, 20)
+        Me.cmbFTorsoDartPos.Size = New System.Drawing.Size(71, 20)
         Me.cmbBTorsoDartPos.TabIndex = 41
+        Me.cmbFTorsoDartPos.TabIndex = 41
         '
         'LabelControl38
         '

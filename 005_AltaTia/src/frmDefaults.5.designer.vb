@@ -283,6 +283,7 @@ Partial Class frmDefaults
         Me.XtraScrollableControl10.Appearance.BackColor = System.Drawing.Color.White
         Me.XtraScrollableControl10.Appearance.Options.UseBackColor = True
         Me.XtraScrollableControl10.Controls.Add(Me.chkWildCut)
+        Me.XtraScrollableControl10.Controls.Add(Me.chkZeroEase)
         Me.XtraScrollableControl10.Dock = System.Windows.Forms.DockStyle.Fill
         Me.XtraScrollableControl10.Location = New System.Drawing.Point(2, 22)
         Me.XtraScrollableControl10.LookAndFeel.UseDefaultLookAndFeel = False
@@ -290,12 +291,19 @@ Partial Class frmDefaults
         Me.XtraScrollableControl10.Size = New System.Drawing.Size(123, 59)
         Me.XtraScrollableControl10.TabIndex = 0
         Me.chkWildCut.Location = New System.Drawing.Point(9, 18)
+        Me.chkZeroEase.Location = New System.Drawing.Point(9, 42)
         Me.chkWildCut.Name = "chkWildCut"
+        Me.chkZeroEase.Name = "chkZeroEase"
         Me.chkWildCut.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkZeroEase.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.chkWildCut.Properties.Appearance.Options.UseFont = True
+        Me.chkZeroEase.Properties.Appearance.Options.UseFont = True
         Me.chkWildCut.Properties.Caption = "Wild Cut"
+        Me.chkZeroEase.Properties.Caption = "Zero Ease"
         Me.chkWildCut.Size = New System.Drawing.Size(88, 19)
+        Me.chkZeroEase.Size = New System.Drawing.Size(88, 19)
         Me.chkWildCut.TabIndex = 5
+        Me.chkZeroEase.TabIndex = 5
         Me.GroupControl2.Appearance.BackColor = System.Drawing.Color.White
         Me.GroupControl2.Appearance.Options.UseBackColor = True
         Me.GroupControl2.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

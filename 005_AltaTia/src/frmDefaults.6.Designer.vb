@@ -415,6 +415,7 @@ Partial Class frmDefaults
         XtraScrollableControl17.Controls.Add(optSheathLength1)
         XtraScrollableControl17.Controls.Add(cmbSheathKnee)
         XtraScrollableControl17.Controls.Add(cmbSheathMini)
+        XtraScrollableControl17.Controls.Add(cmbSheathBlouse)
         XtraScrollableControl17.Dock = System.Windows.Forms.DockStyle.Fill
         XtraScrollableControl17.Location = New System.Drawing.Point(2, 22)
         XtraScrollableControl17.LookAndFeel.UseDefaultLookAndFeel = False
@@ -576,16 +577,26 @@ Partial Class frmDefaults
         cmbSheathKnee.TabIndex = 30
         '
         'cmbSheathMini
+        'cmbSheathBlouse
         '
         cmbSheathMini.Location = New System.Drawing.Point(88, 72)
+        cmbSheathBlouse.Location = New System.Drawing.Point(88, 96)
         cmbSheathMini.Name = "cmbSheathMini"
+        cmbSheathBlouse.Name = "cmbSheathBlouse"
         cmbSheathMini.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        cmbSheathBlouse.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         cmbSheathMini.Properties.Appearance.Options.UseFont = True
+        cmbSheathBlouse.Properties.Appearance.Options.UseFont = True
         cmbSheathMini.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        cmbSheathBlouse.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         cmbSheathMini.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        cmbSheathBlouse.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         cmbSheathMini.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        cmbSheathBlouse.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
         cmbSheathMini.Size = New System.Drawing.Size(53, 20)
+        cmbSheathBlouse.Size = New System.Drawing.Size(53, 20)
         cmbSheathMini.TabIndex = 22
+        cmbSheathBlouse.TabIndex = 22
         '
         'GroupControl9
         '

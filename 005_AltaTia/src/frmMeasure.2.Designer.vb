@@ -35,6 +35,7 @@ Partial Class frmMeasure
     Friend WithEvents chkShowAllCharts As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents chkChartActive As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents cmbBraSize As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbAge As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents lstCharts As DevExpress.XtraEditors.ImageListBoxControl
     Friend WithEvents webMeasures As WebBrowser
     Friend WithEvents rtfNotes As RichTextBox

@@ -20,14 +20,12 @@ Partial Public Class frmMeasure
 
             Call LoadMeasurementControlArrays()
 
-            Call LoadBraSizeCombo()
+            Call LoadAgeCombo()
 
             fraBustFit.Visible = True
             fraBraFit.Visible = True
 
             txtUnderBust.Enabled = True
-
-            Call LoadBraSizeCombo()
 
             ' The index set on the next line does not reach the change handler, because bIsLoading
             ' is set, so the type is assigned here directly.
@@ -75,9 +73,9 @@ Partial Public Class frmMeasure
             End If
 
 
-            ' txtMeasure runs from 1 to 18; ReplacePeriod follows gbCommaSep so decimal entry
-            ' matches the comma setting.
-            For intM As Integer = 1 To 18
+            ' txtMeasure runs from 1 to 11 (LoadMeasurementControlArrays); ReplacePeriod follows
+            ' gbCommaSep so decimal entry matches the comma setting.
+            For intM As Integer = 1 To 11
                 txtMeasure(intM).ReplacePeriod() = gbCommaSep
             Next intM
 
@@ -505,6 +503,56 @@ Partial Public Class frmMeasure
                 Call LoadMeasurementChartListBox()
             End If
         End With
+    End Sub
+
+    Private Sub btnNew_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNew.ItemClick
+        Call ClearChart()
+        bChartSaved = False
+    End Sub
+
+    Private Sub btnOpen_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpen.ItemClick
+        Call lstCharts_DoubleClick(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the screen into udtMeas and writes the chart row (a new row for a new name). A chart
+    ''' without a name or with a required measurement or the age missing is not written.
+    ''' </summary>
+    Private Sub btnSave_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.ItemClick
+        Try
+            Call GetMeasures()
+            If udtMeas.ChartName = "" Then
+                txtChartName.Focus()
+                Exit Sub
+            End If
+            If Not CheckForValidData() Then Exit Sub
+            udtMeas.ChartActive = chkChartActive.Checked
+            udtMeas.Units = udtGlobal.iUnits
+
+            If CheckforMeasurementRecord() = True Then
+                Call UpdateMeasurementChart()
+            Else
+                Call SaveMeasurementChart()
+            End If
+
+            gbChartLoadedFlag = True
+            bChartSaved = True
+            frmMain.sbChartName.Caption = "Chart: " & udtMeas.ChartName
+            Call LoadMeasurementChartListBox()
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub btnDelete_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.ItemClick
+        Call DeleteMeasurementRecord()
+        Call ClearChart()
+        bChartSaved = False
+    End Sub
+
+    Private Sub btnDone_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDone.ItemClick, btnHome.ItemClick
+        Me.Dispose()
+        ShowForm("frmWelcome")
     End Sub
 
 End Class

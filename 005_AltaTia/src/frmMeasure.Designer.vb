@@ -42,6 +42,7 @@ Partial Class frmMeasure
         Me.lblBicep = New System.Windows.Forms.Label()
         Me.txtBicep = New FocusedTextBox.FocusedTextBox()
         Me.cmbBraSize = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbAge = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.lblCrotchLength = New System.Windows.Forms.Label()
         Me.txtCrotchLength = New FocusedTextBox.FocusedTextBox()
         Me.lblBraSize = New System.Windows.Forms.Label()
@@ -185,6 +186,7 @@ Partial Class frmMeasure
         CType(Me.chkChartActive.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chkShowAllCharts.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cmbBraSize.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbAge.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GroupControl4, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupControl4.SuspendLayout()
         CType(Me.GroupControl5, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -643,17 +645,28 @@ Partial Class frmMeasure
         Me.txtBicep.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cmbBraSize
+        'cmbAge
         '
         Me.cmbBraSize.Location = New System.Drawing.Point(203, 66)
+        Me.cmbAge.Location = New System.Drawing.Point(203, 96)
         Me.cmbBraSize.Name = "cmbBraSize"
+        Me.cmbAge.Name = "cmbAge"
         Me.cmbBraSize.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
+        Me.cmbAge.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
         Me.cmbBraSize.Properties.Appearance.Options.UseFont = True
+        Me.cmbAge.Properties.Appearance.Options.UseFont = True
         Me.cmbBraSize.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbAge.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.cmbBraSize.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbAge.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
         Me.cmbBraSize.Size = New System.Drawing.Size(72, 22)
+        Me.cmbAge.Size = New System.Drawing.Size(72, 22)
         Me.cmbBraSize.TabIndex = 15
+        Me.cmbAge.TabIndex = 15
         Me.cmbBraSize.TabStop = False
+        Me.cmbAge.TabStop = False
         Me.cmbBraSize.Tag = "19"
+        Me.cmbAge.Tag = "19"
         '
         'lblCrotchLength
         '
@@ -1323,6 +1336,7 @@ Partial Class frmMeasure
         'XtraScrollableControl1
         '
         Me.XtraScrollableControl1.Controls.Add(Me.cmbBraSize)
+        Me.XtraScrollableControl1.Controls.Add(Me.cmbAge)
         Me.XtraScrollableControl1.Controls.Add(Me.lblBraSize)
         Me.XtraScrollableControl1.Controls.Add(Me.txtBustPt)
         Me.XtraScrollableControl1.Controls.Add(Me.lblBustDepth)
@@ -2841,6 +2855,7 @@ Partial Class frmMeasure
         CType(Me.chkChartActive.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkShowAllCharts.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cmbBraSize.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cmbAge.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GroupControl4, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupControl4.ResumeLayout(False)
         CType(Me.GroupControl5, System.ComponentModel.ISupportInitialize).EndInit()

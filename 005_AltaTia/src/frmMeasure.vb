@@ -43,10 +43,10 @@ Partial Public Class frmMeasure
 #Region "Module Variables"
 
     ''' <summary>
-    ''' A Boolean field starts as False, so bIsLoading reads False until something sets it.
-    ''' Anything that relies on it must set it before the first control event can fire.
+    ''' Starts True, so the change handlers the designer fires while the form is being made
+    ''' do nothing; frmMeasure_Load clears it.
     ''' </summary>
-    Private bIsLoading As Boolean
+    Private bIsLoading As Boolean = True
     Private sMsg As String
     ''' <summary>
     ''' At class level, Dim declares a Private instance field, the same access as the Private

@@ -31,6 +31,7 @@ Partial Class frmSave
         Me.CAD2 = New CADEngine.NET.CADControl()
         Me.CAD3 = New CADEngine.NET.CADControl()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.webSaveSummary = New System.Windows.Forms.WebBrowser()
         Me.SuspendLayout()
         '
         'lstStyles
@@ -99,6 +100,12 @@ Partial Class frmSave
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(200, 150)
         '
+        'webSaveSummary
+        '
+        Me.webSaveSummary.Location = New System.Drawing.Point(640, 330)
+        Me.webSaveSummary.Name = "webSaveSummary"
+        Me.webSaveSummary.Size = New System.Drawing.Size(200, 150)
+        '
         'frmSave
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -115,6 +122,7 @@ Partial Class frmSave
         Me.Controls.Add(Me.CAD2)
         Me.Controls.Add(Me.CAD3)
         Me.Controls.Add(Me.rtfEdit)
+        Me.Controls.Add(Me.webSaveSummary)
         Me.Name = "frmSave"
         Me.Text = "Save Style"
         Me.ResumeLayout(False)
@@ -132,5 +140,6 @@ Partial Class frmSave
     Friend WithEvents CAD2 As CADEngine.NET.CADControl
     Friend WithEvents CAD3 As CADEngine.NET.CADControl
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents webSaveSummary As System.Windows.Forms.WebBrowser
 
 End Class

@@ -211,12 +211,12 @@ Partial Public Class frmSwimwear
                                                                                                                                                                                         btnSwimwear.ItemClick
 
         ' The garment type is stored before the check, so giGarmentType holds 12 even when
-        ' GarmentChanged is skipped.
+        ' ChangeGarmentType is skipped.
         giGarmentType = e.Item.Tag
-        'If the menu tab is "home/fit garments", there's no reason to call GarmentChanged(),
+        'If the menu tab is "home/fit garments", there's no reason to call ChangeGarmentType(),
         '   and it can cause an error by calling it, so we ignore it
         If giGarmentType <> 12 Then
-            Call GarmentChanged()
+            Call ChangeGarmentType()
         End If
 
     End Sub

@@ -25,10 +25,11 @@ Partial Class frmWelcome
         Me.btnJackets = New DevExpress.XtraEditors.SimpleButton()
         Me.btnJumpsuits = New DevExpress.XtraEditors.SimpleButton()
         Me.btnPants = New DevExpress.XtraEditors.SimpleButton()
-        Me.btnSheaths = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnSwimwear = New DevExpress.XtraEditors.SimpleButton()
         Me.btnSkirts = New DevExpress.XtraEditors.SimpleButton()
         Me.btnAccessories = New DevExpress.XtraEditors.SimpleButton()
-        Me.btnHistoric = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnToddlers = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnInfants = New DevExpress.XtraEditors.SimpleButton()
         Me.btnMeasure = New DevExpress.XtraEditors.SimpleButton()
         Me.btnDefaults = New DevExpress.XtraEditors.SimpleButton()
         Me.btnExit = New DevExpress.XtraEditors.SimpleButton()
@@ -41,7 +42,7 @@ Partial Class frmWelcome
         Me.btnSlopers.Size = New System.Drawing.Size(160, 40)
         Me.btnSlopers.TabIndex = 0
         Me.btnSlopers.Tag = "1"
-        Me.btnSlopers.Text = "Fitting Garments"
+        Me.btnSlopers.Text = "Fit Garments"
         '
         'btnBlouses
         '
@@ -50,7 +51,7 @@ Partial Class frmWelcome
         Me.btnBlouses.Size = New System.Drawing.Size(160, 40)
         Me.btnBlouses.TabIndex = 1
         Me.btnBlouses.Tag = "2"
-        Me.btnBlouses.Text = "Blouses"
+        Me.btnBlouses.Text = "Tops"
         '
         'btnDresses
         '
@@ -88,14 +89,14 @@ Partial Class frmWelcome
         Me.btnPants.Tag = "6"
         Me.btnPants.Text = "Pants"
         '
-        'btnSheaths
+        'btnSwimwear
         '
-        Me.btnSheaths.Location = New System.Drawing.Point(360, 70)
-        Me.btnSheaths.Name = "btnSheaths"
-        Me.btnSheaths.Size = New System.Drawing.Size(160, 40)
-        Me.btnSheaths.TabIndex = 6
-        Me.btnSheaths.Tag = "7"
-        Me.btnSheaths.Text = "Sheaths"
+        Me.btnSwimwear.Location = New System.Drawing.Point(360, 70)
+        Me.btnSwimwear.Name = "btnSwimwear"
+        Me.btnSwimwear.Size = New System.Drawing.Size(160, 40)
+        Me.btnSwimwear.TabIndex = 6
+        Me.btnSwimwear.Tag = "12"
+        Me.btnSwimwear.Text = "Swimwear"
         '
         'btnSkirts
         '
@@ -115,18 +116,25 @@ Partial Class frmWelcome
         Me.btnAccessories.Tag = "9"
         Me.btnAccessories.Text = "Accessories"
         '
-        'btnHistoric
+        'btnToddlers
+        'btnInfants
         '
-        Me.btnHistoric.Location = New System.Drawing.Point(190, 120)
-        Me.btnHistoric.Name = "btnHistoric"
-        Me.btnHistoric.Size = New System.Drawing.Size(160, 40)
-        Me.btnHistoric.TabIndex = 9
-        Me.btnHistoric.Tag = "14"
-        Me.btnHistoric.Text = "Historic"
+        Me.btnToddlers.Location = New System.Drawing.Point(190, 120)
+        Me.btnInfants.Location = New System.Drawing.Point(360, 120)
+        Me.btnToddlers.Name = "btnToddlers"
+        Me.btnInfants.Name = "btnInfants"
+        Me.btnToddlers.Size = New System.Drawing.Size(160, 40)
+        Me.btnInfants.Size = New System.Drawing.Size(160, 40)
+        Me.btnToddlers.TabIndex = 9
+        Me.btnInfants.TabIndex = 9
+        Me.btnToddlers.Tag = "14"
+        Me.btnInfants.Tag = "13"
+        Me.btnToddlers.Text = "Toddlers"
+        Me.btnInfants.Text = "Infants"
         '
         'btnMeasure
         '
-        Me.btnMeasure.Location = New System.Drawing.Point(360, 120)
+        Me.btnMeasure.Location = New System.Drawing.Point(530, 120)
         Me.btnMeasure.Name = "btnMeasure"
         Me.btnMeasure.Size = New System.Drawing.Size(160, 40)
         Me.btnMeasure.TabIndex = 10
@@ -134,7 +142,7 @@ Partial Class frmWelcome
         '
         'btnDefaults
         '
-        Me.btnDefaults.Location = New System.Drawing.Point(530, 120)
+        Me.btnDefaults.Location = New System.Drawing.Point(20, 170)
         Me.btnDefaults.Name = "btnDefaults"
         Me.btnDefaults.Size = New System.Drawing.Size(160, 40)
         Me.btnDefaults.TabIndex = 11
@@ -142,7 +150,7 @@ Partial Class frmWelcome
         '
         'btnExit
         '
-        Me.btnExit.Location = New System.Drawing.Point(20, 170)
+        Me.btnExit.Location = New System.Drawing.Point(190, 170)
         Me.btnExit.Name = "btnExit"
         Me.btnExit.Size = New System.Drawing.Size(160, 40)
         Me.btnExit.TabIndex = 12
@@ -159,10 +167,11 @@ Partial Class frmWelcome
         Me.Controls.Add(Me.btnJackets)
         Me.Controls.Add(Me.btnJumpsuits)
         Me.Controls.Add(Me.btnPants)
-        Me.Controls.Add(Me.btnSheaths)
+        Me.Controls.Add(Me.btnSwimwear)
         Me.Controls.Add(Me.btnSkirts)
         Me.Controls.Add(Me.btnAccessories)
-        Me.Controls.Add(Me.btnHistoric)
+        Me.Controls.Add(Me.btnToddlers)
+        Me.Controls.Add(Me.btnInfants)
         Me.Controls.Add(Me.btnMeasure)
         Me.Controls.Add(Me.btnDefaults)
         Me.Controls.Add(Me.btnExit)
@@ -178,10 +187,11 @@ Partial Class frmWelcome
     Friend WithEvents btnJackets As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnJumpsuits As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnPants As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents btnSheaths As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSwimwear As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnSkirts As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnAccessories As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents btnHistoric As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnToddlers As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnInfants As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnMeasure As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnDefaults As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnExit As DevExpress.XtraEditors.SimpleButton

@@ -8,7 +8,7 @@ Public Class frmWelcome
         gsFormFlag = "frmWelcome"
     End Sub
 
-    Private Sub btnGarment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSlopers.Click, btnBlouses.Click, btnDresses.Click, btnJackets.Click, btnJumpsuits.Click, btnPants.Click, btnSheaths.Click, btnSkirts.Click, btnAccessories.Click, btnHistoric.Click
+    Private Sub btnGarment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSlopers.Click, btnBlouses.Click, btnDresses.Click, btnJackets.Click, btnJumpsuits.Click, btnPants.Click, btnSwimwear.Click, btnSkirts.Click, btnAccessories.Click, btnToddlers.Click, btnInfants.Click
         giGarmentType = CInt(CType(sender, DevExpress.XtraEditors.SimpleButton).Tag)
         gsPrevFormLoadedFlag = "frmWelcome"
         ChangeGarmentType()

@@ -25,4 +25,20 @@ Partial Module modArmholeCalculations
         End Select
     End Sub
 
+    '*******************************************************************************************
+    ' The form most callers use: the armhole points come back through the arguments.
+    Friend Sub CalcFrontArmhole(ByVal FArmDepth As Point2d, ByRef UarmMid As Point2d, ByRef ArmscyeTop As Point2d, ByRef LArmMid As Point2d, ByRef ArmscyeBottom As Point2d)
+        CalcFrontArmhole(FArmDepth, ArmscyeTop)
+        UarmMid = modArmholeCalculations.UarmMid
+        LArmMid = modArmholeCalculations.LArmMid
+        ArmscyeBottom = ArmscyeTop
+    End Sub
+
+    Friend Sub CalcBackArmhole(ByVal ShoulderPt As Point2d, ByVal BArmDepth As Point2d, ByRef UarmMid As Point2d, ByRef BArmscyeTop As Point2d, ByRef LArmMid As Point2d, ByRef BArmscyeBottom As Point2d)
+        CalcBackArmhole(BArmDepth, BArmscyeTop)
+        UarmMid = modArmholeCalculations.UarmMid
+        LArmMid = modArmholeCalculations.LArmMid
+        BArmscyeBottom = BArmscyeTop
+    End Sub
+
 End Module

@@ -331,18 +331,12 @@ Partial Module modComboSettings
         Try
             ' Any shoulder length change disables back dart options 1 to 4 and resets the current
             ' one.
-            If udtSetting.ShoulderLength <> 0.0# Then
-                UBDartBtns(1).Enabled = False
-                UBDartBtns(2).Enabled = False
-                UBDartBtns(3).Enabled = False
-                UBDartBtns(4).Enabled = False
-                ResetBackDartOption()
-            Else
-                UBDartBtns(1).Enabled = True
-                UBDartBtns(2).Enabled = True
-                UBDartBtns(3).Enabled = True
-                UBDartBtns(4).Enabled = True
-            End If
+            ' The children's screens hold fewer back dart buttons than four; a slot a screen does
+            ' not fill stays Nothing and is passed over.
+            For i As Integer = 1 To 4
+                If UBDartBtns(i) IsNot Nothing Then UBDartBtns(i).Enabled = (udtSetting.ShoulderLength = 0.0#)
+            Next
+            If udtSetting.ShoulderLength <> 0.0# Then ResetBackDartOption()
             Select Case giGarmentType
                 ' Garment type 1 always keeps armhole type 1, whatever the shoulder length is.
                 Case 1
@@ -360,17 +354,17 @@ Partial Module modComboSettings
                                 udtStyleText.SleeveStyle = "No Sleeve"
                                 SleeveBtns(udtStyle.SleeveStyle).Checked = True
                         End Select
-                        UFDartBtns(5).Enabled = False
+                        If UFDartBtns(5) IsNot Nothing Then UFDartBtns(5).Enabled = False
                         If udtStyle.FDarts = 5 Then ResetFrontDartOption()
                     ElseIf udtSetting.ShoulderLength <= -0.25 Then
                         udtStyle.SleeveStyle = 0
                         udtStyleText.SleeveStyle = "No Sleeve"
                         SleeveBtns(udtStyle.SleeveStyle).Checked = True
                         udtStyle.ArmholeType = 4
-                        UFDartBtns(5).Enabled = True
+                        If UFDartBtns(5) IsNot Nothing Then UFDartBtns(5).Enabled = True
                     Else
                         udtStyle.ArmholeType = 1
-                        UFDartBtns(5).Enabled = True
+                        If UFDartBtns(5) IsNot Nothing Then UFDartBtns(5).Enabled = True
                     End If
             End Select
         Catch ex As Exception

@@ -8,6 +8,9 @@ Partial Module modComponentType
     Friend Enum eComponent
         NoPiece = 0
         Front = 1
+        Bodice = 1
+        Underbody = 5
+        Facing = 6
     End Enum
 
 End Module

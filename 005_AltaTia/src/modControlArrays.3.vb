@@ -239,7 +239,7 @@ Partial Module modControlArrays
             cmbBLDartLength = frmSlopers.cmbBLDartLength
             cmbFDartPosition = frmSlopers.cmbFDartPosition
             cmbBDartPosition = frmSlopers.cmbBDartPosition
-            cmbBTorsoDartPosition = frmSlopers.cmbBTorsoDartPos
+            cmbBTorsoDartPosition = frmDefaults.cmbBTorsoDartPos
             cmbHipDepth = frmSlopers.cmbHipDepth
             cmbHipShape = frmSlopers.cmbHipShape
             cmbLowWaist = frmSlopers.cmbLowWaist

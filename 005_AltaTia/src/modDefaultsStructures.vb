@@ -119,12 +119,14 @@ Module modDefaultsStructures
         Friend SheathLengthName As String
         Friend PantLengthName As String
         Friend SleeveLengthName As String
+        Friend TopLengthName As String
         Friend SkirtLenOption As Integer
         Friend SheathLenOption As Integer
 
         Friend PantsFinLength As Integer
         Friend PantFlare As Integer
         Friend SheathFinLength As Integer
+        Friend TopFinLength As Integer
         Friend ShellFinLength As Integer
 
         Friend ShellPantLength As Integer

@@ -2,6 +2,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.IO
+Imports System.Math
 
 Partial Module modDesignSettingsHTML
 

@@ -10,10 +10,23 @@ Partial Module modDesignerEnums
         WAIST_LENGTH = 1
         BRALETTE_LENGTH = 2
         POLOMINI_LENGTH = 3
+        DressLength = 0
+        Sleeveless = 100
+        MiniLength = 101
+        ThreeQtrLength = 102
     End Enum
 
     Friend Enum CuffTypes
         NO_CUFF = 0
+        Barrel = 1
+        Flounce = 5
+        Ribbing = 8
+        Handkerchief = 10
+        FrenchCuff = 14
+        Ruffle = 16
+        ShirtCuff = 19
+        Mittens = 20
+        KnitCuff = 100
     End Enum
 
 End Module

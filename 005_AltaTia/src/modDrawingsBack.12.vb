@@ -135,7 +135,7 @@ Partial Module modDrawingsBack
 				End Select
 				
 				
-			Case RuchedSleeve
+			Case 23 'Ruched sleeve (optSleeve tag)
 				
 				Select Case iLength
 					Case 1
@@ -155,11 +155,11 @@ Partial Module modDrawingsBack
 				End Select
 				
 				
-			Case PetalSleeve
+			Case 4 'Petal sleeve
 				SymbolName = "BackPetalR"
 				PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				
-			Case BellSleeve
+			Case 5 'Bell sleeve
 				
 				Select Case iLength
 					Case 1
@@ -178,7 +178,7 @@ Partial Module modDrawingsBack
 						PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				End Select
 				
-			Case BishopSleeve
+			Case 12 'Bishop sleeve
 				Select Case iLength
 					Case 1
 						SymbolName = "BishopShortR"
@@ -302,7 +302,7 @@ Partial Module modDrawingsBack
 				SymbolName = "ShortCapR"
 				PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				
-			Case Cap
+			Case 7 'Full Cap sleeve
 				SymbolName = "CapR"
 				PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				
@@ -321,7 +321,7 @@ Partial Module modDrawingsBack
 				
 			' iLength is ignored here, so this always adds the short half-circle whatever length
 			' is set.
-			Case CircleSleeve
+			Case 13 'Circle sleeve
 				SymbolName = "CutOnCapR"
 				PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				
@@ -350,7 +350,7 @@ Partial Module modDrawingsBack
 				
 			' Only the long length checks the seam. At lengths 1 to 3 a flared seam still gets the
 			' cowl symbol.
-			Case CowlSleeve
+			Case 10 'Cowl sleeve
 				Select Case iLength
 					Case 1
 						SymbolName = "CowlShortR"
@@ -619,7 +619,7 @@ Partial Module modDrawingsBack
 				SymbolName = "LegOMuttonR"
 				PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				
-			Case LanternSleeve
+			Case 19 'Lantern sleeve
 				
 				Select Case iLength
 					Case 1

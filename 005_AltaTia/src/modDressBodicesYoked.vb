@@ -66,7 +66,7 @@ Partial Module modDressBodicesYoked
 
             'Calculate Neckline
             CalcNeckline()
-            CalcNeckShoulderPoints(BustAdj)
+            CalcNeckShoulderPoints()
 
             'Get Front Bust Depth
             Depth = udtMeas.Cf / 3 * 2
@@ -132,7 +132,7 @@ Partial Module modDressBodicesYoked
             'Front Neckline End Pts
             YokeGathersSideWaist.X = 0
             YokeGathersSideWaist.Y = YokeDepth
-            DrawAlternateCenterFront(YokeGathersSideWaist, FrontFinLength, FExtension, 100, colUFront)
+            DrawAlternateCenterFront(YokeGathersSideWaist, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
             gActiveCAD.SetLayer(, 100)
             gActiveCAD.SetColor(, colUFront)
 

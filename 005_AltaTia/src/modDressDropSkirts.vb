@@ -885,7 +885,7 @@ Partial Module modDressDropSkirts
     ''' and every other type is drawn here. CbWaistPt is ByRef and gets its value from
     ''' GetDropSkirtCbWaistPt.
     ''' </summary>
-    Friend Sub DropSkirtBackSeams(ByRef CbWaistPt As Point2d, ByRef CbHem As Point2d, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
+    Friend Sub DropSkirtBackSeams(ByRef CbWaistPt As Point2d, ByRef CbHem As Point2d, Optional ByVal iLayerNum As Integer = -1, Optional ByVal LayerColor As Color = Nothing)
         Dim dPleat As Double = 0.0
 
         If giGarmentType = 3 Or giGarmentType = 16 Then
@@ -1189,7 +1189,7 @@ Partial Module modDressDropSkirts
     ''' already hold the hem point from CalcFrontDropSkirtHemline. For garment types 3 and 16 this
     ''' routine also overwrites udtStyle.LClosure.
     ''' </summary>
-    Friend Sub DropSkirtFrontSeams(ByRef CfWaistPt As Point2d, ByRef CfHem As Point2d, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
+    Friend Sub DropSkirtFrontSeams(ByRef CfWaistPt As Point2d, ByRef CfHem As Point2d, Optional ByVal iLayerNum As Integer = -1, Optional ByVal LayerColor As Color = Nothing)
         Dim dPleat As Double = 0.0
         Dim ZipShift As Double = 0.0
 

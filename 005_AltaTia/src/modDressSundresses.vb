@@ -90,7 +90,7 @@ Partial Module modDressSundresses
             FArmDepth.Y = udtMeas.Cf / 3 * 2 - udtSetting.Armdrop
 
             GetExtensions(FExtension, BExtension)
-            DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, 100, colUFront)
+            DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, HemAllowance, 100, colUFront)
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
 
@@ -181,7 +181,7 @@ Partial Module modDressSundresses
 
 
             GetExtensions(FExtension, BExtension)
-            DrawAlternateCenterBack(CbNeckPt, BackFinLength, BExtension, 104, colUBack)
+            DrawAlternateCenterBack(CbNeckPt, BackFinLength, HemAllowance, BExtension, 104, colUBack)
             gActiveCAD.SetLayer(-1, 104)
             gActiveCAD.SetColor(-1, colUBack)
 

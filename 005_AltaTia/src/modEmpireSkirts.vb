@@ -77,7 +77,7 @@ Partial Module modEmpireSkirts
             EmpireSkirtFrontWaistDarts(iLayerNum, colLayerColor)
         End If
 
-        DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
+        DrawSheathFrontSkirt(FSideWaist, FHip)
 
         dpP0.X = -(FHip / 2)
         dpP0.Y = -5
@@ -853,7 +853,7 @@ Partial Module modEmpireSkirts
         End If
 
         AddLineBP(BSideWaist, gdpBSideWaist) 'side seam
-        DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
+        DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = -5

@@ -486,9 +486,24 @@ Partial Module modEnumerations
     End Enum
 
     ' compared with udtStyle.ArmholeType
-    Friend Enum eArmholeClass
-        ArmUnderarmType = 1
+    ' gActiveCAD.SetLayer([Or].All, n): -1 stands for every entity.
+    Friend Enum [Or]
+        All = -1
     End Enum
+
+    Friend NotInheritable Class eArmholeClass
+        Friend Enum ArmUnderarmType
+            Attached = 1
+            TShaped = 2
+            DolmanType = 3
+            OffshoulderType = 4
+            DolmanSleeveType = 7
+            Kimono = 8
+            Peasant = 9
+            NoArmhole = 101
+            RaglanType = 102
+        End Enum
+    End Class
 
     ' compared with udtStyle.SleeveCuff
     Friend Enum eSleeveCuffType
@@ -772,6 +787,10 @@ Friend NotInheritable Class Enumerations
     ' no stored code compares with it
     Friend Enum GarmentTypes
         ToddlerShirt = 1
+        Dress = 3
+        Jumpsuit = 5
+        Pant = 6
+        Skirt = 8
     End Enum
 
     ' compared with udtGlobal.iUnits

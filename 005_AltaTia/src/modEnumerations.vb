@@ -8,6 +8,9 @@ Partial Module modEnumerations
     Friend Enum eDartType
         [Single] = 0
         [Double] = 1
+        BoxPleat = 100
+        Fan = 101
+        ReverseFan = 102
     End Enum
 
     Friend Enum eBodyType
@@ -29,6 +32,7 @@ Partial Module modEnumerations
         CasingAll = 0
         MgtCasing = 1
         Centre = 2
+        Open = 100
     End Enum
 
     Friend Enum eULength
@@ -36,6 +40,9 @@ Partial Module modEnumerations
         ePantyhoseLength = 1
         eKneeLength = 2
         eTopLength = 3
+        Blouson = 100
+        Bloused = 101
+        Empire = 102
     End Enum
 
     Friend Enum eGarmentType
@@ -59,6 +66,10 @@ Partial Module modEnumerations
         DressJumper = 17
         Vest = 18
         Tunic = 19
+        Overall = 100
+        CoatDress = 101
+        Corset = 102
+        Shoe = 103
     End Enum
 
     Friend Enum eDarts
@@ -67,6 +78,9 @@ Partial Module modEnumerations
         DrapeRight = 2
         DrapeLeft = 3
         BothSides = 4
+        None = 0
+        Plain = 100
+        Raw = 101
     End Enum
 
     Friend Enum eLength
@@ -74,6 +88,7 @@ Partial Module modEnumerations
         BelowKnee = 1
         Mini = 2
         Floor = 3
+        Petite = 100
     End Enum
 
     Friend Enum SleeveType
@@ -83,6 +98,30 @@ Partial Module modEnumerations
         Shrug = 3
         Raglan = 4
         FullOffSholuder = 5
+        NoSleeve = 0
+        FaceFinishedShy = 1
+        FittedSleeve = 2
+        Petal = 4
+        Cap = 7
+        Puff = 8
+        CircleSkimmer = 13
+        Ruffle = 25
+        HalfCircle = 28
+        PuffedCap = 34
+        Bell = 100
+        OversizedDolman = 101
+        RaglanSleeve = 102
+        StraightBellSleeve = 103
+        FlangeSleeve = 104
+        ShortKimonoSleeve = 105
+        KapCap = 106
+        Flutter = 107
+        PointedSleeve = 108
+        BishopSleeve = 109
+        BishopKimono = 110
+        Wedge = 111
+        LinedWedge = 112
+        TrumpetSleeve = 113
     End Enum
 
     Friend Enum eNeckline

@@ -69,7 +69,7 @@ Partial Module modJacketDolmanLinings
             WaistLeftDart.Y -= udtSetting.Blousing
             WaistRightDart.Y -= udtSetting.Blousing
 
-            LiningNecklines(SideDartAngle, FrontFinLength, BackFinLength, BustAdj)
+            LiningNecklines(FrontFinLength, BackFinLength, HemAllowance)
 
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -262,7 +262,7 @@ Partial Module modJacketDolmanLinings
             WaistLeftDart.Y -= udtSetting.Blousing
             WaistRightDart.Y -= udtSetting.Blousing
 
-            LiningNecklines(SideDartAngle, FrontFinLength, BackFinLength, BustAdj)
+            LiningNecklines(FrontFinLength, BackFinLength, HemAllowance)
 
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y

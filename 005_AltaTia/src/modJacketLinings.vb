@@ -959,7 +959,7 @@ Module modJacketLinings
             dpP1.Y = FrontFinLength
             DrawHemlineCurve(FSideHem, dpP1, FacingBotPt)
 
-            If udtSetting.SeamAll > 0 Then DrawLiningFlaredFrontHemline(FacingBotPt, FArmDepth, FSideHem, FrontFinLength, HemAllowance)
+            If udtSetting.SeamAll > 0 Then DrawLiningFlaredFrontHemline(FacingBotPt, FArmDepth, FSideHem, FrontFinLength)
 
             If udtSetting.SeamAll > 0 Then AddSeams(129, colFacingFront, True)
             If udtSetting.SeamAll > 0 Then AddSeams(177, colFacingSideFront, True)

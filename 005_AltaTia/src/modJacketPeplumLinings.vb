@@ -111,7 +111,7 @@ Partial Module modJacketPeplumLinings
             ' The rotated copy of the princess shoulder point becomes the side front's shoulder
             ' end. ShoulderRight itself stays on the front piece.
             LinePt(FUDartPoint, ShoulderRight, LegLength, SideDartAngle, ShoulderLeft)
-            LiningNecklines(SideDartAngle, FrontFinLength, BackFinLength, BustAdj)
+            LiningNecklines(FrontFinLength, BackFinLength, HemAllowance)
 
             ' The front piece runs from the neck to the princess shoulder point, down to the bust
             ' point and the waist dart leg, then across the hem to centre front.
@@ -266,7 +266,7 @@ Partial Module modJacketPeplumLinings
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
             Depth = udtMeas.Cf / 3 * 2
 
-            LiningNecklines(SideDartAngle, FrontFinLength, BackFinLength, BustAdj)
+            LiningNecklines(FrontFinLength, BackFinLength, HemAllowance)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -307,7 +307,7 @@ Partial Module modJacketPeplumLinings
             AddLineBP(FacingMidPt, FacingBotPt)
             AddLineBP(FacingTopPt, ShoulderPt)
 
-            DrawLiningFrontArmhole(NeckPt, ShoulderPt, FChest, Depth, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
+            DrawLiningFrontArmhole(NeckPt, ShoulderPt, FChest, Depth, FArmDepth, BustAdj, UarmMid, ArmscyeTop, ArmscyeBottom)
 
             DrawDartLeg(SideDartPt, SideTop)
             DrawDartLeg(SideDartPt, SideBottom)
@@ -454,7 +454,7 @@ Partial Module modJacketPeplumLinings
         AddLineBP(FacingTopPt, ShoulderPt)
         AddArcBP(FacingTopPt, FacingMidPt, FacingBotPt)
 
-        DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+        DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop)
 
         ' When BackFinLength is 0 this block is skipped, so BSideWaist keeps the value set above.
         If BackFinLength <> 0 Then

@@ -293,7 +293,7 @@ Module modJacketStyles
             ' The yoke seam is set level with the armhole notch, so the yoke line and the notch
             ' always share one Y.
             YokeDepth = ArmscyeTop.Y
-            Call ArmscyeYokeFront(ShoulderPt, ArmscyeTop, UarmMid, LArmMid, FArmDepth, YokeDepth)
+            Call ArmscyeYokeFront(ShoulderPt, ArmscyeTop, UarmMid, LArmMid, FArmDepth, BustAdj, YokeDepth)
 
             Dim CfNeck As Point2d
             CfNeck.X = 0
@@ -999,7 +999,7 @@ Module modJacketStyles
 
             dpP0.X = -0.125
             dpP0.Y = 1
-            Call DrawPlaceOnFoldText(dpP0)
+            Call DrawPlaceOnFoldText(dpP0, gdRAngle)
 
             dpP1.X = -2
             dpP1.Y = (udtMeas.Cf / 3)
@@ -1103,7 +1103,7 @@ Module modJacketStyles
 
         dpP0.X = -(gdBodyWidth - 0.25)
         dpP0.Y = gdpBNeckPt.Y - 5
-        Call DrawPlaceOnFoldText(dpP0)
+        Call DrawPlaceOnFoldText(dpP0, gdRAngle)
 
         dpP0.X = -gdBodyWidth
         dpP0.Y = gdpBNeckPt.Y - 1

@@ -577,7 +577,7 @@ Partial Module modJacketsVintage
         FrontFinLength = -udtSetting.FinLength
 
         CalcNeckline()
-        CalcNeckShoulderPoints(0)
+        CalcNeckShoulderPoints()
         GetExtensions(FExtension, 0)
         CalcNeckLength(CfNeckPt, CbNeckPt)
 
@@ -596,7 +596,7 @@ Partial Module modJacketsVintage
         ' and a length of 30 put it 44 to the left.
         CbHem.X = (CbNeckPt.X - (CfNeckPt.Y + udtSetting.FinLength))
         CbHem.Y = CbNeckPt.Y
-        DrawCenterFront(0, 0, FrontFinLength, FExtension, 100, colUFront)
+        DrawCenterFront(FrontFinLength, FExtension, HemAllowance, 100, colUFront)
 
         dpP1.X = CbNeckPt.X
         dpP1.Y = CbNeckPt.Y - 0.25

@@ -99,8 +99,7 @@ Module modJumpsuitStyles
       Dim ReinforcementStrip As Double, ReinforcementStripnew As Double, BSeatLength As Double, Cfdepth As Double, Cbdepth As Double
       ' locate the clac waist point on the waist
       GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, Length,
-                       ShoulderLength, BSeatLength, BackSlope, InnerSeam, OuterSeam, ButtonPlacket, ButtonholePlacket, CrotchPlacket, InnerOpening, ReinforcementStrip,
-                       ReinforcementStripnew, Cfdepth, Cbdepth)
+                       ShoulderLength, BSeatLength, BackSlope, InnerSeam, OuterSeam, ButtonPlacket, ButtonholePlacket, CrotchPlacket, InnerOpening, ReinforcementStrip)
       FinLength = -(udtSetting.HipDepth / 2)
       'get back hip and front hip values
       GetChest(FChest, BChest)

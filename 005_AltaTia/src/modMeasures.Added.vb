@@ -6,44 +6,6 @@ Imports System.IO
 Partial Module modMeasures
 
     '**************************************************************************************
-    '* Name: LoadBraSizeCombo()
-    '* Type: Subroutine
-    '* Purpose: Load the bra size combo with the standard values.
-    '**************************************************************************************
-    Friend Sub LoadBraSizeCombo()
-        Dim sErrString As String
-
-        Try
-            ' Clearing first keeps repeat calls from duplicating items.
-            cmbBraSize.Properties.Items.Clear()
-            ' The list stops at "O". "P" and "Q", which GetUnderbustMeasurement handles, are not
-            ' offered here.
-            cmbBraSize.Properties.Items.Add("AA")
-            cmbBraSize.Properties.Items.Add("A")
-            cmbBraSize.Properties.Items.Add("B")
-            cmbBraSize.Properties.Items.Add("C")
-            cmbBraSize.Properties.Items.Add("D")
-            cmbBraSize.Properties.Items.Add("E")
-            cmbBraSize.Properties.Items.Add("F")
-            cmbBraSize.Properties.Items.Add("G")
-            cmbBraSize.Properties.Items.Add("H")
-            cmbBraSize.Properties.Items.Add("I")
-            cmbBraSize.Properties.Items.Add("J")
-            cmbBraSize.Properties.Items.Add("K")
-            cmbBraSize.Properties.Items.Add("L")
-            cmbBraSize.Properties.Items.Add("M")
-            cmbBraSize.Properties.Items.Add("N")
-            cmbBraSize.Properties.Items.Add("O")
-            ' Set after the items are loaded so the stored cup shows in the combo.
-            cmbBraSize.Text = udtMeas.BraCupSize
-        Catch ex As Exception
-            sErrString = System.Reflection.MethodInfo.GetCurrentMethod.Name()
-            GeneralErrorNoDialog(sErrString, ex)
-        End Try
-
-    End Sub
-
-    '**************************************************************************************
     '* Name: SetCalcCheckBoxes()
     '* Type: Subroutine
     '* Purpose: set the check boxes and the text boxes for any calculated measurements.  If

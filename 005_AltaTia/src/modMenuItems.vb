@@ -74,11 +74,4 @@ Module modMenuItems
 
     End Sub
 
-    ''' <summary>
-    ''' The garment menu of the design screens: ChangeGarmentType does the switch.
-    ''' </summary>
-    Friend Sub GarmentChanged()
-        ChangeGarmentType()
-    End Sub
-
 End Module

@@ -144,7 +144,7 @@ Module modNecklineClosuresBack
         If udtStyle.CbBoxPleat And giComponentFlag <> 2 Then
             ' Skipped when returning to the fabric pieces, unlike DrawAlternateCenterBack, which
             ' draws the pleat regardless of giComponentFlag.
-            DrawCenterBackBoxPleat(CbNeckPt, CbHem, HemAllowance)
+            DrawCenterBackBoxPleat(CbNeckPt, CbHem)
         End If
 
     End Sub
@@ -248,12 +248,12 @@ Module modNecklineClosuresBack
                 If giGarmentType = 3 Then Exit Select
                 dpP0.X = -(gdBodyWidth - 0.25)
                 dpP0.Y = CbHem.Y + 1
-                DrawPlaceOnFoldText(dpP0)
+                DrawPlaceOnFoldText(dpP0, gdRAngle)
             Case Else
                 If udtStyle.CbBoxPleat = False Then
                     dpP0.X = -(gdBodyWidth - 0.25)
                     dpP0.Y = CbHem.Y + 1
-                    DrawPlaceOnFoldText(dpP0)
+                    DrawPlaceOnFoldText(dpP0, gdRAngle)
                 End If
         End Select
 
@@ -630,7 +630,7 @@ Module modNecklineClosuresBack
         End Select
 
         If udtStyle.CbBoxPleat Then
-            DrawCenterBackBoxPleat(CbNeckPt, CbHem, HemAllowance)
+            DrawCenterBackBoxPleat(CbNeckPt, CbHem)
         End If
 
     End Sub

@@ -275,7 +275,7 @@ Module modNecklineClosuresFront
                                     If udtStyle.CFBoxPleat = False Then
                                         dpP0.X = -0.125
                                         dpP0.Y = CfNeckPt.Y - 2
-                                        DrawPlaceOnFoldText(dpP0)   'draw cf text
+                                        DrawPlaceOnFoldText(dpP0, gdRAngle)   'draw cf text
                                     End If
                                 End If
                         End Select

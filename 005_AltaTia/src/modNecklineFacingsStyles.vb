@@ -131,7 +131,7 @@ Partial Module modNecklineFacingsStyles
 
         GetExtensions(FExtension, BExtension)
 
-        DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, 129, colFacingFront)
+        DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, HemAllowance, 129, colFacingFront)
 
         GetLayer(iLayerNum, colLayerColor, 13)
 
@@ -232,7 +232,7 @@ Partial Module modNecklineFacingsStyles
             '******************************************************************************************************************************************************************************************************************
             'DRESS
 
-            DrawNecklineFront(0, FrontFinLength, BustAdj, 129, colFacingFront)
+            DrawNecklineFront(FrontFinLength, HemAllowance, 129, colFacingFront)
             '********************************************************************************
             GetLayer(iLayerNum, colLayerColor, 13)
 
@@ -322,7 +322,7 @@ Partial Module modNecklineFacingsStyles
             GetWaist(FWaist, BWaist)
 
             CalcNeckline()
-            CalcNeckShoulderPoints(BustAdj)
+            CalcNeckShoulderPoints()
 
             Depth = udtMeas.Cf / 3 * 2
 
@@ -378,7 +378,7 @@ Partial Module modNecklineFacingsStyles
 
             GetExtensions(FExtension, BExtension)
 
-            DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, 129, colFacingFront)
+            DrawAlternateCenterFront(CfNeckPt, FrontFinLength, FExtension, HemAllowance, 129, colFacingFront)
             dpP1.X = -0.25
             dpP1.Y = CfNeckPt.Y
             dpP2.X = ArmscyeTop.X + 2
@@ -504,7 +504,7 @@ Partial Module modNecklineFacingsStyles
 
         GetExtensions(FExtension, BExtension)
 
-        DrawAlternateCenterBack(FSideWaist, BackFinLength, BExtension, 139, colFacingBack)
+        DrawAlternateCenterBack(FSideWaist, BackFinLength, HemAllowance, BExtension, 139, colFacingBack)
 
         GetLayer(iLayerNum, colLayerColor, 15)
         BSideWaist.X = BArmDepth.X
@@ -626,7 +626,7 @@ Partial Module modNecklineFacingsStyles
         '******************************************************************************************************************************************************************************************************************
         'DRESS/SHEATH
         GetExtensions(FExtension, BExtension)
-        DrawAlternateCenterBack(CfNeckPt, FFacingWidth, BExtension, 139,
+        DrawAlternateCenterBack(CfNeckPt, FFacingWidth, HemAllowance, BExtension, 139,
                                     colFacingBack)
 
         gActiveCAD.SetLayer(-1, 139)

@@ -414,7 +414,7 @@ Partial Module modNecklineShapesBack
                         AddArcBP(CBNeckPt, dpP1, dpP0)
                 End Select
             Case 16
-                CalcBackUpperArmscyeInt(CBNeckPt)
+                CalcBackUpperArmscyeInt(CBNeckPt.Y)
                 AddLineBP(CBNeckPt, gdpBArmscyeInt)
             Case 18
                 dpP1.X = CBNeckPt.X

@@ -733,7 +733,7 @@ Module modNotchedCollars
 
         'place on fold text
         dpP0.X = CbStylePt.X + 0.25 : dpP0.Y = CbStylePt.Y + udtSetting.CollarWidth / 2
-        DrawPlaceOnFoldText(dpP0)
+        DrawPlaceOnFoldText(dpP0, gdRAngle)
 
         'separate and place all of the pieces on the work mat
         dpP0.X = -(udtSetting.CollarWidth * 3) : dpP0.Y = 1.0#
@@ -1257,7 +1257,7 @@ Module modNotchedCollars
         DrawText(dpP0, 116)
 
         dpP0.X = CbNeckPt.X + 0.25 : dpP0.Y = CbNeckPt.Y + udtSetting.CollarWidth / 2
-        DrawPlaceOnFoldText(dpP0)
+        DrawPlaceOnFoldText(dpP0, gdRAngle)
 
         'separate and place all of the pieces on the work mat
         dpP0.X = 4 : dpP0.Y = 3

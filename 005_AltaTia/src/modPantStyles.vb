@@ -660,7 +660,7 @@ Partial Module modPantStyles
 
             GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip,
                 BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain,
-                FHem, BHem, FCrotchExt, BCrotchExt)
+                FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
 
 
             If udtStyleText.UStyle = "Bodysuit" Then
@@ -775,7 +775,7 @@ Partial Module modPantStyles
 
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip,
              FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem,
-             BHem, FCrotchExt, BCrotchExt)
+             BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
 
         Inseam.X = BCrotchPt.X + 0.5
         Inseam.Y = BCrotchPt.Y - 2

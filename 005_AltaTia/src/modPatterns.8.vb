@@ -74,7 +74,7 @@ Partial Module modPatterns
                     Select Case udtStyle.LWaist
                         Case 4
                             StraightPleatedSkirtFront()
-                            StraightElasticSkirtBack()
+                            StraightSkirtElasticBack()
                         Case Else
                             StraightPleatedSkirtFront()
                             StraightDartedSkirtBack()

@@ -493,7 +493,7 @@ Partial Module modSheathDolmanStyles
             WaistLeftDart.X = FUDartPoint.X - (FWDart / 2)
             WaistLeftDart.Y = 0
 
-            Call DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
+            Call DrawNecklineFront(FrontFinLength, HemAllowance, 100, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -637,7 +637,7 @@ Partial Module modSheathDolmanStyles
             FArmDepth.X = -FChest
             FArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
-            Call DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
+            Call DrawNecklineFront(FrontFinLength, HemAllowance, 100, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
@@ -684,7 +684,7 @@ Partial Module modSheathDolmanStyles
 
             ' Garment type 5 gets no skirt here, and the AddSeams call below is skipped for it
             ' too.
-            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
+            If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
@@ -732,7 +732,7 @@ Partial Module modSheathDolmanStyles
         WaistLeftDart.Y = 0
         WaistRightDart.X = BUDartPoint.X + (BWDart / 2)
         WaistRightDart.Y = 0
-        Call DrawNecklineBack(BackFinLength, 104, colUBack)
+        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
         Call GetLayer(iLayerNum, colLayerColor, 2)
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
@@ -855,7 +855,7 @@ Partial Module modSheathDolmanStyles
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        Call DrawNecklineBack(BackFinLength, 104, colUBack)
+        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
         Call GetLayer(iLayerNum, colLayerColor, 2)
         ' gdFShLth is the front shoulder length set by a front routine, so the back sleeve reaches
         ' exactly as far from the neck as the front one. Example: a front shoulder of 5 and
@@ -891,7 +891,7 @@ Partial Module modSheathDolmanStyles
         End If
 
         gdBArmLength = LINELENGTH(ShoulderPt, BArmDepth)
-        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
+        If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - 6)
         dpP0.Y = Depth + 2

@@ -152,7 +152,7 @@ Partial Module modSheathHalters
 
             If udtStyle.WaistFit = CONST_STRAIGHT_WAIST Then FSideWaist.X = FArmDepth.X
 
-            Call DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, CONST_FRONT_PIECE, colUFront)
+            Call DrawNecklineFront(FrontFinLength, 0, CONST_FRONT_PIECE, colUFront)
 
             Call Locate(NeckPt, ShoulderPt, 1.5, ShoulderPt)
             Call AddLineBP(NeckPt, ShoulderPt)
@@ -317,7 +317,7 @@ Partial Module modSheathHalters
 
             If udtStyle.WaistFit = CONST_STRAIGHT_WAIST Then FSideWaist.X = SideBottom.X
 
-            Call DrawNeckLineFront(SideDartAngle, FrontFinLength, BustAdj, CONST_FRONT_PIECE, colUFront)
+            Call DrawNeckLineFront(FrontFinLength, 0, CONST_FRONT_PIECE, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -356,7 +356,7 @@ Partial Module modSheathHalters
 
             If udtStyle.NumFTorsoDarts > 0 Then Call SheathFrontWaistDarts()
 
-            If giGarmentType <> CONST_GOWN Then Call DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
+            If giGarmentType <> CONST_GOWN Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
             If giGarmentType <> CONST_GOWN And udtSetting.SeamAll > 0 Then Call AddSeams(CONST_FRONT_PIECE, colUFront, True)
 
@@ -424,7 +424,7 @@ Partial Module modSheathHalters
 
         BUDartPoint.Y = BArmDepth.Y
 
-        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, BExtension, CONST_BACK_PIECE, colUBack)
+        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, 0, BExtension, CONST_BACK_PIECE, colUBack)
 
         dpP1.X = -gdBodyWidth
         dpP1.Y = BArmDepth.Y
@@ -533,7 +533,7 @@ Partial Module modSheathHalters
 
         Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_LINING)
 
-        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, BExtension, CONST_BACK_PIECE, colUBack)
+        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, 0, BExtension, CONST_BACK_PIECE, colUBack)
 
         ' A control point level with the center back point makes the scoop leave center back
         ' horizontally.
@@ -545,7 +545,7 @@ Partial Module modSheathHalters
 
         If udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
 
-        If giGarmentType <> CONST_GOWN Then Call DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
+        If giGarmentType <> CONST_GOWN Then Call DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - CONST_TEXT_HEIGHT)
         dpP0.Y = CbNeckPt.Y - CONST_TEXT_HEIGHT
@@ -596,7 +596,7 @@ Partial Module modSheathHalters
 
         Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_LINING)
 
-        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, BExtension, CONST_BACK_PIECE, colUBack)
+        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, 0, BExtension, CONST_BACK_PIECE, colUBack)
 
         dpP1.X = -gdBodyWidth
         dpP1.Y = BArmDepth.Y
@@ -610,7 +610,7 @@ Partial Module modSheathHalters
 
         If udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
 
-        If giGarmentType <> CONST_GOWN Then Call DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
+        If giGarmentType <> CONST_GOWN Then Call DrawSheathBackSkirt(BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - CONST_TEXT_HEIGHT)
         dpP0.Y = BArmDepth.Y - CONST_TEXT_HEIGHT

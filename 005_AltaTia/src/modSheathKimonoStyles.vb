@@ -173,7 +173,7 @@ Partial Module modSheathKimonoStyles
 			WaistLeftDart.x = FUDartPoint.x - (FWDart / 2)
 			WaistLeftDart.y = 0
 
-			Call DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
+			Call DrawNecklineFront(FrontFinLength, HemAllowance, 100, colUFront)
 
 			'*** locate neckpt & shoulderpt
 			NeckPt.X = gdpFNeckPt.X
@@ -318,7 +318,7 @@ Partial Module modSheathKimonoStyles
 
 			' gdpFNeckPt and gdpFShldPt are copied only after DrawNecklineFront has run. BustAdj
 			' must already be set by BustCupAdjustment before this call.
-			Call DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
+			Call DrawNecklineFront(FrontFinLength, HemAllowance, 100, colUFront)
 
 			'*** locate neckpt & shoulderpt
 			NeckPt.X = gdpFNeckPt.X
@@ -374,7 +374,7 @@ Partial Module modSheathKimonoStyles
 			'*** Draw Front Waist Darts into Sheath Skirt
 			If (udtStyle.NumFTorsoDarts > 0) Then Call SheathFrontWaistDarts()
 
-			If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
+			If giGarmentType <> 5 Then Call DrawSheathFrontSkirt(FSideWaist, FHip)
 
 			dpP0.X = gdpFShldPt.X + 2
 			dpP0.Y = Depth + 2
@@ -428,7 +428,7 @@ Partial Module modSheathKimonoStyles
 		' princess line turns at armhole level while the legs keep their waist positions.
 		BUDartPoint.Y = BArmDepth.Y
 
-		Call DrawNecklineBack(BackFinLength, 104, colUBack)
+		Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
 
 		Call GetLayer(iLayerNum, colLayerColor, 2)
 
@@ -544,7 +544,7 @@ Partial Module modSheathKimonoStyles
 		BArmDepth.X = -(gdBodyWidth - BChest)
 		BArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
-		Call DrawNecklineBack(BackFinLength, 104, colUBack)
+		Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
 		Call GetLayer(iLayerNum, colLayerColor, 2)
 
 		NeckPt.X = gdpBNeckPt.X
@@ -587,7 +587,7 @@ Partial Module modSheathKimonoStyles
 		'*** Draw Back Waist Darts into Sheath Skirt
 		If udtStyle.NumBTorsoDarts > 0 Then Call SheathBackWaistDarts()
 
-		If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
+		If giGarmentType <> 5 Then Call DrawSheathBackSkirt(BSideWaist, BHip)
 
 		dpP0.X = -(gdBodyWidth - 3)
 		dpP0.Y = Depth + 2

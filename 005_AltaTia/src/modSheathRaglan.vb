@@ -583,7 +583,7 @@ Module modSheathRaglan
 				End If
 				dpP0.X = CfNeckPt.X + FinWrist
 				dpP0.Y = CfNeckPt.Y / 2
-				DrawPlaceOnFoldText(dpP0)
+				DrawPlaceOnFoldText(dpP0, gdRAngle)
 				dpP1.X = CfHemPt.X + FinWrist
 				dpP1.Y = CfHemPt.Y
 				DrawHemline(CfHemPt, dpP1)
@@ -699,7 +699,7 @@ Module modSheathRaglan
 		End If
 		dpP0.X = BNeckBase.X - (FinWaist - 0.125)
 		dpP0.Y = BNeckBase.Y / 2
-		DrawPlaceOnFoldText(dpP0)
+		DrawPlaceOnFoldText(dpP0, gdRAngle)
 		dpP1.X = dpP0.X
 		dpP1.Y = CbHemPt.Y
 		DrawHemline(dpP1, CbHemPt)

@@ -133,7 +133,7 @@ Module modSheathYoked
             YokeDepth = udtMeas.Cf - udtSetting.FNeckDepth - udtSetting.FYokeDepth
 
             ' This is called before the gathers below change these points.
-            ShoulderYokeFront(NeckPt, ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, YokeDepth)
+            ShoulderYokeFront(NeckPt, ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, 0, YokeDepth)
 
             Dim dpMid As New modStructures.Point2d
             dpMid.X = 0
@@ -482,7 +482,7 @@ Module modSheathYoked
 
             End Select
 
-            ArmscyeYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, YokeDepth)
+            ArmscyeYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, 0, YokeDepth)
 
             Dim dpMid As New modStructures.Point2d
             dpMid.X = 0
@@ -800,7 +800,7 @@ Module modSheathYoked
             dpYoke.X = 0
             dpYoke.Y = YokeEndPt.Y
 
-            ChestYokeFront(ShoulderPt, YokeEndPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth)
+            ChestYokeFront(ShoulderPt, YokeEndPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, 0)
 
             ' YokeSsLength is measured before the gathers shift the yoke end, so it holds the
             ' ungathered side seam length.
@@ -1286,7 +1286,7 @@ Module modSheathYoked
             ' The yoke level is the neckline depth itself.
             dpYoke.Y = dpMid.Y
 
-            NecklineYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, dpMid.Y)
+            NecklineYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, 0, dpMid.Y)
 
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
@@ -1563,7 +1563,7 @@ Module modSheathYoked
 
             YokeDepth = udtMeas.Cf - udtSetting.FNeckDepth - udtSetting.FYokeDepth
 
-            TuxedoYokeFront(NeckPt, CfShlPt, YokeDepth)
+            TuxedoYokeFront(NeckPt, CfShlPt, 0, YokeDepth)
 
             YokeCfPt.X = 0
             YokeCfPt.Y = YokeDepth

@@ -1433,7 +1433,7 @@ Module modShirtStyles
         DrawCBText(dpP0)
         dpP0.X = -(gdBodyWidth - 0.25)
         dpP0.Y = FrontFinLength + 6
-        DrawPlaceOnFoldText(dpP0)
+        DrawPlaceOnFoldText(dpP0, gdRAngle)
 
         dpP0.X = -gdBodyWidth
         dpP0.Y = Cb

@@ -34,7 +34,7 @@ Partial Module modSkirtClosures
     ''' above the hem in +Y, so allowances go +Y past the waist and -Y past the hem. Extensions go
     ''' +X from CF at X = 0.
     ''' </summary>
-    Friend Sub SkirtFrontSeams(ByVal CfWaistPt As modStructures.Point2d, ByVal CfHem As modStructures.Point2d, ByVal LayerNum As Long, ByVal LayerColor As System.Drawing.Color)
+    Friend Sub SkirtFrontSeams(ByVal CfWaistPt As modStructures.Point2d, ByVal CfHem As modStructures.Point2d, Optional ByVal LayerNum As Long = -1, Optional ByVal LayerColor As System.Drawing.Color = Nothing)
         ' ButtonAdjustment is 0.25 for buttons narrower than 0.75 and 0.5 otherwise. Both tests
         ' are needed because neither check alone sets the value for every width.
         Dim ButtonAdjustment As Double = 0
@@ -848,7 +848,7 @@ Partial Module modSkirtClosures
 	''' seated-figure darts and the waist and hem allowances. Garment types 3 and 16 are handed off
 	''' to SkirtBackSeamsDresses.
 	''' </summary>
-	Friend Sub SkirtBackSeams(ByVal CbWaistPt As modStructures.Point2d, ByVal CbHem As modStructures.Point2d, ByVal LayerNum As Long, ByVal LayerColor As System.Drawing.Color)
+	Friend Sub SkirtBackSeams(ByVal CbWaistPt As modStructures.Point2d, ByVal CbHem As modStructures.Point2d, Optional ByVal LayerNum As Long = -1, Optional ByVal LayerColor As System.Drawing.Color = Nothing)
 
         Dim dHemAdjustment As Double = 0
 		

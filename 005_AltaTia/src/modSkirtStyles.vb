@@ -3428,7 +3428,7 @@ Partial Module modSkirtStyles
             Select Case udtStyle.LWaist
                 ' Waistband or casing.
                 Case 1, 3 ' Call the subroutine to draw the waistband or waistband casing.
-                    DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip, LFRONTSEAM, colLFront)
+                    DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                     ' Finished.
                 Case Else
                     ' Draw a line from the point of the CF to the point at the side seam.
@@ -3513,7 +3513,7 @@ Partial Module modSkirtStyles
         Select Case udtStyle.LWaist
             ' Waistband or casing.
             Case 1, 3 ' Call the subroutine to draw the waistband or waistband casing.
-                DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip, LBACKSEAM, colLBack)
+                DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip)
                 ' Finished.
             Case Else
                 ' Draw a line from the point of the CF to the point at the side seam.
@@ -5344,7 +5344,7 @@ Partial Module modSkirtStyles
             Case 1, 3 ' Call the subroutine to draw the waistband or waistband casing.
                 ' The casing call receives the back layer, the back color and BSideHip, so the
                 ' side-panel layer is set again below before the panel edges are drawn.
-                DrawSkirtBackCasing(dpP0, dpP1, BSideHip, LBACKSEAM, colLBack)
+                DrawSkirtBackCasing(dpP0, dpP1, BSideHip)
                 ' Finished.
             Case Else
                 ' Draw a line from the point of the CF to the point at the side seam.

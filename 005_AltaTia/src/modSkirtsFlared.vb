@@ -2970,7 +2970,7 @@ Partial Module modSkirtsFlared
             ' Only the plain waistline branch records gdFWaistLength here.
             Select Case udtStyle.LWaist
                 Case 1, 3
-                    DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip, lFrntSeamL, colLFront)
+                    DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
 
                 Case Else
                     AddLineBP(CfWaistPt, FSideWaist)
@@ -3054,7 +3054,7 @@ Partial Module modSkirtsFlared
 
         Select Case udtStyle.LWaist
             Case 1, 3
-                DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip, lBackSeamL, colLBack)
+                DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip)
 
             Case Else
                 AddLineBP(CbWaistPt, BSideWaist)

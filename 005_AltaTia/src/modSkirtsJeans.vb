@@ -163,7 +163,7 @@ Partial Module modSkirtsJeans
 
     Call CalcOneBackSkirtDartPoint(LDart1, RDart1, DartPt1)
 
-    Call SkirtYokeBackSeams(CbWaistPt, BackYokePt, iLayerNum, colLayerColor)
+    Call SkirtYokeBackSeams(CbWaistPt, BackYokePt)
 
     dAngle = CalcAngle(DartPt1, RDart1, LDart1)
 

@@ -91,7 +91,7 @@ Module modSkirtsYoked
             CfHem.X = 0
             CfHem.Y = 0
 
-            Call modSkirtStyles.SkirtFrontSeams(P0, CfHem)
+            Call modSkirtClosures.SkirtFrontSeams(P0, CfHem)
 
             'side waist
             dpP1.X = FSideHip.X
@@ -220,7 +220,7 @@ Module modSkirtsYoked
         ' SkirtBackSeams needs CbHem before it runs.
         Call modSkirtHemlineShapes.CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
 
-        Call modSkirtStyles.SkirtBackSeams(CbWaistPt1, CbHem)
+        Call modSkirtClosures.SkirtBackSeams(CbWaistPt1, CbHem)
 
         Call AddLineBP(CbWaistPt1, BSideWaist)
         gdBYokeLength = LINELENGTH(CbWaistPt1, BSideWaist)

@@ -529,7 +529,7 @@ Partial Module modSlackStyles
 
 
 		'draw back ss and inseam lines
-		DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
+		DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, BSideWaist.Y - udtSetting.KneeDepth)
 
 		AddLineBP(Ss, Inseam)
 		'add seams
@@ -1000,7 +1000,7 @@ Partial Module modSlackStyles
             gActiveCAD.SetLayer(-1, 108)
             gActiveCAD.SetColor(-1, colLFront)
 
-            GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
+            GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
             BoyfriendFrontPantLength(Ss, Inseam, FSideHip, FHem, FCrotchExt, FCrotchPt)
             Select Case udtStyle.LWaist
                 Case 1, 3
@@ -1360,7 +1360,7 @@ Partial Module modSlackStyles
 
             Select Case udtStyle.LClosure
 
-                Case FLYFRONT
+                Case 9 'Zipper Fly (fly front)
                     ' Draw the markings line, representing where the cloths overlaps the 
                     '   back waistband of the pants for this fly front closure.
                     Call DrawMarkings(CfWaistPt, FMidHip)
@@ -1382,7 +1382,7 @@ Partial Module modSlackStyles
 
             If udtMeas.SeatedFigure Then Call DrawFrontHipDart(FSideWaist, FSideHip, 108, colLFront)
 
-            If (udtStyle.LClosure = FLYFRONT) Then
+            If (udtStyle.LClosure = 9) Then
                 ' Draw the cut on fly style of closure for the front waistband
                 Call CutOnFlyFront(CfWaistPt, FMidHip)
             End If

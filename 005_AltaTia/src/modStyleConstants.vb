@@ -28,7 +28,10 @@ Module modStyleConstants
     Friend Const Semi As Integer = 114
     Friend Const OffsetSleeve As Integer = 115
     Friend Const Juliet As Integer = 14
-    Friend Const SleeveMeas As Integer = 116
+    Friend Enum SleeveMeas
+        JulietPointed = 140
+        FlangeSleeve = 141
+    End Enum
     Friend Const SheenaSleeve As Integer = 117
     Friend Const OverarmSeamSleeve As Integer = 17
     Friend Const MuttonSleeve As Integer = 118
@@ -56,17 +59,20 @@ Module modStyleConstants
     Friend Const cnArmholeBodice As Integer = 100
     Friend Const cnArmholeNoArm As Integer = 101
     Friend Const cnArmholeRaglan As Integer = 102
-    Friend Const cnRaglanSleeve As Integer = 103
-    Friend Const cnOnePiece As Integer = 104
-    Friend Const cnNoWaist As Integer = 105
-    Friend Const cnHemFlared As Integer = 106
-    Friend Const cnHemStraight As Integer = 107
-    Friend Const cnHemRound As Integer = 108
+    ' The next ones index option buttons by their Tag: optSleeve Raglan 21 and Facing 1, optRaglan
+    ' One Piece 1, optBodLength Dress Length 0, optHemSweep Straight 1 and Flared 2, optHemShape
+    ' Straight 1 and Rounded 6.
+    Friend Const cnRaglanSleeve As Integer = 21
+    Friend Const cnOnePiece As Integer = 1
+    Friend Const cnNoWaist As Integer = 0
+    Friend Const cnHemFlared As Integer = 2
+    Friend Const cnHemStraight As Integer = 1
+    Friend Const cnHemRound As Integer = 6
     Friend Const cnNoTreatment As Integer = 0
     Friend Const cnHemNone As Integer = 0
     Friend Const cnHemShorts As Integer = 109
     Friend Const cnHemPegged As Integer = 110
-    Friend Const cnFacingSleeve As Integer = 111
+    Friend Const cnFacingSleeve As Integer = 1
 
     ' modNotchedCollars.vb, compared with udtStyle.BClosure (optBClosure tags)
     Friend Const iNOROLL As Integer = 100

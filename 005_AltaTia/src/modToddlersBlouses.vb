@@ -102,7 +102,7 @@ Module modToddlersBlouses
             ' start at this Y.
             YokeDepth = ArmscyeTop.Y
 
-            ArmscyeYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, YokeDepth)
+            ArmscyeYokeFront(ShoulderPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, 0, YokeDepth)
 
             Dim P0, P2, P1 As Point2d
             P0.X = 0
@@ -344,7 +344,7 @@ Module modToddlersBlouses
             P1.X = 0
             P1.Y = YokeSeamPt.Y
 
-            ChestYokeFront(ShoulderPt, YokeSeamPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth)
+            ChestYokeFront(ShoulderPt, YokeSeamPt, ArmscyeTop, UArmMid, LArmMid, FArmDepth, 0)
             Select Case udtStyleText.LStyle
                 Case "Gathered"
                     ' This is measured before the gather shift, so YokeSsLength is the yoke side

@@ -34,7 +34,7 @@ Partial Module modWaistlineFacings
 		FSideWaist.X = FSideWaist.X + 0.25  ' Adds a little fudge factor to give back of darts a point
 		FDartPt2.X = 0
 		FDartPt2.Y = CfWaistPt.Y - dFacingWidth
-		SkirtYokeFrontSeams(CfWaistPt, FDartPt2, iLayerNum, colLayerColor)
+		SkirtYokeFrontSeams(CfWaistPt, FDartPt2)
 		DartAngle = CalcAngle(DartPt1, LDart1, RDart1)
 		If udtStyle.NumFTorsoDarts = 1 Then
 			DartAngle = DartAngle / 2
@@ -95,7 +95,7 @@ Partial Module modWaistlineFacings
         BSideWaist.X = BSideWaist.X - 0.5
         FDartPt2.X = CbWaistPt.X
         FDartPt2.Y = CbWaistPt.Y - dFacingWidth
-		SkirtYokeBackSeams(CbWaistPt, FDartPt2, iLayerNum, colLayerColor)
+		SkirtYokeBackSeams(CbWaistPt, FDartPt2)
 		DartAngle = CalcAngle(DartPt1, RDart1, LDart1)
 		If udtStyle.NumBTorsoDarts = 1 Then
 			DartAngle = DartAngle / 2

@@ -2013,7 +2013,7 @@ Module modWaistlines
         SetMirrorLineXData(glEHandle0)
         dpP0.X = -(dWaistLength - 1 / 4)
         dpP0.Y = udtSetting.LYokeDepth
-        DrawPlaceOnFoldText(dpP0)
+        DrawPlaceOnFoldText(dpP0, gdRAngle)
 
         dpP0.X = -dWaistLength
         dpP0.Y = udtSetting.LYokeDepth * 2

@@ -34,7 +34,7 @@ Partial Module modYokes
         gActiveCAD.SetLayer(-1, 131)
         gActiveCAD.SetColor(-1, colYFront)
 
-        DrawYokeFrontNeckline(YokeDepth, BustAdj)
+        DrawYokeFrontNeckline(YokeDepth)
 
         DrawFrontShoulderLine(gdpFNeckPt, ShoulderPt, ShoulderPt, ShoulderPt)
         gdFShLth = LINELENGTH(gdpFNeckPt, ShoulderPt)
@@ -143,7 +143,7 @@ Partial Module modYokes
         ' SeparatePieces are given the same number, so these must match.
         gActiveCAD.SetColor(-1, colYFront)
 
-        DrawYokeFrontNeckline(YokeDepth, BustAdj)
+        DrawYokeFrontNeckline(YokeDepth)
         DrawFrontShoulderLine(gdpFNeckPt, ShoulderPt, ShoulderPt, ShoulderPt)
         gdFShLth = LINELENGTH(gdpFNeckPt, ShoulderPt)
 
@@ -184,7 +184,7 @@ Partial Module modYokes
         gActiveCAD.SetLayer(-1, 131)
         gActiveCAD.SetColor(-1, colYFront)
 
-        DrawYokeFrontNeckline(YokeDepth, BustAdj)
+        DrawYokeFrontNeckline(YokeDepth)
 
         DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderPt, ShoulderPt)
         gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
@@ -287,7 +287,7 @@ Partial Module modYokes
         gActiveCAD.SetLayer(-1, 131)
         gActiveCAD.SetColor(-1, colYFront)
 
-        DrawYokeFrontNeckline(YokeDepth, BustAdj)
+        DrawYokeFrontNeckline(YokeDepth)
 
         AddLineBP(NeckPt, MidShlth)
 
@@ -415,7 +415,7 @@ Partial Module modYokes
                 YokeDepth = YokeSsPt.Y
         End Select
 
-        DrawYokeFrontNeckline(YokeDepth, BustAdj)
+        DrawYokeFrontNeckline(YokeDepth)
 
         DrawFrontShoulderLine(gdpFNeckPt, ShoulderPt, ShoulderPt, ShoulderPt)
         gdFShLth = LINELENGTH(gdpFNeckPt, ShoulderPt)

@@ -297,6 +297,11 @@ Public Class frmMain
         For i = 0 To BNeckBtns.GetUpperBound(0)
             AddHandler BNeckBtns(i).CheckedChanged, AddressOf BNeckBtns_CheckedChanged
         Next
+        For Each arr As CheckEdit() In {UClosureBtns, BClosureBtns, CollarBtns, SleeveBtns, SleeveSeamBtns, SleeveHemShapeBtns, SleeveCuffBtns, GoreBtns, HemSweepBtns, WaistBtns, SkirtYokeBtns}
+            For Each opt As CheckEdit In arr
+                AddHandler opt.CheckedChanged, AddressOf StyleBtns_CheckedChanged
+            Next
+        Next
     End Sub
 
     Private Function NewGroup(ByVal sName As String) As FlowLayoutPanel
@@ -359,6 +364,34 @@ Public Class frmMain
         If bIsLoading Or Not opt.Checked Then Exit Sub
         udtStyle.BNeckline = CInt(opt.Tag)
         SetBackNeckStyles()
+    End Sub
+
+    ''' <summary>
+    ''' An option chosen in a group whose rules the navigation modules keep: the style takes the
+    ''' option's index, then that group's rules run.
+    ''' </summary>
+    Private Sub StyleBtns_CheckedChanged(sender As Object, e As EventArgs)
+        Dim opt As CheckEdit = CType(sender, CheckEdit)
+        If bIsLoading Or Not opt.Checked Then Exit Sub
+        Dim i As Integer = CInt(opt.Tag)
+        Try
+            Select Case opt.Parent.Name
+                Case "grpUClosureBtns" : udtStyle.UClosure = i : SetFrontClosureStyles()
+                Case "grpBClosureBtns" : udtStyle.BClosure = i : SetBackClosureStyles()
+                Case "grpCollarBtns" : udtStyle.CollarStyle = i : SetCollarStyles()
+                Case "grpSleeveBtns" : udtStyle.SleeveStyle = i : SetSleeveStyles()
+                Case "grpSleeveSeamBtns" : udtStyle.SleeveSeam = i : SetSleeveUnderarmStyles()
+                Case "grpSleeveHemShapeBtns" : udtStyle.SleeveHemShape = i : SetSleeveHemShape()
+                Case "grpSleeveCuffBtns" : udtStyle.SleeveCuff = i : SetSleeveCuffStyles()
+                Case "grpGoreBtns" : udtStyle.NumGores = i : SetSkirtGores()
+                Case "grpHemSweepBtns" : udtStyle.HemlineSweep = i : SetSkirtHemSweepOptions()
+                Case "grpWaistBtns" : udtStyle.LWaist = i : SetSkirtWaistlineOptions()
+                Case "grpSkirtYokeBtns" : udtStyle.LYoke = i : SetSkirtYokeOptions()
+            End Select
+        Catch ex As Exception
+            Dim sFunctionName As String = MethodBase.GetCurrentMethod.Name
+            GeneralError(sFunctionName, ex)
+        End Try
     End Sub
 
     ''' <summary>

@@ -24,7 +24,9 @@ Public Class frmDialog
         ' intMsgReturn.
         intIndex = CType(sender, DevExpress.XtraEditors.SimpleButton).Tag
         intMsgReturn = intIndex
-        Me.Dispose()
+        ' Closed, not disposed: Mono leaves the other windows disabled when a form is disposed inside
+        ' its own ShowDialog.
+        Me.Close()
 
     End Sub
 End Class

@@ -18,6 +18,8 @@ Module modEditorCommands
     Friend Sub TrackUndo()
 
         Dim sUndoFileNameLocal As String = ""
+        ' CloseDocker ends the docker's tool (glCurrUserTool = 0); the tool just picked is kept.
+        Dim lNewTool As Long = glCurrUserTool
 
         Try
 
@@ -31,7 +33,7 @@ Module modEditorCommands
                 ' These tools close the docker but take no snapshot. This includes undo (2163), so
                 ' undoing never pushes a new level of its own.
                 Case 2030, 2034, 2050, 2054, 2080, 2081, 2086 To 2088, 2130, 2136, 2161, 2163, 2164, 2210, 2212, 2242
-                    If gbShowDocker Then CADMouseEvents.CloseDocker()
+                    If gbShowDocker Then CADMouseEvents.CloseDocker() : glCurrUserTool = lNewTool
 
                 ' Tool 2160 is snapshotted but the docker is left open. ProcessCommands presses
                 ' the docker's Apply button when gbShowDocker is set, so closing the docker here
@@ -57,7 +59,7 @@ Module modEditorCommands
                     End If
 
                 Case Else
-                    If gbShowDocker Then CADMouseEvents.CloseDocker()
+                    If gbShowDocker Then CADMouseEvents.CloseDocker() : glCurrUserTool = lNewTool
 
                     sUndoFileNameLocal = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".pat"
                     bReturnVal = gActiveCAD.SaveLAS(sUndoFileNameLocal)
@@ -294,6 +296,18 @@ Module modEditorCommands
                     gActiveCAD.ClearSelectionFilter()
                     gActiveCAD.SetSelectionFilterActive(False)
 
+                    glCurrUserTool = 0
+                    modMenuItems.lblCmd.Text = ""
+
+                Case 4004
+                    ' Object selection filter: every object of the first selected object's kind.
+                    iReturnCode = gActiveCAD.FirstSelected(lEHandle)
+                    iReturnCode = gActiveCAD.SetSelectionFilter(gActiveCAD.GetKind(lEHandle), -1, -1, -1, -1)
+                    gActiveCAD.SetSelectionFilterActive(True)
+                    gActiveCAD.SelectAll()
+                    gActiveCAD.RedrawTool()
+                    gActiveCAD.ClearSelectionFilter()
+                    gActiveCAD.SetSelectionFilterActive(False)
                     glCurrUserTool = 0
                     modMenuItems.lblCmd.Text = ""
 

@@ -74,6 +74,9 @@ Partial Class frmReminder
         '
         'imgList
         '
+        Me.imgList.Images.Add(New System.Drawing.Bitmap(16, 16))
+        Me.imgList.Images.Add(New System.Drawing.Bitmap(16, 16))
+        Me.imgList.Images.Add(New System.Drawing.Bitmap(16, 16))
         '
         'frmReminder
         '

@@ -38,6 +38,23 @@ Public Class frmReprint
             Exit Sub
         End If
         If lstPrintFiles.SelectedIndex < 0 Then Exit Sub
+
+        If udtReminders.PrintMarks = True Then
+            If udtPrint.PrintMarks = False Then
+                udtReminders.Reminder = 5
+                iResponse = Reminders(2)
+
+                If iResponse = 2 Then
+                    udtPrint.PrintMarks = True
+                End If
+            End If
+        End If
+
+        If udtReminders.PrintPDF = True Then
+            udtReminders.Reminder = 6
+            iResponse = Reminders(1)
+        End If
+
         gActiveCAD = CADReprint
         RePrintStyle(gsReprintPath & lstPrintFiles.Text)
     End Sub

@@ -87,6 +87,9 @@ Partial Public Class frmYardage
             sbStyleNum.Caption = "Layout Name: " & udtLayout.Name
             lblCurrWidth.Caption = "Width: " & udtLayout.DisplayWidth & " " & udtGlobal.sUnits
             lblSpreadType.Caption = "Spread Type: " & udtLayout.SpreadType
+            lblCurrLengthIns.Visibility = BarItemVisibility.Always
+            lblCurrWidth.Visibility = BarItemVisibility.Always
+            lblSpreadType.Visibility = BarItemVisibility.Always
             gActiveCAD.SetConstructionPoint(False)
             btnShowStripes.Enabled = True
             btnCalculate.Enabled = True

@@ -82,7 +82,8 @@ Module modCameoCommands
 
                 Case 2133 : If CheckForSelected() Then MirrorPatterns()
 
-                Case 1085 : If CheckForSelected() Then RotatePattern(udtConstraint.RotateAngle)
+                ' RotateAngle holds the chosen option, 0 to 2, for 45, 90 and 180 degrees.
+                Case 1085 : If CheckForSelected() Then RotatePattern(Choose(udtConstraint.RotateAngle + 1, 45, 90, 180))
                 Case 1086 : If CheckForSelected() Then FlipHorizontal()
                 Case 1087 : If CheckForSelected() Then FlipVertical()
                 Case 1088 : If CheckForSelected() Then CopyPattern()

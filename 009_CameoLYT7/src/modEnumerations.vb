@@ -38,16 +38,16 @@ Partial Module modEnumerations
         LYT = ModType.glLYT
     End Enum
 
-    ' Layers of the layout drawing.
+    ' Layers of the layout drawing (DrawRectangle draws the fabric on 46; the pieces lie on 16).
     Friend Enum Layers
-        FabricRectangle = 16
+        FabricRectangle = 46
         LayoutData = 19
         SpreadIcons1 = 20
         Stripes = 41
     End Enum
 
     Friend Enum LYT_LAYERS
-        layRulersCirclesLines = 16
+        layRulersCirclesLines = 46
         layCornerText = 19
         layFoldline = 20
         layStripes = 41

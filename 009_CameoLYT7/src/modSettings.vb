@@ -56,6 +56,22 @@ Partial Module modSettings
                 udtGlobal.LastOpenPath = CStr(rData("LastOpenPath"))
             End If
 
+            rs = New DataTable
+            sSQL = "SELECT * FROM Config"
+            Dim daUser2 As New SqlCeDataAdapter(sSQL, ConnectionADO)
+            daUser2.Fill(rs)
+
+            If rs.Rows.Count <> 0 Then
+                rData = rs.Rows(0)
+
+                If Not IsDBNull(rData("RemindPrintMarks")) Then
+                    udtReminders.PrintMarks = CBool(rData("RemindPrintMarks"))
+                End If
+                If Not IsDBNull(rData("RemindPrintPDF")) Then
+                    udtReminders.PrintPDF = CBool(rData("RemindPrintPDF"))
+                End If
+            End If
+
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)

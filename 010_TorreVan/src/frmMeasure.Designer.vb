@@ -502,7 +502,7 @@ Partial Class frmMeasure
         'btnSave
         '
         Me.btnSave.Name = "btnSave"
-        Me.btnSave.Location = New System.Drawing.Point(230, 560)
+        Me.btnSave.Location = New System.Drawing.Point(230, 596)
         Me.btnSave.Size = New System.Drawing.Size(80, 28)
         Me.btnSave.Text = "Save"
         Me.btnSave.TabIndex = 58
@@ -510,7 +510,7 @@ Partial Class frmMeasure
         'btnClear
         '
         Me.btnClear.Name = "btnClear"
-        Me.btnClear.Location = New System.Drawing.Point(320, 560)
+        Me.btnClear.Location = New System.Drawing.Point(320, 596)
         Me.btnClear.Size = New System.Drawing.Size(80, 28)
         Me.btnClear.Text = "Clear"
         Me.btnClear.TabIndex = 59
@@ -518,7 +518,7 @@ Partial Class frmMeasure
         'btnDone
         '
         Me.btnDone.Name = "btnDone"
-        Me.btnDone.Location = New System.Drawing.Point(410, 560)
+        Me.btnDone.Location = New System.Drawing.Point(410, 596)
         Me.btnDone.Size = New System.Drawing.Size(80, 28)
         Me.btnDone.Text = "Done"
         Me.btnDone.TabIndex = 60
@@ -527,7 +527,7 @@ Partial Class frmMeasure
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1220, 600)
+        Me.ClientSize = New System.Drawing.Size(1220, 636)
         Me.Controls.Add(Me.lstCharts)
         Me.Controls.Add(Me.optChartType0)
         Me.Controls.Add(Me.optChartType1)

@@ -411,9 +411,27 @@ Namespace CADEngine.NET
             Return mCommandLine
         End Function
 
-        ''' <summary>A point given as if clicked.</summary>
+        ''' <summary>
+        ''' The cursor's point as the host hands it back from the XY event (in its units); a click
+        ''' gives the tool its points (ClickAt), this gives none.
+        ''' </summary>
         Public Sub SetXYPoint(ByVal x As Double, ByVal y As Double)
-            GivePoint(New DPt(x, y))
+        End Sub
+
+        ''' <summary>A left click at the drawing point (x, y), as the mouse gives one.</summary>
+        Public Sub ClickAt(ByVal x As Double, ByVal y As Double)
+            Dim q As New DPt(x, y)
+            mMouse = q
+            If mToolId <> 0 Then
+                GivePoint(q)
+            ElseIf Not mPreviewMode Then
+                If SelectObject(q.X, q.Y) Then
+                    RaiseEvent SelectObjectEvent()
+                Else
+                    DeSelectAll()
+                    RaiseEvent DeSelectAllEvent()
+                End If
+            End If
         End Sub
 
         ''' <summary>The next point of the running tool lies d from the last one, towards the mouse.</summary>
@@ -682,17 +700,7 @@ Namespace CADEngine.NET
             Focus()
             If mIgnoreMouse > 0 Then mIgnoreMouse -= 1 : Exit Sub
             Dim q As DPt = ToWorld(e.X, e.Y)
-            mMouse = q
-            If mToolId <> 0 Then
-                GivePoint(q)
-            ElseIf Not mPreviewMode Then
-                If SelectObject(q.X, q.Y) Then
-                    RaiseEvent SelectObjectEvent()
-                Else
-                    DeSelectAll()
-                    RaiseEvent DeSelectAllEvent()
-                End If
-            End If
+            ClickAt(q.X, q.Y)
         End Sub
 
         ' The engine's own command menu (right button): name and command id of each tool.

@@ -126,7 +126,7 @@ Namespace DevExpress.XtraBars
             Me.PaintStyle = paintStyle
         End Sub
 
-        Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, keyTip As String, beginGroup As Boolean, visible As Boolean, mostRecentlyUsed As Boolean, width As Integer)
+        Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, keyTip As String, beginGroup As Boolean, mostRecentlyUsed As Boolean, visible As Boolean, width As Integer)
             Me.UserDefine = userDefine
             Me.Item = item
             Me.KeyTip = keyTip
@@ -135,13 +135,13 @@ Namespace DevExpress.XtraBars
             Me.Width = width
         End Sub
 
-        Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, keyTip As String, beginGroup As Boolean, visible As Boolean, mostRecentlyUsed As Boolean, width As Integer, image As Image, paintStyle As BarItemPaintStyle)
-            Me.New(userDefine, item, keyTip, beginGroup, visible, mostRecentlyUsed, width)
+        Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, keyTip As String, beginGroup As Boolean, mostRecentlyUsed As Boolean, visible As Boolean, width As Integer, image As Image, paintStyle As BarItemPaintStyle)
+            Me.New(userDefine, item, keyTip, beginGroup, mostRecentlyUsed, visible, width)
             Me.PaintStyle = paintStyle
         End Sub
 
-        Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, keyTip As String, beginGroup As Boolean, visible As Boolean, mostRecentlyUsed As Boolean, width As Integer, image As Image, paintStyle As BarItemPaintStyle, dropDownKeyTip As String, ribbonKeyTip As String)
-            Me.New(userDefine, item, keyTip, beginGroup, visible, mostRecentlyUsed, width, image, paintStyle)
+        Public Sub New(userDefine As BarLinkUserDefines, item As BarItem, keyTip As String, beginGroup As Boolean, mostRecentlyUsed As Boolean, visible As Boolean, width As Integer, image As Image, paintStyle As BarItemPaintStyle, dropDownKeyTip As String, ribbonKeyTip As String)
+            Me.New(userDefine, item, keyTip, beginGroup, mostRecentlyUsed, visible, width, image, paintStyle)
         End Sub
 
         Public Property Item As BarItem

@@ -69,10 +69,10 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property AllowFormSkin As Boolean = True
 
-        ' A dialog that disposes itself from its own button ends its ShowDialog first, as on .NET;
-        ' under Mono the form that opened it would otherwise stay disabled.
+        ' A dialog that disposes itself from its own button (shown or already hidden) ends its
+        ' ShowDialog first, as on .NET; under Mono the form that opened it would otherwise stay disabled.
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso Modal AndAlso Visible Then DialogResult = DialogResult.Cancel
+            If disposing AndAlso Modal Then DialogResult = DialogResult.Cancel
             MyBase.Dispose(disposing)
         End Sub
     End Class
@@ -682,6 +682,10 @@ Namespace DevExpress.XtraEditors
         Public Sub ClosePopup()
             If mPopup IsNot Nothing Then
                 mPopup.Close()
+                ' Mono keeps a shown drop-down as the keyboard capture (its internal KeyboardActive): released
+                ' here, else every later key goes to the disposed drop-down.
+                Dim p = GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                If p IsNot Nothing Then p.SetValue(mPopup, False, Nothing)
                 mPopup.Dispose()
                 mPopup = Nothing
             End If

@@ -29,4 +29,28 @@ Public Class NavigationTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A back closure of 4 takes the collar back to none; two
+    ''' gores on a skirt take away the cut-on train.
+    ''' </summary>
+    <Fact>
+    Public Sub ClosureAndGoreRulesFollowTheChosenOptions()
+        StartTests.StartUp()
+        Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
+        f.Show()
+
+        Click(modControlArrays.CollarBtns(5))
+        Assert.Equal(5, modStructures.udtStyle.CollarStyle)
+        Click(modControlArrays.BClosureBtns(4))
+        Assert.Equal(0, modStructures.udtStyle.CollarStyle)
+
+        modGlobals.giGarmentType = 8
+        modStructures.udtStyle.TrainStyle = 1
+        Click(modControlArrays.GoreBtns(2))
+        Assert.Equal(0, modStructures.udtStyle.TrainStyle)
+        Assert.False(modControlArrays.TrainStyleBtns(1).Enabled)
+        StartTests.AssertNoErrors()
+        f.Dispose()
+    End Sub
+
 End Class

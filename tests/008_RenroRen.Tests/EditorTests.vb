@@ -36,8 +36,8 @@ Public Class EditorTests
         Dim iUndo As Integer = modGlobals.giUndoLevel
 
         Editor.btnLine.PerformClick()
-        Editor.CAD1.SetXYPoint(0, 0)
-        Editor.CAD1.SetXYPoint(4, 2)
+        Editor.CAD1.ClickAt(0, 0)
+        Editor.CAD1.ClickAt(4, 2)
 
         Assert.Equal({0.0, 0.0, 4.0, 2.0}, LinePoints(True))
         Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents", "Undo", "TempUndo" & iUndo & ".pat")))
@@ -49,7 +49,7 @@ Public Class EditorTests
     Public Sub TextToolPlacesTypedTextAtClick()
         OpenEditor()
         Editor.btnText.PerformClick()
-        Editor.CAD1.SetXYPoint(2, 3)
+        Editor.CAD1.ClickAt(2, 3)
         Assert.True(StartTests.Forms.frmTextEditor.Visible)
 
         StartTests.Forms.frmTextEditor.txtText.Text = "FRONT"
@@ -89,6 +89,41 @@ Public Class EditorTests
 
         Editor.btnUndo.PerformClick()
         Assert.Equal({-7.0, 24.0, 7.0, 24.0}, LinePoints(False))
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PrintSendsGroupedDrawingToPrinter()
+        Dim sPrintDir As String = Path.Combine(Path.GetTempPath(), "renroren-print-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
+        OpenEditor()
+        modGlobals.gbRetailMode = True   ' behind the licence check
+        ' Grouped first, so the print has no ungrouped objects to ask about.
+        Editor.btnSelectAll.PerformClick()
+        Editor.btnGroup.PerformClick()
+        Editor.btnPrint.PerformClick()
+
+        Assert.NotEmpty(Directory.GetFiles(sPrintDir, "Demo_Skirt_*.png"))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents", "Demo_Skirt.tdr")))
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ObjectFilterSelectsObjectsOfTheSelectedKind()
+        OpenEditor()
+        Editor.btnPoint.PerformClick()
+        Editor.CAD1.ClickAt(1, 1)
+        Dim h As Long = 0
+        Editor.CAD1.First(h)
+        Editor.CAD1.SetSelected(h, True)   ' the user picks one line of the skirt
+        Editor.btnObjectFilter.PerformClick()
+
+        ' The skirt's four lines are selected, the point is not.
+        Editor.CAD1.Last(h)
+        Assert.Equal(2, Editor.CAD1.GetKind(h))
+        Assert.Equal(4, Editor.CAD1.GetSelectionCount())
         StartTests.AssertNoErrors()
         StartTests.Forms.frmMain.Dispose()
     End Sub

@@ -59,7 +59,7 @@ Public Class LayoutTests
     Friend Shared Function NewLayout(sName As String, sStyle As String, Optional sSpread As String = "") As frmYardage
         StartTests.StartUp()
         ' the constraints saved with the program: pieces may be moved, 10 in a step, and turned 90
-        Exec(gsStylesData, "UPDATE LayoutSettings SET AllowMove = 1, MoveIncrement = 10, AllowRotate = 1, RotateAngle = 90 WHERE ID = 0")
+        Exec(gsStylesData, "UPDATE LayoutSettings SET AllowMove = 1, MoveIncrement = 10, AllowRotate = 1, RotateAngle = 1 WHERE ID = 0")
         modLoadLayouts.LoadLayoutSettings(gsStylesData)
         modLicense.StartProgram()
         AddStyle(sStyle)
@@ -156,6 +156,42 @@ Public Class LayoutTests
         Assert.Contains("FRONT_1", File.ReadAllText(sDxf))
 
         y.btnPrint.PerformClick()
+        Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
+        StartTests.AssertNoErrors()
+        gbRetailMode = False
+    End Sub
+
+    ''' <summary>
+    ''' J11 and J14, behind the licence check: a printed layout is kept for reprinting; Print
+    ''' Markers, Reprint reminds of the marks turned off and of the PDF driver, then prints it again.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintedLayoutIsReprinted()
+        Dim sPrintDir As String = Path.Combine(Path.GetTempPath(), "lytreprint-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
+        Dim y As frmYardage = NewLayout("LAYOUT11", "S1100")
+        gbRetailMode = True
+        y.btnPrint.PerformClick()
+        y.btnPrintMarks.PerformClick()
+        y.btnBack.PerformClick()
+        Forms.frmLayoutSetup.btnBack.PerformClick()
+        Directory.Delete(sPrintDir, True)
+        StartTests.Messages.Clear()
+
+        StartTests.Click(Forms.frmWelcome.btnPrint)
+        StartTests.OnDialog = Sub(f)
+                                  Dim rp As frmReprint = CType(f, frmReprint)
+                                  rp.lstPrintFiles.SelectedItem = "LAYOUT11.lyt"
+                                  rp.BeginInvoke(Sub()
+                                                     rp.btnPrint.PerformClick()
+                                                     rp.btnDone.PerformClick()
+                                                 End Sub)
+                              End Sub
+        Forms.frmLayoutEdit.btnReprint.PerformClick()
+
+        Assert.Equal(2, StartTests.Messages.Count)
+        Assert.StartsWith("Printing registration marks", StartTests.Messages(0))
+        Assert.True(udtPrint.PrintMarks)
         Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
         StartTests.AssertNoErrors()
         gbRetailMode = False
@@ -261,6 +297,35 @@ Public Class LayoutTests
             bSel = y.CAD1.NextSelected(h)
         Loop
         Assert.Equal(2, n)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J6: Layout Text with the layout data on writes the layout name onto the layout (layer 19);
+    ''' the fabric rectangle turned off hides the fabric, not the pieces.
+    ''' </summary>
+    <Fact>
+    Public Sub LayoutTextIsWritten()
+        Dim y As frmYardage = NewLayout("LAYOUT12", "S1200")
+        StartTests.OnDialog = Sub(f)
+                                  Dim ps As frmPrintSettings = CType(f, frmPrintSettings)
+                                  ps.chkPrintRect.Checked = False
+                                  ps.chkPrintData.Checked = True
+                                  ps.chkPrintName.Checked = True
+                                  ps.btnApply.PerformClick()
+                                  ps.btnDone.PerformClick()
+                              End Sub
+        y.btnLayoutText.PerformClick()
+
+        Dim h As Long = 0, sText As String = ""
+        Dim bMore As Boolean = y.CAD1.First(h)
+        Do While bMore
+            If y.CAD1.GetLayer(h) = 19 Then sText &= y.CAD1.GetTextString(h)
+            bMore = y.CAD1.Next(h)
+        Loop
+        Assert.Contains("LAYOUT12", sText)
+        Assert.True(y.CAD1.GetLayerDisplay(16))
+        Assert.False(y.CAD1.GetLayerDisplay(46))
         StartTests.AssertNoErrors()
     End Sub
 

@@ -54,7 +54,7 @@ Public Class StartTests
 
     Private Shared Sub tmrAnswer_Tick(sender As Object, e As EventArgs) Handles tmrAnswer.Tick
         For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
-            If OnDialog IsNot Nothing AndAlso f.Modal AndAlso f.Visible AndAlso TryCast(f, frmDialog) Is Nothing Then
+            If OnDialog IsNot Nothing AndAlso f.Modal AndAlso f.Visible AndAlso TryCast(f, frmDialog) Is Nothing AndAlso TryCast(f, frmReminder) Is Nothing Then
                 Dim act = OnDialog
                 OnDialog = Nothing
                 act(f)
@@ -64,6 +64,12 @@ Public Class StartTests
             If dlg IsNot Nothing AndAlso dlg.Visible Then
                 Messages.Add(dlg.lblInfo.Text)
                 Click(If(dlg.btn2.Visible, dlg.btn2, dlg.btn0))
+                Exit For
+            End If
+            Dim rmd As frmReminder = TryCast(f, frmReminder)
+            If rmd IsNot Nothing AndAlso rmd.Visible Then
+                Messages.Add(rmd.lblInfo.Text)
+                Click(If(rmd.btn2.Visible, rmd.btn2, rmd.btn0))
                 Exit For
             End If
         Next

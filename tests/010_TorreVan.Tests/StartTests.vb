@@ -15,6 +15,12 @@ Public Class StartTests
         For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
             f.Dispose()
         Next
+        ' nor a default instance never shown (frmAlter's GetAlterMeasures makes a hidden frmMeasure,
+        ' whose web boxes Mono leaves without navigation once another web box is disposed),
+        For Each fi As Reflection.FieldInfo In GetType(Global.TorreVan.My.MyProject.MyForms).GetFields()
+            Dim f As System.Windows.Forms.Form = TryCast(fi.GetValue(Global.TorreVan.My.MyProject.Forms), System.Windows.Forms.Form)
+            If f IsNot Nothing Then f.Dispose()
+        Next
         ' and the shared state holds no choice of an earlier test, as in a new process.
         modStructures.udtShow = New NewShowSetting()
         modStructures.udtStyle = New NewStyle()

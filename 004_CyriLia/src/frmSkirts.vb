@@ -1,0 +1,349 @@
+Imports DevExpress.XtraEditors
+Imports DevExpress.XtraTab
+
+Partial Public Class frmSkirts
+
+    Dim bIsLoading As Boolean = True
+
+    ''' <summary>
+    ''' Sets the form up as the other design screens do: control arrays, then (for a new style) the
+    ''' fit, design and shell defaults of garment type 8, the lists, the drawing symbols and the
+    ''' style options, which draw the pattern.
+    ''' </summary>
+    Private Sub frmSkirts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            If Not gbHideForm Then
+                bIsLoading = True
+                LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+                udtGlobal.InterfaceStyle = 1
+                gsFormFlag = Me.Name
+                gsHelpFlag = Me.Name
+                Me.Text = "Skirts"
+                gActiveCAD = CAD1
+                gsDrawFrontCAD = CAD2
+                gsDrawBackCAD = CAD3
+                giGarmentType = 8
+                giComponentFlag = PatternOptions.iPantsPattern
+                LoadSkirtControlArrays()
+                If Not gbLoadStyle Then
+                    udtDefault.GarmentType = 8
+                    ResetStructures()
+                    LoadFitDefaultsRecord(udtDefault.GarmentType)
+                    LoadDesignDefaultsRecord(udtDefault.GarmentType)
+                    LoadShellDefaultsRecord()
+                End If
+                LoadEaseComboBoxes()
+                LoadDrawingSymbolFiles()
+                SetStyleOptions("Style")
+            End If
+
+            If Not udtGlobal.ShowSloper Then
+                tbSloper.Caption = "Show Overlay"
+                tbSloper.Glyph = My.Resources.ShowSloper
+            Else
+                tbSloper.Caption = "Hide Overlay"
+                tbSloper.Glyph = My.Resources.HideSloper
+            End If
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodInfo.GetCurrentMethod.Name, ex)
+        Finally
+            Me.Cursor = Cursors.Default
+            frmMain.Cursor = Cursors.Default
+            CAD1.DelayZoomAllTool(50)
+            CAD2.DelayZoomAllTool(50)
+            CAD3.DelayZoomAllTool(50)
+            gbLoadStyle = False
+            gbHideForm = False
+            bIsLoading = False
+        End Try
+    End Sub
+
+    Private Sub frmSkirts_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        CAD1.DelayZoomAllTool(50)
+        CAD2.DelayZoomAllTool(50)
+        CAD3.DelayZoomAllTool(50)
+    End Sub
+
+    Private Sub CAD1_SelectObjectEvent() Handles CAD1.SelectObjectEvent
+        If gbSaveClickedFlag = True And gbWDFConvertFlag = False Then
+            GetSelectedLengths()
+        End If
+    End Sub
+
+    Private Sub CAD2_SelectObjectEvent() Handles CAD2.SelectObjectEvent
+        GetFrontSymbolName()
+    End Sub
+
+    Private Sub CAD3_SelectObjectEvent() Handles CAD3.SelectObjectEvent
+        GetBackSymbolName()
+    End Sub
+
+    ' The first page draws the garment, the second its pockets; the others only redraw.
+    Private Sub tabAll_SelectedPageChanged(ByVal sender As Object, ByVal e As TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
+        Try
+            If e.Page Is tabAll.TabPages(0) Then
+                giComponentFlag = PatternOptions.iPantsPattern
+                SetStyleOptions("StyleTab")
+            ElseIf e.Page Is tabAll.TabPages(1) Then
+                giComponentFlag = PatternOptions.iPocketPattern
+                SetStyleOptions("PocketTab")
+            Else
+                giComponentFlag = PatternOptions.iPantsPattern
+                SetStyleOptions("SettingsTab")
+            End If
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodInfo.GetCurrentMethod.Name, ex)
+        End Try
+    End Sub
+
+    Private Sub tabPatterns_SelectedPageChanged(ByVal sender As Object, ByVal e As TabPageChangedEventArgs) Handles tabPatterns.SelectedPageChanged
+        Dim sFileName As String = ""
+        Try
+            If e.Page Is tabPatterns.TabPages(0) Then
+            ElseIf e.Page Is tabPatterns.TabPages(1) Then
+                sFileName = gsSystemPath & "\Contents\HTML\Summary.htm"
+                HTMLDesignSettings()
+                If IO.File.Exists(sFileName) = True Then webSummary.Navigate(sFileName)
+            ElseIf e.Page Is tabPatterns.TabPages(2) Then
+                sFileName = gsSystemPath & "\Contents\HTML\PMDefaults.htm"
+                GarmentDefaultSettingsHTML(giGarmentType)
+                If IO.File.Exists(sFileName) = True Then webFitDefaults.Navigate(sFileName)
+            ElseIf e.Page Is tabPatterns.TabPages(3) Then
+                sFileName = gsSystemPath & "\Contents\HTML\Dimensions.htm"
+                GarmentMeasurementsHTML()
+                If IO.File.Exists(sFileName) = True Then webDimensions.Navigate(sFileName)
+            End If
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodInfo.GetCurrentMethod.Name, ex)
+        End Try
+    End Sub
+
+    Private Sub optStyle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optStyle1.Click, optStyle2.Click, optStyle3.Click, optStyle4.Click, optStyle5.Click, optStyle6.Click, optStyle7.Click, optStyle8.Click, optStyle9.Click, optStyle10.Click, optStyle11.Click
+        udtStyle.LStyle = CInt(CType(sender, CheckEdit).Tag)
+        udtStyleText.LStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("Style")
+    End Sub
+
+    Private Sub optWaistFit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+        udtStyle.WaistFit = CInt(CType(sender, CheckEdit).Tag)
+        udtStyleText.WaistFit = CType(sender, CheckEdit).Text
+        SetStyleOptions("WaistFit")
+    End Sub
+
+    Private Sub optWaist_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optWaist1.Click, optWaist2.Click, optWaist3.Click, optWaist4.Click, optWaist10.Click
+        udtStyle.LWaist = CInt(CType(sender, CheckEdit).Tag)
+        udtStyleText.LWaistline = CType(sender, CheckEdit).Text
+        SetStyleOptions("SkirtWaist")
+    End Sub
+
+    Private Sub optClosure_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure15.Click, optClosure16.Click, optClosure17.Click
+        udtStyle.LClosure = CInt(CType(sender, CheckEdit).Tag)
+        udtStyle.UClosure = udtStyle.LClosure
+        udtStyleText.LClosure = CType(sender, CheckEdit).Text
+        SetStyleOptions("UClosure")
+    End Sub
+
+    Private Sub optHem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click
+        udtStyle.HemlineTreatment = CInt(CType(sender, CheckEdit).Tag)
+        udtStyleText.HemlineTreatment = CType(sender, CheckEdit).Text
+        SetStyleOptions("HemTreatment")
+    End Sub
+
+    Private Sub optGodetStyle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optGodetStyle1.Click, optGodetStyle2.Click, optGodetStyle3.Click
+        udtStyle.GodetStyle = CInt(CType(sender, CheckEdit).Tag)
+        udtStyleText.GodetStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions()
+    End Sub
+
+    Private Sub optLPocket_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click
+        udtStyle.LPocket = CInt(CType(sender, CheckEdit).Tag)
+        udtStyleText.LPocket = CType(sender, CheckEdit).Text
+        SetStyleOptions("LPocket")
+    End Sub
+
+    Private Sub optSkirtLength_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optSkirtLength1.Click, optSkirtLength2.Click, optSkirtLength3.Click, optSkirtLength4.Click, optSkirtLength5.Click
+        udtStyle.SkirtLenOption = CInt(CType(sender, CheckEdit).Tag)
+        udtStyleText.SkirtLenOption = CType(sender, CheckEdit).Text
+        SetStyleOptions("SkirtLength")
+    End Sub
+
+    Private Sub cmbButton_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbButton.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.ButtonWidth = cmbButton.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCbDrop_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCbDrop.SelectedIndexChanged
+        If Not bIsLoading Then
+            ' Same conversion to internal units as HipDepth.
+            udtSetting.CbDrop = CDbl(cmbCbDrop.Text) / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbCfDrop_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCfDrop.SelectedIndexChanged
+        If Not bIsLoading Then
+            ' Same conversion to internal units as HipDepth.
+            udtSetting.CfDrop = CDbl(cmbCfDrop.Text) / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbFlare_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbFlare.SelectedIndexChanged
+        If Not bIsLoading Then
+            ' Same double rounding as the hem circumference: "25" with dUnits 2 stores 12, not 13.
+            ' The cast to TextEdit is only used to read Text.
+            udtSetting.HemFlare = CInt(CInt(CType(cmbFlare, TextEdit).Text) / udtGlobal.dUnits)
+            EnableSettingsByStyle()
+        End If
+    End Sub
+
+    Private Sub cmbGodetHeight_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGodetHeight.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.GodetHeight = cmbGodetHeight.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbGodetWidth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGodetWidth.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.GodetWidth = cmbGodetWidth.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbHem_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHem.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.HemWidth = cmbHem.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbHipDepth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHipDepth.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.HipDepth = cmbHipDepth.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbHipEase_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHipEase.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.HipEase = cmbHipEase.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLPocketHeight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLPocketHeight.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.LPocketHeight = cmbLPocketHeight.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLPocketWidth_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLPocketWidth.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.LPocketWidth = cmbLPocketWidth.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLength_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLength.SelectedIndexChanged
+        ' Nothing is stored here either. "SheathComboLength" is the only signal that the sheath
+        ' length changed.
+        If Not bIsLoading Then EnableSettingsByStyle("SheathComboLength")
+    End Sub
+
+    Private Sub cmbPktBag_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPktBag.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.BagDepth = cmbPktBag.Text / udtGlobal.dUnits
+            EnableSettingsByStyle()
+        End If
+    End Sub
+
+    Private Sub cmbPktDepth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPktDepth.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.PktDepth = cmbPktDepth.Text / udtGlobal.dUnits
+            EnableSettingsByStyle()
+        End If
+    End Sub
+
+    Private Sub cmbPktOpen_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPktOpen.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.PktOpen = cmbPktOpen.Text / udtGlobal.dUnits
+            EnableSettingsByStyle()
+        End If
+    End Sub
+
+    Private Sub cmbRuffleGathers_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbRuffleGathers.SelectedIndexChanged
+        If Not bIsLoading Then
+            ' Both ruffle combos are read again on either change, so width and gathers are always
+            ' stored as a pair from the current texts. This handler refreshes without a key.
+            udtSetting.RuffleWidth = cmbRuffleWidth.Text / udtGlobal.dUnits
+            udtSetting.RuffleGathers = cmbRuffleGathers.Text / udtGlobal.dUnits
+            EnableSettingsByStyle()
+        End If
+    End Sub
+
+    Private Sub cmbRuffleWidth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbRuffleWidth.SelectedIndexChanged
+        If Not bIsLoading Then
+            ' Same pair as the gathers handler. Only a width change passes the "RuffleWidth" key.
+            udtSetting.RuffleWidth = cmbRuffleWidth.Text / udtGlobal.dUnits
+            udtSetting.RuffleGathers = cmbRuffleGathers.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("RuffleWidth")
+        End If
+    End Sub
+
+    Private Sub cmbSeams_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSeams.SelectedIndexChanged
+
+        ' This value is stored as shown, with no dUnits division, and no bIsLoading check applies,
+        ' so it also runs while the form is being filled.
+        udtSetting.SeamAll = CDbl(cmbSeams.Text)
+        EnableSettingsByStyle("Seams")
+    End Sub
+
+    Private Sub cmbSsDrop_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSsDrop.SelectedIndexChanged
+        If Not bIsLoading Then
+            ' Same conversion to internal units as HipDepth.
+            udtSetting.SsDrop = CDbl(cmbSsDrop.Text) / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbStretch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbStretch.SelectedIndexChanged
+        If Not bIsLoading Then
+            ' The list position, not the text, is stored as the stretch type. Reordering or
+            ' inserting items changes the codes that get stored. SelectedIndex is -1 when nothing
+            ' is selected. The visible text goes only to the caption.
+            udtSetting.StretchType = cmbStretch.SelectedIndex
+            udtStyleText.StretchFactor = cmbStretch.Text
+            SetStyleOptions("StretchType")
+        End If
+    End Sub
+
+    Private Sub cmbWaistEase_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbWaistEase.SelectedIndexChanged
+        If bIsLoading = True Then
+            Exit Sub
+        End If
+        udtSetting.WaistEase = cmbWaistEase.Text / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub ToolbarButtons(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbSloper.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, tbFullScreen.ItemClick, tbDecimal.ItemClick, tbEase.ItemClick, tbHelp.ItemClick
+        GarmentToolbars(CStr(e.Item.Tag))
+    End Sub
+
+    Private Sub mnuGarments_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAccessories.ItemClick, btnActivewear.ItemClick, btnFoundation.ItemClick, btnFitGarments.ItemClick, btnPants.ItemClick, btnSkirts.ItemClick, btnSwimwear.ItemClick
+        giGarmentType = e.Item.Tag
+        GarmentChanged()
+    End Sub
+
+End Class
