@@ -51,7 +51,22 @@ Partial Class frmMeasure
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
+        Me.cboChart = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
+        '
+        'cboChart
+        '
+        Me.cboChart.Location = New System.Drawing.Point(460, 12)
+        Me.cboChart.Name = "cboChart"
+        Me.cboChart.Size = New System.Drawing.Size(200, 20)
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(670, 12)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(100, 24)
+        Me.btnSave.Text = "Save"
         '
         'picPhoto1
         '
@@ -223,6 +238,8 @@ Partial Class frmMeasure
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 1242)
+        Me.Controls.Add(Me.cboChart)
+        Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.picPhoto1)
         Me.Controls.Add(Me.picPhoto2)
         Me.Controls.Add(Me.picPhoto3)
@@ -257,6 +274,8 @@ Partial Class frmMeasure
 
     End Sub
 
+    Friend WithEvents cboChart As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents picPhoto1 As System.Windows.Forms.PictureBox
     Friend WithEvents picPhoto2 As System.Windows.Forms.PictureBox
     Friend WithEvents picPhoto3 As System.Windows.Forms.PictureBox

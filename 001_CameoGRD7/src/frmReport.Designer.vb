@@ -26,7 +26,15 @@ Partial Class frmReport
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
+        Me.btnSaveReport = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
+        '
+        'btnSaveReport
+        '
+        Me.btnSaveReport.Dock = System.Windows.Forms.DockStyle.Top
+        Me.btnSaveReport.Name = "btnSaveReport"
+        Me.btnSaveReport.Size = New System.Drawing.Size(800, 24)
+        Me.btnSaveReport.Text = "Save Report"
         '
         'rtfEdit
         '
@@ -49,6 +57,7 @@ Partial Class frmReport
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 530)
         Me.Controls.Add(Me.rtfEdit)
+        Me.Controls.Add(Me.btnSaveReport)
         Me.Name = "frmReport"
         Me.Text = "Report Editor"
         Me.ResumeLayout(False)
@@ -59,4 +68,5 @@ Partial Class frmReport
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
+    Friend WithEvents btnSaveReport As DevExpress.XtraEditors.SimpleButton
 End Class

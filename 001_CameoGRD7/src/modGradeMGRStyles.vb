@@ -132,7 +132,7 @@ Module modGradeMGRStyles
                             ' runs one query per size for every entity in the piece.
                             Call GetSizeData()
 
-                            Call SetiGarmentType()
+                            Call GetGarmentType()
 
                             'update entity layer, color, linetype 
                             Color = udtSizeRange.Colors(x)
@@ -214,7 +214,7 @@ Module modGradeMGRStyles
 
                             Call GetSizeData()
 
-                            Call SetiGarmentType()
+                            Call GetGarmentType()
 
                             'update entity layer, color, linetype 
                             Color = udtSizeRange.Colors(x)
@@ -279,7 +279,7 @@ Module modGradeMGRStyles
 
                             Call GetSizeData()
 
-                            Call SetiGarmentType()
+                            Call GetGarmentType()
 
                             'update entity layer, color, linetype 
                             Color = udtSizeRange.Colors(x)
@@ -332,7 +332,7 @@ Module modGradeMGRStyles
 
                             Call GetSizeData()
 
-                            Call SetiGarmentType()
+                            Call GetGarmentType()
 
                             Color = udtSizeRange.Colors(x)
                             Call gActiveCAD.SetColor(-1, Color)
@@ -383,7 +383,7 @@ Module modGradeMGRStyles
 
                             Call GetSizeData()
 
-                            Call SetiGarmentType()
+                            Call GetGarmentType()
 
                             Color = udtSizeRange.Colors(x)
                             Call gActiveCAD.SetColor(-1, Color)
@@ -424,7 +424,7 @@ Module modGradeMGRStyles
 
                             Call GetSizeData()
 
-                            Call SetiGarmentType()
+                            Call GetGarmentType()
 
                             Color = udtSizeRange.Colors(x)
                             Call gActiveCAD.SetColor(-1, Color)

@@ -159,4 +159,81 @@ Module modMeasuresDB
 
     End Sub
 
+    ''' <summary>
+    ''' Lists the base measurement charts (ChartType 2) of the current body type, the charts
+    ''' LoadMeasurementChart reads.
+    ''' </summary>
+    Friend Sub LoadMeasurementChartsComboBox()
+
+        Dim ConADO As New SqlCeConnection(gsStylesData)
+        Dim dt As New DataTable
+
+        Try
+            Dim da As New SqlCeDataAdapter("SELECT ChartName FROM Charts WHERE BodyType = @BodyType AND ChartType = 2", ConADO)
+            da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+            da.Fill(dt)
+
+            frmMeasure.cboChart.Properties.Items.Clear()
+            For Each dr As DataRow In dt.Rows
+                frmMeasure.cboChart.Properties.Items.Add(dr("ChartName").ToString)
+            Next
+
+        Catch ex As System.Exception
+            Dim str As String = MethodInfo.GetCurrentMethod().Name
+            GeneralError(str, ex)
+        Finally
+            dt.Dispose()
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Writes the udtMeas values back to the chart row LoadMeasurementChart read.
+    ''' </summary>
+    Friend Sub UpdateMeasurementChart()
+
+        Dim MeasConnection As SqlCeConnection = New SqlCeConnection(gsStylesData)
+        Dim MeasCmd As New SqlCeCommand
+
+        Try
+            MeasCmd.Connection = MeasConnection
+            MeasConnection.Open()
+            MeasCmd.CommandText = "UPDATE Charts SET Chest = @Chest, Cb = @Cb, BWidth = @BWidth, BSlope = @BSlope, Neck = @Neck" &
+                ", Waist = @Waist, Hip = @Hip, CrotchLength = @CrotchLength, ShWrist = @ShWrist, Bicep = @Bicep, Height = @Height" &
+                ", BustDepth = @BustDepth, BustPt = @BustPt, BraSize = @BraSize, BraBustCir = @BraBustCir, BraBustPt = @BraBustPt" &
+                ", BustMound = @BustMound, BustCurve = @BustCurve, BustRadius = @BustRadius, SeatedFigure = @SeatedFigure" &
+                " WHERE ChartName = @ChartName AND BodyType = @BodyType AND ChartType = 2"
+            MeasCmd.Parameters.AddWithValue("@Chest", udtMeas.ChestCir)
+            MeasCmd.Parameters.AddWithValue("@Cb", udtMeas.Cb)
+            MeasCmd.Parameters.AddWithValue("@BWidth", udtMeas.BWidth)
+            MeasCmd.Parameters.AddWithValue("@BSlope", udtMeas.BSlope)
+            MeasCmd.Parameters.AddWithValue("@Neck", udtMeas.NeckCir)
+            MeasCmd.Parameters.AddWithValue("@Waist", udtMeas.WaistCir)
+            MeasCmd.Parameters.AddWithValue("@Hip", udtMeas.HipCir)
+            MeasCmd.Parameters.AddWithValue("@CrotchLength", udtMeas.CrotchLength)
+            MeasCmd.Parameters.AddWithValue("@ShWrist", udtMeas.ShWrist)
+            MeasCmd.Parameters.AddWithValue("@Bicep", udtMeas.Bicep)
+            MeasCmd.Parameters.AddWithValue("@Height", udtMeas.Height)
+            MeasCmd.Parameters.AddWithValue("@BustDepth", udtMeas.BustDepth)
+            MeasCmd.Parameters.AddWithValue("@BustPt", udtMeas.BustPoint)
+            MeasCmd.Parameters.AddWithValue("@BraSize", If(udtMeas.BraCupSize, ""))
+            MeasCmd.Parameters.AddWithValue("@BraBustCir", udtMeas.BraBustCir)
+            MeasCmd.Parameters.AddWithValue("@BraBustPt", udtMeas.BraBustPt)
+            MeasCmd.Parameters.AddWithValue("@BustMound", udtMeas.BustMound)
+            MeasCmd.Parameters.AddWithValue("@BustCurve", udtMeas.BustCurve)
+            MeasCmd.Parameters.AddWithValue("@BustRadius", udtMeas.BustRadius)
+            MeasCmd.Parameters.AddWithValue("@SeatedFigure", udtMeas.SeatedFigure)
+            MeasCmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+            MeasCmd.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+            MeasCmd.ExecuteNonQuery()
+
+        Catch ex As System.Exception
+            Dim str As String = MethodInfo.GetCurrentMethod().Name
+            GeneralError(str, ex)
+        Finally
+            MeasConnection.Close()
+        End Try
+
+    End Sub
+
 End Module

@@ -35,10 +35,11 @@ Partial Public Class frmCSlopers
     Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
 
     ''' <summary>
-    ''' Fields declared with Dim at class level are Private. Until code assigns them, bIsLoading is
-    ''' False, sMsg is Nothing (not an empty string) and iResponse is 0.
+    ''' Fields declared with Dim at class level are Private. bIsLoading is True until Load ends, so
+    ''' the designer's own settings do not run the handlers; sMsg is Nothing (not an empty string)
+    ''' and iResponse is 0.
     ''' </summary>
-    Dim bIsLoading As Boolean
+    Dim bIsLoading As Boolean = True
     Dim sMsg As String
     Dim iResponse As Integer
 End Class

@@ -31,6 +31,7 @@ Partial Class frmCatalog
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'navbarGarments
@@ -81,11 +82,19 @@ Partial Class frmCatalog
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(300, 200)
         '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(12, 436)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(140, 26)
+        Me.btnDone.Text = "Done"
+        '
         'frmCatalog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 676)
+        Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.picSide)
         Me.Controls.Add(Me.picBack)
@@ -109,6 +118,7 @@ Partial Class frmCatalog
     Friend WithEvents picBack As System.Windows.Forms.PictureBox
     Friend WithEvents picSide As System.Windows.Forms.PictureBox
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
 

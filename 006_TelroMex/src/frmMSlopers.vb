@@ -51,10 +51,10 @@ Partial Public Class frmMSlopers
     Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
 
     ''' <summary>
-    ''' bIsLoading starts as False, like any Boolean field, and keeps that value until code in the
-    ''' class assigns it.
+    ''' bIsLoading starts as True, so the designer's own settings do not run the handlers, and
+    ''' keeps that value until Load ends.
     ''' </summary>
-    Private bIsLoading As Boolean
+    Private bIsLoading As Boolean = True
 
     ''' <summary>
     ''' sMsg starts as Nothing rather than an empty string, so calling a member such as Length on it

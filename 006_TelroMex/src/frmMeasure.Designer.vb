@@ -63,6 +63,10 @@ Partial Class frmMeasure
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
+        Me.btnNew = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDelete = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'txtChartName
@@ -79,243 +83,275 @@ Partial Class frmMeasure
         '
         'txtChest
         '
-        Me.txtChest.Location = New System.Drawing.Point(316, 12)
+        Me.txtChest.Location = New System.Drawing.Point(12, 48)
         Me.txtChest.Name = "txtChest"
         Me.txtChest.Size = New System.Drawing.Size(140, 22)
         '
         'txtCb
         '
-        Me.txtCb.Location = New System.Drawing.Point(468, 12)
+        Me.txtCb.Location = New System.Drawing.Point(164, 48)
         Me.txtCb.Name = "txtCb"
         Me.txtCb.Size = New System.Drawing.Size(140, 22)
         '
         'txtBWidth
         '
-        Me.txtBWidth.Location = New System.Drawing.Point(620, 12)
+        Me.txtBWidth.Location = New System.Drawing.Point(316, 48)
         Me.txtBWidth.Name = "txtBWidth"
         Me.txtBWidth.Size = New System.Drawing.Size(140, 22)
         '
         'txtBSlope
         '
-        Me.txtBSlope.Location = New System.Drawing.Point(772, 12)
+        Me.txtBSlope.Location = New System.Drawing.Point(468, 48)
         Me.txtBSlope.Name = "txtBSlope"
         Me.txtBSlope.Size = New System.Drawing.Size(140, 22)
         '
         'txtNeck
         '
-        Me.txtNeck.Location = New System.Drawing.Point(12, 224)
+        Me.txtNeck.Location = New System.Drawing.Point(620, 48)
         Me.txtNeck.Name = "txtNeck"
         Me.txtNeck.Size = New System.Drawing.Size(140, 22)
         '
         'txtWaist
         '
-        Me.txtWaist.Location = New System.Drawing.Point(164, 224)
+        Me.txtWaist.Location = New System.Drawing.Point(772, 48)
         Me.txtWaist.Name = "txtWaist"
         Me.txtWaist.Size = New System.Drawing.Size(140, 22)
         '
         'txtHip
         '
-        Me.txtHip.Location = New System.Drawing.Point(316, 224)
+        Me.txtHip.Location = New System.Drawing.Point(12, 78)
         Me.txtHip.Name = "txtHip"
         Me.txtHip.Size = New System.Drawing.Size(140, 22)
         '
         'txtCrotchLength
         '
-        Me.txtCrotchLength.Location = New System.Drawing.Point(468, 224)
+        Me.txtCrotchLength.Location = New System.Drawing.Point(164, 78)
         Me.txtCrotchLength.Name = "txtCrotchLength"
         Me.txtCrotchLength.Size = New System.Drawing.Size(140, 22)
         '
         'txtShWrist
         '
-        Me.txtShWrist.Location = New System.Drawing.Point(620, 224)
+        Me.txtShWrist.Location = New System.Drawing.Point(316, 78)
         Me.txtShWrist.Name = "txtShWrist"
         Me.txtShWrist.Size = New System.Drawing.Size(140, 22)
         '
         'txtBicep
         '
-        Me.txtBicep.Location = New System.Drawing.Point(772, 224)
+        Me.txtBicep.Location = New System.Drawing.Point(468, 78)
         Me.txtBicep.Name = "txtBicep"
         Me.txtBicep.Size = New System.Drawing.Size(140, 22)
         '
         'txtHeight
         '
-        Me.txtHeight.Location = New System.Drawing.Point(12, 436)
+        Me.txtHeight.Location = New System.Drawing.Point(620, 78)
         Me.txtHeight.Name = "txtHeight"
         Me.txtHeight.Size = New System.Drawing.Size(140, 22)
         '
         'txtBustDepth
         '
-        Me.txtBustDepth.Location = New System.Drawing.Point(164, 436)
+        Me.txtBustDepth.Location = New System.Drawing.Point(772, 78)
         Me.txtBustDepth.Name = "txtBustDepth"
         Me.txtBustDepth.Size = New System.Drawing.Size(140, 22)
         '
         'txtBustPt
         '
-        Me.txtBustPt.Location = New System.Drawing.Point(316, 436)
+        Me.txtBustPt.Location = New System.Drawing.Point(12, 108)
         Me.txtBustPt.Name = "txtBustPt"
         Me.txtBustPt.Size = New System.Drawing.Size(140, 22)
         '
         'txtBraBustCir
         '
-        Me.txtBraBustCir.Location = New System.Drawing.Point(468, 436)
+        Me.txtBraBustCir.Location = New System.Drawing.Point(164, 108)
         Me.txtBraBustCir.Name = "txtBraBustCir"
         Me.txtBraBustCir.Size = New System.Drawing.Size(140, 22)
         '
         'txtBraBustPt
         '
-        Me.txtBraBustPt.Location = New System.Drawing.Point(620, 436)
+        Me.txtBraBustPt.Location = New System.Drawing.Point(316, 108)
         Me.txtBraBustPt.Name = "txtBraBustPt"
         Me.txtBraBustPt.Size = New System.Drawing.Size(140, 22)
         '
         'txtBustMound
         '
-        Me.txtBustMound.Location = New System.Drawing.Point(772, 436)
+        Me.txtBustMound.Location = New System.Drawing.Point(468, 108)
         Me.txtBustMound.Name = "txtBustMound"
         Me.txtBustMound.Size = New System.Drawing.Size(140, 22)
         '
         'txtBustCurve
         '
-        Me.txtBustCurve.Location = New System.Drawing.Point(12, 648)
+        Me.txtBustCurve.Location = New System.Drawing.Point(620, 108)
         Me.txtBustCurve.Name = "txtBustCurve"
         Me.txtBustCurve.Size = New System.Drawing.Size(140, 22)
         '
         'txtBustRadius
         '
-        Me.txtBustRadius.Location = New System.Drawing.Point(164, 648)
+        Me.txtBustRadius.Location = New System.Drawing.Point(772, 108)
         Me.txtBustRadius.Name = "txtBustRadius"
         Me.txtBustRadius.Size = New System.Drawing.Size(140, 22)
         '
         'lblBustRadius
         '
-        Me.lblBustRadius.Location = New System.Drawing.Point(316, 648)
+        Me.lblBustRadius.Location = New System.Drawing.Point(12, 144)
         Me.lblBustRadius.Name = "lblBustRadius"
         Me.lblBustRadius.Size = New System.Drawing.Size(140, 22)
         '
         'chkBustRadius
         '
-        Me.chkBustRadius.Location = New System.Drawing.Point(468, 648)
+        Me.chkBustRadius.Location = New System.Drawing.Point(164, 144)
         Me.chkBustRadius.Name = "chkBustRadius"
         Me.chkBustRadius.Size = New System.Drawing.Size(140, 22)
         '
         'lblBustMound
         '
-        Me.lblBustMound.Location = New System.Drawing.Point(620, 648)
+        Me.lblBustMound.Location = New System.Drawing.Point(316, 144)
         Me.lblBustMound.Name = "lblBustMound"
         Me.lblBustMound.Size = New System.Drawing.Size(140, 22)
         '
         'chkBustMound
         '
-        Me.chkBustMound.Location = New System.Drawing.Point(772, 648)
+        Me.chkBustMound.Location = New System.Drawing.Point(468, 144)
         Me.chkBustMound.Name = "chkBustMound"
         Me.chkBustMound.Size = New System.Drawing.Size(140, 22)
         '
         'lblBustCurve
         '
-        Me.lblBustCurve.Location = New System.Drawing.Point(12, 860)
+        Me.lblBustCurve.Location = New System.Drawing.Point(620, 144)
         Me.lblBustCurve.Name = "lblBustCurve"
         Me.lblBustCurve.Size = New System.Drawing.Size(140, 22)
         '
         'chkBustCurve
         '
-        Me.chkBustCurve.Location = New System.Drawing.Point(164, 860)
+        Me.chkBustCurve.Location = New System.Drawing.Point(772, 144)
         Me.chkBustCurve.Name = "chkBustCurve"
         Me.chkBustCurve.Size = New System.Drawing.Size(140, 22)
         '
         'lblBraBustPt
         '
-        Me.lblBraBustPt.Location = New System.Drawing.Point(316, 860)
+        Me.lblBraBustPt.Location = New System.Drawing.Point(12, 174)
         Me.lblBraBustPt.Name = "lblBraBustPt"
         Me.lblBraBustPt.Size = New System.Drawing.Size(140, 22)
         '
         'chkBraBustPt
         '
-        Me.chkBraBustPt.Location = New System.Drawing.Point(468, 860)
+        Me.chkBraBustPt.Location = New System.Drawing.Point(164, 174)
         Me.chkBraBustPt.Name = "chkBraBustPt"
         Me.chkBraBustPt.Size = New System.Drawing.Size(140, 22)
         '
         'lblBraBustCir
         '
-        Me.lblBraBustCir.Location = New System.Drawing.Point(620, 860)
+        Me.lblBraBustCir.Location = New System.Drawing.Point(316, 174)
         Me.lblBraBustCir.Name = "lblBraBustCir"
         Me.lblBraBustCir.Size = New System.Drawing.Size(140, 22)
         '
         'chkBraBustCir
         '
-        Me.chkBraBustCir.Location = New System.Drawing.Point(772, 860)
+        Me.chkBraBustCir.Location = New System.Drawing.Point(468, 174)
         Me.chkBraBustCir.Name = "chkBraBustCir"
         Me.chkBraBustCir.Size = New System.Drawing.Size(140, 22)
         '
         'chkSeated
         '
-        Me.chkSeated.Location = New System.Drawing.Point(12, 1072)
+        Me.chkSeated.Location = New System.Drawing.Point(12, 210)
         Me.chkSeated.Name = "chkSeated"
         Me.chkSeated.Size = New System.Drawing.Size(140, 22)
         '
         'cmbBraSize
         '
-        Me.cmbBraSize.Location = New System.Drawing.Point(164, 1072)
+        Me.cmbBraSize.Location = New System.Drawing.Point(164, 210)
         Me.cmbBraSize.Name = "cmbBraSize"
         Me.cmbBraSize.Size = New System.Drawing.Size(140, 22)
         '
         'cmbAge
         '
-        Me.cmbAge.Location = New System.Drawing.Point(316, 1072)
+        Me.cmbAge.Location = New System.Drawing.Point(316, 210)
         Me.cmbAge.Name = "cmbAge"
         Me.cmbAge.Size = New System.Drawing.Size(140, 22)
         '
         'lstCharts
         '
-        Me.lstCharts.Location = New System.Drawing.Point(468, 1072)
+        Me.lstCharts.Location = New System.Drawing.Point(12, 282)
         Me.lstCharts.Name = "lstCharts"
         Me.lstCharts.Size = New System.Drawing.Size(300, 200)
         '
         'rtfNotes
         '
-        Me.rtfNotes.Location = New System.Drawing.Point(780, 1072)
+        Me.rtfNotes.Location = New System.Drawing.Point(324, 282)
         Me.rtfNotes.Name = "rtfNotes"
         Me.rtfNotes.Size = New System.Drawing.Size(300, 200)
         '
         'picPhoto1
         '
-        Me.picPhoto1.Location = New System.Drawing.Point(12, 1284)
+        Me.picPhoto1.Location = New System.Drawing.Point(12, 494)
         Me.picPhoto1.Name = "picPhoto1"
         Me.picPhoto1.Size = New System.Drawing.Size(140, 22)
         '
         'picPhoto2
         '
-        Me.picPhoto2.Location = New System.Drawing.Point(164, 1284)
+        Me.picPhoto2.Location = New System.Drawing.Point(164, 494)
         Me.picPhoto2.Name = "picPhoto2"
         Me.picPhoto2.Size = New System.Drawing.Size(140, 22)
         '
         'picPhoto3
         '
-        Me.picPhoto3.Location = New System.Drawing.Point(316, 1284)
+        Me.picPhoto3.Location = New System.Drawing.Point(316, 494)
         Me.picPhoto3.Name = "picPhoto3"
         Me.picPhoto3.Size = New System.Drawing.Size(140, 22)
         '
         'webChartSummary
         '
-        Me.webChartSummary.Location = New System.Drawing.Point(468, 1284)
+        Me.webChartSummary.Location = New System.Drawing.Point(636, 282)
         Me.webChartSummary.Name = "webChartSummary"
         Me.webChartSummary.Size = New System.Drawing.Size(300, 200)
         '
         'webMeasures
         '
-        Me.webMeasures.Location = New System.Drawing.Point(780, 1284)
+        Me.webMeasures.Location = New System.Drawing.Point(948, 282)
         Me.webMeasures.Name = "webMeasures"
         Me.webMeasures.Size = New System.Drawing.Size(300, 200)
         '
         'rtfEdit
         '
-        Me.rtfEdit.Location = New System.Drawing.Point(12, 1496)
+        Me.rtfEdit.Location = New System.Drawing.Point(12, 530)
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(300, 200)
+        '
+        'btnNew
+        '
+        Me.btnNew.Location = New System.Drawing.Point(12, 246)
+        Me.btnNew.Name = "btnNew"
+        Me.btnNew.Size = New System.Drawing.Size(140, 26)
+        Me.btnNew.Text = "New"
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(164, 246)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(140, 26)
+        Me.btnSave.Text = "Save"
+        '
+        'btnDelete
+        '
+        Me.btnDelete.Location = New System.Drawing.Point(316, 246)
+        Me.btnDelete.Name = "btnDelete"
+        Me.btnDelete.Size = New System.Drawing.Size(140, 26)
+        Me.btnDelete.Text = "Delete"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(468, 246)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(140, 26)
+        Me.btnDone.Text = "Done"
         '
         'frmMeasure
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 1736)
+        Me.ClientSize = New System.Drawing.Size(1260, 740)
+        Me.Controls.Add(Me.btnDone)
+        Me.Controls.Add(Me.btnDelete)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnNew)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.webMeasures)
         Me.Controls.Add(Me.webChartSummary)
@@ -406,5 +442,9 @@ Partial Class frmMeasure
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
+    Friend WithEvents btnNew As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDelete As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

@@ -3,8 +3,11 @@ Public Class frmPrint
     Private Sub frmPrint_Load(sender As Object, e As EventArgs) Handles Me.Load
         LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
 
-        ' As full screen does: the pieces are drafted into CADTorso and merged into CADAll.
         LoadFormPrintArrays()
+        ' The summary with the sketches tbPrint saved, before OpenStyle's KillTempFiles removes them.
+        HTMLDesignSettings()
+        If IO.File.Exists(gsSystemPath & "\Contents\HTML\Summary.htm") Then webSummary.Navigate(gsSystemPath & "\Contents\HTML\Summary.htm")
+        ' As full screen does: the pieces are drafted into CADTorso and merged into CADAll.
         CreatePatternFiles()
         OpenStyle()
     End Sub
@@ -15,9 +18,8 @@ Public Class frmPrint
 
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
         gbPrintStyle = False
-        Me.Dispose()
-        gsFormFlag = gsPrevFormLoadedFlag
-        ShowForm()
+        ' Closes this form and shows the slopers again, as CreateStyle does from the print form.
+        CreateStyle()
     End Sub
 
 End Class

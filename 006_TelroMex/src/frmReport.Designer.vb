@@ -23,6 +23,7 @@ Partial Class frmReport
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'rtfEdit
@@ -31,11 +32,19 @@ Partial Class frmReport
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(300, 200)
         '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(12, 224)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(140, 26)
+        Me.btnDone.Text = "Done"
+        '
         'frmReport
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 300)
+        Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.rtfEdit)
         Me.Name = "frmReport"
         Me.Text = "Report"
@@ -44,6 +53,7 @@ Partial Class frmReport
     End Sub
 
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
 

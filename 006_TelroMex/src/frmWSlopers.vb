@@ -36,10 +36,11 @@ Partial Public Class frmWSlopers
 
     ''' <summary>
     ''' These three fields are declared with Dim at class level, which makes them Private to the
-    ''' form. They are not WithEvents and have no Handles binding. Until assigned, bIsLoading is
-    ''' False, sMsg is Nothing rather than an empty string, and iResponse is 0.
+    ''' form. They are not WithEvents and have no Handles binding. bIsLoading is True until Load
+    ''' ends, so the designer's own settings do not run the handlers; sMsg is Nothing rather than
+    ''' an empty string, and iResponse is 0.
     ''' </summary>
-    Dim bIsLoading As Boolean
+    Dim bIsLoading As Boolean = True
     Dim sMsg As String
     Dim iResponse As Integer
 

@@ -115,7 +115,7 @@ Module modSettings
         udtImagePath.Settings = gsSystemPath & "\Help\Images\StyleSettings\"
         ' These paths end in a backslash so a file name can be appended directly. The Patterns
         ' defaults above have no trailing backslash.
-        udtImagePath.Temp = gsSystemPath & "\Contents\Images\"
+        udtImagePath.Temp = gsSystemPath & "\Contents\HTML\"
         udtImagePath.ChartPhotos = gsSystemPath & "\Charts\Photos\"
         udtImagePath.Measurements = gsSystemPath & "\Help\Images\MeasHelp\"
 

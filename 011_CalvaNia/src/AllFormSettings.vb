@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 
 ''' <summary>
 ''' Switches style controls on the design form on or off and resets dependent choices when a garment
@@ -34,7 +34,8 @@ Module AllFormSettings
                 If giGarmentType <> MENS_PANT Then
                     udtStyle.HemlineSweep = enumHemlineSweep.Straight
                     udtStyleText.HemlineSweep = "Straight"
-                    HemSweepBtns(udtStyle.HemlineSweep).Checked = True
+                    ' Jumpsuits have no hemline sweep buttons.
+                    If HemSweepBtns(udtStyle.HemlineSweep) IsNot Nothing Then HemSweepBtns(udtStyle.HemlineSweep).Checked = True
                 End If
             End If
 
@@ -95,10 +96,11 @@ Module AllFormSettings
             If giGarmentType <> NURSING_TOP Then
                 cmbHemWidth.Enabled = True
             End If
-            If Not giGarmentType = MENS_PANT Then
+            ' Jumpsuits have no kick pleat or pleat width boxes.
+            If Not giGarmentType = MENS_PANT And cmbKickPleat IsNot Nothing Then
                 cmbKickPleat.Enabled = False
             End If
-            If Not giGarmentType = MENS_PANT Then
+            If Not giGarmentType = MENS_PANT And cmbPleatWidth IsNot Nothing Then
                 cmbPleatWidth.Enabled = False
             End If
             If giGarmentType = LADIES_PANT Or giGarmentType = KIDS_PANT Then

@@ -337,9 +337,9 @@ Partial Public Class frmAccessories
 	Private Sub mnuGarments_ItemClick(sender As Object, e As ItemClickEventArgs) _
 		Handles btnPants.ItemClick, btnJackets.ItemClick, btnBlouses.ItemClick, btnSkirts.ItemClick, btnDresses.ItemClick, btnSheaths.ItemClick, btnJumpsuits.ItemClick, btnAccessories.ItemClick, btnFitGarments.ItemClick
 		giGarmentType = CInt(e.Item.Tag)
-		' Picking Accessories (9) again keeps this form; any other type calls GarmentChanged.
+		' Picking Accessories (9) again keeps this form; any other type calls ChangeGarmentType.
 		If giGarmentType <> 9 Then
-			GarmentChanged()
+			ChangeGarmentType()
 		End If
 	End Sub
 

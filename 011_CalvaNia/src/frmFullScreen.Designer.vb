@@ -28,6 +28,9 @@ Partial Class frmFullScreen
         Me.CADPocket = New CADEngine.NET.CADControl()
         Me.CADLower = New CADEngine.NET.CADControl()
         Me.CADFacing = New CADEngine.NET.CADControl()
+        Me.btnZoomAll = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnZoomWin = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'lblCmd
@@ -38,45 +41,75 @@ Partial Class frmFullScreen
         '
         'CADAll
         '
-        Me.CADAll.Location = New System.Drawing.Point(620, 10)
+        Me.CADAll.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CADAll.Location = New System.Drawing.Point(10, 40)
         Me.CADAll.Name = "CADAll"
-        Me.CADAll.Size = New System.Drawing.Size(200, 150)
+        Me.CADAll.Size = New System.Drawing.Size(880, 480)
         '
         'CADTorso
         '
         Me.CADTorso.Location = New System.Drawing.Point(10, 170)
         Me.CADTorso.Name = "CADTorso"
+        Me.CADTorso.Visible = False
         Me.CADTorso.Size = New System.Drawing.Size(200, 150)
         '
         'CADCollar
         '
         Me.CADCollar.Location = New System.Drawing.Point(220, 170)
         Me.CADCollar.Name = "CADCollar"
+        Me.CADCollar.Visible = False
         Me.CADCollar.Size = New System.Drawing.Size(200, 150)
         '
         'CADSleeve
         '
         Me.CADSleeve.Location = New System.Drawing.Point(430, 170)
         Me.CADSleeve.Name = "CADSleeve"
+        Me.CADSleeve.Visible = False
         Me.CADSleeve.Size = New System.Drawing.Size(200, 150)
         '
         'CADPocket
         '
         Me.CADPocket.Location = New System.Drawing.Point(640, 170)
         Me.CADPocket.Name = "CADPocket"
+        Me.CADPocket.Visible = False
         Me.CADPocket.Size = New System.Drawing.Size(200, 150)
         '
         'CADLower
         '
         Me.CADLower.Location = New System.Drawing.Point(10, 330)
         Me.CADLower.Name = "CADLower"
+        Me.CADLower.Visible = False
         Me.CADLower.Size = New System.Drawing.Size(200, 150)
         '
         'CADFacing
         '
         Me.CADFacing.Location = New System.Drawing.Point(220, 330)
         Me.CADFacing.Name = "CADFacing"
+        Me.CADFacing.Visible = False
         Me.CADFacing.Size = New System.Drawing.Size(200, 150)
+        '
+        'btnZoomAll
+        '
+        Me.btnZoomAll.Location = New System.Drawing.Point(620, 8)
+        Me.btnZoomAll.Name = "btnZoomAll"
+        Me.btnZoomAll.Size = New System.Drawing.Size(80, 24)
+        Me.btnZoomAll.Text = "Zoom All"
+        '
+        'btnZoomWin
+        '
+        Me.btnZoomWin.Location = New System.Drawing.Point(710, 8)
+        Me.btnZoomWin.Name = "btnZoomWin"
+        Me.btnZoomWin.Size = New System.Drawing.Size(80, 24)
+        Me.btnZoomWin.Text = "Zoom Window"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(800, 8)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(80, 24)
+        Me.btnDone.Text = "Done"
         '
         'frmFullScreen
         '
@@ -91,6 +124,9 @@ Partial Class frmFullScreen
         Me.Controls.Add(Me.CADPocket)
         Me.Controls.Add(Me.CADLower)
         Me.Controls.Add(Me.CADFacing)
+        Me.Controls.Add(Me.btnZoomAll)
+        Me.Controls.Add(Me.btnZoomWin)
+        Me.Controls.Add(Me.btnDone)
         Me.Name = "frmFullScreen"
         Me.Text = "Full Screen"
         Me.ResumeLayout(False)
@@ -98,6 +134,9 @@ Partial Class frmFullScreen
     End Sub
 
     Friend WithEvents lblCmd As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnZoomAll As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnZoomWin As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents CADAll As CADEngine.NET.CADControl
     Friend WithEvents CADTorso As CADEngine.NET.CADControl
     Friend WithEvents CADCollar As CADEngine.NET.CADControl

@@ -1,4 +1,4 @@
-Imports System.Drawing.Printing
+﻿Imports System.Drawing.Printing
 Imports CADHost
 Imports OSPrint
 Imports DXScheduling
@@ -43,10 +43,10 @@ Partial Public Class frmMeasure
 #Region "Module Variables"
 
     ''' <summary>
-    ''' A Boolean field starts as False, so bIsLoading reads False until something sets it.
-    ''' Anything that relies on it must set it before the first control event can fire.
+    ''' Starts True, so the check boxes the designer sets while the form is made (Show All Charts,
+    ''' Chart Active) do not write the chart; Load clears it when it ends.
     ''' </summary>
-    Private bIsLoading As Boolean
+    Private bIsLoading As Boolean = True
     Private sMsg As String
     ''' <summary>
     ''' At class level, Dim declares a Private instance field, the same access as the Private

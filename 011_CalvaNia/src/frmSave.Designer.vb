@@ -31,6 +31,10 @@ Partial Class frmSave
         Me.CAD2 = New CADEngine.NET.CADControl()
         Me.CAD3 = New CADEngine.NET.CADControl()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.lblStyleName = New DevExpress.XtraEditors.LabelControl()
+        Me.txtStyleName = New DevExpress.XtraEditors.TextEdit()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'lstStyles
@@ -99,6 +103,32 @@ Partial Class frmSave
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(200, 150)
         '
+        'lblStyleName
+        '
+        Me.lblStyleName.Location = New System.Drawing.Point(10, 495)
+        Me.lblStyleName.Name = "lblStyleName"
+        Me.lblStyleName.Text = "Style Name:"
+        '
+        'txtStyleName
+        '
+        Me.txtStyleName.Location = New System.Drawing.Point(90, 492)
+        Me.txtStyleName.Name = "txtStyleName"
+        Me.txtStyleName.Size = New System.Drawing.Size(330, 20)
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(430, 490)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(90, 24)
+        Me.btnSave.Text = "Save"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Location = New System.Drawing.Point(530, 490)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(90, 24)
+        Me.btnCancel.Text = "Cancel"
+        '
         'frmSave
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -115,6 +145,10 @@ Partial Class frmSave
         Me.Controls.Add(Me.CAD2)
         Me.Controls.Add(Me.CAD3)
         Me.Controls.Add(Me.rtfEdit)
+        Me.Controls.Add(Me.lblStyleName)
+        Me.Controls.Add(Me.txtStyleName)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnCancel)
         Me.Name = "frmSave"
         Me.Text = "Save Style"
         Me.ResumeLayout(False)
@@ -132,5 +166,9 @@ Partial Class frmSave
     Friend WithEvents CAD2 As CADEngine.NET.CADControl
     Friend WithEvents CAD3 As CADEngine.NET.CADControl
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents lblStyleName As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtStyleName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
 
 End Class

@@ -115,7 +115,7 @@ Partial Public Class frmSlopers
         Handles btnFitGarments.ItemClick, btnBlouses.ItemClick, btnDresses.ItemClick, btnJackets.ItemClick, btnJumpsuits.ItemClick, btnPants.ItemClick, btnSheaths.ItemClick, btnSkirts.ItemClick, btnAccessories.ItemClick
         giGarmentType = CInt(e.Item.Tag)
         ' Picking Fitting Garments (1) again keeps this form.
-        If giGarmentType <> modGlobals.Garment.eSlopers Then GarmentChanged()
+        If giGarmentType <> modGlobals.Garment.eSlopers Then ChangeGarmentType()
     End Sub
 
 End Class

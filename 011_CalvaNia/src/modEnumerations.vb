@@ -134,10 +134,10 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum ENUM_COMPONENT_FLAG
-        SLEEVES = 0
-        COLLARS = 1
-        POCKETS = 2
-        STYLE = 3
+        SLEEVES = 3
+        COLLARS = 2
+        POCKETS = 4
+        STYLE = 1
     End Enum
 
     Friend Enum ENUM_FRONT_NECKS
@@ -174,7 +174,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumCBBackStyle
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumCollar
@@ -182,19 +182,19 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumCollarRollType
-        Roll = 0
+        Roll = 3
     End Enum
 
     Friend Enum EnumCollarStyleLine
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumCrotchCut
-        Slack = 0
+        Slack = 1
     End Enum
 
     Friend Enum EnumDressSkirt
-        Classic = 0
+        Classic = 1
     End Enum
 
     Friend Enum EnumDressSkirtLength
@@ -214,15 +214,15 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumFormWaistStyle
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumGodetStyle
-        Triangle = 0
+        Triangle = 1
     End Enum
 
     Friend Enum EnumHemShape
-        Straight = 0
+        Straight = 1
         Rotated = 1
         P5Ball = 2
         SsHH1 = 3
@@ -232,7 +232,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumHemSweep
-        Straight = 0
+        Straight = 1
         Curved = 1
     End Enum
 
@@ -242,11 +242,11 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumInsetPleats
-        SidePanel = 0
+        SidePanel = 1
     End Enum
 
     Friend Enum EnumKimonoSleeveStyle
-        Rounded = 0
+        Rounded = 1
     End Enum
 
     Friend Enum EnumLPocket
@@ -254,11 +254,11 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumLapelShape
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumLapelStyle
-        Traditional = 0
+        Traditional = 1
     End Enum
 
     Friend Enum EnumLegOpening
@@ -266,7 +266,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumLining
-        FacingsOnly = 0
+        FacingsOnly = 1
     End Enum
 
     Friend Enum EnumLowerClosure
@@ -278,15 +278,15 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumLowerWaistline
-        Waistband = 0
+        Waistband = 1
     End Enum
 
     Friend Enum EnumLowerYoke
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumMidriffStyle
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumNeckPieceType
@@ -294,11 +294,11 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumNeckline
-        Jewel = 0
+        Jewel = 1
     End Enum
 
     Friend Enum EnumNotchShape
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumNumberOfGores
@@ -314,7 +314,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumPantLeg
-        Slim = 0
+        Slim = 1
     End Enum
 
     Friend Enum EnumPantPieceType
@@ -322,7 +322,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumPeplumStyle
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumPocket
@@ -330,7 +330,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumShawlType
-        Standard = 0
+        Standard = 1
     End Enum
 
     Friend Enum EnumSheathLength
@@ -339,11 +339,11 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumSkirtFlounce
-        Circular = 0
+        Circular = 1
     End Enum
 
     Friend Enum EnumSkirtWrapShape
-        Straight = 0
+        Straight = 1
         Multiple = 1
         Point = 2
     End Enum
@@ -357,12 +357,12 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumSleeveSeam
-        Tapered = 0
+        Tapered = 1
     End Enum
 
     Friend Enum EnumSleeveStyle
         None = 0
-        SetIn = 1
+        SetIn = 2
     End Enum
 
     Friend Enum EnumStyleline
@@ -383,12 +383,12 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumUpperLength
-        WaistLength = 0
-        NoWaist = 1
+        WaistLength = 1
+        NoWaist = 0
     End Enum
 
     Friend Enum EnumUpperStyle
-        Classic = 0
+        Classic = 1
     End Enum
 
     Friend Enum EnumUpperYoke
@@ -396,7 +396,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumWaistFit
-        Fitted = 0
+        Fitted = 1
         FirmWaistFit = 1
     End Enum
 
@@ -405,7 +405,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumYokeStyle
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum FBodyEnum
@@ -1334,38 +1334,38 @@ Partial Module modEnumerations
 
     Friend Enum enumFNecklineStyle
         Sweetheart_Shape2 = 0
-        Celas_Shape2 = 1
-        Plunge_Shape2 = 2
-        Keyhole_Caress_Shape3 = 3
-        Keyhole_Jewel_Shape3 = 4
-        Slit_Neck_Dress = 5
-        Scoop_Neck = 6
-        Celas_Shape1 = 7
-        Sloped_Turtleneck = 8
-        Sweetheart_Shape1 = 9
-        Derby_Straight_High = 10
-        Derby_Slope_Uneven = 11
-        Round_Neck_Gathered = 12
-        Round_Neck = 13
-        Asymmetric_Neck = 14
-        Turtleneck = 15
-        Keyhole_Caress_Shape2 = 16
-        Keyhole_Jewel_Shape2 = 17
-        Mandarin_Neck = 18
-        Funnel_Neck = 19
-        Wrap_Neck = 20
-        Cowl_Neck = 21
-        Halter_Neck = 22
-        Off_Shoulder = 23
-        One_Shoulder = 24
-        Keyhole_Caress_Shape4 = 25
-        Keyhole_Jewel_Shape4 = 26
-        Oval_Neck_Gathered = 27
-        Crew_Neck = 28
-        Jewel = 29
-        Bateau = 30
+        Celas_Shape2 = 101
+        Plunge_Shape2 = 102
+        Keyhole_Caress_Shape3 = 103
+        Keyhole_Jewel_Shape3 = 104
+        Slit_Neck_Dress = 105
+        Scoop_Neck = 2
+        Celas_Shape1 = 107
+        Sloped_Turtleneck = 108
+        Sweetheart_Shape1 = 109
+        Derby_Straight_High = 110
+        Derby_Slope_Uneven = 111
+        Round_Neck_Gathered = 112
+        Round_Neck = 113
+        Asymmetric_Neck = 114
+        Turtleneck = 115
+        Keyhole_Caress_Shape2 = 116
+        Keyhole_Jewel_Shape2 = 117
+        Mandarin_Neck = 118
+        Funnel_Neck = 7
+        Wrap_Neck = 120
+        Cowl_Neck = 20
+        Halter_Neck = 122
+        Off_Shoulder = 123
+        One_Shoulder = 124
+        Keyhole_Caress_Shape4 = 125
+        Keyhole_Jewel_Shape4 = 126
+        Oval_Neck_Gathered = 127
+        Crew_Neck = 33
+        Jewel = 1
+        Bateau = 4
         V_Neck = 31
-        Square_Neck = 32
+        Square_Neck = 6
     End Enum
 
     Friend Enum enumFrontDartStyle
@@ -1379,7 +1379,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum enumHemlineSweep
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum enumHiddenFDarts
@@ -1628,8 +1628,8 @@ End Class
 ''' </summary>
 Friend NotInheritable Class modEnumerators
     Friend Enum eUnits
-        Imperial = 2
-        Metric = 3
+        Imperial = 0
+        Metric = 1
     End Enum
 
 End Class

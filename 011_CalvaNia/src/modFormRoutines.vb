@@ -16,10 +16,45 @@ Module modFormRoutines
     End Function
 
     ''' <summary>
-    ''' Opens the optional measurements of the current chart when it has any.
+    ''' Opens the optional measurements of the current chart when it has any and shows them on the
+    ''' chart screen, in display units as SetMeasures shows the chart.
     ''' </summary>
     Friend Sub OpenOptionalMeasurementChart()
-        If CheckForOptionalMeasurementRecord() Then LoadOptionalMeasurementChart()
+        If CheckForOptionalMeasurementRecord() Then
+            LoadOptionalMeasurementChart()
+            With frmMeasure
+                .txtShortLength.Text = (udtOptionalChart.ShortLength * udtGlobal.dUnits).ToString
+                .txtKneeLength.Text = (udtOptionalChart.KneeLength * udtGlobal.dUnits).ToString
+                .txtFloorLength.Text = (udtOptionalChart.FloorLength * udtGlobal.dUnits).ToString
+                .txtInseamLength.Text = (udtOptionalChart.InseamLength * udtGlobal.dUnits).ToString
+                .txtKneeDepth.Text = (udtOptionalChart.KneeDepth * udtGlobal.dUnits).ToString
+                .txtSideseamFloor.Text = (udtOptionalChart.SideseamFloor * udtGlobal.dUnits).ToString
+                .txtUnderBust.Text = Math.Round(udtOptionalChart.UnderBust * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtHighHipCir.Text = Math.Round(udtOptionalChart.HighHipCir * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtElbowLength.Text = Math.Round(udtOptionalChart.ElbowLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtWristLength.Text = Math.Round(udtOptionalChart.WristLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas1.Text = Math.Round(udtOptionalChart.Meas1 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas2.Text = Math.Round(udtOptionalChart.Meas2 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas3.Text = Math.Round(udtOptionalChart.Meas3 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas4.Text = Math.Round(udtOptionalChart.Meas4 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas5.Text = Math.Round(udtOptionalChart.Meas5 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas6.Text = Math.Round(udtOptionalChart.Meas6 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas7.Text = Math.Round(udtOptionalChart.Meas7 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas8.Text = Math.Round(udtOptionalChart.Meas8 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas9.Text = Math.Round(udtOptionalChart.Meas9 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .txtMeas10.Text = Math.Round(udtOptionalChart.Meas10 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                .lblMeas1.Text = udtOptionalChart.MeasText1
+                .lblMeas2.Text = udtOptionalChart.MeasText2
+                .lblMeas3.Text = udtOptionalChart.MeasText3
+                .lblMeas4.Text = udtOptionalChart.MeasText4
+                .lblMeas5.Text = udtOptionalChart.MeasText5
+                .lblMeas6.Text = udtOptionalChart.MeasText6
+                .lblMeas7.Text = udtOptionalChart.MeasText7
+                .lblMeas8.Text = udtOptionalChart.MeasText8
+                .lblMeas9.Text = udtOptionalChart.MeasText9
+                .lblMeas10.Text = udtOptionalChart.MeasText10
+            End With
+        End If
     End Sub
 
     ''' <summary>
@@ -48,6 +83,7 @@ Module modFormRoutines
     ''' </summary>
     Friend Sub GetMeasuresHelp()
         GenerateMeasuresHelpHTML()
+        If File.Exists(gsMeasHelpHTML) Then frmMeasure.webMeasures.Navigate(gsMeasHelpHTML)
     End Sub
 
     ''' <summary>

@@ -33,9 +33,22 @@ Module modMenuItems
                 Case "tbSloper"
                     udtGlobal.ShowSloper = Not udtGlobal.ShowSloper
                     DrawWomen()
+                    ' The button names what the next click does, as the screens set it on load.
+                    If tbSloper IsNot Nothing Then
+                        tbSloper.Caption = If(udtGlobal.ShowSloper, "Hide Overlay", "Show Overlay")
+                        tbSloper.Glyph = If(udtGlobal.ShowSloper, My.Resources.HideSloper, My.Resources.ShowSloper)
+                    End If
+                    If giGarmentType = modGlobals.Garment.eHistoric Then
+                        SetHistoricStyleOptions("")
+                    Else
+                        SetStyleOptions("")
+                    End If
 
                 Case "tbZoomAll"
+                    ' Zooms the active drawing as well as both the front and back drawings.
                     gActiveCAD.ZoomAllTool()
+                    gsDrawFrontCAD.ZoomAllTool()
+                    gsDrawBackCAD.ZoomAllTool()
 
                 Case "tbZoomWin"
                     gActiveCAD.ZoomWindowTool()
@@ -59,6 +72,13 @@ Module modMenuItems
                     gsFormFlag = "frmPrint"
                     ShowForm(gsFormFlag)
 
+                Case "tbDecimal"
+                    ' Modal: the toolbar handler waits here until the dialog closes.
+                    frmDecimal.ShowDialog()
+
+                Case "tbEase"
+                    frmEase.ShowDialog()
+
                 Case "tbHelp"
                     frmHelp.Show()
 
@@ -72,13 +92,6 @@ Module modMenuItems
             Call GeneralError(sMethod, ex)
         End Try
 
-    End Sub
-
-    ''' <summary>
-    ''' The garment menu of the design screens: ChangeGarmentType does the switch.
-    ''' </summary>
-    Friend Sub GarmentChanged()
-        ChangeGarmentType()
     End Sub
 
 End Module

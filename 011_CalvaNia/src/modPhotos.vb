@@ -163,7 +163,7 @@ Module modPhotos
             Dim sLibImageFileName As String = sImagesFolder & sImage
             If File.Exists(sLibImageFileName) Then
 
-                Dim conn As SqlCeConnection = New SqlCeConnection(gsLibStylesData)
+                Dim conn As SqlCeConnection = New SqlCeConnection(gsStylesData)
 
                 Dim command As SqlCeCommand
                 ' A column name cannot be a parameter, so sField goes into the SQL text and must
@@ -199,7 +199,7 @@ Module modPhotos
 
         Try
 
-            Dim conn As SqlCeConnection = New SqlCeConnection(gsLibStylesData)
+            Dim conn As SqlCeConnection = New SqlCeConnection(gsStylesData)
 
             Dim command As SqlCeCommand
             command = New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", conn)

@@ -7,35 +7,36 @@ Option Explicit On
 ''' </summary>
 Module modStyleConstants
 
-    ' AllFormSettings.vb
-    Friend Const MENS_PANT As Integer = 1
-    Friend Const DRESS As Integer = 2
-    Friend Const NURSING_TOP As Integer = 3
-    Friend Const LADIES_PANT As Integer = 4
-    Friend Const KIDS_PANT As Integer = 5
-    Friend Const GATHERED As Integer = 6
-    Friend Const CBZIPPER As Integer = 7
-    Friend Const GARTER As Integer = 8
-    Friend Const LINEAR As Integer = 9
-    Friend Const FITTED As Integer = 10
-    Friend Const UNFITTED As Integer = 11
-    Friend Const SEMIFITTED As Integer = 12
-    Friend Const STRAIGHT As Integer = 13
-    Friend Const NO_TRAIN As Integer = 14
-    Friend Const SKIRT As Integer = 15
-    Friend Const TRAINHEM_CONSTANT As Integer = 16
-    Friend Const TRAINHEM_CONTOURED As Integer = 17
-    Friend Const TRAINHEM_SHAPED As Integer = 18
-    Friend Const TRAINWAIST_CONSTANT As Integer = 19
-    Friend Const TRAINWAIST_SHAPED As Integer = 20
-    Friend Const TRAINWAIST_CONSTSHAPED As Integer = 21
-    Friend Const BUSTLE_TRAIN As Integer = 22
-    Friend Const EVENING_TRAIN As Integer = 23
-    Friend Const TAPERED As Integer = 24
-    Friend Const FLARED As Integer = 25
-    Friend Const OVAL As Integer = 26
-    Friend Const NODART As Integer = 27
-    Friend Const BACKNODART As Integer = 28
+    ' AllFormSettings.vb: garment types as modGlobals.Garment (the men's, kids', nursing and garter types of
+    ' the sibling programs are none of this program's, so below zero), option numbers as the buttons' Tags.
+    Friend Const MENS_PANT As Integer = -1
+    Friend Const DRESS As Integer = 3
+    Friend Const NURSING_TOP As Integer = -2
+    Friend Const LADIES_PANT As Integer = 6
+    Friend Const KIDS_PANT As Integer = -3
+    Friend Const GATHERED As Integer = 3
+    Friend Const CBZIPPER As Integer = 1
+    Friend Const GARTER As Integer = -4
+    Friend Const LINEAR As Integer = 1
+    Friend Const FITTED As Integer = 1
+    Friend Const UNFITTED As Integer = 2
+    Friend Const SEMIFITTED As Integer = 3
+    Friend Const STRAIGHT As Integer = 1
+    Friend Const NO_TRAIN As Integer = 0
+    Friend Const SKIRT As Integer = 8
+    Friend Const TRAINHEM_CONSTANT As Integer = 1
+    Friend Const TRAINHEM_CONTOURED As Integer = 2
+    Friend Const TRAINHEM_SHAPED As Integer = 3
+    Friend Const TRAINWAIST_CONSTANT As Integer = 1
+    Friend Const TRAINWAIST_SHAPED As Integer = 2
+    Friend Const TRAINWAIST_CONSTSHAPED As Integer = 3
+    Friend Const BUSTLE_TRAIN As Integer = 2
+    Friend Const EVENING_TRAIN As Integer = 1
+    Friend Const TAPERED As Integer = 3
+    Friend Const FLARED As Integer = 2
+    Friend Const OVAL As Integer = 4
+    Friend Const NODART As Integer = 0
+    Friend Const BACKNODART As Integer = 0
 
     ' modSheathsBothSides.vb
     Friend Const FIT_FITTED As Integer = 1

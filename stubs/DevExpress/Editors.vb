@@ -70,11 +70,31 @@ Namespace DevExpress.XtraEditors
         Public Property AllowFormSkin As Boolean = True
 
         ' A dialog that disposes itself from its own button (shown or already hidden) ends its
-        ' ShowDialog first, as on .NET; under Mono the form that opened it would otherwise stay disabled.
+        ' ShowDialog, as on .NET, and is disposed when ShowDialog returns: under Mono a modal form
+        ' whose window is destroyed inside its own ShowDialog leaves the screens behind it disabled.
+        Private mDisposeAfterDialog As Boolean
+
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing AndAlso Modal Then DialogResult = DialogResult.Cancel
+            If disposing AndAlso Modal Then
+                mDisposeAfterDialog = True
+                DialogResult = DialogResult.Cancel
+                Return
+            End If
             MyBase.Dispose(disposing)
         End Sub
+
+        Public Shadows Function ShowDialog() As DialogResult
+            Return ShowDialog(Nothing)
+        End Function
+
+        Public Shadows Function ShowDialog(owner As IWin32Window) As DialogResult
+            Dim r = MyBase.ShowDialog(owner)
+            If mDisposeAfterDialog Then
+                mDisposeAfterDialog = False
+                Dispose()
+            End If
+            Return r
+        End Function
     End Class
 
     Public Class XtraScrollableControl

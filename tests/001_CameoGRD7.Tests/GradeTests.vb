@@ -15,10 +15,10 @@ Public Class GradeTests
     ''' The style row and base pattern file as the pattern program leaves them: one
     ''' piece FRONT, a 10 x 20 rectangle whose lines carry the piece tag (index + 10) in XData 0.
     ''' </summary>
-    Friend Shared Sub AddStyle(sStyle As String, Optional sPieceType As String = "PLT")
+    Friend Shared Sub AddStyle(sStyle As String, Optional sPieceType As String = "PLT", Optional sGarment As String = "Skirt")
         Using cn As New SqlCeConnection(gsStylesData)
             cn.Open()
-            Using cmd As New SqlCeCommand("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, Season, StyleActive, GarmentType, DateCreated, SizeRange, NumPieces, PieceNames, PieceTypes, BodySide, NumDarts, TagsDone, RulesDone, PatternSheet, CALRAFENGradingDone, MGRGradingDone, CALRAFENTableName, MGRTableName, Upgraded) VALUES ('" & sStyle & "', 0, 0, 'Skirt', 'Spring', 1, 'Skirt', '12/14/2026', 'Misses', 1, 'FRONT,', '" & sPieceType & ",', '0,', '0,', 0, -1, 1, 0, 0, '', '', 0)", cn)
+            Using cmd As New SqlCeCommand("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, Season, StyleActive, GarmentType, DateCreated, SizeRange, NumPieces, PieceNames, PieceTypes, BodySide, NumDarts, TagsDone, RulesDone, PatternSheet, CALRAFENGradingDone, MGRGradingDone, CALRAFENTableName, MGRTableName, Upgraded) VALUES ('" & sStyle & "', 0, 0, 'Skirt', 'Spring', 1, '" & sGarment & "', '12/14/2026', 'Misses', 1, 'FRONT,', '" & sPieceType & ",', '0,', '0,', 0, -1, 1, 0, 0, '', '', 0)", cn)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
@@ -286,8 +286,8 @@ Public Class GradeTests
     ''' <summary>
     ''' Welcome screen, Attach Tags/Rules, Measurement Grading, the style, one tag on every point, Save.
     ''' </summary>
-    Friend Shared Function AttachTags(sStyle As String, sTag As String) As frmTags
-        AddStyle(sStyle, "Skirt Front")
+    Friend Shared Function AttachTags(sStyle As String, sTag As String, Optional sGarment As String = "Skirt", Optional sPieceType As String = "Skirt Front") As frmTags
+        AddStyle(sStyle, sPieceType, sGarment)
         giWelcomeFlag = 1
         Dim gm As frmGradeMethod = Forms.frmGradeMethod
         gm.Show()
@@ -334,8 +334,8 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J11/J12 by measurements: the tagged skirt graded with an MGR size table made from the base
-    ''' chart gives one copy of the piece per size.
+    ''' J11/J12 by measurements: a pants front tagged at the side hip, graded with an MGR size table
+    ''' made from the base chart (hip 36/38/40), moves out by a quarter of the hip growth per size.
     ''' </summary>
     <Fact>
     Public Sub MeasurementGradeSavesGradedNest()
@@ -351,7 +351,7 @@ Public Class GradeTests
         mg.txtTableName.Text = "GradeMGR"
         mg.btnSave.PerformClick()
         mg.Dispose()
-        AttachTags("ST107", "Sideseam at Hip").Dispose()
+        AttachTags("ST107", "Sideseam at Hip", "Pants", "Front").Dispose()
 
         giWelcomeFlag = 4
         Dim gm As frmGradeMethod = Forms.frmGradeMethod
@@ -364,6 +364,19 @@ Public Class GradeTests
         gs.btnNext.PerformClick()
         Dim st As frmGradeStyle = Forms.frmGradeStyle
         st.btnGrade.PerformClick()
+        Dim dMaxX(2) As Double
+        Dim h As Integer = 0
+        Dim x As Double, y As Double
+        Dim bOK As Boolean = st.CAD1.First(h)
+        Do While bOK
+            Dim iSize As Integer = st.CAD1.GetXData(h, 4) - 50
+            If iSize >= 0 And iSize <= 2 And st.CAD1.GetKind(h) = 1 Then
+                st.CAD1.GetPoint(h, 0, x, y)
+                dMaxX(iSize) = Math.Max(dMaxX(iSize), x)
+            End If
+            bOK = st.CAD1.Next(h)
+        Loop
+        Assert.Equal({9.5, 10.0, 10.5}, dMaxX)
         st.btnSave.PerformClick()
 
         Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST107.grd")))

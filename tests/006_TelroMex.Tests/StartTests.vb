@@ -7,6 +7,8 @@ Imports TelroMex
 Public Class StartTests
 
     Friend Shared Sub StartUp()
+        ' the chart, style and settings a new process starts without (the tests share one process)
+        modStructures.udtMeas = Nothing : modStructures.udtStyle = Nothing : modStructures.udtSetting = Nothing : modStructures.udtStyleText = Nothing : modStructures.Calc = Nothing
         modGlobals.gsSystemPath = FreshProgramFolder()
         GetType(Global.TelroMex.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
             .Invoke(New Global.TelroMex.My.MyApplication(), New Object() {Nothing, Nothing})

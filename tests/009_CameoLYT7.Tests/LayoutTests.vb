@@ -312,8 +312,10 @@ Public Class LayoutTests
                                   ps.chkPrintRect.Checked = False
                                   ps.chkPrintData.Checked = True
                                   ps.chkPrintName.Checked = True
-                                  ps.btnApply.PerformClick()
-                                  ps.btnDone.PerformClick()
+                                  ps.BeginInvoke(Sub()
+                                                     ps.btnApply.PerformClick()
+                                                     ps.btnDone.PerformClick()
+                                                 End Sub)
                               End Sub
         y.btnLayoutText.PerformClick()
 

@@ -7,7 +7,7 @@ Imports CalvaNia
 Public Class SloperTests
 
     ''' <summary>Starts the program and opens the sample women's chart as the chart screen does.</summary>
-    Private Shared Function OpenChart() As Global.CalvaNia.My.MyProject.MyForms
+    Friend Shared Function OpenChart() As Global.CalvaNia.My.MyProject.MyForms
         StartTests.StartUp()
         modLicense.StartProgram()
         modStructures.udtMeas.ChartName = "Cameo_Sample_Client_Women"
@@ -19,7 +19,7 @@ Public Class SloperTests
     End Function
 
     ''' <summary>The number of entities on each layer of a CAD view.</summary>
-    Private Shared Function LayerCounts(cad As CADEngine.NET.CADControl) As Dictionary(Of Integer, Integer)
+    Friend Shared Function LayerCounts(cad As CADEngine.NET.CADControl) As Dictionary(Of Integer, Integer)
         Dim counts As New Dictionary(Of Integer, Integer)
         Dim h As Long = -1
         Dim bMore As Boolean = cad.First(h)

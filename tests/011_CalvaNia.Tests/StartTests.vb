@@ -28,6 +28,10 @@ Public Class StartTests
         modGlobals.gsPhotosData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoPhotos.sdf"
         modGlobals.gsCollectionsData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoCollections" & modGlobals.gsChartsExt
         modGlobals.gsDrawingsPath = modGlobals.gsSystemPath & "\Drawings\VELROVEX7\"
+        ' Set from the program folder when modGlobals starts.
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoMeasures.htm"
+        modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
+        modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\VELROVEX\"
         modUtilties.GetCurrentCulture()
         modSettings.LoadSettings()
     End Sub

@@ -1,0 +1,570 @@
+Imports DevExpress.XtraBars
+Imports DevExpress.XtraEditors
+
+''' <summary>
+''' The pants screen: the style drafted from the chart in CAD1, the front and back sketches in CAD2
+''' and CAD3; each option sets the style and redraws through SetStyleOptions.
+''' </summary>
+Partial Public Class frmPants
+
+    Private bIsLoading As Boolean = True
+
+    Private Sub frmPants_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        Try
+            ' When gbHideForm is set, the whole setup is skipped.
+            If Not gbHideForm Then
+                ' Every handler checks bIsLoading, so the setup below does not redraw part way.
+                bIsLoading = True
+
+                Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+                udtGlobal.InterfaceStyle = 1
+                gsFormFlag = Me.Name
+                gsHelpFlag = Me.Name
+                gbPatternsSaved = False
+
+                ' Initialize global variables
+                gActiveCAD = CAD1
+                gsDrawFrontCAD = CAD2
+                gsDrawBackCAD = CAD3
+                ' The garment type must be set before the defaults records are read, because they
+                ' are loaded by udtDefault.GarmentType.
+                giGarmentType = modGlobals.Garment.ePants
+                udtDefault.GarmentType = modGlobals.Garment.ePants
+                giComponentFlag = 5
+
+                LoadPantsControlArrays()
+
+                ' A loaded style keeps its own settings instead of the defaults.
+                If Not gbLoadStyle Then
+                    ResetStructures()
+                    LoadFitDefaultsRecord(udtDefault.GarmentType)
+                    LoadDesignDefaultsRecord(udtDefault.GarmentType)
+                End If
+
+                ' The style button of the current style is checked.
+                If StyleBtns(udtStyle.LStyle) IsNot Nothing Then StyleBtns(udtStyle.LStyle).Checked = True
+
+                frmMain.sbChartName.Caption = "Chart Name:  " & udtMeas.ChartName
+
+                LoadDrawingSymbolFiles()
+
+                CAD1.SetTextHeight(-1, udtText.TextHeight)
+                CAD1.SetPreviewMode(True)
+                CAD2.SetPreviewMode(True)
+                CAD3.SetPreviewMode(True)
+
+                ' Sets the controls of the style and draws it.
+                SetStyleOptions("Style")
+            End If
+
+            'Set SloperShow button view on MainForm
+            If Not udtGlobal.ShowSloper Then
+                tbSloper.Caption = "Show Overlay"
+                tbSloper.Glyph = My.Resources.ShowSloper
+            Else
+                tbSloper.Caption = "Hide Overlay"
+                tbSloper.Glyph = My.Resources.HideSloper
+            End If
+
+            frmMain.sbStyleName.Caption = "Style Name: " & udtStyle.StyleName
+            frmMain.sbStyleName.Visibility = BarItemVisibility.Always
+        Catch ex As Exception
+            Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+            GeneralError(ProcName, ex)
+        Finally
+            Me.Cursor = Cursors.Default
+            frmMain.Cursor = Cursors.Default
+            CAD1.DelayZoomAllTool(50)
+            CAD2.DelayZoomAllTool(50)
+            CAD3.DelayZoomAllTool(50)
+            gbLoadStyle = False
+            gbHideForm = False
+            bIsLoading = False
+        End Try
+    End Sub
+
+    Private Sub frmPants_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        CAD1.DelayZoomAllTool(50)
+        CAD2.DelayZoomAllTool(50)
+        CAD3.DelayZoomAllTool(50)
+    End Sub
+
+    Private Sub tabPatterns_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabPatterns.SelectedPageChanged
+        Try
+            ' The summary and dimensions pages are written when shown.
+            If e.Page Is tabSummary Then
+                HTMLDesignSettings()
+                If IO.File.Exists(gsSystemPath & "\Contents\HTML\Summary.htm") Then webSummary.Navigate(gsSystemPath & "\Contents\HTML\Summary.htm")
+            ElseIf e.Page Is tabDimensions Then
+                GarmentMeasurementsHTML()
+                If IO.File.Exists(gsSystemPath & "\Contents\HTML\Dimensions.htm") Then webDimensions.Navigate(gsSystemPath & "\Contents\HTML\Dimensions.htm")
+            End If
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        End Try
+    End Sub
+
+    Private Sub ToolbarButtons(sender As Object, e As ItemClickEventArgs) _
+        Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, tbSloper.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, _
+        tbFullScreen.ItemClick, tbDecimal.ItemClick, tbEase.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbHelp.ItemClick
+        GarmentToolbars(CType(e.Item.Tag, String))
+    End Sub
+
+    Private Sub mnuGarments_ItemClick(sender As Object, e As ItemClickEventArgs) _
+        Handles btnFitGarments.ItemClick, btnBlouses.ItemClick, btnDresses.ItemClick, btnJackets.ItemClick, btnJumpsuits.ItemClick, _
+        btnPants.ItemClick, btnSheaths.ItemClick, btnSkirts.ItemClick, btnAccessories.ItemClick
+        giGarmentType = CInt(e.Item.Tag)
+        ' Picking this form's own garment type again keeps this form.
+        If giGarmentType <> modGlobals.Garment.ePants Then ChangeGarmentType()
+    End Sub
+
+    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
+        Try
+            If bIsLoading Then Exit Sub
+            ' The sleeve, collar, pocket tabs draw their component; the other tabs draw the garment.
+            Select Case True
+                Case e.Page Is tabPocket
+                    giComponentFlag = 4
+                    SetStyleOptions("PocketTab")
+                Case giComponentFlag <> 5
+                    giComponentFlag = 5
+                    SetStyleOptions("")
+            End Select
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        End Try
+    End Sub
+
+#Region "Style options"
+
+    Private Sub optBWaistDarts_Click(sender As Object, e As EventArgs) _
+        Handles optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.NumBWaistDarts = CType(CType(sender, CheckEdit).Tag, Integer)
+        SetStyleOptions("NumBWaistDarts")
+    End Sub
+
+    Private Sub optClosure_Click(sender As Object, e As EventArgs) _
+        Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, _
+        optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure9.Click, _
+        optClosure10.Click, optClosure21.Click, optClosure22.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LClosure = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LClosure = CType(sender, CheckEdit).Text
+        SetStyleOptions("LClosure")
+    End Sub
+
+    Private Sub optFWaistDarts_Click(sender As Object, e As EventArgs) _
+        Handles optFWaistDarts0.Click, optFWaistDarts1.Click, optFWaistDarts2.Click, optFWaistDarts3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.NumFWaistDarts = CType(CType(sender, CheckEdit).Tag, Integer)
+        SetStyleOptions("NumFWaistDarts")
+    End Sub
+
+    Private Sub optGodetStyle_Click(sender As Object, e As EventArgs) _
+        Handles optGodetStyle1.Click, optGodetStyle2.Click, optGodetStyle3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.GodetStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.GodetStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("")
+    End Sub
+
+    Private Sub optHem_Click(sender As Object, e As EventArgs) _
+        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, _
+        optHem7.Click, optHem8.Click, optHem9.Click, optHem10.Click, optHem11.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.PantsHemline = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.PantsHemline = CType(sender, CheckEdit).Text
+        SetStyleOptions("PantHem")
+    End Sub
+
+    Private Sub optLDarts_Click(sender As Object, e As EventArgs) _
+        Handles optLDarts1.Click, optLDarts2.Click, optLDarts3.Click, optLDarts4.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LDarts = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LDarts = CType(sender, CheckEdit).Text
+        SetStyleOptions("DartStyle")
+    End Sub
+
+    Private Sub optLPocket_Click(sender As Object, e As EventArgs) _
+        Handles optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, _
+        optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, _
+        optLPocket10.Click, optLPocket11.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LPocket = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LPocket = CType(sender, CheckEdit).Text
+        SetStyleOptions("LPocket")
+    End Sub
+
+    Private Sub optLegCut_Click(sender As Object, e As EventArgs) _
+        Handles optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.PantLegStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.PantLegStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("PantLegStyle")
+    End Sub
+
+    Private Sub optPantCut_Click(sender As Object, e As EventArgs) _
+        Handles optPantCut1.Click, optPantCut2.Click, optPantCut3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.CrotchCut = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.CrotchCut = CType(sender, CheckEdit).Text
+        SetStyleOptions("")
+    End Sub
+
+    Private Sub optPantLength_Click(sender As Object, e As EventArgs) _
+        Handles optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.PantLenOption = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.PantLenOption = CType(sender, CheckEdit).Text
+        SetStyleOptions("Length")
+    End Sub
+
+    Private Sub optStyle_Click(sender As Object, e As EventArgs) _
+        Handles optStyle1.Click, optStyle2.Click, optStyle3.Click, optStyle4.Click, optStyle5.Click, optStyle6.Click, _
+        optStyle7.Click, optStyle8.Click, optStyle9.Click, optStyle10.Click, optStyle11.Click, optStyle12.Click, _
+        optStyle13.Click, optStyle14.Click, optStyle15.Click, optStyle16.Click, optStyle17.Click, optStyle18.Click, _
+        optStyle19.Click, optStyle20.Click, optStyle21.Click
+        gActiveCAD = CAD1
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("Style")
+        frmMain.sbStyleName.Caption = "Style Name: " & udtStyle.StyleName
+    End Sub
+
+    Private Sub optWaist_Click(sender As Object, e As EventArgs) _
+        Handles optWaist1.Click, optWaist2.Click, optWaist3.Click, optWaist4.Click, optWaist5.Click, optWaist6.Click, _
+        optWaist7.Click, optWaist8.Click, optWaist9.Click, optWaist10.Click, optWaist11.Click, optWaist12.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LWaist = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LWaistline = CType(sender, CheckEdit).Text
+        SetStyleOptions("PantWaist")
+    End Sub
+
+    Private Sub optWrapShape_Click(sender As Object, e As EventArgs) _
+        Handles optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click, optWrapShape5.Click, _
+        optWrapShape6.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.SkirtWrapShape = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.SkirtWrapShape = CType(sender, CheckEdit).Text
+        SetStyleOptions("SkirtWrapShape")
+    End Sub
+
+#End Region
+
+#Region "Check boxes"
+
+    Private Sub chkBeltLoops_CheckedChanged(sender As Object, e As EventArgs) Handles chkBeltLoops.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.BeltLoops = chkBeltLoops.Checked
+        SetStyleOptions("")
+    End Sub
+
+    Private Sub chkPantGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkPantGusset.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.PantGusset = chkPantGusset.Checked
+        SetStyleOptions("")
+    End Sub
+
+    Private Sub chkSkort_CheckedChanged(sender As Object, e As EventArgs) Handles chkSkort.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.SkortPanel = chkSkort.Checked
+        SetStyleOptions("Skort")
+    End Sub
+
+    Private Sub chkWildCut_CheckedChanged(sender As Object, e As EventArgs) Handles chkWildCut.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.WildCut = chkWildCut.Checked
+        SetStyleOptions("")
+    End Sub
+
+#End Region
+
+#Region "Combo boxes"
+
+    Private Sub cmbSsMove_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSsMove.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SSMove = CDbl(cmbSsMove.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPantHemMove_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPantHemMove.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantHemMove = CDbl(cmbPantHemMove.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCfDrop_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfDrop.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CfDrop = CDbl(cmbCfDrop.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("CfDrop")
+    End Sub
+
+    Private Sub cmbCbDrop_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbDrop.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CbDrop = CDbl(cmbCbDrop.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("CbDrop")
+    End Sub
+
+    Private Sub cmbSsDrop_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSsDrop.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SsDrop = CDbl(cmbSsDrop.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("SsDrop")
+    End Sub
+
+    Private Sub cmbFCrotchExt_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFCrotchExt.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FCrotchExt = CDbl(cmbFCrotchExt.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbBCrotchExt_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.BCrotchExt = CDbl(cmbBCrotchExt.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbHipShape_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipShape.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.HipShape = CDbl(cmbHipShape.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLowWaist_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLowWaist.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.LowWaist = CDbl(cmbLowWaist.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' Seam allowance is stored as shown, as on the other design screens.
+        udtSetting.SeamAll = CDbl(cmbSeams.Text)
+        EnableSettingsByStyle("Seams")
+    End Sub
+
+    Private Sub cmbHem_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHem.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.HemWidth = CDbl(cmbHem.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbFacings_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFacings.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FacingWidth = CDbl(cmbFacings.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbHipDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.HipDepth = CDbl(cmbHipDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantsFinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("ComboLength")
+    End Sub
+
+    Private Sub cmbHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantHemCir = CInt(CInt(cmbHemCir.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbWaistband_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbWaistband.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.WaistbandWidth = CDbl(cmbWaistband.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbFlare_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFlare.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantFlare = CInt(CInt(cmbFlare.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("Flare")
+    End Sub
+
+    Private Sub cmbCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCuffWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantCuffWidth = CDbl(cmbCuffWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbKneeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbKneeDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.KneeDepth = CDbl(cmbKneeDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbKneeWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbKneeWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.KneeCir = CDbl(cmbKneeWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLYokeDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.LYokeDepth = CDbl(cmbLYokeDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("PantYokeDepth")
+    End Sub
+
+    Private Sub cmbFLDartLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFLDartLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.LFDartLength = CDbl(cmbFLDartLength.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbBLDartLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBLDartLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.LBDartLength = CDbl(cmbBLDartLength.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbFDartPosition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFDartPosition.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FDartPosition = CDbl(cmbFDartPosition.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbBDartPosition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.BDartPosition = CDbl(cmbBDartPosition.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbRuffleWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRuffleWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.RuffleWidth = CDbl(cmbRuffleWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("RuffleWidth")
+    End Sub
+
+    Private Sub cmbRuffleGathers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRuffleGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.RuffleGathers = CDbl(cmbRuffleGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbGodetHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGodetHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.GodetHeight = CDbl(cmbGodetHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbGodetWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGodetWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.GodetWidth = CDbl(cmbGodetWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPleatWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbWaistEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbWaistEase.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.WaistEase = CDbl(cmbWaistEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbHipEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipEase.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.HipEase = CDbl(cmbHipEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCrotchEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCrotchEase.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CrotchEase = CDbl(cmbCrotchEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLPocketHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLPocketHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.LPocketHeight = CDbl(cmbLPocketHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbLPocketWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLPocketWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.LPocketWidth = CDbl(cmbLPocketWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktOpen.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PktOpen = CDbl(cmbPktOpen.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPktDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PktDepth = CDbl(cmbPktDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPktBag_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktBag.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.BagDepth = CDbl(cmbPktBag.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+#End Region
+
+#Region "Armhole, neck and crotch shaping"
+
+    Private Sub seFPantUpDown_Click(sender As Object, e As EventArgs) Handles seFPantUpDown.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.FCrotchHeight = seFPantUpDown.Value
+        gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub seFPantLeftRight_Click(sender As Object, e As EventArgs) Handles seFPantLeftRight.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.FCrotchWidth = seFPantLeftRight.Value
+        gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub seBPantUpDown_Click(sender As Object, e As EventArgs) Handles seBPantUpDown.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.BCrotchHeight = seBPantUpDown.Value
+        gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub seBPantLeftRight_Click(sender As Object, e As EventArgs) Handles seBPantLeftRight.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.BCrotchWidth = seBPantLeftRight.Value
+        gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub btnFPantReset_Click(sender As Object, e As EventArgs) Handles btnFPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.FCrotchHeight = 0
+        udtSetting.FCrotchWidth = 0
+        seFPantUpDown.Value = 0
+        seFPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub btnBPantReset_Click(sender As Object, e As EventArgs) Handles btnBPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.BCrotchHeight = 0
+        udtSetting.BCrotchWidth = 0
+        seBPantUpDown.Value = 0
+        seBPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,82 @@
+Imports System.Windows.Forms
+Imports TelroMex
+
+''' <summary>
+''' J2-J4: each sloper screen opens from frmWelcome on the sample chart of its body type, drafts the
+''' pieces into CAD1 and writes the summary; another style button redraws them.
+''' </summary>
+Public Class SloperTests
+
+    Friend Shared ReadOnly Property Forms As Global.TelroMex.My.MyProject.MyForms
+        Get
+            Return Global.TelroMex.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Runs a private event handler of a form, as the control's event would.</summary>
+    Friend Shared Sub Raise(ByVal oForm As Object, ByVal sHandler As String, ByVal oSender As Object, ByVal oArgs As EventArgs)
+        oForm.GetType().GetMethod(sHandler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm, New Object() {oSender, oArgs})
+    End Sub
+
+    ''' <summary>While the returned timer runs, each CustomBox dialog is answered with OK and its text kept in oTexts.</summary>
+    Friend Shared Function AnswerDialogs(ByVal oTexts As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmDialog.Visible Then
+                                   oTexts.Add(Forms.frmDialog.lblInfo.Text)
+                                   Forms.frmDialog.btn0.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>A control of a form by its name.</summary>
+    Friend Shared Function Control(ByVal oForm As Form, ByVal sName As String) As Control
+        Return oForm.Controls.Find(sName, True)(0)
+    End Function
+
+    ''' <summary>Starts with the body type the settings hold, clicks the welcome button, then a second style.</summary>
+    Private Shared Sub DraftAndRestyle(ByVal iBodyType As Integer, ByVal sChart As String, ByVal oButton As Func(Of frmWelcome, Button), ByVal oScreen As Func(Of Form))
+        modStructures.udtGlobal.BodyType = iBodyType
+        StartTests.StartUp()
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Assert.Equal(sChart, modStructures.udtMeas.ChartName)
+            oButton(Forms.frmWelcome).PerformClick()
+            Dim f As Form = oScreen()
+            Dim cad As CADEngine.NET.CADControl = CType(Control(f, "CAD1"), CADEngine.NET.CADControl)
+            Assert.True(f.Visible)
+            Assert.Same(cad, modGlobals.gActiveCAD)
+            Dim iFirst As Integer = cad.GetEntityCount()
+            Assert.True(iFirst > 20, "pieces drawn: " & iFirst)
+            Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents/HTML/Summary.htm")))
+            Dim sFirst As String = modStructures.udtStyleText.UStyle
+            Raise(f, "optStyleBtns", Control(f, "optStyle3"), EventArgs.Empty)
+            Assert.NotEqual(sFirst, modStructures.udtStyleText.UStyle)
+            Assert.NotEqual(iFirst, cad.GetEntityCount())
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            modStructures.udtGlobal.BodyType = 0
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WomenSlopersDraftTheSampleChart()
+        DraftAndRestyle(0, "Cameo_Sample_Client_Women", Function(w) w.btnWFitGarments, Function() Forms.frmWSlopers)
+    End Sub
+
+    <Fact>
+    Public Sub MenSlopersDraftTheSampleChart()
+        DraftAndRestyle(1, "Cameo_Sample_Client_Men", Function(w) w.btnMFitGarments, Function() Forms.frmMSlopers)
+    End Sub
+
+    <Fact>
+    Public Sub ChildrenSlopersDraftTheSampleChart()
+        DraftAndRestyle(2, "Cameo_Sample_Client_Child", Function(w) w.btnCFitGarments, Function() Forms.frmCSlopers)
+    End Sub
+
+End Class

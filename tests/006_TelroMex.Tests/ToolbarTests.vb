@@ -1,0 +1,110 @@
+Imports System.Windows.Forms
+Imports TelroMex
+
+''' <summary>
+''' J5/J8/J9: the women's sloper toolbar. Save is refused in evaluation mode; behind the licence
+''' check Save writes the pattern and its front/back views, and Print sends the pattern to the printer.
+''' </summary>
+Public Class ToolbarTests
+
+    Private Shared ReadOnly Property Forms As Global.TelroMex.My.MyProject.MyForms
+        Get
+            Return Global.TelroMex.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Sub OpenWomen(ByVal bRetail As Boolean)
+        StartTests.StartUp()
+        ' the paths modGlobals builds from the program folder when it is first read
+        modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
+        modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\FG\"
+        modGlobals.gbRetailMode = bRetail
+        modStructures.udtReminders.PrintNoSeams = False
+        Forms.frmWelcome.btnWFitGarments.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub SaveIsRefusedInEvaluationMode()
+        OpenWomen(False)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWSlopers.tbSave.PerformClick()
+            Assert.Contains("evaluation mode", String.Join(vbLf, oDialogs))
+            Assert.True(Forms.frmWSlopers.Visible)
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesThePatternAndItsViews()
+        OpenWomen(True)
+        Try
+            Forms.frmWSlopers.tbSave.PerformClick()
+            Forms.frmSave.btnSave.PerformClick()
+            Dim sName As String = modStructures.udtStyle.StyleName
+            Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Patterns/Women/FitGarments", sName & ".pat")))
+            Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "TechDrawings/Women", sName & "_FrontView.tdr")))
+            Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        Finally
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintSendsThePatternToThePrinter()
+        OpenWomen(True)
+        Dim sPrintDir As String = Path.Combine(modGlobals.gsSystemPath, "printed")
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
+        Try
+            Forms.frmWSlopers.tbPrint.PerformClick()
+            Forms.frmPrint.btnPrint.PerformClick()
+            Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
+            ' the sketches tbPrint saved for the summary sit where KillTempFiles removes them
+            Assert.Empty(Directory.GetFiles(modGlobals.gsSystemPath, "Temp_Front.png", SearchOption.AllDirectories))
+            Forms.frmPrint.btnDone.PerformClick()
+            Assert.True(Forms.frmWSlopers.Visible)
+            Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        Finally
+            Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", Nothing)
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenEditsThePiecesAndReturns()
+        OpenWomen(False)
+        Try
+            Forms.frmWSlopers.tbFullScreen.PerformClick()
+            Dim f As frmFullScreen = Forms.frmFullScreen
+            Assert.Same(f.CADAll, modGlobals.gActiveCAD)
+            Assert.True(f.CADAll.GetEntityCount() > 20)
+            SloperTests.Raise(f, "lblSave_Click", f.lblSave, EventArgs.Empty)
+            Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents/patterns.pat")))
+            f.btnDone.PerformClick()
+            Assert.True(Forms.frmWSlopers.Visible)
+            Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents/patterns.pat")))
+        Finally
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CatalogListsTheSavedStyle()
+        OpenWomen(True)
+        Try
+            Forms.frmWSlopers.tbSave.PerformClick()
+            Forms.frmSave.btnSave.PerformClick()
+            Forms.frmSave.btnDone.PerformClick()
+            Forms.frmWSlopers.tbHome.PerformClick()
+            Forms.frmWelcome.btnCatalog.PerformClick()
+            Assert.True(Forms.frmCatalog.Visible)
+            Assert.Contains(">" & modStructures.udtStyle.StyleName & "<", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents/HTML/catalog.htm")))
+        Finally
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,45 @@
+Imports System.Reflection
+Imports CalvaNia
+
+''' <summary>
+''' The accessories screen and the historic collections screen, opened from the home screen.
+''' </summary>
+Public Class AccessoryHistoricTests
+
+    Private Shared Function Open(iGarment As Integer) As Global.CalvaNia.My.MyProject.MyForms
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = iGarment
+        modStartUp.ChangeGarmentType()
+        Return oForms
+    End Function
+
+    <Fact>
+    Public Sub AccessoriesDraftTheBathWrapAndRedraftOnAnotherStyle()
+        Dim oForms = Open(modGlobals.Garment.eAccessory)
+        Assert.Equal("Bath Wrap", modStructures.udtStyleText.UStyle)
+        Assert.NotEmpty(SloperTests.LayerCounts(modGlobals.gActiveCAD))
+
+        Dim opt = oForms.frmAccessories.optStyle3
+        opt.Checked = True
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+        Assert.Equal(opt.Text, modStructures.udtStyleText.UStyle)
+        Assert.NotEmpty(SloperTests.LayerCounts(modGlobals.gActiveCAD))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmAccessories.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub HistoricCollectionListsItsStylesAndDraftsTheFirst()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        oForms.frmHistoric.btnPMB02.PerformClick()
+        Assert.Equal("16th Early Gown", modStructures.udtStyleText.UStyle)
+        Assert.Contains("16th Early Gown", oForms.frmHistoric.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString))
+        Assert.NotEmpty(SloperTests.LayerCounts(modGlobals.gActiveCAD))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+End Class
