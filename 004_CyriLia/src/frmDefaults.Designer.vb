@@ -152,6 +152,8 @@ Partial Class frmDefaults
         Me.seFArmUpDown = New DevExpress.XtraEditors.SpinEdit()
         Me.seFPantLeftRight = New DevExpress.XtraEditors.SpinEdit()
         Me.seFPantUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'chkWildCut
@@ -934,11 +936,27 @@ Partial Class frmDefaults
         Me.seFPantUpDown.Name = "seFPantUpDown"
         Me.seFPantUpDown.Size = New System.Drawing.Size(140, 22)
         '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(960, 12)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(90, 23)
+        Me.btnSave.Text = "Save"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(960, 42)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(90, 23)
+        Me.btnDone.Text = "Done"
+        '
         'frmDefaults
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 4916)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.seFPantUpDown)
         Me.Controls.Add(Me.seFPantLeftRight)
         Me.Controls.Add(Me.seFArmUpDown)
@@ -1207,5 +1225,8 @@ Partial Class frmDefaults
     Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents seFPantLeftRight As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents seFPantUpDown As DevExpress.XtraEditors.SpinEdit
+
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

@@ -1,7 +1,39 @@
+''' <summary>
+''' Defaults: the fit defaults of the current garment type; Save stores them in FitDefaults, Done
+''' goes back to the design screen.
+''' </summary>
 Public Class frmDefaults
 
     Private Sub frmDefaults_Load(sender As Object, e As EventArgs) Handles Me.Load
-        LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+        Try
+            LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+            gsHelpFlag = Me.Name
+            gbSaveDefaults = True
+            LoadDefaultsControlArrays()
+            LoadDesignDefaultEaseComboBoxes()
+            LoadFitDefaultsRecord(giGarmentType)
+            ResetFitGarmentDefaultsFormControls()
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        ' The defaults are saved for the garment type whose screen opened the editor.
+        gbSaveSlopers = (giGarmentType = gtSloper)
+        gbSaveFoundation = (giGarmentType = gtFoundation)
+        gbSaveActivewear = (giGarmentType = gtActivewear)
+        gbSavePants = (giGarmentType = gtPants)
+        gbSaveSwimwear = (giGarmentType = gtSwimwear)
+        SaveFitDefaultGlobals()
+    End Sub
+
+    Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
+        gbSaveDefaults = False
+        Me.Dispose()
+        gsFormFlag = GetFormNameForCreateStyle()
+        ShowForm(gsFormFlag)
     End Sub
 
 End Class

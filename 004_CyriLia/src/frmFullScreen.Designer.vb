@@ -27,6 +27,9 @@ Partial Class frmFullScreen
         Me.CADPocket = New CADEngine.NET.CADControl()
         Me.CADSleeve = New CADEngine.NET.CADControl()
         Me.CADTorso = New CADEngine.NET.CADControl()
+        Me.btnZoomAll = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnZoomWin = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CADAll
@@ -71,11 +74,35 @@ Partial Class frmFullScreen
         Me.CADTorso.Name = "CADTorso"
         Me.CADTorso.Size = New System.Drawing.Size(300, 200)
         '
+        'btnZoomAll
+        '
+        Me.btnZoomAll.Location = New System.Drawing.Point(960, 12)
+        Me.btnZoomAll.Name = "btnZoomAll"
+        Me.btnZoomAll.Size = New System.Drawing.Size(90, 23)
+        Me.btnZoomAll.Text = "Zoom All"
+        '
+        'btnZoomWin
+        '
+        Me.btnZoomWin.Location = New System.Drawing.Point(960, 42)
+        Me.btnZoomWin.Name = "btnZoomWin"
+        Me.btnZoomWin.Size = New System.Drawing.Size(90, 23)
+        Me.btnZoomWin.Text = "Zoom Window"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(960, 72)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(90, 23)
+        Me.btnDone.Text = "Done"
+        '
         'frmFullScreen
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 676)
+        Me.Controls.Add(Me.btnZoomAll)
+        Me.Controls.Add(Me.btnZoomWin)
+        Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.CADTorso)
         Me.Controls.Add(Me.CADSleeve)
         Me.Controls.Add(Me.CADPocket)
@@ -96,5 +123,9 @@ Partial Class frmFullScreen
     Friend WithEvents CADPocket As CADEngine.NET.CADControl
     Friend WithEvents CADSleeve As CADEngine.NET.CADControl
     Friend WithEvents CADTorso As CADEngine.NET.CADControl
+
+    Friend WithEvents btnZoomAll As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnZoomWin As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

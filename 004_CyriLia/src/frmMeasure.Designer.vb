@@ -50,6 +50,7 @@ Partial Class frmMeasure
         Me.txtChartName = New FocusedTextBox.FocusedTextBox()
         Me.txtDate = New FocusedTextBox.FocusedTextBox()
         Me.rtfNotes = New System.Windows.Forms.RichTextBox()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'chkSeated
@@ -220,11 +221,19 @@ Partial Class frmMeasure
         Me.rtfNotes.Name = "rtfNotes"
         Me.rtfNotes.Size = New System.Drawing.Size(300, 200)
         '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(960, 12)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(90, 23)
+        Me.btnDone.Text = "Done"
+        '
         'frmMeasure
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 1312)
+        Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.rtfNotes)
         Me.Controls.Add(Me.txtDate)
         Me.Controls.Add(Me.txtChartName)
@@ -289,5 +298,7 @@ Partial Class frmMeasure
     Friend WithEvents txtChartName As FocusedTextBox.FocusedTextBox
     Friend WithEvents txtDate As FocusedTextBox.FocusedTextBox
     Friend WithEvents rtfNotes As System.Windows.Forms.RichTextBox
+
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

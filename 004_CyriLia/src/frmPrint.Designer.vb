@@ -32,6 +32,8 @@ Partial Class frmPrint
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.btnPrint = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CAD2
@@ -94,11 +96,27 @@ Partial Class frmPrint
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(300, 200)
         '
+        'btnPrint
+        '
+        Me.btnPrint.Location = New System.Drawing.Point(960, 12)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(90, 23)
+        Me.btnPrint.Text = "Print"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(960, 42)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(90, 23)
+        Me.btnDone.Text = "Done"
+        '
         'frmPrint
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 888)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.CADTorso)
         Me.Controls.Add(Me.CADSleeve)
@@ -127,5 +145,8 @@ Partial Class frmPrint
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+
+    Friend WithEvents btnPrint As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

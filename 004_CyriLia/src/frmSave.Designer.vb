@@ -32,6 +32,9 @@ Partial Class frmSave
         Me.lstStyles = New DevExpress.XtraEditors.ImageListBoxControl()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.webSaveSummary = New System.Windows.Forms.WebBrowser()
+        Me.txtStyleName = New DevExpress.XtraEditors.TextEdit()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CAD2
@@ -106,11 +109,34 @@ Partial Class frmSave
         Me.webSaveSummary.Name = "webSaveSummary"
         Me.webSaveSummary.Size = New System.Drawing.Size(300, 200)
         '
+        'txtStyleName
+        '
+        Me.txtStyleName.Location = New System.Drawing.Point(12, 860)
+        Me.txtStyleName.Name = "txtStyleName"
+        Me.txtStyleName.Size = New System.Drawing.Size(300, 20)
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(324, 860)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(90, 23)
+        Me.btnSave.Text = "Save"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Location = New System.Drawing.Point(420, 860)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(90, 23)
+        Me.btnCancel.Text = "Cancel"
+        '
         'frmSave
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 1100)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.txtStyleName)
         Me.Controls.Add(Me.webSaveSummary)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.lstStyles)
@@ -141,5 +167,8 @@ Partial Class frmSave
     Friend WithEvents lstStyles As DevExpress.XtraEditors.ImageListBoxControl
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents webSaveSummary As System.Windows.Forms.WebBrowser
+    Friend WithEvents txtStyleName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
 
 End Class

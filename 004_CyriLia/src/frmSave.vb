@@ -1,7 +1,76 @@
+''' <summary>
+''' Save Style: the style's pieces laid out in CADAll, its sketches in CAD2 and CAD3; Save writes
+''' the pattern and sketch files under the style name, Cancel goes back to the design screen.
+''' </summary>
 Public Class frmSave
+    Private iResponse As Integer = 0
+    Private sMsg As String = ""
 
     Private Sub frmSave_Load(sender As Object, e As EventArgs) Handles Me.Load
-        LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+        Dim sFrontView As String = gsSystemPath & "\Contents\FrontView.las"
+        Dim sBackView As String = gsSystemPath & "\Contents\BackView.las"
+
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+            gsHelpFlag = Me.Name
+            gbSaveStyle = True
+
+            ' The design screen's sketches are carried over before the arrays point at this form.
+            If CAD2 IsNot Nothing Then CAD2.SaveLAS(sFrontView)
+            If CAD3 IsNot Nothing Then CAD3.SaveLAS(sBackView)
+
+            LoadSaveArrays()
+            gsDrawFrontCAD = CAD2
+            gsDrawBackCAD = CAD3
+            LoadDrawingSymbolFiles()
+            If IO.File.Exists(sFrontView) Then CAD2.LoadLAS(sFrontView)
+            If IO.File.Exists(sBackView) Then CAD3.LoadLAS(sBackView)
+
+            ' Each component is drafted into its own view and written to Contents, then merged.
+            CreatePatternFiles()
+            OpenStyle()
+
+            txtStyleName.Text = udtStyle.StyleName
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        Finally
+            Me.Cursor = Cursors.Default
+            frmMain.Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Try
+            If Trim(txtStyleName.Text) = "" Then
+                sMsg = "Please enter a style name."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
+            End If
+            udtStyle.StyleName = ReplaceSpace(Trim(txtStyleName.Text), "_")
+
+            Me.Cursor = Cursors.WaitCursor
+            SavePatterns()
+            Me.Cursor = Cursors.Default
+
+            If gbPatternsSaved Then
+                frmMain.sbStyleName.Caption = "Style Name: " & udtStyle.StyleName
+                btnCancel_Click(sender, e)
+            End If
+        Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+    End Sub
+
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        ' Back to the design screen, which was only hidden.
+        gbSaveStyle = False
+        Me.Dispose()
+        gsFormFlag = GetFormNameForCreateStyle()
+        ShowForm(gsFormFlag)
     End Sub
 
 End Class

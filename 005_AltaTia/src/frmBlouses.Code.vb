@@ -3,7 +3,7 @@ Imports DevExpress.XtraEditors
 
 ''' <summary>
 ''' The tops screen: the style drafted from the chart in CAD1, the front and back sketches in CAD2
-''' and CAD3; each option sets the style and redraws. Written as frmSwimwear and frmAccessories write theirs.
+''' and CAD3; each option sets the style and redraws.
 ''' </summary>
 Partial Public Class frmBlouses
 

@@ -28,6 +28,9 @@ Partial Class frmFullScreen
         Me.CADPocket = New CADEngine.NET.CADControl()
         Me.CADLower = New CADEngine.NET.CADControl()
         Me.CADFacing = New CADEngine.NET.CADControl()
+        Me.btnZoomAll = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnZoomWin = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'lblCmd
@@ -78,6 +81,27 @@ Partial Class frmFullScreen
         Me.CADFacing.Name = "CADFacing"
         Me.CADFacing.Size = New System.Drawing.Size(200, 150)
         '
+        'btnZoomAll
+        '
+        Me.btnZoomAll.Location = New System.Drawing.Point(540, 490)
+        Me.btnZoomAll.Name = "btnZoomAll"
+        Me.btnZoomAll.Size = New System.Drawing.Size(90, 24)
+        Me.btnZoomAll.Text = "Zoom All"
+        '
+        'btnZoomWin
+        '
+        Me.btnZoomWin.Location = New System.Drawing.Point(640, 490)
+        Me.btnZoomWin.Name = "btnZoomWin"
+        Me.btnZoomWin.Size = New System.Drawing.Size(90, 24)
+        Me.btnZoomWin.Text = "Zoom Window"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(740, 490)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(90, 24)
+        Me.btnDone.Text = "Done"
+        '
         'frmFullScreen
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -91,6 +115,9 @@ Partial Class frmFullScreen
         Me.Controls.Add(Me.CADPocket)
         Me.Controls.Add(Me.CADLower)
         Me.Controls.Add(Me.CADFacing)
+        Me.Controls.Add(Me.btnZoomAll)
+        Me.Controls.Add(Me.btnZoomWin)
+        Me.Controls.Add(Me.btnDone)
         Me.Name = "frmFullScreen"
         Me.Text = "Full Screen"
         Me.ResumeLayout(False)
@@ -105,5 +132,8 @@ Partial Class frmFullScreen
     Friend WithEvents CADPocket As CADEngine.NET.CADControl
     Friend WithEvents CADLower As CADEngine.NET.CADControl
     Friend WithEvents CADFacing As CADEngine.NET.CADControl
+    Friend WithEvents btnZoomAll As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnZoomWin As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

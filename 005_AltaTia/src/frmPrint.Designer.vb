@@ -32,6 +32,9 @@ Partial Class frmPrint
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
+        Me.btnPrint = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnReprint = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CADAll
@@ -97,6 +100,27 @@ Partial Class frmPrint
         Me.PrintableComponentLink1.Component = Me.rtfEdit
         Me.PrintableComponentLink1.PrintingSystemBase = Me.PrintingSystem1
         '
+        'btnPrint
+        '
+        Me.btnPrint.Location = New System.Drawing.Point(640, 490)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(90, 24)
+        Me.btnPrint.Text = "Print"
+        '
+        'btnReprint
+        '
+        Me.btnReprint.Location = New System.Drawing.Point(540, 490)
+        Me.btnReprint.Name = "btnReprint"
+        Me.btnReprint.Size = New System.Drawing.Size(90, 24)
+        Me.btnReprint.Text = "Reprint"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(740, 490)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(90, 24)
+        Me.btnDone.Text = "Done"
+        '
         'frmPrint
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -112,6 +136,9 @@ Partial Class frmPrint
         Me.Controls.Add(Me.CAD2)
         Me.Controls.Add(Me.CAD3)
         Me.Controls.Add(Me.rtfEdit)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.btnReprint)
+        Me.Controls.Add(Me.btnDone)
         Me.Name = "frmPrint"
         Me.Text = "Material to Cut"
         Me.ResumeLayout(False)
@@ -130,5 +157,8 @@ Partial Class frmPrint
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
+    Friend WithEvents btnPrint As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnReprint As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

@@ -32,6 +32,9 @@ Partial Class frmSave
         Me.CAD3 = New CADEngine.NET.CADControl()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.webSaveSummary = New System.Windows.Forms.WebBrowser()
+        Me.txtStyleName = New DevExpress.XtraEditors.TextEdit()
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCancel = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'lstStyles
@@ -106,6 +109,26 @@ Partial Class frmSave
         Me.webSaveSummary.Name = "webSaveSummary"
         Me.webSaveSummary.Size = New System.Drawing.Size(200, 150)
         '
+        'txtStyleName
+        '
+        Me.txtStyleName.Location = New System.Drawing.Point(90, 494)
+        Me.txtStyleName.Name = "txtStyleName"
+        Me.txtStyleName.Size = New System.Drawing.Size(330, 20)
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(430, 492)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(90, 24)
+        Me.btnSave.Text = "Save"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Location = New System.Drawing.Point(530, 492)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(90, 24)
+        Me.btnCancel.Text = "Cancel"
+        '
         'frmSave
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -123,6 +146,9 @@ Partial Class frmSave
         Me.Controls.Add(Me.CAD3)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.webSaveSummary)
+        Me.Controls.Add(Me.txtStyleName)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnCancel)
         Me.Name = "frmSave"
         Me.Text = "Save Style"
         Me.ResumeLayout(False)
@@ -141,5 +167,8 @@ Partial Class frmSave
     Friend WithEvents CAD3 As CADEngine.NET.CADControl
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents webSaveSummary As System.Windows.Forms.WebBrowser
+    Friend WithEvents txtStyleName As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancel As DevExpress.XtraEditors.SimpleButton
 
 End Class

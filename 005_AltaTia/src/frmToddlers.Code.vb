@@ -3,7 +3,7 @@ Imports DevExpress.XtraEditors
 
 ''' <summary>
 ''' The toddlers screen: the style drafted from the chart in CAD1, the front and back sketches in CAD2
-''' and CAD3; each option sets the style and redraws. Written as frmSwimwear and frmAccessories write theirs.
+''' and CAD3; each option sets the style and redraws.
 ''' </summary>
 Partial Public Class frmToddlers
 
@@ -18,6 +18,9 @@ Partial Public Class frmToddlers
                 bIsLoading = True
 
                 Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+                ' The layout sizes this screen to its content (AutoSize, GrowAndShrink); shown maximized in
+                ' the main window it keeps the window's size, so the docked panels are not shrunk away.
+                Me.AutoSize = False
                 udtGlobal.InterfaceStyle = 1
                 gsFormFlag = Me.Name
                 gsHelpFlag = Me.Name

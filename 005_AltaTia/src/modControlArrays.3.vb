@@ -46,6 +46,16 @@ Partial Module modControlArrays
             cmbFDartPosition = frmDefaults.cmbFDartPosition
             cmbBDartPosition = frmDefaults.cmbBDartPosition
             cmbSsMove = frmDefaults.cmbSsMove
+            cmbPantHemMove = frmDefaults.cmbPantHemMove
+            cmbFlareDepth = frmDefaults.cmbFlareDepth
+            cmbBShoulderDartLen = frmDefaults.cmbBShoulderDartLen
+            cmbDartOverride = frmDefaults.cmbDartOverride
+            cmbDartPtHorz = frmDefaults.cmbDartPtHorz
+            cmbDartPtVert = frmDefaults.cmbDartPtVert
+            cmbNeckSplit = frmDefaults.cmbNeckSplit
+            cmbSideHipPoint = frmDefaults.cmbSideHipPoint
+            cmbSideWaistPoint = frmDefaults.cmbSideWaistPoint
+            cmbTummyAdj = frmDefaults.cmbTummyAdj
             cmbCfDrop = frmDefaults.cmbCfDrop
             cmbCbDrop = frmDefaults.cmbCbDrop
             cmbSsDrop = frmDefaults.cmbSsDrop

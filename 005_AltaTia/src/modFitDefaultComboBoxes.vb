@@ -311,18 +311,23 @@ Partial Module modFitDefaultComboBoxes
                     cmbBDartPosition.Text = Math.Round(udtDefault.BDartPosition * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
 
-            ' back torso dart position...
+            ' front and back torso dart position...
+            cmbFTorsoDartPosition.Properties.Items.Clear()
             cmbBTorsoDartPosition.Properties.Items.Clear()
             Select Case udtGlobal.iUnits
                 Case eUnits.Inches
                     For dTemp = 1.0 To 8.0# Step 0.25
+                        cmbFTorsoDartPosition.Properties.Items.Add(dTemp)
                         cmbBTorsoDartPosition.Properties.Items.Add(dTemp)
                     Next dTemp
+                    cmbFTorsoDartPosition.Text = udtDefault.FTorsoDartPosition.ToString
                     cmbBTorsoDartPosition.Text = udtDefault.BTorsoDartPosition.ToString
                 Case eUnits.Centimeters
                     For dTemp = 2.5 To 20.0 Step 0.625
+                        cmbFTorsoDartPosition.Properties.Items.Add(Math.Round(dTemp, 1))
                         cmbBTorsoDartPosition.Properties.Items.Add(Math.Round(dTemp, 1))
                     Next dTemp
+                    cmbFTorsoDartPosition.Text = Math.Round(udtDefault.FTorsoDartPosition * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                     cmbBTorsoDartPosition.Text = Math.Round(udtDefault.BTorsoDartPosition * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             End Select
 

@@ -33,9 +33,19 @@ Module modMenuItems
                 Case "tbSloper"
                     udtGlobal.ShowSloper = Not udtGlobal.ShowSloper
                     DrawWomen()
+                    ' The button names what the next click does, as the screens set it on load.
+                    If tbSloper IsNot Nothing Then
+                        tbSloper.Caption = If(udtGlobal.ShowSloper, "Hide Overlay", "Show Overlay")
+                        tbSloper.Glyph = If(udtGlobal.ShowSloper, My.Resources.HideSloper, My.Resources.ShowSloper)
+                    End If
+                    ' The overlay is drafted with the style, so the style is drafted again.
+                    UpdateStyle()
 
                 Case "tbZoomAll"
+                    ' Zooms the active drawing as well as both the front and back drawings.
                     gActiveCAD.ZoomAllTool()
+                    gsDrawFrontCAD.ZoomAllTool()
+                    gsDrawBackCAD.ZoomAllTool()
 
                 Case "tbZoomWin"
                     gActiveCAD.ZoomWindowTool()
@@ -58,6 +68,13 @@ Module modMenuItems
                     gsPrevFormLoadedFlag = gsFormFlag
                     gsFormFlag = "frmPrint"
                     ShowForm(gsFormFlag)
+
+                Case "tbDecimal"
+                    ' Modal: the toolbar handler waits here until the dialog closes.
+                    frmDecimal.ShowDialog()
+
+                Case "tbEase"
+                    frmEase.ShowDialog()
 
                 Case "tbHelp"
                     frmHelp.Show()

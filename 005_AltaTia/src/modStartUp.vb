@@ -878,8 +878,8 @@ Module modStartUp
                     giGarmentType = 13
 
                     With frmInfants
-                        .WindowState = FormWindowState.Maximized
                         .MdiParent = frmMain
+                        .WindowState = FormWindowState.Maximized
                         .Show()
                     End With
 
@@ -901,8 +901,8 @@ Module modStartUp
                     giGarmentType = 14
 
                     With frmToddlers
-                        .WindowState = FormWindowState.Maximized
                         .MdiParent = frmMain
+                        .WindowState = FormWindowState.Maximized
                         .Show()
                     End With
 

@@ -38,6 +38,23 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Theory>
+    <InlineData("btnPants", "optStyle2", "Princess")>
+    <InlineData("btnSkirts", "optStyle2", "Circle")>
+    <InlineData("btnFitGarments", "optStyle3", "Fitting Top")>
+    Public Sub StyleButtonRedraftsTheGarmentUnderItsName(sButton As String, sOption As String, sStyle As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Assert.Equal(sStyle, modStructures.udtStyle.StyleName)
+        Assert.False(modGlobals.gActiveCAD.IsDrawingEmpty())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ActivewearDraftsTheBodiceThenTheChosenSleeveAndCuff()
         Home()

@@ -1,0 +1,184 @@
+Imports CyriLia
+Imports System.Windows.Forms
+
+''' <summary>
+''' The jobs that run in the screens the design screens and the home screen open: save, print,
+''' full screen, catalog, measurements, defaults, help, collections, report and the error log.
+''' </summary>
+Public Class JobTests
+
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Home screen, then Activewear, which drafts its default style.
+    ''' </summary>
+    Private Shared Function Activewear() As frmActivewear
+        StartTests.StartUp()
+        ' The print paths are set from the program folder where modGlobals starts.
+        modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\VELROVEX\"
+        modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
+        modLicense.StartProgram()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        oForms.frmMain.Show()
+        Click(oForms.frmWelcome.btnActivewear)
+        Return oForms.frmActivewear
+    End Function
+
+    Private Shared Sub Done()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            f.Dispose()
+        Next
+    End Sub
+
+    Private Shared Function ErrorLog() As String
+        Return Path.Combine(modGlobals.gsSystemPath, "error.txt")
+    End Function
+
+    <Fact>
+    Public Sub SaveWritesThePatternAndBothSketches()
+        Activewear()
+        modMenuItems.GarmentToolbars("tbSave")
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmSave
+        Assert.True(f.Visible)
+        ' The pieces are laid out in the save screen's own view.
+        Assert.False(f.CADAll.IsDrawingEmpty())
+        f.txtStyleName.Text = "Lea Leotard"
+        Click(f.btnSave)
+        Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Patterns\Women\Activewear\Lea_Leotard.pat")))
+        Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "TechDrawings\Women\Lea_Leotard_FrontView.tdr")))
+        Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "TechDrawings\Women\Lea_Leotard_BackView.tdr")))
+        Assert.Equal("Lea_Leotard", modStructures.udtGlobal.OpenStyleName)
+        ' Back on the design screen.
+        Assert.Equal("frmActivewear", modGlobals.gsFormFlag)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub PrintSendsTheLaidOutPiecesToThePrinterWhenLicensed()
+        Activewear()
+        modGlobals.gbRetailMode = True
+        ' The no-seam reminder waits for an answer: it is off, as a user may set it.
+        modStructures.udtReminders.PrintNoSeams = False
+        Dim sPrinter As String = Path.Combine(modGlobals.gsSystemPath, "printer")
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrinter)
+        modMenuItems.GarmentToolbars("tbPrint")
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmPrint
+        Assert.False(f.CADAll.IsDrawingEmpty())
+        Click(f.btnPrint)
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", Nothing)
+        Assert.NotEmpty(Directory.GetFiles(sPrinter, "*.png"))
+        ' The print layout file is removed once printed.
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents\" & modStructures.udtStyle.StyleName & ".las")))
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub PrintInEvaluationModePrintsNothing()
+        Activewear()
+        modStructures.udtReminders.PrintNoSeams = False
+        Dim sPrinter As String = Path.Combine(modGlobals.gsSystemPath, "printer")
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrinter)
+        modMenuItems.GarmentToolbars("tbPrint")
+        ' With the main window hidden the error box does not wait for a click.
+        Global.CyriLia.My.MyProject.Forms.frmMain.Hide()
+        Click(Global.CyriLia.My.MyProject.Forms.frmPrint.btnPrint)
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", Nothing)
+        Assert.False(Directory.Exists(sPrinter))
+        Assert.Contains("PrintStyle", File.ReadAllText(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenLaysOutThePiecesAndDoneReturns()
+        Activewear()
+        modMenuItems.GarmentToolbars("tbFullScreen")
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmFullScreen
+        Assert.False(f.CADAll.IsDrawingEmpty())
+        Assert.True(modGlobals.gbFullScreenFlag)
+        Click(f.btnDone)
+        Assert.False(modGlobals.gbFullScreenFlag)
+        Assert.Equal("frmActivewear", modGlobals.gsFormFlag)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    Private Shared Function Home() As frmWelcome
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        Global.CyriLia.My.MyProject.Forms.frmMain.Show()
+        Return Global.CyriLia.My.MyProject.Forms.frmWelcome
+    End Function
+
+    <Fact>
+    Public Sub CatalogListsTheLibraryStylesByGarment()
+        Dim w = Home()
+        Using cn As New SqlServerCe.SqlCeConnection(modGlobals.gsLibStylesData)
+            cn.Open()
+            Dim cmd As New SqlServerCe.SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, Active, ProgramFlag) VALUES (@Name, 11, 1, 4)", cn)
+            cmd.Parameters.AddWithValue("@Name", "Lea_Leotard")
+            cmd.ExecuteNonQuery()
+        End Using
+        Click(w.btnStyleCatalog)
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmCatalog
+        Assert.True(f.barActivewear.Visible)
+        Assert.False(f.barFoundation.Visible)
+        Assert.Equal("Lea_Leotard", f.barActivewear.ItemLinks(0).Item.Tag)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub MeasurementsShowTheChartAndDoneTakesTheNewWaist()
+        Dim w = Home()
+        Click(w.btnMeasurements)
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmMeasure
+        Assert.Equal(CStr(modStructures.udtMeas.ChestCir * modStructures.udtGlobal.dUnits), f.txtChest.Text)
+        f.txtWaist.Text = CStr(29 * modStructures.udtGlobal.dUnits)
+        Click(f.btnDone)
+        Assert.Equal(29.0, modStructures.udtMeas.WaistCir)
+        Assert.Equal("frmWelcome", modGlobals.gsFormFlag)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub DefaultsEditorSavesTheChestEaseOfTheGarment()
+        Activewear()
+        modMenuItems.GarmentToolbars("tbDefaults")
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmDefaults
+        Assert.Equal(CStr(modDefaultsStructures.udtDefault.ChestEase * modStructures.udtGlobal.dUnits), f.cmbChestEase.Text)
+        f.cmbChestEase.Text = CStr(3 * modStructures.udtGlobal.dUnits)
+        Click(f.btnSave)
+        modDefaultsStructures.udtDefault.ChestEase = 0
+        modFitDefaultsDBRecords.LoadFitDefaultsRecord(11)
+        Assert.Equal(3.0, modDefaultsStructures.udtDefault.ChestEase)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub HelpOpensBesideTheHomeScreen()
+        Dim w = Home()
+        Click(w.btnHelp)
+        Assert.True(Global.CyriLia.My.MyProject.Forms.frmHelp.Visible)
+        Assert.True(modGlobals.gbShowHelp)
+        Assert.Same(Global.CyriLia.My.MyProject.Forms.frmHelp.WPM1, modControlArrays.WMP)
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub OpenFolderFailureIsLoggedWithoutADialog()
+        Dim w = Home()
+        ' No explorer.exe here: the error goes to messages.txt and no dialog waits.
+        Click(w.btnOpen)
+        Dim sLog As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "messages.txt"))
+        Assert.Contains("btnOpen_Click", sLog)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+End Class

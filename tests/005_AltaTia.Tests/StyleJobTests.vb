@@ -1,0 +1,165 @@
+Imports AltaTia
+
+''' <summary>
+''' Jobs on a drafted style: its summary, defaults and dimensions pages, save, print, full screen,
+''' the toolbar's overlay and zoom, a clicked line's length, defaults, and exit. Each starts from the swimwear screen on the
+''' child chart, as the home screen opens it.
+''' </summary>
+Public Class StyleJobTests
+
+    ''' <summary>Home, the child chart, then Swimwear, which drafts the Maillot.</summary>
+    Private Shared Function OpenSwimwear() As Global.AltaTia.My.MyProject.MyForms
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        ' Set with gsSystemPath when the program starts from its own folder.
+        modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\VELROVEX\"
+        modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
+        oForms.frmWelcome.btnSwimwear.PerformClick()
+        Return oForms
+    End Function
+
+    Private Shared Sub CloseAll(oForms As Global.AltaTia.My.MyProject.MyForms)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmSwimwear.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StyleTabsWriteSummaryDefaultsAndDimensionsPages()
+        Dim oForms = OpenSwimwear()
+        Dim tab = oForms.frmSwimwear.tabPatterns
+        For i As Integer = 1 To 3
+            tab.SelectedTabPage = tab.TabPages(i)
+        Next
+        Dim sHTML As String = Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\")
+        Assert.Contains("Maillot", File.ReadAllText(sHTML & "Summary.htm"))
+        Assert.True(File.Exists(sHTML & "PMDefaults.htm"))
+        Assert.True(File.Exists(sHTML & "Dimensions.htm"))
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesPatternAndSketchesUnderTheStyleName()
+        Dim oForms = OpenSwimwear()
+        modMenuItems.GarmentToolbars("tbSave")
+        Assert.True(oForms.frmSave.Visible)
+        Assert.True(JobTests.EntityCount(oForms.frmSave.CADAll) > 0)
+        ' The draft names the style after its style and garment; the user renames it.
+        Assert.StartsWith("Maillot_", oForms.frmSave.txtStyleName.Text)
+        oForms.frmSave.txtStyleName.Text = "Summer Maillot"
+        oForms.frmSave.btnSave.PerformClick()
+        Dim sPat As String = Path.Combine(modGlobals.gsSystemPath, "Patterns\Children\Swimwear\Summer_Maillot.pat")
+        Assert.True(File.Exists(sPat))
+        Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "TechDrawings\Children\Summer_Maillot_FrontView.tdr")))
+        Assert.Equal("Summer_Maillot", modStructures.udtGlobal.OpenStyleName)
+        Assert.Equal("Style Name: Summer_Maillot", oForms.frmMain.sbStyleName.Caption)
+        ' Back on the design screen.
+        Assert.True(oForms.frmSwimwear.Visible)
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub PrintIsRefusedInEvaluationModeAndPrintsWhenLicensed()
+        Dim sOut As String = Path.Combine(Path.GetTempPath(), "p005c_print_" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
+        Dim oForms = OpenSwimwear()
+        modStructures.udtReminders.PrintNoSeams = False
+        modMenuItems.GarmentToolbars("tbPrint")
+        Assert.True(JobTests.EntityCount(oForms.frmPrint.CADAll) > 0)
+        oForms.frmPrint.btnPrint.PerformClick()
+        Assert.False(Directory.Exists(sOut) AndAlso Directory.GetFiles(sOut).Length > 0)
+        modGlobals.gbRetailMode = True
+        oForms.frmPrint.btnPrint.PerformClick()
+        modGlobals.gbRetailMode = False
+        Assert.NotEmpty(Directory.GetFiles(sOut))
+        oForms.frmPrint.btnDone.PerformClick()
+        Assert.True(oForms.frmSwimwear.Visible)
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenLaysOutThePiecesAndDoneReturns()
+        Dim oForms = OpenSwimwear()
+        modMenuItems.GarmentToolbars("tbFullScreen")
+        Assert.True(JobTests.EntityCount(oForms.frmFullScreen.CADAll) > 0)
+        oForms.frmFullScreen.btnDone.PerformClick()
+        Assert.Equal("frmSwimwear", modGlobals.gsFormFlag)
+        Assert.True(oForms.frmSwimwear.Visible)
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub OverlayButtonTogglesTheSloperAndRedraws()
+        Dim oForms = OpenSwimwear()
+        Dim bShown As Boolean = modStructures.udtGlobal.ShowSloper
+        modMenuItems.GarmentToolbars("tbSloper")
+        Assert.NotEqual(bShown, modStructures.udtGlobal.ShowSloper)
+        Assert.Equal(If(bShown, "Show Overlay", "Hide Overlay"), oForms.frmSwimwear.tbSloper.Caption)
+        Assert.True(JobTests.EntityCount(oForms.frmSwimwear.CAD1) > 0)
+        modMenuItems.GarmentToolbars("tbZoomAll")
+        modMenuItems.GarmentToolbars("tbSloper")
+        Assert.Equal(bShown, modStructures.udtGlobal.ShowSloper)
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub ClickedLineLengthShowsInTheStatusBar()
+        Dim oForms = OpenSwimwear()
+        ' As the status bar's admin item sets them once unlocked.
+        modGlobals.gbSaveClickedFlag = True
+        Dim cad = oForms.frmSwimwear.CAD1
+        cad.SetPreviewMode(False)
+        Dim h As Long = -1, bMore As Boolean = cad.First(h)
+        Do While bMore AndAlso cad.GetKind(h) <> 1
+            bMore = cad.Next(h)
+        Loop
+        Dim x0, y0, x1, y1 As Double
+        cad.GetPoint(h, 0, x0, y0)
+        cad.GetPoint(h, 1, x1, y1)
+        ' The screen's CAD1_SelectObjectEvent measures the selection while the flag is set.
+        cad.ClickAt((x0 + x1) / 2, (y0 + y1) / 2)
+        Dim dLength As Double = Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2)
+        Assert.StartsWith(Math.Round(dLength, 3).ToString & " in", oForms.frmMain.sbShowMeas.Caption)
+        modGlobals.gbSaveClickedFlag = False
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub ExitDeletesTheTemporarySummaryPage()
+        Dim oForms = OpenSwimwear()
+        Dim tab = oForms.frmSwimwear.tabPatterns
+        tab.SelectedTabPage = tab.TabPages(1)
+        Dim sSummary As String = Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm")
+        Assert.True(File.Exists(sSummary))
+        oForms.frmMain.Close()
+        Dim sError As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        Assert.False(File.Exists(sError), If(File.Exists(sError), File.ReadAllText(sError), ""))
+        Assert.False(File.Exists(sSummary))
+    End Sub
+
+    <Fact>
+    Public Sub DefaultsSaveAndFactoryResetTheChartsFitRecord()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        ' Each question is answered YES, as a user would click it.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If oForms.frmDialog.Visible Then
+                                   If oForms.frmDialog.btn2.Visible Then oForms.frmDialog.btn2.PerformClick() Else oForms.frmDialog.btn0.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        oForms.frmWelcome.btnDefaults.PerformClick()
+        oForms.frmDefaults.cmbGarmentType.SelectedIndex = 0
+        Assert.Equal(1, modDefaultsStructures.udtDefault.GarmentType)
+        oForms.frmDefaults.chkGarment1.Checked = True
+        oForms.frmDefaults.btnSave.PerformClick()
+        Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
+        Assert.True(modFitDefaultsDBRecords.CheckforFitDefaultsRecord())
+        oForms.frmDefaults.btnReset.PerformClick()
+        Assert.False(modFitDefaultsDBRecords.CheckforFitDefaultsRecord())
+        t.Stop()
+        oForms.frmDefaults.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+End Class
