@@ -65,6 +65,8 @@ Partial Public Class frmWSlopers
 
                 End If
 
+                GetStretchReduction()
+
                 'Load the combo boxes with values
                 modComboBoxes.LoadWomenSloperComboBoxes()
 

@@ -143,4 +143,135 @@ Module modFitDefaultSettings
     End Sub
 
 
+
+    Friend Sub SetNewFitDefaultsGlobals()
+
+        'Set Settings file equal to the desired fit default values
+        'That way when these defaults are recalled they will open the defaults during opening
+        udtSetting.ChestEase = udtDefault.ChestEase
+        udtSetting.WaistEase = udtDefault.WaistEase
+        udtSetting.HipEase = udtDefault.HipEase
+        udtSetting.CrotchEase = udtDefault.CrotchEase
+        udtSetting.SideArmPoint = udtDefault.SideArmPoint
+        udtSetting.SideWaistPoint = udtDefault.SideWaistPoint
+        udtSetting.SideHipPoint = udtDefault.SideHipPoint
+        ' Armdrop and ArmDropSetting both receive the same value here. OpenFitDefaultsWithSettings
+        ' reads back ArmDropSetting.
+        udtSetting.Armdrop = udtDefault.ArmDrop
+
+        'the difference between the following two values are
+        'the armDropSetting is degree of steepness set in the settings file
+        'Armdrop is the actual value captured by the user when altering the sloper drawing
+        udtSetting.ArmDropSetting = udtDefault.ArmDrop
+        udtSetting.TummyAdj = udtDefault.TummyAdj
+        udtSetting.ShoulderHeight = udtDefault.ShoulderHeight
+        udtSetting.ShoulderLength = udtDefault.ShoulderLength
+        udtSetting.ShoulderPoint = udtDefault.ShoulderPoint
+        ' The slopes are recomputed from the current measurements plus the shoulder height. For
+        ' example, FSlope 1.75 plus ShoulderHeight 0.25 gives gdFSlope 2.0. They are stale if
+        ' udtMeas changes after this call.
+        gdFSlope = udtMeas.FSlope + udtSetting.ShoulderHeight
+        gdBSlope = udtMeas.BSlope + udtSetting.ShoulderHeight
+        udtSetting.FNeckDepth = udtDefault.FNeckDepth
+        udtSetting.BNeckDepth = udtDefault.BNeckDepth
+        udtSetting.NeckWidth = udtDefault.NeckWidth
+        udtSetting.NeckSplit = udtDefault.NeckSplit
+        udtSetting.NeckPoint = udtDefault.NeckPoint
+
+        'set the front and Back neck points
+        If udtSetting.NeckPoint = 0 Then
+            ' The front takes the opposite sign and the back keeps it. NeckPoint 0.25 gives F
+            ' -0.25 and B 0.25; -0.25 gives F 0.25 and B -0.25; 0 gives both 0.
+            udtSetting.FNeckPoint = 0
+            udtSetting.BNeckPoint = 0
+        ElseIf udtSetting.NeckPoint > 0 Then
+            udtSetting.FNeckPoint = -(udtSetting.NeckPoint)
+            udtSetting.BNeckPoint = udtSetting.NeckPoint
+        ElseIf udtSetting.NeckPoint < 0 Then
+            udtSetting.FNeckPoint = Math.Abs(udtSetting.NeckPoint)
+            udtSetting.BNeckPoint = udtSetting.NeckPoint
+        End If
+
+        'set the front and back Shoulder points
+        If udtSetting.ShoulderPoint = 0 Then
+            ' The shoulder point follows the same mirror rule: 0.125 gives F -0.125 and B 0.125.
+            udtSetting.FShoulderPoint = 0
+            udtSetting.BShoulderPoint = 0
+        ElseIf udtSetting.ShoulderPoint > 0 Then
+            udtSetting.FShoulderPoint = -(udtSetting.ShoulderPoint)
+            udtSetting.BShoulderPoint = udtSetting.ShoulderPoint
+        ElseIf udtSetting.ShoulderPoint < 0 Then
+            udtSetting.FShoulderPoint = Math.Abs(udtSetting.ShoulderPoint)
+            udtSetting.BShoulderPoint = udtSetting.ShoulderPoint
+        End If
+
+        If udtSetting.NeckSplit = 0 Then
+            ' NeckSplit is split the same way. The negative branch writes -(Abs), which equals the
+            ' value itself, so -0.5 gives F 0.5 and B -0.5.
+            udtSetting.FNeckSplit = 0
+            udtSetting.BNeckSplit = 0
+        ElseIf udtSetting.NeckSplit > 0 Then
+            udtSetting.FNeckSplit = -(udtSetting.NeckSplit)
+            udtSetting.BNeckSplit = udtSetting.NeckSplit
+        ElseIf udtSetting.NeckSplit < 0 Then
+            udtSetting.FNeckSplit = Math.Abs(udtSetting.NeckSplit)
+            udtSetting.BNeckSplit = -(Math.Abs(udtSetting.NeckSplit))
+        End If
+
+        udtSetting.UFDartLength = udtDefault.UFDartLength
+        udtSetting.UBDartLength = udtDefault.UBDartLength
+        udtSetting.LFDartLength = udtDefault.LFDartLength
+        udtSetting.LBDartLength = udtDefault.LBDartLength
+        udtSetting.BShoulderDartLength = udtDefault.BShoulderDartLength
+        udtSetting.DartOverride = udtDefault.DartOverride
+
+        'the biggest difference here is that only when the dartPts are stored in the settings file ***and***
+        'when a user selects this check box in the settings file do the dartPts get accessed when opening
+        'a new sloper drawing.
+        udtSetting.DartPtVert = udtDefault.ShldBust
+        udtSetting.DartPtHorz = udtDefault.BustApex
+
+        udtSetting.FDartPosition = udtDefault.FDartPosition
+        udtSetting.BDartPosition = udtDefault.BDartPosition
+        udtSetting.BTorsoDartPosition = udtDefault.BTorsoDartPosition
+        ' SaveFitDefaultGlobals does not read these counts from the form, so they carry whatever
+        ' udtDefault held before the save.
+        udtStyle.NumFWaistDarts = udtDefault.NumFWaistDarts
+        udtStyle.NumBWaistDarts = udtDefault.NumBWaistDarts
+        udtStyle.NumFTorsoDarts = udtDefault.NumFTorsoDarts
+        udtStyle.NumBTorsoDarts = udtDefault.NumBTorsoDarts
+        udtStyle.BDarts = udtDefault.BDarts
+
+        'set the sloper styling control values
+        udtSetting.SSMove = udtDefault.SSMove
+        udtSetting.PantHemMove = udtDefault.PantHemMove
+        udtSetting.CfDrop = udtDefault.CfDrop
+        udtSetting.CbDrop = udtDefault.CbDrop
+        udtSetting.SsDrop = udtDefault.SsDrop
+        udtSetting.FCrotchExt = udtDefault.FCrotchExt
+        udtSetting.BCrotchExt = udtDefault.BCrotchExt
+        udtSetting.LowWaist = udtDefault.LowWaist
+
+        '*************************************************************  added 10/11/04 due to bug
+        'this condition blow should not happen because the program defaults to startup values
+
+        udtSetting.HipShape = udtDefault.HipShape
+        ' A zero hip depth is treated as unset and becomes 8 internal units. It is written back
+        ' into udtDefault as well, so the stored record also gets 8.
+        If udtDefault.HipDepth = 0 Then
+            udtDefault.HipDepth = 8
+        End If
+        udtSetting.HipDepth = udtDefault.HipDepth
+        udtStyle.WildCut = udtDefault.WildCut
+        udtSetting.FChestLevel = udtDefault.FChestLevel
+        udtSetting.BChestLevel = udtDefault.BChestLevel
+        udtSetting.FChestWidth = udtDefault.FChestWidth
+        udtSetting.BChestWidth = udtDefault.BChestWidth
+        udtSetting.FCrotchHeight = udtDefault.FCrotchHeight
+        udtSetting.BCrotchHeight = udtDefault.BCrotchHeight
+        udtSetting.FCrotchWidth = udtDefault.FCrotchWidth
+        udtSetting.BCrotchWidth = udtDefault.BCrotchWidth
+
+
+    End Sub
 End Module

@@ -272,6 +272,7 @@ Module modFitDefaultsDBRecords
             If Not gbLoadStyle Then
                 ' This runs after the row is copied in but before the front and back neck and
                 ' shoulder values below are derived.
+                Call SetNewFitDefaultsGlobals()
             End If
 
             'Calculate Default Neck Settings
@@ -548,6 +549,7 @@ Module modFitDefaultsDBRecords
             If Not gbLoadStyle Then
                 ' This runs after the ShldBust, BustApex and LowWaist steps above, so those values
                 ' are already in udtDefault when it is called.
+                Call SetNewFitDefaultsGlobals()
             End If
 
         Catch ex As Exception

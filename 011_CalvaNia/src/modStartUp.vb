@@ -914,24 +914,24 @@ Module modStartUp
             sPath = gsSystemPath & "\Contents\"
 
             ' gsSystemPath is joined without a separator check. "C:\App" gives
-            ' "C:\App\Contents\torso.pat", and a trailing backslash on gsSystemPath would double
+            ' "C:\App\Contents\Torso.las", and a trailing backslash on gsSystemPath would double
             ' it.
-            sFullPathName = sPath & "torso.pat"
+            sFullPathName = sPath & "Torso.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "collar.pat"
+            sFullPathName = sPath & "Collar.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "sleeve.pat"
+            sFullPathName = sPath & "Sleeve.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "lower.pat"
+            sFullPathName = sPath & "Lower.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "pocket.pat"
+            sFullPathName = sPath & "Pocket.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
-            sFullPathName = sPath & "facing.pat"
+            sFullPathName = sPath & "Facing.las"
             If System.IO.File.Exists(sFullPathName) = True And FileInUse(sFullPathName) = False Then Kill(sFullPathName)
 
             sFullPathName = sPath & "patterns.pat"

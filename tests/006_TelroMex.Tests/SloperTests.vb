@@ -79,4 +79,25 @@ Public Class SloperTests
         DraftAndRestyle(2, "Cameo_Sample_Client_Child", Function(w) w.btnCFitGarments, Function() Forms.frmCSlopers)
     End Sub
 
+    ''' <summary>Restyling the open women's screen (Sheath again, Princess, Bodysuit) drafts no NaN point: the fit defaults and stretch factor reach the settings.</summary>
+    <Fact>
+    Public Sub WomenRestylesDraftNoNaNPoint()
+        modStructures.udtGlobal.BodyType = 0
+        StartTests.StartUp()
+        Try
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            Dim f As Form = Forms.frmWSlopers
+            Dim cad As CADEngine.NET.CADControl = CType(Control(f, "CAD1"), CADEngine.NET.CADControl)
+            For Each sStyle As String In {"optStyle1", "optStyle2", "optStyle11"}
+                Raise(f, "optStyleBtns", Control(f, sStyle), EventArgs.Empty)
+                Dim x0, y0, x1, y1 As Double
+                For h As Integer = 1 To cad.GetLastHandle()
+                    If cad.IsValid(h) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then Assert.False(Double.IsNaN(x0 + y0 + x1 + y1), sStyle & " entity " & h)
+                Next
+            Next
+        Finally
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -1,0 +1,38 @@
+Imports CalvaNia
+
+''' <summary>
+''' The help centre's Support Ticket: with no mail server the ticket is written to TechSupport.txt.
+''' </summary>
+Public Class SupportTests
+
+    <Fact>
+    Public Sub SupportTicketWithoutMailServerWritesTechSupportText()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        Dim oForms = Global.CalvaNia.My.MyProject.Forms
+        oForms.frmHelp.Show()
+        ' The ticket form opens modally: a timer fills it in and sends it.
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 If Not oForms.frmTechSupport.Visible Then Return
+                                 tmr.Stop()
+                                 With oForms.frmTechSupport
+                                     .txtName.Text = "Ann Tester"
+                                     .txtEmail.Text = "ann@tester.example"
+                                     .txtTelephone.Text = "555 0100"
+                                     .txtComments.Text = "Sleeve will not draft"
+                                     .btnSend.PerformClick()
+                                     ' Offline the form stays open until Done.
+                                     If Not .IsDisposed Then .btnDone.PerformClick()
+                                 End With
+                             End Sub
+        tmr.Start()
+
+        oForms.frmHelp.tbSupport.PerformClick()
+        Dim sDoc = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "TechSupport.txt"))
+        Assert.Contains("Registered Owner: Ann Tester", sDoc)
+        Assert.Contains("Comments: Sleeve will not draft", sDoc)
+        oForms.frmDialog.Dispose()
+    End Sub
+
+End Class
