@@ -38,6 +38,7 @@ Partial Public Class frmCSlopers
 
                 'load default settings
                 LoadFactoryFitDefaultsSettings()
+                GetStretchReduction()
 
                 'load combo boxes
                 LoadChildrenSloperComboBoxes()

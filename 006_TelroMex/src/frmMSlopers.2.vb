@@ -36,6 +36,7 @@ Partial Public Class frmMSlopers
                 Call LoadMSloperControlArrays()
 
                 Call LoadFactoryFitDefaultsSettings()
+                Call GetStretchReduction()
                 Call LoadMenSloperComboBoxes()
 
                 Call EnableSloperControls()
