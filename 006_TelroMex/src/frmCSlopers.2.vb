@@ -37,7 +37,12 @@ Partial Public Class frmCSlopers
                 LoadCSloperControlArrays()
 
                 'load default settings
-                LoadFactoryFitDefaultsSettings()
+                LoadChildrenFactoryDefaultSettings()
+                ' A fresh sloper takes its fit and design defaults into the settings, as the women's screen does.
+                If gbLoadStyle = False Then
+                    LoadFitDefaultsRecord(modGarmentType.eGarment.ChildrenSloper)
+                    LoadDesignDefaultsRecord(modGarmentType.eGarment.ChildrenSloper)
+                End If
                 GetStretchReduction()
 
                 'load combo boxes

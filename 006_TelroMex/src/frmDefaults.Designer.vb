@@ -20,8 +20,16 @@ Partial Class frmDefaults
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
 
         Me.SuspendLayout()
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(12, 12)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(140, 26)
+        Me.btnDone.Text = "Done"
 
         '
         'frmDefaults
@@ -29,6 +37,7 @@ Partial Class frmDefaults
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 300)
+        Me.Controls.Add(Me.btnDone)
 
         Me.Name = "frmDefaults"
         Me.Text = "Defaults"
@@ -36,6 +45,6 @@ Partial Class frmDefaults
 
     End Sub
 
-
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

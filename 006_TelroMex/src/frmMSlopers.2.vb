@@ -35,7 +35,12 @@ Partial Public Class frmMSlopers
 
                 Call LoadMSloperControlArrays()
 
-                Call LoadFactoryFitDefaultsSettings()
+                Call LoadMenFactoryDefaultSettings()
+                ' A fresh sloper takes its fit and design defaults into the settings, as the women's screen does.
+                If gbLoadStyle = False Then
+                    Call LoadFitDefaultsRecord(eGarmentType.Man)
+                    Call LoadDesignDefaultsRecord(eGarmentType.Man)
+                End If
                 Call GetStretchReduction()
                 Call LoadMenSloperComboBoxes()
 

@@ -47,7 +47,7 @@ Partial Public Class frmWSlopers
 
                 LoadWSloperControlArrays()
 
-                LoadFactoryFitDefaultsSettings()
+                LoadWomenFactoryDefaultSettings()
 
                 'Check if we are only loading a style
                 If gbLoadStyle = False Then

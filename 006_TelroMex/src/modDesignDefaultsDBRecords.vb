@@ -259,6 +259,7 @@ Module modDesignDefaultsDBRecords
                 ' Runs after every column is loaded and before the split below, so any value it
                 ' sets in NeckPoint or ShoulderPoint is used there.
                 If gbLoadStyle = False Then
+                    Call SetNewDesignGlobals()
                 End If
 
                 ' NeckPoint is not read from the row; the value already held in udtDefault is
@@ -534,6 +535,7 @@ Module modDesignDefaultsDBRecords
             ' When called from LoadDesignDefaultsRecord with no style loading, this runs before
             ' the chart row is read. It runs again there once a chart row is loaded.
             If gbLoadStyle = False Then
+                Call SetNewDesignGlobals()
             End If
 
         Catch ex As Exception

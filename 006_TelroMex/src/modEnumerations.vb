@@ -46,8 +46,10 @@ Module modEnumerations
         Metric = 1
     End Enum
 
+    ' The women's sloper is garment type 1 like every sloper screen (DrawWomen and ShowForm set 1;
+    ' the fit factory defaults give garment types 1, 3 and 5 their ease).
     Friend Enum eGarmentType
-        Woman = 0
+        Woman = 1
         Man = 1
         Child = 2
     End Enum
@@ -63,13 +65,15 @@ Module modEnumerations
         Fitted = 1
     End Enum
 
+    ' Numbers as the code's own literals and sibling 005's armhole routines use them (5 the drop
+    ' shoulder in DrawBackArmhole, 3 the one-arc armhole whose cap difference modSleeves zeroes).
     Friend Enum ArmholeType
-        Rounded = 1
-        Square = 2
-        DeepScoop = 3
-        ShallowScoop = 4
-        Halter = 5
-        DropShoulder = 6
+        Rounded = 0
+        DeepScoop = 1
+        ShallowScoop = 2
+        Halter = 3
+        Square = 4
+        DropShoulder = 5
     End Enum
 
     Friend Enum FrontNeckline

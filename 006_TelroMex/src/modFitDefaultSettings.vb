@@ -245,6 +245,7 @@ Module modFitDefaultSettings
         'set the sloper styling control values
         udtSetting.SSMove = udtDefault.SSMove
         udtSetting.PantHemMove = udtDefault.PantHemMove
+        udtSetting.PantHemCir = udtDefault.PantHemCir
         udtSetting.CfDrop = udtDefault.CfDrop
         udtSetting.CbDrop = udtDefault.CbDrop
         udtSetting.SsDrop = udtDefault.SsDrop

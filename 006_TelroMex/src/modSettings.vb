@@ -44,6 +44,7 @@ Module modSettings
                 If Not DBNull.Value.Equals(r("LastUpdate")) Then udtGlobal.LastUpdate = r("LastUpdate")
                 If Not DBNull.Value.Equals(r("Units")) Then udtGlobal.iUnits = r("Units")
                 If Not DBNull.Value.Equals(r("SkinName")) Then udtGlobal.SkinName = r("SkinName")
+                If Not DBNull.Value.Equals(r("BodyType")) Then udtGlobal.BodyType = r("BodyType")
                 If Not DBNull.Value.Equals(r("FitDefaults")) Then udtGlobal.OpenFitDefaultsFlag = r("FitDefaults")
                 If Not DBNull.Value.Equals(r("DesignDefaults")) Then udtGlobal.OpenDesignDefaultsFlag = r("DesignDefaults")
                 If Not DBNull.Value.Equals(r("OptionalData")) Then udtGlobal.OptionalDataFlag = r("OptionalData")

@@ -36,10 +36,17 @@ Public Class SloperTests
         Return oForm.Controls.Find(sName, True)(0)
     End Function
 
+    ''' <summary>No entity of the drawing has a NaN extent.</summary>
+    Friend Shared Sub AssertNoNaN(ByVal cad As CADEngine.NET.CADControl, ByVal sWhat As String)
+        Dim x0, y0, x1, y1 As Double
+        For h As Integer = 1 To cad.GetLastHandle()
+            If cad.IsValid(h) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then Assert.False(Double.IsNaN(x0 + y0 + x1 + y1), sWhat & " entity " & h)
+        Next
+    End Sub
+
     ''' <summary>Starts with the body type the settings hold, clicks the welcome button, then a second style.</summary>
     Private Shared Sub DraftAndRestyle(ByVal iBodyType As Integer, ByVal sChart As String, ByVal oButton As Func(Of frmWelcome, Button), ByVal oScreen As Func(Of Form))
-        modStructures.udtGlobal.BodyType = iBodyType
-        StartTests.StartUp()
+        StartTests.StartUp(iBodyType)
         Dim oDialogs As New List(Of String)
         Dim t As Timer = AnswerDialogs(oDialogs)
         Try
@@ -51,15 +58,18 @@ Public Class SloperTests
             Assert.Same(cad, modGlobals.gActiveCAD)
             Dim iFirst As Integer = cad.GetEntityCount()
             Assert.True(iFirst > 20, "pieces drawn: " & iFirst)
+            ' the fit, design and factory defaults reached the settings and the armholes were measured for the sleeve
+            Assert.True(modStructures.udtSetting.HipDepth > 0 AndAlso modStructures.udtSetting.KneeDepth > 0 AndAlso modStructures.udtSetting.PantsFinLength > 0 AndAlso modStructures.udtSetting.PantHemCir > 0)
+            AssertNoNaN(cad, modStructures.udtStyleText.UStyle)
             Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents/HTML/Summary.htm")))
             Dim sFirst As String = modStructures.udtStyleText.UStyle
-            Raise(f, "optStyleBtns", Control(f, "optStyle3"), EventArgs.Empty)
+            Raise(f, "optStyleBtns", Control(f, "optStyle2"), EventArgs.Empty)
             Assert.NotEqual(sFirst, modStructures.udtStyleText.UStyle)
             Assert.NotEqual(iFirst, cad.GetEntityCount())
+            AssertNoNaN(cad, modStructures.udtStyleText.UStyle)
             Assert.Equal("", String.Join(vbLf, oDialogs))
         Finally
             t.Dispose()
-            modStructures.udtGlobal.BodyType = 0
             Forms.frmMain.Dispose()
         End Try
     End Sub
@@ -79,23 +89,23 @@ Public Class SloperTests
         DraftAndRestyle(2, "Cameo_Sample_Client_Child", Function(w) w.btnCFitGarments, Function() Forms.frmCSlopers)
     End Sub
 
-    ''' <summary>Restyling the open women's screen (Sheath again, Princess, Bodysuit) drafts no NaN point: the fit defaults and stretch factor reach the settings.</summary>
+    ''' <summary>Restyling the open women's screen (Sheath again, Princess, Bodysuit, Bra) drafts no NaN point and raises no error: the fit defaults, stretch factor and factory bra settings reach the settings.</summary>
     <Fact>
     Public Sub WomenRestylesDraftNoNaNPoint()
-        modStructures.udtGlobal.BodyType = 0
         StartTests.StartUp()
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
         Try
             Forms.frmWelcome.btnWFitGarments.PerformClick()
             Dim f As Form = Forms.frmWSlopers
             Dim cad As CADEngine.NET.CADControl = CType(Control(f, "CAD1"), CADEngine.NET.CADControl)
-            For Each sStyle As String In {"optStyle1", "optStyle2", "optStyle11"}
+            For Each sStyle As String In {"optStyle1", "optStyle2", "optStyle11", "optStyle12"}
                 Raise(f, "optStyleBtns", Control(f, sStyle), EventArgs.Empty)
-                Dim x0, y0, x1, y1 As Double
-                For h As Integer = 1 To cad.GetLastHandle()
-                    If cad.IsValid(h) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then Assert.False(Double.IsNaN(x0 + y0 + x1 + y1), sStyle & " entity " & h)
-                Next
+                AssertNoNaN(cad, sStyle)
             Next
+            Assert.Equal("", String.Join(vbLf, oDialogs))
         Finally
+            t.Dispose()
             Forms.frmMain.Dispose()
         End Try
     End Sub

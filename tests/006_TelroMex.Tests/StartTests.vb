@@ -6,10 +6,17 @@ Imports TelroMex
 ''' </summary>
 Public Class StartTests
 
-    Friend Shared Sub StartUp()
+    ''' <summary>Starts on a fresh program folder whose settings hold the given body type.</summary>
+    Friend Shared Sub StartUp(Optional ByVal iBodyType As Integer = 0)
         ' the chart, style and settings a new process starts without (the tests share one process)
         modStructures.udtMeas = Nothing : modStructures.udtStyle = Nothing : modStructures.udtSetting = Nothing : modStructures.udtStyleText = Nothing : modStructures.Calc = Nothing
         modGlobals.gsSystemPath = FreshProgramFolder()
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoStyles.sdf")
+            cn.Open()
+            Dim cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Settings SET BodyType = @BodyType", cn)
+            cmd.Parameters.AddWithValue("@BodyType", iBodyType)
+            cmd.ExecuteNonQuery()
+        End Using
         GetType(Global.TelroMex.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
             .Invoke(New Global.TelroMex.My.MyApplication(), New Object() {Nothing, Nothing})
         System.Windows.Forms.Application.DoEvents()

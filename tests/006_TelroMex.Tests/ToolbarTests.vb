@@ -107,4 +107,19 @@ Public Class ToolbarTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DefaultsScreenReturnsToTheSlopers()
+        OpenWomen(False)
+        Try
+            Forms.frmWSlopers.tbDefaults.PerformClick()
+            Assert.True(Forms.frmDefaults.Visible)
+            Forms.frmDefaults.btnDone.PerformClick()
+            Assert.Equal("frmWSlopers", modGlobals.gsFormFlag)
+            Assert.True(Forms.frmWSlopers.Visible)
+            Assert.True(Forms.frmWSlopers.CAD1.GetEntityCount() > 20)
+        Finally
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class

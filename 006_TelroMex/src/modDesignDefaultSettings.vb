@@ -1,0 +1,91 @@
+Module modDesignDefaultSettings
+
+    ''' <summary>
+    ''' Factory settings of the women's slopers: the fit defaults, then the bra values no screen of
+    ''' this program sets (values as in the sibling design defaults).
+    ''' </summary>
+    Friend Sub LoadWomenFactoryDefaultSettings()
+
+        LoadFactoryFitDefaultsSettings()
+
+        udtSetting.BraHeight = 4
+        udtSetting.BraCfHeight = 1.5
+        udtSetting.BraCfWidth = 1
+        udtSetting.BraCbHeight = 2
+        udtSetting.BraUnderarmHeight = 0 '0 = standard
+        udtSetting.BraBand = 0.5 '= 1/2 inch
+        udtSetting.FStrapOffset = 0
+        udtSetting.BStrapOffset = 0
+        udtSetting.StrapWidth = 0.5
+
+        LoadPantsFinLength()
+
+    End Sub
+
+    ''' <summary>Factory settings of the men's slopers: the fit defaults and the pants length.</summary>
+    Friend Sub LoadMenFactoryDefaultSettings()
+        LoadFactoryFitDefaultsSettings()
+        LoadPantsFinLength()
+    End Sub
+
+    ''' <summary>Factory settings of the children's slopers: the fit defaults and the pants length.</summary>
+    Friend Sub LoadChildrenFactoryDefaultSettings()
+        LoadFactoryFitDefaultsSettings()
+        LoadPantsFinLength()
+    End Sub
+
+    ''' <summary>
+    ''' An unset pants length starts at the full inseam, the middle of the inseam length list the
+    ''' sloper screens fill (giInseam plus or minus 4).
+    ''' </summary>
+    Private Sub LoadPantsFinLength()
+        If udtSetting.PantsFinLength = 0 Then udtSetting.PantsFinLength = giInseam
+    End Sub
+
+    ''' <summary>
+    ''' Copies udtDefault into the current design's udtSetting and udtStyle (from sibling 011; this
+    ''' program has no length routines to recompute afterwards).
+    ''' </summary>
+    Friend Sub SetNewDesignGlobals()
+
+        'All Design Globals are reset based on previous Loop
+        udtSetting.SeamAll = udtDefault.SeamAll
+        udtSetting.FacingWidth = udtDefault.FacingWidth
+        udtSetting.HemWidth = udtDefault.HemWidth
+        udtSetting.SleeveHemWidth = udtDefault.SleeveHemWidth
+        udtSetting.SleeveCapHeight = udtDefault.SleeveCapHeight
+        udtSetting.SleeveElbowDepth = udtDefault.SleeveElbowDepth
+        udtSetting.SleeveElbowCir = udtDefault.SleeveElbowCir
+        udtSetting.SleeveCuffWidth = udtDefault.SleeveCuffWidth
+        udtSetting.SleeveCuffLength = udtDefault.SleeveCuffLength
+        udtSetting.CollarWidth = udtDefault.CollarWidth
+
+        'Design Waistband
+        udtSetting.WaistbandWidth = udtDefault.WaistbandWidth
+
+        'Knee Measurrements
+        udtSetting.KneeCir = udtDefault.PantKneeWidth
+        If udtDefault.PantKneeDepth = 0 Then udtDefault.PantKneeDepth = gdSideseam / 2 + 3
+        udtSetting.KneeDepth = udtDefault.PantKneeDepth
+        udtSetting.PantFlare = udtDefault.PantFlare
+        udtStyle.CrotchCut = udtDefault.PantCrotchCut
+
+        'udtSettings values
+        udtSetting.HemFlare = udtDefault.HemFlare
+        udtSetting.FlareDepth = udtDefault.FlareDepth
+        udtSetting.CfExtension = udtDefault.CfExtension
+        udtSetting.CbExtension = udtDefault.CbExtension
+        udtSetting.PktOpen = udtDefault.PktOpen
+        udtSetting.PktDepth = udtDefault.PktDepth
+        udtSetting.BagDepth = udtDefault.BagDepth
+
+        'udtStyle values
+        udtStyle.TopLenOption = udtDefault.TopLenOption
+        udtStyle.SleeveLenOption = udtDefault.SleeveLengthOption
+        udtStyle.SkirtLenOption = udtDefault.SkirtLenOption
+        udtStyle.SheathLenOption = udtDefault.SheathLenOption
+        udtStyle.PantLenOption = udtDefault.PantLengthOption
+
+    End Sub
+
+End Module
