@@ -44,7 +44,8 @@ Partial Public Class frmActivewear
                 LoadCollarComboBoxes()
                 LoadEaseComboBoxes()
                 LoadDrawingSymbolFiles()
-                SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes.
+                If gbLoadStyle Then LoadActivewearControls() Else SetStyleOptions("Style")
             End If
 
             ' The caption and glyph name the action the button will take, the opposite of the

@@ -37,6 +37,7 @@ Partial Class frmCatalog
         Me.picFront = New System.Windows.Forms.PictureBox()
         Me.picSide = New System.Windows.Forms.PictureBox()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CAD1
@@ -62,6 +63,42 @@ Partial Class frmCatalog
         Me.navbarGarments.Location = New System.Drawing.Point(12, 224)
         Me.navbarGarments.Name = "navbarGarments"
         Me.navbarGarments.Size = New System.Drawing.Size(300, 200)
+        Me.navbarGarments.Groups.AddRange(New DevExpress.XtraNavBar.NavBarGroup() {Me.barSlopers, Me.barFoundation, Me.barActivewear, Me.barSwimwear, Me.barPants, Me.barSkirts, Me.barAccessory})
+        '
+        'barSlopers
+        '
+        Me.barSlopers.Caption = "Fit Garments"
+        Me.barSlopers.Name = "barSlopers"
+        '
+        'barFoundation
+        '
+        Me.barFoundation.Caption = "Foundation"
+        Me.barFoundation.Name = "barFoundation"
+        '
+        'barActivewear
+        '
+        Me.barActivewear.Caption = "Activewear"
+        Me.barActivewear.Name = "barActivewear"
+        '
+        'barSwimwear
+        '
+        Me.barSwimwear.Caption = "Swimwear"
+        Me.barSwimwear.Name = "barSwimwear"
+        '
+        'barPants
+        '
+        Me.barPants.Caption = "Pants"
+        Me.barPants.Name = "barPants"
+        '
+        'barSkirts
+        '
+        Me.barSkirts.Caption = "Skirts"
+        Me.barSkirts.Name = "barSkirts"
+        '
+        'barAccessory
+        '
+        Me.barAccessory.Caption = "Accessories"
+        Me.barAccessory.Name = "barAccessory"
         '
         'picBack
         '
@@ -87,11 +124,19 @@ Partial Class frmCatalog
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(300, 200)
         '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(12, 436)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(140, 26)
+        Me.btnDone.Text = "Done"
+        '
         'frmCatalog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 676)
+        Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.picSide)
         Me.Controls.Add(Me.picFront)
@@ -123,5 +168,6 @@ Partial Class frmCatalog
     Friend WithEvents picFront As System.Windows.Forms.PictureBox
     Friend WithEvents picSide As System.Windows.Forms.PictureBox
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

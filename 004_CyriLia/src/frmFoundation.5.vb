@@ -56,7 +56,8 @@ Partial Public Class frmFoundation
                 'Technical drawings
                 LoadDrawingSymbolFiles()
 
-                SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes.
+                If gbLoadStyle Then LoadFoundationControls() Else SetStyleOptions("Style")
 
             End If
 

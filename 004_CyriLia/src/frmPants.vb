@@ -32,9 +32,10 @@ Partial Public Class frmPants
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
                 End If
-                LoadEaseComboBoxes()
+                LoadPantsComboBoxes()
                 LoadDrawingSymbolFiles()
-                SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes.
+                If gbLoadStyle Then LoadPantControls() Else SetStyleOptions("Style")
             End If
 
             If Not udtGlobal.ShowSloper Then
@@ -441,6 +442,151 @@ Partial Public Class frmPants
         End If
         udtSetting.WaistEase = cmbWaistEase.Text / udtGlobal.dUnits
         EnableSettingsByStyle("")
+    End Sub
+
+    ' The pocket and flap slots of the Pocket tab, as frmActivewear handles them.
+    Private Sub cmbPocket1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged
+
+        Dim sPocketStyle As String = ""
+        Dim dHeight As Double = 0.0
+        Dim dWidth As Double = 0.0
+
+        If bIsLoading = True Then Exit Sub
+
+        Dim iIndex As Integer = DirectCast(sender, ComboBoxEdit).Tag
+
+        'update structure and text values
+        udtStyle.Pocket1 = cmbPocket1.SelectedIndex
+        udtStyleText.Pocket1 = cmbPocket1.Text
+        udtStyle.Pocket2 = cmbPocket2.SelectedIndex
+        udtStyleText.Pocket2 = cmbPocket2.Text
+        udtStyle.Pocket3 = cmbPocket3.SelectedIndex
+        udtStyleText.Pocket3 = cmbPocket3.Text
+        udtStyle.Pocket4 = cmbPocket4.SelectedIndex
+        udtStyleText.Pocket4 = cmbPocket4.Text
+
+        'sets sPocketStyle based on pocket # selected in combo passed to function
+        Select Case iIndex
+            Case 1 : sPocketStyle = cmbPocket1.Text
+            Case 2 : sPocketStyle = cmbPocket2.Text
+            Case 3 : sPocketStyle = cmbPocket3.Text
+            Case 4 : sPocketStyle = cmbPocket4.Text
+        End Select
+
+        'enable/disable pocket size settings based on style and size
+        EnablePocketSettings()
+
+        GetDefaultPocketSizes(sPocketStyle, dHeight, dWidth)
+        udtSetting.UPocketHeight = dHeight
+        udtSetting.UPocketWidth = dWidth
+
+        'change height/width combos to match pocket and style
+        CType(cmbPocketHeight(iIndex), ComboBoxEdit).Text = dHeight.ToString
+        CType(cmbPocketWidth(iIndex), ComboBoxEdit).Text = dWidth.ToString
+
+        'fill pocket height combo box size with values
+        SetComboPocketSize()
+        SetComboFlapSize()
+
+        'enable/disable settings based on style
+        SetStyleOptions("")
+
+    End Sub
+
+    Private Sub cmbFlap_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPocket8.SelectedIndexChanged, cmbPocket7.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged
+
+        Dim sPocketStyle As String = ""
+        Dim dHeight As Double = 0
+        Dim dWidth As Double = 0
+
+        If bIsLoading = True Then Exit Sub
+
+        Dim iIndex As Integer = DirectCast(sender, ComboBoxEdit).Tag
+
+        'update structure and text values
+        udtStyle.Pocket5 = cmbPocket5.SelectedIndex
+        udtStyleText.Pocket5 = cmbPocket5.Text
+        udtStyle.Pocket6 = cmbPocket6.SelectedIndex
+        udtStyleText.Pocket6 = cmbPocket6.Text
+        udtStyle.Pocket7 = cmbPocket7.SelectedIndex
+        udtStyleText.Pocket7 = cmbPocket7.Text
+        udtStyle.Pocket8 = cmbPocket8.SelectedIndex
+        udtStyleText.Pocket8 = cmbPocket8.Text
+
+        'get sPocketStyle based on number passed in index
+        Select Case iIndex
+            Case 5 : sPocketStyle = cmbPocket5.Text
+            Case 6 : sPocketStyle = cmbPocket6.Text
+            Case 7 : sPocketStyle = cmbPocket7.Text
+            Case 8 : sPocketStyle = cmbPocket8.Text
+        End Select
+
+        'enable/disable pocket size settings based on style and size
+        EnablePocketSettings()
+
+        GetDefaultFlapSizes(sPocketStyle, dHeight, dWidth)
+        udtSetting.UFLapHeight = dHeight
+        udtSetting.UFlapWidth = dWidth
+
+        'change height/width combos to match pocket and style
+        CType(cmbPocketHeight(iIndex), ComboBoxEdit).Text = dHeight.ToString
+        CType(cmbPocketWidth(iIndex), ComboBoxEdit).Text = dWidth.ToString
+
+        'fill pocket height combo box size with values
+        SetComboPocketSize()
+        SetComboFlapSize()
+
+        'enable/disable settings based on style
+        SetStyleOptions("")
+
+    End Sub
+
+    Private Sub cmbPktHeight(sender As Object, e As System.EventArgs) Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged
+
+        If bIsLoading = True Then Exit Sub
+
+        Dim iIndex As Integer = DirectCast(sender, ComboBoxEdit).Tag
+
+        udtSetting.UPocketHeight = CType(cmbPocketHeight(iIndex), ComboBoxEdit).Text / udtGlobal.dUnits
+
+        SetStyleOptions("PktSize")
+
+    End Sub
+
+    Private Sub cmbFlapHeight(sender As Object, e As System.EventArgs) Handles cmbPktHeight8.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight5.SelectedIndexChanged
+
+        If bIsLoading = True Then Exit Sub
+
+        Dim iIndex As Integer = DirectCast(sender, ComboBoxEdit).Tag
+
+        udtSetting.UFLapHeight = CType(cmbPocketHeight(iIndex), ComboBoxEdit).Text / udtGlobal.dUnits
+
+        SetStyleOptions("FlapSize")
+
+    End Sub
+
+    Private Sub cmbPktWidth(sender As Object, e As System.EventArgs) Handles cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+
+        If bIsLoading = True Then Exit Sub
+
+        Dim iIndex As Integer = DirectCast(sender, ComboBoxEdit).Tag
+
+        udtSetting.UPocketWidth = CType(cmbPocketWidth(iIndex), ComboBoxEdit).Text / udtGlobal.dUnits
+
+        EnableSettingsByStyle("PktSize")
+
+    End Sub
+
+    Private Sub cmbFlapWidth(sender As Object, e As System.EventArgs) Handles cmbPktWidth8.SelectedIndexChanged, cmbPktWidth7.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged
+
+        If bIsLoading = True Then Exit Sub
+
+        Dim iIndex As Integer = DirectCast(sender, ComboBoxEdit).Tag
+
+        udtSetting.UFlapWidth = CType(cmbPocketWidth(iIndex), ComboBoxEdit).Text / udtGlobal.dUnits
+
+        EnableSettingsByStyle("FlapSize")
+
     End Sub
 
     Private Sub ToolbarButtons(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbSloper.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, tbFullScreen.ItemClick, tbDecimal.ItemClick, tbEase.ItemClick, tbHelp.ItemClick

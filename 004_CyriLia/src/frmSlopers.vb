@@ -32,9 +32,10 @@ Partial Public Class frmSlopers
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
                 End If
-                LoadEaseComboBoxes()
+                LoadSloperComboBoxes()
                 LoadDrawingSymbolFiles()
-                SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes.
+                If gbLoadStyle Then LoadSloperControls() Else SetStyleOptions("Style")
             End If
         Catch ex As Exception
             GeneralError(System.Reflection.MethodInfo.GetCurrentMethod.Name, ex)

@@ -51,7 +51,8 @@ Partial Public Class frmSwimwear
                 LoadSwimwearComboBoxes()
 
                 LoadDrawingSymbolFiles()
-                SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes.
+                If gbLoadStyle Then LoadSwimwearControls() Else SetStyleOptions("Style")
             End If
 
             ' The caption offers the opposite of the current state: "Show Overlay" while the

@@ -101,11 +101,19 @@ Module modComboBoxes
     ''' default size when none is stored, since the pocket drafts read those boxes as numbers.
     ''' </summary>
     Friend Sub LoadActivewearComboBoxes()
+        FillComboBoxes(frmActivewear, Function(s) Not IsSleeveCombo(s) And Not IsCollarCombo(s) And Not IsEaseCombo(s))
+        LoadPocketComboBoxes()
+    End Sub
+
+    ''' <summary>
+    ''' The pocket slots of the current screen's control arrays show their stored style, and each
+    ''' pocket size box its stored size, or the style's default size when none is stored.
+    ''' </summary>
+    Private Sub LoadPocketComboBoxes()
         Dim iCntr As Integer
         Dim dHeight, dWidth As Double
         Dim iPocket As Integer() = {0, udtStyle.Pocket1, udtStyle.Pocket2, udtStyle.Pocket3, udtStyle.Pocket4, udtStyle.Pocket5, udtStyle.Pocket6, udtStyle.Pocket7, udtStyle.Pocket8}
         Try
-            FillComboBoxes(frmActivewear, Function(s) Not IsSleeveCombo(s) And Not IsCollarCombo(s) And Not IsEaseCombo(s))
             For iCntr = 1 To 8
                 If cmbPocket(iCntr) Is Nothing Then Continue For
                 If iPocket(iCntr) >= 0 And iPocket(iCntr) < cmbPocket(iCntr).Properties.Items.Count Then cmbPocket(iCntr).SelectedIndex = iPocket(iCntr)
@@ -122,6 +130,24 @@ Module modComboBoxes
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' All the pants, skirt and fit-garment lists, ease included; the pants and skirt pocket slots
+    ''' as activewear's.
+    ''' </summary>
+    Friend Sub LoadPantsComboBoxes()
+        FillComboBoxes(frmPants, Function(s) True)
+        LoadPocketComboBoxes()
+    End Sub
+
+    Friend Sub LoadSkirtComboBoxes()
+        FillComboBoxes(frmSkirts, Function(s) True)
+        LoadPocketComboBoxes()
+    End Sub
+
+    Friend Sub LoadSloperComboBoxes()
+        FillComboBoxes(frmSlopers, Function(s) True)
     End Sub
 
     Friend Sub LoadSleeveComboBoxes()
@@ -158,6 +184,23 @@ Module modComboBoxes
     ''' </summary>
     Friend Sub LoadSwimwearComboBoxes()
         FillComboBoxes(frmSwimwear, Function(s) True)
+    End Sub
+
+    ''' <summary>
+    ''' The accessory lists: seams, pocket and flap as the other screens; the size boxes run to 60,
+    ''' as the factory sizes do (a locker caddy is 36 high, a bath wrap 30 long).
+    ''' </summary>
+    Friend Sub LoadAccessoriesComboBoxes()
+        Dim d As Double
+        FillComboBoxes(frmAccessories, Function(s) True)
+        cmbPocket(1).SelectedIndex = udtStyle.Pocket1
+        cmbPocket(5).SelectedIndex = udtStyle.Pocket5
+        For Each cmb As ComboBoxEdit In New ComboBoxEdit() {cmbALength, cmbAWidth, cmbADepth, cmbAHeight, cmbACircum, cmbOpenHeight, cmbOpenWidth}
+            cmb.Properties.Items.Clear()
+            For d = 0 To 60 Step 0.25
+                cmb.Properties.Items.Add(Math.Round(d * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString)
+            Next
+        Next
     End Sub
 
     ''' <summary>

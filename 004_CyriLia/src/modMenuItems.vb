@@ -33,6 +33,13 @@ Module modMenuItems
                 Case "tbSloper"
                     udtGlobal.ShowSloper = Not udtGlobal.ShowSloper
                     DrawWomen()
+                    ' The button names what the next click does, as the screens set it on load.
+                    If tbSloper IsNot Nothing Then
+                        tbSloper.Caption = If(udtGlobal.ShowSloper, "Hide Overlay", "Show Overlay")
+                        tbSloper.Glyph = If(udtGlobal.ShowSloper, My.Resources.HideSloper, My.Resources.ShowSloper)
+                    End If
+                    ' The overlay is drafted with the style, so the style is drafted again.
+                    SetStyleOptions("")
 
                 Case "tbZoomAll"
                     gActiveCAD.ZoomAllTool()

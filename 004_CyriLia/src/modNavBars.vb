@@ -29,6 +29,7 @@ Module modNavBars
             frmCatalog.barActivewear.Visible = False
             frmCatalog.barSwimwear.Visible = False
             frmCatalog.barPants.Visible = False
+            frmCatalog.barSkirts.Visible = False
             frmCatalog.barAccessory.Visible = False
             '
             sSQL = "SELECT * FROM StyleOptions " &

@@ -1009,6 +1009,7 @@ Friend Module modPocketNavigation
     Friend Sub EnableIntegratedPantsPockets()
 
         '   pocket style REQUIRES a pocket on the front
+        ' No screen has an eleventh lower-pocket button, so LPockets(11) is set only where one is.
 
         Select Case udtStyleText.LStyle
 
@@ -1027,7 +1028,7 @@ Friend Module modPocketNavigation
                     LPockets(udtStyle.LPocket).Checked = True
                 End If
 
-                LPockets(11).Enabled = True
+                If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = True
                 LPockets(3).Enabled = True
                 LPockets(4).Enabled = False
                 LPockets(5).Enabled = True
@@ -1056,7 +1057,7 @@ Friend Module modPocketNavigation
             Case "Sweat Pants", "Pegged", "Briefs", "Work Out", "Inset Panel"
 
                 '   Pockets with bags are not an option for these styles
-                LPockets(11).Enabled = False
+                If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = False
                 LPockets(4).Enabled = False
                 LPockets(5).Enabled = False
                 LPockets(6).Enabled = False
@@ -1073,7 +1074,7 @@ Friend Module modPocketNavigation
             Case "Sailor"
 
                 '   Bags with bags is not an option for these styles
-                LPockets(11).Enabled = False
+                If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = False
                 LPockets(10).Enabled = False
                 LPockets(4).Enabled = False
                 LPockets(5).Enabled = False
@@ -1095,7 +1096,7 @@ Friend Module modPocketNavigation
                     ' Only these waist styles allow the pockets with bags. Every other waist
                     ' disables them and clears a matching stored pocket.
                     Case 1, 2, 4, 6, 8
-                        LPockets(11).Enabled = True
+                        If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = True
                         LPockets(3).Enabled = True
                         LPockets(4).Enabled = True
                         LPockets(5).Enabled = True
@@ -1105,7 +1106,7 @@ Friend Module modPocketNavigation
 
                     Case Else
                         '   Pockets with bags are not an option
-                        LPockets(11).Enabled = False
+                        If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = False
                         LPockets(4).Enabled = False
                         LPockets(5).Enabled = False
                         LPockets(6).Enabled = False
@@ -1138,7 +1139,7 @@ Friend Module modPocketNavigation
         LPockets(0).Enabled = True
         ' Every button is enabled first, so each style group below only has to disable. If this
         ' block is moved after the Select, the style and waist restrictions are undone.
-        LPockets(11).Enabled = True
+        If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = True
         LPockets(2).Enabled = True
         LPockets(1).Enabled = True
         LPockets(8).Enabled = True
@@ -1160,7 +1161,7 @@ Friend Module modPocketNavigation
             Case "Paper Bag", "Knife Pleats", "Eight Panel", "Inset Panel"
 
                 '   Bags with bags is not an option for these styles
-                LPockets(11).Enabled = False
+                If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = False
                 LPockets(2).Enabled = False
                 LPockets(1).Enabled = False
                 LPockets(8).Enabled = False
@@ -1223,7 +1224,7 @@ Friend Module modPocketNavigation
 
             Case 3, 5, 9, 11
                 '   No pockets with bags allowed today
-                LPockets(11).Enabled = False
+                If LPockets(11) IsNot Nothing Then LPockets(11).Enabled = False
                 LPockets(4).Enabled = False
                 LPockets(5).Enabled = False
                 LPockets(6).Enabled = False

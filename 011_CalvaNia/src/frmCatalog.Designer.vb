@@ -40,6 +40,8 @@ Partial Class frmCatalog
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
+        Me.btnOpen = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'navbarGarments
@@ -144,6 +146,20 @@ Partial Class frmCatalog
         Me.PrintableComponentLink1.Component = Me.rtfEdit
         Me.PrintableComponentLink1.PrintingSystemBase = Me.PrintingSystem1
         '
+        'btnOpen
+        '
+        Me.btnOpen.Location = New System.Drawing.Point(700, 490)
+        Me.btnOpen.Name = "btnOpen"
+        Me.btnOpen.Size = New System.Drawing.Size(90, 24)
+        Me.btnOpen.Text = "Open Style"
+        '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(800, 490)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(90, 24)
+        Me.btnDone.Text = "Done"
+        '
         'frmCatalog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -157,6 +173,8 @@ Partial Class frmCatalog
         Me.Controls.Add(Me.picBack)
         Me.Controls.Add(Me.picSide)
         Me.Controls.Add(Me.rtfEdit)
+        Me.Controls.Add(Me.btnOpen)
+        Me.Controls.Add(Me.btnDone)
         Me.Name = "frmCatalog"
         Me.Text = "Style Catalog"
         Me.ResumeLayout(False)
@@ -183,5 +201,7 @@ Partial Class frmCatalog
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
+    Friend WithEvents btnOpen As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

@@ -47,6 +47,8 @@ Partial Public Class frmJumpsuits
 
                 frmMain.sbChartName.Caption = "Chart Name:  " & udtMeas.ChartName
 
+                LoadPocketComboBoxes()
+
                 LoadDrawingSymbolFiles()
 
                 CAD1.SetTextHeight(-1, udtText.TextHeight)
@@ -1088,6 +1090,53 @@ Partial Public Class frmJumpsuits
         If bIsLoading Then Exit Sub
         udtSetting.YokeGathers = CDbl(cmbYokeGathers.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktOpen.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PktOpen = CDbl(cmbPktOpen.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPktDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PktDepth = CDbl(cmbPktDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPktBag_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktBag.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.BagDepth = CDbl(cmbPktBag.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' Slots 1 to 4 are pockets and 5 to 8 flaps; the pocket tab draws them.
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+        giComponentFlag = 4
+        SetStyleOptions("PocketTab")
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        giComponentFlag = 4
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        giComponentFlag = 4
+        EnableSettingsByStyle("FlapSize")
     End Sub
 
 #End Region

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The home screen: one button a garment type (its Tag is the garment type), the measurement charts,
-''' the defaults and exit.
+''' the style catalog, the collections, the defaults and exit.
 ''' </summary>
 Public Class frmWelcome
 
@@ -28,6 +28,28 @@ Public Class frmWelcome
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         frmMain.Close()
+    End Sub
+
+    Private Sub btnStyleCatalog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStyleCatalog.Click
+        gsPrevFormLoadedFlag = "frmWelcome"
+        DrawWomen()
+        UnloadPrevFormLoaded()
+        gbOpenStyle = True
+        gbSaveStyle = False
+        gbPrintStyle = False
+        gsFormFlag = "frmCatalog"
+        ShowForm(gsFormFlag)
+    End Sub
+
+    Private Sub btnCollections_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCollections.Click
+        gsPrevFormLoadedFlag = "frmWelcome"
+        UnloadPrevFormLoaded()
+        DrawWomen()
+        gbOpenStyle = False
+        gbSaveStyle = False
+        gbPrintStyle = False
+        gsFormFlag = "frmCollections"
+        ShowForm(gsFormFlag)
     End Sub
 
 End Class

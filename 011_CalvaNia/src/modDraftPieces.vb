@@ -53,11 +53,11 @@ Module modDraftPieces
     End Function
 
     Friend Sub AccordionPocket(ByVal i As Integer)
-        DraftBlockPiece("Accordion Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Accordion Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub AngledPocket(ByVal i As Integer)
-        DraftBlockPiece("Angled Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Angled Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub BandCollarForNoClosure()
@@ -77,11 +77,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub BandedPocket(ByVal i As Integer)
-        DraftBlockPiece("Banded Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Banded Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub BandedTuckedPocket(ByVal i As Integer)
-        DraftBlockPiece("Banded Tucked Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Banded Tucked Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub BarrelPurse()
@@ -89,15 +89,15 @@ Module modDraftPieces
     End Sub
 
     Friend Sub BaseballPocket(ByVal i As Integer)
-        DraftBlockPiece("Baseball Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Baseball Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub BellowsFlap(ByVal i As Integer)
-        DraftBlockPiece("Bellows Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Bellows Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub BellowsPocket(ByVal i As Integer)
-        DraftBlockPiece("Bellows Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Bellows Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub BindingCollar()
@@ -121,7 +121,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub BoxPocket(ByVal i As Integer)
-        DraftBlockPiece("Box Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Box Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub ChapelMitts()
@@ -129,11 +129,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub ChevronFlap(ByVal i As Integer)
-        DraftBlockPiece("Chevron Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Chevron Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub ChevronPocket(ByVal i As Integer)
-        DraftBlockPiece("Chevron Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Chevron Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub ClamShellPurse()
@@ -205,11 +205,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub DiamondFlap(ByVal i As Integer)
-        DraftBlockPiece("Diamond Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Diamond Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub DiamondPocket(ByVal i As Integer)
-        DraftBlockPiece("Diamond Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Diamond Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub DrapedHood()
@@ -849,7 +849,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub GatheredBandPocket(ByVal i As Integer)
-        DraftBlockPiece("Gathered Band Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Gathered Band Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub GatheredClutch()
@@ -861,11 +861,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub GussetPatchPocket(ByVal i As Integer)
-        DraftBlockPiece("Gusset Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Gusset Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub HoodiePocket(ByVal i As Integer)
-        DraftBlockPiece("Hoodie Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Hoodie Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub InseamPocket()
@@ -885,7 +885,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub JeansPatchPocket(ByVal i As Integer)
-        DraftBlockPiece("Jeans Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Jeans Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub KnitBand()
@@ -945,7 +945,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub PatchPocket(ByVal i As Integer)
-        DraftBlockPiece("Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub PeterPanCollar()
@@ -957,23 +957,23 @@ Module modDraftPieces
     End Sub
 
     Friend Sub PleatedFlap(ByVal i As Integer)
-        DraftBlockPiece("Pleated Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Pleated Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub PleatedHorizontalPocket(ByVal i As Integer)
-        DraftBlockPiece("Pleated Horizontal Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Pleated Horizontal Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub PleatedVerticalPocket(ByVal i As Integer)
-        DraftBlockPiece("Pleated Vertical Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Pleated Vertical Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub PointedFlap(ByVal i As Integer)
-        DraftBlockPiece("Pointed Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Pointed Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub PointedPocket(ByVal i As Integer)
-        DraftBlockPiece("Pointed Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Pointed Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub PointedVeil()
@@ -985,7 +985,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub RectangleFlap(ByVal i As Integer)
-        DraftBlockPiece("Rectangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Rectangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub RibbingCollar()
@@ -997,11 +997,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub RoundFlap(ByVal i As Integer)
-        DraftBlockPiece("Round Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Round Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub RoundPocket(ByVal i As Integer)
-        DraftBlockPiece("Round Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Round Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub RuffleCollar()
@@ -1025,11 +1025,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub ScallopedFlap(ByVal i As Integer)
-        DraftBlockPiece("Scalloped Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Scalloped Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub ScallopedPocket(ByVal i As Integer)
-        DraftBlockPiece("Scalloped Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Scalloped Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub ScallopedShawlCollar(ByVal BustAdj As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
@@ -1085,7 +1085,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub SlantFlap(ByVal i As Integer)
-        DraftBlockPiece("Slant Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Slant Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub SpaWrap()
@@ -1121,11 +1121,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub TabFlap(ByVal i As Integer)
-        DraftBlockPiece("Tab Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Tab Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub TabPocket(ByVal i As Integer)
-        DraftBlockPiece("Tab Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Tab Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub ThumbedMitts()
@@ -1149,19 +1149,19 @@ Module modDraftPieces
     End Sub
 
     Friend Sub TriangleFlap(ByVal i As Integer)
-        DraftBlockPiece("Triangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Triangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub TuckedFlap(ByVal i As Integer)
-        DraftBlockPiece("Tucked Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Tucked Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub TulipFlap(ByVal i As Integer)
-        DraftBlockPiece("Tulip Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftBlockPiece("Tulip Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
     End Sub
 
     Friend Sub TulipPocket(ByVal i As Integer)
-        DraftBlockPiece("Tulip Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Tulip Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub TurtleNeckCollar()
@@ -1169,7 +1169,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub UpperCargoPocket(ByVal i As Integer)
-        DraftBlockPiece("Upper Cargo Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Upper Cargo Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub UpperInseamPocket()
@@ -1189,7 +1189,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub VeePatchPocket(ByVal i As Integer)
-        DraftBlockPiece("Vee Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Vee Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub VeeStarCollar()
@@ -1225,7 +1225,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub ZipPatchPocket(ByVal i As Integer)
-        DraftBlockPiece("Zip Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftBlockPiece("Zip Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub ZipPouchPocket()

@@ -78,7 +78,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum CadLayers
-        Pattern = 0
+        Pattern = -1
     End Enum
 
     Friend Enum Closure
@@ -539,8 +539,8 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum Layer
-        UFront = 0
-        UBack = 1
+        UFront = lyUFront
+        UBack = lyUBack
     End Enum
 
     Friend Enum LayerConstant
@@ -573,7 +573,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum LayerNum
-        PATTERN = 0
+        PATTERN = lyLFront
     End Enum
 
     Friend Enum LengthConstants
@@ -605,14 +605,16 @@ Partial Module modEnumerations
         BateauSweep = 3
     End Enum
 
+    ' The front necklines named here are none of this program's FNeckline options (1 and up), so
+    ' below zero.
     Friend Enum NecklineConstants
-        btsFlowerShape = 0
-        btsButtons = 1
-        btsLacing = 2
+        btsFlowerShape = -1
+        btsButtons = -2
+        btsLacing = -3
         bNeckstraight = 3
         straightNeck = 4
-        Crossover = 5
-        Bodice_with_Buttons = 6
+        Crossover = -5
+        Bodice_with_Buttons = -6
     End Enum
 
     Friend Enum NecklineH
@@ -639,11 +641,11 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum PieceNameText
-        SFRONT = 0
-        WaistTab = 1
-        SBACK = 2
-        BSidLHip = 3
-        FFACING = 4
+        SFRONT = lyLFront
+        WaistTab = lyYFront
+        SBACK = lyLBack
+        BSidLHip = lyLSBack
+        FFACING = lyFacingFront
     End Enum
 
     Friend Enum RowString
@@ -654,14 +656,14 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum SeamCode
-        YFront = 0
-        SBFRONT = 1
-        FSidWHip = 2
-        FSidLHip = 3
-        BBACK = 4
-        BSidLHip = 5
-        FRONT = 6
-        FFACING = 7
+        YFront = lyYFront
+        SBFRONT = lyLFront
+        FSidWHip = lyLCFront
+        FSidLHip = lyLSFront
+        BBACK = lyLBack
+        BSidLHip = lyLSBack
+        FRONT = lyLFront
+        FFACING = lyFacingFront
     End Enum
 
     Friend Enum Shape
@@ -718,10 +720,10 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum StyleLayers
-        UFront = 0
-        UBack = 1
-        USFront = 2
-        USBack = 3
+        UFront = lyUFront
+        UBack = lyUBack
+        USFront = lyUSFront
+        USBack = lyUSBack
     End Enum
 
     Friend Enum TrainStyles
@@ -880,12 +882,14 @@ Partial Module modEnumerations
         eV = 4
     End Enum
 
+    ' giComponentFlag values: the garment itself is 1 (ENUM_COMPONENT_FLAG.STYLE); no screen here
+    ' drafts linings or fleece.
     Friend Enum eComponentFlag
         BackYoke = 0
-        FullLining = 1
-        Lining = 2
-        Fleece = 3
-        Fabric = 4
+        FullLining = 11
+        Lining = 12
+        Fleece = 13
+        Fabric = 1
     End Enum
 
     Friend Enum eCustomBoxButtons
@@ -927,12 +931,12 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum eDress
-        Classic = 0
-        DressSlit = 1
-        ColumnGored = 2
-        ColumnFlare = 3
-        BodiceFlare = 4
-        GodetAccent = 5
+        Classic = 1
+        DressSlit = 21
+        ColumnGored = 22
+        ColumnFlare = 23
+        BodiceFlare = 24
+        GodetAccent = 25
     End Enum
 
     Friend Enum eFNeckline
@@ -964,31 +968,33 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum eGarmentPieces
-        Skirt_Back = 0
-        Skirt_Front = 1
+        Skirt_Back = lyLBack
+        Skirt_Front = lyLFront
     End Enum
 
+    ' giGarmentType values (modGlobals.Garment); the types this program has no screen for never
+    ' match.
     Friend Enum eGarmentType
-        Maternity = 0
-        TopMaternity = 1
-        Trouser = 2
-        Shorts = 3
-        PrincessSeam = 4
-        Dress = 1
-        Jumpsuit = 6
-        Pants = 7
-        Romper = 8
-        Cardigan = 9
-        Coveralls = 10
-        Lehenga = 11
-        Petticoat = 12
-        Skirt = 13
-        UnitedFrontBack = 14
-        SlantSeam = 15
-        Cowl = 16
-        DressJumper = 17
-        Vest = 18
-        Tunic = 19
+        Maternity = 20
+        TopMaternity = 21
+        Trouser = 22
+        Shorts = 23
+        PrincessSeam = 24
+        Dress = 3
+        Jumpsuit = 5
+        Pants = 6
+        Romper = 28
+        Cardigan = 29
+        Coveralls = 30
+        Lehenga = 31
+        Petticoat = 32
+        Skirt = 8
+        UnitedFrontBack = 34
+        SlantSeam = 35
+        Cowl = 36
+        DressJumper = 37
+        Vest = 38
+        Tunic = 39
     End Enum
 
     Friend Enum eGarmentTypes
@@ -1012,18 +1018,20 @@ Partial Module modEnumerations
         eSewingHem = 1
     End Enum
 
+    ' The hem shape buttons' Tags: 1 Straight, 3 V-Front, 5 V-Side, 6 Rounded, 7 V-Back, 8 Fish Tail;
+    ' the shapes this program has no button for are past them.
     Friend Enum eHemShape
         Angled = 0
-        Fish = 1
-        Fishtail = 2
+        Fish = 8
+        Fishtail = 8
         VFront = 3
-        VFrontSmooth = 4
+        VFrontSmooth = 24
         VSide = 5
-        VSideBck = 6
-        VHemRND = 7
-        EHL = 8
-        RoundedPoint = 9
-        Straight = 10
+        VSideBck = 7
+        VHemRND = 25
+        EHL = 26
+        RoundedPoint = 6
+        Straight = 1
         SplitAndDouble = 11
         Tapered = 12
         Scarf = 13
@@ -1039,24 +1047,26 @@ Partial Module modEnumerations
         Pegged = 23
     End Enum
 
+    ' The hem sweep buttons' Tags (1 Straight, 2 Flared); no button is a bell sweep.
     Friend Enum eHemSweep
-        Straight = 0
-        Flared = 1
-        Bell = 2
+        Straight = 1
+        Flared = 2
+        Bell = -1
     End Enum
 
+    ' The hemline treatment buttons' Tags: 0 None, 1 Ruffle, 6 Godets; the others are none of them.
     Friend Enum eHemTreatment
         None = 0
         Ruffle = 1
-        Godet = 2
-        Bubble = 3
-        Folds = 4
-        HemBand = 5
-        Rouleau = 6
-        Shirring = 7
-        Tuck = 8
-        Gathered = 9
-        Tier = 10
+        Godet = 6
+        Bubble = 23
+        Folds = 24
+        HemBand = 25
+        Rouleau = 26
+        Shirring = 27
+        Tuck = 28
+        Gathered = 29
+        Tier = 30
     End Enum
 
     Friend Enum eHemlineSweep
@@ -1087,7 +1097,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum eLayers
-        eBackMarkings = 0
+        eBackMarkings = lyLBack
     End Enum
 
     Friend Enum eLength
@@ -1156,12 +1166,12 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum ePieces
-        Front = 0
-        Back = 1
-        Sleeve = 2
-        FacingFront = 3
-        LiningFront = 4
-        YokeBack = 5
+        Front = lyUFront
+        Back = lyUBack
+        Sleeve = lySleeve
+        FacingFront = lyFacingFront
+        LiningFront = lyUSFront
+        YokeBack = lyYBack
     End Enum
 
     Friend Enum eSeams
@@ -1241,11 +1251,12 @@ Partial Module modEnumerations
         Centimeters = 1
     End Enum
 
+    ' The bodice length buttons' Tags: 1 Waist Length, 2 Midriff Waist, 3 Empire Waist, 4 Drop Waist.
     Friend Enum eUpperLength
-        [Long] = 0
-        Handkerchief = 1
-        Bolero = 2
-        Brief = 3
+        [Long] = 1
+        Handkerchief = 2
+        Bolero = 3
+        Brief = 4
     End Enum
 
     Friend Enum eWaistFit
@@ -1475,14 +1486,14 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum MarkingLayers
-        cLayerUFront = 0
-        cLayerUBack = 1
-        cLayerUSFront = 2
-        cLayerUCollar = 3
-        cLayerUSleeve = 4
-        cLayerYBack = 5
-        cLayerUSSFront = 6
-        cLayerUSBack = 7
+        cLayerUFront = lyUFront
+        cLayerUBack = lyUBack
+        cLayerUSFront = lyUSFront
+        cLayerUCollar = lyUCollar
+        cLayerUSleeve = lySleeve
+        cLayerYBack = lyYBack
+        cLayerUSSFront = lyUSSFront
+        cLayerUSBack = lyUSBack
     End Enum
 
 End Module
@@ -1506,7 +1517,7 @@ Friend NotInheritable Class Cad
     End Enum
 
     Friend Enum CadLayers
-        Pattern = 0
+        Pattern = -1
     End Enum
 
 End Class
@@ -1515,12 +1526,13 @@ End Class
 ''' Enumerations the code names through ClsStyle.
 ''' </summary>
 Friend NotInheritable Class ClsStyle
+    ' The hem sweep and sleeve length buttons' Tags (Flared 2, Short 1).
     Friend Enum HemSweep
-        Flare = 0
+        Flare = 2
     End Enum
 
     Friend Enum SleevesLen
-        ShortSleeve = 0
+        ShortSleeve = 1
     End Enum
 
     Friend Enum SleevesType
@@ -1653,14 +1665,14 @@ Module modGarmentConstants
 End Module
 
 Module modPatternPieces
-    Friend Const ptUFront As Integer = 1
-    Friend Const ptUSFront As Integer = 2
-    Friend Const ptUBack As Integer = 3
-    Friend Const ptUSBack As Integer = 4
-    Friend Const ptUSSFront As Integer = 5
-    Friend Const ptUSSBack As Integer = 6
-    Friend Const ptUCFront As Integer = 7
-    Friend Const ptUCBack As Integer = 8
+    Friend Const ptUFront As Integer = lyUFront
+    Friend Const ptUSFront As Integer = lyUSFront
+    Friend Const ptUBack As Integer = lyUBack
+    Friend Const ptUSBack As Integer = lyUSBack
+    Friend Const ptUSSFront As Integer = lyUSSFront
+    Friend Const ptUSSBack As Integer = lyUSSBack
+    Friend Const ptUCFront As Integer = lyUCFront
+    Friend Const ptUCBack As Integer = lyUCBack
 End Module
 
 Module modWaistFitConstants

@@ -212,6 +212,55 @@ Module modFormRoutines
     End Sub
 
     ''' <summary>
+    ''' Fills a design screen's pocket combos (slots 1 to 4) and flap combos (5 to 8) with the styles
+    ''' DrawPocket draws, picks each slot's saved style and shows its size in the current units.
+    ''' </summary>
+    Friend Sub LoadPocketComboBoxes()
+        Dim sPockets() As String = {"No Pocket", "Accordion", "Angled", "Banded", "Baseball", "Bellows", "Box", "Cargo", "Chevron", "Diamond", "Gathered", "Gusset", "Hoodie", "Jeans", "Patch", "Pleated Horizontal", "Pleated Vertical", "Pointed", "Round", "Scalloped", "Tab", "Tulip", "Tucked", "Vee Patch", "Zip Patch"}
+        Dim sFlaps() As String = {"No Flap", "Angled", "Bellows", "Chevron", "Diamond", "Pleated", "Pointed", "Rectangle", "Round", "Scalloped", "Tab", "Triangle", "Tucked", "Tulip"}
+        Dim iPocket() As Integer = {0, udtStyle.Pocket1, udtStyle.Pocket2, udtStyle.Pocket3, udtStyle.Pocket4, udtStyle.Pocket5, udtStyle.Pocket6, udtStyle.Pocket7, udtStyle.Pocket8}
+        Dim dHeight() As Double = {0, udtSetting.PktHeight1, udtSetting.PktHeight2, udtSetting.PktHeight3, udtSetting.PktHeight4, udtSetting.PktHeight5, udtSetting.PktHeight6, udtSetting.PktHeight7, udtSetting.PktHeight8}
+        Dim dWidth() As Double = {0, udtSetting.PktWidth1, udtSetting.PktWidth2, udtSetting.PktWidth3, udtSetting.PktWidth4, udtSetting.PktWidth5, udtSetting.PktWidth6, udtSetting.PktWidth7, udtSetting.PktWidth8}
+        For i As Integer = 1 To 8
+            cmbPocket(i).Properties.Items.Clear()
+            cmbPocket(i).Properties.Items.AddRange(If(i <= 4, sPockets, sFlaps))
+            cmbPocket(i).SelectedIndex = iPocket(i)
+            cmbPocketHeight(i).Text = Math.Round(dHeight(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+            cmbPocketWidth(i).Text = Math.Round(dWidth(i) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        Next
+        EnablePocketSettings()
+    End Sub
+
+    ''' <summary>
+    ''' The style picked in pocket slot i (1 to 4 pockets, 5 to 8 flaps) into udtStyle and
+    ''' udtStyleText, with that style's default size in the slot's size combos.
+    ''' </summary>
+    Friend Sub SetPocketStyle(ByVal i As Integer)
+        Dim dHeight, dWidth As Double
+        Dim iIndex As Integer = cmbPocket(i).SelectedIndex
+        Dim sText As String = cmbPocket(i).Text
+        Select Case i
+            Case 1 : udtStyle.Pocket1 = iIndex : udtStyleText.Pocket1 = sText
+            Case 2 : udtStyle.Pocket2 = iIndex : udtStyleText.Pocket2 = sText
+            Case 3 : udtStyle.Pocket3 = iIndex : udtStyleText.Pocket3 = sText
+            Case 4 : udtStyle.Pocket4 = iIndex : udtStyleText.Pocket4 = sText
+            Case 5 : udtStyle.Pocket5 = iIndex : udtStyleText.Pocket5 = sText
+            Case 6 : udtStyle.Pocket6 = iIndex : udtStyleText.Pocket6 = sText
+            Case 7 : udtStyle.Pocket7 = iIndex : udtStyleText.Pocket7 = sText
+            Case 8 : udtStyle.Pocket8 = iIndex : udtStyleText.Pocket8 = sText
+        End Select
+        If i <= 4 Then
+            GetDefaultPocketSizes(sText, dHeight, dWidth)
+        Else
+            GetDefaultFlapSizes(sText, dHeight, dWidth)
+        End If
+        cmbPocketHeight(i).Text = Math.Round(dHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        cmbPocketWidth(i).Text = Math.Round(dWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        If i <= 4 Then SetComboPocketSize() Else SetComboFlapSize()
+        EnablePocketSettings()
+    End Sub
+
+    ''' <summary>
     ''' Default pocket height and width for a pocket style (inches).
     ''' </summary>
     Friend Sub GetDefaultPocketSizes(ByVal sPocket As String, ByRef dHeight As Double, ByRef dWidth As Double)

@@ -254,7 +254,7 @@ Module modMarkings
                     ' Pants and jumpsuits get no back allowance for these closures.
                     Case eGarmentType.Pants, eGarmentType.Jumpsuit
                         'do nothing
-                    Case eGarmentType.Dress
+                    Case eGarmentType.Dress, Garment.eSlopers
                         ' Both dress styles get a horizontal CB mark at the hem, SeamAll long
                         ' toward -X.
                         If udtStyleText.UStyle = "Fitting Dress" Or udtStyleText.UStyle = "Strapless Dress" Then
@@ -3008,7 +3008,7 @@ Module modMarkings
         Select Case iPattern
             Case Sloper.Front
                 Select Case giGarmentType
-                    Case eGarmentType.Dress
+                    Case eGarmentType.Dress, Garment.eSlopers
                         Select Case udtStyleText.UStyle
                             ' The fitting skirt and pants styles of a dress go on the lower
                             ' layers.
@@ -3019,7 +3019,7 @@ Module modMarkings
                                 iLayerNum = eaLayers.U_FRONT
                                 LayerColor = colUFront
                         End Select
-                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         ' A full-lining front of these garments goes on the front facing layer.
                         ' The back of the same garments always goes on U_BACK.
                         Select Case giComponentFlag
@@ -3062,7 +3062,7 @@ Module modMarkings
                 End Select
             Case Sloper.Back
                 Select Case giGarmentType
-                    Case eGarmentType.Dress
+                    Case eGarmentType.Dress, Garment.eSlopers
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"  'Muslin
                                 iLayerNum = eaLayers.L_BACK
@@ -3071,7 +3071,7 @@ Module modMarkings
                                 iLayerNum = eaLayers.U_BACK
                                 LayerColor = colUBack
                         End Select
-                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         iLayerNum = eaLayers.U_BACK
                         LayerColor = colUBack
                     Case eGarmentType.Lehenga
@@ -3105,7 +3105,7 @@ Module modMarkings
 
             Case Sloper.FrontSide
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         Select Case giComponentFlag
                             Case eComponentFlag.FullLining
                                 ' A strapless full lining stays on the upper front side layer
@@ -3152,7 +3152,7 @@ Module modMarkings
                 End Select
             Case Sloper.BackSide
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         iLayerNum = eaLayers.U_BACK_SIDE
                         LayerColor = colUSBack
                     Case eGarmentType.Lehenga
@@ -3186,7 +3186,7 @@ Module modMarkings
 
             Case Sloper.FrontCenter
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         iLayerNum = eaLayers.U_FRONT_CENTER
                         LayerColor = colUCFront
                     Case eGarmentType.Lehenga
@@ -3219,7 +3219,7 @@ Module modMarkings
                 End Select
             Case Sloper.BackCenter
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         iLayerNum = eaLayers.U_BACK_CENTER
                         LayerColor = colUCBack
                     Case eGarmentType.Lehenga
@@ -3267,7 +3267,7 @@ Module modMarkings
                                         LayerColor = colLSSFront
                                 End Select
                         End Select
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         Select Case giComponentFlag
                             Case eComponentFlag.Lining, eComponentFlag.FullLining, eComponentFlag.Fleece
                                 iLayerNum = eaLayers.U_FRONT_SUBSIDE
@@ -3297,7 +3297,7 @@ Module modMarkings
                                         LayerColor = colLSSBack
                                 End Select
                         End Select
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         Select Case giComponentFlag
                             Case eComponentFlag.Lining, eComponentFlag.FullLining, eComponentFlag.Fleece
                                 iLayerNum = eaLayers.U_BACK_SUBSIDE

@@ -78,18 +78,18 @@ Module modStyleConstants
     ' modSheathHalters.vb
     Friend Const CONST_LAYER_PIECE As Integer = 1
     Friend Const CONST_STRAIGHT_WAIST As Integer = 2
-    Friend Const CONST_FRONT_PIECE As Integer = 3
+    Friend Const CONST_FRONT_PIECE As Integer = lyUFront
     Friend Const CONST_GOWN As Integer = 4
     Friend Const CONST_SHOULDER_PRINCESS_DART As Integer = 5
     Friend Const CONST_Scoop As Integer = 6
     Friend Const CONST_HALTER As Integer = 7
     Friend Const CONST_CURVED_WAIST As Integer = 8
     Friend Const CONST_FLARE As Integer = 9
-    Friend Const CONST_LAYER_LINING As Integer = 10
-    Friend Const CONST_BACK_PIECE As Integer = 11
+    Friend Const CONST_LAYER_LINING As Integer = 2
+    Friend Const CONST_BACK_PIECE As Integer = lyUBack
     Friend Const CONST_TEXT_HEIGHT As Double = 0.25
-    Friend Const CONST_LAYER_STRAPS As Integer = 12
-    Friend Const CONST_STRAPS As Integer = 13
+    Friend Const CONST_LAYER_STRAPS As Integer = lyStraps2
+    Friend Const CONST_STRAPS As Integer = lyStraps2
     Friend Const CONST_DRESS As Integer = 14
     Friend Const CONST_SHORT As Integer = 15
     Friend Const CONST_TO_FLOOR As Integer = 16
@@ -147,11 +147,11 @@ Module modStyleConstants
     ' modShirtStyles.vb
     Friend Const LAYCOLOR As Integer = 1
     Friend Const HEM_BLOUSE_US As Integer = 2
-    Friend Const NAME_TEXT As Integer = 3
-    Friend Const LAYCOLORBACK As Integer = 4
+    Friend Const NAME_TEXT As Integer = lyUFront
+    Friend Const LAYCOLORBACK As Integer = 2
     Friend Const HIP_FIT As Integer = 5
     Friend Const PEPLUM As Integer = 6
-    Friend Const LAYWAISTBAND As Integer = 7
+    Friend Const LAYWAISTBAND As Integer = NAME_TEXT + 33
 
     ' modNecklineClosuresBack.vb
     Friend Const INCH_EIGHT As Double = 0.125
@@ -178,7 +178,7 @@ Module modStyleConstants
     ' modSlackStyles.10.vb
 
     ' modPantLengths.vb
-    Friend Const Pant_Tapered As Integer = 1
+    Friend Const Pant_Tapered As Integer = 2
 
     ' modDrawShoulderlines.vb
     Friend Const brRoundNeck As Integer = 1

@@ -24,6 +24,7 @@ Public Class DesignTests
     <InlineData("btnSkirts", 8, "frmSkirts")>
     <InlineData("btnFoundation", 10, "frmFoundation")>
     <InlineData("btnSwimwear", 12, "frmSwimwear")>
+    <InlineData("btnAccessories", 9, "frmAccessories")>
     Public Sub GarmentButtonOpensItsScreenAndDraftsTheDefaultStyle(sButton As String, iGarment As Integer, sForm As String)
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
@@ -73,6 +74,106 @@ Public Class DesignTests
         Click(f.optSlvCuff1)
         Assert.Equal("Barrel", modStructures.udtStyleText.SleeveCuff)
         Assert.True(f.CAD1.GetLayerHasData(lyCuff))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    Private Shared Function DrawingHeight(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long, x0, y0, x1, y1 As Double, dLow As Double = Double.MaxValue, dHigh As Double = Double.MinValue
+        Dim bMore As Boolean = cad.First(h)
+        While bMore
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then dLow = Math.Min(dLow, y0) : dHigh = Math.Max(dHigh, y1)
+            bMore = cad.Next(h)
+        End While
+        Return dHigh - dLow
+    End Function
+
+    <Fact>
+    Public Sub AccessoryStyleSizeAndPocketRedraw()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnAccessories)
+        Dim f = oForms.frmAccessories
+        Click(f.optStyle14)
+        ' The style's factory sizes fill the boxes it uses; the others are disabled.
+        Assert.Equal("Garment Bag", modStructures.udtStyle.StyleName)
+        Assert.Equal("30", f.cmbHeight.Text)
+        Assert.False(f.cmbLength.Enabled)
+        Dim dHeight As Double = DrawingHeight(f.CAD1)
+        f.cmbHeight.Text = "40"
+        Assert.Equal(40.0, modStructures.udtAccess.Height)
+        Assert.Equal(10.0, DrawingHeight(f.CAD1) - dHeight, 1)
+        ' A pocket is drafted on the back view at its default size.
+        Assert.True(f.CAD3.IsDrawingEmpty())
+        f.cmbPocket1.Text = "Patch"
+        Assert.Equal("7", f.cmbPktHeight1.Text)
+        Assert.False(f.CAD3.IsDrawingEmpty())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Theory>
+    <InlineData("btnPants")>
+    <InlineData("btnSkirts")>
+    Public Sub OverlayAndPocketTabRedraw(sButton As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Dim iCount As Integer = modGlobals.gActiveCAD.GetEntityCount()
+        modControlArrays.tbSloper.PerformClick()
+        Assert.NotEqual(iCount, modGlobals.gActiveCAD.GetEntityCount())
+        Dim tabAll = CType(f.Controls.Find("tabAll", True)(0), DevExpress.XtraTab.XtraTabControl)
+        tabAll.SelectedTabPage = tabAll.TabPages(1)
+        modControlArrays.cmbPocket(1).Text = "Patch"
+        Assert.Equal("Patch", modStructures.udtStyleText.Pocket1)
+        Assert.Equal("7", modControlArrays.cmbPocketHeight(1).Text)
+        Assert.False(modGlobals.gActiveCAD.IsDrawingEmpty())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SkirtLengthBoxSetsTheSkirtLength()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSkirts)
+        Dim f = oForms.frmSkirts
+        Dim dHeight As Double = DrawingHeight(f.CAD1)
+        Dim dLength As Double = modStructures.udtSetting.FinLength
+        ' The box holds the skirt's own length, not a sheath length counted from the neck.
+        f.cmbLength.Text = CStr(dLength + 4)
+        Assert.Equal(dLength + 4, modStructures.udtSetting.FinLength)
+        Assert.True(DrawingHeight(f.CAD1) > dHeight)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Theory>
+    <InlineData("btnActivewear", "optStyle2")>
+    <InlineData("btnFoundation", "optStyle2")>
+    <InlineData("btnSwimwear", "optStyle2")>
+    <InlineData("btnPants", "optStyle2")>
+    <InlineData("btnSkirts", "optStyle3")>
+    <InlineData("btnFitGarments", "optStyle4")>
+    <InlineData("btnAccessories", "optStyle14")>
+    Public Sub OpenedStyleShowsItsOptions(sButton As String, sOption As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim sForm As String = modGlobals.gsFormFlag
+        Click(Application.OpenForms(sForm).Controls.Find(sOption, True)(0))
+        Application.OpenForms(sForm).Dispose()
+        ' A style loaded into the structures (as the catalog opens one) is shown, not reset.
+        modGlobals.gbLoadStyle = True
+        modStartUp.ShowForm(sForm)
+        Dim f As Form = Application.OpenForms(sForm)
+        Assert.True(CType(f.Controls.Find(sOption, True)(0), DevExpress.XtraEditors.CheckEdit).Checked)
+        Assert.False(modGlobals.gActiveCAD.IsDrawingEmpty())
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         f.Dispose()
         oForms.frmMain.Dispose()

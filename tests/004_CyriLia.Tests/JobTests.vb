@@ -114,19 +114,29 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Public Sub CatalogListsTheLibraryStylesByGarment()
+    Public Sub CatalogListsTheLibraryStylesAndOpensOneInItsDesignScreen()
         Dim w = Home()
         Using cn As New SqlServerCe.SqlCeConnection(modGlobals.gsLibStylesData)
             cn.Open()
-            Dim cmd As New SqlServerCe.SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, Active, ProgramFlag) VALUES (@Name, 11, 1, 4)", cn)
-            cmd.Parameters.AddWithValue("@Name", "Lea_Leotard")
+            ' A tank top (style 2) stored without its settings, which keep the garment's defaults.
+            Dim cmd As New SqlServerCe.SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, Active, ProgramFlag, UStyle) VALUES (@Name, 11, 1, 4, 2)", cn)
+            cmd.Parameters.AddWithValue("@Name", "Lea Tank")
             cmd.ExecuteNonQuery()
         End Using
         Click(w.btnStyleCatalog)
         Dim f = Global.CyriLia.My.MyProject.Forms.frmCatalog
         Assert.True(f.barActivewear.Visible)
         Assert.False(f.barFoundation.Visible)
-        Assert.Equal("Lea_Leotard", f.barActivewear.ItemLinks(0).Item.Tag)
+        Dim oLink = f.barActivewear.ItemLinks(0)
+        Assert.Equal("Lea Tank", oLink.Item.Tag)
+        GetType(frmCatalog).GetMethod("navbarGarments_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.navbarGarments, New DevExpress.XtraNavBar.NavBarLinkEventArgs(oLink)})
+        Dim d = Global.CyriLia.My.MyProject.Forms.frmActivewear
+        Assert.Equal("frmActivewear", modGlobals.gsFormFlag)
+        Assert.True(d.Visible)
+        ' The stored style is drafted, not the garment's first style.
+        Assert.Equal(2, modStructures.udtStyle.UStyle)
+        Assert.Equal("Lea Tank", modStructures.udtStyle.StyleName)
+        Assert.False(d.CAD1.IsDrawingEmpty())
         Assert.False(File.Exists(ErrorLog()))
         Done()
     End Sub

@@ -2,17 +2,21 @@ Imports System.Reflection
 Imports CalvaNia
 
 ''' <summary>
-''' Designing a style on each of the seven design screens: the screen opens from the garment menu,
+''' Designing a style on each of the seven design screens (each on this program's own layers): the screen opens from the garment menu,
 ''' drafts its first style, and the option picked redrafts the pattern with the piece it adds.
 ''' </summary>
 Public Class DesignTests
 
-    ''' <summary>Picks a tab, or clicks an option button as the user does.</summary>
-    Private Shared Sub Pick(frm As Object, sName As String)
+    ''' <summary>Picks a tab or a combo item, or clicks an option button as the user does.</summary>
+    Private Shared Sub Pick(frm As Object, sPick As String)
+        ' A combo is picked as "name=item".
+        Dim sName = sPick.Split("="c)(0), sItem = sPick.Substring(sName.Length).TrimStart("="c)
         Dim ctl As Object = frm.GetType().GetProperty(sName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
         Dim page = TryCast(ctl, DevExpress.XtraTab.XtraTabPage)
         If page IsNot Nothing Then
             CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = page
+        ElseIf TypeOf ctl Is DevExpress.XtraEditors.ComboBoxEdit Then
+            CType(ctl, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem = sItem
         Else
             CType(ctl, DevExpress.XtraEditors.CheckEdit).Checked = True
             GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {EventArgs.Empty})
@@ -27,6 +31,7 @@ Public Class DesignTests
     <InlineData(modGlobals.Garment.ePants, "frmPants", "optStyle2", lyYBack)>
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths", "tabSleeves,optSleeve2", lySleeve)>
     <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", "optStyle7", lyYBack)>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses", "tabPocket,cmbPocket1=Patch", lyPocket1)>
     Public Sub DesignScreenDraftsItsStyleAndTheOptionPicked(iGarment As Integer, sForm As String, sPicks As String, iLayer As Integer)
         Dim oForms = SloperTests.OpenChart()
         ' The garment menu: ChangeGarmentType opens the screen, which drafts its first style.
@@ -38,6 +43,8 @@ Public Class DesignTests
         Dim before = SloperTests.LayerCounts(modGlobals.gActiveCAD)
         Assert.NotEmpty(before)
         Assert.DoesNotContain(iLayer, before.Keys)
+        ' GetLayer knows this program's garment numbers: every piece lands on a pattern layer.
+        Assert.True(before.Keys.All(Function(l) l >= lyUFront), String.Join(",", before.Keys))
 
         For Each sPick In sPicks.Split(","c)
             Pick(frm, sPick)
@@ -46,6 +53,35 @@ Public Class DesignTests
         Assert.Contains(iLayer, SloperTests.LayerCounts(modGlobals.gActiveCAD).Keys)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ClassicBlouseFrontHasItsCentreFrontAndSkirtsDraftOnTheLowerLayers()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eBlouses
+        modStartUp.ChangeGarmentType()
+        ' The Jewel neckline (1) is not one of the necklines drawn without a centre front.
+        Assert.Equal(1, modStructures.udtStyle.FNeckline)
+        Dim cad = modGlobals.gActiveCAD
+        Dim lines As New List(Of Double())
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            If cad.GetLayer(h) = lyUFront AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then lines.Add({x1, y1, x2, y2})
+            bMore = cad.Next(h)
+        Loop
+        ' The front's outermost edge is a line from neck to hem: its centre front (with the closure).
+        Dim xEdge = lines.Max(Function(l) l(2))
+        Assert.Contains(lines, Function(l) l(2) - l(0) < 0.001 AndAlso Math.Abs(l(0) - xEdge) < 0.01 AndAlso l(3) - l(1) > 5)
+        oForms.frmBlouses.Dispose()
+
+        modGlobals.giGarmentType = modGlobals.Garment.eSkirts
+        modStartUp.ChangeGarmentType()
+        Assert.Equal({lyLFront, lyLBack, lyWaistband}, SloperTests.LayerCounts(modGlobals.gActiveCAD).Keys.OrderBy(Function(k) k))
+        oForms.frmSkirts.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
