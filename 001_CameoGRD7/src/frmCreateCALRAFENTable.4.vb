@@ -78,7 +78,7 @@ Partial Public Class frmCreateCALRAFENTable
 
             Next
 
-            For i As Integer = 0 To udtSizeRange.SizeCount - 1
+            For i As Integer = 0 To udtSizeRange.SizeCount - 2
 
                 lblSizeFrom(i).Visible = True
                 lblSizeFrom(i).Text = udtSizeRange.Sizes(i)

@@ -300,6 +300,7 @@ Public Class frmRules
                     ' The loop runs from 0 to count + 3 inclusive, so it calls AttachRule count +
                     ' 4 times. For example, 10 selected entities give 14 calls. The count is
                     ' iPieceEntityCount, set when StartFirstPiece selected the current piece.
+                    giRuleNum = 0
                     For i = 0 To iPieceEntityCount + 3 Step 1
                         AttachRule()
                     Next i

@@ -161,14 +161,14 @@ Public Class frmSizeRanges
             Select Case iResponse
                 Case 2
                     ' Clear all the data.
+                    ReDim udtSizeRange.Sizes(20)
+                    ReDim udtSizeRange.Colors(20)
                     For i = 0 To 19
                         txtSize(i).Text = ""
                         txtSize(i).Enabled = False
                         cboColor(i).EditValue = Color.Black
                         cboColor(i).Enabled = False
                         udtSizeRange.Colors(i) = Color.Black
-                        ReDim udtSizeRange.Sizes(20)
-                        ReDim udtSizeRange.Colors(20)
                     Next
 
                     txtSizeRangeName.Text = ""

@@ -43,7 +43,7 @@ Module modSymbolTools
             ' which ends the command.
             glPrevUserTool = glCurrUserTool
             glCurrUserTool = 0
-            frmEdit.lblCmdLine.Text = ""
+            lblCmdLine.Text = ""
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -1,12 +1,13 @@
 Module modDesignDefaultSettings
 
     ''' <summary>
-    ''' Factory settings of the women's slopers: the fit defaults, then the bra values no screen of
-    ''' this program sets (values as in the sibling design defaults).
+    ''' Factory settings of the women's slopers: the fit and design defaults, then the bra values no
+    ''' screen of this program sets (values as in the sibling design defaults).
     ''' </summary>
     Friend Sub LoadWomenFactoryDefaultSettings()
 
         LoadFactoryFitDefaultsSettings()
+        LoadFactoryDesignDefaultSettings()
 
         udtSetting.BraHeight = 4
         udtSetting.BraCfHeight = 1.5
@@ -22,16 +23,37 @@ Module modDesignDefaultSettings
 
     End Sub
 
-    ''' <summary>Factory settings of the men's slopers: the fit defaults and the pants length.</summary>
+    ''' <summary>Factory settings of the men's slopers: the fit and design defaults and the pants length.</summary>
     Friend Sub LoadMenFactoryDefaultSettings()
         LoadFactoryFitDefaultsSettings()
+        LoadFactoryDesignDefaultSettings()
         LoadPantsFinLength()
     End Sub
 
-    ''' <summary>Factory settings of the children's slopers: the fit defaults and the pants length.</summary>
+    ''' <summary>Factory settings of the children's slopers: the fit and design defaults and the pants length.</summary>
     Friend Sub LoadChildrenFactoryDefaultSettings()
         LoadFactoryFitDefaultsSettings()
+        LoadFactoryDesignDefaultSettings()
         LoadPantsFinLength()
+    End Sub
+
+    ''' <summary>
+    ''' Factory design values the drafts read (values as in sibling 011's design defaults). The
+    ''' udtDefault ones reach udtSetting through SetNewDesignGlobals, unless a Defaults row replaces
+    ''' them. Runs after the fit defaults, which fill udtMeas.ShWrist.
+    ''' </summary>
+    Private Sub LoadFactoryDesignDefaultSettings()
+        udtSetting.SleeveHemCir = 9
+        udtSetting.ButtonWidth = 0.5
+
+        udtDefault.SeamAll = 0.625
+        udtDefault.HemWidth = 2
+        udtDefault.SleeveHemWidth = 2
+        udtDefault.SleeveElbowDepth = CInt(udtMeas.ShWrist / 3)
+        udtDefault.SleeveElbowCir = 10
+        udtDefault.PantCrotchCut = 1
+        udtDefault.WaistbandWidth = 1
+        udtDefault.PantKneeWidth = 0.5
     End Sub
 
     ''' <summary>

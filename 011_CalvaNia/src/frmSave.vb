@@ -30,6 +30,9 @@ Public Class frmSave
             LoadDrawingSymbolFiles()
             If IO.File.Exists(sFrontView) Then CAD2.LoadLAS(sFrontView)
             If IO.File.Exists(sBackView) Then CAD3.LoadLAS(sBackView)
+            ' Only carried over, so not left in Contents.
+            IO.File.Delete(sFrontView)
+            IO.File.Delete(sBackView)
 
             ' Each component is drafted into its own view and written to Contents, then merged.
             CreatePatternFiles()

@@ -43,7 +43,7 @@ Public Class GradeTests
     ''' Welcome screen, Attach Tags/Rules, Coordinate Grading, the style and its table, then one
     ''' rule on every point of the piece and Save.
     ''' </summary>
-    Friend Shared Function AttachRules(iRule As Integer, sStyle As String) As frmRules
+    Friend Shared Function AttachRules(iRule As Integer, sStyle As String, Optional bSkip As Boolean = False) As frmRules
         RuleTableTests.CreateTable("SkirtRules", "Skirt").Dispose()
         AddStyle(sStyle)
         giWelcomeFlag = 1
@@ -60,6 +60,7 @@ Public Class GradeTests
 
         Dim fr As frmRules = Forms.frmRules
         fr.lstRules.SelectedIndex = fr.lstRules.Items.Cast(Of Object).ToList.FindIndex(Function(o) CStr(o).StartsWith(iRule & " "))
+        If bSkip Then fr.btnSkip.PerformClick()
         For i As Integer = 1 To 8
             fr.btnAttach.PerformClick()
         Next
@@ -98,6 +99,27 @@ Public Class GradeTests
         Assert.Equal("SkirtRules", CStr(SizeRangeTests.Scalar(gsStylesData, "SELECT CALRAFENTableName FROM Styles WHERE StyleNum = 'ST101'")))
         StartTests.AssertNoErrors()
         fr.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J9: Skip puts the zero rule on every point, whatever rule is picked in the list.
+    ''' </summary>
+    <Fact>
+    Public Sub SkipAttachesZeroRule()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(2, "ST109", True).Dispose()
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.LoadLAS(Path.Combine(gsSystemPath, "Styles", "Patterns", "Rules", "Women", "ST109.rul"))
+        Dim h As Integer = 0
+        Dim bOK As Boolean = cad.First(h)
+        Do While bOK
+            If cad.GetKind(h) = 1 Then Assert.Equal({0, 0}, {cad.GetXData(h, 1), cad.GetXData(h, 2)})
+            bOK = cad.Next(h)
+        Loop
+        StartTests.AssertNoErrors()
     End Sub
 
     ''' <summary>

@@ -59,7 +59,7 @@ Public Class SloperTests
             Dim iFirst As Integer = cad.GetEntityCount()
             Assert.True(iFirst > 20, "pieces drawn: " & iFirst)
             ' the fit, design and factory defaults reached the settings and the armholes were measured for the sleeve
-            Assert.True(modStructures.udtSetting.HipDepth > 0 AndAlso modStructures.udtSetting.KneeDepth > 0 AndAlso modStructures.udtSetting.PantsFinLength > 0 AndAlso modStructures.udtSetting.PantHemCir > 0)
+            Assert.True(modStructures.udtSetting.HipDepth > 0 AndAlso modStructures.udtSetting.KneeDepth > 0 AndAlso modStructures.udtSetting.PantsFinLength > 0 AndAlso modStructures.udtSetting.PantHemCir > 0 AndAlso modStructures.udtSetting.KneeCir = 0.5 AndAlso modStructures.udtSetting.SleeveHemCir = 9)
             AssertNoNaN(cad, modStructures.udtStyleText.UStyle)
             Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents/HTML/Summary.htm")))
             Dim sFirst As String = modStructures.udtStyleText.UStyle
