@@ -428,6 +428,7 @@ Partial Public Class frmAccessories
 
         ' Choosing Accessories again while already here leaves the screen alone. Any other tag
         ' switches garment type.
+        gsPrevFormLoadedFlag = gsFormFlag
         If giGarmentType <> 9 Then Call ChangeGarmentType()
 
     End Sub

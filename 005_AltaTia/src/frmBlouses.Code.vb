@@ -145,6 +145,8 @@ Partial Public Class frmBlouses
         btnJumpsuits.ItemClick, btnPants.ItemClick, btnSkirts.ItemClick, btnAccessories.ItemClick, _
         btnSwimwear.ItemClick, btnInfants.ItemClick, btnToddlers.ItemClick
         giGarmentType = CInt(e.Item.Tag)
+        ' The screen on show is the one ChangeGarmentType unloads.
+        gsPrevFormLoadedFlag = gsFormFlag
         ' Picking this form's own garment type again keeps this form.
         If giGarmentType <> 2 Then ChangeGarmentType()
     End Sub

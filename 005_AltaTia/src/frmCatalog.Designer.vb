@@ -50,7 +50,7 @@ Partial Class frmCatalog
         Me.navbarGarments.Location = New System.Drawing.Point(10, 10)
         Me.navbarGarments.Name = "navbarGarments"
         Me.navbarGarments.Size = New System.Drawing.Size(180, 400)
-        Me.navbarGarments.Groups.AddRange(New DevExpress.XtraNavBar.NavBarGroup() {Me.barSlopers, Me.barBlouses, Me.barDresses, Me.barJackets, Me.barJumpsuits, Me.barPants, Me.barSheaths, Me.barSkirts, Me.barAccessory, Me.barToddlers, Me.barInfants, Me.barSwimwear, Me.barHistoric})
+        Me.navbarGarments.Groups.AddRange(New DevExpress.XtraNavBar.NavBarGroup() {Me.barSlopers, Me.barBlouses, Me.barDresses, Me.barJackets, Me.barJumpsuits, Me.barPants, Me.barSkirts, Me.barAccessory, Me.barToddlers, Me.barInfants, Me.barSwimwear})
         '
         'barSlopers
         '

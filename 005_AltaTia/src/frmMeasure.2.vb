@@ -22,11 +22,6 @@ Partial Public Class frmMeasure
 
             Call LoadAgeCombo()
 
-            fraBustFit.Visible = True
-            fraBraFit.Visible = True
-
-            txtUnderBust.Enabled = True
-
             ' The index set on the next line does not reach the change handler, because bIsLoading
             ' is set, so the type is assigned here directly.
             udtMeas.ChartType = 1

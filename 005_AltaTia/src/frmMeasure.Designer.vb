@@ -648,7 +648,7 @@ Partial Class frmMeasure
         'cmbAge
         '
         Me.cmbBraSize.Location = New System.Drawing.Point(203, 66)
-        Me.cmbAge.Location = New System.Drawing.Point(203, 96)
+        Me.cmbAge.Location = New System.Drawing.Point(203, 6)
         Me.cmbBraSize.Name = "cmbBraSize"
         Me.cmbAge.Name = "cmbAge"
         Me.cmbBraSize.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 9.75!)
@@ -1023,7 +1023,6 @@ Partial Class frmMeasure
         Me.tabMeasurements.Appearance.Header.Options.UseFont = True
         Me.tabMeasurements.Appearance.HeaderActive.Font = New System.Drawing.Font("Verdana", 11.25!, System.Drawing.FontStyle.Bold)
         Me.tabMeasurements.Appearance.HeaderActive.Options.UseFont = True
-        Me.tabMeasurements.Controls.Add(Me.fraBraFit)
         Me.tabMeasurements.Controls.Add(Me.btnCmIn)
         Me.tabMeasurements.Controls.Add(Me.btnInCM)
         Me.tabMeasurements.Controls.Add(Me.fraBustFit)
@@ -1331,17 +1330,11 @@ Partial Class frmMeasure
         Me.fraBustFit.Name = "fraBustFit"
         Me.fraBustFit.Size = New System.Drawing.Size(290, 139)
         Me.fraBustFit.TabIndex = 171
-        Me.fraBustFit.Text = "Bust"
+        Me.fraBustFit.Text = "Age"
         '
         'XtraScrollableControl1
         '
-        Me.XtraScrollableControl1.Controls.Add(Me.cmbBraSize)
         Me.XtraScrollableControl1.Controls.Add(Me.cmbAge)
-        Me.XtraScrollableControl1.Controls.Add(Me.lblBraSize)
-        Me.XtraScrollableControl1.Controls.Add(Me.txtBustPt)
-        Me.XtraScrollableControl1.Controls.Add(Me.lblBustDepth)
-        Me.XtraScrollableControl1.Controls.Add(Me.txtBustDepth)
-        Me.XtraScrollableControl1.Controls.Add(Me.lblBustPt)
         Me.XtraScrollableControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.XtraScrollableControl1.Location = New System.Drawing.Point(2, 25)
         Me.XtraScrollableControl1.Name = "XtraScrollableControl1"

@@ -120,6 +120,8 @@ Partial Public Class frmPants
         btnJumpsuits.ItemClick, btnPants.ItemClick, btnSkirts.ItemClick, btnAccessories.ItemClick, _
         btnSwimwear.ItemClick, btnInfants.ItemClick, btnToddlers.ItemClick
         giGarmentType = CInt(e.Item.Tag)
+        ' The screen on show is the one ChangeGarmentType unloads.
+        gsPrevFormLoadedFlag = gsFormFlag
         ' Picking this form's own garment type again keeps this form.
         If giGarmentType <> 6 Then ChangeGarmentType()
     End Sub

@@ -213,6 +213,7 @@ Partial Public Class frmSwimwear
         ' The garment type is stored before the check, so giGarmentType holds 12 even when
         ' ChangeGarmentType is skipped.
         giGarmentType = e.Item.Tag
+        gsPrevFormLoadedFlag = gsFormFlag
         'If the menu tab is "home/fit garments", there's no reason to call ChangeGarmentType(),
         '   and it can cause an error by calling it, so we ignore it
         If giGarmentType <> 12 Then

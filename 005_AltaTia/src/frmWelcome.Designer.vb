@@ -33,6 +33,7 @@ Partial Class frmWelcome
         Me.btnMeasure = New DevExpress.XtraEditors.SimpleButton()
         Me.btnDefaults = New DevExpress.XtraEditors.SimpleButton()
         Me.btnExit = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnStyleCatalog = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'btnSlopers
@@ -156,6 +157,14 @@ Partial Class frmWelcome
         Me.btnExit.TabIndex = 12
         Me.btnExit.Text = "Exit"
         '
+        'btnStyleCatalog
+        '
+        Me.btnStyleCatalog.Location = New System.Drawing.Point(360, 170)
+        Me.btnStyleCatalog.Name = "btnStyleCatalog"
+        Me.btnStyleCatalog.Size = New System.Drawing.Size(160, 40)
+        Me.btnStyleCatalog.TabIndex = 13
+        Me.btnStyleCatalog.Text = "Style Catalog"
+        '
         'frmWelcome
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -175,6 +184,7 @@ Partial Class frmWelcome
         Me.Controls.Add(Me.btnMeasure)
         Me.Controls.Add(Me.btnDefaults)
         Me.Controls.Add(Me.btnExit)
+        Me.Controls.Add(Me.btnStyleCatalog)
         Me.Name = "frmWelcome"
         Me.Text = "Home"
         Me.ResumeLayout(False)
@@ -195,5 +205,6 @@ Partial Class frmWelcome
     Friend WithEvents btnMeasure As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnDefaults As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnExit As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnStyleCatalog As DevExpress.XtraEditors.SimpleButton
 
 End Class

@@ -26,6 +26,16 @@ Public Class frmWelcome
         ShowForm("frmDefaults")
     End Sub
 
+    Private Sub btnStyleCatalog_Click(sender As Object, e As EventArgs) Handles btnStyleCatalog.Click
+        gsPrevFormLoadedFlag = gsFormFlag
+        UnloadPrevFormLoaded()
+        gbOpenStyle = True
+        gbSaveStyle = False
+        gbPrintStyle = False
+        gsFormFlag = "frmCatalog"
+        ShowForm(gsFormFlag)
+    End Sub
+
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         frmMain.Close()
     End Sub

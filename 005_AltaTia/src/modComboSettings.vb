@@ -296,8 +296,8 @@ Partial Module modComboSettings
                         udtSetting.SeamAll = 1
                 End Select
         End Select
-        ' Garment type 1 never changes the hem width controls.
-        If giGarmentType <> 1 Then
+        ' The fit garments, accessories and swimwear screens have no hem width list.
+        If giGarmentType <> 1 And giGarmentType <> 9 And giGarmentType <> 12 Then
             If udtSetting.SeamAll > 0.0# Then
                 cmbHemWidth.Enabled = True
                 Select Case giGarmentType

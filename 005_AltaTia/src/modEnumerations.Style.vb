@@ -417,7 +417,8 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.HemShape, codes from the optHemShape option tags
     Friend Enum ModbSloper
-        Bodice = 100
+        ' Bodice and SkirtTrouser are also compared with giGarmentType: the slopers (1) and skirts (8) screens.
+        Bodice = 1
         Curved = 101
         DoubleHip = 102
         FittedBodice = 103
@@ -426,7 +427,7 @@ Partial Module modEnumerations
         PartCircular = 105
         Shaped = 106
         Side = 107
-        SkirtTrouser = 108
+        SkirtTrouser = 8
         SkirtWrap = 109
         Square = 110
         Triangular = 111

@@ -71,4 +71,18 @@ Public Class JobTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub GarmentMenuOpensTheNewScreenAndUnloadsTheOldOne()
+        Dim oForms = OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnSwimwear.PerformClick()
+        Dim swim = oForms.frmSwimwear
+        swim.btnPants.PerformClick()
+        Assert.Equal(6, modGlobals.giGarmentType)
+        Assert.True(oForms.frmPants.Visible)
+        Assert.True(swim.IsDisposed)
+        Assert.True(EntityCount(oForms.frmPants.CAD1) > 0)
+        oForms.frmPants.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class

@@ -45,12 +45,6 @@ Public Class CatalogTests
     <Fact>
     Public Sub CollectionsPagePicksACollectionForTheHistoricScreen()
         Dim oForms = SloperTests.OpenChart()
-        Using cn As New SqlCeConnection(modGlobals.gsCollectionsData)
-            cn.Open()
-            Using cmd As New SqlCeCommand("INSERT INTO Collections (Name, Collection, GarmentType) VALUES ('PMB02-C', 'PMB02-C', 14)", cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
         ' Set from the program folder when modGlobals starts.
         modGlobals.gsCollectionsHTML = modGlobals.gsSystemPath & "\Contents\HTML\collections.htm"
         oForms.frmWelcome.btnCollections.PerformClick()
