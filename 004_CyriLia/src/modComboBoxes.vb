@@ -6,8 +6,8 @@ Imports DevExpress.XtraEditors
 ''' Fills the drop-down lists of the design screens. Size lists hold values in the user's units;
 ''' the pocket, flap and stretch lists hold the names the drafting routines select on, in the order
 ''' whose index udtStyle and udtSetting store. Only the lists are filled: the handlers of these boxes
-''' write udtSetting, so their text is left to the settings (pocket sizes excepted, which the
-''' pocket drafts read back as numbers).
+''' write udtSetting, so their text is left to the settings (pocket sizes and the ruffle pair
+''' excepted, which the pocket drafts and the ruffle handlers read back as numbers).
 ''' </summary>
 Module modComboBoxes
 
@@ -103,6 +103,16 @@ Module modComboBoxes
     Friend Sub LoadActivewearComboBoxes()
         FillComboBoxes(frmActivewear, Function(s) Not IsSleeveCombo(s) And Not IsCollarCombo(s) And Not IsEaseCombo(s))
         LoadPocketComboBoxes()
+        LoadRuffleComboBoxes()
+    End Sub
+
+    ''' <summary>
+    ''' The ruffle width and gathers boxes show the stored pair, as LoadActivewearControls shows
+    ''' them: a change of either box reads both back as numbers.
+    ''' </summary>
+    Private Sub LoadRuffleComboBoxes()
+        cmbRuffleWidth.Text = Math.Round(udtSetting.RuffleWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        cmbRuffleGathers.Text = Math.Round(udtSetting.RuffleGathers * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
     End Sub
 
     ''' <summary>
@@ -139,11 +149,13 @@ Module modComboBoxes
     Friend Sub LoadPantsComboBoxes()
         FillComboBoxes(frmPants, Function(s) True)
         LoadPocketComboBoxes()
+        LoadRuffleComboBoxes()
     End Sub
 
     Friend Sub LoadSkirtComboBoxes()
         FillComboBoxes(frmSkirts, Function(s) True)
         LoadPocketComboBoxes()
+        LoadRuffleComboBoxes()
     End Sub
 
     Friend Sub LoadSloperComboBoxes()

@@ -18,7 +18,9 @@ Partial Module modEnumerations
         Action = 5
         Dolman = 6
         DeepAction = 7
-        NonDrafted = 8
+        ' The fitting shells' set-in armhole: their arm shape boxes move its armscye and their
+        ' dimensions page gives set-in cap rows for types 1 and 2, so it is drafted as Straight.
+        NonDrafted = Straight
     End Enum
 
     ' udtStyle.FDarts (optFDarts Tags: 0 none, 1 princess, 2 armscye princess, 4 side dart).

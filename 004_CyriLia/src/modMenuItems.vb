@@ -66,6 +66,12 @@ Module modMenuItems
                     gsFormFlag = "frmPrint"
                     ShowForm(gsFormFlag)
 
+                Case "tbDecimal"
+                    frmDecimal.ShowDialog()
+
+                Case "tbEase"
+                    frmEase.ShowDialog()
+
                 Case "tbHelp"
                     frmHelp.Show()
 

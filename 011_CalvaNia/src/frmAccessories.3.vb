@@ -339,6 +339,8 @@ Partial Public Class frmAccessories
 		giGarmentType = CInt(e.Item.Tag)
 		' Picking Accessories (9) again keeps this form; any other type calls ChangeGarmentType.
 		If giGarmentType <> 9 Then
+			' The screen on show is the one ChangeGarmentType unloads.
+			gsPrevFormLoadedFlag = gsFormFlag
 			ChangeGarmentType()
 		End If
 	End Sub

@@ -117,6 +117,8 @@ Partial Public Class frmJumpsuits
         Handles btnFitGarments.ItemClick, btnBlouses.ItemClick, btnDresses.ItemClick, btnJackets.ItemClick, btnJumpsuits.ItemClick, _
         btnPants.ItemClick, btnSheaths.ItemClick, btnSkirts.ItemClick, btnAccessories.ItemClick
         giGarmentType = CInt(e.Item.Tag)
+        ' The screen on show is the one ChangeGarmentType unloads.
+        gsPrevFormLoadedFlag = gsFormFlag
         ' Picking this form's own garment type again keeps this form.
         If giGarmentType <> modGlobals.Garment.eJumpsuits Then ChangeGarmentType()
     End Sub

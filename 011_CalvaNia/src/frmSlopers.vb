@@ -114,6 +114,8 @@ Partial Public Class frmSlopers
     Private Sub mnuGarments_ItemClick(sender As Object, e As ItemClickEventArgs) _
         Handles btnFitGarments.ItemClick, btnBlouses.ItemClick, btnDresses.ItemClick, btnJackets.ItemClick, btnJumpsuits.ItemClick, btnPants.ItemClick, btnSheaths.ItemClick, btnSkirts.ItemClick, btnAccessories.ItemClick
         giGarmentType = CInt(e.Item.Tag)
+        ' The screen on show is the one ChangeGarmentType unloads.
+        gsPrevFormLoadedFlag = gsFormFlag
         ' Picking Fitting Garments (1) again keeps this form.
         If giGarmentType <> modGlobals.Garment.eSlopers Then ChangeGarmentType()
     End Sub

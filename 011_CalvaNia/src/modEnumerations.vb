@@ -333,8 +333,9 @@ Partial Module modEnumerations
         Standard = 1
     End Enum
 
+    ' The sheath length buttons' Tags: 1 Short, 3 Knee.
     Friend Enum EnumSheathLength
-        Knee = 0
+        Knee = 3
         [Short] = 1
     End Enum
 
@@ -549,14 +550,15 @@ Partial Module modEnumerations
         colSideSeamInsetNum = 2
         colUSFrontNum = 3
         colUCHalfFrontNum = 4
-        Waistband = 5
-        LFront = 6
-        Back = 7
-        LSFront = 8
-        UFront = 9
-        USFront = 10
-        USBack = 11
-        UBack = 12
+        ' The pattern layers the under skirts draw on (modLayerConstants).
+        Waistband = lyWaistband
+        LFront = lyLFront
+        Back = lyLBack
+        LSFront = lyLSFront
+        UFront = lyUFront
+        USFront = lyUSFront
+        USBack = lyUSBack
+        UBack = lyUBack
     End Enum
 
     Friend Enum LayerGroup

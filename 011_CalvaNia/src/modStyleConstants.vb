@@ -69,11 +69,11 @@ Module modStyleConstants
     Friend Const SingleSnaps As Integer = 4
     Friend Const DoubleSnaps As Integer = 5
 
-    ' modSkirtsYoked.vb
-    Friend Const COLUMN_YOKE_FRONT As Integer = 1
-    Friend Const COLUMN_YOKE_BACK As Integer = 2
-    Friend Const COLUMN_YOKE_SS_F As Integer = 3
-    Friend Const COLUMN_YOKE_SS_B As Integer = 4
+    ' modSkirtsYoked.vb: the yoke layers GetLayer gives the yoke pieces (9 to 12).
+    Friend Const COLUMN_YOKE_FRONT As Integer = lyYFront
+    Friend Const COLUMN_YOKE_BACK As Integer = lyYBack
+    Friend Const COLUMN_YOKE_SS_F As Integer = lyYSFront
+    Friend Const COLUMN_YOKE_SS_B As Integer = lyYSBack
 
     ' modSheathHalters.vb
     Friend Const CONST_LAYER_PIECE As Integer = 1
@@ -165,12 +165,12 @@ Module modStyleConstants
     Friend Const LAY_UNDERCOLLAR As Integer = 4
     Friend Const LAY_UFRONT As Integer = 5
 
-    ' modSkirtStyles.4.vb
-    Friend Const LNFrontLayer As Integer = 1
-    Friend Const LNBackLayer As Integer = 2
+    ' modSkirtStyles.4.vb: the skirt front and back, drawn in colLFront and colLBack.
+    Friend Const LNFrontLayer As Integer = lyLFront
+    Friend Const LNBackLayer As Integer = lyLBack
 
-    ' modStrapStyles.vb
-    Friend Const LayEx1 As Integer = 1
+    ' modStrapStyles.vb: the trench coat belt, drawn in colFBelt.
+    Friend Const LayEx1 As Integer = lyFBelt
 
     ' modSheathSkirts.7.vb
     Friend Const POINTTWOFIVE As Double = 0.25

@@ -1290,14 +1290,106 @@ Namespace CADEngine.NET
             Return Math.Abs(SignedArea(Outline()))
         End Function
 
+        ''' <summary>
+        ''' The selected lines, arcs and parabolas as one outline: each entity joined to the next only where
+        ''' their ends touch, turned to run on from it. A repeat of an entity is left out and, where the
+        ''' entities close a loop, so are the loose ends hanging off it (a dart cap, a line drawn over) and,
+        ''' at a fork, the inner way (the outer one is kept); otherwise the outline runs from one free end
+        ''' to the other. Where no entity touches the end reached, the chain stops there (the longest
+        ''' chain is kept): no gap is bridged.
+        ''' </summary>
         Private Function Outline() As List(Of DPt)
-            Dim pts As New List(Of DPt)
-            Dim n As Integer
+            Const tol As Double = 0.01
+            Dim n As Long
+            Dim ents As New List(Of CadEntity), nodes As New List(Of DPt), ends As New List(Of Integer())
+            Dim nodeOf As Func(Of DPt, Integer) = Function(p)
+                                                      For k As Integer = 0 To nodes.Count - 1
+                                                          If CadEntity.Dist(nodes(k), p) < tol Then Return k
+                                                      Next
+                                                      nodes.Add(p)
+                                                      Return nodes.Count - 1
+                                                  End Function
             For Each h As Object In SortSelected(n)
                 Dim e As CadEntity = Find(CInt(h))
-                Dim s As List(Of DPt) = e.Sample()
-                If pts.Count > 0 AndAlso s.Count > 1 AndAlso CadEntity.Dist(pts(pts.Count - 1), s(s.Count - 1)) < CadEntity.Dist(pts(pts.Count - 1), s(0)) Then s.Reverse()
-                pts.AddRange(s)
+                If e.Kind <> 1 AndAlso e.Kind <> 8 AndAlso e.Kind <> 102 Then Continue For
+                Dim a As Integer = nodeOf(EndOf(e, False)), b As Integer = nodeOf(EndOf(e, True))
+                If a = b AndAlso e.Length() < tol Then Continue For
+                Dim repeat As Boolean = False
+                For k As Integer = 0 To ents.Count - 1
+                    If ((ends(k)(0) = a AndAlso ends(k)(1) = b) OrElse (ends(k)(0) = b AndAlso ends(k)(1) = a)) AndAlso CadEntity.Dist(ents(k).PointAt(0.5), e.PointAt(0.5)) < tol Then repeat = True
+                Next
+                If repeat Then Continue For
+                ents.Add(e) : ends.Add(New Integer() {a, b})
+            Next
+            Dim pts As New List(Of DPt)
+            If ents.Count = 0 Then
+                ' nothing to chain (a circle, say): the entities' own points in order
+                For Each h As Object In SortSelected(n)
+                    pts.AddRange(Find(CInt(h)).Sample())
+                Next
+                Return pts
+            End If
+            ' the loop: leave out, again and again, every entity with an end no other one touches
+            Dim deg(nodes.Count - 1) As Integer, live(ents.Count - 1) As Boolean
+            For k As Integer = 0 To ents.Count - 1
+                live(k) = True : deg(ends(k)(0)) += 1 : deg(ends(k)(1)) += 1
+            Next
+            Dim free() As Integer = CType(deg.Clone(), Integer())
+            Dim cut As Boolean = True
+            While cut
+                cut = False
+                For k As Integer = 0 To ents.Count - 1
+                    If live(k) AndAlso (deg(ends(k)(0)) = 1 OrElse deg(ends(k)(1)) = 1) Then
+                        live(k) = False : deg(ends(k)(0)) -= 1 : deg(ends(k)(1)) -= 1 : cut = True
+                    End If
+                Next
+            End While
+            Dim closed As Boolean = Array.IndexOf(live, True) >= 0
+            If Not closed Then
+                ' no loop: chain them all, starting from free ends
+                For k As Integer = 0 To ents.Count - 1
+                    live(k) = True
+                Next
+            End If
+            ' k's points running from node
+            Dim along As Func(Of Integer, Integer, List(Of DPt)) = Function(k, node)
+                                                                      Dim s As List(Of DPt) = ents(k).Sample()
+                                                                      If ends(k)(0) <> node Then s.Reverse()
+                                                                      Return s
+                                                                  End Function
+            ' walk the chains (round a loop turning always right, then always left); keep the longest
+            ' chain, or the loop holding the most area
+            Dim best As Double = -1
+            For Each hand As Integer In If(closed, {1, -1}, {0})
+                Dim todo() As Boolean = CType(live.Clone(), Boolean())
+                While Array.IndexOf(todo, True) >= 0
+                    Dim cur As Integer = Array.IndexOf(todo, True), atNode As Integer = ends(cur)(0)
+                    For k As Integer = 0 To ents.Count - 1
+                        If todo(k) AndAlso free(ends(k)(0)) = 1 Then cur = k : atNode = ends(k)(0) : Exit For
+                        If todo(k) AndAlso free(ends(k)(1)) = 1 Then cur = k : atNode = ends(k)(1) : Exit For
+                    Next
+                    Dim chain As New List(Of DPt), size As Double = 0
+                    While cur >= 0
+                        todo(cur) = False
+                        Dim s As List(Of DPt) = along(cur, atNode)
+                        If chain.Count > 0 Then s.RemoveAt(0)
+                        chain.AddRange(s)
+                        size += ents(cur).Length()
+                        atNode = If(ends(cur)(0) = atNode, ends(cur)(1), ends(cur)(0))
+                        cur = -1
+                        Dim bestTurn As Double = Double.MaxValue
+                        For k As Integer = 0 To ents.Count - 1
+                            If todo(k) AndAlso (ends(k)(0) = atNode OrElse ends(k)(1) = atNode) Then
+                                Dim t As List(Of DPt) = along(k, atNode), p As DPt = chain(chain.Count - 1), q As DPt = chain(chain.Count - 2)
+                                Dim ix As Double = p.X - q.X, iy As Double = p.Y - q.Y, ox As Double = t(1).X - t(0).X, oy As Double = t(1).Y - t(0).Y
+                                Dim turn As Double = hand * Math.Atan2(ix * oy - iy * ox, ix * ox + iy * oy)
+                                If turn < bestTurn Then bestTurn = turn : cur = k
+                            End If
+                        Next
+                    End While
+                    If closed Then size = Math.Abs(SignedArea(chain))
+                    If size > best Then best = size : pts = chain
+                End While
             Next
             Return pts
         End Function
@@ -1314,7 +1406,8 @@ Namespace CADEngine.NET
         ''' <summary>
         ''' Draws the seam allowance: the outline of the selection offset outwards by seam, on the
         ''' seam-allowance layer and colour (mitred corners when mitre is set, else rounded by the
-        ''' corner points). Returns the area inside the new outline.
+        ''' corner points; an outer corner sharper than 60 degrees bevelled). Returns the area inside
+        ''' the new outline.
         ''' </summary>
         Public Function CreateSeamAllowanceWithAreaFromSelected(ByVal seam As Double, Optional ByVal mitre As Object = Nothing) As Double
             Dim pts As List(Of DPt) = Outline()
@@ -1331,16 +1424,22 @@ Namespace CADEngine.NET
                 Dim a As DPt = clean((i + n - 1) Mod n), b As DPt = clean(i), c As DPt = clean((i + 1) Mod n)
                 Dim n1 As DPt = OutNormal(a, b, sgn), n2 As DPt = OutNormal(b, c, sgn)
                 Dim bx As Double = n1.X + n2.X, by As Double = n1.Y + n2.Y
-                Dim cosHalf As Double = Math.Sqrt(bx * bx + by * by) / 2
-                If cosHalf < 0.2 Then cosHalf = 0.2
                 Dim l As Double = Math.Sqrt(bx * bx + by * by)
+                Dim cosHalf As Double = l / 2
+                If cosHalf < 0.5 AndAlso sgn * ((b.X - a.X) * (c.Y - b.Y) - (b.Y - a.Y) * (c.X - b.X)) >= 0 Then
+                    ' an outer corner sharper than 60 degrees is bevelled, not spiked
+                    off.Add(New DPt(b.X + n1.X * seam, b.Y + n1.Y * seam))
+                    off.Add(New DPt(b.X + n2.X * seam, b.Y + n2.Y * seam))
+                    Continue For
+                End If
+                If cosHalf < 0.5 Then cosHalf = 0.5
                 If l = 0 Then bx = n1.X : by = n1.Y : l = 1
                 off.Add(New DPt(b.X + bx / l * seam / cosHalf, b.Y + by / l * seam / cosHalf))
             Next
             Dim keepLayer As Integer = mLayer, keepColor As Color = mColor
             mLayer = mSeamLayer : mColor = mSeamColor
-            For i As Integer = 0 To n - 1
-                AddLine(off(i).X, off(i).Y, off((i + 1) Mod n).X, off((i + 1) Mod n).Y)
+            For i As Integer = 0 To off.Count - 1
+                AddLine(off(i).X, off(i).Y, off((i + 1) Mod off.Count).X, off((i + 1) Mod off.Count).Y)
             Next
             mLayer = keepLayer : mColor = keepColor
             Modified()

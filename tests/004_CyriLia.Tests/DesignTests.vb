@@ -179,4 +179,32 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SweatshirtRuffleWidthIsStoredWithTheShownGathers()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Click(f.optStyle13)
+        Assert.True(f.cmbRuffleWidth.Enabled)
+        f.cmbRuffleWidth.Text = "3"
+        Assert.Equal(3.0, modStructures.udtSetting.RuffleWidth)
+        Assert.Equal(2.5, modStructures.udtSetting.RuffleGathers)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FittingTopDraftsASetInArmholeForItsSleeveCap()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnFitGarments)
+        Click(oForms.frmSlopers.optStyle3)
+        Assert.True(modGlobals.gdFArmLength > 0 And modGlobals.gdFCapLength > 0)
+        Assert.Contains("Front Sleeve Cap Length", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Dimensions.htm")))
+        oForms.frmSlopers.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class

@@ -32,6 +32,9 @@ Public Class DesignTests
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths", "tabSleeves,optSleeve2", lySleeve)>
     <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", "optStyle7", lyYBack)>
     <InlineData(modGlobals.Garment.eBlouses, "frmBlouses", "tabPocket,cmbPocket1=Patch", lyPocket1)>
+    <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", "optStyle22", lyUSBack)>
+    <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", "optStyle23", lyLSFront)>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets", "optStyle17", lyFBelt)>
     Public Sub DesignScreenDraftsItsStyleAndTheOptionPicked(iGarment As Integer, sForm As String, sPicks As String, iLayer As Integer)
         Dim oForms = SloperTests.OpenChart()
         ' The garment menu: ChangeGarmentType opens the screen, which drafts its first style.
@@ -49,10 +52,36 @@ Public Class DesignTests
         For Each sPick In sPicks.Split(","c)
             Pick(frm, sPick)
         Next
-        ' The option's piece is drafted on its layer.
-        Assert.Contains(iLayer, SloperTests.LayerCounts(modGlobals.gActiveCAD).Keys)
+        ' The option's piece is drafted on its layer, and every piece on a pattern layer (crinoline,
+        ' petticoat and trench coat belt included).
+        Dim after = SloperTests.LayerCounts(modGlobals.gActiveCAD)
+        Assert.Contains(iLayer, after.Keys)
+        Assert.True(after.Keys.All(Function(l) l >= lyUFront), String.Join(",", after.Keys))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ClassicDressFrontSeamAllowanceRunsOpenAlongItsFold()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modStartUp.ChangeGarmentType()
+        ' The front is cut on the fold (its centre front at x = 0 is a marking, not a seam), so the
+        ' allowance goes round the other edges and no further past the fold than the allowance.
+        Assert.Equal(0, modStructures.udtStyle.UClosure)
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, xMax As Double = Double.MinValue
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim r, g, b As Integer, x1, y1, x2, y2 As Double
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) = lyUFront AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colSeams.ToArgb() AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xMax = Math.Max(xMax, x2)
+            bMore = cad.Next(h)
+        Loop
+        Assert.InRange(xMax, 0, 1.5 * modStructures.udtSetting.SeamAll)
+        oForms.frmDresses.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
