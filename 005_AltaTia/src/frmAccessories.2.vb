@@ -11,7 +11,8 @@ Partial Public Class frmAccessories
 
     Dim sMsg As String = ""
     Dim iResponse As Integer = 0
-    Dim bIsLoading As Boolean = True
+    ' Raised by the screen's Load and by LoadAccessoriesControls while they write the lists.
+    Friend bIsLoading As Boolean = True
 
     Dim sImagePath As String = ""
     Dim sImageName As String = ""

@@ -302,7 +302,10 @@ Module modComboBoxes
     Friend Sub LoadInfantControls()
         Try
             gbLoadStyle = True
+            ' The screen's handlers skip while its lists are written, as during its Load.
+            frmInfants.bIsLoading = True
             LoadCommonChildControls()
+            frmInfants.bIsLoading = False
             SetInfantStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception
@@ -317,6 +320,8 @@ Module modComboBoxes
     Friend Sub LoadToddlerControls()
         Try
             gbLoadStyle = True
+            ' The screen's handlers skip while its lists are written, as during its Load.
+            frmToddlers.bIsLoading = True
             LoadCommonChildControls()
             ShowSetting(cmbFlare, udtSetting.HemFlare)
             ShowSetting(cmbPantFlare, udtSetting.PantFlare)
@@ -326,6 +331,7 @@ Module modComboBoxes
             ShowSetting(cmbPleatWidth, udtSetting.PleatWidth)
             ShowSetting(cmbShoulderLength, udtSetting.ShoulderLength)
             ShowSetting(cmbWaistEase, udtSetting.WaistEase)
+            frmToddlers.bIsLoading = False
             SetToddlerStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception

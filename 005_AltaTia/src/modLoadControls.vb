@@ -1605,8 +1605,8 @@ Partial Module modLoadControls
     End Sub
 
     ''' <summary>
-    ''' Loads the swimwear page: neck and chest spin values, body measurements, separate stretch
-    ''' types for the body and the panty part, and the bodice, skirt and panty buttons.
+    ''' Loads the swimwear page: neck and chest spin values, body measurements, the stretch type,
+    ''' and the style, bodice, leg cut, panty and styleline buttons.
     ''' </summary>
     Friend Sub LoadSwimwearControls()
         Try
@@ -1626,44 +1626,26 @@ Partial Module modLoadControls
             cmbSeams.Text = Math.Round(udtSetting.SeamAll * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbFNeckDepth.Text = Math.Round(udtSetting.FNeckDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbBNeckDepth.Text = Math.Round(udtSetting.BNeckDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbNeckPoint.Text = Math.Round(udtSetting.NeckPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbNeckWidth.Text = Math.Round(udtSetting.NeckWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbCrotchWidth.Text = Math.Round(udtSetting.CrotchWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbStrapWidth.Text = Math.Round(udtSetting.StrapWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbLength.Text = CInt(udtSetting.FinLength * udtGlobal.dUnits).ToString()
             ' CDbl does no rounding, so this shows the full converted Double.
             cmbHipDepth.Text = CDbl(udtSetting.HipDepth * udtGlobal.dUnits).ToString()
-            cmbArmhole.Text = Math.Round(udtSetting.ArmDropSetting * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbLength.Text = Math.Round(udtSetting.FinLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbCfExtension.Text = Math.Round(udtSetting.CfExtension * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbCbExtension.Text = Math.Round(udtSetting.CbExtension * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbHipDepth.Text = Math.Round(udtSetting.HipDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbShoulderLength.Text = Math.Round(udtSetting.ShoulderLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbShoulderPoint.Text = Math.Round(udtSetting.ShoulderPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
-            cmbShoulderHeight.Text = Math.Round(udtSetting.ShoulderHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
-            ' Both stretch values are used directly as item indexes and must be valid for their
-            ' combos.
+            ' The stretch value is used directly as the item index and must be valid for the combo.
             cmbStretch.SelectedIndex = udtSetting.StretchType
-            ' cmbPantyStretch takes PantyStretchType, kept apart from the body StretchType above.
 
             If StyleBtns(udtStyle.UStyle) IsNot Nothing Then StyleBtns(udtStyle.UStyle).Checked = True
             If BodiceStyleBtns(udtStyle.BodiceStyle) IsNot Nothing Then BodiceStyleBtns(udtStyle.BodiceStyle).Checked = True
-            If FNeckBtns(udtStyle.FNeckline) IsNot Nothing Then FNeckBtns(udtStyle.FNeckline).Checked = True
-            If BNeckBtns(udtStyle.BNeckline) IsNot Nothing Then BNeckBtns(udtStyle.BNeckline).Checked = True
             If LeotardLegCutBtns(udtStyle.LeotardLegStyle) IsNot Nothing Then LeotardLegCutBtns(udtStyle.LeotardLegStyle).Checked = True
-            ' SkirtBtns is indexed by LStyle, as on the activewear page.
-            If SkirtBtns(udtStyle.LStyle) IsNot Nothing Then SkirtBtns(udtStyle.LStyle).Checked = True
-            If PantyBtns(udtStyle.PantyStyle) IsNot Nothing Then PantyBtns(udtStyle.PantyStyle).Checked = True
-            If WaistFitBtns(udtStyle.WaistFit) IsNot Nothing Then WaistFitBtns(udtStyle.WaistFit).Checked = True
+            ' The panty buttons keep their pick in LStyle, as the screen's panty handler sets it.
+            If PantyBtns(udtStyle.LStyle) IsNot Nothing Then PantyBtns(udtStyle.LStyle).Checked = True
             ' On this page UFDartBtns is indexed by Styleline, whereas the activewear loader
             ' indexes it by FDarts.
             If UFDartBtns(udtStyle.Styleline) IsNot Nothing Then UFDartBtns(udtStyle.Styleline).Checked = True
-            If ULengthBtns(udtStyle.ULength) IsNot Nothing Then ULengthBtns(udtStyle.ULength).Checked = True
-            If LDartBtns(udtStyle.LDarts) IsNot Nothing Then LDartBtns(udtStyle.LDarts).Checked = True
-            If chkCrotchPanel IsNot Nothing Then chkCrotchPanel.Checked = udtStyle.CrotchPanel
 
-            SetStyleOptions("Style")
+            ' The swimwear screen sets its options through its own dispatch, as its Load does.
+            SetSwimwearStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -1678,6 +1660,8 @@ Partial Module modLoadControls
             ' The flag is raised the same way as in LoadSkirtControls and is cleared only when the
             ' load succeeds.
             gbLoadStyle = True
+            ' The screen's size and pocket handlers skip while its lists are written, as during its Load.
+            frmAccessories.bIsLoading = True
 
             'set default spinners
             CType(cmbSeams, TextEdit).Text = (Math.Round(udtSetting.SeamAll * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
@@ -1714,6 +1698,7 @@ Partial Module modLoadControls
                 cmbPocketHeight(5).Enabled = True
                 cmbPocketWidth(5).Enabled = True
             End If
+            frmAccessories.bIsLoading = False
             ' This runs after the pocket selections and sizes are in place.
             SetStyleOptions("Style")
 

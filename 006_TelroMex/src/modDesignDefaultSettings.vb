@@ -2,7 +2,8 @@ Module modDesignDefaultSettings
 
     ''' <summary>
     ''' Factory settings of the women's slopers: the fit and design defaults, then the bra values no
-    ''' screen of this program sets (values as in the sibling design defaults).
+    ''' screen of this program sets (values as in the sibling design defaults), and an unset finished
+    ''' length at the hip depth, as the long sheath's length list starts it (ChangeFinishedSheathLength).
     ''' </summary>
     Friend Sub LoadWomenFactoryDefaultSettings()
 
@@ -19,6 +20,7 @@ Module modDesignDefaultSettings
         udtSetting.BStrapOffset = 0
         udtSetting.StrapWidth = 0.5
 
+        If udtSetting.FinLength = 0 Then udtSetting.FinLength = udtDefault.HipDepth
         LoadPantsFinLength()
 
     End Sub

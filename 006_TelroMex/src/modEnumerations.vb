@@ -84,8 +84,9 @@ Module modEnumerations
         DipNecklineE = 5
     End Enum
 
+    ' As the back dart buttons' tags: 3 the armscye dart, whose legs split the upper back armhole.
     Friend Enum BackDarts
-        RightBack = 1
+        RightBack = 3
         BandO = 2
     End Enum
 

@@ -162,4 +162,43 @@ Public Class StyleJobTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Defaults, then Done, opens the garment screen again and its loader redraws it: no error, the
+    ''' same pieces as the first visit (infants), swimwear after the toddler screen too.
+    ''' </summary>
+    <Theory>
+    <InlineData("Child", 12)>
+    <InlineData("Child", 9)>
+    <InlineData("Infant", 13)>
+    <InlineData("Toddler", 14)>
+    Public Sub DefaultsDoneRedrawsTheScreen(sChart As String, iGarment As Integer)
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_" & sChart)
+        Select Case iGarment
+            Case 12 : oForms.frmWelcome.btnSwimwear.PerformClick()
+            Case 9 : oForms.frmWelcome.btnAccessories.PerformClick()
+            Case 13 : oForms.frmWelcome.btnInfants.PerformClick()
+            Case 14
+                oForms.frmWelcome.btnToddlers.PerformClick()
+                oForms.frmToddlers.btnSwimwear.PerformClick()
+        End Select
+        Dim n As Integer = JobTests.EntityCount(modGlobals.gActiveCAD)
+        ' Done asks whether to leave unsaved settings: YES.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn2.PerformClick()
+        t.Start()
+        modMenuItems.GarmentToolbars("tbDefaults")
+        oForms.frmDefaults.btnDone.PerformClick()
+        t.Stop()
+        For Each sLog As String In {"error.txt", "messages.txt"}
+            Dim sFile As String = Path.Combine(modGlobals.gsSystemPath, sLog)
+            Assert.False(File.Exists(sFile), If(File.Exists(sFile), File.ReadAllText(sFile), ""))
+        Next
+        If sChart = "Infant" Then Assert.Equal(n, JobTests.EntityCount(oForms.frmInfants.CAD1))
+        Assert.True(JobTests.EntityCount(modGlobals.gActiveCAD) > 0)
+        For Each frm As System.Windows.Forms.Form In oForms.frmMain.MdiChildren
+            frm.Dispose()
+        Next
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class

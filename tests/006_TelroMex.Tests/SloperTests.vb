@@ -99,6 +99,7 @@ Public Class SloperTests
             Forms.frmWelcome.btnWFitGarments.PerformClick()
             Dim f As Form = Forms.frmWSlopers
             Dim cad As CADEngine.NET.CADControl = CType(Control(f, "CAD1"), CADEngine.NET.CADControl)
+            Assert.Equal(modStructures.udtSetting.HipDepth, modStructures.udtSetting.FinLength) ' the first Sheath's hem at the hip, not the waist
             For Each sStyle As String In {"optStyle1", "optStyle2", "optStyle11", "optStyle12"}
                 Raise(f, "optStyleBtns", Control(f, sStyle), EventArgs.Empty)
                 AssertNoNaN(cad, sStyle)
