@@ -8,7 +8,8 @@ Option Explicit On
 Partial Module modEnumerations
 
     ' udtStyle.ArmholeType, as modEnableByStyle and modComboSettings set it: 0 strapless (halter,
-    ' bandeau, spaghetti strap), 1 standard, 2 off-shoulder (tee shirt), 4 halter strap, 6 raglan.
+    ' bandeau, spaghetti strap), 1 standard, 2 off-shoulder (tee shirt), 4 halter strap, 6 raglan,
+    ' 7 dolman (modSleevesNavigation: 6 raglan, 7 dolman, 8 kimono sleeve).
     Friend Enum ArmholeTypes
         Strapless = 0
         Straight = 1
@@ -16,8 +17,8 @@ Partial Module modEnumerations
         Deep = 3
         Racer = 4
         Action = 5
-        Dolman = 6
-        DeepAction = 7
+        Dolman = 7
+        DeepAction = 8
         ' The fitting shells' set-in armhole: their arm shape boxes move its armscye and their
         ' dimensions page gives set-in cap rows for types 1 and 2, so it is drafted as Straight.
         NonDrafted = Straight

@@ -1405,7 +1405,8 @@ Partial Module modEnumerations
         GARMENT_DRESS = 1
         GARMENT_SKIRT = 2
         Swimwear = gtSwimwear
-        Hoodie = gtActivewear
+        ' No garment type (1 to 13) is a hoodie: hoodies are activewear styles.
+        Hoodie = -1
     End Enum
 
     Friend Enum enumHemlineSweep

@@ -207,4 +207,17 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub ActivewearHemHangsTheFinBelowTheHipline()
+        StartTests.StartUp()
+        modGlobals.giGarmentType = gtActivewear
+        modStructures.udtStyleText.UStyle = "Tee Shirt"
+        modStructures.udtStyle.ULength = 0
+        modStructures.udtSetting.FinLength = 3
+        Dim dFront, dBack, dHem As Double
+        GetDressWaistLength(dFront, dBack, dHem)
+        Assert.Equal(-3.0, dFront)
+        Assert.Equal(-3.0, dBack)
+    End Sub
+
 End Class
