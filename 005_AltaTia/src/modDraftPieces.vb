@@ -42,6 +42,92 @@ Module modDraftPieces
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Drafts a pocket or flap dWidth by dHeight from dpOrigin on iLayerNum with the lower (free)
+    ''' edge its shape names: Pointed, Vee and Chevron come to a point, Diamond to a deeper point,
+    ''' Triangle to a point from the top corners, Round to one curve, Scalloped to three, Tulip to
+    ''' two curves meeting in a point, Slant to a slope and Tab to a centre tab; any other shape
+    ''' keeps a straight edge. The top edge, which is sewn, stays straight. The piece is named and
+    ''' given its grainline and seams as DraftBlockPiece does.
+    ''' </summary>
+    Friend Sub DraftShapedPiece(ByVal sName As String, ByVal dpOrigin As Point2d, ByVal dWidth As Double, ByVal dHeight As Double, ByVal iLayerNum As Integer, ByVal colLayer As Color, ByVal sShape As String)
+        Dim P0, P1, P2, P3, PL, PM, PA, PB, dpText As Point2d
+        Dim dDepth As Double
+        Dim j As Integer
+        Try
+            gActiveCAD.SetLayer(-1, iLayerNum)
+            gActiveCAD.SetColor(-1, colLayer)
+            ' The shaped edge takes the lowest dDepth of the piece; the sides run down to it.
+            Select Case sShape
+                Case "Triangle"
+                    dDepth = dHeight
+                Case "Diamond"
+                    dDepth = dHeight / 2
+                Case "Scalloped"
+                    dDepth = Math.Min(dWidth / 3 * 0.25, dHeight / 3)
+                Case "Pointed", "Vee", "Chevron", "Round", "Tulip", "Slant", "Tab"
+                    dDepth = Math.Min(dWidth / 3, dHeight / 2)
+                Case Else
+                    dDepth = 0
+            End Select
+            P0 = dpOrigin
+            P1.X = P0.X + dWidth : P1.Y = P0.Y + dDepth
+            P2.X = P1.X : P2.Y = P0.Y + dHeight
+            P3.X = P0.X : P3.Y = P2.Y
+            PL.X = P0.X : PL.Y = P1.Y
+            PM.X = P0.X + dWidth / 2 : PM.Y = P0.Y
+            AddLineBP(P3, P2)
+            If dDepth < dHeight Then AddLineBP(P2, P1)
+            Select Case sShape
+                Case "Pointed", "Vee", "Chevron", "Diamond", "Triangle"
+                    AddLineBP(P1, PM)
+                    AddLineBP(PM, PL)
+                Case "Round"
+                    AddArcBP(P1, PM, PL)
+                Case "Scalloped"
+                    PA = P1
+                    For j = 1 To 3
+                        PB.X = P1.X - dWidth * j / 3 : PB.Y = P1.Y
+                        PM.X = (PA.X + PB.X) / 2 : PM.Y = P0.Y
+                        AddArcBP(PA, PM, PB)
+                        PA = PB
+                    Next
+                Case "Tulip"
+                    PA.X = P0.X + dWidth * 0.8 : PA.Y = P0.Y + dDepth * 0.25
+                    PB.X = P0.X + dWidth * 0.2 : PB.Y = PA.Y
+                    AddArcBP(P1, PA, PM)
+                    AddArcBP(PM, PB, PL)
+                Case "Slant"
+                    PL = P0
+                    AddLineBP(P1, PL)
+                Case "Tab"
+                    PA.X = P0.X + dWidth * 2 / 3 : PA.Y = P1.Y
+                    PB.X = PA.X : PB.Y = P0.Y
+                    AddLineBP(P1, PA)
+                    AddLineBP(PA, PB)
+                    PA.X = P0.X + dWidth / 3 : PA.Y = P0.Y
+                    AddLineBP(PB, PA)
+                    PB.X = PA.X : PB.Y = P1.Y
+                    AddLineBP(PA, PB)
+                    AddLineBP(PB, PL)
+                Case Else
+                    AddLineBP(P1, PL)
+            End Select
+            If dDepth < dHeight Then AddLineBP(PL, P3)
+            P1.X = P0.X + dWidth / 2 : P1.Y = P0.Y + dHeight * 0.2
+            P2.X = P1.X : P2.Y = P0.Y + dHeight * 0.8
+            DrawGrainline(P1, P2)
+            dpText.X = P0.X + dWidth * 0.1
+            dpText.Y = P0.Y + dHeight / 2
+            gsPieceName = sName
+            DrawText(dpText, iLayerNum)
+            If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, colLayer, True)
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+    End Sub
+
     Private Function Origin(ByVal dX As Double, ByVal dY As Double) As Point2d
         Dim P As Point2d
         P.X = dX : P.Y = dY
@@ -58,7 +144,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub AngledPocket(ByVal i As Integer)
-        DraftBlockPiece("Angled Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Angled Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Slant")
     End Sub
 
     Friend Sub BandedPocket(ByVal i As Integer)
@@ -94,11 +180,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub ChevronFlap(ByVal i As Integer)
-        DraftBlockPiece("Chevron Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Chevron Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Chevron")
     End Sub
 
     Friend Sub ChevronPocket(ByVal i As Integer)
-        DraftBlockPiece("Chevron Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Chevron Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Chevron")
     End Sub
 
     Friend Sub CollarStand()
@@ -118,11 +204,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub DiamondFlap(ByVal i As Integer)
-        DraftBlockPiece("Diamond Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Diamond Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Diamond")
     End Sub
 
     Friend Sub DiamondPocket(ByVal i As Integer)
-        DraftBlockPiece("Diamond Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Diamond Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Diamond")
     End Sub
 
     Friend Sub DrapedHood()
@@ -522,11 +608,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub PointedFlap(ByVal i As Integer)
-        DraftBlockPiece("Pointed Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Pointed Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Pointed")
     End Sub
 
     Friend Sub PointedPocket(ByVal i As Integer)
-        DraftBlockPiece("Pointed Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Pointed Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Pointed")
     End Sub
 
     Friend Sub RectangleFlap(ByVal i As Integer)
@@ -538,11 +624,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub RoundFlap(ByVal i As Integer)
-        DraftBlockPiece("Round Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Round Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Round")
     End Sub
 
     Friend Sub RoundPocket(ByVal i As Integer)
-        DraftBlockPiece("Round Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Round Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Round")
     End Sub
 
     Friend Sub RuffleCollar()
@@ -558,11 +644,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub ScallopedFlap(ByVal i As Integer)
-        DraftBlockPiece("Scalloped Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Scalloped Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Scalloped")
     End Sub
 
     Friend Sub ScallopedPocket(ByVal i As Integer)
-        DraftBlockPiece("Scalloped Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Scalloped Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Scalloped")
     End Sub
 
     Friend Sub ShirtCollar()
@@ -570,7 +656,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub SlantFlap(ByVal i As Integer)
-        DraftBlockPiece("Slant Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Slant Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Slant")
     End Sub
 
     Friend Sub SportCollar()
@@ -598,11 +684,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub TabFlap(ByVal i As Integer)
-        DraftBlockPiece("Tab Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Tab Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Tab")
     End Sub
 
     Friend Sub TabPocket(ByVal i As Integer)
-        DraftBlockPiece("Tab Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Tab Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Tab")
     End Sub
 
     Friend Sub TieCollar()
@@ -614,7 +700,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub TriangleFlap(ByVal i As Integer)
-        DraftBlockPiece("Triangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Triangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Triangle")
     End Sub
 
     Friend Sub TuckedFlap(ByVal i As Integer)
@@ -622,11 +708,11 @@ Module modDraftPieces
     End Sub
 
     Friend Sub TulipFlap(ByVal i As Integer)
-        DraftBlockPiece("Tulip Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
+        DraftShapedPiece("Tulip Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Tulip")
     End Sub
 
     Friend Sub TulipPocket(ByVal i As Integer)
-        DraftBlockPiece("Tulip Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Tulip Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Tulip")
     End Sub
 
     Friend Sub TurtleNeckCollar()
@@ -642,7 +728,7 @@ Module modDraftPieces
     End Sub
 
     Friend Sub VeePatchPocket(ByVal i As Integer)
-        DraftBlockPiece("Vee Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
+        DraftShapedPiece("Vee Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Vee")
     End Sub
 
     Friend Sub VNeckCollar()
