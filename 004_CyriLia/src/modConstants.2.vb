@@ -115,7 +115,8 @@ Partial Module modConstants
 
     ' udtStyle.SleeveStyle, continued (optSleeve Tags: Binding 1, Set In 2, Darted Cap 3, Full Cap 7,
     ' Circle 13, Juliet 14, Slit 22, Ruffle 25, Center Placket 40; the raglan sleeve is 32 as
-    ' modEnableByStyle sets it). Sleeves with no button take codes no button uses.
+    ' modEnableByStyle sets it). Sleeves with no button take their modConstants codes (TwoPcCurvedSlv 30,
+    ' ThreePcCurvedSlv 31, ShapedTwoPcSlv 41, PuffedCapSlv 42), the rest codes no button uses.
     Friend Const BOUND_ARMHOLE As Integer = 1
     Friend Const FITTED_SLEEVE As Integer = 2
     Friend Const DARTED_CAPSLEEVE As Integer = 3
@@ -124,18 +125,18 @@ Partial Module modConstants
     Friend Const KIMONO_SLEEVE As Integer = 14
     Friend Const TWO_PC_SLIT_SLEEVE As Integer = 22
     Friend Const BEND_RUFFLE_SLEEVE As Integer = 25
-    Friend Const NEW_FITTED_SLEEVE As Integer = 30
-    Friend Const TWO_PC_CURVED_SEAM_SLEEVE As Integer = 31
+    Friend Const NEW_FITTED_SLEEVE As Integer = 41
+    Friend Const TWO_PC_CURVED_SEAM_SLEEVE As Integer = 30
     Friend Const RAGLAN_SLEEVE As Integer = 32
-    Friend Const CURVED_SEAM_SLEEVE As Integer = 33
-    Friend Const PUFF_CAP_SLEEVE As Integer = 34
+    Friend Const CURVED_SEAM_SLEEVE As Integer = 31
+    Friend Const PUFF_CAP_SLEEVE As Integer = 42
     Friend Const FULCHETTE_SLEEVE As Integer = 35
     Friend Const HOODED_SLEEVE As Integer = 36
     Friend Const WARM_UP_BAND As Integer = 37
     Friend Const FITTED_SLEEVE_ZIP As Integer = 38
     Friend Const TWO_PIECE_BUTTERFLY_SLEEVE As Integer = 39
     Friend Const SLEEVE_PLACKET As Integer = 40
-    Friend Const TUNIC_SLEEVE As Integer = 41
+    Friend Const TUNIC_SLEEVE As Integer = 43
 
     ' udtStyle.SleeveCuff, continued (optSlvCuff Tags: Barrel 1, French 2, Band 3, Western 4,
     ' Flounce 5, Offset 6, Roll Up 7, Ribbing 8, Wing 9, Handkerchief 10, Stand Out 11, Angled 12,
