@@ -1180,6 +1180,14 @@ Partial Public Class frmJumpsuits
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
     Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbPktOpen.SelectedIndexChanged
         If bIsLoading Then Exit Sub

@@ -94,10 +94,27 @@ Module modComboBoxes
             For Each cmb As ComboBoxEdit In FormComboBoxes(frm, Function(s) Not IsSleeveCombo(s) And Not IsCollarCombo(s) And Not IsEaseCombo(s))
                 FillComboBox(cmb)
             Next
+            LoadPocketComboBoxes(frm)
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The pocket slots show their stored style and the pocket size boxes their stored size, as
+    ''' LoadBlouseControls shows them: a pocket pick reads the size boxes back as numbers.
+    ''' </summary>
+    Private Sub LoadPocketComboBoxes(ByVal frm As Form)
+        Dim iPocket As Integer() = {0, udtStyle.Pocket1, udtStyle.Pocket2, udtStyle.Pocket3, udtStyle.Pocket4, udtStyle.Pocket5, udtStyle.Pocket6, udtStyle.Pocket7, udtStyle.Pocket8}
+        Dim dHeight As Double() = {0, udtSetting.PktHeight1, udtSetting.PktHeight2, udtSetting.PktHeight3, udtSetting.PktHeight4, udtSetting.PktHeight5, udtSetting.PktHeight6, udtSetting.PktHeight7, udtSetting.PktHeight8}
+        Dim dWidth As Double() = {0, udtSetting.PktWidth1, udtSetting.PktWidth2, udtSetting.PktWidth3, udtSetting.PktWidth4, udtSetting.PktWidth5, udtSetting.PktWidth6, udtSetting.PktWidth7, udtSetting.PktWidth8}
+        For Each cmb As ComboBoxEdit In FormComboBoxes(frm, Function(s) s Like "cmbPocket#" Or s Like "cmbPkt*#")
+            Dim i As Integer = CInt(Right(cmb.Name, 1))
+            If cmb.Name Like "cmbPocket#" Then cmb.SelectedIndex = iPocket(i)
+            If cmb.Name Like "cmbPktHeight#" Then ShowSetting(cmb, dHeight(i))
+            If cmb.Name Like "cmbPktWidth#" Then ShowSetting(cmb, dWidth(i))
+        Next
     End Sub
 
     ''' <summary>
@@ -196,6 +213,31 @@ Module modComboBoxes
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The style picked in pocket slot i (1 to 4 pockets, 5 to 8 flaps) into udtStyle and
+    ''' udtStyleText, with that style's default size in the slot's size boxes; then redraws.
+    ''' </summary>
+    Friend Sub SetPocketStyle(ByVal i As Integer)
+        Dim dHeight, dWidth As Double
+        Dim iIndex As Integer = cmbPocket(i).SelectedIndex
+        Dim sText As String = cmbPocket(i).Text
+        Select Case i
+            Case 1 : udtStyle.Pocket1 = iIndex : udtStyleText.Pocket1 = sText
+            Case 2 : udtStyle.Pocket2 = iIndex : udtStyleText.Pocket2 = sText
+            Case 3 : udtStyle.Pocket3 = iIndex : udtStyleText.Pocket3 = sText
+            Case 4 : udtStyle.Pocket4 = iIndex : udtStyleText.Pocket4 = sText
+            Case 5 : udtStyle.Pocket5 = iIndex : udtStyleText.Pocket5 = sText
+            Case 6 : udtStyle.Pocket6 = iIndex : udtStyleText.Pocket6 = sText
+            Case 7 : udtStyle.Pocket7 = iIndex : udtStyleText.Pocket7 = sText
+            Case 8 : udtStyle.Pocket8 = iIndex : udtStyleText.Pocket8 = sText
+        End Select
+        If i <= 4 Then GetDefaultPocketSizes(sText, dHeight, dWidth) Else GetDefaultFlapSizes(sText, dHeight, dWidth)
+        ShowSetting(cmbPocketHeight(i), dHeight)
+        ShowSetting(cmbPocketWidth(i), dWidth)
+        EnablePocketSettings()
+        EnableSettingsByStyle(If(i <= 4, "PktSize", "FlapSize"))
     End Sub
 
     ''' <summary>

@@ -7,10 +7,10 @@ Option Explicit On
 
 Partial Module modEnumerations
 
-    ' no stored code compares with it
+    ' compared with giComponentFlag: 1 the garment, 4 its pockets, as UpdateStyle draws them
     Friend Enum pComponentFlag
-        Pockets = 1
-        Styles = 2
+        Pockets = 4
+        Styles = 1
     End Enum
 
     ' no stored code compares with it

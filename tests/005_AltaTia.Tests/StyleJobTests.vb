@@ -201,4 +201,41 @@ Public Class StyleJobTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A pocket picked on the Pocket tab of tops and jumpsuits, or on accessories, is drawn from the
+    ''' sizes its screen shows (accessories on CAD3).
+    ''' </summary>
+    <Theory>
+    <InlineData(2)>
+    <InlineData(5)>
+    <InlineData(9)>
+    Public Sub PickedPocketIsDrawn(iGarment As Integer)
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        Dim cad As CADEngine.NET.CADControl = Nothing
+        Select Case iGarment
+            Case 2
+                oForms.frmWelcome.btnBlouses.PerformClick()
+                oForms.frmBlouses.tabAll.SelectedTabPage = oForms.frmBlouses.tabPocket
+                cad = oForms.frmBlouses.CAD1
+            Case 5
+                oForms.frmWelcome.btnJumpsuits.PerformClick()
+                oForms.frmJumpsuits.tabAll.SelectedTabPage = oForms.frmJumpsuits.tabPocket
+                cad = oForms.frmJumpsuits.CAD1
+            Case 9
+                oForms.frmWelcome.btnAccessories.PerformClick()
+                cad = oForms.frmAccessories.CAD3
+        End Select
+        Assert.Equal(0, JobTests.EntityCount(cad))
+        modControlArrays.cmbPocket(1).SelectedIndex = modControlArrays.cmbPocket(1).Properties.Items.IndexOf("Pointed")
+        For Each sLog As String In {"error.txt", "messages.txt"}
+            Dim sFile As String = Path.Combine(modGlobals.gsSystemPath, sLog)
+            Assert.False(File.Exists(sFile), If(File.Exists(sFile), File.ReadAllText(sFile), ""))
+        Next
+        Assert.True(JobTests.EntityCount(cad) > 0)
+        For Each frm As System.Windows.Forms.Form In oForms.frmMain.MdiChildren
+            frm.Dispose()
+        Next
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
