@@ -3,10 +3,10 @@ Option Explicit On
 Imports System.Drawing
 
 ''' <summary>
-''' Pieces the pattern screens call by name (collars, hoods, bands, pockets, flaps, the bound
-''' armhole facing, the knit cuff and some accessories). Each drafts its piece as a block outline on
-''' its layer: the width and height come from the measurements and settings its kind uses, the piece
-''' is named and given a grainline, and seams are added when SeamAll is set.
+''' Pockets and flaps the pattern screens call by name, and the two drafting routines the piece
+''' modules share (DraftBlockPiece, DraftShapedPiece). Each piece is drafted on its layer: the width
+''' and height come from the settings its kind uses, the piece is named and given a grainline, and
+''' seams are added when SeamAll is set.
 ''' </summary>
 Module modDraftPieces
 
@@ -127,13 +127,13 @@ Module modDraftPieces
         End Try
     End Sub
 
-    Private Function Origin(ByVal dX As Double, ByVal dY As Double) As Point2d
+    Friend Function Origin(ByVal dX As Double, ByVal dY As Double) As Point2d
         Dim P As Point2d
         P.X = dX : P.Y = dY
         Return P
     End Function
 
-    Private Function NonZero(ByVal dValue As Double, ByVal dDefault As Double) As Double
+    Friend Function NonZero(ByVal dValue As Double, ByVal dDefault As Double) As Double
         If dValue > 0 Then Return dValue
         Return dDefault
     End Function
@@ -144,14 +144,6 @@ Module modDraftPieces
 
     Friend Sub AngledPocket(ByVal i As Integer)
         DraftShapedPiece("Angled Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Slant")
-    End Sub
-
-    Friend Sub BandCollarForNoClosure()
-        DraftBlockPiece("Band Collar For No Closure", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub BandCollarOpenBack()
-        DraftBlockPiece("Band Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub BandedPocket(ByVal i As Integer)
@@ -174,14 +166,6 @@ Module modDraftPieces
         DraftBlockPiece("Bellows Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
 
-    Friend Sub BindingCollar()
-        DraftBlockPiece("Binding Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub BoundArmholeFacing()
-        DraftBlockPiece("Bound Armhole Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
     Friend Sub BoxPocket(ByVal i As Integer)
         DraftBlockPiece("Box Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
@@ -194,34 +178,6 @@ Module modDraftPieces
         DraftShapedPiece("Chevron Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Chevron")
     End Sub
 
-    Friend Sub CollarStand()
-        DraftBlockPiece("Collar Stand", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub ConvertibleCollar()
-        DraftBlockPiece("Convertible Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CowlCollar()
-        DraftBlockPiece("Cowl Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CrossOverCollar()
-        DraftBlockPiece("Cross Over Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CutOnBandCollar()
-        DraftBlockPiece("Cut On Band Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CutOnBandCollarOpenBack()
-        DraftBlockPiece("Cut On Band Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub DartedCollar()
-        DraftBlockPiece("Darted Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub DiamondFlap(ByVal i As Integer)
         DraftShapedPiece("Diamond Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Diamond")
     End Sub
@@ -230,32 +186,12 @@ Module modDraftPieces
         DraftShapedPiece("Diamond Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Diamond")
     End Sub
 
-    Friend Sub DrapedHood()
-        DraftBlockPiece("Draped Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub FittedHood()
-        DraftBlockPiece("Fitted Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub FlatCollar()
-        DraftBlockPiece("Flat Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub FlounceCollar()
-        DraftBlockPiece("Flounce Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub FrontHipPocket()
         DraftBlockPiece("Front Hip Pocket", Origin((1 - 1) * (NonZero(udtSetting.LPocketWidth, 6) + 2), 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 150 + 1, colPocket1)
     End Sub
 
     Friend Sub GatheredBandPocket(ByVal i As Integer)
         DraftBlockPiece("Gathered Band Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
-    End Sub
-
-    Friend Sub GatheredCollar()
-        DraftBlockPiece("Gathered Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub GussetPatchPocket(ByVal i As Integer)
@@ -270,60 +206,12 @@ Module modDraftPieces
         DraftBlockPiece("Inseam Pocket", Origin((1 - 1) * (NonZero(udtSetting.LPocketWidth, 6) + 2), 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 150 + 1, colPocket1)
     End Sub
 
-    Friend Sub InsetCowlCollar()
-        DraftBlockPiece("Inset Cowl Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub ItalianCollar()
-        DraftBlockPiece("Italian Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub JeansPatchPocket(ByVal i As Integer)
         DraftBlockPiece("Jeans Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
 
-    Friend Sub KnitBand()
-        DraftBlockPiece("Knit Band", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MandarinCollar()
-        DraftBlockPiece("Mandarin Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MandarinCollarOpenBack()
-        DraftBlockPiece("Mandarin Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MockFlatCollar()
-        DraftBlockPiece("Mock Flat Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MockTurtleNeckCollar()
-        DraftBlockPiece("Mock Turtle Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub NeckPillow()
-        DraftBlockPiece("Neck Pillow", Origin(0, 0), NonZero(udtAccess.Width, 12), NonZero(udtAccess.Length, 10), 100, colUFront)
-    End Sub
-
-    Friend Sub NehruCollar()
-        DraftBlockPiece("Nehru Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub NehruCollarOpenBack()
-        DraftBlockPiece("Nehru Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub PatchPocket(ByVal i As Integer)
         DraftBlockPiece("Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
-    End Sub
-
-    Friend Sub PeterPanCollar()
-        DraftBlockPiece("Peter Pan Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub PleatedCollar()
-        DraftBlockPiece("Pleated Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub PleatedFlap(ByVal i As Integer)
@@ -346,16 +234,8 @@ Module modDraftPieces
         DraftShapedPiece("Pointed Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Pointed")
     End Sub
 
-    Friend Sub RainHat()
-        DraftBlockPiece("Rain Hat", Origin(0, 0), NonZero(udtAccess.Circum, 22) / 2, NonZero(udtAccess.Height, 7) + NonZero(udtAccess.Depth, 3), 100, colUFront)
-    End Sub
-
     Friend Sub RectangleFlap(ByVal i As Integer)
         DraftBlockPiece("Rectangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
-    End Sub
-
-    Friend Sub RibbingCollar()
-        DraftBlockPiece("Ribbing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub RoundFlap(ByVal i As Integer)
@@ -366,18 +246,6 @@ Module modDraftPieces
         DraftShapedPiece("Round Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Round")
     End Sub
 
-    Friend Sub RuffleCollar()
-        DraftBlockPiece("Ruffle Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SailorCollar()
-        DraftBlockPiece("Sailor Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SailorInsetCollar()
-        DraftBlockPiece("Sailor Inset Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub ScallopedFlap(ByVal i As Integer)
         DraftShapedPiece("Scalloped Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Scalloped")
     End Sub
@@ -386,40 +254,8 @@ Module modDraftPieces
         DraftShapedPiece("Scalloped Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Scalloped")
     End Sub
 
-    Friend Sub ShirtCollar()
-        DraftBlockPiece("Shirt Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub SlantFlap(ByVal i As Integer)
         DraftShapedPiece("Slant Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Slant")
-    End Sub
-
-    Friend Sub SpaWrap()
-        DraftBlockPiece("Spa Wrap", Origin(0, 0), NonZero(udtAccess.Width, 24), NonZero(udtAccess.Length, 60), 100, colUFront)
-    End Sub
-
-    Friend Sub SportCollar()
-        DraftBlockPiece("Sport Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SportHood()
-        DraftBlockPiece("Sport Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub SquareCollar()
-        DraftBlockPiece("Square Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SquareNeckCollar()
-        DraftBlockPiece("Square Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub StandFallCollar()
-        DraftBlockPiece("Stand Fall Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub TabCollar()
-        DraftBlockPiece("Tab Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub TabFlap(ByVal i As Integer)
@@ -428,18 +264,6 @@ Module modDraftPieces
 
     Friend Sub TabPocket(ByVal i As Integer)
         DraftShapedPiece("Tab Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Tab")
-    End Sub
-
-    Friend Sub TieCollar()
-        DraftBlockPiece("Tie Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub TieCollarOpenBack()
-        DraftBlockPiece("Tie Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub TriangleDrapeCollar()
-        DraftBlockPiece("Triangle Drape Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub TriangleFlap(ByVal i As Integer)
@@ -458,10 +282,6 @@ Module modDraftPieces
         DraftShapedPiece("Tulip Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Tulip")
     End Sub
 
-    Friend Sub TurtleNeckCollar()
-        DraftBlockPiece("Turtle Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub UpperCargoPocket(ByVal i As Integer)
         DraftBlockPiece("Upper Cargo Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
@@ -470,40 +290,12 @@ Module modDraftPieces
         DraftBlockPiece("Upper Inseam Pocket", Origin((1 - 1) * (NonZero(udtSetting.LPocketWidth, 6) + 2), 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 150 + 1, colPocket1)
     End Sub
 
-    Friend Sub VNeckCollar()
-        DraftBlockPiece("V Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub VeeCloverCollar()
-        DraftBlockPiece("Vee Clover Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub VeeNotchedCollar()
-        DraftBlockPiece("Vee Notched Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub VeePatchPocket(ByVal i As Integer)
         DraftShapedPiece("Vee Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Vee")
     End Sub
 
-    Friend Sub VeeStarCollar()
-        DraftBlockPiece("Vee Star Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub VeeWingCollar()
-        DraftBlockPiece("Vee Wing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub WeltPocket()
         DraftBlockPiece("Welt Pocket", Origin((1 - 1) * (NonZero(udtSetting.LPocketWidth, 6) + 2), 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 150 + 1, colPocket1)
-    End Sub
-
-    Friend Sub WingCollar()
-        DraftBlockPiece("Wing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub WrappedTieCollar()
-        DraftBlockPiece("Wrapped Tie Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub ZipPatchPocket(ByVal i As Integer)
@@ -512,40 +304,6 @@ Module modDraftPieces
 
     Friend Sub ZipPouchPocket()
         DraftBlockPiece("Zip Pouch Pocket", Origin((1 - 1) * (NonZero(udtSetting.LPocketWidth, 6) + 2), 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 150 + 1, colPocket1)
-    End Sub
-
-    ''' <summary>
-    ''' The off-shoulder collar is a band that runs around the off-shoulder neckline, so its length is
-    ''' half the chest rather than half the neck.
-    ''' </summary>
-    Friend Sub OffShoulderCollar()
-        DraftBlockPiece("Off Shoulder Collar", Origin(0, 0), NonZero(udtMeas.ChestCir, 34) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub VeeRibbingCollar()
-        DraftBlockPiece("Vee Ribbing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    ''' <summary>
-    ''' A knit cuff is cut double its finished width and folded along the centre marking, one unit
-    ''' shorter than the sleeve hem, on the cuff layer like the other cuffs.
-    ''' </summary>
-    Friend Sub KnitCuff()
-        Dim dpP0, dpP1 As Point2d
-        Dim dLength, dWidth As Double
-        Try
-            dLength = NonZero(udtSetting.SleeveHemCir, 10) - 1
-            dWidth = NonZero(udtSetting.SleeveCuffWidth, 2) * 2
-            DraftBlockPiece("Knit Cuff", Origin(0, 0), dLength, dWidth, 124, colCuff)
-            gActiveCAD.SetLayer(-1, 124)
-            gActiveCAD.SetColor(-1, colCuff)
-            dpP0.X = 0 : dpP0.Y = dWidth / 2
-            dpP1.X = dLength : dpP1.Y = dWidth / 2
-            DrawMarkings(dpP0, dpP1)
-        Catch ex As Exception
-            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(sProcName, ex)
-        End Try
     End Sub
 
 End Module

@@ -325,7 +325,7 @@ Partial Public Class frmDefaults
             If CheckforFitDefaultsRecord() Then DeleteFitDefaultsRecord()
             If CheckforDesignDefaultsRecord() Then DeleteDesignDefaultsRecord()
             LoadFactoryFitDefaultsSettings()
-            LoadFactoryDesignDefaultSettings()
+            LoadFactoryDefaultSettings()
 
             ' Temporary records are cleared as well, so no earlier session values survive the
             ' reset.

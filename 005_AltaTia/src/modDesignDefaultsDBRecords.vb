@@ -19,7 +19,7 @@ Partial Module modDesignDefaultsDBRecords
         ' This block sits outside the Try, so an exception raised while loading factory or
         ' temporary defaults is not caught here.
         If gbLoadStyle = False Then
-            Call LoadFactoryDesignDefaultSettings()
+            Call LoadFactoryDefaultSettings()
             Call LoadTempDesignDefaultsRecord()
         End If
 

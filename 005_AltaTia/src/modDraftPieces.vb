@@ -3,11 +3,11 @@ Option Explicit On
 Imports System.Drawing
 
 ''' <summary>
-''' Pieces the pattern screens call by name (collars, hoods, bands, pockets, flaps, facings, back
-''' neckline shapes, cuffs). Each drafts its piece as a block outline on its layer: the width and
-''' height come from the measurements and settings its kind uses, the piece is named and given a
-''' grainline, and seams are added when SeamAll is set. Upper pockets 1 to 4 and flaps 5 to 8 read
-''' the UPocket sizes DrawPocket stores for their slot; lower pockets read the LPocket sizes.
+''' Pockets and flaps the pattern screens call by name, and the two drafting routines the piece
+''' modules share (DraftBlockPiece, DraftShapedPiece). Each piece is drafted on its layer: the width
+''' and height come from the settings its kind uses, the piece is named and given a grainline, and
+''' seams are added when SeamAll is set. Upper pockets 1 to 4 and flaps 5 to 8 read the UPocket sizes
+''' DrawPocket stores for their slot; lower pockets read the LPocket sizes.
 ''' </summary>
 Module modDraftPieces
 
@@ -128,13 +128,13 @@ Module modDraftPieces
         End Try
     End Sub
 
-    Private Function Origin(ByVal dX As Double, ByVal dY As Double) As Point2d
+    Friend Function Origin(ByVal dX As Double, ByVal dY As Double) As Point2d
         Dim P As Point2d
         P.X = dX : P.Y = dY
         Return P
     End Function
 
-    Private Function NonZero(ByVal dValue As Double, ByVal dDefault As Double) As Double
+    Friend Function NonZero(ByVal dValue As Double, ByVal dDefault As Double) As Double
         If dValue > 0 Then Return dValue
         Return dDefault
     End Function
@@ -167,14 +167,6 @@ Module modDraftPieces
         DraftBlockPiece("Bellows Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
 
-    Friend Sub BindingCollar()
-        DraftBlockPiece("Binding Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub BindingFacing()
-        DraftBlockPiece("Binding Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
     Friend Sub BoxPocket(ByVal i As Integer)
         DraftBlockPiece("Box Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
@@ -187,22 +179,6 @@ Module modDraftPieces
         DraftShapedPiece("Chevron Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Chevron")
     End Sub
 
-    Friend Sub CollarStand()
-        DraftBlockPiece("Collar Stand", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub ConvertibleCollar()
-        DraftBlockPiece("Convertible Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CrossOverCollar()
-        DraftBlockPiece("Cross Over Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub DartedCollar()
-        DraftBlockPiece("Darted Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub DiamondFlap(ByVal i As Integer)
         DraftShapedPiece("Diamond Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Diamond")
     End Sub
@@ -211,336 +187,12 @@ Module modDraftPieces
         DraftShapedPiece("Diamond Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Diamond")
     End Sub
 
-    Friend Sub DrapedHood()
-        DraftBlockPiece("Draped Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub DrawBackBellNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackCowlNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoubleDiamondNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoubleKeyholeNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoublePointedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoubleTriangleNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackHeartNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackHexagonNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackHorseshoeNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackInvertedTriangleNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackKnottedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackLacedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOpenCowlNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOpenScallopedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOpenSquareNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOvalNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackPetalNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackPointedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackRoundedSquareNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackScallopedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackStarNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackSweetheartNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackTeardropNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackTriangleNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackWideDiamondNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawWideVeeBackStyle(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Draw Wide Vee Back Style", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub FittedHood()
-        DraftBlockPiece("Fitted Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub FlatCollar()
-        DraftBlockPiece("Flat Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub FlounceCollar()
-        DraftBlockPiece("Flounce Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub FrontHipPocket()
         DraftBlockPiece("Front Hip Pocket", Origin(0, 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 147, colPocket1)
     End Sub
 
     Friend Sub GatheredBandPocket(ByVal i As Integer)
         DraftBlockPiece("Gathered Band Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
-    End Sub
-
-    Friend Sub GatheredCollar()
-        DraftBlockPiece("Gathered Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub GussetPatchPocket(ByVal i As Integer)
@@ -555,44 +207,12 @@ Module modDraftPieces
         DraftBlockPiece("Inseam Pocket", Origin(0, 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 147, colPocket1)
     End Sub
 
-    Friend Sub InsetCowlCollar()
-        DraftBlockPiece("Inset Cowl Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub ItalianCollar()
-        DraftBlockPiece("Italian Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub JeansPatchPocket(ByVal i As Integer)
         DraftBlockPiece("Jeans Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
 
-    Friend Sub KnitBand()
-        DraftBlockPiece("Knit Band", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MandarinCollar()
-        DraftBlockPiece("Mandarin Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MockFlatCollar()
-        DraftBlockPiece("Mock Flat Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MockTurtleNeckCollar()
-        DraftBlockPiece("Mock Turtle Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub NehruCollar()
-        DraftBlockPiece("Nehru Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub PatchPocket(ByVal i As Integer)
         DraftBlockPiece("Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
-    End Sub
-
-    Friend Sub PeterPanCollar()
-        DraftBlockPiece("Peter Pan Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub PleatedFlap(ByVal i As Integer)
@@ -619,28 +239,12 @@ Module modDraftPieces
         DraftBlockPiece("Rectangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1)
     End Sub
 
-    Friend Sub RibbingCollar()
-        DraftBlockPiece("Ribbing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub RoundFlap(ByVal i As Integer)
         DraftShapedPiece("Round Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Round")
     End Sub
 
     Friend Sub RoundPocket(ByVal i As Integer)
         DraftShapedPiece("Round Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Round")
-    End Sub
-
-    Friend Sub RuffleCollar()
-        DraftBlockPiece("Ruffle Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SailorCollar()
-        DraftBlockPiece("Sailor Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SailorInsetCollar()
-        DraftBlockPiece("Sailor Inset Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub ScallopedFlap(ByVal i As Integer)
@@ -651,36 +255,8 @@ Module modDraftPieces
         DraftShapedPiece("Scalloped Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Scalloped")
     End Sub
 
-    Friend Sub ShirtCollar()
-        DraftBlockPiece("Shirt Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub SlantFlap(ByVal i As Integer)
         DraftShapedPiece("Slant Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, 160 + i, colPocket1, "Slant")
-    End Sub
-
-    Friend Sub SportCollar()
-        DraftBlockPiece("Sport Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SportHood()
-        DraftBlockPiece("Sport Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub SquareCollar()
-        DraftBlockPiece("Square Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SquareNeckCollar()
-        DraftBlockPiece("Square Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub StandFallCollar()
-        DraftBlockPiece("Stand Fall Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub TabCollar()
-        DraftBlockPiece("Tab Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub TabFlap(ByVal i As Integer)
@@ -689,14 +265,6 @@ Module modDraftPieces
 
     Friend Sub TabPocket(ByVal i As Integer)
         DraftShapedPiece("Tab Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Tab")
-    End Sub
-
-    Friend Sub TieCollar()
-        DraftBlockPiece("Tie Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub TriangleDrapeCollar()
-        DraftBlockPiece("Triangle Drape Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub TriangleFlap(ByVal i As Integer)
@@ -715,10 +283,6 @@ Module modDraftPieces
         DraftShapedPiece("Tulip Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Tulip")
     End Sub
 
-    Friend Sub TurtleNeckCollar()
-        DraftBlockPiece("Turtle Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub UpperCargoPocket(ByVal i As Integer)
         DraftBlockPiece("Upper Cargo Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1)
     End Sub
@@ -731,20 +295,8 @@ Module modDraftPieces
         DraftShapedPiece("Vee Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + i, colPocket1, "Vee")
     End Sub
 
-    Friend Sub VNeckCollar()
-        DraftBlockPiece("V Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub WeltPocket()
         DraftBlockPiece("Welt Pocket", Origin(0, 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 147, colPocket1)
-    End Sub
-
-    Friend Sub WingCollar()
-        DraftBlockPiece("Wing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub WrappedTieCollar()
-        DraftBlockPiece("Wrapped Tie Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub ZipPatchPocket(ByVal i As Integer)
@@ -753,32 +305,6 @@ Module modDraftPieces
 
     Friend Sub ZipPouchPocket()
         DraftBlockPiece("Zip Pouch Pocket", Origin(0, 0), NonZero(udtSetting.LPocketWidth, 6), NonZero(udtSetting.LPocketHeight, 7), 147, colPocket1)
-    End Sub
-    ''' <summary>
-    ''' Knit rib band for a vee neckline: the neck edge (front and back neck lengths, both halves)
-    ''' less a tenth for the stretch, folded in two along its length.
-    ''' </summary>
-    Friend Sub VeeRibbingCollar()
-        Dim dNeck As Double = (gdFNeckLength + gdBNeckLength) * 2
-        If dNeck <= 0 Then dNeck = NonZero(udtMeas.NeckCir, 14)
-        DraftBlockPiece("Vee Ribbing Collar", Origin(0, 0), dNeck * 0.9, NonZero(udtSetting.CollarWidth, 1) * 2, 116, colUCollar)
-    End Sub
-
-    ''' <summary>
-    ''' Infant hood: half the neck plus the fullness for the head, and from the neck over the crown,
-    ''' as deep as the back length plus the face opening.
-    ''' </summary>
-    Friend Sub InfantFittedHood()
-        DraftBlockPiece("Fitted Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 10) / 2 + 2, NonZero(udtMeas.Cb, 8) + 2, 116, colUCollar)
-    End Sub
-
-    ''' <summary>
-    ''' Knit cuff: the sleeve hem taken in by the knit's stretch reduction, twice the cuff width deep
-    ''' and folded along its centre.
-    ''' </summary>
-    Friend Sub KnitCuff()
-        Dim dLength As Double = NonZero(udtSetting.SleeveHemCir, 8) * NonZero(udtSetting.StretchReduction, 1) - 1
-        DraftBlockPiece("Knit Cuff", Origin(0, 0), dLength, NonZero(udtSetting.SleeveCuffWidth, 2) * 2, 124, colCuff)
     End Sub
 
     ''' <summary>

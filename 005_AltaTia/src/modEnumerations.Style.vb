@@ -417,7 +417,8 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.HemShape, codes from the optHemShape option tags
     Friend Enum ModbSloper
-        ' Bodice and SkirtTrouser are also compared with giGarmentType: the slopers (1) and skirts (8) screens.
+        ' Bodice, SkirtTrouser and SkirtWrap are also compared with giGarmentType: the slopers (1), dresses (3)
+        ' and skirts (8) screens (SkirtTrouser's branches go by the dress bodice length and component).
         Bodice = 1
         Curved = 101
         DoubleHip = 102
@@ -427,9 +428,9 @@ Partial Module modEnumerations
         PartCircular = 105
         Shaped = 106
         Side = 107
-        SkirtTrouser = 8
-        SkirtWrap = 109
-        Square = 110
+        SkirtTrouser = 3
+        SkirtWrap = 8
+        Square = 1
         Triangular = 111
         Uyoke = 112
         Vee = 113

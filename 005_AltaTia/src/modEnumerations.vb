@@ -88,7 +88,7 @@ Partial Module modEnumerations
         BelowKnee = 1
         Mini = 2
         Floor = 3
-        Petite = 100
+        Petite = 0
     End Enum
 
     Friend Enum SleeveType

@@ -152,7 +152,7 @@ Module modStyleConstants
     Friend Const CONST_UNDERARMBACKPIECE As Integer = 124
     Friend Const CONST_LFRONT As Integer = 125
     Friend Const CONST_CFZIP As Integer = 126
-    Friend Const CONST_UNDERARMPLEATPIECE As Integer = 127
+    Friend Const CONST_UNDERARMPLEATPIECE As Integer = 5
     Friend Const CONST_USSBACK As Integer = 128
     Friend Const CONST_LSSBACK As Integer = 129
     Friend Const CONST_LSBACK As Integer = 130

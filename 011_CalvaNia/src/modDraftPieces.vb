@@ -3,10 +3,10 @@ Option Explicit On
 Imports System.Drawing
 
 ''' <summary>
-''' Pieces the pattern screens call by name (collars, hoods, bands, pockets, flaps, facings, neckline
-''' and hem shapes, accessories). Each drafts its piece as a block outline on its layer: the width
-''' and height come from the measurements and settings its kind uses, the piece is named and given a
-''' grainline, and seams are added when SeamAll is set.
+''' Pockets and flaps the pattern screens call by name, and the two drafting routines the piece
+''' modules share (DraftBlockPiece, DraftShapedPiece). Each piece is drafted on its layer: the width
+''' and height come from the settings its kind uses, the piece is named and given a grainline, and
+''' seams are added when SeamAll is set.
 ''' </summary>
 Module modDraftPieces
 
@@ -127,13 +127,13 @@ Module modDraftPieces
         End Try
     End Sub
 
-    Private Function Origin(ByVal dX As Double, ByVal dY As Double) As Point2d
+    Friend Function Origin(ByVal dX As Double, ByVal dY As Double) As Point2d
         Dim P As Point2d
         P.X = dX : P.Y = dY
         Return P
     End Function
 
-    Private Function NonZero(ByVal dValue As Double, ByVal dDefault As Double) As Double
+    Friend Function NonZero(ByVal dValue As Double, ByVal dDefault As Double) As Double
         If dValue > 0 Then Return dValue
         Return dDefault
     End Function
@@ -146,32 +146,12 @@ Module modDraftPieces
         DraftShapedPiece("Angled Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Slant")
     End Sub
 
-    Friend Sub BandCollarForNoClosure()
-        DraftBlockPiece("Band Collar For No Closure", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub BandCollarOpenBack()
-        DraftBlockPiece("Band Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub BandNeckFacing()
-        DraftBlockPiece("Band Neck Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub BandNeckline(ByVal FrontFinLength As Double, ByVal BustAdj As Double)
-        DraftBlockPiece("Band Neckline", Origin(0, FrontFinLength + 2), NonZero(udtMeas.NeckCir, 14) / 2, 1.5 + BustAdj * 0, 116, colUCollar)
-    End Sub
-
     Friend Sub BandedPocket(ByVal i As Integer)
         DraftBlockPiece("Banded Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
     Friend Sub BandedTuckedPocket(ByVal i As Integer)
         DraftBlockPiece("Banded Tucked Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
-    End Sub
-
-    Friend Sub BarrelPurse()
-        DraftBlockPiece("Barrel Purse", Origin(0, 0), 12, 8, 170, colUFront)
     End Sub
 
     Friend Sub BaseballPocket(ByVal i As Integer)
@@ -186,32 +166,8 @@ Module modDraftPieces
         DraftBlockPiece("Bellows Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
-    Friend Sub BindingCollar()
-        DraftBlockPiece("Binding Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub BindingFacing()
-        DraftBlockPiece("Binding Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub BindingFacingWithTies()
-        DraftBlockPiece("Binding Facing With Ties", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub BottleCarrier()
-        DraftBlockPiece("Bottle Carrier", Origin(0, 0), 8, 14, 170, colUFront)
-    End Sub
-
-    Friend Sub BoundArmholeFacing()
-        DraftBlockPiece("Bound Armhole Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
     Friend Sub BoxPocket(ByVal i As Integer)
         DraftBlockPiece("Box Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
-    End Sub
-
-    Friend Sub ChapelMitts()
-        DraftBlockPiece("Chapel Mitts", Origin(0, 0), 5, 12, 170, colUFront)
     End Sub
 
     Friend Sub ChevronFlap(ByVal i As Integer)
@@ -222,74 +178,6 @@ Module modDraftPieces
         DraftShapedPiece("Chevron Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Chevron")
     End Sub
 
-    Friend Sub ClamShellPurse()
-        DraftBlockPiece("Clam Shell Purse", Origin(0, 0), 9, 7, 170, colUFront)
-    End Sub
-
-    Friend Sub CollarStand()
-        DraftBlockPiece("Collar Stand", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub ComboHalterArmholeFacingBack(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Halter Armhole Facing Back", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboHalterArmholeFacingFront(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Halter Armhole Facing Front", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboSheathArmholeFacingBack(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Sheath Armhole Facing Back", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboSheathArmholeFacingBackBothSides(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Sheath Armhole Facing Back Both Sides", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboSheathArmholeFacingFront(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Sheath Armhole Facing Front", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboSheathHalterArmholeFacingBackBothSides(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Sheath Halter Armhole Facing Back Both Sides", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboSheathSquareArmholeFacingBack(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Sheath Square Armhole Facing Back", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboSheathSquareArmholeFacingBackBothSides(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Sheath Square Armhole Facing Back Both Sides", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ComboSheathSquareArmholeFacingFront(ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Combo Sheath Square Armhole Facing Front", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ConvertibleCollar()
-        DraftBlockPiece("Convertible Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CowlCollar()
-        DraftBlockPiece("Cowl Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CrossOverCollar()
-        DraftBlockPiece("Cross Over Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CutOnBandCollar()
-        DraftBlockPiece("Cut On Band Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub CutOnBandCollarOpenBack()
-        DraftBlockPiece("Cut On Band Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub DartedCollar()
-        DraftBlockPiece("Darted Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub DiamondFlap(ByVal i As Integer)
         DraftShapedPiece("Diamond Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1, "Diamond")
     End Sub
@@ -298,652 +186,12 @@ Module modDraftPieces
         DraftShapedPiece("Diamond Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Diamond")
     End Sub
 
-    Friend Sub DrapedHood()
-        DraftBlockPiece("Draped Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub DrawBackBellNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackCowlNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoubleDiamondNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoubleKeyholeNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoublePointedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackDoubleTriangleNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackHeartNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackHexagonNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackHorseshoeNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackInvertedTriangleNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackKnottedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackLacedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOpenCowlNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOpenScallopedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOpenSquareNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackOvalNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackPetalNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackPointedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackRoundedSquareNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackScallopedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackStarNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackSweetheartNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackTeardropNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackTriangleNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawBackWideDiamondNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.BNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontBellNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontDiagonalKeyholeNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontDoublePointedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontFacingHemline(ByVal CfNeckPt As Point2d, ByVal FrontFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -FrontFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawFrontHeartNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontInvertedTriangleNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontNotchedSquareNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontNotchedVeeNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontOpenSquareNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontOvalNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontPetalNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontPointedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontPointedSweetheartNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontPointedUpNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontRoundedSquareNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontScallopedNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontStarNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontTeardropNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawFrontTunicNeckline(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        ' The neckline runs from the neck point down to the centre line at the neck depth.
-        Dim dpCenter, dpMid As Point2d
-        gActiveCAD.SetLayer(-1, iLayerNum)
-        gActiveCAD.SetColor(-1, LayerColor)
-        dpCenter.X = 0
-        dpCenter.Y = dpNeckPt.Y - NonZero(udtSetting.FNeckDepth, 3)
-        dpMid.X = dpNeckPt.X / 2
-        dpMid.Y = dpCenter.Y + (dpNeckPt.Y - dpCenter.Y) / 3
-        AddArcBP(dpNeckPt, dpMid, dpCenter)
-    End Sub
-
-    Friend Sub DrawRoundFrontHemShape(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawRoundFrontHemShapeForZipper(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawStraightBackHemShape(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawStraightFrontHemShapeForZipper(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawVBackHemShape(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawVBackHemShapeForZipper(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawVFrontHemShape(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawVFrontHemShapeForZipper(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawWeskitHemShape(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawWeskitHemShapeForZipper(ByVal dFinLength As Double)
-        ' The hem shape closes the piece at its finished length.
-        Dim P0, P1 As Point2d
-        P0.X = 0 : P0.Y = -dFinLength
-        P1.X = NonZero(gdBodyWidth, 10) : P1.Y = P0.Y
-        AddLineBP(P0, P1)
-    End Sub
-
-    Friend Sub DrawWideVeeBackStyle(ByVal dpNeckPt As Point2d, ByVal dFinLength As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Draw Wide Vee Back Style", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub DressShirtCollar()
-        DraftBlockPiece("Dress Shirt Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub FittedHood()
-        DraftBlockPiece("Fitted Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub FlatCollar()
-        DraftBlockPiece("Flat Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub FlounceCollar()
-        DraftBlockPiece("Flounce Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub FrontHipPocket()
         DraftBlockPiece("Front Hip Pocket", Origin((1 - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + 1, colPocket1)
     End Sub
 
-    Friend Sub GarmentBag()
-        DraftBlockPiece("Garment Bag", Origin(0, 0), 24, 48, 170, colUFront)
-    End Sub
-
     Friend Sub GatheredBandPocket(ByVal i As Integer)
         DraftBlockPiece("Gathered Band Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
-    End Sub
-
-    Friend Sub GatheredClutch()
-        DraftBlockPiece("Gathered Clutch", Origin(0, 0), 12, 7, 170, colUFront)
-    End Sub
-
-    Friend Sub GatheredCollar()
-        DraftBlockPiece("Gathered Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub GussetPatchPocket(ByVal i As Integer)
@@ -958,88 +206,16 @@ Module modDraftPieces
         DraftBlockPiece("Inseam Pocket", Origin((1 - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + 1, colPocket1)
     End Sub
 
-    Friend Sub InsetCowlCollar()
-        DraftBlockPiece("Inset Cowl Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub InsetPocket()
         DraftBlockPiece("Inset Pocket", Origin((1 - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + 1, colPocket1)
-    End Sub
-
-    Friend Sub ItalianCollar()
-        DraftBlockPiece("Italian Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub JeansPatchPocket(ByVal i As Integer)
         DraftBlockPiece("Jeans Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
 
-    Friend Sub KnitBand()
-        DraftBlockPiece("Knit Band", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub LargeBrimHat()
-        DraftBlockPiece("Large Brim Hat", Origin(0, 0), 20, 20, 170, colUFront)
-    End Sub
-
-    Friend Sub MandarinCollar()
-        DraftBlockPiece("Mandarin Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MandarinCollarOpenBack()
-        DraftBlockPiece("Mandarin Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MockFlatCollar()
-        DraftBlockPiece("Mock Flat Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MockTurtleNeckCollar()
-        DraftBlockPiece("Mock Turtle Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub MuffReticule()
-        DraftBlockPiece("Muff Reticule", Origin(0, 0), 14, 10, 170, colUFront)
-    End Sub
-
-    Friend Sub NeckPillow()
-        DraftBlockPiece("Neck Pillow", Origin(0, 0), 12, 10, 170, colUFront)
-    End Sub
-
-    Friend Sub NecklineGatherBand()
-        DraftBlockPiece("Neckline Gather Band", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub NehruCollar()
-        DraftBlockPiece("Nehru Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub NehruCollarOpenBack()
-        DraftBlockPiece("Nehru Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub NotchedShawlCollar(ByVal BustAdj As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Notched Shawl Collar", Origin(NonZero(gdBodyWidth, 10) + 2, 0), NonZero(udtSetting.CollarWidth, 3), NonZero(udtMeas.Cf, 14) + BustAdj, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub NotchedShawlFacing()
-        DraftBlockPiece("Notched Shawl Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub OvalVeil()
-        DraftBlockPiece("Oval Veil", Origin(0, 0), 36, 48, 170, colUFront)
-    End Sub
-
     Friend Sub PatchPocket(ByVal i As Integer)
         DraftBlockPiece("Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
-    End Sub
-
-    Friend Sub PeterPanCollar()
-        DraftBlockPiece("Peter Pan Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub PleatedCollar()
-        DraftBlockPiece("Pleated Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub PleatedFlap(ByVal i As Integer)
@@ -1062,24 +238,8 @@ Module modDraftPieces
         DraftShapedPiece("Pointed Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Pointed")
     End Sub
 
-    Friend Sub PointedVeil()
-        DraftBlockPiece("Pointed Veil", Origin(0, 0), 36, 48, 170, colUFront)
-    End Sub
-
-    Friend Sub RainHat()
-        DraftBlockPiece("Rain Hat", Origin(0, 0), 14, 14, 170, colUFront)
-    End Sub
-
     Friend Sub RectangleFlap(ByVal i As Integer)
         DraftBlockPiece("Rectangle Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1)
-    End Sub
-
-    Friend Sub RibbingCollar()
-        DraftBlockPiece("Ribbing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub RoundCollar()
-        DraftBlockPiece("Round Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub RoundFlap(ByVal i As Integer)
@@ -1090,26 +250,6 @@ Module modDraftPieces
         DraftShapedPiece("Round Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Round")
     End Sub
 
-    Friend Sub RuffleCollar()
-        DraftBlockPiece("Ruffle Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SailorCollar()
-        DraftBlockPiece("Sailor Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SailorInsetCollar()
-        DraftBlockPiece("Sailor Inset Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SallyNeckline(ByVal BustAdj As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Sally Neckline", Origin(NonZero(gdBodyWidth, 10) + 2, 0), NonZero(udtSetting.CollarWidth, 3), NonZero(udtMeas.Cf, 14) + BustAdj, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub SallyNecklineFacing()
-        DraftBlockPiece("Sally Neckline Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
     Friend Sub ScallopedFlap(ByVal i As Integer)
         DraftShapedPiece("Scalloped Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1, "Scalloped")
     End Sub
@@ -1118,92 +258,8 @@ Module modDraftPieces
         DraftShapedPiece("Scalloped Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Scalloped")
     End Sub
 
-    Friend Sub ScallopedShawlCollar(ByVal BustAdj As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Scalloped Shawl Collar", Origin(NonZero(gdBodyWidth, 10) + 2, 0), NonZero(udtSetting.CollarWidth, 3), NonZero(udtMeas.Cf, 14) + BustAdj, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ScallopedShawlFacing()
-        DraftBlockPiece("Scalloped Shawl Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub ShapedHat()
-        DraftBlockPiece("Shaped Hat", Origin(0, 0), 12, 12, 170, colUFront)
-    End Sub
-
-    Friend Sub ShawlCollar(ByVal BustAdj As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Shawl Collar", Origin(NonZero(gdBodyWidth, 10) + 2, 0), NonZero(udtSetting.CollarWidth, 3), NonZero(udtMeas.Cf, 14) + BustAdj, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ShawlFacing()
-        DraftBlockPiece("Shawl Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub ShawlVestCollar()
-        DraftBlockPiece("Shawl Vest Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SheathArmholeFacingFront()
-        DraftBlockPiece("Sheath Armhole Facing Front", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub SheathHalterArmholeFacingFront()
-        DraftBlockPiece("Sheath Halter Armhole Facing Front", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub SheathSquareArmholeFacingFront()
-        DraftBlockPiece("Sheath Square Armhole Facing Front", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub ShelleyNeckline(ByVal BustAdj As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Shelley Neckline", Origin(NonZero(gdBodyWidth, 10) + 2, 0), NonZero(udtSetting.CollarWidth, 3), NonZero(udtMeas.Cf, 14) + BustAdj, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub ShelleyNecklineFacing()
-        DraftBlockPiece("Shelley Neckline Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub ShirtCollar()
-        DraftBlockPiece("Shirt Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub ShoulderGatherBand()
-        DraftBlockPiece("Shoulder Gather Band", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub SlantFlap(ByVal i As Integer)
         DraftShapedPiece("Slant Flap", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), NonZero(udtSetting.UPocketHeight, 7) + 2), NonZero(udtSetting.UPocketWidth, 6), 2.5, lyFlap1 + i - 5, colPocket1, "Slant")
-    End Sub
-
-    Friend Sub SpaWrap()
-        DraftBlockPiece("Spa Wrap", Origin(0, 0), 24, 60, 170, colUFront)
-    End Sub
-
-    Friend Sub SportCollar()
-        DraftBlockPiece("Sport Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SportHood()
-        DraftBlockPiece("Sport Hood", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2 + 3, NonZero(udtMeas.Cb, 16) * 0.8, 116, colUCollar)
-    End Sub
-
-    Friend Sub SquareCollar()
-        DraftBlockPiece("Square Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SquareNeckCollar()
-        DraftBlockPiece("Square Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub StandFallCollar()
-        DraftBlockPiece("Stand Fall Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub SunHat()
-        DraftBlockPiece("Sun Hat", Origin(0, 0), 18, 18, 170, colUFront)
-    End Sub
-
-    Friend Sub TabCollar()
-        DraftBlockPiece("Tab Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub TabFlap(ByVal i As Integer)
@@ -1212,26 +268,6 @@ Module modDraftPieces
 
     Friend Sub TabPocket(ByVal i As Integer)
         DraftShapedPiece("Tab Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Tab")
-    End Sub
-
-    Friend Sub ThumbedMitts()
-        DraftBlockPiece("Thumbed Mitts", Origin(0, 0), 5, 10, 170, colUFront)
-    End Sub
-
-    Friend Sub TieCollar()
-        DraftBlockPiece("Tie Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub TieCollarOpenBack()
-        DraftBlockPiece("Tie Collar Open Back", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub TieredScallopsPurse()
-        DraftBlockPiece("Tiered Scallops Purse", Origin(0, 0), 10, 8, 170, colUFront)
-    End Sub
-
-    Friend Sub TriangleDrapeCollar()
-        DraftBlockPiece("Triangle Drape Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub TriangleFlap(ByVal i As Integer)
@@ -1250,10 +286,6 @@ Module modDraftPieces
         DraftShapedPiece("Tulip Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Tulip")
     End Sub
 
-    Friend Sub TurtleNeckCollar()
-        DraftBlockPiece("Turtle Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub UpperCargoPocket(ByVal i As Integer)
         DraftBlockPiece("Upper Cargo Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1)
     End Sub
@@ -1262,52 +294,12 @@ Module modDraftPieces
         DraftBlockPiece("Upper Inseam Pocket", Origin((1 - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + 1, colPocket1)
     End Sub
 
-    Friend Sub VNeckCollar()
-        DraftBlockPiece("V Neck Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub VeeCloverCollar()
-        DraftBlockPiece("Vee Clover Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub VeeNotchedCollar()
-        DraftBlockPiece("Vee Notched Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub VeePatchPocket(ByVal i As Integer)
         DraftShapedPiece("Vee Patch Pocket", Origin((i - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), lyPocket1 + i - 1, colPocket1, "Vee")
     End Sub
 
-    Friend Sub VeeStarCollar()
-        DraftBlockPiece("Vee Star Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub VeeWingCollar()
-        DraftBlockPiece("Vee Wing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
     Friend Sub WeltPocket()
         DraftBlockPiece("Welt Pocket", Origin((1 - 1) * (NonZero(udtSetting.UPocketWidth, 6) + 2), 0), NonZero(udtSetting.UPocketWidth, 6), NonZero(udtSetting.UPocketHeight, 7), 150 + 1, colPocket1)
-    End Sub
-
-    Friend Sub WingCollar()
-        DraftBlockPiece("Wing Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
-    End Sub
-
-    Friend Sub WingShawlCollar(ByVal BustAdj As Double, ByVal iLayerNum As Integer, ByVal LayerColor As Color)
-        DraftBlockPiece("Wing Shawl Collar", Origin(NonZero(gdBodyWidth, 10) + 2, 0), NonZero(udtSetting.CollarWidth, 3), NonZero(udtMeas.Cf, 14) + BustAdj, iLayerNum, LayerColor)
-    End Sub
-
-    Friend Sub WingShawlFacing()
-        DraftBlockPiece("Wing Shawl Facing", Origin(0, 0), 3, NonZero(udtMeas.Cf, 14) / 2, 129, colFacingFront)
-    End Sub
-
-    Friend Sub WinterHat()
-        DraftBlockPiece("Winter Hat", Origin(0, 0), 11, 10, 170, colUFront)
-    End Sub
-
-    Friend Sub WrappedTieCollar()
-        DraftBlockPiece("Wrapped Tie Collar", Origin(0, 0), NonZero(udtMeas.NeckCir, 14) / 2, NonZero(udtSetting.CollarWidth, 3), 116, colUCollar)
     End Sub
 
     Friend Sub ZipPatchPocket(ByVal i As Integer)

@@ -159,11 +159,11 @@ Module modStyleConstants
     Friend Const POINT_ONE As Double = 0.1
 
     ' modNotchedCollars.vb
-    Friend Const LAY_FRONTFACING As Integer = 1
-    Friend Const LAY_BACKFACING As Integer = 2
-    Friend Const LAY_UCOLLAR As Integer = 3
-    Friend Const LAY_UNDERCOLLAR As Integer = 4
-    Friend Const LAY_UFRONT As Integer = 5
+    Friend Const LAY_FRONTFACING As Integer = lyFacingFront
+    Friend Const LAY_BACKFACING As Integer = lyFacingBack
+    Friend Const LAY_UCOLLAR As Integer = lyUCollar
+    Friend Const LAY_UNDERCOLLAR As Integer = lyLCollar
+    Friend Const LAY_UFRONT As Integer = lyUFront
 
     ' modSkirtStyles.4.vb: the skirt front and back, drawn in colLFront and colLBack.
     Friend Const LNFrontLayer As Integer = lyLFront

@@ -1,0 +1,43 @@
+Imports System.Reflection
+Imports AltaTia
+
+''' <summary>
+''' The dress skirt as its Skirt tab draws it: a waist-length Classic skirt keeps its hip width down
+''' to the hem (stretch factor from the factory defaults, hem points for the dress garment type).
+''' </summary>
+Public Class DressSkirtTests
+
+    ''' <summary>True when the CAD view holds a line spanning exactly these extents.</summary>
+    Private Shared Function HasLine(cad As CADEngine.NET.CADControl, x0 As Double, y0 As Double, x1 As Double, y1 As Double) As Boolean
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim a, b, c, d As Double
+            If cad.GetKind(h) = 1 AndAlso cad.GetEntityExtents(h, a, b, c, d) AndAlso
+                Math.Abs(a - x0) < 0.01 AndAlso Math.Abs(b - y0) < 0.01 AndAlso Math.Abs(c - x1) < 0.01 AndAlso Math.Abs(d - y1) < 0.01 Then Return True
+            bMore = cad.Next(h)
+        Loop
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub WaistLengthSkirtSideSeamRunsStraightToTheHem()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        Dim frm = oForms.frmDresses
+        frm.optBodLength1.Checked = True
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.optBodLength1, New Object() {EventArgs.Empty})
+        frm.tabAll.SelectedTabPage = frm.tabSkirt
+        Assert.Equal(5, modGlobals.giComponentFlag)
+        ' Front hip: (27 + 2.5) / 4 with no stretch reduction; the skirt's hip line lies HipDepth below its waist.
+        Dim dHip As Double = modGlobals.gdFrontHip
+        Assert.Equal(7.375, dHip, 3)
+        Dim dHipY As Double = modStructures.udtSetting.SkirtFinLength - modStructures.udtSetting.HipDepth
+        Assert.True(HasLine(frm.CAD1, -dHip, 0, -dHip, dHipY), "side seam from hip to hem")
+        Assert.True(HasLine(frm.CAD1, -dHip, 0, 0, 0), "hem line from side seam to centre front")
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+End Class

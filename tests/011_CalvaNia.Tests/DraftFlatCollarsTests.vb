@@ -1,0 +1,41 @@
+Imports CalvaNia
+
+''' <summary>
+''' The flat collars as the Blouses screen's collar view draws them: after the bodice is drafted,
+''' DrawCollar draws the chosen collar on the collar layer with its neck edge as long as the bodice
+''' neckline.
+''' </summary>
+Public Class DraftFlatCollarsTests
+
+    <Theory>
+    <InlineData(13)>
+    <InlineData(14)>
+    Public Sub CollarNeckEdgeIsTheBodiceNeckline(iCollar As Integer)
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eBlouses
+        modStartUp.ChangeGarmentType()
+        Dim dNeck As Double = modGlobals.gdFNeckLength + modGlobals.gdBNeckLength
+        Assert.True(dNeck > 0)
+        modStructures.udtStyle.CollarStyle = iCollar
+        modPatterns.DrawCollar()
+        ' One arc of the collar is the neck edge; the outer edge is shaped, not a block of lines.
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long, dLength As Double, iArcs As Integer, bNeck As Boolean
+        Dim bMore As Boolean = cad.First(h)
+        While bMore
+            If cad.GetLayer(h) = lyUCollar AndAlso cad.GetKind(h) = 8 Then
+                iArcs += 1
+                cad.EntityLength(h, dLength)
+                If Math.Abs(dLength - dNeck) < 0.01 Then bNeck = True
+            End If
+            bMore = cad.Next(h)
+        End While
+        Assert.True(bNeck)
+        Assert.True(iArcs >= 2)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmBlouses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+End Class
