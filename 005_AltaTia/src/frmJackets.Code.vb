@@ -660,7 +660,7 @@ Partial Public Class frmJackets
         Handles cmbLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         ' The bodice length is shown with the centre back length added.
-        udtMeas.Cb = CInt((CInt(cmbLength.Text) - udtMeas.Cb) / udtGlobal.dUnits)
+        udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
         EnableSettingsByStyle("ComboLength")
     End Sub
 

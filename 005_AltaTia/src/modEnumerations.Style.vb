@@ -203,82 +203,82 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.CollarStyle, codes from the optCollar option tags
     Friend Enum E_ECOLLAR
-        COLLARBAREBACK = 100
-        COLLARBINDING = 101
-        COLLARBOWTIE = 102
-        COLLARCONVERTIBLE = 103
-        COLLARCROSSOVER = 104
-        COLLARDARTED = 105
-        COLLARDRAPE = 106
-        COLLARDRAPEHOOD = 107
-        COLLARFITTEDHOOD = 108
-        COLLARFLAT = 109
-        COLLARFLOUNCE = 110
-        COLLARGATHERED = 111
-        COLLARHOOD = 112
-        COLLARINSET = 113
-        COLLARITALIAN = 114
-        COLLARKNITBAND = 115
-        COLLARMANDARIN = 116
-        COLLARMOCKFLAT = 117
-        COLLARMOCKTURTLE = 118
-        COLLARNEHRU = 119
+        COLLARBAREBACK = 25
+        COLLARBINDING = 38
+        COLLARBOWTIE = 32
+        COLLARCONVERTIBLE = 1
+        COLLARCROSSOVER = 3
+        COLLARDARTED = 30
+        COLLARDRAPE = 33
+        COLLARDRAPEHOOD = 17
+        COLLARFITTEDHOOD = 16
+        COLLARFLAT = 13
+        COLLARFLOUNCE = 22
+        COLLARGATHERED = 35
+        COLLARHOOD = 39
+        COLLARINSET = 31
+        COLLARITALIAN = 21
+        COLLARKNITBAND = 8
+        COLLARMANDARIN = 4
+        COLLARMOCKFLAT = 34
+        COLLARMOCKTURTLE = 37
+        COLLARNEHRU = 6
         COLLARNONE = 0
-        COLLARPETERPAN = 120
-        COLLARREVERE = 121
-        COLLARRIBBING = 122
-        COLLARRUFFLE = 123
-        COLLARSAILOR = 124
-        COLLARSAILORINSET = 125
-        COLLARSHAWL = 126
-        COLLARSHAWLPEAKED = 127
-        COLLARSHIRT = 128
-        COLLARSQUARE = 129
-        COLLARSTAND = 130
-        COLLARSTANDFALL = 131
-        COLLARTAB = 132
-        COLLARTABBINDING = 133
-        COLLARTIE = 134
-        COLLARTURTLENECK = 135
-        COLLARTURTLENECK45 = 136
-        COLLARTURTLENECK930 = 137
-        COLLARVEERIBBING = 138
-        COLLARVNECK = 139
-        COLLARWING = 140
+        COLLARPETERPAN = 14
+        COLLARREVERE = 28
+        COLLARRIBBING = 29
+        COLLARRUFFLE = 12
+        COLLARSAILOR = 19
+        COLLARSAILORINSET = 20
+        COLLARSHAWL = 26
+        COLLARSHAWLPEAKED = 27
+        COLLARSHIRT = 2
+        COLLARSQUARE = 15
+        COLLARSTAND = 5
+        COLLARSTANDFALL = 36
+        COLLARTAB = 11
+        COLLARTABBINDING = 40
+        COLLARTIE = 10
+        COLLARTURTLENECK = 9
+        COLLARTURTLENECK45 = 41
+        COLLARTURTLENECK930 = 24
+        COLLARVEERIBBING = 23
+        COLLARVNECK = 18
+        COLLARWING = 7
     End Enum
 
     ' compared with udtStyle.LapelStyle, codes from the optLapel option tags
     Friend Enum E_NOTCH
-        NOTCHSQUARE = 100
+        NOTCHSQUARE = 3
     End Enum
 
     ' compared with udtStyle.Lining, codes from the optLining option tags
     Friend Enum E_LINING
-        LININGNO = 100
-        LININGYES = 101
+        LININGNO = 2
+        LININGYES = 1
     End Enum
 
-    ' compared with udtStyle.Lining, codes from the optLining option tags
+    ' compared with udtStyle.FDarts, codes from the optFDarts option tags
     Friend Enum E_DARTS
-        DARTONE = 100
-        DARTTWO = 101
+        DARTONE = 1
+        DARTTWO = 2
     End Enum
 
-    ' compared with udtStyleText.UStyle
+    ' compared with udtStyle.ShawlType, codes from the optShawl option tags
     Friend Enum E_COLLAR
         COLLARSHAWL = 1
-        COLLARSHAWLNOTCH = 2
-        COLLARSHAWLSCALLOP = 3
-        COLLARSHAWLWING = 4
+        COLLARSHAWLNOTCH = 3
+        COLLARSHAWLSCALLOP = 4
+        COLLARSHAWLWING = 2
     End Enum
 
-    ' compared with udtStyle.FNeckline
+    ' compared with udtStyle.FNeckline, codes from the optFNeck option tags
     Friend Enum E_NECKLINE
-        CIRCLESPLIT = 1
-        NECKBAND = 2
-        NECKSPLIT = 3
-        OFFSHOULDEROFF = 4
-        OFFSHOULDERON = 5
+        CIRCLESPLIT = 20
+        NECKBAND = 14
+        NECKSPLIT = 8
+        OFFSHOULDEROFF = 11
+        OFFSHOULDERON = 12
     End Enum
 
     ' compared with udtGlobal.InterfaceStyle
@@ -772,9 +772,9 @@ Friend NotInheritable Class modEnumeratedTypes
         Dresses = 3
     End Enum
 
-    ' compared with udtStyle.FNeckline
+    ' compared with udtStyle.FNeckline; no front neckline option sets it (1 is Jewel's tag)
     Friend Enum Necklines
-        UnfinishedSweetheart = 1
+        UnfinishedSweetheart = 36
     End Enum
 
     ' compared with udtStyle.ULength

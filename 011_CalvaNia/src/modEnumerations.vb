@@ -166,7 +166,7 @@ Partial Module modEnumerations
         Lateral = 3
         Fffd = 4
         Pleats_Empire = 5
-        Shoulder_Dart = 6
+        Shoulder_Dart = 1
         Empire = 7
         Gatherer_Waist = 8
         Waist_Pleats = 9
@@ -198,8 +198,8 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumDressSkirtLength
-        Knee = 0
-        Pants = 1
+        Knee = 2
+        Pants = 5
     End Enum
 
     Friend Enum EnumFDartShape
@@ -270,7 +270,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumLowerClosure
-        BackZipper = 0
+        BackZipper = 4
     End Enum
 
     Friend Enum EnumLowerStyle
@@ -869,19 +869,20 @@ Partial Module modEnumerations
         VDarts = 10
         BackZip = 11
         Frog = 12
-        SingleBreasted = 13
+        SingleBreasted = 1
         Asymmetrically = 14
         AsymmetricTie = 15
         SingleSide = 16
         DoubleSide = 17
     End Enum
 
+    ' The collar Tags ChangeCollarBand/Width's siblings (004, 007) give: the hoods 16, 17 and 41 (Sport Hood here), sailors 19, 20.
     Friend Enum eCollar
-        eJewel = 0
-        eMandarin = 1
-        eBand = 2
-        eConvertible = 3
-        eV = 4
+        eJewel = 16
+        eMandarin = 17
+        eBand = 41
+        eConvertible = 19
+        eV = 20
     End Enum
 
     ' giComponentFlag values: the garment itself is 1 (ENUM_COMPONENT_FLAG.STYLE); no screen here
@@ -905,12 +906,12 @@ Partial Module modEnumerations
         CurveBustDifference = 3
         CurveBustInterlocking = 4
         ShoulderNeck = 5
-        Shoulder = 6
+        Shoulder = 4
         ShoulderNeckWaist = 7
         CB = 8
         CurveNeck = 9
-        CurveNeckShoulder2 = 10
-        CurveArmholeShoulder = 11
+        CurveNeckShoulder2 = 6
+        CurveArmholeShoulder = 7
         CenterSide = 12
         SeventhDartHalter = 13
     End Enum
@@ -964,9 +965,10 @@ Partial Module modEnumerations
         None = 0
     End Enum
 
+    ' iLength as GetDrawingLength gives it: 3 long, 2 knee (005's GetHemlineTreatment).
     Friend Enum eGarmentLengths
-        eLong = 0
-        eKnee = 1
+        eLong = 3
+        eKnee = 2
     End Enum
 
     Friend Enum eGarmentPieces
@@ -1020,18 +1022,19 @@ Partial Module modEnumerations
         eSewingHem = 1
     End Enum
 
-    ' The hem shape buttons' Tags: 1 Straight, 3 V-Front, 5 V-Side, 6 Rounded, 7 V-Back, 8 Fish Tail;
-    ' the shapes this program has no button for are past them.
+    ' The hem shape buttons' Tags as 005's GetHemShapeDrawing numbers the same symbols: 1 Straight, 2 Shirt Tail,
+    ' 3 V-Front, 4 and 5 the side vees, 6 Rounded, 8 Fish Tail, 9 High/Low, 10 V Front/Back; the shapes this program
+    ' has no button for are past them.
     Friend Enum eHemShape
         Angled = 0
         Fish = 8
-        Fishtail = 8
+        Fishtail = 2
         VFront = 3
-        VFrontSmooth = 24
-        VSide = 5
-        VSideBck = 7
-        VHemRND = 25
-        EHL = 26
+        VFrontSmooth = 10
+        VSide = 4
+        VSideBck = 5
+        VHemRND = 6
+        EHL = 9
         RoundedPoint = 6
         Straight = 1
         SplitAndDouble = 11
@@ -1071,22 +1074,24 @@ Partial Module modEnumerations
         Tier = 30
     End Enum
 
+    ' The hem sweep Tags 1 Straight, 2 Flared, 3 Tapered (005's GetHemlineTreatment).
     Friend Enum eHemlineSweep
-        eStraight = 0
-        eFlared = 1
-        eTapered = 2
+        eStraight = 1
+        eFlared = 2
+        eTapered = 3
     End Enum
 
+    ' The tops' hem treatment Tags as 005's GetHemlineTreatment numbers the same symbols.
     Friend Enum eHemlineTreatment
-        eFlounce = 0
+        eFlounce = 2
         eRuffle = 1
-        eGraduated = 2
-        eGodet = 3
-        eHandkerchief = 4
-        ePleats = 5
-        ePoints = 6
-        eRibbing = 7
-        eScallops = 8
+        eGraduated = 3
+        eGodet = 6
+        eHandkerchief = 7
+        ePleats = 9
+        ePoints = 5
+        eRibbing = 8
+        eScallops = 4
     End Enum
 
     Friend Enum eLYoke
@@ -1106,7 +1111,7 @@ Partial Module modEnumerations
         Knee = 0
         BelowKnee = 1
         Mini = 2
-        Floor = 3
+        Floor = 5
     End Enum
 
     Friend Enum eModule
@@ -1122,23 +1127,25 @@ Partial Module modEnumerations
         Front_Back = 0
     End Enum
 
+    ' The neckline Tags CollectionsChangeFront/BackNeckDepth and CollectionsChangeCollarWidth give the same cases:
+    ' 1 (Jewel) keeps the default depths, 33 (Crew) the collar width 1, 5/6/35 their neck shape.
     Friend Enum eNeckline
-        eFlowerNB = 0
-        eRound = 1
-        eScoop = 2
-        eCowl = 3
-        eU = 4
-        eKeyhole = 5
-        eStraight = 6
-        eV = 7
-        eDeepV = 8
-        eJewel = 9
-        eBateau = 10
-        eBoatNeck = 11
-        eHalterNeck = 12
-        eBowTie = 13
-        eOffShoulder = 14
-        eSquare = 15
+        eFlowerNB = 33
+        eRound = 6
+        eScoop = 5
+        eCowl = 35
+        eU = 24
+        eKeyhole = 25
+        eStraight = 1
+        eV = 30
+        eDeepV = 32
+        eJewel = 22
+        eBateau = 11
+        eBoatNeck = 12
+        eHalterNeck = 7
+        eBowTie = 4
+        eOffShoulder = 10
+        eSquare = 17
         eSweetheart = 16
         Boat = 17
         HighNeck = 18
@@ -1180,16 +1187,17 @@ Partial Module modEnumerations
         DolmanSleeve = 0
     End Enum
 
+    ' The sleeve Tags 004's and 007's ChangeSleeveLength/ChangeSleeveHemCircumference give (37 Short Flange).
     Friend Enum eSleeve
-        eShort = 0
+        eShort = 37
         eStraightCut = 1
         eCurved = 2
-        eRaglan = 3
-        eLeveledRaglan = 4
-        ePlainRaglan = 5
-        eFullRslvframe = 6
-        eRufflle = 7
-        eFlounce = 8
+        eRaglan = 9
+        eLeveledRaglan = 14
+        ePlainRaglan = 18
+        eFullRslvframe = 30
+        eRufflle = 31
+        eFlounce = 35
     End Enum
 
     Friend Enum eSleeveCuff
@@ -1213,10 +1221,11 @@ Partial Module modEnumerations
         Yoke2 = 1
     End Enum
 
+    ' Stl, BriteLorA, LTprD: the hem sweep Tags 1 Straight, 2 Flared, 3 Tapered (005's GetHemShapeDrawing).
     Friend Enum eSweep
-        Stl = 0
-        BriteLorA = 1
-        LTprD = 2
+        Stl = 1
+        BriteLorA = 2
+        LTprD = 3
         FrontHigh = 3
         BOTH = 4
         BackHigh = 5
@@ -1231,12 +1240,13 @@ Partial Module modEnumerations
         Wrap = 1
     End Enum
 
+    ' The front closure Tags: 1 Single, 2 Double Breasted, 3 Zipper, 7 Hidden, 8 Button Placket.
     Friend Enum eUClosure
-        [Single] = 0
-        Dbl = 1
-        Zip = 2
-        Hid = 3
-        BP = 4
+        [Single] = 1
+        Dbl = 2
+        Zip = 3
+        Hid = 7
+        BP = 8
     End Enum
 
     Friend Enum eULength
@@ -1385,10 +1395,11 @@ Partial Module modEnumerations
         Side_Release_Tucks = 0
     End Enum
 
+    ' giGarmentType values (modGlobals.Garment; modEnableGarmentTypes' Case 3 'Dress, Case 6, 8 'Skirts): no cloak screen here.
     Friend Enum enumGarmentType
         GARMENT_CLOAK = 0
-        GARMENT_DRESS = 1
-        GARMENT_SKIRT = 2
+        GARMENT_DRESS = 3
+        GARMENT_SKIRT = 8
     End Enum
 
     Friend Enum enumHemlineSweep

@@ -185,7 +185,7 @@ Module modStyleConstants
     Friend Const nrClosedFrontNeck As Integer = 2
     Friend Const nrFPleatsFoldUpNeck As Integer = 3
     Friend Const brIShaped As Integer = 4
-    Friend Const brOvalNeck As Integer = 5
+    Friend Const brOvalNeck As Integer = 40 ' the back Oval code (BOvalNeck); 5 is Curved Vee
     Friend Const brTabBack As Integer = 6
 
     ' modDesignSettingsHTML.10.vb

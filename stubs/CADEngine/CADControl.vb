@@ -1285,20 +1285,25 @@ Namespace CADEngine.NET
             Return 1
         End Function
 
-        ''' <summary>Area inside the selection taken as one closed outline (chained as SortSelected does).</summary>
+        ''' <summary>Area inside the selection's outlines (chained as Outlines does).</summary>
         Public Function ComputeAreaFromSelected() As Double
-            Return Math.Abs(SignedArea(Outline()))
+            Dim isOpen As Boolean, area As Double = 0
+            For Each pts As List(Of DPt) In Outlines(isOpen)
+                area += Math.Abs(SignedArea(pts))
+            Next
+            Return area
         End Function
 
         ''' <summary>
-        ''' The selected lines, arcs and parabolas as one outline: each entity joined to the next only where
-        ''' their ends touch, turned to run on from it. A repeat of an entity is left out and, where the
-        ''' entities close a loop, so are the loose ends hanging off it (a dart cap, a line drawn over) and,
-        ''' at a fork, the inner way (the outer one is kept); otherwise the outline runs from one free end
-        ''' to the other. Where no entity touches the end reached, the chain stops there (the longest
-        ''' chain is kept): no gap is bridged.
+        ''' The selected lines, arcs and parabolas as outlines, one for each set of entities whose ends
+        ''' touch: each entity joined to the next only where their ends touch, turned to run on from it.
+        ''' A repeat of an entity is left out and, where the entities close a loop, so are the loose ends
+        ''' hanging off it (a dart cap, a line drawn over) and, at a fork, the inner way (the outer one is
+        ''' kept). Every loop is an outline but one lying inside another. Where no set closes a loop,
+        ''' isOpen is set and each chain of two or more entities (else the longest) runs from one free end
+        ''' to the other (a piece cut on the fold, whose fold line is a marking). No gap is bridged.
         ''' </summary>
-        Private Function Outline() As List(Of DPt)
+        Private Function Outlines(ByRef isOpen As Boolean) As List(Of List(Of DPt))
             Const tol As Double = 0.01
             Dim n As Long
             Dim ents As New List(Of CadEntity), nodes As New List(Of DPt), ends As New List(Of Integer())
@@ -1321,13 +1326,16 @@ Namespace CADEngine.NET
                 If repeat Then Continue For
                 ents.Add(e) : ends.Add(New Integer() {a, b})
             Next
-            Dim pts As New List(Of DPt)
+            Dim result As New List(Of List(Of DPt))
+            isOpen = False
             If ents.Count = 0 Then
                 ' nothing to chain (a circle, say): the entities' own points in order
+                Dim pts As New List(Of DPt)
                 For Each h As Object In SortSelected(n)
                     pts.AddRange(Find(CInt(h)).Sample())
                 Next
-                Return pts
+                result.Add(pts)
+                Return result
             End If
             ' the loop: leave out, again and again, every entity with an end no other one touches
             Dim deg(nodes.Count - 1) As Integer, live(ents.Count - 1) As Boolean
@@ -1351,15 +1359,28 @@ Namespace CADEngine.NET
                     live(k) = True
                 Next
             End If
+            ' the set each node belongs to (the least node number joined to it)
+            Dim part(nodes.Count - 1) As Integer
+            For k As Integer = 0 To nodes.Count - 1
+                part(k) = k
+            Next
+            Dim joined As Boolean = True
+            While joined
+                joined = False
+                For Each ab As Integer() In ends
+                    Dim m As Integer = Math.Min(part(ab(0)), part(ab(1)))
+                    If part(ab(0)) <> m OrElse part(ab(1)) <> m Then part(ab(0)) = m : part(ab(1)) = m : joined = True
+                Next
+            End While
             ' k's points running from node
             Dim along As Func(Of Integer, Integer, List(Of DPt)) = Function(k, node)
                                                                       Dim s As List(Of DPt) = ents(k).Sample()
                                                                       If ends(k)(0) <> node Then s.Reverse()
                                                                       Return s
                                                                   End Function
-            ' walk the chains (round a loop turning always right, then always left); keep the longest
-            ' chain, or the loop holding the most area
-            Dim best As Double = -1
+            ' walk the chains (round a loop turning always right, then always left); keep, for each set,
+            ' the longest chain or the loop holding the most area
+            Dim best As New Dictionary(Of Integer, Double), chainOf As New Dictionary(Of Integer, List(Of DPt)), count As New Dictionary(Of Integer, Integer)
             For Each hand As Integer In If(closed, {1, -1}, {0})
                 Dim todo() As Boolean = CType(live.Clone(), Boolean())
                 While Array.IndexOf(todo, True) >= 0
@@ -1368,13 +1389,13 @@ Namespace CADEngine.NET
                         If todo(k) AndAlso free(ends(k)(0)) = 1 Then cur = k : atNode = ends(k)(0) : Exit For
                         If todo(k) AndAlso free(ends(k)(1)) = 1 Then cur = k : atNode = ends(k)(1) : Exit For
                     Next
-                    Dim chain As New List(Of DPt), size As Double = 0
+                    Dim chain As New List(Of DPt), size As Double = 0, used As Integer = 0, inSet As Integer = part(atNode)
                     While cur >= 0
                         todo(cur) = False
                         Dim s As List(Of DPt) = along(cur, atNode)
                         If chain.Count > 0 Then s.RemoveAt(0)
                         chain.AddRange(s)
-                        size += ents(cur).Length()
+                        size += ents(cur).Length() : used += 1
                         atNode = If(ends(cur)(0) = atNode, ends(cur)(1), ends(cur)(0))
                         cur = -1
                         Dim bestTurn As Double = Double.MaxValue
@@ -1388,10 +1409,37 @@ Namespace CADEngine.NET
                         Next
                     End While
                     If closed Then size = Math.Abs(SignedArea(chain))
-                    If size > best Then best = size : pts = chain
+                    If Not best.ContainsKey(inSet) OrElse size > best(inSet) Then best(inSet) = size : chainOf(inSet) = chain : count(inSet) = used
                 End While
             Next
-            Return pts
+            If closed Then
+                ' a loop inside a larger one (a pocket mark, say) is no outline of its own
+                For Each k As Integer In chainOf.Keys
+                    Dim inner As Boolean = False
+                    For Each j As Integer In chainOf.Keys
+                        If j <> k AndAlso best(j) > best(k) AndAlso Inside(chainOf(k)(0), chainOf(j)) Then inner = True
+                    Next
+                    If Not inner Then result.Add(chainOf(k))
+                Next
+            Else
+                isOpen = True
+                Dim longest As Integer = -1
+                For Each k As Integer In chainOf.Keys
+                    If count(k) >= 2 Then result.Add(chainOf(k))
+                    If longest < 0 OrElse best(k) > best(longest) Then longest = k
+                Next
+                If result.Count = 0 Then result.Add(chainOf(longest))
+            End If
+            Return result
+        End Function
+
+        Private Shared Function Inside(ByVal p As DPt, ByVal poly As List(Of DPt)) As Boolean
+            Dim c As Boolean = False
+            For i As Integer = 0 To poly.Count - 1
+                Dim a As DPt = poly(i), b As DPt = poly((i + 1) Mod poly.Count)
+                If (a.Y > p.Y) <> (b.Y > p.Y) AndAlso p.X < a.X + (b.X - a.X) * (p.Y - a.Y) / (b.Y - a.Y) Then c = Not c
+            Next
+            Return c
         End Function
 
         Private Shared Function SignedArea(ByVal pts As List(Of DPt)) As Double
@@ -1404,46 +1452,62 @@ Namespace CADEngine.NET
         End Function
 
         ''' <summary>
-        ''' Draws the seam allowance: the outline of the selection offset outwards by seam, on the
+        ''' Draws the seam allowance: each outline of the selection offset outwards by seam, on the
         ''' seam-allowance layer and colour (mitred corners when mitre is set, else rounded by the
-        ''' corner points; an outer corner sharper than 60 degrees bevelled). Returns the area inside
-        ''' the new outline.
+        ''' corner points; an outer corner sharper than 60 degrees bevelled). An open outline gets no
+        ''' allowance along the line between its ends (the fold): its allowance ends on that line.
+        ''' Returns the area inside the new outlines.
         ''' </summary>
         Public Function CreateSeamAllowanceWithAreaFromSelected(ByVal seam As Double, Optional ByVal mitre As Object = Nothing) As Double
-            Dim pts As List(Of DPt) = Outline()
-            Dim clean As New List(Of DPt)
-            For Each p As DPt In pts
-                If clean.Count = 0 OrElse CadEntity.Dist(clean(clean.Count - 1), p) > 0.000001 Then clean.Add(p)
-            Next
-            If clean.Count > 2 AndAlso CadEntity.Dist(clean(0), clean(clean.Count - 1)) < 0.000001 Then clean.RemoveAt(clean.Count - 1)
-            If clean.Count < 3 Then Return 0
-            Dim sgn As Double = If(SignedArea(clean) > 0, 1, -1)
-            Dim off As New List(Of DPt)
-            Dim n As Integer = clean.Count
-            For i As Integer = 0 To n - 1
-                Dim a As DPt = clean((i + n - 1) Mod n), b As DPt = clean(i), c As DPt = clean((i + 1) Mod n)
-                Dim n1 As DPt = OutNormal(a, b, sgn), n2 As DPt = OutNormal(b, c, sgn)
-                Dim bx As Double = n1.X + n2.X, by As Double = n1.Y + n2.Y
-                Dim l As Double = Math.Sqrt(bx * bx + by * by)
-                Dim cosHalf As Double = l / 2
-                If cosHalf < 0.5 AndAlso sgn * ((b.X - a.X) * (c.Y - b.Y) - (b.Y - a.Y) * (c.X - b.X)) >= 0 Then
-                    ' an outer corner sharper than 60 degrees is bevelled, not spiked
-                    off.Add(New DPt(b.X + n1.X * seam, b.Y + n1.Y * seam))
-                    off.Add(New DPt(b.X + n2.X * seam, b.Y + n2.Y * seam))
-                    Continue For
-                End If
-                If cosHalf < 0.5 Then cosHalf = 0.5
-                If l = 0 Then bx = n1.X : by = n1.Y : l = 1
-                off.Add(New DPt(b.X + bx / l * seam / cosHalf, b.Y + by / l * seam / cosHalf))
-            Next
+            Dim isOpen As Boolean, area As Double = 0
             Dim keepLayer As Integer = mLayer, keepColor As Color = mColor
             mLayer = mSeamLayer : mColor = mSeamColor
-            For i As Integer = 0 To off.Count - 1
-                AddLine(off(i).X, off(i).Y, off((i + 1) Mod off.Count).X, off((i + 1) Mod off.Count).Y)
+            For Each pts As List(Of DPt) In Outlines(isOpen)
+                Dim clean As New List(Of DPt)
+                For Each p As DPt In pts
+                    If clean.Count = 0 OrElse CadEntity.Dist(clean(clean.Count - 1), p) > 0.000001 Then clean.Add(p)
+                Next
+                If clean.Count > 2 AndAlso CadEntity.Dist(clean(0), clean(clean.Count - 1)) < 0.000001 Then clean.RemoveAt(clean.Count - 1)
+                If clean.Count < 3 Then Continue For
+                Dim sgn As Double = If(SignedArea(clean) > 0, 1, -1)
+                Dim off As New List(Of DPt)
+                Dim n As Integer = clean.Count
+                For i As Integer = 0 To n - 1
+                    Dim a As DPt = clean((i + n - 1) Mod n), b As DPt = clean(i), c As DPt = clean((i + 1) Mod n)
+                    Dim n1 As DPt = OutNormal(a, b, sgn), n2 As DPt = OutNormal(b, c, sgn)
+                    If isOpen AndAlso (i = 0 OrElse i = n - 1) Then
+                        ' an end of an open outline: the allowance of its edge meets the line between the ends
+                        Dim d1 As Double = If(i = 0, 0, seam), d2 As Double = If(i = 0, seam, 0)
+                        Dim det As Double = n1.X * n2.Y - n1.Y * n2.X
+                        If Math.Abs(det) < 0.1 Then
+                            off.Add(New DPt(b.X + n1.X * d1 + n2.X * d2, b.Y + n1.Y * d1 + n2.Y * d2))
+                        Else
+                            off.Add(New DPt(b.X + (d1 * n2.Y - d2 * n1.Y) / det, b.Y + (n1.X * d2 - n2.X * d1) / det))
+                        End If
+                        Continue For
+                    End If
+                    Dim bx As Double = n1.X + n2.X, by As Double = n1.Y + n2.Y
+                    Dim l As Double = Math.Sqrt(bx * bx + by * by)
+                    Dim cosHalf As Double = l / 2
+                    If cosHalf < 0.5 AndAlso sgn * ((b.X - a.X) * (c.Y - b.Y) - (b.Y - a.Y) * (c.X - b.X)) >= 0 Then
+                        ' an outer corner sharper than 60 degrees is bevelled, not spiked
+                        off.Add(New DPt(b.X + n1.X * seam, b.Y + n1.Y * seam))
+                        off.Add(New DPt(b.X + n2.X * seam, b.Y + n2.Y * seam))
+                        Continue For
+                    End If
+                    If cosHalf < 0.5 Then cosHalf = 0.5
+                    If l = 0 Then bx = n1.X : by = n1.Y : l = 1
+                    off.Add(New DPt(b.X + bx / l * seam / cosHalf, b.Y + by / l * seam / cosHalf))
+                Next
+                ' an open outline's allowance is not drawn back along the line between its ends
+                For i As Integer = 0 To off.Count - If(isOpen, 2, 1)
+                    AddLine(off(i).X, off(i).Y, off((i + 1) Mod off.Count).X, off((i + 1) Mod off.Count).Y)
+                Next
+                area += Math.Abs(SignedArea(off))
             Next
             mLayer = keepLayer : mColor = keepColor
             Modified()
-            Return Math.Abs(SignedArea(off))
+            Return area
         End Function
 
         Private Shared Function OutNormal(ByVal a As DPt, ByVal b As DPt, ByVal sgn As Double) As DPt

@@ -3,7 +3,8 @@ Imports AltaTia
 
 ''' <summary>
 ''' The dress skirt as its Skirt tab draws it: a waist-length Classic skirt keeps its hip width down
-''' to the hem (stretch factor from the factory defaults, hem points for the dress garment type).
+''' to the hem (stretch factor from the factory defaults, hem points for the dress garment type);
+''' a screen redrawn after Defaults, Done, draws what its first visit drew.
 ''' </summary>
 Public Class DressSkirtTests
 
@@ -37,6 +38,26 @@ Public Class DressSkirtTests
         Assert.True(HasLine(frm.CAD1, -dHip, 0, 0, 0), "hem line from side seam to centre front")
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>Defaults, then Done, redraws the toddler screen from the same chart: the same pieces.</summary>
+    <Fact>
+    Public Sub ToddlerRedrawAfterDefaultsDoneKeepsTheChartAndThePieces()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Toddler")
+        oForms.frmWelcome.btnToddlers.PerformClick()
+        Dim n As Integer = JobTests.EntityCount(oForms.frmToddlers.CAD1)
+        Dim dCb As Double = modStructures.udtMeas.Cb
+        ' Done asks whether to leave unsaved settings: YES.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn2.PerformClick()
+        t.Start()
+        modMenuItems.GarmentToolbars("tbDefaults")
+        oForms.frmDefaults.btnDone.PerformClick()
+        t.Stop()
+        Assert.Equal(dCb, modStructures.udtMeas.Cb)
+        Assert.Equal(n, JobTests.EntityCount(oForms.frmToddlers.CAD1))
+        oForms.frmToddlers.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
