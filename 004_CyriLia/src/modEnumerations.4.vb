@@ -205,8 +205,9 @@ Partial Module modEnumerations
         Straight = 1
     End Enum
 
-    ' udtStyle.SleeveStyle codes of sleeves drafted in the sibling libraries. Set In (2) and Puff
-    ' (8) are this library's own; the others have no button here.
+    ' udtStyle.SleeveStyle codes of sleeves drafted in the sibling libraries. Set In (2), Puff (8)
+    ' and Dolman (33, DolmanSlv, which the Dolman style sets) are this library's own; the others
+    ' have no button here.
     Friend Enum jSleeveStyle
         jLongSleeve = 2
         jPuffSleeve = 8
@@ -214,7 +215,7 @@ Partial Module modEnumerations
         jChristySleeve = 102
         jClassicDrape = 103
         jDanceSleeve = 104
-        jDolmanSleeve = 105
+        jDolmanSleeve = 33
         jDropTieSleeve = 106
         jElbowLength = 107
         jEmpireTieON = 108

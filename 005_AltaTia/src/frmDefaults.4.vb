@@ -324,7 +324,7 @@ Partial Public Class frmDefaults
             ' Delete any existing rec. The program will load the original (static) defaults, and then store those for future use.
             If CheckforFitDefaultsRecord() Then DeleteFitDefaultsRecord()
             If CheckforDesignDefaultsRecord() Then DeleteDesignDefaultsRecord()
-            LoadFactoryFitDefaultsSettings()
+            LoadFactoryFitDefaultSettings()
             LoadFactoryDefaultSettings()
 
             ' Temporary records are cleared as well, so no earlier session values survive the

@@ -80,20 +80,20 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.SkirtLenOption
     Friend Enum SkirtLen
-        Floor = 1
+        Floor = 5
         Knee = 2
-        Maxi = 3
-        Midi = 4
-        Mini = 5
+        Maxi = 4
+        Midi = 3
+        Mini = 1
     End Enum
 
     ' compared with udtStyle.PantLenOption
     Friend Enum PantLen
-        Ankle = 1
+        Ankle = 5
         Bermuda = 2
-        Capri = 3
-        Knee = 4
-        Shorts = 5
+        Capri = 4
+        Knee = 3
+        Shorts = 1
     End Enum
 
     ' compared with udtStyleText.LStyle
@@ -119,18 +119,18 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.SleeveLenOption
     Friend Enum SleeveLen
-        Elbow = 1
-        [Short] = 2
+        Elbow = 2
+        [Short] = 1
         ThreeQtr = 3
         Wrist = 4
     End Enum
 
     ' compared with udtStyle.SleeveLenOption
     Friend Enum SleeveSeam
-        ContouredSleeves = 1
-        DoubleEnd = 2
-        FoldBinding = 3
-        Tapered = 4
+        ContouredSleeves = 4
+        DoubleEnd = 5
+        FoldBinding = 6
+        Tapered = 1
     End Enum
 
     ' compared with udtStyle.SleeveStyle, codes from the optSleeve option tags
@@ -143,12 +143,12 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.SheathLenOption
     Friend Enum SheathLen
-        Floor = 1
-        Knee = 2
-        Maxi = 3
+        Floor = 6
+        Knee = 3
+        Maxi = 5
         Midi = 4
-        Mini = 5
-        [Short] = 6
+        Mini = 2
+        [Short] = 1
     End Enum
 
     ' compared with udtStyle.ULength
@@ -364,13 +364,14 @@ Partial Module modEnumerations
         TradJumpsuit = 13
     End Enum
 
-    ' compared with udtStyle.HemlineSweep
+    ' compared with giGarmentType: gbShorts is the skirts screen (8, LClosureBtns and the skirt pleats),
+    ' gnSkirt the dress skirt (3, as SetFrontClosureStyles' Case 3: EnableDressSkirtPleatsByStyle, WrapShapeBtns)
     Friend Enum ENM_Garment
-        gbShorts = 1
+        gbShorts = 8
         gbSlip = 2
         gnDress = 3
         gnPants = 6
-        gnSkirt = 8
+        gnSkirt = 3
     End Enum
 
     ' compared with udtStyle.YokeSeam, codes from the optYokeSeam option tags
@@ -389,18 +390,18 @@ Partial Module modEnumerations
         gnStraight = 1
     End Enum
 
-    ' compared with udtStyle.NumFTorsoDarts
+    ' compared with udtStyle.NumFTorsoDarts, the dart count the option tags give (0 Darts = 0, 1 Dart = 1 ...)
     Friend Enum eNumFTorsoDarts
-        Four = 1
-        Three = 2
-        Two = 3
+        Two = 2
+        Three = 3
+        Four = 4
     End Enum
 
     ' compared with udtStyle.NumBTorsoDarts
     Friend Enum eNumBTorsoDarts
-        Four = 1
-        Three = 2
-        Two = 3
+        Two = 2
+        Three = 3
+        Four = 4
     End Enum
 
     ' compared with udtStyle.FWaistStyle, codes from the optFWaistStyle option tags
@@ -420,8 +421,8 @@ Partial Module modEnumerations
         ' Bodice, SkirtTrouser and SkirtWrap are also compared with giGarmentType: the slopers (1), dresses (3)
         ' and skirts (8) screens (SkirtTrouser's branches go by the dress bodice length and component).
         Bodice = 1
-        Curved = 101
-        DoubleHip = 102
+        Curved = 2
+        DoubleHip = 7
         FittedBodice = 103
         High = 104
         None = 0
@@ -431,7 +432,7 @@ Partial Module modEnumerations
         SkirtTrouser = 3
         SkirtWrap = 8
         Square = 1
-        Triangular = 111
+        Triangular = 5
         Uyoke = 112
         Vee = 113
     End Enum

@@ -20,7 +20,7 @@ Partial Module modFitDefaultsDBRecords
         ' held before the call.
         If Not gbLoadStyle Then      ' We are loading from Style outside of this app
 
-            Call LoadFactoryFitDefaultsSettings()    ' Load the factory defaults, if they don't exicts it will create and save the defaults
+            Call LoadFactoryFitDefaultSettings()    ' Load the factory defaults, if they don't exicts it will create and save the defaults
             Call LoadTempFitDefaultsRecord()         ' Load the locked Temp defautls, if they don't exist it will create and save the defaults
 
         End If

@@ -30,9 +30,9 @@ Public Class DressSkirtTests
         GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.optBodLength1, New Object() {EventArgs.Empty})
         frm.tabAll.SelectedTabPage = frm.tabSkirt
         Assert.Equal(5, modGlobals.giComponentFlag)
-        ' Front hip: (27 + 2.5) / 4 with no stretch reduction; the skirt's hip line lies HipDepth below its waist.
+        ' Front hip: (27 + 2) / 4 (hip ease 2, the factory fit default) with no stretch reduction; the skirt's hip line lies HipDepth below its waist.
         Dim dHip As Double = modGlobals.gdFrontHip
-        Assert.Equal(7.375, dHip, 3)
+        Assert.Equal(7.25, dHip, 3)
         Dim dHipY As Double = modStructures.udtSetting.SkirtFinLength - modStructures.udtSetting.HipDepth
         Assert.True(HasLine(frm.CAD1, -dHip, 0, -dHip, dHipY), "side seam from hip to hem")
         Assert.True(HasLine(frm.CAD1, -dHip, 0, 0, 0), "hem line from side seam to centre front")
