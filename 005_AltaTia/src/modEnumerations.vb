@@ -45,22 +45,25 @@ Partial Module modEnumerations
         Empire = 102
     End Enum
 
+    ' compared with giGarmentType, which the garment buttons' Tags set (1 Fit Garments, 2 Tops, 3 Dresses,
+    ' 4 Jackets, 5 Jumpsuits, 6 Pants, 8 Skirts, 9 Accessories, 12 Swimwear, 13 Infants, 14 Toddlers); the
+    ' garments this program has no screen for take numbers no screen sets.
     Friend Enum eGarmentType
-        Maternity = 0
-        TopMaternity = 1
-        Trouser = 2
-        Shorts = 3
-        PrincessSeam = 4
-        Dress = 5
-        Jumpsuit = 6
-        Pants = 7
-        Romper = 8
-        Cardigan = 9
+        Maternity = 120
+        TopMaternity = 121
+        Trouser = 122
+        Shorts = 123
+        PrincessSeam = 124
+        Dress = 3
+        Jumpsuit = 5
+        Pants = 6
+        Romper = 108
+        Cardigan = 109
         Coveralls = 10
         Lehenga = 11
-        Petticoat = 12
-        Skirt = 13
-        UnitedFrontBack = 14
+        Petticoat = 112
+        Skirt = 8
+        UnitedFrontBack = 114
         SlantSeam = 15
         Cowl = 16
         DressJumper = 17
