@@ -40,6 +40,7 @@ Public Class EnumNumbersTests
         Assert.Equal(modDefaultsStructures.udtDefault.FNeckDepth, modStructures.udtSetting.FNeckDepth)
         Assert.InRange(modGlobals.gdFNeckLength, dJewel, dJewel + 1)
         frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
     <Fact>
@@ -51,6 +52,7 @@ Public Class EnumNumbersTests
         Click(frm, "optHem1")
         Assert.Contains(Sketches(), Function(n) n.StartsWith("StraightRuffle"))
         frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
 End Class
