@@ -7,6 +7,8 @@ Public Class SupportTests
 
     <Fact>
     Public Sub SupportTicketWithoutMailServerWritesTechSupportText()
+        ' A screen test run before this one may leave its main window open: the ticket starts from a fresh one.
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
         StartTests.StartUp()
         modLicense.StartProgram()
         Dim oForms = Global.CalvaNia.My.MyProject.Forms
