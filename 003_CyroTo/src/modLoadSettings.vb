@@ -213,9 +213,8 @@ Module modLoadSettings
 
                 'Text Information
                 If DBNull.Value.Equals(dRow("FontName")) = False Then udtText.FontName = CStr(dRow("FontName"))
-                ' CInt rounds half to even, so a stored 10.5 becomes 10. LoadPDSSettings reads the
-                ' same field with CDbl and keeps the fraction.
-                If DBNull.Value.Equals(dRow("TextHeight")) = False Then udtText.TextHeight = CInt(dRow("TextHeight"))
+                ' Read with CDbl, as LoadPDSSettings reads the same field, so the fraction is kept.
+                If DBNull.Value.Equals(dRow("TextHeight")) = False Then udtText.TextHeight = CDbl(dRow("TextHeight"))
                 ' The stored integer is a packed ARGB value with alpha in the top byte. For
                 ' example, -16777216 (&HFF000000) is opaque black.
                 If DBNull.Value.Equals(dRow("TextColor")) = False Then udtText.TextColor = Color.FromArgb(CInt(dRow("TextColor")))
@@ -334,6 +333,7 @@ Module modLoadSettings
                 ' Values outside -32768 to 32767 overflow CShort and end the load in the Catch
                 ' block. This column is named Justify here, but TextJustify in MTFSettings.
                 udtText.Justify = CShort(dRow("Justify"))
+                udtGlobal.SeamAll = CDbl(dRow("SeamAll"))
 
                 UpdatePDSSettings()
             End If

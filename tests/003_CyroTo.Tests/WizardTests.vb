@@ -189,6 +189,8 @@ Public Class WizardTests
             Assert.True(File.Exists(Path.Combine(sV7, "BackUp", "Databases", "CameoStyles.sdf")))
             Assert.Equal("Six Co", Query("CameoStyles", "SELECT Company FROM CompanyInfo WHERE ID = 0"))
             Assert.Equal("Verdana", Query("CameoStyles", "SELECT FontName FROM PDSSettings WHERE ID = 0"))
+            Assert.Equal(2.5, CDbl(Query("CameoStyles", "SELECT TextHeight FROM MTFSettings WHERE ID = 0")))
+            Assert.Equal(0.5, CDbl(Query("CameoStyles", "SELECT SeamAll FROM PDSSettings WHERE ID = 0")))
             Assert.Equal("555-0107", Query("CameoStyles", "SELECT Phone FROM Clients WHERE LastName = 'Lee'"))
             Assert.Equal(36.5, CDbl(Query("CameoStyles", "SELECT Chest FROM Charts WHERE ChartName = 'Ann Lee'")))
             Assert.Equal("Wrist", Query("CameoStyles", "SELECT Meas1Text FROM OptionalData WHERE ChartName = 'Ann Lee'"))
