@@ -321,7 +321,7 @@ Namespace DevExpress.XtraBars
             Dim s As ToolStripItem
             If inMenu Then s = New ToolStripMenuItem Else s = New ToolStripButton
             If Not inMenu Then
-                If style = BarItemPaintStyle.CaptionGlyph OrElse IsBlank(ImageOptions.Image) Then
+                If style = BarItemPaintStyle.CaptionGlyph OrElse ImageOptions.IsBlank Then
                     s.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
                 Else
                     s.DisplayStyle = ToolStripItemDisplayStyle.Image
@@ -329,18 +329,6 @@ Namespace DevExpress.XtraBars
             End If
             AddHandler s.Click, Sub() PerformClick()
             Return s
-        End Function
-
-        ''' <summary>No image, or a placeholder for missing art (every pixel transparent): the bar shows the caption.</summary>
-        Private Shared Function IsBlank(img As Image) As Boolean
-            Dim bmp = TryCast(img, Bitmap)
-            If bmp Is Nothing Then Return img Is Nothing
-            For y = 0 To bmp.Height - 1
-                For x = 0 To bmp.Width - 1
-                    If bmp.GetPixel(x, y).A <> 0 Then Return False
-                Next
-            Next
-            Return True
         End Function
 
         Friend Function MakeStripItem(inMenu As Boolean, style As BarItemPaintStyle) As ToolStripItem

@@ -259,7 +259,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Private Sub ShowImage()
-            If ImageOptions.Image IsNot Nothing Then Image = ImageOptions.Image
+            If Not ImageOptions.IsBlank Then Image = ImageOptions.Image
             Dim loc = If(mImageLocation <> ImageLocation.Default, mImageLocation, ImageOptions.Location)
             Select Case loc
                 Case ImageLocation.TopLeft, ImageLocation.TopCenter, ImageLocation.TopRight

@@ -213,6 +213,18 @@ Namespace DevExpress.Utils
             End Set
         End Property
 
+        ''' <summary>No image, or a placeholder for missing art (every pixel transparent): the caption is shown instead.</summary>
+        Friend Function IsBlank() As Boolean
+            Dim bmp = TryCast(mImage, Bitmap)
+            If bmp Is Nothing Then Return mImage Is Nothing
+            For y = 0 To bmp.Height - 1
+                For x = 0 To bmp.Width - 1
+                    If bmp.GetPixel(x, y).A <> 0 Then Return False
+                Next
+            Next
+            Return True
+        End Function
+
         Public Property LargeImage As Image
         Public Property ImageIndex As Integer = -1
         Public Property LargeImageIndex As Integer = -1
