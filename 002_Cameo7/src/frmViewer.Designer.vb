@@ -37,6 +37,7 @@ Partial Class frmViewer
         Me.lvSpecs = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.lvSewingSpecs = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.lvCosting = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.lvPatternSpecs = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.lvActive = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.XtraScrollableControl1 = New DevExpress.XtraEditors.XtraScrollableControl()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
@@ -94,7 +95,7 @@ Partial Class frmViewer
         '
         'lvwStyles
         '
-        Me.lvwStyles.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.lvStyleNum, Me.lvBodyType, Me.lvGarmentType, Me.lvSeason, Me.lvSchedule, Me.lvPatterns, Me.lvTags, Me.lvRules, Me.lvGraded, Me.lvLayout, Me.lvSpecs, Me.lvSewingSpecs, Me.lvCosting, Me.lvActive})
+        Me.lvwStyles.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.lvStyleNum, Me.lvBodyType, Me.lvGarmentType, Me.lvSeason, Me.lvSchedule, Me.lvPatterns, Me.lvTags, Me.lvRules, Me.lvGraded, Me.lvLayout, Me.lvSpecs, Me.lvSewingSpecs, Me.lvCosting, Me.lvPatternSpecs, Me.lvActive})
         Me.lvwStyles.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lvwStyles.Font = New System.Drawing.Font("Verdana", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lvwStyles.FullRowSelect = True
@@ -186,6 +187,12 @@ Partial Class frmViewer
         Me.lvCosting.Text = "Costing"
         Me.lvCosting.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.lvCosting.Width = 87
+        '
+        'lvPatternSpecs
+        '
+        Me.lvPatternSpecs.Text = "Pattern Specs"
+        Me.lvPatternSpecs.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.lvPatternSpecs.Width = 90
         '
         'lvActive
         '
@@ -410,6 +417,7 @@ Partial Class frmViewer
     Friend WithEvents lvSpecs As System.Windows.Forms.ColumnHeader
     Friend WithEvents lvSewingSpecs As System.Windows.Forms.ColumnHeader
     Friend WithEvents lvCosting As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvPatternSpecs As System.Windows.Forms.ColumnHeader
     Friend WithEvents lvActive As System.Windows.Forms.ColumnHeader
     Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel

@@ -34,7 +34,8 @@ Public Class frmViewer
             lvwStyles.Columns(10).Width = 65 'Specs
             lvwStyles.Columns(11).Width = 75 'Sewing
             lvwStyles.Columns(12).Width = 75 'Costing
-            lvwStyles.Columns(13).Width = 75 'Active
+            lvwStyles.Columns(13).Width = 90 'Pattern Specs
+            lvwStyles.Columns(14).Width = 75 'Active
 
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -74,7 +75,7 @@ Public Class frmViewer
             Call PrintViewerHTML(sHTMLName)
 
             gsReportDocLoad = sHTMLName
-            gsReportDocSave = sSaveFromFolder + sHTMLName
+            gsReportDocSave = sSaveFromFolder + IO.Path.ChangeExtension(sHTMLName, Nothing)
 
             frmReport.MdiParent = frmMain
             frmReport.Show()
