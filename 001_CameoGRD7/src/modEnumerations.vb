@@ -22,6 +22,13 @@ Module modEnumerations
         bdyChildren = 2
     End Enum
 
+    ' udtGlobal.BodyType as 010_TorreVan's pattern drafts name it
+    Friend Enum BodyTypes
+        Women = 0
+        Men = 1
+        Children = 2
+    End Enum
+
     Friend Enum eUnits
         Inch = 0
         CM = 1

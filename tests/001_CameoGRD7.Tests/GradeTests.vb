@@ -356,13 +356,9 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J11/J12 by measurements: a pants front tagged at the side hip, graded with an MGR size table
-    ''' made from the base chart (hip 36/38/40), moves out by a quarter of the hip growth per size.
+    ''' An MGR size table made from the base chart (hip 36/38/40 over sizes 8/10/12).
     ''' </summary>
-    <Fact>
-    Public Sub MeasurementGradeSavesGradedNest()
-        StartTests.StartUp()
-        modGlobals.gbRetailMode = True
+    Friend Shared Sub CreateMGRTable(sTable As String)
         RuleTableTests.AddSizeRange()
         MGRTableTests.AddBaseChart()
         StartTests.ShowMain()
@@ -370,19 +366,24 @@ Public Class GradeTests
         mg.Show()
         mg.cboSizeRange.SelectedIndex = mg.cboSizeRange.Properties.Items.IndexOf("Misses")
         mg.cboBaseChart.SelectedIndex = mg.cboBaseChart.Properties.Items.IndexOf("Base10")
-        mg.txtTableName.Text = "GradeMGR"
+        mg.txtTableName.Text = sTable
         mg.btnSave.PerformClick()
         mg.Dispose()
-        AttachTags("ST107", "Sideseam at Hip", "Pants", "Front").Dispose()
+    End Sub
 
+    ''' <summary>
+    ''' Grade Patterns, Measurement Grading, the tagged style and the table, Grade: the largest X of
+    ''' the graded lines of each size.
+    ''' </summary>
+    Friend Shared Function GradeMGR(sStyle As String, sTable As String) As Double()
         giWelcomeFlag = 4
         Dim gm As frmGradeMethod = Forms.frmGradeMethod
         gm.Show()
         gm.optGradeMethod1.Checked = True
         StartTests.Click(gm.btnNext)
         Dim gs As frmGradeSetup = Forms.frmGradeSetup
-        PickStyle(gs.tvStyles, "ST107")
-        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf("GradeMGR")
+        PickStyle(gs.tvStyles, sStyle)
+        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf(sTable)
         gs.btnNext.PerformClick()
         Dim st As frmGradeStyle = Forms.frmGradeStyle
         st.btnGrade.PerformClick()
@@ -398,13 +399,47 @@ Public Class GradeTests
             End If
             bOK = st.CAD1.Next(h)
         Loop
-        Assert.Equal({9.5, 10.0, 10.5}, dMaxX)
+        Return dMaxX
+    End Function
+
+    ''' <summary>
+    ''' J11/J12 by measurements: a pants front tagged at the side hip, graded with an MGR size table
+    ''' made from the base chart (hip 36/38/40), moves out by a quarter of the hip growth per size.
+    ''' </summary>
+    <Fact>
+    Public Sub MeasurementGradeSavesGradedNest()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("GradeMGR")
+        AttachTags("ST107", "Sideseam at Hip", "Pants", "Front").Dispose()
+
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST107", "GradeMGR"))
+        Dim st As frmGradeStyle = Forms.frmGradeStyle
         st.btnSave.PerformClick()
 
         Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST107.grd")))
         Assert.True(CBool(SizeRangeTests.Scalar(gsStylesData, "SELECT MGRGradingDone FROM Styles WHERE StyleNum = 'ST107'")))
         StartTests.AssertNoErrors()
         st.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J12 by measurements drafts skirts and bodices with 010's garment drafts: a skirt front and
+    ''' a blouse front tagged at the side hip each move out by a quarter of the hip growth per size.
+    ''' </summary>
+    <Fact>
+    Public Sub MeasurementGradeDraftsSkirtAndBodice()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("DraftMGR")
+        AttachTags("ST111", "Sideseam at Hip", "Skirt", "Front").Dispose()
+        SizeRangeTests.Scalar(gsStylesData, "UPDATE Styles SET NumDarts = '1,' WHERE StyleNum = 'ST111'")
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST111", "DraftMGR"))
+        Forms.frmGradeStyle.Dispose()
+        AttachTags("ST112", "Sideseam at Hip", "Blouse", "Front").Dispose()
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST112", "DraftMGR"))
+        StartTests.AssertNoErrors()
+        Forms.frmGradeStyle.Dispose()
     End Sub
 
     ''' <summary>
