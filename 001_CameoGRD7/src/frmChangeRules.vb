@@ -54,6 +54,11 @@ Public Class frmChangeRules
             gActiveCAD.RedrawTool()
             bAboveWaist = gActiveCAD.LoadLAS(sFileName)
             gActiveCAD.ZoomAllTool()
+            ' The count and handles of the pattern's entities, which ChangeExistingTag looks the
+            ' picked ones up in, as StartRules loads them.
+            gActiveCAD.SelectAll()
+            giEntityCount = GetCALRAFENCounter()
+            gActiveCAD.DeSelectAll()
             sFontName = "Arial"
             gActiveCAD.SetTextFont(-1, sFontName)
             gActiveCAD.SetTextAngle(-1, 0)

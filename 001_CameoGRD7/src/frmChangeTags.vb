@@ -65,6 +65,11 @@ Public Class frmChangeTags
             '*** THIS LOADS THE PATTERN ***
             bReturnVal = gActiveCAD.LoadLAS(sFileName)
             gActiveCAD.ZoomAllTool()
+            ' The count and handles of the pattern's entities, which ChangeExistingTag looks the
+            ' picked ones up in, as StartTags loads them.
+            gActiveCAD.SelectAll()
+            giEntityCount = GetMGRCounter()
+            gActiveCAD.DeSelectAll()
 
             'Text font
             sTextFontName = "Arial"

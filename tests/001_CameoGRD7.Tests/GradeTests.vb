@@ -443,8 +443,81 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J10: on a style whose rules are all attached, Attach Tags/Rules opens frmChangeRules; the
-    ''' rule number picked on the drawing is changed to rule 2 and saved.
+    ''' Grade Patterns, Point Grading, the style and a table: the zero rule put on the first line
+    ''' of the pattern with Skip (a grading that leaves fewer handles than the pattern has).
+    ''' </summary>
+    Friend Shared Sub PointGradeSkip(sStyle As String)
+        giWelcomeFlag = 4
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod3.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim gs As frmGradeSetup = Forms.frmGradeSetup
+        PickStyle(gs.tvStyles, sStyle)
+        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        gs.btnNext.PerformClick()
+        Dim pg As frmPointGrade = Forms.frmPointGrade
+        Dim h As Integer = 0
+        pg.CAD1.First(h)
+        pg.CAD1.SetSelected(h, True)
+        pg.btnSkip.PerformClick()
+        pg.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J10 after a grading in the same run: Attach Tags/Rules on the tagged style opens
+    ''' frmChangeTags; the tag picked on the drawing is changed to tag 1 (Center at Waist) and saved.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangeTagsAfterGrading()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachTags("ST113", "Sideseam at Hip", "Pants", "Front").Dispose()
+        RuleTableTests.CreateTable("SkirtRules", "Skirt").Dispose()
+        PointGradeSkip("ST113")
+
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod1.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags0.Checked = True
+        PickStyle(ts.tvStyles, "ST113")
+        ts.btnNext.PerformClick()
+
+        Dim ct As frmChangeTags = Forms.frmChangeTags
+        PickStyle(ct.tvPatterns, "0")
+        Dim h As Integer = 0
+        Dim bOK As Boolean = ct.CAD1.First(h)
+        Do Until ct.CAD1.GetKind(h) = 7
+            bOK = ct.CAD1.Next(h)
+        Loop
+        ct.CAD1.SetSelected(h, True)
+        Dim node As TreeNode = ct.tvTags.Nodes.Cast(Of TreeNode).First(Function(n) n.Text.EndsWith("Center at Waist"))
+        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ct.tvTags, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        ct.btnChange.PerformClick()
+        ct.btnSave.PerformClick()
+
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.LoadLAS(Path.Combine(gsSystemPath, "Styles", "Patterns", "Tags", "Women", "ST113.tag"))
+        Dim iTag1 As Integer = 0
+        bOK = cad.First(h)
+        Do While bOK
+            If cad.GetKind(h) = 1 AndAlso (cad.GetXData(h, 1) = 1 Or cad.GetXData(h, 2) = 1) Then iTag1 += 1
+            bOK = cad.Next(h)
+        Loop
+        Assert.True(iTag1 > 0)
+        StartTests.AssertNoErrors()
+        ct.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J10 after a grading in the same run: on a style whose rules are all attached, Attach
+    ''' Tags/Rules opens frmChangeRules; the rule number picked on the drawing is changed to rule 2
+    ''' and saved.
     ''' </summary>
     <Fact>
     Public Sub ChangeRulesSavesNewRuleNumber()
@@ -453,6 +526,7 @@ Public Class GradeTests
         RuleTableTests.AddSizeRange()
         StartTests.ShowMain()
         AttachRules(1, "ST108").Dispose()
+        PointGradeSkip("ST108")
 
         giWelcomeFlag = 1
         Dim gm As frmGradeMethod = Forms.frmGradeMethod
