@@ -163,7 +163,7 @@ Public Class frmTagsSetup
             End If
 
             If udtRuleTable.GradeMethod = eGradeMethod.gdeCoordinates Then
-                If udtRuleTable.TableName = "" Then
+                If cboRuleTable.Text = "" Then
                     sMsg = "Please select a grade rule table."
                     iResponse = CustomBox(sMsg, eMsgBoxBtn.boskOnly)
                     Exit Sub

@@ -443,6 +443,33 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' J8: Attach Tags/Rules, Coordinate Grading, a style and no table picked: Next asks for a
+    ''' table, whatever table an earlier screen of the run used, and opens no rules screen.
+    ''' </summary>
+    <Fact>
+    Public Sub TagsSetupAsksForTableNotPicked()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("StaleMGR")
+        AddStyle("ST115")
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod2.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags1.Checked = True
+        PickStyle(ts.tvStyles, "ST115")
+        ts.btnNext.PerformClick()
+
+        Assert.Contains("Please select a grade rule table.", StartTests.Messages)
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmRules)
+        Assert.Equal("", CStr(SizeRangeTests.Scalar(gsStylesData, "SELECT CALRAFENTableName FROM Styles WHERE StyleNum = 'ST115'")))
+        StartTests.AssertNoErrors()
+        ts.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Grade Patterns, Point Grading, the style and a table: the zero rule put on the first line
     ''' of the pattern with Skip (a grading that leaves fewer handles than the pattern has).
     ''' </summary>
