@@ -172,6 +172,8 @@ Partial Public Class frmCreateCALRAFENTable
                         ' The master table entry is added before the list reload so the new name
                         ' appears in the list.
                         AddNewCALRAFENTableToMasterTable()
+                        ' The rules of an ASTM table imported into the form, if any.
+                        AddImportedRules()
                         LoadCALRAFENRuleTablesListBox()
                     End If
 

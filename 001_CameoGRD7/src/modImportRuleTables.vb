@@ -6,6 +6,8 @@ Imports System.Reflection
 Module modImportRuleTables
     Dim sMsg As String
     Dim iResponse As Integer
+    ' The name and size values of each DELTA line of the last imported table.
+    Dim ASTMRules As New List(Of String())
     ''' <summary>
     ''' Reads an ASTM grade rule table header in a fixed line order: version, author, creation date,
     ''' creation time, units, grade units (only when units are not METRIC), table name, base size
@@ -150,6 +152,9 @@ Module modImportRuleTables
             If Not CheckForSizeRangeName() Then
                 SaveSizeRangeRecord()
             End If
+            ' The new range joins the form's size range list, so picking it below loads its sizes
+            ' and increments.
+            LoadSizeRangesComboBox()
 
             ' The form is filled from the header fields, so this must run after the parse above.
             LoadRuleTableSetupForm()
@@ -197,7 +202,9 @@ Module modImportRuleTables
     End Sub
     ''' <summary>
     ''' Only lines containing "DELTA" in any case are split. Each one is split on its own separator
-    ''' into SizeCount + 1 fields.
+    ''' into SizeCount + 1 fields, each ending in the separator: the rule's name, then its value
+    ''' for each size. The lines give the X and Y rows of rules 1, 2 ... in turn, which Save
+    ''' writes into the new table (AddImportedRules).
     ''' </summary>
     Friend Sub GetGradeRules(ByVal sFileName As String)
         Dim i As Integer
@@ -208,7 +215,10 @@ Module modImportRuleTables
         Dim iStartPos As Integer
         Dim iEndPos As Integer
         Dim sCoord As String = ""
+        Dim sDesc As String = ""
+        Dim sRow As String = ""
 
+        ASTMRules.Clear()
         fStream = New StreamReader(sFileName)
         Do
             sFileBuffer = fStream.ReadLine()
@@ -219,6 +229,7 @@ Module modImportRuleTables
                 iDeltaPos = InStr(1, sFileBuffer, "DELTA", CompareMethod.Text)
                 sSeparator = GetSeparator(sFileBuffer)
                 If iDeltaPos > 0 Then
+                    sRow = ""
                     For i = 0 To udtRuleTable.SizeCount
                         If iStartPos = 0 Then
                             iStartPos = 1
@@ -229,7 +240,13 @@ Module modImportRuleTables
                         If sFileBuffer <> "" Then
                             sCoord = Mid(sFileBuffer, iStartPos, iEndPos - iStartPos)
                         End If
+                        If i = 0 Then
+                            sDesc = Trim(sCoord)
+                        Else
+                            sRow = sRow & ", " & Math.Round(Val(sCoord) * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                        End If
                     Next
+                    ASTMRules.Add({sDesc, Mid(sRow, 3)})
                     ' Reset so the next DELTA line is parsed from its first character.
                     iStartPos = 0
                     iEndPos = 0
@@ -239,6 +256,23 @@ Module modImportRuleTables
 
         fStream.Close()
     End Sub
+    ''' <summary>
+    ''' Writes the rules read by GetGradeRules into the table Save has just created, rule n from
+    ''' the X and Y lines 2n - 1 and 2n, and forgets them, so they go into that one table only.
+    ''' </summary>
+    Friend Sub AddImportedRules()
+        Dim i As Integer
+        Dim sSizes As String = ""
+
+        For i = 0 To udtRuleTable.SizeCount - 1
+            sSizes = sSizes & If(i = 0, "", ", ") & "Size_" & udtRuleTable.Sizes(i)
+        Next i
+        For i = 0 To ASTMRules.Count - 1
+            AddNewCALRAFENRow(ASTMRules(i)(0), sSizes, CStr(i \ 2 + 1), If(i Mod 2 = 0, "X", "Y"), ASTMRules(i)(1))
+        Next i
+        ASTMRules.Clear()
+    End Sub
+
     Private Sub AddTable()
         Dim bExists As Boolean
 

@@ -1,4 +1,5 @@
 Imports CameoGRD7
+Imports System.Windows.Forms
 
 ''' <summary>
 ''' J3: a CALRAFEN rule table created from a template on frmCreateCALRAFENTable.
@@ -79,6 +80,38 @@ Public Class RuleTableTests
         grid.btnPrint.PerformClick()
         Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
         grid.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J7: Import on the rule table screen reads an ASTM .rul table of five sizes (picked in the
+    ''' file dialog): its size range joins the list with its increments, and Save makes the table
+    ''' with the file's rules.
+    ''' </summary>
+    <Fact>
+    Public Sub ImportMakesTableFromASTMFile()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        StartTests.ShowMain()
+        Dim sFile As String = Path.Combine(gsSystemPath, "Import5.rul")
+        File.WriteAllLines(sFile, {"VERSION: D 6673-04", "AUTHOR: STUDIO", "CREATION DATE: 14-12-2026", "CREATION TIME: 12:00",
+            "UNITS: ENGLISH", "UNIT FORMAT: 16", "GRADE RULE TABLE: Import5", "SAMPLE SIZE: 10", "NUMBER OF SIZES: 5",
+            "SIZE LIST: 6 8 10 12 14", "RULE: DELTA 1,-8,-4,0,4,8,", "RULE: DELTA 1,-2,-1,0,1,2,"})
+        Dim frm As frmCreateCALRAFENTable = Forms.frmCreateCALRAFENTable
+        frm.Show()
+        ' the file typed into the dialog's file name box, then Open
+        StartTests.OnDialog = Sub(f)
+                                  f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
+                                  CType(f.AcceptButton, Button).PerformClick()
+                              End Sub
+        frm.btnImport.PerformClick()
+
+        Assert.Equal("ASTM Import 6-14", frm.cboSizeRange.Text)
+        Assert.Equal("2", frm.cboInc3.Text)
+        frm.btnSave.PerformClick()
+        Assert.Equal(8.0, CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_14] FROM [Import5] WHERE Rules = 1 AND XY = 'X'")))
+        Assert.Equal(-1.0, CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_8] FROM [Import5] WHERE Rules = 1 AND XY = 'Y'")))
+        StartTests.AssertNoErrors()
+        frm.Dispose()
     End Sub
 
 End Class
