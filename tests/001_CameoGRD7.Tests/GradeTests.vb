@@ -356,13 +356,9 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J11/J12 by measurements: a pants front tagged at the side hip, graded with an MGR size table
-    ''' made from the base chart (hip 36/38/40), moves out by a quarter of the hip growth per size.
+    ''' An MGR size table made from the base chart (hip 36/38/40 over sizes 8/10/12).
     ''' </summary>
-    <Fact>
-    Public Sub MeasurementGradeSavesGradedNest()
-        StartTests.StartUp()
-        modGlobals.gbRetailMode = True
+    Friend Shared Sub CreateMGRTable(sTable As String)
         RuleTableTests.AddSizeRange()
         MGRTableTests.AddBaseChart()
         StartTests.ShowMain()
@@ -370,19 +366,24 @@ Public Class GradeTests
         mg.Show()
         mg.cboSizeRange.SelectedIndex = mg.cboSizeRange.Properties.Items.IndexOf("Misses")
         mg.cboBaseChart.SelectedIndex = mg.cboBaseChart.Properties.Items.IndexOf("Base10")
-        mg.txtTableName.Text = "GradeMGR"
+        mg.txtTableName.Text = sTable
         mg.btnSave.PerformClick()
         mg.Dispose()
-        AttachTags("ST107", "Sideseam at Hip", "Pants", "Front").Dispose()
+    End Sub
 
+    ''' <summary>
+    ''' Grade Patterns, Measurement Grading, the tagged style and the table, Grade: the largest X of
+    ''' the graded lines of each size.
+    ''' </summary>
+    Friend Shared Function GradeMGR(sStyle As String, sTable As String) As Double()
         giWelcomeFlag = 4
         Dim gm As frmGradeMethod = Forms.frmGradeMethod
         gm.Show()
         gm.optGradeMethod1.Checked = True
         StartTests.Click(gm.btnNext)
         Dim gs As frmGradeSetup = Forms.frmGradeSetup
-        PickStyle(gs.tvStyles, "ST107")
-        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf("GradeMGR")
+        PickStyle(gs.tvStyles, sStyle)
+        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf(sTable)
         gs.btnNext.PerformClick()
         Dim st As frmGradeStyle = Forms.frmGradeStyle
         st.btnGrade.PerformClick()
@@ -398,7 +399,22 @@ Public Class GradeTests
             End If
             bOK = st.CAD1.Next(h)
         Loop
-        Assert.Equal({9.5, 10.0, 10.5}, dMaxX)
+        Return dMaxX
+    End Function
+
+    ''' <summary>
+    ''' J11/J12 by measurements: a pants front tagged at the side hip, graded with an MGR size table
+    ''' made from the base chart (hip 36/38/40), moves out by a quarter of the hip growth per size.
+    ''' </summary>
+    <Fact>
+    Public Sub MeasurementGradeSavesGradedNest()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("GradeMGR")
+        AttachTags("ST107", "Sideseam at Hip", "Pants", "Front").Dispose()
+
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST107", "GradeMGR"))
+        Dim st As frmGradeStyle = Forms.frmGradeStyle
         st.btnSave.PerformClick()
 
         Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST107.grd")))
@@ -408,8 +424,127 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J10: on a style whose rules are all attached, Attach Tags/Rules opens frmChangeRules; the
-    ''' rule number picked on the drawing is changed to rule 2 and saved.
+    ''' J12 by measurements drafts skirts and bodices with 010's garment drafts: a skirt front and
+    ''' a blouse front tagged at the side hip each move out by a quarter of the hip growth per size.
+    ''' </summary>
+    <Fact>
+    Public Sub MeasurementGradeDraftsSkirtAndBodice()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("DraftMGR")
+        AttachTags("ST111", "Sideseam at Hip", "Skirt", "Front").Dispose()
+        SizeRangeTests.Scalar(gsStylesData, "UPDATE Styles SET NumDarts = '1,' WHERE StyleNum = 'ST111'")
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST111", "DraftMGR"))
+        Forms.frmGradeStyle.Dispose()
+        AttachTags("ST112", "Sideseam at Hip", "Blouse", "Front").Dispose()
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST112", "DraftMGR"))
+        StartTests.AssertNoErrors()
+        Forms.frmGradeStyle.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J8: Attach Tags/Rules, Coordinate Grading, a style and no table picked: Next asks for a
+    ''' table, whatever table an earlier screen of the run used, and opens no rules screen.
+    ''' </summary>
+    <Fact>
+    Public Sub TagsSetupAsksForTableNotPicked()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("StaleMGR")
+        AddStyle("ST115")
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod2.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags1.Checked = True
+        PickStyle(ts.tvStyles, "ST115")
+        ts.btnNext.PerformClick()
+
+        Assert.Contains("Please select a grade rule table.", StartTests.Messages)
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmRules)
+        Assert.Equal("", CStr(SizeRangeTests.Scalar(gsStylesData, "SELECT CALRAFENTableName FROM Styles WHERE StyleNum = 'ST115'")))
+        StartTests.AssertNoErrors()
+        ts.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Grade Patterns, Point Grading, the style and a table: the zero rule put on the first line
+    ''' of the pattern with Skip (a grading that leaves fewer handles than the pattern has).
+    ''' </summary>
+    Friend Shared Sub PointGradeSkip(sStyle As String)
+        giWelcomeFlag = 4
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod3.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim gs As frmGradeSetup = Forms.frmGradeSetup
+        PickStyle(gs.tvStyles, sStyle)
+        gs.cboRuleTable.SelectedIndex = gs.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        gs.btnNext.PerformClick()
+        Dim pg As frmPointGrade = Forms.frmPointGrade
+        Dim h As Integer = 0
+        pg.CAD1.First(h)
+        pg.CAD1.SetSelected(h, True)
+        pg.btnSkip.PerformClick()
+        pg.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J10 after a grading in the same run: Attach Tags/Rules on the tagged style opens
+    ''' frmChangeTags; the tag picked on the drawing is changed to tag 1 (Center at Waist) and saved.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangeTagsAfterGrading()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachTags("ST113", "Sideseam at Hip", "Pants", "Front").Dispose()
+        RuleTableTests.CreateTable("SkirtRules", "Skirt").Dispose()
+        PointGradeSkip("ST113")
+
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod1.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags0.Checked = True
+        PickStyle(ts.tvStyles, "ST113")
+        ts.btnNext.PerformClick()
+
+        Dim ct As frmChangeTags = Forms.frmChangeTags
+        PickStyle(ct.tvPatterns, "0")
+        Dim h As Integer = 0
+        Dim bOK As Boolean = ct.CAD1.First(h)
+        Do Until ct.CAD1.GetKind(h) = 7
+            bOK = ct.CAD1.Next(h)
+        Loop
+        ct.CAD1.SetSelected(h, True)
+        Dim node As TreeNode = ct.tvTags.Nodes.Cast(Of TreeNode).First(Function(n) n.Text.EndsWith("Center at Waist"))
+        GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ct.tvTags, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        ct.btnChange.PerformClick()
+        ct.btnSave.PerformClick()
+
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.LoadLAS(Path.Combine(gsSystemPath, "Styles", "Patterns", "Tags", "Women", "ST113.tag"))
+        Dim iTag1 As Integer = 0
+        bOK = cad.First(h)
+        Do While bOK
+            If cad.GetKind(h) = 1 AndAlso (cad.GetXData(h, 1) = 1 Or cad.GetXData(h, 2) = 1) Then iTag1 += 1
+            bOK = cad.Next(h)
+        Loop
+        Assert.True(iTag1 > 0)
+        StartTests.AssertNoErrors()
+        ct.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J10 after a grading in the same run: on a style whose rules are all attached, Attach
+    ''' Tags/Rules opens frmChangeRules; the rule number picked on the drawing is changed to rule 2
+    ''' and saved.
     ''' </summary>
     <Fact>
     Public Sub ChangeRulesSavesNewRuleNumber()
@@ -418,6 +553,7 @@ Public Class GradeTests
         RuleTableTests.AddSizeRange()
         StartTests.ShowMain()
         AttachRules(1, "ST108").Dispose()
+        PointGradeSkip("ST108")
 
         giWelcomeFlag = 1
         Dim gm As frmGradeMethod = Forms.frmGradeMethod
