@@ -2,7 +2,7 @@
 '
 ' The LAS file of this stand-in is plain text, one record a line, numbers in invariant culture:
 '   CADLAS 1                         first line
-'   LAYER <n> <display 0|1> <locked 0|1> <name>
+'   LAYER <n> <display 0|1> <locked 0|1> <name>      (the lock is the screen's, not restored on load)
 '   DEF <baseX> <baseY> <noexplode 0|1> <name>      starts a symbol definition; its entities follow
 '   ENDDEF                                          ends it
 '   E <kind> <layer> <argb> <linetype> <width> <filled 0|1> <span> <height> <angle> <just> <scaleX> <scaleY> <n> <x1> <y1> ... <xn> <yn>
@@ -89,7 +89,7 @@ Namespace CADEngine.NET
                     Case "LAYER"
                         If Not defsOnly Then
                             Dim l As LayerInfo = EditLayer(CInt(t(1)))
-                            l.Display = t(2) = "1" : l.Locked = t(3) = "1" : l.Name = String.Join(" ", t, 4, t.Length - 4)
+                            l.Display = t(2) = "1" : l.Name = String.Join(" ", t, 4, t.Length - 4)
                         End If
                     Case "DEF"
                         Dim df As New SymbolDef With {.BaseX = D(t(1)), .BaseY = D(t(2)), .NoExplode = t(3) = "1", .Name = String.Join(" ", t, 4, t.Length - 4)}
