@@ -85,12 +85,13 @@ Public Class frmObjectInfo
                 iCount += 1
 
                 lKind = gActiveCAD.GetKind(EHandle)
+                ' Every branch that shows "Layer:" reads this object's own layer.
+                lLayer = gActiveCAD.GetLayerIndex(EHandle)
 
                 ' The object kind picks the branch: 1 is listed as "Line", 8 as "Arc", 3 as
                 ' "Circle", 2 as "Point", 7 as "Text" and 14 as "Symbols".
                 Select Case lKind
                     Case 1 'Curve Object
-                        lLayer = gActiveCAD.GetLayerIndex(EHandle)
 
                         ' The display labels do not follow the slot numbers. Slot 4 is shown as
                         ' "Size", slot 1 as "XData1" and slot 2 as "XData2". For arcs, slot 3 is

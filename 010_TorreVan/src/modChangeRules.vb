@@ -19,11 +19,27 @@ Module modChangeRules
         iResponse = CustomBox(sMsg, MsgBoxYesNo)
 
         If iResponse = MsgYes Then
-            ' This unlocks every layer numbered 7 through 45, so lyRules (47) falls outside the
-            ' range.
-            For i = lyGrainline To lyCircle
+            ' Layers 0 to 49 are unlocked, the outline (lyBoundary) among them, so the crossing
+            ' selection below reaches every line that meets the point.
+            For i = 0 To 49
                 gActiveCAD.SetLayerLock(i, False)
             Next i
+
+            ActiveCAD = gActiveCAD.First(lEntity)
+            ActiveCAD = gActiveCAD.FirstSelected(lEntity)
+            ' Everything but text is dropped from the user's own selection, so the picked tag
+            ' text is erased before the box selection is made (ChangeExistingTag drops text
+            ' from that one).
+            Do While ActiveCAD = True
+                lEntKind = gActiveCAD.GetKind(lEntity)
+                If lEntKind <> objText Then
+                    gActiveCAD.SetSelected(lEntity, False)
+                End If
+                ActiveCAD = gActiveCAD.NextSelected(lEntity)
+            Loop
+
+            ActiveCAD = gActiveCAD.EraseSelected()
+            gActiveCAD.PurgeErased()
 
             ' This is a 0.25-unit square centred on the point; for (10, 5) it runs from (9.875,
             ' 4.875) to (10.125, 5.125).
@@ -36,21 +52,6 @@ Module modChangeRules
             ' This runs while the crossing selection is intact, because it reads the selected
             ' handles.
             Call modChangeTags.ChangeExistingTag()
-
-            ActiveCAD = gActiveCAD.First(lEntity)
-            ActiveCAD = gActiveCAD.FirstSelected(lEntity)
-            ' Everything but text is dropped from the selection, so only text in the box is
-            ' erased.
-            Do While ActiveCAD = True
-                lEntKind = gActiveCAD.GetKind(lEntity)
-                If lEntKind <> objText Then
-                    gActiveCAD.SetSelected(lEntity, False)
-                End If
-                ActiveCAD = gActiveCAD.NextSelected(lEntity)
-            Loop
-
-            ActiveCAD = gActiveCAD.EraseSelected()
-            gActiveCAD.PurgeErased()
         Else
             Exit Sub
         End If

@@ -35,13 +35,14 @@ Public Class TagsTests
     End Sub
 
     ''' <summary>
-    ''' J3b: frmChangeTags on tagged SK100; the user picks the front, the right side and the line
-    ''' from the front's side-waist point.
+    ''' J3b: frmChangeTags on tagged SK100, whose tag file holds the label frmTags writes at the
+    ''' front's side-hip point; the user picks the front, the right side and clicks that label.
     ''' </summary>
     Private Shared Function OpenChangeTags() As frmChangeTags
         StartTests.StartUp()
         Sample.AddSample()
         Sample.MarkAltered()
+        File.AppendAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), "E 7 47 -16777216 0 0 0 0 0.5 0 76 1 1 1 9.5 47.16" & vbLf & "S 13" & vbLf)
         modLicense.StartProgram()
         Forms.frmWelcome.btnAttach.PerformClick()
         Dim f As frmTagsSetup = Forms.frmTagsSetup
@@ -54,38 +55,34 @@ Public Class TagsTests
         Dim c As frmChangeTags = Forms.frmChangeTags
         Raise(c, "tvPatterns_NodeMouseClick", c.tvPatterns, New TreeNodeMouseClickEventArgs(c.tvPatterns.Nodes(0), MouseButtons.Left, 1, 0, 0))
         Raise(c, "BodySideBtns_CheckedChanged", c.optBodySide0, EventArgs.Empty)
-        Dim lHandle As Long
-        Dim dpP0 As Point2d
-        Dim bMore As Boolean = c.CAD1.First(lHandle)
-        Do While bMore
-            modFunctionCalls.GetPointBP(lHandle, 0, dpP0)
-            If dpP0.X = Sample.BaseFHip And dpP0.Y = Sample.BaseOutseam Then c.CAD1.SetSelected(lHandle, True)
-            bMore = c.CAD1.Next(lHandle)
-        Loop
+        c.CAD1.ClickAt(Sample.BaseFHip, Sample.BaseHipY)
         Return c
     End Function
 
     <Fact>
-    Public Sub ChangeTagOfSelectedPointAndSave()
+    Public Sub ChangeTagOfPickedLabelAndSave()
         Dim c As frmChangeTags = OpenChangeTags()
         For Each n As TreeNode In c.tvTags.Nodes
-            If CStr(n.Tag) = "13" Then Raise(c, "tvTags_NodeMouseClick", c.tvTags, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+            If CStr(n.Tag) = "17" Then Raise(c, "tvTags_NodeMouseClick", c.tvTags, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
         Next
-        Assert.Equal(13, modGlobals.giRuleNum)
         Using Sample.AnswerDialogs(2)
             c.btnChange.PerformClick()
             c.btnSave.PerformClick()
         End Using
 
+        ' Both outline lines meeting the point take the new tag, and the label reads it.
         Dim sTag As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"))
-        Assert.Contains(" 9.5 56 9.5 47.16" & vbLf & "X 0 1001" & vbLf & "X 1 13" & vbLf, sTag)
+        Assert.Contains(" 9.5 56 9.5 47.16" & vbLf & "X 0 1001" & vbLf & "X 1 11" & vbLf & "X 2 17" & vbLf, sTag)
+        Assert.Contains(" 9.5 47.16 9.5 0" & vbLf & "X 0 1001" & vbLf & "X 1 17" & vbLf & "X 2 15" & vbLf, sTag)
+        Assert.Contains(" 9.5 47.16" & vbLf & "S 17" & vbLf, sTag)
+        Assert.DoesNotContain("S 13", sTag)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
     <Fact>
-    Public Sub ObjectInfoListsSelectedLineAndItsTags()
+    Public Sub ObjectInfoListsPickedLabelOnItsLayer()
         Dim c As frmChangeTags = OpenChangeTags()
-        ' J8: Object Info shows the selected line; the user reads it and closes the dialog.
+        ' J8: Object Info shows the picked label; the user reads it and closes the dialog.
         Dim sInfo As String = ""
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
@@ -98,9 +95,9 @@ Public Class TagsTests
         t.Start()
         c.btnOI.PerformClick()
 
-        Assert.Contains("Object: " & vbTab & "Line", sInfo)
-        Assert.Contains("P1: " & vbTab & vbTab & "9.5, 56" & vbCrLf, sInfo)
-        Assert.Contains("XData1: " & vbTab & "11" & vbCrLf, sInfo)
+        Assert.Contains("Object: " & vbTab & "Text", sInfo)
+        Assert.Contains("Layer: " & vbTab & vbTab & "47" & vbCrLf, sInfo)
+        Assert.Contains("Text: " & vbTab & vbTab & "13" & vbCrLf, sInfo)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
