@@ -590,6 +590,52 @@ Public Class frmEdit
 
     End Sub
 
+    Private Sub btnLine_ItemClick(sender As Object, e As EventArgs) Handles btnLine.ItemClick
+        glCurrUserTool = 2120
+        Call TrackUndo()
+    End Sub
+
+    Private Sub btnArc_ItemClick(sender As Object, e As EventArgs) Handles btnArc.ItemClick
+        glCurrUserTool = 2004
+        Call TrackUndo()
+    End Sub
+
+    Private Sub btnCopy_ItemClick(sender As Object, e As EventArgs) Handles btnCopy.ItemClick
+        glCurrUserTool = 2035
+        Call TrackUndo()
+    End Sub
+
+    Private Sub btnIntersect_ItemClick(sender As Object, e As EventArgs) Handles btnIntersect.ItemClick
+        glCurrUserTool = 2110
+        Call TrackUndo()
+    End Sub
+
+    Private Sub btnMovePt_ItemClick(sender As Object, e As EventArgs) Handles btnMovePt.ItemClick
+        glCurrUserTool = 2135
+        ' Move Point starts the CAD tool directly instead of going through TrackUndo.
+        gActiveCAD.MovePointTool()
+        gActiveCAD.RedrawTool()
+    End Sub
+
+    Private Sub btnRotate_ItemClick(sender As Object, e As EventArgs) Handles btnRotate.ItemClick
+        glCurrUserTool = 2190
+        Call TrackUndo()
+    End Sub
+
+    Private Sub btnNotches_ItemClick(sender As Object, e As EventArgs) Handles btnNotches.ItemClick
+        glCurrUserTool = 2150
+        Call TrackUndo()
+    End Sub
+
+    Private Sub btnSymbols_ItemClick(sender As Object, e As EventArgs) Handles btnSymbols.ItemClick
+        glCurrUserTool = 2182
+        Call TrackUndo()
+    End Sub
+
+    Private Sub btnOI_ItemClick(sender As Object, e As EventArgs) Handles btnOI.ItemClick
+        frmObjectInfo.ShowDialog()
+    End Sub
+
     Private Sub btnStyleText_ItemClick(sender As Object, e As EventArgs) Handles btnStyleText.ItemClick
 
         frmPrintSettings.ShowDialog()

@@ -2,7 +2,8 @@ Imports System.Windows.Forms
 Imports TorreVan
 
 ''' <summary>
-''' J6/J6a/J6b: the altered client pattern chosen in the edit/print setup, edited, saved and printed.
+''' J6/J6a/J6b: the altered client pattern chosen in the edit/print setup, edited (a line and a copy
+''' drawn), saved and printed.
 ''' </summary>
 Public Class EditTests
 
@@ -79,6 +80,36 @@ Public Class EditTests
         End Using
 
         Assert.Contains("Style Number: SK100", Sample.Texts())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub LineAndCopyDrawnOnPieceAreSaved()
+        OpenEditSetup()
+        ' The client pattern as the alteration saves it: the front a symbol of its outline lines.
+        Dim sLines() As String = Sample.SkirtLas(False).Split(CChar(vbLf))
+        File.WriteAllText(ClientFile, "CADLAS 1" & vbLf & "DEF 0 0 0 Front" & vbLf & String.Join(vbLf, sLines, 1, 10) & vbLf & "ENDDEF" & vbLf &
+                          "E 14 0 -16777216 0 0 0 0 0 0 76 1 1 1 0 0" & vbLf & "S Front" & vbLf)
+        Forms.frmEditSetup.btnEdit.PerformClick()
+        Dim f As frmEdit = Forms.frmEdit
+        Raise(f, "tvPatterns_NodeMouseClick", f.tvPatterns, New TreeNodeMouseClickEventArgs(f.tvPatterns.Nodes(0), MouseButtons.Left, 1, 0, 0))
+        ' Tools > Line and two clicks; the new line picked, Tools > Copy, one copy, base and offset clicks.
+        f.btnLine.PerformClick()
+        f.CAD1.ClickAt(3, 30)
+        f.CAD1.ClickAt(3, 20)
+        f.CAD1.ClickAt(3, 25)
+        f.btnCopy.PerformClick()
+        Forms.frmDocker.txtCO.Text = "1"
+        Forms.frmDocker.cmdCOApply.PerformClick()
+        f.CAD1.ClickAt(3, 30)
+        f.CAD1.ClickAt(6, 30)
+        Using Sample.AnswerDialogs(0)
+            f.btnSave.PerformClick()
+        End Using
+
+        Dim sFile As String = File.ReadAllText(ClientFile)
+        Assert.Contains(" 2 3 30 3 20" & vbLf, sFile)
+        Assert.Contains(" 2 6 30 6 20" & vbLf, sFile)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
