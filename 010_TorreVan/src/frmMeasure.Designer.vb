@@ -76,7 +76,7 @@ Partial Class frmMeasure
         Me.webChartSummary = New System.Windows.Forms.WebBrowser()
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
-        Me.btnClear = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnNew = New DevExpress.XtraEditors.SimpleButton()
         Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         Me.PrintableComponentLink1.Component = Me.rtfEdit
@@ -507,13 +507,13 @@ Partial Class frmMeasure
         Me.btnSave.Text = "Save"
         Me.btnSave.TabIndex = 58
         '
-        'btnClear
+        'btnNew
         '
-        Me.btnClear.Name = "btnClear"
-        Me.btnClear.Location = New System.Drawing.Point(320, 596)
-        Me.btnClear.Size = New System.Drawing.Size(80, 28)
-        Me.btnClear.Text = "Clear"
-        Me.btnClear.TabIndex = 59
+        Me.btnNew.Name = "btnNew"
+        Me.btnNew.Location = New System.Drawing.Point(320, 596)
+        Me.btnNew.Size = New System.Drawing.Size(80, 28)
+        Me.btnNew.Text = "New"
+        Me.btnNew.TabIndex = 59
         '
         'btnDone
         '
@@ -585,7 +585,7 @@ Partial Class frmMeasure
         Me.Controls.Add(Me.webChartSummary)
         Me.Controls.Add(Me.rtfEdit)
         Me.Controls.Add(Me.btnSave)
-        Me.Controls.Add(Me.btnClear)
+        Me.Controls.Add(Me.btnNew)
         Me.Controls.Add(Me.btnDone)
         Me.Name = "frmMeasure"
         Me.Text = "Measurements"
@@ -653,6 +653,6 @@ Partial Class frmMeasure
     Friend WithEvents webChartSummary As System.Windows.Forms.WebBrowser
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents btnClear As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNew As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 End Class

@@ -39,13 +39,28 @@ Public Class frmMeasure
         OpenMeasurementChart()
     End Sub
 
+    ''' <summary>Writes the chart on the screen: a new row for a new name, else the row of that name.</summary>
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        ' The bust measures not ticked as entered are derived from chest and bra size first.
+        If udtGlobal.BodyType = BodyTypes.Women Then CreateMeasurements()
+        If Trim(txtChartName.Text) = "" Or Not CheckForValidData() Then
+            CustomBox("Please enter a chart name and all of the measurements.", 1)
+            Exit Sub
+        End If
         GetMeasures()
-        UpdateMeasurementChart()
+        udtMeas.Units = udtGlobal.iUnits
+        udtMeas.ChartActive = True
+        If CheckforMeasurementRecord() Then
+            UpdateMeasurementChart()
+        Else
+            SaveMeasurementChart()
+        End If
+        LoadChartList()
     End Sub
 
-    Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
+    Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         ClearChart()
+        LoadChartList()
     End Sub
 
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click

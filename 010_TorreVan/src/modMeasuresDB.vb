@@ -226,6 +226,85 @@ Module modMeasuresDB
     ''' Inserts only the key columns, then lets UpdateMeasurementChart fill in the rest by matching
     ''' that same key. The insert must run first, or the update matches no row.
     ''' </summary>
+    Friend Sub SaveMeasurementChart()
+
+        Dim ConADO As New SqlCeConnection(gsStylesData)
+        Dim myCmd As New SqlCeCommand
+        Dim sSQL As String = Nothing
+
+        Try
+
+            ' Create link to database
+            myCmd.Connection = ConADO
+
+            ' Open connection to database
+            ConADO.Open()
+
+            ' Insert a new chart record into the database
+            sSQL = "INSERT INTO Charts(ChartName, BodyType, ChartType) VALUES " & _
+                   "(@ChartName, " & CStr(udtGlobal.BodyType) & ", " & _
+                   CStr(udtMeas.ChartType) & ")"
+            myCmd.CommandText = sSQL
+            myCmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+
+            ' Exceute SQL command
+            myCmd.ExecuteNonQuery()
+
+            ' Insert the rest of the record
+            UpdateMeasurementChart()
+
+        Catch ex As System.Exception
+            Dim str As String = MethodInfo.GetCurrentMethod().Name
+            ' Errors here are logged without a dialog. If the insert throws,
+            ' UpdateMeasurementChart is never called.
+            GeneralErrorNoDialog(str, ex)
+        Finally
+            ConADO.Close()
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Returns True when at least one row matches ChartName, BodyType and ChartType, the same
+    ''' three-column key that load, save, update and delete use. Units is not part of the key.
+    ''' </summary>
+    Friend Function CheckforMeasurementRecord() As Boolean
+
+        Dim ConADO As New SqlCeConnection(gsStylesData)
+        Dim sSQL As String = ""
+        Dim dt As DataTable = New DataTable
+
+        ' Stays False if the query throws, so an error reads the same as no record.
+        CheckforMeasurementRecord = False
+
+        Try
+
+            ' Find measurement charts based on the body type
+            sSQL = "SELECT * FROM Charts WHERE ChartName = @ChartName AND BodyType = " &
+                    CStr(udtGlobal.BodyType) & " AND ChartType = " & CStr(udtMeas.ChartType)
+
+            ' Load the dataset to reflect the changes
+            Dim da As New SqlCeDataAdapter(sSQL, ConADO)
+            ' A Nothing name is matched as an empty string, the same as in the other commands, so
+            ' they all address the same row.
+            da.SelectCommand.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+            da.Fill(dt)
+
+            If dt.Rows.Count = 0 Then
+                CheckforMeasurementRecord = False
+            Else
+                CheckforMeasurementRecord = True
+            End If
+
+        Catch ex As System.Exception
+            Dim str As String = MethodInfo.GetCurrentMethod().Name
+            GeneralError(str, ex)
+        Finally
+            dt.Dispose()
+        End Try
+
+    End Function
+
     ''' <summary>
     ''' Writes every udtMeas field to the row keyed by ChartName, BodyType and ChartType, then saves
     ''' the photos whose update flag is set.

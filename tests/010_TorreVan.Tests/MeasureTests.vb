@@ -1,7 +1,9 @@
+Imports System.Windows.Forms
 Imports TorreVan
 
 ''' <summary>
-''' J9: the measurement charts screen opened from frmWelcome shows a client chart and saves a change.
+''' J9: the measurement charts screen opened from frmWelcome shows a client chart and saves a change,
+''' and makes a new chart.
 ''' </summary>
 Public Class MeasureTests
 
@@ -16,11 +18,52 @@ Public Class MeasureTests
         Assert.Equal("41", f.txtHip.Text)
 
         f.txtHip.Text = "42"
+        f.cmbBraSize.Text = "B"
         f.btnSave.PerformClick()
         udtMeas.HipCir = 0
         udtMeas.ChartType = 1
         modMeasuresDB.LoadMeasurementChart()
         Assert.Equal(42.0, udtMeas.HipCir)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub NewChartAsksForNameThenSavesNewRow()
+        StartTests.StartUp()
+        Sample.AddSample()
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnMeasurements.PerformClick()
+        Dim f As frmMeasure = Forms.frmMeasure
+        f.lstCharts.SelectedIndex = f.lstCharts.Items.IndexOf("Jane")
+        f.btnNew.PerformClick()
+        Dim oBoxes() As TextBox = {f.txtChest, f.txtCb, f.txtBWidth, f.txtBSlope, f.txtNeck, f.txtWaist, f.txtHip, f.txtCrotchLength, f.txtShWrist, f.txtBicep, f.txtHeight, f.txtBustDepth, f.txtBustPt}
+        Dim sValues() As String = {"36", "16", "15", "17.25", "14", "29", "40", "27", "23", "11", "65", "9.5", "7.5"}
+        For i As Integer = 0 To sValues.Length - 1
+            oBoxes(i).Text = sValues(i)
+        Next
+        f.cmbBraSize.Text = "B"
+        ' Saved without a name: the user reads the message and clicks OK.
+        Dim sMessage As String = ""
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmDialog.Visible Then
+                                   t.Stop()
+                                   sMessage = Forms.frmDialog.lblInfo.Text
+                                   Forms.frmDialog.btn0.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        f.btnSave.PerformClick()
+        Assert.Equal("Please enter a chart name and all of the measurements.", sMessage)
+        Assert.DoesNotContain("", modMeasuresDB.GetChartNames(1))
+
+        f.txtChartName.Text = "Anna"
+        f.btnSave.PerformClick()
+        Assert.Contains("Anna", f.lstCharts.Items.Cast(Of String))
+        udtMeas.HipCir = 0
+        modMeasuresDB.LoadMeasurementChart()
+        Assert.Equal(40.0, udtMeas.HipCir)
+        Assert.Equal(37.5, udtMeas.BraBustCir)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
