@@ -55,7 +55,10 @@ Public Class frmMeasure
         txtBicep.Leave, txtHeight.Leave, txtBustDepth.Leave, txtBustPt.Leave, txtBraBustCir.Leave, txtBraBustPt.Leave,
         txtBustMound.Leave, txtBustCurve.Leave, txtBustRadius.Leave
         If bIsLoading Or CType(sender, Control).Text = "" Then Exit Sub
-        CheckMeasurementInput()
+        ' The box left is checked, whichever box's Enter ran last.
+        giMeasIndex = Array.IndexOf(txtMeasure, sender)
+        ' A child's chart is checked against the children's ranges.
+        If udtGlobal.BodyType = 2 Then CheckChildMeasurementInput() Else CheckMeasurementInput()
     End Sub
 
     ''' <summary>A ticked box means the measurement is entered, not derived.</summary>
@@ -80,6 +83,15 @@ Public Class frmMeasure
                 giMeasIndex = 18
         End Select
         SetMeasureControls()
+    End Sub
+
+    ''' <summary>Keeps only letters, numbers, an underscore and space in the chart name.</summary>
+    Private Sub txtChartName_Leave(sender As Object, e As EventArgs) Handles txtChartName.Leave
+        Dim newName As New System.Text.StringBuilder
+        For Each ch As Char In txtChartName.Text
+            If Char.IsLetterOrDigit(ch) Or ch = "_" Or ch = Chr(32) Then newName.Append(ch)
+        Next ch
+        txtChartName.Text = newName.ToString
     End Sub
 
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
@@ -131,8 +143,8 @@ Public Class frmMeasure
     End Sub
 
     ''' <summary>
-    ''' Back to the sloper screen that opened the charts, drafted on the chart now shown; from
-    ''' anywhere else back to the welcome screen.
+    ''' Back to the sloper screen that opened the charts (or that a welcome fit-garment button
+    ''' opened them for), drafted on the chart now shown; from anywhere else back to the welcome screen.
     ''' </summary>
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
         Dim sNext As String = "frmWelcome"

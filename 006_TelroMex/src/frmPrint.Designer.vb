@@ -40,6 +40,7 @@ Partial Class frmPrint
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink(Me.components)
         Me.btnPrint = New DevExpress.XtraEditors.SimpleButton()
         Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnReprint = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'CADAll
@@ -157,6 +158,14 @@ Partial Class frmPrint
         Me.btnDone.Name = "btnDone"
         Me.btnDone.Size = New System.Drawing.Size(100, 30)
         Me.btnDone.Text = "Done"
+        '
+        'btnReprint
+        '
+        Me.btnReprint.Location = New System.Drawing.Point(860, 12)
+        Me.btnReprint.Name = "btnReprint"
+        Me.btnReprint.Size = New System.Drawing.Size(100, 30)
+        Me.btnReprint.Text = "Reprint"
+        Me.Controls.Add(Me.btnReprint)
         Me.Controls.Add(Me.btnDone)
         Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.picStylePicBack)
@@ -183,6 +192,7 @@ Partial Class frmPrint
 
     Friend WithEvents btnPrint As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnReprint As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents CADAll As CADEngine.NET.CADControl
     Friend WithEvents CAD2 As CADEngine.NET.CADControl
     Friend WithEvents CAD3 As CADEngine.NET.CADControl

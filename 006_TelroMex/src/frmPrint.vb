@@ -16,6 +16,17 @@ Public Class frmPrint
         PrintStyle()
     End Sub
 
+    ''' <summary>
+    ''' The layouts kept from earlier print runs (gsReprintPath); its Done comes back to the
+    ''' sloper screen that gsPrevFormLoadedFlag still names.
+    ''' </summary>
+    Private Sub btnReprint_Click(sender As Object, e As EventArgs) Handles btnReprint.Click
+        gbPrintStyle = False
+        Me.Dispose()
+        gsFormFlag = "frmReprint"
+        ShowForm()
+    End Sub
+
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
         gbPrintStyle = False
         ' Closes this form and shows the slopers again, as CreateStyle does from the print form.

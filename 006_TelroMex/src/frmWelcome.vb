@@ -148,6 +148,10 @@ Public Class frmWelcome
             DrawWomen()
             ShowForm()
         Else
+            ' The charts screen lists, makes and opens this body type's charts, and its Done
+            ' drafts this body type's slopers on the chart it holds.
+            udtGlobal.BodyType = 0
+            gsPrevFormLoadedFlag = "frmWSlopers"
             gsFormFlag = "frmMeasure"
             ShowForm()
             DrawWomen()
@@ -165,6 +169,10 @@ Public Class frmWelcome
             DrawMen()
             ShowForm()
         Else
+            ' The charts screen lists, makes and opens this body type's charts, and its Done
+            ' drafts this body type's slopers on the chart it holds.
+            udtGlobal.BodyType = 1
+            gsPrevFormLoadedFlag = "frmMSlopers"
             gsFormFlag = "frmMeasure"
             ShowForm()
             DrawMen()
@@ -183,6 +191,10 @@ Public Class frmWelcome
             DrawChild()
             ShowForm()
         Else
+            ' The charts screen lists, makes and opens this body type's charts, and its Done
+            ' drafts this body type's slopers on the chart it holds.
+            udtGlobal.BodyType = 2
+            gsPrevFormLoadedFlag = "frmCSlopers"
             gsFormFlag = "frmMeasure"
             ShowForm()
             DrawChild()

@@ -39,4 +39,76 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The men's button with the women's chart loaded opens the charts on the men's charts; a men's chart
+    ''' made there is saved under body type 1, and Done drafts the men's slopers on it.
+    ''' </summary>
+    <Fact>
+    Public Sub MenChartMadeFromTheMenButtonDraftsTheMensSlopers()
+        StartTests.StartUp()
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnMFitGarments.PerformClick()
+            Dim f As frmMeasure = Forms.frmMeasure
+            Assert.Equal({"Cameo_Sample_Client_Men"}, f.lstCharts.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray())
+            f.btnNew.PerformClick()
+            f.txtChartName.Text = "Bob"
+            Dim sValues() As String = {"40", "17.5", "16", "18.5", "15.5", "34", "40", "27", "24", "13", "70"}
+            For i As Integer = 0 To 10
+                modControlArrays.txtMeasure(i + 1).Text = sValues(i)
+            Next
+            f.btnSave.PerformClick()
+            Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+                cn.Open()
+                Assert.Equal(1, CInt(New System.Data.SqlServerCe.SqlCeCommand("SELECT BodyType FROM Charts WHERE ChartName = 'Bob'", cn).ExecuteScalar()))
+            End Using
+            f.btnDone.PerformClick()
+            Assert.True(Forms.frmMSlopers.Visible)
+            Assert.Equal("Bob", modStructures.udtMeas.ChartName)
+            Assert.Equal(40.0, modStructures.udtMeas.ChestCir)
+            Assert.True(Forms.frmMSlopers.CAD1.GetEntityCount() > 20)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Leaving a box checks the box left, whichever box was entered last, against the ranges of the
+    ''' chart's body type (a child's chest of 25 passes, 5 does not); leaving the chart-name box keeps
+    ''' its letters, numbers, underscore and spaces.
+    ''' </summary>
+    <Fact>
+    Public Sub LeavingABoxChecksThatBox()
+        StartTests.StartUp()
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnCFitGarments.PerformClick()
+            Dim f As frmMeasure = Forms.frmMeasure
+            f.btnNew.PerformClick()
+            f.txtNeck.Text = "34"
+            modGlobals.giMeasIndex = 5
+            f.txtChest.Text = "25"
+            SloperTests.Raise(f, "MeasureBoxLeave", f.txtChest, EventArgs.Empty)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+            f.txtChest.Text = "5"
+            SloperTests.Raise(f, "MeasureBoxLeave", f.txtChest, EventArgs.Empty)
+            Assert.Contains("likely incorrect", String.Join(vbLf, oDialogs))
+            f.txtChartName.Text = "Tim's/Chart 2"
+            SloperTests.Raise(f, "txtChartName_Leave", f.txtChartName, EventArgs.Empty)
+            Assert.Equal("TimsChart 2", f.txtChartName.Text)
+            Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "messages.txt")))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Windows.Forms
 Imports TelroMex
 
@@ -118,6 +119,47 @@ Public Class ToolbarTests
             Assert.True(Forms.frmWSlopers.Visible)
             Assert.True(Forms.frmWSlopers.CAD1.GetEntityCount() > 20)
         Finally
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' J9 reprint: the layout printed from the print screen is listed on the reprint screen its Reprint
+    ''' button opens, and previews; Print is refused in evaluation mode and reprints it behind the licence
+    ''' check; Done goes back to the slopers.
+    ''' </summary>
+    <Fact>
+    Public Sub ReprintListsAndReprintsThePrintedLayout()
+        OpenWomen(True)
+        modStructures.udtReminders.PrintMarks = False
+        modStructures.udtReminders.PrintPDF = False
+        Dim sPrintDir As String = Path.Combine(modGlobals.gsSystemPath, "printed")
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWSlopers.tbPrint.PerformClick()
+            Forms.frmPrint.btnPrint.PerformClick()
+            Dim iPages As Integer = Directory.GetFiles(sPrintDir, "*.png").Length
+            Forms.frmPrint.btnReprint.PerformClick()
+            Dim f As frmReprint = Forms.frmReprint
+            Assert.True(f.Visible)
+            Dim oNames As List(Of String) = f.lstPrintFiles.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToList()
+            f.lstPrintFiles.SelectedIndex = oNames.IndexOf(modStructures.udtStyle.StyleName & ".las")
+            Assert.True(f.CADReprint.GetEntityCount() > 0 AndAlso f.btnPrint.Enabled)
+            modGlobals.gbRetailMode = False
+            f.btnPrint.PerformClick()
+            Assert.Contains("evaluation mode", String.Join(vbLf, oDialogs))
+            Assert.Equal(iPages, Directory.GetFiles(sPrintDir, "*.png").Length)
+            modGlobals.gbRetailMode = True
+            f.btnPrint.PerformClick()
+            Assert.True(Directory.GetFiles(sPrintDir, "*.png").Length > iPages)
+            f.btnDone.PerformClick()
+            Assert.True(Forms.frmWSlopers.Visible)
+            Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        Finally
+            t.Dispose()
+            Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", Nothing)
             Forms.frmMain.Dispose()
         End Try
     End Sub
