@@ -35,7 +35,9 @@ Namespace CADEngine.NET
         Private mAll As New Dictionary(Of Integer, CadEntity)
         Private mDefs As New List(Of SymbolDef)
         Private mLayers As New Dictionary(Of Integer, LayerInfo)
-        Private mNextHandle As Integer = 1
+        ' Handles start above any position in a selection, so GetKind and GetSymbolName also take a position.
+        Private Const FirstHandle As Integer = &H100000
+        Private mNextHandle As Integer = FirstHandle
         Private mLastHandle As Integer = -1
         Private mCurrent As Integer = -1
         Private mWalk As Integer = -1
@@ -86,6 +88,13 @@ Namespace CADEngine.NET
             Dim e As CadEntity = Nothing
             If h > 0 AndAlso h <= Integer.MaxValue AndAlso mAll.TryGetValue(CInt(h), e) Then Return e
             Return Nothing
+        End Function
+
+        ''' <summary>The entity of a handle or, below the first handle, the one at that position in the selection (0 first).</summary>
+        Private Function FindOrSelected(ByVal h As Long) As CadEntity
+            If h < 0 OrElse h >= FirstHandle Then Return Find(h)
+            Dim sel As List(Of CadEntity) = Selection()
+            Return If(h < sel.Count, sel(CInt(h)), Nothing)
         End Function
 
         Private Function NewEntity(ByVal kind As Integer, ByVal ParamArray pts() As DPt) As CadEntity
@@ -226,7 +235,7 @@ Namespace CADEngine.NET
         End Function
 
         Public Function GetKind(ByVal h As Long) As Integer
-            Dim e As CadEntity = Find(h)
+            Dim e As CadEntity = FindOrSelected(h)
             Return If(e Is Nothing, 0, e.Kind)
         End Function
 
@@ -971,7 +980,7 @@ Namespace CADEngine.NET
         End Function
 
         Public Function GetSymbolName(ByVal h As Long) As String
-            Dim e As CadEntity = Find(h)
+            Dim e As CadEntity = FindOrSelected(h)
             Return If(e Is Nothing OrElse e.Kind <> 14, "", e.Str)
         End Function
 
