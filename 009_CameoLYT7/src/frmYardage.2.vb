@@ -39,6 +39,8 @@ Partial Public Class frmYardage
                     LoadPatternRecord()
                     GetPatternFilePath()
                     RootNode = tvPatterns.Nodes.Add(udtStyle.StyleNum)
+                    ' A style's node names no piece: the tree's handlers preview, select and place none for it.
+                    RootNode.Tag = ""
 
                     Select Case udtGlobal.ModuleType
                         Case 4 'Graded
@@ -350,6 +352,35 @@ Partial Public Class frmYardage
     Private Sub btnTiltMinus_ItemClick(sender As Object, e As EventArgs) Handles btnTiltMinus.ItemClick
         glCurrUserTool = 1084
         TrackUndo()
+    End Sub
+
+    ''' <summary>
+    ''' Switches the editor's figures between inches and centimetres (the unit globals LoadSettings
+    ''' sets), as the designer's Units button does; the drawing stays in inches.
+    ''' </summary>
+    Private Sub btnUnits_ItemClick(sender As Object, e As EventArgs) Handles btnUnits.ItemClick
+        ' The displayed width goes back to inches before the factor changes.
+        udtLayout.DisplayWidth = udtLayout.DisplayWidth / udtGlobal.dUnits
+        If udtGlobal.iUnits = 0 Then
+            udtGlobal.iUnits = 1
+            udtGlobal.dUnits = 2.54
+            udtGlobal.RoundUnits = 1
+            udtGlobal.sUnits = "Centimeters"
+            udtGlobal.sUnitsAbr = "cm"
+            udtGlobal.sYdUnits = "m"
+            btnUnits.Caption = "Units: CM"
+        Else
+            udtGlobal.iUnits = 0
+            udtGlobal.dUnits = 1
+            udtGlobal.RoundUnits = 3
+            udtGlobal.sUnits = "Inches"
+            udtGlobal.sUnitsAbr = "in"
+            udtGlobal.sYdUnits = "yds"
+            btnUnits.Caption = "Units: IN"
+        End If
+        udtLayout.DisplayWidth = Math.Round(udtLayout.DisplayWidth * udtGlobal.dUnits, 2)
+        lblCurrWidth.Caption = "Width: " & udtLayout.DisplayWidth & " " & udtGlobal.sUnits
+        CurrentLength()
     End Sub
 
     Private Sub CalculateMenu_Click(sender As Object, e As EventArgs) Handles btnCalculate.ItemClick

@@ -56,13 +56,14 @@ Public Class LayoutTests
     ''' Welcome, Create: the style and both pieces, the material at 60 x 100, every piece laid,
     ''' then Calculate.
     ''' </summary>
-    Friend Shared Function NewLayout(sName As String, sStyle As String, Optional sSpread As String = "") As frmYardage
+    Friend Shared Function NewLayout(sName As String, sStyle As String, Optional sSpread As String = "", Optional sStyle2 As String = "") As frmYardage
         StartTests.StartUp()
         ' the constraints saved with the program: pieces may be moved, 10 in a step, and turned 90
         Exec(gsStylesData, "UPDATE LayoutSettings SET AllowMove = 1, MoveIncrement = 10, AllowRotate = 1, RotateAngle = 1 WHERE ID = 0")
         modLoadLayouts.LoadLayoutSettings(gsStylesData)
         modLicense.StartProgram()
         AddStyle(sStyle)
+        If sStyle2 <> "" Then AddStyle(sStyle2)
         StartTests.Click(Forms.frmWelcome.btnCreate)
 
         Dim ls As frmLayoutSetup = Forms.frmLayoutSetup
@@ -70,6 +71,11 @@ Public Class LayoutTests
         ClickNode(ls.tvStyles, sStyle)
         ls.chkSelectAll.Checked = True
         ls.btnAdd.PerformClick()
+        If sStyle2 <> "" Then
+            ClickNode(ls.tvStyles, sStyle2)
+            ls.chkSelectAll.Checked = True
+            ls.btnAdd.PerformClick()
+        End If
         ls.btnNext.PerformClick()
 
         Dim ms As frmMaterialSetup = Forms.frmMaterialSetup
@@ -449,6 +455,59 @@ Public Class LayoutTests
         Assert.True(udtLayout.LayoutEditFlag)
         y.btnCalculate.PerformClick()
         Assert.Equal("Current Length: 36 Inches / 1 yds", y.lblCurrLengthIns.Caption)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' Units switches the editor's length and width figures to centimetres and back to inches.
+    ''' </summary>
+    <Fact>
+    Public Sub UnitsSwitchesTheFiguresBetweenInchesAndCentimetres()
+        Dim y As frmYardage = NewLayout("LAYOUT13", "S1300")
+        y.btnCalculate.PerformClick()
+        y.btnUnits.PerformClick()
+        Assert.Equal("Units: CM", y.btnUnits.Caption)
+        Assert.Equal("Current Length: 91.44 Centimeters / 0.91 m", y.lblCurrLengthIns.Caption)
+        Assert.Equal("Width: 152.4 Centimeters", y.lblCurrWidth.Caption)
+        y.btnUnits.PerformClick()
+        Assert.Equal("Units: IN", y.btnUnits.Caption)
+        Assert.Equal("Current Length: 36 Inches / 1 yds", y.lblCurrLengthIns.Caption)
+        Assert.Equal("Width: 60 Inches", y.lblCurrWidth.Caption)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' Layout Information lists every placed piece of a layout of two styles.
+    ''' </summary>
+    <Fact>
+    Public Sub LayoutInformationListsThePlacedPiecesOfTwoStyles()
+        Dim y As frmYardage = NewLayout("LAYOUT14", "S1400", "", "S1401")
+        Dim sInfo As String = ""
+        StartTests.OnDialog = Sub(f)
+                                  sInfo = CType(f, frmObjectInfo).txtObjectInfo.Text
+                                  StartTests.Click(CType(f, frmObjectInfo).btnDone)
+                              End Sub
+        y.btnOI.PerformClick()
+        For Each sPiece As String In {"FRONT_1", "BACK_1", "FRONT_2", "BACK_2"}
+            Assert.Contains("Pattern Name: " & vbTab & sPiece, sInfo)
+        Next
+        Assert.Contains("# 4", sInfo)
+        Assert.DoesNotContain("# 5", sInfo)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' Clicking a style's node in the piece tree previews nothing and raises no error; a piece's
+    ''' node previews that piece.
+    ''' </summary>
+    <Fact>
+    Public Sub StyleAndPieceNodesAreClickedWithoutError()
+        Dim y As frmYardage = NewLayout("LAYOUT15", "S1500")
+        y.tvPatterns.SelectedNode = y.tvPatterns.Nodes(0).Nodes(0)
+        Assert.Equal(1, y.CADPatterns.GetEntityCount())
+        y.tvPatterns.SelectedNode = y.tvPatterns.Nodes(0)
+        Assert.Equal(0, y.CADPatterns.GetEntityCount())
+        Assert.Equal("", String.Join(" | ", StartTests.Messages))
         StartTests.AssertNoErrors()
     End Sub
 
