@@ -702,6 +702,8 @@ Partial Class frmActivewear
         Me.grpSleeve.ResumeLayout(False)
         Me.XtraScrollableControl6.ResumeLayout(False)
         CType(Me.optSleeve40.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.optSleeve33.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.optSleeve34.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.optSleeve29.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.optSleeve15.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.optSleeve24.Properties, System.ComponentModel.ISupportInitialize).EndInit()

@@ -43,6 +43,8 @@ Partial Class frmActivewear
     Friend WithEvents chkSleeveGusset As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents LabelControl34 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents optSleeve40 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeve33 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeve34 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents Label3 As Label
     Friend WithEvents cmbCollarBandHeight As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents optCollar40 As DevExpress.XtraEditors.CheckEdit

@@ -42,6 +42,8 @@ Partial Public Class frmActivewear
         Me.grpSleeve.SuspendLayout()
         Me.XtraScrollableControl6.SuspendLayout()
         CType(Me.optSleeve40.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optSleeve33.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optSleeve34.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.optSleeve29.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.optSleeve15.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.optSleeve24.Properties, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -33,6 +33,8 @@ Partial Class frmActivewear
         Me.XtraScrollableControl6.Appearance.BackColor = System.Drawing.Color.White
         Me.XtraScrollableControl6.Appearance.Options.UseBackColor = True
         Me.XtraScrollableControl6.Controls.Add(Me.optSleeve40)
+        Me.XtraScrollableControl6.Controls.Add(Me.optSleeve33)
+        Me.XtraScrollableControl6.Controls.Add(Me.optSleeve34)
         Me.XtraScrollableControl6.Controls.Add(Me.LabelControl56)
         Me.XtraScrollableControl6.Controls.Add(Me.optSleeve29)
         Me.XtraScrollableControl6.Controls.Add(Me.optSleeve15)
@@ -84,6 +86,34 @@ Partial Class frmActivewear
         Me.optSleeve40.TabIndex = 33
         Me.optSleeve40.TabStop = False
         Me.optSleeve40.Tag = "40"
+        '
+        'optSleeve33
+        '
+        Me.optSleeve33.Location = New System.Drawing.Point(138, 389)
+        Me.optSleeve33.Name = "optSleeve33"
+        Me.optSleeve33.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve33.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve33.Properties.Caption = "Dolman"
+        Me.optSleeve33.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.[Default]
+        Me.optSleeve33.Properties.RadioGroupIndex = 1
+        Me.optSleeve33.Size = New System.Drawing.Size(110, 19)
+        Me.optSleeve33.TabIndex = 33
+        Me.optSleeve33.TabStop = False
+        Me.optSleeve33.Tag = "33"
+        '
+        'optSleeve34
+        '
+        Me.optSleeve34.Location = New System.Drawing.Point(138, 414)
+        Me.optSleeve34.Name = "optSleeve34"
+        Me.optSleeve34.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optSleeve34.Properties.Appearance.Options.UseFont = True
+        Me.optSleeve34.Properties.Caption = "Kimono"
+        Me.optSleeve34.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.[Default]
+        Me.optSleeve34.Properties.RadioGroupIndex = 1
+        Me.optSleeve34.Size = New System.Drawing.Size(110, 19)
+        Me.optSleeve34.TabIndex = 33
+        Me.optSleeve34.TabStop = False
+        Me.optSleeve34.Tag = "34"
         '
         'LabelControl56
         '

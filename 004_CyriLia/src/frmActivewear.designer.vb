@@ -203,6 +203,8 @@ Partial Class frmActivewear
         Me.grpSleeve = New DevExpress.XtraEditors.GroupControl()
         Me.XtraScrollableControl6 = New DevExpress.XtraEditors.XtraScrollableControl()
         Me.optSleeve40 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optSleeve33 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optSleeve34 = New DevExpress.XtraEditors.CheckEdit()
         Me.LabelControl56 = New DevExpress.XtraEditors.LabelControl()
         Me.optSleeve29 = New DevExpress.XtraEditors.CheckEdit()
         Me.optSleeve15 = New DevExpress.XtraEditors.CheckEdit()

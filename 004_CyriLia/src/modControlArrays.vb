@@ -995,7 +995,8 @@ Module modControlArrays
         SleeveBtns(28) = frmActivewear.optSleeve28
         SleeveBtns(29) = frmActivewear.optSleeve29
 
-        ' Slots 30 to 39 are not filled. Slot 40 is the only sleeve button above 29.
+        SleeveBtns(33) = frmActivewear.optSleeve33
+        SleeveBtns(34) = frmActivewear.optSleeve34
         SleeveBtns(40) = frmActivewear.optSleeve40
 
         ' The cap buttons and lblCapEase are set only from frmActivewear, so on every other screen
