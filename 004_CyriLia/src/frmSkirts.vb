@@ -34,8 +34,14 @@ Partial Public Class frmSkirts
                 End If
                 LoadSkirtComboBoxes()
                 LoadDrawingSymbolFiles()
-                ' A style opened from the catalog shows its options in the buttons and boxes.
-                If gbLoadStyle Then LoadSkirtControls() Else SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes; a new
+                ' style checks the length button of the length it draws.
+                If gbLoadStyle Then
+                    LoadSkirtControls()
+                Else
+                    SetStyleOptions("Style")
+                    SkirtLengthBtns(udtStyle.SkirtLenOption).Checked = True
+                End If
             End If
 
             If Not udtGlobal.ShowSloper Then
