@@ -16,6 +16,10 @@ Module modLicense
 
             sFileName = gsSystemPath & "\" & GetINIFile()
             If System.IO.File.Exists(sFileName) Then
+                Call GetLicenseID()
+                ' Online status is refreshed only when connected. Otherwise the local record
+                ' decides.
+                If gbInternetConnection = True Then Call GetCurrentLicenseStatus()
                 bRetVal = LoadLicenseRecord()
             Else
                 bRetVal = False

@@ -117,4 +117,153 @@ Module modLicenseNET
         GetINIFile = "Cameo7.ini"
     End Function
 
+    '*******************************************************************************************************
+    'Routine:   GetCurrentLicenseStatus
+    'Written:   10.20.20
+    'Modified:
+    '
+    'Action:   See if the License has been Revoked, Returned, etc.  Policy states that if not Active,
+    '          do not allow to take up a license Seat.
+    '
+    '*******************************************************************************************************
+    Friend Sub GetCurrentLicenseStatus()
+        ' Only the RET, FRD and VOI statuses act. Any other status, or no server reply, leaves the
+        ' licence and files as they are.
+        Dim sFileName As String = Nothing
+        Dim sMsg As String = Nothing
+        Dim iResp As Integer = Nothing
+        Const formWebURL As String = "https://license.vendor.example/SL/getlicensestatus.asp"
+        Try
+            Dim getLicStat As New ProtectionPLUS4.GetLicenseStatus(formWebURL)
+            getLicStat.LicenseID = udtGlobal.LicenseID
+            getLicStat.Password = udtGlobal.LicensePW
+            Dim boolServerCalled As Boolean = getLicStat.CallWebForm()
+            Dim sRoutine As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            '
+            sFileName = gsSystemPath & "\Cameo7.ini"
+            '
+            If boolServerCalled Then
+                ' Each listed status deletes the licence database and then ends the process. End stops at
+                ' once, so no later code, Finally block or form close handler runs.
+                Select Case getLicStat.Status
+                    Case "RET"
+                        sMsg = "Our records indicate that this software license was returned for credit. " &
+                                      "Contact support@vendor.example for assistance."
+                        ActivationError(sRoutine, sMsg)
+                        ' Cameo7.ini is the same file GetINIFile names as the SQL Server Compact database, so
+                        ' deleting it removes the stored licence record.
+                        If System.IO.File.Exists(sFileName) Then Kill(sFileName)
+                        End
+                    Case "FRD"
+                        sMsg = "This software license has been revoked. " &
+                                      "Contact support@vendor.example for assistance."
+                        ActivationError(sRoutine, sMsg)
+                        If System.IO.File.Exists(sFileName) Then Kill(sFileName)
+                        End
+                    Case "VOI"
+                        sMsg = "This software license could not be verified. " &
+                                      "Contact support@vendor.example for assistance."
+                        ' VOI shows the message box only. It goes through CustomBox rather than
+                        ' ActivationError, so it is not written to the error log.
+                        iResp = CustomBox(sMsg, 1)
+                        If System.IO.File.Exists(sFileName) Then Kill(sFileName)
+                        End
+                End Select
+            Else
+                ' With no server reply the user is allowed to continue, so being offline does not block
+                ' the program.
+                Dim returnCode As Integer
+                '
+                returnCode = getLicStat.AutomationClientErrorCode
+            End If
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+    End Sub
+
+    '*******************************************************************************************************
+    'Routine:       ActivationError
+    'Written:       10.20.20
+    'Modified:      09.21.23
+    '
+    'Action:        This routine shows the activation error to the user and writes it to the error log.
+    'Input:
+    '               routineName - the name of the calling routine
+    '               sError      - the activation error message
+    'Return:
+    '
+    '*******************************************************************************************************
+    Friend Sub ActivationError(ByVal routineName As String, ByVal sError As String)
+        Dim MyMsg As String = ""
+        Dim iRes As Integer = 0
+        Dim sMsg1 As String = Nothing
+        '
+        MyMsg = udtGlobal.ProgramTitle & vbCrLf
+        MyMsg += "Update: " & udtGlobal.LastUpdate & vbCrLf
+        MyMsg += gsWinVer & vbCrLf
+        MyMsg += "Date: " & DateString() & " " & "Time: " & TimeString & vbCrLf & vbCrLf
+        MyMsg += "Error: " & sError & vbCrLf
+        '
+        sMsg1 = vbCrLf & "Please record this error and contact technical support."
+        ' The user sees the message without the separator line. Only the log copy gets it.
+        iRes = CustomBox(MyMsg & sMsg1, 1)
+        MyMsg += vbCrLf & "*****************************************"
+        Call ErrorLog(MyMsg, False)
+    End Sub
+
+    '*******************************************************************************************************
+    'Routine:     GetLicenseID
+    'Written:     10.02.11
+    'Modified:    10.20.20
+    'Revisions:
+    '
+    'Action:      Get the LicenseID & Password from the SDF LicenseID record
+    '
+    '*******************************************************************************************************
+    Friend Sub GetLicenseID()
+        ' Reads only LicenseID and Password, with none of the machine or status checks in
+        ' LoadLicenseRecord. If no row matches or a field is DBNull, the current udtGlobal values
+        ' stay.
+        Dim MyINI As String = ""
+        Dim MyPW As String = ""
+        Dim MyConnStr As String = "'"
+        Dim MyTC As Integer
+        Dim sTemp As String = Nothing
+        Dim sTempPW As String = ""
+        Dim MySQLSelect As String = ""
+        Dim dtRes As DataTable = New DataTable
+        '
+        MyINI = GetINIFile()
+        GetCodes(MyPW, MyTC)
+        MyConnStr = "Data Source=" & gsSystemPath & "\" & MyINI & ";Password=" & MyPW & ";"
+        '
+        sTempPW = udtGlobal.LicensePW & udtGlobal.Program
+        '
+        Dim myConn As New SqlCeConnection(MyConnStr)
+        Dim drRes As DataRow
+        Try
+            MySQLSelect = "SELECT * FROM Settings WHERE Program = @Program"
+            Dim daRes As SqlCeDataAdapter = New SqlCeDataAdapter(MySQLSelect, myConn)
+            daRes.SelectCommand.Parameters.AddWithValue("@Program", If(udtGlobal.Program, String.Empty))
+            daRes.Fill(dtRes)
+            If dtRes.Rows.Count <> 0 Then
+                drRes = dtRes.Rows.Item(0)
+                '
+                If Not DBNull.Value.Equals(drRes.Item("LicenseID")) Then
+                    udtGlobal.LicenseID = drRes.Item("LicenseID")
+                End If
+                If Not DBNull.Value.Equals(drRes.Item("Password")) Then
+                    udtGlobal.LicensePW = drRes.Item("Password")
+                End If
+
+            End If
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(sProcName, ex)
+        Finally
+            dtRes.Dispose()
+        End Try
+    End Sub
+
 End Module
