@@ -180,6 +180,40 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub DolmanSleeveTabShowsTheCutOnSleeve()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Click(f.optStyle10)
+        f.tabAll.SelectedTabPage = f.tabAll.TabPages(2)
+        ' The Dolman armhole ties the sleeve to style 33, whose button is checked and locked.
+        Assert.Equal(33, modStructures.udtStyle.SleeveStyle)
+        Assert.True(f.optSleeve33.Checked)
+        Assert.False(f.optSleeve33.Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FreshSkirtChecksTheLengthItDraws()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSkirts)
+        Dim f = oForms.frmSkirts
+        Dim dHeight As Double = DrawingHeight(f.CAD1)
+        Dim oChecked = {f.optSkirtLength1, f.optSkirtLength2, f.optSkirtLength3, f.optSkirtLength4, f.optSkirtLength5}.Single(Function(o) o.Checked)
+        ' A click on the checked button draws what is already drawn.
+        Click(oChecked)
+        Assert.Equal(dHeight, DrawingHeight(f.CAD1), 3)
+        Assert.Equal(CInt(oChecked.Tag), modStructures.udtStyle.SkirtLenOption)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SweatshirtRuffleWidthIsStoredWithTheShownGathers()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms

@@ -53,4 +53,30 @@ Public Class StartTests
         oForms.frmMain.Dispose()
     End Sub
 
+
+    <Fact>
+    Public Sub StoredLicenceThatDoesNotValidateStillStartsInEvaluationMode()
+        StartUp()
+        ' A licence record with its ID and password but no activation codes for this machine.
+        Dim sIni As String = Path.Combine(modGlobals.gsSystemPath, modLicenseNET.GetINIFile())
+        File.Copy(Path.Combine(modGlobals.gsSystemPath, "Databases", "CameoPhotos.sdf"), sIni)
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" & sIni)
+            cn.Open()
+            Dim cmd As New System.Data.SqlServerCe.SqlCeCommand("CREATE TABLE Settings (Program nvarchar(50), LicenseID int, Password nvarchar(50), CompNo nvarchar(100), Status nvarchar(100), Code nvarchar(100), PDS bit, MTF bit, GRD bit, VELROVEX bit, CYVERA bit, VELSANIA bit, BLB bit, FENTEVEX bit)", cn)
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "INSERT INTO Settings VALUES ('Cameo7', 4711, 'pw', '0', '0', '0', 1, 1, 1, 1, 1, 1, 1, 1)"
+            cmd.ExecuteNonQuery()
+        End Using
+        modLicense.StartProgram()
+
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        oForms.frmMain.Show()
+        Assert.Equal(4711, modStructures.udtGlobal.LicenseID)
+        Assert.False(modGlobals.gbRetailMode)
+        Assert.StartsWith("Cameo Women's Bodywear Library v7 Evaluation", oForms.frmMain.Text)
+        Assert.True(File.Exists(sIni))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmWelcome.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
 End Class
