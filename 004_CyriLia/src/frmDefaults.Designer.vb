@@ -154,809 +154,1982 @@ Partial Class frmDefaults
         Me.seFPantUpDown = New DevExpress.XtraEditors.SpinEdit()
         Me.btnSave = New DevExpress.XtraEditors.SimpleButton()
         Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
+        Me.lblChestEase = New System.Windows.Forms.Label()
+        Me.lblWaistEase = New System.Windows.Forms.Label()
+        Me.lblHipEase = New System.Windows.Forms.Label()
+        Me.lblCrotchEase = New System.Windows.Forms.Label()
+        Me.lblSideArmPoint = New System.Windows.Forms.Label()
+        Me.lblSideWaistPoint = New System.Windows.Forms.Label()
+        Me.lblSideHipPoint = New System.Windows.Forms.Label()
+        Me.lblArmhole = New System.Windows.Forms.Label()
+        Me.lblShoulderHeight = New System.Windows.Forms.Label()
+        Me.lblShoulderLength = New System.Windows.Forms.Label()
+        Me.lblShoulderPoint = New System.Windows.Forms.Label()
+        Me.lblTummyAdj = New System.Windows.Forms.Label()
+        Me.lblFNeckDepth = New System.Windows.Forms.Label()
+        Me.lblBNeckDepth = New System.Windows.Forms.Label()
+        Me.lblNeckWidth = New System.Windows.Forms.Label()
+        Me.lblNeckPoint = New System.Windows.Forms.Label()
+        Me.lblDartOverride = New System.Windows.Forms.Label()
+        Me.lblSsMove = New System.Windows.Forms.Label()
+        Me.lblPantHemMove = New System.Windows.Forms.Label()
+        Me.lblCfDrop = New System.Windows.Forms.Label()
+        Me.lblCbDrop = New System.Windows.Forms.Label()
+        Me.lblSsDrop = New System.Windows.Forms.Label()
+        Me.lblFCrotchExt = New System.Windows.Forms.Label()
+        Me.lblBCrotchExt = New System.Windows.Forms.Label()
+        Me.lblLowWaist = New System.Windows.Forms.Label()
+        Me.lblHipShape = New System.Windows.Forms.Label()
+        Me.lblHipDepth = New System.Windows.Forms.Label()
+        Me.lblseFArmUpDown = New System.Windows.Forms.Label()
+        Me.lblseFArmLeftRight = New System.Windows.Forms.Label()
+        Me.lblseBArmUpDown = New System.Windows.Forms.Label()
+        Me.lblseBArmLeftRight = New System.Windows.Forms.Label()
+        Me.lblseFPantUpDown = New System.Windows.Forms.Label()
+        Me.lblseFPantLeftRight = New System.Windows.Forms.Label()
+        Me.lblseBPantUpDown = New System.Windows.Forms.Label()
+        Me.lblseBPantLeftRight = New System.Windows.Forms.Label()
+        Me.lblShellLength = New System.Windows.Forms.Label()
+        Me.lblShellSleeveLength = New System.Windows.Forms.Label()
+        Me.lblShellSleeveHemCir = New System.Windows.Forms.Label()
+        Me.lblShellKneeWidth = New System.Windows.Forms.Label()
+        Me.lblShellKneeDepth = New System.Windows.Forms.Label()
+        Me.lblShellPantLength = New System.Windows.Forms.Label()
+        Me.lblShellPantHemCir = New System.Windows.Forms.Label()
+        Me.lblSeams = New System.Windows.Forms.Label()
+        Me.lblHem = New System.Windows.Forms.Label()
+        Me.lblCfExtension = New System.Windows.Forms.Label()
+        Me.lblCbExtension = New System.Windows.Forms.Label()
+        Me.lblKneeDepth = New System.Windows.Forms.Label()
+        Me.lblKneeWidth = New System.Windows.Forms.Label()
+        Me.lblPantFlare = New System.Windows.Forms.Label()
+        Me.lblSleeveCapHeight = New System.Windows.Forms.Label()
+        Me.lblSleeveCuffLength = New System.Windows.Forms.Label()
+        Me.lblSleeveCuffWidth = New System.Windows.Forms.Label()
+        Me.lblSleeveElbowCir = New System.Windows.Forms.Label()
+        Me.lblSleeveElbowDepth = New System.Windows.Forms.Label()
+        Me.lblSleeveHemWidth = New System.Windows.Forms.Label()
+        Me.lblCollar = New System.Windows.Forms.Label()
+        Me.lblPktOpen = New System.Windows.Forms.Label()
+        Me.lblPktDepth = New System.Windows.Forms.Label()
+        Me.lblPktBag = New System.Windows.Forms.Label()
+        Me.lblBraHeight = New System.Windows.Forms.Label()
+        Me.lblUnderarmHeight = New System.Windows.Forms.Label()
+        Me.lblCfHeight = New System.Windows.Forms.Label()
+        Me.lblCfWidth = New System.Windows.Forms.Label()
+        Me.lblCbHeight = New System.Windows.Forms.Label()
+        Me.lblBraBand = New System.Windows.Forms.Label()
+        Me.lblFStrapOffset = New System.Windows.Forms.Label()
+        Me.lblBStrapOffset = New System.Windows.Forms.Label()
+        Me.lblStrapWidth = New System.Windows.Forms.Label()
+        Me.lblCrotchWidth = New System.Windows.Forms.Label()
+        Me.lblSheathBlouse = New System.Windows.Forms.Label()
+        Me.lblSheathMini = New System.Windows.Forms.Label()
+        Me.lblSheathKnee = New System.Windows.Forms.Label()
+        Me.lblSheathMidi = New System.Windows.Forms.Label()
+        Me.lblSheathMaxi = New System.Windows.Forms.Label()
+        Me.lblSheathFloor = New System.Windows.Forms.Label()
+        Me.lblSkirtMini = New System.Windows.Forms.Label()
+        Me.lblSkirtKnee = New System.Windows.Forms.Label()
+        Me.lblSkirtMidi = New System.Windows.Forms.Label()
+        Me.lblSkirtMaxi = New System.Windows.Forms.Label()
+        Me.lblSkirtFloor = New System.Windows.Forms.Label()
+        Me.lblSleeveShortLen = New System.Windows.Forms.Label()
+        Me.lblSleeveShortHem = New System.Windows.Forms.Label()
+        Me.lblSleeveElbowLen = New System.Windows.Forms.Label()
+        Me.lblSleeveElbowHem = New System.Windows.Forms.Label()
+        Me.lblSleeveThreeQtrLen = New System.Windows.Forms.Label()
+        Me.lblSleeveThreeHem = New System.Windows.Forms.Label()
+        Me.lblSleeveWristLen = New System.Windows.Forms.Label()
+        Me.lblSleeveWristHem = New System.Windows.Forms.Label()
+        Me.lblPantShorts = New System.Windows.Forms.Label()
+        Me.lblPantShortsHem = New System.Windows.Forms.Label()
+        Me.lblPantBermuda = New System.Windows.Forms.Label()
+        Me.lblPantBermudaHem = New System.Windows.Forms.Label()
+        Me.lblPantKnee = New System.Windows.Forms.Label()
+        Me.lblPantKneeHem = New System.Windows.Forms.Label()
+        Me.lblPantCapri = New System.Windows.Forms.Label()
+        Me.lblPantCapriHem = New System.Windows.Forms.Label()
+        Me.lblPantAnkle = New System.Windows.Forms.Label()
+        Me.lblPantAnkleHem = New System.Windows.Forms.Label()
+        Me.lblWaistFit1 = New System.Windows.Forms.Label()
+        Me.lblBraShape0 = New System.Windows.Forms.Label()
+        Me.lblSheathLength1 = New System.Windows.Forms.Label()
+        Me.lblSkirtLength1 = New System.Windows.Forms.Label()
+        Me.lblSlvLength1 = New System.Windows.Forms.Label()
+        Me.lblPantLength1 = New System.Windows.Forms.Label()
+        Me.lblNotes = New System.Windows.Forms.Label()
+        Me.lblEdit = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'chkWildCut
         '
-        Me.chkWildCut.Location = New System.Drawing.Point(12, 12)
+        Me.chkWildCut.Location = New System.Drawing.Point(176, 313)
         Me.chkWildCut.Name = "chkWildCut"
         Me.chkWildCut.Size = New System.Drawing.Size(140, 22)
+        Me.chkWildCut.TabIndex = 30
+        Me.chkWildCut.Properties.Caption = "Wild Cut"
         '
         'chkZeroEase
         '
-        Me.chkZeroEase.Location = New System.Drawing.Point(164, 12)
+        Me.chkZeroEase.Location = New System.Drawing.Point(12, 313)
         Me.chkZeroEase.Name = "chkZeroEase"
         Me.chkZeroEase.Size = New System.Drawing.Size(140, 22)
+        Me.chkZeroEase.TabIndex = 29
+        Me.chkZeroEase.Properties.Caption = "Zero Ease"
         '
         'cmbArmhole
         '
-        Me.cmbArmhole.Location = New System.Drawing.Point(316, 12)
+        Me.cmbArmhole.Location = New System.Drawing.Point(466, 103)
         Me.cmbArmhole.Name = "cmbArmhole"
-        Me.cmbArmhole.Size = New System.Drawing.Size(140, 22)
+        Me.cmbArmhole.Size = New System.Drawing.Size(90, 22)
+        Me.cmbArmhole.TabIndex = 9
         '
         'cmbBCrotchExt
         '
-        Me.cmbBCrotchExt.Location = New System.Drawing.Point(468, 12)
+        Me.cmbBCrotchExt.Location = New System.Drawing.Point(750, 253)
         Me.cmbBCrotchExt.Name = "cmbBCrotchExt"
-        Me.cmbBCrotchExt.Size = New System.Drawing.Size(140, 22)
+        Me.cmbBCrotchExt.Size = New System.Drawing.Size(90, 22)
+        Me.cmbBCrotchExt.TabIndex = 25
         '
         'cmbBNeckDepth
         '
-        Me.cmbBNeckDepth.Location = New System.Drawing.Point(620, 12)
+        Me.cmbBNeckDepth.Location = New System.Drawing.Point(466, 163)
         Me.cmbBNeckDepth.Name = "cmbBNeckDepth"
-        Me.cmbBNeckDepth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbBNeckDepth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbBNeckDepth.TabIndex = 15
         '
         'cmbBStrapOffset
         '
-        Me.cmbBStrapOffset.Location = New System.Drawing.Point(772, 12)
+        Me.cmbBStrapOffset.Location = New System.Drawing.Point(182, 733)
         Me.cmbBStrapOffset.Name = "cmbBStrapOffset"
-        Me.cmbBStrapOffset.Size = New System.Drawing.Size(140, 22)
+        Me.cmbBStrapOffset.Size = New System.Drawing.Size(90, 22)
+        Me.cmbBStrapOffset.TabIndex = 70
         '
         'cmbBraBand
         '
-        Me.cmbBraBand.Location = New System.Drawing.Point(12, 224)
+        Me.cmbBraBand.Location = New System.Drawing.Point(466, 703)
         Me.cmbBraBand.Name = "cmbBraBand"
-        Me.cmbBraBand.Size = New System.Drawing.Size(140, 22)
+        Me.cmbBraBand.Size = New System.Drawing.Size(90, 22)
+        Me.cmbBraBand.TabIndex = 68
         '
         'cmbBraHeight
         '
-        Me.cmbBraHeight.Location = New System.Drawing.Point(164, 224)
+        Me.cmbBraHeight.Location = New System.Drawing.Point(750, 643)
         Me.cmbBraHeight.Name = "cmbBraHeight"
-        Me.cmbBraHeight.Size = New System.Drawing.Size(140, 22)
+        Me.cmbBraHeight.Size = New System.Drawing.Size(90, 22)
+        Me.cmbBraHeight.TabIndex = 63
         '
         'cmbCbDrop
         '
-        Me.cmbCbDrop.Location = New System.Drawing.Point(316, 224)
+        Me.cmbCbDrop.Location = New System.Drawing.Point(750, 223)
         Me.cmbCbDrop.Name = "cmbCbDrop"
-        Me.cmbCbDrop.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCbDrop.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCbDrop.TabIndex = 22
         '
         'cmbCbExtension
         '
-        Me.cmbCbExtension.Location = New System.Drawing.Point(468, 224)
+        Me.cmbCbExtension.Location = New System.Drawing.Point(182, 523)
         Me.cmbCbExtension.Name = "cmbCbExtension"
-        Me.cmbCbExtension.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCbExtension.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCbExtension.TabIndex = 49
         '
         'cmbCbHeight
         '
-        Me.cmbCbHeight.Location = New System.Drawing.Point(620, 224)
+        Me.cmbCbHeight.Location = New System.Drawing.Point(182, 703)
         Me.cmbCbHeight.Name = "cmbCbHeight"
-        Me.cmbCbHeight.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCbHeight.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCbHeight.TabIndex = 67
         '
         'cmbCfDrop
         '
-        Me.cmbCfDrop.Location = New System.Drawing.Point(772, 224)
+        Me.cmbCfDrop.Location = New System.Drawing.Point(466, 223)
         Me.cmbCfDrop.Name = "cmbCfDrop"
-        Me.cmbCfDrop.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCfDrop.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCfDrop.TabIndex = 21
         '
         'cmbCfExtension
         '
-        Me.cmbCfExtension.Location = New System.Drawing.Point(12, 436)
+        Me.cmbCfExtension.Location = New System.Drawing.Point(750, 493)
         Me.cmbCfExtension.Name = "cmbCfExtension"
-        Me.cmbCfExtension.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCfExtension.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCfExtension.TabIndex = 48
         '
         'cmbCfHeight
         '
-        Me.cmbCfHeight.Location = New System.Drawing.Point(164, 436)
+        Me.cmbCfHeight.Location = New System.Drawing.Point(466, 673)
         Me.cmbCfHeight.Name = "cmbCfHeight"
-        Me.cmbCfHeight.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCfHeight.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCfHeight.TabIndex = 65
         '
         'cmbCfWidth
         '
-        Me.cmbCfWidth.Location = New System.Drawing.Point(316, 436)
+        Me.cmbCfWidth.Location = New System.Drawing.Point(750, 673)
         Me.cmbCfWidth.Name = "cmbCfWidth"
-        Me.cmbCfWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCfWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCfWidth.TabIndex = 66
         '
         'cmbChestEase
         '
-        Me.cmbChestEase.Location = New System.Drawing.Point(468, 436)
+        Me.cmbChestEase.Location = New System.Drawing.Point(182, 43)
         Me.cmbChestEase.Name = "cmbChestEase"
-        Me.cmbChestEase.Size = New System.Drawing.Size(140, 22)
+        Me.cmbChestEase.Size = New System.Drawing.Size(90, 22)
+        Me.cmbChestEase.TabIndex = 2
         '
         'cmbCollar
         '
-        Me.cmbCollar.Location = New System.Drawing.Point(620, 436)
+        Me.cmbCollar.Location = New System.Drawing.Point(466, 613)
         Me.cmbCollar.Name = "cmbCollar"
-        Me.cmbCollar.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCollar.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCollar.TabIndex = 59
         '
         'cmbCrotchEase
         '
-        Me.cmbCrotchEase.Location = New System.Drawing.Point(772, 436)
+        Me.cmbCrotchEase.Location = New System.Drawing.Point(182, 73)
         Me.cmbCrotchEase.Name = "cmbCrotchEase"
-        Me.cmbCrotchEase.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCrotchEase.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCrotchEase.TabIndex = 5
         '
         'cmbCrotchWidth
         '
-        Me.cmbCrotchWidth.Location = New System.Drawing.Point(12, 648)
+        Me.cmbCrotchWidth.Location = New System.Drawing.Point(750, 733)
         Me.cmbCrotchWidth.Name = "cmbCrotchWidth"
-        Me.cmbCrotchWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbCrotchWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbCrotchWidth.TabIndex = 72
         '
         'cmbDartOverride
         '
-        Me.cmbDartOverride.Location = New System.Drawing.Point(164, 648)
+        Me.cmbDartOverride.Location = New System.Drawing.Point(466, 193)
         Me.cmbDartOverride.Name = "cmbDartOverride"
-        Me.cmbDartOverride.Size = New System.Drawing.Size(140, 22)
+        Me.cmbDartOverride.Size = New System.Drawing.Size(90, 22)
+        Me.cmbDartOverride.TabIndex = 18
         '
         'cmbFCrotchExt
         '
-        Me.cmbFCrotchExt.Location = New System.Drawing.Point(316, 648)
+        Me.cmbFCrotchExt.Location = New System.Drawing.Point(466, 253)
         Me.cmbFCrotchExt.Name = "cmbFCrotchExt"
-        Me.cmbFCrotchExt.Size = New System.Drawing.Size(140, 22)
+        Me.cmbFCrotchExt.Size = New System.Drawing.Size(90, 22)
+        Me.cmbFCrotchExt.TabIndex = 24
         '
         'cmbFNeckDepth
         '
-        Me.cmbFNeckDepth.Location = New System.Drawing.Point(468, 648)
+        Me.cmbFNeckDepth.Location = New System.Drawing.Point(182, 163)
         Me.cmbFNeckDepth.Name = "cmbFNeckDepth"
-        Me.cmbFNeckDepth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbFNeckDepth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbFNeckDepth.TabIndex = 14
         '
         'cmbFStrapOffset
         '
-        Me.cmbFStrapOffset.Location = New System.Drawing.Point(620, 648)
+        Me.cmbFStrapOffset.Location = New System.Drawing.Point(750, 703)
         Me.cmbFStrapOffset.Name = "cmbFStrapOffset"
-        Me.cmbFStrapOffset.Size = New System.Drawing.Size(140, 22)
+        Me.cmbFStrapOffset.Size = New System.Drawing.Size(90, 22)
+        Me.cmbFStrapOffset.TabIndex = 69
         '
         'cmbHem
         '
-        Me.cmbHem.Location = New System.Drawing.Point(772, 648)
+        Me.cmbHem.Location = New System.Drawing.Point(466, 493)
         Me.cmbHem.Name = "cmbHem"
-        Me.cmbHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbHem.TabIndex = 47
         '
         'cmbHipDepth
         '
-        Me.cmbHipDepth.Location = New System.Drawing.Point(12, 860)
+        Me.cmbHipDepth.Location = New System.Drawing.Point(750, 283)
         Me.cmbHipDepth.Name = "cmbHipDepth"
-        Me.cmbHipDepth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbHipDepth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbHipDepth.TabIndex = 28
         '
         'cmbHipEase
         '
-        Me.cmbHipEase.Location = New System.Drawing.Point(164, 860)
+        Me.cmbHipEase.Location = New System.Drawing.Point(750, 43)
         Me.cmbHipEase.Name = "cmbHipEase"
-        Me.cmbHipEase.Size = New System.Drawing.Size(140, 22)
+        Me.cmbHipEase.Size = New System.Drawing.Size(90, 22)
+        Me.cmbHipEase.TabIndex = 4
         '
         'cmbHipShape
         '
-        Me.cmbHipShape.Location = New System.Drawing.Point(316, 860)
+        Me.cmbHipShape.Location = New System.Drawing.Point(466, 283)
         Me.cmbHipShape.Name = "cmbHipShape"
-        Me.cmbHipShape.Size = New System.Drawing.Size(140, 22)
+        Me.cmbHipShape.Size = New System.Drawing.Size(90, 22)
+        Me.cmbHipShape.TabIndex = 27
         '
         'cmbKneeDepth
         '
-        Me.cmbKneeDepth.Location = New System.Drawing.Point(468, 860)
+        Me.cmbKneeDepth.Location = New System.Drawing.Point(466, 523)
         Me.cmbKneeDepth.Name = "cmbKneeDepth"
-        Me.cmbKneeDepth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbKneeDepth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbKneeDepth.TabIndex = 50
         '
         'cmbKneeWidth
         '
-        Me.cmbKneeWidth.Location = New System.Drawing.Point(620, 860)
+        Me.cmbKneeWidth.Location = New System.Drawing.Point(750, 523)
         Me.cmbKneeWidth.Name = "cmbKneeWidth"
-        Me.cmbKneeWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbKneeWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbKneeWidth.TabIndex = 51
         '
         'cmbLowWaist
         '
-        Me.cmbLowWaist.Location = New System.Drawing.Point(772, 860)
+        Me.cmbLowWaist.Location = New System.Drawing.Point(182, 283)
         Me.cmbLowWaist.Name = "cmbLowWaist"
-        Me.cmbLowWaist.Size = New System.Drawing.Size(140, 22)
+        Me.cmbLowWaist.Size = New System.Drawing.Size(90, 22)
+        Me.cmbLowWaist.TabIndex = 26
         '
         'cmbNeckPoint
         '
-        Me.cmbNeckPoint.Location = New System.Drawing.Point(12, 1072)
+        Me.cmbNeckPoint.Location = New System.Drawing.Point(182, 193)
         Me.cmbNeckPoint.Name = "cmbNeckPoint"
-        Me.cmbNeckPoint.Size = New System.Drawing.Size(140, 22)
+        Me.cmbNeckPoint.Size = New System.Drawing.Size(90, 22)
+        Me.cmbNeckPoint.TabIndex = 17
         '
         'cmbNeckWidth
         '
-        Me.cmbNeckWidth.Location = New System.Drawing.Point(164, 1072)
+        Me.cmbNeckWidth.Location = New System.Drawing.Point(750, 163)
         Me.cmbNeckWidth.Name = "cmbNeckWidth"
-        Me.cmbNeckWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbNeckWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbNeckWidth.TabIndex = 16
         '
         'cmbPantAnkle
         '
-        Me.cmbPantAnkle.Location = New System.Drawing.Point(316, 1072)
+        Me.cmbPantAnkle.Location = New System.Drawing.Point(182, 1033)
         Me.cmbPantAnkle.Name = "cmbPantAnkle"
-        Me.cmbPantAnkle.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantAnkle.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantAnkle.TabIndex = 100
         '
         'cmbPantAnkleHem
         '
-        Me.cmbPantAnkleHem.Location = New System.Drawing.Point(468, 1072)
+        Me.cmbPantAnkleHem.Location = New System.Drawing.Point(466, 1033)
         Me.cmbPantAnkleHem.Name = "cmbPantAnkleHem"
-        Me.cmbPantAnkleHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantAnkleHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantAnkleHem.TabIndex = 101
         '
         'cmbPantBermuda
         '
-        Me.cmbPantBermuda.Location = New System.Drawing.Point(620, 1072)
+        Me.cmbPantBermuda.Location = New System.Drawing.Point(182, 973)
         Me.cmbPantBermuda.Name = "cmbPantBermuda"
-        Me.cmbPantBermuda.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantBermuda.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantBermuda.TabIndex = 94
         '
         'cmbPantBermudaHem
         '
-        Me.cmbPantBermudaHem.Location = New System.Drawing.Point(772, 1072)
+        Me.cmbPantBermudaHem.Location = New System.Drawing.Point(466, 973)
         Me.cmbPantBermudaHem.Name = "cmbPantBermudaHem"
-        Me.cmbPantBermudaHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantBermudaHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantBermudaHem.TabIndex = 95
         '
         'cmbPantCapri
         '
-        Me.cmbPantCapri.Location = New System.Drawing.Point(12, 1284)
+        Me.cmbPantCapri.Location = New System.Drawing.Point(466, 1003)
         Me.cmbPantCapri.Name = "cmbPantCapri"
-        Me.cmbPantCapri.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantCapri.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantCapri.TabIndex = 98
         '
         'cmbPantCapriHem
         '
-        Me.cmbPantCapriHem.Location = New System.Drawing.Point(164, 1284)
+        Me.cmbPantCapriHem.Location = New System.Drawing.Point(750, 1003)
         Me.cmbPantCapriHem.Name = "cmbPantCapriHem"
-        Me.cmbPantCapriHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantCapriHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantCapriHem.TabIndex = 99
         '
         'cmbPantFlare
         '
-        Me.cmbPantFlare.Location = New System.Drawing.Point(316, 1284)
+        Me.cmbPantFlare.Location = New System.Drawing.Point(182, 553)
         Me.cmbPantFlare.Name = "cmbPantFlare"
-        Me.cmbPantFlare.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantFlare.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantFlare.TabIndex = 52
         '
         'cmbPantHemMove
         '
-        Me.cmbPantHemMove.Location = New System.Drawing.Point(468, 1284)
+        Me.cmbPantHemMove.Location = New System.Drawing.Point(182, 223)
         Me.cmbPantHemMove.Name = "cmbPantHemMove"
-        Me.cmbPantHemMove.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantHemMove.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantHemMove.TabIndex = 20
         '
         'cmbPantKnee
         '
-        Me.cmbPantKnee.Location = New System.Drawing.Point(620, 1284)
+        Me.cmbPantKnee.Location = New System.Drawing.Point(750, 973)
         Me.cmbPantKnee.Name = "cmbPantKnee"
-        Me.cmbPantKnee.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantKnee.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantKnee.TabIndex = 96
         '
         'cmbPantKneeHem
         '
-        Me.cmbPantKneeHem.Location = New System.Drawing.Point(772, 1284)
+        Me.cmbPantKneeHem.Location = New System.Drawing.Point(182, 1003)
         Me.cmbPantKneeHem.Name = "cmbPantKneeHem"
-        Me.cmbPantKneeHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantKneeHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantKneeHem.TabIndex = 97
         '
         'cmbPantShorts
         '
-        Me.cmbPantShorts.Location = New System.Drawing.Point(12, 1496)
+        Me.cmbPantShorts.Location = New System.Drawing.Point(466, 943)
         Me.cmbPantShorts.Name = "cmbPantShorts"
-        Me.cmbPantShorts.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantShorts.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantShorts.TabIndex = 92
         '
         'cmbPantShortsHem
         '
-        Me.cmbPantShortsHem.Location = New System.Drawing.Point(164, 1496)
+        Me.cmbPantShortsHem.Location = New System.Drawing.Point(750, 943)
         Me.cmbPantShortsHem.Name = "cmbPantShortsHem"
-        Me.cmbPantShortsHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPantShortsHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPantShortsHem.TabIndex = 93
         '
         'cmbPktBag
         '
-        Me.cmbPktBag.Location = New System.Drawing.Point(316, 1496)
+        Me.cmbPktBag.Location = New System.Drawing.Point(466, 643)
         Me.cmbPktBag.Name = "cmbPktBag"
-        Me.cmbPktBag.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPktBag.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPktBag.TabIndex = 62
         '
         'cmbPktDepth
         '
-        Me.cmbPktDepth.Location = New System.Drawing.Point(468, 1496)
+        Me.cmbPktDepth.Location = New System.Drawing.Point(182, 643)
         Me.cmbPktDepth.Name = "cmbPktDepth"
-        Me.cmbPktDepth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPktDepth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPktDepth.TabIndex = 61
         '
         'cmbPktOpen
         '
-        Me.cmbPktOpen.Location = New System.Drawing.Point(620, 1496)
+        Me.cmbPktOpen.Location = New System.Drawing.Point(750, 613)
         Me.cmbPktOpen.Name = "cmbPktOpen"
-        Me.cmbPktOpen.Size = New System.Drawing.Size(140, 22)
+        Me.cmbPktOpen.Size = New System.Drawing.Size(90, 22)
+        Me.cmbPktOpen.TabIndex = 60
         '
         'cmbSeams
         '
-        Me.cmbSeams.Location = New System.Drawing.Point(772, 1496)
+        Me.cmbSeams.Location = New System.Drawing.Point(182, 493)
         Me.cmbSeams.Name = "cmbSeams"
-        Me.cmbSeams.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSeams.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSeams.TabIndex = 46
         '
         'cmbSheathBlouse
         '
-        Me.cmbSheathBlouse.Location = New System.Drawing.Point(12, 1708)
+        Me.cmbSheathBlouse.Location = New System.Drawing.Point(182, 763)
         Me.cmbSheathBlouse.Name = "cmbSheathBlouse"
-        Me.cmbSheathBlouse.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSheathBlouse.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSheathBlouse.TabIndex = 73
         '
         'cmbSheathFloor
         '
-        Me.cmbSheathFloor.Location = New System.Drawing.Point(164, 1708)
+        Me.cmbSheathFloor.Location = New System.Drawing.Point(750, 793)
         Me.cmbSheathFloor.Name = "cmbSheathFloor"
-        Me.cmbSheathFloor.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSheathFloor.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSheathFloor.TabIndex = 78
         '
         'cmbSheathKnee
         '
-        Me.cmbSheathKnee.Location = New System.Drawing.Point(316, 1708)
+        Me.cmbSheathKnee.Location = New System.Drawing.Point(750, 763)
         Me.cmbSheathKnee.Name = "cmbSheathKnee"
-        Me.cmbSheathKnee.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSheathKnee.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSheathKnee.TabIndex = 75
         '
         'cmbSheathMaxi
         '
-        Me.cmbSheathMaxi.Location = New System.Drawing.Point(468, 1708)
+        Me.cmbSheathMaxi.Location = New System.Drawing.Point(466, 793)
         Me.cmbSheathMaxi.Name = "cmbSheathMaxi"
-        Me.cmbSheathMaxi.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSheathMaxi.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSheathMaxi.TabIndex = 77
         '
         'cmbSheathMidi
         '
-        Me.cmbSheathMidi.Location = New System.Drawing.Point(620, 1708)
+        Me.cmbSheathMidi.Location = New System.Drawing.Point(182, 793)
         Me.cmbSheathMidi.Name = "cmbSheathMidi"
-        Me.cmbSheathMidi.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSheathMidi.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSheathMidi.TabIndex = 76
         '
         'cmbSheathMini
         '
-        Me.cmbSheathMini.Location = New System.Drawing.Point(772, 1708)
+        Me.cmbSheathMini.Location = New System.Drawing.Point(466, 763)
         Me.cmbSheathMini.Name = "cmbSheathMini"
-        Me.cmbSheathMini.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSheathMini.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSheathMini.TabIndex = 74
         '
         'cmbShellKneeDepth
         '
-        Me.cmbShellKneeDepth.Location = New System.Drawing.Point(12, 1920)
+        Me.cmbShellKneeDepth.Location = New System.Drawing.Point(182, 463)
         Me.cmbShellKneeDepth.Name = "cmbShellKneeDepth"
-        Me.cmbShellKneeDepth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShellKneeDepth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShellKneeDepth.TabIndex = 43
         '
         'cmbShellKneeWidth
         '
-        Me.cmbShellKneeWidth.Location = New System.Drawing.Point(164, 1920)
+        Me.cmbShellKneeWidth.Location = New System.Drawing.Point(750, 433)
         Me.cmbShellKneeWidth.Name = "cmbShellKneeWidth"
-        Me.cmbShellKneeWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShellKneeWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShellKneeWidth.TabIndex = 42
         '
         'cmbShellLength
         '
-        Me.cmbShellLength.Location = New System.Drawing.Point(316, 1920)
+        Me.cmbShellLength.Location = New System.Drawing.Point(750, 403)
         Me.cmbShellLength.Name = "cmbShellLength"
-        Me.cmbShellLength.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShellLength.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShellLength.TabIndex = 39
         '
         'cmbShellPantHemCir
         '
-        Me.cmbShellPantHemCir.Location = New System.Drawing.Point(468, 1920)
+        Me.cmbShellPantHemCir.Location = New System.Drawing.Point(750, 463)
         Me.cmbShellPantHemCir.Name = "cmbShellPantHemCir"
-        Me.cmbShellPantHemCir.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShellPantHemCir.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShellPantHemCir.TabIndex = 45
         '
         'cmbShellPantLength
         '
-        Me.cmbShellPantLength.Location = New System.Drawing.Point(620, 1920)
+        Me.cmbShellPantLength.Location = New System.Drawing.Point(466, 463)
         Me.cmbShellPantLength.Name = "cmbShellPantLength"
-        Me.cmbShellPantLength.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShellPantLength.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShellPantLength.TabIndex = 44
         '
         'cmbShellSleeveHemCir
         '
-        Me.cmbShellSleeveHemCir.Location = New System.Drawing.Point(772, 1920)
+        Me.cmbShellSleeveHemCir.Location = New System.Drawing.Point(466, 433)
         Me.cmbShellSleeveHemCir.Name = "cmbShellSleeveHemCir"
-        Me.cmbShellSleeveHemCir.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShellSleeveHemCir.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShellSleeveHemCir.TabIndex = 41
         '
         'cmbShellSleeveLength
         '
-        Me.cmbShellSleeveLength.Location = New System.Drawing.Point(12, 2132)
+        Me.cmbShellSleeveLength.Location = New System.Drawing.Point(182, 433)
         Me.cmbShellSleeveLength.Name = "cmbShellSleeveLength"
-        Me.cmbShellSleeveLength.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShellSleeveLength.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShellSleeveLength.TabIndex = 40
         '
         'cmbShoulderHeight
         '
-        Me.cmbShoulderHeight.Location = New System.Drawing.Point(164, 2132)
+        Me.cmbShoulderHeight.Location = New System.Drawing.Point(750, 103)
         Me.cmbShoulderHeight.Name = "cmbShoulderHeight"
-        Me.cmbShoulderHeight.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShoulderHeight.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShoulderHeight.TabIndex = 10
         '
         'cmbShoulderLength
         '
-        Me.cmbShoulderLength.Location = New System.Drawing.Point(316, 2132)
+        Me.cmbShoulderLength.Location = New System.Drawing.Point(182, 133)
         Me.cmbShoulderLength.Name = "cmbShoulderLength"
-        Me.cmbShoulderLength.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShoulderLength.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShoulderLength.TabIndex = 11
         '
         'cmbShoulderPoint
         '
-        Me.cmbShoulderPoint.Location = New System.Drawing.Point(468, 2132)
+        Me.cmbShoulderPoint.Location = New System.Drawing.Point(466, 133)
         Me.cmbShoulderPoint.Name = "cmbShoulderPoint"
-        Me.cmbShoulderPoint.Size = New System.Drawing.Size(140, 22)
+        Me.cmbShoulderPoint.Size = New System.Drawing.Size(90, 22)
+        Me.cmbShoulderPoint.TabIndex = 12
         '
         'cmbSideArmPoint
         '
-        Me.cmbSideArmPoint.Location = New System.Drawing.Point(620, 2132)
+        Me.cmbSideArmPoint.Location = New System.Drawing.Point(466, 73)
         Me.cmbSideArmPoint.Name = "cmbSideArmPoint"
-        Me.cmbSideArmPoint.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSideArmPoint.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSideArmPoint.TabIndex = 6
         '
         'cmbSideHipPoint
         '
-        Me.cmbSideHipPoint.Location = New System.Drawing.Point(772, 2132)
+        Me.cmbSideHipPoint.Location = New System.Drawing.Point(182, 103)
         Me.cmbSideHipPoint.Name = "cmbSideHipPoint"
-        Me.cmbSideHipPoint.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSideHipPoint.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSideHipPoint.TabIndex = 8
         '
         'cmbSideWaistPoint
         '
-        Me.cmbSideWaistPoint.Location = New System.Drawing.Point(12, 2344)
+        Me.cmbSideWaistPoint.Location = New System.Drawing.Point(750, 73)
         Me.cmbSideWaistPoint.Name = "cmbSideWaistPoint"
-        Me.cmbSideWaistPoint.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSideWaistPoint.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSideWaistPoint.TabIndex = 7
         '
         'cmbSkirtFloor
         '
-        Me.cmbSkirtFloor.Location = New System.Drawing.Point(164, 2344)
+        Me.cmbSkirtFloor.Location = New System.Drawing.Point(466, 853)
         Me.cmbSkirtFloor.Name = "cmbSkirtFloor"
-        Me.cmbSkirtFloor.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSkirtFloor.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSkirtFloor.TabIndex = 83
         '
         'cmbSkirtKnee
         '
-        Me.cmbSkirtKnee.Location = New System.Drawing.Point(316, 2344)
+        Me.cmbSkirtKnee.Location = New System.Drawing.Point(466, 823)
         Me.cmbSkirtKnee.Name = "cmbSkirtKnee"
-        Me.cmbSkirtKnee.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSkirtKnee.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSkirtKnee.TabIndex = 80
         '
         'cmbSkirtMaxi
         '
-        Me.cmbSkirtMaxi.Location = New System.Drawing.Point(468, 2344)
+        Me.cmbSkirtMaxi.Location = New System.Drawing.Point(182, 853)
         Me.cmbSkirtMaxi.Name = "cmbSkirtMaxi"
-        Me.cmbSkirtMaxi.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSkirtMaxi.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSkirtMaxi.TabIndex = 82
         '
         'cmbSkirtMidi
         '
-        Me.cmbSkirtMidi.Location = New System.Drawing.Point(620, 2344)
+        Me.cmbSkirtMidi.Location = New System.Drawing.Point(750, 823)
         Me.cmbSkirtMidi.Name = "cmbSkirtMidi"
-        Me.cmbSkirtMidi.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSkirtMidi.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSkirtMidi.TabIndex = 81
         '
         'cmbSkirtMini
         '
-        Me.cmbSkirtMini.Location = New System.Drawing.Point(772, 2344)
+        Me.cmbSkirtMini.Location = New System.Drawing.Point(182, 823)
         Me.cmbSkirtMini.Name = "cmbSkirtMini"
-        Me.cmbSkirtMini.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSkirtMini.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSkirtMini.TabIndex = 79
         '
         'cmbSleeveCapHeight
         '
-        Me.cmbSleeveCapHeight.Location = New System.Drawing.Point(12, 2556)
+        Me.cmbSleeveCapHeight.Location = New System.Drawing.Point(466, 553)
         Me.cmbSleeveCapHeight.Name = "cmbSleeveCapHeight"
-        Me.cmbSleeveCapHeight.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveCapHeight.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveCapHeight.TabIndex = 53
         '
         'cmbSleeveCuffLength
         '
-        Me.cmbSleeveCuffLength.Location = New System.Drawing.Point(164, 2556)
+        Me.cmbSleeveCuffLength.Location = New System.Drawing.Point(750, 553)
         Me.cmbSleeveCuffLength.Name = "cmbSleeveCuffLength"
-        Me.cmbSleeveCuffLength.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveCuffLength.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveCuffLength.TabIndex = 54
         '
         'cmbSleeveCuffWidth
         '
-        Me.cmbSleeveCuffWidth.Location = New System.Drawing.Point(316, 2556)
+        Me.cmbSleeveCuffWidth.Location = New System.Drawing.Point(182, 583)
         Me.cmbSleeveCuffWidth.Name = "cmbSleeveCuffWidth"
-        Me.cmbSleeveCuffWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveCuffWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveCuffWidth.TabIndex = 55
         '
         'cmbSleeveElbowCir
         '
-        Me.cmbSleeveElbowCir.Location = New System.Drawing.Point(468, 2556)
+        Me.cmbSleeveElbowCir.Location = New System.Drawing.Point(466, 583)
         Me.cmbSleeveElbowCir.Name = "cmbSleeveElbowCir"
-        Me.cmbSleeveElbowCir.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveElbowCir.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveElbowCir.TabIndex = 56
         '
         'cmbSleeveElbowDepth
         '
-        Me.cmbSleeveElbowDepth.Location = New System.Drawing.Point(620, 2556)
+        Me.cmbSleeveElbowDepth.Location = New System.Drawing.Point(750, 583)
         Me.cmbSleeveElbowDepth.Name = "cmbSleeveElbowDepth"
-        Me.cmbSleeveElbowDepth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveElbowDepth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveElbowDepth.TabIndex = 57
         '
         'cmbSleeveElbowHem
         '
-        Me.cmbSleeveElbowHem.Location = New System.Drawing.Point(772, 2556)
+        Me.cmbSleeveElbowHem.Location = New System.Drawing.Point(750, 883)
         Me.cmbSleeveElbowHem.Name = "cmbSleeveElbowHem"
-        Me.cmbSleeveElbowHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveElbowHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveElbowHem.TabIndex = 87
         '
         'cmbSleeveElbowLen
         '
-        Me.cmbSleeveElbowLen.Location = New System.Drawing.Point(12, 2768)
+        Me.cmbSleeveElbowLen.Location = New System.Drawing.Point(466, 883)
         Me.cmbSleeveElbowLen.Name = "cmbSleeveElbowLen"
-        Me.cmbSleeveElbowLen.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveElbowLen.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveElbowLen.TabIndex = 86
         '
         'cmbSleeveHemWidth
         '
-        Me.cmbSleeveHemWidth.Location = New System.Drawing.Point(164, 2768)
+        Me.cmbSleeveHemWidth.Location = New System.Drawing.Point(182, 613)
         Me.cmbSleeveHemWidth.Name = "cmbSleeveHemWidth"
-        Me.cmbSleeveHemWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveHemWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveHemWidth.TabIndex = 58
         '
         'cmbSleeveShortHem
         '
-        Me.cmbSleeveShortHem.Location = New System.Drawing.Point(316, 2768)
+        Me.cmbSleeveShortHem.Location = New System.Drawing.Point(182, 883)
         Me.cmbSleeveShortHem.Name = "cmbSleeveShortHem"
-        Me.cmbSleeveShortHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveShortHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveShortHem.TabIndex = 85
         '
         'cmbSleeveShortLen
         '
-        Me.cmbSleeveShortLen.Location = New System.Drawing.Point(468, 2768)
+        Me.cmbSleeveShortLen.Location = New System.Drawing.Point(750, 853)
         Me.cmbSleeveShortLen.Name = "cmbSleeveShortLen"
-        Me.cmbSleeveShortLen.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveShortLen.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveShortLen.TabIndex = 84
         '
         'cmbSleeveThreeHem
         '
-        Me.cmbSleeveThreeHem.Location = New System.Drawing.Point(620, 2768)
+        Me.cmbSleeveThreeHem.Location = New System.Drawing.Point(466, 913)
         Me.cmbSleeveThreeHem.Name = "cmbSleeveThreeHem"
-        Me.cmbSleeveThreeHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveThreeHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveThreeHem.TabIndex = 89
         '
         'cmbSleeveThreeQtrLen
         '
-        Me.cmbSleeveThreeQtrLen.Location = New System.Drawing.Point(772, 2768)
+        Me.cmbSleeveThreeQtrLen.Location = New System.Drawing.Point(182, 913)
         Me.cmbSleeveThreeQtrLen.Name = "cmbSleeveThreeQtrLen"
-        Me.cmbSleeveThreeQtrLen.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveThreeQtrLen.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveThreeQtrLen.TabIndex = 88
         '
         'cmbSleeveWristHem
         '
-        Me.cmbSleeveWristHem.Location = New System.Drawing.Point(12, 2980)
+        Me.cmbSleeveWristHem.Location = New System.Drawing.Point(182, 943)
         Me.cmbSleeveWristHem.Name = "cmbSleeveWristHem"
-        Me.cmbSleeveWristHem.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveWristHem.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveWristHem.TabIndex = 91
         '
         'cmbSleeveWristLen
         '
-        Me.cmbSleeveWristLen.Location = New System.Drawing.Point(164, 2980)
+        Me.cmbSleeveWristLen.Location = New System.Drawing.Point(750, 913)
         Me.cmbSleeveWristLen.Name = "cmbSleeveWristLen"
-        Me.cmbSleeveWristLen.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSleeveWristLen.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSleeveWristLen.TabIndex = 90
         '
         'cmbSsDrop
         '
-        Me.cmbSsDrop.Location = New System.Drawing.Point(316, 2980)
+        Me.cmbSsDrop.Location = New System.Drawing.Point(182, 253)
         Me.cmbSsDrop.Name = "cmbSsDrop"
-        Me.cmbSsDrop.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSsDrop.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSsDrop.TabIndex = 23
         '
         'cmbSsMove
         '
-        Me.cmbSsMove.Location = New System.Drawing.Point(468, 2980)
+        Me.cmbSsMove.Location = New System.Drawing.Point(750, 193)
         Me.cmbSsMove.Name = "cmbSsMove"
-        Me.cmbSsMove.Size = New System.Drawing.Size(140, 22)
+        Me.cmbSsMove.Size = New System.Drawing.Size(90, 22)
+        Me.cmbSsMove.TabIndex = 19
         '
         'cmbStrapWidth
         '
-        Me.cmbStrapWidth.Location = New System.Drawing.Point(620, 2980)
+        Me.cmbStrapWidth.Location = New System.Drawing.Point(466, 733)
         Me.cmbStrapWidth.Name = "cmbStrapWidth"
-        Me.cmbStrapWidth.Size = New System.Drawing.Size(140, 22)
+        Me.cmbStrapWidth.Size = New System.Drawing.Size(90, 22)
+        Me.cmbStrapWidth.TabIndex = 71
         '
         'cmbTummyAdj
         '
-        Me.cmbTummyAdj.Location = New System.Drawing.Point(772, 2980)
+        Me.cmbTummyAdj.Location = New System.Drawing.Point(750, 133)
         Me.cmbTummyAdj.Name = "cmbTummyAdj"
-        Me.cmbTummyAdj.Size = New System.Drawing.Size(140, 22)
+        Me.cmbTummyAdj.Size = New System.Drawing.Size(90, 22)
+        Me.cmbTummyAdj.TabIndex = 13
         '
         'cmbUnderarmHeight
         '
-        Me.cmbUnderarmHeight.Location = New System.Drawing.Point(12, 3192)
+        Me.cmbUnderarmHeight.Location = New System.Drawing.Point(182, 673)
         Me.cmbUnderarmHeight.Name = "cmbUnderarmHeight"
-        Me.cmbUnderarmHeight.Size = New System.Drawing.Size(140, 22)
+        Me.cmbUnderarmHeight.Size = New System.Drawing.Size(90, 22)
+        Me.cmbUnderarmHeight.TabIndex = 64
         '
         'cmbWaistEase
         '
-        Me.cmbWaistEase.Location = New System.Drawing.Point(164, 3192)
+        Me.cmbWaistEase.Location = New System.Drawing.Point(466, 43)
         Me.cmbWaistEase.Name = "cmbWaistEase"
-        Me.cmbWaistEase.Size = New System.Drawing.Size(140, 22)
+        Me.cmbWaistEase.Size = New System.Drawing.Size(90, 22)
+        Me.cmbWaistEase.TabIndex = 3
         '
         'optBraShape0
         '
-        Me.optBraShape0.Location = New System.Drawing.Point(316, 3192)
+        Me.optBraShape0.Location = New System.Drawing.Point(182, 1093)
         Me.optBraShape0.Name = "optBraShape0"
-        Me.optBraShape0.Size = New System.Drawing.Size(140, 22)
+        Me.optBraShape0.Size = New System.Drawing.Size(90, 22)
+        Me.optBraShape0.TabIndex = 105
+        Me.optBraShape0.Properties.Caption = "Minimizer"
+        Me.optBraShape0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBraShape0.Properties.RadioGroupIndex = 2
         '
         'optBraShape1
         '
-        Me.optBraShape1.Location = New System.Drawing.Point(468, 3192)
+        Me.optBraShape1.Location = New System.Drawing.Point(296, 1093)
         Me.optBraShape1.Name = "optBraShape1"
-        Me.optBraShape1.Size = New System.Drawing.Size(140, 22)
+        Me.optBraShape1.Size = New System.Drawing.Size(90, 22)
+        Me.optBraShape1.TabIndex = 106
+        Me.optBraShape1.Properties.Caption = "Flat"
+        Me.optBraShape1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBraShape1.Properties.RadioGroupIndex = 2
         '
         'optBraShape2
         '
-        Me.optBraShape2.Location = New System.Drawing.Point(620, 3192)
+        Me.optBraShape2.Location = New System.Drawing.Point(410, 1093)
         Me.optBraShape2.Name = "optBraShape2"
-        Me.optBraShape2.Size = New System.Drawing.Size(140, 22)
+        Me.optBraShape2.Size = New System.Drawing.Size(90, 22)
+        Me.optBraShape2.TabIndex = 107
+        Me.optBraShape2.Properties.Caption = "Oval"
+        Me.optBraShape2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBraShape2.Properties.RadioGroupIndex = 2
         '
         'optBraShape3
         '
-        Me.optBraShape3.Location = New System.Drawing.Point(772, 3192)
+        Me.optBraShape3.Location = New System.Drawing.Point(524, 1093)
         Me.optBraShape3.Name = "optBraShape3"
-        Me.optBraShape3.Size = New System.Drawing.Size(140, 22)
+        Me.optBraShape3.Size = New System.Drawing.Size(90, 22)
+        Me.optBraShape3.TabIndex = 108
+        Me.optBraShape3.Properties.Caption = "Round"
+        Me.optBraShape3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBraShape3.Properties.RadioGroupIndex = 2
         '
         'optBraShape4
         '
-        Me.optBraShape4.Location = New System.Drawing.Point(12, 3404)
+        Me.optBraShape4.Location = New System.Drawing.Point(638, 1093)
         Me.optBraShape4.Name = "optBraShape4"
-        Me.optBraShape4.Size = New System.Drawing.Size(140, 22)
+        Me.optBraShape4.Size = New System.Drawing.Size(90, 22)
+        Me.optBraShape4.TabIndex = 109
+        Me.optBraShape4.Properties.Caption = "Roundest"
+        Me.optBraShape4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optBraShape4.Properties.RadioGroupIndex = 2
         '
         'optPantLength1
         '
-        Me.optPantLength1.Location = New System.Drawing.Point(164, 3404)
+        Me.optPantLength1.Location = New System.Drawing.Point(182, 1213)
         Me.optPantLength1.Name = "optPantLength1"
-        Me.optPantLength1.Size = New System.Drawing.Size(140, 22)
+        Me.optPantLength1.Size = New System.Drawing.Size(90, 22)
+        Me.optPantLength1.TabIndex = 125
+        Me.optPantLength1.Properties.Caption = "Shorts"
+        Me.optPantLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optPantLength1.Properties.RadioGroupIndex = 6
         '
         'optPantLength2
         '
-        Me.optPantLength2.Location = New System.Drawing.Point(316, 3404)
+        Me.optPantLength2.Location = New System.Drawing.Point(296, 1213)
         Me.optPantLength2.Name = "optPantLength2"
-        Me.optPantLength2.Size = New System.Drawing.Size(140, 22)
+        Me.optPantLength2.Size = New System.Drawing.Size(90, 22)
+        Me.optPantLength2.TabIndex = 126
+        Me.optPantLength2.Properties.Caption = "Bermuda"
+        Me.optPantLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optPantLength2.Properties.RadioGroupIndex = 6
         '
         'optPantLength3
         '
-        Me.optPantLength3.Location = New System.Drawing.Point(468, 3404)
+        Me.optPantLength3.Location = New System.Drawing.Point(410, 1213)
         Me.optPantLength3.Name = "optPantLength3"
-        Me.optPantLength3.Size = New System.Drawing.Size(140, 22)
+        Me.optPantLength3.Size = New System.Drawing.Size(90, 22)
+        Me.optPantLength3.TabIndex = 127
+        Me.optPantLength3.Properties.Caption = "Knee"
+        Me.optPantLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optPantLength3.Properties.RadioGroupIndex = 6
         '
         'optPantLength4
         '
-        Me.optPantLength4.Location = New System.Drawing.Point(620, 3404)
+        Me.optPantLength4.Location = New System.Drawing.Point(524, 1213)
         Me.optPantLength4.Name = "optPantLength4"
-        Me.optPantLength4.Size = New System.Drawing.Size(140, 22)
+        Me.optPantLength4.Size = New System.Drawing.Size(90, 22)
+        Me.optPantLength4.TabIndex = 128
+        Me.optPantLength4.Properties.Caption = "Capri"
+        Me.optPantLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optPantLength4.Properties.RadioGroupIndex = 6
         '
         'optPantLength5
         '
-        Me.optPantLength5.Location = New System.Drawing.Point(772, 3404)
+        Me.optPantLength5.Location = New System.Drawing.Point(638, 1213)
         Me.optPantLength5.Name = "optPantLength5"
-        Me.optPantLength5.Size = New System.Drawing.Size(140, 22)
+        Me.optPantLength5.Size = New System.Drawing.Size(90, 22)
+        Me.optPantLength5.TabIndex = 129
+        Me.optPantLength5.Properties.Caption = "Pant"
+        Me.optPantLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optPantLength5.Properties.RadioGroupIndex = 6
         '
         'optSheathLength1
         '
-        Me.optSheathLength1.Location = New System.Drawing.Point(12, 3616)
+        Me.optSheathLength1.Location = New System.Drawing.Point(182, 1123)
         Me.optSheathLength1.Name = "optSheathLength1"
-        Me.optSheathLength1.Size = New System.Drawing.Size(140, 22)
+        Me.optSheathLength1.Size = New System.Drawing.Size(90, 22)
+        Me.optSheathLength1.TabIndex = 110
+        Me.optSheathLength1.Properties.Caption = "Short"
+        Me.optSheathLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSheathLength1.Properties.RadioGroupIndex = 3
         '
         'optSheathLength2
         '
-        Me.optSheathLength2.Location = New System.Drawing.Point(164, 3616)
+        Me.optSheathLength2.Location = New System.Drawing.Point(296, 1123)
         Me.optSheathLength2.Name = "optSheathLength2"
-        Me.optSheathLength2.Size = New System.Drawing.Size(140, 22)
+        Me.optSheathLength2.Size = New System.Drawing.Size(90, 22)
+        Me.optSheathLength2.TabIndex = 111
+        Me.optSheathLength2.Properties.Caption = "Mini"
+        Me.optSheathLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSheathLength2.Properties.RadioGroupIndex = 3
         '
         'optSheathLength3
         '
-        Me.optSheathLength3.Location = New System.Drawing.Point(316, 3616)
+        Me.optSheathLength3.Location = New System.Drawing.Point(410, 1123)
         Me.optSheathLength3.Name = "optSheathLength3"
-        Me.optSheathLength3.Size = New System.Drawing.Size(140, 22)
+        Me.optSheathLength3.Size = New System.Drawing.Size(90, 22)
+        Me.optSheathLength3.TabIndex = 112
+        Me.optSheathLength3.Properties.Caption = "Knee"
+        Me.optSheathLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSheathLength3.Properties.RadioGroupIndex = 3
         '
         'optSheathLength4
         '
-        Me.optSheathLength4.Location = New System.Drawing.Point(468, 3616)
+        Me.optSheathLength4.Location = New System.Drawing.Point(524, 1123)
         Me.optSheathLength4.Name = "optSheathLength4"
-        Me.optSheathLength4.Size = New System.Drawing.Size(140, 22)
+        Me.optSheathLength4.Size = New System.Drawing.Size(90, 22)
+        Me.optSheathLength4.TabIndex = 113
+        Me.optSheathLength4.Properties.Caption = "Midi"
+        Me.optSheathLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSheathLength4.Properties.RadioGroupIndex = 3
         '
         'optSheathLength5
         '
-        Me.optSheathLength5.Location = New System.Drawing.Point(620, 3616)
+        Me.optSheathLength5.Location = New System.Drawing.Point(638, 1123)
         Me.optSheathLength5.Name = "optSheathLength5"
-        Me.optSheathLength5.Size = New System.Drawing.Size(140, 22)
+        Me.optSheathLength5.Size = New System.Drawing.Size(90, 22)
+        Me.optSheathLength5.TabIndex = 114
+        Me.optSheathLength5.Properties.Caption = "Maxi"
+        Me.optSheathLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSheathLength5.Properties.RadioGroupIndex = 3
         '
         'optSheathLength6
         '
-        Me.optSheathLength6.Location = New System.Drawing.Point(772, 3616)
+        Me.optSheathLength6.Location = New System.Drawing.Point(752, 1123)
         Me.optSheathLength6.Name = "optSheathLength6"
-        Me.optSheathLength6.Size = New System.Drawing.Size(140, 22)
+        Me.optSheathLength6.Size = New System.Drawing.Size(90, 22)
+        Me.optSheathLength6.TabIndex = 115
+        Me.optSheathLength6.Properties.Caption = "Floor"
+        Me.optSheathLength6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSheathLength6.Properties.RadioGroupIndex = 3
         '
         'optSkirtLength1
         '
-        Me.optSkirtLength1.Location = New System.Drawing.Point(12, 3828)
+        Me.optSkirtLength1.Location = New System.Drawing.Point(182, 1153)
         Me.optSkirtLength1.Name = "optSkirtLength1"
-        Me.optSkirtLength1.Size = New System.Drawing.Size(140, 22)
+        Me.optSkirtLength1.Size = New System.Drawing.Size(90, 22)
+        Me.optSkirtLength1.TabIndex = 116
+        Me.optSkirtLength1.Properties.Caption = "Mini"
+        Me.optSkirtLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSkirtLength1.Properties.RadioGroupIndex = 4
         '
         'optSkirtLength2
         '
-        Me.optSkirtLength2.Location = New System.Drawing.Point(164, 3828)
+        Me.optSkirtLength2.Location = New System.Drawing.Point(296, 1153)
         Me.optSkirtLength2.Name = "optSkirtLength2"
-        Me.optSkirtLength2.Size = New System.Drawing.Size(140, 22)
+        Me.optSkirtLength2.Size = New System.Drawing.Size(90, 22)
+        Me.optSkirtLength2.TabIndex = 117
+        Me.optSkirtLength2.Properties.Caption = "Knee"
+        Me.optSkirtLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSkirtLength2.Properties.RadioGroupIndex = 4
         '
         'optSkirtLength3
         '
-        Me.optSkirtLength3.Location = New System.Drawing.Point(316, 3828)
+        Me.optSkirtLength3.Location = New System.Drawing.Point(410, 1153)
         Me.optSkirtLength3.Name = "optSkirtLength3"
-        Me.optSkirtLength3.Size = New System.Drawing.Size(140, 22)
+        Me.optSkirtLength3.Size = New System.Drawing.Size(90, 22)
+        Me.optSkirtLength3.TabIndex = 118
+        Me.optSkirtLength3.Properties.Caption = "Midi"
+        Me.optSkirtLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSkirtLength3.Properties.RadioGroupIndex = 4
         '
         'optSkirtLength4
         '
-        Me.optSkirtLength4.Location = New System.Drawing.Point(468, 3828)
+        Me.optSkirtLength4.Location = New System.Drawing.Point(524, 1153)
         Me.optSkirtLength4.Name = "optSkirtLength4"
-        Me.optSkirtLength4.Size = New System.Drawing.Size(140, 22)
+        Me.optSkirtLength4.Size = New System.Drawing.Size(90, 22)
+        Me.optSkirtLength4.TabIndex = 119
+        Me.optSkirtLength4.Properties.Caption = "Maxi"
+        Me.optSkirtLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSkirtLength4.Properties.RadioGroupIndex = 4
         '
         'optSkirtLength5
         '
-        Me.optSkirtLength5.Location = New System.Drawing.Point(620, 3828)
+        Me.optSkirtLength5.Location = New System.Drawing.Point(638, 1153)
         Me.optSkirtLength5.Name = "optSkirtLength5"
-        Me.optSkirtLength5.Size = New System.Drawing.Size(140, 22)
+        Me.optSkirtLength5.Size = New System.Drawing.Size(90, 22)
+        Me.optSkirtLength5.TabIndex = 120
+        Me.optSkirtLength5.Properties.Caption = "Floor"
+        Me.optSkirtLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSkirtLength5.Properties.RadioGroupIndex = 4
         '
         'optSlvLength1
         '
-        Me.optSlvLength1.Location = New System.Drawing.Point(772, 3828)
+        Me.optSlvLength1.Location = New System.Drawing.Point(182, 1183)
         Me.optSlvLength1.Name = "optSlvLength1"
-        Me.optSlvLength1.Size = New System.Drawing.Size(140, 22)
+        Me.optSlvLength1.Size = New System.Drawing.Size(90, 22)
+        Me.optSlvLength1.TabIndex = 121
+        Me.optSlvLength1.Properties.Caption = "Short"
+        Me.optSlvLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvLength1.Properties.RadioGroupIndex = 5
         '
         'optSlvLength2
         '
-        Me.optSlvLength2.Location = New System.Drawing.Point(12, 4040)
+        Me.optSlvLength2.Location = New System.Drawing.Point(296, 1183)
         Me.optSlvLength2.Name = "optSlvLength2"
-        Me.optSlvLength2.Size = New System.Drawing.Size(140, 22)
+        Me.optSlvLength2.Size = New System.Drawing.Size(90, 22)
+        Me.optSlvLength2.TabIndex = 122
+        Me.optSlvLength2.Properties.Caption = "Elbow"
+        Me.optSlvLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvLength2.Properties.RadioGroupIndex = 5
         '
         'optSlvLength3
         '
-        Me.optSlvLength3.Location = New System.Drawing.Point(164, 4040)
+        Me.optSlvLength3.Location = New System.Drawing.Point(410, 1183)
         Me.optSlvLength3.Name = "optSlvLength3"
-        Me.optSlvLength3.Size = New System.Drawing.Size(140, 22)
+        Me.optSlvLength3.Size = New System.Drawing.Size(90, 22)
+        Me.optSlvLength3.TabIndex = 123
+        Me.optSlvLength3.Properties.Caption = "Three Qtr"
+        Me.optSlvLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvLength3.Properties.RadioGroupIndex = 5
         '
         'optSlvLength4
         '
-        Me.optSlvLength4.Location = New System.Drawing.Point(316, 4040)
+        Me.optSlvLength4.Location = New System.Drawing.Point(524, 1183)
         Me.optSlvLength4.Name = "optSlvLength4"
-        Me.optSlvLength4.Size = New System.Drawing.Size(140, 22)
+        Me.optSlvLength4.Size = New System.Drawing.Size(90, 22)
+        Me.optSlvLength4.TabIndex = 124
+        Me.optSlvLength4.Properties.Caption = "Wrist"
+        Me.optSlvLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optSlvLength4.Properties.RadioGroupIndex = 5
         '
         'optWaistFit1
         '
-        Me.optWaistFit1.Location = New System.Drawing.Point(468, 4040)
+        Me.optWaistFit1.Location = New System.Drawing.Point(182, 1063)
         Me.optWaistFit1.Name = "optWaistFit1"
-        Me.optWaistFit1.Size = New System.Drawing.Size(140, 22)
+        Me.optWaistFit1.Size = New System.Drawing.Size(90, 22)
+        Me.optWaistFit1.TabIndex = 102
+        Me.optWaistFit1.Properties.Caption = "Fitted"
+        Me.optWaistFit1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optWaistFit1.Properties.RadioGroupIndex = 1
         '
         'optWaistFit2
         '
-        Me.optWaistFit2.Location = New System.Drawing.Point(620, 4040)
+        Me.optWaistFit2.Location = New System.Drawing.Point(296, 1063)
         Me.optWaistFit2.Name = "optWaistFit2"
-        Me.optWaistFit2.Size = New System.Drawing.Size(140, 22)
+        Me.optWaistFit2.Size = New System.Drawing.Size(90, 22)
+        Me.optWaistFit2.TabIndex = 103
+        Me.optWaistFit2.Properties.Caption = "Semi-Fitted"
+        Me.optWaistFit2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optWaistFit2.Properties.RadioGroupIndex = 1
         '
         'optWaistFit3
         '
-        Me.optWaistFit3.Location = New System.Drawing.Point(772, 4040)
+        Me.optWaistFit3.Location = New System.Drawing.Point(410, 1063)
         Me.optWaistFit3.Name = "optWaistFit3"
-        Me.optWaistFit3.Size = New System.Drawing.Size(140, 22)
+        Me.optWaistFit3.Size = New System.Drawing.Size(90, 22)
+        Me.optWaistFit3.TabIndex = 104
+        Me.optWaistFit3.Properties.Caption = "Unfitted"
+        Me.optWaistFit3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optWaistFit3.Properties.RadioGroupIndex = 1
         '
         'rtfEdit
         '
-        Me.rtfEdit.Location = New System.Drawing.Point(12, 4252)
+        Me.rtfEdit.Location = New System.Drawing.Point(182, 1331)
         Me.rtfEdit.Name = "rtfEdit"
-        Me.rtfEdit.Size = New System.Drawing.Size(300, 200)
+        Me.rtfEdit.Size = New System.Drawing.Size(420, 80)
+        Me.rtfEdit.TabIndex = 131
         '
         'rtfNotes
         '
-        Me.rtfNotes.Location = New System.Drawing.Point(324, 4252)
+        Me.rtfNotes.Location = New System.Drawing.Point(182, 1243)
         Me.rtfNotes.Name = "rtfNotes"
-        Me.rtfNotes.Size = New System.Drawing.Size(300, 200)
+        Me.rtfNotes.Size = New System.Drawing.Size(420, 80)
+        Me.rtfNotes.TabIndex = 130
         '
         'seBArmLeftRight
         '
-        Me.seBArmLeftRight.Location = New System.Drawing.Point(636, 4252)
+        Me.seBArmLeftRight.Location = New System.Drawing.Point(182, 373)
         Me.seBArmLeftRight.Name = "seBArmLeftRight"
-        Me.seBArmLeftRight.Size = New System.Drawing.Size(140, 22)
+        Me.seBArmLeftRight.Size = New System.Drawing.Size(90, 22)
+        Me.seBArmLeftRight.TabIndex = 34
         '
         'seBArmUpDown
         '
-        Me.seBArmUpDown.Location = New System.Drawing.Point(788, 4252)
+        Me.seBArmUpDown.Location = New System.Drawing.Point(750, 343)
         Me.seBArmUpDown.Name = "seBArmUpDown"
-        Me.seBArmUpDown.Size = New System.Drawing.Size(140, 22)
+        Me.seBArmUpDown.Size = New System.Drawing.Size(90, 22)
+        Me.seBArmUpDown.TabIndex = 33
         '
         'seBPantLeftRight
         '
-        Me.seBPantLeftRight.Location = New System.Drawing.Point(12, 4464)
+        Me.seBPantLeftRight.Location = New System.Drawing.Point(466, 403)
         Me.seBPantLeftRight.Name = "seBPantLeftRight"
-        Me.seBPantLeftRight.Size = New System.Drawing.Size(140, 22)
+        Me.seBPantLeftRight.Size = New System.Drawing.Size(90, 22)
+        Me.seBPantLeftRight.TabIndex = 38
         '
         'seBPantUpDown
         '
-        Me.seBPantUpDown.Location = New System.Drawing.Point(164, 4464)
+        Me.seBPantUpDown.Location = New System.Drawing.Point(182, 403)
         Me.seBPantUpDown.Name = "seBPantUpDown"
-        Me.seBPantUpDown.Size = New System.Drawing.Size(140, 22)
+        Me.seBPantUpDown.Size = New System.Drawing.Size(90, 22)
+        Me.seBPantUpDown.TabIndex = 37
         '
         'seFArmLeftRight
         '
-        Me.seFArmLeftRight.Location = New System.Drawing.Point(316, 4464)
+        Me.seFArmLeftRight.Location = New System.Drawing.Point(466, 343)
         Me.seFArmLeftRight.Name = "seFArmLeftRight"
-        Me.seFArmLeftRight.Size = New System.Drawing.Size(140, 22)
+        Me.seFArmLeftRight.Size = New System.Drawing.Size(90, 22)
+        Me.seFArmLeftRight.TabIndex = 32
         '
         'seFArmUpDown
         '
-        Me.seFArmUpDown.Location = New System.Drawing.Point(468, 4464)
+        Me.seFArmUpDown.Location = New System.Drawing.Point(182, 343)
         Me.seFArmUpDown.Name = "seFArmUpDown"
-        Me.seFArmUpDown.Size = New System.Drawing.Size(140, 22)
+        Me.seFArmUpDown.Size = New System.Drawing.Size(90, 22)
+        Me.seFArmUpDown.TabIndex = 31
         '
         'seFPantLeftRight
         '
-        Me.seFPantLeftRight.Location = New System.Drawing.Point(620, 4464)
+        Me.seFPantLeftRight.Location = New System.Drawing.Point(750, 373)
         Me.seFPantLeftRight.Name = "seFPantLeftRight"
-        Me.seFPantLeftRight.Size = New System.Drawing.Size(140, 22)
+        Me.seFPantLeftRight.Size = New System.Drawing.Size(90, 22)
+        Me.seFPantLeftRight.TabIndex = 36
         '
         'seFPantUpDown
         '
-        Me.seFPantUpDown.Location = New System.Drawing.Point(772, 4464)
+        Me.seFPantUpDown.Location = New System.Drawing.Point(466, 373)
         Me.seFPantUpDown.Name = "seFPantUpDown"
-        Me.seFPantUpDown.Size = New System.Drawing.Size(140, 22)
+        Me.seFPantUpDown.Size = New System.Drawing.Size(90, 22)
+        Me.seFPantUpDown.TabIndex = 35
         '
         'btnSave
         '
-        Me.btnSave.Location = New System.Drawing.Point(960, 12)
+        Me.btnSave.Location = New System.Drawing.Point(12, 12)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(90, 23)
+        Me.btnSave.TabIndex = 0
         Me.btnSave.Text = "Save"
         '
         'btnDone
         '
-        Me.btnDone.Location = New System.Drawing.Point(960, 42)
+        Me.btnDone.Location = New System.Drawing.Point(126, 12)
         Me.btnDone.Name = "btnDone"
         Me.btnDone.Size = New System.Drawing.Size(90, 23)
+        Me.btnDone.TabIndex = 1
         Me.btnDone.Text = "Done"
+        '
+        'lblChestEase
+        '
+        Me.lblChestEase.AutoSize = True
+        Me.lblChestEase.Location = New System.Drawing.Point(12, 46)
+        Me.lblChestEase.Name = "lblChestEase"
+        Me.lblChestEase.Text = "Chest Ease:"
+        '
+        'lblWaistEase
+        '
+        Me.lblWaistEase.AutoSize = True
+        Me.lblWaistEase.Location = New System.Drawing.Point(296, 46)
+        Me.lblWaistEase.Name = "lblWaistEase"
+        Me.lblWaistEase.Text = "Waist Ease:"
+        '
+        'lblHipEase
+        '
+        Me.lblHipEase.AutoSize = True
+        Me.lblHipEase.Location = New System.Drawing.Point(580, 46)
+        Me.lblHipEase.Name = "lblHipEase"
+        Me.lblHipEase.Text = "Hip Ease:"
+        '
+        'lblCrotchEase
+        '
+        Me.lblCrotchEase.AutoSize = True
+        Me.lblCrotchEase.Location = New System.Drawing.Point(12, 76)
+        Me.lblCrotchEase.Name = "lblCrotchEase"
+        Me.lblCrotchEase.Text = "Crotch Ease:"
+        '
+        'lblSideArmPoint
+        '
+        Me.lblSideArmPoint.AutoSize = True
+        Me.lblSideArmPoint.Location = New System.Drawing.Point(296, 76)
+        Me.lblSideArmPoint.Name = "lblSideArmPoint"
+        Me.lblSideArmPoint.Text = "Side/Arm Point:"
+        '
+        'lblSideWaistPoint
+        '
+        Me.lblSideWaistPoint.AutoSize = True
+        Me.lblSideWaistPoint.Location = New System.Drawing.Point(580, 76)
+        Me.lblSideWaistPoint.Name = "lblSideWaistPoint"
+        Me.lblSideWaistPoint.Text = "Side/Waist Point:"
+        '
+        'lblSideHipPoint
+        '
+        Me.lblSideHipPoint.AutoSize = True
+        Me.lblSideHipPoint.Location = New System.Drawing.Point(12, 106)
+        Me.lblSideHipPoint.Name = "lblSideHipPoint"
+        Me.lblSideHipPoint.Text = "Side/Hip Point:"
+        '
+        'lblArmhole
+        '
+        Me.lblArmhole.AutoSize = True
+        Me.lblArmhole.Location = New System.Drawing.Point(296, 106)
+        Me.lblArmhole.Name = "lblArmhole"
+        Me.lblArmhole.Text = "Arm Drop:"
+        '
+        'lblShoulderHeight
+        '
+        Me.lblShoulderHeight.AutoSize = True
+        Me.lblShoulderHeight.Location = New System.Drawing.Point(580, 106)
+        Me.lblShoulderHeight.Name = "lblShoulderHeight"
+        Me.lblShoulderHeight.Text = "Shoulder Height:"
+        '
+        'lblShoulderLength
+        '
+        Me.lblShoulderLength.AutoSize = True
+        Me.lblShoulderLength.Location = New System.Drawing.Point(12, 136)
+        Me.lblShoulderLength.Name = "lblShoulderLength"
+        Me.lblShoulderLength.Text = "Shoulder Length:"
+        '
+        'lblShoulderPoint
+        '
+        Me.lblShoulderPoint.AutoSize = True
+        Me.lblShoulderPoint.Location = New System.Drawing.Point(296, 136)
+        Me.lblShoulderPoint.Name = "lblShoulderPoint"
+        Me.lblShoulderPoint.Text = "Shoulder Point:"
+        '
+        'lblTummyAdj
+        '
+        Me.lblTummyAdj.AutoSize = True
+        Me.lblTummyAdj.Location = New System.Drawing.Point(580, 136)
+        Me.lblTummyAdj.Name = "lblTummyAdj"
+        Me.lblTummyAdj.Text = "Tummy Adj.:"
+        '
+        'lblFNeckDepth
+        '
+        Me.lblFNeckDepth.AutoSize = True
+        Me.lblFNeckDepth.Location = New System.Drawing.Point(12, 166)
+        Me.lblFNeckDepth.Name = "lblFNeckDepth"
+        Me.lblFNeckDepth.Text = "Front Neck Depth:"
+        '
+        'lblBNeckDepth
+        '
+        Me.lblBNeckDepth.AutoSize = True
+        Me.lblBNeckDepth.Location = New System.Drawing.Point(296, 166)
+        Me.lblBNeckDepth.Name = "lblBNeckDepth"
+        Me.lblBNeckDepth.Text = "Back Neck Depth:"
+        '
+        'lblNeckWidth
+        '
+        Me.lblNeckWidth.AutoSize = True
+        Me.lblNeckWidth.Location = New System.Drawing.Point(580, 166)
+        Me.lblNeckWidth.Name = "lblNeckWidth"
+        Me.lblNeckWidth.Text = "Neck Width:"
+        '
+        'lblNeckPoint
+        '
+        Me.lblNeckPoint.AutoSize = True
+        Me.lblNeckPoint.Location = New System.Drawing.Point(12, 196)
+        Me.lblNeckPoint.Name = "lblNeckPoint"
+        Me.lblNeckPoint.Text = "Neck Point:"
+        '
+        'lblDartOverride
+        '
+        Me.lblDartOverride.AutoSize = True
+        Me.lblDartOverride.Location = New System.Drawing.Point(296, 196)
+        Me.lblDartOverride.Name = "lblDartOverride"
+        Me.lblDartOverride.Text = "Dart Override:"
+        '
+        'lblSsMove
+        '
+        Me.lblSsMove.AutoSize = True
+        Me.lblSsMove.Location = New System.Drawing.Point(580, 196)
+        Me.lblSsMove.Name = "lblSsMove"
+        Me.lblSsMove.Text = "Sideseam Move:"
+        '
+        'lblPantHemMove
+        '
+        Me.lblPantHemMove.AutoSize = True
+        Me.lblPantHemMove.Location = New System.Drawing.Point(12, 226)
+        Me.lblPantHemMove.Name = "lblPantHemMove"
+        Me.lblPantHemMove.Text = "Pant Hem Move:"
+        '
+        'lblCfDrop
+        '
+        Me.lblCfDrop.AutoSize = True
+        Me.lblCfDrop.Location = New System.Drawing.Point(296, 226)
+        Me.lblCfDrop.Name = "lblCfDrop"
+        Me.lblCfDrop.Text = "Cf/Waist Drop:"
+        '
+        'lblCbDrop
+        '
+        Me.lblCbDrop.AutoSize = True
+        Me.lblCbDrop.Location = New System.Drawing.Point(580, 226)
+        Me.lblCbDrop.Name = "lblCbDrop"
+        Me.lblCbDrop.Text = "Cb/Waist Drop:"
+        '
+        'lblSsDrop
+        '
+        Me.lblSsDrop.AutoSize = True
+        Me.lblSsDrop.Location = New System.Drawing.Point(12, 256)
+        Me.lblSsDrop.Name = "lblSsDrop"
+        Me.lblSsDrop.Text = "Side/Waist Drop:"
+        '
+        'lblFCrotchExt
+        '
+        Me.lblFCrotchExt.AutoSize = True
+        Me.lblFCrotchExt.Location = New System.Drawing.Point(296, 256)
+        Me.lblFCrotchExt.Name = "lblFCrotchExt"
+        Me.lblFCrotchExt.Text = "Front Crotch Ext:"
+        '
+        'lblBCrotchExt
+        '
+        Me.lblBCrotchExt.AutoSize = True
+        Me.lblBCrotchExt.Location = New System.Drawing.Point(580, 256)
+        Me.lblBCrotchExt.Name = "lblBCrotchExt"
+        Me.lblBCrotchExt.Text = "Back Crotch Ext:"
+        '
+        'lblLowWaist
+        '
+        Me.lblLowWaist.AutoSize = True
+        Me.lblLowWaist.Location = New System.Drawing.Point(12, 286)
+        Me.lblLowWaist.Name = "lblLowWaist"
+        Me.lblLowWaist.Text = "Low Waist:"
+        '
+        'lblHipShape
+        '
+        Me.lblHipShape.AutoSize = True
+        Me.lblHipShape.Location = New System.Drawing.Point(296, 286)
+        Me.lblHipShape.Name = "lblHipShape"
+        Me.lblHipShape.Text = "Hip Shape:"
+        '
+        'lblHipDepth
+        '
+        Me.lblHipDepth.AutoSize = True
+        Me.lblHipDepth.Location = New System.Drawing.Point(580, 286)
+        Me.lblHipDepth.Name = "lblHipDepth"
+        Me.lblHipDepth.Text = "Hip Depth:"
+        '
+        'lblseFArmUpDown
+        '
+        Me.lblseFArmUpDown.AutoSize = True
+        Me.lblseFArmUpDown.Location = New System.Drawing.Point(12, 346)
+        Me.lblseFArmUpDown.Name = "lblseFArmUpDown"
+        Me.lblseFArmUpDown.Text = "Front Chest Level:"
+        '
+        'lblseFArmLeftRight
+        '
+        Me.lblseFArmLeftRight.AutoSize = True
+        Me.lblseFArmLeftRight.Location = New System.Drawing.Point(296, 346)
+        Me.lblseFArmLeftRight.Name = "lblseFArmLeftRight"
+        Me.lblseFArmLeftRight.Text = "Front Chest Width:"
+        '
+        'lblseBArmUpDown
+        '
+        Me.lblseBArmUpDown.AutoSize = True
+        Me.lblseBArmUpDown.Location = New System.Drawing.Point(580, 346)
+        Me.lblseBArmUpDown.Name = "lblseBArmUpDown"
+        Me.lblseBArmUpDown.Text = "Back Chest Level:"
+        '
+        'lblseBArmLeftRight
+        '
+        Me.lblseBArmLeftRight.AutoSize = True
+        Me.lblseBArmLeftRight.Location = New System.Drawing.Point(12, 376)
+        Me.lblseBArmLeftRight.Name = "lblseBArmLeftRight"
+        Me.lblseBArmLeftRight.Text = "Back Chest Width:"
+        '
+        'lblseFPantUpDown
+        '
+        Me.lblseFPantUpDown.AutoSize = True
+        Me.lblseFPantUpDown.Location = New System.Drawing.Point(296, 376)
+        Me.lblseFPantUpDown.Name = "lblseFPantUpDown"
+        Me.lblseFPantUpDown.Text = "Front Crotch Height:"
+        '
+        'lblseFPantLeftRight
+        '
+        Me.lblseFPantLeftRight.AutoSize = True
+        Me.lblseFPantLeftRight.Location = New System.Drawing.Point(580, 376)
+        Me.lblseFPantLeftRight.Name = "lblseFPantLeftRight"
+        Me.lblseFPantLeftRight.Text = "Front Crotch Width:"
+        '
+        'lblseBPantUpDown
+        '
+        Me.lblseBPantUpDown.AutoSize = True
+        Me.lblseBPantUpDown.Location = New System.Drawing.Point(12, 406)
+        Me.lblseBPantUpDown.Name = "lblseBPantUpDown"
+        Me.lblseBPantUpDown.Text = "Back Crotch Height:"
+        '
+        'lblseBPantLeftRight
+        '
+        Me.lblseBPantLeftRight.AutoSize = True
+        Me.lblseBPantLeftRight.Location = New System.Drawing.Point(296, 406)
+        Me.lblseBPantLeftRight.Name = "lblseBPantLeftRight"
+        Me.lblseBPantLeftRight.Text = "Back Crotch Width:"
+        '
+        'lblShellLength
+        '
+        Me.lblShellLength.AutoSize = True
+        Me.lblShellLength.Location = New System.Drawing.Point(580, 406)
+        Me.lblShellLength.Name = "lblShellLength"
+        Me.lblShellLength.Text = "Shell Cb/Hem Length:"
+        '
+        'lblShellSleeveLength
+        '
+        Me.lblShellSleeveLength.AutoSize = True
+        Me.lblShellSleeveLength.Location = New System.Drawing.Point(12, 436)
+        Me.lblShellSleeveLength.Name = "lblShellSleeveLength"
+        Me.lblShellSleeveLength.Text = "Shell Sleeve Length:"
+        '
+        'lblShellSleeveHemCir
+        '
+        Me.lblShellSleeveHemCir.AutoSize = True
+        Me.lblShellSleeveHemCir.Location = New System.Drawing.Point(296, 436)
+        Me.lblShellSleeveHemCir.Name = "lblShellSleeveHemCir"
+        Me.lblShellSleeveHemCir.Text = "Shell Sleeve Hem Circum:"
+        '
+        'lblShellKneeWidth
+        '
+        Me.lblShellKneeWidth.AutoSize = True
+        Me.lblShellKneeWidth.Location = New System.Drawing.Point(580, 436)
+        Me.lblShellKneeWidth.Name = "lblShellKneeWidth"
+        Me.lblShellKneeWidth.Text = "Shell Knee Width:"
+        '
+        'lblShellKneeDepth
+        '
+        Me.lblShellKneeDepth.AutoSize = True
+        Me.lblShellKneeDepth.Location = New System.Drawing.Point(12, 466)
+        Me.lblShellKneeDepth.Name = "lblShellKneeDepth"
+        Me.lblShellKneeDepth.Text = "Shell Knee Depth:"
+        '
+        'lblShellPantLength
+        '
+        Me.lblShellPantLength.AutoSize = True
+        Me.lblShellPantLength.Location = New System.Drawing.Point(296, 466)
+        Me.lblShellPantLength.Name = "lblShellPantLength"
+        Me.lblShellPantLength.Text = "Shell Pant Length:"
+        '
+        'lblShellPantHemCir
+        '
+        Me.lblShellPantHemCir.AutoSize = True
+        Me.lblShellPantHemCir.Location = New System.Drawing.Point(580, 466)
+        Me.lblShellPantHemCir.Name = "lblShellPantHemCir"
+        Me.lblShellPantHemCir.Text = "Shell Pant Hem Circum:"
+        '
+        'lblSeams
+        '
+        Me.lblSeams.AutoSize = True
+        Me.lblSeams.Location = New System.Drawing.Point(12, 496)
+        Me.lblSeams.Name = "lblSeams"
+        Me.lblSeams.Text = "Seams:"
+        '
+        'lblHem
+        '
+        Me.lblHem.AutoSize = True
+        Me.lblHem.Location = New System.Drawing.Point(296, 496)
+        Me.lblHem.Name = "lblHem"
+        Me.lblHem.Text = "Hem Width:"
+        '
+        'lblCfExtension
+        '
+        Me.lblCfExtension.AutoSize = True
+        Me.lblCfExtension.Location = New System.Drawing.Point(580, 496)
+        Me.lblCfExtension.Name = "lblCfExtension"
+        Me.lblCfExtension.Text = "Cf Extension:"
+        '
+        'lblCbExtension
+        '
+        Me.lblCbExtension.AutoSize = True
+        Me.lblCbExtension.Location = New System.Drawing.Point(12, 526)
+        Me.lblCbExtension.Name = "lblCbExtension"
+        Me.lblCbExtension.Text = "Cb Extension:"
+        '
+        'lblKneeDepth
+        '
+        Me.lblKneeDepth.AutoSize = True
+        Me.lblKneeDepth.Location = New System.Drawing.Point(296, 526)
+        Me.lblKneeDepth.Name = "lblKneeDepth"
+        Me.lblKneeDepth.Text = "Knee Depth:"
+        '
+        'lblKneeWidth
+        '
+        Me.lblKneeWidth.AutoSize = True
+        Me.lblKneeWidth.Location = New System.Drawing.Point(580, 526)
+        Me.lblKneeWidth.Name = "lblKneeWidth"
+        Me.lblKneeWidth.Text = "Knee Width:"
+        '
+        'lblPantFlare
+        '
+        Me.lblPantFlare.AutoSize = True
+        Me.lblPantFlare.Location = New System.Drawing.Point(12, 556)
+        Me.lblPantFlare.Name = "lblPantFlare"
+        Me.lblPantFlare.Text = "Pant Flare:"
+        '
+        'lblSleeveCapHeight
+        '
+        Me.lblSleeveCapHeight.AutoSize = True
+        Me.lblSleeveCapHeight.Location = New System.Drawing.Point(296, 556)
+        Me.lblSleeveCapHeight.Name = "lblSleeveCapHeight"
+        Me.lblSleeveCapHeight.Text = "Sleeve Cap Height:"
+        '
+        'lblSleeveCuffLength
+        '
+        Me.lblSleeveCuffLength.AutoSize = True
+        Me.lblSleeveCuffLength.Location = New System.Drawing.Point(580, 556)
+        Me.lblSleeveCuffLength.Name = "lblSleeveCuffLength"
+        Me.lblSleeveCuffLength.Text = "Sleeve Cuff Length:"
+        '
+        'lblSleeveCuffWidth
+        '
+        Me.lblSleeveCuffWidth.AutoSize = True
+        Me.lblSleeveCuffWidth.Location = New System.Drawing.Point(12, 586)
+        Me.lblSleeveCuffWidth.Name = "lblSleeveCuffWidth"
+        Me.lblSleeveCuffWidth.Text = "Sleeve Cuff Width:"
+        '
+        'lblSleeveElbowCir
+        '
+        Me.lblSleeveElbowCir.AutoSize = True
+        Me.lblSleeveElbowCir.Location = New System.Drawing.Point(296, 586)
+        Me.lblSleeveElbowCir.Name = "lblSleeveElbowCir"
+        Me.lblSleeveElbowCir.Text = "Sleeve Elbow Circum:"
+        '
+        'lblSleeveElbowDepth
+        '
+        Me.lblSleeveElbowDepth.AutoSize = True
+        Me.lblSleeveElbowDepth.Location = New System.Drawing.Point(580, 586)
+        Me.lblSleeveElbowDepth.Name = "lblSleeveElbowDepth"
+        Me.lblSleeveElbowDepth.Text = "Sleeve Elbow Depth:"
+        '
+        'lblSleeveHemWidth
+        '
+        Me.lblSleeveHemWidth.AutoSize = True
+        Me.lblSleeveHemWidth.Location = New System.Drawing.Point(12, 616)
+        Me.lblSleeveHemWidth.Name = "lblSleeveHemWidth"
+        Me.lblSleeveHemWidth.Text = "Sleeve Hem Width:"
+        '
+        'lblCollar
+        '
+        Me.lblCollar.AutoSize = True
+        Me.lblCollar.Location = New System.Drawing.Point(296, 616)
+        Me.lblCollar.Name = "lblCollar"
+        Me.lblCollar.Text = "Collar Width:"
+        '
+        'lblPktOpen
+        '
+        Me.lblPktOpen.AutoSize = True
+        Me.lblPktOpen.Location = New System.Drawing.Point(580, 616)
+        Me.lblPktOpen.Name = "lblPktOpen"
+        Me.lblPktOpen.Text = "Pocket Opening:"
+        '
+        'lblPktDepth
+        '
+        Me.lblPktDepth.AutoSize = True
+        Me.lblPktDepth.Location = New System.Drawing.Point(12, 646)
+        Me.lblPktDepth.Name = "lblPktDepth"
+        Me.lblPktDepth.Text = "Pocket Depth:"
+        '
+        'lblPktBag
+        '
+        Me.lblPktBag.AutoSize = True
+        Me.lblPktBag.Location = New System.Drawing.Point(296, 646)
+        Me.lblPktBag.Name = "lblPktBag"
+        Me.lblPktBag.Text = "Pocket Bag Depth:"
+        '
+        'lblBraHeight
+        '
+        Me.lblBraHeight.AutoSize = True
+        Me.lblBraHeight.Location = New System.Drawing.Point(580, 646)
+        Me.lblBraHeight.Name = "lblBraHeight"
+        Me.lblBraHeight.Text = "Bra Height:"
+        '
+        'lblUnderarmHeight
+        '
+        Me.lblUnderarmHeight.AutoSize = True
+        Me.lblUnderarmHeight.Location = New System.Drawing.Point(12, 676)
+        Me.lblUnderarmHeight.Name = "lblUnderarmHeight"
+        Me.lblUnderarmHeight.Text = "Bra Underarm Height:"
+        '
+        'lblCfHeight
+        '
+        Me.lblCfHeight.AutoSize = True
+        Me.lblCfHeight.Location = New System.Drawing.Point(296, 676)
+        Me.lblCfHeight.Name = "lblCfHeight"
+        Me.lblCfHeight.Text = "Bra Cf Height:"
+        '
+        'lblCfWidth
+        '
+        Me.lblCfWidth.AutoSize = True
+        Me.lblCfWidth.Location = New System.Drawing.Point(580, 676)
+        Me.lblCfWidth.Name = "lblCfWidth"
+        Me.lblCfWidth.Text = "Bra Cf Width:"
+        '
+        'lblCbHeight
+        '
+        Me.lblCbHeight.AutoSize = True
+        Me.lblCbHeight.Location = New System.Drawing.Point(12, 706)
+        Me.lblCbHeight.Name = "lblCbHeight"
+        Me.lblCbHeight.Text = "Bra Cb Height:"
+        '
+        'lblBraBand
+        '
+        Me.lblBraBand.AutoSize = True
+        Me.lblBraBand.Location = New System.Drawing.Point(296, 706)
+        Me.lblBraBand.Name = "lblBraBand"
+        Me.lblBraBand.Text = "Bra Band:"
+        '
+        'lblFStrapOffset
+        '
+        Me.lblFStrapOffset.AutoSize = True
+        Me.lblFStrapOffset.Location = New System.Drawing.Point(580, 706)
+        Me.lblFStrapOffset.Name = "lblFStrapOffset"
+        Me.lblFStrapOffset.Text = "Front Strap Offset:"
+        '
+        'lblBStrapOffset
+        '
+        Me.lblBStrapOffset.AutoSize = True
+        Me.lblBStrapOffset.Location = New System.Drawing.Point(12, 736)
+        Me.lblBStrapOffset.Name = "lblBStrapOffset"
+        Me.lblBStrapOffset.Text = "Back Strap Offset:"
+        '
+        'lblStrapWidth
+        '
+        Me.lblStrapWidth.AutoSize = True
+        Me.lblStrapWidth.Location = New System.Drawing.Point(296, 736)
+        Me.lblStrapWidth.Name = "lblStrapWidth"
+        Me.lblStrapWidth.Text = "Strap Width:"
+        '
+        'lblCrotchWidth
+        '
+        Me.lblCrotchWidth.AutoSize = True
+        Me.lblCrotchWidth.Location = New System.Drawing.Point(580, 736)
+        Me.lblCrotchWidth.Name = "lblCrotchWidth"
+        Me.lblCrotchWidth.Text = "Crotch Width:"
+        '
+        'lblSheathBlouse
+        '
+        Me.lblSheathBlouse.AutoSize = True
+        Me.lblSheathBlouse.Location = New System.Drawing.Point(12, 766)
+        Me.lblSheathBlouse.Name = "lblSheathBlouse"
+        Me.lblSheathBlouse.Text = "Sheath Blouse Length:"
+        '
+        'lblSheathMini
+        '
+        Me.lblSheathMini.AutoSize = True
+        Me.lblSheathMini.Location = New System.Drawing.Point(296, 766)
+        Me.lblSheathMini.Name = "lblSheathMini"
+        Me.lblSheathMini.Text = "Sheath Mini Length:"
+        '
+        'lblSheathKnee
+        '
+        Me.lblSheathKnee.AutoSize = True
+        Me.lblSheathKnee.Location = New System.Drawing.Point(580, 766)
+        Me.lblSheathKnee.Name = "lblSheathKnee"
+        Me.lblSheathKnee.Text = "Sheath Knee Length:"
+        '
+        'lblSheathMidi
+        '
+        Me.lblSheathMidi.AutoSize = True
+        Me.lblSheathMidi.Location = New System.Drawing.Point(12, 796)
+        Me.lblSheathMidi.Name = "lblSheathMidi"
+        Me.lblSheathMidi.Text = "Sheath Midi Length:"
+        '
+        'lblSheathMaxi
+        '
+        Me.lblSheathMaxi.AutoSize = True
+        Me.lblSheathMaxi.Location = New System.Drawing.Point(296, 796)
+        Me.lblSheathMaxi.Name = "lblSheathMaxi"
+        Me.lblSheathMaxi.Text = "Sheath Maxi Length:"
+        '
+        'lblSheathFloor
+        '
+        Me.lblSheathFloor.AutoSize = True
+        Me.lblSheathFloor.Location = New System.Drawing.Point(580, 796)
+        Me.lblSheathFloor.Name = "lblSheathFloor"
+        Me.lblSheathFloor.Text = "Sheath Floor Length:"
+        '
+        'lblSkirtMini
+        '
+        Me.lblSkirtMini.AutoSize = True
+        Me.lblSkirtMini.Location = New System.Drawing.Point(12, 826)
+        Me.lblSkirtMini.Name = "lblSkirtMini"
+        Me.lblSkirtMini.Text = "Skirt Mini Length:"
+        '
+        'lblSkirtKnee
+        '
+        Me.lblSkirtKnee.AutoSize = True
+        Me.lblSkirtKnee.Location = New System.Drawing.Point(296, 826)
+        Me.lblSkirtKnee.Name = "lblSkirtKnee"
+        Me.lblSkirtKnee.Text = "Skirt Knee Length:"
+        '
+        'lblSkirtMidi
+        '
+        Me.lblSkirtMidi.AutoSize = True
+        Me.lblSkirtMidi.Location = New System.Drawing.Point(580, 826)
+        Me.lblSkirtMidi.Name = "lblSkirtMidi"
+        Me.lblSkirtMidi.Text = "Skirt Midi Length:"
+        '
+        'lblSkirtMaxi
+        '
+        Me.lblSkirtMaxi.AutoSize = True
+        Me.lblSkirtMaxi.Location = New System.Drawing.Point(12, 856)
+        Me.lblSkirtMaxi.Name = "lblSkirtMaxi"
+        Me.lblSkirtMaxi.Text = "Skirt Maxi Length:"
+        '
+        'lblSkirtFloor
+        '
+        Me.lblSkirtFloor.AutoSize = True
+        Me.lblSkirtFloor.Location = New System.Drawing.Point(296, 856)
+        Me.lblSkirtFloor.Name = "lblSkirtFloor"
+        Me.lblSkirtFloor.Text = "Skirt Floor Length:"
+        '
+        'lblSleeveShortLen
+        '
+        Me.lblSleeveShortLen.AutoSize = True
+        Me.lblSleeveShortLen.Location = New System.Drawing.Point(580, 856)
+        Me.lblSleeveShortLen.Name = "lblSleeveShortLen"
+        Me.lblSleeveShortLen.Text = "Sleeve Short Length:"
+        '
+        'lblSleeveShortHem
+        '
+        Me.lblSleeveShortHem.AutoSize = True
+        Me.lblSleeveShortHem.Location = New System.Drawing.Point(12, 886)
+        Me.lblSleeveShortHem.Name = "lblSleeveShortHem"
+        Me.lblSleeveShortHem.Text = "Sleeve Short Hem:"
+        '
+        'lblSleeveElbowLen
+        '
+        Me.lblSleeveElbowLen.AutoSize = True
+        Me.lblSleeveElbowLen.Location = New System.Drawing.Point(296, 886)
+        Me.lblSleeveElbowLen.Name = "lblSleeveElbowLen"
+        Me.lblSleeveElbowLen.Text = "Sleeve Elbow Length:"
+        '
+        'lblSleeveElbowHem
+        '
+        Me.lblSleeveElbowHem.AutoSize = True
+        Me.lblSleeveElbowHem.Location = New System.Drawing.Point(580, 886)
+        Me.lblSleeveElbowHem.Name = "lblSleeveElbowHem"
+        Me.lblSleeveElbowHem.Text = "Sleeve Elbow Hem:"
+        '
+        'lblSleeveThreeQtrLen
+        '
+        Me.lblSleeveThreeQtrLen.AutoSize = True
+        Me.lblSleeveThreeQtrLen.Location = New System.Drawing.Point(12, 916)
+        Me.lblSleeveThreeQtrLen.Name = "lblSleeveThreeQtrLen"
+        Me.lblSleeveThreeQtrLen.Text = "Sleeve Three Qtr Length:"
+        '
+        'lblSleeveThreeHem
+        '
+        Me.lblSleeveThreeHem.AutoSize = True
+        Me.lblSleeveThreeHem.Location = New System.Drawing.Point(296, 916)
+        Me.lblSleeveThreeHem.Name = "lblSleeveThreeHem"
+        Me.lblSleeveThreeHem.Text = "Sleeve Three Qtr Hem:"
+        '
+        'lblSleeveWristLen
+        '
+        Me.lblSleeveWristLen.AutoSize = True
+        Me.lblSleeveWristLen.Location = New System.Drawing.Point(580, 916)
+        Me.lblSleeveWristLen.Name = "lblSleeveWristLen"
+        Me.lblSleeveWristLen.Text = "Sleeve Wrist Length:"
+        '
+        'lblSleeveWristHem
+        '
+        Me.lblSleeveWristHem.AutoSize = True
+        Me.lblSleeveWristHem.Location = New System.Drawing.Point(12, 946)
+        Me.lblSleeveWristHem.Name = "lblSleeveWristHem"
+        Me.lblSleeveWristHem.Text = "Sleeve Wrist Hem:"
+        '
+        'lblPantShorts
+        '
+        Me.lblPantShorts.AutoSize = True
+        Me.lblPantShorts.Location = New System.Drawing.Point(296, 946)
+        Me.lblPantShorts.Name = "lblPantShorts"
+        Me.lblPantShorts.Text = "Pant Shorts Length:"
+        '
+        'lblPantShortsHem
+        '
+        Me.lblPantShortsHem.AutoSize = True
+        Me.lblPantShortsHem.Location = New System.Drawing.Point(580, 946)
+        Me.lblPantShortsHem.Name = "lblPantShortsHem"
+        Me.lblPantShortsHem.Text = "Pant Shorts Hem:"
+        '
+        'lblPantBermuda
+        '
+        Me.lblPantBermuda.AutoSize = True
+        Me.lblPantBermuda.Location = New System.Drawing.Point(12, 976)
+        Me.lblPantBermuda.Name = "lblPantBermuda"
+        Me.lblPantBermuda.Text = "Pant Bermuda Length:"
+        '
+        'lblPantBermudaHem
+        '
+        Me.lblPantBermudaHem.AutoSize = True
+        Me.lblPantBermudaHem.Location = New System.Drawing.Point(296, 976)
+        Me.lblPantBermudaHem.Name = "lblPantBermudaHem"
+        Me.lblPantBermudaHem.Text = "Pant Bermuda Hem:"
+        '
+        'lblPantKnee
+        '
+        Me.lblPantKnee.AutoSize = True
+        Me.lblPantKnee.Location = New System.Drawing.Point(580, 976)
+        Me.lblPantKnee.Name = "lblPantKnee"
+        Me.lblPantKnee.Text = "Pant Knee Length:"
+        '
+        'lblPantKneeHem
+        '
+        Me.lblPantKneeHem.AutoSize = True
+        Me.lblPantKneeHem.Location = New System.Drawing.Point(12, 1006)
+        Me.lblPantKneeHem.Name = "lblPantKneeHem"
+        Me.lblPantKneeHem.Text = "Pant Knee Hem:"
+        '
+        'lblPantCapri
+        '
+        Me.lblPantCapri.AutoSize = True
+        Me.lblPantCapri.Location = New System.Drawing.Point(296, 1006)
+        Me.lblPantCapri.Name = "lblPantCapri"
+        Me.lblPantCapri.Text = "Pant Capri Length:"
+        '
+        'lblPantCapriHem
+        '
+        Me.lblPantCapriHem.AutoSize = True
+        Me.lblPantCapriHem.Location = New System.Drawing.Point(580, 1006)
+        Me.lblPantCapriHem.Name = "lblPantCapriHem"
+        Me.lblPantCapriHem.Text = "Pant Capri Hem:"
+        '
+        'lblPantAnkle
+        '
+        Me.lblPantAnkle.AutoSize = True
+        Me.lblPantAnkle.Location = New System.Drawing.Point(12, 1036)
+        Me.lblPantAnkle.Name = "lblPantAnkle"
+        Me.lblPantAnkle.Text = "Pant Ankle Length:"
+        '
+        'lblPantAnkleHem
+        '
+        Me.lblPantAnkleHem.AutoSize = True
+        Me.lblPantAnkleHem.Location = New System.Drawing.Point(296, 1036)
+        Me.lblPantAnkleHem.Name = "lblPantAnkleHem"
+        Me.lblPantAnkleHem.Text = "Pant Ankle Hem:"
+        '
+        'lblWaistFit1
+        '
+        Me.lblWaistFit1.AutoSize = True
+        Me.lblWaistFit1.Location = New System.Drawing.Point(12, 1066)
+        Me.lblWaistFit1.Name = "lblWaistFit1"
+        Me.lblWaistFit1.Text = "Waist Fit:"
+        '
+        'lblBraShape0
+        '
+        Me.lblBraShape0.AutoSize = True
+        Me.lblBraShape0.Location = New System.Drawing.Point(12, 1096)
+        Me.lblBraShape0.Name = "lblBraShape0"
+        Me.lblBraShape0.Text = "Bra Cup Shape:"
+        '
+        'lblSheathLength1
+        '
+        Me.lblSheathLength1.AutoSize = True
+        Me.lblSheathLength1.Location = New System.Drawing.Point(12, 1126)
+        Me.lblSheathLength1.Name = "lblSheathLength1"
+        Me.lblSheathLength1.Text = "Sheath Length:"
+        '
+        'lblSkirtLength1
+        '
+        Me.lblSkirtLength1.AutoSize = True
+        Me.lblSkirtLength1.Location = New System.Drawing.Point(12, 1156)
+        Me.lblSkirtLength1.Name = "lblSkirtLength1"
+        Me.lblSkirtLength1.Text = "Skirt Length:"
+        '
+        'lblSlvLength1
+        '
+        Me.lblSlvLength1.AutoSize = True
+        Me.lblSlvLength1.Location = New System.Drawing.Point(12, 1186)
+        Me.lblSlvLength1.Name = "lblSlvLength1"
+        Me.lblSlvLength1.Text = "Sleeve Length:"
+        '
+        'lblPantLength1
+        '
+        Me.lblPantLength1.AutoSize = True
+        Me.lblPantLength1.Location = New System.Drawing.Point(12, 1216)
+        Me.lblPantLength1.Name = "lblPantLength1"
+        Me.lblPantLength1.Text = "Pant Length:"
+        '
+        'lblNotes
+        '
+        Me.lblNotes.AutoSize = True
+        Me.lblNotes.Location = New System.Drawing.Point(12, 1246)
+        Me.lblNotes.Name = "lblNotes"
+        Me.lblNotes.Text = "Fit Notes:"
+        '
+        'lblEdit
+        '
+        Me.lblEdit.AutoSize = True
+        Me.lblEdit.Location = New System.Drawing.Point(12, 1334)
+        Me.lblEdit.Name = "lblEdit"
+        Me.lblEdit.Text = "Design Notes:"
         '
         'frmDefaults
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 4916)
-        Me.Controls.Add(Me.btnSave)
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(900, 600)
+        Me.Controls.Add(Me.lblEdit)
+        Me.Controls.Add(Me.lblNotes)
+        Me.Controls.Add(Me.lblPantLength1)
+        Me.Controls.Add(Me.lblSlvLength1)
+        Me.Controls.Add(Me.lblSkirtLength1)
+        Me.Controls.Add(Me.lblSheathLength1)
+        Me.Controls.Add(Me.lblBraShape0)
+        Me.Controls.Add(Me.lblWaistFit1)
+        Me.Controls.Add(Me.lblPantAnkleHem)
+        Me.Controls.Add(Me.lblPantAnkle)
+        Me.Controls.Add(Me.lblPantCapriHem)
+        Me.Controls.Add(Me.lblPantCapri)
+        Me.Controls.Add(Me.lblPantKneeHem)
+        Me.Controls.Add(Me.lblPantKnee)
+        Me.Controls.Add(Me.lblPantBermudaHem)
+        Me.Controls.Add(Me.lblPantBermuda)
+        Me.Controls.Add(Me.lblPantShortsHem)
+        Me.Controls.Add(Me.lblPantShorts)
+        Me.Controls.Add(Me.lblSleeveWristHem)
+        Me.Controls.Add(Me.lblSleeveWristLen)
+        Me.Controls.Add(Me.lblSleeveThreeHem)
+        Me.Controls.Add(Me.lblSleeveThreeQtrLen)
+        Me.Controls.Add(Me.lblSleeveElbowHem)
+        Me.Controls.Add(Me.lblSleeveElbowLen)
+        Me.Controls.Add(Me.lblSleeveShortHem)
+        Me.Controls.Add(Me.lblSleeveShortLen)
+        Me.Controls.Add(Me.lblSkirtFloor)
+        Me.Controls.Add(Me.lblSkirtMaxi)
+        Me.Controls.Add(Me.lblSkirtMidi)
+        Me.Controls.Add(Me.lblSkirtKnee)
+        Me.Controls.Add(Me.lblSkirtMini)
+        Me.Controls.Add(Me.lblSheathFloor)
+        Me.Controls.Add(Me.lblSheathMaxi)
+        Me.Controls.Add(Me.lblSheathMidi)
+        Me.Controls.Add(Me.lblSheathKnee)
+        Me.Controls.Add(Me.lblSheathMini)
+        Me.Controls.Add(Me.lblSheathBlouse)
+        Me.Controls.Add(Me.lblCrotchWidth)
+        Me.Controls.Add(Me.lblStrapWidth)
+        Me.Controls.Add(Me.lblBStrapOffset)
+        Me.Controls.Add(Me.lblFStrapOffset)
+        Me.Controls.Add(Me.lblBraBand)
+        Me.Controls.Add(Me.lblCbHeight)
+        Me.Controls.Add(Me.lblCfWidth)
+        Me.Controls.Add(Me.lblCfHeight)
+        Me.Controls.Add(Me.lblUnderarmHeight)
+        Me.Controls.Add(Me.lblBraHeight)
+        Me.Controls.Add(Me.lblPktBag)
+        Me.Controls.Add(Me.lblPktDepth)
+        Me.Controls.Add(Me.lblPktOpen)
+        Me.Controls.Add(Me.lblCollar)
+        Me.Controls.Add(Me.lblSleeveHemWidth)
+        Me.Controls.Add(Me.lblSleeveElbowDepth)
+        Me.Controls.Add(Me.lblSleeveElbowCir)
+        Me.Controls.Add(Me.lblSleeveCuffWidth)
+        Me.Controls.Add(Me.lblSleeveCuffLength)
+        Me.Controls.Add(Me.lblSleeveCapHeight)
+        Me.Controls.Add(Me.lblPantFlare)
+        Me.Controls.Add(Me.lblKneeWidth)
+        Me.Controls.Add(Me.lblKneeDepth)
+        Me.Controls.Add(Me.lblCbExtension)
+        Me.Controls.Add(Me.lblCfExtension)
+        Me.Controls.Add(Me.lblHem)
+        Me.Controls.Add(Me.lblSeams)
+        Me.Controls.Add(Me.lblShellPantHemCir)
+        Me.Controls.Add(Me.lblShellPantLength)
+        Me.Controls.Add(Me.lblShellKneeDepth)
+        Me.Controls.Add(Me.lblShellKneeWidth)
+        Me.Controls.Add(Me.lblShellSleeveHemCir)
+        Me.Controls.Add(Me.lblShellSleeveLength)
+        Me.Controls.Add(Me.lblShellLength)
+        Me.Controls.Add(Me.lblseBPantLeftRight)
+        Me.Controls.Add(Me.lblseBPantUpDown)
+        Me.Controls.Add(Me.lblseFPantLeftRight)
+        Me.Controls.Add(Me.lblseFPantUpDown)
+        Me.Controls.Add(Me.lblseBArmLeftRight)
+        Me.Controls.Add(Me.lblseBArmUpDown)
+        Me.Controls.Add(Me.lblseFArmLeftRight)
+        Me.Controls.Add(Me.lblseFArmUpDown)
+        Me.Controls.Add(Me.lblHipDepth)
+        Me.Controls.Add(Me.lblHipShape)
+        Me.Controls.Add(Me.lblLowWaist)
+        Me.Controls.Add(Me.lblBCrotchExt)
+        Me.Controls.Add(Me.lblFCrotchExt)
+        Me.Controls.Add(Me.lblSsDrop)
+        Me.Controls.Add(Me.lblCbDrop)
+        Me.Controls.Add(Me.lblCfDrop)
+        Me.Controls.Add(Me.lblPantHemMove)
+        Me.Controls.Add(Me.lblSsMove)
+        Me.Controls.Add(Me.lblDartOverride)
+        Me.Controls.Add(Me.lblNeckPoint)
+        Me.Controls.Add(Me.lblNeckWidth)
+        Me.Controls.Add(Me.lblBNeckDepth)
+        Me.Controls.Add(Me.lblFNeckDepth)
+        Me.Controls.Add(Me.lblTummyAdj)
+        Me.Controls.Add(Me.lblShoulderPoint)
+        Me.Controls.Add(Me.lblShoulderLength)
+        Me.Controls.Add(Me.lblShoulderHeight)
+        Me.Controls.Add(Me.lblArmhole)
+        Me.Controls.Add(Me.lblSideHipPoint)
+        Me.Controls.Add(Me.lblSideWaistPoint)
+        Me.Controls.Add(Me.lblSideArmPoint)
+        Me.Controls.Add(Me.lblCrotchEase)
+        Me.Controls.Add(Me.lblHipEase)
+        Me.Controls.Add(Me.lblWaistEase)
+        Me.Controls.Add(Me.lblChestEase)
         Me.Controls.Add(Me.btnDone)
+        Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.seFPantUpDown)
         Me.Controls.Add(Me.seFPantLeftRight)
         Me.Controls.Add(Me.seFArmUpDown)
@@ -1090,6 +2263,7 @@ Partial Class frmDefaults
         Me.Name = "frmDefaults"
         Me.Text = ""
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
 
@@ -1225,8 +2399,113 @@ Partial Class frmDefaults
     Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents seFPantLeftRight As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents seFPantUpDown As DevExpress.XtraEditors.SpinEdit
-
     Friend WithEvents btnSave As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblChestEase As System.Windows.Forms.Label
+    Friend WithEvents lblWaistEase As System.Windows.Forms.Label
+    Friend WithEvents lblHipEase As System.Windows.Forms.Label
+    Friend WithEvents lblCrotchEase As System.Windows.Forms.Label
+    Friend WithEvents lblSideArmPoint As System.Windows.Forms.Label
+    Friend WithEvents lblSideWaistPoint As System.Windows.Forms.Label
+    Friend WithEvents lblSideHipPoint As System.Windows.Forms.Label
+    Friend WithEvents lblArmhole As System.Windows.Forms.Label
+    Friend WithEvents lblShoulderHeight As System.Windows.Forms.Label
+    Friend WithEvents lblShoulderLength As System.Windows.Forms.Label
+    Friend WithEvents lblShoulderPoint As System.Windows.Forms.Label
+    Friend WithEvents lblTummyAdj As System.Windows.Forms.Label
+    Friend WithEvents lblFNeckDepth As System.Windows.Forms.Label
+    Friend WithEvents lblBNeckDepth As System.Windows.Forms.Label
+    Friend WithEvents lblNeckWidth As System.Windows.Forms.Label
+    Friend WithEvents lblNeckPoint As System.Windows.Forms.Label
+    Friend WithEvents lblDartOverride As System.Windows.Forms.Label
+    Friend WithEvents lblSsMove As System.Windows.Forms.Label
+    Friend WithEvents lblPantHemMove As System.Windows.Forms.Label
+    Friend WithEvents lblCfDrop As System.Windows.Forms.Label
+    Friend WithEvents lblCbDrop As System.Windows.Forms.Label
+    Friend WithEvents lblSsDrop As System.Windows.Forms.Label
+    Friend WithEvents lblFCrotchExt As System.Windows.Forms.Label
+    Friend WithEvents lblBCrotchExt As System.Windows.Forms.Label
+    Friend WithEvents lblLowWaist As System.Windows.Forms.Label
+    Friend WithEvents lblHipShape As System.Windows.Forms.Label
+    Friend WithEvents lblHipDepth As System.Windows.Forms.Label
+    Friend WithEvents lblseFArmUpDown As System.Windows.Forms.Label
+    Friend WithEvents lblseFArmLeftRight As System.Windows.Forms.Label
+    Friend WithEvents lblseBArmUpDown As System.Windows.Forms.Label
+    Friend WithEvents lblseBArmLeftRight As System.Windows.Forms.Label
+    Friend WithEvents lblseFPantUpDown As System.Windows.Forms.Label
+    Friend WithEvents lblseFPantLeftRight As System.Windows.Forms.Label
+    Friend WithEvents lblseBPantUpDown As System.Windows.Forms.Label
+    Friend WithEvents lblseBPantLeftRight As System.Windows.Forms.Label
+    Friend WithEvents lblShellLength As System.Windows.Forms.Label
+    Friend WithEvents lblShellSleeveLength As System.Windows.Forms.Label
+    Friend WithEvents lblShellSleeveHemCir As System.Windows.Forms.Label
+    Friend WithEvents lblShellKneeWidth As System.Windows.Forms.Label
+    Friend WithEvents lblShellKneeDepth As System.Windows.Forms.Label
+    Friend WithEvents lblShellPantLength As System.Windows.Forms.Label
+    Friend WithEvents lblShellPantHemCir As System.Windows.Forms.Label
+    Friend WithEvents lblSeams As System.Windows.Forms.Label
+    Friend WithEvents lblHem As System.Windows.Forms.Label
+    Friend WithEvents lblCfExtension As System.Windows.Forms.Label
+    Friend WithEvents lblCbExtension As System.Windows.Forms.Label
+    Friend WithEvents lblKneeDepth As System.Windows.Forms.Label
+    Friend WithEvents lblKneeWidth As System.Windows.Forms.Label
+    Friend WithEvents lblPantFlare As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveCapHeight As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveCuffLength As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveCuffWidth As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveElbowCir As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveElbowDepth As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveHemWidth As System.Windows.Forms.Label
+    Friend WithEvents lblCollar As System.Windows.Forms.Label
+    Friend WithEvents lblPktOpen As System.Windows.Forms.Label
+    Friend WithEvents lblPktDepth As System.Windows.Forms.Label
+    Friend WithEvents lblPktBag As System.Windows.Forms.Label
+    Friend WithEvents lblBraHeight As System.Windows.Forms.Label
+    Friend WithEvents lblUnderarmHeight As System.Windows.Forms.Label
+    Friend WithEvents lblCfHeight As System.Windows.Forms.Label
+    Friend WithEvents lblCfWidth As System.Windows.Forms.Label
+    Friend WithEvents lblCbHeight As System.Windows.Forms.Label
+    Friend WithEvents lblBraBand As System.Windows.Forms.Label
+    Friend WithEvents lblFStrapOffset As System.Windows.Forms.Label
+    Friend WithEvents lblBStrapOffset As System.Windows.Forms.Label
+    Friend WithEvents lblStrapWidth As System.Windows.Forms.Label
+    Friend WithEvents lblCrotchWidth As System.Windows.Forms.Label
+    Friend WithEvents lblSheathBlouse As System.Windows.Forms.Label
+    Friend WithEvents lblSheathMini As System.Windows.Forms.Label
+    Friend WithEvents lblSheathKnee As System.Windows.Forms.Label
+    Friend WithEvents lblSheathMidi As System.Windows.Forms.Label
+    Friend WithEvents lblSheathMaxi As System.Windows.Forms.Label
+    Friend WithEvents lblSheathFloor As System.Windows.Forms.Label
+    Friend WithEvents lblSkirtMini As System.Windows.Forms.Label
+    Friend WithEvents lblSkirtKnee As System.Windows.Forms.Label
+    Friend WithEvents lblSkirtMidi As System.Windows.Forms.Label
+    Friend WithEvents lblSkirtMaxi As System.Windows.Forms.Label
+    Friend WithEvents lblSkirtFloor As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveShortLen As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveShortHem As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveElbowLen As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveElbowHem As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveThreeQtrLen As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveThreeHem As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveWristLen As System.Windows.Forms.Label
+    Friend WithEvents lblSleeveWristHem As System.Windows.Forms.Label
+    Friend WithEvents lblPantShorts As System.Windows.Forms.Label
+    Friend WithEvents lblPantShortsHem As System.Windows.Forms.Label
+    Friend WithEvents lblPantBermuda As System.Windows.Forms.Label
+    Friend WithEvents lblPantBermudaHem As System.Windows.Forms.Label
+    Friend WithEvents lblPantKnee As System.Windows.Forms.Label
+    Friend WithEvents lblPantKneeHem As System.Windows.Forms.Label
+    Friend WithEvents lblPantCapri As System.Windows.Forms.Label
+    Friend WithEvents lblPantCapriHem As System.Windows.Forms.Label
+    Friend WithEvents lblPantAnkle As System.Windows.Forms.Label
+    Friend WithEvents lblPantAnkleHem As System.Windows.Forms.Label
+    Friend WithEvents lblWaistFit1 As System.Windows.Forms.Label
+    Friend WithEvents lblBraShape0 As System.Windows.Forms.Label
+    Friend WithEvents lblSheathLength1 As System.Windows.Forms.Label
+    Friend WithEvents lblSkirtLength1 As System.Windows.Forms.Label
+    Friend WithEvents lblSlvLength1 As System.Windows.Forms.Label
+    Friend WithEvents lblPantLength1 As System.Windows.Forms.Label
+    Friend WithEvents lblNotes As System.Windows.Forms.Label
+    Friend WithEvents lblEdit As System.Windows.Forms.Label
 
 End Class
