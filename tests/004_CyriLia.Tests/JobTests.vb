@@ -170,6 +170,27 @@ Public Class JobTests
         Done()
     End Sub
 
+    <Theory>
+    <InlineData("tbMeasure", "frmMeasure")>
+    <InlineData("tbDefaults", "frmDefaults")>
+    <InlineData("tbSave", "frmSave")>
+    Public Sub ScreenCaptionsEveryBoxAndScrollsToEveryControl(sTool As String, sForm As String)
+        Activewear()
+        If sTool = "tbMeasure" Then modStartUp.ShowForm(sForm) Else modMenuItems.GarmentToolbars(sTool)
+        Dim f As Form = Application.OpenForms(sForm)
+        Dim oLabels = f.Controls.OfType(Of Label)()
+        For Each c As Control In f.Controls
+            If TypeOf c Is TextBox OrElse TypeOf c Is UpDownBase Then
+                ' The caption sits on the box's row, to its left.
+                Assert.True(oLabels.Any(Function(l) Math.Abs(l.Top - c.Top) < 6 And l.Left < c.Left And l.Text.EndsWith(":")), c.Name)
+            End If
+        Next
+        ' A screen larger than the window scrolls to the controls below it.
+        Assert.True(f.AutoScroll)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
     <Fact>
     Public Sub HelpOpensBesideTheHomeScreen()
         Dim w = Home()
