@@ -73,9 +73,9 @@ Module modResetComponentOptions
         End Select
 
         If FNeckBtns(udtStyle.FNeckline) IsNot Nothing And udtGlobal.InterfaceStyle = 1 Then FNeckBtns(udtStyle.FNeckline).Checked = True
-        ' With interface style 0 there are no option buttons, so the neck depth is recalculated
-        ' instead.
-        If udtGlobal.InterfaceStyle = 0 Then Call ChangeFrontNeckDepth()
+        ' The neck depth is recalculated for the neckline set here, so a depth kept from the last
+        ' neckline does not deepen the Jewel.
+        Call ChangeFrontNeckDepth()
 
     End Sub
 
