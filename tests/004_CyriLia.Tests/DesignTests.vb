@@ -213,6 +213,31 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    Private Shared Function FrontNeckLength() As String
+        Dim sPage As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Dimensions.htm"))
+        Return Text.RegularExpressions.Regex.Match(sPage, "Front Neck Length:</div>\s*</td>\s*<td>\s*<div class=""textData"">([^<]*)<").Groups(1).Value
+    End Function
+
+    <Fact>
+    Public Sub StyleResetToJewelDraftsAndMeasuresTheJewelNeckline()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Click(f.optStyle7)
+        Dim sJewel As String = FrontNeckLength()
+        Assert.NotEqual("", sJewel)
+        ' A deep neckline, then the style again: the style sets the Jewel and its own depth.
+        Click(f.optFNeck35)
+        Click(f.optStyle7)
+        Assert.Equal(1, modStructures.udtStyle.FNeckline)
+        Assert.Equal(modDefaultsStructures.udtDefault.FNeckDepth, modStructures.udtSetting.FNeckDepth)
+        Assert.Equal(sJewel, FrontNeckLength())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub SweatshirtRuffleWidthIsStoredWithTheShownGathers()
         Home()
