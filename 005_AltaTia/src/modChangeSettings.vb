@@ -525,7 +525,7 @@ Partial Module modChangeSettings
             Dim dMin As Double = 0
 
             Select Case udtStyle.BNeckline
-                Case eNeckline.eStraight, eNeckline.eOffShoulder, eNeckline.eBateau, eNeckline.eSquare
+                Case eNeckline.eJewel, eNeckline.eStraight, eNeckline.eOffShoulder, eNeckline.eBateau, eNeckline.eSquare
                     cmbBNeckDepth.Properties.Items.Clear()
 
                     Select Case udtGlobal.iUnits

@@ -127,24 +127,26 @@ Partial Module modEnumerations
         TrumpetSleeve = 113
     End Enum
 
+    ' The front neckline Tags: Jewel 1 (the infant code's Round Neck), Scoop 2, Straight Vee 3, Boat 4, Sweetheart 5,
+    ' Square 6, Keyhole 10, Horseshoe 19, Cowl 20, Straight 22 (off shoulder), Sabrina 23 (drawn as the boat neck).
     Friend Enum eNeckline
         eFlowerNB = 0
         eRound = 1
         eScoop = 2
-        eCowl = 3
-        eU = 4
-        eKeyhole = 5
-        eStraight = 6
-        eV = 7
+        eCowl = 20
+        eU = 19
+        eKeyhole = 10
+        eStraight = 22
+        eV = 3
         eDeepV = 8
-        eJewel = 9
-        eBateau = 10
-        eBoatNeck = 11
+        eJewel = 1
+        eBateau = 23
+        eBoatNeck = 4
         eHalterNeck = 12
         eBowTie = 13
-        eOffShoulder = 14
-        eSquare = 15
-        eSweetheart = 16
+        eOffShoulder = 22
+        eSquare = 6
+        eSweetheart = 5
         Boat = 17
         HighNeck = 18
         OffShoulder = 19
