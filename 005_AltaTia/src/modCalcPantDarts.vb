@@ -588,7 +588,8 @@ Partial Module modCalcPantDarts
 				Case 5
 					Call Locate(FMidHip, CfWaistPt, -1 / 4, FMidCrotch)
 					Call Locate(BMidHip, CbWaistPt, -1 / 4, BMidCrotch)
-				Case 1, 6
+				' The toddlers' pants (14) take their mid hip and mid crotch points here as the pants do.
+				Case 1, 6, 14
 					
 					FWaistLen = CalcFrontWaistLength(CfWaistPt, FSideWaist, FDart)
 					BWaistLen = CalcBackWaistLength(CbWaistPt, BSideWaist, BDart)
