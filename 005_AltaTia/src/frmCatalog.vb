@@ -36,7 +36,6 @@ Public Class frmCatalog
             gsPrevFormLoadedFlag = "frmCatalog"
             ChangeGarmentType()
 
-            gActiveCAD = CAD1
             ' Skirts and pants keep their style in LStyle, the other garments in UStyle.
             If giGarmentType = 6 Or giGarmentType = 8 Then
                 iStyle = drData.Item("LStyle")

@@ -11,10 +11,10 @@ Public Class CatalogTests
     <Fact>
     Public Sub CatalogListsTheLibraryStyleAndOpensItOnItsScreen()
         Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
-        ' A skirt style as the library designer saves it: garment type 8, skirt style 2.
+        ' A skirt style as the upgrade brings it into the library: garment type 8, skirt style 5 (Circle).
         Using cn As New SqlCeConnection(modGlobals.gsLibStylesData)
             cn.Open()
-            Dim cm As New SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, ProgramFlag, UStyle, LStyle, Active) VALUES (@n, 8, 1, 0, 2, 1)", cn)
+            Dim cm As New SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, ProgramFlag, UStyle, LStyle, Active) VALUES (@n, 8, 1, 0, 5, 1)", cn)
             cm.Parameters.AddWithValue("@n", "Library_Skirt")
             cm.ExecuteNonQuery()
         End Using
@@ -31,9 +31,17 @@ Public Class CatalogTests
             .Invoke(cat, New Object() {cat.navbarGarments, New DevExpress.XtraNavBar.NavBarLinkEventArgs(link)})
         Assert.Equal(8, modGlobals.giGarmentType)
         Assert.True(oForms.frmSkirts.Visible)
-        Assert.True(oForms.frmSkirts.optStyle2.Checked)
-        Assert.Equal(oForms.frmSkirts.optStyle2.Text, modStructures.udtStyleText.LStyle)
-        Assert.True(JobTests.EntityCount(oForms.frmSkirts.CAD1) > 0)
+        Assert.True(oForms.frmSkirts.optStyle5.Checked)
+        Assert.Equal(oForms.frmSkirts.optStyle5.Text, modStructures.udtStyleText.LStyle)
+        ' The Circle skirt is redrafted on the skirt screen: its hem is an arc of half a turn or more.
+        Dim cad = oForms.frmSkirts.CAD1
+        Dim h As Long = -1, cx, cy, r, a0, span As Double, bCircle As Boolean = False
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) AndAlso Math.Abs(span) >= Math.PI - 0.01 Then bCircle = True
+            bMore = cad.Next(h)
+        Loop
+        Assert.True(bCircle, "circle skirt hem")
         Assert.Equal("Style Name: Library_Skirt", oForms.frmMain.sbStyleName.Caption)
         Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
         Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
