@@ -188,6 +188,11 @@ Partial Public Class frmDefaults
             gbSavePants = chkGarment6.Checked
             gbSaveSheaths = chkGarment7.Checked
             gbSaveSkirts = chkGarment8.Checked
+            ' Opened from Home no garment is drafted (type 0): the garment ticked is the one shown and saved.
+            If gsPrevFormLoadedFlag = "frmWelcome" AndAlso CType(sender, DevExpress.XtraEditors.CheckEdit).Checked Then
+                giGarmentType = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+                frmDefaults_Load(Me, EventArgs.Empty)
+            End If
         End If
     End Sub
 
@@ -376,8 +381,12 @@ Partial Public Class frmDefaults
         gbSavePants = False
         gbSaveSheaths = False
         gbSaveSkirts = False
-        'open chart
-        OpenPatterns()
+        ' Opened from Home, Done goes back Home; from a garment screen it reopens that screen.
+        If gsPrevFormLoadedFlag = "frmWelcome" Then
+            ShowForm(gsPrevFormLoadedFlag)
+        Else
+            OpenPatterns()
+        End If
     End Sub
 
 #End Region

@@ -148,17 +148,26 @@ Public Class StyleJobTests
                            End Sub
         t.Start()
         oForms.frmWelcome.btnDefaults.PerformClick()
-        oForms.frmDefaults.cmbGarmentType.SelectedIndex = 0
-        Assert.Equal(1, modDefaultsStructures.udtDefault.GarmentType)
-        oForms.frmDefaults.chkGarment1.Checked = True
+        ' Opened from Home, the garment ticked (Dresses) is the one shown and saved.
+        oForms.frmDefaults.chkGarment3.Checked = True
+        Assert.Equal(3, modDefaultsStructures.udtDefault.GarmentType)
+        Assert.Equal("2", oForms.frmDefaults.cmbChestEase.Text)
         oForms.frmDefaults.btnSave.PerformClick()
         Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
         Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
         Assert.True(modFitDefaultsDBRecords.CheckforFitDefaultsRecord())
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsLibStylesData)
+            cn.Open()
+            Dim cm As New System.Data.SqlServerCe.SqlCeCommand("SELECT ChestEase FROM FitDefaults WHERE GarmentType = 3", cn)
+            Assert.Equal(2.0, CDbl(cm.ExecuteScalar()))
+        End Using
         oForms.frmDefaults.btnReset.PerformClick()
         Assert.False(modFitDefaultsDBRecords.CheckforFitDefaultsRecord())
+        ' Done goes back Home.
+        oForms.frmDefaults.btnDone.PerformClick()
         t.Stop()
-        oForms.frmDefaults.Dispose()
+        Assert.True(oForms.frmWelcome.Visible)
+        oForms.frmWelcome.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
