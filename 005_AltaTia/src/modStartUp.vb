@@ -1159,24 +1159,24 @@ Module modStartUp
         Try
             '   Delete the temporary and slopers files from the Contents Folder
             sPatternsPath = gsSystemPath & "\Contents\"
-            sFilename = sPatternsPath & "torso.las"
+            sFilename = sPatternsPath & "Torso.las"
             ' And evaluates both sides, so FileInUse is called even when the file does not
             ' exist. A missing or in-use file is skipped without error.
             If IO.File.Exists(sFilename) And Not FileInUse(sFilename) Then Kill(sFilename)
 
-            sFilename = sPatternsPath & "collar.las"
+            sFilename = sPatternsPath & "Collar.las"
             If IO.File.Exists(sFilename) And Not FileInUse(sFilename) Then Kill(sFilename)
 
-            sFilename = sPatternsPath & "sleeve.las"
+            sFilename = sPatternsPath & "Sleeve.las"
             If IO.File.Exists(sFilename) And Not FileInUse(sFilename) Then Kill(sFilename)
 
-            sFilename = sPatternsPath & "lower.las"
+            sFilename = sPatternsPath & "Lower.las"
             If IO.File.Exists(sFilename) And Not FileInUse(sFilename) Then Kill(sFilename)
 
-            sFilename = sPatternsPath & "pocket.las"
+            sFilename = sPatternsPath & "Pocket.las"
             If IO.File.Exists(sFilename) And Not FileInUse(sFilename) Then Kill(sFilename)
 
-            sFilename = sPatternsPath & "facing.las"
+            sFilename = sPatternsPath & "Facing.las"
             If IO.File.Exists(sFilename) And Not FileInUse(sFilename) Then Kill(sFilename)
 
             sFilename = sPatternsPath & "patterns.las"

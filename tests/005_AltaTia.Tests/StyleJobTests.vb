@@ -77,6 +77,21 @@ Public Class StyleJobTests
     End Sub
 
     <Fact>
+    Public Sub PrintLayoutLeavesNoPieceFilesAndReprintListsNoPlaceholder()
+        Dim oForms = OpenSwimwear()
+        modMenuItems.GarmentToolbars("tbPrint")
+        Assert.True(JobTests.EntityCount(oForms.frmPrint.CADAll) > 0)
+        ' The piece files merged into the layout are gone, so the next garment's layout holds only its own.
+        For Each sName As String In {"Torso", "Sleeve", "Collar", "Lower", "Pocket", "Facing"}
+            Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents", sName & ".las")), sName)
+        Next
+        oForms.frmPrint.btnReprint.PerformClick()
+        Assert.Equal(0, oForms.frmReprint.lstPrintFiles.Items.Count)
+        oForms.frmReprint.Dispose()
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
     Public Sub FullScreenLaysOutThePiecesAndDoneReturns()
         Dim oForms = OpenSwimwear()
         modMenuItems.GarmentToolbars("tbFullScreen")
