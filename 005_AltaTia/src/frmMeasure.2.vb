@@ -545,6 +545,44 @@ Partial Public Class frmMeasure
         bChartSaved = False
     End Sub
 
+    ''' <summary>
+    ''' Print, Report and Help as 011's chart screen joins them: the chart page (Chart.htm) printed
+    ''' through this screen's rich edit, the page handed to the report editor, the help window.
+    ''' </summary>
+    Private Sub btnPrint_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.ItemClick
+        Try
+            Call GetHTMLPath("Chart", sHTMLName)
+            If gbChartLoadedFlag Then Call PrintMeasurementsHTML(sHTMLName)
+            If File.Exists(sHTMLName) Then
+                Call RTFLoadDocument(sHTMLName)
+                Call SetRTFPageStyle()
+                Call RTFAddPaginationFooter(udtMeas.ChartName, True)
+                Call PrintRTFDocument(True)
+            End If
+        Catch ex As Exception
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub btnEditor_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditor.ItemClick
+        Call GetHTMLPath("Chart", sHTMLName)
+        Call PrintMeasurementsHTML(sHTMLName)
+        Call GetReportsFilePath("Chart", sReportPath, sImagePath)
+        gsReportDocLoad = sHTMLName
+        gsReportDocSave = sReportPath & udtMeas.ChartName
+        gsPrevFormLoadedFlag = Me.Name
+        ' 005's report editor opens as a window over this screen, its rich edit holding the chart page;
+        ' closing it comes back here. The print arrays then point at this screen again.
+        Call LoadReportControlArrays()
+        Call RTFLoadDocument(gsReportDocLoad)
+        Call LoadMeasurementControlArrays()
+        frmReport.Show()
+    End Sub
+
+    Private Sub btnHelp_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.ItemClick
+        frmHelp.Show()
+    End Sub
+
     Private Sub btnDone_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDone.ItemClick, btnHome.ItemClick
         Me.Dispose()
         ShowForm("frmWelcome")

@@ -27,7 +27,7 @@ Partial Class frmReport
         '
         'rtfEdit
         '
-        Me.rtfEdit.Location = New System.Drawing.Point(10, 10)
+        Me.rtfEdit.Dock = System.Windows.Forms.DockStyle.Fill
         Me.rtfEdit.Name = "rtfEdit"
         Me.rtfEdit.Size = New System.Drawing.Size(200, 150)
         Me.PrintingSystem1.Links.AddRange(New Object() {Me.PrintableComponentLink1})

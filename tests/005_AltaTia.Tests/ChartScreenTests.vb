@@ -1,0 +1,36 @@
+Imports AltaTia
+
+''' <summary>
+''' The measurement chart screen's Print, Report and Help on the chart opened.
+''' </summary>
+Public Class ChartScreenTests
+
+    <Fact>
+    Public Sub PrintReportAndHelpShowTheChart()
+        Dim sOut As String = Path.Combine(Path.GetTempPath(), "p005_chart_" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        ' Set with gsSystemPath when the program starts from its own folder.
+        modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoMeasures.htm"
+        oForms.frmWelcome.btnMeasure.PerformClick()
+        Dim frm = oForms.frmMeasure
+        ' Print writes Chart.htm and prints it (a page image here).
+        frm.btnPrint.PerformClick()
+        Assert.Contains("Cameo_Sample_Client_Child", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Chart.htm")))
+        Assert.NotEmpty(Directory.GetFiles(sOut))
+        ' Report opens the report editor holding the chart page.
+        frm.btnEditor.PerformClick()
+        Assert.True(oForms.frmReport.Visible)
+        Assert.Contains("Cameo_Sample_Client_Child", oForms.frmReport.rtfEdit.Text)
+        oForms.frmReport.Dispose()
+        frm.btnHelp.PerformClick()
+        Assert.True(oForms.frmHelp.Visible)
+        oForms.frmHelp.Dispose()
+        Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+End Class
