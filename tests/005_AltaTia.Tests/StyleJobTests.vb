@@ -117,6 +117,26 @@ Public Class StyleJobTests
     End Sub
 
     <Fact>
+    Public Sub DecimalAndEaseChartsCloseAndReturn()
+        Dim oForms = OpenSwimwear()
+        ' Close is clicked as a user would, once the chart shows.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If oForms.frmDecimal.Visible Then oForms.frmDecimal.btnClose.PerformClick()
+                               If oForms.frmEase.Visible Then oForms.frmEase.btnClose.PerformClick()
+                           End Sub
+        t.Start()
+        modMenuItems.GarmentToolbars("tbDecimal")
+        modMenuItems.GarmentToolbars("tbEase")
+        t.Stop()
+        Assert.False(oForms.frmDecimal.Visible Or oForms.frmEase.Visible)
+        Assert.True(oForms.frmMain.Enabled)
+        oForms.frmDecimal.Dispose()
+        oForms.frmEase.Dispose()
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
     Public Sub ClickedLineLengthShowsInTheStatusBar()
         Dim oForms = OpenSwimwear()
         ' As the status bar's admin item sets them once unlocked.
