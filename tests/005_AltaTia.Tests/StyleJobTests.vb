@@ -137,6 +137,33 @@ Public Class StyleJobTests
     End Sub
 
     <Fact>
+    Public Sub AdminCodeFromTheStatusBarUnlocksTheAdminTools()
+        Dim oForms = OpenSwimwear()
+        modGlobals.gbReleaseMode = True
+        ' The code is typed into the prompt and OK clicked, as a user would.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                                   If f.Modal AndAlso f.Visible Then
+                                       For Each c As System.Windows.Forms.Control In f.Controls
+                                           If TypeOf c Is System.Windows.Forms.TextBox Then c.Text = "1961"
+                                       Next
+                                       CType(f.AcceptButton, System.Windows.Forms.IButtonControl).PerformClick()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        oForms.frmMain.sbAdmin.PerformClick()
+        t.Stop()
+        Assert.True(modGlobals.gbSaveClickedFlag)
+        Assert.False(modGlobals.gbReleaseMode)
+        Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Always, oForms.frmMain.btnSeams.Visibility)
+        modGlobals.gbSaveClickedFlag = False
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
     Public Sub ClickedLineLengthShowsInTheStatusBar()
         Dim oForms = OpenSwimwear()
         ' As the status bar's admin item sets them once unlocked.
