@@ -77,6 +77,21 @@ Public Class StyleJobTests
     End Sub
 
     <Fact>
+    Public Sub PrintLayoutLeavesNoPieceFilesAndReprintListsNoPlaceholder()
+        Dim oForms = OpenSwimwear()
+        modMenuItems.GarmentToolbars("tbPrint")
+        Assert.True(JobTests.EntityCount(oForms.frmPrint.CADAll) > 0)
+        ' The piece files merged into the layout are gone, so the next garment's layout holds only its own.
+        For Each sName As String In {"Torso", "Sleeve", "Collar", "Lower", "Pocket", "Facing"}
+            Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents", sName & ".las")), sName)
+        Next
+        oForms.frmPrint.btnReprint.PerformClick()
+        Assert.Equal(0, oForms.frmReprint.lstPrintFiles.Items.Count)
+        oForms.frmReprint.Dispose()
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
     Public Sub FullScreenLaysOutThePiecesAndDoneReturns()
         Dim oForms = OpenSwimwear()
         modMenuItems.GarmentToolbars("tbFullScreen")
@@ -98,6 +113,53 @@ Public Class StyleJobTests
         modMenuItems.GarmentToolbars("tbZoomAll")
         modMenuItems.GarmentToolbars("tbSloper")
         Assert.Equal(bShown, modStructures.udtGlobal.ShowSloper)
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub DecimalAndEaseChartsCloseAndReturn()
+        Dim oForms = OpenSwimwear()
+        ' Close is clicked as a user would, once the chart shows.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If oForms.frmDecimal.Visible Then oForms.frmDecimal.btnClose.PerformClick()
+                               If oForms.frmEase.Visible Then oForms.frmEase.btnClose.PerformClick()
+                           End Sub
+        t.Start()
+        modMenuItems.GarmentToolbars("tbDecimal")
+        modMenuItems.GarmentToolbars("tbEase")
+        t.Stop()
+        Assert.False(oForms.frmDecimal.Visible Or oForms.frmEase.Visible)
+        Assert.True(oForms.frmMain.Enabled)
+        oForms.frmDecimal.Dispose()
+        oForms.frmEase.Dispose()
+        CloseAll(oForms)
+    End Sub
+
+    <Fact>
+    Public Sub AdminCodeFromTheStatusBarUnlocksTheAdminTools()
+        Dim oForms = OpenSwimwear()
+        modGlobals.gbReleaseMode = True
+        ' The code is typed into the prompt and OK clicked, as a user would.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                                   If f.Modal AndAlso f.Visible Then
+                                       For Each c As System.Windows.Forms.Control In f.Controls
+                                           If TypeOf c Is System.Windows.Forms.TextBox Then c.Text = "1961"
+                                       Next
+                                       CType(f.AcceptButton, System.Windows.Forms.IButtonControl).PerformClick()
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        oForms.frmMain.sbAdmin.PerformClick()
+        t.Stop()
+        Assert.True(modGlobals.gbSaveClickedFlag)
+        Assert.False(modGlobals.gbReleaseMode)
+        Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Always, oForms.frmMain.btnSeams.Visibility)
+        modGlobals.gbSaveClickedFlag = False
         CloseAll(oForms)
     End Sub
 
@@ -148,17 +210,26 @@ Public Class StyleJobTests
                            End Sub
         t.Start()
         oForms.frmWelcome.btnDefaults.PerformClick()
-        oForms.frmDefaults.cmbGarmentType.SelectedIndex = 0
-        Assert.Equal(1, modDefaultsStructures.udtDefault.GarmentType)
-        oForms.frmDefaults.chkGarment1.Checked = True
+        ' Opened from Home, the garment ticked (Dresses) is the one shown and saved.
+        oForms.frmDefaults.chkGarment3.Checked = True
+        Assert.Equal(3, modDefaultsStructures.udtDefault.GarmentType)
+        Assert.Equal("2", oForms.frmDefaults.cmbChestEase.Text)
         oForms.frmDefaults.btnSave.PerformClick()
         Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
         Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
         Assert.True(modFitDefaultsDBRecords.CheckforFitDefaultsRecord())
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsLibStylesData)
+            cn.Open()
+            Dim cm As New System.Data.SqlServerCe.SqlCeCommand("SELECT ChestEase FROM FitDefaults WHERE GarmentType = 3", cn)
+            Assert.Equal(2.0, CDbl(cm.ExecuteScalar()))
+        End Using
         oForms.frmDefaults.btnReset.PerformClick()
         Assert.False(modFitDefaultsDBRecords.CheckforFitDefaultsRecord())
+        ' Done goes back Home.
+        oForms.frmDefaults.btnDone.PerformClick()
         t.Stop()
-        oForms.frmDefaults.Dispose()
+        Assert.True(oForms.frmWelcome.Visible)
+        oForms.frmWelcome.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
