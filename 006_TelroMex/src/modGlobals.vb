@@ -373,6 +373,7 @@ Module modGlobals
     Friend gbShowMovies As Boolean = False
     Friend gbShirtSleeve As Boolean = False
     Friend gbLandscapeMode As Boolean = False
+    Friend gbShowBorders As Boolean = False
     ''' <summary>
     ''' Separate from gbPrintSaveFlag above; changing one does not update the other.
     ''' </summary>
