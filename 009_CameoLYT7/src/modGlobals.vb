@@ -71,6 +71,7 @@ Module modGlobals
     'frmReport variables
     Friend gsReportDocSave As String = ""
     Friend gsReportDocLoad As String = ""
+    Friend gsFooter As String = ""
 
 
     Friend giScaleDirection As Integer = 1
@@ -96,6 +97,7 @@ Module modGlobals
     Friend gsPrevFormLoadedFlag As String = ""
 
     Friend gbLandscapeMode As Boolean = False
+    Friend gbShowBorders As Boolean = False
 
     Friend gbRotateOnPlace As Boolean = True
     'Layout globals 
