@@ -118,6 +118,12 @@ Module modControlArrays
         ctrlPrintSys = frmHelp.PrintingSystem1
     End Sub
 
+    Friend Sub LoadReportControlArrays()
+        rtfEdit = frmReport.rtfEdit
+        ctrlPrintLink = frmReport.PrintableComponentLink1
+        ctrlPrintSys = frmReport.PrintingSystem1
+    End Sub
+
     Friend Sub LoadPrintSettingsArrays()
         ' cboBaseSize is also set by LoadAlterSetupArrays, so the sub called last decides which
         ' form's base size is read.

@@ -51,6 +51,7 @@ Module modGlobals
     Friend gsReportDocSave As String = ""
     Friend gsReportDocLoad As String = ""
     Friend gbLandscapeMode As Boolean = False
+    Friend gbShowBorders As Boolean = False
 
     Friend gbShowMovies As Boolean = False
 

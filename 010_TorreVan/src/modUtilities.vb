@@ -90,6 +90,10 @@ Module modUtilities
         Return Math.Round(Number * 4) / 4
     End Function
 
+    Friend Function GetFileExtension(ByVal FileSpec As String) As String
+        Return System.IO.Path.GetExtension(FileSpec)
+    End Function
+
     ''' <summary>
     ''' Checks if the file extension is one the symbol list shows (case-insensitive).
     ''' </summary>
