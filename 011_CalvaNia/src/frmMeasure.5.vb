@@ -112,6 +112,7 @@ Partial Public Class frmMeasure
         Call GetReportsFilePath("Chart", sReportPath, sImagePath)
         gsReportDocLoad = sHTMLName
         gsReportDocSave = sReportPath & udtMeas.ChartName
+        HideForm()
         gsPrevFormLoadedFlag = Me.Name
         ShowForm("frmReport")
     End Sub
