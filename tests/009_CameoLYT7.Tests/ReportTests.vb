@@ -10,6 +10,8 @@ Public Class ReportTests
     <Fact>
     Public Sub TypedReportIsSavedReopenedAndPrinted()
         StartTests.StartUp()
+        ' As in a new process: no report path left by an earlier test's editor.
+        modGlobals.gsReportDocSave = ""
         modLicense.StartProgram()
         ' Open is refused in evaluation mode.
         modGlobals.gbRetailMode = True
