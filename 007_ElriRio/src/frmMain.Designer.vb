@@ -27,6 +27,7 @@ Partial Class frmMain
         Me.btnSketch = New DevExpress.XtraBars.BarButtonItem()
         Me.btnDraft = New DevExpress.XtraBars.BarButtonItem()
         Me.sbStyleName = New DevExpress.XtraBars.BarStaticItem()
+        Me.sbChartName = New DevExpress.XtraBars.BarStaticItem()
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
         Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
@@ -36,6 +37,7 @@ Partial Class frmMain
         Me.CADFront = New CADEngine.NET.CADControl()
         Me.CADBack = New CADEngine.NET.CADControl()
         Me.pnlOptions = New System.Windows.Forms.FlowLayoutPanel()
+        Me.cmbCharts = New DevExpress.XtraEditors.ComboBoxEdit()
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -47,8 +49,8 @@ Partial Class frmMain
         Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
-        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.sbStyleName, Me.btnFitDefaults, Me.btnSketch, Me.btnDraft})
-        Me.BarManager1.MaxItemId = 4
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.sbStyleName, Me.btnFitDefaults, Me.btnSketch, Me.btnDraft, Me.sbChartName})
+        Me.BarManager1.MaxItemId = 5
         Me.BarManager1.StatusBar = Me.StatusBar
         '
         'TopBar
@@ -85,7 +87,7 @@ Partial Class frmMain
         Me.StatusBar.DockCol = 0
         Me.StatusBar.DockRow = 0
         Me.StatusBar.DockStyle = DevExpress.XtraBars.BarDockStyle.Bottom
-        Me.StatusBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.sbStyleName)})
+        Me.StatusBar.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.sbChartName), New DevExpress.XtraBars.LinkPersistInfo(Me.sbStyleName)})
         Me.StatusBar.Text = "StatusBar"
         '
         'sbStyleName
@@ -95,40 +97,82 @@ Partial Class frmMain
         Me.sbStyleName.Name = "sbStyleName"
         Me.sbStyleName.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
         '
+        'sbChartName
+        '
+        Me.sbChartName.Caption = "Chart Name:"
+        Me.sbChartName.Id = 4
+        Me.sbChartName.Name = "sbChartName"
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Manager = Me.BarManager1
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Manager = Me.BarManager1
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Manager = Me.BarManager1
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Manager = Me.BarManager1
+        '
         'CADPattern
         '
-        Me.CADPattern.Location = New System.Drawing.Point(12, 12)
+        Me.CADPattern.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.CADPattern.Location = New System.Drawing.Point(464, 40)
         Me.CADPattern.Name = "CADPattern"
-        Me.CADPattern.Size = New System.Drawing.Size(560, 520)
+        Me.CADPattern.Size = New System.Drawing.Size(600, 800)
         Me.CADPattern.TabIndex = 0
         '
         'CADFront
         '
-        Me.CADFront.Location = New System.Drawing.Point(584, 12)
+        Me.CADFront.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.CADFront.Location = New System.Drawing.Point(1072, 40)
         Me.CADFront.Name = "CADFront"
-        Me.CADFront.Size = New System.Drawing.Size(260, 520)
+        Me.CADFront.Size = New System.Drawing.Size(300, 396)
         Me.CADFront.TabIndex = 1
         '
         'CADBack
         '
-        Me.CADBack.Location = New System.Drawing.Point(856, 12)
+        Me.CADBack.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.CADBack.Location = New System.Drawing.Point(1072, 444)
         Me.CADBack.Name = "CADBack"
-        Me.CADBack.Size = New System.Drawing.Size(260, 520)
+        Me.CADBack.Size = New System.Drawing.Size(300, 396)
         Me.CADBack.TabIndex = 2
         '
         'pnlOptions
         '
+        Me.pnlOptions.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left, System.Windows.Forms.AnchorStyles)
         Me.pnlOptions.AutoScroll = True
-        Me.pnlOptions.Location = New System.Drawing.Point(12, 544)
+        Me.pnlOptions.Controls.Add(Me.cmbCharts)
+        Me.pnlOptions.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.pnlOptions.Location = New System.Drawing.Point(8, 40)
         Me.pnlOptions.Name = "pnlOptions"
-        Me.pnlOptions.Size = New System.Drawing.Size(1104, 200)
+        Me.pnlOptions.Size = New System.Drawing.Size(448, 800)
+        Me.pnlOptions.WrapContents = False
+        '
+        'cmbCharts
+        '
+        Me.cmbCharts.Name = "cmbCharts"
+        Me.cmbCharts.Size = New System.Drawing.Size(300, 20)
         Me.pnlOptions.TabIndex = 3
         '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1128, 776)
+        Me.ClientSize = New System.Drawing.Size(1380, 880)
         Me.Controls.Add(Me.pnlOptions)
         Me.Controls.Add(Me.CADBack)
         Me.Controls.Add(Me.CADFront)
@@ -161,5 +205,7 @@ Partial Class frmMain
     Friend WithEvents CADFront As CADEngine.NET.CADControl
     Friend WithEvents CADBack As CADEngine.NET.CADControl
     Friend WithEvents pnlOptions As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents sbChartName As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents cmbCharts As DevExpress.XtraEditors.ComboBoxEdit
 
 End Class

@@ -39,6 +39,17 @@ Module modLicense
             If Not (gbRetailMode And udtModules.FENTEVEX) Then
                 udtGlobal.ProgramTitle = udtGlobal.ProgramTitle & " Evaluation"
             End If
+
+            ' The starting chart, as the sibling programs choose it: the saved women's chart, or
+            ' the sample chart in evaluation mode or when the saved name is empty or has no record.
+            udtMeas.ChartType = 1
+            If udtGlobal.WomensChartName <> "" Then udtMeas.ChartName = udtGlobal.WomensChartName
+            If gbRetailMode = False Or udtGlobal.WomensChartName = "" Or CheckforMeasurementRecord() = False Then
+                udtGlobal.WomensChartName = "Cameo_Sample_Client_Women"
+                udtMeas.ChartName = udtGlobal.WomensChartName
+            End If
+            LoadMeasurementChart()
+            frmMain.sbChartName.Caption = "Chart: " & udtMeas.ChartName
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

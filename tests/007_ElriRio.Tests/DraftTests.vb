@@ -1,38 +1,83 @@
 Imports ElriRio
 
 ''' <summary>
-''' J2: Draft on frmMain drafts the bodice centre front and back from the measurements.
+''' J2: Draft on frmMain drafts the chosen neckline, collar, closure and facings from the chart.
 ''' </summary>
 Public Class DraftTests
 
+    ''' <summary>
+    ''' The entities of a layer of the pattern view.
+    ''' </summary>
+    Private Shared Function Layer(f As frmMain, iLayer As Integer) As List(Of Long)
+        Dim lst As New List(Of Long)
+        Dim h As Long = 0
+        Dim bMore As Boolean = f.CADPattern.First(h)
+        Do While bMore
+            If f.CADPattern.GetLayer(h) = iLayer Then lst.Add(h)
+            bMore = f.CADPattern.Next(h)
+        Loop
+        Return lst
+    End Function
+
+    ''' <summary>
+    ''' Whether a line of layer 100 runs from the front neck point as long as the back neckline:
+    ''' a shawl collar's back neck edge.
+    ''' </summary>
+    Private Shared Function HasCollarEdge(f As frmMain) As Boolean
+        Dim x0, y0, x1, y1 As Double
+        For Each h As Long In Layer(f, 100)
+            f.CADPattern.GetPoint(h, 0, x0, y0)
+            f.CADPattern.GetPoint(h, 1, x1, y1)
+            If f.CADPattern.GetKind(h) = 1 AndAlso Math.Abs(x0 - modGlobals.gdpFNeckPt.X) < 0.001 AndAlso Math.Abs(y0 - modGlobals.gdpFNeckPt.Y) < 0.001 AndAlso Math.Abs(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) - modGlobals.gdBNeckLength) < 0.001 Then Return True
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' A blouse with a shawl collar, then a jacket with a band neckline, both chosen by their
+    ''' captions: each drafts its neckline and facings, and the shawl collar is cut to the chart's
+    ''' back neck, longer on a larger chart.
+    ''' </summary>
     <Fact>
-    Public Sub DraftDrawsNecklineAndCentreLines()
+    Public Sub TwoGarmentsDraftTheirNecklinesCollarsAndFacingsFromTheChart()
         StartTests.StartUp()
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Dim cmd As New System.Data.SqlServerCe.SqlCeCommand("INSERT INTO Charts (ChartName, BodyType, ChartType, Units, ChartActive, Chest, Cb, BWidth, Neck, Waist, Hip, Height, BustDepth, BustPt) VALUES ('Tall Client', 0, 1, 0, 1, 40, 17.5, 16, 15, 32, 42, 70, 11, 8)", cn)
+            cmd.ExecuteNonQuery()
+        End Using
         Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
         f.Show()
-        With modStructures.udtMeas
-            .ChestCir = 36 : .WaistCir = 28 : .HipCir = 38 : .NeckCir = 14
-            .Cf = 14 : .Cb = 16 : .FWidth = 14 : .BWidth = 14.5 : .Height = 64
-        End With
-        With modStructures.udtSetting
-            .NeckWidth = 0.25 : .FinLength = 24 : .SeamAll = 0.5 : .HemWidth = 1
-        End With
-        modStructures.udtStyle.FNeckline = 1
-        modStructures.udtStyle.BNeckline = 1
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Blouses"))
+        StartTests.Click(StartTests.Opt(f, "UStyle", "Classic"))
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Shawl"))
+        StartTests.Click(StartTests.Opt(f, "ShawlType", "Standard"))
 
         f.btnDraft.PerformClick()
 
-        ' shoulder length from the front width and neck: (14 - 14 / pi) / 2 - 5/8
-        Assert.Equal(4.15, modStructures.udtMeas.ShLth)
-        ' the front neck point lies on the shoulder line, the width of the neck away from it
-        Assert.NotEqual(0.0, modGlobals.gdpFNeckPt.X)
-        Dim h As Long = 0, n As Integer = 0
-        Dim bMore As Boolean = f.CADPattern.First(h)
-        Do While bMore
-            n += 1
-            bMore = f.CADPattern.Next(h)
-        Loop
-        Assert.True(n > 0)
+        Dim dSample As Double = modGlobals.gdBNeckLength
+        Assert.True(dSample > 3)
+        Assert.True(HasCollarEdge(f))
+        ' the shawl facing, moved beside the bodice
+        Assert.NotEmpty(Layer(f, 129))
+        Assert.NotEmpty(Layer(f, 104))
+
+        f.cmbCharts.SelectedIndex = f.cmbCharts.Properties.Items.IndexOf("Tall Client")
+        f.btnDraft.PerformClick()
+
+        Assert.True(modGlobals.gdBNeckLength > dSample)
+        Assert.True(HasCollarEdge(f))
+
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Jackets"))
+        StartTests.Click(StartTests.Opt(f, "UStyle", "Box"))
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Band"))
+        f.btnDraft.PerformClick()
+
+        ' the band neckline takes its own closure, and its facings front and back
+        Assert.Equal(14, modStructures.udtStyle.UClosure)
+        Assert.NotEmpty(Layer(f, 100))
+        Assert.NotEmpty(Layer(f, 129))
+        Assert.NotEmpty(Layer(f, 139))
         StartTests.AssertNoErrors()
         f.Dispose()
     End Sub

@@ -1,54 +1,69 @@
 Imports ElriRio
 
 ''' <summary>
-''' J1: choosing style options on frmMain keeps the others consistent.
+''' J1: choosing style options on frmMain keeps the others consistent, and the screen shows it.
 ''' </summary>
 Public Class NavigationTests
 
-    Private Shared Sub Click(c As System.Windows.Forms.Control)
-        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
-    ''' The shirt front neckline (31) forces its back neckline (17); another front neckline
-    ''' resets that back neckline again.
+    ''' The Victorian front neckline (31) forces its back neckline, Crew (17), whose button then
+    ''' shows chosen; another front neckline resets that back neckline again.
     ''' </summary>
     <Fact>
-    Public Sub ShirtFrontNecklineForcesItsBackNeckline()
+    Public Sub VictorianFrontNecklineForcesItsBackNeckline()
         StartTests.StartUp()
         Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
         f.Show()
 
-        Click(modControlArrays.FNeckBtns(31))
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Victorian"))
         Assert.Equal(31, modStructures.udtStyle.FNeckline)
         Assert.Equal(17, modStructures.udtStyle.BNeckline)
+        Assert.Same(modControlArrays.BNeckBtns(17), StartTests.Opt(f, "BNeckline", "Crew"))
+        Assert.True(modControlArrays.BNeckBtns(17).Checked)
 
-        Click(modControlArrays.FNeckBtns(1))
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Jewel"))
         Assert.NotEqual(17, modStructures.udtStyle.BNeckline)
+        Assert.False(modControlArrays.BNeckBtns(17).Checked)
         StartTests.AssertNoErrors()
         f.Dispose()
     End Sub
 
     ''' <summary>
-    ''' A back closure of 4 takes the collar back to none; two
-    ''' gores on a skirt take away the cut-on train.
+    ''' The Shawl neckline takes the shawl collar and the closure the rules give it; the Surplice
+    ''' neckline takes the surplice closure and another neckline takes it back to single
+    ''' breasted; two gores on a skirt take away the cut-on train. Each forced choice shows on its
+    ''' button, and the text of each choice is its button's caption.
     ''' </summary>
     <Fact>
-    Public Sub ClosureAndGoreRulesFollowTheChosenOptions()
+    Public Sub NecklineClosureAndGoreRulesFollowTheChosenOptions()
         StartTests.StartUp()
         Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
         f.Show()
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Blouses"))
+        StartTests.Click(StartTests.Opt(f, "UStyle", "Classic"))
+        Assert.Equal(2, modGlobals.giGarmentType)
+        Assert.Equal("Classic", modStructures.udtStyleText.UStyle)
 
-        Click(modControlArrays.CollarBtns(5))
-        Assert.Equal(5, modStructures.udtStyle.CollarStyle)
-        Click(modControlArrays.BClosureBtns(4))
-        Assert.Equal(0, modStructures.udtStyle.CollarStyle)
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Shawl"))
+        Assert.Equal(27, modStructures.udtStyle.CollarStyle)
+        Assert.True(StartTests.Opt(f, "CollarStyle", "Shawl").Checked)
+        Assert.True(modControlArrays.UClosureBtns(modStructures.udtStyle.UClosure).Checked)
 
-        modGlobals.giGarmentType = 8
-        modStructures.udtStyle.TrainStyle = 1
-        Click(modControlArrays.GoreBtns(2))
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Surplice"))
+        Assert.Equal(12, modStructures.udtStyle.UClosure)
+        Assert.True(StartTests.Opt(f, "UClosure", "Surplice").Checked)
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Jewel"))
+        Assert.Equal(3, modStructures.udtStyle.UClosure)
+        Assert.True(StartTests.Opt(f, "UClosure", "Single Breasted").Checked)
+        Assert.True(StartTests.Opt(f, "CollarStyle", "No Collar").Checked)
+
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Skirts"))
+        StartTests.Click(StartTests.Opt(f, "TrainStyle", "Cut On"))
+        Assert.Equal(1, modStructures.udtStyle.TrainStyle)
+        StartTests.Click(StartTests.Opt(f, "NumGores", "10 Gore"))
         Assert.Equal(0, modStructures.udtStyle.TrainStyle)
-        Assert.False(modControlArrays.TrainStyleBtns(1).Enabled)
+        Assert.False(StartTests.Opt(f, "TrainStyle", "Cut On").Enabled)
+        Assert.True(StartTests.Opt(f, "TrainStyle", "No Train").Checked)
         StartTests.AssertNoErrors()
         f.Dispose()
     End Sub
