@@ -444,6 +444,9 @@ Public Class frmMain
             LoadFactoryFitDefaultsSettings()
             LoadShellDefaultSettings()
             SetNewFitDefaultsGlobals()
+            ' The chosen necklines keep the depths they take.
+            If udtStyle.FNeckline > 0 Then ChangeFrontNeckDepth()
+            If udtStyle.BNeckline > 0 Then ChangeBackNeckDepth()
             ShowSettings()
         Catch ex As Exception
             Dim sFunctionName As String = MethodBase.GetCurrentMethod.Name

@@ -65,6 +65,8 @@ Public Class DraftTests
         f.cmbCharts.SelectedIndex = f.cmbCharts.Properties.Items.IndexOf("Tall Client")
         f.btnDraft.PerformClick()
 
+        ' the shawl neckline keeps its depth when the chart's defaults load
+        Assert.Equal(5.0, modStructures.udtSetting.FNeckDepth)
         Assert.True(modGlobals.gdBNeckLength > dSample)
         Assert.True(HasCollarEdge(f))
 
