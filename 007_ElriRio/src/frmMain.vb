@@ -49,6 +49,11 @@ Public Class frmMain
     Private Sub LoadMainControlArrays()
         Dim i As Integer
         Dim grp As FlowLayoutPanel
+        ' The captions are the names the code gives the values: the garment numbers as the sibling
+        ' libraries name them, the style names the navigation code's cases test, the names of the
+        ' sibling libraries' buttons in the same control arrays (this program's drafting and
+        ' sketch code number them alike), and for the front closures and back darts, which this
+        ' program numbers its own way, the names its closure, extension and sketch code gives.
         grp = NewGroup("GarmentType")
         For i = 1 To 8
             mGarmentBtns(i) = NewOption(grp, i, "Fitting|Blouses|Dresses|Jackets|Jumpsuits|Pants|Sheaths|Skirts".Split("|"c)(i - 1))
