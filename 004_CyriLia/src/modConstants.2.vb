@@ -229,7 +229,7 @@ Partial Module modConstants
 
     ' udtStyle.BNeckline, continued (optBNeck1 "Jewel"); the others have no button.
     Friend Const BNjewel As Integer = 1
-    Friend Const BNcrew As Integer = 10
+    Friend Const BNcrew As Integer = 8
     Friend Const BNstraight As Integer = 11
     Friend Const BNsabrina As Integer = 12
 

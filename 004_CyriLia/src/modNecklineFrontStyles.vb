@@ -72,6 +72,7 @@ Module modNecklineFrontStyles
         AddLineBP(dpP1, CenterTop)
         AddLineBP(dpP1, CenterBottom)
         AddLineBP(CfWaistPt, CenterBottom)
+        gdFNeckLength = LINELENGTH(FNeckPt, CenterTop) + LINELENGTH(dpP1, CenterTop) + LINELENGTH(dpP1, CenterBottom) + LINELENGTH(CfWaistPt, CenterBottom)
     End Sub
     Friend Sub DrawFrontHeartNeckline(FNeckPt As Point2d, FrontFinLength As Double, iLayerNum As Integer, LayerColor As System.Drawing.Color)
 

@@ -123,6 +123,7 @@ Module modNecklineShapesBack
                         dpP0.Y = dpBackShldPt.Y
                         AddLineBP(dpBackShldPt, dpP0)
                         AddArcBP(dpBack, dpP1, dpP0)
+                        gdBNeckLength = LENGTHOFARC(dpBack, dpP1, dpP0)
                 End Select
             Case 16
                 ' If the requested depth would drop the neck below the top limit, the neck sits 1
@@ -157,6 +158,7 @@ Module modNecklineShapesBack
                 dpP1.X = dpBack.X + 0.5
                 dpP1.Y = dpBack.Y
                 AddArcBP(dpBack, dpP1, BNeckPt)
+                gdBNeckLength = LENGTHOFARC(dpBack, dpP1, BNeckPt)
         End Select
         ' Whatever a style set while drawing, the layer and colour are always left on 100 and
         ' colUFront.
@@ -269,6 +271,7 @@ Module modNecklineShapesBack
         dpP0.X = BNeckPt.X - 1 + udtSetting.BNeckWidth
         dpP0.Y = CBNeckPt.Y + udtSetting.BNeckHeight
         AddLineBP(dpP0, CBNeckPt)
+        gdBNeckLength = LINELENGTH(dpP0, BNeckPt) + LINELENGTH(dpP0, CBNeckPt)
         If udtStyle.CbBoxPleat Then
             If giComponentFlag = 2 Then
             Else

@@ -159,6 +159,7 @@ Module modNecklineShapesFront
                         dpP1.X = 0 ' CfNeckPt is the center of the arc
                         dpP1.Y = CfNeckPt.Y + 0.25
                         Call AddArcBP(CfNeckPt, dpP1, FNeckPt)
+                        gdFNeckLength = LENGTHOFARC(CfNeckPt, dpP1, FNeckPt)
                 End Select
             Case 26
                 ' Case 26 ignores the caller's SideDartAngle and always uses 0.2.
@@ -227,6 +228,7 @@ Module modNecklineShapesFront
                         dpP0.Y = ShoulderPt.Y
                         Call AddLineBP(ShoulderPt, dpP0)
                         Call AddArcBP(CfNeckPt, dpP1, dpP0)
+                        gdFNeckLength = LENGTHOFARC(CfNeckPt, dpP1, dpP0)
                 End Select
 
             Case 13
@@ -238,11 +240,13 @@ Module modNecklineShapesFront
                 dpP1.X = -2.25 + udtSetting.FNeckWidth
                 dpP1.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
                 Call AddArcBP(dpP0, dpP1, gdpFNeckPt)
+                gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
                 dpP0.X = -2 + udtSetting.FNeckWidth
                 dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
                 dpP1.X = -0.25
                 dpP1.Y = CfNeckPt.Y
                 Call AddArcBP(dpP0, dpP1, CfNeckPt)
+                gdFNeckLength = gdFNeckLength + LENGTHOFARC(dpP0, dpP1, CfNeckPt)
             'unreleased vintage neckline here
             Case 18
                 ' The arms-eye intersection is found at the center-front neck height, then its Y
@@ -251,6 +255,7 @@ Module modNecklineShapesFront
                 Call CalcFrontUpperArmscyeInt(CfNeckPt.Y)
                 gdpFArmscyeInt.Y = CfNeckPt.Y
                 Call AddLineBP(CfNeckPt, gdpFArmscyeInt)
+                gdFNeckLength = LINELENGTH(CfNeckPt, gdpFArmscyeInt)
             Case 6
                 Call DrawBoatNeckline(BustAdj, FUDartPoint, CfNeckPt, FNeckPt, SideDartAngle)
             Case 17
@@ -671,6 +676,7 @@ Module modNecklineShapesFront
         Else
             Call AddArcBP(CenterNotch, P1, CfNeckPt)  ' draw without facing  
         End If
+        gdFNeckLength = LENGTHOFARC(CenterNotch, P1, CfNeckPt) + LINELENGTH(FNeckPt, CenterNotch)
         'draw facing: offset the arc tops
         If udtStyle.UClosure = 0 Or udtStyle.BClosure = 1 Or udtStyle.UClosure = 5 Then
             If udtSetting.SeamAll > 0 And udtStyleText.UStyle <> "Bodysuit" Then
@@ -710,7 +716,7 @@ Module modNecklineShapesFront
 
 
         ' Draws the side line from FNeckPt to the corner dpP1, then the front line from center
-        ' front at X 0 to that corner; gdFNeckLength holds only the side line. With FDarts 12
+        ' front at X 0 to that corner; gdFNeckLength holds both lines. With FDarts 12
         ' every point goes through the same LinePt step from FUDartPoint, so the square turns as a
         ' whole.
         Call GetCfNeckPoint(CfNeckPt)
@@ -742,6 +748,7 @@ Module modNecklineShapesFront
         End Select
 
         Call AddLineBP(dpP0, dpP1)
+        gdFNeckLength = gdFNeckLength + LINELENGTH(dpP0, dpP1)
 
         ' gdpCfPleatAtNeck records the pleat top for DrawCenterFrontBoxPleat and is set only when
         ' giComponentFlag is not 2.
@@ -784,6 +791,7 @@ Module modNecklineShapesFront
         End Select
 
         Call AddArcBP(dpP0, dpP1, gdpFNeckPt)
+        gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
 
 
         Select Case udtStyle.UClosure
@@ -816,8 +824,8 @@ Module modNecklineShapesFront
                     Else
                         If udtStyle.CFBoxPleat = True Then
                             Call AddLineBP(dpP0, CfNeckPt)
-                            ' Only the box-pleat branch sets gdFNeckLength here, and only to the
-                            ' straight part.
+                            ' The box-pleat branch replaces the arc's length with the straight
+                            ' part's.
                             gdFNeckLength = LINELENGTH(dpP0, CfNeckPt)
                         Else
                             Call DrawCF(dpP0, CfNeckPt)
@@ -949,6 +957,7 @@ Module modNecklineShapesFront
             Case Else
                 Call AddArcBP(CfNeckPt, dpP1, gdpFNeckPt)
         End Select
+        gdFNeckLength = LENGTHOFARC(CfNeckPt, dpP1, gdpFNeckPt)
 
         ' Pleat top for DrawCenterFrontBoxPleat, recorded only when giComponentFlag is not 2, at
         ' PleatWidth / 2 from center and CfNeckPt.Y + 0.25.
@@ -1580,6 +1589,7 @@ Module modNecklineShapesFront
         dpP1.X = -0.25
         dpP1.Y = CfNeckPt.Y
         Call AddArcBP(P0, dpP1, CfNeckPt)
+        gdFNeckLength = LENGTHOFARC(P0, dpP1, CfNeckPt)
 
     End Sub
 

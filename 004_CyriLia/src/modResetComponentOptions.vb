@@ -95,7 +95,8 @@ Module modResetComponentOptions
         End Select
 
         If BNeckBtns(udtStyle.BNeckline) IsNot Nothing And udtGlobal.InterfaceStyle = 1 Then BNeckBtns(udtStyle.BNeckline).Checked = True
-        If udtGlobal.InterfaceStyle = 0 Then Call ChangeBackNeckDepth()
+        ' As for the front, the depth kept from the last back neckline must not deepen the Jewel.
+        Call ChangeBackNeckDepth()
 
     End Sub
 

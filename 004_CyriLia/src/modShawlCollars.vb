@@ -56,6 +56,7 @@ Module modShawlCollars
         CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2) 'extend FNeck to increase dart size
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
+        gdFNeckLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         ' P6 lies on the line from CfNeckPt through gdpFNeckPt, gdBNeckLength past gdpFNeckPt; the
         ' roll angle below is taken against this line.
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)             'BNeckPt 
