@@ -213,10 +213,54 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
-    Private Shared Function FrontNeckLength() As String
+    Private Shared Function NeckLength(sSide As String) As String
         Dim sPage As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Dimensions.htm"))
-        Return Text.RegularExpressions.Regex.Match(sPage, "Front Neck Length:</div>\s*</td>\s*<td>\s*<div class=""textData"">([^<]*)<").Groups(1).Value
+        Return Text.RegularExpressions.Regex.Match(sPage, sSide & " Neck Length:</div>\s*</td>\s*<td>\s*<div class=""textData"">([^<]*)<").Groups(1).Value
     End Function
+
+    ''' <summary>
+    ''' The lengths of the entities on one layer of the pattern view, in the order they were drawn.
+    ''' </summary>
+    Private Shared Function DrawnLengths(iLayer As Integer) As List(Of Double)
+        Dim lst As New List(Of Double)
+        Dim h As Long, dLength As Double
+        Dim bOK As Boolean = modGlobals.gActiveCAD.First(h)
+        While bOK
+            If modGlobals.gActiveCAD.GetLayer(h) = iLayer AndAlso modGlobals.gActiveCAD.EntityLength(h, dLength) Then lst.Add(dLength)
+            bOK = modGlobals.gActiveCAD.Next(h)
+        End While
+        Return lst
+    End Function
+
+    <Fact>
+    Public Sub DimensionsGiveTheNeckLengthsOfTheNecklinesDrawn()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        ' Curved Vee first: a neckline that sets no length of its own would show its 8.9.
+        Click(f.optFNeck5)
+        Dim sJewelBack As String = ""
+        ' The option clicked, the piece, and the places of its neckline's entities among those the
+        ' piece draws (Sabrina starts with the shoulder stub; Funnel's neck edge is its second arc).
+        For Each oCase In {("optFNeck6", "Front", {0}), ("optFNeck7", "Front", {0}), ("optFNeck8", "Front", {0, 1}),
+                           ("optFNeck9", "Front", {0, 1}), ("optFNeck13", "Front", {0, 1}), ("optFNeck14", "Front", {1}),
+                           ("optFNeck14", "Back", {1}), ("optFNeck16", "Front", {1}), ("optFNeck35", "Front", {0, 1, 2, 3}),
+                           ("optFNeck15", "Back", {0}), ("optFNeck1", "Back", {0}), ("optBNeck4", "Back", {0}),
+                           ("optBNeck6", "Back", {0, 1}), ("optBNeck2", "Back", {0, 1}), ("optStyle7", "Back", {0})}
+            Click(f.Controls.Find(oCase.Item1, True)(0))
+            Dim lst = DrawnLengths(If(oCase.Item2 = "Front", lyUFront, lyUBack))
+            ' The page gives the whole neckline, twice the half drawn.
+            Assert.Equal(2 * oCase.Item3.Sum(Function(i) lst(i)), CDbl(NeckLength(oCase.Item2)), 1)
+            If oCase.Item1 = "optFNeck1" Then sJewelBack = NeckLength("Back")
+        Next
+        ' The style set after the deep scoop back draws the Jewel back at the Jewel's own depth.
+        Assert.Equal(1, modStructures.udtStyle.BNeckline)
+        Assert.Equal(sJewelBack, NeckLength("Back"))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
 
     <Fact>
     Public Sub StyleResetToJewelDraftsAndMeasuresTheJewelNeckline()
@@ -225,14 +269,14 @@ Public Class DesignTests
         Click(oForms.frmWelcome.btnActivewear)
         Dim f = oForms.frmActivewear
         Click(f.optStyle7)
-        Dim sJewel As String = FrontNeckLength()
+        Dim sJewel As String = NeckLength("Front")
         Assert.NotEqual("", sJewel)
         ' A deep neckline, then the style again: the style sets the Jewel and its own depth.
         Click(f.optFNeck35)
         Click(f.optStyle7)
         Assert.Equal(1, modStructures.udtStyle.FNeckline)
         Assert.Equal(modDefaultsStructures.udtDefault.FNeckDepth, modStructures.udtSetting.FNeckDepth)
-        Assert.Equal(sJewel, FrontNeckLength())
+        Assert.Equal(sJewel, NeckLength("Front"))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         f.Dispose()
         oForms.frmMain.Dispose()
