@@ -20,9 +20,10 @@ Public Class frmSave
             gsHelpFlag = Me.Name
             gbSaveStyle = True
 
-            ' The design screen's sketches are carried over before the arrays point at this form.
-            If CAD2 IsNot Nothing Then CAD2.SaveLAS(sFrontView)
-            If CAD3 IsNot Nothing Then CAD3.SaveLAS(sBackView)
+            ' The design screen's sketches are carried over before the arrays point at this form
+            ' (qualified: in this form CAD2 and CAD3 name its own views).
+            If modControlArrays.CAD2 IsNot Nothing Then modControlArrays.CAD2.SaveLAS(sFrontView)
+            If modControlArrays.CAD3 IsNot Nothing Then modControlArrays.CAD3.SaveLAS(sBackView)
 
             LoadSaveArrays()
             gsDrawFrontCAD = CAD2

@@ -22,7 +22,8 @@ Public Class SaveTests
 
         Dim sWomen = Path.Combine(modGlobals.gsSystemPath, "Patterns", "Women")
         Assert.True(File.Exists(Path.Combine(sWomen, "Skirts", "My_Skirt.pat")))
-        Assert.True(File.Exists(Path.Combine(modGlobals.gsSystemPath, "TechDrawings", "Women", "My_Skirt_FrontView.tdr")))
+        Dim sSketch = Path.Combine(modGlobals.gsSystemPath, "TechDrawings", "Women", "My_Skirt_FrontView.tdr")
+        Assert.Contains(File.ReadAllLines(sSketch), Function(l) l.StartsWith("E 14 "))
         Assert.True(oForms.frmSaveNext.Visible)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         oForms.frmSaveNext.Dispose()
