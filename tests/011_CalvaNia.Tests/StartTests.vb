@@ -39,6 +39,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartShowsWelcomeScreenInEvaluationMode()
         StartUp()
+        modStructures.udtMeas = New Measures
         modLicense.StartProgram()
 
         Dim oForms = Global.CalvaNia.My.MyProject.Forms
@@ -50,6 +51,10 @@ Public Class StartTests
         Assert.True(oForms.frmWelcome.Visible)
         Assert.Same(oForms.frmMain, oForms.frmWelcome.MdiParent)
         Assert.Equal("frmWelcome", modGlobals.gsFormFlag)
+        ' In evaluation the sample chart is loaded, so the garment screens draft from its measures.
+        Assert.Equal("Cameo_Sample_Client_Women", modStructures.udtMeas.ChartName)
+        Assert.Equal(36.0, modStructures.udtMeas.ChestCir)
+        Assert.Equal("Chart: Cameo_Sample_Client_Women", oForms.frmMain.sbChartName.Caption)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "messages.txt")))
         oForms.frmWelcome.Dispose()
