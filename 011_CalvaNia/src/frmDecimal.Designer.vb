@@ -20,8 +20,17 @@ Partial Class frmDecimal
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
+        Me.btnClose = New DevExpress.XtraEditors.SimpleButton()
 
         Me.SuspendLayout()
+        '
+        'btnClose
+        '
+        Me.btnClose.Location = New System.Drawing.Point(12, 12)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(140, 26)
+        Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnClose.Text = "Close"
 
         '
         'frmDecimal
@@ -29,6 +38,9 @@ Partial Class frmDecimal
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 300)
+        Me.Controls.Add(Me.btnClose)
+        Me.CancelButton = Me.btnClose
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
 
         Me.Name = "frmDecimal"
         Me.Text = "Decimal"
@@ -36,6 +48,6 @@ Partial Class frmDecimal
 
     End Sub
 
-
+    Friend WithEvents btnClose As DevExpress.XtraEditors.SimpleButton
 
 End Class

@@ -28,4 +28,18 @@ Public Class ViewTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub DecimalAndEaseChartsCloseWithTheirCloseButton()
+        Dim oForms = Global.CalvaNia.My.MyProject.Forms
+        ' Each chart opens modal from the View menu; its Close ends the dialog.
+        AddHandler oForms.frmDecimal.Shown, Sub(s, e) oForms.frmDecimal.btnClose.PerformClick()
+        modMenuItems.GarmentToolbars("tbDecimal")
+        Assert.Equal(System.Windows.Forms.DialogResult.OK, oForms.frmDecimal.DialogResult)
+        AddHandler oForms.frmEase.Shown, Sub(s, e) oForms.frmEase.btnClose.PerformClick()
+        modMenuItems.GarmentToolbars("tbEase")
+        Assert.Equal(System.Windows.Forms.DialogResult.OK, oForms.frmEase.DialogResult)
+        oForms.frmDecimal.Dispose()
+        oForms.frmEase.Dispose()
+    End Sub
+
 End Class
