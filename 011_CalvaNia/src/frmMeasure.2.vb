@@ -45,6 +45,7 @@ Partial Public Class frmMeasure
             End If
 
             chkShowAllCharts.Checked = udtShow.ShowAllCharts
+            chkSaveLabels.Checked = udtGlobal.MeasLabelDefaults
 
             chkChartActive.Checked = True
             udtMeas.ChartActive = True

@@ -24,6 +24,8 @@ Public Class MeasureTests
         modMenuItems.GarmentToolbars("tbCharts")
         Dim frm = oForms.frmMeasure
         Assert.True(frm.Visible)
+        ' Save Labels shows the shipped Config setting (on).
+        Assert.True(frm.chkSaveLabels.Checked)
 
         OpenFromList(frm, "Cameo_Sample_Client_Women")
         Dim sChest = frm.txtChest.Text

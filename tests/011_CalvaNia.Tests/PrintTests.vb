@@ -23,6 +23,8 @@ Public Class PrintTests
         ' Reprint lists the layouts kept from earlier runs; its Done comes back to the skirt.
         frm.btnReprint.PerformClick()
         Assert.True(oForms.frmReprint.Visible)
+        ' No run was kept yet, so the list is empty (no placeholder file in the folder).
+        Assert.Empty(oForms.frmReprint.lstPrintFiles.Items)
         oForms.frmReprint.btnDone.PerformClick()
         Assert.Equal("frmSkirts", modGlobals.gsFormFlag)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
