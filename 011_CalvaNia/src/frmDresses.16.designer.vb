@@ -254,6 +254,7 @@ Partial Class frmDresses
         '
         Me.XtraScrollableControl77.Appearance.BackColor = System.Drawing.Color.White
         Me.XtraScrollableControl77.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl77.Controls.Add(Me.optHemShape0)
         Me.XtraScrollableControl77.Controls.Add(Me.optHemShape10)
         Me.XtraScrollableControl77.Controls.Add(Me.optHemShape9)
         Me.XtraScrollableControl77.Controls.Add(Me.optHemShape8)
@@ -281,6 +282,19 @@ Partial Class frmDresses
         Me.optHemShape10.TabIndex = 56
         Me.optHemShape10.TabStop = False
         Me.optHemShape10.Tag = "10"
+        '
+        'optHemShape0
+        '
+        Me.optHemShape0.Location = New System.Drawing.Point(8, 186)
+        Me.optHemShape0.Name = "optHemShape0"
+        Me.optHemShape0.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optHemShape0.Properties.Appearance.Options.UseFont = True
+        Me.optHemShape0.Properties.Caption = "Pedestal Base"
+        Me.optHemShape0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optHemShape0.Properties.RadioGroupIndex = 1
+        Me.optHemShape0.Size = New System.Drawing.Size(108, 19)
+        Me.optHemShape0.TabStop = False
+        Me.optHemShape0.Tag = "0"
         '
         'optHemShape9
         '
@@ -798,6 +812,7 @@ Partial Class frmDresses
     Friend WithEvents GroupControl41 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents XtraScrollableControl77 As DevExpress.XtraEditors.XtraScrollableControl
     Public WithEvents optHemShape10 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents optHemShape0 As DevExpress.XtraEditors.CheckEdit
     Public WithEvents optHemShape9 As DevExpress.XtraEditors.CheckEdit
     Public WithEvents optHemShape8 As DevExpress.XtraEditors.CheckEdit
     Public WithEvents optHemShape7 As DevExpress.XtraEditors.CheckEdit

@@ -334,6 +334,15 @@ Partial Public Class frmDresses
         SetStyleOptions("SkirtGores")
     End Sub
 
+    Private Sub optHemShape_Click(sender As Object, e As EventArgs) _
+        Handles optHemShape0.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, _
+        optHemShape5.Click, optHemShape6.Click, optHemShape7.Click, optHemShape8.Click, optHemShape9.Click, optHemShape10.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.HemShape = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.HemShape = CType(sender, CheckEdit).Text
+        SetStyleOptions("HemShape")
+    End Sub
+
     Private Sub optInsetPleats_Click(sender As Object, e As EventArgs) _
         Handles optInsetPleats1.Click, optInsetPleats2.Click
         ' The Tag is the option number and the caption its name.

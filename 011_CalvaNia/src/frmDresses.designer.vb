@@ -693,6 +693,7 @@ Partial Class frmDresses
         GroupControl41 = New DevExpress.XtraEditors.GroupControl()
         XtraScrollableControl77 = New DevExpress.XtraEditors.XtraScrollableControl()
         optHemShape10 = New DevExpress.XtraEditors.CheckEdit()
+        optHemShape0 = New DevExpress.XtraEditors.CheckEdit()
         optHemShape9 = New DevExpress.XtraEditors.CheckEdit()
         optHemShape8 = New DevExpress.XtraEditors.CheckEdit()
         optHemShape7 = New DevExpress.XtraEditors.CheckEdit()

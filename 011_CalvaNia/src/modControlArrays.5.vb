@@ -632,6 +632,7 @@ Partial Module modControlArrays
         HemBtns(8) = frmDresses.optHem8
         HemBtns(9) = frmDresses.optHem9
 
+        HemShapeBtns(0) = frmDresses.optHemShape0
         HemShapeBtns(1) = frmDresses.optHemShape1
         HemShapeBtns(2) = frmDresses.optHemShape2
         HemShapeBtns(3) = frmDresses.optHemShape3

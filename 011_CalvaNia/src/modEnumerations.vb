@@ -1023,10 +1023,10 @@ Partial Module modEnumerations
     End Enum
 
     ' The hem shape buttons' Tags as 005's GetHemShapeDrawing numbers the same symbols: 1 Straight, 2 Shirt Tail,
-    ' 3 V-Front, 4 and 5 the side vees, 6 Rounded, 8 Fish Tail, 9 High/Low, 10 V Front/Back; the shapes this program
-    ' has no button for are past them.
+    ' 3 V-Front, 4 and 5 the side vees, 6 Rounded, 8 Fish Tail, 9 High/Low, 10 V Front/Back; the dress screen's
+    ' Pedestal Base takes the arrays' free slot 0; the shapes this program has no button for are past them.
     Friend Enum eHemShape
-        Angled = 0
+        Angled = 24
         Fish = 8
         Fishtail = 2
         VFront = 3
@@ -1043,7 +1043,7 @@ Partial Module modEnumerations
         Bell = 14
         SplitAndDoubleExtended = 15
         Scallop = 16
-        PedestalBase = 17
+        PedestalBase = 0
         Abbreviated = 18
         Flared = 19
         Train = 20

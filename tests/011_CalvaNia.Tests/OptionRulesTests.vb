@@ -1,0 +1,41 @@
+Imports System.Reflection
+Imports CalvaNia
+
+''' <summary>
+''' Option rules that index the screens' option buttons by their numbers: the dress bodice lengths and
+''' the front darts on Blouses and Sheaths.
+''' </summary>
+Public Class OptionRulesTests
+
+    Private Shared Function OpenScreen(iGarment As Integer, sForm As String) As System.Windows.Forms.Form
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = iGarment
+        modStartUp.ChangeGarmentType()
+        Return oForms.frmMain.MdiChildren.Single(Function(f) f.Name = sForm)
+    End Function
+
+    Private Shared Function Opt(frm As System.Windows.Forms.Form, sName As String) As DevExpress.XtraEditors.CheckEdit
+        Return CType(frm.GetType().GetProperty(sName, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(frm), DevExpress.XtraEditors.CheckEdit)
+    End Function
+
+    Private Shared Sub Click(opt As DevExpress.XtraEditors.CheckEdit)
+        opt.Checked = True
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub DropWaistTakesThePedestalBaseHemOffTheDress()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Click(Opt(frm, "optHemShape0"))
+        Assert.Equal("Pedestal Base", modStructures.udtStyleText.HemShape)
+        ' Drop Waist: the pedestal base is no longer offered and the hem returns to Straight.
+        Click(Opt(frm, "optBodLength4"))
+        Assert.False(Opt(frm, "optHemShape0").Enabled)
+        Assert.Equal(1, modStructures.udtStyle.HemShape)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+End Class
