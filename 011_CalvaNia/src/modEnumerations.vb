@@ -1355,39 +1355,42 @@ Partial Module modEnumerations
         LapWrap = 1
     End Enum
 
+    ' The front neckline buttons' Tags (optFNeck1-30, 33-35) that FNeckBtns is indexed by: a name with its own caption
+    ' takes its Tag (Jewel 1, Scoop 2, Straight Vee 3, Boat 4, Sweetheart 5, Square 6, Funnel 7, Keyhole 10, Cowl 20,
+    ' Crew Neck 33), one without takes the nearest shape's (Plunge the Vee Boat that modNecklineNavigation calls Plunge).
     Friend Enum enumFNecklineStyle
-        Sweetheart_Shape2 = 0
-        Celas_Shape2 = 101
-        Plunge_Shape2 = 102
-        Keyhole_Caress_Shape3 = 103
-        Keyhole_Jewel_Shape3 = 104
-        Slit_Neck_Dress = 105
+        Sweetheart_Shape2 = 5
+        Celas_Shape2 = 16
+        Plunge_Shape2 = 17
+        Keyhole_Caress_Shape3 = 10
+        Keyhole_Jewel_Shape3 = 10
+        Slit_Neck_Dress = 10
         Scoop_Neck = 2
-        Celas_Shape1 = 107
-        Sloped_Turtleneck = 108
-        Sweetheart_Shape1 = 109
-        Derby_Straight_High = 110
-        Derby_Slope_Uneven = 111
-        Round_Neck_Gathered = 112
-        Round_Neck = 113
-        Asymmetric_Neck = 114
-        Turtleneck = 115
-        Keyhole_Caress_Shape2 = 116
-        Keyhole_Jewel_Shape2 = 117
-        Mandarin_Neck = 118
+        Celas_Shape1 = 19
+        Sloped_Turtleneck = 15
+        Sweetheart_Shape1 = 5
+        Derby_Straight_High = 22
+        Derby_Slope_Uneven = 26
+        Round_Neck_Gathered = 25
+        Round_Neck = 1
+        Asymmetric_Neck = 30
+        Turtleneck = 15
+        Keyhole_Caress_Shape2 = 10
+        Keyhole_Jewel_Shape2 = 10
+        Mandarin_Neck = 14
         Funnel_Neck = 7
-        Wrap_Neck = 120
+        Wrap_Neck = 13
         Cowl_Neck = 20
-        Halter_Neck = 122
-        Off_Shoulder = 123
-        One_Shoulder = 124
-        Keyhole_Caress_Shape4 = 125
-        Keyhole_Jewel_Shape4 = 126
-        Oval_Neck_Gathered = 127
+        Halter_Neck = 9
+        Off_Shoulder = 23
+        One_Shoulder = 30
+        Keyhole_Caress_Shape4 = 10
+        Keyhole_Jewel_Shape4 = 10
+        Oval_Neck_Gathered = 25
         Crew_Neck = 33
         Jewel = 1
         Bateau = 4
-        V_Neck = 31
+        V_Neck = 3
         Square_Neck = 6
     End Enum
 
@@ -1406,24 +1409,26 @@ Partial Module modEnumerations
         Straight = 1
     End Enum
 
+    ' The front dart buttons' Tags (optFDarts0-17): No Darts 0, French 2, Waist 3; the dart styles these screens have
+    ' no button for are past them.
     Friend Enum enumHiddenFDarts
         NONE = 0
-        Tucks_Darts = 1
+        Tucks_Darts = 18
         Tucks_France = 2
-        Gathers_Tucks_Darts = 3
-        Gathers = 4
-        Empire_Dart = 5
-        Waist_Dart = 6
-        Waist_France = 7
-        Raglan_Dart = 8
-        Center_Release_Tucks = 9
-        Side_Release_Tucks = 10
-        Pleats = 11
-        Clock_Dart = 12
-        Twist_Clock_Dart = 13
-        Velvet_Waist_Dart = 14
-        Cluster_Dart = 15
-        Modified_Darts = 16
+        Gathers_Tucks_Darts = 19
+        Gathers = 20
+        Empire_Dart = 21
+        Waist_Dart = 3
+        Waist_France = 22
+        Raglan_Dart = 23
+        Center_Release_Tucks = 24
+        Side_Release_Tucks = 25
+        Pleats = 26
+        Clock_Dart = 27
+        Twist_Clock_Dart = 28
+        Velvet_Waist_Dart = 29
+        Cluster_Dart = 30
+        Modified_Darts = 31
     End Enum
 
     Friend Enum enumLength

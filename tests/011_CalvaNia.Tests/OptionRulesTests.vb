@@ -38,4 +38,24 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    <Theory>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses")>
+    <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
+    Public Sub EveryFrontDartOptionSetsItsRules(iGarment As Integer, sForm As String)
+        Dim frm = OpenScreen(iGarment, sForm)
+        For i = 0 To 17
+            Click(Opt(frm, "optFDarts" & i))
+            Assert.Equal(i, modStructures.udtStyle.FDarts)
+        Next
+        ' French darts take the Sweetheart neckline off and return a Sweetheart front to Jewel.
+        Click(Opt(frm, "optFDarts0"))
+        Click(Opt(frm, "optFNeck5"))
+        Click(Opt(frm, "optFDarts2"))
+        Assert.False(Opt(frm, "optFNeck5").Enabled)
+        Assert.Equal(1, modStructures.udtStyle.FNeckline)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
