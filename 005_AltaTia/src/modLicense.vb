@@ -42,6 +42,19 @@ Module modLicense
             If Not (gbRetailMode And udtModules.VELROVEX) Then
                 udtGlobal.ProgramTitle = udtGlobal.ProgramTitle & " Evaluation"
             End If
+
+            ' The starting chart, as the siblings choose it: the saved one, or the children's sample
+            ' chart in evaluation or when the saved name is empty or has no record.
+            udtMeas.ChartType = 1
+            If udtGlobal.WomensChartName <> "" Then
+                udtMeas.ChartName = udtGlobal.WomensChartName
+            End If
+            If gbRetailMode = False Or udtGlobal.WomensChartName = "" Or CheckforMeasurementRecord() = False Then
+                udtGlobal.WomensChartName = "Cameo_Sample_Client_Child"
+                udtMeas.ChartName = udtGlobal.WomensChartName
+            End If
+            LoadMeasurementChart()
+            frmMain.sbChartName.Caption = "Chart: " & udtMeas.ChartName
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

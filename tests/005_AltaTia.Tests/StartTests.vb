@@ -46,6 +46,10 @@ Public Class StartTests
         Assert.True(oForms.frmWelcome.Visible)
         Assert.Same(oForms.frmMain, oForms.frmWelcome.MdiParent)
         Assert.Equal("frmWelcome", modGlobals.gsFormFlag)
+        ' The garment screens draft from the children's sample chart, shown on the status bar.
+        Assert.Equal("Cameo_Sample_Client_Child", modStructures.udtMeas.ChartName)
+        Assert.True(modStructures.udtMeas.ChestCir > 0)
+        Assert.Equal("Chart: Cameo_Sample_Client_Child", oForms.frmMain.sbChartName.Caption)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "messages.txt")))
         oForms.frmWelcome.Dispose()
