@@ -215,7 +215,7 @@ Module modDesignerEnums
     End Enum
 
     Friend Enum GarTypes
-        Bodice = 2
+        Bodice = 1
         Blouse = 2
         DressOrSkirt = 3
         Jacket = 4

@@ -39,13 +39,90 @@ Public Class DesignerTests
         Assert.Equal({"Classic", "Peplum", "Raglan"}, g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption).ToArray())
         Assert.Equal(2, modGlobals.giGarmentType)
         Assert.Equal("Classic", modStructures.udtStyleText.UStyle)
-        Assert.Equal({"TopClassic", "TopShort"}, Symbols(Forms.frmWDesigner.CAD2).Take(2).ToArray())
-        Assert.Equal({"TopClassicBack", "TopShortBack"}, Symbols(Forms.frmWDesigner.CAD3).Take(2).ToArray())
+        Assert.Equal({"Classic", "SideDartR", "SideDartL"}, Symbols(Forms.frmWDesigner.CAD2).Take(3).ToArray())
+        Assert.Equal({"Classic", "BShoulderDartsR", "BShoulderDartsL"}, Symbols(Forms.frmWDesigner.CAD3).Take(3).ToArray())
 
         ' Picking Peplum in the Style gallery (the gallery's ItemClick handler's call) redraws both views.
         modVELROVEXDesignerForm.VELROVEXDesignerGalleryItemClick("Style", 2, "Peplum")
-        Assert.Equal("TopPeplum", Symbols(Forms.frmWDesigner.CAD2)(0))
-        Assert.Equal("TopPeplumBack", Symbols(Forms.frmWDesigner.CAD3)(0))
+        Assert.Contains("FittedWaistline", Symbols(Forms.frmWDesigner.CAD2))
+        Assert.Contains("FittedWaistline", Symbols(Forms.frmWDesigner.CAD3))
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A top taken through every Next Option step: on each step, picking its shown options (the
+    ''' gallery's ItemClick handler's call) changes the front or the back sketch.
+    ''' </summary>
+    <Theory>
+    <InlineData(0, "Classic")>
+    <InlineData(0, "Raglan")>
+    <InlineData(2, "Classic")>
+    <InlineData(2, "Tee Shirt")>
+    Public Sub EveryOptionStepChangesTheSketch(ByVal iBody As Integer, ByVal sStyle As String)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Dim btnNext As DevExpress.XtraBars.BarButtonItem, galleries() As DevExpress.XtraBars.Ribbon.GalleryControl
+        Dim cadFront As CADEngine.NET.CADControl, cadBack As CADEngine.NET.CADControl
+        If iBody = 0 Then
+            Forms.frmWelcome.btnWomen.PerformClick()
+            With Forms.frmWDesigner
+                galleries = {.galleryStyle, .galleryOptions1, .galleryOptions2, .galleryOptions3}
+                btnNext = .btnNext : cadFront = .CAD2 : cadBack = .CAD3
+            End With
+        Else
+            Forms.frmWelcome.btnChildren.PerformClick()
+            With Forms.frmCDesigner
+                galleries = {.galleryStyle, .galleryOptions1, .galleryOptions2, .galleryOptions3}
+                btnNext = .btnNext : cadFront = .CAD2 : cadBack = .CAD3
+            End With
+        End If
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Dim Pick = Sub(g As String, i As DevExpress.XtraBars.Ribbon.GalleryItem)
+                       If iBody = 0 Then
+                           modVELROVEXDesignerForm.VELROVEXDesignerGalleryItemClick(g, CInt(i.Tag), i.Caption)
+                       Else
+                           modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick(g, CInt(i.Tag), i.Caption)
+                       End If
+                   End Sub
+        Pick("Style", galleries(0).Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(i) i.Caption = sStyle))
+        Dim sSteps As New List(Of String)
+        Do
+            btnNext.PerformClick()
+            If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+            sSteps.Add(modGlobals.gsCurrentNav)
+            Dim sBefore As String = String.Join(",", Symbols(cadFront)) & "|" & String.Join(",", Symbols(cadBack))
+            Dim iChanges As Integer = 0
+            For Each g As DevExpress.XtraBars.Ribbon.GalleryItemGroup In galleries.SelectMany(Function(c) c.Gallery.Groups.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItemGroup)).ToList()
+                For Each i As DevExpress.XtraBars.Ribbon.GalleryItem In g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Where(Function(x) x.Visible).ToList()
+                    Pick(g.Caption, i)
+                    Dim sAfter As String = String.Join(",", Symbols(cadFront)) & "|" & String.Join(",", Symbols(cadBack))
+                    If sAfter <> sBefore Then iChanges += 1
+                    sBefore = sAfter
+                Next
+            Next
+            Assert.True(iChanges > 0, modGlobals.gsCurrentNav & " leaves the sketch as it was")
+        Loop
+        Assert.True(sSteps.Count >= 15, String.Join(",", sSteps))
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Tops, Peasant, then Next Option: the Yokes step shows its front and back yoke items.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenPeasantGoesOnToYokes()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 3, "Peasant")
+        Forms.frmCDesigner.btnNext.PerformClick()
+
+        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmCDesigner.galleryStyle.Gallery.Groups(0)
+        Assert.Equal("Yokes", g.Caption)
+        Assert.Equal(3, g.Items.Count)
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
     End Sub
