@@ -1,207 +1,339 @@
-''' <summary>
-''' The women's designer (VELROVEX) front and back sketches.
-''' Each sketch is built as the men's designer builds its own: the view is cleared and hidden,
-''' the outline of the chosen style is placed, then the symbols of the chosen length and options,
-''' and the view is shown zoomed to all. Every symbol is placed at the origin dpP0, so each is
-''' drawn against the same origin and they line up as overlays. The symbol names are the garment
-''' prefix and the option's name or number; a name missing from the loaded libraries places a
-''' named placeholder.
-''' </summary>
-Module modVELROVEXDrawings
-
-    Private dpP0 As modStructures.Point2d
-    Private SymbolName As String = ""
-    Private iLength As Integer = 0
+Partial Module modVELROVEXDrawings
 
     ''' <summary>
-    ''' Front and back sketch of the chosen accessories style.
+    ''' Every symbol placed in this routine uses this one insertion point, so all symbols share the
+    ''' same origin.
     ''' </summary>
-    Friend Sub VELROVEXGetAccessoriesDrawing()
-        Call VELROVEXDrawStyle("Accessory", udtStyleText.UStyle, True)
-    End Sub
+    Dim dpP0 As Point2d
+    Dim bReturnVal As Boolean = False
+    Dim SymbolName As String = ""
+    ''' <summary>
+    ''' Refreshed at the start of each blouse drawing, before any symbol is placed.
+    ''' </summary>
+    Dim iLength As Integer = 0
+    Dim sClosure As String = ""
+    Dim sNeck As String = ""
+    Dim sCollar As String = ""
+    Dim sOpenExt As String = ""
 
     ''' <summary>
-    ''' Front and back sketch of the chosen blouse style.
+    ''' Builds the front view in a fixed order of passes: armhole, style body symbol, front darts,
+    ''' side and hem shape, neckline, pleats, yoke, sleeves, hem treatment, pockets. It then shows
+    ''' and zooms the front and finally draws the back view.
     ''' </summary>
     Friend Sub VELROVEXGetBlouseDrawing()
-        Call VELROVEXDrawStyle("Top", udtStyleText.UStyle, True)
-    End Sub
 
-    ''' <summary>
-    ''' Front and back sketch of the chosen dress style.
-    ''' </summary>
-    Friend Sub VELROVEXGetDressDrawing()
-        Call VELROVEXDrawStyle("Dress", udtStyleText.UStyle, True)
-    End Sub
+        iLength = VELROVEXGetDrawingLength()
 
-    ''' <summary>
-    ''' Front and back sketch of the chosen jacket style.
-    ''' </summary>
-    Friend Sub VELROVEXGetJacketDrawing()
-        Call VELROVEXDrawStyle("Jacket", udtStyleText.UStyle, True)
-    End Sub
+        ' The canvas stays hidden while it is cleared and rebuilt. It is shown again only after
+        ' all front geometry is placed and deselected.
+        gsDrawFrontCAD.Visible = False
+        gsDrawFrontCAD.ClearDrawing()
 
-    ''' <summary>
-    ''' Front and back sketch of the chosen jumpsuit style.
-    ''' </summary>
-    Friend Sub VELROVEXGetJumpsuitDrawing()
-        Call VELROVEXDrawStyle("Jumpsuit", udtStyleText.UStyle, True)
-    End Sub
+        ' The armhole is drawn for every style, before the style symbols.
+        VELROVEXGetArmholeStyleDrawing()
 
-    ''' <summary>
-    ''' Front and back sketch of the chosen pants style.
-    ''' </summary>
-    Friend Sub VELROVEXGetPantsDrawing()
-        Call VELROVEXDrawStyle("Pant", udtStyleText.LStyle, False)
-    End Sub
-
-    ''' <summary>
-    ''' Front and back sketch of the chosen sheath style.
-    ''' </summary>
-    Friend Sub VELROVEXGetSheathDrawing()
-        Call VELROVEXDrawStyle("Sheath", udtStyleText.UStyle, True)
-    End Sub
-
-    ''' <summary>
-    ''' Front and back sketch of the chosen skirt style.
-    ''' </summary>
-    Friend Sub VELROVEXGetSkirtDrawing()
-        Call VELROVEXDrawStyle("Skirt", udtStyleText.LStyle, False)
-    End Sub
-
-    ''' <summary>
-    ''' Front and back sketch of the chosen foundation style.
-    ''' </summary>
-    Friend Sub VELROVEXGetFoundationDrawing()
-        Call VELROVEXDrawStyle("Foundation", udtStyleText.UStyle, True)
-    End Sub
-
-    ''' <summary>
-    ''' Front and back sketch of the chosen activewear style.
-    ''' </summary>
-    Friend Sub VELROVEXGetActivewearDrawing()
-        Call VELROVEXDrawStyle("Activewear", udtStyleText.UStyle, True)
-    End Sub
-
-    ''' <summary>
-    ''' Front and back sketch of the chosen swimwear style.
-    ''' </summary>
-    Friend Sub VELROVEXGetSwimwearDrawing()
-        Call VELROVEXDrawStyle("Swimwear", udtStyleText.UStyle, True)
-    End Sub
-
-    ''' <summary>
-    ''' Drawing length code for the chosen length option: 1 Short, 2 Knee, 3 Long.
-    ''' </summary>
-    Friend Function VELROVEXGetDrawingLength() As Integer
-        Select Case giGarmentType
-            Case 6, 5
-                ' Pants length options run 1 Shorts, 2 Bermuda, 3 Knee, 4 Capri, 5 Long.
-                Select Case udtStyle.PantLenOption
-                    Case 1, 2
-                        Return 1
-                    Case 3
-                        Return 2
+        ' First pass picks the body symbol from the style text. Styles not listed here, such as
+        ' Classic, place no body symbol in this pass.
+        Select Case udtStyleText.UStyle
+            Case "Tie Front" 'For now this symbol will be the only symbol for this style.
+                SymbolName = "TieBlouse"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Dress Shirt"
+                SymbolName = "ShirtTailFrontShort"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                SymbolName = "ShirtTailBackShort"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Formal Vest"
+                ' Neckline 12 selects the shawl symbols. A shawl vest has no hidden-closure
+                ' symbol, so closure 7 falls to single breasted, as any other unlisted closure
+                ' does.
+                Select Case udtStyle.FNeckline
+                    Case 12 'Draw Shawl Vests
+                        Select Case udtStyle.UClosure
+                            Case 1 'Single breasted
+                                SymbolName = "SngFormalVestShawl"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            Case 2 'Double breasted
+                                SymbolName = "DblFormalVestShawl"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            Case 3 'Zipper
+                                SymbolName = "ZipFormalVestShawl"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            Case Else
+                                SymbolName = "SngFormalVestShawl"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                        End Select
                     Case Else
-                        Return 3
+                        Select Case udtStyle.UClosure
+                            Case 1 'Single breasted
+                                SymbolName = "FormalVestSng"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            Case 2 'Double breasted
+                                SymbolName = "FormalVestDbl"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            Case 3 'Zipper
+                                SymbolName = "FormalVestZip"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            Case 7 'Hidden
+                                SymbolName = "FormalVestHid"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            Case Else
+                                SymbolName = "FormalVestSng"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                        End Select
                 End Select
-            Case 7
-                Return LengthOfOption(udtStyle.SheathLenOption)
-            Case 3, 8
-                Return LengthOfOption(udtStyle.SkirtLenOption)
-            Case Else
-                Return LengthOfOption(udtStyle.TopLenOption)
+            Case "Caftan"
+                SymbolName = "Caftan"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Mock Wrap"
+                ' WaistFit 2 picks the unfitted symbol; any other value picks the fitted one.
+                Select Case udtStyle.WaistFit
+                    Case 2
+                        SymbolName = "MockWrapUnfitted"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case Else
+                        SymbolName = "MockWrapFitted"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                End Select
+            Case "Classic Vest", "Pinafore Vest"
+                Select Case udtStyle.UClosure
+                    Case 1 'Single Breasted
+                        SymbolName = "ClassicVestSng"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case 2 'Double Breasted
+                        SymbolName = "ClassicVestDbl"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case 3 'Zipper
+                        SymbolName = "ClassicVestZip"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case 7 'Hidden
+                        SymbolName = "ClassicVestHid"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case Else
+                        SymbolName = "ClassicVestSng"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                End Select
+            Case "Bolero Vest"
+                SymbolName = "Bolero"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Halter"
+                SymbolName = "Jumper"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Crop Top"
+                SymbolName = "CropTop"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                SymbolName = "CropTopHem"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Criss Cross" 'Add darts drawing if neccessary
+                Select Case udtStyle.WaistFit
+                    Case 2
+                        If udtStyle.HemlineSweep = 2 Then
+                            SymbolName = "CrissCrossUnfittedFlared"
+                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                        Else
+                            SymbolName = "CrissCrossUnfitted"
+                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                        End If
+                    Case Else
+                        ' FDarts 0 draws the fitted body without a side dart. With darts, the
+                        ' extra dart symbol is skipped for collar styles 12 and 22.
+                        If udtStyle.FDarts = 0 Then
+                            SymbolName = "CrissCrossFitted"
+                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                        Else
+                            SymbolName = "CrissCrossSideDart"
+                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            If udtStyle.CollarStyle <> 12 And udtStyle.CollarStyle <> 22 Then
+                                SymbolName = "CrissCrossDarts"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            End If
+                        End If
+                End Select
+            Case "Dolman"
+                ' Dolman places the Kimono body first and then adds the Dolman symbol to it.
+                SymbolName = "Kimono"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                SymbolName = "Dolman"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Kimono"
+                SymbolName = "Kimono"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Jumper"
+                Select Case udtStyle.CollarStyle
+                    Case 19, 20 'Sailor collars
+                        SymbolName = "JumperSailor"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case Else
+                        SymbolName = "Jumper"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                End Select
+            Case "Waistband"
+                SymbolName = "WaistbandTop"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Bustier"
+                Select Case udtStyle.UClosure
+                    Case 3 'Front zipper
+                        SymbolName = "PaneledCorsetFrontZipper"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case Else
+                        SymbolName = "PaneledCorset"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                End Select
+            Case "Victorian"
+                SymbolName = "VictorianSheath"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Twist"
+                SymbolName = "TwistTop"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Peplum"
+                VELROVEXGetPeplumDrawing()
+            Case "Corset 1" 'Reserved for corset blouse styles.
+                SymbolName = "Corset1"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Corset 2"
+                SymbolName = "Corset2"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Corset 3"
+                SymbolName = "Corset3"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Corset 4"
+                SymbolName = "Corset4"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+            Case "Corset 5"
+                Select Case udtStyle.UClosure
+                    Case 3 'Front Zipper
+                        SymbolName = "Corset5FrontZip"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case 17 'Front Lace
+                        SymbolName = "Corset5FrontLace"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case Else
+                        SymbolName = "Corset5"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                End Select
+            Case "Corset 6"
+                SymbolName = "Corset6"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
         End Select
-    End Function
 
-    Private Function LengthOfOption(iOption As Integer) As Integer
-        ' 1 Short, 2 Knee, 3 Long; an unset option draws the short length.
-        Select Case iOption
-            Case 2
-                Return 2
-            Case 3
-                Return 3
-            Case Else
-                Return 1
+        ' Second pass adds front darts. Peplum uses its own dart routine; styles not listed get no
+        ' front darts.
+        Select Case udtStyleText.UStyle
+            Case "Peplum"
+                VELROVEXGetPeplumFrontDarts()
+            Case "Classic", "Tee Shirt", "Crop Top", "Mock Wrap", "Yoked", "Raglan", "Sleeveless",
+                 "Sundress", "Halter", "Dolman", "Kimono", "Jumper", "Tie Top", "Twist", "Criss Cross",
+                 "Dress Shirt", "Side Placket", "Casual Shirt"
+                VELROVEXGetFrontDartsDrawing()
         End Select
-    End Function
 
-    Private Function SymbolText(sText As String) As String
-        ' "Side Placket" gives "SidePlacket".
-        If sText Is Nothing Then Return ""
-        Return System.Text.RegularExpressions.Regex.Replace(sText, "[^A-Za-z0-9]", "")
-    End Function
+        ' Third pass draws the side and hem shapes.
+        Select Case udtStyleText.UStyle
+            Case "Classic", "Tee Shirt", "Sleeveless", "Mock Wrap", "Yoked", "Tank", "Swing",
+                "Sundress", "Halter", "Peasant", "Criss Cross", "Dolman", "Raglan", "Kimono",
+                "Jumper", "Tie Top", "Twist", "Side Placket"
+                ' FDarts 11 replaces both the side shape and the hem shape with the flared
+                ' symbols.
+                Select Case udtStyle.FDarts
+                    Case 11
+                        SymbolName = "UnfittedFlaredUpperSide"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                        SymbolName = "UnfittedFlaredLowerSide"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                        SymbolName = "FlaredShortHem"
+                        PlaceDrawingSymbolBP(SymbolName, dpP0)
+                    Case Else
+                        VELROVEXGetSideShapeDrawing()
+                        ' Closure 11 keeps the side shape but skips the hem shape.
+                        If udtStyle.UClosure <> 11 Then VELROVEXGetHemShapeDrawing()
+                End Select
+            Case "Casual Shirt", "Oversized Shirt"
+                VELROVEXGetSideShapeDrawing()
+                If udtStyle.UClosure <> 11 Then VELROVEXGetHemShapeDrawing()
+            ' Dress Shirt gets only the side shape; its shirttail symbols were placed in the first
+            ' pass.
+            Case "Dress Shirt"
+                VELROVEXGetSideShapeDrawing()
+            Case "Caftan"
+                SymbolName = "StraightShortHem"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
+        End Select
 
-    Private Sub PlaceFront(sName As String)
-        SymbolName = sName
-        modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
+        ' Fourth pass draws the neckline.
+        Select Case udtStyleText.UStyle
+            Case "Criss Cross", "Ballerina"
+                VELROVEXGetCrissCrossDrawing()
+            Case "Formal Vest"
+                ' Shawl vests (neckline 12) skip the neckline routine and rely on the shawl symbol
+                ' alone.
+                If udtStyle.FNeckline <> 12 Then
+                    VELROVEXGetNecklineDrawing()
+                End If
+            ' This branch is left empty on purpose. Removing it would send these styles to Case
+            ' Else and draw a neckline for them.
+            Case "Mock Wrap", "Bolero Vest", "Twist", "Bustier",
+                 "Victorian", "Peasant", "Corset 1", "Corset 2", "Corset 3", "Corset 4",
+                 "Corset 5", "Corset 6"
+
+            Case Else
+                VELROVEXGetNecklineDrawing()
+        End Select
+
+        ' Any one of the three pleat flags draws the front box pleats through a single call.
+        If udtStyle.CFBoxPleat Or udtStyle.FKickPleat Or udtStyle.SsBoxPleat Then
+            VELROVEXGetFrontBoxPleatDrawing()
+        End If
+
+        If udtStyle.FYoke Then
+            VELROVEXGetYokeFrontDrawing()
+        End If
+
+        ' A sleeve style of 0 draws no sleeve.
+        If udtStyle.SleeveStyle > 0 Then
+            VELROVEXGetSleeveDrawing()
+        End If
+
+        If udtStyle.HemlineTreatment > 0 Then
+            VELROVEXGetHemlineTreatment()
+        End If
+
+        ' One call handles every pocket. It runs if any of the eight numbered pockets or LPocket
+        ' is above 0.
+        If udtStyle.Pocket1 > 0 Or udtStyle.Pocket2 > 0 _
+            Or udtStyle.Pocket3 > 0 Or udtStyle.Pocket4 > 0 Or udtStyle.Pocket5 > 0 _
+            Or udtStyle.Pocket6 > 0 Or udtStyle.Pocket7 > 0 Or udtStyle.Pocket8 > 0 _
+            Or udtStyle.LPocket > 0 Then
+            VELROVEXGetUpperPocketDrawing()
+        End If
+
+        ' Clears any selection before the canvas is shown. The result is stored but not checked
+        ' here.
+        bReturnVal = gsDrawFrontCAD.DeSelectAll()
+
+        gsDrawFrontCAD.Visible = True
+
+        ' Zooms only after the canvas is visible and all front geometry is in place, so the fit
+        ' covers the whole front view.
+        gsDrawFrontCAD.ZoomAllTool()
+
+        ' The back view is drawn last, after the front is complete.
+        VELROVEXGetBlouseBackDrawing()
+
     End Sub
 
-    Private Sub PlaceBack(sName As String)
-        SymbolName = sName
-        modFunctionCalls.PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+    ' Foundation, activewear and swimwear (garment Tags 10 to 12) are drawn by the BLB designer's
+    ' sketches, as the women's designer switches to them for these garments.
+    Friend Sub VELROVEXGetFoundationDrawing()
+        BLBGetFoundationDrawing()
     End Sub
 
-    ''' <summary>
-    ''' Draws the front view, then the back view, of the style sStyle of the garment sPrefix.
-    ''' bUpper marks an upper garment, which also takes neckline, collar, closure, darts and
-    ''' sleeve symbols; a lower garment takes its waist closure and pocket.
-    ''' </summary>
-    Private Sub VELROVEXDrawStyle(sPrefix As String, sStyle As String, bUpper As Boolean)
-        Dim sLength As String = ""
+    Friend Sub VELROVEXGetActivewearDrawing()
+        BLBGetActivewearDrawing()
+    End Sub
 
-        Try
-            iLength = VELROVEXGetDrawingLength()
-            Select Case iLength
-                Case 2
-                    sLength = "Knee"
-                Case 3
-                    sLength = "Long"
-                Case Else
-                    sLength = "Short"
-            End Select
-
-            '--- Front view
-            modGlobals.gsDrawFrontCAD.Visible = False
-            modGlobals.gsDrawFrontCAD.ClearDrawing()
-
-            PlaceFront(sPrefix & SymbolText(sStyle))
-            PlaceFront(sPrefix & sLength)
-            If bUpper Then
-                If udtStyle.FNeckline > 0 Then PlaceFront("Neckline" & udtStyle.FNeckline)
-                If udtStyle.CollarStyle > 0 Then PlaceFront("Collar" & udtStyle.CollarStyle)
-                If udtStyle.UClosure > 0 Then PlaceFront("Closure" & udtStyle.UClosure)
-                If udtStyle.FDarts > 0 Then PlaceFront("FrontDarts" & udtStyle.FDarts)
-                If udtStyle.SleeveStyle > 0 Then PlaceFront("Sleeve" & udtStyle.SleeveStyle)
-            Else
-                If udtStyle.LClosure > 0 Then PlaceFront("LowerClosure" & udtStyle.LClosure)
-                If udtStyle.LPocket > 0 Then PlaceFront("LowerPocket" & udtStyle.LPocket)
-            End If
-
-            modGlobals.gsDrawFrontCAD.DeSelectAll()
-            modGlobals.gsDrawFrontCAD.Visible = True
-            modGlobals.gsDrawFrontCAD.ZoomAllTool()
-
-            '--- Back view
-            modGlobals.gsDrawBackCAD.Visible = False
-            modGlobals.gsDrawBackCAD.ClearDrawing()
-
-            PlaceBack(sPrefix & SymbolText(sStyle) & "Back")
-            PlaceBack(sPrefix & sLength & "Back")
-            If bUpper Then
-                If udtStyle.BNeckline > 0 Then PlaceBack("BackNeckline" & udtStyle.BNeckline)
-                If udtStyle.BClosure > 0 Then PlaceBack("BackClosure" & udtStyle.BClosure)
-                If udtStyle.BDarts > 0 Then PlaceBack("BackDarts" & udtStyle.BDarts)
-                If udtStyle.SleeveStyle > 0 Then PlaceBack("SleeveBack" & udtStyle.SleeveStyle)
-            End If
-
-            modGlobals.gsDrawBackCAD.DeSelectAll()
-            modGlobals.gsDrawBackCAD.Visible = True
-            modGlobals.gsDrawBackCAD.ZoomAllTool()
-        Catch ex As Exception
-            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(sProcName, ex)
-        End Try
+    Friend Sub VELROVEXGetSwimwearDrawing()
+        BLBGetSwimwearDrawing()
     End Sub
 
 End Module
