@@ -570,13 +570,9 @@ Partial Public Class frmMeasure
         Call GetReportsFilePath("Chart", sReportPath, sImagePath)
         gsReportDocLoad = sHTMLName
         gsReportDocSave = sReportPath & udtMeas.ChartName
+        HideForm()
         gsPrevFormLoadedFlag = Me.Name
-        ' 005's report editor opens as a window over this screen, its rich edit holding the chart page;
-        ' closing it comes back here. The print arrays then point at this screen again.
-        Call LoadReportControlArrays()
-        Call RTFLoadDocument(gsReportDocLoad)
-        Call LoadMeasurementControlArrays()
-        frmReport.Show()
+        ShowForm("frmReport")
     End Sub
 
     Private Sub btnHelp_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.ItemClick

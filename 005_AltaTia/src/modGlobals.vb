@@ -122,6 +122,7 @@ Partial Module modGlobals
     Friend gsReportDocLoad As String = ""
     Friend gsReportDocSave As String = ""
     Friend gbLandscapeMode As Boolean = False
+    Friend gbShowBorders As Boolean = False
     ''' <summary>
     ''' A VB upper bound of 21 gives 22 entries, indices 0 to 21. The same applies to
     ''' gsYCRecentFiles.

@@ -1,12 +1,12 @@
 Imports AltaTia
 
 ''' <summary>
-''' The measurement chart screen's Print, Report and Help on the chart opened.
+''' The measurement chart screen's Print and Help on the chart opened (Report: ReportTests).
 ''' </summary>
 Public Class ChartScreenTests
 
     <Fact>
-    Public Sub PrintReportAndHelpShowTheChart()
+    Public Sub PrintAndHelpShowTheChart()
         Dim sOut As String = Path.Combine(Path.GetTempPath(), "p005_chart_" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
         Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
@@ -19,11 +19,6 @@ Public Class ChartScreenTests
         frm.btnPrint.PerformClick()
         Assert.Contains("Cameo_Sample_Client_Child", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Chart.htm")))
         Assert.NotEmpty(Directory.GetFiles(sOut))
-        ' Report opens the report editor holding the chart page.
-        frm.btnEditor.PerformClick()
-        Assert.True(oForms.frmReport.Visible)
-        Assert.Contains("Cameo_Sample_Client_Child", oForms.frmReport.rtfEdit.Text)
-        oForms.frmReport.Dispose()
         frm.btnHelp.PerformClick()
         Assert.True(oForms.frmHelp.Visible)
         oForms.frmHelp.Dispose()
