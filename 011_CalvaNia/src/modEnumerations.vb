@@ -1052,10 +1052,11 @@ Partial Module modEnumerations
         Pegged = 23
     End Enum
 
-    ' The hem sweep buttons' Tags (1 Straight, 2 Flared); no button is a bell sweep.
+    ' The hem sweep buttons' Tags (1 Straight, 2 Flared, 3 Tapered); no button is a bell sweep.
     Friend Enum eHemSweep
         Straight = 1
         Flared = 2
+        Tapered = 3
         Bell = -1
     End Enum
 

@@ -201,20 +201,20 @@ Module modSetComponentOptions
         Try
 
             If udtStyle.SsBoxPleat = True Then
-                ' Side box pleats exclude hem treatments and the tapered hem, and a tapered hem
-                ' falls back to Straight.
+                ' Side box pleats exclude hem treatments and the tapered hem sweep (the screens'
+                ' Hem Sweep option Tapered), and a tapered sweep falls back to Straight.
                 EnableHemTreatment(False)
-                HemShapeBtns(eHemShape.Tapered).Enabled = False
-                If udtStyle.HemShape = eHemShape.Tapered Then
-                    udtStyle.HemShape = eHemShape.Straight
-                    udtStyleText.HemShape = "Straight"
-                    HemShapeBtns(udtStyle.HemShape).Checked = True
+                HemSweepBtns(eHemSweep.Tapered).Enabled = False
+                If udtStyle.HemlineSweep = eHemSweep.Tapered Then
+                    udtStyle.HemlineSweep = eHemSweep.Straight
+                    udtStyleText.HemlineSweep = "Straight"
+                    HemSweepBtns(udtStyle.HemlineSweep).Checked = True
                 End If
 
                 cmbPleatWidth.Enabled = True
             Else
                 EnableHemlineTreatmentByStyle()
-                HemShapeBtns(eHemShape.Tapered).Enabled = True
+                HemSweepBtns(eHemSweep.Tapered).Enabled = True
                 ' The pleat width box is shared by the side, front and back box pleats. It is
                 ' disabled only when none of the three is set.
                 If udtStyle.CFBoxPleat = False And udtStyle.CbBoxPleat = False Then

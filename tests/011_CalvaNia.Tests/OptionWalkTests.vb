@@ -1,0 +1,80 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports CalvaNia
+
+''' <summary>
+''' Each design screen's option groups, every option a user can click clicked once from the screen's
+''' first style: each runs its rules and redraws without an error.
+''' </summary>
+Public Class OptionWalkTests
+
+    Private Shared ReadOnly fVisible As FieldInfo = GetType(Control).GetField("is_visible", BindingFlags.NonPublic Or BindingFlags.Instance)
+
+    Private Shared Function OpenScreen(iGarment As Integer, sForm As String) As Form
+        Dim oForms = SloperTests.OpenChart()
+        ' A new process has no buttons in the arrays of screens not opened yet.
+        Array.Clear(modControlArrays.HemSweepBtns, 0, modControlArrays.HemSweepBtns.Length)
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = iGarment
+        modStartUp.ChangeGarmentType()
+        ' With the main window hidden an error's dialog does not wait, and error.txt still takes it.
+        oForms.frmMain.Hide()
+        Return oForms.frmMain.MdiChildren.Single(Function(f) f.Name = sForm)
+    End Function
+
+    Private Shared Function Opt(frm As Form, sName As String) As DevExpress.XtraEditors.CheckEdit
+        Return CType(frm.GetType().GetProperty(sName, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).GetValue(frm), DevExpress.XtraEditors.CheckEdit)
+    End Function
+
+    Private Shared Sub Click(opt As DevExpress.XtraEditors.CheckEdit)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A control shown on its tab page: it and its parents up to the form are not hidden.</summary>
+    Private Shared Function Shown(c As Control) As Boolean
+        Do While c IsNot Nothing AndAlso Not TypeOf c Is Form
+            If Not TypeOf c Is TabPage AndAlso Not TypeOf c Is DevExpress.XtraTab.XtraTabPage AndAlso Not CBool(fVisible.GetValue(c)) Then Return False
+            c = c.Parent
+        Loop
+        Return True
+    End Function
+
+    Private Shared Iterator Function Options(c As Control) As IEnumerable(Of DevExpress.XtraEditors.CheckEdit)
+        For Each k As Control In c.Controls
+            Dim o = TryCast(k, DevExpress.XtraEditors.CheckEdit)
+            If o IsNot Nothing AndAlso (o.Name.StartsWith("opt") OrElse o.Name.StartsWith("chk")) Then Yield o
+            For Each g In Options(k)
+                Yield g
+            Next
+        Next
+    End Function
+
+    Private Shared Sub AssertNoError(sAfter As String)
+        Dim sErr = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        If File.Exists(sErr) Then Assert.Fail(sAfter & ": " & File.ReadAllText(sErr))
+    End Sub
+
+    Private Shared Sub Close(frm As Form)
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmDialog.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SideseamPleatTakesTheTaperedSweepOffTheSkirt()
+        Dim frm = OpenScreen(modGlobals.Garment.eSkirts, "frmSkirts")
+        Click(Opt(frm, "optHemSweep3"))
+        Assert.Equal("Tapered", modStructures.udtStyleText.HemlineSweep)
+        Click(Opt(frm, "chkSFPleat"))
+        Assert.True(modStructures.udtStyle.SsBoxPleat)
+        Assert.False(Opt(frm, "optHemSweep3").Enabled)
+        Assert.Equal(1, modStructures.udtStyle.HemlineSweep)
+        Assert.True(Opt(frm, "optHemSweep1").Checked)
+        ' Taking the pleat off offers the tapered sweep again.
+        Click(Opt(frm, "chkSFPleat"))
+        Assert.True(Opt(frm, "optHemSweep3").Enabled)
+        AssertNoError("Sideseam")
+        Close(frm)
+    End Sub
+
+End Class
