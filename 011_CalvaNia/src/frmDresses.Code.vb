@@ -326,6 +326,23 @@ Partial Public Class frmDresses
         SetStyleOptions("SkirtFlounce")
     End Sub
 
+    Private Sub optGodetStyle_Click(sender As Object, e As EventArgs) _
+        Handles optGodetStyle1.Click, optGodetStyle2.Click, optGodetStyle3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.GodetStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.GodetStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("")
+    End Sub
+
+    Private Sub optHem_Click(sender As Object, e As EventArgs) _
+        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, _
+        optHem7.Click, optHem8.Click, optHem9.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.HemlineTreatment = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.HemlineTreatment = CType(sender, CheckEdit).Text
+        SetStyleOptions("HemTreatment")
+    End Sub
+
     Private Sub optGores_Click(sender As Object, e As EventArgs) _
         Handles optGores1.Click, optGores2.Click
         ' The Tag is the option number and the caption its name.
@@ -341,6 +358,14 @@ Partial Public Class frmDresses
         udtStyle.HemShape = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.HemShape = CType(sender, CheckEdit).Text
         SetStyleOptions("HemShape")
+    End Sub
+
+    Private Sub optHemSweep_Click(sender As Object, e As EventArgs) _
+        Handles optHemSweep1.Click, optHemSweep2.Click, optHemSweep3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.HemlineSweep = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.HemlineSweep = CType(sender, CheckEdit).Text
+        SetStyleOptions("HemSweep")
     End Sub
 
     Private Sub optInsetPleats_Click(sender As Object, e As EventArgs) _
@@ -451,7 +476,7 @@ Partial Public Class frmDresses
     End Sub
 
     Private Sub optSkirtYoke_Click(sender As Object, e As EventArgs) _
-        Handles optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, optSkirtYoke6.Click, _
+        Handles optSkirtYoke1.Click, optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, optSkirtYoke6.Click, _
         optSkirtYoke7.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LYoke = CType(CType(sender, CheckEdit).Tag, Integer)
@@ -549,6 +574,22 @@ Partial Public Class frmDresses
         SetStyleOptions("TrainStyle")
     End Sub
 
+    Private Sub optTrainHem_Click(sender As Object, e As EventArgs) _
+        Handles optTrainHem1.Click, optTrainHem2.Click, optTrainHem3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.TrainHemline = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.TrainHemline = CType(sender, CheckEdit).Text
+        SetStyleOptions("")
+    End Sub
+
+    Private Sub optTrainWaist_Click(sender As Object, e As EventArgs) _
+        Handles optTrainWaist1.Click, optTrainWaist2.Click, optTrainWaist3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.TrainWaist = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.TrainWaist = CType(sender, CheckEdit).Text
+        SetStyleOptions("")
+    End Sub
+
     Private Sub optUnderarmSeam_Click(sender As Object, e As EventArgs) _
         Handles optUnderarmSeam1.Click, optUnderarmSeam2.Click, optUnderarmSeam3.Click, optUnderarmSeam4.Click, _
         optUnderarmSeam5.Click, optUnderarmSeam6.Click
@@ -621,6 +662,18 @@ Partial Public Class frmDresses
         SetStyleOptions("BYokes")
     End Sub
 
+    Private Sub chkCbBoxPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkCbBoxPleat.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.CbBoxPleat = chkCbBoxPleat.Checked
+        SetStyleOptions("CbPleat")
+    End Sub
+
+    Private Sub chkCfBoxPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkCfBoxPleat.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.CFBoxPleat = chkCfBoxPleat.Checked
+        SetStyleOptions("CfPleat")
+    End Sub
+
     Private Sub chkCollarBand_CheckedChanged(sender As Object, e As EventArgs) Handles chkCollarBand.CheckedChanged
         If bIsLoading Then Exit Sub
         udtStyle.CollarBand = chkCollarBand.Checked
@@ -649,6 +702,18 @@ Partial Public Class frmDresses
         If bIsLoading Then Exit Sub
         udtStyle.FYoke = chkFYoke.Checked
         SetStyleOptions("FYokes")
+    End Sub
+
+    Private Sub chkSFPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkSFPleat.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.SsBoxPleat = chkSFPleat.Checked
+        SetStyleOptions("SsPleat")
+    End Sub
+
+    Private Sub chkShoulderPlacket_CheckedChanged(sender As Object, e As EventArgs) Handles chkShoulderPlacket.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.ShoulderPlacket = chkShoulderPlacket.Checked
+        SetStyleOptions("")
     End Sub
 
     Private Sub chkSleeveGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkSleeveGusset.CheckedChanged

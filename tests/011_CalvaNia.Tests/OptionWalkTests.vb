@@ -77,4 +77,18 @@ Public Class OptionWalkTests
         Close(frm)
     End Sub
 
+    <Fact>
+    Public Sub DressHemSweepAndHemlineSetTheStyle()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Click(Opt(frm, "optHemSweep2"))
+        Assert.Equal(2, modStructures.udtStyle.HemlineSweep)
+        Assert.Equal("Flared", modStructures.udtStyleText.HemlineSweep)
+        Click(Opt(frm, "optHemSweep1"))
+        Click(Opt(frm, "optHem1"))
+        Assert.Equal(1, modStructures.udtStyle.HemlineTreatment)
+        Assert.Equal("Ruffle", modStructures.udtStyleText.HemlineTreatment)
+        AssertNoError("Dress hem")
+        Close(frm)
+    End Sub
+
 End Class
