@@ -38,13 +38,13 @@ Module modStyleConstants
     Friend Const NODART As Integer = 0
     Friend Const BACKNODART As Integer = 0
 
-    ' modSheathsBothSides.vb
+    ' modSheathsBothSides.vb (the left pattern is body side 0, whose dart point GetFrontDartPoint sets)
     Friend Const FIT_FITTED As Integer = 1
     Friend Const RIGHT_PATTERN_NUM As Integer = 2
     Friend Const FIT_SEMI_FITTED As Integer = 3
     Friend Const PIECE_BODICE_FRONT As Integer = 4
     Friend Const PIECE_SKIRT_FRONT As Integer = 5
-    Friend Const LEFT_PATTERN_NUM As Integer = 6
+    Friend Const LEFT_PATTERN_NUM As Integer = 0
     Friend Const PIECE_BODICE_BACK As Integer = 7
     Friend Const PIECE_SKIRT_BACK As Integer = 8
     Friend Const PIECE_SKIRT_FRONT_GODET As Integer = 9

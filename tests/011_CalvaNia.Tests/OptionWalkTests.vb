@@ -91,4 +91,15 @@ Public Class OptionWalkTests
         Close(frm)
     End Sub
 
+    <Fact>
+    Public Sub AsymmetricFrontDartsDraftTheDressBodice()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Click(Opt(frm, "optFDarts14"))
+        Assert.Equal(14, modStructures.udtStyle.FDarts)
+        AssertNoError("Asymmetric")
+        ' The side seam is measured to a drafted point, from the left side's dart point.
+        Assert.False(Double.IsNaN(modGlobals.gdFSideseamLength))
+        Close(frm)
+    End Sub
+
 End Class
