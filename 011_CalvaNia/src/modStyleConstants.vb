@@ -7,9 +7,10 @@ Option Explicit On
 ''' </summary>
 Module modStyleConstants
 
-    ' AllFormSettings.vb: garment types as modGlobals.Garment (the men's, kids', nursing and garter types of
-    ' the sibling programs are none of this program's, so below zero), option numbers as the buttons' Tags.
-    Friend Const MENS_PANT As Integer = -1
+    ' AllFormSettings.vb: garment types as modGlobals.Garment (the kids', nursing and garter types of the
+    ' sibling programs are none of this program's, so below zero; the men's pant is the jumpsuit, whose screen
+    ' has no hem sweep, kick pleat or pleat width and has No Waistline), option numbers as the buttons' Tags.
+    Friend Const MENS_PANT As Integer = 5
     Friend Const DRESS As Integer = 3
     Friend Const NURSING_TOP As Integer = -2
     Friend Const LADIES_PANT As Integer = 6

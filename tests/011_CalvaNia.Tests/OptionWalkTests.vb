@@ -102,4 +102,15 @@ Public Class OptionWalkTests
         Close(frm)
     End Sub
 
+    <Fact>
+    Public Sub JumpsuitVeeFrontKeepsToItsScreenWithoutAHemSweep()
+        Dim frm = OpenScreen(modGlobals.Garment.eJumpsuits, "frmJumpsuits")
+        Click(Opt(frm, "optFNeck29"))
+        Assert.Equal(11, modStructures.udtStyle.UClosure)
+        Click(Opt(frm, "optFDarts2"))
+        Assert.Equal(2, modStructures.udtStyle.FDarts)
+        AssertNoError("Vee Front, French dart")
+        Close(frm)
+    End Sub
+
 End Class
