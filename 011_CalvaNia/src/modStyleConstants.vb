@@ -181,13 +181,14 @@ Module modStyleConstants
     ' modPantLengths.vb
     Friend Const Pant_Tapered As Integer = 2
 
-    ' modDrawShoulderlines.vb
+    ' modDrawShoulderlines.vb (no back neck button or back neck code is an I-shaped or tab back: they take the
+    ' two codes the back necks leave free, so Boat (4) and Square (6) draw their shoulder lines)
     Friend Const brRoundNeck As Integer = 1
     Friend Const nrClosedFrontNeck As Integer = 2
     Friend Const nrFPleatsFoldUpNeck As Integer = 3
-    Friend Const brIShaped As Integer = 4
+    Friend Const brIShaped As Integer = 20
     Friend Const brOvalNeck As Integer = 40 ' the back Oval code (BOvalNeck); 5 is Curved Vee
-    Friend Const brTabBack As Integer = 6
+    Friend Const brTabBack As Integer = 21
 
     ' modDesignSettingsHTML.10.vb
     Friend Const cTuxedo As Integer = 1

@@ -113,4 +113,16 @@ Public Class OptionWalkTests
         Close(frm)
     End Sub
 
+    <Fact>
+    Public Sub SquareBackNeckDraftsTheBoxJacket()
+        Dim frm = OpenScreen(modGlobals.Garment.eJackets, "frmJackets")
+        Click(Opt(frm, "optStyle3"))
+        Assert.Equal("Box", modStructures.udtStyleText.UStyle)
+        Click(Opt(frm, "optBNeck6"))
+        Assert.Equal(6, modStructures.udtStyle.BNeckline)
+        AssertNoError("Box, Square back neck")
+        Assert.False(Double.IsNaN(modGlobals.gdBArmLength))
+        Close(frm)
+    End Sub
+
 End Class
