@@ -94,6 +94,36 @@ Partial Public Class frmSlopers
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
     End Sub
 
+    Private Sub optBDarts_Click(sender As Object, e As EventArgs) _
+        Handles optBDarts0.Click, optBDarts1.Click, optBDarts2.Click, optBDarts3.Click, optBDarts4.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.BDarts = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.BDarts = CType(sender, CheckEdit).Text
+        ' The back dart rules set the closures and dart shapes of the upper garment screens, which
+        ' the fitting garment has none of: the sloper is redrawn with the dart.
+        SetStyleOptions("")
+    End Sub
+
+    Private Sub optBWaistDarts_Click(sender As Object, e As EventArgs) _
+        Handles optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.NumBWaistDarts = CType(CType(sender, CheckEdit).Tag, Integer)
+        SetStyleOptions("NumBWaistDarts")
+    End Sub
+
+    Private Sub optFWaistDarts_Click(sender As Object, e As EventArgs) _
+        Handles optFWaistDarts1.Click, optFWaistDarts2.Click, optFWaistDarts3.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.NumFWaistDarts = CType(CType(sender, CheckEdit).Tag, Integer)
+        SetStyleOptions("NumFWaistDarts")
+    End Sub
+
+    Private Sub chkWildCut_CheckedChanged(sender As Object, e As EventArgs) Handles chkWildCut.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.WildCut = chkWildCut.Checked
+        SetStyleOptions("")
+    End Sub
+
     Private Sub tabPatterns_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabPatterns.SelectedPageChanged
         Dim sFilePath As String = gsSystemPath & "\Contents\HTML\Summary.htm"
         Try

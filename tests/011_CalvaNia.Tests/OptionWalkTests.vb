@@ -125,4 +125,18 @@ Public Class OptionWalkTests
         Close(frm)
     End Sub
 
+    <Fact>
+    Public Sub SloperBackAndWaistDartsSetTheStyle()
+        Dim frm = OpenScreen(modGlobals.Garment.eSlopers, "frmSlopers")
+        Click(Opt(frm, "optBDarts2"))
+        Assert.Equal(2, modStructures.udtStyle.BDarts)
+        Assert.Equal("Neckline", modStructures.udtStyleText.BDarts)
+        Click(Opt(frm, "optFWaistDarts2"))
+        Assert.Equal(2, modStructures.udtStyle.NumFWaistDarts)
+        Click(Opt(frm, "optBWaistDarts3"))
+        Assert.Equal(3, modStructures.udtStyle.NumBWaistDarts)
+        AssertNoError("Sloper darts")
+        Close(frm)
+    End Sub
+
 End Class
