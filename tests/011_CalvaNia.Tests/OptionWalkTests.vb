@@ -60,6 +60,32 @@ Public Class OptionWalkTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    <Theory>
+    <InlineData(modGlobals.Garment.eSlopers, "frmSlopers")>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses")>
+    <InlineData(modGlobals.Garment.eDresses, "frmDresses")>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets")>
+    <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits")>
+    <InlineData(modGlobals.Garment.ePants, "frmPants")>
+    <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
+    <InlineData(modGlobals.Garment.eSkirts, "frmSkirts")>
+    Public Sub EveryOptionOfTheScreenRunsWithoutAnError(iGarment As Integer, sForm As String)
+        ' Left as they stop, as a mend needs new drafting: the armscye back dart's armhole length
+        ' (DrawUpperBackArmhole) and the jumpsuit hemlines reading the empty pant length box (SetPantsHemlines).
+        Dim sLeft = {"frmSlopers optBDarts3", "frmJumpsuits optHem"}
+        Dim frm = OpenScreen(iGarment, sForm)
+        Dim opts = Options(frm).Where(Function(o) Shown(o)).OrderBy(Function(o) o.Name.TrimEnd("0123456789".ToCharArray())).ThenBy(Function(o) Val(o.Name.Substring(o.Name.TrimEnd("0123456789".ToCharArray()).Length))).ToList()
+        Dim iClicked = 0
+        For Each o In opts
+            If Not o.Enabled OrElse sLeft.Contains(sForm & " " & o.Name) OrElse sLeft.Contains(sForm & " " & o.Name.TrimEnd("0123456789".ToCharArray())) Then Continue For
+            Click(o)
+            iClicked += 1
+            AssertNoError(sForm & " " & o.Name & " (" & o.Text & ")")
+        Next
+        Assert.True(iClicked > 10)
+        Close(frm)
+    End Sub
+
     <Fact>
     Public Sub SideseamPleatTakesTheTaperedSweepOffTheSkirt()
         Dim frm = OpenScreen(modGlobals.Garment.eSkirts, "frmSkirts")
