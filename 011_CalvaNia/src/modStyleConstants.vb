@@ -7,9 +7,10 @@ Option Explicit On
 ''' </summary>
 Module modStyleConstants
 
-    ' AllFormSettings.vb: garment types as modGlobals.Garment (the men's, kids', nursing and garter types of
-    ' the sibling programs are none of this program's, so below zero), option numbers as the buttons' Tags.
-    Friend Const MENS_PANT As Integer = -1
+    ' AllFormSettings.vb: garment types as modGlobals.Garment (the kids', nursing and garter types of the
+    ' sibling programs are none of this program's, so below zero; the men's pant is the jumpsuit, whose screen
+    ' has no hem sweep, kick pleat or pleat width and has No Waistline), option numbers as the buttons' Tags.
+    Friend Const MENS_PANT As Integer = 5
     Friend Const DRESS As Integer = 3
     Friend Const NURSING_TOP As Integer = -2
     Friend Const LADIES_PANT As Integer = 6
@@ -38,13 +39,13 @@ Module modStyleConstants
     Friend Const NODART As Integer = 0
     Friend Const BACKNODART As Integer = 0
 
-    ' modSheathsBothSides.vb
+    ' modSheathsBothSides.vb (the left pattern is body side 0, whose dart point GetFrontDartPoint sets)
     Friend Const FIT_FITTED As Integer = 1
     Friend Const RIGHT_PATTERN_NUM As Integer = 2
     Friend Const FIT_SEMI_FITTED As Integer = 3
     Friend Const PIECE_BODICE_FRONT As Integer = 4
     Friend Const PIECE_SKIRT_FRONT As Integer = 5
-    Friend Const LEFT_PATTERN_NUM As Integer = 6
+    Friend Const LEFT_PATTERN_NUM As Integer = 0
     Friend Const PIECE_BODICE_BACK As Integer = 7
     Friend Const PIECE_SKIRT_BACK As Integer = 8
     Friend Const PIECE_SKIRT_FRONT_GODET As Integer = 9
@@ -180,13 +181,14 @@ Module modStyleConstants
     ' modPantLengths.vb
     Friend Const Pant_Tapered As Integer = 2
 
-    ' modDrawShoulderlines.vb
+    ' modDrawShoulderlines.vb (no back neck button or back neck code is an I-shaped or tab back: they take the
+    ' two codes the back necks leave free, so Boat (4) and Square (6) draw their shoulder lines)
     Friend Const brRoundNeck As Integer = 1
     Friend Const nrClosedFrontNeck As Integer = 2
     Friend Const nrFPleatsFoldUpNeck As Integer = 3
-    Friend Const brIShaped As Integer = 4
+    Friend Const brIShaped As Integer = 20
     Friend Const brOvalNeck As Integer = 40 ' the back Oval code (BOvalNeck); 5 is Curved Vee
-    Friend Const brTabBack As Integer = 6
+    Friend Const brTabBack As Integer = 21
 
     ' modDesignSettingsHTML.10.vb
     Friend Const cTuxedo As Integer = 1
