@@ -656,6 +656,7 @@ Partial Class frmActivewear
         Me.tabDarts.PerformLayout()
         CType(Me.optBDarts4.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.optFDarts5.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.optFDarts6.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GroupControl3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupControl3.ResumeLayout(False)
         Me.XtraScrollableControl20.ResumeLayout(False)

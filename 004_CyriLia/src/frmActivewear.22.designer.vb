@@ -27,6 +27,7 @@ Partial Class frmActivewear
     Friend WithEvents optBDarts4 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts6 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts3 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optSkirt7 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optSkirt6 As DevExpress.XtraEditors.CheckEdit

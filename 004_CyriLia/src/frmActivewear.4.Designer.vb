@@ -87,6 +87,7 @@ Partial Class frmActivewear
         Me.tabDarts.Controls.Add(Me.optBDarts4)
         Me.tabDarts.Controls.Add(Me.cmbFLDartLength)
         Me.tabDarts.Controls.Add(Me.optFDarts5)
+        Me.tabDarts.Controls.Add(Me.optFDarts6)
         Me.tabDarts.Controls.Add(Me.LabelControl19)
         Me.tabDarts.Controls.Add(Me.GroupControl3)
         Me.tabDarts.Controls.Add(Me.GroupControl37)
@@ -128,6 +129,15 @@ Partial Class frmActivewear
         Me.optFDarts5.TabStop = False
         Me.optFDarts5.Tag = "4"
         Me.optFDarts5.Visible = False
+        '
+        'optFDarts6
+        '
+        Me.optFDarts6.Name = "optFDarts6"
+        Me.optFDarts6.Properties.Caption = "Cross Bodice"
+        Me.optFDarts6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optFDarts6.Properties.RadioGroupIndex = 1
+        Me.optFDarts6.Tag = "6"
+        Me.optFDarts6.Visible = False
         '
         'GroupControl3
         '

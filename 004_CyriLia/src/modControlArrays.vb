@@ -875,6 +875,7 @@ Module modControlArrays
         UFDartBtns(2) = frmActivewear.optFDarts2
         UFDartBtns(3) = frmActivewear.optFDarts3
         UFDartBtns(4) = frmActivewear.optFDarts4
+        UFDartBtns(6) = frmActivewear.optFDarts6
 
         UBDartBtns(0) = frmActivewear.optBDarts0
         UBDartBtns(1) = frmActivewear.optBDarts1
