@@ -141,7 +141,7 @@ Partial Public Class frmPants
         udtStyle.LClosure = CInt(CType(sender, CheckEdit).Tag)
         udtStyle.UClosure = udtStyle.LClosure
         udtStyleText.LClosure = CType(sender, CheckEdit).Text
-        SetStyleOptions("UClosure")
+        SetStyleOptions()
     End Sub
 
     Private Sub optLegCut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click

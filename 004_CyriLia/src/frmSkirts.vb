@@ -147,7 +147,7 @@ Partial Public Class frmSkirts
         udtStyle.LClosure = CInt(CType(sender, CheckEdit).Tag)
         udtStyle.UClosure = udtStyle.LClosure
         udtStyleText.LClosure = CType(sender, CheckEdit).Text
-        SetStyleOptions("UClosure")
+        SetStyleOptions()
     End Sub
 
     Private Sub optHem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click
