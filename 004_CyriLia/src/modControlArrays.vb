@@ -208,7 +208,6 @@ Module modControlArrays
     ''' </summary>
     Friend StyleBtns(31) As CheckEdit, FNeckBtns(40) As CheckEdit, BNeckBtns(15) As CheckEdit
     Friend UClosureBtns(20) As CheckEdit, LClosureBtns(10) As CheckEdit, WaistFitBtns(3) As CheckEdit
-    Friend FWaistDartBtns(5) As CheckEdit
     Friend SkirtBtns(8) As CheckEdit, CbStyleBtns(2) As CheckEdit
     Friend UFDartBtns(7) As CheckEdit, UBDartBtns(5) As CheckEdit, LDartBtns(3) As CheckEdit
     Friend HemSweepBtns(3) As CheckEdit, ULengthBtns(6) As CheckEdit

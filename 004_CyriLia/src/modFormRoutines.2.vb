@@ -199,28 +199,6 @@ Partial Module modFormRoutines
     End Function
 
     ''' <summary>
-    ''' Pants re-evaluate their front waist dart buttons from the waist fit: fitted and semi-fitted
-    ''' pants take up to three darts, and the unfitted waist (WaistFit 3, side seam straight above the
-    ''' hip) takes none.
-    ''' </summary>
-    Friend Sub EnablePantDartsByStyle()
-        Dim iCntr As Integer
-        Dim bDarts As Boolean = (udtStyle.WaistFit <> 3)
-        Try
-            For iCntr = 1 To 3
-                If FWaistDartBtns(iCntr) IsNot Nothing Then FWaistDartBtns(iCntr).Enabled = bDarts
-            Next
-            If Not bDarts And udtStyle.NumFWaistDarts > 0 Then
-                udtStyle.NumFWaistDarts = 0
-                If FWaistDartBtns(0) IsNot Nothing Then FWaistDartBtns(0).Checked = True
-            End If
-        Catch ex As Exception
-            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(sProcName, ex)
-        End Try
-    End Sub
-
-    ''' <summary>
     ''' Shows the reminder udtReminders.Reminder names in the message box; bStyle 1 has only OK,
     ''' bStyle 2 asks yes or no. Returns the button pressed (2 is yes, 1 no, 0 OK).
     ''' </summary>

@@ -860,32 +860,6 @@ Friend Module modPocketNavigation
 
             End Select
 
-            ' For dress, jumpsuit, pants and skirt types, pocket styles 6, 7, 9 and 10 allow at
-            ' most one front waist dart. The buttons for two and three darts are disabled, and a
-            ' stored count above 1 is cut to 1 with button 1 checked so the button state matches.
-            ' For types other than 6, nothing in this method enables buttons 2 and 3 again when a
-            ' different pocket is chosen later.
-            If giGarmentType = 3 OrElse giGarmentType = 5 OrElse giGarmentType = 6 OrElse giGarmentType = 8 Then
-                Select Case udtStyle.LPocket
-                    Case 6, 7, 9, 10
-
-                        FWaistDartBtns(2).Enabled = False
-                        FWaistDartBtns(3).Enabled = False
-
-                        If udtStyle.NumFWaistDarts > 1 Then
-                            udtStyle.NumFWaistDarts = 1
-                            FWaistDartBtns(udtStyle.NumFWaistDarts).Checked = True
-                        End If
-
-                    Case Else
-
-                        ' Pants re-evaluate their dart buttons from the style. This can restore
-                        ' buttons that an earlier hip-pocket choice disabled.
-                        If giGarmentType = 6 Then EnablePantDartsByStyle()
-
-                End Select
-            End If
-
         Catch ex As Exception
             Dim currentMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
