@@ -116,7 +116,7 @@ Partial Public Class frmSlopers
         If bIsLoading = False Then
 
             udtStyle.Mastectomy = chkMastectomy.Checked
-            EnableSettingsByStyle("Mastectomy")
+            EnableSettingsByStyle("")
 
         End If
     End Sub
