@@ -150,7 +150,8 @@ Module modGarmentType
     Friend Enum eGarment
         WomenSloper = 0
         MenSloper = 1
-        ChildrenSloper = 2
+        ' The style of the children's first button (Top, Tag 1) and garment type, as 1 is the men's.
+        ChildrenSloper = 1
     End Enum
     Friend Enum eLowGarment
         NoBottom = 0

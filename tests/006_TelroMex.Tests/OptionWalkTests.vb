@@ -163,4 +163,24 @@ Public Class OptionWalkTests
         End Try
     End Sub
 
+    ''' <summary>The children's screen opened again from the defaults screen checks the style it drafts.</summary>
+    <Fact>
+    Public Sub ChildrenSlopersBackFromDefaultsCheckTheirStyle()
+        StartTests.StartUp(2)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnCFitGarments.PerformClick()
+            Forms.frmCSlopers.tbDefaults.PerformClick()
+            Forms.frmDefaults.btnDone.PerformClick()
+            Assert.Equal("Top", modStructures.udtStyleText.UStyle)
+            Assert.True(Forms.frmCSlopers.optStyle1.Checked)
+            Assert.False(Forms.frmCSlopers.optStyle2.Checked)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class
