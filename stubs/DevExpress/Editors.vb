@@ -170,6 +170,8 @@ Namespace DevExpress.XtraEditors
 
         Public Sub New()
             Appearance.Owner = Me
+            ' A label sizes itself to its text unless AutoSizeMode says otherwise.
+            AutoSize = True
         End Sub
 
         Public ReadOnly Property Appearance As New AppearanceObject
@@ -785,6 +787,17 @@ Namespace DevExpress.XtraEditors
                 Return mProperties
             End Get
         End Property
+
+        ' A click on the spin buttons is a click on the editor.
+        Public Overrides Sub UpButton()
+            MyBase.UpButton()
+            OnClick(EventArgs.Empty)
+        End Sub
+
+        Public Overrides Sub DownButton()
+            MyBase.DownButton()
+            OnClick(EventArgs.Empty)
+        End Sub
 
         Public Property MenuManager As Object
         Public Property EnterMoveNextControl As Boolean
