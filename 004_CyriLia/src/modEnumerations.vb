@@ -981,29 +981,32 @@ Partial Module modEnumerations
         Skirt_Front = 1
     End Enum
 
+    ' giGarmentType, the garment buttons' Tags (btnPants 6, btnSkirts 8: the skirt, also the full
+    ' length skirt) and the suite's garment numbers (gtDress 3, gtJumpsuit 5); the garments no
+    ' button or number of this program names are past them, as in CalvaNia, so they match no screen.
     Friend Enum eGarmentType
-        Maternity = 0
-        TopMaternity = 1
-        Trouser = 2
-        Shorts = 3
-        PrincessSeam = 4
-        Dress = 5
-        Jumpsuit = 6
-        Pants = 7
-        Romper = 8
-        Cardigan = 9
-        Coveralls = 10
-        Lehenga = 11
-        Petticoat = 12
-        Skirt = 13
-        UnitedFrontBack = 14
-        SlantSeam = 15
-        Cowl = 16
-        DressJumper = 17
-        Vest = 18
-        Tunic = 19
-        FullLengthSkirt = 20
-        Blazer = 21
+        Maternity = 20
+        TopMaternity = 21
+        Trouser = 22
+        Shorts = 23
+        PrincessSeam = 24
+        Dress = gtDress
+        Jumpsuit = gtJumpsuit
+        Pants = gtPants
+        Romper = 28
+        Cardigan = 29
+        Coveralls = 30
+        Lehenga = 31
+        Petticoat = 32
+        Skirt = gtSkirt
+        UnitedFrontBack = 34
+        SlantSeam = 35
+        Cowl = 36
+        DressJumper = 37
+        Vest = 38
+        Tunic = 39
+        FullLengthSkirt = gtSkirt
+        Blazer = 40
     End Enum
 
     Friend Enum eGarmentTypes

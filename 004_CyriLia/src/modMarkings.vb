@@ -2981,11 +2981,12 @@ Module modMarkings
         ' component flag, then makes them current. Cases are tested in order, so a value equal to
         ' an earlier case's value is taken by that earlier case. A combination with no assignment
         ' leaves the caller's iLayerNum and LayerColor as passed, and those are made current
-        ' unchanged.
+        ' unchanged. This program's activewear and swimwear take the dress's layers: their bodice,
+        ' skirt and pant hems go on the upper front, back and centre layers.
         Select Case iPattern
             Case Sloper.Front
                 Select Case giGarmentType
-                    Case eGarmentType.Dress
+                    Case eGarmentType.Dress, iGarment.igActivewear, iGarment.iSwimwear
                         Select Case udtStyleText.UStyle
                             ' The fitting skirt and pants styles of a dress go on the lower
                             ' layers.
@@ -3039,7 +3040,7 @@ Module modMarkings
                 End Select
             Case Sloper.Back
                 Select Case giGarmentType
-                    Case eGarmentType.Dress
+                    Case eGarmentType.Dress, iGarment.igActivewear, iGarment.iSwimwear
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"  'Muslin
                                 iLayerNum = eaLayers.L_BACK
@@ -3082,7 +3083,7 @@ Module modMarkings
 
             Case Sloper.FrontSide
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, iGarment.igActivewear, iGarment.iSwimwear
                         Select Case giComponentFlag
                             Case eComponentFlag.FullLining
                                 ' A strapless full lining stays on the upper front side layer
@@ -3129,7 +3130,7 @@ Module modMarkings
                 End Select
             Case Sloper.BackSide
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, iGarment.igActivewear, iGarment.iSwimwear
                         iLayerNum = eaLayers.U_BACK_SIDE
                         LayerColor = colUSBack
                     Case eGarmentType.Lehenga
@@ -3163,7 +3164,7 @@ Module modMarkings
 
             Case Sloper.FrontCenter
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, iGarment.igActivewear, iGarment.iSwimwear
                         iLayerNum = eaLayers.U_FRONT_CENTER
                         LayerColor = colUCFront
                     Case eGarmentType.Lehenga
@@ -3196,7 +3197,7 @@ Module modMarkings
                 End Select
             Case Sloper.BackCenter
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, iGarment.igActivewear, iGarment.iSwimwear
                         iLayerNum = eaLayers.U_BACK_CENTER
                         LayerColor = colUCBack
                     Case eGarmentType.Lehenga
@@ -3244,7 +3245,7 @@ Module modMarkings
                                         LayerColor = colLSSFront
                                 End Select
                         End Select
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls, iGarment.igActivewear, iGarment.iSwimwear
                         Select Case giComponentFlag
                             Case eComponentFlag.Lining, eComponentFlag.FullLining, eComponentFlag.Fleece
                                 iLayerNum = eaLayers.U_FRONT_SUBSIDE
@@ -3274,7 +3275,7 @@ Module modMarkings
                                         LayerColor = colLSSBack
                                 End Select
                         End Select
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls, iGarment.igActivewear, iGarment.iSwimwear
                         Select Case giComponentFlag
                             Case eComponentFlag.Lining, eComponentFlag.FullLining, eComponentFlag.Fleece
                                 iLayerNum = eaLayers.U_BACK_SUBSIDE

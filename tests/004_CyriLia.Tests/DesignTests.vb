@@ -323,4 +323,23 @@ Public Class DesignTests
         Assert.Equal(-3.0, dBack)
     End Sub
 
+    <Fact>
+    Public Sub TankiniPanelHemsGoOnThePanelLayersNotTheFacing()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSwimwear)
+        Dim f = oForms.frmSwimwear
+        Click(f.optFDarts1)
+        Click(f.optStyle3)
+        ' Swimwear is garment 12, no petticoat: its princess hem allowances go with the front
+        ' panel, none on the facing layer and none without a layer.
+        Assert.Equal("Tankini", modStructures.udtStyleText.UStyle)
+        Assert.True(f.CAD1.GetLayerHasData(lyUFront))
+        Assert.False(f.CAD1.GetLayerHasData(lyFacingFront))
+        Assert.False(f.CAD1.GetLayerHasData(-1))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
