@@ -52,7 +52,11 @@ Partial Module modEnumerations
     End Enum
 
     ' udtStyle.UClosure, indexes of UClosureBtns (optClosure Tags: 0 none, 1 front button,
-    ' 2 front zipper, 3 back zipper, 4 side zipper).
+    ' 2 front zipper, 3 back zipper, 4 side zipper). EnableClosures turns these five names on and
+    ' off as the screens' buttons 0 to 4: lapels take the button front (Single Breasted on Skirts
+    ' and Pants), the only closure the button box serves; the covered zipper, made a back middle
+    ' zipper, the Back Zipper; the middle slit the centre front opening; the thong, no caption,
+    ' the Side Zipper that Activewear hides.
     Friend Enum eFrontClosureType
         NoClosure = 0
         Lapels = 1
