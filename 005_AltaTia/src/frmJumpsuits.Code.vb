@@ -758,7 +758,8 @@ Partial Public Class frmJumpsuits
         Handles cmbFlare.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.HemFlare = CInt(CInt(cmbFlare.Text) / udtGlobal.dUnits)
-        EnableSettingsByStyle("Flare")
+        ' The box is the pant flare (cmbPantFlare): the skirts' Flare rule sets a hem sweep this screen lacks.
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbFYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _

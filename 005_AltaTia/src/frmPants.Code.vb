@@ -382,7 +382,8 @@ Partial Public Class frmPants
         Handles cmbFlare.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PantFlare = CInt(CInt(cmbFlare.Text) / udtGlobal.dUnits)
-        EnableSettingsByStyle("Flare")
+        ' The box is the pant flare (cmbPantFlare): the skirts' Flare rule sets a hem sweep this screen lacks.
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _

@@ -299,7 +299,8 @@ Partial Public Class frmToddlers
         Handles cmbFNeckDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.FNeckDepth = CDbl(cmbFNeckDepth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle("FNeckDepth")
+        ' Redrawn as the back neck depth is: the FNeckDepth rule sets the lapel notch depth, a box this screen lacks.
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbBNeckDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
@@ -353,7 +354,8 @@ Partial Public Class frmToddlers
         Handles cmbShoulderLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.ShoulderLength = CDbl(cmbShoulderLength.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle("ShoulderLength")
+        ' The toddler styles set their own shoulder and sleeve; the ShoulderLength rule resets back darts this screen lacks.
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbWaistEase_SelectedIndexChanged(sender As Object, e As EventArgs) _

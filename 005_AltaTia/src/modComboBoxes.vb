@@ -95,6 +95,8 @@ Module modComboBoxes
                 FillComboBox(cmb)
             Next
             LoadPocketComboBoxes(frm)
+            ' The option rules read the lists back as numbers, so each shows its setting.
+            LoadCommonChildControls()
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
@@ -383,7 +385,7 @@ Module modComboBoxes
     End Sub
 
     ''' <summary>
-    ''' The settings and options the infants and toddlers screens share.
+    ''' The settings and options the garment screens share; on the infants and toddlers screens, all of theirs.
     ''' </summary>
     Private Sub LoadCommonChildControls()
         ShowSetting(cmbSeams, udtSetting.SeamAll)
@@ -413,8 +415,10 @@ Module modComboBoxes
         ShowSetting(cmbRuffleGathers, udtSetting.RuffleGathers)
         ShowSetting(cmbSkirtGathers, udtSetting.SkirtGathers)
         ShowSetting(cmbSkirtLength, udtSetting.SkirtFinLength)
+        ' The finished length is measured from the back neck (Cb), as the rules read it back; where
+        ' the length box is the pant length box, it shows the pant length.
+        ShowSetting(cmbLength, CInt(udtMeas.Cb) + udtSetting.FinLength)
         ShowSetting(cmbPantLength, udtSetting.PantsFinLength)
-        ShowSetting(cmbLength, udtSetting.FinLength)
         ShowSetting(cmbPktOpen, udtSetting.PktOpen)
         ShowSetting(cmbPktDepth, udtSetting.PktDepth)
         ShowSetting(cmbPktBag, udtSetting.BagDepth)

@@ -521,7 +521,8 @@ Partial Module modEnumerations
         FittedHourGlass = 108
         FittedHourGlassWEyelets = 109
         FoldUpCuff = 110
-        HourGlassCuffs = 111
+        ' the cuff a hem other than Straight rules out (Roll Up, 7), as the siblings' EnableSleeveCuffs number it
+        HourGlassCuffs = 7
         LongTapered = 112
         MilitaryCuffs = 113
         NoCuff = 0
@@ -538,12 +539,13 @@ Partial Module modEnumerations
         V_Neck = 2
     End Enum
 
-    ' compared with udtStyle.SleeveLenOption
+    ' compared with udtStyle.SleeveLenOption: the four length buttons (Tags 1 to 4) from the shortest,
+    ' as the siblings' sleeve rules number them (EnableSleeveLengths, SetSleeveConvertible)
     Friend Enum eSleeveLengthType
-        Elbow = 100
-        [Short] = 101
-        VeryShort = 102
-        Wrist = 103
+        Elbow = 3
+        [Short] = 2
+        VeryShort = 1
+        Wrist = 4
     End Enum
 
     ' compared with udtStyle.SleeveHemShape, codes from the optSleeveHemShape option tags
