@@ -240,6 +240,7 @@ Partial Class frmDresses
         Me.tabStyle.Controls.Add(Me.optBNeck9)
         Me.tabStyle.Controls.Add(Me.grpFNeck)
         Me.tabStyle.Controls.Add(Me.grpKimono)
+        Me.tabStyle.Controls.Add(Me.grpMidriff)
         Me.tabStyle.Controls.Add(Me.optYokeSeam3)
         Me.tabStyle.Controls.Add(Me.grpYokes)
         Me.tabStyle.Controls.Add(Me.grpBNeck)
@@ -753,6 +754,78 @@ Partial Class frmDresses
         Me.grpKimono.Size = New System.Drawing.Size(135, 94)
         Me.grpKimono.TabIndex = 57
         Me.grpKimono.Text = "Kimono/Dolman"
+        '
+        'grpMidriff
+        '
+        Me.grpMidriff.Appearance.BackColor = System.Drawing.Color.White
+        Me.grpMidriff.Appearance.Options.UseBackColor = True
+        Me.grpMidriff.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.grpMidriff.AppearanceCaption.Options.UseFont = True
+        Me.grpMidriff.Controls.Add(Me.optMidriffStyle4)
+        Me.grpMidriff.Controls.Add(Me.optMidriffStyle3)
+        Me.grpMidriff.Controls.Add(Me.optMidriffStyle2)
+        Me.grpMidriff.Controls.Add(Me.optMidriffStyle1)
+        Me.grpMidriff.Location = New System.Drawing.Point(591, 550)
+        Me.grpMidriff.Name = "grpMidriff"
+        Me.grpMidriff.Size = New System.Drawing.Size(135, 122)
+        Me.grpMidriff.Text = "Midriff Style"
+        '
+        'optMidriffStyle1
+        '
+        Me.optMidriffStyle1.EditValue = True
+        Me.optMidriffStyle1.Enabled = False
+        Me.optMidriffStyle1.Location = New System.Drawing.Point(10, 26)
+        Me.optMidriffStyle1.Name = "optMidriffStyle1"
+        Me.optMidriffStyle1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optMidriffStyle1.Properties.Appearance.Options.UseFont = True
+        Me.optMidriffStyle1.Properties.Caption = "Straight"
+        Me.optMidriffStyle1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optMidriffStyle1.Properties.RadioGroupIndex = 1
+        Me.optMidriffStyle1.Size = New System.Drawing.Size(110, 19)
+        Me.optMidriffStyle1.TabIndex = 0
+        Me.optMidriffStyle1.Tag = "1"
+        '
+        'optMidriffStyle2
+        '
+        Me.optMidriffStyle2.Enabled = False
+        Me.optMidriffStyle2.Location = New System.Drawing.Point(10, 49)
+        Me.optMidriffStyle2.Name = "optMidriffStyle2"
+        Me.optMidriffStyle2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optMidriffStyle2.Properties.Appearance.Options.UseFont = True
+        Me.optMidriffStyle2.Properties.Caption = "Gathered"
+        Me.optMidriffStyle2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optMidriffStyle2.Properties.RadioGroupIndex = 1
+        Me.optMidriffStyle2.Size = New System.Drawing.Size(110, 19)
+        Me.optMidriffStyle2.TabIndex = 1
+        Me.optMidriffStyle2.Tag = "2"
+        '
+        'optMidriffStyle3
+        '
+        Me.optMidriffStyle3.Enabled = False
+        Me.optMidriffStyle3.Location = New System.Drawing.Point(10, 72)
+        Me.optMidriffStyle3.Name = "optMidriffStyle3"
+        Me.optMidriffStyle3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optMidriffStyle3.Properties.Appearance.Options.UseFont = True
+        Me.optMidriffStyle3.Properties.Caption = "Pleated"
+        Me.optMidriffStyle3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optMidriffStyle3.Properties.RadioGroupIndex = 1
+        Me.optMidriffStyle3.Size = New System.Drawing.Size(110, 19)
+        Me.optMidriffStyle3.TabIndex = 2
+        Me.optMidriffStyle3.Tag = "3"
+        '
+        'optMidriffStyle4
+        '
+        Me.optMidriffStyle4.Enabled = False
+        Me.optMidriffStyle4.Location = New System.Drawing.Point(10, 95)
+        Me.optMidriffStyle4.Name = "optMidriffStyle4"
+        Me.optMidriffStyle4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optMidriffStyle4.Properties.Appearance.Options.UseFont = True
+        Me.optMidriffStyle4.Properties.Caption = "Cummerbund"
+        Me.optMidriffStyle4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optMidriffStyle4.Properties.RadioGroupIndex = 1
+        Me.optMidriffStyle4.Size = New System.Drawing.Size(110, 19)
+        Me.optMidriffStyle4.TabIndex = 3
+        Me.optMidriffStyle4.Tag = "4"
         '
         'XtraScrollableControl4
         '

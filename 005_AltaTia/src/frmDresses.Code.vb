@@ -359,6 +359,14 @@ Partial Public Class frmDresses
         SetStyleOptions("LapelStyle")
     End Sub
 
+    Private Sub optMidriffStyle_Click(sender As Object, e As EventArgs) _
+        Handles optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click, optMidriffStyle4.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.MidriffStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.MidriffStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("MidriffStyle")
+    End Sub
+
     Private Sub optNotchType_Click(sender As Object, e As EventArgs) _
         Handles optNotchType1.Click, optNotchType2.Click
         ' The Tag is the option number and the caption its name.

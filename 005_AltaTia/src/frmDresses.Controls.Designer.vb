@@ -79,6 +79,11 @@ Partial Class frmDresses
     Friend WithEvents optFNeck1 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
     Friend WithEvents grpKimono As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpMidriff As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents optMidriffStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle4 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents optKimonoStyle2 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optKimonoStyle1 As DevExpress.XtraEditors.CheckEdit

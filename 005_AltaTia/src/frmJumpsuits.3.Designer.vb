@@ -140,6 +140,7 @@ Partial Class frmJumpsuits
         Me.tabStyle.Controls.Add(Me.GroupControl7)
         Me.tabStyle.Controls.Add(Me.grpStyle)
         Me.tabStyle.Controls.Add(Me.GroupControl9)
+        Me.tabStyle.Controls.Add(Me.grpMidriff)
         Me.tabStyle.Controls.Add(Me.optYokeSeam3)
         Me.tabStyle.Controls.Add(Me.grpHemSweep)
         Me.tabStyle.ImageOptions.Image = CType(resources.GetObject("tabStyle.ImageOptions.Image"), System.Drawing.Image)

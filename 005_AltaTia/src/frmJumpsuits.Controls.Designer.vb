@@ -142,6 +142,11 @@ Partial Class frmJumpsuits
     Friend WithEvents optStyle2 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optStyle1 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpMidriff As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents optMidriffStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optMidriffStyle4 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents XtraScrollableControl58 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents optKimonoStyle2 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optKimonoStyle1 As DevExpress.XtraEditors.CheckEdit

@@ -172,6 +172,12 @@ Partial Module modControlArrays
             ULengthBtns(3) = frmJumpsuits.optBodLength3
             ULengthBtns(4) = frmJumpsuits.optBodLength4
 
+            'Midriff Styles
+            MidriffBtns(1) = frmJumpsuits.optMidriffStyle1
+            MidriffBtns(2) = frmJumpsuits.optMidriffStyle2
+            MidriffBtns(3) = frmJumpsuits.optMidriffStyle3
+            MidriffBtns(4) = frmJumpsuits.optMidriffStyle4
+
             'Kimono Styles
             KimonoStyleBtns(1) = frmJumpsuits.optKimonoStyle1
             KimonoStyleBtns(2) = frmJumpsuits.optKimonoStyle2

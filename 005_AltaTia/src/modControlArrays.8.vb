@@ -183,6 +183,12 @@ Partial Module modControlArrays
             ' slot 0 unset.
             ULengthBtns(0) = frmDresses.optBodLength0
 
+            'Midriff Styles
+            MidriffBtns(1) = frmDresses.optMidriffStyle1
+            MidriffBtns(2) = frmDresses.optMidriffStyle2
+            MidriffBtns(3) = frmDresses.optMidriffStyle3
+            MidriffBtns(4) = frmDresses.optMidriffStyle4
+
             'Skirt Style Buttons
             DressSkirtBtns(1) = frmDresses.optDressSkirt1
             DressSkirtBtns(2) = frmDresses.optDressSkirt2
