@@ -354,6 +354,14 @@ Partial Public Class frmJumpsuits
         SetStyleOptions("PantLegStyle")
     End Sub
 
+    Private Sub optMidriffStyle_Click(sender As Object, e As EventArgs) _
+        Handles optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click, optMidriffStyle4.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.MidriffStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.MidriffStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("MidriffStyle")
+    End Sub
+
     Private Sub optNotchType_Click(sender As Object, e As EventArgs) _
         Handles optNotchType1.Click, optNotchType2.Click
         ' The Tag is the option number and the caption its name.
@@ -758,7 +766,8 @@ Partial Public Class frmJumpsuits
         Handles cmbFlare.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.HemFlare = CInt(CInt(cmbFlare.Text) / udtGlobal.dUnits)
-        EnableSettingsByStyle("Flare")
+        ' The box is the pant flare (cmbPantFlare): the skirts' Flare rule sets a hem sweep this screen lacks.
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbFYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
