@@ -275,6 +275,7 @@ Module modDesignerEnums
         SwimwearType = 12
         ToddlerType = 15
         InfantType = 13
+        SkirtType = 8
         FitType = 1
     End Enum
 

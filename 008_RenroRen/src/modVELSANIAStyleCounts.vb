@@ -746,7 +746,7 @@ Module modVELSANIAStyleCounts
 		'connection string
 		Dim cnEmpData As New SqlCeConnection(gsCDesignerData)
 		' The caller chooses the column through sStyleGroup; the row is chosen by udtStyle.UStyle
-		' in the table for giGarmentType.
+		' (by udtStyle.LStyle for skirts) in the table for giGarmentType.
 		Dim sSQL As String = ""
 		Dim dsEmpData As New DataTable
 		Dim drEmpData As DataRow
@@ -789,13 +789,17 @@ Module modVELSANIAStyleCounts
 				
 				sTable = "InfantOptionCounts"
 				
+			Case gEnumGarmentType.SkirtType
+				
+				sTable = "SkirtOptionCounts"
+				
 			Case gEnumGarmentType.FitType
 				
 		End Select
 		
 		Try
 			
-			sSQL = "SELECT * FROM " & sTable & " WHERE" & " Tag = " & CStr(udtStyle.UStyle)
+			sSQL = "SELECT * FROM " & sTable & " WHERE" & " Tag = " & CStr(If(giGarmentType = gEnumGarmentType.SkirtType, udtStyle.LStyle, udtStyle.UStyle))
 			Dim daEmpData As New SqlCeDataAdapter(sSQL, cnEmpData)
 			daEmpData.Fill(dsEmpData)
 			
