@@ -73,15 +73,15 @@ Module modBLBSetNecklinesVisible
 
                     Case Else
 
-                        udtCount.CollarStyle = modVELSANIAStyleCounts.VELSANIAGetOptionCount("CollarStyle")
+                        udtCount.CollarStyle = modBLBStyleCounts.BLBGetOptionCount("CollarStyle")
 
                 End Select
                 ' These three counters are refreshed from the option counts only in this branch.
                 ' For the listed fronts they keep the value they already held, unless a case above
                 ' sets them False.
-                udtCount.UClosure = modVELSANIAStyleCounts.VELSANIAGetOptionCount("FNeck")
-                udtCount.BNeck = modVELSANIAStyleCounts.VELSANIAGetOptionCount("BNeck")
-                udtCount.SleeveStyle = modVELSANIAStyleCounts.VELSANIAGetOptionCount("SleeveStyle")
+                udtCount.UClosure = modBLBStyleCounts.BLBGetOptionCount("FNeck")
+                udtCount.BNeck = modBLBStyleCounts.BLBGetOptionCount("BNeck")
+                udtCount.SleeveStyle = modBLBStyleCounts.BLBGetOptionCount("SleeveStyle")
 
         End Select
 
