@@ -109,6 +109,51 @@ Public Class DesignerTests
     End Sub
 
     ''' <summary>
+    ''' Every garment button and style of a designer, stepped through every Next Option step with
+    ''' each shown option clicked once (a click on the gallery item, which the form's ItemClick
+    ''' handler takes), leaves no error.
+    ''' </summary>
+    <Theory>
+    <InlineData(0, "btnBlouses,btnDresses,btnJackets,btnJumpsuits,btnPants,btnSheaths,btnSkirts,btnAccessories,btnFoundation,btnActivewear,btnSwimwear")>
+    <InlineData(1, "btnShirts,btnJackets,btnJumpsuits,btnPants,btnAccessories")>
+    <InlineData(2, "btnBlouses,btnDresses,btnJackets,btnJumpsuits,btnPants,btnSkirts,btnSwimwear,btnToddlers,btnInfants,btnAccessories")>
+    Public Sub EveryGarmentAndStyleStepsThroughWithoutAnError(ByVal iBody As Integer, ByVal sButtons As String)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Dim frm As System.Windows.Forms.Form = {Forms.frmWDesigner, Forms.frmMDesigner, Forms.frmCDesigner}(iBody)
+        Dim btnBody As System.Windows.Forms.Button = {Forms.frmWelcome.btnWomen, Forms.frmWelcome.btnMen, Forms.frmWelcome.btnChildren}(iBody)
+        btnBody.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Dim Member = Function(s As String) frm.GetType().GetProperty(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+        Dim galleries() As DevExpress.XtraBars.Ribbon.GalleryControl = {"galleryStyle", "galleryOptions1", "galleryOptions2", "galleryOptions3"}.Select(Function(s) CType(Member(s), DevExpress.XtraBars.Ribbon.GalleryControl)).ToArray()
+        Dim Click = Sub(gc As DevExpress.XtraBars.Ribbon.GalleryControl, i As DevExpress.XtraBars.Ribbon.GalleryItem)
+                        GetType(DevExpress.XtraBars.Ribbon.Gallery.BaseGallery).GetMethod("Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gc.Gallery, {i})
+                    End Sub
+        Dim buttons() As DevExpress.XtraBars.BarItem = sButtons.Split(","c).Select(Function(s) CType(Member(s), DevExpress.XtraBars.BarItem)).ToArray()
+        For Each btn As DevExpress.XtraBars.BarItem In buttons
+            Dim other As DevExpress.XtraBars.BarItem = If(btn Is buttons(0), buttons(1), buttons(0))
+            other.PerformClick() : btn.PerformClick()
+            For Each sStyle As String In galleries(0).Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption).ToList()
+                other.PerformClick() : btn.PerformClick() ' the garment afresh
+                Click(galleries(0), galleries(0).Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(i) i.Caption = sStyle))
+                Dim sSteps As New List(Of String)
+                Do
+                    CType(Member("btnNext"), DevExpress.XtraBars.BarItem).PerformClick()
+                    If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+                    sSteps.Add(modGlobals.gsCurrentNav)
+                    For Each gc As DevExpress.XtraBars.Ribbon.GalleryControl In galleries
+                        For Each i As DevExpress.XtraBars.Ribbon.GalleryItem In gc.Gallery.Groups.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItemGroup).Where(Function(g) g.Visible).SelectMany(Function(g) g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)).Where(Function(x) x.Visible).ToList()
+                            Click(gc, i)
+                        Next
+                    Next
+                Loop
+                StartTests.AssertNoErrors()
+            Next
+        Next
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Tops, Peasant, then Next Option: the Yokes step shows its front and back yoke items.
     ''' </summary>
     <Fact>
