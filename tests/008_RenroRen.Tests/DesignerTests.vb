@@ -194,9 +194,11 @@ Public Class DesignerTests
         Forms.frmWDesigner.btnFoundation.PerformClick()
 
         Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmWDesigner.galleryStyle.Gallery.Groups(0)
-        Assert.Equal({"Classic", "Bralette", "Corset"}, g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption).ToArray())
+        Assert.Equal({"Underwire Bra", "Teddy", "Paneled Corset"}, g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption).ToArray())
         Assert.Equal(10, modGlobals.giGarmentType)
         Assert.Equal("Foundation" & modStructures.udtStyleText.UStyle.Replace(" ", ""), Symbols(Forms.frmWDesigner.CAD2)(0))
+        ' A style the foundation navigation lists offers its option steps.
+        Assert.True(Forms.frmWDesigner.btnNext.Enabled)
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
     End Sub
