@@ -28,6 +28,8 @@ Public Class frmMain
             gActiveCAD = CADPattern
             gsDrawFrontCAD = CADFront
             gsDrawBackCAD = CADBack
+            ' The garment is drafted (the siblings' screens' component 1), not a collar or sleeve.
+            giComponentFlag = 1
             LoadMainControlArrays()
             LoadMeasurementChartListBox()
             cmbCharts.Text = udtMeas.ChartName

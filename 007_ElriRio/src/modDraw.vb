@@ -93,12 +93,12 @@ Module modDraw
                 CbNeckPt.X = -gdBodyWidth : CbNeckPt.Y = CfNeckPt.Y
                 DrawAlternateCenterBack(CbNeckPt, -udtSetting.FinLength, HemAllowance, BExtension, lyUBack, colUBack)
             Case Else
-                ' The back first: a collar cut with the front neckline takes the back neckline's
-                ' length as drawn.
-                DrawBackNeckline(-udtSetting.FinLength, lyUBack, colUBack)
-                DrawCenterBack(-udtSetting.FinLength, HemAllowance, BExtension, lyUBack, colUBack)
+                ' The front first, as the siblings draft: a cowl back neckline takes the length
+                ' its funnel or built-up front sets (gdTempLength).
                 DrawFrontNeckline(BustAdj, 0, -udtSetting.FinLength, lyUFront, colUFront)
                 DrawCenterFront(0, BustAdj, -udtSetting.FinLength, FExtension, HemAllowance, lyUFront, colUFront)
+                DrawBackNeckline(-udtSetting.FinLength, lyUBack, colUBack)
+                DrawCenterBack(-udtSetting.FinLength, HemAllowance, BExtension, lyUBack, colUBack)
         End Select
 
         ' The collar's facing (005's DrawCollar): a shawl collar's by its shawl type; with no collar

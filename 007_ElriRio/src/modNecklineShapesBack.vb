@@ -590,8 +590,10 @@ Module modNecklineShapesBack
     End Sub
 
 	''' <summary>
-	''' BDarts 7 and 2 draw the neck in two arcs around a neckline dart. Component 1 computes the
-	''' dart points first. Other dart settings draw a single arc.
+	''' BDarts 3 and 6 (neckline princess and neck darts, numbered as this program's facings and
+	''' sketch number them) draw the neck in two arcs around a neckline dart, 8 (center back darts)
+	''' around the center back darts. Component 1 computes the dart points first. Other dart
+	''' settings draw a single arc.
 	''' </summary>
 	Friend Sub DrawBackJewelNeckline(ByVal BNeckPt As modStructures.Point2d)
 		'
@@ -600,7 +602,7 @@ Module modNecklineShapesBack
 		'
 
 		GetCbNeckPoint(CBNeckPt)
-		If udtStyle.BDarts = 7 Then  'observation dart on back of shoulder for torso gown as shown in old photo
+		If udtStyle.BDarts = 3 Then  'observation dart on back of shoulder for torso gown as shown in old photo
 			If giComponentFlag = 1 Then
 				' The dart is placed BTorsoDartPosition in from the centre back at Y 0. For
 				' example, gdBodyWidth 8 and position 3 give X -5.
@@ -656,7 +658,7 @@ Module modNecklineShapesBack
             End Select
 			
 		Else
-			If udtStyle.BDarts = 2 Then
+			If udtStyle.BDarts = 6 Then
 				If giComponentFlag = 1 Then
 					dpP0.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
 					dpP0.Y = 0
@@ -705,7 +707,7 @@ Module modNecklineShapesBack
                 End Select
             Else
                 Select Case udtStyle.BDarts
-                    Case 4
+                    Case 8
                         dpP0.X = -(gdBodyWidth - 3)
                         dpP0.Y = 0
                         If Not giComponentFlag = 2 Then
