@@ -437,54 +437,59 @@ Partial Module modEnumerations
         Vee = 113
     End Enum
 
-    ' compared with udtStyle.SleeveStyle, codes from the optSleeve option tags
+    ' compared with udtStyle.SleeveStyle: the screens' sleeve slots (optSleeve0-35 and 41, the numbers DrawSleeve
+    ' drafts: Raglan, Dolman, Kimono, Peasant 30-33 as EnableArmShapeByStyle sets them; 40 and 42-45 have no
+    ' button). The sleeve rules list these names where 011's list its sleeve numbers, so each name has the
+    ' slot whose caption 011's screen gives that number (Straight 2 Set In, Bell 36 Slit 22, TShaped 39
+    ' Binding 15, OffShoulder 20 Oversized 41 ...); BishopSleeve is 20, the sleeve the double-dart rule
+    ' drops as SetFrontDartStyles does; the names no 011 sleeve on these screens answers match no option.
     Friend Enum eSleeveStyleType
-        Bell = 100
-        Belled = 101
-        BishopSleeve = 12
-        Bolero = 102
-        Brocade = 103
-        BubbleSleeve = 104
-        CapSleeve = 105
-        ChadoraMantle = 106
-        Dolman = 22
-        DoubleBell = 107
-        DoubleBubble = 108
-        DoubleFlared = 109
-        DoubleGodet = 110
-        DoubleHourGlass = 111
+        Bell = 22
+        Belled = 5
+        BishopSleeve = 20
+        Bolero = 16
+        Brocade = 23
+        BubbleSleeve = 6
+        CapSleeve = 7
+        ChadoraMantle = 28
+        Dolman = 31
+        DoubleBell = 25
+        DoubleBubble = 11
+        DoubleFlared = 40
+        DoubleGodet = 27
+        DoubleHourGlass = 44
         Facing = 1
-        Flared = 5
-        Gathered = 112
-        GodetSleeve = 113
-        HourGlass = 114
-        Kimono = 23
-        Leg_of_Mutton = 18
-        LotusSleeve = 115
+        Flared = 12
+        Gathered = 4
+        GodetSleeve = 10
+        HourGlass = 14
+        Kimono = 32
+        Leg_of_Mutton = 9
+        LotusSleeve = 26
         MutliTucks = 116
-        Mutton = 117
+        Mutton = 45
         NoSleeve = 0
-        OffShoulder = 118
-        Off_the_ShoulderSleeve = 119
-        OneShoulder = 120
+        OffShoulder = 41
+        Off_the_ShoulderSleeve = 34
+        OneShoulder = 8
         [Open] = 121
-        Peasant = 24
-        Petal = 122
-        Poncho = 123
-        Raglan = 21
+        Peasant = 33
+        Petal = 29
+        Poncho = 21
+        Raglan = 30
         RollupSleeve = 124
-        ShirredCap = 125
-        SplitSleeve = 6
-        Straight = 126
+        ShirredCap = 24
+        SplitSleeve = 118
+        Straight = 2
         StraightShirt = 127
-        TShaped = 128
-        TShirt = 129
-        ThreeQuarterBell = 130
-        ThreeQuarterBubbleSleeve = 131
-        ThreeQuarterLotusSleeve = 132
+        TShaped = 15
+        TShirt = 35
+        ThreeQuarterBell = 17
+        ThreeQuarterBubbleSleeve = 18
+        ThreeQuarterLotusSleeve = 19
         TriangleSleeve = 133
-        UShaped = 134
-        UnderarmBell = 135
+        UShaped = 3
+        UnderarmBell = 13
         Watteau = 136
     End Enum
 
@@ -499,44 +504,46 @@ Partial Module modEnumerations
             Attached = 1
             TShaped = 2
             DolmanType = 3
-            OffshoulderType = 4
+            OffshoulderType = 5
             DolmanSleeveType = 7
             Kimono = 8
             Peasant = 9
-            NoArmhole = 101
-            RaglanType = 102
+            NoArmhole = 4
+            RaglanType = 6
         End Enum
     End Class
 
-    ' compared with udtStyle.SleeveCuff
+    ' compared with udtStyle.SleeveCuff: the cuff Tags (0-19, the same cuffs as on 011's screens), each name
+    ' the cuff 011's sleeve rules (SetSleeveCuffStyles, the Juliet cuffs) use in its place
     Friend Enum eSleeveCuffType
-        BasicCuffs = 100
-        BoxPleatCuff = 101
-        CuffWCircularWaistline = 102
-        CuffsWEyelets = 103
-        CuffsWSplit = 104
-        DoubleBreastedCuffs = 105
-        FitCuffsWThreeEyelets = 106
-        FittedCuffs = 107
-        FittedHourGlass = 108
-        FittedHourGlassWEyelets = 109
-        FoldUpCuff = 110
+        BasicCuffs = 12
+        BoxPleatCuff = 18
+        CuffWCircularWaistline = 15
+        CuffsWEyelets = 4
+        CuffsWSplit = 10
+        DoubleBreastedCuffs = 14
+        FitCuffsWThreeEyelets = 17
+        FittedCuffs = 8
+        FittedHourGlass = 2
+        FittedHourGlassWEyelets = 16
+        FoldUpCuff = 11
         ' the cuff a hem other than Straight rules out (Roll Up, 7), as the siblings' EnableSleeveCuffs number it
         HourGlassCuffs = 7
-        LongTapered = 112
-        MilitaryCuffs = 113
+        LongTapered = 1
+        MilitaryCuffs = 19
         NoCuff = 0
-        NoFitCuffs = 0
-        RibKnitCuffs = 114
-        Sweatband = 115
-        ThreeQuarterCuff = 116
-        ZigzagCuffs = 117
+        NoFitCuffs = 3
+        RibKnitCuffs = 5
+        Sweatband = 6
+        ThreeQuarterCuff = 9
+        ZigzagCuffs = 13
     End Enum
 
-    ' compared with udtStyle.FNeckline
+    ' compared with udtStyle.FNeckline: the Straight (22) and Sabrina (23) necks, which 011's sleeve rule
+    ' names there (the same neck Tags)
     Friend Enum eNecklineType
-        Strapless = 1
-        V_Neck = 2
+        Strapless = 22
+        V_Neck = 23
     End Enum
 
     ' compared with udtStyle.SleeveLenOption: the four length buttons (Tags 1 to 4) from the shortest,
@@ -550,13 +557,13 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.SleeveHemShape, codes from the optSleeveHemShape option tags
     Friend Enum eSleeveHemType
-        AsymmetricHem = 100
-        Draped = 101
+        AsymmetricHem = 2
+        Draped = 8
         Gathered = 3
         Godet = 7
-        HighLowHem = 102
+        HighLowHem = 4
         Pointed = 6
-        Squared = 103
+        Squared = 5
         Straight = 1
     End Enum
 
@@ -567,14 +574,15 @@ Partial Module modEnumerations
         Tailored = 2
     End Enum
 
-    ' compared with udtStyle.SleeveSeam
+    ' compared with udtStyle.SleeveSeam: the optUnderarmSeam Tags (Tapered 1 ... Wrist Dart 4, Elbow Dart 5,
+    ' Flared 6), the other two where 011's sleeve rules have 2 and 3
     Friend Enum eSleeveSeamType
-        ElbowDart = 1
-        Flared = 2
-        Tapered = 3
-        TaperedWithYoke = 4
-        VentedYoke = 5
-        WristDart = 6
+        ElbowDart = 5
+        Flared = 6
+        Tapered = 1
+        TaperedWithYoke = 2
+        VentedYoke = 3
+        WristDart = 4
     End Enum
 
     ' no stored code compares with it
@@ -586,9 +594,9 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.RaglanStyle, codes from the optRaglan option tags
     Friend Enum eRaglanType
-        Curved = 100
-        Dolman = 101
-        Flat = 102
+        Curved = 3
+        Dolman = 2
+        Flat = 1
     End Enum
 
     ' compared with udtStyleText.LStyle

@@ -7,7 +7,8 @@ Partial Module modEnumerations
 
     Friend Enum eDartType
         [Single] = 0
-        [Double] = 1
+        ' both darts (2), as SetFrontDartStyles numbers the dart options
+        [Double] = 2
         BoxPleat = 100
         Fan = 101
         ReverseFan = 102
@@ -72,7 +73,8 @@ Partial Module modEnumerations
         Overall = 100
         CoatDress = 101
         Corset = 102
-        Shoe = 103
+        ' the jackets (4), whose Cut On Cap DrawSleeve does not draft, as 011's sleeve rule withholds it there
+        Shoe = 4
     End Enum
 
     Friend Enum eDarts

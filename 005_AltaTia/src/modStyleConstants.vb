@@ -55,14 +55,15 @@ Module modStyleConstants
     Friend Const DartedCap As Integer = 3
     Friend Const FlaredSingleSeam As Integer = 132
 
-    ' modEnableByStyle.vb, compared with udtStyle.ArmholeType
-    Friend Const cnArmholeBodice As Integer = 100
-    Friend Const cnArmholeNoArm As Integer = 101
-    Friend Const cnArmholeRaglan As Integer = 102
-    ' The next ones index option buttons by their Tag: optSleeve Raglan 21 and Facing 1, optRaglan
+    ' modEnableByStyle.vb, compared with udtStyle.ArmholeType: the armhole 011's EnableArmShapeByStyle
+    ' sets for the same styles (Sleeveless, vests, Tank 4; Poncho, capes 0; Raglan, Warm Up 6)
+    Friend Const cnArmholeBodice As Integer = 4
+    Friend Const cnArmholeNoArm As Integer = 0
+    Friend Const cnArmholeRaglan As Integer = 6
+    ' The next ones index option buttons by their Tag: optSleeve Raglan (slot 30, as DrawSleeve drafts it) and Facing 1, optRaglan
     ' One Piece 1, optBodLength Dress Length 0, optHemSweep Straight 1 and Flared 2, optHemShape
     ' Straight 1 and Rounded 6.
-    Friend Const cnRaglanSleeve As Integer = 21
+    Friend Const cnRaglanSleeve As Integer = 30
     Friend Const cnOnePiece As Integer = 1
     Friend Const cnNoWaist As Integer = 0
     Friend Const cnHemFlared As Integer = 2

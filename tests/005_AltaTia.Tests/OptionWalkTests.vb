@@ -81,9 +81,6 @@ Public Class OptionWalkTests
     <InlineData(14, "frmToddlers")>
     <InlineData(13, "frmInfants")>
     Public Sub EveryOptionOfTheScreenRunsWithoutAnError(iGarment As Integer, sForm As String)
-        ' Left as it stops, as a mend needs a new sleeve rule: the Sleeve tab's rule (EnableSleeveStyles)
-        ' enables sleeves these screens do not offer. Its options are clicked without opening it.
-        Dim sLeft = {"frmBlouses tabSleeve", "frmDresses tabSleeve", "frmJackets tabSleeve", "frmJumpsuits tabSleeve"}
         Dim frm = OpenScreen(iGarment, sForm)
         AssertNoError(sForm)
         Dim opts = Options(frm).OrderBy(Function(o) o.Name.TrimEnd("0123456789".ToCharArray())).ThenBy(Function(o) Val(o.Name.Substring(o.Name.TrimEnd("0123456789".ToCharArray()).Length))).ToList()
@@ -96,7 +93,7 @@ Public Class OptionWalkTests
             Do Until page Is Nothing OrElse TypeOf page Is DevExpress.XtraTab.XtraTabPage
                 page = page.Parent
             Loop
-            If page IsNot Nothing AndAlso Not sLeft.Contains(sForm & " " & page.Name) AndAlso CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage IsNot page Then
+            If page IsNot Nothing AndAlso CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage IsNot page Then
                 CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
                 AssertNoError(sForm & " " & page.Name)
             End If
