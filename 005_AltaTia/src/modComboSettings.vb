@@ -343,12 +343,12 @@ Partial Module modComboSettings
                     udtStyle.ArmholeType = 1
                 Case Else
                     ' Above 0.375, only the listed sleeve styles are kept; any other becomes No
-                    ' Sleeve. Front dart 5 is withdrawn and reset if it was chosen.
+                    ' Sleeve. Front dart 5 is withdrawn and reset if it was chosen. The sleeves kept
+                    ' here and below are the ones SetShoulderLength keeps.
                     If udtSetting.ShoulderLength > 0.375 Then
                         udtStyle.ArmholeType = 2
                         Select Case udtStyle.SleeveStyle
-                            Case 1, 2, 5, 6, 7, 9, 11, 12, 13, 15, 17, 25, 26, 28, 30, 31,
-                                32, 33, 34, 36, 37
+                            Case 1, 2, 5, 6, 7, 9, 11, 12, 13, 17, 21, 22, 24, 25, 26, 27, 28, 42, 43, 45
                             Case Else
                                 udtStyle.SleeveStyle = 0
                                 udtStyleText.SleeveStyle = "No Sleeve"
@@ -357,10 +357,17 @@ Partial Module modComboSettings
                         If UFDartBtns(5) IsNot Nothing Then UFDartBtns(5).Enabled = False
                         If udtStyle.FDarts = 5 Then ResetFrontDartOption()
                     ElseIf udtSetting.ShoulderLength <= -0.25 Then
-                        udtStyle.SleeveStyle = 0
-                        udtStyleText.SleeveStyle = "No Sleeve"
-                        SleeveBtns(udtStyle.SleeveStyle).Checked = True
-                        udtStyle.ArmholeType = 4
+                        ' The sleeves that set this shoulder themselves (Puff, Juliet, Leg O Mutton,
+                        ' Puffed Cap) keep the set-in armhole.
+                        Select Case udtStyle.SleeveStyle
+                            Case 8, 14, 18, 34, 44
+                                udtStyle.ArmholeType = 1
+                            Case Else
+                                udtStyle.SleeveStyle = 0
+                                udtStyleText.SleeveStyle = "No Sleeve"
+                                SleeveBtns(udtStyle.SleeveStyle).Checked = True
+                                udtStyle.ArmholeType = 4
+                        End Select
                         If UFDartBtns(5) IsNot Nothing Then UFDartBtns(5).Enabled = True
                     Else
                         udtStyle.ArmholeType = 1

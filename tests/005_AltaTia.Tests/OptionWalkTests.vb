@@ -132,4 +132,18 @@ Public Class OptionWalkTests
         Close(frm)
     End Sub
 
+    <Fact>
+    Public Sub DressPuffSleeveKeepsItsDroppedShoulder()
+        Dim frm = OpenScreen(3, "frmDresses")
+        Dim tab = CType(frm.GetType().GetField("_tabSleeve", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DevExpress.XtraTab.XtraTabPage)
+        CType(tab.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = tab
+        Click(Opt(frm, "optSleeve8"))
+        AssertNoError("Puff")
+        ' The Puff sleeve drops the shoulder to -0.5; the shoulder rule keeps it and the set-in armhole.
+        Assert.Equal(-0.5, modStructures.udtSetting.ShoulderLength)
+        Assert.Equal(8, modStructures.udtStyle.SleeveStyle)
+        Assert.Equal(1, modStructures.udtStyle.ArmholeType)
+        Close(frm)
+    End Sub
+
 End Class
