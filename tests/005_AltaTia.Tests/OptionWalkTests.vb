@@ -81,9 +81,6 @@ Public Class OptionWalkTests
     <InlineData(14, "frmToddlers")>
     <InlineData(13, "frmInfants")>
     Public Sub EveryOptionOfTheScreenRunsWithoutAnError(iGarment As Integer, sForm As String)
-        ' Left as it stops, as a mend needs a new sleeve rule: the Sleeve tab's rule (EnableSleeveStyles)
-        ' enables sleeves these screens do not offer. Its options are clicked without opening it.
-        Dim sLeft = {"frmBlouses tabSleeve", "frmDresses tabSleeve", "frmJackets tabSleeve", "frmJumpsuits tabSleeve"}
         Dim frm = OpenScreen(iGarment, sForm)
         AssertNoError(sForm)
         Dim opts = Options(frm).OrderBy(Function(o) o.Name.TrimEnd("0123456789".ToCharArray())).ThenBy(Function(o) Val(o.Name.Substring(o.Name.TrimEnd("0123456789".ToCharArray()).Length))).ToList()
@@ -96,7 +93,7 @@ Public Class OptionWalkTests
             Do Until page Is Nothing OrElse TypeOf page Is DevExpress.XtraTab.XtraTabPage
                 page = page.Parent
             Loop
-            If page IsNot Nothing AndAlso Not sLeft.Contains(sForm & " " & page.Name) AndAlso CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage IsNot page Then
+            If page IsNot Nothing AndAlso CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage IsNot page Then
                 CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
                 AssertNoError(sForm & " " & page.Name)
             End If
@@ -132,6 +129,20 @@ Public Class OptionWalkTests
         Assert.Equal(1, modStructures.udtStyle.MidriffStyle)
         Assert.True(Opt(frm, "optMidriffStyle1").Checked)
         Assert.False(Opt(frm, "optMidriffStyle2").Enabled)
+        Close(frm)
+    End Sub
+
+    <Fact>
+    Public Sub DressPuffSleeveKeepsItsDroppedShoulder()
+        Dim frm = OpenScreen(3, "frmDresses")
+        Dim tab = CType(frm.GetType().GetField("_tabSleeve", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DevExpress.XtraTab.XtraTabPage)
+        CType(tab.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = tab
+        Click(Opt(frm, "optSleeve8"))
+        AssertNoError("Puff")
+        ' The Puff sleeve drops the shoulder to -0.5; the shoulder rule keeps it and the set-in armhole.
+        Assert.Equal(-0.5, modStructures.udtSetting.ShoulderLength)
+        Assert.Equal(8, modStructures.udtStyle.SleeveStyle)
+        Assert.Equal(1, modStructures.udtStyle.ArmholeType)
         Close(frm)
     End Sub
 
