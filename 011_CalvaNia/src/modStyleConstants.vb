@@ -181,9 +181,10 @@ Module modStyleConstants
     ' modPantLengths.vb
     Friend Const Pant_Tapered As Integer = 2
 
-    ' modDrawShoulderlines.vb (no back neck button or back neck code is an I-shaped or tab back: they take the
-    ' two codes the back necks leave free, so Boat (4) and Square (6) draw their shoulder lines)
-    Friend Const brRoundNeck As Integer = 1
+    ' modDrawShoulderlines.vb (no back neck button or back neck code is a round neck, an I-shaped or a tab back:
+    ' they take codes the back necks leave free, so Jewel (1) draws its back darts, Boat (4) and Square (6)
+    ' their shoulder lines)
+    Friend Const brRoundNeck As Integer = 48
     Friend Const nrClosedFrontNeck As Integer = 2
     Friend Const nrFPleatsFoldUpNeck As Integer = 3
     Friend Const brIShaped As Integer = 20

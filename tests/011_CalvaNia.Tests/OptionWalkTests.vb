@@ -70,9 +70,8 @@ Public Class OptionWalkTests
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
     <InlineData(modGlobals.Garment.eSkirts, "frmSkirts")>
     Public Sub EveryOptionOfTheScreenRunsWithoutAnError(iGarment As Integer, sForm As String)
-        ' Left as they stop, as a mend needs new drafting: the armscye back dart's armhole length
-        ' (DrawUpperBackArmhole) and the jumpsuit hemlines reading the empty pant length box (SetPantsHemlines).
-        Dim sLeft = {"frmSlopers optBDarts3", "frmJumpsuits optHem"}
+        ' Left as they stop: the jumpsuit hemlines reading the empty pant length box (SetPantsHemlines).
+        Dim sLeft = {"frmJumpsuits optHem"}
         Dim frm = OpenScreen(iGarment, sForm)
         Dim opts = Options(frm).Where(Function(o) Shown(o)).OrderBy(Function(o) o.Name.TrimEnd("0123456789".ToCharArray())).ThenBy(Function(o) Val(o.Name.Substring(o.Name.TrimEnd("0123456789".ToCharArray()).Length))).ToList()
         Dim iClicked = 0
@@ -83,6 +82,16 @@ Public Class OptionWalkTests
             AssertNoError(sForm & " " & o.Name & " (" & o.Text & ")")
         Next
         Assert.True(iClicked > 10)
+        Close(frm)
+    End Sub
+
+    <Fact>
+    Public Sub ArmscyeBackDartKeepsTheBackArmholeToItsDraft()
+        Dim frm = OpenScreen(modGlobals.Garment.eSlopers, "frmSlopers")
+        Click(Opt(frm, "optBDarts3"))
+        AssertNoError("Armscye back dart")
+        ' The armhole is measured round the drafted back, not from dart legs left at the centre back.
+        Assert.InRange(modGlobals.gdBArmLength, modGlobals.gdFArmLength - 2, modGlobals.gdFArmLength + 2)
         Close(frm)
     End Sub
 
