@@ -58,6 +58,9 @@ Partial Public Class frmJumpsuits
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
+                ' screen's Done (a style opened from the catalog gets them there).
+                If Not gbLoadStyle Then LoadJumpsuitControls()
             End If
 
             'Set SloperShow button view on MainForm

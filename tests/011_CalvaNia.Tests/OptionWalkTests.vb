@@ -70,18 +70,29 @@ Public Class OptionWalkTests
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
     <InlineData(modGlobals.Garment.eSkirts, "frmSkirts")>
     Public Sub EveryOptionOfTheScreenRunsWithoutAnError(iGarment As Integer, sForm As String)
-        ' Left as they stop: the jumpsuit hemlines reading the empty pant length box (SetPantsHemlines).
-        Dim sLeft = {"frmJumpsuits optHem"}
         Dim frm = OpenScreen(iGarment, sForm)
         Dim opts = Options(frm).Where(Function(o) Shown(o)).OrderBy(Function(o) o.Name.TrimEnd("0123456789".ToCharArray())).ThenBy(Function(o) Val(o.Name.Substring(o.Name.TrimEnd("0123456789".ToCharArray()).Length))).ToList()
         Dim iClicked = 0
         For Each o In opts
-            If Not o.Enabled OrElse sLeft.Contains(sForm & " " & o.Name) OrElse sLeft.Contains(sForm & " " & o.Name.TrimEnd("0123456789".ToCharArray())) Then Continue For
+            If Not o.Enabled Then Continue For
             Click(o)
             iClicked += 1
             AssertNoError(sForm & " " & o.Name & " (" & o.Text & ")")
         Next
         Assert.True(iClicked > 10)
+        Close(frm)
+    End Sub
+
+    <Fact>
+    Public Sub FreshScreenShowsItsStoredSettingsAndTheJumpsuitHemlinesReadTheLength()
+        Dim frm = OpenScreen(modGlobals.Garment.eJumpsuits, "frmJumpsuits")
+        Dim dLength = modStructures.udtSetting.PantsFinLength
+        Assert.True(dLength > 0)
+        Assert.Equal(CInt(dLength * modStructures.udtGlobal.dUnits).ToString(), modControlArrays.cmbLength.Text)
+        Assert.Equal(Math.Round(modStructures.udtSetting.SeamAll * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits).ToString(), modControlArrays.cmbSeams.Text)
+        Click(Opt(frm, "optHem1"))
+        AssertNoError("Jumpsuit hemline")
+        Assert.Equal(dLength, modStructures.udtSetting.PantsFinLength)
         Close(frm)
     End Sub
 
