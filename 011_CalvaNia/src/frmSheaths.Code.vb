@@ -757,8 +757,7 @@ Partial Public Class frmSheaths
 
     Private Sub cmbLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
-        ' The bodice length is shown with the centre back length added.
-        udtMeas.Cb = CInt((CInt(cmbLength.Text) - udtMeas.Cb) / udtGlobal.dUnits)
+        ' SetComboGarmentLength takes the length from the box.
         EnableSettingsByStyle("ComboLength")
     End Sub
 

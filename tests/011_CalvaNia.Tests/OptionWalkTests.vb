@@ -107,6 +107,25 @@ Public Class OptionWalkTests
     End Sub
 
     <Fact>
+    Public Sub BoxJacketLeavesTheChartForTheNextScreen()
+        Dim frm = OpenScreen(modGlobals.Garment.eJackets, "frmJackets")
+        Dim dCb = modStructures.udtMeas.Cb
+        Click(Opt(frm, "optStyle3"))
+        Assert.Equal(dCb, modStructures.udtMeas.Cb)
+        frm.Dispose()
+        ' Fitting Garments from the garments menu drafts from the same chart.
+        Dim oForms = Global.CalvaNia.My.MyProject.Forms
+        oForms.frmMain.Show()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSlopers
+        modStartUp.ChangeGarmentType()
+        oForms.frmMain.Hide()
+        AssertNoError("Box, then Fitting Garments")
+        Assert.False(Double.IsNaN(modGlobals.gdFShLth))
+        Close(oForms.frmSlopers)
+    End Sub
+
+    <Fact>
     Public Sub SideseamPleatTakesTheTaperedSweepOffTheSkirt()
         Dim frm = OpenScreen(modGlobals.Garment.eSkirts, "frmSkirts")
         Click(Opt(frm, "optHemSweep3"))
