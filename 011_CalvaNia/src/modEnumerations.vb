@@ -863,12 +863,14 @@ Partial Module modEnumerations
         FrontZipInvisible = 4
         LeftDartsLeft = 5
         LeftDartsRight = 6
-        DoubleBreasted = 7
+        DoubleBreasted = 2 ' the Double Breasted option's Tag
         WrapSkirt = 8
         WrapSkirtPointCF = 9
         VDarts = 10
         BackZip = 11
-        Frog = 12
+        ' The front closure a one-piece bodice may have and a peplum may not: the Side Zipper option (Tag 5),
+        ' which the front closure drafts draw as no opening (Case 0, 5, 14); no option or draft is a frog.
+        Frog = 5
         SingleBreasted = 1
         Asymmetrically = 14
         AsymmetricTie = 15

@@ -125,6 +125,24 @@ Public Class OptionWalkTests
         Close(oForms.frmSlopers)
     End Sub
 
+    <Theory>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses", "optStyle28")>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets", "optStyle12")>
+    Public Sub PeplumOptionsKeepAFrontOpening(iGarment As Integer, sForm As String, sPeplum As String)
+        Dim frm = OpenScreen(iGarment, sForm)
+        Click(Opt(frm, "optClosure5"))
+        Click(Opt(frm, sPeplum))
+        For i = 1 To 10
+            Click(Opt(frm, "optPeplum" & i))
+            AssertNoError(sForm & " optPeplum" & i)
+            ' No Closure and Side Zipper leave a peplum without a front opening.
+            Assert.False(Opt(frm, "optClosure0").Enabled)
+            Assert.False(Opt(frm, "optClosure5").Enabled)
+            Assert.NotEqual(5, modStructures.udtStyle.UClosure)
+        Next
+        Close(frm)
+    End Sub
+
     <Fact>
     Public Sub SideseamPleatTakesTheTaperedSweepOffTheSkirt()
         Dim frm = OpenScreen(modGlobals.Garment.eSkirts, "frmSkirts")
