@@ -58,6 +58,9 @@ Partial Public Class frmJackets
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
+                ' screen's Done (a style opened from the catalog gets them there).
+                If Not gbLoadStyle Then LoadJacketControls()
             End If
 
             'Set SloperShow button view on MainForm
@@ -674,8 +677,7 @@ Partial Public Class frmJackets
 
     Private Sub cmbLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
-        ' The bodice length is shown with the centre back length added.
-        udtMeas.Cb = CInt((CInt(cmbLength.Text) - udtMeas.Cb) / udtGlobal.dUnits)
+        ' SetComboGarmentLength takes the length from the box.
         EnableSettingsByStyle("ComboLength")
     End Sub
 

@@ -70,19 +70,76 @@ Public Class OptionWalkTests
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
     <InlineData(modGlobals.Garment.eSkirts, "frmSkirts")>
     Public Sub EveryOptionOfTheScreenRunsWithoutAnError(iGarment As Integer, sForm As String)
-        ' Left as they stop, as a mend needs new drafting: the armscye back dart's armhole length
-        ' (DrawUpperBackArmhole) and the jumpsuit hemlines reading the empty pant length box (SetPantsHemlines).
-        Dim sLeft = {"frmSlopers optBDarts3", "frmJumpsuits optHem"}
         Dim frm = OpenScreen(iGarment, sForm)
         Dim opts = Options(frm).Where(Function(o) Shown(o)).OrderBy(Function(o) o.Name.TrimEnd("0123456789".ToCharArray())).ThenBy(Function(o) Val(o.Name.Substring(o.Name.TrimEnd("0123456789".ToCharArray()).Length))).ToList()
         Dim iClicked = 0
         For Each o In opts
-            If Not o.Enabled OrElse sLeft.Contains(sForm & " " & o.Name) OrElse sLeft.Contains(sForm & " " & o.Name.TrimEnd("0123456789".ToCharArray())) Then Continue For
+            If Not o.Enabled Then Continue For
             Click(o)
             iClicked += 1
             AssertNoError(sForm & " " & o.Name & " (" & o.Text & ")")
         Next
         Assert.True(iClicked > 10)
+        Close(frm)
+    End Sub
+
+    <Fact>
+    Public Sub FreshScreenShowsItsStoredSettingsAndTheJumpsuitHemlinesReadTheLength()
+        Dim frm = OpenScreen(modGlobals.Garment.eJumpsuits, "frmJumpsuits")
+        Dim dLength = modStructures.udtSetting.PantsFinLength
+        Assert.True(dLength > 0)
+        Assert.Equal(CInt(dLength * modStructures.udtGlobal.dUnits).ToString(), modControlArrays.cmbLength.Text)
+        Assert.Equal(Math.Round(modStructures.udtSetting.SeamAll * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits).ToString(), modControlArrays.cmbSeams.Text)
+        Click(Opt(frm, "optHem1"))
+        AssertNoError("Jumpsuit hemline")
+        Assert.Equal(dLength, modStructures.udtSetting.PantsFinLength)
+        Close(frm)
+    End Sub
+
+    <Fact>
+    Public Sub ArmscyeBackDartKeepsTheBackArmholeToItsDraft()
+        Dim frm = OpenScreen(modGlobals.Garment.eSlopers, "frmSlopers")
+        Click(Opt(frm, "optBDarts3"))
+        AssertNoError("Armscye back dart")
+        ' The armhole is measured round the drafted back, not from dart legs left at the centre back.
+        Assert.InRange(modGlobals.gdBArmLength, modGlobals.gdFArmLength - 2, modGlobals.gdFArmLength + 2)
+        Close(frm)
+    End Sub
+
+    <Fact>
+    Public Sub BoxJacketLeavesTheChartForTheNextScreen()
+        Dim frm = OpenScreen(modGlobals.Garment.eJackets, "frmJackets")
+        Dim dCb = modStructures.udtMeas.Cb
+        Click(Opt(frm, "optStyle3"))
+        Assert.Equal(dCb, modStructures.udtMeas.Cb)
+        frm.Dispose()
+        ' Fitting Garments from the garments menu drafts from the same chart.
+        Dim oForms = Global.CalvaNia.My.MyProject.Forms
+        oForms.frmMain.Show()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSlopers
+        modStartUp.ChangeGarmentType()
+        oForms.frmMain.Hide()
+        AssertNoError("Box, then Fitting Garments")
+        Assert.False(Double.IsNaN(modGlobals.gdFShLth))
+        Close(oForms.frmSlopers)
+    End Sub
+
+    <Theory>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses", "optStyle28")>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets", "optStyle12")>
+    Public Sub PeplumOptionsKeepAFrontOpening(iGarment As Integer, sForm As String, sPeplum As String)
+        Dim frm = OpenScreen(iGarment, sForm)
+        Click(Opt(frm, "optClosure5"))
+        Click(Opt(frm, sPeplum))
+        For i = 1 To 10
+            Click(Opt(frm, "optPeplum" & i))
+            AssertNoError(sForm & " optPeplum" & i)
+            ' No Closure and Side Zipper leave a peplum without a front opening.
+            Assert.False(Opt(frm, "optClosure0").Enabled)
+            Assert.False(Opt(frm, "optClosure5").Enabled)
+            Assert.NotEqual(5, modStructures.udtStyle.UClosure)
+        Next
         Close(frm)
     End Sub
 
