@@ -55,6 +55,7 @@ Partial Class frmDresses
         XtraScrollableControl63.Controls.Add(optWrapShape3)
         XtraScrollableControl63.Controls.Add(optWrapShape2)
         XtraScrollableControl63.Controls.Add(optWrapShape1)
+        XtraScrollableControl63.Controls.Add(optWrapShape0)
         XtraScrollableControl63.Dock = System.Windows.Forms.DockStyle.Fill
         XtraScrollableControl63.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         XtraScrollableControl63.Location = New System.Drawing.Point(2, 22)
@@ -152,6 +153,16 @@ Partial Class frmDresses
         optWrapShape1.Size = New System.Drawing.Size(110, 19)
         optWrapShape1.TabIndex = 0
         optWrapShape1.Tag = "1"
+        '
+        'optWrapShape0: the gathered wrap the flared double-breasted dress rule disables; no skirt draft
+        'draws it, so it is not shown
+        '
+        optWrapShape0.Name = "optWrapShape0"
+        optWrapShape0.Properties.Caption = "Gathered"
+        optWrapShape0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        optWrapShape0.Properties.RadioGroupIndex = 1
+        optWrapShape0.Tag = "0"
+        optWrapShape0.Visible = False
         '
         'GroupControl10
         '

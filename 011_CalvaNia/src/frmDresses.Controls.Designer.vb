@@ -646,6 +646,7 @@ Partial Class frmDresses
     Friend WithEvents optWrapShape3 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optWrapShape2 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optWrapShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWrapShape0 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents GroupControl10 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents XtraScrollableControl11 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents optBWaistDarts0 As DevExpress.XtraEditors.CheckEdit

@@ -631,6 +631,7 @@ Partial Class frmDresses
         optWrapShape3 = New DevExpress.XtraEditors.CheckEdit()
         optWrapShape2 = New DevExpress.XtraEditors.CheckEdit()
         optWrapShape1 = New DevExpress.XtraEditors.CheckEdit()
+        optWrapShape0 = New DevExpress.XtraEditors.CheckEdit()
         GroupControl10 = New DevExpress.XtraEditors.GroupControl()
         XtraScrollableControl11 = New DevExpress.XtraEditors.XtraScrollableControl()
         optBWaistDarts0 = New DevExpress.XtraEditors.CheckEdit()

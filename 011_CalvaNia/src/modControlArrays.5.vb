@@ -235,6 +235,7 @@ Partial Module modControlArrays
         BDartStyleBtns(1) = frmDresses.optBDartStyle1
         BDartStyleBtns(2) = frmDresses.optBDartStyle2
 
+        WrapShapeBtns(0) = frmDresses.optWrapShape0
         WrapShapeBtns(1) = frmDresses.optWrapShape1
         WrapShapeBtns(2) = frmDresses.optWrapShape2
         WrapShapeBtns(3) = frmDresses.optWrapShape3

@@ -144,6 +144,17 @@ Public Class OptionWalkTests
     End Sub
 
     <Fact>
+    Public Sub FlaredDoubleBreastedDressTakesTheStraightWrap()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Click(Opt(frm, "optClosure2"))
+        Click(Opt(frm, "optHemSweep2"))
+        AssertNoError("Double Breasted, Flared")
+        Assert.Equal(1, modStructures.udtStyle.SkirtWrapShape)
+        Assert.True(Opt(frm, "optWrapShape1").Checked)
+        Close(frm)
+    End Sub
+
+    <Fact>
     Public Sub SideseamPleatTakesTheTaperedSweepOffTheSkirt()
         Dim frm = OpenScreen(modGlobals.Garment.eSkirts, "frmSkirts")
         Click(Opt(frm, "optHemSweep3"))
