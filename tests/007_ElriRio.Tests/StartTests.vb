@@ -14,6 +14,10 @@ Public Class StartTests
         Dim sInfo As String = ""
         Dim iType As Integer = 0
         modGlobals.gsSystemPath = FreshProgramFolder()
+        ' A new process: no style chosen yet (an earlier test in this one may have clicked every option).
+        modStructures.udtStyle = Nothing
+        modStructures.udtStyleText = Nothing
+        modStructures.udtSetting = Nothing
         With modStructures.udtGlobal
             .ProgramTitle = "Cameo Women's Knits Library v7"
             .Program = "Cameo7"
