@@ -729,6 +729,16 @@ Namespace DevExpress.XtraRichEdit.UI
 
         Friend Controller As RichEditBarController
 
+        Public Sub New()
+            Caption = CommandCaption(Me)
+        End Sub
+
+        ' The command's name as words (ToggleFontBoldItem: "Font Bold"): the caption of an item the form gives none.
+        Friend Shared Function CommandCaption(item As Object) As String
+            Dim sName = Regex.Replace(item.GetType().Name, "^(Toggle|Change)|Section|Item$", "")
+            Return Regex.Replace(sName, "(?<=[a-z])(?=[A-Z])", " ")
+        End Function
+
         Protected Overridable Sub Execute(editor As DevExpress.XtraRichEdit.RichEditControl)
         End Sub
 
@@ -841,18 +851,30 @@ Namespace DevExpress.XtraRichEdit.UI
 
     Public Class ChangeSectionPageMarginsItem
         Inherits DevExpress.XtraBars.BarSubItem
+        Public Sub New()
+            Caption = RichEditCommandItem.CommandCaption(Me)
+        End Sub
     End Class
 
     Public Class ChangeSectionPageOrientationItem
         Inherits DevExpress.XtraBars.BarSubItem
+        Public Sub New()
+            Caption = RichEditCommandItem.CommandCaption(Me)
+        End Sub
     End Class
 
     Public Class ChangeSectionPaperKindItem
         Inherits DevExpress.XtraBars.BarSubItem
+        Public Sub New()
+            Caption = RichEditCommandItem.CommandCaption(Me)
+        End Sub
     End Class
 
     Public Class ToggleTableAutoFitItem
         Inherits DevExpress.XtraBars.BarSubItem
+        Public Sub New()
+            Caption = RichEditCommandItem.CommandCaption(Me)
+        End Sub
     End Class
 
     Public Class SetNormalSectionPageMarginsItem
