@@ -233,7 +233,6 @@ Namespace DevExpress.XtraBars
         Public Property PaintStyle As BarItemPaintStyle
         Public Property Border As DevExpress.XtraEditors.Controls.BorderStyles
         Public Property Width As Integer
-        Public Property AllowHtmlText As DefaultBoolean
         Public Property CaptionAlignment As BarItemCaptionAlignment
         Public Property Description As String = ""
         Public ReadOnly Property ImageOptions As New ImageOptions
@@ -289,15 +288,6 @@ Namespace DevExpress.XtraBars
             End Get
             Set(value As Image)
                 ImageOptions.Image = value
-            End Set
-        End Property
-
-        Public Property LargeGlyph As Image
-            Get
-                Return ImageOptions.LargeImage
-            End Get
-            Set(value As Image)
-                ImageOptions.LargeImage = value
             End Set
         End Property
 
@@ -785,7 +775,6 @@ Namespace DevExpress.XtraBars
         Public Property DockWindowTabFont As Font
         Public Property HideBarsWhenMerging As Boolean = True
         Public Property Images As Object
-        Public Property LargeImages As Object
         Public Property AllowQuickCustomization As Boolean = True
         Public Property ToolTipController As ToolTipController
 
@@ -939,15 +928,6 @@ Namespace DevExpress.XtraBars.Navigation
                 Next
                 If value IsNot Nothing Then value.BringToFront()
                 RaiseEvent SelectedPageChanged(Me, EventArgs.Empty)
-            End Set
-        End Property
-
-        Public Property SelectedPageIndex As Integer
-            Get
-                Return Pages.IndexOf(mSelected)
-            End Get
-            Set(value As Integer)
-                If value >= 0 AndAlso value < Pages.Count Then SelectedPage = Pages(value)
             End Set
         End Property
 

@@ -54,7 +54,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property Image As Image
-        Public Property SvgImage As Object
     End Class
 
     Public Class XtraForm
@@ -126,7 +125,6 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
-        Public Property ContentImage As Image
         Public Property ContentImageAlignment As ContentAlignment
 
         Public Shadows Property BorderStyle As BorderStyles
@@ -151,7 +149,6 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property AppearanceCaption As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property CaptionImageOptions As New ImageOptions
-        Public Property ContentImage As Image
         Public Property ContentImageAlignment As ContentAlignment
         Public Property ToolTipController As ToolTipController
         Public Property BorderStyle As BorderStyles
@@ -238,7 +235,6 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
         Public Property SuperTip As SuperToolTip
-        Public Property AllowHtmlDraw As DefaultBoolean
 
         Public Property ImageLocation As ImageLocation
             Get
@@ -412,7 +408,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property MenuManager As Object
-        Public Property EnterMoveNextControl As Boolean
         Public ReadOnly Property LookAndFeel As UserLookAndFeel
             Get
                 Return mProperties.LookAndFeel
@@ -800,7 +795,6 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public Property MenuManager As Object
-        Public Property EnterMoveNextControl As Boolean
         Public ReadOnly Property LookAndFeel As UserLookAndFeel
             Get
                 Return mProperties.LookAndFeel

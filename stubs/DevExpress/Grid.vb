@@ -159,7 +159,6 @@ Namespace DevExpress.XtraGrid.Columns
         Public ReadOnly Property OptionsColumn As OptionsColumn
         Public ReadOnly Property AppearanceCell As New AppearanceObject
         Public ReadOnly Property AppearanceHeader As New AppearanceObject
-        Public ReadOnly Property DisplayFormat As New FormatInfo
         Public Property FieldName As String = ""
         Public Property Name As String = ""
         Public Property ColumnEdit As DevExpress.XtraEditors.Repository.RepositoryItem

@@ -24,7 +24,6 @@ Namespace DevExpress.XtraEditors.Mask
     Public Class MaskProperties
         Public Property EditMask As String = ""
         Public Property MaskType As MaskType
-        Public Property AutoComplete As Integer
     End Class
 End Namespace
 
@@ -390,13 +389,11 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property AppearanceDisabled As New AppearanceObject
         Public ReadOnly Property AppearanceFocused As New AppearanceObject
         Public ReadOnly Property EditFormat As New FormatInfo
-        Public ReadOnly Property DisplayFormat As New FormatInfo
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property Name As String = ""
         Public Property AutoHeight As Boolean = True
         Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
         Public Property Tag As Object
-        Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
 
         Private mReadOnly As Boolean
         Public Property [ReadOnly] As Boolean
@@ -459,7 +456,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property AppearanceDropDown As New AppearanceObject
         Public ReadOnly Property AppearanceItemSelected As New AppearanceObject
         Public Property Sorted As Boolean
-        Public Property AutoComplete As Boolean = True
 
         Public Property DropDownRows As Integer = 7
     End Class
@@ -468,7 +464,6 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemComboBox
 
         Public Property SmallImages As Object
-        Public Property LargeImages As Object
         Public Property GlyphAlignment As HorzAlignment
     End Class
 
@@ -541,7 +536,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemCalcEdit
         Inherits RepositoryItemButtonEdit
 
-        Public Property ShowCloseButton As Boolean
     End Class
 
     Public Class RepositoryItemTimeEdit

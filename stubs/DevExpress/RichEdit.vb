@@ -250,10 +250,6 @@ Namespace DevExpress.XtraRichEdit
             PrintPages()
         End Sub
 
-        Public Sub ShowPrintPreview()
-            PrintPages()
-        End Sub
-
         Public Sub BeginUpdate()
             SuspendLayout()
         End Sub

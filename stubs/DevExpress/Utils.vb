@@ -230,7 +230,6 @@ Namespace DevExpress.Utils
         Public Property LargeImageIndex As Integer = -1
         Public Property Images As Object
         Public Property Location As DevExpress.XtraEditors.ImageLocation
-        Public Property SvgImage As Object
     End Class
 
     ''' <summary>Components that only keep their settings.</summary>
@@ -267,7 +266,6 @@ Namespace DevExpress.Utils
         Public Property ToolTipLocation As ToolTipLocation
         Public Property ToolTipStyle As ToolTipStyle
         Public Property ToolTipType As ToolTipType
-        Public Property AllowHtmlText As Boolean
         Public Property Rounded As Boolean
 
     End Class

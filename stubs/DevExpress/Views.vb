@@ -500,15 +500,6 @@ Namespace DevExpress.XtraTab
             End Set
         End Property
 
-        Public Property SelectedTabPageIndex As Integer
-            Get
-                Return SelectedIndex
-            End Get
-            Set(value As Integer)
-                If value >= 0 AndAlso value < TabPages.Count Then SelectedIndex = value
-            End Set
-        End Property
-
         Protected Overrides Sub OnSelecting(e As TabControlCancelEventArgs)
             MyBase.OnSelecting(e)
             Dim args As New TabPageChangingEventArgs(TryCast(SelectedTab, XtraTabPage), TryCast(e.TabPage, XtraTabPage))
@@ -544,16 +535,6 @@ Namespace DevExpress.XtraTab
 
         Public ReadOnly Property Appearance As New PageAppearance
         Public ReadOnly Property ImageOptions As New ImageOptions
-        Public Property ShowCloseButton As DefaultBoolean
-
-        Public Property PageEnabled As Boolean
-            Get
-                Return Enabled
-            End Get
-            Set(value As Boolean)
-                Enabled = value
-            End Set
-        End Property
 
         Public Property PageVisible As Boolean
             Get
@@ -791,7 +772,6 @@ Namespace DevExpress.XtraNavBar
         Public ReadOnly Property LookAndFeel As New DevExpress.LookAndFeel.UserLookAndFeel
         Public Property ActiveGroup As NavBarGroup
         Public Property SmallImages As Object
-        Public Property LargeImages As Object
         Public Property View As Object
 
         Public Event LinkClicked As NavBarLinkEventHandler
