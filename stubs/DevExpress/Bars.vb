@@ -455,10 +455,6 @@ Namespace DevExpress.XtraBars
         Spring
     End Enum
 
-    Public Class BarHeaderItem
-        Inherits BarStaticItem
-    End Class
-
     ''' <summary>A sub-menu: its links make the drop-down items.</summary>
     Public Class BarSubItem
         Inherits BarItem

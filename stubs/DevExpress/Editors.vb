@@ -431,25 +431,6 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    Public Class MemoEdit
-        Inherits TextEdit
-
-        Public Sub New()
-            Multiline = True
-            ScrollBars = ScrollBars.Vertical
-        End Sub
-
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemMemoEdit
-        End Function
-
-        Public Shadows ReadOnly Property Properties As RepositoryItemMemoEdit
-            Get
-                Return DirectCast(mProperties, RepositoryItemMemoEdit)
-            End Get
-        End Property
-    End Class
-
     Public Class ButtonEdit
         Inherits TextEdit
 
@@ -1130,17 +1111,6 @@ Namespace DevExpress.XtraEditors
                 mDialog.OverwritePrompt = value
             End Set
         End Property
-    End Class
-
-    Public Class CheckedListBoxControl
-        Inherits CheckedListBox
-
-        Public Sub New()
-            CheckOnClick = True
-        End Sub
-
-        Public ReadOnly Property Appearance As New AppearanceObject
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
     End Class
 
 End Namespace

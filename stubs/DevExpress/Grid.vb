@@ -312,9 +312,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Property EnableAppearanceEvenRow As Boolean
     End Class
 
-    Public Class ColumnViewOptionsSelection
-    End Class
-
     Public Class ViewAppearances
         Public ReadOnly Property EvenRow As New AppearanceObject
         Public ReadOnly Property FocusedCell As New AppearanceObject

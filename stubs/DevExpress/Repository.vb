@@ -120,14 +120,6 @@ Namespace DevExpress.XtraEditors.Controls
         Squeeze
     End Enum
 
-    Public Enum ShowButtonMode
-        [Default]
-        ShowAlways
-        ShowForFocusedRow
-        ShowForFocusedCell
-        ShowOnlyInEditor
-    End Enum
-
     ''' <summary>A button of a button editor (drop-down arrow, ellipsis, spin...).</summary>
     Public Class EditorButton
         Public Sub New()
@@ -465,14 +457,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property SmallImages As Object
         Public Property GlyphAlignment As HorzAlignment
-    End Class
-
-    Public Class RepositoryItemMemoEdit
-        Inherits RepositoryItemTextEdit
-
-        Public Property ScrollBars As ScrollBars
-        Public Property WordWrap As Boolean = True
-        Public Property AcceptsReturn As Boolean = True
     End Class
 
     Public Class RepositoryItemBaseSpinEdit

@@ -23,13 +23,6 @@ Namespace DevExpress.Utils
         Far
     End Enum
 
-    Public Enum VertAlignment
-        [Default]
-        Top
-        Center
-        Bottom
-    End Enum
-
     Public Enum WordWrap
         [Default]
         Wrap
@@ -285,10 +278,6 @@ Namespace DevExpress.Utils
         Inherits BaseToolTipItem
     End Class
 
-    Public Class ToolTipSeparatorItem
-        Inherits BaseToolTipItem
-    End Class
-
     Public Class SuperToolTip
         Public ReadOnly Property Items As New List(Of BaseToolTipItem)
 
@@ -371,14 +360,6 @@ Namespace DevExpress.Utils.Animation
     End Class
 
     Public Class SlideFadeTransition
-        Inherits BaseTransition
-    End Class
-
-    Public Class FadeTransition
-        Inherits BaseTransition
-    End Class
-
-    Public Class PushTransition
         Inherits BaseTransition
     End Class
 
