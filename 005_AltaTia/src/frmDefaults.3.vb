@@ -1,8 +1,0 @@
-Partial Public Class frmDefaults
-    Inherits DevExpress.XtraEditors.XtraForm
-
-#Region " Windows Form Designer generated code "
-
-#End Region
-
-End Class
