@@ -192,12 +192,18 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub HelpOpensBesideTheHomeScreen()
+    Public Sub HelpOpensBesideTheHomeScreenAndWritesAClickedTopicsPage()
         Dim w = Home()
+        modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
         Click(w.btnHelp)
-        Assert.True(Global.CyriLia.My.MyProject.Forms.frmHelp.Visible)
-        Assert.True(modGlobals.gbShowHelp)
-        Assert.Same(Global.CyriLia.My.MyProject.Forms.frmHelp.WPM1, modControlArrays.WMP)
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmHelp
+        Assert.True(f.Visible)
+        Assert.Same(f.WPM1, modControlArrays.WMP)
+        ' Contents opens on the pattern libraries; its fourth topic is this library's.
+        f.tvContents.SelectedNode = f.tvContents.Nodes(0).Nodes(3)
+        Assert.Contains("The Cameo Women's Body Library drafts patterns", File.ReadAllText(modGlobals.gsHelpHTML))
+        f.tbDone.PerformClick()
+        Assert.False(modGlobals.gbShowHelp)
         Done()
     End Sub
 
