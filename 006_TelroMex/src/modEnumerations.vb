@@ -34,6 +34,15 @@ Module modEnumerations
         Children = 2
     End Enum
 
+    Friend Enum BodyType
+        Men = 1
+        Children = 2
+    End Enum
+
+    Friend Enum eCustomBoxButtons
+        btOKOnly = 1
+    End Enum
+
     Friend Enum BodyTypes
         WOMAN = 0
         Women = 0

@@ -11,6 +11,8 @@ Public Class StartTests
         ' the chart, style and settings a new process starts without (the tests share one process)
         modStructures.udtMeas = Nothing : modStructures.udtStyle = Nothing : modStructures.udtSetting = Nothing : modStructures.udtStyleText = Nothing : modStructures.Calc = Nothing
         modGlobals.gsSystemPath = FreshProgramFolder()
+        ' the help page path modGlobals builds from the program folder when it is first read
+        modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
         Using cn As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoStyles.sdf")
             cn.Open()
             Dim cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Settings SET BodyType = @BodyType", cn)

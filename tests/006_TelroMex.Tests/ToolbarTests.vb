@@ -55,6 +55,23 @@ Public Class ToolbarTests
     End Sub
 
     <Fact>
+    Public Sub HelpWritesTheClickedTopicsPageAndDoneClosesIt()
+        OpenWomen(False)
+        Try
+            Forms.frmWSlopers.tbHelp.PerformClick()
+            Dim f = Forms.frmHelp
+            Assert.True(f.Visible)
+            ' The index lists every topic under its letter: A's second is Alerts.
+            f.tvIndex.SelectedNode = f.tvIndex.Nodes(0).Nodes(1)
+            Assert.Contains("Program alerts are useful messages", File.ReadAllText(modGlobals.gsHelpHTML))
+            f.tbDone.PerformClick()
+            Assert.False(modGlobals.gbShowHelp)
+        Finally
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PrintSendsThePatternToThePrinter()
         OpenWomen(True)
         Dim sPrintDir As String = Path.Combine(modGlobals.gsSystemPath, "printed")
