@@ -526,6 +526,10 @@ Module modDesignerEnums
         eSweep = 2
     End Enum
 
+    Friend Enum eCustomBoxButtons
+        btOKOnly = 1
+    End Enum
+
     Friend Enum enumBodyType
         Women = 0
         Men = 1

@@ -71,4 +71,20 @@ Public Class StartTests
         Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub HelpFromHomeWritesTheClickedTopicsPageAndDoneClosesIt()
+        StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnHelp.PerformClick()
+        Dim f = Forms.frmHelp
+        Assert.True(f.Visible)
+        ' Contents opens on Line for Line; its fourth topic is Croquis.
+        f.tvContents.SelectedNode = f.tvContents.Nodes(0).Nodes(3)
+        Assert.Contains("Full size male, female, and child croquis figures", File.ReadAllText(modGlobals.gsHelpHTML))
+        f.tbDone.PerformClick()
+        Assert.False(modGlobals.gbShowHelp)
+        AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
 End Class
