@@ -29,6 +29,10 @@ Module modEnumerations
         cbcExclamation = 1
     End Enum
 
+    Friend Enum eCustomBoxButtons
+        btOKOnly = 1
+    End Enum
+
     ''' <summary>
     ''' The values of udtGlobal.iUnits and of the Units column: 0 = inches, 1 = centimeters.
     ''' </summary>

@@ -22,4 +22,14 @@ Public Class ScreenTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub HelpWritesThePageOfTheTopicClicked()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnHelp.PerformClick()
+        Forms.frmHelp.tvContents.SelectedNode = Forms.frmHelp.tvContents.Nodes(0).Nodes.Cast(Of System.Windows.Forms.TreeNode).First(Function(n) n.Text = "Attach Tags")
+        Assert.Contains("A tag must be attached to each construction point", File.ReadAllText(modGlobals.gsHelpHTML))
+        Forms.frmHelp.Close()
+    End Sub
+
 End Class
