@@ -11,6 +11,10 @@ Partial Module modEnumerations
         YESNOCancel = 3
     End Enum
 
+    Friend Enum eCustomBoxButtons
+        btOKOnly = 1
+    End Enum
+
     Friend Enum eMessage
         Informational = 1
     End Enum

@@ -70,6 +70,10 @@ Partial Module modSettings
                 If Not IsDBNull(rData("RemindPrintPDF")) Then
                     udtReminders.PrintPDF = CBool(rData("RemindPrintPDF"))
                 End If
+                If Not IsDBNull(rData("formHelpX")) Then udtGlobal.formHelpX = CInt(rData("formHelpX"))
+                If Not IsDBNull(rData("formHelpY")) Then udtGlobal.formHelpY = CInt(rData("formHelpY"))
+                If Not IsDBNull(rData("formHelpWidth")) Then udtGlobal.formHelpWidth = CInt(rData("formHelpWidth"))
+                If Not IsDBNull(rData("formHelpHeight")) Then udtGlobal.formHelpHeight = CInt(rData("formHelpHeight"))
             End If
 
         Catch ex As Exception
@@ -108,6 +112,31 @@ Partial Module modSettings
 
         udtGlobal.formMainSize = New Size(1260, 776)
 
+    End Sub
+
+    ''' <summary>
+    ''' Done on the help window keeps its size and place in the Config row with ID 0, which LoadSettings reads back.
+    ''' </summary>
+    Friend Sub UpdateConfigSettings()
+        Using cn As New SqlCeConnection(gsStylesData), cm As New SqlCeCommand("UPDATE Config SET formHelpX = @X, formHelpY = @Y, formHelpWidth = @W, formHelpHeight = @H WHERE ID = 0", cn)
+            cm.Parameters.AddWithValue("@X", udtGlobal.formHelpX)
+            cm.Parameters.AddWithValue("@Y", udtGlobal.formHelpY)
+            cm.Parameters.AddWithValue("@W", udtGlobal.formHelpWidth)
+            cm.Parameters.AddWithValue("@H", udtGlobal.formHelpHeight)
+            cn.Open()
+            cm.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Writes the help page of one style setting (its name and its picture) to Contents\HTML\Settings.htm.
+    ''' </summary>
+    Friend Sub GenerateSettingsHTML(ByVal sSetting As String)
+        Dim sImage As String = gsSystemPath & "\Help\Images\StyleSettings\" & sSetting & ".png"
+        Dim sBodyText As String = "<!doctype html>" & vbNewLine & "<html>" & vbNewLine & "<head>" & vbNewLine & "<title>" & sSetting & "</title>" & vbNewLine
+        sBodyText &= "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbNewLine & "</head>" & vbNewLine & "<body>" & vbNewLine & "<h3>" & sSetting & "</h3>" & vbNewLine
+        If System.IO.File.Exists(sImage) Then sBodyText &= "<img src=""" & sImage & """>" & vbNewLine
+        System.IO.File.WriteAllText(gsSystemPath & "\Contents\HTML\Settings.htm", sBodyText & "</body>" & vbNewLine & "</html>" & vbNewLine)
     End Sub
 
 End Module

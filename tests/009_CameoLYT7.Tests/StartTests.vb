@@ -123,4 +123,16 @@ Public Class StartTests
         AssertNoErrors()
     End Sub
 
+    <Fact>
+    Public Sub HelpWritesThePageOfTheTopicClicked()
+        StartUp()
+        modLicense.StartProgram()
+        Dim f = Global.CameoLYT7.My.MyProject.Forms
+        Click(f.frmWelcome.btnHelp)
+        f.frmHelp.tvContents.SelectedNode = f.frmHelp.tvContents.Nodes(0).Nodes.Cast(Of System.Windows.Forms.TreeNode).First(Function(n) n.Text = "Save Marker")
+        Assert.Contains("To save the current layout in the native Cameo format, press Save.", File.ReadAllText(modGlobals.gsHelpHTML))
+        f.frmHelp.Close()
+        AssertNoErrors()
+    End Sub
+
 End Class
