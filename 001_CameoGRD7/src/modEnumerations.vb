@@ -54,6 +54,10 @@ Module modEnumerations
         YesNoStyle = 2
     End Enum
 
+    Friend Enum eCustomBoxButtons
+        btOKOnly = 1
+    End Enum
+
     Friend Enum eMsgBoxBtn
         boskOnly = 1
         boskNO = 2

@@ -33,6 +33,7 @@ Public Class StartTests
         modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
         modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\GRD\"
         modStructures.udtGlobal.Program = "Cameo7"
+        modStructures.udtGlobal.CameoModule = modGlobals.ModType.glGRD
         modLicenseNET.GetCodes(sPassword, nCode)
         modGlobals.gsStylesData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoStyles" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
         modGlobals.gsGradingData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoGrading" & modGlobals.gsChartsExt & ";Password=" & sPassword & ";"
@@ -123,6 +124,18 @@ Public Class StartTests
         modLicense.StartProgram()
         Click(f.frmWelcome.btnHelp)
         Assert.True(f.frmHelp.Visible)
+        AssertNoErrors()
+    End Sub
+
+    <Fact>
+    Public Sub HelpWritesThePageOfTheTopicClicked()
+        StartUp()
+        modLicense.StartProgram()
+        Dim f = Global.CameoGRD7.My.MyProject.Forms
+        Click(f.frmWelcome.btnHelp)
+        f.frmHelp.tvContents.SelectedNode = f.frmHelp.tvContents.Nodes(0).Nodes.Cast(Of System.Windows.Forms.TreeNode).First(Function(n) n.Text = "Size Ranges")
+        Assert.Contains("You can enter up to 20 sizes per size range.", File.ReadAllText(modGlobals.gsHelpHTML))
+        f.frmHelp.Close()
         AssertNoErrors()
     End Sub
 
