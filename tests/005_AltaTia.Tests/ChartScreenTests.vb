@@ -28,4 +28,23 @@ Public Class ChartScreenTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub HelpWritesThePageOfEachTopicChosenAndCloses()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
+        oForms.frmWelcome.btnMeasure.PerformClick()
+        oForms.frmMeasure.btnHelp.PerformClick()
+        Dim frmH = oForms.frmHelp
+        Assert.Equal("View Pattern Libraries", frmH.cmbContents.Text)
+        ' Contents > Pattern Libraries > Children's Wear, then Index > C > Catalog.
+        frmH.tvContents.SelectedNode = frmH.tvContents.Nodes(0).Nodes(5)
+        Assert.Contains("Children's Wear Library drafts", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\CameoHelp.htm")))
+        frmH.tvIndex.SelectedNode = frmH.tvIndex.Nodes(1).Nodes(0)
+        Assert.Contains("choosing Style Catalog", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\CameoHelp.htm")))
+        frmH.tbDone.PerformClick()
+        Assert.True(frmH.IsDisposed)
+        oForms.frmMeasure.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
