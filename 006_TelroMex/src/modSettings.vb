@@ -554,11 +554,4 @@ Module modSettings
 
     End Sub
 
-    ''' <summary>
-    ''' The help window's style setting page (Contents\HTML\Settings.htm): its name and its picture.
-    ''' </summary>
-    Friend Sub GenerateSettingsHTML(ByVal sSetting As String)
-        File.WriteAllText(gsSystemPath & "\Contents\HTML\Settings.htm", "<html><body><h3>" & sSetting & "</h3><img src=""" & gsSystemPath & "\Help\Images\StyleSettings\" & sSetting & ".png""></body></html>")
-    End Sub
-
 End Module

@@ -203,11 +203,4 @@ Module modUtilities
         Return System.Text.RegularExpressions.Regex.IsMatch(s, "^([0-9a-zA-Z]([-\.\w]*[0-9a-zA-Z])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9})$")
     End Function
 
-    ''' <summary>
-    ''' The help window's style setting page (Contents\HTML\Settings.htm): its name and its picture.
-    ''' </summary>
-    Friend Sub GenerateSettingsHTML(ByVal sSetting As String)
-        File.WriteAllText(gsSystemPath & "\Contents\HTML\Settings.htm", "<html><body><h3>" & sSetting & "</h3><img src=""" & gsSystemPath & "\Help\Images\StyleSettings\" & sSetting & ".png""></body></html>")
-    End Sub
-
 End Module

@@ -128,15 +128,4 @@ Partial Module modSettings
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Writes the help page of one style setting (its name and its picture) to Contents\HTML\Settings.htm.
-    ''' </summary>
-    Friend Sub GenerateSettingsHTML(ByVal sSetting As String)
-        Dim sImage As String = gsSystemPath & "\Help\Images\StyleSettings\" & sSetting & ".png"
-        Dim sBodyText As String = "<!doctype html>" & vbNewLine & "<html>" & vbNewLine & "<head>" & vbNewLine & "<title>" & sSetting & "</title>" & vbNewLine
-        sBodyText &= "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbNewLine & "</head>" & vbNewLine & "<body>" & vbNewLine & "<h3>" & sSetting & "</h3>" & vbNewLine
-        If System.IO.File.Exists(sImage) Then sBodyText &= "<img src=""" & sImage & """>" & vbNewLine
-        System.IO.File.WriteAllText(gsSystemPath & "\Contents\HTML\Settings.htm", sBodyText & "</body>" & vbNewLine & "</html>" & vbNewLine)
-    End Sub
-
 End Module

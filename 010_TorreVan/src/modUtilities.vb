@@ -160,15 +160,4 @@ Module modUtilities
         Return System.Text.RegularExpressions.Regex.IsMatch(s, "^([0-9a-zA-Z]([-\.\w]*[0-9a-zA-Z])*@([0-9a-zA-Z][-\w]*[0-9a-zA-Z]\.)+[a-zA-Z]{2,9})$")
     End Function
 
-    ''' <summary>
-    ''' Writes the help page of one style setting (its name and its picture) to Contents\HTML\Settings.htm.
-    ''' </summary>
-    Friend Sub GenerateSettingsHTML(ByVal sSetting As String)
-        Dim sImage As String = gsSystemPath & "\Help\Images\StyleSettings\" & sSetting & ".png"
-        Dim sBodyText As String = "<!doctype html>" & vbNewLine & "<html>" & vbNewLine & "<head>" & vbNewLine & "<title>" & sSetting & "</title>" & vbNewLine
-        sBodyText &= "<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">" & vbNewLine & "</head>" & vbNewLine & "<body>" & vbNewLine & "<h3>" & sSetting & "</h3>" & vbNewLine
-        If File.Exists(sImage) Then sBodyText &= "<img src=""" & sImage & """>" & vbNewLine
-        File.WriteAllText(gsSystemPath & "\Contents\HTML\Settings.htm", sBodyText & "</body>" & vbNewLine & "</html>" & vbNewLine)
-    End Sub
-
 End Module
