@@ -4,6 +4,8 @@ Option Explicit On
 Module modMenuItems
     Private sMsg As String = ""
     Private iResponse As Integer = 0
+    ' The garment types the Ease Chart lists.
+    Friend ReadOnly giEaseChartGarments As Integer() = {gtSloper, gtFoundation, gtActivewear, gtSwimwear, gtPants, gtSkirt}
 
     ''' <summary>
     ''' The design screens' toolbar buttons, by the Tag each carries.

@@ -4,6 +4,8 @@ Option Explicit On
 Module modMenuItems
     Private sMsg As String = ""
     Private iResponse As Integer = 0
+    ' The garment types the Ease Chart lists.
+    Friend ReadOnly giEaseChartGarments As Integer() = {1, 2, 3, 4, 5, 6, 8, 12, 13, 14}
 
     ''' <summary>
     ''' The design screens' toolbar buttons, by the Tag each carries.

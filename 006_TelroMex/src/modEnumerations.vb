@@ -10,6 +10,8 @@ Module modEnumerations
 
     Friend Const KEEP_VALUE As Integer = -1
     Friend Const ONE_EIGTH_INCH As Double = 0.125
+    ' The garment types the Ease Chart lists: every sloper is drafted as garment type 1.
+    Friend ReadOnly giEaseChartGarments As Integer() = {1}
     Friend Const ONE_QTR_INCH As Double = 0.25
     Friend Const ThreeQuarter As Double = 0.75
 

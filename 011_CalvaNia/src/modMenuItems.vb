@@ -4,6 +4,8 @@ Option Explicit On
 Module modMenuItems
     Private sMsg As String = ""
     Private iResponse As Integer = 0
+    ' The garment types the Ease Chart lists.
+    Friend ReadOnly giEaseChartGarments As Integer() = {Garment.eSlopers, Garment.eBlouses, Garment.eDresses, Garment.eJackets, Garment.eJumpsuits, Garment.ePants, Garment.eSheaths, Garment.eSkirts, Garment.eHistoric}
 
     ''' <summary>
     ''' The design screens' toolbar buttons, by the Tag each carries.
