@@ -43,6 +43,7 @@ Partial Class frmCatalog
         Me.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
         Me.PrintingSystem1 = New DevExpress.XtraPrinting.PrintingSystem()
         Me.PrintableComponentLink1 = New DevExpress.XtraPrinting.PrintableComponentLink()
+        Me.btnDone = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         '
         'navbarGarments
@@ -156,6 +157,13 @@ Partial Class frmCatalog
         Me.PrintableComponentLink1.Component = Me.rtfEdit
         Me.PrintableComponentLink1.PrintingSystemBase = Me.PrintingSystem1
         '
+        'btnDone
+        '
+        Me.btnDone.Location = New System.Drawing.Point(10, 420)
+        Me.btnDone.Name = "btnDone"
+        Me.btnDone.Size = New System.Drawing.Size(180, 26)
+        Me.btnDone.Text = "Done"
+        '
         'frmCatalog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -169,6 +177,7 @@ Partial Class frmCatalog
         Me.Controls.Add(Me.picBack)
         Me.Controls.Add(Me.picSide)
         Me.Controls.Add(Me.rtfEdit)
+        Me.Controls.Add(Me.btnDone)
         Me.Name = "frmCatalog"
         Me.Text = "Style Catalog"
         Me.ResumeLayout(False)
@@ -198,5 +207,6 @@ Partial Class frmCatalog
     Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
     Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
+    Friend WithEvents btnDone As DevExpress.XtraEditors.SimpleButton
 
 End Class

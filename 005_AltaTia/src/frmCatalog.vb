@@ -74,4 +74,11 @@ Public Class frmCatalog
         End Try
     End Sub
 
+    Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
+        gbOpenStyle = False
+        Me.Dispose()
+        gsFormFlag = "frmWelcome"
+        ShowForm(gsFormFlag)
+    End Sub
+
 End Class

@@ -49,4 +49,17 @@ Public Class CatalogTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub DoneLeavesTheToddlersEmptyCatalogForHome()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Toddler")
+        oForms.frmWelcome.btnStyleCatalog.PerformClick()
+        Dim cat = oForms.frmCatalog
+        Assert.True(cat.Visible)
+        cat.btnDone.PerformClick()
+        Assert.True(cat.IsDisposed)
+        Assert.True(oForms.frmWelcome.Visible)
+        Assert.Equal("frmWelcome", modGlobals.gsFormFlag)
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
