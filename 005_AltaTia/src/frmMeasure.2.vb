@@ -552,7 +552,7 @@ Partial Public Class frmMeasure
     Private Sub btnPrint_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.ItemClick
         Try
             Call GetHTMLPath("Chart", sHTMLName)
-            If gbChartLoadedFlag Then Call PrintMeasurementsHTML(sHTMLName)
+            If gbChartLoadedFlag Then Call PrintMeasurementsHTML(sHTMLName) Else Call PrintBlankMeasurementChartHTML(sHTMLName)
             If File.Exists(sHTMLName) Then
                 Call RTFLoadDocument(sHTMLName)
                 Call SetRTFPageStyle()

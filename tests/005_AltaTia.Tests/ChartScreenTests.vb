@@ -28,4 +28,25 @@ Public Class ChartScreenTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub NewThenPrintPrintsABlankChart()
+        Dim sOut As String = Path.Combine(Path.GetTempPath(), "p005_blank_" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoMeasures.htm"
+        oForms.frmWelcome.btnMeasure.PerformClick()
+        Dim frm = oForms.frmMeasure
+        frm.btnPrint.PerformClick()
+        Dim iPages As Integer = Directory.GetFiles(sOut).Length
+        frm.btnNew.PerformClick()
+        frm.btnPrint.PerformClick()
+        ' The page printed is the blank chart, not the one open before New.
+        Dim sPage As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Chart.htm"))
+        Assert.DoesNotContain("Cameo_Sample_Client_Child", sPage)
+        Assert.Contains("<div class=""textMeasData"">_________</div>", sPage)
+        Assert.True(Directory.GetFiles(sOut).Length > iPages)
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
