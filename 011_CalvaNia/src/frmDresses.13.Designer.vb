@@ -684,6 +684,7 @@ Partial Class frmDresses
         '
         Me.XtraScrollableControl52.Appearance.BackColor = System.Drawing.Color.White
         Me.XtraScrollableControl52.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl52.Controls.Add(Me.optDressSkirt23)
         Me.XtraScrollableControl52.Controls.Add(Me.optDressSkirt20)
         Me.XtraScrollableControl52.Controls.Add(Me.optDressSkirt18)
         Me.XtraScrollableControl52.Controls.Add(Me.optDressSkirt17)

@@ -303,6 +303,21 @@ Partial Class frmDresses
         Me.optDressSkirt1.TabIndex = 0
         Me.optDressSkirt1.Tag = "1"
         '
+        'optDressSkirt23: the Pleated skirt (23) of the dress skirt table, which the Drop Waist
+        'and no-front-torso-dart rules take off
+        '
+        Me.optDressSkirt23.Location = New System.Drawing.Point(7, 506)
+        Me.optDressSkirt23.Name = "optDressSkirt23"
+        Me.optDressSkirt23.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optDressSkirt23.Properties.Appearance.Options.UseFont = True
+        Me.optDressSkirt23.Properties.Caption = "Pleated"
+        Me.optDressSkirt23.Properties.CheckStyle = CType(-1, DevExpress.XtraEditors.Controls.CheckStyles)
+        Me.optDressSkirt23.Properties.RadioGroupIndex = 1
+        Me.optDressSkirt23.Size = New System.Drawing.Size(105, 19)
+        Me.optDressSkirt23.TabIndex = 20
+        Me.optDressSkirt23.TabStop = False
+        Me.optDressSkirt23.Tag = "23"
+        '
         'GroupControl21
         '
         Me.GroupControl21.Appearance.BackColor = System.Drawing.Color.White

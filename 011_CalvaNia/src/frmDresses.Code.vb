@@ -258,7 +258,7 @@ Partial Public Class frmDresses
         optDressSkirt6.Click, optDressSkirt7.Click, optDressSkirt8.Click, optDressSkirt9.Click, optDressSkirt10.Click, _
         optDressSkirt11.Click, optDressSkirt12.Click, optDressSkirt13.Click, optDressSkirt14.Click, _
         optDressSkirt15.Click, optDressSkirt16.Click, optDressSkirt17.Click, optDressSkirt18.Click, _
-        optDressSkirt19.Click, optDressSkirt20.Click
+        optDressSkirt19.Click, optDressSkirt20.Click, optDressSkirt23.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.LStyle = CType(sender, CheckEdit).Text

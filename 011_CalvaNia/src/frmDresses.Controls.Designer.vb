@@ -604,6 +604,7 @@ Partial Class frmDresses
     Friend WithEvents optDressSkirt19 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optDressSkirt2 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optDressSkirt1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optDressSkirt23 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents GroupControl21 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents XtraScrollableControl64 As DevExpress.XtraEditors.XtraScrollableControl
     Friend WithEvents optFlounce5 As DevExpress.XtraEditors.CheckEdit

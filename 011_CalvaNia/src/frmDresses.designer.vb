@@ -589,6 +589,7 @@ Partial Class frmDresses
         optDressSkirt19 = New DevExpress.XtraEditors.CheckEdit()
         optDressSkirt2 = New DevExpress.XtraEditors.CheckEdit()
         optDressSkirt1 = New DevExpress.XtraEditors.CheckEdit()
+        optDressSkirt23 = New DevExpress.XtraEditors.CheckEdit()
         GroupControl21 = New DevExpress.XtraEditors.GroupControl()
         XtraScrollableControl64 = New DevExpress.XtraEditors.XtraScrollableControl()
         optFlounce5 = New DevExpress.XtraEditors.CheckEdit()

@@ -195,6 +195,7 @@ Partial Module modControlArrays
         DressSkirtBtns(18) = frmDresses.optDressSkirt18
         DressSkirtBtns(19) = frmDresses.optDressSkirt19
         DressSkirtBtns(20) = frmDresses.optDressSkirt20
+        DressSkirtBtns(23) = frmDresses.optDressSkirt23
 
         SkirtFlounceBtns(1) = frmDresses.optFlounce1
 

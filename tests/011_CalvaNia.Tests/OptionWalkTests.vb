@@ -155,6 +155,21 @@ Public Class OptionWalkTests
     End Sub
 
     <Fact>
+    Public Sub DropWaistSkirtTabTakesThePleatedSkirtOff()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Click(Opt(frm, "optDressSkirt23"))
+        Assert.Equal("Pleated", modStructures.udtStyleText.LStyle)
+        Click(Opt(frm, "optBodLength4"))
+        Dim tabSkirt = CType(frm.GetType().GetProperty("tabSkirt", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DevExpress.XtraTab.XtraTabPage)
+        CType(tabSkirt.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = tabSkirt
+        AssertNoError("Drop Waist, Skirt tab")
+        Assert.False(Opt(frm, "optDressSkirt23").Enabled)
+        Assert.Equal(1, modStructures.udtStyle.LStyle)
+        Assert.True(Opt(frm, "optDressSkirt1").Checked)
+        Close(frm)
+    End Sub
+
+    <Fact>
     Public Sub SideseamPleatTakesTheTaperedSweepOffTheSkirt()
         Dim frm = OpenScreen(modGlobals.Garment.eSkirts, "frmSkirts")
         Click(Opt(frm, "optHemSweep3"))
