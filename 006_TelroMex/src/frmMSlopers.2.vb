@@ -44,8 +44,6 @@ Partial Public Class frmMSlopers
                 Call GetStretchReduction()
                 Call LoadMenSloperComboBoxes()
 
-                Call EnableSloperControls()
-
                 ' When gbLoadStyle is True, the current udtSetting and udtStyle values are kept
                 ' instead of these defaults.
                 If gbLoadStyle = False Then 'can comment this if you want to test current load style
@@ -105,6 +103,9 @@ Partial Public Class frmMSlopers
                     udtStyleText.BDarts = "Shoulder"
 
                 End If
+
+                ' The style's rules run once the style is set, as a style click runs them.
+                Call EnableSloperControls()
 
                 gbArmholeFlag = False
                 gbCrotchToolFlag = False

@@ -77,6 +77,41 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>The first shirt drafted on a men's chart made through Charts reaches as low as the shirt drafted again after Slacks.</summary>
+    <Fact>
+    Public Sub FirstShirtOnANewMensChartHasItsFullLength()
+        StartTests.StartUp()
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Dim Lowest = Function(cad As CADEngine.NET.CADControl) Enumerable.Range(1, cad.GetLastHandle()).Min(Function(h)
+                                                                                                                Dim x0, y0, x1, y1 As Double
+                                                                                                                Return If(cad.IsValid(h) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1), y0, Double.MaxValue)
+                                                                                                            End Function)
+        Try
+            Forms.frmWelcome.btnMFitGarments.PerformClick()
+            Dim f As frmMeasure = Forms.frmMeasure
+            f.btnNew.PerformClick()
+            f.txtChartName.Text = "Ben"
+            Dim sValues() As String = {"42", "18", "17", "19", "16", "36", "42", "28", "25", "14", "72"}
+            For i As Integer = 0 To 10
+                modControlArrays.txtMeasure(i + 1).Text = sValues(i)
+            Next
+            f.btnSave.PerformClick()
+            f.btnDone.PerformClick()
+            Dim m As frmMSlopers = Forms.frmMSlopers
+            Dim dFirst As Double = Lowest(m.CAD1)
+            SloperTests.Raise(m, "optStyleBtns", m.optStyle2, EventArgs.Empty)
+            SloperTests.Raise(m, "optStyleBtns", m.optStyle1, EventArgs.Empty)
+            Assert.Equal(Lowest(m.CAD1), dFirst)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Leaving a box checks the box left, whichever box was entered last, against the ranges of the
     ''' chart's body type (a child's chest of 25 passes, 5 does not); leaving the chart-name box keeps
