@@ -25,11 +25,19 @@ Module modChangeRules
                 gActiveCAD.SetLayerLock(i, False)
             Next i
 
+            ' This is a 0.25-unit square centred on the point; for (10, 5) it runs from (9.875,
+            ' 4.875) to (10.125, 5.125).
+            dpLL.X = gdpFirstPoint.X - 0.125
+            dpLL.Y = gdpFirstPoint.Y - 0.125
+            dpUR.X = gdpFirstPoint.X + 0.125
+            dpUR.Y = gdpFirstPoint.Y + 0.125
+            SelectCrossingBP(dpLL, dpUR)
+
             ActiveCAD = gActiveCAD.First(lEntity)
             ActiveCAD = gActiveCAD.FirstSelected(lEntity)
-            ' Everything but text is dropped from the user's own selection, so the picked tag
-            ' text is erased before the box selection is made (ChangeExistingTag drops text
-            ' from that one).
+            ' Everything but text is dropped from the selection, so every tag text in the box,
+            ' the picked one and any other lying at the point, is erased before the box is
+            ' selected again for ChangeExistingTag (which drops text from the selection).
             Do While ActiveCAD = True
                 lEntKind = gActiveCAD.GetKind(lEntity)
                 If lEntKind <> objText Then
@@ -41,12 +49,6 @@ Module modChangeRules
             ActiveCAD = gActiveCAD.EraseSelected()
             gActiveCAD.PurgeErased()
 
-            ' This is a 0.25-unit square centred on the point; for (10, 5) it runs from (9.875,
-            ' 4.875) to (10.125, 5.125).
-            dpLL.X = gdpFirstPoint.X - 0.125
-            dpLL.Y = gdpFirstPoint.Y - 0.125
-            dpUR.X = gdpFirstPoint.X + 0.125
-            dpUR.Y = gdpFirstPoint.Y + 0.125
             SelectCrossingBP(dpLL, dpUR)
 
             ' This runs while the crossing selection is intact, because it reads the selected
@@ -56,6 +58,8 @@ Module modChangeRules
             Exit Sub
         End If
 
+        ' This clears the crossing selection, so the next label picked is the only one selected.
+        ActiveCAD = gActiveCAD.DeSelectAll()
         gActiveCAD.RedrawTool
     End Sub
 

@@ -36,13 +36,14 @@ Public Class TagsTests
 
     ''' <summary>
     ''' J3b: frmChangeTags on tagged SK100, whose tag file holds the label frmTags writes at the
-    ''' front's side-hip point; the user picks the front, the right side and clicks that label.
+    ''' front's side-hip point (and the labels given); the user picks the front, the right side and
+    ''' clicks that label.
     ''' </summary>
-    Private Shared Function OpenChangeTags() As frmChangeTags
+    Private Shared Function OpenChangeTags(Optional ByVal sLabels As String = "") As frmChangeTags
         StartTests.StartUp()
         Sample.AddSample()
         Sample.MarkAltered()
-        File.AppendAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), "E 7 47 -16777216 0 0 0 0 0.5 0 76 1 1 1 9.5 47.16" & vbLf & "S 13" & vbLf)
+        File.AppendAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), TagLabel(9.5, 47.16, 13) & sLabels)
         modLicense.StartProgram()
         Forms.frmWelcome.btnAttach.PerformClick()
         Dim f As frmTagsSetup = Forms.frmTagsSetup
@@ -76,6 +77,43 @@ Public Class TagsTests
         Assert.Contains(" 9.5 47.16 9.5 0" & vbLf & "X 0 1001" & vbLf & "X 1 17" & vbLf & "X 2 15" & vbLf, sTag)
         Assert.Contains(" 9.5 47.16" & vbLf & "S 17" & vbLf, sTag)
         Assert.DoesNotContain("S 13", sTag)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    ''' <summary>A tag label as frmTags writes it into the tag file: its text at the point, on layer 47.</summary>
+    Private Shared Function TagLabel(ByVal dX As Double, ByVal dY As Double, ByVal iTag As Integer) As String
+        Return String.Format(Globalization.CultureInfo.InvariantCulture, "E 7 47 -16777216 0 0 0 0 0.5 0 76 1 1 1 {0} {1}" & vbLf & "S {2}" & vbLf, dX, dY, iTag)
+    End Function
+
+    <Fact>
+    Public Sub ThreeTagChangesInARowEachLandOnThePickedPoint()
+        ' The side-hip point has its label twice, one per line meeting there, as frmTags writes it.
+        Dim c As frmChangeTags = OpenChangeTags(TagLabel(9.5, 47.16, 13) & TagLabel(9.5, 56, 11) & TagLabel(9.5, 0, 15))
+        Dim dpPick(,) As Double = {{9.5, 47.16}, {9.5, 56}, {9.5, 0}}
+        Dim iNew() As Integer = {17, 9, 7}
+        Using Sample.AnswerDialogs(2)
+            For i As Integer = 0 To 2
+                ' The side-hip label was clicked when the screen opened; each next one is clicked here.
+                If i > 0 Then c.CAD1.ClickAt(dpPick(i, 0), dpPick(i, 1))
+                For Each n As TreeNode In c.tvTags.Nodes
+                    If CStr(n.Tag) = CStr(iNew(i)) Then Raise(c, "tvTags_NodeMouseClick", c.tvTags, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+                Next
+                c.btnChange.PerformClick()
+            Next
+            c.btnSave.PerformClick()
+        End Using
+
+        Dim sTag As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"))
+        Assert.Contains(" 0 56 9.5 56" & vbLf & "X 0 1001" & vbLf & "X 1 2" & vbLf & "X 2 9" & vbLf, sTag)
+        Assert.Contains(" 9.5 56 9.5 47.16" & vbLf & "X 0 1001" & vbLf & "X 1 9" & vbLf & "X 2 17" & vbLf, sTag)
+        Assert.Contains(" 9.5 47.16 9.5 0" & vbLf & "X 0 1001" & vbLf & "X 1 17" & vbLf & "X 2 7" & vbLf, sTag)
+        Assert.Contains(" 9.5 0 0 0" & vbLf & "X 0 1001" & vbLf & "X 1 7" & vbLf & "X 2 0" & vbLf, sTag)
+        Assert.Contains(" 9.5 47.16" & vbLf & "S 17" & vbLf, sTag)
+        Assert.Contains(" 9.5 56" & vbLf & "S 9" & vbLf, sTag)
+        Assert.Contains(" 9.5 0" & vbLf & "S 7" & vbLf, sTag)
+        Assert.DoesNotContain("S 13", sTag)
+        Assert.DoesNotContain("S 11", sTag)
+        Assert.DoesNotContain("S 15", sTag)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
