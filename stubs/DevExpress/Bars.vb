@@ -317,7 +317,11 @@ Namespace DevExpress.XtraBars
                     s.DisplayStyle = ToolStripItemDisplayStyle.Image
                 End If
             End If
-            AddHandler s.Click, Sub() PerformClick()
+            ' The strip lets go of the mouse before the handler runs, which may close the strip's form.
+            AddHandler s.Click, Sub()
+                                    If s.Owner IsNot Nothing Then s.Owner.Capture = False
+                                    PerformClick()
+                                End Sub
             Return s
         End Function
 
