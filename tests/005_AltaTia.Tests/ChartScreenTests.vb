@@ -53,6 +53,11 @@ Public Class ChartScreenTests
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
         Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
         modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoMeasures.htm"
+        ' The chart screen is made anew, as a program's first visit makes it: Mono's browser engine here
+        ' shuts down whenever any browser is disposed, and a browser first used while it is down never
+        ' works, so New would stop at blanking the help browser of a screen that earlier tests' disposed
+        ' screens outlived.
+        oForms.frmMeasure = Nothing
         oForms.frmWelcome.btnMeasure.PerformClick()
         Dim frm = oForms.frmMeasure
         frm.btnPrint.PerformClick()
