@@ -48,9 +48,6 @@ Partial Public Class frmCSlopers
                 'load combo boxes
                 LoadChildrenSloperComboBoxes()
 
-                'set up for controls
-                EnableSloperControls()
-
                 'check for loaded style
                 If gbLoadStyle = False Then
 
@@ -121,6 +118,9 @@ Partial Public Class frmCSlopers
                     udtStyleText.HemlineTreatment = "None"
 
                 End If
+
+                'set up for controls
+                EnableSloperControls()
 
                 ' This runs whether or not a style was loaded, so the crotch panel always starts
                 ' off.

@@ -112,6 +112,44 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>The first Top drafted on a children's chart made through Charts is the Top drafted again after Dress, with the same Waist Fit and controls.</summary>
+    <Fact>
+    Public Sub FirstTopOnANewChildsChartIsTheTopAfterDress()
+        StartTests.StartUp()
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Dim State = Function(c As frmCSlopers) String.Join(";", Enumerable.Range(1, c.CAD1.GetLastHandle()).Select(Function(h)
+                                                                                                                    Dim x0, y0, x1, y1 As Double
+                                                                                                                    Return If(c.CAD1.IsValid(h) AndAlso c.CAD1.GetEntityExtents(h, x0, y0, x1, y1), String.Join(",", Math.Round(x0, 3), Math.Round(y0, 3), Math.Round(x1, 3), Math.Round(y1, 3)), Nothing)
+                                                                                                                End Function).Where(Function(s) s IsNot Nothing)) &
+                                                   String.Join(",", "", modStructures.udtStyle.WaistFit, c.optWaistFit1.Checked, c.optFWaistDarts2.Enabled, c.optBWaistDarts2.Enabled, c.chkWildCut.Enabled)
+        Try
+            Forms.frmWelcome.btnCFitGarments.PerformClick()
+            Dim f As frmMeasure = Forms.frmMeasure
+            f.btnNew.PerformClick()
+            f.txtChartName.Text = "Amy"
+            Dim sValues() As String = {"23", "10", "9.5", "11.5", "11", "21.5", "23.5", "18", "13.5", "7", "43"}
+            For i As Integer = 0 To 10
+                modControlArrays.txtMeasure(i + 1).Text = sValues(i)
+            Next
+            f.cmbAge.Text = "5"
+            f.btnSave.PerformClick()
+            f.btnDone.PerformClick()
+            Dim c As frmCSlopers = Forms.frmCSlopers
+            Dim sFirst As String = State(c)
+            SloperTests.Raise(c, "optStyleBtns", c.optStyle2, EventArgs.Empty)
+            SloperTests.Raise(c, "optStyleBtns", c.optStyle1, EventArgs.Empty)
+            Assert.Equal(State(c), sFirst)
+            Assert.EndsWith(",1,True,False,False,False", sFirst)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Leaving a box checks the box left, whichever box was entered last, against the ranges of the
     ''' chart's body type (a child's chest of 25 passes, 5 does not); leaving the chart-name box keeps
