@@ -17,6 +17,15 @@ Module modEnums
         Children = 2
     End Enum
 
+    Friend Enum BodyType
+        Men = 1
+        Children = 2
+    End Enum
+
+    Friend Enum eCustomBoxButtons
+        btOKOnly = 1
+    End Enum
+
     Friend Enum BodyTypeEnum
         Female = 0
         Male = 1
