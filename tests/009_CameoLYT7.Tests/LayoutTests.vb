@@ -441,6 +441,7 @@ Public Class LayoutTests
         gbRetailMode = True
         y.btnBack.PerformClick()
 
+        Assert.Contains("This layout has changes that are not saved. Save the layout before leaving?", StartTests.Messages)
         Assert.Contains("Layout LAYOUT2 has been saved.", StartTests.Messages)
         Assert.True(File.Exists(Path.Combine(gsSystemPath, "Styles", "Layouts", "Women", "LAYOUT2.lyt")))
         Assert.Equal("S200,", CStr(Scalar(gsStylesData, "SELECT StylesList FROM Layouts WHERE LayoutName = 'LAYOUT2'")))

@@ -95,6 +95,7 @@ Public Class EditTests
         Raise(f, "tvPatterns_NodeMouseClick", f.tvPatterns, New TreeNodeMouseClickEventArgs(f.tvPatterns.Nodes(0), MouseButtons.Left, 1, 0, 0))
         ' Tools > Line and two clicks; the new line picked, Tools > Copy, one copy, base and offset clicks.
         f.btnLine.PerformClick()
+        Assert.Equal("Line: pick the first point.", f.lblCmdLine.Text)
         f.CAD1.ClickAt(3, 30)
         f.CAD1.ClickAt(3, 20)
         f.CAD1.ClickAt(3, 25)
