@@ -46,6 +46,20 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub ArcToolPromptsForEachPick()
+        OpenEditor()
+        Editor.btnArc.PerformClick()
+        Dim sStart As String = Editor.lblCmd.Text
+        Editor.CAD1.ClickAt(0, 0)
+
+        Assert.NotEqual("", sStart)
+        Assert.NotEqual("", Editor.lblCmd.Text)
+        Assert.NotEqual(sStart, Editor.lblCmd.Text)
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub TextToolPlacesTypedTextAtClick()
         OpenEditor()
         Editor.btnText.PerformClick()
