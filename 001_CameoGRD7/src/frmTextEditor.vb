@@ -9,10 +9,12 @@ Public Class frmTextEditor
 
     Private Sub btnApply_Click(sender As Object, e As EventArgs) Handles btnApply.Click
         Try
-            ' The old text is replaced by a new one at the same base point with the settings read
-            ' from it.
-            gActiveCAD.SetSelected(glEHandle0, True)
-            gActiveCAD.EraseSelected()
+            ' A selected text being changed (XTD_TEXT) is replaced by the new one at the same base
+            ' point with the settings read from it; a new text (UTL_TEXT) erases nothing.
+            If glCurrUserTool = udtToolTypes.XTD_TEXT Then
+                gActiveCAD.SetSelected(glEHandle0, True)
+                gActiveCAD.EraseSelected()
+            End If
             AddTextBP(gdpP0, txtText.Text)
             gActiveCAD.SetTextFont(-1, udtText.FontName)
             gActiveCAD.SetTextHeight(-1, udtText.TextHeight)

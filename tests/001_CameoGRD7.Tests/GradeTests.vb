@@ -257,6 +257,57 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' Issue 64: Text with the FRONT of a size selected places the text and leaves the piece
+    ''' whole; Text on that text, once selected, changes it without a second copy.
+    ''' </summary>
+    <Fact>
+    Public Sub TextKeepsSelectedPieceAndReplacesChangedText()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST114").Dispose()
+        Dim st As frmGradeStyle = OpenGradeStyle("ST114")
+        st.btnGrade.PerformClick()
+        st.btnSave.PerformClick()
+        st.Dispose()
+        Dim es As frmEditSetup = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST114")
+        StartTests.Click(es.btnEdit)
+        Dim ed As frmEdit = Forms.frmEdit
+        ed.lstSizes.SelectedIndex = 0
+        PickStyle(ed.tvPatterns, "0")
+        Assert.True(ed.CAD1.IsAnythingSelected())
+
+        ed.btnText.PerformClick()
+        ed.CAD1.ClickAt(100, 100)
+        Forms.frmTextEditor.txtText.Text = "CUT 1"
+        Forms.frmTextEditor.btnApply.PerformClick()
+        ed.btnEscape.PerformClick()
+        ed.CAD1.ClickAt(-100, -100)
+        ed.CAD1.ClickAt(100, 100)
+        ed.btnText.PerformClick()
+        Assert.Equal("CUT 1", Forms.frmTextEditor.txtText.Text)
+        Forms.frmTextEditor.txtText.Text = "CUT 2"
+        Forms.frmTextEditor.btnApply.PerformClick()
+
+        Dim h As Integer = 0
+        Dim iLines As Integer = 0
+        Dim texts As New List(Of String)
+        Dim bOK As Boolean = ed.CAD1.First(h)
+        Do While bOK
+            If ed.CAD1.GetKind(h) = 1 Then iLines += 1
+            If ed.CAD1.GetKind(h) = 7 Then texts.Add(ed.CAD1.GetTextString(h))
+            bOK = ed.CAD1.Next(h)
+        Loop
+        Assert.Equal(4, iLines)
+        Assert.Equal({"CUT 2"}, texts.ToArray())
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' J13: Grade Patterns, Point Grading: one line of the base pattern picked, its offsets per
     ''' size typed in (X 0/0/0, Y -1/0/1), Attach, Grade and Save give a graded nest.
     ''' </summary>
