@@ -247,7 +247,7 @@ Module modSettings
                     udtText.FontName = CStr(rData("FontName"))
                 End If
                 If Not IsDBNull(rData("TextHeight")) Then
-                    udtText.TextHeight = CInt(rData("TextHeight"))
+                    udtText.TextHeight = CDbl(rData("TextHeight"))
                 End If
                 If Not IsDBNull(rData("TextColor")) Then
                     udtText.TextColor = Color.FromArgb(CInt(rData("TextColor")))

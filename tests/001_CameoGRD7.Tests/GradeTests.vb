@@ -298,11 +298,11 @@ Public Class GradeTests
         Dim bOK As Boolean = ed.CAD1.First(h)
         Do While bOK
             If ed.CAD1.GetKind(h) = 1 Then iLines += 1
-            If ed.CAD1.GetKind(h) = 7 Then texts.Add(ed.CAD1.GetTextString(h))
+            If ed.CAD1.GetKind(h) = 7 Then texts.Add(ed.CAD1.GetTextString(h) & " " & ed.CAD1.GetTextHeight(h))
             bOK = ed.CAD1.Next(h)
         Loop
         Assert.Equal(4, iLines)
-        Assert.Equal({"CUT 2"}, texts.ToArray())
+        Assert.Equal({"CUT 2 0.5"}, texts.ToArray())
         StartTests.AssertNoErrors()
         ed.Dispose()
     End Sub
