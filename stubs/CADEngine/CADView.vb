@@ -257,6 +257,7 @@ Namespace CADEngine.NET
             StartTool(2039)
         End Sub
 
+        ''' <summary>Picks: the start point, the end point, then a point the arc passes through.</summary>
         Public Sub ArcTool()
             StartTool(2004)
         End Sub
@@ -350,7 +351,7 @@ Namespace CADEngine.NET
             mSnap = 2
         End Sub
 
-        ''' <summary>A tool of the host: each click raises UserToolLButtonDown until the tool is ended.</summary>
+        ''' <summary>A tool of the host: each click raises UserToolLButtonDown, then NewMessage (the clicks so far are its state), until the tool is ended.</summary>
         Public Sub UserTool(ByVal n As Integer)
             StartTool(3000 + n)
             mUserTool = n
@@ -427,6 +428,7 @@ Namespace CADEngine.NET
             ElseIf Not mPreviewMode Then
                 If SelectObject(q.X, q.Y) Then
                     RaiseEvent SelectObjectEvent()
+                    RaiseEvent NewMessage()
                 Else
                     DeSelectAll()
                     RaiseEvent DeSelectAllEvent()
@@ -485,19 +487,16 @@ Namespace CADEngine.NET
         ''' <summary>Gives the running tool a point; does the tool's work when it has all it needs.</summary>
         Private Sub GivePoint(ByVal q As DPt)
             If mSnap <> 0 Then q = Snapped(q, mSnap) : mSnap = 0
-            If mToolId > 3000 Then
-                RaiseEvent UserToolLButtonDown(q.X, q.Y)
-                Exit Sub
-            End If
             mToolPts.Add(q)
             Dim p As List(Of DPt) = mToolPts
             Dim n As Integer = p.Count
             Select Case mToolId
                 Case 0
                     Exit Sub
+                Case Is > 3000 : RaiseEvent UserToolLButtonDown(q.X, q.Y)
                 Case 2120 : If n = 2 Then AddLine(p(0).X, p(0).Y, p(1).X, p(1).Y) : Complete()
                 Case 2040 : If n >= 2 Then AddLine(p(n - 2).X, p(n - 2).Y, p(n - 1).X, p(n - 1).Y) : Invalidate()
-                Case 2004 : If n = 3 Then AddArc(p(0).X, p(0).Y, p(1).X, p(1).Y, p(2).X, p(2).Y) : Complete()
+                Case 2004 : If n = 3 Then AddArc(p(0).X, p(0).Y, p(2).X, p(2).Y, p(1).X, p(1).Y) : Complete()
                 Case 2039 : If n = 3 Then AddParabola(p(0).X, p(0).Y, p(1).X, p(1).Y, p(2).X, p(2).Y) : Complete()
                 Case 2033 : If n = 2 Then AddCircle(p(0).X, p(0).Y, p(1).X, p(1).Y) : Complete()
                 Case 2181 : AddPoint(q.X, q.Y) : Complete()
@@ -581,13 +580,13 @@ Namespace CADEngine.NET
                 Case 2211, 2212
                     If n = 2 Then
                         SelectBox(p(0).X, p(0).Y, p(1).X, p(1).Y, mToolId = 2212)
-                        Complete()
                         RaiseEvent SelectObjectEvent()
+                        Complete()
                     End If
                 Case 2217
                     SelectAdjoining(q)
-                    Complete()
                     RaiseEvent SelectObjectEvent()
+                    Complete()
                 Case 2140
                     If n = 2 Then
                         OffsetAt(p(0), p(1))
@@ -692,7 +691,7 @@ Namespace CADEngine.NET
 
         ''' <summary>
         ''' Left click: a running tool takes the point; else the entity under the mouse is selected
-        ''' (SelectObjectEvent), or, on empty space, the selection is cleared (DeSelectAllEvent).
+        ''' (SelectObjectEvent, then NewMessage), or, on empty space, the selection is cleared (DeSelectAllEvent).
         ''' </summary>
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             MyBase.OnMouseDown(e)

@@ -46,15 +46,74 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub ArcToolPromptsForEachPick()
+    Public Sub ArcPickedAsPromptedPassesThroughItsMidPoint()
         OpenEditor()
         Editor.btnArc.PerformClick()
-        Dim sStart As String = Editor.lblCmd.Text
-        Editor.CAD1.ClickAt(0, 0)
+        Assert.Equal("Arc: pick the start point.", Editor.lblCmd.Text)
+        Editor.CAD1.ClickAt(0, 30)
+        Assert.Equal("Arc: pick the end point.", Editor.lblCmd.Text)
+        Editor.CAD1.ClickAt(4, 30)
+        Assert.Equal("Arc: pick a point the arc passes through.", Editor.lblCmd.Text)
+        Editor.CAD1.ClickAt(2, 32)
 
-        Assert.NotEqual("", sStart)
-        Assert.NotEqual("", Editor.lblCmd.Text)
-        Assert.NotEqual(sStart, Editor.lblCmd.Text)
+        ' The half circle over (2, 30) up to (2, 32), not the three-quarter circle through (4, 30).
+        Dim h As Long = 0
+        Dim d(3) As Double
+        Assert.True(Editor.CAD1.Last(h))
+        Editor.CAD1.GetEntityExtents(h, d(0), d(1), d(2), d(3))
+        Assert.Equal({0.0, 30.0, 4.0, 32.0}, d.Select(Function(v) Math.Round(v, 3)).ToArray())
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SelectCrossingAndAdjoiningLeaveTheirObjectsSelectedForCopy()
+        OpenEditor()
+        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
+        Editor.btnSelectCrossing.PerformClick()
+        Editor.CAD1.ClickAt(-8, 23)
+        Editor.CAD1.ClickAt(8, 25)
+        Assert.Equal(3, Editor.CAD1.GetSelectionCount())   ' the waist line in the box, the sides crossing it
+
+        Editor.btnSelectAdjoining.PerformClick()
+        Editor.CAD1.ClickAt(0, 0)
+        Assert.Equal(4, Editor.CAD1.GetSelectionCount())   ' the hem and the lines joined to it
+        Editor.btnCopy.PerformClick()
+        Assert.Equal("Copy: type the number of copies, then click Apply.", Editor.lblCmd.Text)
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RotateAndCopyPromptsMoveOnAfterClickSelection()
+        OpenEditor()
+        Editor.CAD1.ClickAt(0, 24)   ' the waist line
+        Editor.btnRotate.PerformClick()
+        Editor.CAD1.ClickAt(0, 0)
+        Assert.Equal("Rotate: pick a point to turn from, then the point to turn it to.", Editor.lblCmd.Text)
+        Editor.CAD1.ClickAt(1, 0)
+        Editor.CAD1.ClickAt(0, 1)
+
+        Editor.CAD1.ClickAt(0, 0)    ' the hem line
+        Editor.btnCopy.PerformClick()
+        StartTests.Forms.frmDocker.txtCO.Text = "1"
+        StartTests.Forms.frmDocker.cmdCOApply.PerformClick()
+        Editor.CAD1.ClickAt(0, 0)
+        Assert.Equal("Copy: pick the point to copy to.", Editor.lblCmd.Text)
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub MirrorPromptFollowsTheMirror()
+        OpenEditor()
+        Editor.CAD1.ClickAt(0, 24)   ' the waist line
+        Editor.btnMirror.PerformClick()
+        Assert.Equal("Mirror: pick the line to mirror about.", Editor.lblCmd.Text)
+        Editor.CAD1.ClickAt(0, 0)    ' about the hem line
+
+        Assert.Equal("Mirror: done; press Escape to end the tool.", Editor.lblCmd.Text)
+        Assert.Equal({-7.0, -24.0, 7.0, -24.0}, LinePoints(True).Select(Function(v) Math.Round(v, 6)).ToArray())
         StartTests.AssertNoErrors()
         StartTests.Forms.frmMain.Dispose()
     End Sub
