@@ -713,7 +713,14 @@ Namespace CADEngine.NET
                 If Not Selectable(e) Then Continue For
                 Dim ex() As Double = Extents(e)
                 Dim inside As Boolean = ex(0) >= bx0 AndAlso ex(2) <= bx1 AndAlso ex(1) >= by0 AndAlso ex(3) <= by1
-                Dim cross As Boolean = Sampled(e).Exists(Function(q) q.X >= bx0 AndAlso q.X <= bx1 AndAlso q.Y >= by0 AndAlso q.Y <= by1)
+                Dim s As List(Of DPt) = Sampled(e)
+                Dim cross As Boolean = s.Exists(Function(q) q.X >= bx0 AndAlso q.X <= bx1 AndAlso q.Y >= by0 AndAlso q.Y <= by1)
+                Dim box() As DPt = {New DPt(bx0, by0), New DPt(bx1, by0), New DPt(bx1, by1), New DPt(bx0, by1)}
+                For i As Integer = 0 To If(e.Kind = 14, -1, s.Count - 2)   ' an edge of the entity across the box
+                    For k As Integer = 0 To 3
+                        If SegCross(s(i), s(i + 1), box(k), box((k + 1) Mod 4), Nothing) Then cross = True
+                    Next
+                Next
                 If inside OrElse (crossing AndAlso cross) Then e.Selected = True : found = True
             Next
             Invalidate()

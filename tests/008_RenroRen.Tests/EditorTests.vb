@@ -71,13 +71,13 @@ Public Class EditorTests
         OpenEditor()
         StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         Editor.btnSelectCrossing.PerformClick()
-        Editor.CAD1.ClickAt(-8, 23)
-        Editor.CAD1.ClickAt(8, 25)
-        Assert.Equal(3, Editor.CAD1.GetSelectionCount())   ' the waist line in the box, the sides crossing it
+        Editor.CAD1.ClickAt(-30, 11)
+        Editor.CAD1.ClickAt(30, 13)
+        Assert.Equal(2, Editor.CAD1.GetSelectionCount())   ' the sides crossing the box, no end in it
 
         Editor.btnSelectAdjoining.PerformClick()
         Editor.CAD1.ClickAt(0, 0)
-        Assert.Equal(4, Editor.CAD1.GetSelectionCount())   ' the hem and the lines joined to it
+        Assert.Equal(3, Editor.CAD1.GetSelectionCount())   ' the hem and the lines joined to it
         Editor.btnCopy.PerformClick()
         Assert.Equal("Copy: type the number of copies, then click Apply.", Editor.lblCmd.Text)
         StartTests.AssertNoErrors()
