@@ -12,13 +12,7 @@ Module modEditorCalculations
     Friend ArcQuad As Short
 
     ''' <summary>
-    ''' Endpoints of the line used by CalcRotationAngle; set both before calling it.
-    ''' </summary>
-    Friend gpLB0 As Point2d
-    Friend gpLB1 As Point2d
-
-    ''' <summary>
-    ''' Returns dDistance divided by the gpLB0 to gpLB1 length, because the halving and doubling
+    ''' Returns dDistance divided by the gdpP0 to gdpP1 length, because the halving and doubling
     ''' cancel. That is the angle in radians of an arc dDistance long at that radius. Example: 0.5
     ''' on a 10-long line gives 0.05. Coincident points give Infinity or NaN.
     ''' </summary>
@@ -29,7 +23,7 @@ Module modEditorCalculations
         Dim fract As Double
         Dim theta As Double
 
-        lsq = ((gpLB1.X - gpLB0.X) ^ 2) + ((gpLB1.Y - gpLB0.Y) ^ 2)
+        lsq = ((gdpP1.X - gdpP0.X) ^ 2) + ((gdpP1.Y - gdpP0.Y) ^ 2)
         lsq = Math.Sqrt(lsq)
         lh = dDistance / 2
         fract = lh / lsq
