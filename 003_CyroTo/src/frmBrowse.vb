@@ -219,13 +219,12 @@ Public Class frmBrowse
         End If
 
         frmUpgrade.txtFolder.Text = gsCameoPrevPath
-        ' Closed, not disposed, as frmDialog: Mono does not end ShowDialog cleanly on Dispose.
-        Me.Close()
+        Me.Dispose()
 
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        Me.Close()
+        Me.Dispose()
     End Sub
 
 End Class

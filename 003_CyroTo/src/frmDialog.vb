@@ -24,9 +24,7 @@ Public Class frmDialog
         ' intMsgReturn.
         intIndex = CType(sender, DevExpress.XtraEditors.SimpleButton).Tag
         intMsgReturn = intIndex
-        ' Closed, not disposed: Mono leaves the other windows disabled when a form is disposed inside
-        ' its own ShowDialog.
-        Me.Close()
+        Me.Dispose()
 
     End Sub
 End Class
