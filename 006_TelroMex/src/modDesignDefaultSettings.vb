@@ -2,7 +2,7 @@ Module modDesignDefaultSettings
 
     ''' <summary>
     ''' Factory settings of the women's slopers: the fit and design defaults, then the bra values no
-    ''' screen of this program sets (values as in the sibling design defaults), and an unset finished
+    ''' screen of this program sets (values as in the sibling design defaults), and the finished
     ''' length at the hip depth, as the long sheath's length list starts it (ChangeFinishedSheathLength).
     ''' </summary>
     Friend Sub LoadWomenFactoryDefaultSettings()
@@ -20,7 +20,7 @@ Module modDesignDefaultSettings
         udtSetting.BStrapOffset = 0
         udtSetting.StrapWidth = 0.5
 
-        If udtSetting.FinLength = 0 Then udtSetting.FinLength = udtDefault.HipDepth
+        udtSetting.FinLength = udtDefault.HipDepth
         LoadPantsFinLength()
 
     End Sub
@@ -55,15 +55,16 @@ Module modDesignDefaultSettings
         udtDefault.SleeveElbowCir = 10
         udtDefault.PantCrotchCut = 1
         udtDefault.WaistbandWidth = 1
+        udtDefault.PantKneeDepth = gdSideseam / 2 + 3
         udtDefault.PantKneeWidth = 0.5
     End Sub
 
     ''' <summary>
-    ''' An unset pants length starts at the full inseam, the middle of the inseam length list the
+    ''' The pants length starts at the chart's full inseam, the middle of the inseam length list the
     ''' sloper screens fill (giInseam plus or minus 4).
     ''' </summary>
     Private Sub LoadPantsFinLength()
-        If udtSetting.PantsFinLength = 0 Then udtSetting.PantsFinLength = giInseam
+        udtSetting.PantsFinLength = giInseam
     End Sub
 
     ''' <summary>

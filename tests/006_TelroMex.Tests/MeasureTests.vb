@@ -150,6 +150,55 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>A second children's chart made in one session drafts its Dress (to its knee depth) and Slacks (to its inseam) as they are after a restart.</summary>
+    <Fact>
+    Public Sub SecondChildsChartInOneSessionDraftsAsAfterARestart()
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Dim Extents = Function(cad As CADEngine.NET.CADControl) String.Join(";", Enumerable.Range(1, cad.GetLastHandle()).Select(Function(h)
+                                                                                                                      Dim x0, y0, x1, y1 As Double
+                                                                                                                      Return If(cad.IsValid(h) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1), String.Join(",", Math.Round(x0, 3), Math.Round(y0, 3), Math.Round(x1, 3), Math.Round(y1, 3)), Nothing)
+                                                                                                                  End Function).Where(Function(s) s IsNot Nothing))
+        Dim Drafts = Function(sName As String, sValues() As String, sAge As String)
+                         Dim f As frmMeasure = Forms.frmMeasure
+                         f.btnNew.PerformClick()
+                         f.txtChartName.Text = sName
+                         For i As Integer = 0 To 10
+                             modControlArrays.txtMeasure(i + 1).Text = sValues(i)
+                         Next
+                         f.cmbAge.Text = sAge
+                         f.btnSave.PerformClick()
+                         f.btnDone.PerformClick()
+                         Dim c As frmCSlopers = Forms.frmCSlopers
+                         Return String.Join("|", {c.optStyle9, c.optStyle4}.Select(Function(o)
+                                                                                      SloperTests.Raise(c, "optStyleBtns", o, EventArgs.Empty)
+                                                                                      Return String.Join(";", modStructures.udtSetting.KneeDepth, modStructures.udtSetting.PantsFinLength, Extents(c.CAD1))
+                                                                                  End Function))
+                     End Function
+        Dim Start = Sub()
+                        StartTests.StartUp()
+                        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+                        Forms.frmWelcome.btnCFitGarments.PerformClick()
+                    End Sub
+        Dim sB() As String = {"21", "10", "9", "10.5", "10.5", "20", "22", "15", "12", "6.5", "38.5"}
+        Try
+            Start()
+            Drafts("Ann", {"28", "12", "11", "12.5", "12", "24", "29", "21", "17", "8", "54"}, "10")
+            Forms.frmCSlopers.tbCharts.PerformClick()
+            Dim sSecond As String = Drafts("Bea", sB, "3")
+            Forms.frmMain.Dispose()
+            Start()
+            Dim sRestarted As String = Drafts("Bea", sB, "3")
+            Assert.StartsWith("13.25;", sRestarted)
+            Assert.Equal(sRestarted, sSecond)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Leaving a box checks the box left, whichever box was entered last, against the ranges of the
     ''' chart's body type (a child's chest of 25 passes, 5 does not); leaving the chart-name box keeps
