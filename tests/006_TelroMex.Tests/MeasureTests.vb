@@ -112,6 +112,14 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>The extents of every entity of the drawing, rounded, in handle order.</summary>
+    Private Shared Function Extents(ByVal cad As CADEngine.NET.CADControl) As String
+        Return String.Join(";", Enumerable.Range(1, cad.GetLastHandle()).Select(Function(h)
+                                                                                  Dim x0, y0, x1, y1 As Double
+                                                                                  Return If(cad.IsValid(h) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1), String.Join(",", Math.Round(x0, 3), Math.Round(y0, 3), Math.Round(x1, 3), Math.Round(y1, 3)), Nothing)
+                                                                              End Function).Where(Function(s) s IsNot Nothing))
+    End Function
+
     ''' <summary>The first Top drafted on a children's chart made through Charts is the Top drafted again after Dress, with the same Waist Fit and controls.</summary>
     <Fact>
     Public Sub FirstTopOnANewChildsChartIsTheTopAfterDress()
@@ -120,10 +128,7 @@ Public Class MeasureTests
         Dim Forms = Global.TelroMex.My.MyProject.Forms
         Dim oDialogs As New List(Of String)
         Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
-        Dim State = Function(c As frmCSlopers) String.Join(";", Enumerable.Range(1, c.CAD1.GetLastHandle()).Select(Function(h)
-                                                                                                                    Dim x0, y0, x1, y1 As Double
-                                                                                                                    Return If(c.CAD1.IsValid(h) AndAlso c.CAD1.GetEntityExtents(h, x0, y0, x1, y1), String.Join(",", Math.Round(x0, 3), Math.Round(y0, 3), Math.Round(x1, 3), Math.Round(y1, 3)), Nothing)
-                                                                                                                End Function).Where(Function(s) s IsNot Nothing)) &
+        Dim State = Function(c As frmCSlopers) Extents(c.CAD1) &
                                                    String.Join(",", "", modStructures.udtStyle.WaistFit, c.optWaistFit1.Checked, c.optFWaistDarts2.Enabled, c.optBWaistDarts2.Enabled, c.chkWildCut.Enabled)
         Try
             Forms.frmWelcome.btnCFitGarments.PerformClick()
@@ -156,10 +161,6 @@ Public Class MeasureTests
         Dim Forms = Global.TelroMex.My.MyProject.Forms
         Dim oDialogs As New List(Of String)
         Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
-        Dim Extents = Function(cad As CADEngine.NET.CADControl) String.Join(";", Enumerable.Range(1, cad.GetLastHandle()).Select(Function(h)
-                                                                                                                      Dim x0, y0, x1, y1 As Double
-                                                                                                                      Return If(cad.IsValid(h) AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1), String.Join(",", Math.Round(x0, 3), Math.Round(y0, 3), Math.Round(x1, 3), Math.Round(y1, 3)), Nothing)
-                                                                                                                  End Function).Where(Function(s) s IsNot Nothing))
         Dim Drafts = Function(sName As String, sValues() As String, sAge As String)
                          Dim f As frmMeasure = Forms.frmMeasure
                          f.btnNew.PerformClick()

@@ -12,7 +12,7 @@ Public Class EditorTests
     End Property
 
     ''' <summary>Home screen Editor button: in evaluation mode the editor opens TechDrawings\Women\Demo_Skirt.tdr.</summary>
-    Private Shared Sub OpenEditor()
+    Friend Shared Sub OpenEditor()
         StartTests.StartUp()
         StartTests.Forms.frmMain.Show()
         StartTests.Forms.frmWelcome.btnEditor.PerformClick()

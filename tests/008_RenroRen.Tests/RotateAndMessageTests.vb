@@ -9,9 +9,7 @@ Public Class RotateAndMessageTests
 
     <Fact>
     Public Sub RotateByUnitsTurnsSelectionByTypedDistanceAlongItsCircle()
-        StartTests.StartUp()
-        StartTests.Forms.frmMain.Show()
-        StartTests.Forms.frmWelcome.btnEditor.PerformClick()
+        EditorTests.OpenEditor()
         Dim ed As frmEditor = StartTests.Forms.frmEditor
         ed.btnLine.PerformClick()
         ed.CAD1.ClickAt(0, 0)
@@ -21,7 +19,7 @@ Public Class RotateAndMessageTests
         ed.CAD1.Last(h)
         ' Pivot (0,0), axis end (10,0): each unit along that circle of radius 10 turns 0.1 radian.
         Dim rotate = Sub(sUnits As String, bClockwise As Boolean)
-                         ed.CAD1.SelectAll()
+                         ed.btnSelectAll.PerformClick()
                          ed.btnRotateUnits.PerformClick()
                          ed.CAD1.ClickAt(0, 0)
                          ed.CAD1.ClickAt(10, 0)
