@@ -131,13 +131,13 @@ Module modStartUp
     End Sub
 
     ''' <summary>
-    ''' The stem of the designer database's Styles columns (stem &amp; "Images", stem &amp; "Tags") and of
-    ''' its option-count tables for a women's garment type (the ribbon Tag 2-12).
+    ''' The stem of the designer database's Styles columns (stem &amp; "Images", stem &amp; "Tags") for a
+    ''' women's garment type (the ribbon Tag 2-12).
     ''' </summary>
     Friend Function GetWomenGarmentTypeForDesigner(iGarmentType As Integer) As String
         Select Case iGarmentType
             Case 2
-                Return "Tops"
+                Return "Blouse"
             Case 3
                 Return "Dress"
             Case 4
@@ -165,6 +165,8 @@ Module modStartUp
 
     Friend Function GetMenGarmentTypeForDesigner(iGarmentType As Integer) As String
         Select Case iGarmentType
+            Case 2
+                Return "Shirt"
             Case 14
                 Return "Historic"
             Case Else
@@ -174,6 +176,8 @@ Module modStartUp
 
     Friend Function GetChildrenGarmentTypeForDesigner(iGarmentType As Integer) As String
         Select Case iGarmentType
+            Case 2
+                Return "Top"
             Case 13
                 Return "Infant"
             Case 15

@@ -172,6 +172,39 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Tops, its third style, Next Option, Previous Option: the style step shows the styles again,
+    ''' and the style picked there goes on to the same step as the first time.
+    ''' </summary>
+    <Theory>
+    <InlineData(0)>
+    <InlineData(1)>
+    <InlineData(2)>
+    Public Sub PreviousOptionBackToTheStyleStepShowsTheStyles(ByVal iBody As Integer)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Dim btnBody As System.Windows.Forms.Button = {Forms.frmWelcome.btnWomen, Forms.frmWelcome.btnMen, Forms.frmWelcome.btnChildren}(iBody)
+        btnBody.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Dim frm As System.Windows.Forms.Form = {Forms.frmWDesigner, Forms.frmMDesigner, Forms.frmCDesigner}(iBody)
+        Dim Member = Function(s As String) frm.GetType().GetProperty(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
+        Dim gc As DevExpress.XtraBars.Ribbon.GalleryControl = CType(Member("galleryStyle"), DevExpress.XtraBars.Ribbon.GalleryControl)
+        Dim sStyles As String = String.Join(",", gc.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption))
+        Dim PickThirdAndGoOn = Function() As String
+                                   GetType(DevExpress.XtraBars.Ribbon.Gallery.BaseGallery).GetMethod("Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(gc.Gallery, {gc.Gallery.Groups(0).Items(2)})
+                                   CType(Member("btnNext"), DevExpress.XtraBars.BarItem).PerformClick()
+                                   Return modGlobals.gsCurrentNav
+                               End Function
+        Dim sStep As String = PickThirdAndGoOn()
+        CType(Member("btnBack"), DevExpress.XtraBars.BarItem).PerformClick()
+
+        Assert.Equal("Style", gc.Gallery.Groups(0).Caption)
+        Assert.Equal(sStyles, String.Join(",", gc.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption)))
+        Assert.Equal(sStep, PickThirdAndGoOn())
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(1, "Classic,Dress Shirt,Tee Shirt")>
     <InlineData(2, "Classic,Tee Shirt,Peasant")>
