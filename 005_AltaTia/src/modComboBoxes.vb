@@ -333,10 +333,10 @@ Module modComboBoxes
     End Sub
 
     ''' <summary>
-    ''' Shows a stored length in a combo in the user's units.
+    ''' Shows a stored length in a combo in the user's units; a combo of a screen since closed is left alone.
     ''' </summary>
     Private Sub ShowSetting(ByVal cmb As ComboBoxEdit, ByVal dValue As Double)
-        If cmb IsNot Nothing Then cmb.Text = Math.Round(dValue * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+        If cmb IsNot Nothing AndAlso Not cmb.IsDisposed Then cmb.Text = Math.Round(dValue * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
     End Sub
 
     ''' <summary>

@@ -3,7 +3,8 @@ Imports AltaTia
 
 ''' <summary>
 ''' The infant and toddler screens on the sample charts: the Jewel neck (Tag 1) keeps the fit
-''' defaults' neck depths, and the toddler Jeans draw their crotch curves from the mid hip down.
+''' defaults' neck depths, the toddler Jeans draw their crotch curves from the mid hip down, and Tops
+''' after the infants screen draw as they did first.
 ''' </summary>
 Public Class ChildrenDraftTests
 
@@ -40,6 +41,29 @@ Public Class ChildrenDraftTests
                     modGlobals.gdFCrotchLength & " + " & modGlobals.gdBCrotchLength)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         oForms.frmToddlers.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>Tops after the infants screen (Bunting) opens without an error box and draws as it did first.</summary>
+    <Fact>
+    Public Sub TopsAfterInfantsDrawAsFirst()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Infant")
+        ' An error box is answered OK, as a user would.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn0.PerformClick()
+        t.Start()
+        oForms.frmWelcome.btnBlouses.PerformClick()
+        Dim n As Integer = JobTests.EntityCount(oForms.frmBlouses.CAD1)
+        modMenuItems.GarmentToolbars("tbHome")
+        oForms.frmWelcome.btnInfants.PerformClick()
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(oForms.frmInfants.optStyle20, New Object() {EventArgs.Empty})
+        modMenuItems.GarmentToolbars("tbHome")
+        oForms.frmWelcome.btnBlouses.PerformClick()
+        t.Stop()
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        Assert.Equal(n, JobTests.EntityCount(oForms.frmBlouses.CAD1))
+        oForms.frmBlouses.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
