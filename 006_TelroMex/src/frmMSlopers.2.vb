@@ -70,6 +70,8 @@ Partial Public Class frmMSlopers
                     udtStyle.BDarts = 1
                     udtSetting.DartWidth = 0.5
                     udtStyle.LWaist = 1
+                    ' The waist fit of a fresh start, not the one a women's style leaves.
+                    udtStyle.WaistFit = 0
                     udtSetting.ShoulderLength = 0
                     udtStyle.NumFTorsoDarts = 1
                     udtStyle.NumBTorsoDarts = 1

@@ -27,6 +27,8 @@ Module modDesignDefaultSettings
 
     ''' <summary>Factory settings of the men's slopers: the fit and design defaults and the pants length.</summary>
     Friend Sub LoadMenFactoryDefaultSettings()
+        ' A men's chart sets no under-bust or crotch fractions (DrawWomen does): none, as at a fresh start, not the last chart's.
+        udtMeas.UnderBust = 0 : gdFCrotch = 0 : gdBCrotch = 0
         LoadFactoryFitDefaultsSettings()
         LoadFactoryDesignDefaultSettings()
         LoadPantsFinLength()

@@ -200,6 +200,48 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>A men's chart made after a women's Slacks in one session drafts its Shirt and Slacks as they are after a restart.</summary>
+    <Fact>
+    Public Sub MensChartAfterAWomensDraftsAsAfterARestart()
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Dim Drafts = Function()
+                         Forms.frmWelcome.btnMFitGarments.PerformClick()
+                         Dim f As frmMeasure = Forms.frmMeasure
+                         f.btnNew.PerformClick()
+                         f.txtChartName.Text = "Ben"
+                         Dim sValues() As String = {"42", "18", "17", "19", "16", "36", "42", "28", "25", "14", "72"}
+                         For i As Integer = 0 To 10
+                             modControlArrays.txtMeasure(i + 1).Text = sValues(i)
+                         Next
+                         f.btnSave.PerformClick()
+                         f.btnDone.PerformClick()
+                         Dim m As frmMSlopers = Forms.frmMSlopers
+                         Dim sShirt As String = Extents(m.CAD1)
+                         SloperTests.Raise(m, "optStyleBtns", m.optStyle2, EventArgs.Empty)
+                         Return sShirt & "|" & Extents(m.CAD1)
+                     End Function
+        Dim Start = Sub()
+                        StartTests.StartUp()
+                        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+                    End Sub
+        Try
+            Start()
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            SloperTests.Raise(Forms.frmWSlopers, "optStyleBtns", Forms.frmWSlopers.optStyle5, EventArgs.Empty)
+            Forms.frmWSlopers.tbHome.PerformClick()
+            Dim sAfterWomens As String = Drafts()
+            Forms.frmMain.Dispose()
+            Start()
+            Assert.Equal(Drafts(), sAfterWomens)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Leaving a box checks the box left, whichever box was entered last, against the ranges of the
     ''' chart's body type (a child's chest of 25 passes, 5 does not); leaving the chart-name box keeps

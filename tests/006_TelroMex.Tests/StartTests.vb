@@ -9,7 +9,7 @@ Public Class StartTests
     ''' <summary>Starts on a fresh program folder whose settings hold the given body type.</summary>
     Friend Shared Sub StartUp(Optional ByVal iBodyType As Integer = 0)
         ' the chart, style and settings a new process starts without (the tests share one process)
-        modStructures.udtMeas = Nothing : modStructures.udtStyle = Nothing : modStructures.udtSetting = Nothing : modStructures.udtStyleText = Nothing : modStructures.Calc = Nothing : modDefaultsStructures.udtDefault = Nothing
+        modStructures.udtMeas = Nothing : modStructures.udtStyle = Nothing : modStructures.udtSetting = Nothing : modStructures.udtStyleText = Nothing : modStructures.Calc = Nothing : modDefaultsStructures.udtDefault = Nothing : modGlobals.gbReleaseMode = False : modGlobals.gdFCrotch = 0 : modGlobals.gdBCrotch = 0
         modGlobals.gsSystemPath = FreshProgramFolder()
         ' the help page path modGlobals builds from the program folder when it is first read
         modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
