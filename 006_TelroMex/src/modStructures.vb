@@ -388,6 +388,7 @@ Module modStructures
         ''' </summary>
         Friend ShowAllCharts As Boolean
         Friend ShowAllStyles As Boolean
+        Friend ShowAllFiles As Boolean
     End Structure
     ''' <summary>
     ''' Nearly every style choice is an Integer code. A new or reset value has every code at 0 and

@@ -477,6 +477,7 @@ Partial Module modStructures
         Dim ShowMovies As Boolean
         Dim ShowAllCharts As Boolean
         Dim ShowAllStyles As Boolean
+        Dim ShowAllFiles As Boolean
     End Structure
 
     ''' <summary>

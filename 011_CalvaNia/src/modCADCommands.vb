@@ -232,8 +232,8 @@ Module modCADCommands
         pnt.X = 4
         pnt.Y = 4
 
-        ' Only Align uses clicks here. Clicks 1 and 2 pick the source points, 3 and 4 the target
-        ' points.
+        ' Align and Add Text use clicks here. For Align, clicks 1 and 2 pick the source points, 3
+        ' and 4 the target points.
         Select Case glCurrUserTool
             Case 2001 'Align
                 If glClickCount = 0 Then
@@ -264,6 +264,13 @@ Module modCADCommands
                     glClickCount = 0
                     glToolID = 0
                 End If
+            Case 2241 'Add Text
+                ' Each click places the text typed for it (none when left empty) until Escape.
+                gdpP0.X = X
+                gdpP0.Y = Y
+                sMsg = InputBox("Enter the text to place", udtGlobal.ProgramTitle)
+                If sMsg <> "" Then AddTextBP(gdpP0, sMsg)
+                gActiveCAD.RedrawTool()
         End Select
 
     End Sub

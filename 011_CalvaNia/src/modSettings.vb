@@ -157,6 +157,13 @@ Module modSettings
 
     End Sub
 
+    ''' <summary>
+    ''' Cameo7's name for saving the settings, which its Open form calls after a pattern is opened.
+    ''' </summary>
+    Friend Sub UpdateGlobalSettings()
+        UpdateSettings()
+    End Sub
+
     Friend Sub UpdateSettings()
 
         Dim cn As New SqlCeConnection(gsStylesData)

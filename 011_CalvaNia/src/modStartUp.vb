@@ -327,6 +327,10 @@ Module modStartUp
 
     End Function
 
+    Friend Sub ShowForm()
+        ShowForm(gsFormFlag)
+    End Sub
+
     ''' <summary>
     ''' Docks the named form in frmMain. Design forms also repoint the shared references
     ''' (gActiveCAD, gsDrawFrontCAD, gsDrawBackCAD, CAD2, CAD3, the picture boxes and web views) and

@@ -31,6 +31,84 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub FullScreenLineAndAlignRunFromTheToolBarAndTheirPicks()
+        Dim oForms = SloperTests.OpenChart()
+        oForms.frmWelcome.btnBlouses.PerformClick()
+        oForms.frmBlouses.tbFullScreen.PerformClick()
+        Dim frm = oForms.frmFullScreen
+        Dim cad = frm.CADAll
+        Dim n As Integer = cad.GetEntityCount()
+
+        frm.btnLine.PerformClick()
+        Assert.StartsWith("Draw Line:", frm.lblCmd.Text)
+        cad.ClickAt(200, 200)
+        cad.ClickAt(210, 200)
+        ' The tool's completion clears the command line.
+        Assert.Equal("", frm.lblCmd.Text)
+        Assert.Equal(n + 1, cad.GetEntityCount())
+
+        ' Align turns the selected line from its two picked points onto the two target picks.
+        Dim h As Long
+        cad.Last(h)
+        cad.ClickAt(205, 200)
+        frm.btnAlign.PerformClick()
+        Assert.StartsWith("Align (AL):", frm.lblCmd.Text)
+        cad.ClickAt(200, 200)
+        cad.ClickAt(210, 200)
+        cad.ClickAt(200, 220)
+        cad.ClickAt(200, 230)
+        Dim x0, y0, x1, y1 As Double
+        cad.GetEntityExtents(h, x0, y0, x1, y1)
+        Assert.Equal({200.0, 220.0, 200.0, 230.0}, {Math.Round(x0, 6), Math.Round(y0, 6), Math.Round(x1, 6), Math.Round(y1, 6)})
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.btnDone.PerformClick()
+        oForms.frmBlouses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenOpenAddsThePickedPatternBesideThePieces()
+        Dim oForms = SloperTests.OpenChart()
+        oForms.frmWelcome.btnBlouses.PerformClick()
+        oForms.frmBlouses.tbFullScreen.PerformClick()
+        Dim cad = oForms.frmFullScreen.CADAll
+        Dim n As Integer = cad.GetEntityCount()
+        ' The left and right edges of each entity.
+        Dim Edges = Function()
+                        Dim l As New List(Of Double()), h As Long, x0, y0, x1, y1 As Double
+                        Dim bMore As Boolean = cad.First(h)
+                        Do While bMore
+                            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then l.Add({x0, x1})
+                            bMore = cad.Next(h)
+                        Loop
+                        Return l
+                    End Function
+        Dim xMax As Double = Edges().Max(Function(o) o(1))
+        Dim sFolder As String = Path.Combine(modGlobals.gsSystemPath, "Patterns", "Women", "Blouses")
+        cad.SaveLAS(Path.Combine(sFolder, "Pieces.pat"))
+
+        ' The folder tree is opened level by level from the drive down, the file picked and opened.
+        AddHandler oForms.frmOpen.Shown, Sub(s, e)
+                                             Dim f = oForms.frmOpen
+                                             Dim node As TreeNode = f.TreeView.Nodes(2).Nodes(0)
+                                             f.TreeView.SelectedNode = node
+                                             Do Until node.Tag.ToString() = sFolder
+                                                 node = node.Nodes.Cast(Of TreeNode)().First(Function(c) (sFolder & "/").StartsWith(c.Tag.ToString().TrimEnd("/"c) & "/"))
+                                                 f.TreeView.SelectedNode = node
+                                             Loop
+                                             f.lvwFiles.Items.Cast(Of ListViewItem)().First(Function(o) o.Text = "Pieces.pat").Selected = True
+                                             f.btnOpen.PerformClick()
+                                         End Sub
+        oForms.frmFullScreen.btnOpen.PerformClick()
+        Assert.Equal(2 * n, cad.GetEntityCount())
+        Assert.Equal(n, Edges().Where(Function(o) o(0) > xMax).Count())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmFullScreen.btnDone.PerformClick()
+        oForms.frmBlouses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub DecimalChartListsEachSixteenthWithItsDecimalAndCloses()
         Dim oForms = SloperTests.OpenChart()
         oForms.frmWelcome.btnBlouses.PerformClick()

@@ -1,7 +1,0 @@
-Public Class frmOpen
-
-    Private Sub frmOpen_Load(sender As Object, e As EventArgs) Handles Me.Load
-        LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
-    End Sub
-
-End Class

@@ -1,3 +1,0 @@
-Public Class frmOpen
-
-End Class
