@@ -15,20 +15,22 @@ Public Class frmTextEditor
                 gActiveCAD.SetSelected(glEHandle0, True)
                 gActiveCAD.EraseSelected()
             End If
-            AddTextBP(gdpP0, txtText.Text)
             gActiveCAD.SetTextFont(-1, udtText.FontName)
             gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
             gActiveCAD.SetTextAngle(-1, udtText.TextAngle)
+            AddTextBP(gdpP0, txtText.Text)
             gActiveCAD.RedrawTool()
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try
         glCurrUserTool = 0
+        gActiveCAD.SelectionTool()
         Me.Dispose()
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         glCurrUserTool = 0
+        gActiveCAD.SelectionTool()
         Me.Dispose()
     End Sub
 

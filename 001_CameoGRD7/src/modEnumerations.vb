@@ -167,6 +167,22 @@ Module modEnumerations
         LowerFront = 6
     End Enum
 
+    'User tool numbers (glCurrUserTool) that the docker panels name
+    Friend Const TEXT_CHANGE_TOOL = 1048
+    Friend Const COPY_TOOL = 2035
+    Friend Const NOTCHES_TOOL = 2150
+    Friend Const ONE_FOOT_TOOL = 2160
+    Friend Const ROTATE_TOOL = 2190
+    Friend Const SCALE_TOOL = 2229
+    Friend Const RUBBERB_TOOL = 2241
+    Friend Const TAPE_MEASURE_TOOL = 2242
+
+    ' udtGlobal.iUnits as the docker panels name it: 0 = inches, 1 = centimeters
+    Friend Enum GarmentChartsUnitsMeasure
+        Standard = 0
+        Metric = 1
+    End Enum
+
     'CAD engine menu commands that frmRules ignores
     Friend Const cmMenuFile As Long = 1000
     Friend Const cmCloseDoc As Long = 1001

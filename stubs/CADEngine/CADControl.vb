@@ -64,7 +64,7 @@ Namespace CADEngine.NET
         Private mFilterStyle As Integer = -1
         Private mFilterWidth As Integer = -1
         Private mFilterActive As Boolean
-        Private mAddToSelection As Boolean = True
+        Private mAddToSelection As Boolean = False
 
         Private mSeamLayer As Integer = 0
         Private mSeamColor As Color = Color.Black

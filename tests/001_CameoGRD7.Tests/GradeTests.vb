@@ -257,52 +257,88 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 64: Text with the FRONT of a size selected places the text and leaves the piece
-    ''' whole; Text on that text, once selected, changes it without a second copy.
+    ''' The ruled style graded and saved, opened from Edit Patterns, with the FRONT of size 0 selected.
     ''' </summary>
-    <Fact>
-    Public Sub TextKeepsSelectedPieceAndReplacesChangedText()
+    Friend Shared Function OpenEditor(sStyle As String) As frmEdit
         StartTests.StartUp()
         modGlobals.gbRetailMode = True
         RuleTableTests.AddSizeRange()
         StartTests.ShowMain()
-        AttachRules(1, "ST114").Dispose()
-        Dim st As frmGradeStyle = OpenGradeStyle("ST114")
+        AttachRules(1, sStyle).Dispose()
+        Dim st As frmGradeStyle = OpenGradeStyle(sStyle)
         st.btnGrade.PerformClick()
         st.btnSave.PerformClick()
         st.Dispose()
         Dim es As frmEditSetup = Forms.frmEditSetup
         es.Show()
-        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST114")
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = sStyle)
         StartTests.Click(es.btnEdit)
         Dim ed As frmEdit = Forms.frmEdit
         ed.lstSizes.SelectedIndex = 0
         PickStyle(ed.tvPatterns, "0")
-        Assert.True(ed.CAD1.IsAnythingSelected())
+        Return ed
+    End Function
 
-        ed.btnText.PerformClick()
-        ed.CAD1.ClickAt(100, 100)
-        Forms.frmTextEditor.txtText.Text = "CUT 1"
-        Forms.frmTextEditor.btnApply.PerformClick()
-        ed.btnEscape.PerformClick()
-        ed.CAD1.ClickAt(-100, -100)
-        ed.CAD1.ClickAt(100, 100)
-        ed.btnText.PerformClick()
-        Assert.Equal("CUT 1", Forms.frmTextEditor.txtText.Text)
-        Forms.frmTextEditor.txtText.Text = "CUT 2"
-        Forms.frmTextEditor.btnApply.PerformClick()
-
+    ''' <summary>The texts of the drawing with their heights; iLines gets its count of lines.</summary>
+    Private Shared Function Drawn(ed As frmEdit, ByRef iLines As Integer) As String()
         Dim h As Integer = 0
-        Dim iLines As Integer = 0
         Dim texts As New List(Of String)
+        iLines = 0
         Dim bOK As Boolean = ed.CAD1.First(h)
         Do While bOK
             If ed.CAD1.GetKind(h) = 1 Then iLines += 1
             If ed.CAD1.GetKind(h) = 7 Then texts.Add(ed.CAD1.GetTextString(h) & " " & ed.CAD1.GetTextHeight(h))
             bOK = ed.CAD1.Next(h)
         Loop
+        Return texts.ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Issues 64 and 68: Text with the FRONT of a size selected places two texts, both 0.5 high,
+    ''' and leaves the piece whole; a click on the first text then selects it alone, and Text
+    ''' changes it without erasing the piece.
+    ''' </summary>
+    <Fact>
+    Public Sub TextKeepsSelectedPieceAndReplacesChangedText()
+        Dim ed As frmEdit = OpenEditor("ST114")
+        Assert.True(ed.CAD1.IsAnythingSelected())
+        Dim iLines As Integer = 0
+        For Each sText As String In {"CUT 1", "CUT 2"}
+            ed.btnText.PerformClick()
+            ed.CAD1.ClickAt(100, If(sText = "CUT 1", 100, 110))
+            Forms.frmTextEditor.txtText.Text = sText
+            Forms.frmTextEditor.btnApply.PerformClick()
+        Next
+        Assert.Equal({"CUT 1 0.5", "CUT 2 0.5"}, Drawn(ed, iLines))
+
+        ed.CAD1.ClickAt(100, 100)
+        ed.btnText.PerformClick()
+        Assert.Equal("CUT 1", Forms.frmTextEditor.txtText.Text)
+        Forms.frmTextEditor.txtText.Text = "CUT 3"
+        Forms.frmTextEditor.btnApply.PerformClick()
+
+        Assert.Equal({"CUT 2 0.5", "CUT 3 0.5"}, Drawn(ed, iLines))
         Assert.Equal(4, iLines)
-        Assert.Equal({"CUT 2 0.5"}, texts.ToArray())
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 68: Copy with the FRONT selected opens its panel; 2 copies, Apply and the offset's
+    ''' two picks give two more outlines.
+    ''' </summary>
+    <Fact>
+    Public Sub CopyFinishesFromItsPanel()
+        Dim ed As frmEdit = OpenEditor("ST116")
+        ed.btnCopy.PerformClick()
+        Forms.frmDocker.txtCO.Text = "2"
+        Forms.frmDocker.cmdCOApply.PerformClick()
+        ed.CAD1.ClickAt(0, 0)
+        ed.CAD1.ClickAt(20, 0)
+
+        Dim iLines As Integer = 0
+        Drawn(ed, iLines)
+        Assert.Equal(12, iLines)
         StartTests.AssertNoErrors()
         ed.Dispose()
     End Sub

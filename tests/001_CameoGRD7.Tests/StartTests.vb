@@ -23,6 +23,7 @@ Public Class StartTests
         modStructures.udtShow = New modStructures.NewShowSetting()
         modStructures.udtPatterns = New modStructures.NewPattern()
         modStructures.udtStyle = New modStructures.NewStyle()
+        modGlobals.gbShowDocker = False
         ' one program folder for the run, as one started program has: the modules keep the
         ' connections they were first built with
         If sFolder = "" Then sFolder = FreshProgramFolder()
