@@ -349,6 +349,7 @@ Module modCADMouseEvents
                 If CmdID = glToolID Then
                     frmDocker.Dispose()
                     frmDocker = Nothing
+                    gbShowDocker = False
                     lblCmdLine.Text = ""
                     gActiveCAD.RedrawTool()
                     glPrevUserTool = glCurrUserTool

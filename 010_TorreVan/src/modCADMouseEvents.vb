@@ -281,6 +281,7 @@ Module modCADMouseEvents
                         If CmdID = glToolID Then
                             frmDocker.Dispose()
                             frmDocker = Nothing
+                            gbShowDocker = False
                             lblCmdLine.Text = ""
                             gActiveCAD.RedrawTool()
                             glCurrUserTool = 0

@@ -653,6 +653,21 @@ Namespace DevExpress.XtraBars
                 If Not l.Visible Then s.Visible = False
                 Strip.Items.Add(s)
             Next
+            ' Customizing: a right click on a bar lists the manager's items that stand on no bar; the one picked joins this bar.
+            Dim custom As New ContextMenuStrip
+            AddHandler custom.Opening, Sub(sender, e)
+                                           custom.Items.Clear()
+                                           For Each it In Manager.Items.Where(Function(i) i.StripItems.Count = 0 AndAlso i.Caption <> "")
+                                               Dim picked = it
+                                               custom.Items.Add(it.Caption, Nothing, Sub()
+                                                                                       Dim s = picked.MakeStripItem(inMenu, BarItemPaintStyle.Standard)
+                                                                                       s.Tag = picked
+                                                                                       Strip.Items.Add(s)
+                                                                                   End Sub)
+                                           Next
+                                           e.Cancel = (custom.Items.Count = 0)
+                                       End Sub
+            If Manager IsNot Nothing Then Strip.ContextMenuStrip = custom
             Return Strip
         End Function
     End Class

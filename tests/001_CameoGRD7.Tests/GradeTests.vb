@@ -339,6 +339,40 @@ Public Class GradeTests
         Dim iLines As Integer = 0
         Drawn(ed, iLines)
         Assert.Equal(12, iLines)
+        ' the next tool starts: its panel opens
+        ed.btnCopy.PerformClick()
+        Assert.Equal(2035, CInt(glCurrUserTool))
+        Assert.True(Forms.frmDocker.Visible)
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 68: Notches with the FRONT selected: the end point picked opens its panel; without a
+    ''' type Apply gives the code's message, a T notch 2 along the outline adds its lines.
+    ''' </summary>
+    <Fact>
+    Public Sub NotchesFinishFromTheirPanel()
+        Dim ed As frmEdit = OpenEditor("ST118")
+        ' the notches' layer
+        Dim OnLayer4 = Function()
+                           Dim h As Integer = 0, iCount As Integer = 0
+                           Dim bOK As Boolean = ed.CAD1.First(h)
+                           Do While bOK
+                               If ed.CAD1.GetLayer(h) = 4 Then iCount += 1
+                               bOK = ed.CAD1.Next(h)
+                           Loop
+                           Return iCount
+                       End Function
+        Assert.Equal(0, OnLayer4())
+        ed.btnNotches.PerformClick()
+        ed.CAD1.ClickAt(0, 0)
+        Forms.frmDocker.txtNTDist.Text = "2"
+        Forms.frmDocker.cmdNTApply.PerformClick()
+        Assert.Contains("Please select the notch type.", StartTests.Messages)
+        StartTests.Click(Forms.frmDocker.optNT1)
+        Forms.frmDocker.cmdNTApply.PerformClick()
+        Assert.True(OnLayer4() > 0)
         StartTests.AssertNoErrors()
         ed.Dispose()
     End Sub
