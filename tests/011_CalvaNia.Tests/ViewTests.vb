@@ -31,7 +31,7 @@ Public Class ViewTests
     End Sub
 
     <Fact>
-    Public Sub FullScreenLineAndAlignRunFromTheToolBarAndTheirPicks()
+    Public Sub FullScreenLineAlignAndTextRunFromTheToolBarAndTheirPicks()
         Dim oForms = SloperTests.OpenChart()
         oForms.frmWelcome.btnBlouses.PerformClick()
         oForms.frmBlouses.tbFullScreen.PerformClick()
@@ -60,6 +60,21 @@ Public Class ViewTests
         Dim x0, y0, x1, y1 As Double
         cad.GetEntityExtents(h, x0, y0, x1, y1)
         Assert.Equal({200.0, 220.0, 200.0, 230.0}, {Math.Round(x0, 6), Math.Round(y0, 6), Math.Round(x1, 6), Math.Round(y1, 6)})
+
+        ' Add Text asks for the text of each pick and places it there.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal AndAlso o.Visible)
+                               If box Is Nothing Then Return
+                               t.Stop()
+                               box.Controls.OfType(Of TextBox)().First().Text = "CUT 2"
+                               box.AcceptButton.PerformClick()
+                           End Sub
+        t.Start()
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.picIcon, {EventArgs.Empty})
+        cad.ClickAt(300, 300)
+        cad.Last(h)
+        Assert.Equal("CUT 2", cad.GetTextString(h))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         frm.btnDone.PerformClick()
         oForms.frmBlouses.Dispose()
