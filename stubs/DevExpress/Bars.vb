@@ -653,11 +653,11 @@ Namespace DevExpress.XtraBars
                 If Not l.Visible Then s.Visible = False
                 Strip.Items.Add(s)
             Next
-            ' Customizing: a right click on a bar lists the manager's items that stand on no bar; the one picked joins this bar.
+            ' Customizing: a right click on a bar that allows it lists the manager's shown items that stand on no bar; the one picked joins this bar.
             Dim custom As New ContextMenuStrip
             AddHandler custom.Opening, Sub(sender, e)
                                            custom.Items.Clear()
-                                           For Each it In Manager.Items.Where(Function(i) i.StripItems.Count = 0 AndAlso i.Caption <> "")
+                                           For Each it In Manager.Items.Where(Function(i) i.StripItems.Count = 0 AndAlso i.Caption <> "" AndAlso i.Visibility <> BarItemVisibility.Never)
                                                Dim picked = it
                                                custom.Items.Add(it.Caption, Nothing, Sub()
                                                                                        Dim s = picked.MakeStripItem(inMenu, BarItemPaintStyle.Standard)
@@ -667,7 +667,7 @@ Namespace DevExpress.XtraBars
                                            Next
                                            e.Cancel = (custom.Items.Count = 0)
                                        End Sub
-            If Manager IsNot Nothing Then Strip.ContextMenuStrip = custom
+            If Manager IsNot Nothing AndAlso Not OptionsBar.DisableCustomization Then Strip.ContextMenuStrip = custom
             Return Strip
         End Function
     End Class
