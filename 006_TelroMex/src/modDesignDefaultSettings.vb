@@ -36,6 +36,8 @@ Module modDesignDefaultSettings
 
     ''' <summary>Factory settings of the children's slopers: the fit and design defaults and the pants length.</summary>
     Friend Sub LoadChildrenFactoryDefaultSettings()
+        ' DrawChild sets no crotch fractions (DrawWomen does): none, as at a fresh start, not the last chart's.
+        gdFCrotch = 0 : gdBCrotch = 0
         LoadFactoryFitDefaultsSettings()
         LoadFactoryDesignDefaultSettings()
         LoadPantsFinLength()

@@ -200,23 +200,36 @@ Public Class MeasureTests
         End Try
     End Sub
 
-    ''' <summary>A men's chart made after a women's Slacks in one session drafts its Shirt and Slacks as they are after a restart.</summary>
-    <Fact>
-    Public Sub MensChartAfterAWomensDraftsAsAfterARestart()
+    ''' <summary>
+    ''' A men's chart made after a women's Slacks in one session drafts its Shirt and Slacks as they are
+    ''' after a restart; a children's chart its Slacks and Knit Pants.
+    ''' </summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub MensOrChildsChartAfterAWomensDraftsAsAfterARestart(ByVal bChild As Boolean)
         Dim Forms = Global.TelroMex.My.MyProject.Forms
         Dim oDialogs As New List(Of String)
         Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
         Dim Drafts = Function()
-                         Forms.frmWelcome.btnMFitGarments.PerformClick()
+                         If bChild Then Forms.frmWelcome.btnCFitGarments.PerformClick() Else Forms.frmWelcome.btnMFitGarments.PerformClick()
                          Dim f As frmMeasure = Forms.frmMeasure
                          f.btnNew.PerformClick()
                          f.txtChartName.Text = "Ben"
-                         Dim sValues() As String = {"42", "18", "17", "19", "16", "36", "42", "28", "25", "14", "72"}
+                         Dim sValues() As String = If(bChild, {"21", "10", "9", "10.5", "10.5", "20", "22", "15", "12", "6.5", "38.5"}, {"42", "18", "17", "19", "16", "36", "42", "28", "25", "14", "72"})
                          For i As Integer = 0 To 10
                              modControlArrays.txtMeasure(i + 1).Text = sValues(i)
                          Next
+                         If bChild Then f.cmbAge.Text = "3"
                          f.btnSave.PerformClick()
                          f.btnDone.PerformClick()
+                         If bChild Then
+                             Dim c As frmCSlopers = Forms.frmCSlopers
+                             Return String.Join("|", {c.optStyle4, c.optStyle5}.Select(Function(o)
+                                                                                      SloperTests.Raise(c, "optStyleBtns", o, EventArgs.Empty)
+                                                                                      Return Extents(c.CAD1)
+                                                                                  End Function))
+                         End If
                          Dim m As frmMSlopers = Forms.frmMSlopers
                          Dim sShirt As String = Extents(m.CAD1)
                          SloperTests.Raise(m, "optStyleBtns", m.optStyle2, EventArgs.Empty)
