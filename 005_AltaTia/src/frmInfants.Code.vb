@@ -225,6 +225,8 @@ Partial Public Class frmInfants
         ' The Tag is the option number and the caption its name.
         udtStyle.UStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.UStyle = CType(sender, CheckEdit).Text
+        ' The picked style names the style, as SetStyleOptions("Style") does for the other screens.
+        If Not gbLoadStyle Then udtStyle.StyleName = udtStyleText.UStyle
         SetInfantStyleOptions("Style")
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyle.StyleName
     End Sub

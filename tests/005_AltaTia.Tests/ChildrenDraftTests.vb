@@ -3,8 +3,8 @@ Imports AltaTia
 
 ''' <summary>
 ''' The infant and toddler screens on the sample charts: the Jewel neck (Tag 1) keeps the fit
-''' defaults' neck depths, the toddler Jeans draw their crotch curves from the mid hip down, and Tops
-''' after the infants screen draw as they did first.
+''' defaults' neck depths, the toddler Jeans draw their crotch curves from the mid hip down, Tops
+''' after the infants screen draw as they did first, and a picked style gives the style its name.
 ''' </summary>
 Public Class ChildrenDraftTests
 
@@ -64,6 +64,26 @@ Public Class ChildrenDraftTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         Assert.Equal(n, JobTests.EntityCount(oForms.frmBlouses.CAD1))
         oForms.frmBlouses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>One Piece Dress (Toddlers) and Sundress (Infants) show their own name in the status bar, not Shirt's.</summary>
+    <Fact>
+    Public Sub ToddlerAndInfantStylesTakeTheirNames()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Toddler")
+        oForms.frmWelcome.btnToddlers.PerformClick()
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(oForms.frmToddlers.optStyle7, New Object() {EventArgs.Empty})
+        Assert.Equal("Style Name: One Piece Dress", oForms.frmMain.sbStyleName.Caption)
+        oForms.frmToddlers.Dispose()
+        oForms.frmMain.Dispose()
+
+        oForms = JobTests.OpenChart("Cameo_Sample_Client_Infant")
+        oForms.frmWelcome.btnInfants.PerformClick()
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(oForms.frmInfants.optStyle10, New Object() {EventArgs.Empty})
+        Assert.Equal("Style Name: Sundress", oForms.frmMain.sbStyleName.Caption)
+        oForms.frmInfants.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
