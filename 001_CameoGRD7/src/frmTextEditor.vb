@@ -12,8 +12,7 @@ Public Class frmTextEditor
             ' A selected text being changed (XTD_TEXT) is replaced by the new one at the same base
             ' point with the settings read from it; a new text (UTL_TEXT) erases nothing.
             If glCurrUserTool = udtToolTypes.XTD_TEXT Then
-                gActiveCAD.SetSelected(glEHandle0, True)
-                gActiveCAD.EraseSelected()
+                gActiveCAD.SetErased(glEHandle0, True)
             End If
             gActiveCAD.SetTextFont(-1, udtText.FontName)
             gActiveCAD.SetTextHeight(-1, udtText.TextHeight)

@@ -605,7 +605,7 @@ Partial Public Class frmDocker
             Me.optYPDirection1.Enabled = True
             Me.txtYPDiam.Select()
 
-         Case "Drill Holes"
+         Case "Drill Holes", "Drill Hole"
 
             Me.txtYPLength.Enabled = False
             Me.txtYPDiam.Enabled = True

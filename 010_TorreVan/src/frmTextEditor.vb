@@ -9,12 +9,10 @@ Public Class frmTextEditor
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        Dim lHandle As Long
         Try
             If txtText.Text <> "" Then
                 If glCurrUserTool = 1048 Then
-                    If gActiveCAD.FirstSelected(lHandle) Then GetPointBP(lHandle, 0, gdpP0)
-                    gActiveCAD.EraseSelected()
+                    gActiveCAD.SetErased(glEHandle0, True)
                 End If
                 gActiveCAD.SetLayer(-1, 15)
                 AddTextBP(gdpP0, txtText.Text)

@@ -214,6 +214,7 @@ Module modDockerEvents
 
             sFileName = frmDocker.cboYP.Text
             bResult = gActiveCAD.LoadDXFDefs(gsSystemPath & "\Patterns\Symbols" & sFileName & ".sym")
+            bResult = gActiveCAD.DeSelectAll()
             glCurrUserTool = 2182
             ' Setting click count to zero to resetting the tool
             giClickCount = 0

@@ -294,9 +294,11 @@ Public Class GradeTests
     End Function
 
     ''' <summary>
-    ''' Issues 64 and 68: Text with the FRONT of a size selected places two texts, both 0.5 high,
-    ''' and leaves the piece whole; a click on the first text then selects it alone, and Text
-    ''' changes it without erasing the piece.
+    ''' Issues 64, 68 and 74: Text with the FRONT of a size selected places two texts, both 0.5
+    ''' high, and leaves the piece whole; with Select on, the second text added to the piece's
+    ''' selection and changed, the piece stays whole and the new text stands at the old one's
+    ''' point; Select off, a click on the first text selects it alone, and Text changes it
+    ''' without erasing the piece.
     ''' </summary>
     <Fact>
     Public Sub TextKeepsSelectedPieceAndReplacesChangedText()
@@ -311,13 +313,27 @@ Public Class GradeTests
         Next
         Assert.Equal({"CUT 1 0.5", "CUT 2 0.5"}, Drawn(ed, iLines))
 
+        ed.btnSelect.PerformClick()
+        ed.CAD1.ClickAt(100, 110)
+        ed.btnText.PerformClick()
+        Forms.frmTextEditor.txtText.Text = "CUT 4"
+        Forms.frmTextEditor.btnApply.PerformClick()
+        Assert.Equal({"CUT 1 0.5", "CUT 4 0.5"}, Drawn(ed, iLines))
+        Assert.Equal(4, iLines)
+        Dim h As Integer = 0
+        ed.CAD1.Last(h)
+        Dim dX As Double = 0, dY As Double = 0
+        ed.CAD1.GetPoint(h, 0, dX, dY)
+        Assert.Equal({100.0, 110.0}, {dX, dY})
+        ed.btnSelect.PerformClick()
+
         ed.CAD1.ClickAt(100, 100)
         ed.btnText.PerformClick()
         Assert.Equal("CUT 1", Forms.frmTextEditor.txtText.Text)
         Forms.frmTextEditor.txtText.Text = "CUT 3"
         Forms.frmTextEditor.btnApply.PerformClick()
 
-        Assert.Equal({"CUT 2 0.5", "CUT 3 0.5"}, Drawn(ed, iLines))
+        Assert.Equal({"CUT 4 0.5", "CUT 3 0.5"}, Drawn(ed, iLines))
         Assert.Equal(4, iLines)
         StartTests.AssertNoErrors()
         ed.Dispose()
@@ -373,6 +389,43 @@ Public Class GradeTests
         StartTests.Click(Forms.frmDocker.optNT1)
         Forms.frmDocker.cmdNTApply.PerformClick()
         Assert.True(OnLayer4() > 0)
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 74: on the opened FRONT, Symbols places a Circle and a Drill Hole, diameter 1, each a
+    ''' symbol of one circle round its pick; FRONT keeps its four lines and opens again from the tree.
+    ''' </summary>
+    <Fact>
+    Public Sub SymbolsPlacedOnOpenedPieceKeepIt()
+        Dim ed As frmEdit = OpenEditor("ST119")
+        ed.btnSymbols.PerformClick()
+        Dim dk As frmDocker = Forms.frmDocker
+        For Each sSymbol As String In {"Circle", "Drill Hole"}
+            dk.cboYP.SelectedIndex = dk.cboYP.Properties.Items.IndexOf(sSymbol)
+            Assert.True(dk.txtYPDiam.Enabled)
+            dk.txtYPDiam.Text = "1"
+            dk.txtYPCopies.Text = "1"
+            StartTests.Click(dk.optYPDirection0)
+            dk.cmdYPApply.PerformClick()
+            ed.CAD1.ClickAt(If(sSymbol = "Circle", 3, 6), 5)
+        Next
+
+        Dim h As Integer = 0, sSymbols As New List(Of String)
+        Dim bOK As Boolean = ed.CAD1.First(h)
+        Do While bOK
+            Dim dMinX, dMinY, dMaxX, dMaxY As Double
+            ed.CAD1.GetEntityExtents(h, dMinX, dMinY, dMaxX, dMaxY)
+            If ed.CAD1.GetKind(h) = 14 Then sSymbols.Add(ed.CAD1.GetSymbolName(h) & String.Format(Globalization.CultureInfo.InvariantCulture, " {0:0.##},{1:0.##} {2:0.##}", (dMinX + dMaxX) / 2, (dMinY + dMaxY) / 2, dMaxX - dMinX))
+            bOK = ed.CAD1.Next(h)
+        Loop
+        ' the other sizes' pieces, then the two placed
+        Assert.Equal({"FRONT10 5,10 10", "FRONT12 5,10.06 10", "Circle0 3,5 1", "Drill Holes0 6,5 1"}, sSymbols)
+        PickStyle(ed.tvPatterns, "0")
+        Dim iLines As Integer = 0
+        Drawn(ed, iLines)
+        Assert.Equal(4, iLines)
         StartTests.AssertNoErrors()
         ed.Dispose()
     End Sub

@@ -83,16 +83,21 @@ Public Class EditTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
-    <Fact>
-    Public Sub LineAndCopyDrawnOnPieceAreSaved()
+    ''' <summary>The client pattern as the alteration saves it (the front a symbol of its outline lines), edited, the front opened from the tree.</summary>
+    Private Shared Function OpenFront() As frmEdit
         OpenEditSetup()
-        ' The client pattern as the alteration saves it: the front a symbol of its outline lines.
         Dim sLines() As String = Sample.SkirtLas(False).Split(CChar(vbLf))
         File.WriteAllText(ClientFile, "CADLAS 1" & vbLf & "DEF 0 0 0 Front" & vbLf & String.Join(vbLf, sLines, 1, 10) & vbLf & "ENDDEF" & vbLf &
                           "E 14 0 -16777216 0 0 0 0 0 0 76 1 1 1 0 0" & vbLf & "S Front" & vbLf)
         Forms.frmEditSetup.btnEdit.PerformClick()
         Dim f As frmEdit = Forms.frmEdit
         Raise(f, "tvPatterns_NodeMouseClick", f.tvPatterns, New TreeNodeMouseClickEventArgs(f.tvPatterns.Nodes(0), MouseButtons.Left, 1, 0, 0))
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub LineAndCopyDrawnOnPieceAreSaved()
+        Dim f As frmEdit = OpenFront()
         ' Tools > Line and two clicks; the new line picked, Tools > Copy, one copy, base and offset clicks.
         f.btnLine.PerformClick()
         Assert.Equal("Line: pick the first point.", f.lblCmdLine.Text)
@@ -111,6 +116,32 @@ Public Class EditTests
         Dim sFile As String = File.ReadAllText(ClientFile)
         Assert.Contains(" 2 3 30 3 20" & vbLf, sFile)
         Assert.Contains(" 2 6 30 6 20" & vbLf, sFile)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    ''' <summary>
+    ''' Issue 74: a text placed on the opened front; with Select on, the piece and the text
+    ''' selected, Text changes it: the piece keeps its lines, the new text stands at the old one's point.
+    ''' </summary>
+    <Fact>
+    Public Sub TextChangedWithPieceSelectedKeepsPiece()
+        Dim f As frmEdit = OpenFront()
+        f.btnText.PerformClick()
+        f.CAD1.ClickAt(3, 30)
+        Forms.frmTextEditor.txtText.Text = "CUT 1"
+        Forms.frmTextEditor.btnOK.PerformClick()
+        f.btnSelect.PerformClick()
+        f.CAD1.ClickAt(3, 30)
+        f.btnText.PerformClick()
+        Assert.Equal("CUT 1", Forms.frmTextEditor.txtText.Text)
+        Forms.frmTextEditor.txtText.Text = "CUT 2"
+        Forms.frmTextEditor.btnOK.PerformClick()
+
+        Assert.Equal(5, Sample.LinesOnLayer(1).Count)
+        Dim lHandle As Long, dpP0 As Point2d
+        modGlobals.gActiveCAD.Last(lHandle)
+        modFunctionCalls.GetPointBP(lHandle, 0, dpP0)
+        Assert.Equal({"CUT 2", "3,30"}, {Sample.Texts().Single(), dpP0.X & "," & dpP0.Y})
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
