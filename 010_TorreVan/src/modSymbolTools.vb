@@ -23,8 +23,8 @@ Module modSymbolTools
         ' The built-in entries are added before the saved symbols. DrawSymbols treats any combo
         ' text it does not match as the name of a saved symbol.
         frmDocker.cboYP.Properties.Items.Clear()
-        frmDocker.cboYP.Properties.Items.Add("Vert Buttonhole")
-        frmDocker.cboYP.Properties.Items.Add("Horz Buttonhole")
+        frmDocker.cboYP.Properties.Items.Add("Vertical Buttonhole")
+        frmDocker.cboYP.Properties.Items.Add("Horizontal Buttonhole")
         frmDocker.cboYP.Properties.Items.Add("Circle")
         frmDocker.cboYP.Properties.Items.Add("Drill Hole")
         frmDocker.cboYP.Properties.Items.Add("One-way Grain")
@@ -326,7 +326,7 @@ Module modSymbolTools
             dpSymPt2.Y = gdpP0.Y
 
             Select Case sSymbolPicked
-                Case ("Circles")
+                Case "Circles", "Circle"
                     gActiveCAD.SetLayer(-1, 16)
                     gActiveCAD.SetColor(-1, Color.Black)
                 Case ("Drill Holes")

@@ -395,21 +395,28 @@ Public Class GradeTests
 
     ''' <summary>
     ''' Issue 74: on the opened FRONT, Symbols places a Circle and a Drill Hole, diameter 1, each a
-    ''' symbol of one circle round its pick; FRONT keeps its four lines and opens again from the tree.
+    ''' symbol of one circle round its pick, and a Vertical Buttonhole 1 long down from its pick, each on
+    ''' its symbol layer; FRONT keeps its four lines and opens again from the tree.
     ''' </summary>
     <Fact>
     Public Sub SymbolsPlacedOnOpenedPieceKeepIt()
         Dim ed As frmEdit = OpenEditor("ST119")
         ed.btnSymbols.PerformClick()
         Dim dk As frmDocker = Forms.frmDocker
-        For Each sSymbol As String In {"Circle", "Drill Hole"}
+        Dim iX As Integer = 0
+        For Each sSymbol As String In {"Circle", "Drill Hole", "Vertical Buttonhole"}
             dk.cboYP.SelectedIndex = dk.cboYP.Properties.Items.IndexOf(sSymbol)
-            Assert.True(dk.txtYPDiam.Enabled)
-            dk.txtYPDiam.Text = "1"
+            If sSymbol.EndsWith("Buttonhole") Then
+                dk.txtYPLength.Text = "1"
+            Else
+                Assert.True(dk.txtYPDiam.Enabled)
+                dk.txtYPDiam.Text = "1"
+            End If
             dk.txtYPCopies.Text = "1"
             StartTests.Click(dk.optYPDirection0)
             dk.cmdYPApply.PerformClick()
-            ed.CAD1.ClickAt(If(sSymbol = "Circle", 3, 6), 5)
+            iX += 3
+            ed.CAD1.ClickAt(iX, 5)
         Next
 
         Dim h As Integer = 0, sSymbols As New List(Of String)
@@ -417,11 +424,11 @@ Public Class GradeTests
         Do While bOK
             Dim dMinX, dMinY, dMaxX, dMaxY As Double
             ed.CAD1.GetEntityExtents(h, dMinX, dMinY, dMaxX, dMaxY)
-            If ed.CAD1.GetKind(h) = 14 Then sSymbols.Add(ed.CAD1.GetSymbolName(h) & String.Format(Globalization.CultureInfo.InvariantCulture, " {0:0.##},{1:0.##} {2:0.##}", (dMinX + dMaxX) / 2, (dMinY + dMaxY) / 2, dMaxX - dMinX))
+            If ed.CAD1.GetKind(h) = 14 Then sSymbols.Add(ed.CAD1.GetSymbolName(h) & String.Format(Globalization.CultureInfo.InvariantCulture, " {0:0.##},{1:0.##} {2:0.##} L{3}", (dMinX + dMaxX) / 2, (dMinY + dMaxY) / 2, dMaxX - dMinX, ed.CAD1.GetLayer(h)))
             bOK = ed.CAD1.Next(h)
         Loop
         ' the other sizes' pieces, then the two placed
-        Assert.Equal({"FRONT10 5,10 10", "FRONT12 5,10.06 10", "Circle0 3,5 1", "Drill Holes0 6,5 1"}, sSymbols)
+        Assert.Equal({"FRONT10 5,10 10 L51", "FRONT12 5,10.06 10 L52", "Circle0 3,5 1 L16", "Drill Holes0 6,5 1 L13", "VButtonhole0 9,4.5 0.25 L16"}, sSymbols)
         PickStyle(ed.tvPatterns, "0")
         Dim iLines As Integer = 0
         Drawn(ed, iLines)
