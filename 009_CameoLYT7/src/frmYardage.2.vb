@@ -797,7 +797,7 @@ Partial Public Class frmYardage
         End If
     End Sub
 
-    Private Sub btnSelectMultiple_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub btnSelectMultiple_CheckedChanged(sender As Object, e As EventArgs) Handles btnSelect.CheckedChanged
         ' The checked state of btnSelect is passed on as the add-to-selection mode.
         Dim bChecked As Boolean = btnSelect.Checked
         gActiveCAD.SetAddToSelection(bChecked)

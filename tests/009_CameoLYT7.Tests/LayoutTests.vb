@@ -144,6 +144,32 @@ Public Class LayoutTests
         StartTests.AssertNoErrors()
     End Sub
 
+    Private Shared Sub ClickPiece(y As frmYardage, sName As String)
+        Dim x0, y0, x1, y1 As Double
+        y.CAD1.GetEntityExtents(Piece(y, sName), x0, y0, x1, y1)
+        y.CAD1.ClickAt((x0 + x1) / 2, (y0 + y1) / 2)
+    End Sub
+
+    ''' <summary>
+    ''' With the Select toggle on, clicked pieces add up and Rotate turns them all; with it off,
+    ''' a click replaces the selection.
+    ''' </summary>
+    <Fact>
+    Public Sub SelectToggleAddsClickedPieces()
+        Dim y As frmYardage = NewLayout("LAYOUT74", "S7400")
+        y.btnSelect.PerformClick()
+        ClickPiece(y, "FRONT_1")
+        ClickPiece(y, "BACK_1")
+        Assert.Equal(2, y.CAD1.GetSelectionCount())
+        y.btnRotate.PerformClick()
+        Assert.Equal(Math.PI / 2, y.CAD1.GetSymAngle(Piece(y, "FRONT_1")), 6)
+        Assert.Equal(Math.PI / 2, y.CAD1.GetSymAngle(Piece(y, "BACK_1")), 6)
+        y.btnSelect.PerformClick()
+        ClickPiece(y, "FRONT_1")
+        Assert.Equal(1, y.CAD1.GetSelectionCount())
+        StartTests.AssertNoErrors()
+    End Sub
+
     ''' <summary>
     ''' J9 and J10, behind the licence check: Save As writes the layout as DXF, Print sends it to
     ''' the printer (a PNG per page in SUITE_PRINT_DIR).
