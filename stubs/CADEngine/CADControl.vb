@@ -727,10 +727,10 @@ Namespace CADEngine.NET
             Return found
         End Function
 
-        Public Function SelectObject(ByVal x As Double, ByVal y As Double) As Boolean
+        Public Function SelectObject(ByVal x As Double, ByVal y As Double, Optional ByVal add As Boolean = False) As Boolean
             Dim e As CadEntity = Nearest(x, y, PickTolerance())
             If e Is Nothing Then Return False
-            If Not mAddToSelection Then DeSelectAll()
+            If Not (mAddToSelection OrElse add) Then DeSelectAll()
             e.Selected = True
             Invalidate()
             Return True

@@ -419,14 +419,14 @@ Namespace CADEngine.NET
         Public Sub SetXYPoint(ByVal x As Double, ByVal y As Double)
         End Sub
 
-        ''' <summary>A left click at the drawing point (x, y), as the mouse gives one.</summary>
-        Public Sub ClickAt(ByVal x As Double, ByVal y As Double)
+        ''' <summary>A left click at the drawing point (x, y), as the mouse gives one; with Shift held it adds to the selection.</summary>
+        Public Sub ClickAt(ByVal x As Double, ByVal y As Double, Optional ByVal shift As Boolean = False)
             Dim q As New DPt(x, y)
             mMouse = q
             If mToolId <> 0 Then
                 GivePoint(q)
             ElseIf Not mPreviewMode Then
-                If SelectObject(q.X, q.Y) Then
+                If SelectObject(q.X, q.Y, shift) Then
                     RaiseEvent SelectObjectEvent()
                     RaiseEvent NewMessage()
                 Else
@@ -600,6 +600,7 @@ Namespace CADEngine.NET
         Private Sub SelectAdjoining(ByVal q As DPt)
             Dim e As CadEntity = Nearest(q.X, q.Y, PickTolerance())
             If e Is Nothing Then Exit Sub
+            If Not mAddToSelection Then DeSelectAll()
             Dim todo As New Queue(Of CadEntity)
             e.Selected = True : todo.Enqueue(e)
             While todo.Count > 0
@@ -690,7 +691,7 @@ Namespace CADEngine.NET
         End Sub
 
         ''' <summary>
-        ''' Left click: a running tool takes the point; else the entity under the mouse is selected
+        ''' Left click: a running tool takes the point; else the entity under the mouse is selected (added with Shift held)
         ''' (SelectObjectEvent, then NewMessage), or, on empty space, the selection is cleared (DeSelectAllEvent).
         ''' </summary>
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
@@ -699,7 +700,7 @@ Namespace CADEngine.NET
             Focus()
             If mIgnoreMouse > 0 Then mIgnoreMouse -= 1 : Exit Sub
             Dim q As DPt = ToWorld(e.X, e.Y)
-            ClickAt(q.X, q.Y)
+            ClickAt(q.X, q.Y, (ModifierKeys And Keys.Shift) = Keys.Shift)
         End Sub
 
         ' The engine's own command menu (right button): name and command id of each tool.

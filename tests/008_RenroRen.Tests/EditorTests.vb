@@ -77,7 +77,7 @@ Public Class EditorTests
 
         Editor.btnSelectAdjoining.PerformClick()
         Editor.CAD1.ClickAt(0, 0)
-        Assert.Equal(3, Editor.CAD1.GetSelectionCount())   ' the hem and the lines joined to it
+        Assert.Equal(4, Editor.CAD1.GetSelectionCount())   ' in place of the box's: the hem and the outline joined to it end to end
         Editor.btnCopy.PerformClick()
         Assert.Equal("Copy: type the number of copies, then click Apply.", Editor.lblCmd.Text)
         StartTests.AssertNoErrors()
