@@ -271,6 +271,7 @@ Module modCADCommands
                 sMsg = InputBox("Enter the text to place", udtGlobal.ProgramTitle)
                 If sMsg <> "" Then AddTextBP(gdpP0, sMsg)
                 gActiveCAD.RedrawTool()
+                gActiveCAD.Focus()
         End Select
 
     End Sub

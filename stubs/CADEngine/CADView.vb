@@ -571,8 +571,8 @@ Namespace CADEngine.NET
                     End If
                 Case 2131
                     If n = 3 Then
-                        Dim a As Double = CadEntity.Norm(Math.Atan2(p(2).Y - p(0).Y, p(2).X - p(0).X) - Math.Atan2(p(1).Y - p(0).Y, p(1).X - p(0).X)) * 180 / Math.PI
-                        If a > 180 Then a = 360 - a
+                        Dim a As Double = CadEntity.Norm(Math.Atan2(p(2).Y - p(0).Y, p(2).X - p(0).X) - Math.Atan2(p(1).Y - p(0).Y, p(1).X - p(0).X))
+                        If a > Math.PI Then a = 2 * Math.PI - a
                         Complete()
                         RaiseEvent MeasureAngleToolComplete(a)
                     End If

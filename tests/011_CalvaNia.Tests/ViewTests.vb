@@ -31,7 +31,7 @@ Public Class ViewTests
     End Sub
 
     <Fact>
-    Public Sub FullScreenLineAlignAndTextRunFromTheToolBarAndTheirPicks()
+    Public Sub FullScreenLineAlignMeasureAngleAndTextRunFromTheToolBarAndTheirPicks()
         Dim oForms = SloperTests.OpenChart()
         oForms.frmWelcome.btnBlouses.PerformClick()
         oForms.frmBlouses.tbFullScreen.PerformClick()
@@ -61,20 +61,33 @@ Public Class ViewTests
         cad.GetEntityExtents(h, x0, y0, x1, y1)
         Assert.Equal({200.0, 220.0, 200.0, 230.0}, {Math.Round(x0, 6), Math.Round(y0, 6), Math.Round(x1, 6), Math.Round(y1, 6)})
 
-        ' Add Text asks for the text of each pick and places it there.
+        ' Measure Angle shows the angle at the first pick, in degrees: a right angle, then 45.
+        frm.btnMeasAngle.PerformClick()
+        cad.ClickAt(200, 220) : cad.ClickAt(210, 220) : cad.ClickAt(200, 230)
+        Assert.Equal("Angle: 90 deg.", frm.lblCmd.Text)
+        frm.btnMeasAngle.PerformClick()
+        cad.ClickAt(200, 220) : cad.ClickAt(210, 220) : cad.ClickAt(210, 230)
+        Assert.Equal("Angle: 45 deg.", frm.lblCmd.Text)
+
+        ' Add Text asks for the text of each pick and places it there. The drawing keeps the focus,
+        ' so the Escape key that ends the tool reaches it.
+        Dim iAsked As Integer = 0
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal AndAlso o.Visible)
                                If box Is Nothing Then Return
-                               t.Stop()
-                               box.Controls.OfType(Of TextBox)().First().Text = "CUT 2"
+                               iAsked += 1
+                               box.Controls.OfType(Of TextBox)().First().Text = "CUT " & iAsked
                                box.AcceptButton.PerformClick()
                            End Sub
         t.Start()
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.picIcon, {EventArgs.Empty})
         cad.ClickAt(300, 300)
+        cad.ClickAt(300, 320)
+        t.Stop()
         cad.Last(h)
         Assert.Equal("CUT 2", cad.GetTextString(h))
+        Assert.True(cad.Focused)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         frm.btnDone.PerformClick()
         oForms.frmBlouses.Dispose()
