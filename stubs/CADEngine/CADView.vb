@@ -179,7 +179,9 @@ Namespace CADEngine.NET
         Private Sub DrawEntity(ByVal g As Graphics, ByVal e As CadEntity, ByVal w As Integer, ByVal h As Integer, ByVal allBlack As Boolean, ByVal penScale As Double, ByVal sel As Boolean, ByVal depth As Integer)
             Dim col As Color = If(allBlack, Color.Black, If(sel, Color.Red, e.Color))
             Using pen As New Pen(col, CSng(Math.Max(1, e.LineWidth) * penScale))
-                If e.LineType > 0 Then pen.DashStyle = CType(1 + e.LineType Mod 4, DashStyle)
+                ' The dashes follow the type's name (GetLineTypeDescription): Dashed, Dotted, Dash dot, Dash dot dot, then again.
+                Dim iName As Integer = e.LineType Mod LineTypeNames.Length
+                If iName > 0 Then pen.DashStyle = CType(1 + (iName - 1) Mod 4, DashStyle)
                 Select Case e.Kind
                     Case 1, 102
                         g.DrawLines(pen, e.Sample().ConvertAll(Function(q) ToScreen(q, w, h)).ToArray())

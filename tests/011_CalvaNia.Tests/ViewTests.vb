@@ -95,6 +95,57 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Public Sub FullScreenChangeSetsTheCheckedStyleAndWidthOfTheSelection()
+        Dim oForms = SloperTests.OpenChart()
+        oForms.frmWelcome.btnBlouses.PerformClick()
+        oForms.frmBlouses.tbFullScreen.PerformClick()
+        Dim frm = oForms.frmFullScreen
+        Dim cad = frm.CADAll
+        ' A line and an arc, both picked with Select down.
+        Dim hLine, hArc As Long
+        frm.btnLine.PerformClick()
+        cad.ClickAt(200, 200) : cad.ClickAt(210, 200)
+        cad.Last(hLine)
+        frm.btnArc.PerformClick()
+        cad.ClickAt(220, 200) : cad.ClickAt(225, 205) : cad.ClickAt(230, 200)
+        cad.Last(hArc)
+        cad.ClickAt(250, 250)
+        frm.btnSelect.Checked = True
+        cad.ClickAt(205, 200) : cad.ClickAt(220, 200)
+        frm.btnSelect.Checked = False
+        Dim Props = Function(h As Long)
+                        Dim r, g, b As Integer
+                        cad.GetColorRGB(h, r, g, b)
+                        Return {r, g, b, cad.GetLineType(h), cad.GetLineWidth(h)}
+                    End Function
+        Dim line0 = Props(hLine), arc0 = Props(hArc)
+
+        frm.btnChange.PerformClick()
+        Dim chg = oForms.frmChange
+        Assert.True(chg.Visible)
+        ' Nothing checked: Apply changes nothing.
+        chg.cboColor.Color = Drawing.Color.Blue
+        chg.btnApply.PerformClick()
+        Assert.Equal(line0, Props(hLine))
+        Assert.Equal(arc0, Props(hArc))
+        ' Style and Width checked: both take the style and width picked, and keep their colour.
+        chg.chkStyle.Checked = True
+        chg.chkWidth.Checked = True
+        Assert.False(chg.cboColor.Enabled)
+        Assert.True(chg.cboStyle.Enabled And chg.spnWidth.Enabled)
+        chg.cboStyle.SelectedIndex = chg.cboStyle.Properties.Items.IndexOf("Dashed")
+        chg.spnWidth.Value = 3
+        chg.btnApply.PerformClick()
+        Assert.Equal({line0(0), line0(1), line0(2), 41, 3}, Props(hLine))
+        Assert.Equal({arc0(0), arc0(1), arc0(2), 41, 3}, Props(hArc))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        chg.Close()
+        frm.btnDone.PerformClick()
+        oForms.frmBlouses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub FullScreenOpenAddsThePickedPatternBesideThePieces()
         Dim oForms = SloperTests.OpenChart()
         oForms.frmWelcome.btnBlouses.PerformClick()
