@@ -179,7 +179,9 @@ Namespace CADEngine.NET
         Private Sub DrawEntity(ByVal g As Graphics, ByVal e As CadEntity, ByVal w As Integer, ByVal h As Integer, ByVal allBlack As Boolean, ByVal penScale As Double, ByVal sel As Boolean, ByVal depth As Integer)
             Dim col As Color = If(allBlack, Color.Black, If(sel, Color.Red, e.Color))
             Using pen As New Pen(col, CSng(Math.Max(1, e.LineWidth) * penScale))
-                If e.LineType > 0 Then pen.DashStyle = CType(1 + e.LineType Mod 4, DashStyle)
+                ' The dashes follow the type's name (GetLineTypeDescription): Dashed, Dotted, Dash dot, Dash dot dot, then again.
+                Dim iName As Integer = e.LineType Mod LineTypeNames.Length
+                If iName > 0 Then pen.DashStyle = CType(1 + (iName - 1) Mod 4, DashStyle)
                 Select Case e.Kind
                     Case 1, 102
                         g.DrawLines(pen, e.Sample().ConvertAll(Function(q) ToScreen(q, w, h)).ToArray())
@@ -571,8 +573,8 @@ Namespace CADEngine.NET
                     End If
                 Case 2131
                     If n = 3 Then
-                        Dim a As Double = CadEntity.Norm(Math.Atan2(p(2).Y - p(0).Y, p(2).X - p(0).X) - Math.Atan2(p(1).Y - p(0).Y, p(1).X - p(0).X)) * 180 / Math.PI
-                        If a > 180 Then a = 360 - a
+                        Dim a As Double = CadEntity.Norm(Math.Atan2(p(2).Y - p(0).Y, p(2).X - p(0).X) - Math.Atan2(p(1).Y - p(0).Y, p(1).X - p(0).X))
+                        If a > Math.PI Then a = 2 * Math.PI - a
                         Complete()
                         RaiseEvent MeasureAngleToolComplete(a)
                     End If

@@ -31,7 +31,7 @@ Public Class ViewTests
     End Sub
 
     <Fact>
-    Public Sub FullScreenLineAlignAndTextRunFromTheToolBarAndTheirPicks()
+    Public Sub FullScreenLineAlignMeasureAngleAndTextRunFromTheToolBarAndTheirPicks()
         Dim oForms = SloperTests.OpenChart()
         oForms.frmWelcome.btnBlouses.PerformClick()
         oForms.frmBlouses.tbFullScreen.PerformClick()
@@ -61,21 +61,85 @@ Public Class ViewTests
         cad.GetEntityExtents(h, x0, y0, x1, y1)
         Assert.Equal({200.0, 220.0, 200.0, 230.0}, {Math.Round(x0, 6), Math.Round(y0, 6), Math.Round(x1, 6), Math.Round(y1, 6)})
 
-        ' Add Text asks for the text of each pick and places it there.
+        ' Measure Angle shows the angle at the first pick, in degrees: a right angle, then 45.
+        frm.btnMeasAngle.PerformClick()
+        cad.ClickAt(200, 220) : cad.ClickAt(210, 220) : cad.ClickAt(200, 230)
+        Assert.Equal("Angle: 90 deg.", frm.lblCmd.Text)
+        frm.btnMeasAngle.PerformClick()
+        cad.ClickAt(200, 220) : cad.ClickAt(210, 220) : cad.ClickAt(210, 230)
+        Assert.Equal("Angle: 45 deg.", frm.lblCmd.Text)
+
+        ' Add Text asks for the text of each pick and places it there. The drawing keeps the focus,
+        ' so the Escape key that ends the tool reaches it.
+        Dim iAsked As Integer = 0
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal AndAlso o.Visible)
                                If box Is Nothing Then Return
-                               t.Stop()
-                               box.Controls.OfType(Of TextBox)().First().Text = "CUT 2"
+                               iAsked += 1
+                               box.Controls.OfType(Of TextBox)().First().Text = "CUT " & iAsked
                                box.AcceptButton.PerformClick()
                            End Sub
         t.Start()
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.picIcon, {EventArgs.Empty})
         cad.ClickAt(300, 300)
+        cad.ClickAt(300, 320)
+        t.Stop()
         cad.Last(h)
         Assert.Equal("CUT 2", cad.GetTextString(h))
+        Assert.True(cad.Focused)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.btnDone.PerformClick()
+        oForms.frmBlouses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenChangeSetsTheCheckedStyleAndWidthOfTheSelection()
+        Dim oForms = SloperTests.OpenChart()
+        oForms.frmWelcome.btnBlouses.PerformClick()
+        oForms.frmBlouses.tbFullScreen.PerformClick()
+        Dim frm = oForms.frmFullScreen
+        Dim cad = frm.CADAll
+        ' A line and an arc, both picked with Select down.
+        Dim hLine, hArc As Long
+        frm.btnLine.PerformClick()
+        cad.ClickAt(200, 200) : cad.ClickAt(210, 200)
+        cad.Last(hLine)
+        frm.btnArc.PerformClick()
+        cad.ClickAt(220, 200) : cad.ClickAt(225, 205) : cad.ClickAt(230, 200)
+        cad.Last(hArc)
+        cad.ClickAt(250, 250)
+        frm.btnSelect.Checked = True
+        cad.ClickAt(205, 200) : cad.ClickAt(220, 200)
+        frm.btnSelect.Checked = False
+        Dim Props = Function(h As Long)
+                        Dim r, g, b As Integer
+                        cad.GetColorRGB(h, r, g, b)
+                        Return {r, g, b, cad.GetLineType(h), cad.GetLineWidth(h)}
+                    End Function
+        Dim line0 = Props(hLine), arc0 = Props(hArc)
+
+        frm.btnChange.PerformClick()
+        Dim chg = oForms.frmChange
+        Assert.True(chg.Visible)
+        ' Nothing checked: Apply changes nothing.
+        chg.cboColor.Color = Drawing.Color.Blue
+        chg.btnApply.PerformClick()
+        Assert.Equal(line0, Props(hLine))
+        Assert.Equal(arc0, Props(hArc))
+        ' Style and Width checked: both take the style and width picked, and keep their colour.
+        chg.chkStyle.Checked = True
+        chg.chkWidth.Checked = True
+        Assert.False(chg.cboColor.Enabled)
+        Assert.True(chg.cboStyle.Enabled And chg.spnWidth.Enabled)
+        chg.cboStyle.SelectedIndex = chg.cboStyle.Properties.Items.IndexOf("Dashed")
+        chg.spnWidth.Value = 3
+        chg.btnApply.PerformClick()
+        Assert.Equal({line0(0), line0(1), line0(2), 41, 3}, Props(hLine))
+        Assert.Equal({arc0(0), arc0(1), arc0(2), 41, 3}, Props(hArc))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        chg.Close()
         frm.btnDone.PerformClick()
         oForms.frmBlouses.Dispose()
         oForms.frmMain.Dispose()
