@@ -116,6 +116,8 @@ Module modSymbolTools
             ' This matches on the exact display text, so these labels must stay in step with the
             ' items LoadSymbols adds. Lengths are divided by udtGlobal.dUnits to get drawing
             ' units: with dUnits 10, a typed 50 becomes 5.
+            ' The copies are spaced by the typed offset.
+            If frmDocker.txtYPOffset.Text <> "" Then dSymOffset = CDbl(frmDocker.txtYPOffset.Text) / udtGlobal.dUnits
             Select Case (frmDocker.cboYP.Text)
                 Case ("One-way Grain")
                     iGeometry = 1

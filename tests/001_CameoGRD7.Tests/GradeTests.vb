@@ -395,7 +395,7 @@ Public Class GradeTests
 
     ''' <summary>
     ''' Issue 74: on the opened FRONT, Symbols places a Circle and a Drill Hole, diameter 1, each a
-    ''' symbol of one circle round its pick, and a Vertical Buttonhole 1 long down from its pick, each on
+    ''' symbol of one circle round its pick, and two Vertical Buttonholes 1 long down from its pick, 1 apart, each on
     ''' its symbol layer; FRONT keeps its four lines and opens again from the tree.
     ''' </summary>
     <Fact>
@@ -408,11 +408,12 @@ Public Class GradeTests
             dk.cboYP.SelectedIndex = dk.cboYP.Properties.Items.IndexOf(sSymbol)
             If sSymbol.EndsWith("Buttonhole") Then
                 dk.txtYPLength.Text = "1"
+                dk.txtYPOffset.Text = "1"
             Else
                 Assert.True(dk.txtYPDiam.Enabled)
                 dk.txtYPDiam.Text = "1"
             End If
-            dk.txtYPCopies.Text = "1"
+            dk.txtYPCopies.Text = If(sSymbol.EndsWith("Buttonhole"), "2", "1")
             StartTests.Click(dk.optYPDirection0)
             dk.cmdYPApply.PerformClick()
             iX += 3
@@ -428,7 +429,7 @@ Public Class GradeTests
             bOK = ed.CAD1.Next(h)
         Loop
         ' the other sizes' pieces, then the two placed
-        Assert.Equal({"FRONT10 5,10 10 L51", "FRONT12 5,10.06 10 L52", "Circle0 3,5 1 L16", "Drill Holes0 6,5 1 L13", "VButtonhole0 9,4.5 0.25 L16"}, sSymbols)
+        Assert.Equal({"FRONT10 5,10 10 L51", "FRONT12 5,10.06 10 L52", "Circle0 3,5 1 L16", "Drill Holes0 6,5 1 L13", "VButtonhole0 9,4.5 0.25 L16", "VButtonhole1 9,2.5 0.25 L16"}, sSymbols)
         PickStyle(ed.tvPatterns, "0")
         Dim iLines As Integer = 0
         Drawn(ed, iLines)
