@@ -29,7 +29,13 @@ Public Class frmTextEditor
                 End If
                 gActiveCAD.SetTextFont(-1, udtText.FontName)
                 gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
-                gActiveCAD.SetTextAngle(-1, udtText.TextAngle)
+                ' A replaced text keeps the angle read from it, in radians; a new one stands at
+                ' the Settings rotation, in degrees.
+                If glCurrUserTool = 1048 Then
+                    gActiveCAD.SetTextAngle(-1, udtText.TextAngle)
+                Else
+                    gActiveCAD.SetTextAngle(-1, gActiveCAD.ToRadians(udtText.TextAngle))
+                End If
                 AddDesignTextBP(dp, txtText.Text)
                 gActiveCAD.Last(lEHandle)
                 gActiveCAD.SetColor(lEHandle, udtText.TextColor)

@@ -764,15 +764,53 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        ' A click on the spin buttons is a click on the editor.
+        ' A click on the spin buttons is a click on the editor; it steps from the number shown.
         Public Overrides Sub UpButton()
+            TakeText()
             MyBase.UpButton()
             OnClick(EventArgs.Empty)
         End Sub
 
         Public Overrides Sub DownButton()
+            TakeText()
             MyBase.DownButton()
             OnClick(EventArgs.Empty)
+        End Sub
+
+        ' The number shown is the value: a number set as Text counts at once, a typed one when
+        ' the value is read or the editor is left.
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = value
+                TakeText()
+            End Set
+        End Property
+
+        ' The text last written from the value; any other text was typed or set.
+        Private mShown As String
+        Private mUpdating As Boolean
+
+        Protected Overrides Sub UpdateEditText()
+            mUpdating = True
+            MyBase.UpdateEditText()
+            mUpdating = False
+            mShown = MyBase.Text
+        End Sub
+
+        Private Sub TakeText()
+            Dim d As Decimal
+            If Not mUpdating AndAlso MyBase.Text <> mShown AndAlso Decimal.TryParse(MyBase.Text, d) Then
+                mShown = MyBase.Text
+                Value = d
+            End If
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            TakeText()
+            MyBase.OnLeave(e)
         End Sub
 
         Public Property MenuManager As Object
@@ -786,6 +824,7 @@ Namespace DevExpress.XtraEditors
 
         Public Shadows Property Value As Decimal
             Get
+                TakeText()
                 Return MyBase.Value
             End Get
             Set(value As Decimal)
