@@ -118,9 +118,18 @@ Public Class EditorTests
         StartTests.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>Settings Rotation 15 (in degrees) is saved first: the new text stands at 15 degrees.</summary>
     <Fact>
     Public Sub TextToolPlacesTypedTextAtClick()
-        OpenEditor()
+        StartTests.StartUp()
+        StartTests.Forms.frmMain.Show()
+        StartTests.Forms.frmWelcome.btnSettings.PerformClick()
+        StartTests.Forms.frmSettings.txtRotation.Text = "15"
+        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
+        StartTests.Forms.frmSettings.btnSave.PerformClick()
+        StartTests.Forms.frmMain.Show()
+        StartTests.Forms.frmSettings.btnDone.PerformClick()
+        StartTests.Forms.frmWelcome.btnEditor.PerformClick()
         Editor.btnText.PerformClick()
         Editor.CAD1.ClickAt(2, 3)
         Assert.True(StartTests.Forms.frmTextEditor.Visible)
@@ -136,6 +145,7 @@ Public Class EditorTests
         Editor.CAD1.GetPoint(h, 0, d(0), d(1))
         Assert.Equal({2.0, 3.0}, d)
         Assert.Equal(modStructures.udtText.FontName, Editor.CAD1.GetTextFont(h))
+        Assert.Equal(15 * Math.PI / 180, Editor.CAD1.GetTextAngle(h), 10)
         StartTests.AssertNoErrors()
         StartTests.Forms.frmMain.Dispose()
     End Sub
