@@ -134,7 +134,7 @@ Public Class ViewTests
         Assert.False(chg.cboColor.Enabled)
         Assert.True(chg.cboStyle.Enabled And chg.spnWidth.Enabled)
         chg.cboStyle.SelectedIndex = chg.cboStyle.Properties.Items.IndexOf("Dashed")
-        chg.spnWidth.Value = 3
+        chg.spnWidth.Text = "3"
         chg.btnApply.PerformClick()
         Assert.Equal({line0(0), line0(1), line0(2), 41, 3}, Props(hLine))
         Assert.Equal({arc0(0), arc0(1), arc0(2), 41, 3}, Props(hArc))
