@@ -20,18 +20,13 @@ Public Class frmTextEditor
         Try
             If txtText.Text <> "" Then
                 dp = gdpP0
-                If glCurrUserTool = 1048 Then
-                    ' Replace the selected text at its own place.
-                    If gActiveCAD.FirstSelected(lEHandle) Then
-                        gActiveCAD.ComputeCenter(lEHandle, dp.X, dp.Y)
-                        gActiveCAD.EraseSelected()
-                    End If
-                End If
                 gActiveCAD.SetTextFont(-1, udtText.FontName)
                 gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
-                ' A replaced text keeps the angle read from it, in radians; a new one stands at
-                ' the Settings rotation, in degrees.
+                ' The selected text found by CheckForSelectedText is replaced at its own point gdpP0
+                ' and keeps the angle read from it, in radians; a new text stands at the Settings
+                ' rotation, in degrees.
                 If glCurrUserTool = 1048 Then
+                    gActiveCAD.SetErased(glEHandle0, True)
                     gActiveCAD.SetTextAngle(-1, udtText.TextAngle)
                 Else
                     gActiveCAD.SetTextAngle(-1, gActiveCAD.ToRadians(udtText.TextAngle))

@@ -146,6 +146,18 @@ Public Class EditorTests
         Assert.Equal({2.0, 3.0}, d)
         Assert.Equal(modStructures.udtText.FontName, Editor.CAD1.GetTextFont(h))
         Assert.Equal(15 * Math.PI / 180, Editor.CAD1.GetTextAngle(h), 10)
+
+        ' With the skirt's lines selected too, Text replaces only the text, at its own point.
+        Editor.CAD1.SelectAll()
+        Editor.btnText.PerformClick()
+        StartTests.Forms.frmTextEditor.txtText.Text = "BACK"
+        StartTests.Forms.frmTextEditor.btnOK.PerformClick()
+        Assert.True(Editor.CAD1.Last(h))
+        Assert.Equal("BACK", Editor.CAD1.GetTextString(h))
+        Editor.CAD1.GetPoint(h, 0, d(0), d(1))
+        Assert.Equal({2.0, 3.0}, d)
+        Assert.Equal(15 * Math.PI / 180, Editor.CAD1.GetTextAngle(h), 10)
+        LinePoints(False)
         StartTests.AssertNoErrors()
         StartTests.Forms.frmMain.Dispose()
     End Sub
