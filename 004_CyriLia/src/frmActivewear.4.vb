@@ -33,6 +33,8 @@ Partial Public Class frmActivewear
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
+                    ' The armhole spinners show the default adjustment the draft uses.
+                    ResetArmShape()
                     GetPantLength()
 
                 End If

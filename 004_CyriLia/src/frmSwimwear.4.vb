@@ -39,6 +39,8 @@ Partial Public Class frmSwimwear
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
+                    ' The armhole spinners show the default adjustment the draft uses.
+                    ResetArmShape()
                 End If
 
                 ' Ease is zeroed after the defaults load, so it is always zero on entry whatever

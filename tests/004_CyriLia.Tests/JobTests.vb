@@ -155,17 +155,36 @@ Public Class JobTests
         Done()
     End Sub
 
+    Private Shared Function DrawnLength(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long, dLength, dSum As Double
+        Dim bOK As Boolean = cad.First(h)
+        While bOK
+            If cad.EntityLength(h, dLength) Then dSum += dLength
+            bOK = cad.Next(h)
+        End While
+        Return dSum
+    End Function
+
     <Fact>
-    Public Sub DefaultsEditorSavesTheChestEaseOfTheGarment()
+    Public Sub DefaultsEditorSavesTheChestEaseAndArmholeOfTheGarment()
         Activewear()
         modMenuItems.GarmentToolbars("tbDefaults")
         Dim f = Global.CyriLia.My.MyProject.Forms.frmDefaults
         Assert.Equal(CStr(modDefaultsStructures.udtDefault.ChestEase * modStructures.udtGlobal.dUnits), f.cmbChestEase.Text)
         f.cmbChestEase.Text = CStr(3 * modStructures.udtGlobal.dUnits)
+        f.seFArmUpDown.Text = "0.5"
         Click(f.btnSave)
         modDefaultsStructures.udtDefault.ChestEase = 0
         modFitDefaultsDBRecords.LoadFitDefaultsRecord(11)
         Assert.Equal(3.0, modDefaultsStructures.udtDefault.ChestEase)
+        ' Done drafts a new style on the saved defaults; one up arrow steps the armhole from 0.5.
+        Click(f.btnDone)
+        Dim d = Global.CyriLia.My.MyProject.Forms.frmActivewear
+        Dim dLength As Double = DrawnLength(d.CAD1)
+        d.seFArmUpDown.UpButton()
+        Assert.Equal("0.6", d.seFArmUpDown.Text)
+        Assert.Equal(0.6, modStructures.udtSetting.FChestLevel)
+        Assert.NotEqual(dLength, DrawnLength(d.CAD1))
         Assert.False(File.Exists(ErrorLog()))
         Done()
     End Sub
