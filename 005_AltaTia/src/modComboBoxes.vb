@@ -340,6 +340,13 @@ Module modComboBoxes
     End Sub
 
     ''' <summary>
+    ''' Shows a stored shape adjustment in its spin editor as stored, as LoadBlouseControls does; one of a screen since closed is left alone.
+    ''' </summary>
+    Private Sub ShowClicks(ByVal se As SpinEdit, ByVal dValue As Double)
+        If se IsNot Nothing AndAlso Not se.IsDisposed Then se.Text = dValue.ToString
+    End Sub
+
+    ''' <summary>
     ''' Loads the infants screen from the current style: its settings into the lists, its options
     ''' checked, then the style options set as for a new pick.
     ''' </summary>
@@ -425,6 +432,18 @@ Module modComboBoxes
         ShowSetting(cmbLPocketHeight, udtSetting.LPocketHeight)
         ShowSetting(cmbLPocketWidth, udtSetting.LPocketWidth)
         If cmbStretch IsNot Nothing AndAlso udtSetting.StretchType < cmbStretch.Properties.Items.Count Then cmbStretch.SelectedIndex = udtSetting.StretchType
+        ShowClicks(seFNeckUpDown, udtSetting.FNeckHeight)
+        ShowClicks(seFNeckLeftRight, udtSetting.FNeckWidth)
+        ShowClicks(seBNeckUpDown, udtSetting.BNeckHeight)
+        ShowClicks(seBNeckLeftRight, udtSetting.BNeckWidth)
+        ShowClicks(seFArmUpDown, udtSetting.FChestLevel)
+        ShowClicks(seFArmLeftRight, udtSetting.FChestWidth)
+        ShowClicks(seBArmUpDown, udtSetting.BChestLevel)
+        ShowClicks(seBArmLeftRight, udtSetting.BChestWidth)
+        ShowClicks(seFPantUpDown, udtSetting.FCrotchHeight)
+        ShowClicks(seFPantLeftRight, udtSetting.FCrotchWidth)
+        ShowClicks(seBPantUpDown, udtSetting.BCrotchHeight)
+        ShowClicks(seBPantLeftRight, udtSetting.BCrotchWidth)
 
         CheckButton(StyleBtns, udtStyle.UStyle)
         CheckButton(FNeckBtns, udtStyle.FNeckline)

@@ -376,8 +376,13 @@ Partial Public Class frmDefaults
         gbSavePants = False
         gbSaveSheaths = False
         gbSaveSkirts = False
-        'open chart
-        OpenPatterns()
+        ' Opened from Home, Done goes back Home; from a garment screen it reopens that screen.
+        If gsPrevFormLoadedFlag = "frmWelcome" Then
+            ShowForm(gsPrevFormLoadedFlag)
+        Else
+            'open chart
+            OpenPatterns()
+        End If
     End Sub
 
 #End Region

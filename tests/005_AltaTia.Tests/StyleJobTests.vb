@@ -234,6 +234,36 @@ Public Class StyleJobTests
     End Sub
 
     ''' <summary>
+    ''' A front armhole Up/Down of 0.5 saved in Defaults for tops shows on the tops screen, and its up arrow
+    ''' makes it 0.6 in the spinner and the settings.
+    ''' </summary>
+    <Fact>
+    Public Sub SavedArmholeDefaultStepsUpByOneClick()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If oForms.frmDialog.Visible Then
+                                   If oForms.frmDialog.btn2.Visible Then oForms.frmDialog.btn2.PerformClick() Else oForms.frmDialog.btn0.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        oForms.frmWelcome.btnDefaults.PerformClick()
+        oForms.frmDefaults.chkGarment2.Checked = True
+        oForms.frmDefaults.seFArmUpDown.Text = "0.5"
+        oForms.frmDefaults.btnSave.PerformClick()
+        oForms.frmDefaults.btnDone.PerformClick()
+        t.Stop()
+        oForms.frmWelcome.btnBlouses.PerformClick()
+        Assert.Equal("0.5", oForms.frmBlouses.seFArmUpDown.Text)
+        oForms.frmBlouses.seFArmUpDown.UpButton()
+        Assert.Equal("0.6", oForms.frmBlouses.seFArmUpDown.Text)
+        Assert.Equal(0.6, modStructures.udtSetting.FChestLevel, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmBlouses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Defaults, then Done, opens the garment screen again and its loader redraws it: no error, the
     ''' same pieces as the first visit (infants), swimwear after the toddler screen too.
     ''' </summary>

@@ -232,4 +232,21 @@ Public Class ViewTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>The defaults screen opened from Home goes back Home on Done.</summary>
+    <Fact>
+    Public Sub DefaultsOpenedFromHomeReturnHomeOnDone()
+        Dim oForms = SloperTests.OpenChart()
+        ' Done asks whether to leave unsaved settings: YES.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn2.PerformClick()
+        t.Start()
+        oForms.frmWelcome.btnDefaults.PerformClick()
+        oForms.frmDefaults.btnDone.PerformClick()
+        t.Stop()
+        Assert.True(oForms.frmWelcome.Visible)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmWelcome.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
