@@ -117,6 +117,8 @@ Partial Module modLoadControls
             ' SetStyleOptions returns. Code that checks gbLoadStyle can then tell loading apart
             ' from user edits.
             gbLoadStyle = True
+            ' The screen's handlers skip while its lists are written, as during its Load.
+            frmBlouses.bIsLoading = True
 
             ' These spin edits get the raw stored values, with no dUnits scaling or rounding,
             ' unlike the combo boxes below.
@@ -341,6 +343,7 @@ Partial Module modLoadControls
             ' The pocket settings are refreshed after the pocket types, heights and widths are all
             ' loaded. SetStyleOptions still runs while gbLoadStyle is True.
             EnablePocketSettings()
+            frmBlouses.bIsLoading = False
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception

@@ -265,9 +265,11 @@ Public Class StyleJobTests
 
     ''' <summary>
     ''' Defaults, then Done, opens the garment screen again and its loader redraws it: no error, the
-    ''' same pieces as the first visit (infants), swimwear after the toddler screen too.
+    ''' same pieces as the first visit (infants; tops keep their Straight hem sweep), swimwear after
+    ''' the toddler screen too.
     ''' </summary>
     <Theory>
+    <InlineData("Child", 2)>
     <InlineData("Child", 12)>
     <InlineData("Child", 9)>
     <InlineData("Infant", 13)>
@@ -275,6 +277,7 @@ Public Class StyleJobTests
     Public Sub DefaultsDoneRedrawsTheScreen(sChart As String, iGarment As Integer)
         Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_" & sChart)
         Select Case iGarment
+            Case 2 : oForms.frmWelcome.btnBlouses.PerformClick()
             Case 12 : oForms.frmWelcome.btnSwimwear.PerformClick()
             Case 9 : oForms.frmWelcome.btnAccessories.PerformClick()
             Case 13 : oForms.frmWelcome.btnInfants.PerformClick()
@@ -295,6 +298,8 @@ Public Class StyleJobTests
             Assert.False(File.Exists(sFile), If(File.Exists(sFile), File.ReadAllText(sFile), ""))
         Next
         If sChart = "Infant" Then Assert.Equal(n, JobTests.EntityCount(oForms.frmInfants.CAD1))
+        If iGarment = 2 Then Assert.True(oForms.frmBlouses.optHemSweep1.Checked)
+        If iGarment = 2 Then Assert.Equal(n, JobTests.EntityCount(oForms.frmBlouses.CAD1))
         Assert.True(JobTests.EntityCount(modGlobals.gActiveCAD) > 0)
         For Each frm As System.Windows.Forms.Form In oForms.frmMain.MdiChildren
             frm.Dispose()
