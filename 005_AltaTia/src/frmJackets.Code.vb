@@ -7,7 +7,8 @@ Imports DevExpress.XtraEditors
 ''' </summary>
 Partial Public Class frmJackets
 
-    Private bIsLoading As Boolean = True
+    ' Raised by the screen's Load and by its controls loader while they write the lists.
+    Friend bIsLoading As Boolean = True
 
     Private Sub frmJackets_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

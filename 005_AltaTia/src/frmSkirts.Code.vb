@@ -7,7 +7,8 @@ Imports DevExpress.XtraEditors
 ''' </summary>
 Partial Public Class frmSkirts
 
-    Private bIsLoading As Boolean = True
+    ' Raised by the screen's Load and by its controls loader while they write the lists.
+    Friend bIsLoading As Boolean = True
 
     Private Sub frmSkirts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

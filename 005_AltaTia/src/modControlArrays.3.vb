@@ -249,7 +249,9 @@ Partial Module modControlArrays
             cmbBLDartLength = frmSlopers.cmbBLDartLength
             cmbFDartPosition = frmSlopers.cmbFDartPosition
             cmbBDartPosition = frmSlopers.cmbBDartPosition
-            cmbBTorsoDartPosition = frmDefaults.cmbBTorsoDartPos
+            ' The fit screen has no back torso dart list. Pointing at frmDefaults' list built Defaults
+            ' early, and its web page then failed in Mono once this screen closed (Error 91, Refresh).
+            cmbBTorsoDartPosition = Nothing
             cmbHipDepth = frmSlopers.cmbHipDepth
             cmbHipShape = frmSlopers.cmbHipShape
             cmbLowWaist = frmSlopers.cmbLowWaist

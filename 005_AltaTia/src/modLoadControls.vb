@@ -367,6 +367,8 @@ Partial Module modLoadControls
             ' end run. It is set back to False only by the last line of the Try. If any step
             ' throws, control jumps to the Catch and this flag keeps the value True.
             gbLoadStyle = True
+            ' The screen's handlers skip while its lists are written, as during its Load.
+            frmDresses.bIsLoading = True
 
             'General Setting Edit controls
 
@@ -742,6 +744,7 @@ Partial Module modLoadControls
             Call SetComboNeckSplit()
             Call EnablePocketSettings()
             Call EnableLowerPockets()
+            frmDresses.bIsLoading = False
             Call SetStyleOptions("Style")
             gbLoadStyle = False
 
@@ -762,6 +765,8 @@ Partial Module modLoadControls
             ' Enable calls, and it is lowered only at the end. Code that reads gbLoadStyle during
             ' the load sees True.
             gbLoadStyle = True
+            ' The screen's handlers skip while its lists are written, as during its Load.
+            frmJackets.bIsLoading = True
 
             'Measurements
             seFNeckUpDown.Text = udtSetting.FNeckHeight.ToString
@@ -994,6 +999,7 @@ Partial Module modLoadControls
             SetComboNeckPoint()
             SetComboNeckSplit()
             EnablePocketSettings()
+            frmJackets.bIsLoading = False
             SetStyleOptions("Style")
 
             gbLoadStyle = False
@@ -1490,6 +1496,8 @@ Partial Module modLoadControls
             ' gbLoadStyle stays True for the whole load and is set back to False only after the
             ' last step succeeds. If any step throws, it is left True.
             gbLoadStyle = True
+            ' The screen's handlers skip while its lists are written, as during its Load.
+            frmSkirts.bIsLoading = True
 
             'set default spinners
             CType(cmbSeams, TextEdit).Text = (Math.Round(udtSetting.SeamAll * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
@@ -1594,6 +1602,7 @@ Partial Module modLoadControls
             EnablePocketSettings()
             EnableLowerPockets()
 
+            frmSkirts.bIsLoading = False
             ' This runs after every editor and button holds the loaded style.
             SetStyleOptions("Style")
 

@@ -264,12 +264,17 @@ Public Class StyleJobTests
     End Sub
 
     ''' <summary>
-    ''' Defaults, then Done, opens the garment screen again and its loader redraws it: no error, the
-    ''' same pieces as the first visit (infants; tops keep their Straight hem sweep), swimwear after
-    ''' the toddler screen too.
+    ''' Defaults, then Done, opens the garment screen again and its loader redraws it: no error (fit
+    ''' garments too), the same pieces as the first visit (infants; tops and jackets keep their
+    ''' Straight hem sweep), dresses keep their length, straight skirts keep Flare off, swimwear
+    ''' after the toddler screen too.
     ''' </summary>
     <Theory>
+    <InlineData("Child", 1)>
     <InlineData("Child", 2)>
+    <InlineData("Child", 3)>
+    <InlineData("Child", 4)>
+    <InlineData("Child", 8)>
     <InlineData("Child", 12)>
     <InlineData("Child", 9)>
     <InlineData("Infant", 13)>
@@ -277,7 +282,11 @@ Public Class StyleJobTests
     Public Sub DefaultsDoneRedrawsTheScreen(sChart As String, iGarment As Integer)
         Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_" & sChart)
         Select Case iGarment
+            Case 1 : oForms.frmWelcome.btnSlopers.PerformClick()
             Case 2 : oForms.frmWelcome.btnBlouses.PerformClick()
+            Case 3 : oForms.frmWelcome.btnDresses.PerformClick()
+            Case 4 : oForms.frmWelcome.btnJackets.PerformClick()
+            Case 8 : oForms.frmWelcome.btnSkirts.PerformClick()
             Case 12 : oForms.frmWelcome.btnSwimwear.PerformClick()
             Case 9 : oForms.frmWelcome.btnAccessories.PerformClick()
             Case 13 : oForms.frmWelcome.btnInfants.PerformClick()
@@ -286,9 +295,9 @@ Public Class StyleJobTests
                 oForms.frmToddlers.btnSwimwear.PerformClick()
         End Select
         Dim n As Integer = JobTests.EntityCount(modGlobals.gActiveCAD)
-        ' Done asks whether to leave unsaved settings: YES.
+        ' Done asks whether to leave unsaved settings: YES; an error box gets its OK.
         Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn2.PerformClick()
+        AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn2.PerformClick() : oForms.frmDialog.btn0.PerformClick()
         t.Start()
         modMenuItems.GarmentToolbars("tbDefaults")
         oForms.frmDefaults.btnDone.PerformClick()
@@ -300,6 +309,11 @@ Public Class StyleJobTests
         If sChart = "Infant" Then Assert.Equal(n, JobTests.EntityCount(oForms.frmInfants.CAD1))
         If iGarment = 2 Then Assert.True(oForms.frmBlouses.optHemSweep1.Checked)
         If iGarment = 2 Then Assert.Equal(n, JobTests.EntityCount(oForms.frmBlouses.CAD1))
+        If iGarment = 4 Then Assert.True(oForms.frmJackets.optHemSweep1.Checked)
+        If iGarment = 4 Then Assert.Equal(n, JobTests.EntityCount(oForms.frmJackets.CAD1))
+        If iGarment = 8 Then Assert.False(oForms.frmSkirts.cmbFlare.Enabled)
+        ' The dress's Cb/hem length on its dimensions page: the chart's Cb 11 plus the dress's 14.
+        If iGarment = 3 Then Assert.Matches("Cb/Hem Length:\D+25<", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Dimensions.htm")))
         Assert.True(JobTests.EntityCount(modGlobals.gActiveCAD) > 0)
         For Each frm As System.Windows.Forms.Form In oForms.frmMain.MdiChildren
             frm.Dispose()
