@@ -249,8 +249,7 @@ Partial Module modControlArrays
             cmbBLDartLength = frmSlopers.cmbBLDartLength
             cmbFDartPosition = frmSlopers.cmbFDartPosition
             cmbBDartPosition = frmSlopers.cmbBDartPosition
-            ' The fit screen has no back torso dart list. Pointing at frmDefaults' list built Defaults
-            ' early, and its web page then failed in Mono once this screen closed (Error 91, Refresh).
+            ' The fit screen has no back torso dart list.
             cmbBTorsoDartPosition = Nothing
             cmbHipDepth = frmSlopers.cmbHipDepth
             cmbHipShape = frmSlopers.cmbHipShape
