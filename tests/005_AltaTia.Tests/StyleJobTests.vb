@@ -209,11 +209,15 @@ Public Class StyleJobTests
                                End If
                            End Sub
         t.Start()
+        ' At a fresh start no body has been worked out yet.
+        modGlobals.giInseam = 0
         oForms.frmWelcome.btnDefaults.PerformClick()
         ' Opened from Home, the garment ticked (Dresses) is the one shown and saved.
         oForms.frmDefaults.chkGarment3.Checked = True
         Assert.Equal(3, modDefaultsStructures.udtDefault.GarmentType)
         Assert.Equal("2", oForms.frmDefaults.cmbChestEase.Text)
+        ' The pant length comes from the chart's inseam, as on Defaults opened after Pants.
+        Assert.Equal("22", oForms.frmDefaults.cmbPantAnkle.Text)
         oForms.frmDefaults.btnSave.PerformClick()
         Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
         Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
