@@ -22,6 +22,7 @@ Public Class frmWelcome
 
     Private Sub btnDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefaults.Click
         gsPrevFormLoadedFlag = "frmWelcome"
+        DrawWomen()
         UnloadPrevFormLoaded()
         ShowForm("frmDefaults")
     End Sub

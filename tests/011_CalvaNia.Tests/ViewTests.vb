@@ -232,15 +232,21 @@ Public Class ViewTests
         oForms.frmMain.Dispose()
     End Sub
 
-    ''' <summary>The defaults screen opened from Home goes back Home on Done.</summary>
+    ''' <summary>The defaults screen opened from Home offers the chart's pant lengths and goes back Home on Done.</summary>
     <Fact>
     Public Sub DefaultsOpenedFromHomeReturnHomeOnDone()
         Dim oForms = SloperTests.OpenChart()
+        ' No garment drawn yet, as at a fresh start.
+        modGlobals.giInseam = 0
         ' Done asks whether to leave unsaved settings: YES.
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn2.PerformClick()
         t.Start()
         oForms.frmWelcome.btnDefaults.PerformClick()
+        ' The sample chart's inseam is 29; the lengths offered run to 4 past it.
+        Dim cmb = oForms.frmDefaults.cmbPantAnkle
+        Assert.Equal("29", cmb.Text)
+        Assert.Equal(33.0, CDbl(cmb.Properties.Items(cmb.Properties.Items.Count - 1)))
         oForms.frmDefaults.btnDone.PerformClick()
         t.Stop()
         Assert.True(oForms.frmWelcome.Visible)
