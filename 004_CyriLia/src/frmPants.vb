@@ -31,6 +31,8 @@ Partial Public Class frmPants
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
+                    ' The crotch spinners show the default adjustment the draft uses.
+                    ResetCrotchShape()
                 End If
                 LoadPantsComboBoxes()
                 LoadDrawingSymbolFiles()
@@ -208,6 +210,18 @@ Partial Public Class frmPants
             udtStyle.PantGusset = chkPantGusset.Checked
             EnableSettingsByStyle()
         End If
+    End Sub
+
+    ' Each crotch spinner stores its own value when clicked and redraws, as the armhole spinners
+    ' of frmActivewear do.
+    Private Sub sePant_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seFPantUpDown.Click, seFPantLeftRight.Click, seBPantUpDown.Click, seBPantLeftRight.Click
+        If bIsLoading Then Exit Sub
+        If sender Is seFPantUpDown Then udtSetting.FCrotchHeight = seFPantUpDown.Value
+        If sender Is seFPantLeftRight Then udtSetting.FCrotchWidth = seFPantLeftRight.Value
+        If sender Is seBPantUpDown Then udtSetting.BCrotchHeight = seBPantUpDown.Value
+        If sender Is seBPantLeftRight Then udtSetting.BCrotchWidth = seBPantLeftRight.Value
+        gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbBCrotchExt_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged

@@ -139,6 +139,38 @@ Partial Public Class frmSlopers
         EnableSettingsByStyle("")
     End Sub
 
+    ' Each neck, armhole and crotch spinner stores its own value when clicked and redraws, as
+    ' the spinners of frmActivewear do.
+    Private Sub seNeck_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seFNeckUpDown.Click, seFNeckLeftRight.Click, seBNeckUpDown.Click, seBNeckLeftRight.Click
+        If bIsLoading Then Exit Sub
+        If sender Is seFNeckUpDown Then udtSetting.FNeckHeight = seFNeckUpDown.Value
+        If sender Is seFNeckLeftRight Then udtSetting.FNeckWidth = seFNeckLeftRight.Value
+        If sender Is seBNeckUpDown Then udtSetting.BNeckHeight = seBNeckUpDown.Value
+        If sender Is seBNeckLeftRight Then udtSetting.BNeckWidth = seBNeckLeftRight.Value
+        gbNeckFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub seArm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seFArmUpDown.Click, seFArmLeftRight.Click, seBArmUpDown.Click, seBArmLeftRight.Click
+        If bIsLoading Then Exit Sub
+        If sender Is seFArmUpDown Then udtSetting.FChestLevel = seFArmUpDown.Value
+        If sender Is seFArmLeftRight Then udtSetting.FChestWidth = seFArmLeftRight.Value
+        If sender Is seBArmUpDown Then udtSetting.BChestLevel = seBArmUpDown.Value
+        If sender Is seBArmLeftRight Then udtSetting.BChestWidth = seBArmLeftRight.Value
+        gbArmholeFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub sePant_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seFPantUpDown.Click, seFPantLeftRight.Click, seBPantUpDown.Click, seBPantLeftRight.Click
+        If bIsLoading Then Exit Sub
+        If sender Is seFPantUpDown Then udtSetting.FCrotchHeight = seFPantUpDown.Value
+        If sender Is seFPantLeftRight Then udtSetting.FCrotchWidth = seFPantLeftRight.Value
+        If sender Is seBPantUpDown Then udtSetting.BCrotchHeight = seBPantUpDown.Value
+        If sender Is seBPantLeftRight Then udtSetting.BCrotchWidth = seBPantLeftRight.Value
+        gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbBCrotchExt_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged
         If Not bIsLoading Then
             udtSetting.BCrotchExt = cmbBCrotchExt.Text / udtGlobal.dUnits

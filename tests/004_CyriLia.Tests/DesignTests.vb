@@ -310,6 +310,26 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Theory>
+    <InlineData("btnPants", "optStyle1", "seFPantUpDown")>
+    <InlineData("btnFitGarments", "optStyle3", "seFArmUpDown")>
+    <InlineData("btnFitGarments", "optStyle4", "seBPantLeftRight")>
+    Public Sub SpinnerArrowMovesTheDraft(sButton As String, sOption As String, sSpinner As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim s = CType(f.Controls.Find(sSpinner, True)(0), DevExpress.XtraEditors.SpinEdit)
+        Dim dLength As Double = JobTests.DrawnLength(modGlobals.gActiveCAD)
+        s.UpButton()
+        Assert.Equal("0.1", s.Text)
+        Assert.NotEqual(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()

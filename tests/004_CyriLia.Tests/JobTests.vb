@@ -155,7 +155,7 @@ Public Class JobTests
         Done()
     End Sub
 
-    Private Shared Function DrawnLength(cad As CADEngine.NET.CADControl) As Double
+    Friend Shared Function DrawnLength(cad As CADEngine.NET.CADControl) As Double
         Dim h As Long, dLength, dSum As Double
         Dim bOK As Boolean = cad.First(h)
         While bOK
