@@ -764,16 +764,27 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        ' A click on the spin buttons is a click on the editor; it steps from the number shown.
+        ' A click on the spin buttons is a click on the editor; it takes the focus and steps from
+        ' the number shown.
         Public Overrides Sub UpButton()
+            Focus()
             TakeText()
             MyBase.UpButton()
             OnClick(EventArgs.Empty)
         End Sub
 
         Public Overrides Sub DownButton()
+            Focus()
             TakeText()
             MyBase.DownButton()
+            OnClick(EventArgs.Empty)
+        End Sub
+
+        ' A click in the text part (which passes its mouse up here) is a click on the editor too,
+        ' with the number typed taken as the value.
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            TakeText()
             OnClick(EventArgs.Empty)
         End Sub
 

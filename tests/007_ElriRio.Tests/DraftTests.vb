@@ -36,7 +36,8 @@ Public Class DraftTests
     ''' <summary>
     ''' A blouse with a shawl collar, then a jacket with a band neckline, both chosen by their
     ''' captions: each drafts its neckline and facings, and the shawl collar is cut to the chart's
-    ''' back neck, longer on a larger chart.
+    ''' back neck, longer on a larger chart. A front neck spinner's arrow, pressed on a scoop
+    ''' neckline, reaches the next draft.
     ''' </summary>
     <Fact>
     Public Sub TwoGarmentsDraftTheirNecklinesCollarsAndFacingsFromTheChart()
@@ -80,6 +81,33 @@ Public Class DraftTests
         Assert.NotEmpty(Layer(f, 100))
         Assert.NotEmpty(Layer(f, 129))
         Assert.NotEmpty(Layer(f, 139))
+
+        ' A classic blouse with a scoop neckline: one press on the front neck Up/Down's up arrow,
+        ' without a click into its box, gives the box the focus, so the height is taken when the
+        ' focus moves on (to the chart box), and the next draft follows it.
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Blouses"))
+        StartTests.Click(StartTests.Opt(f, "UStyle", "Classic"))
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Scoop"))
+        f.btnDraft.PerformClick()
+        Dim Points = Function()
+                         Dim s As String = "", h As Long = 0, x, y As Double
+                         Dim bMore As Boolean = f.CADPattern.First(h)
+                         Do While bMore
+                             f.CADPattern.GetPoint(h, 0, x, y)
+                             s &= x & "," & y & ";"
+                             bMore = f.CADPattern.Next(h)
+                         Loop
+                         Return s
+                     End Function
+        Dim sBefore As String = Points()
+        Dim spin = modControlArrays.seFNeckUpDown.Controls.Cast(Of System.Windows.Forms.Control)().Single(Function(c) Not TypeOf c Is System.Windows.Forms.TextBox)
+        For Each sOn In {"OnMouseDown", "OnMouseUp"}
+            GetType(System.Windows.Forms.Control).GetMethod(sOn, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(spin, {New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0)})
+        Next
+        f.cmbCharts.Focus()
+        f.btnDraft.PerformClick()
+        Assert.Equal(1.0, modStructures.udtSetting.FNeckHeight)
+        Assert.NotEqual(sBefore, Points())
         StartTests.AssertNoErrors()
         f.Dispose()
     End Sub

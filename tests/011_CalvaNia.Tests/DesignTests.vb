@@ -105,6 +105,15 @@ Public Class DesignTests
         ' The front's outermost edge is a line from neck to hem: its centre front (with the closure).
         Dim xEdge = lines.Max(Function(l) l(2))
         Assert.Contains(lines, Function(l) l(2) - l(0) < 0.001 AndAlso Math.Abs(l(0) - xEdge) < 0.01 AndAlso l(3) - l(1) > 5)
+        ' 0.8 typed in the front armhole Up/Down, then a click into its box: the armhole is redrawn from it.
+        Dim dArm As Double = modGlobals.gdFArmLength
+        Dim txt = oForms.frmBlouses.seFArmUpDown.Controls.OfType(Of System.Windows.Forms.TextBox)().Single()
+        txt.Text = "0.8"
+        For Each sOn In {"OnMouseDown", "OnMouseUp"}
+            GetType(System.Windows.Forms.Control).GetMethod(sOn, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(txt, {New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0)})
+        Next
+        Assert.Equal(0.8, modStructures.udtSetting.FChestLevel, 6)
+        Assert.NotEqual(dArm, modGlobals.gdFArmLength)
         oForms.frmBlouses.Dispose()
 
         modGlobals.giGarmentType = modGlobals.Garment.eSkirts
