@@ -466,6 +466,10 @@ Public Class frmMain
     ''' </summary>
     Private Sub btnDraft_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDraft.ItemClick
         Try
+            ' The setting whose box has the focus counts, as when its box is left.
+            For Each c As Control In mSettings
+                If c.ContainsFocus Then Settings_Validated(c, EventArgs.Empty)
+            Next
             UpdateStyle()
         Catch ex As Exception
             Dim sFunctionName As String = MethodBase.GetCurrentMethod.Name

@@ -83,8 +83,7 @@ Public Class DraftTests
         Assert.NotEmpty(Layer(f, 139))
 
         ' A classic blouse with a scoop neckline: one press on the front neck Up/Down's up arrow,
-        ' without a click into its box, gives the box the focus, so the height is taken when the
-        ' focus moves on (to the chart box), and the next draft follows it.
+        ' without a click into its box, reaches the next draft.
         StartTests.Click(StartTests.Opt(f, "GarmentType", "Blouses"))
         StartTests.Click(StartTests.Opt(f, "UStyle", "Classic"))
         StartTests.Click(StartTests.Opt(f, "FNeckline", "Scoop"))
@@ -104,7 +103,6 @@ Public Class DraftTests
         For Each sOn In {"OnMouseDown", "OnMouseUp"}
             GetType(System.Windows.Forms.Control).GetMethod(sOn, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(spin, {New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 2, 2, 0)})
         Next
-        f.cmbCharts.Focus()
         f.btnDraft.PerformClick()
         Assert.Equal(1.0, modStructures.udtSetting.FNeckHeight)
         Assert.NotEqual(sBefore, Points())
