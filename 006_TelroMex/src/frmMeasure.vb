@@ -85,6 +85,11 @@ Public Class frmMeasure
         SetMeasureControls()
     End Sub
 
+    Private Sub chkSeated_CheckedChanged(sender As Object, e As EventArgs) Handles chkSeated.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtMeas.SeatedFigure = chkSeated.Checked
+    End Sub
+
     ''' <summary>Keeps only letters, numbers, an underscore and space in the chart name.</summary>
     Private Sub txtChartName_Leave(sender As Object, e As EventArgs) Handles txtChartName.Leave
         Dim newName As New System.Text.StringBuilder

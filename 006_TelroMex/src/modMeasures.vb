@@ -73,6 +73,7 @@ Module modMeasures
             txtMeasure(9).Text = (Math.Round(udtMeas.ShWrist * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString()
             txtMeasure(10).Text = (Math.Round(udtMeas.Bicep * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString()
             txtMeasure(11).Text = (Math.Round(udtMeas.Height * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString()
+            chkSeatedFigure.Checked = udtMeas.SeatedFigure
             If udtGlobal.BodyType = 0 Then
                 cmbBraSize.Text = udtMeas.BraCupSize
                 txtMeasure(12).Text = (Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString()
@@ -506,6 +507,7 @@ Module modMeasures
             udtMeas.DateEntered = ""
             udtMeas.Notes = ""
             udtMeas.Units = 0
+            udtMeas.SeatedFigure = False
 
             'open the measurement chart and fill the controls
             Call LoadMeasurementChart()
@@ -569,6 +571,7 @@ Module modMeasures
             txtMeasure(16).Text = ""
             txtMeasure(18).Text = ""
             frmMeasure.rtfNotes.Text = ""
+            chkSeatedFigure.Checked = False
             picMeasPhoto(1).Image = Nothing
             picMeasPhoto(2).Image = Nothing
             picMeasPhoto(3).Image = Nothing

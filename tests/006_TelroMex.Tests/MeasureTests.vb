@@ -289,4 +289,59 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A women's chart saved with Seated Figure ticked opens again ticked (the sample chart opened
+    ''' between shows it unticked, New clears it), and its Slacks get the seated knee markings that the
+    ''' chart unticked leaves out.
+    ''' </summary>
+    <Fact>
+    Public Sub SeatedFigureIsSavedWithTheChartAndDraftsSeatedSlacks()
+        StartTests.StartUp()
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Dim Open = Sub(f As frmMeasure, sName As String)
+                       f.lstCharts.SelectedIndex = f.lstCharts.Items.IndexOf(sName)
+                       SloperTests.Raise(f, "lstCharts_DoubleClick", f.lstCharts, EventArgs.Empty)
+                   End Sub
+        Dim Slacks = Function()
+                         SloperTests.Raise(Forms.frmWSlopers, "optStyleBtns", Forms.frmWSlopers.optStyle5, EventArgs.Empty)
+                         Return Forms.frmWSlopers.CAD1.GetEntityCount()
+                     End Function
+        Try
+            Forms.frmWelcome.btnMeasurements.PerformClick()
+            Dim f As frmMeasure = Forms.frmMeasure
+            f.btnNew.PerformClick()
+            f.txtChartName.Text = "Sue"
+            Dim sValues() As String = {"38", "16.5", "15", "17.5", "14.5", "30", "40", "28", "23", "11.5", "65", "10", "8.5"}
+            For i As Integer = 0 To 12
+                modControlArrays.txtMeasure(i + 1).Text = sValues(i)
+            Next
+            f.cmbBraSize.Text = "C"
+            f.chkSeated.Checked = True
+            f.btnSave.PerformClick()
+            Open(f, "Cameo_Sample_Client_Women")
+            Assert.False(f.chkSeated.Checked)
+            Open(f, "Sue")
+            Assert.True(f.chkSeated.Checked)
+            f.btnDone.PerformClick()
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            Dim iSeated As Integer = Slacks()
+            Forms.frmWSlopers.tbCharts.PerformClick()
+            Forms.frmMeasure.chkSeated.Checked = False
+            Forms.frmMeasure.btnDone.PerformClick()
+            ' the two arcs marked across the back knee line
+            Assert.Equal(Slacks() + 2, iSeated)
+            Forms.frmWSlopers.tbCharts.PerformClick()
+            Open(Forms.frmMeasure, "Sue")
+            Forms.frmMeasure.btnNew.PerformClick()
+            Assert.False(Forms.frmMeasure.chkSeated.Checked)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class
