@@ -13,6 +13,7 @@ Public Class frmMeasure
         LoadBraSizeCombo()
         LoadAgeCombo()
         SetMeasureControls()
+        If udtGlobal.BodyType = BodyTypes.Women Then SetCalcCheckBoxes()
         udtMeas.ChartType = 1
         optChartType0.Checked = True
         LoadChartList()
@@ -37,6 +38,30 @@ Public Class frmMeasure
         If lstCharts.SelectedIndex < 0 Then Exit Sub
         udtMeas.ChartName = lstCharts.Text
         OpenMeasurementChart()
+    End Sub
+
+    ''' <summary>A ticked box means the measurement is entered, not derived.</summary>
+    Private Sub CalcBoxChanged(sender As Object, e As EventArgs) Handles chkBustRadius.CheckedChanged,
+        chkBustMound.CheckedChanged, chkBustCurve.CheckedChanged, chkBraBustCir.CheckedChanged, chkBraBustPt.CheckedChanged
+        If bIsLoading Then Exit Sub
+        Select Case True
+            Case sender Is chkBraBustCir
+                Calc.BraBustCir = chkBraBustCir.Checked
+                giMeasIndex = 14
+            Case sender Is chkBraBustPt
+                Calc.BraBustPt = chkBraBustPt.Checked
+                giMeasIndex = 15
+            Case sender Is chkBustMound
+                Calc.BustMound = chkBustMound.Checked
+                giMeasIndex = 16
+            Case sender Is chkBustCurve
+                Calc.BustCurve = chkBustCurve.Checked
+                giMeasIndex = 17
+            Case sender Is chkBustRadius
+                Calc.BustRadius = chkBustRadius.Checked
+                giMeasIndex = 18
+        End Select
+        SetMeasureControls()
     End Sub
 
     ''' <summary>Writes the chart on the screen: a new row for a new name, else the row of that name.</summary>

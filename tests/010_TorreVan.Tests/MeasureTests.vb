@@ -67,4 +67,46 @@ Public Class MeasureTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>
+    ''' On a new women's chart the bust measures are worked out: ticking Bust Mound (then Bust Radius)
+    ''' lets its box take a typed value that is saved with the chart; unticking it saves the worked-out
+    ''' value again.
+    ''' </summary>
+    <Fact>
+    Public Sub TickedBustBoxSavesTheTypedValue()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnMeasurements.PerformClick()
+        Dim f As frmMeasure = Forms.frmMeasure
+        f.btnNew.PerformClick()
+        f.txtChartName.Text = "Kay"
+        Dim oBoxes() As TextBox = {f.txtChest, f.txtCb, f.txtBWidth, f.txtBSlope, f.txtNeck, f.txtWaist, f.txtHip, f.txtCrotchLength, f.txtShWrist, f.txtBicep, f.txtHeight, f.txtBustDepth, f.txtBustPt}
+        Dim sValues() As String = {"36", "16", "15", "17.25", "14", "29", "40", "27", "23", "11", "65", "9.5", "7.5"}
+        For i As Integer = 0 To sValues.Length - 1
+            oBoxes(i).Text = sValues(i)
+        Next
+        f.cmbBraSize.Text = "B"
+        Dim Saved = Function() As String
+                        f.btnSave.PerformClick()
+                        udtMeas.BustMound = 0
+                        udtMeas.BustRadius = 0
+                        modMeasuresDB.LoadMeasurementChart()
+                        Return udtMeas.BustMound & " " & udtMeas.BustRadius
+                    End Function
+        Assert.False(f.txtBustMound.Enabled)
+        f.chkBustMound.Checked = True
+        Assert.True(f.txtBustMound.Enabled)
+        f.txtBustMound.Text = "13"
+        Assert.Equal("13 4", Saved())
+        f.chkBustMound.Checked = False
+        Assert.False(f.txtBustMound.Enabled)
+        Assert.Equal("11.25 4", Saved())
+        f.chkBustRadius.Checked = True
+        f.txtBustRadius.Text = "5"
+        Assert.Equal("11.25 5", Saved())
+        f.chkBustRadius.Checked = False
+        Assert.Equal("11.25 4", Saved())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class
