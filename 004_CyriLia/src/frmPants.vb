@@ -224,6 +224,27 @@ Partial Public Class frmPants
         EnableSettingsByStyle("")
     End Sub
 
+    ' Each Reset zeroes its side's crotch adjustment, as frmActivewear's armhole Reset does.
+    Private Sub btnFPantReset_Click(sender As Object, e As EventArgs) Handles btnFPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.FCrotchHeight = 0.0
+        udtSetting.FCrotchWidth = 0.0
+        seFPantUpDown.Value = 0
+        seFPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub btnBPantReset_Click(sender As Object, e As EventArgs) Handles btnBPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.BCrotchHeight = 0.0
+        udtSetting.BCrotchWidth = 0.0
+        seBPantUpDown.Value = 0
+        seBPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbBCrotchExt_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged
         If Not bIsLoading Then
             udtSetting.BCrotchExt = cmbBCrotchExt.Text / udtGlobal.dUnits

@@ -161,6 +161,28 @@ Partial Public Class frmSlopers
         EnableSettingsByStyle("")
     End Sub
 
+    ' Each Reset zeroes its side's armhole or crotch adjustment, as frmActivewear's armhole Reset
+    ' does.
+    Private Sub btnFArmReset_Click(sender As Object, e As EventArgs) Handles btnFArmReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.FChestLevel = 0.0
+        udtSetting.FChestWidth = 0.0
+        seFArmUpDown.Value = 0
+        seFArmLeftRight.Value = 0
+        gbArmholeFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub btnBArmReset_Click(sender As Object, e As EventArgs) Handles btnBArmReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.BChestLevel = 0.0
+        udtSetting.BChestWidth = 0.0
+        seBArmUpDown.Value = 0
+        seBArmLeftRight.Value = 0
+        gbArmholeFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub sePant_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seFPantUpDown.Click, seFPantLeftRight.Click, seBPantUpDown.Click, seBPantLeftRight.Click
         If bIsLoading Then Exit Sub
         If sender Is seFPantUpDown Then udtSetting.FCrotchHeight = seFPantUpDown.Value
@@ -168,6 +190,26 @@ Partial Public Class frmSlopers
         If sender Is seBPantUpDown Then udtSetting.BCrotchHeight = seBPantUpDown.Value
         If sender Is seBPantLeftRight Then udtSetting.BCrotchWidth = seBPantLeftRight.Value
         gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub btnFPantReset_Click(sender As Object, e As EventArgs) Handles btnFPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.FCrotchHeight = 0.0
+        udtSetting.FCrotchWidth = 0.0
+        seFPantUpDown.Value = 0
+        seFPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub btnBPantReset_Click(sender As Object, e As EventArgs) Handles btnBPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.BCrotchHeight = 0.0
+        udtSetting.BCrotchWidth = 0.0
+        seBPantUpDown.Value = 0
+        seBPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
         EnableSettingsByStyle("")
     End Sub
 

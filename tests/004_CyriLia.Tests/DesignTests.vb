@@ -330,6 +330,32 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Theory>
+    <InlineData("btnPants", "optStyle1", "seFPantUpDown", "btnFPantReset")>
+    <InlineData("btnPants", "optStyle1", "seBPantUpDown", "btnBPantReset")>
+    <InlineData("btnFitGarments", "optStyle3", "seFArmLeftRight", "btnFArmReset")>
+    <InlineData("btnFitGarments", "optStyle3", "seBArmUpDown", "btnBArmReset")>
+    <InlineData("btnFitGarments", "optStyle4", "seFPantUpDown", "btnFPantReset")>
+    <InlineData("btnFitGarments", "optStyle4", "seBPantLeftRight", "btnBPantReset")>
+    Public Sub ResetTakesTheShapeBackToTheFirstDraft(sButton As String, sOption As String, sSpinner As String, sReset As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim s = CType(f.Controls.Find(sSpinner, True)(0), DevExpress.XtraEditors.SpinEdit)
+        Dim dLength As Double = JobTests.DrawnLength(modGlobals.gActiveCAD)
+        s.UpButton()
+        s.UpButton()
+        Assert.NotEqual(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD))
+        Click(f.Controls.Find(sReset, True)(0))
+        Assert.Equal(0D, s.Value)
+        Assert.Equal(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()
