@@ -29,6 +29,11 @@ Public Class frmDefaults
         SaveFitDefaultGlobals()
     End Sub
 
+    ' The box is read into the defaults, not the style: Save stores it with the fit defaults.
+    Private Sub chkWildCut_CheckedChanged(sender As Object, e As EventArgs) Handles chkWildCut.CheckedChanged
+        udtDefault.WildCut = chkWildCut.Checked
+    End Sub
+
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
         gbSaveDefaults = False
         Me.Dispose()

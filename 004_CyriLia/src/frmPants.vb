@@ -31,8 +31,9 @@ Partial Public Class frmPants
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
-                    ' The crotch spinners show the default adjustment the draft uses.
+                    ' The crotch spinners and Wild Cut show the default adjustment the draft uses.
                     ResetCrotchShape()
+                    chkWildCut.Checked = udtStyle.WildCut
                 End If
                 LoadPantsComboBoxes()
                 LoadDrawingSymbolFiles()
@@ -208,6 +209,13 @@ Partial Public Class frmPants
             ' The gusset flag is stored before the refresh so EnableSettingsByStyle runs with the
             ' new state.
             udtStyle.PantGusset = chkPantGusset.Checked
+            EnableSettingsByStyle()
+        End If
+    End Sub
+
+    Private Sub chkWildCut_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWildCut.CheckedChanged
+        If Not bIsLoading Then
+            udtStyle.WildCut = chkWildCut.Checked
             EnableSettingsByStyle()
         End If
     End Sub

@@ -121,6 +121,13 @@ Partial Public Class frmSlopers
         End If
     End Sub
 
+    Private Sub chkWildCut_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkWildCut.CheckedChanged
+        If bIsLoading = False Then
+            udtStyle.WildCut = chkWildCut.Checked
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
     Private Sub cmbArmhole_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbArmhole.SelectedIndexChanged
         ' Filling the combo boxes during load raises this event; the bIsLoading check keeps loaded
         ' values from being overwritten and avoids one redraw per box.

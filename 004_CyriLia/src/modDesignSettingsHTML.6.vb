@@ -125,8 +125,10 @@ Partial Module modDesignSettingsHTML
 
 			Case "Boxers"
 
-				' The Wild Cut row is only written for Boxers. The flag is ignored for every other
-				' style.
+			Case Else
+
+				' Boxers, whose Wild Cut box is disabled, get no Wild Cut row; every other style
+				' gets it when the flag is set.
 				If udtStyle.WildCut = True Then
 
 					sBodyText &= "<tr>" & vbCrLf

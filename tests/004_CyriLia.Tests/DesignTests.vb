@@ -356,6 +356,31 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Theory>
+    <InlineData("btnPants", "optStyle1")>
+    <InlineData("btnPants", "optStyle2")>
+    <InlineData("btnFitGarments", "optStyle4")>
+    Public Sub WildCutRedraftsTheBackCrotchAndTheSummarySaysSo(sButton As String, sOption As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim dLength As Double = JobTests.DrawnLength(modGlobals.gActiveCAD)
+        Dim tab = CType(f.Controls.Find("tabPatterns", True)(0), DevExpress.XtraTab.XtraTabControl)
+        Dim chk = CType(f.Controls.Find("chkWildCut", True)(0), DevExpress.XtraEditors.CheckEdit)
+        chk.Checked = True
+        Assert.NotEqual(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD))
+        tab.SelectedTabPage = tab.TabPages(1)
+        Assert.Contains("Wild Cut", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm")))
+        tab.SelectedTabPage = tab.TabPages(0)
+        chk.Checked = False
+        Assert.Equal(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()

@@ -189,6 +189,28 @@ Public Class JobTests
         Done()
     End Sub
 
+    <Fact>
+    Public Sub DefaultsWildCutStartsTheNextPantsStyleWithIt()
+        Dim w = Home()
+        Click(w.btnPants)
+        Dim dLength As Double = DrawnLength(Global.CyriLia.My.MyProject.Forms.frmPants.CAD1)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmDefaults
+        f.chkWildCut.Checked = True
+        Click(f.btnSave)
+        Click(f.btnDone)
+        Dim d = Global.CyriLia.My.MyProject.Forms.frmPants
+        Assert.True(modStructures.udtStyle.WildCut)
+        Assert.True(d.chkWildCut.Checked)
+        Assert.NotEqual(dLength, DrawnLength(d.CAD1))
+        ' The saved default reaches a pants screen opened afresh from Home.
+        modMenuItems.GarmentToolbars("tbHome")
+        Click(Global.CyriLia.My.MyProject.Forms.frmWelcome.btnPants)
+        Assert.True(Global.CyriLia.My.MyProject.Forms.frmPants.chkWildCut.Checked)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
     <Theory>
     <InlineData("tbMeasure", "frmMeasure")>
     <InlineData("tbDefaults", "frmDefaults")>
