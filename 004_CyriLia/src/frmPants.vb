@@ -192,7 +192,8 @@ Partial Public Class frmPants
     Private Sub optWrapShape_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click, optWrapShape5.Click, optWrapShape6.Click
         udtStyle.SkirtWrapShape = CInt(CType(sender, CheckEdit).Tag)
         udtStyleText.SkirtWrapShape = CType(sender, CheckEdit).Text
-        SetStyleOptions("Skort")
+        ' Only redraws: the "Skort" group (SetSkortOptions) puts the shape back to Straight.
+        SetStyleOptions()
     End Sub
 
     Private Sub chkCrotchPanel_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCrotchPanel.CheckedChanged
@@ -210,6 +211,14 @@ Partial Public Class frmPants
             ' new state.
             udtStyle.PantGusset = chkPantGusset.Checked
             EnableSettingsByStyle()
+        End If
+    End Sub
+
+    ' The skort panel opens the Skort Shape options (SetSkortOptions) before the redraw.
+    Private Sub chkSkort_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSkort.CheckedChanged
+        If Not bIsLoading Then
+            udtStyle.SkortPanel = chkSkort.Checked
+            SetStyleOptions("Skort")
         End If
     End Sub
 

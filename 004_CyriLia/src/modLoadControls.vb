@@ -465,6 +465,10 @@ Module modLoadControls
             cmbPocketWidth(8).Text = Math.Round(udtSetting.PktWidth8 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
             If chkWildCut IsNot Nothing Then chkWildCut.Checked = udtStyle.WildCut
+            ' A stored skort shows its panel and opens the shapes on its own shape.
+            If chkSkort IsNot Nothing Then chkSkort.Checked = udtStyle.SkortPanel
+            AllFormSettings.EnableSkirtWrapShape(udtStyle.SkortPanel)
+            If WrapShapeBtns(udtStyle.SkirtWrapShape) IsNot Nothing Then WrapShapeBtns(udtStyle.SkirtWrapShape).Checked = True
 
             ' Called after every pocket combo is filled, while gbLoadStyle is still True.
             EnablePocketSettings()

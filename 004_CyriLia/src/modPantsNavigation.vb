@@ -1258,9 +1258,12 @@ Module modPantsNavigation
         End If
         cmbPantHemMove.Text = Math.Round(udtSetting.PantHemMove * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
+        ' A loaded style keeps its skort panel; ResetPantStyles enables the box for its styles.
         chkSkort.Enabled = False
-        chkSkort.Checked = False
-        udtStyle.SkortPanel = False
+        If Not gbLoadStyle Then
+            chkSkort.Checked = False
+            udtStyle.SkortPanel = False
+        End If
 
         chkWildCut.Enabled = True
 

@@ -382,6 +382,35 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub SkortPanelOpensItsShapesAndDraftsThePanel()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optWaist2)
+        Dim dLength As Double = JobTests.DrawnLength(f.CAD1)
+        Assert.True(f.chkSkort.Enabled)
+        Assert.False(f.optWrapShape2.Enabled)
+        f.chkSkort.Checked = True
+        Assert.True(modStructures.udtStyle.SkortPanel)
+        Assert.True(f.optWrapShape2.Enabled)
+        Dim dSkort As Double = JobTests.DrawnLength(f.CAD1)
+        Assert.NotEqual(dLength, dSkort)
+        ' A shape is drafted as picked, not put back to Straight.
+        Click(f.optWrapShape2)
+        Assert.Equal("Diagonal", modStructures.udtStyleText.SkirtWrapShape)
+        Assert.NotEqual(dSkort, JobTests.DrawnLength(f.CAD1))
+        f.tabPatterns.SelectedTabPage = f.tabPatterns.TabPages(1)
+        Assert.Contains("Skort Panel:", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm")))
+        f.tabPatterns.SelectedTabPage = f.tabPatterns.TabPages(0)
+        f.chkSkort.Checked = False
+        Assert.Equal(dLength, JobTests.DrawnLength(f.CAD1), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()
         modGlobals.giGarmentType = gtActivewear

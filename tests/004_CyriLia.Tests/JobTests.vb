@@ -142,6 +142,32 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub CatalogOpensAStoredSkortWithItsPanelAndShape()
+        Dim w = Home()
+        Using cn As New SqlServerCe.SqlCeConnection(modGlobals.gsLibStylesData)
+            cn.Open()
+            ' Classic pants, fitted, on a waistband, with a diagonal skort panel.
+            Dim cmd As New SqlServerCe.SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, Active, ProgramFlag, LStyle, WaistFit, LWaist, SkortPanel, SkirtWrapShape) VALUES (@Name, 6, 1, 4, 1, 1, 2, 1, 2)", cn)
+            cmd.Parameters.AddWithValue("@Name", "Lea Skort")
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "INSERT INTO StyleText (StyleName, GarmentType, LStyle, WaistFit, LWaistline, SkirtWrapShape) VALUES (@Name, 6, 'Classic', 'Fitted', 'Waistband', 'Diagonal')"
+            cmd.ExecuteNonQuery()
+        End Using
+        Click(w.btnStyleCatalog)
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmCatalog
+        Dim oLink = f.barPants.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Single(Function(l) CStr(l.Item.Tag) = "Lea Skort")
+        GetType(frmCatalog).GetMethod("navbarGarments_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.navbarGarments, New DevExpress.XtraNavBar.NavBarLinkEventArgs(oLink)})
+        Dim d = Global.CyriLia.My.MyProject.Forms.frmPants
+        Assert.True(modStructures.udtStyle.SkortPanel)
+        Assert.True(d.chkSkort.Checked)
+        Assert.True(d.optWrapShape2.Checked)
+        Assert.True(d.optWrapShape2.Enabled)
+        Assert.Equal(2, modStructures.udtStyle.SkirtWrapShape)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
     Public Sub MeasurementsShowTheChartAndDoneTakesTheNewWaist()
         Dim w = Home()
         Click(w.btnMeasurements)
