@@ -2427,9 +2427,9 @@ Module modPantLengths
     ''' <summary>
     ''' Bodysuit front, built straight from HipCir: FHip = HipCir/4, FCrotchExt = FHip/3, and FGrain
     ''' is their average. HipCir 40 gives 10, 3.33 and 6.67. This overwrites the module fields
-    ''' GetPantDimensions fills.
+    ''' GetPantDimensions fills. The hem ends come back in Ss and Inseam, as from SlackFrontPantLength.
     ''' </summary>
-    Friend Sub BodysuitFrontPantLength(ByVal Ss As Point2d, ByVal Inseam As Point2d)
+    Friend Sub BodysuitFrontPantLength(ByRef Ss As Point2d, ByRef Inseam As Point2d)
         FHip = udtMeas.HipCir / 4
         FCrotchExt = FHip / 3
         FGrain = (FHip + FCrotchExt) / 2

@@ -411,6 +411,29 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub LeggingsHangWholeLegsThePantLengthBelowTheCrotch()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optStyle7)
+        Assert.Equal("Leggings", modStructures.udtStyleText.LStyle)
+        ' The hem, with its seam allowance, lies the pant length below the crotch line.
+        Dim h As Long, x0, y0, x1, y1 As Double, dLow As Double = Double.MaxValue
+        Dim bMore As Boolean = f.CAD1.First(h)
+        While bMore
+            If f.CAD1.GetEntityExtents(h, x0, y0, x1, y1) Then dLow = Math.Min(dLow, y0)
+            bMore = f.CAD1.Next(h)
+        End While
+        With modStructures.udtSetting
+            Assert.Equal(-(modGlobals.gdCrotchDepth + .CrotchEase + .PantsFinLength + .SeamAll), dLow, 3)
+        End With
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()
         modGlobals.giGarmentType = gtActivewear
