@@ -389,6 +389,63 @@ Partial Public Class frmPants
         End If
     End Sub
 
+    ' The boxes of Adjustments and of the settings a style enables store what the drafts read.
+    Private Sub cmbLowWaist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLowWaist.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.LowWaist = cmbLowWaist.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbSsMove_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSsMove.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.SSMove = cmbSsMove.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbHipShape_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHipShape.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.HipShape = cmbHipShape.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbWaistband_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbWaistband.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.WaistbandWidth = cmbWaistband.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbPanelWidth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPanelWidth.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.PantPanelWidth = cmbPanelWidth.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbLYokeDepth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLYokeDepth.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.LYokeDepth = cmbLYokeDepth.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("PantYokeDepth")
+        End If
+    End Sub
+
+    Private Sub cmbFDartPosition_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbFDartPosition.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.FDartPosition = cmbFDartPosition.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbBDartPosition_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBDartPosition.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.BDartPosition = cmbBDartPosition.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
     Private Sub cmbLPocketHeight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLPocketHeight.SelectedIndexChanged
         If bIsLoading = True Then
             Exit Sub

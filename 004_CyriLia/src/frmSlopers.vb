@@ -316,6 +316,28 @@ Partial Public Class frmSlopers
         EnableSettingsByStyle("")
     End Sub
 
+    ' The Fitting Pants boxes of Settings store what the draft reads.
+    Private Sub cmbLowWaist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLowWaist.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.LowWaist = cmbLowWaist.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbSsMove_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSsMove.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.SSMove = cmbSsMove.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbHipShape_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHipShape.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.HipShape = cmbHipShape.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
     Private Sub cmbNeckPoint_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbNeckPoint.SelectedIndexChanged
         If bIsLoading = True Then
             Exit Sub

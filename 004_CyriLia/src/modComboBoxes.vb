@@ -46,9 +46,9 @@ Module modComboBoxes
 
     ''' <summary>
     ''' Fills one list: pocket and flap names, stretch names, or sizes in the user's units. Settings
-    ''' that move a point up or down (neck, side and shoulder points, drops, strap offsets, armhole,
-    ''' waist raise) run from -3 to 3; ease from 0 to 4; seams to 1; lengths to 60; circumferences
-    ''' to 40; everything else to 12.
+    ''' that move a point (neck, side and shoulder points, drops, strap offsets, armhole, waist raise,
+    ''' side seam and hem moves) run from -3 to 3; ease from 0 to 4; seams to 1; lengths to 60;
+    ''' circumferences (the low waist among them) to 40; everything else to 12.
     ''' </summary>
     Private Sub FillComboBox(ByVal cmb As ComboBoxEdit)
         Dim sName As String = cmb.Name
@@ -71,11 +71,11 @@ Module modComboBoxes
             dMax = 1 : dStep = 0.125
         ElseIf IsEaseCombo(sName) Then
             dMax = 4 : dStep = 0.125
-        ElseIf sName.EndsWith("Point") Or sName.Contains("Drop") Or sName.Contains("Offset") Or sName = "cmbArmhole" Or sName = "cmbRaiseWaistline" Or sName = "cmbShoulderHeight" Or sName = "cmbPantHemMove" Then
+        ElseIf sName.EndsWith("Point") Or sName.Contains("Drop") Or sName.Contains("Offset") Or sName = "cmbArmhole" Or sName = "cmbRaiseWaistline" Or sName = "cmbShoulderHeight" Or sName = "cmbPantHemMove" Or sName = "cmbSsMove" Then
             dMin = -3 : dMax = 3 : dStep = 0.125
         ElseIf sName.Contains("Length") Then
             dMax = 60 : dStep = 0.5
-        ElseIf sName.Contains("Cir") Then
+        ElseIf sName.Contains("Cir") Or sName = "cmbLowWaist" Then
             dMax = 40 : dStep = 0.5
         End If
 

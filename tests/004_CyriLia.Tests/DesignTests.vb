@@ -433,6 +433,49 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    Private Shared Function DrawingSignature(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long, x0, y0, x1, y1, dSum As Double
+        Dim bMore As Boolean = cad.First(h)
+        While bMore
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then dSum += x0 + 3 * y0 + 5 * x1 + 7 * y1
+            bMore = cad.Next(h)
+        End While
+        Return dSum
+    End Function
+
+    <Theory>
+    <InlineData("btnPants", "optStyle1", "cmbLowWaist", "27", "LowWaist")>
+    <InlineData("btnPants", "optStyle1", "cmbSsMove", "-0.5", "SSMove")>
+    <InlineData("btnPants", "optStyle1", "cmbHipShape", "1", "HipShape")>
+    <InlineData("btnPants", "optStyle5", "cmbPanelWidth", "2", "PantPanelWidth")>
+    <InlineData("btnPants", "optStyle2", "cmbFDartPosition", "2", "FDartPosition")>
+    <InlineData("btnPants", "optStyle2", "cmbBDartPosition", "2", "BDartPosition")>
+    <InlineData("btnPants", "optStyle6", "cmbLYokeDepth", "3", "LYokeDepth")>
+    <InlineData("btnPants", "optStyle22", "cmbWaistband", "2", "WaistbandWidth")>
+    <InlineData("btnSkirts", "optStyle1", "cmbSsMove", "0.5", "SSMove")>
+    <InlineData("btnSkirts", "optStyle1", "cmbWaistband", "2", "WaistbandWidth")>
+    <InlineData("btnSkirts", "optStyle7", "cmbPanelWidth", "2", "PantPanelWidth")>
+    <InlineData("btnSkirts", "optStyle8", "cmbLYokeDepth", "3", "LYokeDepth")>
+    <InlineData("btnFitGarments", "optStyle4", "cmbLowWaist", "27", "LowWaist")>
+    <InlineData("btnFitGarments", "optStyle4", "cmbSsMove", "0.5", "SSMove")>
+    <InlineData("btnFitGarments", "optStyle4", "cmbHipShape", "1", "HipShape")>
+    Public Sub SettingPickedFromItsListRedraftsTheGarment(sButton As String, sOption As String, sCombo As String, sValue As String, sField As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim c = CType(f.Controls.Find(sCombo, True)(0), DevExpress.XtraEditors.ComboBoxEdit)
+        Assert.True(c.Enabled)
+        Dim dDrawing As Double = DrawingSignature(modGlobals.gActiveCAD)
+        c.SelectedIndex = c.Properties.Items.IndexOf(sValue)
+        Assert.Equal(CDbl(sValue), CDbl(GetType(NewStyleSetting).GetField(sField).GetValue(modStructures.udtSetting)))
+        Assert.NotEqual(dDrawing, DrawingSignature(modGlobals.gActiveCAD))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()
