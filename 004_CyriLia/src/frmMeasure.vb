@@ -18,6 +18,7 @@ Public Class frmMeasure
                 dValues = New Double() {0, .ChestCir, .Cb, .BWidth, .BSlope, .NeckCir, .WaistCir, .HipCir, .CrotchLength, .ShWrist, .Bicep,
                     .Height, .BustDepth, .BustPoint, .BraBustCir, .BraBustPt, .BustMound, .BustCurve, .BustRadius}
                 cmbBraSize.Text = .BraCupSize
+                chkSeated.Checked = .SeatedFigure
             End With
             For iCntr = 1 To 18
                 txtMeasure(iCntr).Text = CStr(Math.Round(dValues(iCntr) * udtGlobal.dUnits, udtGlobal.RoundUnits))
@@ -35,6 +36,11 @@ Public Class frmMeasure
         UnloadPrevFormLoaded()
         gsFormFlag = "frmWelcome"
         ShowForm(gsFormFlag)
+    End Sub
+
+    ' The pant drafts read the seated figure from the chart, as 011's chart screen sets it.
+    Private Sub chkSeated_CheckedChanged(sender As Object, e As EventArgs) Handles chkSeated.CheckedChanged
+        udtMeas.SeatedFigure = chkSeated.Checked
     End Sub
 
 End Class

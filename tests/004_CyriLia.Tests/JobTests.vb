@@ -181,6 +181,35 @@ Public Class JobTests
         Done()
     End Sub
 
+    <Fact>
+    Public Sub SeatedFigureOfTheChartShowsAndReachesThePantDraft()
+        StartTests.StartUp()
+        ' The chart as a chart screen of the suite saves it with Seated Figure ticked.
+        Using cn As New SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Dim cmd As New SqlServerCe.SqlCeCommand("UPDATE Charts SET SeatedFigure = 1 WHERE ChartName = @Name", cn)
+            cmd.Parameters.AddWithValue("@Name", "Cameo_Sample_Client_Women")
+            cmd.ExecuteNonQuery()
+        End Using
+        modLicense.StartProgram()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        oForms.frmMain.Show()
+        Click(oForms.frmWelcome.btnMeasurements)
+        Assert.True(oForms.frmMeasure.chkSeated.Checked)
+        Click(oForms.frmMeasure.btnDone)
+        Click(oForms.frmWelcome.btnPants)
+        Dim dSeated As Double = DrawnLength(oForms.frmPants.CAD1)
+        ' Unticked, the next pants are drafted for a standing figure.
+        modMenuItems.GarmentToolbars("tbCharts")
+        oForms.frmMeasure.chkSeated.Checked = False
+        Click(oForms.frmMeasure.btnDone)
+        Assert.False(modStructures.udtMeas.SeatedFigure)
+        Click(oForms.frmWelcome.btnPants)
+        Assert.NotEqual(dSeated, DrawnLength(oForms.frmPants.CAD1))
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
     Friend Shared Function DrawnLength(cad As CADEngine.NET.CADControl) As Double
         Dim h As Long, dLength, dSum As Double
         Dim bOK As Boolean = cad.First(h)
