@@ -489,8 +489,9 @@ Module modPantLengths
         End Select
 
         ' This second Select runs for every leg style after the leg-specific drawing. The stirrups
-        ' and the plain-hem allowance for styles 1, tapered and 5 are drawn here.
-        Select Case udtStyle.PantsHemline
+        ' and the plain-hem allowance for styles 1, tapered and 5 are drawn here. The Stirrups
+        ' button of the Pants screen sets HemlineTreatment (HemlineStirrups), not PantsHemline.
+        Select Case If(udtStyle.HemlineTreatment = HemlineStirrups, HemlineStirrups, udtStyle.PantsHemline)
             Case 13
                 Select Case udtStyle.PantLegStyle
                     ' Style 1 measures FrontHemDepth toward the knee point. Other styles measure
@@ -695,7 +696,8 @@ Module modPantLengths
         'add ruffle length to ensure proper ruffle hemline with uneven hemline
         gdRuffleLength = gdFHemline + gdBHemline
 
-        Select Case udtStyle.PantsHemline
+        ' Stirrups as in DrawPantsFrontHemline.
+        Select Case If(udtStyle.HemlineTreatment = HemlineStirrups, HemlineStirrups, udtStyle.PantsHemline)
             Case 13
                 Select Case udtStyle.PantLegStyle
                     Case 1

@@ -477,6 +477,32 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub StirrupsHemDraftsAStirrupUnderEachLeg()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        ' The stirrup's strap is the one arc below the hem of each leg piece.
+        Dim Arcs = Function(iLayer As Integer) As Integer
+                       Dim h As Long, n As Integer
+                       Dim bMore As Boolean = f.CAD1.First(h)
+                       While bMore
+                           If f.CAD1.GetLayer(h) = iLayer And f.CAD1.GetKind(h) = 8 Then n += 1
+                           bMore = f.CAD1.Next(h)
+                       End While
+                       Return n
+                   End Function
+        Dim iFront As Integer = Arcs(lyLFront), iBack As Integer = Arcs(lyLBack)
+        Click(f.optHem1)
+        Assert.Equal("Stirrups", modStructures.udtStyleText.HemlineTreatment)
+        Assert.Equal(iFront + 1, Arcs(lyLFront))
+        Assert.Equal(iBack + 1, Arcs(lyLBack))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()
         modGlobals.giGarmentType = gtActivewear
