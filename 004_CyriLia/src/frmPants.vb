@@ -31,8 +31,9 @@ Partial Public Class frmPants
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
-                    ' The crotch spinners show the default adjustment the draft uses.
+                    ' The crotch spinners and Wild Cut show the default adjustment the draft uses.
                     ResetCrotchShape()
+                    chkWildCut.Checked = udtStyle.WildCut
                 End If
                 LoadPantsComboBoxes()
                 LoadDrawingSymbolFiles()
@@ -191,7 +192,8 @@ Partial Public Class frmPants
     Private Sub optWrapShape_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click, optWrapShape5.Click, optWrapShape6.Click
         udtStyle.SkirtWrapShape = CInt(CType(sender, CheckEdit).Tag)
         udtStyleText.SkirtWrapShape = CType(sender, CheckEdit).Text
-        SetStyleOptions("Skort")
+        ' Only redraws: the "Skort" group (SetSkortOptions) puts the shape back to Straight.
+        SetStyleOptions()
     End Sub
 
     Private Sub chkCrotchPanel_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCrotchPanel.CheckedChanged
@@ -212,6 +214,21 @@ Partial Public Class frmPants
         End If
     End Sub
 
+    ' The skort panel opens the Skort Shape options (SetSkortOptions) before the redraw.
+    Private Sub chkSkort_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSkort.CheckedChanged
+        If Not bIsLoading Then
+            udtStyle.SkortPanel = chkSkort.Checked
+            SetStyleOptions("Skort")
+        End If
+    End Sub
+
+    Private Sub chkWildCut_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkWildCut.CheckedChanged
+        If Not bIsLoading Then
+            udtStyle.WildCut = chkWildCut.Checked
+            EnableSettingsByStyle()
+        End If
+    End Sub
+
     ' Each crotch spinner stores its own value when clicked and redraws, as the armhole spinners
     ' of frmActivewear do.
     Private Sub sePant_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles seFPantUpDown.Click, seFPantLeftRight.Click, seBPantUpDown.Click, seBPantLeftRight.Click
@@ -221,6 +238,27 @@ Partial Public Class frmPants
         If sender Is seBPantUpDown Then udtSetting.BCrotchHeight = seBPantUpDown.Value
         If sender Is seBPantLeftRight Then udtSetting.BCrotchWidth = seBPantLeftRight.Value
         gbCrotchToolFlag = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    ' Each Reset zeroes its side's crotch adjustment, as frmActivewear's armhole Reset does.
+    Private Sub btnFPantReset_Click(sender As Object, e As EventArgs) Handles btnFPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.FCrotchHeight = 0.0
+        udtSetting.FCrotchWidth = 0.0
+        seFPantUpDown.Value = 0
+        seFPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub btnBPantReset_Click(sender As Object, e As EventArgs) Handles btnBPantReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.BCrotchHeight = 0.0
+        udtSetting.BCrotchWidth = 0.0
+        seBPantUpDown.Value = 0
+        seBPantLeftRight.Value = 0
+        gbCrotchToolFlag = False
         EnableSettingsByStyle("")
     End Sub
 
@@ -348,6 +386,63 @@ Partial Public Class frmPants
         If Not bIsLoading Then
             udtSetting.KneeCir = cmbKneeWidth.Text / udtGlobal.dUnits
             EnableSettingsByStyle()
+        End If
+    End Sub
+
+    ' The boxes of Adjustments and of the settings a style enables store what the drafts read.
+    Private Sub cmbLowWaist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLowWaist.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.LowWaist = cmbLowWaist.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbSsMove_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSsMove.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.SSMove = cmbSsMove.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbHipShape_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHipShape.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.HipShape = cmbHipShape.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbWaistband_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbWaistband.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.WaistbandWidth = cmbWaistband.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbPanelWidth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPanelWidth.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.PantPanelWidth = cmbPanelWidth.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbLYokeDepth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLYokeDepth.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.LYokeDepth = cmbLYokeDepth.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("PantYokeDepth")
+        End If
+    End Sub
+
+    Private Sub cmbFDartPosition_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbFDartPosition.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.FDartPosition = cmbFDartPosition.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
+        End If
+    End Sub
+
+    Private Sub cmbBDartPosition_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBDartPosition.SelectedIndexChanged
+        If Not bIsLoading Then
+            udtSetting.BDartPosition = cmbBDartPosition.Text / udtGlobal.dUnits
+            EnableSettingsByStyle("")
         End If
     End Sub
 

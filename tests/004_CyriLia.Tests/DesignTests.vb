@@ -330,6 +330,178 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Theory>
+    <InlineData("btnPants", "optStyle1", "seFPantUpDown", "btnFPantReset")>
+    <InlineData("btnPants", "optStyle1", "seBPantUpDown", "btnBPantReset")>
+    <InlineData("btnFitGarments", "optStyle3", "seFArmLeftRight", "btnFArmReset")>
+    <InlineData("btnFitGarments", "optStyle3", "seBArmUpDown", "btnBArmReset")>
+    <InlineData("btnFitGarments", "optStyle4", "seFPantUpDown", "btnFPantReset")>
+    <InlineData("btnFitGarments", "optStyle4", "seBPantLeftRight", "btnBPantReset")>
+    Public Sub ResetTakesTheShapeBackToTheFirstDraft(sButton As String, sOption As String, sSpinner As String, sReset As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim s = CType(f.Controls.Find(sSpinner, True)(0), DevExpress.XtraEditors.SpinEdit)
+        Dim dLength As Double = JobTests.DrawnLength(modGlobals.gActiveCAD)
+        s.UpButton()
+        s.UpButton()
+        Assert.NotEqual(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD))
+        Click(f.Controls.Find(sReset, True)(0))
+        Assert.Equal(0D, s.Value)
+        Assert.Equal(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Theory>
+    <InlineData("btnPants", "optStyle1")>
+    <InlineData("btnPants", "optStyle2")>
+    <InlineData("btnFitGarments", "optStyle4")>
+    Public Sub WildCutRedraftsTheBackCrotchAndTheSummarySaysSo(sButton As String, sOption As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim dLength As Double = JobTests.DrawnLength(modGlobals.gActiveCAD)
+        Dim tab = CType(f.Controls.Find("tabPatterns", True)(0), DevExpress.XtraTab.XtraTabControl)
+        Dim chk = CType(f.Controls.Find("chkWildCut", True)(0), DevExpress.XtraEditors.CheckEdit)
+        chk.Checked = True
+        Assert.NotEqual(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD))
+        tab.SelectedTabPage = tab.TabPages(1)
+        Assert.Contains("Wild Cut", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm")))
+        tab.SelectedTabPage = tab.TabPages(0)
+        chk.Checked = False
+        Assert.Equal(dLength, JobTests.DrawnLength(modGlobals.gActiveCAD), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SkortPanelOpensItsShapesAndDraftsThePanel()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optWaist2)
+        Dim dLength As Double = JobTests.DrawnLength(f.CAD1)
+        Assert.True(f.chkSkort.Enabled)
+        Assert.False(f.optWrapShape2.Enabled)
+        f.chkSkort.Checked = True
+        Assert.True(modStructures.udtStyle.SkortPanel)
+        Assert.True(f.optWrapShape2.Enabled)
+        Dim dSkort As Double = JobTests.DrawnLength(f.CAD1)
+        Assert.NotEqual(dLength, dSkort)
+        ' A shape is drafted as picked, not put back to Straight.
+        Click(f.optWrapShape2)
+        Assert.Equal("Diagonal", modStructures.udtStyleText.SkirtWrapShape)
+        Assert.NotEqual(dSkort, JobTests.DrawnLength(f.CAD1))
+        f.tabPatterns.SelectedTabPage = f.tabPatterns.TabPages(1)
+        Assert.Contains("Skort Panel:", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm")))
+        f.tabPatterns.SelectedTabPage = f.tabPatterns.TabPages(0)
+        f.chkSkort.Checked = False
+        Assert.Equal(dLength, JobTests.DrawnLength(f.CAD1), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub LeggingsHangWholeLegsThePantLengthBelowTheCrotch()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optStyle7)
+        Assert.Equal("Leggings", modStructures.udtStyleText.LStyle)
+        ' The hem, with its seam allowance, lies the pant length below the crotch line.
+        Dim h As Long, x0, y0, x1, y1 As Double, dLow As Double = Double.MaxValue
+        Dim bMore As Boolean = f.CAD1.First(h)
+        While bMore
+            If f.CAD1.GetEntityExtents(h, x0, y0, x1, y1) Then dLow = Math.Min(dLow, y0)
+            bMore = f.CAD1.Next(h)
+        End While
+        With modStructures.udtSetting
+            Assert.Equal(-(modGlobals.gdCrotchDepth + .CrotchEase + .PantsFinLength + .SeamAll), dLow, 3)
+        End With
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    Private Shared Function DrawingSignature(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long, x0, y0, x1, y1, dSum As Double
+        Dim bMore As Boolean = cad.First(h)
+        While bMore
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then dSum += x0 + 3 * y0 + 5 * x1 + 7 * y1
+            bMore = cad.Next(h)
+        End While
+        Return dSum
+    End Function
+
+    <Theory>
+    <InlineData("btnPants", "optStyle1", "cmbLowWaist", "27", "LowWaist")>
+    <InlineData("btnPants", "optStyle1", "cmbSsMove", "-0.5", "SSMove")>
+    <InlineData("btnPants", "optStyle1", "cmbHipShape", "1", "HipShape")>
+    <InlineData("btnPants", "optStyle5", "cmbPanelWidth", "2", "PantPanelWidth")>
+    <InlineData("btnPants", "optStyle2", "cmbFDartPosition", "2", "FDartPosition")>
+    <InlineData("btnPants", "optStyle2", "cmbBDartPosition", "2", "BDartPosition")>
+    <InlineData("btnPants", "optStyle6", "cmbLYokeDepth", "3", "LYokeDepth")>
+    <InlineData("btnPants", "optStyle22", "cmbWaistband", "2", "WaistbandWidth")>
+    <InlineData("btnSkirts", "optStyle1", "cmbSsMove", "0.5", "SSMove")>
+    <InlineData("btnSkirts", "optStyle1", "cmbWaistband", "2", "WaistbandWidth")>
+    <InlineData("btnSkirts", "optStyle7", "cmbPanelWidth", "2", "PantPanelWidth")>
+    <InlineData("btnSkirts", "optStyle8", "cmbLYokeDepth", "3", "LYokeDepth")>
+    <InlineData("btnFitGarments", "optStyle4", "cmbLowWaist", "27", "LowWaist")>
+    <InlineData("btnFitGarments", "optStyle4", "cmbSsMove", "0.5", "SSMove")>
+    <InlineData("btnFitGarments", "optStyle4", "cmbHipShape", "1", "HipShape")>
+    Public Sub SettingPickedFromItsListRedraftsTheGarment(sButton As String, sOption As String, sCombo As String, sValue As String, sField As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim c = CType(f.Controls.Find(sCombo, True)(0), DevExpress.XtraEditors.ComboBoxEdit)
+        Assert.True(c.Enabled)
+        Dim dDrawing As Double = DrawingSignature(modGlobals.gActiveCAD)
+        c.SelectedIndex = c.Properties.Items.IndexOf(sValue)
+        Assert.Equal(CDbl(sValue), CDbl(GetType(NewStyleSetting).GetField(sField).GetValue(modStructures.udtSetting)))
+        Assert.NotEqual(dDrawing, DrawingSignature(modGlobals.gActiveCAD))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StirrupsHemDraftsAStirrupUnderEachLeg()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        ' The stirrup's strap is the one arc below the hem of each leg piece.
+        Dim Arcs = Function(iLayer As Integer) As Integer
+                       Dim h As Long, n As Integer
+                       Dim bMore As Boolean = f.CAD1.First(h)
+                       While bMore
+                           If f.CAD1.GetLayer(h) = iLayer And f.CAD1.GetKind(h) = 8 Then n += 1
+                           bMore = f.CAD1.Next(h)
+                       End While
+                       Return n
+                   End Function
+        Dim iFront As Integer = Arcs(lyLFront), iBack As Integer = Arcs(lyLBack)
+        Click(f.optHem1)
+        Assert.Equal("Stirrups", modStructures.udtStyleText.HemlineTreatment)
+        Assert.Equal(iFront + 1, Arcs(lyLFront))
+        Assert.Equal(iBack + 1, Arcs(lyLBack))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()

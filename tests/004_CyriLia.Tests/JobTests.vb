@@ -142,6 +142,32 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub CatalogOpensAStoredSkortWithItsPanelAndShape()
+        Dim w = Home()
+        Using cn As New SqlServerCe.SqlCeConnection(modGlobals.gsLibStylesData)
+            cn.Open()
+            ' Classic pants, fitted, on a waistband, with a diagonal skort panel.
+            Dim cmd As New SqlServerCe.SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, Active, ProgramFlag, LStyle, WaistFit, LWaist, SkortPanel, SkirtWrapShape) VALUES (@Name, 6, 1, 4, 1, 1, 2, 1, 2)", cn)
+            cmd.Parameters.AddWithValue("@Name", "Lea Skort")
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "INSERT INTO StyleText (StyleName, GarmentType, LStyle, WaistFit, LWaistline, SkirtWrapShape) VALUES (@Name, 6, 'Classic', 'Fitted', 'Waistband', 'Diagonal')"
+            cmd.ExecuteNonQuery()
+        End Using
+        Click(w.btnStyleCatalog)
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmCatalog
+        Dim oLink = f.barPants.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink).Single(Function(l) CStr(l.Item.Tag) = "Lea Skort")
+        GetType(frmCatalog).GetMethod("navbarGarments_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.navbarGarments, New DevExpress.XtraNavBar.NavBarLinkEventArgs(oLink)})
+        Dim d = Global.CyriLia.My.MyProject.Forms.frmPants
+        Assert.True(modStructures.udtStyle.SkortPanel)
+        Assert.True(d.chkSkort.Checked)
+        Assert.True(d.optWrapShape2.Checked)
+        Assert.True(d.optWrapShape2.Enabled)
+        Assert.Equal(2, modStructures.udtStyle.SkirtWrapShape)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
     Public Sub MeasurementsShowTheChartAndDoneTakesTheNewWaist()
         Dim w = Home()
         Click(w.btnMeasurements)
@@ -151,6 +177,35 @@ Public Class JobTests
         Click(f.btnDone)
         Assert.Equal(29.0, modStructures.udtMeas.WaistCir)
         Assert.Equal("frmWelcome", modGlobals.gsFormFlag)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub SeatedFigureOfTheChartShowsAndReachesThePantDraft()
+        StartTests.StartUp()
+        ' The chart as a chart screen of the suite saves it with Seated Figure ticked.
+        Using cn As New SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Dim cmd As New SqlServerCe.SqlCeCommand("UPDATE Charts SET SeatedFigure = 1 WHERE ChartName = @Name", cn)
+            cmd.Parameters.AddWithValue("@Name", "Cameo_Sample_Client_Women")
+            cmd.ExecuteNonQuery()
+        End Using
+        modLicense.StartProgram()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        oForms.frmMain.Show()
+        Click(oForms.frmWelcome.btnMeasurements)
+        Assert.True(oForms.frmMeasure.chkSeated.Checked)
+        Click(oForms.frmMeasure.btnDone)
+        Click(oForms.frmWelcome.btnPants)
+        Dim dSeated As Double = DrawnLength(oForms.frmPants.CAD1)
+        ' Unticked, the next pants are drafted for a standing figure.
+        modMenuItems.GarmentToolbars("tbCharts")
+        oForms.frmMeasure.chkSeated.Checked = False
+        Click(oForms.frmMeasure.btnDone)
+        Assert.False(modStructures.udtMeas.SeatedFigure)
+        Click(oForms.frmWelcome.btnPants)
+        Assert.NotEqual(dSeated, DrawnLength(oForms.frmPants.CAD1))
         Assert.False(File.Exists(ErrorLog()))
         Done()
     End Sub
@@ -185,6 +240,28 @@ Public Class JobTests
         Assert.Equal("0.6", d.seFArmUpDown.Text)
         Assert.Equal(0.6, modStructures.udtSetting.FChestLevel)
         Assert.NotEqual(dLength, DrawnLength(d.CAD1))
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    <Fact>
+    Public Sub DefaultsWildCutStartsTheNextPantsStyleWithIt()
+        Dim w = Home()
+        Click(w.btnPants)
+        Dim dLength As Double = DrawnLength(Global.CyriLia.My.MyProject.Forms.frmPants.CAD1)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmDefaults
+        f.chkWildCut.Checked = True
+        Click(f.btnSave)
+        Click(f.btnDone)
+        Dim d = Global.CyriLia.My.MyProject.Forms.frmPants
+        Assert.True(modStructures.udtStyle.WildCut)
+        Assert.True(d.chkWildCut.Checked)
+        Assert.NotEqual(dLength, DrawnLength(d.CAD1))
+        ' The saved default reaches a pants screen opened afresh from Home.
+        modMenuItems.GarmentToolbars("tbHome")
+        Click(Global.CyriLia.My.MyProject.Forms.frmWelcome.btnPants)
+        Assert.True(Global.CyriLia.My.MyProject.Forms.frmPants.chkWildCut.Checked)
         Assert.False(File.Exists(ErrorLog()))
         Done()
     End Sub
