@@ -167,6 +167,70 @@ Module modFormRoutines
     End Sub
 
     ''' <summary>
+    ''' A size list from dFrom to dTo by dStep (inches), shown in the user's units as the screens show
+    ''' their settings.
+    ''' </summary>
+    Friend Sub FillComboBox(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit, ByVal dFrom As Double, ByVal dTo As Double, ByVal dStep As Double)
+        cmb.Properties.Items.Clear()
+        For d As Double = dFrom To dTo Step dStep
+            cmb.Properties.Items.Add(Math.Round(d * udtGlobal.dUnits, udtGlobal.RoundUnits))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Fills the fitting garments screen's lists over the ranges the Defaults screen offers for the
+    ''' same settings (LoadFitGarmentDefaultComboBoxes), from the body as drafted.
+    ''' </summary>
+    Friend Sub LoadSloperComboBoxes()
+        With frmSlopers
+            If udtGlobal.iUnits = eUnits.Inches Then
+                FillComboBox(.cmbSeams, 0, 1.25, 0.125)
+            Else
+                ' SetComboSeamAllowance takes these centimetre values as they are listed.
+                .cmbSeams.Properties.Items.Clear()
+                .cmbSeams.Properties.Items.AddRange(New Object() {0, 0.3, 0.6, 1, 1.3, 1.6, 2, 2.5, 3})
+            End If
+            FillComboBox(.cmbChestEase, 0, 10, 0.5)
+            FillComboBox(.cmbHipEase, 0, 10, 0.5)
+            FillComboBox(.cmbWaistEase, 0, 5, 0.25)
+            FillComboBox(.cmbCrotchEase, 0, 2, 0.25)
+            FillComboBox(.cmbFNeckDepth, -0.5, 1.5, 0.125)
+            FillComboBox(.cmbBNeckDepth, -0.5, 1.5, 0.125)
+            FillComboBox(.cmbNeckSplit, -1, 1, 0.125)
+            FillComboBox(.cmbNeckWidth, -0.75, 2, 0.125)
+            FillComboBox(.cmbNeckPoint, -1, 1, 0.125)
+            FillComboBox(.cmbArmhole, -2, 4, 0.25)
+            FillComboBox(.cmbShoulderHeight, -1, 1, 0.125)
+            FillComboBox(.cmbShoulderLength, -2, 2, 0.125)
+            FillComboBox(.cmbShoulderPoint, -2, 2, 0.125)
+            FillComboBox(.cmbSideArmPoint, -2, 2, 0.25)
+            FillComboBox(.cmbSideWaistPoint, -2, 2, 0.25)
+            FillComboBox(.cmbSideHipPoint, -2, 2, 0.25)
+            FillComboBox(.cmbDartOverride, -1, 1, 0.125)
+            FillComboBox(.cmbDartPtVert, 6, 15, 0.25)
+            FillComboBox(.cmbDartPtHorz, 2, 8, 0.25)
+            FillComboBox(.cmbBTorsoDartPos, 1, 8, 0.25)
+            FillComboBox(.cmbBShoulderDart, 2, 5, 0.25)
+            FillComboBox(.cmbFUDartLength, 0, 2, 0.25)
+            FillComboBox(.cmbBUDartLength, 0, 2, 0.25)
+            FillComboBox(.cmbFLDartLength, 2, udtSetting.HipDepth, 0.25)
+            FillComboBox(.cmbBLDartLength, 2, udtSetting.HipDepth, 0.25)
+            FillComboBox(.cmbFDartPosition, 1, 8, 0.25)
+            FillComboBox(.cmbBDartPosition, 1, 8, 0.25)
+            FillComboBox(.cmbHipDepth, 2, gdCrotchDepth, 0.25)
+            FillComboBox(.cmbLowWaist, udtMeas.WaistCir - 10, udtMeas.WaistCir + 10, 0.25)
+            FillComboBox(.cmbHipShape, 0, 10, 0.25)
+            FillComboBox(.cmbSsMove, -2, 2, 0.125)
+            FillComboBox(.cmbPantHemMove, -2, 2, 0.25)
+            FillComboBox(.cmbCfDrop, -3, gdCrotchDepth / 1.5, 0.25)
+            FillComboBox(.cmbCbDrop, -3, gdCrotchDepth / 1.5, 0.25)
+            FillComboBox(.cmbSsDrop, -3, gdCrotchDepth / 1.5, 0.25)
+            FillComboBox(.cmbFCrotchExt, -1, 3, 0.25)
+            FillComboBox(.cmbBCrotchExt, -1, 3, 0.25)
+        End With
+    End Sub
+
+    ''' <summary>
     ''' Loads the historic screen's style controls, as the other garment types load theirs.
     ''' </summary>
     Friend Sub LoadHistoricStyleControls()

@@ -31,6 +31,72 @@ Public Class SloperTests
         Return counts
     End Function
 
+    ''' <summary>The summed length of every entity in a CAD view.</summary>
+    Friend Shared Function DrawnLength(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long = -1, dLength, dSum As Double
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.EntityLength(h, dLength) Then dSum += dLength
+            bMore = cad.Next(h)
+        Loop
+        Return dSum
+    End Function
+
+    ''' <summary>
+    ''' The settings tab of Fitting Garments: an armhole or crotch arrow, or a value picked from a list,
+    ''' redrafts the sloper and shows in the Style Summary; the Reset beside a spinner pair gives back
+    ''' the first draft.
+    ''' </summary>
+    <Theory>
+    <InlineData("optStyle1", "seFArmUpDown", "Front Armhole Shape Up: 0.1 clicks", "btnFArmReset")>
+    <InlineData("optStyle1", "seBArmLeftRight", "Back Armhole Shape Right: 0.1 clicks", "btnBArmReset")>
+    <InlineData("optStyle4", "seFPantUpDown", "Front Crotch Shape Up: 0.1 clicks", "btnFPantReset")>
+    <InlineData("optStyle4", "seBPantLeftRight", "Back Crotch Shape Right: 0.1 clicks", "btnBPantReset")>
+    <InlineData("optStyle1", "cmbChestEase=3", "Chest Ease: 3", "")>
+    <InlineData("optStyle1", "cmbFNeckDepth=0", "Front Neckline Depth: 0", "")>
+    <InlineData("optStyle1", "cmbNeckWidth=0.5", "Neckline Width: 0.5", "")>
+    <InlineData("optStyle1", "cmbDartOverride=-0.25", "Dart Override: -0.25", "")>
+    <InlineData("optStyle4", "cmbCfDrop=0.5", "", "")>
+    Public Sub FitGarmentsSettingsRedraftTheSloper(sStyle As String, sSetting As String, sSummary As String, sReset As String)
+        Dim oForms = OpenChart()
+        oForms.frmWelcome.btnSlopers.PerformClick()
+        Dim frm = oForms.frmSlopers
+        Dim opt = CType(frm.Controls.Find(sStyle, True)(0), DevExpress.XtraEditors.CheckEdit)
+        opt.Checked = True
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+        Dim dFirst As Double = DrawnLength(frm.CAD1)
+
+        Dim ctl = frm.Controls.Find(sSetting.Split("="c)(0), True)(0)
+        ' Its tab is opened, as the user opens it.
+        Dim page = ctl.Parent
+        Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+            page = page.Parent
+        Loop
+        CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+        If TypeOf ctl Is DevExpress.XtraEditors.SpinEdit Then
+            CType(ctl, DevExpress.XtraEditors.SpinEdit).UpButton()
+        Else
+            ' The value picked from the list, as its popup picks it.
+            Dim cmb = CType(ctl, DevExpress.XtraEditors.ComboBoxEdit)
+            Dim sItem = sSetting.Split("="c)(1)
+            cmb.SelectedIndex = Enumerable.Range(0, cmb.Properties.Items.Count).First(Function(i) cmb.Properties.Items(i).ToString = sItem)
+        End If
+        Assert.NotEqual(dFirst, DrawnLength(frm.CAD1))
+        If sSummary <> "" Then
+            frm.tabPatterns.SelectedTabPage = frm.tabSummary
+            Dim sText = System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Summary.htm")), "(\s*<[^>]+>\s*)+", " ")
+            Assert.Contains(sSummary, sText)
+        End If
+        If sReset <> "" Then
+            CType(frm.Controls.Find(sReset, True)(0), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            Assert.Equal(0D, CType(ctl, DevExpress.XtraEditors.SpinEdit).Value)
+            Assert.Equal(dFirst, DrawnLength(frm.CAD1), 6)
+        End If
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub FittingGarmentsDraftsTheChartAndRedraftsOnAnotherStyle()
         Dim oForms = OpenChart()
