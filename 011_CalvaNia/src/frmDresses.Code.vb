@@ -1316,6 +1316,44 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCapUp_Click(sender As Object, e As EventArgs) Handles cmdCapUp.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveCapEase = udtSetting.SleeveCapEase + 0.1
+        ' A step back to 0 is 0, and the bicep drop and cap increment restart with it.
+        If udtSetting.SleeveCapEase < 0.1 And udtSetting.SleeveCapEase > -0.1 Then
+            udtSetting.SleeveCapEase = 0
+            gdBicepArmDrop = 0
+            gdCapIncrement = 0
+        End If
+        ' The cap ease stays within -0.5 to 0.5 in steps of 0.1.
+        If udtSetting.SleeveCapEase = 0.5 Then cmdCapUp.Enabled = False
+        If udtSetting.SleeveCapEase > -0.5 Then cmdCapDown.Enabled = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmdCapDown_Click(sender As Object, e As EventArgs) Handles cmdCapDown.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveCapEase = udtSetting.SleeveCapEase - 0.1
+        If udtSetting.SleeveCapEase < 0.1 And udtSetting.SleeveCapEase > -0.1 Then
+            udtSetting.SleeveCapEase = 0
+            gdBicepArmDrop = 0
+            gdCapIncrement = 0
+        End If
+        If udtSetting.SleeveCapEase = -0.5 Then cmdCapDown.Enabled = False
+        If udtSetting.SleeveCapEase < 0.5 Then cmdCapUp.Enabled = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmdCapReset_Click(sender As Object, e As EventArgs) Handles cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveCapEase = 0
+        gdBicepArmDrop = 0
+        gdCapIncrement = 0
+        cmdCapDown.Enabled = True
+        cmdCapUp.Enabled = True
+        EnableSettingsByStyle("")
+    End Sub
+
 #End Region
 
 End Class

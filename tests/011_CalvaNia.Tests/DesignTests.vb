@@ -62,6 +62,48 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Sleeve, Cap Settings of a Set In sleeve: Up and Down step the cap ease by 0.1 and redraft the
+    ''' sleeve to it (the Cap Ease box shows the new cap difference); Reset gives back the first draft.
+    ''' </summary>
+    <Theory>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses", "tabSleeve")>
+    <InlineData(modGlobals.Garment.eDresses, "frmDresses", "tabSleeve")>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets", "tabSleeve")>
+    <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits", "tabSleeve")>
+    <InlineData(modGlobals.Garment.eSheaths, "frmSheaths", "tabSleeves")>
+    Public Sub CapButtonsStepTheSleeveCapEase(iGarment As Integer, sForm As String, sTab As String)
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = iGarment
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = sForm)
+        Pick(frm, sTab)
+        Pick(frm, "optSleeve2")
+        Dim lbl = frm.Controls.Find("lblCapEase", True)(0)
+        Dim sFirst As String = lbl.Text
+        Dim dFirst As Double = SloperTests.DrawnLength(modGlobals.gActiveCAD)
+        Dim btn = Function(sName As String) CType(frm.Controls.Find(sName, True)(0), DevExpress.XtraEditors.SimpleButton)
+
+        btn("cmdCapUp").PerformClick()
+        Dim dUp As Double = SloperTests.DrawnLength(modGlobals.gActiveCAD)
+        Assert.Equal(0.1, modStructures.udtSetting.SleeveCapEase, 6)
+        Assert.NotEqual(dFirst, dUp)
+        btn("cmdCapUp").PerformClick()
+        Assert.Equal(0.2, modStructures.udtSetting.SleeveCapEase, 6)
+        Assert.NotEqual(sFirst, lbl.Text)
+        btn("cmdCapDown").PerformClick()
+        Assert.Equal(0.1, modStructures.udtSetting.SleeveCapEase, 6)
+        Assert.Equal(dUp, SloperTests.DrawnLength(modGlobals.gActiveCAD), 6)
+        btn("cmdCapReset").PerformClick()
+        Assert.Equal(0.0, modStructures.udtSetting.SleeveCapEase)
+        Assert.Equal(dFirst, SloperTests.DrawnLength(modGlobals.gActiveCAD), 6)
+        Assert.Equal(sFirst, lbl.Text)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ClassicDressFrontSeamAllowanceRunsOpenAlongItsFold()
         Dim oForms = SloperTests.OpenChart()
