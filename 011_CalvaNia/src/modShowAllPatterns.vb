@@ -529,9 +529,7 @@ Module modShowAllPatterns
                         CreateBlocks(gActiveCAD)
                     End If
                     If Not (CADTorso.IsDrawingEmpty) Then
-                        ' The lowercase name refers to the same file as Torso.las on the Windows
-                        ' file system.
-                        bResult = CADTorso.SaveLAS(gsSystemPath & "\Contents\torso.las")
+                        bResult = CADTorso.SaveLAS(gsSystemPath & "\Contents\Torso.las")
                     End If
                     ' Unlike the other branches, this one assigns the flag rather than only
                     ' setting it to True. bResult starts False and is only changed by the save, so
