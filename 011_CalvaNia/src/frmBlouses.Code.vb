@@ -58,6 +58,9 @@ Partial Public Class frmBlouses
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' The lists of these settings, over the ranges the Defaults or Historic screen gives them.
+                FillComboBox(cmbCfWaistDepth, 1, 5, 0.25)
+                FillComboBox(cmbCbWaistDepth, 1, 5, 0.25)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadBlouseControls()
@@ -1069,6 +1072,36 @@ Partial Public Class frmBlouses
         If bIsLoading Then Exit Sub
         giComponentFlag = 4
         EnableSettingsByStyle("FlapSize")
+    End Sub
+
+    Private Sub cmbCfWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CfWaistDepth = CDbl(cmbCfWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCbWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CbWaistDepth = CDbl(cmbCbWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPleatWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
     End Sub
 
 #End Region

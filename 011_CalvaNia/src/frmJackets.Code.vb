@@ -58,6 +58,8 @@ Partial Public Class frmJackets
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' The lists of these settings, over the ranges the Defaults or Historic screen gives them.
+                FillComboBox(cmbRuffleGathers, 1.5, 5, 0.5)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadJacketControls()
@@ -1048,6 +1050,48 @@ Partial Public Class frmJackets
         If bIsLoading Then Exit Sub
         giComponentFlag = 4
         EnableSettingsByStyle("FlapSize")
+    End Sub
+
+    Private Sub cmbFYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFYokeDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FYokeDepth = CDbl(cmbFYokeDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbBYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBYokeDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.BYokeDepth = CDbl(cmbBYokeDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbFHemDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFHemDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FrontHemDepth = CDbl(cmbFHemDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPleatWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbRuffleGathers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRuffleGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.RuffleGathers = CDbl(cmbRuffleGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
     End Sub
 
 #End Region

@@ -58,6 +58,11 @@ Partial Public Class frmJumpsuits
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' The lists of these settings, over the ranges the Defaults or Historic screen gives them.
+                FillComboBox(cmbKneeDepth, CInt(gdSideseam / 3), CInt(gdSideseam / 1.5), 1)
+                FillComboBox(cmbKneeWidth, 0, 5, 0.25)
+                ' Blousing is whole units, as its handler stores it; the Defaults screen lists none.
+                FillComboBox(cmbBlousing, 0, 4, 1)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadJumpsuitControls()
@@ -1141,6 +1146,36 @@ Partial Public Class frmJumpsuits
         If bIsLoading Then Exit Sub
         giComponentFlag = 4
         EnableSettingsByStyle("FlapSize")
+    End Sub
+
+    Private Sub cmbBlousing_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBlousing.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.Blousing = CInt(CInt(cmbBlousing.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbKneeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbKneeDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.KneeDepth = CDbl(cmbKneeDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbKneeWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbKneeWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.KneeCir = CDbl(cmbKneeWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
     End Sub
 
 #End Region

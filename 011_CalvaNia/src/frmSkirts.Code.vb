@@ -58,6 +58,10 @@ Partial Public Class frmSkirts
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' The lists of these settings, over the ranges the Defaults or Historic screen gives them.
+                FillComboBox(cmbCfExtension, 0, 3, 0.5)
+                FillComboBox(cmbCbExtension, 0, 3, 0.5)
+                FillComboBox(cmbSkirtGathers, 1.5, 5, 0.5)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadSkirtControls()
@@ -589,6 +593,24 @@ Partial Public Class frmSkirts
         If bIsLoading Then Exit Sub
         giComponentFlag = 4
         EnableSettingsByStyle("FlapSize")
+    End Sub
+
+    Private Sub cmbCfExtension_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfExtension.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CfExtension = CDbl(cmbCfExtension.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("CfExtension")
+    End Sub
+
+    Private Sub cmbCbExtension_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbExtension.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CbExtension = CDbl(cmbCbExtension.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("CbExtension")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CInt(CInt(cmbSkirtGathers.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
     End Sub
 
 #End Region

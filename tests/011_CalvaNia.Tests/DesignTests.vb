@@ -104,6 +104,35 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A setting picked from its list after the options that enable it: the value is stored and the
+    ''' draft follows it (Jumpsuits blousing and knee depth, a skirt's CF extension, a jacket's front yoke
+    ''' depth, a corset's back waist depth).
+    ''' </summary>
+    <Theory>
+    <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits", "optBodLength1,cmbBlousing=2")>
+    <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits", "cmbKneeDepth=16")>
+    <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", "cmbCfExtension=1")>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets", "optStyle20,optYokeSeam5,cmbFYokeDepth=2.5")>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses", "optStyle34,cmbCbWaistDepth=3.5")>
+    Public Sub SettingPickedFromItsListRedraftsTheStyle(iGarment As Integer, sForm As String, sPicks As String)
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = iGarment
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = sForm)
+        Dim sAll = sPicks.Split(","c)
+        For Each sPick In sAll.Take(sAll.Length - 1)
+            Pick(frm, sPick)
+        Next
+        Dim dBefore As Double = SloperTests.DrawnLength(modGlobals.gActiveCAD)
+        Pick(frm, sAll.Last())
+        Assert.NotEqual(dBefore, SloperTests.DrawnLength(modGlobals.gActiveCAD))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ClassicDressFrontSeamAllowanceRunsOpenAlongItsFold()
         Dim oForms = SloperTests.OpenChart()
