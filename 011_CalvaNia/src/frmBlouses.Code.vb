@@ -58,6 +58,9 @@ Partial Public Class frmBlouses
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' The lists of these settings, over the ranges the Defaults or Historic screen gives them.
+                FillComboBox(cmbCfWaistDepth, 1, 5, 0.25)
+                FillComboBox(cmbCbWaistDepth, 1, 5, 0.25)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadBlouseControls()
@@ -1071,6 +1074,36 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("FlapSize")
     End Sub
 
+    Private Sub cmbCfWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CfWaistDepth = CDbl(cmbCfWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCbWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CbWaistDepth = CDbl(cmbCbWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPleatWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
 #End Region
 
 #Region "Armhole, neck and crotch shaping"
@@ -1168,6 +1201,44 @@ Partial Public Class frmBlouses
         seBArmUpDown.Value = 0
         seBArmLeftRight.Value = 0
         gbArmholeFlag = False
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmdCapUp_Click(sender As Object, e As EventArgs) Handles cmdCapUp.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveCapEase = udtSetting.SleeveCapEase + 0.1
+        ' A step back to 0 is 0, and the bicep drop and cap increment restart with it.
+        If udtSetting.SleeveCapEase < 0.1 And udtSetting.SleeveCapEase > -0.1 Then
+            udtSetting.SleeveCapEase = 0
+            gdBicepArmDrop = 0
+            gdCapIncrement = 0
+        End If
+        ' The cap ease stays within -0.5 to 0.5 in steps of 0.1.
+        If udtSetting.SleeveCapEase = 0.5 Then cmdCapUp.Enabled = False
+        If udtSetting.SleeveCapEase > -0.5 Then cmdCapDown.Enabled = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmdCapDown_Click(sender As Object, e As EventArgs) Handles cmdCapDown.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveCapEase = udtSetting.SleeveCapEase - 0.1
+        If udtSetting.SleeveCapEase < 0.1 And udtSetting.SleeveCapEase > -0.1 Then
+            udtSetting.SleeveCapEase = 0
+            gdBicepArmDrop = 0
+            gdCapIncrement = 0
+        End If
+        If udtSetting.SleeveCapEase = -0.5 Then cmdCapDown.Enabled = False
+        If udtSetting.SleeveCapEase < 0.5 Then cmdCapUp.Enabled = True
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmdCapReset_Click(sender As Object, e As EventArgs) Handles cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveCapEase = 0
+        gdBicepArmDrop = 0
+        gdCapIncrement = 0
+        cmdCapDown.Enabled = True
+        cmdCapUp.Enabled = True
         EnableSettingsByStyle("")
     End Sub
 
