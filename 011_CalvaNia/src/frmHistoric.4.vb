@@ -51,6 +51,7 @@ Partial Public Class frmHistoric
                 ' Load all collection design combo boxes
                 LoadHistoricComboBoxes()
                 LoadEaseComboBoxes()
+                LoadSettingsComboBoxes(Me)
 
                 ' Load all symbol arrays
                 LoadCollectionsDrawingSymbols()

@@ -58,8 +58,8 @@ Partial Public Class frmJackets
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
-                ' The lists of these settings, over the ranges the Defaults or Historic screen gives them.
-                FillComboBox(cmbRuffleGathers, 1.5, 5, 0.5)
+                ' The settings lists, over the ranges the Defaults or Historic screen gives the same settings.
+                LoadSettingsComboBoxes(Me)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadJacketControls()

@@ -58,11 +58,8 @@ Partial Public Class frmJumpsuits
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
-                ' The lists of these settings, over the ranges the Defaults or Historic screen gives them.
-                FillComboBox(cmbKneeDepth, CInt(gdSideseam / 3), CInt(gdSideseam / 1.5), 1)
-                FillComboBox(cmbKneeWidth, 0, 5, 0.25)
-                ' Blousing is whole units, as its handler stores it; the Defaults screen lists none.
-                FillComboBox(cmbBlousing, 0, 4, 1)
+                ' The settings lists, over the ranges the Defaults or Historic screen gives the same settings.
+                LoadSettingsComboBoxes(Me)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadJumpsuitControls()
@@ -818,8 +815,10 @@ Partial Public Class frmJumpsuits
 
     Private Sub cmbFlare_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFlare.SelectedIndexChanged
         If bIsLoading Then Exit Sub
-        udtSetting.HemFlare = CInt(CInt(cmbFlare.Text) / udtGlobal.dUnits)
-        EnableSettingsByStyle("Flare")
+        ' The box is the culottes' pant flare (cmbPantFlare), as the pant navigation shows it: the
+        ' skirts' Flare rule sets a hem sweep this screen lacks.
+        udtSetting.PantFlare = CInt(CInt(cmbFlare.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbFYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFYokeDepth.SelectedIndexChanged

@@ -58,6 +58,8 @@ Partial Public Class frmPants
 
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
+                ' The settings lists, over the ranges the Defaults or Historic screen gives the same settings.
+                LoadSettingsComboBoxes(Me)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadPantControls()
@@ -391,7 +393,8 @@ Partial Public Class frmPants
     Private Sub cmbFlare_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFlare.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PantFlare = CInt(CInt(cmbFlare.Text) / udtGlobal.dUnits)
-        EnableSettingsByStyle("Flare")
+        ' The box is the pant flare (cmbPantFlare): the skirts' Flare rule sets a hem sweep this screen lacks.
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCuffWidth.SelectedIndexChanged

@@ -59,7 +59,7 @@ Partial Public Class frmSlopers
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
                 ' The lists run over the drafted body (hip and crotch depth).
-                LoadSloperComboBoxes()
+                LoadSettingsComboBoxes(Me)
                 ' A fresh screen shows its stored settings as OpenPatterns shows them after the defaults
                 ' screen's Done (a style opened from the catalog gets them there).
                 If Not gbLoadStyle Then LoadSloperControls()

@@ -178,56 +178,82 @@ Module modFormRoutines
     End Sub
 
     ''' <summary>
-    ''' Fills the fitting garments screen's lists over the ranges the Defaults screen offers for the
-    ''' same settings (LoadFitGarmentDefaultComboBoxes), from the body as drafted.
+    ''' Fills each settings list of a design screen that holds no items yet over the range the
+    ''' Defaults screen (LoadFitGarmentDefaultComboBoxes, LoadDesignDefaultComboBoxes), or else the
+    ''' Historic screen (LoadHistoricComboBoxes), lists for the same setting, from the body as drafted.
+    ''' The value a list shows stays; the lists the screens' own routines fill (pockets, neck depths,
+    ''' collar bands, lengths) are left to them, and so are those no screen gives a range.
     ''' </summary>
-    Friend Sub LoadSloperComboBoxes()
-        With frmSlopers
-            If udtGlobal.iUnits = eUnits.Inches Then
-                FillComboBox(.cmbSeams, 0, 1.25, 0.125)
-            Else
-                ' SetComboSeamAllowance takes these centimetre values as they are listed.
-                .cmbSeams.Properties.Items.Clear()
-                .cmbSeams.Properties.Items.AddRange(New Object() {0, 0.3, 0.6, 1, 1.3, 1.6, 2, 2.5, 3})
+    Friend Sub LoadSettingsComboBoxes(ByVal ctl As Control)
+        For Each c As Control In ctl.Controls
+            Dim cmb As DevExpress.XtraEditors.ComboBoxEdit = TryCast(c, DevExpress.XtraEditors.ComboBoxEdit)
+            If cmb Is Nothing Then
+                LoadSettingsComboBoxes(c)
+            ElseIf cmb.Properties.Items.Count = 0 Then
+                Select Case cmb.Name
+                    Case "cmbSeams"
+                        If udtGlobal.iUnits = eUnits.Inches Then
+                            FillComboBox(cmb, 0, 1.25, 0.125)
+                        Else
+                            ' SetComboSeamAllowance takes these centimetre values as they are listed.
+                            cmb.Properties.Items.AddRange(New Object() {0, 0.3, 0.6, 1, 1.3, 1.6, 2, 2.5, 3})
+                        End If
+                    ' The Defaults screen's fit lists (the back torso dart position under its name there).
+                    Case "cmbChestEase", "cmbHipEase" : FillComboBox(cmb, 0, 10, 0.5)
+                    Case "cmbWaistEase" : FillComboBox(cmb, 0, 5, 0.25)
+                    Case "cmbCrotchEase", "cmbFUDartLength", "cmbBUDartLength" : FillComboBox(cmb, 0, 2, 0.25)
+                    Case "cmbFNeckDepth", "cmbBNeckDepth" : FillComboBox(cmb, -0.5, 1.5, 0.125)
+                    Case "cmbNeckSplit", "cmbNeckPoint", "cmbDartOverride", "cmbShoulderHeight" : FillComboBox(cmb, -1, 1, 0.125)
+                    Case "cmbNeckWidth" : FillComboBox(cmb, -0.75, 2, 0.125)
+                    Case "cmbShoulderLength", "cmbShoulderPoint", "cmbSsMove" : FillComboBox(cmb, -2, 2, 0.125)
+                    Case "cmbSideArmPoint", "cmbSideWaistPoint", "cmbSideHipPoint", "cmbPantHemMove" : FillComboBox(cmb, -2, 2, 0.25)
+                    Case "cmbArmhole" : FillComboBox(cmb, -2, 4, 0.25)
+                    Case "cmbBShoulderDartLen", "cmbBShoulderDart" : FillComboBox(cmb, 2, 5, 0.25)
+                    Case "cmbFDartPosition", "cmbBDartPosition", "cmbBTorsoDartPos" : FillComboBox(cmb, 1, 8, 0.25)
+                    Case "cmbFLDartLength", "cmbBLDartLength" : FillComboBox(cmb, 2, udtSetting.HipDepth, 0.25)
+                    Case "cmbDartPtVert" : FillComboBox(cmb, 6, 15, 0.25)
+                    Case "cmbDartPtHorz" : FillComboBox(cmb, 2, 8, 0.25)
+                    Case "cmbHipDepth" : FillComboBox(cmb, 2, gdCrotchDepth, 0.25)
+                    Case "cmbLowWaist" : FillComboBox(cmb, udtMeas.WaistCir - 10, udtMeas.WaistCir + 10, 0.25)
+                    Case "cmbHipShape" : FillComboBox(cmb, 0, 10, 0.25)
+                    Case "cmbCfDrop", "cmbCbDrop", "cmbSsDrop" : FillComboBox(cmb, -3, gdCrotchDepth / 1.5, 0.25)
+                    Case "cmbFCrotchExt", "cmbBCrotchExt" : FillComboBox(cmb, -1, 3, 0.25)
+                    ' Its design lists (hem width, the pant and sleeve hem circumferences under their names
+                    ' there).
+                    Case "cmbHem", "cmbSleeveHemWidth" : FillComboBox(cmb, 0.5, 3, 0.5)
+                    Case "cmbFacings" : FillComboBox(cmb, 1.5, 6, 0.5)
+                    Case "cmbCfExtension", "cmbCbExtension" : FillComboBox(cmb, 0, 3, 0.5)
+                    Case "cmbCollar" : FillComboBox(cmb, 0.5, 6, 0.5)
+                    Case "cmbFlare"
+                        ' The pants and jumpsuits box is the pant flare (cmbPantFlare).
+                        If giGarmentType = Garment.ePants Or giGarmentType = Garment.eJumpsuits Then FillComboBox(cmb, 3, 10, 1) Else FillComboBox(cmb, 0, 15, 1)
+                    Case "cmbFlareDepth" : FillComboBox(cmb, 0, gdSideseam, 1)
+                    Case "cmbKneeDepth" : FillComboBox(cmb, CInt(gdSideseam / 3), CInt(gdSideseam / 1.5), 0.5)
+                    Case "cmbKneeWidth" : FillComboBox(cmb, 0, 5, 0.25)
+                    Case "cmbWaistband" : FillComboBox(cmb, 0.5, 3, 0.25)
+                    Case "cmbHemCir" : FillComboBox(cmb, 10, CInt(gdThighCir + 3), 1)
+                    Case "cmbSleeveElbowCir" : FillComboBox(cmb, CInt(udtMeas.Bicep / 2), udtMeas.Bicep + 3, 0.5)
+                    Case "cmbSleeveElbowDepth" : FillComboBox(cmb, 3, CInt(gdShWrist - 10), 1)
+                    Case "cmbSleeveCapHeight" : FillComboBox(cmb, -3, 1.5, 0.25)
+                    Case "cmbSleeveCuffWidth" : FillComboBox(cmb, 0.5, 5, 0.5)
+                    Case "cmbSleeveCuffLength" : FillComboBox(cmb, gdWristCir, udtMeas.Bicep + 3, 0.5)
+                    Case "cmbSleeveHem" : FillComboBox(cmb, 4, udtMeas.Bicep + 5, 0.5)
+                    ' The Historic screen's lists (the bust cup adjustment under its name there).
+                    Case "cmbButton" : FillComboBox(cmb, 0.125, 5, 0.125)
+                    Case "cmbCfWaistDepth", "cmbCbWaistDepth" : FillComboBox(cmb, 1, 5, 0.25)
+                    Case "cmbBraSize" : FillComboBox(cmb, -0.5, 1, 0.125)
+                    Case "cmbRaiseWaistline" : FillComboBox(cmb, 0, 4, 0.5)
+                    Case "cmbGodetHeight" : FillComboBox(cmb, 3, gdSideseam, 0.5)
+                    Case "cmbGodetWidth" : FillComboBox(cmb, 3, 15, 0.5)
+                    Case "cmbRuffleGathers", "cmbSkirtGathers" : FillComboBox(cmb, 1.5, 5, 0.5)
+                    Case "cmbRuffleWidth" : FillComboBox(cmb, 1.5, 15, 0.5)
+                    Case "cmbSleeveFlare" : FillComboBox(cmb, 1, 10, 1)
+                    Case "cmbSleeveGathers" : FillComboBox(cmb, 2, 5, 0.5)
+                    ' Blousing is whole units, as its handlers store it; no screen lists it otherwise.
+                    Case "cmbBlousing" : FillComboBox(cmb, 0, 4, 1)
+                End Select
             End If
-            FillComboBox(.cmbChestEase, 0, 10, 0.5)
-            FillComboBox(.cmbHipEase, 0, 10, 0.5)
-            FillComboBox(.cmbWaistEase, 0, 5, 0.25)
-            FillComboBox(.cmbCrotchEase, 0, 2, 0.25)
-            FillComboBox(.cmbFNeckDepth, -0.5, 1.5, 0.125)
-            FillComboBox(.cmbBNeckDepth, -0.5, 1.5, 0.125)
-            FillComboBox(.cmbNeckSplit, -1, 1, 0.125)
-            FillComboBox(.cmbNeckWidth, -0.75, 2, 0.125)
-            FillComboBox(.cmbNeckPoint, -1, 1, 0.125)
-            FillComboBox(.cmbArmhole, -2, 4, 0.25)
-            FillComboBox(.cmbShoulderHeight, -1, 1, 0.125)
-            FillComboBox(.cmbShoulderLength, -2, 2, 0.125)
-            FillComboBox(.cmbShoulderPoint, -2, 2, 0.125)
-            FillComboBox(.cmbSideArmPoint, -2, 2, 0.25)
-            FillComboBox(.cmbSideWaistPoint, -2, 2, 0.25)
-            FillComboBox(.cmbSideHipPoint, -2, 2, 0.25)
-            FillComboBox(.cmbDartOverride, -1, 1, 0.125)
-            FillComboBox(.cmbDartPtVert, 6, 15, 0.25)
-            FillComboBox(.cmbDartPtHorz, 2, 8, 0.25)
-            FillComboBox(.cmbBTorsoDartPos, 1, 8, 0.25)
-            FillComboBox(.cmbBShoulderDart, 2, 5, 0.25)
-            FillComboBox(.cmbFUDartLength, 0, 2, 0.25)
-            FillComboBox(.cmbBUDartLength, 0, 2, 0.25)
-            FillComboBox(.cmbFLDartLength, 2, udtSetting.HipDepth, 0.25)
-            FillComboBox(.cmbBLDartLength, 2, udtSetting.HipDepth, 0.25)
-            FillComboBox(.cmbFDartPosition, 1, 8, 0.25)
-            FillComboBox(.cmbBDartPosition, 1, 8, 0.25)
-            FillComboBox(.cmbHipDepth, 2, gdCrotchDepth, 0.25)
-            FillComboBox(.cmbLowWaist, udtMeas.WaistCir - 10, udtMeas.WaistCir + 10, 0.25)
-            FillComboBox(.cmbHipShape, 0, 10, 0.25)
-            FillComboBox(.cmbSsMove, -2, 2, 0.125)
-            FillComboBox(.cmbPantHemMove, -2, 2, 0.25)
-            FillComboBox(.cmbCfDrop, -3, gdCrotchDepth / 1.5, 0.25)
-            FillComboBox(.cmbCbDrop, -3, gdCrotchDepth / 1.5, 0.25)
-            FillComboBox(.cmbSsDrop, -3, gdCrotchDepth / 1.5, 0.25)
-            FillComboBox(.cmbFCrotchExt, -1, 3, 0.25)
-            FillComboBox(.cmbBCrotchExt, -1, 3, 0.25)
-        End With
+        Next
     End Sub
 
     ''' <summary>
@@ -242,6 +268,13 @@ Module modFormRoutines
     ''' Fills the accessories' pocket and flap combos with the styles the pocket routines draw.
     ''' </summary>
     Friend Sub LoadAccessoriesComboBoxes()
+        ' The accessory sizes over the ranges of the Historic screen's accessory lists.
+        FillComboBox(frmAccessories.cmbDepth, 1, 25, 1)
+        FillComboBox(frmAccessories.cmbHeight, 1, 40, 1)
+        FillComboBox(frmAccessories.cmbCircum, 3, 40, 1)
+        FillComboBox(frmAccessories.cmbWidth, 1, 80, 1)
+        FillComboBox(frmAccessories.cmbLength, 5, 40, 1)
+        LoadSettingsComboBoxes(frmAccessories)
         frmAccessories.cmbPocket1.Properties.Items.Clear()
         frmAccessories.cmbPocket1.Properties.Items.AddRange(New String() {"No Pocket", "Accordion", "Angled", "Banded", "Baseball", "Bellows", "Box", "Cargo", "Chevron", "Diamond", "Gathered", "Gusset", "Jeans", "Patch", "Vee Patch", "Zip Patch"})
         frmAccessories.cmbPocket5.Properties.Items.Clear()

@@ -9,14 +9,17 @@ Public Class DesignTests
 
     ''' <summary>Picks a tab or a combo item, or clicks an option button as the user does.</summary>
     Private Shared Sub Pick(frm As Object, sPick As String)
-        ' A combo is picked as "name=item".
+        ' A combo is picked as "name=item": the item of that text in its drop-down list.
         Dim sName = sPick.Split("="c)(0), sItem = sPick.Substring(sName.Length).TrimStart("="c)
         Dim ctl As Object = frm.GetType().GetProperty(sName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
         Dim page = TryCast(ctl, DevExpress.XtraTab.XtraTabPage)
         If page IsNot Nothing Then
             CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = page
         ElseIf TypeOf ctl Is DevExpress.XtraEditors.ComboBoxEdit Then
-            CType(ctl, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem = sItem
+            Dim cmb = CType(ctl, DevExpress.XtraEditors.ComboBoxEdit)
+            Dim i = cmb.Properties.Items.Cast(Of Object)().Select(Function(o) o.ToString()).ToList().IndexOf(sItem)
+            Assert.True(cmb.Enabled AndAlso i >= 0, sName & " lists no " & sItem & " (" & cmb.Properties.Items.Count & " items)")
+            cmb.SelectedIndex = i
         Else
             CType(ctl, DevExpress.XtraEditors.CheckEdit).Checked = True
             GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {EventArgs.Empty})
@@ -107,9 +110,22 @@ Public Class DesignTests
     ''' <summary>
     ''' A setting picked from its list after the options that enable it: the value is stored and the
     ''' draft follows it (Jumpsuits blousing and knee depth, a skirt's CF extension, a jacket's front yoke
-    ''' depth, a corset's back waist depth).
+    ''' depth, a corset's back waist depth); each screen's settings lists hold the values to pick (a
+    ''' blouse's chest ease, a dress's blousing, a jacket's neck width, a jumpsuit's crotch ease, pants'
+    ''' side seam move, a sheath's hem width, a skirt's waist ease, an accessory's width), and the flare of
+    ''' culottes and flared pants redrafts without the skirts' hem sweep rule.
     ''' </summary>
     <Theory>
+    <InlineData(modGlobals.Garment.eBlouses, "frmBlouses", "cmbChestEase=4")>
+    <InlineData(modGlobals.Garment.eDresses, "frmDresses", "cmbBlousing=2")>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets", "cmbNeckWidth=1")>
+    <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits", "cmbCrotchEase=1.5")>
+    <InlineData(modGlobals.Garment.ePants, "frmPants", "cmbSsMove=0.5")>
+    <InlineData(modGlobals.Garment.eSheaths, "frmSheaths", "cmbHem=1")>
+    <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", "cmbWaistEase=2")>
+    <InlineData(modGlobals.Garment.eAccessory, "frmAccessories", "cmbWidth=24")>
+    <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits", "optPStyle4,cmbFlare=6")>
+    <InlineData(modGlobals.Garment.ePants, "frmPants", "optLegCut3,cmbFlare=6")>
     <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits", "optBodLength1,cmbBlousing=2")>
     <InlineData(modGlobals.Garment.eJumpsuits, "frmJumpsuits", "cmbKneeDepth=16")>
     <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", "cmbCfExtension=1")>
