@@ -49,7 +49,7 @@ Partial Module modPantLengths
         AddArcBP(InseamPt, Curve, SsPt)
     End Sub
 
-    Friend Sub BodysuitBackPantLength(ByVal Ss As Point2d, ByVal Inseam As Point2d)
+    Friend Sub BodysuitBackPantLength(ByRef Ss As Point2d, ByRef Inseam As Point2d)
         BHip = udtMeas.HipCir / 4
         ' BCrotchExt = BHip/3 + 0.75. In BGrain, gdBodyWidth cancels, leaving 2*BHip/3. HipCir 40
         ' gives BHip 10, BCrotchExt 4.08 and BGrain 6.67.
@@ -116,7 +116,7 @@ Partial Module modPantLengths
     ''' is their average. HipCir 40 gives 10, 3.33 and 6.67. This overwrites the module fields
     ''' GetPantDimensions fills.
     ''' </summary>
-    Friend Sub BodysuitFrontPantLength(ByVal Ss As Point2d, ByVal Inseam As Point2d)
+    Friend Sub BodysuitFrontPantLength(ByRef Ss As Point2d, ByRef Inseam As Point2d)
         FHip = udtMeas.HipCir / 4
         FCrotchExt = FHip / 3
         FGrain = (FHip + FCrotchExt) / 2

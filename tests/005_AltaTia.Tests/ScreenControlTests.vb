@@ -1,0 +1,81 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports AltaTia
+
+''' <summary>
+''' Controls of the garment screens that take the user's pick into the style and redraw it: the
+''' sleeve cap buttons, check boxes, options and lists of each screen, as the user clicks them.
+''' </summary>
+Public Class ScreenControlTests
+
+    ''' <summary>Home on the sample chart of the garment's age, then the garment's screen.</summary>
+    Private Shared Function OpenScreen(iGarment As Integer) As Form
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_" & If(iGarment = 13, "Infant", If(iGarment = 14, "Toddler", "Child")))
+        Select Case iGarment
+            Case 2 : oForms.frmWelcome.btnBlouses.PerformClick() : Return oForms.frmBlouses
+            Case 3 : oForms.frmWelcome.btnDresses.PerformClick() : Return oForms.frmDresses
+            Case 4 : oForms.frmWelcome.btnJackets.PerformClick() : Return oForms.frmJackets
+            Case 5 : oForms.frmWelcome.btnJumpsuits.PerformClick() : Return oForms.frmJumpsuits
+            Case 6 : oForms.frmWelcome.btnPants.PerformClick() : Return oForms.frmPants
+            Case 8 : oForms.frmWelcome.btnSkirts.PerformClick() : Return oForms.frmSkirts
+            Case 13 : oForms.frmWelcome.btnInfants.PerformClick() : Return oForms.frmInfants
+            Case 14 : oForms.frmWelcome.btnToddlers.PerformClick() : Return oForms.frmToddlers
+        End Select
+        Return Nothing
+    End Function
+
+    Private Shared Function Field(frm As Form, sName As String) As Control
+        Return CType(frm.GetType().GetField("_" & sName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Control)
+    End Function
+
+    ''' <summary>A click on an option or button, as the mouse gives it.</summary>
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The tab page holding a control, opened as the user opens it.</summary>
+    Private Shared Sub OpenTab(c As Control)
+        Dim page = c.Parent
+        Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+            page = page.Parent
+        Loop
+        CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+    End Sub
+
+    Private Shared Sub CloseAll(frm As Form)
+        Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
+        frm.Dispose()
+        Global.AltaTia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Pants and Toddlers Tights and the Jumpsuits Bodysuit draw whole legs down to the hem: the
+    ''' legs reach the hem, the crotch depth plus the pant length below the waist (they were
+    ''' near-full circles, or crossing lines at the waist, with the hem ends left at the origin).
+    ''' </summary>
+    <Theory>
+    <InlineData(6, "optStyle19")>
+    <InlineData(14, "optStyle20")>
+    <InlineData(5, "optStyle20")>
+    Public Sub TightsAndBodysuitDrawWholeLegs(iGarment As Integer, sStyle As String)
+        Dim frm = OpenScreen(iGarment)
+        Dim opt = Field(frm, sStyle)
+        OpenTab(opt)
+        Click(opt)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dBottom As Double = Double.MaxValue
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then dBottom = Math.Min(dBottom, Math.Min(y0, y1))
+            bMore = cad.Next(h)
+        Loop
+        ' The waist lies at Y 0; the hems at the crotch depth plus the pant length below it.
+        Dim dHem As Double = modGlobals.gdCrotchDepth + modStructures.udtSetting.PantsFinLength
+        Assert.True(dBottom <= -dHem, dBottom & " above " & -dHem)
+        CloseAll(frm)
+    End Sub
+
+End Class
