@@ -1108,6 +1108,13 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
+    End Sub
+
     Private Sub cmbKickPleat_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbKickPleat.SelectedIndexChanged
         If bIsLoading Then Exit Sub

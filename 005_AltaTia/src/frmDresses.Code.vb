@@ -1147,6 +1147,13 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
+    End Sub
+
     Private Sub optGodetStyle_Click(sender As Object, e As EventArgs) _
         Handles optGodetStyle1.Click, optGodetStyle2.Click, optGodetStyle3.Click
         ' The Tag is the option number and the caption its name.

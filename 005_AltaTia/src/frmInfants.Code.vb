@@ -493,6 +493,13 @@ Partial Public Class frmInfants
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
+    End Sub
+
     Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbPktOpen.SelectedIndexChanged
         If bIsLoading Then Exit Sub

@@ -243,6 +243,26 @@ Module modComboBoxes
     End Sub
 
     ''' <summary>
+    ''' The sleeve's Cap Settings buttons, as the activewear screen's: Up and Down (dStep 0.1, -0.1)
+    ''' move the cap ease on a 0.1 grid from -0.5 to 0.5, a button going off at its limit; Reset
+    ''' (dStep 0) puts it back to 0 with both on. Redraws and shows the cap difference, blank at 0.
+    ''' </summary>
+    Friend Sub SetCapEase(ByVal dStep As Double)
+        udtSetting.SleeveCapEase = If(dStep = 0, 0, Math.Round(udtSetting.SleeveCapEase + dStep, 1))
+        ' Back at 0, the stored bicep drop and cap increment restart with it.
+        If udtSetting.SleeveCapEase = 0 Then
+            gdBicepArmDrop = 0
+            gdCapIncrement = 0
+        End If
+        cmdCapUp.Enabled = udtSetting.SleeveCapEase < 0.5
+        cmdCapDown.Enabled = udtSetting.SleeveCapEase > -0.5
+        gbCapEase = True
+        EnableSettingsByStyle("")
+        gbCapEase = False
+        lblCapEase.Text = If(gdCapDiff = 0, "", gdCapDiff.ToString)
+    End Sub
+
+    ''' <summary>
     ''' Default pocket height and width for a pocket style (inches).
     ''' </summary>
     Friend Sub GetDefaultPocketSizes(ByVal sPocket As String, ByRef dHeight As Double, ByRef dWidth As Double)

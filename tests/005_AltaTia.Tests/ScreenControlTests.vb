@@ -42,6 +42,17 @@ Public Class ScreenControlTests
         CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
     End Sub
 
+    ''' <summary>The summed length of every entity drawn in a CAD view.</summary>
+    Private Shared Function DrawnLength(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long, dLength, dSum As Double
+        Dim bOK As Boolean = cad.First(h)
+        While bOK
+            If cad.EntityLength(h, dLength) Then dSum += dLength
+            bOK = cad.Next(h)
+        End While
+        Return Math.Round(dSum, 3)
+    End Function
+
     Private Shared Sub CloseAll(frm As Form)
         Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
         Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
@@ -75,6 +86,36 @@ Public Class ScreenControlTests
         ' The waist lies at Y 0; the hems at the crotch depth plus the pant length below it.
         Dim dHem As Double = modGlobals.gdCrotchDepth + modStructures.udtSetting.PantsFinLength
         Assert.True(dBottom <= -dHem, dBottom & " above " & -dHem)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' A Set In sleeve: Cap Up twice, Down once, then Reset; the cap ease steps 0.1, 0.2, 0.1, 0, the
+    ''' cap difference (the Style Summary's Sleeve Cap Ease) and the drawn sleeve follow each click,
+    ''' and Reset gives back the first draft.
+    ''' </summary>
+    <Theory>
+    <InlineData(2)>
+    <InlineData(14)>
+    Public Sub CapButtonsStepTheSleeveCapEase(iGarment As Integer)
+        Dim frm = OpenScreen(iGarment)
+        Dim opt = Field(frm, "optSleeve2")
+        OpenTab(opt)
+        Click(opt)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dDiff As Double = modGlobals.gdCapDiff, dLength As Double = DrawnLength(cad)
+        Dim lst As New List(Of Double)
+        For Each sButton As String In {"cmdCapUp", "cmdCapUp", "cmdCapDown", "cmdCapReset"}
+            CType(Field(frm, sButton), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            lst.Add(modStructures.udtSetting.SleeveCapEase)
+            If sButton <> "cmdCapReset" Then
+                Assert.True(modGlobals.gdCapDiff > dDiff, sButton & " " & modGlobals.gdCapDiff)
+                Assert.NotEqual(dLength, DrawnLength(cad))
+            End If
+        Next
+        Assert.Equal({0.1, 0.2, 0.1, 0.0}, lst.ToArray())
+        Assert.Equal(dDiff, modGlobals.gdCapDiff)
+        Assert.Equal(dLength, DrawnLength(cad))
         CloseAll(frm)
     End Sub
 
