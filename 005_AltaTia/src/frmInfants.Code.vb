@@ -246,6 +246,13 @@ Partial Public Class frmInfants
         SetInfantStyleOptions("")
     End Sub
 
+    Private Sub chkLapShoulder_CheckedChanged(sender As Object, e As EventArgs) _
+        Handles chkLapShoulder.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.LappedShoulder = chkLapShoulder.Checked
+        SetInfantStyleOptions("")
+    End Sub
+
     Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbSeams.SelectedIndexChanged
         If bIsLoading Then Exit Sub

@@ -527,6 +527,13 @@ Partial Public Class frmJackets
         SetStyleOptions("BYokes")
     End Sub
 
+    Private Sub chkCasing_CheckedChanged(sender As Object, e As EventArgs) _
+        Handles chkCasing.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.Casing = chkCasing.Checked
+        SetStyleOptions("Casing")
+    End Sub
+
     Private Sub chkBeltBack_CheckedChanged(sender As Object, e As EventArgs) _
         Handles chkBeltBack.CheckedChanged
         If bIsLoading Then Exit Sub

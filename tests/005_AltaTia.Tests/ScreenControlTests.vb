@@ -119,4 +119,27 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Tops and Jackets Classic: Waistline Casing ticked draws the casing; Infants Shirt: Lapped
+    ''' Shoulder ticked draws the lapped shoulder. Unticked, the first draft comes back.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, "chkCasing")>
+    <InlineData(4, "chkCasing")>
+    <InlineData(13, "chkLapShoulder")>
+    Public Sub TickedDetailIsDrawn(iGarment As Integer, sBox As String)
+        Dim frm = OpenScreen(iGarment)
+        Dim chk = CType(Field(frm, sBox), DevExpress.XtraEditors.CheckEdit)
+        OpenTab(chk)
+        Assert.True(chk.Enabled)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dLength As Double = DrawnLength(cad)
+        chk.Checked = True
+        Assert.True(If(sBox = "chkCasing", modStructures.udtStyle.Casing, modStructures.udtStyle.LappedShoulder))
+        Assert.NotEqual(dLength, DrawnLength(cad))
+        chk.Checked = False
+        Assert.Equal(dLength, DrawnLength(cad))
+        CloseAll(frm)
+    End Sub
+
 End Class
