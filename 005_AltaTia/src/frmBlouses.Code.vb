@@ -473,7 +473,7 @@ Partial Public Class frmBlouses
     End Sub
 
     Private Sub optYokeStyle_Click(sender As Object, e As EventArgs) _
-        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click
+        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text

@@ -426,7 +426,7 @@ Partial Public Class frmDresses
     End Sub
 
     Private Sub optSkirtYoke_Click(sender As Object, e As EventArgs) _
-        Handles optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, _
+        Handles optSkirtYoke1.Click, optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, _
         optSkirtYoke6.Click, optSkirtYoke7.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LYoke = CType(CType(sender, CheckEdit).Tag, Integer)
@@ -541,7 +541,7 @@ Partial Public Class frmDresses
     End Sub
 
     Private Sub optYokeStyle_Click(sender As Object, e As EventArgs) _
-        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click
+        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text

@@ -184,11 +184,19 @@ Partial Public Class frmInfants
     End Sub
 
     Private Sub optHem_Click(sender As Object, e As EventArgs) _
-        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click
+        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click, optHem12.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.HemlineTreatment = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.HemlineTreatment = CType(sender, CheckEdit).Text
         SetInfantStyleOptions("HemTreatment")
+    End Sub
+
+    Private Sub optSkirt_Click(sender As Object, e As EventArgs) _
+        Handles optSkirt1.Click, optSkirt2.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LStyle = CType(sender, CheckEdit).Text
+        SetInfantStyleOptions("SkirtStyle")
     End Sub
 
     Private Sub optLPocket_Click(sender As Object, e As EventArgs) _
@@ -209,7 +217,8 @@ Partial Public Class frmInfants
     End Sub
 
     Private Sub optSlvCuff_Click(sender As Object, e As EventArgs) _
-        Handles optSlvCuff0.Click, optSlvCuff1.Click, optSlvCuff5.Click, optSlvCuff8.Click, optSlvCuff10.Click
+        Handles optSlvCuff0.Click, optSlvCuff1.Click, optSlvCuff5.Click, optSlvCuff8.Click, optSlvCuff10.Click, _
+        optSlvCuff20.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text

@@ -196,7 +196,7 @@ Partial Public Class frmJackets
 
     Private Sub optClosure_Click(sender As Object, e As EventArgs) _
         Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, _
-        optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click
+        optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure17.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.UClosure = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.UClosure = CType(sender, CheckEdit).Text

@@ -354,6 +354,15 @@ Partial Public Class frmJumpsuits
         SetStyleOptions("PantLegStyle")
     End Sub
 
+    Private Sub optLeotardLegCut_Click(sender As Object, e As EventArgs) _
+        Handles optLeotardLegCut1.Click, optLeotardLegCut2.Click, optLeotardLegCut3.Click, optLeotardLegCut4.Click, _
+        optLeotardLegCut5.Click, optLeotardLegCut6.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LeotardLegStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LeotardLegStyle = CType(sender, CheckEdit).Text
+        SetStyleOptions("LeotardLegStyle")
+    End Sub
+
     Private Sub optMidriffStyle_Click(sender As Object, e As EventArgs) _
         Handles optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click, optMidriffStyle4.Click
         ' The Tag is the option number and the caption its name.
@@ -525,7 +534,7 @@ Partial Public Class frmJumpsuits
     End Sub
 
     Private Sub optYokeStyle_Click(sender As Object, e As EventArgs) _
-        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click
+        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text

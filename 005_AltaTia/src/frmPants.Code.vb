@@ -138,7 +138,7 @@ Partial Public Class frmPants
     Private Sub optClosure_Click(sender As Object, e As EventArgs) _
         Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, _
         optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure9.Click, _
-        optClosure10.Click
+        optClosure10.Click, optClosure15.Click, optClosure16.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LClosure = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.LClosure = CType(sender, CheckEdit).Text
@@ -216,7 +216,8 @@ Partial Public Class frmPants
         Handles optStyle1.Click, optStyle2.Click, optStyle3.Click, optStyle4.Click, optStyle5.Click, optStyle6.Click, _
         optStyle7.Click, optStyle8.Click, optStyle9.Click, optStyle10.Click, optStyle11.Click, _
         optStyle12.Click, optStyle13.Click, optStyle14.Click, optStyle15.Click, optStyle16.Click, _
-        optStyle17.Click, optStyle18.Click, optStyle19.Click, optStyle20.Click, optStyle21.Click
+        optStyle17.Click, optStyle18.Click, optStyle19.Click, optStyle20.Click, optStyle21.Click, _
+        optStyle22.Click, optStyle23.Click, optStyle24.Click, optStyle25.Click
         gActiveCAD = CAD1
         ' The Tag is the option number and the caption its name.
         udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)

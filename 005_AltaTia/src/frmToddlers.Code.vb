@@ -184,7 +184,7 @@ Partial Public Class frmToddlers
     End Sub
 
     Private Sub optHem_Click(sender As Object, e As EventArgs) _
-        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click
+        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click, optHem12.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.HemlineTreatment = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.HemlineTreatment = CType(sender, CheckEdit).Text
@@ -221,7 +221,7 @@ Partial Public Class frmToddlers
 
     Private Sub optSlvCuff_Click(sender As Object, e As EventArgs) _
         Handles optSlvCuff0.Click, optSlvCuff1.Click, optSlvCuff5.Click, optSlvCuff8.Click, optSlvCuff10.Click, _
-        optSlvCuff14.Click, optSlvCuff16.Click, optSlvCuff19.Click
+        optSlvCuff14.Click, optSlvCuff16.Click, optSlvCuff19.Click, optSlvCuff20.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text
@@ -555,11 +555,20 @@ Partial Public Class frmToddlers
     End Sub
 
     Private Sub optSkirtYoke_Click(sender As Object, e As EventArgs) _
-        Handles optSkirtYoke2.Click, optSkirtYoke3.Click
+        Handles optSkirtYoke1.Click, optSkirtYoke2.Click, optSkirtYoke3.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LYoke = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.LYoke = CType(sender, CheckEdit).Text
         SetToddlerStyleOptions("SkirtYoke")
+    End Sub
+
+    Private Sub optSkirt_Click(sender As Object, e As EventArgs) _
+        Handles optSkirt1.Click, optSkirt2.Click, optSkirt3.Click, optSkirt4.Click, optSkirt5.Click, optSkirt6.Click, _
+        optSkirt7.Click, optSkirt8.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LStyle = CType(sender, CheckEdit).Text
+        SetToddlerStyleOptions("SkirtStyle")
     End Sub
 
     Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
@@ -596,6 +605,15 @@ Partial Public Class frmToddlers
         udtStyle.PantLegStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.PantLegStyle = CType(sender, CheckEdit).Text
         SetToddlerStyleOptions("PantLegStyle")
+    End Sub
+
+    Private Sub optLeotardLegCut_Click(sender As Object, e As EventArgs) _
+        Handles optLeotardLegCut1.Click, optLeotardLegCut2.Click, optLeotardLegCut3.Click, optLeotardLegCut4.Click, _
+        optLeotardLegCut5.Click, optLeotardLegCut6.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LeotardLegStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LeotardLegStyle = CType(sender, CheckEdit).Text
+        SetToddlerStyleOptions("LeotardLegStyle")
     End Sub
 
     Private Sub optPantLength_Click(sender As Object, e As EventArgs) _

@@ -142,4 +142,73 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>The Style Summary page as its tab writes it, then the patterns shown again.</summary>
+    Private Shared Function Summary(frm As Form) As String
+        Dim tab = CType(Field(frm, "tabPatterns"), DevExpress.XtraTab.XtraTabControl)
+        tab.SelectedTabPage = CType(Field(frm, "tabSummary"), DevExpress.XtraTab.XtraTabPage)
+        tab.SelectedTabPage = tab.TabPages(0)
+        Return File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm"))
+    End Function
+
+    ''' <summary>The pattern as the summed length of its lines, the sketches as the symbols they place.</summary>
+    Private Shared Function Drawings(frm As Form) As String
+        Dim sb As New System.Text.StringBuilder(DrawnLength(CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)).ToString)
+        For Each s As String In {"CAD2", "CAD3"}
+            Dim cad = CType(Field(frm, s), CADEngine.NET.CADControl)
+            Dim h As Long = -1
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                sb.Append(" " & cad.GetSymbolName(h))
+                bMore = cad.Next(h)
+            Loop
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>
+    ''' Options once left out of their group's handler (Pants styles and closures, Jackets' Front
+    ''' Opening, Tie Front yokes, Footies, Mittens, the yoke skirts) and the leotard leg cuts and
+    ''' toddler and infant skirts: after the style that offers them, one option of the group and then
+    ''' the other is clicked; the pattern or the sketches change, and the second option's name shows
+    ''' on the Style Summary where the summary lists its group.
+    ''' </summary>
+    <Theory>
+    <InlineData(6, "", "optStyle22", "optStyle24", True)>
+    <InlineData(6, "optWaist3", "optClosure15", "optClosure16", True)>
+    <InlineData(4, "", "optClosure1", "optClosure17", True)>
+    <InlineData(2, "chkFYoke", "optYokeStyle1", "optYokeStyle4", False)>
+    <InlineData(3, "chkFYoke", "optYokeStyle1", "optYokeStyle4", False)>
+    <InlineData(5, "chkFYoke", "optYokeStyle1", "optYokeStyle4", False)>
+    <InlineData(14, "optStyle14", "optHem0", "optHem12", False)>
+    <InlineData(13, "optStyle11", "optHem0", "optHem12", False)>
+    <InlineData(14, "optSleeve2", "optSlvCuff1", "optSlvCuff20", True)>
+    <InlineData(13, "optSleeve2", "optSlvCuff1", "optSlvCuff20", True)>
+    <InlineData(14, "optStyle12,optSkirt3", "optSkirtYoke2", "optSkirtYoke1", False)>
+    <InlineData(3, "optDressSkirt6", "optSkirtYoke2", "optSkirtYoke1", True)>
+    <InlineData(5, "optStyle19", "optLeotardLegCut3", "optLeotardLegCut4", False)>
+    <InlineData(14, "optStyle28", "optLeotardLegCut3", "optLeotardLegCut4", False)>
+    <InlineData(14, "optStyle8", "optSkirt2", "optSkirt4", True)>
+    <InlineData(13, "optStyle8", "optSkirt1", "optSkirt2", True)>
+    Public Sub OptionTakesItsStyle(iGarment As Integer, sSetup As String, sFirst As String, sSecond As String, bOnSummary As Boolean)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sSetup.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim c = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(c)
+            Assert.True(c.Enabled, sName)
+            If sName.StartsWith("chk") Then c.Checked = True Else Click(c)
+        Next
+        Dim lst As New List(Of String)
+        For Each sName In {sFirst, sSecond}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+            lst.Add(Summary(frm))
+            lst.Add(Drawings(frm))
+        Next
+        If bOnSummary Then Assert.Contains(">" & CType(Field(frm, sSecond), Control).Text & "<", lst(2))
+        Assert.NotEqual(lst(1), lst(3))
+        CloseAll(frm)
+    End Sub
+
 End Class
