@@ -1190,6 +1190,30 @@ Partial Public Class frmJackets
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
+    End Sub
+
     Private Sub cmbStretch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles cmbStretch.SelectedIndexChanged
         If Not bIsLoading = True Then

@@ -150,15 +150,19 @@ Public Class ScreenControlTests
         Return File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm"))
     End Function
 
-    ''' <summary>The pattern as the summed length of its lines, the sketches as the symbols they place.</summary>
+    ''' <summary>The pattern as the size of each piece it draws, the sketches as the symbols they place.</summary>
     Private Shared Function Drawings(frm As Form) As String
-        Dim sb As New System.Text.StringBuilder(DrawnLength(CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)).ToString)
-        For Each s As String In {"CAD2", "CAD3"}
+        Dim sb As New System.Text.StringBuilder
+        For Each s As String In {"CAD1", "CAD2", "CAD3"}
             Dim cad = CType(Field(frm, s), CADEngine.NET.CADControl)
-            Dim h As Long = -1
+            Dim h As Long = -1, x0, y0, x1, y1 As Double
             Dim bMore As Boolean = cad.First(h)
             Do While bMore
-                sb.Append(" " & cad.GetSymbolName(h))
+                If s <> "CAD1" Then
+                    sb.Append(" " & cad.GetSymbolName(h))
+                ElseIf cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                    sb.Append(" " & Math.Round(x1 - x0, 3) & "x" & Math.Round(y1 - y0, 3))
+                End If
                 bMore = cad.Next(h)
             Loop
         Next
@@ -208,6 +212,32 @@ Public Class ScreenControlTests
         Next
         If bOnSummary Then Assert.Contains(">" & CType(Field(frm, sSecond), Control).Text & "<", lst(2))
         Assert.NotEqual(lst(1), lst(3))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Applied Pockets: a pocket (slot 1) or flap (slot 5) picked on the Pocket tab shows on the Style
+    ''' Summary and in the drafts (Pants and Skirts place it on the sketch), and a size typed into its
+    ''' height or width box is taken into the summary and the draft.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, 1)>
+    <InlineData(14, 5)>
+    <InlineData(6, 1)>
+    Public Sub PocketPickAndSizeReachTheDraft(iGarment As Integer, iSlot As Integer)
+        Dim frm = OpenScreen(iGarment)
+        OpenTab(modControlArrays.cmbPocket(iSlot))
+        Dim lst As New List(Of String) From {Summary(frm), Drawings(frm)}
+        modControlArrays.cmbPocket(iSlot).SelectedIndex = modControlArrays.cmbPocket(iSlot).Properties.Items.IndexOf("Pointed")
+        lst.AddRange({Summary(frm), Drawings(frm)})
+        Dim cmbSize = If(iSlot < 5, modControlArrays.cmbPocketHeight(iSlot), modControlArrays.cmbPocketWidth(iSlot))
+        Assert.True(cmbSize.Enabled)
+        cmbSize.Text = "9"
+        lst.AddRange({Summary(frm), Drawings(frm)})
+        Assert.Contains(">Pointed<", lst(2))
+        Assert.NotEqual(lst(1), lst(3))
+        Assert.Contains(">9<", lst(4))
+        If iGarment <> 6 Then Assert.NotEqual(lst(3), lst(5))
         CloseAll(frm)
     End Sub
 

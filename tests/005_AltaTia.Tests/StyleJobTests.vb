@@ -326,21 +326,41 @@ Public Class StyleJobTests
     End Sub
 
     ''' <summary>
-    ''' A pocket picked on the Pocket tab of tops and jumpsuits, or on accessories, is drawn from the
-    ''' sizes its screen shows (accessories on CAD3).
+    ''' A pocket picked on the Pocket tab of tops, dresses, jackets, jumpsuits, infants and toddlers, or
+    ''' on accessories, is drawn from the sizes its screen shows (accessories on CAD3).
     ''' </summary>
     <Theory>
     <InlineData(2)>
+    <InlineData(3)>
+    <InlineData(4)>
     <InlineData(5)>
     <InlineData(9)>
+    <InlineData(13)>
+    <InlineData(14)>
     Public Sub PickedPocketIsDrawn(iGarment As Integer)
-        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_" & If(iGarment = 13, "Infant", If(iGarment = 14, "Toddler", "Child")))
         Dim cad As CADEngine.NET.CADControl = Nothing
         Select Case iGarment
             Case 2
                 oForms.frmWelcome.btnBlouses.PerformClick()
                 oForms.frmBlouses.tabAll.SelectedTabPage = oForms.frmBlouses.tabPocket
                 cad = oForms.frmBlouses.CAD1
+            Case 3
+                oForms.frmWelcome.btnDresses.PerformClick()
+                oForms.frmDresses.tabAll.SelectedTabPage = oForms.frmDresses.tabPocket
+                cad = oForms.frmDresses.CAD1
+            Case 4
+                oForms.frmWelcome.btnJackets.PerformClick()
+                oForms.frmJackets.tabAll.SelectedTabPage = oForms.frmJackets.tabPocket
+                cad = oForms.frmJackets.CAD1
+            Case 13
+                oForms.frmWelcome.btnInfants.PerformClick()
+                oForms.frmInfants.tabAll.SelectedTabPage = oForms.frmInfants.tabPocket
+                cad = oForms.frmInfants.CAD1
+            Case 14
+                oForms.frmWelcome.btnToddlers.PerformClick()
+                oForms.frmToddlers.tabAll.SelectedTabPage = oForms.frmToddlers.tabPocket
+                cad = oForms.frmToddlers.CAD1
             Case 5
                 oForms.frmWelcome.btnJumpsuits.PerformClick()
                 oForms.frmJumpsuits.tabAll.SelectedTabPage = oForms.frmJumpsuits.tabPocket
