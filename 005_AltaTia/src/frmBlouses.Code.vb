@@ -780,6 +780,13 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbFTorsoDartPos_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbFTorsoDartPos.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FTorsoDartPosition = CDbl(cmbFTorsoDartPos.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbFLDartLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFLDartLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -860,6 +867,20 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbNotchWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbNotchWidth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -909,10 +930,24 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbSleeveElbowDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbSleeveElbowDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.SleeveElbowDepth = CDbl(cmbSleeveElbowDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSleeveElbow_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveElbow.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveElbowCir = CDbl(cmbSleeveElbow.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 

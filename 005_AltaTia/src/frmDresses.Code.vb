@@ -668,10 +668,24 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbSleeveElbowDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbSleeveElbowDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.SleeveElbowDepth = CDbl(cmbSleeveElbowDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSleeveElbow_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveElbow.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveElbowCir = CDbl(cmbSleeveElbow.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
@@ -798,6 +812,13 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbFTorsoDartPos_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbFTorsoDartPos.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FTorsoDartPosition = CDbl(cmbFTorsoDartPos.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbFLDartLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFLDartLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -864,6 +885,20 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("RaiseWaist")
     End Sub
 
+    Private Sub cmbCfWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCfWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CfWaistDepth = CDbl(cmbCfWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCbWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCbWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CbWaistDepth = CDbl(cmbCbWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbBlousing_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbBlousing.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -889,6 +924,20 @@ Partial Public Class frmDresses
         Handles cmbCollar.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.CollarWidth = CDbl(cmbCollar.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
@@ -983,6 +1032,20 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("ComboLength")
     End Sub
 
+    Private Sub cmbSkirtLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtFinLength = CInt(CInt(cmbSkirtLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbButton_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbButton.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -1001,6 +1064,14 @@ Partial Public Class frmDresses
         Handles cmbPleatWidth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbNumPleats_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbNumPleats.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' A count, shown as stored.
+        udtStyle.NumPleats = CInt(cmbNumPleats.Text)
         EnableSettingsByStyle("")
     End Sub
 

@@ -331,6 +331,20 @@ Partial Public Class frmInfants
         EnableSettingsByStyle("ComboLength")
     End Sub
 
+    Private Sub cmbPantLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPantLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantsFinLength = CInt(CInt(cmbPantLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbCollar_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbCollar.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -357,6 +371,13 @@ Partial Public Class frmInfants
         If bIsLoading Then Exit Sub
         udtSetting.SleeveLength = CDbl(cmbSleeveLength.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("SleeveLength")
+    End Sub
+
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbSleeveCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
@@ -579,6 +600,16 @@ Partial Public Class frmInfants
         Handles cmbCrotchEase.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.CrotchEase = CDbl(cmbCrotchEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbEase_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbEase.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.ChestEase = CDbl(cmbEase.Text) / udtGlobal.dUnits
+        ' The bicep arm drop and cap increment are refitted from the new armhole.
+        gdBicepArmDrop = 0
+        gdCapIncrement = 0
         EnableSettingsByStyle("")
     End Sub
 

@@ -358,6 +358,13 @@ Partial Public Class frmPants
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbPanelWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPanelWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantPanelWidth = CInt(CInt(cmbPanelWidth.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub

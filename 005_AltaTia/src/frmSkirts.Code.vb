@@ -420,10 +420,32 @@ Partial Public Class frmSkirts
         EnableSettingsByStyle("Flare")
     End Sub
 
+    Private Sub cmbSkirtLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' The skirt length rule reads the box back into the finished length.
+        EnableSettingsByStyle("ComboLength")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbPleatWidth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbNumPleats_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbNumPleats.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' A count, shown as stored.
+        udtStyle.NumPleats = CInt(cmbNumPleats.Text)
         EnableSettingsByStyle("")
     End Sub
 

@@ -345,6 +345,27 @@ Partial Public Class frmToddlers
         EnableSettingsByStyle("ComboLength")
     End Sub
 
+    Private Sub cmbPantLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPantLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantsFinLength = CInt(CInt(cmbPantLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtFinLength = CInt(CInt(cmbSkirtLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbFlare_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFlare.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -364,6 +385,16 @@ Partial Public Class frmToddlers
         Handles cmbWaistEase.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.WaistEase = CDbl(cmbWaistEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbEase_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbEase.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.ChestEase = CDbl(cmbEase.Text) / udtGlobal.dUnits
+        ' The bicep arm drop and cap increment are refitted from the new armhole.
+        gdBicepArmDrop = 0
+        gdCapIncrement = 0
         EnableSettingsByStyle("")
     End Sub
 
@@ -393,6 +424,13 @@ Partial Public Class frmToddlers
         If bIsLoading Then Exit Sub
         udtSetting.SleeveLength = CDbl(cmbSleeveLength.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("SleeveLength")
+    End Sub
+
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbSleeveCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
@@ -667,6 +705,13 @@ Partial Public Class frmToddlers
         Handles cmbHemCir.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PantHemCir = CInt(CInt(cmbHemCir.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbFootLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbFootLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FootLength = CDbl(cmbFootLength.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 

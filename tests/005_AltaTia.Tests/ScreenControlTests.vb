@@ -150,7 +150,7 @@ Public Class ScreenControlTests
         Return File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm"))
     End Function
 
-    ''' <summary>The pattern as the size of each piece it draws, the sketches as the symbols they place.</summary>
+    ''' <summary>The pattern as the place of each entity it draws, the sketches as the symbols they place.</summary>
     Private Shared Function Drawings(frm As Form) As String
         Dim sb As New System.Text.StringBuilder
         For Each s As String In {"CAD1", "CAD2", "CAD3"}
@@ -161,7 +161,7 @@ Public Class ScreenControlTests
                 If s <> "CAD1" Then
                     sb.Append(" " & cad.GetSymbolName(h))
                 ElseIf cad.GetEntityExtents(h, x0, y0, x1, y1) Then
-                    sb.Append(" " & Math.Round(x1 - x0, 3) & "x" & Math.Round(y1 - y0, 3))
+                    sb.Append(" " & Math.Round(x0, 3) & "," & Math.Round(y0, 3) & "," & Math.Round(x1, 3) & "," & Math.Round(y1, 3))
                 End If
                 bMore = cad.Next(h)
             Loop
@@ -238,6 +238,48 @@ Public Class ScreenControlTests
         Assert.NotEqual(lst(1), lst(3))
         Assert.Contains(">9<", lst(4))
         If iGarment <> 6 Then Assert.NotEqual(lst(3), lst(5))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Lists with no handler once: after the style that enables a list, a size picked from it is
+    ''' taken into the draft (the torso dart moves, the sleeve, skirt, legs or panel take the size)
+    ''' and, where the Style Summary lists the setting, into the summary.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, "optFTorsoDarts1", "cmbFTorsoDartPos", "2", False)>
+    <InlineData(3, "", "cmbFTorsoDartPos", "2", False)>
+    <InlineData(2, "optSleeve2,optUnderarmSeam5", "cmbSleeveElbow", "6", True)>
+    <InlineData(2, "optSleeve2", "cmbSleeveHemCir", "13", False)>
+    <InlineData(3, "optBodLength3,optFWaistStyle2", "cmbCfWaistDepth", "6", True)>
+    <InlineData(3, "optBodLength3,optBWaistStyle2", "cmbCbWaistDepth", "6", True)>
+    <InlineData(3, "optDressSkirt7", "cmbNumPleats", "6", True)>
+    <InlineData(3, "optDressSkirt4", "cmbSkirtGathers", "5", True)>
+    <InlineData(3, "optBodLength1", "cmbSkirtLength", "16", False)>
+    <InlineData(6, "optStyle10", "cmbPanelWidth", "6", False)>
+    <InlineData(8, "", "cmbSkirtLength", "16", False)>
+    <InlineData(14, "", "cmbEase", "3.250", True)>
+    <InlineData(14, "optStyle11", "cmbPantLength", "19", False)>
+    <InlineData(14, "optStyle12", "cmbSkirtLength", "16.5", False)>
+    <InlineData(13, "optStyle11", "cmbPantLength", "13", True)>
+    <InlineData(13, "optSleeve2", "cmbSleeveHemCir", "6", True)>
+    Public Sub ListTakesItsSize(iGarment As Integer, sSetup As String, sList As String, sSize As String, bOnSummary As Boolean)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sSetup.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cmb = CType(Field(frm, sList), DevExpress.XtraEditors.ComboBoxEdit)
+        OpenTab(cmb)
+        Assert.True(cmb.Enabled)
+        Dim lst As New List(Of String) From {Summary(frm), Drawings(frm)}
+        Assert.NotEqual(-1, cmb.Properties.Items.IndexOf(sSize))
+        cmb.SelectedIndex = cmb.Properties.Items.IndexOf(sSize)
+        lst.AddRange({Summary(frm), Drawings(frm)})
+        Assert.NotEqual(lst(1), lst(3))
+        If bOnSummary Then Assert.NotEqual(lst(0), lst(2))
         CloseAll(frm)
     End Sub
 
