@@ -473,7 +473,7 @@ Partial Public Class frmBlouses
     End Sub
 
     Private Sub optYokeStyle_Click(sender As Object, e As EventArgs) _
-        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click
+        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text
@@ -499,6 +499,13 @@ Partial Public Class frmBlouses
         If bIsLoading Then Exit Sub
         udtStyle.BYoke = chkBYoke.Checked
         SetStyleOptions("BYokes")
+    End Sub
+
+    Private Sub chkCasing_CheckedChanged(sender As Object, e As EventArgs) _
+        Handles chkCasing.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.Casing = chkCasing.Checked
+        SetStyleOptions("Casing")
     End Sub
 
     Private Sub chkBeltBack_CheckedChanged(sender As Object, e As EventArgs) _
@@ -773,6 +780,13 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbFTorsoDartPos_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbFTorsoDartPos.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FTorsoDartPosition = CDbl(cmbFTorsoDartPos.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbFLDartLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFLDartLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -853,6 +867,20 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbNotchWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbNotchWidth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -902,10 +930,24 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbSleeveElbowDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbSleeveElbowDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.SleeveElbowDepth = CDbl(cmbSleeveElbowDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSleeveElbow_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveElbow.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveElbowCir = CDbl(cmbSleeveElbow.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
@@ -1108,6 +1150,13 @@ Partial Public Class frmBlouses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
+    End Sub
+
     Private Sub cmbKickPleat_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbKickPleat.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -1135,6 +1184,22 @@ Partial Public Class frmBlouses
         cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
     End Sub
 
     Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) _

@@ -426,7 +426,7 @@ Partial Public Class frmDresses
     End Sub
 
     Private Sub optSkirtYoke_Click(sender As Object, e As EventArgs) _
-        Handles optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, _
+        Handles optSkirtYoke1.Click, optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, _
         optSkirtYoke6.Click, optSkirtYoke7.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LYoke = CType(CType(sender, CheckEdit).Tag, Integer)
@@ -541,7 +541,7 @@ Partial Public Class frmDresses
     End Sub
 
     Private Sub optYokeStyle_Click(sender As Object, e As EventArgs) _
-        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click
+        Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text
@@ -668,10 +668,24 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbSleeveElbowDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbSleeveElbowDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.SleeveElbowDepth = CDbl(cmbSleeveElbowDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSleeveElbow_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveElbow.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveElbowCir = CDbl(cmbSleeveElbow.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
@@ -798,6 +812,13 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbFTorsoDartPos_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbFTorsoDartPos.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FTorsoDartPosition = CDbl(cmbFTorsoDartPos.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbFLDartLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFLDartLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -864,6 +885,20 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("RaiseWaist")
     End Sub
 
+    Private Sub cmbCfWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCfWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CfWaistDepth = CDbl(cmbCfWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCbWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCbWaistDepth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CbWaistDepth = CDbl(cmbCbWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbBlousing_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbBlousing.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -889,6 +924,20 @@ Partial Public Class frmDresses
         Handles cmbCollar.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.CollarWidth = CDbl(cmbCollar.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
@@ -983,6 +1032,20 @@ Partial Public Class frmDresses
         EnableSettingsByStyle("ComboLength")
     End Sub
 
+    Private Sub cmbSkirtLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtFinLength = CInt(CInt(cmbSkirtLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbButton_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbButton.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -1001,6 +1064,14 @@ Partial Public Class frmDresses
         Handles cmbPleatWidth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbNumPleats_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbNumPleats.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' A count, shown as stored.
+        udtStyle.NumPleats = CInt(cmbNumPleats.Text)
         EnableSettingsByStyle("")
     End Sub
 
@@ -1037,6 +1108,30 @@ Partial Public Class frmDresses
         If bIsLoading Then Exit Sub
         udtSetting.BagDepth = CDbl(cmbPktBag.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
     End Sub
 
     Private Sub seFNeckUpDown_Click(sender As Object, e As EventArgs) _
@@ -1145,6 +1240,13 @@ Partial Public Class frmDresses
         seBArmLeftRight.Value = 0
         gbArmholeFlag = False
         EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
     End Sub
 
     Private Sub optGodetStyle_Click(sender As Object, e As EventArgs) _

@@ -184,11 +184,19 @@ Partial Public Class frmInfants
     End Sub
 
     Private Sub optHem_Click(sender As Object, e As EventArgs) _
-        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click
+        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click, optHem12.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.HemlineTreatment = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.HemlineTreatment = CType(sender, CheckEdit).Text
         SetInfantStyleOptions("HemTreatment")
+    End Sub
+
+    Private Sub optSkirt_Click(sender As Object, e As EventArgs) _
+        Handles optSkirt1.Click, optSkirt2.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LStyle = CType(sender, CheckEdit).Text
+        SetInfantStyleOptions("SkirtStyle")
     End Sub
 
     Private Sub optLPocket_Click(sender As Object, e As EventArgs) _
@@ -209,7 +217,8 @@ Partial Public Class frmInfants
     End Sub
 
     Private Sub optSlvCuff_Click(sender As Object, e As EventArgs) _
-        Handles optSlvCuff0.Click, optSlvCuff1.Click, optSlvCuff5.Click, optSlvCuff8.Click, optSlvCuff10.Click
+        Handles optSlvCuff0.Click, optSlvCuff1.Click, optSlvCuff5.Click, optSlvCuff8.Click, optSlvCuff10.Click, _
+        optSlvCuff20.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text
@@ -243,6 +252,13 @@ Partial Public Class frmInfants
         Handles chkShoulderPlacket.CheckedChanged
         If bIsLoading Then Exit Sub
         udtStyle.ShoulderPlacket = chkShoulderPlacket.Checked
+        SetInfantStyleOptions("")
+    End Sub
+
+    Private Sub chkLapShoulder_CheckedChanged(sender As Object, e As EventArgs) _
+        Handles chkLapShoulder.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.LappedShoulder = chkLapShoulder.Checked
         SetInfantStyleOptions("")
     End Sub
 
@@ -315,6 +331,20 @@ Partial Public Class frmInfants
         EnableSettingsByStyle("ComboLength")
     End Sub
 
+    Private Sub cmbPantLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPantLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantsFinLength = CInt(CInt(cmbPantLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbCollar_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbCollar.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -341,6 +371,13 @@ Partial Public Class frmInfants
         If bIsLoading Then Exit Sub
         udtSetting.SleeveLength = CDbl(cmbSleeveLength.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("SleeveLength")
+    End Sub
+
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbSleeveCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
@@ -493,6 +530,13 @@ Partial Public Class frmInfants
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
+    End Sub
+
     Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbPktOpen.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -514,6 +558,30 @@ Partial Public Class frmInfants
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
+    End Sub
+
     Private Sub cmbFCrotchExt_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFCrotchExt.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -532,6 +600,16 @@ Partial Public Class frmInfants
         Handles cmbCrotchEase.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.CrotchEase = CDbl(cmbCrotchEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbEase_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbEase.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.ChestEase = CDbl(cmbEase.Text) / udtGlobal.dUnits
+        ' The bicep arm drop and cap increment are refitted from the new armhole.
+        gdBicepArmDrop = 0
+        gdCapIncrement = 0
         EnableSettingsByStyle("")
     End Sub
 

@@ -196,7 +196,7 @@ Partial Public Class frmJackets
 
     Private Sub optClosure_Click(sender As Object, e As EventArgs) _
         Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, _
-        optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click
+        optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure17.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.UClosure = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.UClosure = CType(sender, CheckEdit).Text
@@ -527,6 +527,13 @@ Partial Public Class frmJackets
         SetStyleOptions("BYokes")
     End Sub
 
+    Private Sub chkCasing_CheckedChanged(sender As Object, e As EventArgs) _
+        Handles chkCasing.CheckedChanged
+        If bIsLoading Then Exit Sub
+        udtStyle.Casing = chkCasing.Checked
+        SetStyleOptions("Casing")
+    End Sub
+
     Private Sub chkBeltBack_CheckedChanged(sender As Object, e As EventArgs) _
         Handles chkBeltBack.CheckedChanged
         If bIsLoading Then Exit Sub
@@ -721,6 +728,13 @@ Partial Public Class frmJackets
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbFTorsoDartPos_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbFTorsoDartPos.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FTorsoDartPosition = CDbl(cmbFTorsoDartPos.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbFLDartLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFLDartLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -806,10 +820,24 @@ Partial Public Class frmJackets
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbSleeveElbowDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbSleeveElbowDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.SleeveElbowDepth = CDbl(cmbSleeveElbowDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSleeveElbow_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveElbow.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveElbowCir = CDbl(cmbSleeveElbow.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
@@ -883,6 +911,20 @@ Partial Public Class frmJackets
         Handles cmbCollar.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.CollarWidth = CDbl(cmbCollar.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
@@ -1092,6 +1134,13 @@ Partial Public Class frmJackets
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
+    End Sub
+
     Private Sub cmbFYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFYokeDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -1174,6 +1223,30 @@ Partial Public Class frmJackets
         If bIsLoading Then Exit Sub
         udtSetting.BagDepth = CDbl(cmbPktBag.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
     End Sub
 
     Private Sub cmbStretch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -138,7 +138,7 @@ Partial Public Class frmPants
     Private Sub optClosure_Click(sender As Object, e As EventArgs) _
         Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, _
         optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure9.Click, _
-        optClosure10.Click
+        optClosure10.Click, optClosure15.Click, optClosure16.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LClosure = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.LClosure = CType(sender, CheckEdit).Text
@@ -216,7 +216,8 @@ Partial Public Class frmPants
         Handles optStyle1.Click, optStyle2.Click, optStyle3.Click, optStyle4.Click, optStyle5.Click, optStyle6.Click, _
         optStyle7.Click, optStyle8.Click, optStyle9.Click, optStyle10.Click, optStyle11.Click, _
         optStyle12.Click, optStyle13.Click, optStyle14.Click, optStyle15.Click, optStyle16.Click, _
-        optStyle17.Click, optStyle18.Click, optStyle19.Click, optStyle20.Click, optStyle21.Click
+        optStyle17.Click, optStyle18.Click, optStyle19.Click, optStyle20.Click, optStyle21.Click, _
+        optStyle22.Click, optStyle23.Click, optStyle24.Click, optStyle25.Click
         gActiveCAD = CAD1
         ' The Tag is the option number and the caption its name.
         udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)
@@ -354,6 +355,13 @@ Partial Public Class frmPants
         Handles cmbHipDepth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.HipDepth = CDbl(cmbHipDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPanelWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPanelWidth.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantPanelWidth = CInt(CInt(cmbPanelWidth.Text) / udtGlobal.dUnits)
         EnableSettingsByStyle("")
     End Sub
 
@@ -531,6 +539,30 @@ Partial Public Class frmPants
         If bIsLoading Then Exit Sub
         udtSetting.BagDepth = CDbl(cmbPktBag.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
     End Sub
 
     Private Sub seFPantUpDown_Click(sender As Object, e As EventArgs) _

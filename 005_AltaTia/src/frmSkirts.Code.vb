@@ -420,10 +420,32 @@ Partial Public Class frmSkirts
         EnableSettingsByStyle("Flare")
     End Sub
 
+    Private Sub cmbSkirtLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' The skirt length rule reads the box back into the finished length.
+        EnableSettingsByStyle("ComboLength")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbPleatWidth.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbNumPleats_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbNumPleats.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        ' A count, shown as stored.
+        udtStyle.NumPleats = CInt(cmbNumPleats.Text)
         EnableSettingsByStyle("")
     End Sub
 
@@ -537,6 +559,30 @@ Partial Public Class frmSkirts
         If bIsLoading Then Exit Sub
         udtSetting.BagDepth = CDbl(cmbPktBag.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
     End Sub
 
     Private Sub optWaistFit_Click(sender As Object, e As EventArgs) _

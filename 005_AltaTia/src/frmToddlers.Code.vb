@@ -184,7 +184,7 @@ Partial Public Class frmToddlers
     End Sub
 
     Private Sub optHem_Click(sender As Object, e As EventArgs) _
-        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click
+        Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem8.Click, optHem12.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.HemlineTreatment = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.HemlineTreatment = CType(sender, CheckEdit).Text
@@ -221,7 +221,7 @@ Partial Public Class frmToddlers
 
     Private Sub optSlvCuff_Click(sender As Object, e As EventArgs) _
         Handles optSlvCuff0.Click, optSlvCuff1.Click, optSlvCuff5.Click, optSlvCuff8.Click, optSlvCuff10.Click, _
-        optSlvCuff14.Click, optSlvCuff16.Click, optSlvCuff19.Click
+        optSlvCuff14.Click, optSlvCuff16.Click, optSlvCuff19.Click, optSlvCuff20.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text
@@ -345,6 +345,27 @@ Partial Public Class frmToddlers
         EnableSettingsByStyle("ComboLength")
     End Sub
 
+    Private Sub cmbPantLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPantLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.PantsFinLength = CInt(CInt(cmbPantLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtFinLength = CInt(CInt(cmbSkirtLength.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbSkirtGathers_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SkirtGathers = CDbl(cmbSkirtGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
     Private Sub cmbFlare_SelectedIndexChanged(sender As Object, e As EventArgs) _
         Handles cmbFlare.SelectedIndexChanged
         If bIsLoading Then Exit Sub
@@ -364,6 +385,16 @@ Partial Public Class frmToddlers
         Handles cmbWaistEase.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.WaistEase = CDbl(cmbWaistEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbEase_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbEase.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.ChestEase = CDbl(cmbEase.Text) / udtGlobal.dUnits
+        ' The bicep arm drop and cap increment are refitted from the new armhole.
+        gdBicepArmDrop = 0
+        gdCapIncrement = 0
         EnableSettingsByStyle("")
     End Sub
 
@@ -393,6 +424,13 @@ Partial Public Class frmToddlers
         If bIsLoading Then Exit Sub
         udtSetting.SleeveLength = CDbl(cmbSleeveLength.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("SleeveLength")
+    End Sub
+
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle("")
     End Sub
 
     Private Sub cmbSleeveCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
@@ -538,6 +576,13 @@ Partial Public Class frmToddlers
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmdCap_Click(sender As Object, e As EventArgs) _
+        Handles cmdCapUp.Click, cmdCapDown.Click, cmdCapReset.Click
+        If bIsLoading Then Exit Sub
+        ' Up and Down step the sleeve cap ease by 0.1; Reset puts it back to 0.
+        SetCapEase(If(sender Is cmdCapUp, 0.1, If(sender Is cmdCapDown, -0.1, 0)))
+    End Sub
+
     Private Sub optBodLength_Click(sender As Object, e As EventArgs) _
         Handles optBodLength0.Click, optBodLength1.Click, optBodLength2.Click, optBodLength3.Click, _
         optBodLength4.Click
@@ -548,11 +593,20 @@ Partial Public Class frmToddlers
     End Sub
 
     Private Sub optSkirtYoke_Click(sender As Object, e As EventArgs) _
-        Handles optSkirtYoke2.Click, optSkirtYoke3.Click
+        Handles optSkirtYoke1.Click, optSkirtYoke2.Click, optSkirtYoke3.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.LYoke = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.LYoke = CType(sender, CheckEdit).Text
         SetToddlerStyleOptions("SkirtYoke")
+    End Sub
+
+    Private Sub optSkirt_Click(sender As Object, e As EventArgs) _
+        Handles optSkirt1.Click, optSkirt2.Click, optSkirt3.Click, optSkirt4.Click, optSkirt5.Click, optSkirt6.Click, _
+        optSkirt7.Click, optSkirt8.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LStyle = CType(sender, CheckEdit).Text
+        SetToddlerStyleOptions("SkirtStyle")
     End Sub
 
     Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) _
@@ -583,12 +637,45 @@ Partial Public Class frmToddlers
         EnableSettingsByStyle("")
     End Sub
 
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, _
+        cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, _
+        cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        SetPocketStyle(Array.IndexOf(cmbPocket, sender))
+    End Sub
+
+    Private Sub cmbPktSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, _
+        cmbPktHeight4.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, _
+        cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("PktSize")
+    End Sub
+
+    Private Sub cmbFlapSize_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, _
+        cmbPktHeight8.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, _
+        cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        EnableSettingsByStyle("FlapSize")
+    End Sub
+
     Private Sub optLegCut_Click(sender As Object, e As EventArgs) _
         Handles optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click
         ' The Tag is the option number and the caption its name.
         udtStyle.PantLegStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.PantLegStyle = CType(sender, CheckEdit).Text
         SetToddlerStyleOptions("PantLegStyle")
+    End Sub
+
+    Private Sub optLeotardLegCut_Click(sender As Object, e As EventArgs) _
+        Handles optLeotardLegCut1.Click, optLeotardLegCut2.Click, optLeotardLegCut3.Click, optLeotardLegCut4.Click, _
+        optLeotardLegCut5.Click, optLeotardLegCut6.Click
+        ' The Tag is the option number and the caption its name.
+        udtStyle.LeotardLegStyle = CType(CType(sender, CheckEdit).Tag, Integer)
+        udtStyleText.LeotardLegStyle = CType(sender, CheckEdit).Text
+        SetToddlerStyleOptions("LeotardLegStyle")
     End Sub
 
     Private Sub optPantLength_Click(sender As Object, e As EventArgs) _
@@ -618,6 +705,13 @@ Partial Public Class frmToddlers
         Handles cmbHemCir.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         udtSetting.PantHemCir = CInt(CInt(cmbHemCir.Text) / udtGlobal.dUnits)
+        EnableSettingsByStyle("")
+    End Sub
+
+    Private Sub cmbFootLength_SelectedIndexChanged(sender As Object, e As EventArgs) _
+        Handles cmbFootLength.SelectedIndexChanged
+        If bIsLoading Then Exit Sub
+        udtSetting.FootLength = CDbl(cmbFootLength.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 

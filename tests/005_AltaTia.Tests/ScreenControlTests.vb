@@ -1,0 +1,286 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports AltaTia
+
+''' <summary>
+''' Controls of the garment screens that take the user's pick into the style and redraw it: the
+''' sleeve cap buttons, check boxes, options and lists of each screen, as the user clicks them.
+''' </summary>
+Public Class ScreenControlTests
+
+    ''' <summary>Home on the sample chart of the garment's age, then the garment's screen.</summary>
+    Private Shared Function OpenScreen(iGarment As Integer) As Form
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_" & If(iGarment = 13, "Infant", If(iGarment = 14, "Toddler", "Child")))
+        Select Case iGarment
+            Case 2 : oForms.frmWelcome.btnBlouses.PerformClick() : Return oForms.frmBlouses
+            Case 3 : oForms.frmWelcome.btnDresses.PerformClick() : Return oForms.frmDresses
+            Case 4 : oForms.frmWelcome.btnJackets.PerformClick() : Return oForms.frmJackets
+            Case 5 : oForms.frmWelcome.btnJumpsuits.PerformClick() : Return oForms.frmJumpsuits
+            Case 6 : oForms.frmWelcome.btnPants.PerformClick() : Return oForms.frmPants
+            Case 8 : oForms.frmWelcome.btnSkirts.PerformClick() : Return oForms.frmSkirts
+            Case 13 : oForms.frmWelcome.btnInfants.PerformClick() : Return oForms.frmInfants
+            Case 14 : oForms.frmWelcome.btnToddlers.PerformClick() : Return oForms.frmToddlers
+        End Select
+        Return Nothing
+    End Function
+
+    Private Shared Function Field(frm As Form, sName As String) As Control
+        Return CType(frm.GetType().GetField("_" & sName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Control)
+    End Function
+
+    ''' <summary>A click on an option or button, as the mouse gives it.</summary>
+    Private Shared Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The tab page holding a control, opened as the user opens it.</summary>
+    Private Shared Sub OpenTab(c As Control)
+        Dim page = c.Parent
+        Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+            page = page.Parent
+        Loop
+        CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+    End Sub
+
+    ''' <summary>The summed length of every entity drawn in a CAD view.</summary>
+    Private Shared Function DrawnLength(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long, dLength, dSum As Double
+        Dim bOK As Boolean = cad.First(h)
+        While bOK
+            If cad.EntityLength(h, dLength) Then dSum += dLength
+            bOK = cad.Next(h)
+        End While
+        Return Math.Round(dSum, 3)
+    End Function
+
+    Private Shared Sub CloseAll(frm As Form)
+        Dim sErr As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
+        Assert.False(File.Exists(sErr), If(File.Exists(sErr), File.ReadAllText(sErr), ""))
+        frm.Dispose()
+        Global.AltaTia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Pants and Toddlers Tights and the Jumpsuits Bodysuit draw whole legs down to the hem: the
+    ''' legs reach the hem, the crotch depth plus the pant length below the waist (they were
+    ''' near-full circles, or crossing lines at the waist, with the hem ends left at the origin).
+    ''' </summary>
+    <Theory>
+    <InlineData(6, "optStyle19")>
+    <InlineData(14, "optStyle20")>
+    <InlineData(5, "optStyle20")>
+    Public Sub TightsAndBodysuitDrawWholeLegs(iGarment As Integer, sStyle As String)
+        Dim frm = OpenScreen(iGarment)
+        Dim opt = Field(frm, sStyle)
+        OpenTab(opt)
+        Click(opt)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dBottom As Double = Double.MaxValue
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then dBottom = Math.Min(dBottom, Math.Min(y0, y1))
+            bMore = cad.Next(h)
+        Loop
+        ' The waist lies at Y 0; the hems at the crotch depth plus the pant length below it.
+        Dim dHem As Double = modGlobals.gdCrotchDepth + modStructures.udtSetting.PantsFinLength
+        Assert.True(dBottom <= -dHem, dBottom & " above " & -dHem)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' A Set In sleeve: Cap Up twice, Down once, then Reset; the cap ease steps 0.1, 0.2, 0.1, 0, the
+    ''' cap difference (the Style Summary's Sleeve Cap Ease) and the drawn sleeve follow each click,
+    ''' and Reset gives back the first draft.
+    ''' </summary>
+    <Theory>
+    <InlineData(2)>
+    <InlineData(14)>
+    Public Sub CapButtonsStepTheSleeveCapEase(iGarment As Integer)
+        Dim frm = OpenScreen(iGarment)
+        Dim opt = Field(frm, "optSleeve2")
+        OpenTab(opt)
+        Click(opt)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dDiff As Double = modGlobals.gdCapDiff, dLength As Double = DrawnLength(cad)
+        Dim lst As New List(Of Double)
+        For Each sButton As String In {"cmdCapUp", "cmdCapUp", "cmdCapDown", "cmdCapReset"}
+            CType(Field(frm, sButton), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            lst.Add(modStructures.udtSetting.SleeveCapEase)
+            If sButton <> "cmdCapReset" Then
+                Assert.True(modGlobals.gdCapDiff > dDiff, sButton & " " & modGlobals.gdCapDiff)
+                Assert.NotEqual(dLength, DrawnLength(cad))
+            End If
+        Next
+        Assert.Equal({0.1, 0.2, 0.1, 0.0}, lst.ToArray())
+        Assert.Equal(dDiff, modGlobals.gdCapDiff)
+        Assert.Equal(dLength, DrawnLength(cad))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Tops and Jackets Classic: Waistline Casing ticked draws the casing; Infants Shirt: Lapped
+    ''' Shoulder ticked draws the lapped shoulder. Unticked, the first draft comes back.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, "chkCasing")>
+    <InlineData(4, "chkCasing")>
+    <InlineData(13, "chkLapShoulder")>
+    Public Sub TickedDetailIsDrawn(iGarment As Integer, sBox As String)
+        Dim frm = OpenScreen(iGarment)
+        Dim chk = CType(Field(frm, sBox), DevExpress.XtraEditors.CheckEdit)
+        OpenTab(chk)
+        Assert.True(chk.Enabled)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dLength As Double = DrawnLength(cad)
+        chk.Checked = True
+        Assert.True(If(sBox = "chkCasing", modStructures.udtStyle.Casing, modStructures.udtStyle.LappedShoulder))
+        Assert.NotEqual(dLength, DrawnLength(cad))
+        chk.Checked = False
+        Assert.Equal(dLength, DrawnLength(cad))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>The Style Summary page as its tab writes it, then the patterns shown again.</summary>
+    Private Shared Function Summary(frm As Form) As String
+        Dim tab = CType(Field(frm, "tabPatterns"), DevExpress.XtraTab.XtraTabControl)
+        tab.SelectedTabPage = CType(Field(frm, "tabSummary"), DevExpress.XtraTab.XtraTabPage)
+        tab.SelectedTabPage = tab.TabPages(0)
+        Return File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm"))
+    End Function
+
+    ''' <summary>The pattern as the place of each entity it draws, the sketches as the symbols they place.</summary>
+    Private Shared Function Drawings(frm As Form) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each s As String In {"CAD1", "CAD2", "CAD3"}
+            Dim cad = CType(Field(frm, s), CADEngine.NET.CADControl)
+            Dim h As Long = -1, x0, y0, x1, y1 As Double
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                If s <> "CAD1" Then
+                    sb.Append(" " & cad.GetSymbolName(h))
+                ElseIf cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                    sb.Append(" " & Math.Round(x0, 3) & "," & Math.Round(y0, 3) & "," & Math.Round(x1, 3) & "," & Math.Round(y1, 3))
+                End If
+                bMore = cad.Next(h)
+            Loop
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>
+    ''' Options once left out of their group's handler (Pants styles and closures, Jackets' Front
+    ''' Opening, Tie Front yokes, Footies, Mittens, the yoke skirts) and the leotard leg cuts and
+    ''' toddler and infant skirts: after the style that offers them, one option of the group and then
+    ''' the other is clicked; the pattern or the sketches change, and the second option's name shows
+    ''' on the Style Summary where the summary lists its group.
+    ''' </summary>
+    <Theory>
+    <InlineData(6, "", "optStyle22", "optStyle24", True)>
+    <InlineData(6, "optWaist3", "optClosure15", "optClosure16", True)>
+    <InlineData(4, "", "optClosure1", "optClosure17", True)>
+    <InlineData(2, "chkFYoke", "optYokeStyle1", "optYokeStyle4", False)>
+    <InlineData(3, "chkFYoke", "optYokeStyle1", "optYokeStyle4", False)>
+    <InlineData(5, "chkFYoke", "optYokeStyle1", "optYokeStyle4", False)>
+    <InlineData(14, "optStyle14", "optHem0", "optHem12", False)>
+    <InlineData(13, "optStyle11", "optHem0", "optHem12", False)>
+    <InlineData(14, "optSleeve2", "optSlvCuff1", "optSlvCuff20", True)>
+    <InlineData(13, "optSleeve2", "optSlvCuff1", "optSlvCuff20", True)>
+    <InlineData(14, "optStyle12,optSkirt3", "optSkirtYoke2", "optSkirtYoke1", False)>
+    <InlineData(3, "optDressSkirt6", "optSkirtYoke2", "optSkirtYoke1", True)>
+    <InlineData(5, "optStyle19", "optLeotardLegCut3", "optLeotardLegCut4", False)>
+    <InlineData(14, "optStyle28", "optLeotardLegCut3", "optLeotardLegCut4", False)>
+    <InlineData(14, "optStyle8", "optSkirt2", "optSkirt4", True)>
+    <InlineData(13, "optStyle8", "optSkirt1", "optSkirt2", True)>
+    Public Sub OptionTakesItsStyle(iGarment As Integer, sSetup As String, sFirst As String, sSecond As String, bOnSummary As Boolean)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sSetup.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim c = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(c)
+            Assert.True(c.Enabled, sName)
+            If sName.StartsWith("chk") Then c.Checked = True Else Click(c)
+        Next
+        Dim lst As New List(Of String)
+        For Each sName In {sFirst, sSecond}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+            lst.Add(Summary(frm))
+            lst.Add(Drawings(frm))
+        Next
+        If bOnSummary Then Assert.Contains(">" & CType(Field(frm, sSecond), Control).Text & "<", lst(2))
+        Assert.NotEqual(lst(1), lst(3))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Applied Pockets: a pocket (slot 1) or flap (slot 5) picked on the Pocket tab shows on the Style
+    ''' Summary and in the drafts (Pants and Skirts place it on the sketch), and a size typed into its
+    ''' height or width box is taken into the summary and the draft.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, 1)>
+    <InlineData(14, 5)>
+    <InlineData(6, 1)>
+    Public Sub PocketPickAndSizeReachTheDraft(iGarment As Integer, iSlot As Integer)
+        Dim frm = OpenScreen(iGarment)
+        OpenTab(modControlArrays.cmbPocket(iSlot))
+        Dim lst As New List(Of String) From {Summary(frm), Drawings(frm)}
+        modControlArrays.cmbPocket(iSlot).SelectedIndex = modControlArrays.cmbPocket(iSlot).Properties.Items.IndexOf("Pointed")
+        lst.AddRange({Summary(frm), Drawings(frm)})
+        Dim cmbSize = If(iSlot < 5, modControlArrays.cmbPocketHeight(iSlot), modControlArrays.cmbPocketWidth(iSlot))
+        Assert.True(cmbSize.Enabled)
+        cmbSize.Text = "9"
+        lst.AddRange({Summary(frm), Drawings(frm)})
+        Assert.Contains(">Pointed<", lst(2))
+        Assert.NotEqual(lst(1), lst(3))
+        Assert.Contains(">9<", lst(4))
+        If iGarment <> 6 Then Assert.NotEqual(lst(3), lst(5))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Lists with no handler once: after the style that enables a list, a size picked from it is
+    ''' taken into the draft (the torso dart moves, the sleeve, skirt, legs or panel take the size)
+    ''' and, where the Style Summary lists the setting, into the summary.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, "optFTorsoDarts1", "cmbFTorsoDartPos", "2", False)>
+    <InlineData(3, "", "cmbFTorsoDartPos", "2", False)>
+    <InlineData(2, "optSleeve2,optUnderarmSeam5", "cmbSleeveElbow", "6", True)>
+    <InlineData(2, "optSleeve2", "cmbSleeveHemCir", "13", False)>
+    <InlineData(3, "optBodLength3,optFWaistStyle2", "cmbCfWaistDepth", "6", True)>
+    <InlineData(3, "optBodLength3,optBWaistStyle2", "cmbCbWaistDepth", "6", True)>
+    <InlineData(3, "optDressSkirt7", "cmbNumPleats", "6", True)>
+    <InlineData(3, "optDressSkirt4", "cmbSkirtGathers", "5", True)>
+    <InlineData(3, "optBodLength1", "cmbSkirtLength", "16", False)>
+    <InlineData(6, "optStyle10", "cmbPanelWidth", "6", False)>
+    <InlineData(8, "", "cmbSkirtLength", "16", False)>
+    <InlineData(14, "", "cmbEase", "3.250", True)>
+    <InlineData(14, "optStyle11", "cmbPantLength", "19", False)>
+    <InlineData(14, "optStyle12", "cmbSkirtLength", "16.5", False)>
+    <InlineData(13, "optStyle11", "cmbPantLength", "13", True)>
+    <InlineData(13, "optSleeve2", "cmbSleeveHemCir", "6", True)>
+    Public Sub ListTakesItsSize(iGarment As Integer, sSetup As String, sList As String, sSize As String, bOnSummary As Boolean)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sSetup.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cmb = CType(Field(frm, sList), DevExpress.XtraEditors.ComboBoxEdit)
+        OpenTab(cmb)
+        Assert.True(cmb.Enabled)
+        Dim lst As New List(Of String) From {Summary(frm), Drawings(frm)}
+        Assert.NotEqual(-1, cmb.Properties.Items.IndexOf(sSize))
+        cmb.SelectedIndex = cmb.Properties.Items.IndexOf(sSize)
+        lst.AddRange({Summary(frm), Drawings(frm)})
+        Assert.NotEqual(lst(1), lst(3))
+        If bOnSummary Then Assert.NotEqual(lst(0), lst(2))
+        CloseAll(frm)
+    End Sub
+
+End Class
