@@ -421,7 +421,7 @@ Partial Public Class frmBlouses
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text
-        SetStyleOptions("SleeveCuffs")
+        SetStyleOptions("SleeveCuff")
     End Sub
 
     Private Sub optSlvLength_Click(sender As Object, e As EventArgs) _
@@ -477,7 +477,7 @@ Partial Public Class frmBlouses
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text
-        SetStyleOptions("YokeSeamStyles")
+        SetStyleOptions("YokeseamStyles")
     End Sub
 
     Private Sub chkBKickPleat_CheckedChanged(sender As Object, e As EventArgs) _

@@ -126,7 +126,7 @@ Partial Public Class frmDresses
                     SetStyleOptions("PocketTab")
                 Case e.Page Is tabSkirt
                     giComponentFlag = 5
-                    SetStyleOptions("SkirtTab")
+                    SetStyleOptions("DressSkirtTab")
                 Case giComponentFlag <> 1
                     giComponentFlag = 1
                     SetStyleOptions("")
@@ -474,7 +474,7 @@ Partial Public Class frmDresses
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text
-        SetStyleOptions("SleeveCuffs")
+        SetStyleOptions("SleeveCuff")
     End Sub
 
     Private Sub optSlvLength_Click(sender As Object, e As EventArgs) _
@@ -545,7 +545,7 @@ Partial Public Class frmDresses
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text
-        SetStyleOptions("YokeSeamStyles")
+        SetStyleOptions("YokeseamStyles")
     End Sub
 
     Private Sub chkBKickPleat_CheckedChanged(sender As Object, e As EventArgs) _

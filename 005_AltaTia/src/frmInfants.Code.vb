@@ -162,7 +162,7 @@ Partial Public Class frmInfants
         ' The Tag is the option number and the caption its name.
         udtStyle.UClosure = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.UClosure = CType(sender, CheckEdit).Text
-        SetInfantStyleOptions("UClosure")
+        SetInfantStyleOptions("Closure")
     End Sub
 
     Private Sub optCollar_Click(sender As Object, e As EventArgs) _
@@ -172,7 +172,7 @@ Partial Public Class frmInfants
         ' The Tag is the option number and the caption its name.
         udtStyle.CollarStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.CollarStyle = CType(sender, CheckEdit).Text
-        SetInfantStyleOptions("CollarStyle")
+        SetInfantStyleOptions("Collar")
     End Sub
 
     Private Sub optFNeck_Click(sender As Object, e As EventArgs) _
@@ -222,7 +222,7 @@ Partial Public Class frmInfants
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text
-        SetInfantStyleOptions("SleeveCuffs")
+        SetInfantStyleOptions("SleeveCuff")
     End Sub
 
     Private Sub optStyle_Click(sender As Object, e As EventArgs) _

@@ -447,7 +447,7 @@ Partial Public Class frmJackets
         ' The Tag is the option number and the caption its name.
         udtStyle.SleeveCuff = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.SleeveCuff = CType(sender, CheckEdit).Text
-        SetStyleOptions("SleeveCuffs")
+        SetStyleOptions("SleeveCuff")
     End Sub
 
     Private Sub optSlvLength_Click(sender As Object, e As EventArgs) _
@@ -503,7 +503,7 @@ Partial Public Class frmJackets
         ' The Tag is the option number and the caption its name.
         udtStyle.YokeStyle = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.YokeStyle = CType(sender, CheckEdit).Text
-        SetStyleOptions("YokeSeamStyles")
+        SetStyleOptions("YokeseamStyles")
     End Sub
 
     Private Sub chkBKickPleat_CheckedChanged(sender As Object, e As EventArgs) _

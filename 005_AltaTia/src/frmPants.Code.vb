@@ -174,7 +174,7 @@ Partial Public Class frmPants
         ' The Tag is the option number and the caption its name.
         udtStyle.LDarts = CType(CType(sender, CheckEdit).Tag, Integer)
         udtStyleText.LDarts = CType(sender, CheckEdit).Text
-        SetStyleOptions("DartStyle")
+        SetStyleOptions("PantDartStyle")
     End Sub
 
     Private Sub optLPocket_Click(sender As Object, e As EventArgs) _

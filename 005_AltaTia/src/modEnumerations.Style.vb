@@ -629,21 +629,21 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.CollarStyle, codes from the optCollar option tags
     Friend Enum CollarTypes
-        CollarStand = 100
+        CollarStand = 5
         FittedHood = 16
-        FlatCollar = 101
+        FlatCollar = 13
         Flounce = 22
         FrenchFacing = 102
-        GatheredCollar = 103
+        GatheredCollar = 35
         KnitBand = 8
         LapelCollar = 104
         NoCollar = 0
-        PeterPanCollar = 105
+        PeterPanCollar = 14
         Ribbing = 29
         Ruffle = 12
-        SailorCollar = 106
-        ShirtCollar = 107
-        SquareCollar = 108
+        SailorCollar = 19
+        ShirtCollar = 2
+        SquareCollar = 15
         TurtleNeck = 9
     End Enum
 

@@ -283,4 +283,63 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Options whose handler once named a rule its screen's style routine has under another name: after
+    ''' the clicks (a check box ticked, an option clicked, the tab of the last control opened), the rule
+    ''' has set the control it governs: a cuff opens the sleeve plackets, the Skirt tab offers the skirts
+    ''' of the bodice length, a curved yoke clears the front styleline, trouser pleats keep two front
+    ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(3, "", "optDressSkirt20.Enabled", False)>
+    <InlineData(2, "optFDarts1,chkFYoke,optYokeStyle2", "optFDarts0.Checked", True)>
+    <InlineData(4, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(5, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(6, "optLDarts2", "optFWaistDarts0.Enabled", False)>
+    <InlineData(14, "optClosure1", "cmbButton.Enabled", True)>
+    <InlineData(14, "optCollar14", "cmbCollar.Enabled", True)>
+    <InlineData(14, "optSleeve2,optSlvCuff1", "cmbSleeveCuffLength.Enabled", True)>
+    <InlineData(13, "optClosure3", "cmbButton.Enabled", False)>
+    <InlineData(13, "optCollar14", "cmbCollar.Enabled", True)>
+    <InlineData(13, "optSleeve2,optSlvCuff1", "cmbSleeveCuffLength.Enabled", True)>
+    Public Sub OptionRunsItsRule(iGarment As Integer, sClicks As String, sCheck As String, bExpected As Boolean)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sClicks.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim c = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(c)
+            Assert.True(c.Enabled, sName)
+            If sName.StartsWith("chk") Then c.Checked = True Else Click(c)
+        Next
+        Dim sControl As String = sCheck.Split("."c)(0)
+        OpenTab(Field(frm, sControl))
+        Assert.Equal(bExpected, CBool(CallByName(Field(frm, sControl), sCheck.Split("."c)(1), CallType.Get)))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Toddlers Shirt, Collar tab: each collar whose width the screen offers is drawn, and a width picked
+    ''' from its list redraws it (the collar tab stayed empty for these collars).
+    ''' </summary>
+    <Theory>
+    <InlineData("optCollar2")>
+    <InlineData("optCollar13")>
+    <InlineData("optCollar14")>
+    <InlineData("optCollar15")>
+    <InlineData("optCollar35")>
+    Public Sub ToddlerCollarIsDrawnToItsWidth(sCollar As String)
+        Dim frm = OpenScreen(14)
+        Dim opt = Field(frm, sCollar)
+        OpenTab(opt)
+        Click(opt)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dLength As Double = DrawnLength(cad)
+        Assert.True(dLength > 0, sCollar)
+        Dim cmb = CType(Field(frm, "cmbCollar"), DevExpress.XtraEditors.ComboBoxEdit)
+        Assert.True(cmb.Enabled)
+        cmb.SelectedIndex = cmb.Properties.Items.IndexOf("1")
+        Assert.NotEqual(dLength, DrawnLength(cad))
+        CloseAll(frm)
+    End Sub
+
 End Class
