@@ -81,10 +81,10 @@ Module modStyleConstants
     Friend Const iUNDERCOLLAR As Integer = 102
 
     ' modPatterns.vb, compared with udtStyle.YokeSeam (optYokeSeam tags)
-    Friend Const YOK_CHEST As Integer = 100
-    Friend Const YOK_SHOULD As Integer = 101
-    Friend Const YOK_ARM As Integer = 102
-    Friend Const YOK_NECK As Integer = 103
+    Friend Const YOK_CHEST As Integer = 3
+    Friend Const YOK_SHOULD As Integer = 2
+    Friend Const YOK_ARM As Integer = 1
+    Friend Const YOK_NECK As Integer = 4
 
     ' modPatterns.vb, compared with udtStyle.BDarts (optBDarts tags)
     Friend Const DRT_SHOULDER As Integer = 100

@@ -342,4 +342,36 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>The layers a CAD view draws on, in order; each pattern piece has a layer of its own.</summary>
+    Private Shared Function Layers(cad As CADEngine.NET.CADControl) As String
+        Dim lst As New SortedSet(Of Integer)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            lst.Add(cad.GetLayer(h))
+            bMore = cad.Next(h)
+        Loop
+        Return String.Join(",", lst)
+    End Function
+
+    ''' <summary>
+    ''' Tops Classic: a front or back yoke at the seam picked is drawn with the rest of its side, beside
+    ''' the other side (the yoked side was left off): the front (layer 100), the back (104) and the
+    ''' front or back yoke (131, 132). The other yoke box is ticked and cleared first.
+    ''' </summary>
+    <Theory>
+    <InlineData("chkFYoke", "chkBYoke", "optYokeSeam1", "100,104,131")>
+    <InlineData("chkFYoke", "chkBYoke", "optYokeSeam4", "100,104,131")>
+    <InlineData("chkBYoke", "chkFYoke", "optYokeSeam1", "100,104,132")>
+    Public Sub YokeIsDrawnWithItsSide(sYoke As String, sOther As String, sSeam As String, sLayers As String)
+        Dim frm = OpenScreen(2)
+        Dim chk = CType(Field(frm, sOther), DevExpress.XtraEditors.CheckEdit)
+        chk.Checked = True
+        chk.Checked = False
+        CType(Field(frm, sYoke), DevExpress.XtraEditors.CheckEdit).Checked = True
+        Click(Field(frm, sSeam))
+        Assert.Equal(sLayers, Layers(CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)))
+        CloseAll(frm)
+    End Sub
+
 End Class
