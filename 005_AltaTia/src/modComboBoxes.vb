@@ -421,6 +421,8 @@ Module modComboBoxes
         ShowSetting(cmbNeckPoint, udtSetting.NeckPoint)
         ShowSetting(cmbNeckWidth, udtSetting.NeckWidth)
         ShowSetting(cmbArmhole, udtSetting.ArmDropSetting)
+        ShowSetting(cmbFTorsoDartPosition, udtSetting.FTorsoDartPosition)
+        ShowSetting(cmbBTorsoDartPosition, udtSetting.BTorsoDartPosition)
         ShowSetting(cmbButton, udtSetting.ButtonWidth)
         ShowSetting(cmbCollar, udtSetting.CollarWidth)
         ShowSetting(cmbCollarBandHeight, udtSetting.CollarBandHeight)

@@ -374,4 +374,22 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' A fresh Tops or Jumpsuits screen shows the torso dart positions it drafts with in its Torso
+    ''' Dart Position lists, as its other lists show their settings.
+    ''' </summary>
+    <Theory>
+    <InlineData(2)>
+    <InlineData(5)>
+    Public Sub TorsoDartPositionsShowOnAFreshScreen(iGarment As Integer)
+        Dim frm = OpenScreen(iGarment)
+        Dim lst As New List(Of String)
+        For Each d In {modStructures.udtSetting.FTorsoDartPosition, modStructures.udtSetting.BTorsoDartPosition}
+            lst.Add(Math.Round(d * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits).ToString)
+        Next
+        Assert.DoesNotContain("0", lst)
+        Assert.Equal(lst, {Field(frm, "cmbFTorsoDartPos").Text, Field(frm, "cmbBTorsoDartPos").Text})
+        CloseAll(frm)
+    End Sub
+
 End Class
