@@ -283,4 +283,113 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Options whose handler once named a rule its screen's style routine has under another name: after
+    ''' the clicks (a check box ticked, an option clicked, the tab of the last control opened), the rule
+    ''' has set the control it governs: a cuff opens the sleeve plackets, the Skirt tab offers the skirts
+    ''' of the bodice length, a curved yoke clears the front styleline, trouser pleats keep two front
+    ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length.
+    ''' </summary>
+    <Theory>
+    <InlineData(2, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(3, "", "optDressSkirt20.Enabled", False)>
+    <InlineData(2, "optFDarts1,chkFYoke,optYokeStyle2", "optFDarts0.Checked", True)>
+    <InlineData(4, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(5, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(6, "optLDarts2", "optFWaistDarts0.Enabled", False)>
+    <InlineData(14, "optClosure1", "cmbButton.Enabled", True)>
+    <InlineData(14, "optCollar14", "cmbCollar.Enabled", True)>
+    <InlineData(14, "optSleeve2,optSlvCuff1", "cmbSleeveCuffLength.Enabled", True)>
+    <InlineData(13, "optClosure3", "cmbButton.Enabled", False)>
+    <InlineData(13, "optCollar14", "cmbCollar.Enabled", True)>
+    <InlineData(13, "optSleeve2,optSlvCuff1", "cmbSleeveCuffLength.Enabled", True)>
+    Public Sub OptionRunsItsRule(iGarment As Integer, sClicks As String, sCheck As String, bExpected As Boolean)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sClicks.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim c = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(c)
+            Assert.True(c.Enabled, sName)
+            If sName.StartsWith("chk") Then c.Checked = True Else Click(c)
+        Next
+        Dim sControl As String = sCheck.Split("."c)(0)
+        OpenTab(Field(frm, sControl))
+        Assert.Equal(bExpected, CBool(CallByName(Field(frm, sControl), sCheck.Split("."c)(1), CallType.Get)))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Toddlers Shirt, Collar tab: each collar whose width the screen offers is drawn, and a width picked
+    ''' from its list redraws it (the collar tab stayed empty for these collars).
+    ''' </summary>
+    <Theory>
+    <InlineData("optCollar2")>
+    <InlineData("optCollar13")>
+    <InlineData("optCollar14")>
+    <InlineData("optCollar15")>
+    <InlineData("optCollar35")>
+    Public Sub ToddlerCollarIsDrawnToItsWidth(sCollar As String)
+        Dim frm = OpenScreen(14)
+        Dim opt = Field(frm, sCollar)
+        OpenTab(opt)
+        Click(opt)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dLength As Double = DrawnLength(cad)
+        Assert.True(dLength > 0, sCollar)
+        Dim cmb = CType(Field(frm, "cmbCollar"), DevExpress.XtraEditors.ComboBoxEdit)
+        Assert.True(cmb.Enabled)
+        cmb.SelectedIndex = cmb.Properties.Items.IndexOf("1")
+        Assert.NotEqual(dLength, DrawnLength(cad))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>The layers a CAD view draws on, in order; each pattern piece has a layer of its own.</summary>
+    Private Shared Function Layers(cad As CADEngine.NET.CADControl) As String
+        Dim lst As New SortedSet(Of Integer)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            lst.Add(cad.GetLayer(h))
+            bMore = cad.Next(h)
+        Loop
+        Return String.Join(",", lst)
+    End Function
+
+    ''' <summary>
+    ''' Tops Classic: a front or back yoke at the seam picked is drawn with the rest of its side, beside
+    ''' the other side (the yoked side was left off): the front (layer 100), the back (104) and the
+    ''' front or back yoke (131, 132). The other yoke box is ticked and cleared first.
+    ''' </summary>
+    <Theory>
+    <InlineData("chkFYoke", "chkBYoke", "optYokeSeam1", "100,104,131")>
+    <InlineData("chkFYoke", "chkBYoke", "optYokeSeam4", "100,104,131")>
+    <InlineData("chkBYoke", "chkFYoke", "optYokeSeam1", "100,104,132")>
+    Public Sub YokeIsDrawnWithItsSide(sYoke As String, sOther As String, sSeam As String, sLayers As String)
+        Dim frm = OpenScreen(2)
+        Dim chk = CType(Field(frm, sOther), DevExpress.XtraEditors.CheckEdit)
+        chk.Checked = True
+        chk.Checked = False
+        CType(Field(frm, sYoke), DevExpress.XtraEditors.CheckEdit).Checked = True
+        Click(Field(frm, sSeam))
+        Assert.Equal(sLayers, Layers(CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' A fresh Tops or Jumpsuits screen shows the torso dart positions it drafts with in its Torso
+    ''' Dart Position lists, as its other lists show their settings.
+    ''' </summary>
+    <Theory>
+    <InlineData(2)>
+    <InlineData(5)>
+    Public Sub TorsoDartPositionsShowOnAFreshScreen(iGarment As Integer)
+        Dim frm = OpenScreen(iGarment)
+        Dim lst As New List(Of String)
+        For Each d In {modStructures.udtSetting.FTorsoDartPosition, modStructures.udtSetting.BTorsoDartPosition}
+            lst.Add(Math.Round(d * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits).ToString)
+        Next
+        Assert.DoesNotContain("0", lst)
+        Assert.Equal(lst, {Field(frm, "cmbFTorsoDartPos").Text, Field(frm, "cmbBTorsoDartPos").Text})
+        CloseAll(frm)
+    End Sub
+
 End Class
