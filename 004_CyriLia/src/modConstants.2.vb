@@ -54,9 +54,9 @@ Partial Module modConstants
     Friend Const GODET_SEMI As Integer = 2
     Friend Const GODET_CIRCLE As Integer = 3
 
-    ' udtStyle.HemlineTreatment
+    ' udtStyle.HemlineTreatment (optHem Tags: Band 2, Godets 6, Handkerchief 7, Ribbing 8).
     Friend Const HEM_BAND As Integer = 2
-    Friend Const FLOUNCE_HEM As Integer = 4
+    Friend Const FLOUNCE_HEM As Integer = 7
     Friend Const GODET_HEM As Integer = 6
     Friend Const RIBBING_HEM As Integer = 8
 

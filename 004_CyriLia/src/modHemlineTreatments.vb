@@ -785,6 +785,7 @@ Module modHemlineTreatments
             gActiveCAD.SetLayer(-1, CLng(gToolBoxLayerList.Ruffles))
             gActiveCAD.SetColor(-1, colRuffle)
 
+            gdRuffleLength = (gdFHemline + gdBHemline)
             dHemlineLength = (gdRuffleLength * 2) + (udtSetting.SeamAll * 2)
             ' This works out to L / pi. With gdRuffleLength 40 and seam 0.5, (80 + 1) / pi is
             ' about 25.78.

@@ -534,4 +534,40 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Handkerchief hem adds the handkerchief flounce, a quarter circle whose arc, cut twice,
+    ''' is the garment's hem: its radius is the whole hem with seams over pi.
+    ''' </summary>
+    <Theory>
+    <InlineData("btnActivewear")>
+    <InlineData("btnPants")>
+    <InlineData("btnSkirts")>
+    Public Sub HandkerchiefHemDraftsItsFlounceToTheHem(sButton As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Dim cad = modGlobals.gActiveCAD
+        Assert.False(cad.GetLayerHasData(lyRuffle))
+        Click(f.Controls.Find("optHem7", True)(0))
+        Assert.Equal("Handkerchief", modStructures.udtStyleText.HemlineTreatment)
+        Dim dRadius As Double = (2 * (modGlobals.gdFHemline + modGlobals.gdBHemline) + 2 * modStructures.udtSetting.SeamAll) / Math.PI
+        Dim sText As String = "", dArc As Double
+        Dim h As Long, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = cad.First(h)
+        While bMore
+            If cad.GetLayer(h) = lyRuffle Then
+                If cad.GetKind(h) = 7 Then sText &= cad.GetTextString(h) & ";"
+                If cad.GetKind(h) = 8 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dArc = Math.Max(dArc, x1 - x0)
+            End If
+            bMore = cad.Next(h)
+        End While
+        Assert.Contains("Handkerchief Flounce", sText)
+        Assert.True(dRadius > 5)
+        Assert.Equal(dRadius, dArc, 3)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
