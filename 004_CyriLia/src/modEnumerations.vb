@@ -221,8 +221,9 @@ Partial Module modEnumerations
         Triangle = 0
     End Enum
 
+    ' udtStyle.HemShape: Straight is the Hem Shape button Straight (optHemShape1's Tag).
     Friend Enum EnumHemShape
-        Straight = 0
+        Straight = 1
         Rotated = 1
         P5Ball = 2
         SsHH1 = 3

@@ -570,4 +570,38 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A top's Straight hem shape turns up the hem width (2 on the sample chart) where the curved
+    ''' shape takes a seam: the centre front extension and the centre back run down to the hem's cut
+    ''' line (they stopped a seam below the hemline, short of it).
+    ''' </summary>
+    <Theory>
+    <InlineData(lyUFront, True)>
+    <InlineData(lyUBack, False)>
+    Public Sub StraightHemShapeTurnsUpTheHemWidthToTheCentre(iLayer As Integer, bCentreRight As Boolean)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Click(f.optHemShape2)
+        Click(f.optHemShape1)
+        Assert.Equal("Straight", modStructures.udtStyleText.HemShape)
+        ' The piece's lines; the hem's cut line is the lowest, its centre end the centre edge.
+        Dim lines As New List(Of Double())
+        Dim h As Long, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = f.CAD1.First(h)
+        While bMore
+            If f.CAD1.GetLayer(h) = iLayer AndAlso f.CAD1.GetKind(h) = 1 AndAlso f.CAD1.GetEntityExtents(h, x0, y0, x1, y1) Then lines.Add({x0, y0, x1, y1})
+            bMore = f.CAD1.Next(h)
+        End While
+        Dim dLow As Double = lines.Min(Function(l) l(1))
+        Dim hem = lines.Where(Function(l) l(3) - dLow < 0.000001)
+        Dim dEdge As Double = If(bCentreRight, hem.Max(Function(l) l(2)), hem.Min(Function(l) l(0)))
+        Dim dCentreLow As Double = lines.Where(Function(l) l(2) - l(0) < 0.000001 AndAlso Math.Abs(l(0) - dEdge) < 0.000001).Min(Function(l) l(1))
+        Assert.Equal(dLow, dCentreLow, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
