@@ -534,4 +534,74 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Handkerchief hem adds the handkerchief flounce, a quarter circle whose arc, cut twice,
+    ''' is the garment's hem: its radius is the whole hem with seams over pi.
+    ''' </summary>
+    <Theory>
+    <InlineData("btnActivewear")>
+    <InlineData("btnPants")>
+    <InlineData("btnSkirts")>
+    Public Sub HandkerchiefHemDraftsItsFlounceToTheHem(sButton As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.Controls.Find(sButton, True)(0))
+        Dim f As Form = Application.OpenForms(modGlobals.gsFormFlag)
+        Dim cad = modGlobals.gActiveCAD
+        Assert.False(cad.GetLayerHasData(lyRuffle))
+        Click(f.Controls.Find("optHem7", True)(0))
+        Assert.Equal("Handkerchief", modStructures.udtStyleText.HemlineTreatment)
+        Dim dRadius As Double = (2 * (modGlobals.gdFHemline + modGlobals.gdBHemline) + 2 * modStructures.udtSetting.SeamAll) / Math.PI
+        Dim sText As String = "", dArc As Double
+        Dim h As Long, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = cad.First(h)
+        While bMore
+            If cad.GetLayer(h) = lyRuffle Then
+                If cad.GetKind(h) = 7 Then sText &= cad.GetTextString(h) & ";"
+                If cad.GetKind(h) = 8 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dArc = Math.Max(dArc, x1 - x0)
+            End If
+            bMore = cad.Next(h)
+        End While
+        Assert.Contains("Handkerchief Flounce", sText)
+        Assert.True(dRadius > 5)
+        Assert.Equal(dRadius, dArc, 3)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A top's Straight hem shape turns up the hem width (2 on the sample chart) where the curved
+    ''' shape takes a seam: the centre front extension and the centre back run down to the hem's cut
+    ''' line (they stopped a seam below the hemline, short of it).
+    ''' </summary>
+    <Theory>
+    <InlineData(lyUFront, True)>
+    <InlineData(lyUBack, False)>
+    Public Sub StraightHemShapeTurnsUpTheHemWidthToTheCentre(iLayer As Integer, bCentreRight As Boolean)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Click(f.optHemShape2)
+        Click(f.optHemShape1)
+        Assert.Equal("Straight", modStructures.udtStyleText.HemShape)
+        ' The piece's lines; the hem's cut line is the lowest, its centre end the centre edge.
+        Dim lines As New List(Of Double())
+        Dim h As Long, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = f.CAD1.First(h)
+        While bMore
+            If f.CAD1.GetLayer(h) = iLayer AndAlso f.CAD1.GetKind(h) = 1 AndAlso f.CAD1.GetEntityExtents(h, x0, y0, x1, y1) Then lines.Add({x0, y0, x1, y1})
+            bMore = f.CAD1.Next(h)
+        End While
+        Dim dLow As Double = lines.Min(Function(l) l(1))
+        Dim hem = lines.Where(Function(l) l(3) - dLow < 0.000001)
+        Dim dEdge As Double = If(bCentreRight, hem.Max(Function(l) l(2)), hem.Min(Function(l) l(0)))
+        Dim dCentreLow As Double = lines.Where(Function(l) l(2) - l(0) < 0.000001 AndAlso Math.Abs(l(0) - dEdge) < 0.000001).Min(Function(l) l(1))
+        Assert.Equal(dLow, dCentreLow, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
