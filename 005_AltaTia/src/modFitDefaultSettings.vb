@@ -68,6 +68,7 @@ Module modFitDefaultSettings
         udtDefault.LBDartLength = 3
         udtDefault.UFDartLength = 1
         udtDefault.UBDartLength = 1
+        udtDefault.BShoulderDartLength = 3.0#
         udtDefault.FDartPosition = 2
         udtDefault.BDartPosition = 2
         ' The torso dart sits a quarter of the panel width in. Example: a front width of 14 gives

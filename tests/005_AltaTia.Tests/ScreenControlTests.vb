@@ -392,4 +392,32 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' The front and back stylelines of the Darts tab are drawn with their pieces: a princess seam
+    ''' parts its side in two (front 100 and side front 102, back 104 and side back 105); an Armscye
+    ''' Princess back takes its neckline dart to the back shoulder dart length of the fit defaults (at 0
+    ''' the dart's points fell together and its lines had no place, so the view stayed empty). Every
+    ''' line drawn has a place.
+    ''' </summary>
+    <Theory>
+    <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
+    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In {sStyle, sFront, sBack}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Assert.Equal(sLayers, Layers(cad))
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then Assert.False(Double.IsNaN(x0 + y0 + x1 + y1), "a line without a place")
+            bMore = cad.Next(h)
+        Loop
+        CloseAll(frm)
+    End Sub
+
 End Class
