@@ -86,10 +86,11 @@ Module modStyleConstants
     Friend Const YOK_ARM As Integer = 1
     Friend Const YOK_NECK As Integer = 4
 
-    ' modPatterns.vb, compared with udtStyle.BDarts (optBDarts tags)
-    Friend Const DRT_SHOULDER As Integer = 100
-    Friend Const DRT_ARMSCYE As Integer = 101
-    Friend Const DRT_FLAT_PATTERN As Integer = 102
+    ' modPatterns.vb, compared with udtStyle.FDarts and BDarts: the styleline options' Tags (No Styleline 0,
+    ' Shoulder Princess 1, Armscye Princess 2), as the jackets' and jumpsuits' first-commit drafts number them
+    Friend Const DRT_SHOULDER As Integer = 1
+    Friend Const DRT_ARMSCYE As Integer = 2
+    Friend Const DRT_FLAT_PATTERN As Integer = 0
 
     ' modPatterns.vb, compared with udtStyle.FNeckline
     Friend Const NEK_HALTONE As Integer = 1

@@ -394,13 +394,15 @@ Public Class ScreenControlTests
 
     ''' <summary>
     ''' The front and back stylelines of the Darts tab are drawn with their pieces: a princess seam
-    ''' parts its side in two (front 100 and side front 102, back 104 and side back 105); an Armscye
+    ''' parts its side in two (front 100 and side front 102, back 104 and side back 105; Tops drew
+    ''' neither seam, its styles matching the options by other numbers); an Armscye
     ''' Princess back takes its neckline dart to the back shoulder dart length of the fit defaults (at 0
     ''' the dart's points fell together and its lines had no place, so the view stayed empty). Every
     ''' line drawn has a place.
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
+    <InlineData(2, "optStyle1", "optFDarts1", "optBDarts2", "100,102,104,105")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In {sStyle, sFront, sBack}
