@@ -60,7 +60,7 @@ Partial Module modEnumerations
         Flare = 1
     End Enum
 
-    ' no stored code compares with it
+    ' compared with giGarmentType: GetLayer gives the Tops (Blouses, 2) and Jackets (4) pieces their layers
     Friend Enum enumGarmentHalf
         Blouses = 2
         Dresses = 3

@@ -31,7 +31,7 @@ Partial Module modMarkings
                                 iLayerNum = eaLayers.U_FRONT
                                 LayerColor = colUFront
                         End Select
-                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         ' A full-lining front of these garments goes on the front facing layer.
                         ' The back of the same garments always goes on U_BACK.
                         Select Case giComponentFlag
@@ -83,7 +83,7 @@ Partial Module modMarkings
                                 iLayerNum = eaLayers.U_BACK
                                 LayerColor = colUBack
                         End Select
-                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         iLayerNum = eaLayers.U_BACK
                         LayerColor = colUBack
                     Case eGarmentType.Lehenga
@@ -117,7 +117,7 @@ Partial Module modMarkings
 
             Case Sloper.FrontSide
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         Select Case giComponentFlag
                             Case eComponentFlag.FullLining
                                 ' A strapless full lining stays on the upper front side layer
@@ -164,7 +164,7 @@ Partial Module modMarkings
                 End Select
             Case Sloper.BackSide
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         iLayerNum = eaLayers.U_BACK_SIDE
                         LayerColor = colUSBack
                     Case eGarmentType.Lehenga
@@ -198,7 +198,7 @@ Partial Module modMarkings
 
             Case Sloper.FrontCenter
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         iLayerNum = eaLayers.U_FRONT_CENTER
                         LayerColor = colUCFront
                     Case eGarmentType.Lehenga
@@ -231,7 +231,7 @@ Partial Module modMarkings
                 End Select
             Case Sloper.BackCenter
                 Select Case giGarmentType
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         iLayerNum = eaLayers.U_BACK_CENTER
                         LayerColor = colUCBack
                     Case eGarmentType.Lehenga
@@ -279,7 +279,7 @@ Partial Module modMarkings
                                         LayerColor = colLSSFront
                                 End Select
                         End Select
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         Select Case giComponentFlag
                             Case eComponentFlag.Lining, eComponentFlag.FullLining, eComponentFlag.Fleece
                                 iLayerNum = eaLayers.U_FRONT_SUBSIDE
@@ -309,7 +309,7 @@ Partial Module modMarkings
                                         LayerColor = colLSSBack
                                 End Select
                         End Select
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls
+                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.Pants, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, eGarmentType.Romper, eGarmentType.Coveralls, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         Select Case giComponentFlag
                             Case eComponentFlag.Lining, eComponentFlag.FullLining, eComponentFlag.Fleece
                                 iLayerNum = eaLayers.U_BACK_SUBSIDE

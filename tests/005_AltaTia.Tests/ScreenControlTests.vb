@@ -397,12 +397,15 @@ Public Class ScreenControlTests
     ''' parts its side in two (front 100 and side front 102, back 104 and side back 105; Tops drew
     ''' neither seam, its styles matching the options by other numbers); an Armscye
     ''' Princess back takes its neckline dart to the back shoulder dart length of the fit defaults (at 0
-    ''' the dart's points fell together and its lines had no place, so the view stayed empty). Every
-    ''' line drawn has a place.
+    ''' the dart's points fell together and its lines had no place, so the view stayed empty); the
+    ''' Tops and Jackets Kimono and Dolman backs lie on the back's layer (some of their lines were on
+    ''' layer 0, apart from the back). Every line drawn has a place.
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
     <InlineData(2, "optStyle1", "optFDarts1", "optBDarts2", "100,102,104,105")>
+    <InlineData(2, "optStyle22", "optFDarts0", "optBDarts0", "100,104")>
+    <InlineData(4, "optStyle13", "optFDarts0", "optBDarts0", "100,104")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In {sStyle, sFront, sBack}
