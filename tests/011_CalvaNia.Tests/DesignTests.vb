@@ -149,6 +149,32 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Jackets, Details: the Godet Height and Godet Width of Hemline Godets and the Hemline Width of a
+    ''' Ruffle each redraft the hem piece, and the Style Summary shows the width picked.
+    ''' </summary>
+    <Fact>
+    Public Sub JacketHemlineListsRedraftTheGodetAndTheRuffle()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eJackets
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmJackets
+        For Each sPick In {"tabDetails,optHem6", "cmbGodetHeight=3.5", "cmbGodetWidth=4", "optHem1", "cmbRuffleWidth=2.5"}
+            Dim dBefore As Double = SloperTests.DrawnLength(modGlobals.gActiveCAD)
+            For Each s In sPick.Split(","c)
+                Pick(frm, s)
+            Next
+            Assert.True(dBefore <> SloperTests.DrawnLength(modGlobals.gActiveCAD), sPick & " leaves the draft as it was")
+        Next
+        Pick(frm, "tabSummary")
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Summary.htm")), "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains("Hemline Width: 2.5 ", sText)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ClassicDressFrontSeamAllowanceRunsOpenAlongItsFold()
         Dim oForms = SloperTests.OpenChart()
