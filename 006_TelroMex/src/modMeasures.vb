@@ -49,6 +49,7 @@ Module modMeasures
             ' The date is kept as the text in the box and is not parsed.
             udtMeas.DateEntered = frmMeasure.txtDate.Text
             udtMeas.Notes = Trim(frmMeasure.rtfNotes.Text)
+            udtMeas.SeatedFigure = chkSeatedFigure.Checked
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(strProcName, ex)
@@ -606,6 +607,7 @@ Module modMeasures
             udtMeas.DateEntered = ""
             udtMeas.Notes = ""
             udtMeas.Units = 0
+            udtMeas.SeatedFigure = False
             frmMain.sbChartName.Caption = ""
             gbChartLoadedFlag = False
         Catch ex As Exception

@@ -202,7 +202,8 @@ Public Class MeasureTests
 
     ''' <summary>
     ''' A men's chart made after a women's Slacks in one session drafts its Shirt and Slacks as they are
-    ''' after a restart; a children's chart its Slacks and Knit Pants.
+    ''' after a restart; a children's chart its Slacks and Knit Pants. The women's chart is saved with
+    ''' Seated Figure ticked first: the new chart is saved unticked and drafts standing slacks.
     ''' </summary>
     <Theory>
     <InlineData(False)>
@@ -222,6 +223,10 @@ Public Class MeasureTests
                          Next
                          If bChild Then f.cmbAge.Text = "3"
                          f.btnSave.PerformClick()
+                         Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+                             cn.Open()
+                             Assert.False(CBool(New System.Data.SqlServerCe.SqlCeCommand("SELECT SeatedFigure FROM Charts WHERE ChartName = 'Ben'", cn).ExecuteScalar()))
+                         End Using
                          f.btnDone.PerformClick()
                          If bChild Then
                              Dim c As frmCSlopers = Forms.frmCSlopers
@@ -242,6 +247,11 @@ Public Class MeasureTests
         Try
             Start()
             Forms.frmWelcome.btnWFitGarments.PerformClick()
+            Forms.frmWSlopers.tbCharts.PerformClick()
+            Forms.frmMeasure.chkSeated.Checked = True
+            Forms.frmMeasure.cmbBraSize.Text = "C"
+            Forms.frmMeasure.btnSave.PerformClick()
+            Forms.frmMeasure.btnDone.PerformClick()
             SloperTests.Raise(Forms.frmWSlopers, "optStyleBtns", Forms.frmWSlopers.optStyle5, EventArgs.Empty)
             Forms.frmWSlopers.tbHome.PerformClick()
             Dim sAfterWomens As String = Drafts()
