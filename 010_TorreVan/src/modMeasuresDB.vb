@@ -208,6 +208,10 @@ Module modMeasuresDB
                     udtMeas.Units = CInt(dr("Units"))
                 End If
 
+                If Not System.DBNull.Value.Equals(dr("SeatedFigure")) Then
+                    udtMeas.SeatedFigure = CBool(dr("SeatedFigure"))
+                End If
+
                 ' Flag that a chart was loaded from the db
                 gbChartLoadedFlag = True
 
@@ -353,6 +357,7 @@ Module modMeasuresDB
                                      "Units = " & CStr(udtMeas.Units) & " ," & _
                                      "DateEntered = @DateEntered ," & _
                                      "ChartActive = '" & CStr(udtMeas.ChartActive) & "' ," & _
+                                     "SeatedFigure = @SeatedFigure ," & _
                                      "Photo1 = @Photo1 ," & _
                                      "Photo2 = @Photo2 ," & _
                                      "Photo3 = @Photo3 ," & _
@@ -371,6 +376,7 @@ Module modMeasuresDB
             myCmd.Parameters.AddWithValue("@Photo2", If(udtMeas.Photo2, ""))
             myCmd.Parameters.AddWithValue("@Photo3", If(udtMeas.Photo3, ""))
             myCmd.Parameters.AddWithValue("@Notes", If(udtMeas.Notes, ""))
+            myCmd.Parameters.AddWithValue("@SeatedFigure", udtMeas.SeatedFigure)
             myCmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
             ' Exceute SQL command
             myCmd.ExecuteNonQuery()

@@ -58,8 +58,14 @@ Public Class MeasureTests
         Assert.DoesNotContain("", modMeasuresDB.GetChartNames(1))
 
         f.txtChartName.Text = "Anna"
+        f.chkSeated.Checked = True
         f.btnSave.PerformClick()
         Assert.Contains("Anna", f.lstCharts.Items.Cast(Of String))
+        ' Opened again from the list after another chart, it shows Seated Figure as it was saved.
+        f.lstCharts.SelectedIndex = f.lstCharts.Items.IndexOf("Jane")
+        Assert.False(f.chkSeated.Checked)
+        f.lstCharts.SelectedIndex = f.lstCharts.Items.IndexOf("Anna")
+        Assert.True(f.chkSeated.Checked)
         udtMeas.HipCir = 0
         modMeasuresDB.LoadMeasurementChart()
         Assert.Equal(40.0, udtMeas.HipCir)
