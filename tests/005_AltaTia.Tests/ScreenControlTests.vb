@@ -399,13 +399,18 @@ Public Class ScreenControlTests
     ''' Princess back takes its neckline dart to the back shoulder dart length of the fit defaults (at 0
     ''' the dart's points fell together and its lines had no place, so the view stayed empty); the
     ''' Tops and Jackets Kimono and Dolman backs lie on the back's layer (some of their lines were on
-    ''' layer 0, apart from the back). Every line drawn has a place.
+    ''' layer 0, apart from the back), and their Shoulder Princess side fronts on the side front's (its
+    ''' shoulder and princess lines were on the facing side front layer 177, left behind when the side
+    ''' front was moved apart). Every line drawn has a place.
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
     <InlineData(2, "optStyle1", "optFDarts1", "optBDarts2", "100,102,104,105")>
     <InlineData(2, "optStyle22", "optFDarts0", "optBDarts0", "100,104")>
     <InlineData(4, "optStyle13", "optFDarts0", "optBDarts0", "100,104")>
+    <InlineData(2, "optStyle22", "optFDarts1", "optBDarts0", "100,102,104")>
+    <InlineData(2, "optStyle20", "optFDarts1", "optBDarts1", "100,102,104,105")>
+    <InlineData(4, "optStyle15", "optFDarts1", "optBDarts1", "100,102,104,105")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In {sStyle, sFront, sBack}
