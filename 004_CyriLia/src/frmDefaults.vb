@@ -12,6 +12,10 @@ Public Class frmDefaults
             LoadDefaultsControlArrays()
             LoadDesignDefaultEaseComboBoxes()
             LoadFitDefaultsRecord(giGarmentType)
+            ' The design lists are filled from udtDefault, after the records, with their options ticked.
+            LoadDesignDefaultComboBoxes()
+            LoadDefaultSleevePantSettings()
+            LoadDefaultSheathSkirtSettings()
             ResetFitGarmentDefaultsFormControls()
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -266,6 +266,19 @@ Public Class JobTests
         Done()
     End Sub
 
+    <Fact>
+    Public Sub DefaultsLengthsAndWaistFitStartTheNextStyleAndShowAgain()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(Home().btnSkirts)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        ' The design boxes show the factory values, the options their ticks.
+        Assert.Equal(CStr(modDefaultsStructures.udtDefault.SkirtMidiLen), oForms.frmDefaults.cmbSkirtMidi.Text)
+        Assert.True(oForms.frmDefaults.optSkirtLength2.Checked)
+        Assert.True(oForms.frmDefaults.optWaistFit1.Checked)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
     <Theory>
     <InlineData("tbMeasure", "frmMeasure")>
     <InlineData("tbDefaults", "frmDefaults")>
