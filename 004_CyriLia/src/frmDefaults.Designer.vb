@@ -967,6 +967,7 @@ Partial Class frmDefaults
         Me.optPantLength1.Properties.Caption = "Shorts"
         Me.optPantLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength1.Properties.RadioGroupIndex = 6
+        Me.optPantLength1.Tag = "1"
         '
         'optPantLength2
         '
@@ -977,6 +978,7 @@ Partial Class frmDefaults
         Me.optPantLength2.Properties.Caption = "Bermuda"
         Me.optPantLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength2.Properties.RadioGroupIndex = 6
+        Me.optPantLength2.Tag = "2"
         '
         'optPantLength3
         '
@@ -987,6 +989,7 @@ Partial Class frmDefaults
         Me.optPantLength3.Properties.Caption = "Knee"
         Me.optPantLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength3.Properties.RadioGroupIndex = 6
+        Me.optPantLength3.Tag = "3"
         '
         'optPantLength4
         '
@@ -997,6 +1000,7 @@ Partial Class frmDefaults
         Me.optPantLength4.Properties.Caption = "Capri"
         Me.optPantLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength4.Properties.RadioGroupIndex = 6
+        Me.optPantLength4.Tag = "4"
         '
         'optPantLength5
         '
@@ -1007,6 +1011,7 @@ Partial Class frmDefaults
         Me.optPantLength5.Properties.Caption = "Pant"
         Me.optPantLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optPantLength5.Properties.RadioGroupIndex = 6
+        Me.optPantLength5.Tag = "5"
         '
         'optSheathLength1
         '
@@ -1017,6 +1022,7 @@ Partial Class frmDefaults
         Me.optSheathLength1.Properties.Caption = "Short"
         Me.optSheathLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSheathLength1.Properties.RadioGroupIndex = 3
+        Me.optSheathLength1.Tag = "1"
         '
         'optSheathLength2
         '
@@ -1027,6 +1033,7 @@ Partial Class frmDefaults
         Me.optSheathLength2.Properties.Caption = "Mini"
         Me.optSheathLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSheathLength2.Properties.RadioGroupIndex = 3
+        Me.optSheathLength2.Tag = "2"
         '
         'optSheathLength3
         '
@@ -1037,6 +1044,7 @@ Partial Class frmDefaults
         Me.optSheathLength3.Properties.Caption = "Knee"
         Me.optSheathLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSheathLength3.Properties.RadioGroupIndex = 3
+        Me.optSheathLength3.Tag = "3"
         '
         'optSheathLength4
         '
@@ -1047,6 +1055,7 @@ Partial Class frmDefaults
         Me.optSheathLength4.Properties.Caption = "Midi"
         Me.optSheathLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSheathLength4.Properties.RadioGroupIndex = 3
+        Me.optSheathLength4.Tag = "4"
         '
         'optSheathLength5
         '
@@ -1057,6 +1066,7 @@ Partial Class frmDefaults
         Me.optSheathLength5.Properties.Caption = "Maxi"
         Me.optSheathLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSheathLength5.Properties.RadioGroupIndex = 3
+        Me.optSheathLength5.Tag = "5"
         '
         'optSheathLength6
         '
@@ -1067,6 +1077,7 @@ Partial Class frmDefaults
         Me.optSheathLength6.Properties.Caption = "Floor"
         Me.optSheathLength6.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSheathLength6.Properties.RadioGroupIndex = 3
+        Me.optSheathLength6.Tag = "6"
         '
         'optSkirtLength1
         '
@@ -1077,6 +1088,7 @@ Partial Class frmDefaults
         Me.optSkirtLength1.Properties.Caption = "Mini"
         Me.optSkirtLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSkirtLength1.Properties.RadioGroupIndex = 4
+        Me.optSkirtLength1.Tag = "1"
         '
         'optSkirtLength2
         '
@@ -1087,6 +1099,7 @@ Partial Class frmDefaults
         Me.optSkirtLength2.Properties.Caption = "Knee"
         Me.optSkirtLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSkirtLength2.Properties.RadioGroupIndex = 4
+        Me.optSkirtLength2.Tag = "2"
         '
         'optSkirtLength3
         '
@@ -1097,6 +1110,7 @@ Partial Class frmDefaults
         Me.optSkirtLength3.Properties.Caption = "Midi"
         Me.optSkirtLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSkirtLength3.Properties.RadioGroupIndex = 4
+        Me.optSkirtLength3.Tag = "3"
         '
         'optSkirtLength4
         '
@@ -1107,6 +1121,7 @@ Partial Class frmDefaults
         Me.optSkirtLength4.Properties.Caption = "Maxi"
         Me.optSkirtLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSkirtLength4.Properties.RadioGroupIndex = 4
+        Me.optSkirtLength4.Tag = "4"
         '
         'optSkirtLength5
         '
@@ -1117,6 +1132,7 @@ Partial Class frmDefaults
         Me.optSkirtLength5.Properties.Caption = "Floor"
         Me.optSkirtLength5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSkirtLength5.Properties.RadioGroupIndex = 4
+        Me.optSkirtLength5.Tag = "5"
         '
         'optSlvLength1
         '
@@ -1127,6 +1143,7 @@ Partial Class frmDefaults
         Me.optSlvLength1.Properties.Caption = "Short"
         Me.optSlvLength1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength1.Properties.RadioGroupIndex = 5
+        Me.optSlvLength1.Tag = "1"
         '
         'optSlvLength2
         '
@@ -1137,6 +1154,7 @@ Partial Class frmDefaults
         Me.optSlvLength2.Properties.Caption = "Elbow"
         Me.optSlvLength2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength2.Properties.RadioGroupIndex = 5
+        Me.optSlvLength2.Tag = "2"
         '
         'optSlvLength3
         '
@@ -1147,6 +1165,7 @@ Partial Class frmDefaults
         Me.optSlvLength3.Properties.Caption = "Three Qtr"
         Me.optSlvLength3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength3.Properties.RadioGroupIndex = 5
+        Me.optSlvLength3.Tag = "3"
         '
         'optSlvLength4
         '
@@ -1157,6 +1176,7 @@ Partial Class frmDefaults
         Me.optSlvLength4.Properties.Caption = "Wrist"
         Me.optSlvLength4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optSlvLength4.Properties.RadioGroupIndex = 5
+        Me.optSlvLength4.Tag = "4"
         '
         'optWaistFit1
         '
@@ -1167,6 +1187,7 @@ Partial Class frmDefaults
         Me.optWaistFit1.Properties.Caption = "Fitted"
         Me.optWaistFit1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit1.Properties.RadioGroupIndex = 1
+        Me.optWaistFit1.Tag = "1"
         '
         'optWaistFit2
         '
@@ -1177,6 +1198,7 @@ Partial Class frmDefaults
         Me.optWaistFit2.Properties.Caption = "Semi-Fitted"
         Me.optWaistFit2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit2.Properties.RadioGroupIndex = 1
+        Me.optWaistFit2.Tag = "2"
         '
         'optWaistFit3
         '
@@ -1187,6 +1209,7 @@ Partial Class frmDefaults
         Me.optWaistFit3.Properties.Caption = "Unfitted"
         Me.optWaistFit3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
         Me.optWaistFit3.Properties.RadioGroupIndex = 1
+        Me.optWaistFit3.Tag = "3"
         '
         'rtfEdit
         '

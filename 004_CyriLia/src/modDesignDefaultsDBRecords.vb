@@ -17,6 +17,70 @@ Module modDesignDefaultsDBRecords
     '             
     '*******************************************************************************************
 
+    ''' <summary>
+    ''' Tells whether a row exists for the current chart name, udtDefault.GarmentType and
+    ''' udtGlobal.ProgramFlag. A query error reads the same as a missing record.
+    ''' </summary>
+    Friend Function CheckforDesignDefaultsRecord() As Boolean
+
+        Dim dbConnection As New SqlCeConnection(gsLibStylesData)
+        Dim Sql As String = ""
+        Dim dt As New DataTable
+
+        CheckforDesignDefaultsRecord = False
+        Try
+            Sql = "SELECT * FROM Defaults " _
+                  & "WHERE ChartName = @ChartName" _
+                  & " AND GarmentType = @GarmentType" _
+                  & " AND ProgramFlag = @ProgramFlag"
+            ' fill datatable with records
+            Dim da As New SqlCeDataAdapter(Sql, dbConnection)
+            da.SelectCommand.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+            da.SelectCommand.Parameters.AddWithValue("@GarmentType", udtDefault.GarmentType)
+            da.SelectCommand.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            da.Fill(dt)
+
+            CheckforDesignDefaultsRecord = (dt.Rows.Count <> 0)
+
+        Catch ex As Exception
+            Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
+            Call GeneralError(sProc, ex)
+        Finally
+            dt.Dispose()
+            dbConnection.Dispose()
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Same check for the temporary row keyed by 'Temp Defaults', GarmentType 0 and the current
+    ''' ProgramFlag, the key LoadTempDesignDefaultsRecord and UpdateTempDesignDefaults use.
+    ''' </summary>
+    Friend Function CheckforTempDesignDefaultsRecord() As Boolean
+
+        Dim dbConnection As New SqlCeConnection(gsLibStylesData)
+        Dim Sql As String = ""
+        Dim dt As New DataTable
+
+        CheckforTempDesignDefaultsRecord = False
+        Try
+            Sql = "SELECT * FROM Defaults " _
+                  & "WHERE ChartName = 'Temp Defaults'" _
+                  & " AND GarmentType = 0 AND ProgramFlag = @ProgramFlag"
+            ' fill datatable with records
+            Dim da As New SqlCeDataAdapter(Sql, dbConnection)
+            da.SelectCommand.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            da.Fill(dt)
+
+            CheckforTempDesignDefaultsRecord = (dt.Rows.Count <> 0)
+
+        Catch ex As Exception
+            Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
+            Call GeneralError(sProc, ex)
+        Finally
+            dt.Dispose()
+            dbConnection.Dispose()
+        End Try
+    End Function
 
     ''' <summary>
     ''' Fills udtDefault for the chart in udtMeas.ChartName and the given garment type. When no
@@ -307,6 +371,41 @@ Module modDesignDefaultsDBRecords
             dt.Dispose()
             dbConnection.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Creates the row for the current chart, garment type and program flag with only its key
+    ''' columns; UpdateDesignDefaultsRecord then fills the rest.
+    ''' </summary>
+    Friend Sub SaveDesignDefaultsRecord()
+
+        Dim dbConnection As New SqlCeConnection(gsLibStylesData)
+        Dim cmdSQL As New SqlCeCommand
+        Dim Sql As String = Nothing
+        Try
+            cmdSQL.Connection = dbConnection
+
+            ' open connection
+            dbConnection.Open()
+            ' create SQL string
+            Sql = "INSERT INTO Defaults(ChartName, GarmentType, ProgramFlag)" _
+                & " VALUES (@ChartName, @GarmentType, @ProgramFlag)"
+            cmdSQL.CommandText = Sql
+            cmdSQL.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+            cmdSQL.Parameters.AddWithValue("@GarmentType", udtDefault.GarmentType)
+            cmdSQL.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            cmdSQL.ExecuteNonQuery()
+
+        Catch ex As Exception
+            Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
+            Call GeneralError(sProc, ex)
+        Finally
+            ' close connection
+            dbConnection.Close()
+        End Try
+        ' now update record
+        Call UpdateDesignDefaultsRecord()
+
     End Sub
 
     ''' <summary>
@@ -657,6 +756,37 @@ Module modDesignDefaultsDBRecords
             dt.Dispose()
             dbConnection.Dispose()
         End Try
+    End Sub
+    ''' <summary>
+    ''' Creates the temporary row with only its key columns, then fills it through
+    ''' UpdateTempDesignDefaults.
+    ''' </summary>
+    Friend Sub SaveTempDesignDefaults()
+
+        Dim dbConnection As New SqlCeConnection(gsLibStylesData)
+        Dim cmdSQL As New SqlCeCommand
+        Dim Sql As String = Nothing
+        Try
+            cmdSQL.Connection = dbConnection
+
+            ' open connection
+            dbConnection.Open()
+            ' create SQL string
+            Sql = "INSERT INTO Defaults(ChartName, GarmentType, ProgramFlag)" _
+                & " VALUES ('Temp Defaults', 0, @ProgramFlag)"
+            cmdSQL.CommandText = Sql
+            cmdSQL.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            cmdSQL.ExecuteNonQuery()
+
+        Catch ex As Exception
+            Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
+            Call GeneralError(sProc, ex)
+        Finally
+            ' close connection
+            dbConnection.Close()
+        End Try
+        ' now update record
+        Call UpdateTempDesignDefaults()
     End Sub
     ''' <summary>
     ''' Writes udtDefault to the temporary row of the current program flag. The column list matches
