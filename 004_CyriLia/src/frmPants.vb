@@ -37,8 +37,14 @@ Partial Public Class frmPants
                 End If
                 LoadPantsComboBoxes()
                 LoadDrawingSymbolFiles()
-                ' A style opened from the catalog shows its options in the buttons and boxes.
-                If gbLoadStyle Then LoadPantControls() Else SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes; a new
+                ' style checks the length button of the length it draws.
+                If gbLoadStyle Then
+                    LoadPantControls()
+                Else
+                    SetStyleOptions("Style")
+                    PantLengthBtns(udtStyle.PantLenOption).Checked = True
+                End If
             End If
 
             If Not udtGlobal.ShowSloper Then

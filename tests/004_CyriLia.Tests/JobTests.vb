@@ -290,6 +290,7 @@ Public Class JobTests
         Click(oForms.frmDefaults.optWaistFit2)
         Click(oForms.frmDefaults.btnSave)
         Click(oForms.frmDefaults.btnDone)
+        Assert.True(oForms.frmPants.optPantLength4.Checked)
         Assert.True(oForms.frmPants.optWaistFit2.Checked)
         Assert.Equal(24.0, modStructures.udtSetting.PantsFinLength)
         modMenuItems.GarmentToolbars("tbDefaults")
