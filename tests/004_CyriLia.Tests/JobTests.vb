@@ -266,6 +266,48 @@ Public Class JobTests
         Done()
     End Sub
 
+    <Fact>
+    Public Sub DefaultsLengthsAndWaistFitStartTheNextStyleAndShowAgain()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(Home().btnSkirts)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        ' The design boxes show the factory values, the options their ticks.
+        Assert.Equal(CStr(modDefaultsStructures.udtDefault.SkirtMidiLen), oForms.frmDefaults.cmbSkirtMidi.Text)
+        Assert.True(oForms.frmDefaults.optSkirtLength2.Checked)
+        Assert.True(oForms.frmDefaults.optWaistFit1.Checked)
+        Click(oForms.frmDefaults.optSkirtLength3)
+        oForms.frmDefaults.cmbSkirtMidi.Text = "32"
+        Click(oForms.frmDefaults.btnSave)
+        Click(oForms.frmDefaults.btnDone)
+        Assert.True(oForms.frmSkirts.optSkirtLength3.Checked)
+        Assert.Equal(32.0, modStructures.udtSetting.FinLength)
+        ' A second garment type: Pants at Capri 24, Semi-Fitted.
+        modMenuItems.GarmentToolbars("tbHome")
+        Click(oForms.frmWelcome.btnPants)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        Click(oForms.frmDefaults.optPantLength4)
+        oForms.frmDefaults.cmbPantCapri.Text = "24"
+        Click(oForms.frmDefaults.optWaistFit2)
+        Click(oForms.frmDefaults.btnSave)
+        Click(oForms.frmDefaults.btnDone)
+        Assert.True(oForms.frmPants.optPantLength4.Checked)
+        Assert.True(oForms.frmPants.optWaistFit2.Checked)
+        Assert.Equal(24.0, modStructures.udtSetting.PantsFinLength)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        Assert.True(oForms.frmDefaults.optPantLength4.Checked)
+        Assert.True(oForms.frmDefaults.optWaistFit2.Checked)
+        Assert.Equal("24", oForms.frmDefaults.cmbPantCapri.Text)
+        ' The Skirts defaults stay with Skirts.
+        Click(oForms.frmDefaults.btnDone)
+        modMenuItems.GarmentToolbars("tbHome")
+        Click(oForms.frmWelcome.btnSkirts)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        Assert.True(oForms.frmDefaults.optSkirtLength3.Checked)
+        Assert.Equal("32", oForms.frmDefaults.cmbSkirtMidi.Text)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
     <Theory>
     <InlineData("tbMeasure", "frmMeasure")>
     <InlineData("tbDefaults", "frmDefaults")>
