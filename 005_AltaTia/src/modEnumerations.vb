@@ -314,7 +314,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum ClosureStyles
-        ButtonClosureatSideSeam = 0
+        ButtonClosureatSideSeam = 15
         ClosureonSide = 1
         ZipperClosureatCenterBackSeam = 2
         ClosureonBack = 3

@@ -9,7 +9,8 @@ Partial Module modSlackStyles
 
     ''' <summary>
     ''' Darted slack front: the pull-on front's leg, crotch and hem, with the waist drawn through
-    ''' the front darts (one, two or three) and the side curving from the waist to the hip.
+    ''' the front darts (one, two or three), or the casing of a Full Elastic or Drawstring waist, and
+    ''' the side curving from the waist to the hip (marked where a Side Button placket laps it).
     ''' </summary>
     Friend Sub DartedSlacksFront()
         Dim DartPt3 As Point2d
@@ -22,20 +23,24 @@ Partial Module modSlackStyles
             SlackFrontPantLength(Ss, Inseam)
             GetFrontKneeLine(FSideWaist, FSideHip, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee, InseamAtKnee)
 
-            Select Case udtStyle.NumFWaistDarts
-                Case 0
-                    AddLineBP(CfWaistPt, FSideWaist)
-                    gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
-                Case 1 : DrawOneFrontPantDart(FSideWaist, RDart1, LDart1, DartPt1)
-                Case 2 : DrawTwoFrontPantDarts(FSideWaist, RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2)
-                Case Else : DrawThreeFrontPantDarts(FSideWaist, RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2, RDart3, LDart3, DartPt3)
+            Select Case udtStyle.LWaist
+                Case 3, 10 : DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
+                Case Else
+                    Select Case udtStyle.NumFWaistDarts
+                        Case 0
+                            AddLineBP(CfWaistPt, FSideWaist)
+                            gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
+                        Case 1 : DrawOneFrontPantDart(FSideWaist, RDart1, LDart1, DartPt1)
+                        Case 2 : DrawTwoFrontPantDarts(FSideWaist, RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2)
+                        Case Else : DrawThreeFrontPantDarts(FSideWaist, RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2, RDart3, LDart3, DartPt3)
+                    End Select
             End Select
             gActiveCAD.SetLayer(-1, 108)
             gActiveCAD.SetColor(-1, colLFront)
 
             dpP1.X = FSideHip.X
             dpP1.Y = FSideHip.Y + 0.25
-            AddArcBP(FSideWaist, dpP1, FSideHip)
+            If udtStyle.LClosure = 15 Then DrawMarkings(FSideWaist, FSideHip) Else AddArcBP(FSideWaist, dpP1, FSideHip)
             dpP1.X = FSideHip.X
             dpP1.Y = FSideHip.Y - (1.0# + udtSetting.HipShape)
             AddLineBP(FSideHip, dpP1)
@@ -56,6 +61,7 @@ Partial Module modSlackStyles
             LegLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
             AddLineBP(CfWaistPt, FMidHip)
             gdFCrotchLength = LINELENGTH(CfWaistPt, FMidHip) + LegLength
+            If udtStyle.LClosure = 15 Then FrontSideButtonClosure(CfWaistPt, FSideWaist, FSideHip)
 
             DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
             DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)

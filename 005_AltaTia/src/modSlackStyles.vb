@@ -476,10 +476,14 @@ Partial Module modSlackStyles
 		InseamAtKnee.X = BSideHip.X - (BGrain) - BHem / 2 - udtSetting.KneeCir + udtSetting.PantHemMove
 		InseamAtKnee.Y = SsAtKnee.Y
 		'check number of waist darts and create accordingly
-		Select Case udtStyle.NumBWaistDarts
-			Case 1 : If udtStyle.WildCut = True Then DrawWildCutOneBackPantDart(BSideWaist, CbWaistPt) Else DrawOneBackPantDart()
-			Case 2 : If udtStyle.WildCut = True Then DrawWildCutTwoBackPantDarts(BSideWaist, CbWaistPt) Else DrawTwoBackPantDarts()
-			Case 3 : If udtStyle.WildCut = True Then DrawWildCutThreeBackPantDarts(BSideWaist, CbWaistPt) Else DrawThreeBackPantDarts(BSideWaist)
+		Select Case udtStyle.LWaist
+			Case 3, 10 : DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
+			Case Else
+				Select Case udtStyle.NumBWaistDarts
+					Case 1 : If udtStyle.WildCut = True Then DrawWildCutOneBackPantDart(BSideWaist, CbWaistPt) Else DrawOneBackPantDart()
+					Case 2 : If udtStyle.WildCut = True Then DrawWildCutTwoBackPantDarts(BSideWaist, CbWaistPt) Else DrawTwoBackPantDarts()
+					Case 3 : If udtStyle.WildCut = True Then DrawWildCutThreeBackPantDarts(BSideWaist, CbWaistPt) Else DrawThreeBackPantDarts(BSideWaist)
+				End Select
 		End Select
 
 		' Wild cut darts already end at the side waist, so a straight line joins them to the hip
@@ -490,7 +494,7 @@ Partial Module modSlackStyles
 		Else
 			dpP1.X = BSideHip.X
 			dpP1.Y = BSideHip.Y + 0.25
-			AddArcBP(BSideWaist, dpP1, BSideHip)
+			If udtStyle.LClosure = 15 Then DrawMarkings(BSideWaist, BSideHip) Else AddArcBP(BSideWaist, dpP1, BSideHip)
 		End If
 
 		' Hip markings are only for garment type 1, but the filled rectangle is placed for every
@@ -526,6 +530,7 @@ Partial Module modSlackStyles
 
 		AddLineBP(BMidHip, CbWaistPt)
 		gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
+		If udtStyle.LClosure = 15 Then BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
 
 
 		'draw back ss and inseam lines

@@ -425,4 +425,59 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>The widths of the pieces of a CAD view (the lines of each layer, left to right), summed.</summary>
+    Private Shared Function PieceWidths(cad As CADEngine.NET.CADControl) As Double
+        Dim d As New Dictionary(Of Integer, Double())
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                Dim l As Integer = cad.GetLayer(h)
+                d(l) = If(d.ContainsKey(l), {Math.Min(d(l)(0), x0), Math.Max(d(l)(1), x1)}, {x0, x1})
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Return Math.Round(d.Values.Sum(Function(v) v(1) - v(0)), 3)
+    End Function
+
+    ''' <summary>
+    ''' Pants Classic, Full Elastic, then Side Button: the front and back take the side-button placket
+    ''' beside their side seam, 2 and 4 wide, up to the top of their casing (Classic drew neither the
+    ''' casing nor the placket, and the pattern did not change).
+    ''' </summary>
+    <Fact>
+    Public Sub SideButtonDrawsItsPlacket()
+        Dim frm = OpenScreen(6)
+        For Each sName In {"optStyle1", "optWaist3"}
+            Click(Field(frm, sName))
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dWidths As Double = PieceWidths(cad)
+        Dim opt = CType(Field(frm, "optClosure15"), DevExpress.XtraEditors.CheckEdit)
+        Assert.True(opt.Enabled)
+        Click(opt)
+        Assert.Equal(6.0, PieceWidths(cad) - dWidths)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Skirts Classic, Flared, Elastic Back, then No Closure: the back is drawn, every line in its place
+    ''' (the side-button placket came with No Closure; measured from a casing this back has not, three
+    ''' of its lines had no place and the view drew nothing).
+    ''' </summary>
+    <Fact>
+    Public Sub NoClosureDrawsNoSideButtonPlacket()
+        Dim frm = OpenScreen(8)
+        For Each sName In {"optStyle1", "optHemSweep2", "optWaist4", "optClosure0"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Assert.False(Double.IsNaN(PieceWidths(cad)), "a line without a place")
+        Assert.Contains("112", Layers(cad).Split(","c))
+        CloseAll(frm)
+    End Sub
+
 End Class
