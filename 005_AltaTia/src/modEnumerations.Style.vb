@@ -617,7 +617,7 @@ Partial Module modEnumerations
 
     ' compared with udtStyle.HemlineTreatment
     Friend Enum HemlineFinishes
-        Footies = 1
+        Footies = 12
         NoHem = 0
     End Enum
 

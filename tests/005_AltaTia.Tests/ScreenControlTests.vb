@@ -480,4 +480,33 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Toddlers Classic Pants, Straight leg: Footies draws the footie and its sole (layers 109, 113),
+    ''' and a Foot Length of 3 then 1 shortens the footie; Ruffle draws its ruffle (142) and no footie
+    ''' (the footie came with Ruffle, and Footies drew none).
+    ''' </summary>
+    <Theory>
+    <InlineData("optHem12", "108,109,112,113,135")>
+    <InlineData("optHem1", "108,112,135,142")>
+    Public Sub HemFinishDrawsItsPieces(sHem As String, sLayers As String)
+        Dim frm = OpenScreen(14)
+        For Each sName In {"optStyle11", "optLegCut4", sHem}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Assert.Equal(sLayers, Layers(cad))
+        Dim cmb = CType(Field(frm, "cmbFootLength"), DevExpress.XtraEditors.ComboBoxEdit)
+        Assert.Equal(sHem = "optHem12", cmb.Enabled)
+        If cmb.Enabled Then
+            cmb.SelectedIndex = cmb.Properties.Items.IndexOf("3")
+            Dim dLength As Double = DrawnLength(cad)
+            cmb.SelectedIndex = cmb.Properties.Items.IndexOf("1")
+            Assert.True(DrawnLength(cad) < dLength)
+        End If
+        CloseAll(frm)
+    End Sub
+
 End Class
