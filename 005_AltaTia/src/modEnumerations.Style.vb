@@ -606,12 +606,12 @@ Partial Module modEnumerations
         NoSweep = 0
     End Enum
 
-    ' compared with udtStyleText.LStyle
+    ' compared with udtStyle.LWaist, codes from the Toddlers optWaist option tags
     Friend Enum WaistTreatment
-        Casing = 1
-        FaceFinished = 2
-        PanelYoke = 3
-        Ribbing = 4
+        Casing = 3
+        FaceFinished = 1
+        PanelYoke = 4
+        Ribbing = 12
         Smocking = 5
     End Enum
 

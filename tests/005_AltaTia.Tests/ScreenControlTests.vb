@@ -260,7 +260,7 @@ Public Class ScreenControlTests
     <InlineData(8, "", "cmbSkirtLength", "16", False)>
     <InlineData(14, "", "cmbEase", "3.250", True)>
     <InlineData(14, "optStyle11", "cmbPantLength", "19", False)>
-    <InlineData(14, "optStyle12", "cmbSkirtLength", "16.5", False)>
+    <InlineData(14, "optStyle12,optSkirt1", "cmbSkirtLength", "16.5", False)>
     <InlineData(13, "optStyle11", "cmbPantLength", "13", True)>
     <InlineData(13, "optSleeve2", "cmbSleeveHemCir", "6", True)>
     Public Sub ListTakesItsSize(iGarment As Integer, sSetup As String, sList As String, sSize As String, bOnSummary As Boolean)
@@ -491,8 +491,8 @@ Public Class ScreenControlTests
     ''' (the footie came with Ruffle, and Footies drew none).
     ''' </summary>
     <Theory>
-    <InlineData("optHem12", "108,109,112,113,135")>
-    <InlineData("optHem1", "108,112,135,142")>
+    <InlineData("optHem12", "9,108,109,113")>
+    <InlineData("optHem1", "9,108,142")>
     Public Sub HemFinishDrawsItsPieces(sHem As String, sLayers As String)
         Dim frm = OpenScreen(14)
         For Each sName In {"optStyle11", "optLegCut4", sHem}
@@ -511,6 +511,36 @@ Public Class ScreenControlTests
             cmb.SelectedIndex = cmb.Properties.Items.IndexOf("1")
             Assert.True(DrawnLength(cad) < dLength)
         End If
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Toddlers Classic Pants and Culottes: each waist option draws its own waist. Waistband adds the
+    ''' waistband (layer 135, 24.25 long), Ribbing the shorter ribbing band (21), and Full Elastic the
+    ''' casing pieces with no band (Full Elastic drew the Elastic Back pieces with an elastic band, while
+    ''' Waistband and Ribbing drew no band at all).
+    ''' </summary>
+    <Theory>
+    <InlineData("optStyle11", "optWaist1", 24.25)>
+    <InlineData("optStyle11", "optWaist12", 21.0)>
+    <InlineData("optStyle11", "optWaist3", 0.0)>
+    <InlineData("optStyle32", "optWaist3", 0.0)>
+    Public Sub ToddlerWaistDrawsItsBand(sStyle As String, sWaist As String, dBand As Double)
+        Dim frm = OpenScreen(14)
+        For Each sName In {sStyle, sWaist}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double, dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetLayer(h) = 135 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dLeft = Math.Min(dLeft, x0) : dRight = Math.Max(dRight, x1)
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(dBand, Math.Round(Math.Max(dRight - dLeft, 0), 3))
         CloseAll(frm)
     End Sub
 
