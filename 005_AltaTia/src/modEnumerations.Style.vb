@@ -42,10 +42,10 @@ Partial Module modEnumerations
         cStraight = 2
     End Enum
 
-    ' compared with udtStyle.LClosure
+    ' compared with udtStyle.LClosure, codes from the Pants optClosure option tags
     Friend Enum LClosureCode
-        cFrontZipper = 1
-        cSideButton = 2
+        cFrontZipper = 9
+        cSideButton = 15
     End Enum
 
     ' no stored code compares with it

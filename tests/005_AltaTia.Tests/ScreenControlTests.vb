@@ -544,4 +544,30 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Pants Culottes, Zipper Fly: the front (layer 108) takes the cut-on fly, its waist line 1.5 wide
+    ''' beside the centre front (no fly was drawn); Front Zipper draws no fly, as on the other styles.
+    ''' </summary>
+    <Theory>
+    <InlineData("optClosure9", True)>
+    <InlineData("optClosure3", False)>
+    Public Sub ZipperFlyDrawsTheCulottesFly(sClosure As String, bFly As Boolean)
+        Dim frm = OpenScreen(6)
+        For Each sName In {"optStyle24", "optWaist1", sClosure}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double, bFound As Boolean = False
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetLayer(h) = 108 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso Math.Round(x1 - x0, 3) = 1.5 AndAlso y1 = y0 Then bFound = True
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(bFly, bFound)
+        CloseAll(frm)
+    End Sub
+
 End Class
