@@ -506,7 +506,7 @@ Module modDesignDefaultComboBoxes
                         dTemp += 1 / 2
                     Loop
 
-                    cmbKneeDepth.Text = udtDefault.KneeDepth.ToString
+                    cmbKneeDepth.Text = udtDefault.PantKneeDepth.ToString
                 Case enumUnits.Centimeters
 
                     ' The centimetre range is converted before CInt rounds it and steps in whole
@@ -519,7 +519,7 @@ Module modDesignDefaultComboBoxes
                         dTemp += 1
                     Loop
 
-                    cmbKneeDepth.Text = (Math.Round((udtDefault.KneeDepth * udtGlobal.dUnits), udtGlobal.RoundUnits)).ToString
+                    cmbKneeDepth.Text = (Math.Round((udtDefault.PantKneeDepth * udtGlobal.dUnits), udtGlobal.RoundUnits)).ToString
             End Select
 
             'LOAD KNEE WIDTH DEFAULT
@@ -533,7 +533,7 @@ Module modDesignDefaultComboBoxes
                         dTemp += 1 / 4
                     Loop
 
-                    cmbKneeWidth.Text = udtDefault.KneeWidth.ToString                   'default knee width amount
+                    cmbKneeWidth.Text = udtDefault.PantKneeWidth.ToString                   'default knee width amount
                 Case enumUnits.Centimeters
 
                     dTemp = 0
@@ -543,7 +543,7 @@ Module modDesignDefaultComboBoxes
                         dTemp += 1 / 2 + 1 / 8
                     Loop
 
-                    cmbKneeWidth.Text = (Math.Round((udtDefault.KneeWidth * udtGlobal.dUnits), 1)).ToString
+                    cmbKneeWidth.Text = (Math.Round((udtDefault.PantKneeWidth * udtGlobal.dUnits), 1)).ToString
             End Select
 
             ' LOAD PANT FLARE 

@@ -249,8 +249,8 @@ Module modDesignDefaultSettings
 
         udtDefault.WaistbandWidth = 1
         'these are set by the chart
-        udtDefault.KneeDepth = (gdSideseam / 2) + 3
-        udtDefault.KneeWidth = 0.5
+        udtDefault.PantKneeDepth = (gdSideseam / 2) + 3
+        udtDefault.PantKneeWidth = 0.5
         udtDefault.PantFlare = 4
         udtDefault.PantLengthOption = 5
         udtDefault.HemFlare = 3

@@ -287,16 +287,21 @@ Public Class JobTests
         modMenuItems.GarmentToolbars("tbDefaults")
         Click(oForms.frmDefaults.optPantLength4)
         oForms.frmDefaults.cmbPantCapri.Text = "24"
+        oForms.frmDefaults.cmbKneeDepth.Text = "25"
+        oForms.frmDefaults.cmbKneeWidth.Text = "1"
         Click(oForms.frmDefaults.optWaistFit2)
         Click(oForms.frmDefaults.btnSave)
         Click(oForms.frmDefaults.btnDone)
         Assert.True(oForms.frmPants.optPantLength4.Checked)
         Assert.True(oForms.frmPants.optWaistFit2.Checked)
         Assert.Equal(24.0, modStructures.udtSetting.PantsFinLength)
+        Assert.Equal(25.0, modStructures.udtSetting.KneeDepth)
         modMenuItems.GarmentToolbars("tbDefaults")
         Assert.True(oForms.frmDefaults.optPantLength4.Checked)
         Assert.True(oForms.frmDefaults.optWaistFit2.Checked)
         Assert.Equal("24", oForms.frmDefaults.cmbPantCapri.Text)
+        Assert.Equal("25", oForms.frmDefaults.cmbKneeDepth.Text)
+        Assert.Equal("1", oForms.frmDefaults.cmbKneeWidth.Text)
         ' The Skirts defaults stay with Skirts.
         Click(oForms.frmDefaults.btnDone)
         modMenuItems.GarmentToolbars("tbHome")
