@@ -46,8 +46,17 @@ Partial Public Class frmActivewear
                 LoadCollarComboBoxes()
                 LoadEaseComboBoxes()
                 LoadDrawingSymbolFiles()
-                ' A style opened from the catalog shows its options in the buttons and boxes.
-                If gbLoadStyle Then LoadActivewearControls() Else SetStyleOptions("Style")
+                ' A style opened from the catalog shows its options in the buttons and boxes; a new
+                ' style checks the length buttons of the lengths it draws.
+                If gbLoadStyle Then
+                    LoadActivewearControls()
+                Else
+                    SetStyleOptions("Style")
+                    SheathLengthBtns(udtStyle.SheathLenOption).Checked = True
+                    SkirtLengthBtns(udtStyle.SkirtLenOption).Checked = True
+                    SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
+                    PantLengthBtns(udtStyle.PantLenOption).Checked = True
+                End If
             End If
 
             ' The caption and glyph name the action the button will take, the opposite of the

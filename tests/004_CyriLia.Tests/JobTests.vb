@@ -309,6 +309,20 @@ Public Class JobTests
         modMenuItems.GarmentToolbars("tbDefaults")
         Assert.True(oForms.frmDefaults.optSkirtLength3.Checked)
         Assert.Equal("32", oForms.frmDefaults.cmbSkirtMidi.Text)
+        ' A new Activewear style ticks the lengths it draws: Knee sheath and Three Qtr sleeves, and
+        ' the Midi skirt and Capri pant the other garments saved.
+        Click(oForms.frmDefaults.btnDone)
+        modMenuItems.GarmentToolbars("tbHome")
+        Click(oForms.frmWelcome.btnActivewear)
+        modMenuItems.GarmentToolbars("tbDefaults")
+        Click(oForms.frmDefaults.optSheathLength3)
+        Click(oForms.frmDefaults.optSlvLength3)
+        Click(oForms.frmDefaults.btnSave)
+        Click(oForms.frmDefaults.btnDone)
+        Assert.True(oForms.frmActivewear.optSheathLength3.Checked)
+        Assert.True(oForms.frmActivewear.optSkirtLength3.Checked)
+        Assert.True(oForms.frmActivewear.optPantLength4.Checked)
+        Assert.True(oForms.frmActivewear.optSlvLength3.Checked)
         Assert.False(File.Exists(ErrorLog()))
         Done()
     End Sub
