@@ -447,9 +447,11 @@ Partial Module modDrawShoulderlines
         If udtSetting.ShoulderLength <> 0 Or (udtStyle.ShoulderPlacket = True And udtStyleText.UStyle <> "Dolman") Then
             Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         End If
-        Select Case udtStyle.BDarts
-            Case 5
-                ' Dart 5: LegLength is the sum of the two back legs, rounded to a whole number.
+        ' The back shoulder princess (option 1) is split only for the dolman princess back, whose
+        ' routine hands in the two legs; every other back passes its shoulder point for both.
+        Select Case True
+            Case udtStyle.BDarts = DRT_SHOULDER And udtStyleText.UStyle = "Dolman"
+                ' LegLength is the sum of the two back legs, rounded to a whole number.
                 ' Each leg gets one ease mark when the front has the curved dart 4 or this sum
                 ' exceeds gdFShLth.
                 LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt))
@@ -545,8 +547,10 @@ Partial Module modDrawShoulderlines
         LegLength = LINELENGTH(gdpBNeckPt, gdpBShldPt)
         LegLength = Math.Round(LegLength, 3)
 
-        Select Case udtStyle.FDarts
-            Case 8
+        ' The front shoulder princess (option 1) is split only for the dolman princess front, whose
+        ' routine hands in the two legs; every other front passes its shoulder point for both.
+        Select Case True
+            Case udtStyle.FDarts = DRT_SHOULDER And udtStyleText.UStyle = "Dolman"
                 gActiveCAD.SetLayer(-1, 100)
                 gActiveCAD.SetColor(-1, colUFront)
                 ' PlacketFlag is True, so Case PlacketFlag means the placket is on.
@@ -621,7 +625,7 @@ Partial Module modDrawShoulderlines
                 ' Restores the upper-front layer and colour for later drawing.
                 gActiveCAD.SetLayer(-1, 100)
                 gActiveCAD.SetColor(-1, colUFront)
-            Case 4
+            Case udtStyle.FDarts = 4
                 If udtStyle.FDartShape = 2 Then
                     LocateMid(NeckPt, ShoulderPt, dpP0)
                     dpP0.Y = dpP0.Y + 0.5

@@ -401,7 +401,9 @@ Public Class ScreenControlTests
     ''' Tops and Jackets Kimono and Dolman backs lie on the back's layer (some of their lines were on
     ''' layer 0, apart from the back), and their Shoulder Princess side fronts on the side front's (its
     ''' shoulder and princess lines were on the facing side front layer 177, left behind when the side
-    ''' front was moved apart). Every line drawn has a place.
+    ''' front was moved apart). Every line drawn has a place, and each piece is whole: its outline and
+    ''' its seam allowance run round it with no loose end but at the hem or fold (the Dolman Shoulder
+    ''' Princess front and back had no shoulder, and their side pieces' top line ran on to the neck).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -411,6 +413,8 @@ Public Class ScreenControlTests
     <InlineData(2, "optStyle22", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(2, "optStyle20", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(4, "optStyle15", "optFDarts1", "optBDarts1", "100,102,104,105")>
+    <InlineData(4, "optStyle13", "optFDarts1", "optBDarts1", "100,102,104,105")>
+    <InlineData(3, "optStyle8", "optFDarts1", "optBDarts1", "100,102,104,105")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In {sStyle, sFront, sBack}
@@ -422,11 +426,28 @@ Public Class ScreenControlTests
         Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
         Assert.Equal(sLayers, Layers(cad))
         Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim r, g, b As Integer
+        ' the colours of the pieces' outlines and of their seam allowances
+        Dim lstColors = {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colSeams}.Select(Function(c) c.ToArgb()).ToList()
+        Dim ends As New Dictionary(Of String, Integer)
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             If cad.GetEntityExtents(h, x0, y0, x1, y1) Then Assert.False(Double.IsNaN(x0 + y0 + x1 + y1), "a line without a place")
+            cad.GetColorRGB(h, r, g, b)
+            If (cad.GetKind(h) = 1 Or cad.GetKind(h) = 8) AndAlso lstColors.Contains(Drawing.Color.FromArgb(r, g, b).ToArgb()) Then
+                For i = 0 To 1
+                    cad.GetPoint(h, i, x0, y0)
+                    Dim sEnd As String = cad.GetLayer(h) & " " & r & "." & g & "." & b & " " & Math.Round(x0, 2) & "," & Math.Round(y0, 2)
+                    ends(sEnd) = If(ends.ContainsKey(sEnd), ends(sEnd), 0) + 1
+                Next
+            End If
             bMore = cad.Next(h)
         Loop
+        ' Each piece's outline, and its seam allowance, runs round it from hem to hem or fold to fold:
+        ' a piece left open, or a line of it left apart, has more loose ends.
+        For Each grp In ends.Where(Function(e) e.Value Mod 2 = 1).GroupBy(Function(e) e.Key.Substring(0, e.Key.LastIndexOf(" ")))
+            Assert.True(grp.Count() <= 2, "layer and colour " & grp.Key & ": " & grp.Count() & " loose ends")
+        Next
         CloseAll(frm)
     End Sub
 
