@@ -117,12 +117,12 @@ Partial Module modMarkings
 
             Case Sloper.FrontSide
                 Select Case giGarmentType
-                    ' Tops and Jackets draw their pieces with component flag 1, FullLining's number, so
+                    ' Tops, Jackets and Dresses draw their pieces with component flag 1, FullLining's number, so
                     ' their side front takes the upper layer whatever the flag, as their back side does.
-                    Case enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
+                    Case enumGarmentHalf.Blouses, enumGarmentHalf.Jackets, eGarmentType.Dress
                         iLayerNum = eaLayers.U_FRONT_SIDE
                         LayerColor = colUSFront
-                    Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
                         Select Case giComponentFlag
                             Case eComponentFlag.FullLining
                                 ' A strapless full lining stays on the upper front side layer

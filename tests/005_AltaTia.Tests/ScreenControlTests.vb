@@ -399,11 +399,12 @@ Public Class ScreenControlTests
     ''' Princess back takes its neckline dart to the back shoulder dart length of the fit defaults (at 0
     ''' the dart's points fell together and its lines had no place, so the view stayed empty); the
     ''' Tops and Jackets Kimono and Dolman backs lie on the back's layer (some of their lines were on
-    ''' layer 0, apart from the back), and their Shoulder Princess side fronts on the side front's (its
-    ''' shoulder and princess lines were on the facing side front layer 177, left behind when the side
-    ''' front was moved apart). Every line drawn has a place, and each piece is whole: its outline and
-    ''' its seam allowance run round it with no loose end but at the hem or fold (the Dolman Shoulder
-    ''' Princess front and back had no shoulder, and their side pieces' top line ran on to the neck).
+    ''' layer 0, apart from the back), and their Shoulder Princess side fronts, and the Dresses Dolman
+    ''' and Kimono ones of Dress Length, on the side front's (its shoulder and princess lines were on the
+    ''' facing side front layer 177, left behind when the side front was moved apart). Every line
+    ''' drawn has a place, and each piece is whole: its outline and its seam allowance run round it
+    ''' with no loose end but at the hem or fold (the Dolman Shoulder Princess front and back had no
+    ''' shoulder, and their side pieces' top line ran on to the neck).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -415,9 +416,11 @@ Public Class ScreenControlTests
     <InlineData(4, "optStyle15", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(4, "optStyle13", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(3, "optStyle8", "optFDarts1", "optBDarts1", "100,102,104,105")>
+    <InlineData(3, "optStyle8,optBodLength0", "optFDarts1", "optBDarts1", "100,102,104,105")>
+    <InlineData(3, "optStyle10,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
         Dim frm = OpenScreen(iGarment)
-        For Each sName In {sStyle, sFront, sBack}
+        For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
