@@ -337,10 +337,11 @@ Partial Module modSheathHalters
             Call Locate(FArmDepth, FSideWaist, 0.5, FArmDepth)
             FArmDepth.X = FArmDepth.X + 0.5
 
-            ' Only FDarts values 1, 2 and 3 draw an armhole arc here. Values 1 and 2 start it at
-            ' the underarm and value 3 at the top of the side dart. Any other value draws none.
+            ' Only FDarts values 0, 1, 2 and 3 draw an armhole arc here. Values 0 (no styleline, the
+            ' only choice the screens give a halter), 1 and 2 start it at the underarm and value 3 at
+            ' the top of the side dart. Any other value draws none.
             Select Case udtStyle.FDarts
-                Case 1, 2
+                Case 0, 1, 2
                     dpP1.X = FArmDepth.X + 0.25
                     dpP1.Y = FArmDepth.Y + 0.1
                     Call AddArcBP(FArmDepth, dpP1, ShoulderPt)

@@ -53,7 +53,7 @@ Partial Module modStyleConstants
 
     Friend Const CONST_STRAIGHT_WAIST As Integer = 2
 
-    Friend Const CONST_FRONT_PIECE As Integer = 3
+    Friend Const CONST_FRONT_PIECE As Integer = lyUFront
 
     Friend Const CONST_DRESS As Integer = 14
 
@@ -69,17 +69,17 @@ Partial Module modStyleConstants
 
     Friend Const CONST_Scoop As Integer = 6
 
-    Friend Const CONST_LAYER_LINING As Integer = 10
+    Friend Const CONST_LAYER_LINING As Integer = 2
 
-    Friend Const CONST_BACK_PIECE As Integer = 11
+    Friend Const CONST_BACK_PIECE As Integer = lyUBack
 
     Friend Const CONST_TEXT_HEIGHT As Double = 0.25
 
     Friend Const CONST_SIDE_BACK_PIECE As Integer = 18
 
-    Friend Const CONST_LAYER_STRAPS As Integer = 12
+    Friend Const CONST_LAYER_STRAPS As Integer = lyStraps2
 
-    Friend Const CONST_STRAPS As Integer = 13
+    Friend Const CONST_STRAPS As Integer = lyStraps2
 
     Friend Const LNFrontLayer As Integer = 1
 

@@ -404,7 +404,10 @@ Public Class ScreenControlTests
     ''' facing side front layer 177, left behind when the side front was moved apart). Every line
     ''' drawn has a place, and each piece is whole: its outline and its seam allowance run round it
     ''' with no loose end but at the hem or fold (the Dolman Shoulder Princess front and back had no
-    ''' shoulder, and their side pieces' top line ran on to the neck).
+    ''' shoulder, and their side pieces' top line ran on to the neck). The Halter, which offers no
+    ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
+    ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
+    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance.
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -418,6 +421,8 @@ Public Class ScreenControlTests
     <InlineData(3, "optStyle8", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(3, "optStyle8,optBodLength0", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(3, "optStyle10,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
+    <InlineData(2, "optStyle16", "optFNeck4", "optBDarts0", "100,104,140")>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
