@@ -1149,7 +1149,7 @@ Partial Module modPantStyles
                     Select Case udtStyle.LClosure
                         ' With the button-and-placket closure the side is only marked here;
                         ' FrontSideButtonClosure is called for the same case further down.
-                        Case 21 'button and placket
+                        Case 15 'button and placket
                             DrawMarkings(FSideWaist, FSideHip)
                         Case Else
                             AddLineBP(FSideWaist, FSideHip)
@@ -1157,14 +1157,14 @@ Partial Module modPantStyles
                 Case Else
                     dpP1.X = FSideHip.X
                     dpP1.Y = FSideHip.Y + 0.25
-                    AddArcBP(FSideWaist, dpP1, FSideHip)
+                    If udtStyle.LClosure = 15 Then DrawMarkings(FSideWaist, FSideHip) Else AddArcBP(FSideWaist, dpP1, FSideHip)
             End Select
 
             'Add crotch tuck
             If udtMeas.SeatedFigure Then DrawPantsCrotchTuck(FMidHip, FSideHip)
 
             'Draw side seam placket button closure
-            If udtStyle.LClosure = 21 Then FrontSideButtonClosure(CfWaistPt, FSideWaist, FSideHip)
+            If udtStyle.LClosure = 15 Then FrontSideButtonClosure(CfWaistPt, FSideWaist, FSideHip)
 
             'Draw inseam
             FilledRectangleMarking(FSideHip)
@@ -1467,18 +1467,18 @@ Partial Module modPantStyles
             Select Case udtStyle.WaistFit
                 Case 2
                     Select Case udtStyle.LClosure
-                        Case 21 'button and placket
+                        Case 15 'button and placket
                             DrawMarkings(BSideWaist, BSideHip)
                         Case Else
                             AddLineBP(BSideWaist, BSideHip)
                     End Select
                 Case Else
-                    AddArcBP(BSideWaist, dpMidSideHip, BSideHip)
+                    If udtStyle.LClosure = 15 Then DrawMarkings(BSideWaist, BSideHip) Else AddArcBP(BSideWaist, dpMidSideHip, BSideHip)
             End Select
         End If
 
         'Draw side seam placket button closure
-        If udtStyle.LClosure = 21 Then BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
+        If udtStyle.LClosure = 15 Then BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
 
         dpP1.X = BSideHip.X - 0.25
         dpP1.Y = BSideHip.Y

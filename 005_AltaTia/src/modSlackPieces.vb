@@ -187,12 +187,13 @@ Partial Module modSlackStyles
     End Sub
 
     ''' <summary>
-    ''' Puzzle slacks: the pull-on leg cut by a curved seam from the side hip down across the
-    ''' thigh to the inseam half-way to the hem.
+    ''' Puzzle slacks: the pull-on leg (the darted one with its casing for a Full Elastic or
+    ''' Drawstring waist) cut by a curved seam from the side hip down across the thigh to the
+    ''' inseam half-way to the hem.
     ''' </summary>
     Friend Sub PuzzleSlacksFront()
         Try
-            PullOnPantsFront()
+            If udtStyle.LWaist = 3 Or udtStyle.LWaist = 10 Then DartedSlacksFront() Else PullOnPantsFront()
             gActiveCAD.SetLayer(-1, 108)
             gActiveCAD.SetColor(-1, colLFront)
             DrawPuzzleSeam(FSideHip, FCrotchPt, Inseam)
@@ -204,21 +205,23 @@ Partial Module modSlackStyles
 
     Friend Sub PuzzleSlacksBack()
         Try
-            PullOnPantsBack()
-            gActiveCAD.SetLayer(-1, 112)
+            If udtStyle.LWaist = 3 Or udtStyle.LWaist = 10 Then DartedSlacksBack() Else PullOnPantsBack()
+            gActiveCAD.SetLayer(-1, If(udtStyle.LWaist = 3 Or udtStyle.LWaist = 10, 9, 112))
             gActiveCAD.SetColor(-1, colLBack)
-            DrawPuzzleSeam(BSideHip, BCrotchPt, Inseam)
+            DrawPuzzleSeam(BSideHip, BCrotchPt, Inseam, FSideHip.X)
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
     End Sub
 
-    Private Sub DrawPuzzleSeam(ByVal SideHip As Point2d, ByVal CrotchPt As Point2d, ByVal InseamHem As Point2d)
+    Private Sub DrawPuzzleSeam(ByVal SideHip As Point2d, ByVal CrotchPt As Point2d, ByVal InseamHem As Point2d, Optional ByVal dMoved As Double = 0)
         Dim dpEnd, dpMid As Point2d
         Locate(CrotchPt, InseamHem, LINELENGTH(CrotchPt, InseamHem) / 2, dpEnd)
         LocateMid(SideHip, dpEnd, dpMid)
         dpMid.Y = dpMid.Y - 1
+        ' the back was moved beside the front (SeparatePieces) before its seam is drawn
+        SideHip.X += dMoved : dpMid.X += dMoved : dpEnd.X += dMoved
         AddArcBP(SideHip, dpMid, dpEnd)
     End Sub
 

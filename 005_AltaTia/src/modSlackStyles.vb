@@ -1015,7 +1015,7 @@ Partial Module modSlackStyles
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
             End Select
 
-            AddLineBP(FSideWaist, FSideHip)
+            If udtStyle.LClosure = 15 Then DrawMarkings(FSideWaist, FSideHip) Else AddLineBP(FSideWaist, FSideHip)
 
             FilledRectangleMarking(FSideHip)
 
@@ -1045,6 +1045,7 @@ Partial Module modSlackStyles
             AddLineBP(CfWaistPt, FMidHip)
 
             gdFCrotchLength = LINELENGTH(CfWaistPt, FMidHip) + LegLength
+            If udtStyle.LClosure = 15 Then FrontSideButtonClosure(CfWaistPt, FSideWaist, FSideHip)
 
             DrawBoyfriendPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam)
 
@@ -1108,7 +1109,7 @@ Partial Module modSlackStyles
 		'Draw the back darts and waist folds
 		Select Case udtStyle.LWaist
 
-			Case WaistStyleIn.Casing, WaistStyleIn.BulletCasing
+			Case 3, WaistStyleIn.Casing, WaistStyleIn.BulletCasing
 				Call DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
 
 			Case WaistStyleIn.RFacing
@@ -1156,7 +1157,7 @@ Partial Module modSlackStyles
 
 		'Draw the side seam
 		Select Case udtStyle.LClosure
-			Case 21
+			Case 15
 				Call DrawMarkings(BSideWaist, BSideHip)
 
 			Case Else
@@ -1167,7 +1168,7 @@ Partial Module modSlackStyles
 		'Draw the hip point
 		Call FilledRectangleMarking(BSideHip)
 
-		If udtStyle.LClosure = 21 Then Call BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
+		If udtStyle.LClosure = 15 Then Call BackSideButtonClosure(CbWaistPt, BSideWaist, BSideHip)
 
 
 		If udtMeas.SeatedFigure Then Call DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)

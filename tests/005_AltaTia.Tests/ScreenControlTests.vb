@@ -433,10 +433,22 @@ Public Class ScreenControlTests
         Next
         Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
         Assert.Equal(sLayers, Layers(cad))
+        ' Each piece's outline, and its seam allowance, runs round it from hem to hem or fold to fold:
+        ' a piece left open, or a line of it left apart, has more loose ends.
+        For Each e In LooseEnds(cad, {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colSeams})
+            Assert.True(e.Value <= 2, "layer and colour " & e.Key & ": " & e.Value & " loose ends")
+        Next
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' The loose ends of the lines of the given colours (the pieces' outlines and seam allowances) in a
+    ''' CAD view, by layer and colour; every line drawn has a place.
+    ''' </summary>
+    Private Shared Function LooseEnds(cad As CADEngine.NET.CADControl, colors As Drawing.Color()) As SortedDictionary(Of String, Integer)
         Dim h As Long = -1, x0, y0, x1, y1 As Double
         Dim r, g, b As Integer
-        ' the colours of the pieces' outlines and of their seam allowances
-        Dim lstColors = {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colSeams}.Select(Function(c) c.ToArgb()).ToList()
+        Dim lstColors = colors.Select(Function(c) c.ToArgb()).ToList()
         Dim ends As New Dictionary(Of String, Integer)
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
@@ -451,13 +463,12 @@ Public Class ScreenControlTests
             End If
             bMore = cad.Next(h)
         Loop
-        ' Each piece's outline, and its seam allowance, runs round it from hem to hem or fold to fold:
-        ' a piece left open, or a line of it left apart, has more loose ends.
+        Dim loose As New SortedDictionary(Of String, Integer)
         For Each grp In ends.Where(Function(e) e.Value Mod 2 = 1).GroupBy(Function(e) e.Key.Substring(0, e.Key.LastIndexOf(" ")))
-            Assert.True(grp.Count() <= 2, "layer and colour " & grp.Key & ": " & grp.Count() & " loose ends")
+            loose(grp.Key) = grp.Count()
         Next
-        CloseAll(frm)
-    End Sub
+        Return loose
+    End Function
 
     ''' <summary>The widths of the pieces of a CAD view (the lines of each layer, left to right), summed.</summary>
     Private Shared Function PieceWidths(cad As CADEngine.NET.CADControl) As Double
@@ -475,22 +486,32 @@ Public Class ScreenControlTests
     End Function
 
     ''' <summary>
-    ''' Pants Classic, Full Elastic, then Side Button: the front and back take the side-button placket
-    ''' beside their side seam, 2 and 4 wide, up to the top of their casing (Classic drew neither the
-    ''' casing nor the placket, and the pattern did not change).
+    ''' Pants Classic, Convertible, Puzzle and Boyfriend, Full Elastic, then Side Button: the front and
+    ''' back take the side-button placket beside their side seam, 2 and 4 wide, up to the top of their
+    ''' casing, and it closes the side above the hip: no piece's outline or seam allowance has a loose
+    ''' end it had not before (Classic and Puzzle drew neither the casing nor the placket, and the
+    ''' pattern did not change; Convertible drew no placket and left the casing's side open above the
+    ''' waist, the Boyfriend front likewise, and its back had no casing).
     ''' </summary>
-    <Fact>
-    Public Sub SideButtonDrawsItsPlacket()
+    <Theory>
+    <InlineData("optStyle1")>
+    <InlineData("optStyle7")>
+    <InlineData("optStyle13")>
+    <InlineData("optStyle23")>
+    Public Sub SideButtonDrawsItsPlacket(sStyle As String)
         Dim frm = OpenScreen(6)
-        For Each sName In {"optStyle1", "optWaist3"}
+        For Each sName In {sStyle, "optWaist3"}
             Click(Field(frm, sName))
         Next
         Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
         Dim dWidths As Double = PieceWidths(cad)
+        Dim colors = {modLayerConstants.colLFront, modLayerConstants.colLBack, modLayerConstants.colSeams}
+        Dim loose = LooseEnds(cad, colors)
         Dim opt = CType(Field(frm, "optClosure15"), DevExpress.XtraEditors.CheckEdit)
         Assert.True(opt.Enabled)
         Click(opt)
         Assert.Equal(6.0, PieceWidths(cad) - dWidths)
+        Assert.Equal(loose, LooseEnds(cad, colors))
         CloseAll(frm)
     End Sub
 
