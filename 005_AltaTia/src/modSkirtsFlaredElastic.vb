@@ -133,25 +133,25 @@ Partial Module modSkirtsFlaredElastic
 
         ' A seated figure gets an extra back hip dart between the side waist and the hip.
         If udtMeas.SeatedFigure Then
-            DrawBackHipDart(BSideWaist, BSideHip, PieceCode.LeftBack1, colLBack)
+            DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
         End If
 
         If udtSetting.SeamAll > 0 Then
 
             DrawSheathFlaredBackHemline(BSideHip, BSideHem, 0)
 
-            AddSeams(PieceCode.LeftBack1, colLBack, True)
+            AddSeams(112, colLBack, True)
         End If
 
         ' The label is placed 2 in from -gdBodyWidth, on the back's side of the layout.
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = CbWaistPt.Y - 4
         gsPieceName = "Skirt Back"
-        DrawText(dpP0, PieceCode.LeftBack1)
+        DrawText(dpP0, 112)
 
-        ' The piece is offset only after its seams and label have been added for LeftBack1.
+        ' The piece is offset only after its seams and label have been added on its layer.
         GetSeparatePiecesBackOffset(dpP0)
-        SeparatePieces(PieceCode.LeftBack1, dpP0)
+        SeparatePieces(112, dpP0)
     End Sub
 
     ''' <summary>
@@ -276,13 +276,13 @@ Partial Module modSkirtsFlaredElastic
                     Case Else
                 End Select
 
-                AddSeams(PieceCode.LeftFront1, colLFront, True)
+                AddSeams(108, colLFront, True)
             End If
 
             dpP0.X = -4
             dpP0.Y = CfWaistPt.Y - 4
             gsPieceName = "Skirt Front"
-            DrawStyleText(dpP0, PieceCode.LeftFront1)
+            DrawStyleText(dpP0, 108)
 
         Catch ex As Exception
             ' The error is reported under this routine's name. Anything after the failing step is

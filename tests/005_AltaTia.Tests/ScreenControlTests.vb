@@ -497,12 +497,17 @@ Public Class ScreenControlTests
     ''' <summary>
     ''' Skirts Classic, Flared, Elastic Back, then No Closure: the back is drawn, every line in its place
     ''' (the side-button placket came with No Closure; measured from a casing this back has not, three
-    ''' of its lines had no place and the view drew nothing).
+    ''' of its lines had no place and the view drew nothing). The elastic piece, the back of Elastic
+    ''' Back (also with Back Zipper) and the front of Elastic Front, has its seam allowance (it had only
+    ''' its hem allowance: its seam allowance was asked of layer 1 or 0, where no piece lies).
     ''' </summary>
-    <Fact>
-    Public Sub NoClosureDrawsNoSideButtonPlacket()
+    <Theory>
+    <InlineData("optWaist4", "optClosure0", 112)>
+    <InlineData("optWaist4", "optClosure4", 112)>
+    <InlineData("optWaist7", "optClosure4", 108)>
+    Public Sub NoClosureDrawsNoSideButtonPlacket(sWaist As String, sClosure As String, iElastic As Integer)
         Dim frm = OpenScreen(8)
-        For Each sName In {"optStyle1", "optHemSweep2", "optWaist4", "optClosure0"}
+        For Each sName In {"optStyle1", "optHemSweep2", sWaist, sClosure}
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
@@ -511,6 +516,14 @@ Public Class ScreenControlTests
         Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
         Assert.False(Double.IsNaN(PieceWidths(cad)), "a line without a place")
         Assert.Contains("112", Layers(cad).Split(","c))
+        Dim h As Long = -1, r, g, b As Integer, nSeams As Integer = 0
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) = iElastic AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colSeams.ToArgb() Then nSeams += 1
+            bMore = cad.Next(h)
+        Loop
+        Assert.True(nSeams > 0, "no seam allowance on " & iElastic)
         CloseAll(frm)
     End Sub
 
