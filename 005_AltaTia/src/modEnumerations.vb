@@ -64,6 +64,7 @@ Partial Module modEnumerations
         Lehenga = 11
         Petticoat = 112
         Skirt = 8
+        Toddlers = 14
         UnitedFrontBack = 114
         SlantSeam = 15
         Cowl = 16
@@ -256,7 +257,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum eGarmentPieces
-        Skirt_Back = 0
+        Skirt_Back = lyLBack
         Skirt_Front = 1
     End Enum
 

@@ -68,7 +68,7 @@ Partial Module modMarkings
                                 iLayerNum = eaLayers.L_FRONT
                                 LayerColor = colLFront
                         End Select
-                    Case eGarmentType.Skirt, eGarmentType.Cardigan
+                    Case eGarmentType.Skirt, eGarmentType.Cardigan, eGarmentType.Toddlers
                         iLayerNum = eaLayers.L_FRONT
                         LayerColor = colLFront
                 End Select
@@ -110,7 +110,7 @@ Partial Module modMarkings
                                 iLayerNum = eaLayers.L_BACK
                                 LayerColor = colLBack
                         End Select
-                    Case eGarmentType.Skirt, eGarmentType.Cardigan
+                    Case eGarmentType.Skirt, eGarmentType.Cardigan, eGarmentType.Toddlers
                         iLayerNum = eaLayers.L_BACK
                         LayerColor = colLBack
                 End Select

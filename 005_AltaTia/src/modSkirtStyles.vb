@@ -2031,9 +2031,9 @@ Partial Module modSkirtStyles
 			If udtStyle.ULength = 3 Then
 				' Upper length 3 raises the waist by udtSetting.RaiseWaist above the finished
 				' length.
-				CfWaistPt.Y = udtSetting.FinLength + udtSetting.RaiseWaist
+				CfWaistPt.Y = udtSetting.SkirtFinLength + udtSetting.RaiseWaist
 			Else
-				CfWaistPt.Y = udtSetting.FinLength
+				CfWaistPt.Y = udtSetting.SkirtFinLength
 			End If
 			
 			FSideWaist.X = -dFullnessAtWaist
@@ -2041,7 +2041,7 @@ Partial Module modSkirtStyles
 			FSideHip.X = FSideWaist.X
 			' Hip depth is measured from FinLength before the centre front waist is raised or
 			' lowered, so that change never moves the hip.
-			FSideHip.Y = udtSetting.FinLength - udtSetting.HipDepth
+			FSideHip.Y = udtSetting.SkirtFinLength - udtSetting.HipDepth
 			
 			Select Case udtStyle.FWaistStyle
 				Case 2
@@ -2133,9 +2133,9 @@ Partial Module modSkirtStyles
 
             CbWaistPt.X = -gdBodyWidth
             If udtStyle.ULength = 3 Then
-                CbWaistPt.Y = udtSetting.FinLength + udtSetting.RaiseWaist
+                CbWaistPt.Y = udtSetting.SkirtFinLength + udtSetting.RaiseWaist
             Else
-                CbWaistPt.Y = udtSetting.FinLength
+                CbWaistPt.Y = udtSetting.SkirtFinLength
             End If
 
             BSideWaist.X = -(gdBodyWidth - dFullWaist)
@@ -2146,7 +2146,7 @@ Partial Module modSkirtStyles
             BSideHip.X = BSideWaist.X
             ' Measured from FinLength rather than from the waist point, so the Empire raise does
             ' not move the hip.
-            BSideHip.Y = udtSetting.FinLength - udtSetting.HipDepth
+            BSideHip.Y = udtSetting.SkirtFinLength - udtSetting.HipDepth
 
             Select Case udtStyle.BWaistStyle
                 Case 2

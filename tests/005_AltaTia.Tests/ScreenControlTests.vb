@@ -574,6 +574,47 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Toddlers Skirt, Straight and Gathered: the front and back lie on the skirt layers, the front
+    ''' 108 and the back 112, each with its seam allowance (they were drawn on layer -1, their seam
+    ''' allowance, name and layout asked of 108 and 112, and of 0 for the Gathered back), and a Skirt
+    ''' Length of 14 then 18 lengthens the front by 4 or more (the Gathered skirt kept the bodice length).
+    ''' </summary>
+    <Theory>
+    <InlineData("optSkirt1")>
+    <InlineData("optSkirt6")>
+    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String)
+        Dim frm = OpenScreen(14)
+        For Each sName In {"optStyle12", sSkirt}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim cmb = CType(Field(frm, "cmbSkirtLength"), DevExpress.XtraEditors.ComboBoxEdit)
+        OpenTab(cmb)
+        Dim lst As New List(Of Double)
+        For Each sLength In {"14", "18"}
+            cmb.SelectedIndex = cmb.Properties.Items.IndexOf(sLength)
+            Assert.Equal("108,112", Layers(cad))
+            Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
+            Dim dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue
+            Dim lstSeams As New SortedSet(Of Integer)
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                cad.GetColorRGB(h, r, g, b)
+                If Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colSeams.ToArgb() Then lstSeams.Add(cad.GetLayer(h))
+                If cad.GetLayer(h) = 108 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0)
+                bMore = cad.Next(h)
+            Loop
+            Assert.Equal("108,112", String.Join(",", lstSeams))
+            lst.Add(dTop - dBottom)
+        Next
+        Assert.True(lst(1) - lst(0) >= 4, lst(0) & " then " & lst(1))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Pants Culottes, Zipper Fly: the front (layer 108) takes the cut-on fly, its waist line 1.5 wide
     ''' beside the centre front (no fly was drawn); Front Zipper draws no fly, as on the other styles.
     ''' </summary>
