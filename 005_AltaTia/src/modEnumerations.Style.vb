@@ -22,18 +22,21 @@ Partial Module modEnumerations
         UnderlineLayer = 119
     End Enum
 
-    ' compared with udtStyle.LWaist
+    ' compared with udtStyle.LWaist, codes from the Pants and Toddlers optWaist option tags: Full Elastic 3
+    ' (cElasticCasing) and Drawstring 10 (cCasing) take the casing; Waistband 1 (cPants), Elastic Front 7
+    ' (cPulledUp, the front's) and Elastic Back 4 (cFoldedOverElastic, the back's; both with the elastic
+    ' waistband) a waist line; Contoured 6; Elastic Back 4 (cElasticBack) for the skort panel
     Friend Enum LWaistCode
-        cButtonFlyCasing = 1
-        cCasing = 2
-        cContour = 3
+        cButtonFlyCasing = 101
+        cCasing = 10
+        cContour = 6
         cElasticBack = 4
-        cElasticCasing = 5
-        cFoldedOverElastic = 6
-        cPants = 7
-        cPleated = 8
-        cPulledUp = 9
-        cTwastyPants = 10
+        cElasticCasing = 3
+        cFoldedOverElastic = 4
+        cPants = 1
+        cPleated = 102
+        cPulledUp = 7
+        cTwastyPants = 103
     End Enum
 
     ' compared with udtStyle.SkirtWrapShape

@@ -407,7 +407,11 @@ Public Class ScreenControlTests
     ''' shoulder, and their side pieces' top line ran on to the neck). The Halter, which offers no
     ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
-    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance.
+    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance. Pants Culottes with
+    ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
+    ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
+    ''' Elastic Back the back has its waist line for the elastic waistband (its top was open), and Elastic
+    ''' Front keeps its front's waist line.
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -423,6 +427,11 @@ Public Class ScreenControlTests
     <InlineData(3, "optStyle10,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(2, "optStyle16", "optFNeck4", "optBDarts0", "100,104,140")>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140")>
+    <InlineData(6, "optStyle24,optClosure0", "optWaist7", "optWaist3", "108,112")>
+    <InlineData(6, "optStyle24,optClosure0", "optWaist3", "optWaist10", "108,112")>
+    <InlineData(6, "optStyle24", "optClosure0", "optWaist7", "108,112,135,136")>
+    <InlineData(6, "optStyle24", "optClosure0", "optWaist4", "108,112,135,136")>
+    <InlineData(14, "optStyle32", "optWaist1", "optWaist3", "108,112")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
@@ -436,13 +445,15 @@ Public Class ScreenControlTests
         Dim h As Long = -1, x0, y0, x1, y1 As Double
         Dim r, g, b As Integer
         ' the colours of the pieces' outlines and of their seam allowances
-        Dim lstColors = {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colSeams}.Select(Function(c) c.ToArgb()).ToList()
-        Dim ends As New Dictionary(Of String, Integer)
+        Dim lstColors = {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colLFront, modLayerConstants.colLBack, modLayerConstants.colSeams}.Select(Function(c) c.ToArgb()).ToList()
+        Dim ends As New Dictionary(Of String, Integer), heights As New Dictionary(Of String, Double())
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             If cad.GetEntityExtents(h, x0, y0, x1, y1) Then Assert.False(Double.IsNaN(x0 + y0 + x1 + y1), "a line without a place")
             cad.GetColorRGB(h, r, g, b)
             If (cad.GetKind(h) = 1 Or cad.GetKind(h) = 8) AndAlso lstColors.Contains(Drawing.Color.FromArgb(r, g, b).ToArgb()) Then
+                Dim sPiece As String = cad.GetLayer(h) & " " & r & "." & g & "." & b
+                heights(sPiece) = If(heights.ContainsKey(sPiece), {Math.Min(heights(sPiece)(0), y0), Math.Max(heights(sPiece)(1), y1)}, {y0, y1})
                 For i = 0 To 1
                     cad.GetPoint(h, i, x0, y0)
                     Dim sEnd As String = cad.GetLayer(h) & " " & r & "." & g & "." & b & " " & Math.Round(x0, 2) & "," & Math.Round(y0, 2)
@@ -452,9 +463,13 @@ Public Class ScreenControlTests
             bMore = cad.Next(h)
         Loop
         ' Each piece's outline, and its seam allowance, runs round it from hem to hem or fold to fold:
-        ' a piece left open, or a line of it left apart, has more loose ends.
+        ' a piece left open, or a line of it left apart, has more loose ends; one open at its top (a waist
+        ' without its line) has two in its upper half, neither level as at a hem nor one above the other
+        ' as on a fold.
         For Each grp In ends.Where(Function(e) e.Value Mod 2 = 1).GroupBy(Function(e) e.Key.Substring(0, e.Key.LastIndexOf(" ")))
             Assert.True(grp.Count() <= 2, "layer and colour " & grp.Key & ": " & grp.Count() & " loose ends")
+            Dim pts = grp.Select(Function(e) e.Key.Substring(e.Key.LastIndexOf(" ") + 1).Split(","c).Select(Function(v) Val(v)).ToArray()).ToList()
+            Assert.False(pts.Count = 2 AndAlso pts(0)(0) <> pts(1)(0) AndAlso pts(0)(1) <> pts(1)(1) AndAlso pts.All(Function(p) p(1) > heights(grp.Key).Average()), "layer and colour " & grp.Key & ": open at the top")
         Next
         CloseAll(frm)
     End Sub
