@@ -117,12 +117,12 @@ Partial Module modMarkings
 
             Case Sloper.FrontSide
                 Select Case giGarmentType
-                    ' Tops, Jackets and Dresses draw their pieces with component flag 1, FullLining's number, so
+                    ' Tops, Jackets, Dresses and Jumpsuits draw their pieces with component flag 1, FullLining's number, so
                     ' their side front takes the upper layer whatever the flag, as their back side does.
-                    Case enumGarmentHalf.Blouses, enumGarmentHalf.Jackets, eGarmentType.Dress
+                    Case enumGarmentHalf.Blouses, enumGarmentHalf.Jackets, eGarmentType.Dress, eGarmentType.Jumpsuit
                         iLayerNum = eaLayers.U_FRONT_SIDE
                         LayerColor = colUSFront
-                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat
+                    Case eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Cowl, eGarmentType.Petticoat
                         Select Case giComponentFlag
                             Case eComponentFlag.FullLining
                                 ' A strapless full lining stays on the upper front side layer

@@ -400,11 +400,13 @@ Public Class ScreenControlTests
     ''' the dart's points fell together and its lines had no place, so the view stayed empty); the
     ''' Tops and Jackets Kimono and Dolman backs lie on the back's layer (some of their lines were on
     ''' layer 0, apart from the back), and their Shoulder Princess side fronts, and the Dresses Dolman
-    ''' and Kimono ones of Dress Length, on the side front's (its shoulder and princess lines were on the
-    ''' facing side front layer 177, left behind when the side front was moved apart). Every line
-    ''' drawn has a place, and each piece is whole: its outline and its seam allowance run round it
-    ''' with no loose end but at the hem or fold (the Dolman Shoulder Princess front and back had no
-    ''' shoulder, and their side pieces' top line ran on to the neck). The Halter, which offers no
+    ''' and Kimono ones of Dress Length and the Jumpsuits ones, on the side front's (its shoulder and
+    ''' princess lines were on the facing side front layer 177, left behind when the side front was
+    ''' moved apart). Every line drawn has a place, and each piece is whole: its outline and its seam
+    ''' allowance run round it with no loose end but at the hem or fold (the Dolman Shoulder Princess
+    ''' front and back had no shoulder, and their side pieces' top line ran on to the neck); a
+    ''' Jumpsuits side front of No Waistline, iEnds 6, is also open at the waist, where its princess
+    ''' pant meets the bodice inside the bodice's side seam. The Halter, which offers no
     ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
     ''' other than the halter ones) lies on the straps layer 140 with its seam allowance.
@@ -423,7 +425,9 @@ Public Class ScreenControlTests
     <InlineData(3, "optStyle10,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(2, "optStyle16", "optFNeck4", "optBDarts0", "100,104,140")>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140")>
-    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
+    <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
+    <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
+    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
@@ -454,7 +458,7 @@ Public Class ScreenControlTests
         ' Each piece's outline, and its seam allowance, runs round it from hem to hem or fold to fold:
         ' a piece left open, or a line of it left apart, has more loose ends.
         For Each grp In ends.Where(Function(e) e.Value Mod 2 = 1).GroupBy(Function(e) e.Key.Substring(0, e.Key.LastIndexOf(" ")))
-            Assert.True(grp.Count() <= 2, "layer and colour " & grp.Key & ": " & grp.Count() & " loose ends")
+            Assert.True(grp.Count() <= iEnds, "layer and colour " & grp.Key & ": " & grp.Count() & " loose ends")
         Next
         CloseAll(frm)
     End Sub
