@@ -425,6 +425,10 @@ Partial Module modSheathHalters
 
         BUDartPoint.Y = BArmDepth.Y
 
+        ' The centre back runs up to the top line drawn from (-gdBodyWidth, BArmDepth.Y) below.
+        CbNeckPt.X = -gdBodyWidth
+        CbNeckPt.Y = BArmDepth.Y
+
         Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, 0, BExtension, CONST_BACK_PIECE, colUBack)
 
         dpP1.X = -gdBodyWidth

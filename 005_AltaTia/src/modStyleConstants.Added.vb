@@ -65,7 +65,7 @@ Partial Module modStyleConstants
 
     Friend Const CONST_SIDE_FRONT_PIECE As Integer = 17
 
-    Friend Const CONST_SHOULDER_PRINCESS_DART As Integer = 5
+    Friend Const CONST_SHOULDER_PRINCESS_DART As Integer = DRT_SHOULDER
 
     Friend Const CONST_Scoop As Integer = 6
 
@@ -75,7 +75,7 @@ Partial Module modStyleConstants
 
     Friend Const CONST_TEXT_HEIGHT As Double = 0.25
 
-    Friend Const CONST_SIDE_BACK_PIECE As Integer = 18
+    Friend Const CONST_SIDE_BACK_PIECE As Integer = lyUSBack
 
     Friend Const CONST_LAYER_STRAPS As Integer = lyStraps2
 

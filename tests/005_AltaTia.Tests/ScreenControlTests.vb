@@ -409,7 +409,9 @@ Public Class ScreenControlTests
     ''' pant meets the bodice inside the bodice's side seam. The Halter, which offers no
     ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
-    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance.
+    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
+    ''' Shoulder Princess parts the back into a back and a side back (105) as the other styles do (the
+    ''' plain back was drawn).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -427,6 +429,9 @@ Public Class ScreenControlTests
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140")>
     <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
     <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
+    <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105")>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
