@@ -53,6 +53,7 @@ Partial Module modSheathHalters
     Private dAngle As Double
     Private FArmDepth As Point2d
     Private BWaist As Double
+    Private HemAllowance As Double
 
     ''' <summary>
     ''' The tie is a narrow triangle, 1.5 wide at the base and 20 long, with its point centered at X
@@ -299,7 +300,7 @@ Partial Module modSheathHalters
         Try
 
             Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_PIECE)
-            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, 0)
+            Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             Call BustCupAdjustment(BustAdj)
             Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Call GetChest(FChest, BChest)
@@ -317,7 +318,7 @@ Partial Module modSheathHalters
 
             If udtStyle.WaistFit = CONST_STRAIGHT_WAIST Then FSideWaist.X = SideBottom.X
 
-            Call DrawNeckLineFront(FrontFinLength, 0, CONST_FRONT_PIECE, colUFront)
+            Call DrawNeckLineFront(FrontFinLength, HemAllowance, CONST_FRONT_PIECE, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -429,7 +430,7 @@ Partial Module modSheathHalters
         CbNeckPt.X = -gdBodyWidth
         CbNeckPt.Y = BArmDepth.Y
 
-        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, 0, BExtension, CONST_BACK_PIECE, colUBack)
+        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, HemAllowance, BExtension, CONST_BACK_PIECE, colUBack)
 
         dpP1.X = -gdBodyWidth
         dpP1.Y = BArmDepth.Y
@@ -538,7 +539,7 @@ Partial Module modSheathHalters
 
         Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_LINING)
 
-        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, 0, BExtension, CONST_BACK_PIECE, colUBack)
+        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, HemAllowance, BExtension, CONST_BACK_PIECE, colUBack)
 
         ' A control point level with the center back point makes the scoop leave center back
         ' horizontally.
@@ -601,7 +602,7 @@ Partial Module modSheathHalters
 
         Call GetLayer(iLayerNum, colLayerColor, CONST_LAYER_LINING)
 
-        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, 0, BExtension, CONST_BACK_PIECE, colUBack)
+        Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, HemAllowance, BExtension, CONST_BACK_PIECE, colUBack)
 
         dpP1.X = -gdBodyWidth
         dpP1.Y = BArmDepth.Y

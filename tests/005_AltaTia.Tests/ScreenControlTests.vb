@@ -411,7 +411,8 @@ Public Class ScreenControlTests
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
     ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
     ''' Shoulder Princess parts the back into a back and a side back (105) as the other styles do (the
-    ''' plain back was drawn).
+    ''' plain back was drawn). With bHem, the Halter's hem allowance is joined at both ends, to the
+    ''' fold and the front edge too (it ended there loose, the fold and front edge not drawn down to it).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -425,14 +426,16 @@ Public Class ScreenControlTests
     <InlineData(3, "optStyle8", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(3, "optStyle8,optBodLength0", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(3, "optStyle10,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
-    <InlineData(2, "optStyle16", "optFNeck4", "optBDarts0", "100,104,140")>
-    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140")>
+    <InlineData(2, "optStyle16", "optFNeck4", "optBDarts0", "100,104,140", 2, True)>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140", 2, True)>
+    <InlineData(2, "optStyle16", "optFNeck1", "optBDarts0", "100,104", 2, True)>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck1", "optBDarts0", "100,104,140", 2, True)>
     <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
     <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
-    <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105")>
+    <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
     <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
-    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2)
+    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
@@ -447,10 +450,16 @@ Public Class ScreenControlTests
         ' the colours of the pieces' outlines and of their seam allowances
         Dim lstColors = {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colSeams}.Select(Function(c) c.ToArgb()).ToList()
         Dim ends As New Dictionary(Of String, Integer)
+        Dim lstAll As New List(Of String), lstHem As New List(Of String)
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             If cad.GetEntityExtents(h, x0, y0, x1, y1) Then Assert.False(Double.IsNaN(x0 + y0 + x1 + y1), "a line without a place")
             cad.GetColorRGB(h, r, g, b)
+            For i = 0 To If(cad.GetKind(h) = 1 Or cad.GetKind(h) = 8, 1, -1)
+                cad.GetPoint(h, i, x0, y0)
+                lstAll.Add(cad.GetLayer(h) & " " & Math.Round(x0, 2) & "," & Math.Round(y0, 2))
+                If Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colHemline.ToArgb() Then lstHem.Add(lstAll.Last())
+            Next
             If (cad.GetKind(h) = 1 Or cad.GetKind(h) = 8) AndAlso lstColors.Contains(Drawing.Color.FromArgb(r, g, b).ToArgb()) Then
                 For i = 0 To 1
                     cad.GetPoint(h, i, x0, y0)
@@ -464,6 +473,13 @@ Public Class ScreenControlTests
         ' a piece left open, or a line of it left apart, has more loose ends.
         For Each grp In ends.Where(Function(e) e.Value Mod 2 = 1).GroupBy(Function(e) e.Key.Substring(0, e.Key.LastIndexOf(" ")))
             Assert.True(grp.Count() <= iEnds, "layer and colour " & grp.Key & ": " & grp.Count() & " loose ends")
+        Next
+        ' The hem allowance's lowest line meets another line at both ends.
+        For Each grp In lstHem.Where(Function(e) bHem).GroupBy(Function(e) e.Split(" "c)(0))
+            Dim dLow As Double = grp.Min(Function(e) Val(e.Split(","c)(1)))
+            For Each sEnd In grp.Where(Function(e) Val(e.Split(","c)(1)) = dLow)
+                Assert.True(lstAll.Where(Function(e) e = sEnd).Count() >= 2, "hem allowance loose at " & sEnd)
+            Next
         Next
         CloseAll(frm)
     End Sub
