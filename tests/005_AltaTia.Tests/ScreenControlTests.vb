@@ -400,14 +400,20 @@ Public Class ScreenControlTests
     ''' the dart's points fell together and its lines had no place, so the view stayed empty); the
     ''' Tops and Jackets Kimono and Dolman backs lie on the back's layer (some of their lines were on
     ''' layer 0, apart from the back), and their Shoulder Princess side fronts, and the Dresses Dolman
-    ''' and Kimono ones of Dress Length, on the side front's (its shoulder and princess lines were on the
-    ''' facing side front layer 177, left behind when the side front was moved apart). Every line
-    ''' drawn has a place, and each piece is whole: its outline and its seam allowance run round it
-    ''' with no loose end but at the hem or fold (the Dolman Shoulder Princess front and back had no
-    ''' shoulder, and their side pieces' top line ran on to the neck). The Halter, which offers no
+    ''' and Kimono ones of Dress Length and the Jumpsuits ones, on the side front's (its shoulder and
+    ''' princess lines were on the facing side front layer 177, left behind when the side front was
+    ''' moved apart). Every line drawn has a place, and each piece is whole: its outline and its seam
+    ''' allowance run round it with no loose end but at the hem or fold (the Dolman Shoulder Princess
+    ''' front and back had no shoulder, and their side pieces' top line ran on to the neck); a
+    ''' Jumpsuits side front of No Waistline, iEnds 6, is also open at the waist, where its princess
+    ''' pant meets the bodice inside the bodice's side seam. The Halter, which offers no
     ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
-    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance. Pants Culottes with
+    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
+    ''' Shoulder Princess parts the back into a back and a side back (105) as the other styles do (the
+    ''' plain back was drawn). With bHem, the Halter's hem allowance is joined at both ends, to the
+    ''' fold and the front edge too (it ended there loose, the fold and front edge not drawn down to it).
+    ''' Pants Culottes with
     ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
     ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
     ''' Elastic Back the back has its waist line for the elastic waistband (its top was open), and Elastic
@@ -425,14 +431,21 @@ Public Class ScreenControlTests
     <InlineData(3, "optStyle8", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(3, "optStyle8,optBodLength0", "optFDarts1", "optBDarts1", "100,102,104,105")>
     <InlineData(3, "optStyle10,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
-    <InlineData(2, "optStyle16", "optFNeck4", "optBDarts0", "100,104,140")>
-    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140")>
+    <InlineData(2, "optStyle16", "optFNeck4", "optBDarts0", "100,104,140", 2, True)>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts0", "100,104,140", 2, True)>
+    <InlineData(2, "optStyle16", "optFNeck1", "optBDarts0", "100,104", 2, True)>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck1", "optBDarts0", "100,104,140", 2, True)>
     <InlineData(6, "optStyle24,optClosure0", "optWaist7", "optWaist3", "108,112")>
     <InlineData(6, "optStyle24,optClosure0", "optWaist3", "optWaist10", "108,112")>
     <InlineData(6, "optStyle24", "optClosure0", "optWaist7", "108,112,135,136")>
     <InlineData(6, "optStyle24", "optClosure0", "optWaist4", "108,112,135,136")>
     <InlineData(14, "optStyle32", "optWaist1", "optWaist3", "108,112")>
-    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
+    <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
+    <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
+    <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
@@ -445,7 +458,26 @@ Public Class ScreenControlTests
         ' Each piece's outline, and its seam allowance, runs round it from hem to hem or fold to fold:
         ' a piece left open, or a line of it left apart, has more loose ends.
         For Each e In LooseEnds(cad, {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colLFront, modLayerConstants.colLBack, modLayerConstants.colSeams})
-            Assert.True(e.Value <= 2, "layer and colour " & e.Key & ": " & e.Value & " loose ends")
+            Assert.True(e.Value <= iEnds, "layer and colour " & e.Key & ": " & e.Value & " loose ends")
+        Next
+        ' The hem allowance's lowest line meets another line at both ends.
+        Dim lstAll As New List(Of String), lstHem As New List(Of String)
+        Dim h As Long = -1, x0, y0 As Double, r, g, b As Integer
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            cad.GetColorRGB(h, r, g, b)
+            For i = 0 To If(cad.GetKind(h) = 1 Or cad.GetKind(h) = 8, 1, -1)
+                cad.GetPoint(h, i, x0, y0)
+                lstAll.Add(cad.GetLayer(h) & " " & Math.Round(x0, 2) & "," & Math.Round(y0, 2))
+                If Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colHemline.ToArgb() Then lstHem.Add(lstAll.Last())
+            Next
+            bMore = cad.Next(h)
+        Loop
+        For Each grp In lstHem.Where(Function(e) bHem).GroupBy(Function(e) e.Split(" "c)(0))
+            Dim dLow As Double = grp.Min(Function(e) Val(e.Split(","c)(1)))
+            For Each sEnd In grp.Where(Function(e) Val(e.Split(","c)(1)) = dLow)
+                Assert.True(lstAll.Where(Function(e) e = sEnd).Count() >= 2, "hem allowance loose at " & sEnd)
+            Next
         Next
         CloseAll(frm)
     End Sub
