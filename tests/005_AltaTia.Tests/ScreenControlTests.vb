@@ -400,14 +400,18 @@ Public Class ScreenControlTests
     ''' the dart's points fell together and its lines had no place, so the view stayed empty); the
     ''' Tops and Jackets Kimono and Dolman backs lie on the back's layer (some of their lines were on
     ''' layer 0, apart from the back), and their Shoulder Princess side fronts, and the Dresses Dolman
-    ''' and Kimono ones of Dress Length, on the side front's (its shoulder and princess lines were on the
-    ''' facing side front layer 177, left behind when the side front was moved apart). Every line
-    ''' drawn has a place, and each piece is whole: its outline and its seam allowance run round it
-    ''' with no loose end but at the hem or fold (the Dolman Shoulder Princess front and back had no
-    ''' shoulder, and their side pieces' top line ran on to the neck). The Halter, which offers no
+    ''' and Kimono ones of Dress Length and the Jumpsuits ones, on the side front's (its shoulder and
+    ''' princess lines were on the facing side front layer 177, left behind when the side front was
+    ''' moved apart). Every line drawn has a place, and each piece is whole: its outline and its seam
+    ''' allowance run round it with no loose end but at the hem or fold (the Dolman Shoulder Princess
+    ''' front and back had no shoulder, and their side pieces' top line ran on to the neck); a
+    ''' Jumpsuits side front of No Waistline, iEnds 6, is also open at the waist, where its princess
+    ''' pant meets the bodice inside the bodice's side seam. The Halter, which offers no
     ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
-    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance. Pants Culottes with
+    ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
+    ''' Shoulder Princess parts the back into a back and a side back (105) as the other styles do (the
+    ''' plain back was drawn). Pants Culottes with
     ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
     ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
     ''' Elastic Back the back has its waist line for the elastic waistband (its top was open), and Elastic
@@ -432,7 +436,12 @@ Public Class ScreenControlTests
     <InlineData(6, "optStyle24", "optClosure0", "optWaist7", "108,112,135,136")>
     <InlineData(6, "optStyle24", "optClosure0", "optWaist4", "108,112,135,136")>
     <InlineData(14, "optStyle32", "optWaist1", "optWaist3", "108,112")>
-    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String)
+    <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
+    <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 6)>
+    <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105")>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
@@ -445,7 +454,7 @@ Public Class ScreenControlTests
         ' Each piece's outline, and its seam allowance, runs round it from hem to hem or fold to fold:
         ' a piece left open, or a line of it left apart, has more loose ends.
         For Each e In LooseEnds(cad, {modLayerConstants.colUFront, modLayerConstants.colUSFront, modLayerConstants.colUBack, modLayerConstants.colUSBack, modLayerConstants.colLFront, modLayerConstants.colLBack, modLayerConstants.colSeams})
-            Assert.True(e.Value <= 2, "layer and colour " & e.Key & ": " & e.Value & " loose ends")
+            Assert.True(e.Value <= iEnds, "layer and colour " & e.Key & ": " & e.Value & " loose ends")
         Next
         CloseAll(frm)
     End Sub
