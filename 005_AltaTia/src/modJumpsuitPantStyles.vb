@@ -390,6 +390,10 @@ Partial Module modJumpsuitPantStyles
 					FSideWaist.X = modGlobals.gdpFSideWaist.X
 					' (04-19-05) Need to change side hip line because of extension
 					FSideHip.X = FSideWaist.X
+				Case 3
+					' Unfitted: the bodice's side waist sits above the hip (GetFrontSideWaist), so the side
+					' seam runs straight down from it.
+					FSideWaist.X = FSideHip.X
 				Case Else
 					' Needed for fitted barrel. (06/09/2000)
 					FSideWaist.X = FSideHip.X + 0.75
@@ -439,7 +443,7 @@ Partial Module modJumpsuitPantStyles
 			
 			'Draws the side seam
 			Select Case modStructures.udtStyle.WaistFit
-				Case 2
+				Case 2, 3
 					modFunctionCalls.AddLineBP(FSideWaist, FSideHip)
 				Case Else
 					dpP1.X = FSideHip.X

@@ -591,6 +591,8 @@ Partial Module modSheathDolmanStyles
             ' -10.
             dpP0.X = -4
             dpP0.Y = 0
+            ' A jumpsuit's side front takes its princess pant's offset, to meet it at the waist.
+            If giGarmentType = 5 Then Call GetSeparatePiecesFrontOffset(dpP0)
             Call SeparatePieces(102, dpP0)
             If udtStyle.SleeveDetachable = True Then
                 dpP0.X = -10

@@ -269,6 +269,8 @@ Partial Module modSheathKimonoStyles
 
 			dpP0.X = -4
 			dpP0.Y = 0
+			' A jumpsuit's side front takes its princess pant's offset, to meet it at the waist.
+			If giGarmentType = 5 Then Call GetSeparatePiecesFrontOffset(dpP0)
 			Call SeparatePieces(102, dpP0)
 
 			If (udtStyle.KimonoStyle = 2) Then
