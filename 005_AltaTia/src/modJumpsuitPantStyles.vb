@@ -534,15 +534,16 @@ Partial Module modJumpsuitPantStyles
 			
 			'Left waist modifications
 			Select Case modStructures.udtStyle.WaistFit
-				Case 2
-					' With WaistFit 2 the side waist sits right above the hip, so the side seam
+				Case 2, 3
+					' With WaistFit 2, and Unfitted (3, whose bodice side waist sits above the hip,
+					' GetFrontSideWaist), the side waist sits right above the hip, so the side seam
 					' becomes a straight line.
 					FSideWaist.X = FSideHip.X
 			End Select
 			
 			'Draws the side seam
 			Select Case modStructures.udtStyle.WaistFit
-				Case 2
+				Case 2, 3
 					modFunctionCalls.AddLineBP(FSideWaist, FSideHip)
 				Case Else
 					dpP1.X = FSideHip.X
@@ -682,6 +683,10 @@ Partial Module modJumpsuitPantStyles
 			Case 2
 				BSideWaist.X = modGlobals.gdpBSideWaist.X
 				BSideHip.X = BSideWaist.X
+			Case 3
+				' Unfitted: the bodice's side waist sits above the hip (GetBackSideWaist), so the side
+				' seam runs straight down from it.
+				BSideWaist.X = BSideHip.X
 			Case Else
 				' The back side waist sits 0.75 toward centre back from the side hip.
 				BSideWaist.X = BSideHip.X - 0.75
@@ -719,7 +724,7 @@ Partial Module modJumpsuitPantStyles
 	
 		'Left waist modifications
 		Select Case modStructures.udtStyle.WaistFit
-			Case 2
+			Case 2, 3
 				modFunctionCalls.AddLineBP(BSideWaist, BSideHip)
 			Case Else
 				dpP1.X = BSideHip.X
@@ -787,7 +792,7 @@ Partial Module modJumpsuitPantStyles
 		
 		'Left waist modifications
 		Select Case modStructures.udtStyle.WaistFit
-			Case 2
+			Case 2, 3
 				BSideWaist.X = BSideHip.X
 			Case Else
 				' The back side waist sits 0.75 toward centre back from the side hip.
@@ -804,7 +809,7 @@ Partial Module modJumpsuitPantStyles
 		
 		'Draws the side seam
 		Select Case modStructures.udtStyle.WaistFit
-			Case 2
+			Case 2, 3
 				modFunctionCalls.AddLineBP(BSideWaist, BSideHip)
 			Case Else
 				dpP1.X = BSideHip.X

@@ -160,6 +160,9 @@ Partial Module modSheathKimonoStyles
 
 			Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 			SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
+			' It moves an Unfitted side waist to the dart's foot; a jumpsuit's side front meets its pant
+			' at the side waist of GetFrontSideWaist.
+			If giGarmentType = 5 Then Call GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
 
 			FArmDepth.X = -FChest
 			FArmDepth.Y = Depth - 2 - udtSetting.Armdrop

@@ -406,8 +406,11 @@ Public Class ScreenControlTests
     ''' allowance run round it with no loose end but at the hem or fold (the Dolman Shoulder Princess
     ''' front and back had no shoulder, and their side pieces' top line ran on to the neck); a
     ''' Jumpsuits side front of No Waistline meets its princess pant at the waist (the pant's side seam
-    ''' began 0.75 inside an Unfitted bodice's, and the Dolman and Kimono side fronts lay 1 apart from
-    ''' theirs); the Dolman and Kimono ones, iEnds 4, still open 0.11 at the side waist. The Halter, which offers no
+    ''' began 0.75 inside an Unfitted bodice's, the Dolman and Kimono side fronts lay 1 apart from
+    ''' theirs, and 0.11 at an Unfitted side waist, which their side bust dart moved); at Unfitted the
+    ''' Classic front, back and side back meet their pants there too (they were open 0.75), and the
+    ''' Toddlers Jumpsuit back its bodice (its seam allowance, iEnds 4, overlaps itself at the side
+    ''' waist and centre, as the front's does). The Halter, which offers no
     ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
     ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
@@ -442,8 +445,11 @@ Public Class ScreenControlTests
     <InlineData(6, "optStyle24", "optClosure0", "optWaist4", "108,112,135,136")>
     <InlineData(14, "optStyle32", "optWaist1", "optWaist3", "108,112")>
     <InlineData(5, "optStyle8,optBodLength0,optWaistFit1", "optFDarts1", "optBDarts0", "100,102,104")>
-    <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 4)>
-    <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 4)>
+    <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
+    <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
+    <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts0", "100,104")>
+    <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts1", "100,104,105")>
+    <InlineData(14, "optStyle27", "optPantLength3", "optPantLength5", "100,104", 4)>
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
     <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
