@@ -149,12 +149,14 @@ Partial Module modSlackStyles
     ''' Marks the tier seams across a leg: iTiers tiers of equal depth from the hip line
     ''' (side and crotch) down to the hem (side seam and inseam ends).
     ''' </summary>
-    Private Sub DrawLegTiers(ByVal SideTop As Point2d, ByVal CrotchTop As Point2d, ByVal SideHem As Point2d, ByVal InseamHem As Point2d, ByVal iTiers As Integer)
+    Private Sub DrawLegTiers(ByVal SideTop As Point2d, ByVal CrotchTop As Point2d, ByVal SideHem As Point2d, ByVal InseamHem As Point2d, ByVal iTiers As Integer, Optional ByVal dMoved As Double = 0)
         Dim i As Integer
         Dim dpSide, dpInseam As Point2d
         For i = 1 To iTiers - 1
             Locate(SideTop, SideHem, LINELENGTH(SideTop, SideHem) * i / iTiers, dpSide)
             Locate(CrotchTop, InseamHem, LINELENGTH(CrotchTop, InseamHem) * i / iTiers, dpInseam)
+            ' the back was moved beside the front (SeparatePieces) before its tiers are drawn
+            dpSide.X += dMoved : dpInseam.X += dMoved
             DrawMarkings(dpSide, dpInseam)
         Next
     End Sub
@@ -179,7 +181,7 @@ Partial Module modSlackStyles
             PullOnPantsBack()
             gActiveCAD.SetLayer(-1, 112)
             gActiveCAD.SetColor(-1, colLBack)
-            DrawLegTiers(BSideHip, BCrotchPt, Ss, Inseam, IIf(udtStyle.NumTiers > 1, udtStyle.NumTiers, 3))
+            DrawLegTiers(BSideHip, BCrotchPt, Ss, Inseam, IIf(udtStyle.NumTiers > 1, udtStyle.NumTiers, 3), FSideHip.X)
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

@@ -598,6 +598,36 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Pants Tiered: the tier lines (markings) of the front and the back lie across their own leg,
+    ''' within its outline (the back's were drawn where the back lay before it was moved beside the
+    ''' front, two stray lines between the pieces).
+    ''' </summary>
+    <Fact>
+    Public Sub TieredTiersLieOnTheirLeg()
+        Dim frm = OpenScreen(6)
+        Click(Field(frm, "optStyle6"))
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        For Each lay In {108, 112}
+            Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
+            Dim lstOutline As New List(Of Double), lstMarks As New List(Of Double)
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                cad.GetColorRGB(h, r, g, b)
+                If cad.GetLayer(h) = lay AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                    If Drawing.Color.FromArgb(r, g, b).ToArgb() = If(lay = 108, modLayerConstants.colLFront, modLayerConstants.colLBack).ToArgb() Then lstOutline.AddRange({x0, x1})
+                    If cad.GetKind(h) = 1 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modGlobals.colMarking.ToArgb() Then lstMarks.AddRange({x0, x1})
+                End If
+                bMore = cad.Next(h)
+            Loop
+            ' the square marking the side hip stands 0.125 past the side seam
+            For Each x In lstMarks
+                Assert.InRange(x, lstOutline.Min() - 0.125, lstOutline.Max() + 0.125)
+            Next
+        Next
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Toddlers Classic Pants, Straight leg: Footies draws the footie and its sole (layers 109, 113),
     ''' and a Foot Length of 3 then 1 shortens the footie; Ruffle draws its ruffle (142) and no footie
     ''' (the footie came with Ruffle, and Footies drew none).
