@@ -413,7 +413,8 @@ Public Class ScreenControlTests
     ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
     ''' Shoulder Princess parts the back into a back and a side back (105) as the other styles do (the
     ''' plain back was drawn). With bHem, the Halter's hem allowance is joined at both ends, to the
-    ''' fold and the front edge too (it ended there loose, the fold and front edge not drawn down to it).
+    ''' fold and the front edge too (it ended there loose, the fold and front edge not drawn down to it;
+    ''' on the Dresses Dress Length Back Shoulder Princess back the fold ran 0.625 past it).
     ''' Pants Culottes with
     ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
     ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
@@ -445,7 +446,7 @@ Public Class ScreenControlTests
     <InlineData(5, "optStyle8,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 4)>
     <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104", 4)>
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
-    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140", 2, True)>
     <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
