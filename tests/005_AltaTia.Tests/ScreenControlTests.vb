@@ -416,7 +416,8 @@ Public Class ScreenControlTests
     ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
     ''' Shoulder Princess parts the back into a back and a side back (105) as the other styles do (the
     ''' plain back was drawn). With bHem, the Halter's hem allowance is joined at both ends, to the
-    ''' fold and the front edge too (it ended there loose, the fold and front edge not drawn down to it).
+    ''' fold and the front edge too (it ended there loose, the fold and front edge not drawn down to it;
+    ''' on the Dresses Dress Length Back Shoulder Princess back the fold ran 0.625 past it).
     ''' Pants Culottes with
     ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
     ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
@@ -451,7 +452,7 @@ Public Class ScreenControlTests
     <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts1", "100,104,105")>
     <InlineData(14, "optStyle27", "optPantLength3", "optPantLength5", "100,104", 4)>
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
-    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140", 2, True)>
     <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
@@ -600,6 +601,36 @@ Public Class ScreenControlTests
             bMore = cad.Next(h)
         Loop
         Assert.True(nSeams > 0, "no seam allowance on " & iElastic)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Pants Tiered: the tier lines (markings) of the front and the back lie across their own leg,
+    ''' within its outline (the back's were drawn where the back lay before it was moved beside the
+    ''' front, two stray lines between the pieces).
+    ''' </summary>
+    <Fact>
+    Public Sub TieredTiersLieOnTheirLeg()
+        Dim frm = OpenScreen(6)
+        Click(Field(frm, "optStyle6"))
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        For Each lay In {108, 112}
+            Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
+            Dim lstOutline As New List(Of Double), lstMarks As New List(Of Double)
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                cad.GetColorRGB(h, r, g, b)
+                If cad.GetLayer(h) = lay AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                    If Drawing.Color.FromArgb(r, g, b).ToArgb() = If(lay = 108, modLayerConstants.colLFront, modLayerConstants.colLBack).ToArgb() Then lstOutline.AddRange({x0, x1})
+                    If cad.GetKind(h) = 1 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modGlobals.colMarking.ToArgb() Then lstMarks.AddRange({x0, x1})
+                End If
+                bMore = cad.Next(h)
+            Loop
+            ' the square marking the side hip stands 0.125 past the side seam
+            For Each x In lstMarks
+                Assert.InRange(x, lstOutline.Min() - 0.125, lstOutline.Max() + 0.125)
+            Next
+        Next
         CloseAll(frm)
     End Sub
 
