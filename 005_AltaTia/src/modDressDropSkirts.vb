@@ -1179,6 +1179,16 @@ Partial Module modDressDropSkirts
                 FSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
                 FSideHip.X = -FHip
                 FSideHip.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+            Case 14
+                ' The toddler skirt hangs from its yoke, which ToddlerSkirtYokeFront draws down
+                ' from SkirtFinLength.
+                Select Case udtStyleText.LStyle
+                    Case "Yoked"
+                        FSideWaist.X = -FHip
+                        FSideWaist.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
+                        FSideHip.X = -FHip
+                        FSideHip.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
+                End Select
         End Select
     End Sub
 
@@ -1651,7 +1661,7 @@ Partial Module modDressDropSkirts
     ''' <summary>
     ''' Sets the centre-front waist point. It starts at the origin, so any garment type or length
     ''' not matched below leaves the waist at (0, 0). The second Select runs after the first, so for
-    ''' types 3, 16, 8 and 18 its value wins.
+    ''' types 3, 16, 8, 18 and 14 (Yoked) its value wins.
     ''' </summary>
     Friend Sub GetDropSkirtCfWaistPt(ByRef CfWaistPt As Point2d)
         CfWaistPt.X = 0
@@ -1693,6 +1703,11 @@ Partial Module modDressDropSkirts
                 End Select
             Case 8, 18
                 CfWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+            Case 14
+                Select Case udtStyleText.LStyle
+                    Case "Yoked"
+                        CfWaistPt.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
+                End Select
         End Select
     End Sub
 

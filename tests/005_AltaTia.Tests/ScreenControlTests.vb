@@ -661,13 +661,16 @@ Public Class ScreenControlTests
     ''' 108 and the back 112, each with its seam allowance (they were drawn on layer -1, their seam
     ''' allowance, name and layout asked of 108 and 112, and of 0 for the Gathered back), and a Skirt
     ''' Length of 14 then 18 lengthens the front by 4 or more (the Gathered skirt kept the bodice length).
+    ''' Yoked, Gathered: the lower skirt (108) hangs from the yokes (131, 132) by the Skirt Length, with
+    ''' its seam allowance (it was a sliver at the origin).
     ''' </summary>
     <Theory>
     <InlineData("optSkirt1")>
     <InlineData("optSkirt6")>
-    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String)
+    <InlineData("optSkirt3,optSkirtYoke1", "108,131,132")>
+    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112")
         Dim frm = OpenScreen(14)
-        For Each sName In {"optStyle12", sSkirt}
+        For Each sName In ("optStyle12," & sSkirt).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
@@ -679,7 +682,7 @@ Public Class ScreenControlTests
         Dim lst As New List(Of Double)
         For Each sLength In {"14", "18"}
             cmb.SelectedIndex = cmb.Properties.Items.IndexOf(sLength)
-            Assert.Equal("108,112", Layers(cad))
+            Assert.Equal(sLayers, Layers(cad))
             Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
             Dim dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue
             Dim lstSeams As New SortedSet(Of Integer)
@@ -690,7 +693,7 @@ Public Class ScreenControlTests
                 If cad.GetLayer(h) = 108 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0)
                 bMore = cad.Next(h)
             Loop
-            Assert.Equal("108,112", String.Join(",", lstSeams))
+            Assert.Equal(sLayers, String.Join(",", lstSeams))
             lst.Add(dTop - dBottom)
         Next
         Assert.True(lst(1) - lst(0) >= 4, lst(0) & " then " & lst(1))
