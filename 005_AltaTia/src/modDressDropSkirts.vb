@@ -877,6 +877,11 @@ Partial Module modDressDropSkirts
                 BSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
                 BSideHip.X = -(gdBodyWidth - BHip)
                 BSideHip.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+            Case 14
+                BSideWaist.X = -(gdBodyWidth - BHip)
+                BSideWaist.Y = udtSetting.FinLength
+                BSideHip.X = -(gdBodyWidth - BHip)
+                BSideHip.Y = udtSetting.FinLength
         End Select
     End Sub
 
@@ -895,6 +900,7 @@ Partial Module modDressDropSkirts
             Call GetExtensions(FExtension, BExtension)
             Call GetHemAllowance(HemAllowance)
             Call GetDropSkirtCbWaistPt(CbWaistPt)
+            If iLayerNum = -1 Then Call GetLayer(iLayerNum, LayerColor, 2)
             gActiveCAD.SetLayer(-1, iLayerNum)
             gActiveCAD.SetColor(-1, LayerColor)
             dPleat = udtSetting.PleatWidth
@@ -1181,13 +1187,18 @@ Partial Module modDressDropSkirts
                 FSideHip.Y = udtSetting.FinLength - udtSetting.LYokeDepth
             Case 14
                 ' The toddler skirt hangs from its yoke, which ToddlerSkirtYokeFront draws down
-                ' from SkirtFinLength.
+                ' from SkirtFinLength; a dress skirt from the dress length.
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         FSideWaist.X = -FHip
                         FSideWaist.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
                         FSideHip.X = -FHip
                         FSideHip.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
+                    Case Else
+                        FSideWaist.X = -FHip
+                        FSideWaist.Y = udtSetting.FinLength
+                        FSideHip.X = -FHip
+                        FSideHip.Y = udtSetting.FinLength
                 End Select
         End Select
     End Sub
@@ -1251,6 +1262,8 @@ Partial Module modDressDropSkirts
                 If udtStyle.UClosure = 8 Then FExtension *= 3
             Case Else
         End Select
+        ' A caller that passes no layer (the toddler drop skirts) draws on the front's own layer.
+        If iLayerNum = -1 Then Call GetLayer(iLayerNum, LayerColor, 1)
         gActiveCAD.SetLayer(-1, iLayerNum)
         gActiveCAD.SetColor(-1, LayerColor)
         Select Case udtStyleText.LStyle
@@ -1661,7 +1674,7 @@ Partial Module modDressDropSkirts
     ''' <summary>
     ''' Sets the centre-front waist point. It starts at the origin, so any garment type or length
     ''' not matched below leaves the waist at (0, 0). The second Select runs after the first, so for
-    ''' types 3, 16, 8, 18 and 14 (Yoked) its value wins.
+    ''' types 3, 16, 8, 18 and 14 its value wins.
     ''' </summary>
     Friend Sub GetDropSkirtCfWaistPt(ByRef CfWaistPt As Point2d)
         CfWaistPt.X = 0
@@ -1707,6 +1720,8 @@ Partial Module modDressDropSkirts
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         CfWaistPt.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
+                    Case Else
+                        CfWaistPt.Y = udtSetting.FinLength
                 End Select
         End Select
     End Sub
@@ -1972,6 +1987,8 @@ Partial Module modDressDropSkirts
                 End Select
             Case 8, 18
                 CbWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+            Case 14
+                CbWaistPt.Y = udtSetting.FinLength
         End Select
     End Sub
 

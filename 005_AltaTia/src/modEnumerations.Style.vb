@@ -602,11 +602,12 @@ Partial Module modEnumerations
         Flat = 1
     End Enum
 
-    ' compared with udtStyleText.LStyle
+    ' compared with udtStyle.HemlineSweep, codes from the optHemSweep option tags (Straight 1,
+    ' Flared 2, Tapered 3)
     Friend Enum HemlineSweep
-        LittleSweep = 1
+        LittleSweep = 3
         ModerateSweep = 2
-        NoSweep = 0
+        NoSweep = 1
     End Enum
 
     ' compared with udtStyle.LWaist, codes from the Toddlers optWaist option tags

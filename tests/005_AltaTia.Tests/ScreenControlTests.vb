@@ -418,7 +418,9 @@ Public Class ScreenControlTests
     ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
     ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
     ''' Elastic Back the back has its waist line for the elastic waistband (its top was open), and Elastic
-    ''' Front keeps its front's waist line.
+    ''' Front keeps its front's waist line. Toddlers Two Piece, Empire and Drop Waist Dress draw their Gored
+    ''' and Straight skirt at the Straight and Flared sweep (no skirt at Straight; the Gored lay partly on
+    ''' layer -1, without a place).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -447,6 +449,9 @@ Public Class ScreenControlTests
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
     <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(14, "optStyle8", "optSkirt4", "optHemSweep1", "100,104,108,109,112,113")>
+    <InlineData(14, "optStyle30", "optSkirt4", "optHemSweep2", "100,104,108,109,112,113")>
+    <InlineData(14, "optStyle36", "optSkirt1", "optHemSweep1", "100,104,108,112")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
