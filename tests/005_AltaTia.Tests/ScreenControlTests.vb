@@ -422,7 +422,9 @@ Public Class ScreenControlTests
     ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
     ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
     ''' Elastic Back the back has its waist line for the elastic waistband (its top was open), and Elastic
-    ''' Front keeps its front's waist line.
+    ''' Front keeps its front's waist line. Toddlers Two Piece, Empire and Drop Waist Dress draw their Gored
+    ''' and Straight skirt at the Straight and Flared sweep (no skirt at Straight; the Gored lay partly on
+    ''' layer -1, without a place).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -454,6 +456,9 @@ Public Class ScreenControlTests
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140", 2, True)>
     <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(14, "optStyle8", "optSkirt4", "optHemSweep1", "100,104,108,109,112,113")>
+    <InlineData(14, "optStyle30", "optSkirt4", "optHemSweep2", "100,104,108,109,112,113")>
+    <InlineData(14, "optStyle36", "optSkirt1", "optHemSweep1", "100,104,108,112")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
@@ -698,13 +703,16 @@ Public Class ScreenControlTests
     ''' 108 and the back 112, each with its seam allowance (they were drawn on layer -1, their seam
     ''' allowance, name and layout asked of 108 and 112, and of 0 for the Gathered back), and a Skirt
     ''' Length of 14 then 18 lengthens the front by 4 or more (the Gathered skirt kept the bodice length).
+    ''' Yoked, Gathered: the lower skirt (108) hangs from the yokes (131, 132) by the Skirt Length, with
+    ''' its seam allowance (it was a sliver at the origin).
     ''' </summary>
     <Theory>
     <InlineData("optSkirt1")>
     <InlineData("optSkirt6")>
-    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String)
+    <InlineData("optSkirt3,optSkirtYoke1", "108,131,132")>
+    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112")
         Dim frm = OpenScreen(14)
-        For Each sName In {"optStyle12", sSkirt}
+        For Each sName In ("optStyle12," & sSkirt).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
@@ -716,7 +724,7 @@ Public Class ScreenControlTests
         Dim lst As New List(Of Double)
         For Each sLength In {"14", "18"}
             cmb.SelectedIndex = cmb.Properties.Items.IndexOf(sLength)
-            Assert.Equal("108,112", Layers(cad))
+            Assert.Equal(sLayers, Layers(cad))
             Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
             Dim dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue
             Dim lstSeams As New SortedSet(Of Integer)
@@ -727,7 +735,7 @@ Public Class ScreenControlTests
                 If cad.GetLayer(h) = 108 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0)
                 bMore = cad.Next(h)
             Loop
-            Assert.Equal("108,112", String.Join(",", lstSeams))
+            Assert.Equal(sLayers, String.Join(",", lstSeams))
             lst.Add(dTop - dBottom)
         Next
         Assert.True(lst(1) - lst(0) >= 4, lst(0) & " then " & lst(1))
