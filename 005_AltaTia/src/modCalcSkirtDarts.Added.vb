@@ -18,7 +18,7 @@ Partial Module modCalcSkirtDarts
         If udtSetting.LowWaist = 0 Then
             udtSetting.LowWaist = udtMeas.WaistCir
         End If
-        Sideseam = udtSetting.FinLength
+        Sideseam = udtSetting.SkirtFinLength
 
         'Front and Back Waist
         FWaist = (udtSetting.LowWaist + udtSetting.WaistEase) / 4
@@ -47,9 +47,9 @@ Partial Module modCalcSkirtDarts
             BHip += Math.Abs(udtSetting.SSMove)
         End If
 
-        CFront = udtSetting.FinLength
-        CBack = udtSetting.FinLength
-        Sideseam = udtSetting.FinLength
+        CFront = udtSetting.SkirtFinLength
+        CBack = udtSetting.SkirtFinLength
+        Sideseam = udtSetting.SkirtFinLength
         gdFrontHip = FHip
         gdBackHip = BHip
 

@@ -2929,6 +2929,8 @@ Partial Module modSkirtsFlared
             ' This fills the waist and hip points that every later step reads, so it must run
             ' first.
             GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
+            CfHem.X = CfWaistPt.X
+            CfHem.Y = 0
             SkirtFrontSeams(CfWaistPt, CfHem)
             dLength = LINELENGTH(CfWaistPt, CfHem)
 
@@ -2954,14 +2956,14 @@ Partial Module modSkirtsFlared
             ' The front turns by -dAngle and the back by +dAngle. Swapping the signs would swing
             ' the side seam the other way.
             LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
-            ' The side seam is then re-cut along the rotated line to FinLength minus SsDrop, so it
-            ' ends SsDrop short of the finished length.
-            Locate(FSideWaist, FSideHem, udtSetting.FinLength - udtSetting.SsDrop, FSideHem)
+            ' The side seam is then re-cut along the rotated line to SkirtFinLength minus SsDrop,
+            ' so it ends SsDrop short of the finished length.
+            Locate(FSideWaist, FSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, FSideHem)
             AddLineBP(FSideWaist, FSideHem)
 
             ' The hip mark is placed only when the skirt reaches past hip depth; otherwise it
             ' would fall beyond the hem.
-            If udtSetting.FinLength > udtSetting.HipDepth Then
+            If udtSetting.SkirtFinLength > udtSetting.HipDepth Then
                 Locate(FSideWaist, FSideHem, udtSetting.HipDepth, dpP0)
                 FilledRectangleMarking(dpP0)
 
@@ -3003,10 +3005,10 @@ Partial Module modSkirtsFlared
             gsPieceName = "Front"
             DrawStyleText(dpP0, lFrntSeamL)
 
-            ' Each piece drops below the draft by its length plus 3. For example, FinLength 24
-            ' gives Y = -27.
+            ' Each piece drops below the draft by its length plus 3. For example, SkirtFinLength
+            ' 24 gives Y = -27.
             dpP0.X = 0
-            dpP0.Y = -(udtSetting.FinLength + 3)
+            dpP0.Y = -(udtSetting.SkirtFinLength + 3)
             SeparatePieces(lFrntSeamL, dpP0)
 
         Catch ex As Exception
@@ -3026,6 +3028,8 @@ Partial Module modSkirtsFlared
         gActiveCAD.SetLayer(-1, lBackSeamL)
         gActiveCAD.SetColor(-1, colLBack)
         GetKnitSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FWaist, BWaist)
+        CbHem.X = CbWaistPt.X
+        CbHem.Y = 0
         SkirtBackSeams(CbWaistPt, CbHem)
         BSideHem.X = BSideHip.X
         BSideHem.Y = CbHem.Y
@@ -3043,10 +3047,10 @@ Partial Module modSkirtsFlared
         pt1.Y = BSideWaist.Y
         LegLength = LINELENGTH(BSideHem, BSideWaist)
         LinePt(BSideWaist, BSideHem, LegLength, dAngle, BSideHem)
-        Locate(BSideWaist, BSideHem, udtSetting.FinLength - udtSetting.SsDrop, BSideHem)
+        Locate(BSideWaist, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, BSideHem)
         AddLineBP(BSideWaist, BSideHem)
 
-        If udtSetting.FinLength > udtSetting.HipDepth Then
+        If udtSetting.SkirtFinLength > udtSetting.HipDepth Then
             Locate(BSideWaist, BSideHem, udtSetting.HipDepth, dpP0)
             FilledRectangleMarking(dpP0)
 
@@ -3085,7 +3089,7 @@ Partial Module modSkirtsFlared
         DrawText(dpP0, lBackSeamL)
 
         dpP0.X = gdBackXOffset - 5
-        dpP0.Y = -(udtSetting.FinLength + 3)
+        dpP0.Y = -(udtSetting.SkirtFinLength + 3)
         SeparatePieces(lBackSeamL, dpP0)
 
     End Sub

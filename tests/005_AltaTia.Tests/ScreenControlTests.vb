@@ -660,14 +660,17 @@ Public Class ScreenControlTests
     ''' Toddlers Skirt, Straight and Gathered: the front and back lie on the skirt layers, the front
     ''' 108 and the back 112, each with its seam allowance (they were drawn on layer -1, their seam
     ''' allowance, name and layout asked of 108 and 112, and of 0 for the Gathered back), and a Skirt
-    ''' Length of 14 then 18 lengthens the front by 4 or more (the Gathered skirt kept the bodice length).
+    ''' Length of 14 then 18 lengthens the front by 4 or more (the Gathered skirt, and the Straight skirt's
+    ''' Flared sweep, kept the bodice length), and the back is no wider than one and a half fronts (the
+    ''' Flared back was a circle about four times the front's width).
     ''' </summary>
     <Theory>
     <InlineData("optSkirt1")>
     <InlineData("optSkirt6")>
+    <InlineData("optSkirt1,optHemSweep2")>
     Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String)
         Dim frm = OpenScreen(14)
-        For Each sName In {"optStyle12", sSkirt}
+        For Each sName In ("optStyle12," & sSkirt).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
@@ -681,16 +684,17 @@ Public Class ScreenControlTests
             cmb.SelectedIndex = cmb.Properties.Items.IndexOf(sLength)
             Assert.Equal("108,112", Layers(cad))
             Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
-            Dim dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue
+            Dim dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue, dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue
             Dim lstSeams As New SortedSet(Of Integer)
             Dim bMore As Boolean = cad.First(h)
             Do While bMore
                 cad.GetColorRGB(h, r, g, b)
                 If Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colSeams.ToArgb() Then lstSeams.Add(cad.GetLayer(h))
-                If cad.GetLayer(h) = 108 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0)
+                If cad.GetLayer(h) = 108 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0) : dLeft = Math.Min(dLeft, x0) : dRight = Math.Max(dRight, x1)
                 bMore = cad.Next(h)
             Loop
             Assert.Equal("108,112", String.Join(",", lstSeams))
+            Assert.True(PieceWidths(cad) <= 2.5 * (dRight - dLeft), "front " & (dRight - dLeft) & ", both " & PieceWidths(cad))
             lst.Add(dTop - dBottom)
         Next
         Assert.True(lst(1) - lst(0) >= 4, lst(0) & " then " & lst(1))
