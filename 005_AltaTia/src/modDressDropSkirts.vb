@@ -874,9 +874,9 @@ Partial Module modDressDropSkirts
                 End Select
             Case 8
                 BSideWaist.X = -(gdBodyWidth - BHip)
-                BSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                BSideWaist.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
                 BSideHip.X = -(gdBodyWidth - BHip)
-                BSideHip.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                BSideHip.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case 14
                 BSideWaist.X = -(gdBodyWidth - BHip)
                 BSideWaist.Y = udtSetting.FinLength
@@ -1182,9 +1182,9 @@ Partial Module modDressDropSkirts
                 End Select
             Case 8, 18
                 FSideWaist.X = -FHip
-                FSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                FSideWaist.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
                 FSideHip.X = -FHip
-                FSideHip.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                FSideHip.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case 14
                 ' The toddler skirt hangs from its yoke, which ToddlerSkirtYokeFront draws down
                 ' from SkirtFinLength; a dress skirt from the dress length.
@@ -1715,7 +1715,7 @@ Partial Module modDressDropSkirts
                         End Select
                 End Select
             Case 8, 18
-                CfWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                CfWaistPt.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case 14
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
@@ -1986,7 +1986,7 @@ Partial Module modDressDropSkirts
                         End If
                 End Select
             Case 8, 18
-                CbWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                CbWaistPt.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case 14
                 CbWaistPt.Y = udtSetting.FinLength
         End Select

@@ -704,15 +704,18 @@ Public Class ScreenControlTests
     ''' allowance, name and layout asked of 108 and 112, and of 0 for the Gathered back), and a Skirt
     ''' Length of 14 then 18 lengthens the front by 4 or more (the Gathered skirt kept the bodice length).
     ''' Yoked, Gathered: the lower skirt (108) hangs from the yokes (131, 132) by the Skirt Length, with
-    ''' its seam allowance (it was a sliver at the origin).
+    ''' its seam allowance (it was a sliver at the origin). Skirts Yoked, Straight and Gored (Flared
+    ''' sweep): the lower skirt likewise (it kept the length of the first draft).
     ''' </summary>
     <Theory>
     <InlineData("optSkirt1")>
     <InlineData("optSkirt6")>
     <InlineData("optSkirt3,optSkirtYoke1", "108,131,132")>
-    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112")
-        Dim frm = OpenScreen(14)
-        For Each sName In ("optStyle12," & sSkirt).Split(","c)
+    <InlineData("optStyle7,optSkirtYoke1", "108,131,132,135", 8)>
+    <InlineData("optStyle7,optSkirtYoke3,optHemSweep2", "108,109,131,132,135", 8)>
+    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112", Optional iGarment As Integer = 14)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In (If(iGarment = 14, "optStyle12,", "") & sSkirt).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
