@@ -675,13 +675,15 @@ Partial Module modEnumerations
         Zipper = 108
     End Enum
 
-    ' compared with udtStyle.UClosure
+    ' compared with udtStyle.UClosure, LClosure and BClosure, codes from the Toddlers optClosure option
+    ' tags (No Closure 0, Front Button 1, Front Zipper 3, Back Zipper 4, Back Button 6; the back's
+    ' Back Zipper 1, Back Button 3): the front is on the fold for 0, 4 and 6
     Friend Enum MCLOSURES
         cButtonFly = 1
-        cClosed = 2
-        cLapover = 3
-        cMetalZipper = 4
-        cRaglan = 5
+        cClosed = 0
+        cLapover = 1
+        cMetalZipper = 3
+        cRaglan = 4
         cSnap = 6
     End Enum
 

@@ -43,4 +43,30 @@ Public Class EnumNumbersTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Toddlers Two Piece Dress, Straight skirt, No Closure (Tag 0): the skirt front is cut on the fold,
+    ''' its centre front drawn as a fold line (no closure member had the number 0, so none was drawn).
+    ''' </summary>
+    <Fact>
+    Public Sub ToddlerNoClosureSkirtFrontHasItsFold()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Toddler")
+        oForms.frmWelcome.btnToddlers.PerformClick()
+        Dim frm = oForms.frmToddlers
+        For Each opt In {frm.optStyle8, frm.optSkirt1, frm.optHemSweep1, frm.optClosure0}
+            Click(opt)
+        Next
+        Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer, nFolds As Integer = 0
+        Dim bMore As Boolean = frm.CAD1.First(h)
+        Do While bMore
+            frm.CAD1.GetColorRGB(h, r, g, b)
+            frm.CAD1.GetPoint(h, 0, x0, y0) : frm.CAD1.GetPoint(h, 1, x1, y1)
+            If frm.CAD1.GetLayer(h) = 108 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modGlobals.colMarking.ToArgb() AndAlso x0 = 0 AndAlso x1 = 0 Then nFolds += 1
+            bMore = frm.CAD1.Next(h)
+        Loop
+        Assert.True(nFolds > 0, "no fold line on 108")
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
