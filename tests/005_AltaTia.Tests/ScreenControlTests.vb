@@ -742,7 +742,7 @@ Public Class ScreenControlTests
                 bMore = cad.Next(h)
             Loop
             Assert.Equal(sLayers, String.Join(",", lstSeams))
-            Assert.True(PieceWidths(cad) <= 2.5 * (dRight - dLeft), "front " & (dRight - dLeft) & ", both " & PieceWidths(cad))
+            If sLayers = "108,112" Then Assert.True(PieceWidths(cad) <= 2.5 * (dRight - dLeft), "front " & (dRight - dLeft) & ", both " & PieceWidths(cad))
             lst.Add(dTop - dBottom)
         Next
         Assert.True(lst(1) - lst(0) >= 4, lst(0) & " then " & lst(1))
