@@ -414,6 +414,9 @@ Public Class ScreenControlTests
     ''' Shoulder Princess parts the back into a back and a side back (105) as the other styles do (the
     ''' plain back was drawn). With bHem, the Halter's hem allowance is joined at both ends, to the
     ''' fold and the front edge too (it ended there loose, the fold and front edge not drawn down to it).
+    ''' No seam allowance runs below its piece's hem allowance: a centre piece left open at its fold and
+    ''' at its hem (Tops Classic Back Shoulder Princess, Dresses Classic Front Shoulder Princess, Toddlers
+    ''' Skirt Gored) had its allowance end on the line between those ends, down past the hem allowance.
     ''' Pants Culottes with
     ''' Full Elastic and Drawstring, and Toddlers Culottes with Full Elastic, have their front (108) and back
     ''' (112) closed at the top by the casing (the front had no waist line, and the back a plain one); with
@@ -447,6 +450,9 @@ Public Class ScreenControlTests
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140")>
     <InlineData(3, "optStyle7,optBodLength4", "optFNeck4", "optBDarts1", "100,104,105,140")>
+    <InlineData(2, "optStyle1", "optFDarts0", "optBDarts1", "100,104,105")>
+    <InlineData(3, "optStyle1,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
+    <InlineData(14, "optStyle12", "optSkirt1", "optSkirt4", "108,109,112,113")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
@@ -463,7 +469,7 @@ Public Class ScreenControlTests
             Assert.True(e.Value <= iEnds, "layer and colour " & e.Key & ": " & e.Value & " loose ends")
         Next
         ' The hem allowance's lowest line meets another line at both ends.
-        Dim lstAll As New List(Of String), lstHem As New List(Of String)
+        Dim lstAll As New List(Of String), lstHem As New List(Of String), lstSeam As New List(Of String)
         Dim h As Long = -1, x0, y0 As Double, r, g, b As Integer
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
@@ -472,6 +478,7 @@ Public Class ScreenControlTests
                 cad.GetPoint(h, i, x0, y0)
                 lstAll.Add(cad.GetLayer(h) & " " & Math.Round(x0, 2) & "," & Math.Round(y0, 2))
                 If Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colHemline.ToArgb() Then lstHem.Add(lstAll.Last())
+                If Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colSeams.ToArgb() Then lstSeam.Add(lstAll.Last())
             Next
             bMore = cad.Next(h)
         Loop
@@ -480,6 +487,11 @@ Public Class ScreenControlTests
             For Each sEnd In grp.Where(Function(e) Val(e.Split(","c)(1)) = dLow)
                 Assert.True(lstAll.Where(Function(e) e = sEnd).Count() >= 2, "hem allowance loose at " & sEnd)
             Next
+        Next
+        ' The seam allowance stops at the hem allowance: none of it lies below the hem allowance's lowest line.
+        For Each grp In lstHem.GroupBy(Function(e) e.Split(" "c)(0))
+            Dim dLow As Double = grp.Min(Function(e) Val(e.Split(","c)(1)))
+            Assert.True(lstSeam.Where(Function(e) e.Split(" "c)(0) = grp.Key).All(Function(e) Val(e.Split(","c)(1)) >= dLow), "seam allowance below the hem allowance on " & grp.Key)
         Next
         CloseAll(frm)
     End Sub
