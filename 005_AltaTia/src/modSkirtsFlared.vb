@@ -2971,7 +2971,7 @@ Partial Module modSkirtsFlared
 
             ' Only the plain waistline branch records gdFWaistLength here.
             Select Case udtStyle.LWaist
-                Case 1, 3
+                Case 3, 10
                     DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
 
                 Case Else
@@ -3057,7 +3057,7 @@ Partial Module modSkirtsFlared
         End If
 
         Select Case udtStyle.LWaist
-            Case 1, 3
+            Case 3, 10
                 DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip)
 
             Case Else

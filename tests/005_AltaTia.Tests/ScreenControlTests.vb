@@ -684,29 +684,38 @@ Public Class ScreenControlTests
     ''' Toddlers Classic Pants and Culottes: each waist option draws its own waist. Waistband adds the
     ''' waistband (layer 135, 24.25 long), Ribbing the shorter ribbing band (21), and Full Elastic the
     ''' casing pieces with no band (Full Elastic drew the Elastic Back pieces with an elastic band, while
-    ''' Waistband and Ribbing drew no band at all).
+    ''' Waistband and Ribbing drew no band at all). The Skirt, Straight with the Flared sweep, likewise:
+    ''' the front and back (108, 112) carry the casing, its fold marked at the waist, where there is no
+    ''' band, with Full Elastic and Drawstring (Waistband drew a casing besides its band, Drawstring none).
     ''' </summary>
     <Theory>
     <InlineData("optStyle11", "optWaist1", 24.25)>
     <InlineData("optStyle11", "optWaist12", 21.0)>
     <InlineData("optStyle11", "optWaist3", 0.0)>
     <InlineData("optStyle32", "optWaist3", 0.0)>
+    <InlineData("optStyle12,optSkirt1,optHemSweep2", "optWaist1", 24.25)>
+    <InlineData("optStyle12,optSkirt1,optHemSweep2", "optWaist3", 0.0)>
+    <InlineData("optStyle12,optSkirt1,optHemSweep2", "optWaist10", 0.0)>
     Public Sub ToddlerWaistDrawsItsBand(sStyle As String, sWaist As String, dBand As Double)
         Dim frm = OpenScreen(14)
-        For Each sName In {sStyle, sWaist}
+        For Each sName In (sStyle & "," & sWaist).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
             Click(opt)
         Next
         Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
-        Dim h As Long = -1, x0, y0, x1, y1 As Double, dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue
+        Dim h As Long = -1, x0, y0, x1, y1 As Double, dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue, r, g, b As Integer
+        Dim lstCasing As New SortedSet(Of Integer)
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             If cad.GetLayer(h) = 135 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dLeft = Math.Min(dLeft, x0) : dRight = Math.Max(dRight, x1)
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) < 135 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso y0 = y1 AndAlso x1 - x0 > 1 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modGlobals.colMarking.ToArgb() Then lstCasing.Add(cad.GetLayer(h))
             bMore = cad.Next(h)
         Loop
         Assert.Equal(dBand, Math.Round(Math.Max(dRight - dLeft, 0), 3))
+        If sStyle.StartsWith("optStyle12") Then Assert.Equal(If(dBand = 0, "108,112", ""), String.Join(",", lstCasing))
         CloseAll(frm)
     End Sub
 
