@@ -58,11 +58,10 @@ Partial Module modDressDropSkirts
     ''' </summary>
     Friend Sub DropSkirtStraightFront()
 
-        Call GetLayer(iLayerNum, colLayerColor, 1)
         Call GetHip(FHip, BHip)
         Call GetDropFrontWaistHip(FSideWaist, FSideHip)
         Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
-        Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+        Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
         AddLineBP(CfWaistPt, FSideWaist)
         ' A rectangle notch marks the side waist.
         FilledRectangleMarking(FSideWaist)
@@ -106,11 +105,10 @@ Partial Module modDressDropSkirts
 
     Friend Sub DropSkirtGoredFront()
 
-        Call GetLayer(iLayerNum, colLayerColor, 1)
         Call GetHip(FHip, BHip)
         Call GetDropFrontWaistHip(FSideWaist, FSideHip)
         Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
-        Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+        Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
         ' With a shaped waist (FWaistStyle above 1), the dart point is found along the waist line
         ' BustPoint from centre front. Otherwise it is at X = -BustPoint on a level waist.
         If udtStyle.FWaistStyle > 1 Then
@@ -132,8 +130,9 @@ Partial Module modDressDropSkirts
         AddLineBP(dpP0, WaistRightDart)
         FilledCircleMarking(WaistRightDart)
 
-        ' Layer 7 holds the side front piece, so the lines after this belong to it.
-        Call GetLayer(iLayerNum, colLayerColor, 7)
+        ' Layer 109 holds the side front piece, so the lines after this belong to it.
+        gActiveCAD.SetLayer(-1, eaLayers.L_FRONT_SIDE)
+        gActiveCAD.SetColor(-1, colLSFront)
         AddLineBP(WaistLeftDart, FSideWaist)
         FilledRectangleMarking(FSideWaist)
         FilledCircleMarking(WaistLeftDart)
@@ -195,11 +194,10 @@ Partial Module modDressDropSkirts
         ' drawn are not removed here.
         Try
 
-            Call GetLayer(iLayerNum, colLayerColor, 1)
             Call GetHip(FHip, BHip)
             Call GetDropFrontWaistHip(FSideWaist, FSideHip)
             Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
-            Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+            Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
             If udtStyle.FWaistStyle > 1 Then
                 Locate(CfWaistPt, FSideWaist, udtMeas.BustPoint, WaistRightDart)
                 WaistLeftDart.X = WaistRightDart.X
@@ -239,7 +237,8 @@ Partial Module modDressDropSkirts
             ' is added below.
             gdFHemline = LINELENGTH(CfHem, FCenterHem)
 
-            Call GetLayer(iLayerNum, colLayerColor, 7)
+            gActiveCAD.SetLayer(-1, eaLayers.L_FRONT_SIDE)
+            gActiveCAD.SetColor(-1, colLSFront)
             AddLineBP(WaistLeftDart, FSideWaist)
             FilledRectangleMarking(FSideWaist)
             FilledCircleMarking(WaistLeftDart)
@@ -313,11 +312,10 @@ Partial Module modDressDropSkirts
 
     Friend Sub DropSkirtTenGoredFront()
 
-        Call GetLayer(iLayerNum, colLayerColor, 1)
         Call GetHip(FHip, BHip)
         Call GetDropFrontWaistHip(FSideWaist, FSideHip)
         Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
-        Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+        Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
         If udtStyle.FWaistStyle > 1 Then
             Locate(CfWaistPt, FSideWaist, udtMeas.BustPoint, WaistRightDart)
             LegLength = LINELENGTH(FSideWaist, CfWaistPt)
@@ -351,7 +349,8 @@ Partial Module modDressDropSkirts
         gsPieceName = "Skirt Front"
         DrawText(dpP0, 108)
 
-        Call GetLayer(iLayerNum, colLayerColor, 7)
+        gActiveCAD.SetLayer(-1, eaLayers.L_FRONT_SIDE)
+        gActiveCAD.SetColor(-1, colLSFront)
 
         AddLineBP(WaistRightDart, WaistLeftDart)
         dpP0.X = WaistLeftDart.X + 0.5
@@ -359,7 +358,8 @@ Partial Module modDressDropSkirts
         gsPieceName = "Skirt Center Front"
         DrawText(dpP0, 109)
 
-        Call GetLayer(iLayerNum, colLayerColor, 5)
+        gActiveCAD.SetLayer(-1, eaLayers.L_FRONT_SUBSIDE)
+        gActiveCAD.SetColor(-1, colLSSFront)
         AddLineBP(WaistLeftDart, FSideWaist)
         If udtStyle.SsBoxPleat = True Then
             DrawSkirtFrontSideBoxPleat(FSideWaist, FSideHem)
@@ -404,11 +404,10 @@ Partial Module modDressDropSkirts
         Dim PPivot As Point2d = Nothing
 
         Try
-            Call GetLayer(iLayerNum, colLayerColor, 1)
             Call GetHip(FHip, BHip)
             Call GetDropFrontWaistHip(FSideWaist, FSideHip)
             Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
-            Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+            Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
             If udtStyle.FWaistStyle > 1 Then
                 Locate(CfWaistPt, FSideWaist, udtMeas.BustPoint, WaistRightDart)
                 LegLength = LINELENGTH(FSideWaist, CfWaistPt)
@@ -453,7 +452,8 @@ Partial Module modDressDropSkirts
             DrawHemlineCurve(CfHem, dpP0, FCenterHem)
             gdFHemline = LENGTHOFARC(CfHem, dpP0, FCenterHem)
 
-            Call GetLayer(iLayerNum, colLayerColor, 7)
+            gActiveCAD.SetLayer(-1, eaLayers.L_FRONT_SIDE)
+            gActiveCAD.SetColor(-1, colLSFront)
             AddLineBP(WaistLeftDart, WaistRightDart)
 
             SideFrontHip.X = WaistRightDart.X
@@ -493,7 +493,8 @@ Partial Module modDressDropSkirts
             DrawHemlineCurve(FPanelHem, dpP0, SideFrontHem)
             gdFHemline = gdFHemline + LENGTHOFARC(FPanelHem, dpP0, SideFrontHem)
 
-            Call GetLayer(iLayerNum, colLayerColor, 5)
+            gActiveCAD.SetLayer(-1, eaLayers.L_FRONT_SUBSIDE)
+            gActiveCAD.SetColor(-1, colLSSFront)
             AddLineBP(WaistLeftDart, FSideWaist)
 
             SideFrontHip.X = WaistLeftDart.X
@@ -1667,8 +1668,9 @@ Partial Module modDressDropSkirts
         ' A wrap with any edge other than straight gets a facing. It uses FSideHem and the
         ' FExtension worked out above.
         If udtStyleText.LStyle = "Wrap" And udtStyleText.SkirtWrapShape <> "Straight" Then SkirtFrontFacing(CfWaistPt, CfHem, FSideHem, FExtension)
-        ' Makes the same GetLayer call the front piece routines make when they start.
-        Call GetLayer(iLayerNum, colLayerColor, 1)
+        ' Returns to the layer and colour the front is drawn on.
+        gActiveCAD.SetLayer(-1, iLayerNum)
+        gActiveCAD.SetColor(-1, LayerColor)
     End Sub
 
     ''' <summary>

@@ -38,12 +38,11 @@ Partial Module modDressDropSkirts
     ''' </summary>
     Friend Sub DropSkirtFlared()
         Try
-            Call GetLayer(iLayerNum, colLayerColor, 1)
             Call GetHip(FHip, BHip)
             Call GetDropFrontWaistHip(FSideWaist, FSideHip)
             Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
             FSideHem.X = FSideHem.X - udtSetting.HemFlare
-            Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+            Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
             FinishDropSkirtFront()
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -59,11 +58,10 @@ Partial Module modDressDropSkirts
         Dim dRatio As Double = udtSetting.SkirtGathers
         Try
             If dRatio < 1 Then dRatio = 1
-            Call GetLayer(iLayerNum, colLayerColor, 1)
             Call GetHip(FHip, BHip)
             Call GetDropFrontWaistHip(FSideWaist, FSideHip)
             Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
-            Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+            Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
             ' The widest of waist and hip is gathered by the ratio, e.g. 10 at ratio 2 gives 20.
             FSideWaist.X = Math.Min(FSideWaist.X, FSideHip.X) * dRatio
             FSideHem.X = FSideWaist.X
@@ -86,11 +84,10 @@ Partial Module modDressDropSkirts
         Dim dFold As Double = udtSetting.PleatWidth
         Try
             If dFold <= 0 Then dFold = 1
-            Call GetLayer(iLayerNum, colLayerColor, 1)
             Call GetHip(FHip, BHip)
             Call GetDropFrontWaistHip(FSideWaist, FSideHip)
             Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
-            Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+            Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
             FSideWaist.X = FSideWaist.X - 3 * dFold
             FSideWaist.Y = FSideWaist.Y + 3 * dFold
             FinishDropSkirtFront()

@@ -427,7 +427,10 @@ Public Class ScreenControlTests
     ''' Elastic Back the back has its waist line for the elastic waistband (its top was open), and Elastic
     ''' Front keeps its front's waist line. Toddlers Two Piece, Empire and Drop Waist Dress draw their Gored
     ''' and Straight skirt at the Straight and Flared sweep (no skirt at Straight; the Gored lay partly on
-    ''' layer -1, without a place).
+    ''' layer -1, without a place). Each piece has its seam allowance: the Dresses Drop Length skirt front
+    ''' (Classic Straight and Flared, Gathered, Draped, 8 Gore Straight and Flared) lies on its skirt layers
+    ''' 108 and 109 (it lay on the bodice's 100 and 102, its name and seam allowance asked of 108 and 109,
+    ''' so it had none).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -465,6 +468,12 @@ Public Class ScreenControlTests
     <InlineData(2, "optStyle1", "optFDarts0", "optBDarts1", "100,104,105")>
     <InlineData(3, "optStyle1,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(14, "optStyle12", "optSkirt1", "optSkirt4", "108,109,112,113")>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optHemSweep1", "108", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optHemSweep2", "108", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optDressSkirt4", "108", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optDressSkirt17", "108", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores1", "108,109", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores1", "108,109", 2, True)>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
@@ -499,6 +508,10 @@ Public Class ScreenControlTests
             For Each sEnd In grp.Where(Function(e) Val(e.Split(","c)(1)) = dLow)
                 Assert.True(lstAll.Where(Function(e) e = sEnd).Count() >= 2, "hem allowance loose at " & sEnd)
             Next
+        Next
+        ' Each piece has its seam allowance.
+        For Each sLayer In sLayers.Split(","c)
+            Assert.True(lstSeam.Any(Function(e) e.Split(" "c)(0) = sLayer), "no seam allowance on " & sLayer)
         Next
         ' The seam allowance stops at the hem allowance: none of it lies below the hem allowance's lowest line.
         For Each grp In lstHem.GroupBy(Function(e) e.Split(" "c)(0))
