@@ -575,8 +575,9 @@ Partial Module modSlackStyles
             ' level waist. A level waist is drawn straight; otherwise it is an arc through a point
             ' 3 left of centre front and 0.01 below it.
             If Math.Round(CfWaistPt.Y, 3) = Math.Round(FSideWaist.Y, 3) Then
-                ' Centre front is placed at X = 0 here, not at CfWaistPt.X.
-                dpP0.X = 0
+                ' The waist starts at the centre front, CfWaistPt (X 0 for a pull-on waist, -FDart
+                ' where front darts were picked), where the centre front line below starts.
+                dpP0.X = CfWaistPt.X
 
                 dpP0.Y = CfWaistPt.Y
 
@@ -584,7 +585,7 @@ Partial Module modSlackStyles
                 gdFWaistLength = LINELENGTH(dpP0, FSideWaist)
             Else
 
-                dpP0.X = 0
+                dpP0.X = CfWaistPt.X
                 dpP0.Y = CfWaistPt.Y
 
                 dpP1.X = 0 - 3.0#

@@ -427,7 +427,8 @@ Public Class ScreenControlTests
     ''' Elastic Back the back has its waist line for the elastic waistband (its top was open), and Elastic
     ''' Front keeps its front's waist line. Toddlers Two Piece, Empire and Drop Waist Dress draw their Gored
     ''' and Straight skirt at the Straight and Flared sweep (no skirt at Straight; the Gored lay partly on
-    ''' layer -1, without a place).
+    ''' layer -1, without a place). Pants Tiered with its Waistband and front dart has its front's waist
+    ''' start at the centre front (it started 0.41 beside it, leaving the front and its allowance open).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -465,6 +466,7 @@ Public Class ScreenControlTests
     <InlineData(2, "optStyle1", "optFDarts0", "optBDarts1", "100,104,105")>
     <InlineData(3, "optStyle1,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(14, "optStyle12", "optSkirt1", "optSkirt4", "108,109,112,113")>
+    <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
