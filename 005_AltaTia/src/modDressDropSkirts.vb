@@ -668,9 +668,9 @@ Partial Module modDressDropSkirts
                 End Select
             Case 8
                 FrontFinLength = 0
-                CfWaistPt.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                CfWaistPt.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
                 FSideWaist.X = -(udtSetting.SkirtGathers * FHip)
-                FSideWaist.Y = udtSetting.FinLength - udtSetting.LYokeDepth
+                FSideWaist.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
                 Select Case udtStyle.NumTiers
                     Case 1
                         CfHem.X = 0

@@ -719,7 +719,8 @@ Public Class ScreenControlTests
     ''' Flared back was a circle about four times the front's width).
     ''' Yoked, Gathered: the lower skirt (108) hangs from the yokes (131, 132) by the Skirt Length, with
     ''' its seam allowance (it was a sliver at the origin). Skirts Yoked, Straight and Gored (Flared
-    ''' sweep): the lower skirt likewise (it kept the length of the first draft).
+    ''' sweep): the lower skirt likewise (it kept the length of the first draft). Skirts Tiered: each
+    ''' tier grows with the length below the yoke (the tiers kept one height, slivers on the chart).
     ''' </summary>
     <Theory>
     <InlineData("optSkirt1")>
@@ -728,7 +729,8 @@ Public Class ScreenControlTests
     <InlineData("optSkirt3,optSkirtYoke1", "108,131,132")>
     <InlineData("optStyle7,optSkirtYoke1", "108,131,132,135", 8)>
     <InlineData("optStyle7,optSkirtYoke3,optHemSweep2", "108,109,131,132,135", 8)>
-    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112", Optional iGarment As Integer = 14)
+    <InlineData("optStyle15", "108,109,110,131,132,135", 8, 1)>
+    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112", Optional iGarment As Integer = 14, Optional dGrow As Double = 4)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (If(iGarment = 14, "optStyle12,", "") & sSkirt).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
@@ -757,7 +759,7 @@ Public Class ScreenControlTests
             If sLayers = "108,112" Then Assert.True(PieceWidths(cad) <= 2.5 * (dRight - dLeft), "front " & (dRight - dLeft) & ", both " & PieceWidths(cad))
             lst.Add(dTop - dBottom)
         Next
-        Assert.True(lst(1) - lst(0) >= 4, lst(0) & " then " & lst(1))
+        Assert.True(lst(1) - lst(0) >= dGrow, lst(0) & " then " & lst(1))
         CloseAll(frm)
     End Sub
 
