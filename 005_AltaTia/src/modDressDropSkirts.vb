@@ -879,9 +879,9 @@ Partial Module modDressDropSkirts
                 BSideHip.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case 14
                 BSideWaist.X = -(gdBodyWidth - BHip)
-                BSideWaist.Y = udtSetting.FinLength
+                BSideWaist.Y = udtSetting.FinLength + If(udtStyleText.UStyle = "Empire Waist Dress", udtMeas.Cf / 4, If(udtStyleText.UStyle = "Drop Waist Dress", -udtSetting.HipDepth, 0))
                 BSideHip.X = -(gdBodyWidth - BHip)
-                BSideHip.Y = udtSetting.FinLength
+                BSideHip.Y = BSideWaist.Y
         End Select
     End Sub
 
@@ -1187,7 +1187,9 @@ Partial Module modDressDropSkirts
                 FSideHip.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case 14
                 ' The toddler skirt hangs from its yoke, which ToddlerSkirtYokeFront draws down
-                ' from SkirtFinLength; a dress skirt from the dress length.
+                ' from SkirtFinLength; a dress skirt from the dress's own waist line, FinLength above
+                ' the hem as ToddlerDressSkirtStraightFront draws it: Empire Cf / 4 higher, Drop
+                ' Waist HipDepth lower.
                 Select Case udtStyleText.LStyle
                     Case "Yoked"
                         FSideWaist.X = -FHip
@@ -1196,9 +1198,9 @@ Partial Module modDressDropSkirts
                         FSideHip.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
                     Case Else
                         FSideWaist.X = -FHip
-                        FSideWaist.Y = udtSetting.FinLength
+                        FSideWaist.Y = udtSetting.FinLength + If(udtStyleText.UStyle = "Empire Waist Dress", udtMeas.Cf / 4, If(udtStyleText.UStyle = "Drop Waist Dress", -udtSetting.HipDepth, 0))
                         FSideHip.X = -FHip
-                        FSideHip.Y = udtSetting.FinLength
+                        FSideHip.Y = FSideWaist.Y
                 End Select
         End Select
     End Sub
@@ -1721,7 +1723,7 @@ Partial Module modDressDropSkirts
                     Case "Yoked"
                         CfWaistPt.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
                     Case Else
-                        CfWaistPt.Y = udtSetting.FinLength
+                        CfWaistPt.Y = udtSetting.FinLength + If(udtStyleText.UStyle = "Empire Waist Dress", udtMeas.Cf / 4, If(udtStyleText.UStyle = "Drop Waist Dress", -udtSetting.HipDepth, 0))
                 End Select
         End Select
     End Sub
@@ -1988,7 +1990,7 @@ Partial Module modDressDropSkirts
             Case 8, 18
                 CbWaistPt.Y = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case 14
-                CbWaistPt.Y = udtSetting.FinLength
+                CbWaistPt.Y = udtSetting.FinLength + If(udtStyleText.UStyle = "Empire Waist Dress", udtMeas.Cf / 4, If(udtStyleText.UStyle = "Drop Waist Dress", -udtSetting.HipDepth, 0))
         End Select
     End Sub
 

@@ -764,6 +764,34 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Toddlers Empire and Drop Waist Dress: the Gored skirt's front (108) runs from the dress's waist
+    ''' line to the hem as the Straight skirt's does (it hung the whole dress length from any waist).
+    ''' </summary>
+    <Theory>
+    <InlineData("optStyle30")>
+    <InlineData("optStyle36")>
+    Public Sub ToddlerDressGoredSkirtIsAsLongAsTheStraight(sStyle As String)
+        Dim frm = OpenScreen(14)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim lst As New List(Of Double)
+        For Each sName In {sStyle, "optSkirt1", "optSkirt4"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Click(opt)
+            Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer, dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                cad.GetColorRGB(h, r, g, b)
+                If cad.GetLayer(h) = 108 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colLFront.ToArgb() AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0)
+                bMore = cad.Next(h)
+            Loop
+            lst.Add(Math.Round(dTop - dBottom, 3))
+        Next
+        Assert.Equal(lst(1), lst(2))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Pants Culottes, Zipper Fly: the front (layer 108) takes the cut-on fly, its waist line 1.5 wide
     ''' beside the centre front (no fly was drawn); Front Zipper draws no fly, as on the other styles.
     ''' </summary>
