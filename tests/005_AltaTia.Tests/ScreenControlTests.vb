@@ -743,7 +743,8 @@ Public Class ScreenControlTests
     ''' Flared back was a circle about four times the front's width).
     ''' Yoked, Gathered: the lower skirt (108) hangs from the yokes (131, 132) by the Skirt Length, with
     ''' its seam allowance (it was a sliver at the origin). Skirts Yoked, Straight and Gored (Flared
-    ''' sweep): the lower skirt likewise (it kept the length of the first draft).
+    ''' sweep): the lower skirt likewise (it kept the length of the first draft). Skirts Tiered: each
+    ''' tier grows with the length below the yoke (the tiers kept one height, slivers on the chart).
     ''' </summary>
     <Theory>
     <InlineData("optSkirt1")>
@@ -752,7 +753,8 @@ Public Class ScreenControlTests
     <InlineData("optSkirt3,optSkirtYoke1", "108,131,132")>
     <InlineData("optStyle7,optSkirtYoke1", "108,131,132,135", 8)>
     <InlineData("optStyle7,optSkirtYoke3,optHemSweep2", "108,109,131,132,135", 8)>
-    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112", Optional iGarment As Integer = 14)
+    <InlineData("optStyle15", "108,109,110,131,132,135", 8, 1)>
+    Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112", Optional iGarment As Integer = 14, Optional dGrow As Double = 4)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (If(iGarment = 14, "optStyle12,", "") & sSkirt).Split(","c)
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
@@ -781,7 +783,35 @@ Public Class ScreenControlTests
             If sLayers = "108,112" Then Assert.True(PieceWidths(cad) <= 2.5 * (dRight - dLeft), "front " & (dRight - dLeft) & ", both " & PieceWidths(cad))
             lst.Add(dTop - dBottom)
         Next
-        Assert.True(lst(1) - lst(0) >= 4, lst(0) & " then " & lst(1))
+        Assert.True(lst(1) - lst(0) >= dGrow, lst(0) & " then " & lst(1))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Toddlers Empire and Drop Waist Dress: the Gored skirt's front (108) runs from the dress's waist
+    ''' line to the hem as the Straight skirt's does (it hung the whole dress length from any waist).
+    ''' </summary>
+    <Theory>
+    <InlineData("optStyle30")>
+    <InlineData("optStyle36")>
+    Public Sub ToddlerDressGoredSkirtIsAsLongAsTheStraight(sStyle As String)
+        Dim frm = OpenScreen(14)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim lst As New List(Of Double)
+        For Each sName In {sStyle, "optSkirt1", "optSkirt4"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Click(opt)
+            Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer, dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                cad.GetColorRGB(h, r, g, b)
+                If cad.GetLayer(h) = 108 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colLFront.ToArgb() AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0)
+                bMore = cad.Next(h)
+            Loop
+            lst.Add(Math.Round(dTop - dBottom, 3))
+        Next
+        Assert.Equal(lst(1), lst(2))
         CloseAll(frm)
     End Sub
 
