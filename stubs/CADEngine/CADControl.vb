@@ -1473,7 +1473,7 @@ Namespace CADEngine.NET
         ''' corner points; an outer corner sharper than 60 degrees bevelled). An open outline gets no
         ''' allowance along the line between its ends (the fold): its allowance ends, at each end, on that
         ''' line or on a line drawn through that end (the fold, or the hemline of a piece open at its hem
-        ''' too), whichever it meets the more squarely.
+        ''' too), whichever it meets the more squarely; an edge at an end running on along the fold gets none.
         ''' Returns the area inside the new outlines.
         ''' </summary>
         Public Function CreateSeamAllowanceWithAreaFromSelected(ByVal seam As Double, Optional ByVal mitre As Object = Nothing) As Double
@@ -1487,6 +1487,12 @@ Namespace CADEngine.NET
                 Next
                 If clean.Count > 2 AndAlso CadEntity.Dist(clean(0), clean(clean.Count - 1)) < 0.000001 Then clean.RemoveAt(clean.Count - 1)
                 If clean.Count < 3 Then Continue For
+                ' an edge of an open outline that lies on the fold (the line between its ends, run on past an end, with a line
+                ' of the piece's layer drawn along it from that end) gets no allowance: the outline ends where it meets the fold
+                Dim onFold As Func(Of DPt, DPt, DPt, Boolean) = Function(p, q, r) Math.Abs((r.X - q.X) * (p.Y - q.Y) - (r.Y - q.Y) * (p.X - q.X)) < 0.000001 AndAlso (r.X - q.X) * (p.X - q.X) + (r.Y - q.Y) * (p.Y - q.Y) < 0 AndAlso mDrawing.Exists(Function(e) Not e.Selected AndAlso Shown(e) AndAlso e.Kind = 1 AndAlso SegDist(q, e.P(0), e.P(1)) < 0.01 AndAlso SegDist(New DPt((p.X + q.X) / 2, (p.Y + q.Y) / 2), e.P(0), e.P(1)) < 0.01 AndAlso Selection().Exists(Function(o) o.Layer = e.Layer))
+                While isOpen AndAlso clean.Count > 3 AndAlso (onFold(clean(1), clean(0), clean(clean.Count - 1)) OrElse onFold(clean(clean.Count - 2), clean(clean.Count - 1), clean(0)))
+                    clean.RemoveAt(If(onFold(clean(1), clean(0), clean(clean.Count - 1)), 0, clean.Count - 1))
+                End While
                 Dim sgn As Double = If(SignedArea(clean) > 0, 1, -1)
                 Dim off As New List(Of DPt)
                 Dim n As Integer = clean.Count

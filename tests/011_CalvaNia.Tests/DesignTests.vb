@@ -175,14 +175,20 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
-    <Fact>
-    Public Sub ClassicDressFrontSeamAllowanceRunsOpenAlongItsFold()
+    ''' <summary>
+    ''' A Classic front cut on the fold: the Dresses front, and the Skirts front, whose outline ends with its centre-front
+    ''' hem drop back up along the fold (its allowance ran 0.625 past the fold there, from the drop to the hem).
+    ''' </summary>
+    <Theory>
+    <InlineData(modGlobals.Garment.eDresses, "frmDresses", lyUFront, 1.5)>
+    <InlineData(modGlobals.Garment.eSkirts, "frmSkirts", lyLFront, 0)>
+    Public Sub ClassicFrontSeamAllowanceRunsOpenAlongItsFold(iGarment As Integer, sForm As String, iLayer As Integer, dPast As Double)
         Dim oForms = SloperTests.OpenChart()
         modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
-        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modGlobals.giGarmentType = iGarment
         modStartUp.ChangeGarmentType()
         ' The front is cut on the fold (its centre front at x = 0 is a marking, not a seam), so the
-        ' allowance goes round the other edges and no further past the fold than the allowance.
+        ' allowance goes round the other edges and no further past the fold than dPast allowances.
         Assert.Equal(0, modStructures.udtStyle.UClosure)
         Dim cad = modGlobals.gActiveCAD
         Dim h As Long = -1, xMax As Double = Double.MinValue
@@ -190,11 +196,11 @@ Public Class DesignTests
         Do While bMore
             Dim r, g, b As Integer, x1, y1, x2, y2 As Double
             cad.GetColorRGB(h, r, g, b)
-            If cad.GetLayer(h) = lyUFront AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colSeams.ToArgb() AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xMax = Math.Max(xMax, x2)
+            If cad.GetLayer(h) = iLayer AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colSeams.ToArgb() AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xMax = Math.Max(xMax, x2)
             bMore = cad.Next(h)
         Loop
-        Assert.InRange(xMax, 0, 1.5 * modStructures.udtSetting.SeamAll)
-        oForms.frmDresses.Dispose()
+        Assert.InRange(Math.Round(xMax, 6), 0, dPast * modStructures.udtSetting.SeamAll)
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = sForm).Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
