@@ -396,7 +396,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum eLayers
-        eBackMarkings = 0
+        eBackMarkings = lyLBack
     End Enum
 
     Friend Enum eHem

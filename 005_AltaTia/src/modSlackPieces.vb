@@ -208,7 +208,7 @@ Partial Module modSlackStyles
     Friend Sub PuzzleSlacksBack()
         Try
             If udtStyle.LWaist = 3 Or udtStyle.LWaist = 10 Then DartedSlacksBack() Else PullOnPantsBack()
-            gActiveCAD.SetLayer(-1, If(udtStyle.LWaist = 3 Or udtStyle.LWaist = 10, 9, 112))
+            gActiveCAD.SetLayer(-1, 112)
             gActiveCAD.SetColor(-1, colLBack)
             DrawPuzzleSeam(BSideHip, BCrotchPt, Inseam, FSideHip.X)
         Catch ex As Exception

@@ -462,7 +462,7 @@ Partial Module modSlackStyles
 	'END create pant darted slacks
 	'Add Pant Darts to back
 	Friend Sub DartedSlacksBack()
-        gActiveCAD.SetLayer(-1, 9) 'slack back layer
+        gActiveCAD.SetLayer(-1, 112) 'slack back layer
 		gActiveCAD.SetColor(-1, colLBack)
 		GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, _
 							BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
@@ -538,18 +538,18 @@ Partial Module modSlackStyles
 
 		AddLineBP(Ss, Inseam)
 		'add seams
-		If udtSetting.SeamAll > 0 Then AddSeams(9, colLBack, True)
+		If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
 		'draw print name
 		'put in left over material area
 		dpP0.X = -(gdBodyWidth - 2)
 		dpP0.Y = CbWaistPt.Y - 4
 		gsPieceName = "Back"
-		DrawText(dpP0, 9)
+		DrawText(dpP0, 112)
 
 		'for automarker because the pant back piece is the biggest in length
 		dpP0.X = FSideHip.X
 		dpP0.Y = 0
-		SeparatePieces(9, dpP0)
+		SeparatePieces(112, dpP0)
 	End Sub
 
     ''' <summary>

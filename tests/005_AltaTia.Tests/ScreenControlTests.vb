@@ -476,6 +476,8 @@ Public Class ScreenControlTests
     <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores1", "108,109", 2, True)>
     <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores1", "108,109", 2, True)>
     <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
+    <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
+    <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
@@ -672,8 +674,8 @@ Public Class ScreenControlTests
     ''' (the footie came with Ruffle, and Footies drew none).
     ''' </summary>
     <Theory>
-    <InlineData("optHem12", "9,108,109,113")>
-    <InlineData("optHem1", "9,108,142")>
+    <InlineData("optHem12", "108,109,112,113")>
+    <InlineData("optHem1", "108,112,142")>
     Public Sub HemFinishDrawsItsPieces(sHem As String, sLayers As String)
         Dim frm = OpenScreen(14)
         For Each sName In {"optStyle11", "optLegCut4", sHem}
