@@ -45,6 +45,10 @@ Partial Public Class frmSkirts
 
                 LoadDrawingSymbolFiles()
 
+                ' The length button of the style is checked, as LoadSkirtControls does for a loaded
+                ' style: the first draft takes its length (the designer checks Mini).
+                If SkirtLengthBtns(udtStyle.SkirtLenOption) IsNot Nothing Then SkirtLengthBtns(udtStyle.SkirtLenOption).Checked = True
+
                 ' Sets the controls of the style and draws it.
                 SetStyleOptions("Style")
             End If

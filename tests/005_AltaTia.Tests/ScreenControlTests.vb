@@ -790,6 +790,34 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Skirts, opened fresh: the Skirt Length checked is the one the first draft takes, so clicking
+    ''' it leaves the draft as it is (Mini showed checked while the Tiered tiers had the Knee heights).
+    ''' </summary>
+    <Theory>
+    <InlineData("optStyle15")>
+    Public Sub FreshSkirtsScreenShowsItsLength(sStyle As String)
+        Dim frm = OpenScreen(8)
+        Click(Field(frm, sStyle))
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim lst As New List(Of Double)
+        For i = 0 To 1
+            Dim h As Long = -1, x0, y0, x1, y1 As Double, dTop As Double = Double.MinValue, dBottom As Double = Double.MaxValue
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                If cad.GetLayer(h) = 108 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dTop = Math.Max(dTop, y1) : dBottom = Math.Min(dBottom, y0)
+                bMore = cad.Next(h)
+            Loop
+            lst.Add(Math.Round(dTop - dBottom, 3))
+            Dim opt = Enumerable.Range(1, 5).Select(Function(n) CType(Field(frm, "optSkirtLength" & n), DevExpress.XtraEditors.CheckEdit)).Single(Function(o) o.Checked)
+            OpenTab(opt)
+            Click(opt)
+        Next
+        ' (a length click also sets the yoke 0.055 deeper: the tier stands within 0.1)
+        Assert.InRange(lst(0), lst(1) - 0.1, lst(1) + 0.1)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Toddlers Empire and Drop Waist Dress: the Gored skirt's front (108) runs from the dress's waist
     ''' line to the hem as the Straight skirt's does (it hung the whole dress length from any waist).
     ''' </summary>
