@@ -47,7 +47,7 @@ Partial Module modStyleConstants
 
     Friend Const idFacingBack As Integer = 4
 
-    Friend Const Pant_Tapered As Integer = 1
+    Friend Const Pant_Tapered As Integer = 2
 
     Friend Const CONST_LAYER_PIECE As Integer = 1
 
