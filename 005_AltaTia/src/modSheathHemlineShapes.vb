@@ -1694,8 +1694,10 @@ Module modSheathHemlineShapes
         Extension = 0
         GetExtensions(StYoverUm, Extension)
 
-        ' Layers are chosen by garment type and component flag. For types 3 and 8 with any other
-        ' flag, the layer and colour stay as they were before this call.
+        ' Layers are chosen by garment type and component flag. For types 3 and 8, component 5 (a
+        ' dress skirt) draws its side, centre and front panels on 110, 109 and 108 as
+        ' DrawStraightPrincessPanelFrontHemline does; with any other flag, the layer and colour stay
+        ' as they were before this call.
         Select Case giGarmentType
             Case 2, 4
                 gActiveCAD.SetLayer(-1, CONST_USSFRONT)
@@ -1707,6 +1709,9 @@ Module modSheathHemlineShapes
                         gActiveCAD.SetColor(-1, colUSSFront)
                     Case CONST_LSFRONTSKIRTPANEL
                         gActiveCAD.SetLayer(-1, CONST_LSSFRONT)
+                        gActiveCAD.SetColor(-1, colLSSFront)
+                    Case 5
+                        gActiveCAD.SetLayer(-1, 110)
                         gActiveCAD.SetColor(-1, colLSSFront)
                 End Select
 
@@ -1745,6 +1750,9 @@ Module modSheathHemlineShapes
                         gActiveCAD.SetColor(-1, colUSFront)
                     Case CONST_LSFRONTSKIRTPANEL
                         gActiveCAD.SetLayer(-1, CONST_LSFRONT)
+                        gActiveCAD.SetColor(-1, colLSFront)
+                    Case 5
+                        gActiveCAD.SetLayer(-1, 109)
                         gActiveCAD.SetColor(-1, colLSFront)
                 End Select
         End Select
@@ -1790,6 +1798,9 @@ Module modSheathHemlineShapes
 
                     Case CONST_LSFRONTSKIRTPANEL
                         gActiveCAD.SetLayer(-1, CONST_LFRONT)
+                        gActiveCAD.SetColor(-1, colLFront)
+                    Case 5
+                        gActiveCAD.SetLayer(-1, 108)
                         gActiveCAD.SetColor(-1, colLFront)
                 End Select
         End Select

@@ -430,8 +430,10 @@ Public Class ScreenControlTests
     ''' layer -1, without a place). Each piece has its seam allowance: the Dresses Drop Length skirt front
     ''' (Classic Straight and Flared, Gathered, Draped, 8 Gore Straight and Flared) lies on its skirt layers
     ''' 108 and 109 (it lay on the bodice's 100 and 102, its name and seam allowance asked of 108 and 109,
-    ''' so it had none). Pants Tiered with its Waistband and front dart has its front's waist
-    ''' start at the centre front (it started 0.41 beside it, leaving the front and its allowance open).
+    ''' so it had none); the 10 Gore Straight front's panels lie each on its own layer 108, 109 and 110
+    ''' (the centre and middle panels' seams and hems lay on the side panel's 110). Pants Tiered with its
+    ''' Waistband and front dart has its front's waist start at the centre front (it started 0.41 beside it,
+    ''' leaving the front and its allowance open).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -475,6 +477,7 @@ Public Class ScreenControlTests
     <InlineData(3, "optBodLength4", "optDressSkirt1", "optDressSkirt17", "108", 2, True)>
     <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores1", "108,109", 2, True)>
     <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores1", "108,109", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores2", "108,109,110")>
     <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
