@@ -1472,7 +1472,7 @@ Namespace CADEngine.NET
         ''' seam-allowance layer and colour (mitred corners when mitre is set, else rounded by the
         ''' corner points; an outer corner sharper than 60 degrees bevelled). An open outline gets no
         ''' allowance along the line between its ends (the fold): its allowance ends, at each end, on that
-        ''' line or on a line drawn through that end (the fold, or the hemline of a piece open at its hem
+        ''' line or on a line or arc drawn through that end (the fold, or the hemline of a piece open at its hem
         ''' too), whichever it meets the more squarely; an edge at an end running on along the fold gets none.
         ''' Returns the area inside the new outlines.
         ''' </summary>
@@ -1501,13 +1501,14 @@ Namespace CADEngine.NET
                     Dim n1 As DPt = OutNormal(a, b, sgn), n2 As DPt = OutNormal(b, c, sgn)
                     If isOpen AndAlso (i = 0 OrElse i = n - 1) Then
                         ' an end of an open outline: the allowance of its edge ends on the line through that end it
-                        ' meets most squarely (so nearest the end): the line between the ends or a line of the piece's
+                        ' meets most squarely (so nearest the end): the line between the ends or a line or arc of the piece's
                         ' layer drawn through the end (the fold; the hemline where the piece is open at its hem too);
                         ' where the line between the ends runs almost along the edge, it ends square to the edge
                         Dim k As DPt = If(i = 0, n2, n1), g As DPt = If(i = 0, n1, n2), sq As Double = Math.Abs(n1.X * n2.Y - n1.Y * n2.X), sel As List(Of CadEntity) = Selection()
                         For Each e As CadEntity In mDrawing
-                            If e.Selected OrElse Not Shown(e) OrElse e.Kind <> 1 OrElse Not sel.Exists(Function(o) o.Layer = e.Layer) OrElse SegDist(b, e.P(0), e.P(1)) >= 0.01 Then Continue For
-                            Dim f As DPt = If(CadEntity.Dist(e.P(0), b) > CadEntity.Dist(e.P(1), b), e.P(0), e.P(1)), m As DPt = OutNormal(b, f, sgn)
+                            If e.Selected OrElse Not Shown(e) OrElse (e.Kind <> 1 AndAlso e.Kind <> 8) OrElse Not sel.Exists(Function(o) o.Layer = e.Layer) OrElse DistanceTo(e, b) >= 0.01 Then Continue For
+                            ' an arc through the end: the line along it there (square to its radius)
+                            Dim f As DPt = If(e.Kind = 8, New DPt(b.X + b.Y - e.P(2).Y, b.Y - b.X + e.P(2).X), If(CadEntity.Dist(e.P(0), b) > CadEntity.Dist(e.P(1), b), e.P(0), e.P(1))), m As DPt = OutNormal(b, f, sgn)
                             If sq >= 0.1 AndAlso Math.Abs(m.X * k.Y - m.Y * k.X) > sq Then sq = Math.Abs(m.X * k.Y - m.Y * k.X) : g = m
                         Next
                         If i = 0 Then n1 = g Else n2 = g
