@@ -393,6 +393,92 @@ Partial Module modDressDropSkirts
         dpP0.Y = 0
         Call SeparatePieces(110, dpP0)
 
+        Call DropSkirtTenGoredBack()
+
+    End Sub
+
+    ''' <summary>
+    ''' Ten-gore back in three pieces (112, 113, 114), drawn as 011's from centre back; the front
+    ''' hands on to it, as the waist-length ten-gore front does.
+    ''' </summary>
+    Friend Sub DropSkirtTenGoredBack()
+
+        Call GetHip(FHip, BHip)
+        Call GetDropBackWaistHip(BSideWaist, BSideHip)
+        Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
+        colLayerColor = colLBack
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+
+        If udtStyle.BWaistStyle > 1 Then
+            ' The left dart is BTorsoDartPosition in from centre back, and the right dart is
+            ' halfway between it and the side waist, measured along the waist line.
+            Locate(CbWaistPt, BSideWaist, udtSetting.BTorsoDartPosition, WaistLeftDart)
+            LegLength = LINELENGTH(BSideWaist, CbWaistPt)
+            LegLength = (LegLength - udtSetting.BTorsoDartPosition) / 2
+            Locate(BSideWaist, CbWaistPt, LegLength, WaistRightDart)
+        Else
+            WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+            WaistLeftDart.Y = CbWaistPt.Y
+            LegLength = LINELENGTH(BSideWaist, CbWaistPt)
+            LegLength -= (udtSetting.BTorsoDartPosition / 2)
+            WaistRightDart.X = BSideWaist.X - (LegLength / 2)
+            WaistRightDart.Y = CfWaistPt.Y
+        End If
+        BCenterHem.X = WaistLeftDart.X
+        BCenterHem.Y = BSideHem.Y
+        BPanelHem.X = WaistRightDart.X
+        BPanelHem.Y = CbHem.Y
+
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK)
+        gActiveCAD.SetColor(-1, colLBack)
+        dpP0.X = -gdBodyWidth
+        dpP0.Y = CbWaistPt.Y
+        AddLineBP(dpP0, WaistLeftDart)
+        dpP0.X = -(gdBodyWidth - 0.5)
+        dpP0.Y = CbWaistPt.Y - 2
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SIDE)
+        gActiveCAD.SetColor(-1, colLSBack)
+
+        AddLineBP(WaistRightDart, WaistLeftDart)
+        dpP0.X = WaistLeftDart.X + 0.5
+        dpP0.Y = CbWaistPt.Y - 2
+        gsPieceName = "Skirt Center Back"
+        DrawText(dpP0, 113)
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SUBSIDE)
+        gActiveCAD.SetColor(-1, colLSSBack)
+        AddLineBP(WaistRightDart, BSideWaist)
+        If udtStyle.SsBoxPleat = True Then
+            DrawSkirtBackSideBoxPleat(BSideWaist, BSideHem)
+        Else
+            AddLineBP(BSideWaist, BSideHem)
+        End If
+        dpP0.X = WaistRightDart.X + 0.5
+        dpP0.Y = CbWaistPt.Y - 2
+        gsPieceName = "Skirt Side Back"
+        DrawText(dpP0, 114)
+
+        Call SkirtBackPrincessPanelHemShapes(CbHem, BCenterHem, BPanelHem, WaistLeftDart, WaistLeftDart, WaistRightDart, WaistRightDart, WaistLeftDart, WaistRightDart, BSideHip, BSideHem)
+
+        If udtSetting.SeamAll > 0 Then
+
+            Call AddSeams(112, colLBack, False)
+            Call AddSeams(113, colLSBack, False)
+            Call AddSeams(114, colLSSBack, False)
+        End If
+
+        ' The back panels move in the order 114, 113, 112, each 3 further left than the one
+        ' before.
+        Call GetSeparatePiecesBackOffset(dpP0)
+        Call SeparatePieces(114, dpP0)
+        dpP0.X = dpP0.X - 3
+        dpP0.Y = 0
+        Call SeparatePieces(113, dpP0)
+        dpP0.X = dpP0.X - 3
+        dpP0.Y = 0
+        Call SeparatePieces(112, dpP0)
+
     End Sub
 
     ''' <summary>

@@ -1865,14 +1865,19 @@ Module modSheathHemlineShapes
                 gActiveCAD.SetLayer(-1, CONST_USSBACK)
                 gActiveCAD.SetColor(-1, colUSSBack)
             Case 3, 8
-                ' The back version switches on the same front-panel flags; for types 3 and 8 any
-                ' other flag leaves the layer unchanged.
+                ' The back version switches on the same front-panel flags; component 5 (a dress
+                ' skirt) draws its side, centre and back panels on 114, 113 and 112 as
+                ' DrawStraightPrincessPanelBackHemline does; for types 3 and 8 any other flag
+                ' leaves the layer unchanged.
                 Select Case giComponentFlag
                     Case CONST_USFRONTSKIRTPANEL, CONST_USFRONTPIECEPANEL
                         gActiveCAD.SetLayer(-1, CONST_USSBACK)
                         gActiveCAD.SetColor(-1, colUSSBack)
                     Case CONST_LSFRONTSKIRTPANEL
                         gActiveCAD.SetLayer(-1, CONST_LSSBACK)
+                        gActiveCAD.SetColor(-1, colLSSBack)
+                    Case 5
+                        gActiveCAD.SetLayer(-1, 114)
                         gActiveCAD.SetColor(-1, colLSSBack)
                 End Select
         End Select
@@ -1905,6 +1910,9 @@ Module modSheathHemlineShapes
                         gActiveCAD.SetColor(-1, colUSBack)
                     Case CONST_LSFRONTSKIRTPANEL
                         gActiveCAD.SetLayer(-1, CONST_LSBACK)
+                        gActiveCAD.SetColor(-1, colLSBack)
+                    Case 5
+                        gActiveCAD.SetLayer(-1, 113)
                         gActiveCAD.SetColor(-1, colLSBack)
                 End Select
         End Select
@@ -1943,6 +1951,9 @@ Module modSheathHemlineShapes
                         gActiveCAD.SetColor(-1, colUBack)
                     Case CONST_LSFRONTSKIRTPANEL
                         gActiveCAD.SetLayer(-1, CONST_LBACK)
+                        gActiveCAD.SetColor(-1, colLBack)
+                    Case 5
+                        gActiveCAD.SetLayer(-1, 112)
                         gActiveCAD.SetColor(-1, colLBack)
                 End Select
         End Select
