@@ -65,7 +65,7 @@ Partial Module modSkirtsFlared
     ''' gives a straight seam built by CalcFrontFlaredSideseam. A value below HipDepth pivots the
     ''' flare on the waist-to-hip curve, a value equal to HipDepth pivots at the hip point, and a
     ''' larger value pivots that far below the hip on the straight seam. In each pivot case the hem
-    ''' leg is turned by the HemFlare angle, then cut so the whole side seam measures FinLength -
+    ''' leg is turned by the HemFlare angle, then cut so the whole side seam measures SkirtFinLength -
     ''' SsDrop.
     ''' </summary>
     Friend Sub FlaredDartedSkirtFront()
@@ -151,10 +151,10 @@ Partial Module modSkirtsFlared
 
                 ' adjust the hem length to match what the hemline shrinkage is at the pivot point dist.
                 LegLength = LINELENGTH(FSideWaist, FSidePivot)
-                ' The pivot-to-hem leg takes whatever is left of FinLength - SsDrop after the
-                ' waist-to-pivot length. Example: FinLength 24, SsDrop 0.5 and a pivot 4 down the
+                ' The pivot-to-hem leg takes whatever is left of SkirtFinLength - SsDrop after the
+                ' waist-to-pivot length. Example: SkirtFinLength 24, SsDrop 0.5 and a pivot 4 down the
                 ' seam give a leg of 19.5.
-                Call Locate(FSidePivot, FSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, FSideHem)
+                Call Locate(FSidePivot, FSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop - LegLength, FSideHem)
                 Call AddLineBP(FSidePivot, FSideHem)
 
                 ' Moves FSideHip onto the new seam at HipDepth from the waist. The hemtail mark,
@@ -192,7 +192,7 @@ Partial Module modSkirtsFlared
 
                 ' adjust the hem length to match what the hemline shrinkage is at the pivot point dist.
                 LegLength = LINELENGTH(FSideWaist, FSideHip)
-                Call Locate(FSidePivot, FSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, FSideHem)
+                Call Locate(FSidePivot, FSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop - LegLength, FSideHem)
                 Call AddLineBP(FSidePivot, FSideHem)
 
                 ' draw the hemtail point
@@ -224,9 +224,9 @@ Partial Module modSkirtsFlared
                 dpP1.X = FSideHip.X
                 dpP1.Y = FSideHip.Y + 0.25
                 ' Above the pivot the seam is the waist-to-hip curve plus the straight run down to
-                ' the pivot. The hem leg brings the total back to FinLength - SsDrop.
+                ' the pivot. The hem leg brings the total back to SkirtFinLength - SsDrop.
                 LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip) + LINELENGTH(FSideHip, FSidePivot)
-                Call Locate(FSidePivot, FSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, FSideHem)
+                Call Locate(FSidePivot, FSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop - LegLength, FSideHem)
 
                 ' draw the sideseam
                 Call AddLineBP(FSidePivot, FSideHem)
@@ -419,7 +419,7 @@ Partial Module modSkirtsFlared
 
             ' adjust the hem length to match what the hemline shrinkage is at the pivot point dist.
             LegLength = LINELENGTH(BSideWaist, BSidePivot)
-            Call Locate(BSidePivot, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
+            Call Locate(BSidePivot, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop - LegLength, BSideHem)
             Call AddLineBP(BSidePivot, BSideHem)
 
             ' The hemtail marker goes to HipDepth along the new seam in dpP0, and BSideHip keeps
@@ -455,7 +455,7 @@ Partial Module modSkirtsFlared
 
             ' adjust the hem length to match what the hemline shrinkage is at the pivot point dist.
             LegLength = LINELENGTH(BSideWaist, BSideHip)
-            Call Locate(BSidePivot, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
+            Call Locate(BSidePivot, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop - LegLength, BSideHem)
 
             ' draw the sideseam and hemtail
             Call AddLineBP(BSideHip, BSideHem)
@@ -483,7 +483,7 @@ Partial Module modSkirtsFlared
             dpP1.X = BSideHip.X
             dpP1.Y = BSideHip.Y + 0.25
             LegLength = LENGTHOFARC(BSideWaist, dpP1, BSideHip) + LINELENGTH(BSideHip, BSidePivot)
-            Call Locate(BSidePivot, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
+            Call Locate(BSidePivot, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop - LegLength, BSideHem)
 
             ' draw the sideseam
             Call AddLineBP(BSidePivot, BSideHem)
@@ -3320,11 +3320,11 @@ Partial Module modSkirtsFlared
         LegLength = LINELENGTH(FMidHip, FSideWaist)
         Call LinePt(FSideWaist, FMidHip, LegLength, -dAngle, FMidHip)
         LegLength = LINELENGTH(FSideHem, FSideWaist)
-        ' After this turn, the hem is cut at FinLength - HipDepth below the hip along the rotated
+        ' After this turn, the hem is cut at SkirtFinLength - HipDepth below the hip along the rotated
         ' seam. Example: 25 - 8 = 17.
         Call LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
         ' adjust the hemline
-        Call Locate(FSideHip, FSideHem, udtSetting.FinLength - udtSetting.HipDepth, FSideHem)
+        Call Locate(FSideHip, FSideHem, udtSetting.SkirtFinLength - udtSetting.HipDepth, FSideHem)
 
     End Sub
 
@@ -3373,7 +3373,7 @@ Partial Module modSkirtsFlared
         LegLength = LINELENGTH(BSideHem, BSideWaist)
         Call LinePt(BSideWaist, BSideHem, LegLength, dAngle, BSideHem)
         ' adjust the hemline
-        Call Locate(BSideHip, BSideHem, udtSetting.FinLength - udtSetting.HipDepth, BSideHem)
+        Call Locate(BSideHip, BSideHem, udtSetting.SkirtFinLength - udtSetting.HipDepth, BSideHem)
 
 
     End Sub

@@ -526,6 +526,42 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Skirts Classic with the Flared sweep and a Waistband, at each Skirt Length: the front's (108) and the
+    ''' back's (112) side seam runs down to the hem, ending within the hem's flare (0 to 2.5) above the centre
+    ''' hem at Y 0 (it was cut at the chart's FinLength, not the Skirt Length: at Mini it ran 4.8 below the
+    ''' hem, at Midi it stopped 12.2 above it).
+    ''' </summary>
+    <Theory>
+    <InlineData("optSkirtLength1")>
+    <InlineData("optSkirtLength3")>
+    Public Sub FlaredSkirtSideSeamReachesItsHem(sLength As String)
+        Dim frm = OpenScreen(8)
+        For Each sName In {"optStyle1", "optHemSweep2", "optWaist1", sLength}
+            OpenTab(Field(frm, sName))
+            Click(Field(frm, sName))
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
+        Dim dLow As New Dictionary(Of Integer, Double)
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            cad.GetColorRGB(h, r, g, b)
+            Dim iColor = Drawing.Color.FromArgb(r, g, b).ToArgb()
+            If cad.GetKind(h) = 1 AndAlso (iColor = modLayerConstants.colLFront.ToArgb() Or iColor = modLayerConstants.colLBack.ToArgb()) Then
+                cad.GetPoint(h, 0, x0, y0)
+                cad.GetPoint(h, 1, x1, y1)
+                If Math.Abs(x1 - x0) > 0.01 Then dLow(cad.GetLayer(h)) = Math.Min(If(dLow.ContainsKey(cad.GetLayer(h)), dLow(cad.GetLayer(h)), Double.MaxValue), Math.Min(y0, y1))
+            End If
+            bMore = cad.Next(h)
+        Loop
+        For Each iLayer In {108, 112}
+            Assert.True(dLow.ContainsKey(iLayer), "no side seam on " & iLayer)
+            Assert.InRange(Math.Round(dLow(iLayer), 3), 0.0, 2.5)
+        Next
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' The loose ends of the lines of the given colours (the pieces' outlines and seam allowances) in a
     ''' CAD view, by layer and colour; every line drawn has a place.
     ''' </summary>
