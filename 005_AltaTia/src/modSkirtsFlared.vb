@@ -646,11 +646,11 @@ Partial Module modSkirtsFlared
             ' rotate the hipline and extend the side seam for the hems flare
             LegLength = LINELENGTH(FSideHip, FSideWaist)
             ' The side seam is this waist-to-hip line turned by the flare angle. The hem on it is
-            ' then placed FinLength - SsDrop from the side waist.
+            ' then placed SkirtFinLength - SsDrop from the side waist.
             Call LinePt(FSideWaist, FSideHip, LegLength, -dAngle, FSideHem)
 
             ' locate the hemline
-            Call Locate(FSideWaist, FSideHem, udtSetting.FinLength - udtSetting.SsDrop, FSideHem)
+            Call Locate(FSideWaist, FSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, FSideHem)
 
             ' shift the width of the pleats over by the distance of the width of the rectangle
             ShiftX = 6.0#
@@ -872,7 +872,7 @@ Partial Module modSkirtsFlared
         Call AddLineBP(dpP0, BSideWaist)
 
         ' draw the side seam and hem
-        Call Locate(BSideWaist, BSideHem, udtSetting.FinLength - udtSetting.SsDrop, BSideHem)
+        Call Locate(BSideWaist, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, BSideHem)
         Call AddLineBP(BSideWaist, BSideHem)
 
         ' draw the grainline
@@ -1123,8 +1123,8 @@ Partial Module modSkirtsFlared
 
                 LegLength = LINELENGTH(FSideHip, FSideWaist)
                 Call LinePt(FSideWaist, FSideHip, LegLength, -dAngle, FSideHem)
-                ' The side seam is FinLength - SsDrop long, measured from the side waist.
-                Call Locate(FSideWaist, FSideHem, udtSetting.FinLength - udtSetting.SsDrop, FSideHem)
+                ' The side seam is SkirtFinLength - SsDrop long, measured from the side waist.
+                Call Locate(FSideWaist, FSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, FSideHem)
                 Call AddLineBP(FSideWaist, FSideHem)
 
                 LegLength = LINELENGTH(SideHip, SideFrontHem)
@@ -1399,7 +1399,7 @@ Partial Module modSkirtsFlared
 
             LegLength = LINELENGTH(BSideHip, BSideWaist)
             Call LinePt(BSideWaist, BSideHip, LegLength, dAngle, BSideHem)
-            Call Locate(BSideWaist, BSideHem, udtSetting.FinLength - udtSetting.SsDrop, BSideHem)
+            Call Locate(BSideWaist, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, BSideHem)
             Call AddLineBP(BSideWaist, BSideHem)
             LegLength = LINELENGTH(TuckPoint, SideBackHem)
             Call LinePt(TuckPoint, SideBackHem, LegLength, -dAngle, SideBackHem)
@@ -1681,7 +1681,7 @@ Partial Module modSkirtsFlared
                 Call FilledRectangleMarking(DartPt2)
                 LegLength = LINELENGTH(FSideHip, FSideWaist)
                 Call LinePt(FSideWaist, FSideHip, LegLength, -dAngle, FSideHem)
-                Call Locate(FSideWaist, FSideHem, udtSetting.FinLength - udtSetting.SsDrop, FSideHem)
+                Call Locate(FSideWaist, FSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, FSideHem)
                 Call AddLineBP(FSideWaist, FSideHem)
                 LegLength = LINELENGTH(NewHipLine, SideBackDartPt)
                 Call LinePt(NewHipLine, SideBackDartPt, LegLength, dAngle, SideBackDartPt)
@@ -2038,7 +2038,7 @@ Partial Module modSkirtsFlared
             Call FilledCircleMarking(DartPt2)
             LegLength = LINELENGTH(BSideHip, BSideWaist)
             Call LinePt(BSideWaist, BSideHip, LegLength, dAngle, BSideHem)
-            Call Locate(BSideWaist, BSideHem, udtSetting.FinLength - udtSetting.SsDrop, BSideHem)
+            Call Locate(BSideWaist, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, BSideHem)
             Call AddLineBP(BSideWaist, BSideHem)
             LegLength = LINELENGTH(NewHipLine, SideFrontDartPt)
             Call LinePt(NewHipLine, SideFrontDartPt, LegLength, -dAngle, SideFrontDartPt)

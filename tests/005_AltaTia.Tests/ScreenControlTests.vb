@@ -526,17 +526,20 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
-    ''' Skirts Classic with the Flared sweep and a Waistband, at each Skirt Length: the front's (108) and the
-    ''' back's (112) side seam runs down to the hem, ending within the hem's flare (0 to 2.5) above the centre
-    ''' hem at Y 0 (it was cut at the chart's FinLength, not the Skirt Length: at Mini it ran 4.8 below the
+    ''' Skirts Classic (and Gored, 8 and 10 Gore, and Box Pleats) with the Flared sweep and a Waistband, at each
+    ''' Skirt Length: the front's (108) and the back's (112) side seam (the side panels' for Gored) runs down to
+    ''' the hem, ending within the hem's flare (0 to 2.5) above the centre hem at Y 0 (it was cut at the chart's FinLength, not the Skirt Length: at Mini it ran 4.8 below the
     ''' hem, at Midi it stopped 12.2 above it).
     ''' </summary>
     <Theory>
     <InlineData("optSkirtLength1")>
     <InlineData("optSkirtLength3")>
-    Public Sub FlaredSkirtSideSeamReachesItsHem(sLength As String)
+    <InlineData("optSkirtLength1", "optStyle4", "optGores1", "109,113")>
+    <InlineData("optSkirtLength1", "optStyle4", "optGores2", "110,114")>
+    <InlineData("optSkirtLength3", "optStyle26", "", "108,112")>
+    Public Sub FlaredSkirtSideSeamReachesItsHem(sLength As String, Optional sStyle As String = "optStyle1", Optional sGores As String = "", Optional sLayers As String = "108,112")
         Dim frm = OpenScreen(8)
-        For Each sName In {"optStyle1", "optHemSweep2", "optWaist1", sLength}
+        For Each sName In {sStyle, "optHemSweep2", sGores, "optWaist1", sLength}.Where(Function(n) n <> "")
             OpenTab(Field(frm, sName))
             Click(Field(frm, sName))
         Next
@@ -547,14 +550,14 @@ Public Class ScreenControlTests
         Do While bMore
             cad.GetColorRGB(h, r, g, b)
             Dim iColor = Drawing.Color.FromArgb(r, g, b).ToArgb()
-            If cad.GetKind(h) = 1 AndAlso (iColor = modLayerConstants.colLFront.ToArgb() Or iColor = modLayerConstants.colLBack.ToArgb()) Then
+            If cad.GetKind(h) = 1 AndAlso Not {Drawing.Color.Black, Drawing.Color.DimGray, Drawing.Color.DarkGray, Drawing.Color.Red, Drawing.Color.Purple}.Any(Function(c) c.ToArgb() = iColor) Then
                 cad.GetPoint(h, 0, x0, y0)
                 cad.GetPoint(h, 1, x1, y1)
                 If Math.Abs(x1 - x0) > 0.01 Then dLow(cad.GetLayer(h)) = Math.Min(If(dLow.ContainsKey(cad.GetLayer(h)), dLow(cad.GetLayer(h)), Double.MaxValue), Math.Min(y0, y1))
             End If
             bMore = cad.Next(h)
         Loop
-        For Each iLayer In {108, 112}
+        For Each iLayer In sLayers.Split(","c).Select(AddressOf Integer.Parse)
             Assert.True(dLow.ContainsKey(iLayer), "no side seam on " & iLayer)
             Assert.InRange(Math.Round(dLow(iLayer), 3), 0.0, 2.5)
         Next
