@@ -17,9 +17,12 @@ Partial Module modMarkings
         ' an earlier case's value is taken by that earlier case. A combination with no assignment
         ' leaves the caller's iLayerNum and LayerColor as passed, and those are made current
         ' unchanged.
+        ' A dress's skirt (component flag 5) takes a skirt's lower layers, as the first-commit skirt
+        ' drafts of a dress put it; the dress's bodice keeps the dress's upper layers.
+        Dim iGarmentType As Integer = If(giGarmentType = eGarmentType.Dress And giComponentFlag = 5, eGarmentType.Skirt, giGarmentType)
         Select Case iPattern
             Case Sloper.Front
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress
                         Select Case udtStyleText.UStyle
                             ' The fitting skirt and pants styles of a dress go on the lower
@@ -73,7 +76,7 @@ Partial Module modMarkings
                         LayerColor = colLFront
                 End Select
             Case Sloper.Back
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"  'Muslin
@@ -116,9 +119,10 @@ Partial Module modMarkings
                 End Select
 
             Case Sloper.FrontSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     ' Tops, Jackets, Dresses and Jumpsuits draw their pieces with component flag 1, FullLining's number, so
-                    ' their side front takes the upper layer whatever the flag, as their back side does.
+                    ' their side front takes the upper layer whatever the flag, as their back side does; a dress's
+                    ' skirt is taken as a skirt above.
                     Case enumGarmentHalf.Blouses, enumGarmentHalf.Jackets, eGarmentType.Dress, eGarmentType.Jumpsuit
                         iLayerNum = eaLayers.U_FRONT_SIDE
                         LayerColor = colUSFront
@@ -168,7 +172,7 @@ Partial Module modMarkings
                         LayerColor = colLSFront
                 End Select
             Case Sloper.BackSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         iLayerNum = eaLayers.U_BACK_SIDE
                         LayerColor = colUSBack
@@ -202,7 +206,7 @@ Partial Module modMarkings
                 End Select
 
             Case Sloper.FrontCenter
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         iLayerNum = eaLayers.U_FRONT_CENTER
                         LayerColor = colUCFront
@@ -235,7 +239,7 @@ Partial Module modMarkings
                         LayerColor = colLCFront
                 End Select
             Case Sloper.BackCenter
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, enumGarmentHalf.Blouses, enumGarmentHalf.Jackets
                         iLayerNum = eaLayers.U_BACK_CENTER
                         LayerColor = colUCBack
@@ -268,7 +272,7 @@ Partial Module modMarkings
                         LayerColor = colLCBack
                 End Select
             Case Sloper.FrontSubSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Lehenga
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
@@ -298,7 +302,7 @@ Partial Module modMarkings
                         LayerColor = colLSSFront
                 End Select
             Case Sloper.BackSubSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Lehenga
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
