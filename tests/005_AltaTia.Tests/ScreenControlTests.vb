@@ -480,7 +480,7 @@ Public Class ScreenControlTests
     <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores1", "108,109", 2, True)>
     <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores2", "108,109,110,112,113,114")>
     <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores2", "108,109,110", 2, True)>
-    <InlineData(3, "optStyle1,optBodLength1", "optDressSkirt5,optGores1", "optGores2", "108,109,110,112,113,114", 2, True)>
+    <InlineData(3, "optStyle1,optBodLength1", "optDressSkirt5", "optGores2", "108,109,110,112,113,114", 2, True)>
     <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
