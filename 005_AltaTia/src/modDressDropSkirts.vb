@@ -101,6 +101,88 @@ Partial Module modDressDropSkirts
                 dpP0.Y = -3
                 Call SeparatePieces(108, dpP0)
         End Select
+
+        Call DropSkirtStraightBack()
+
+    End Sub
+
+    ''' <summary>
+    ''' Straight back (112), ported from 011; the straight front, the draped front and the wrap
+    ''' hand on to it, as 011's dispatcher pairs them.
+    ''' </summary>
+    Friend Sub DropSkirtStraightBack()
+        colLayerColor = colLBack
+
+        Call GetHip(FHip, BHip)
+        Call GetDropBackWaistHip(BSideWaist, BSideHip)
+        Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+        AddLineBP(CbWaistPt, BSideWaist)
+        '6/7/2018 added for train style check and fix straight skirt /Draped Dress/back 2/3 3/3
+        Select Case udtStyleText.LStyle
+            ' For the draped yoke, the notch goes at the centre-back waist and is tagged
+            ' do-not-copy. The piece is named "Draped Left Back".
+            Case "Yoked"
+                Select Case udtStyleText.LYoke
+                    Case "Draped"
+                        FilledRectangleMarking(CbWaistPt)
+                        bReturnVal = gActiveCAD.Last(glEhandle0)
+                        SetDoNotCopyXData(glEhandle0)
+                    Case Else
+                        FilledRectangleMarking(BSideWaist)
+                End Select
+            Case Else
+                FilledRectangleMarking(BSideWaist)
+        End Select
+        'Added 8/10/2018 <<
+        If udtStyle.SsBoxPleat = True Then
+            DrawSkirtBackSideBoxPleat(BSideWaist, BSideHem)
+        Else
+            AddLineBP(BSideWaist, BSideHem)
+        End If
+        Select Case udtStyle.TrainStyle
+            Case 1
+                Call CutOnTrainStraightBack(CbHem, BSideHem)
+            Case Else
+                Call SkirtBackHemShapes(CbHem, BSideHem)
+        End Select
+
+        If udtSetting.SeamAll > 0 Then
+            Call AddSeams(112, colLBack, True)
+        End If
+        Select Case udtStyleText.LStyle
+            Case "Yoked"
+                Select Case udtStyleText.LYoke
+                    Case "Draped"
+                        gsPieceName = "Draped Left Back"
+                    Case Else
+                        gsPieceName = "Skirt Back"
+                End Select
+
+                dpP0.X = -(gdBodyWidth - 2)
+                dpP0.Y = CbWaistPt.Y - 4
+                DrawText(dpP0, 112)
+
+                ' The yoked branch always uses the back offset as given. Only the other branch
+                ' moves type 16 down to -3.
+                Call GetSeparatePiecesBackOffset(dpP0)
+                Call SeparatePieces(112, dpP0)
+            Case Else
+                gsPieceName = "Skirt Back"
+
+                dpP0.X = -(gdBodyWidth - 2)
+                dpP0.Y = CbWaistPt.Y - 4
+                DrawText(dpP0, 112)
+
+                Call GetSeparatePiecesBackOffset(dpP0)
+
+                Select Case giGarmentType
+                    Case 16
+                        dpP0.Y = -3
+                End Select
+                Call SeparatePieces(112, dpP0)
+        End Select
+
     End Sub
 
     Friend Sub DropSkirtGoredFront()
@@ -186,6 +268,93 @@ Partial Module modDressDropSkirts
                 dpP0.Y = -3
                 Call SeparatePieces(108, dpP0)
         End Select
+
+        Call DropSkirtGoredBack()
+
+    End Sub
+
+    ''' <summary>
+    ''' Eight-gore back in two pieces (112, 113), ported from 011; the gored front hands on to it.
+    ''' </summary>
+    Friend Sub DropSkirtGoredBack()
+
+        colLayerColor = colLBack
+        Call GetHip(FHip, BHip)
+        Call GetDropBackWaistHip(BSideWaist, BSideHip)
+        Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+        ' Back darts use BTorsoDartPosition from centre back in the same way the front uses
+        ' BustPoint.
+        If udtStyle.BWaistStyle > 1 Then
+            Locate(CbWaistPt, BSideWaist, udtSetting.BTorsoDartPosition, WaistRightDart)
+            WaistLeftDart.X = WaistRightDart.X
+            WaistLeftDart.Y = WaistRightDart.Y
+        Else
+            WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+            WaistLeftDart.Y = CbWaistPt.Y
+            WaistRightDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+            WaistRightDart.Y = CbWaistPt.Y
+        End If
+
+        BCenterHem.X = WaistLeftDart.X
+        BCenterHem.Y = CbHem.Y
+        dpP0.X = -gdBodyWidth
+        dpP0.Y = CbWaistPt.Y
+        AddLineBP(dpP0, WaistLeftDart)
+        FilledCircleMarking(WaistLeftDart)
+
+        ' Layer 8 holds the side back piece.
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SIDE)
+        gActiveCAD.SetColor(-1, colLSBack)
+        AddLineBP(WaistRightDart, BSideWaist)
+        FilledRectangleMarking(BSideWaist)
+        FilledCircleMarking(WaistRightDart)
+
+        If udtStyle.SsBoxPleat = True Then
+            DrawSkirtBackSideBoxPleat(BSideWaist, BSideHem)
+        Else
+            AddLineBP(BSideWaist, BSideHem)
+
+        End If
+
+        Select Case udtStyle.TrainStyle
+            Case 1
+                Call CutOnTrainPrincessBack(CbHem, BCenterHem, BSideHem)
+                Call SkirtBackPrincessHemShapes(CbHem, BCenterHem, WaistLeftDart, WaistRightDart, WaistLeftDart, BSideHip, BSideHem)
+            Case Else
+                Call SkirtBackPrincessHemShapes(CbHem, BCenterHem, WaistLeftDart, WaistRightDart, WaistLeftDart, BSideHip, BSideHem)
+        End Select
+
+        If udtSetting.SeamAll > 0 Then
+            Call AddSeams(112, colLBack, False)
+            Call AddSeams(113, colLSBack, False)
+        End If
+
+        dpP0.X = WaistRightDart.X + 2
+        dpP0.Y = BSideHem.Y + 2
+        gsPieceName = "Skirt Side Back"
+        DrawText(dpP0, 113)
+
+        dpP0.X = -(gdBodyWidth - 1)
+        dpP0.Y = BSideHem.Y + 2
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+
+        Call GetSeparatePiecesBackOffset(dpP0)
+        Select Case giGarmentType
+            Case 16
+                dpP0.Y = -3
+        End Select
+        ' The side back moves first, and the back then moves 3 further left.
+        Call SeparatePieces(113, dpP0)
+        dpP0.X = dpP0.X - 3
+        dpP0.Y = 0
+        Select Case giGarmentType
+            Case 16
+                dpP0.Y = -3
+        End Select
+        Call SeparatePieces(112, dpP0)
+
     End Sub
 
     Friend Sub DropSkirtFlaredGoredFront()
@@ -301,12 +470,125 @@ Partial Module modDressDropSkirts
             dpP0.Y = 0
             Call SeparatePieces(109, dpP0)
 
+            Call DropSkirtFlaredGoredBack()
         Catch ex As Exception
             Dim sProcName As String
 
             sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Flared eight-gore back in two pieces (112, 113), ported from 011; the front hands on to it.
+    ''' </summary>
+    Friend Sub DropSkirtFlaredGoredBack()
+
+        colLayerColor = colLBack
+        Call GetHip(FHip, BHip)
+        Call GetDropBackWaistHip(BSideWaist, BSideHip)
+        Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+
+        If udtStyle.BWaistStyle > 1 Then
+            Locate(CbWaistPt, BSideWaist, udtSetting.BTorsoDartPosition, WaistRightDart)
+            WaistLeftDart.X = WaistRightDart.X
+            WaistLeftDart.Y = WaistRightDart.Y
+        Else
+            WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+            WaistLeftDart.Y = CbWaistPt.Y
+            WaistRightDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+            WaistRightDart.Y = CbWaistPt.Y
+        End If
+
+        BCenterHem.X = WaistLeftDart.X
+        BCenterHem.Y = CbHem.Y
+        ' The back uses the same half-flare split, with the signs mirrored from the front.
+        dAngle = INCHtoRAD(WaistLeftDart, BCenterHem, udtSetting.HemFlare / 2)
+        AddLineBP(CbWaistPt, WaistLeftDart)
+        FilledCircleMarking(WaistLeftDart)
+        If udtSetting.FlareDepth = 0 Then
+            CenterPivot.X = WaistLeftDart.X
+            CenterPivot.Y = WaistLeftDart.Y
+            LegLength = LINELENGTH(WaistLeftDart, BCenterHem)
+            LinePt(WaistLeftDart, BCenterHem, LegLength, dAngle, BCenterHem)
+            AddLineBP(BCenterHem, WaistLeftDart)
+        Else
+            CenterPivot.X = WaistLeftDart.X
+            CenterPivot.Y = WaistLeftDart.Y - udtSetting.FlareDepth
+            LegLength = LINELENGTH(CenterPivot, BCenterHem)
+            LinePt(CenterPivot, BCenterHem, LegLength, dAngle, BCenterHem)
+            AddLineBP(WaistLeftDart, CenterPivot)
+            AddLineBP(BCenterHem, CenterPivot)
+        End If
+        DrawHemline(CbHem, BCenterHem)
+        ' gdHemLength holds only the centre piece's hem until the side piece's hem and the
+        ' extension are added further down.
+        gdHemLength = LINELENGTH(CbHem, BCenterHem)
+
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SIDE)
+        gActiveCAD.SetColor(-1, colLSBack)
+        SideBackHem.X = WaistRightDart.X
+        SideBackHem.Y = CbHem.Y
+        AddLineBP(WaistRightDart, BSideWaist)
+        FilledRectangleMarking(BSideWaist)
+        FilledCircleMarking(WaistRightDart)
+        If udtSetting.FlareDepth = 0 Then
+            BSidePivot.X = WaistRightDart.X
+            BSidePivot.Y = WaistRightDart.Y
+            LegLength = LINELENGTH(WaistRightDart, SideBackHem)
+            LinePt(WaistRightDart, SideBackHem, LegLength, -dAngle, SideBackHem)
+            AddLineBP(WaistRightDart, SideBackHem)
+        Else
+            BSidePivot.X = WaistRightDart.X
+            BSidePivot.Y = WaistRightDart.Y - udtSetting.FlareDepth
+            AddLineBP(WaistRightDart, BSidePivot)
+            LegLength = LINELENGTH(BSidePivot, SideBackHem)
+            LinePt(BSidePivot, SideBackHem, LegLength, -dAngle, SideBackHem)
+            AddLineBP(BSidePivot, SideBackHem)
+        End If
+
+
+        If udtSetting.FlareDepth = 0 Then
+            BSidePivot.X = BSideWaist.X
+            BSidePivot.Y = BSideWaist.Y
+            LegLength = LINELENGTH(BSidePivot, BSideHem)
+            LinePt(BSidePivot, BSideHem, LegLength, dAngle, BSideHem)
+            AddLineBP(BSidePivot, BSideHem)
+        Else
+            BSidePivot.X = BSideWaist.X
+            BSidePivot.Y = CenterPivot.Y
+            AddLineBP(BSideWaist, BSidePivot)
+            LegLength = LINELENGTH(BSidePivot, BSideHem)
+            LinePt(BSidePivot, BSideHem, LegLength, dAngle, BSideHem)
+            AddLineBP(BSidePivot, BSideHem)
+        End If
+        DrawHemline(BSideHem, SideBackHem)
+        ' The back hem total is the side piece plus the centre piece plus the extension.
+        gdBHemline = LINELENGTH(BSideHem, SideBackHem) + gdHemLength + gdBHemlineExt
+
+
+        If udtSetting.SeamAll > 0 Then
+            Call DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, BSideHip, BCenterHem, SideBackHem, BSideHem, CbHem.Y)
+            Call AddSeams(112, colLBack, True)
+            Call AddSeams(113, colLSBack, True)
+        End If
+
+
+        dpP0.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+        dpP0.Y = BSideHem.Y + 2
+        gsPieceName = "Skirt Side Back"
+        DrawText(dpP0, 113)
+
+        dpP0.X = -(gdBodyWidth - 1)
+        dpP0.Y = BSideHem.Y + 2
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+        Call GetSeparatePiecesBackOffset(dpP0)
+        Call SeparatePieces(113, dpP0)
+        dpP0.X = dpP0.X - 5
+        Call SeparatePieces(112, dpP0)
 
     End Sub
 
@@ -653,12 +935,186 @@ Partial Module modDressDropSkirts
             dpP0.Y = 0
             Call SeparatePieces(110, dpP0)
 
+            Call DropSkirtFlaredTenGoredBack()
         Catch ex As Exception
             Dim sProcName As String
 
             sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Flared ten-gore back in three pieces (112, 113, 114), ported from 011; the front hands on
+    ''' to it.
+    ''' </summary>
+    Friend Sub DropSkirtFlaredTenGoredBack()
+
+        Dim PPivot As Point2d = Nothing
+
+        Call GetHip(FHip, BHip)
+        Call GetDropBackWaistHip(BSideWaist, BSideHip)
+        Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
+        colLayerColor = colLBack
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+        If udtStyle.BWaistStyle > 1 Then
+            Locate(CbWaistPt, BSideWaist, udtSetting.BTorsoDartPosition, WaistLeftDart)
+            LegLength = LINELENGTH(BSideWaist, CbWaistPt)
+            LegLength = (LegLength - udtSetting.BTorsoDartPosition) / 2
+            Locate(BSideWaist, CbWaistPt, LegLength, WaistRightDart)
+        Else
+            WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+            WaistLeftDart.Y = CbWaistPt.Y
+            LegLength = LINELENGTH(BSideWaist, CbWaistPt)
+            LegLength -= udtSetting.BTorsoDartPosition / 2
+            WaistRightDart.X = BSideWaist.X - (LegLength / 2)
+            WaistRightDart.Y = CfWaistPt.Y
+        End If
+        BCenterHem.X = WaistLeftDart.X
+        BCenterHem.Y = BSideHem.Y
+        BPanelHem.X = WaistRightDart.X
+        BPanelHem.Y = CbHem.Y
+
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK)
+        gActiveCAD.SetColor(-1, colLBack)
+
+        dAngle = INCHtoRAD(WaistLeftDart, BCenterHem, udtSetting.HemFlare / 2)
+        AddLineBP(CbWaistPt, WaistLeftDart)
+        If udtSetting.FlareDepth = 0 Then
+            CenterPivot.X = WaistLeftDart.X
+            CenterPivot.Y = WaistLeftDart.Y
+            LegLength = LINELENGTH(WaistLeftDart, BCenterHem)
+            LinePt(WaistLeftDart, BCenterHem, LegLength, dAngle, BCenterHem)
+            AddLineBP(BCenterHem, WaistLeftDart)
+        Else
+            CenterPivot.X = WaistLeftDart.X
+            CenterPivot.Y = WaistLeftDart.Y - udtSetting.FlareDepth
+            LegLength = LINELENGTH(CenterPivot, BCenterHem)
+            LinePt(CenterPivot, BCenterHem, LegLength, dAngle, BCenterHem)
+            AddLineBP(WaistLeftDart, CenterPivot)
+            AddLineBP(BCenterHem, CenterPivot)
+        End If
+
+        dpP1.X = CbHem.X + 0.25
+        dpP1.Y = CbHem.Y
+        DrawHemlineCurve(CbHem, dpP1, BCenterHem)
+        gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SIDE)
+        gActiveCAD.SetColor(-1, colLSBack)
+        SideBackHem.X = WaistLeftDart.X
+        SideBackHem.Y = CfHem.Y
+        AddLineBP(WaistRightDart, WaistLeftDart)
+        If udtSetting.FlareDepth = 0 Then
+            BSidePivot.X = WaistLeftDart.X
+            BSidePivot.Y = WaistLeftDart.Y
+            LegLength = LINELENGTH(WaistLeftDart, SideBackHem)
+            LinePt(WaistLeftDart, SideBackHem, LegLength, -dAngle, SideBackHem)
+            AddLineBP(WaistLeftDart, SideBackHem)
+        Else
+            BSidePivot.X = WaistLeftDart.X
+            BSidePivot.Y = WaistLeftDart.Y - udtSetting.FlareDepth
+            AddLineBP(WaistLeftDart, BSidePivot)
+            LegLength = LINELENGTH(BSidePivot, SideBackHem)
+            LinePt(BSidePivot, SideBackHem, LegLength, -dAngle, SideBackHem)
+            AddLineBP(BSidePivot, SideBackHem)
+        End If
+
+
+        If udtSetting.FlareDepth = 0 Then
+            BSidePivot.X = WaistRightDart.X
+            BSidePivot.Y = WaistRightDart.Y
+            LegLength = LINELENGTH(BSidePivot, BPanelHem)
+            LinePt(BSidePivot, BPanelHem, LegLength, dAngle, BPanelHem)
+            AddLineBP(BSidePivot, BPanelHem)
+        Else
+            BSidePivot.X = WaistRightDart.X
+            BSidePivot.Y = CenterPivot.Y
+            AddLineBP(WaistRightDart, BSidePivot)
+            LegLength = LINELENGTH(BSidePivot, BPanelHem)
+            LinePt(BSidePivot, BPanelHem, LegLength, dAngle, BPanelHem)
+            AddLineBP(BSidePivot, BPanelHem)
+        End If
+        ' The panel hem curve's middle point is 1 left of the panel hem and 0.25 below it.
+        dpP1.X = BPanelHem.X - 1
+        dpP1.Y = BPanelHem.Y - 0.25
+        DrawHemlineCurve(BPanelHem, dpP1, SideBackHem)
+        gdBHemline = LENGTHOFARC(BPanelHem, dpP1, SideBackHem) + gdHemLength + gdBHemlineExt
+
+
+        gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SUBSIDE)
+        gActiveCAD.SetColor(-1, colLSSBack)
+        PPivot.X = WaistRightDart.X
+        PPivot.Y = CfHem.Y
+        AddLineBP(WaistRightDart, BSideWaist)
+        If udtSetting.FlareDepth = 0 Then
+            BSidePivot.X = WaistRightDart.X
+            BSidePivot.Y = WaistRightDart.Y
+            LegLength = LINELENGTH(WaistRightDart, PPivot)
+            LinePt(WaistRightDart, PPivot, LegLength, -dAngle, PPivot)
+            AddLineBP(WaistRightDart, PPivot)
+        Else
+            BSidePivot.X = WaistRightDart.X
+            BSidePivot.Y = WaistRightDart.Y - udtSetting.FlareDepth
+            AddLineBP(WaistRightDart, BSidePivot)
+            LegLength = LINELENGTH(BSidePivot, PPivot)
+            LinePt(BSidePivot, PPivot, LegLength, -dAngle, PPivot)
+            AddLineBP(BSidePivot, PPivot)
+        End If
+
+
+        If udtSetting.FlareDepth = 0 Then
+            BSidePivot.X = BSideWaist.X
+            BSidePivot.Y = BSideWaist.Y
+            LegLength = LINELENGTH(BSidePivot, BSideHem)
+            LinePt(BSidePivot, BSideHem, LegLength, dAngle, BSideHem)
+            AddLineBP(BSidePivot, BSideHem)
+        Else
+            BSidePivot.X = BSideWaist.X
+            BSidePivot.Y = CenterPivot.Y
+            AddLineBP(BSideWaist, BSidePivot)
+            LegLength = LINELENGTH(BSidePivot, BSideHem)
+            LinePt(BSidePivot, BSideHem, LegLength, dAngle, BSideHem)
+            AddLineBP(BSidePivot, BSideHem)
+        End If
+        dpP1.X = BSideHem.X - 3
+        dpP1.Y = BSideHem.Y - 0.25
+        DrawHemlineCurve(BSideHem, dpP1, PPivot)
+        gdBHemline = LENGTHOFARC(BSideHem, dpP1, PPivot) + gdHemLength + gdBHemlineExt
+
+        If udtSetting.SeamAll > 0 Then
+            Call DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, PPivot, 0)
+        End If
+        If udtSetting.SeamAll > 0 Then
+            Call AddSeams(112, colLBack, True)
+            Call AddSeams(113, colLSBack, True)
+            Call AddSeams(114, colLSSBack, True)
+        End If
+
+        dpP0.X = WaistLeftDart.X + 0.5
+        dpP0.Y = CbWaistPt.Y - 2
+        gsPieceName = "Skirt Center Back"
+        DrawText(dpP0, 113)
+
+        dpP0.X = WaistRightDart.X + 0.5
+        dpP0.Y = CbWaistPt.Y - 2
+        gsPieceName = "Skirt Side Back"
+        DrawText(dpP0, 114)
+
+        dpP0.X = -(gdBodyWidth - 0.5)
+        dpP0.Y = CbWaistPt.Y - 2
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+
+        Call GetSeparatePiecesBackOffset(dpP0)
+        Call SeparatePieces(114, dpP0)
+        dpP0.X = dpP0.X - 3
+        dpP0.Y = 0
+        Call SeparatePieces(113, dpP0)
+        dpP0.X = dpP0.X - 3
+        dpP0.Y = 0
+        Call SeparatePieces(112, dpP0)
+
     End Sub
 
     ''' <summary>
@@ -2030,7 +2486,10 @@ Partial Module modDressDropSkirts
                     DrawHemlineSeam(dpP0, dpP1)
                 End If
         End Select
-        Call GetLayer(iLayerNum, colLayerColor, 2)
+        ' Returns to the layer and colour the back is drawn on, as the front seams do; GetLayer's
+        ' back for a dress is the bodice's 104.
+        gActiveCAD.SetLayer(-1, iLayerNum)
+        gActiveCAD.SetColor(-1, LayerColor)
     End Sub
 
     ''' <summary>

@@ -5,7 +5,8 @@ Option Explicit On
 ''' Drop skirts hung from a yoke, a dropped waist or an empire bodice, drafted as
 ''' DropSkirtStraightFront drafts the straight one: waist and hip from the drop waist, hem from
 ''' CalcFrontDropSkirtHemline, centre front seams, side seam, hem shape, label and seams on
-''' piece 108. The front is cut twice for the back.
+''' piece 108. Each front hands on to its back ported from 011 (the draped front to the
+''' straight back, as in 011).
 ''' </summary>
 Partial Module modDressDropSkirts
 
@@ -44,10 +45,77 @@ Partial Module modDressDropSkirts
             FSideHem.X = FSideHem.X - udtSetting.HemFlare
             Call DropSkirtFrontSeams(CfWaistPt, CfHem, eaLayers.L_FRONT, colLFront)
             FinishDropSkirtFront()
+            Call DropSkirtFlaredBack()
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Flared back (112), ported from 011; the flared front hands on to it.
+    ''' </summary>
+    Friend Sub DropSkirtFlaredBack()
+
+        colLayerColor = colLBack
+        Call GetHip(FHip, BHip)
+        Call GetDropBackWaistHip(BSideWaist, BSideHip)
+        Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+        AddLineBP(CbWaistPt, BSideWaist)
+        FilledRectangleMarking(BSideWaist)
+
+        dAngle = INCHtoRAD(BSideWaist, BSideHem, udtSetting.HemFlare)
+        If udtSetting.FlareDepth = 0 Then
+            BSidePivot.X = BSideWaist.X
+            BSidePivot.Y = BSideWaist.Y
+            LegLength = LINELENGTH(BSidePivot, BSideHem)
+            LinePt(BSidePivot, BSideHem, LegLength, dAngle, BSideHem)
+            AddLineBP(BSidePivot, BSideHem)
+        Else
+            BSidePivot.X = BSideWaist.X
+            BSidePivot.Y = BSideWaist.Y - udtSetting.FlareDepth
+            LegLength = LINELENGTH(BSidePivot, BSideHem)
+            LinePt(BSidePivot, BSideHem, LegLength, dAngle, BSideHem)
+            AddLineBP(BSideWaist, BSidePivot)
+            AddLineBP(BSidePivot, BSideHem)
+        End If
+        dpP1.X = CbHem.X + 3
+        dpP1.Y = CbHem.Y
+        DrawHemlineCurve(CbHem, dpP1, BSideHem)
+        gdBHemline = LENGTHOFARC(CbHem, dpP1, BSideHem) + gdBHemlineExt
+
+        If udtSetting.SeamAll > 0 Then
+            Locate(BSidePivot, BSideHem, udtSetting.SeamAll, P0)
+            LinePt(BSidePivot, P0, udtSetting.SeamAll, gdRAngle, P0)
+            Locate(BSideHem, BSidePivot, udtSetting.SeamAll, P1)
+            LinePt(BSideHem, P1, udtSetting.SeamAll, -gdRAngle, P1)
+            Locate(P1, P0, -udtSetting.HemWidth, P0)
+            Locate(BSideHem, BSidePivot, -udtSetting.HemWidth, P2)
+            DrawHemlineSeam(P0, P1)
+            dpP2.X = CbHem.X
+            dpP2.Y = CbHem.Y - udtSetting.HemWidth
+            dpP1.X = CbHem.X + 3
+            dpP1.Y = CbHem.Y - udtSetting.HemWidth
+            DrawHemlineSeamCurve(P2, dpP1, dpP2)
+            DrawHemlineSeam(P2, P0)
+
+        End If
+
+        dpP0.X = -(gdBodyWidth - 2)
+        dpP0.Y = CbWaistPt.Y - 2
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+        If udtSetting.SeamAll > 0 Then
+            Call AddSeams(112, colLBack, True)
+        End If
+
+        Call GetSeparatePiecesBackOffset(dpP0)
+        Select Case giGarmentType
+            Case 16
+                dpP0.Y = -3
+        End Select
+        Call SeparatePieces(112, dpP0)
     End Sub
 
     ''' <summary>
@@ -69,10 +137,57 @@ Partial Module modDressDropSkirts
             dpP0.X = CfWaistPt.X - 1 : dpP0.Y = CfWaistPt.Y - 0.5
             dpP1.X = FSideWaist.X + 1 : dpP1.Y = FSideWaist.Y - 0.5
             DrawMarkings(dpP0, dpP1)
+            Call DropSkirtGatheredBack()
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Gathered back (112), ported from 011; the gathered front hands on to it.
+    ''' </summary>
+    Friend Sub DropSkirtGatheredBack()
+
+        colLayerColor = colLBack
+        Call GetHip(FHip, BHip)
+        Call GetDropBackWaistHip(BSideWaist, BSideHip)
+        Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+        ' The back side is measured from centre back: X = -(gdBodyWidth - SkirtGathers x BHip).
+        BSideWaist.X = -(gdBodyWidth - (udtSetting.SkirtGathers * BHip))
+        BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * BHip))
+        BSideHem.Y = CbHem.Y
+        Call DropSkirtBackSeams(CbWaistPt, CbHem, eaLayers.L_BACK, colLBack)
+
+        AddLineBP(BSideWaist, CbWaistPt)
+        FilledRectangleMarking(BSideWaist)
+        AddLineBP(BSideWaist, BSideHem)
+
+        Select Case udtStyle.TrainStyle
+            Case 1
+                Call CutOnTrainStraightBack(CbHem, BSideHem)
+            Case Else
+                Call SkirtBackHemShapes(CbHem, BSideHem)
+        End Select
+
+        dpP0.X = -(gdBodyWidth - 2)
+        dpP0.Y = BSideHem.Y + 2
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+        If udtSetting.SeamAll > 0 Then
+            Call AddSeams(112, colLBack, False)
+        End If
+
+        ' Worked example: gathers 2 and BHip 9 move the back piece 27 to the left, which is 1.5
+        ' times its width.
+        dpP0.X = -(udtSetting.SkirtGathers * BHip * 1.5)
+        dpP0.Y = 0
+        Select Case giGarmentType
+            Case 16
+                dpP0.Y = -3
+        End Select
+        Call SeparatePieces(112, dpP0)
     End Sub
 
     ''' <summary>
@@ -97,6 +212,7 @@ Partial Module modDressDropSkirts
                 Locate(FSideWaist, FSideHem, iFold * dFold * 2, dpP0)
                 DrawMarkings(dpP0, dpP1)
             Next
+            Call DropSkirtStraightBack()
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)

@@ -431,7 +431,9 @@ Public Class ScreenControlTests
     ''' (Classic Straight and Flared, Gathered, Draped, 8 Gore Straight and Flared) lies on its skirt layers
     ''' 108 and 109 (it lay on the bodice's 100 and 102, its name and seam allowance asked of 108 and 109,
     ''' so it had none); the 10 Gore Straight front's panels lie each on its own layer 108, 109 and 110
-    ''' (the centre and middle panels' seams and hems lay on the side panel's 110). Pants Tiered with its
+    ''' (the centre and middle panels' seams and hems lay on the side panel's 110), and each front draws
+    ''' its back, as 011's does: 112 (Classic, Gathered and Draped), 112 and 113 (8 Gore), 112, 113 and
+    ''' 114 (10 Gore) (no back was drawn). Pants Tiered with its
     ''' Waistband and front dart has its front's waist start at the centre front (it started 0.41 beside it,
     ''' leaving the front and its allowance open).
     ''' Pants Sailor with a Tapered leg draws its back's side seam, inseam and hem (the back had none).
@@ -472,14 +474,14 @@ Public Class ScreenControlTests
     <InlineData(2, "optStyle1", "optFDarts0", "optBDarts1", "100,104,105")>
     <InlineData(3, "optStyle1,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(14, "optStyle12", "optSkirt1", "optSkirt4", "108,109,112,113")>
-    <InlineData(3, "optBodLength4", "optDressSkirt1", "optHemSweep1", "108", 2, True)>
-    <InlineData(3, "optBodLength4", "optDressSkirt1", "optHemSweep2", "108", 2, True)>
-    <InlineData(3, "optBodLength4", "optDressSkirt1", "optDressSkirt4", "108", 2, True)>
-    <InlineData(3, "optBodLength4", "optDressSkirt1", "optDressSkirt17", "108", 2, True)>
-    <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores1", "108,109", 2, True)>
-    <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores1", "108,109", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optHemSweep1", "108,112", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optHemSweep2", "108,112", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optDressSkirt4", "108,112", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt1", "optDressSkirt17", "108,112", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores1", "108,109,112,113", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores1", "108,109,112,113", 2, True)>
     <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores2", "108,109,110,112,113,114")>
-    <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores2", "108,109,110", 2, True)>
+    <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores2", "108,109,110,112,113,114", 2, True)>
     <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
@@ -751,16 +753,17 @@ Public Class ScreenControlTests
     ''' Flared back was a circle about four times the front's width).
     ''' Yoked, Gathered: the lower skirt (108) hangs from the yokes (131, 132) by the Skirt Length, with
     ''' its seam allowance (it was a sliver at the origin). Skirts Yoked, Straight and Gored (Flared
-    ''' sweep): the lower skirt likewise (it kept the length of the first draft). Skirts Tiered: each
+    ''' sweep): the lower skirt likewise (it kept the length of the first draft). Each lower skirt draws
+    ''' its back beside it, as 011's does (112, and 113 for the Gored; none was drawn). Skirts Tiered: each
     ''' tier grows with the length below the yoke (the tiers kept one height, slivers on the chart).
     ''' </summary>
     <Theory>
     <InlineData("optSkirt1")>
     <InlineData("optSkirt6")>
     <InlineData("optSkirt1,optHemSweep2")>
-    <InlineData("optSkirt3,optSkirtYoke1", "108,131,132")>
-    <InlineData("optStyle7,optSkirtYoke1", "108,131,132,135", 8)>
-    <InlineData("optStyle7,optSkirtYoke3,optHemSweep2", "108,109,131,132,135", 8)>
+    <InlineData("optSkirt3,optSkirtYoke1", "108,112,131,132")>
+    <InlineData("optStyle7,optSkirtYoke1", "108,112,131,132,135", 8)>
+    <InlineData("optStyle7,optSkirtYoke3,optHemSweep2", "108,109,112,113,131,132,135", 8)>
     <InlineData("optStyle15", "108,109,110,131,132,135", 8, 1)>
     Public Sub ToddlerSkirtTakesItsLengthAndLayers(sSkirt As String, Optional sLayers As String = "108,112", Optional iGarment As Integer = 14, Optional dGrow As Double = 4)
         Dim frm = OpenScreen(iGarment)
