@@ -536,7 +536,7 @@ Partial Module modSlackStyles
 		'draw back ss and inseam lines
 		DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, BSideWaist.Y - udtSetting.KneeDepth)
 
-		AddLineBP(Ss, Inseam)
+		DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
 		'add seams
 		If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
 		'draw print name

@@ -437,6 +437,8 @@ Public Class ScreenControlTests
     ''' Waistband and front dart has its front's waist start at the centre front (it started 0.41 beside it,
     ''' leaving the front and its allowance open).
     ''' Pants Sailor with a Tapered leg draws its back's side seam, inseam and hem (the back had none).
+    ''' Pants Classic with a Tapered leg: with bHem, each skirt or pant piece has its hem allowance; the back's
+    ''' (112) is 1 deep as the front's (it had none, its seam allowance running round its hem).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -487,6 +489,7 @@ Public Class ScreenControlTests
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
     <InlineData(6, "optStyle17", "optPantLength5", "optLegCut2", "108,109,112,129,131,139")>
+    <InlineData(6, "optStyle1", "optPantLength5", "optLegCut2", "108,112,135", 2, True)>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
@@ -521,6 +524,10 @@ Public Class ScreenControlTests
             For Each sEnd In grp.Where(Function(e) Val(e.Split(","c)(1)) = dLow)
                 Assert.True(lstAll.Where(Function(e) e = sEnd).Count() >= 2, "hem allowance loose at " & sEnd)
             Next
+        Next
+        ' With bHem, each skirt or pant piece (108 to 115) has its hem allowance.
+        For Each sLayer In sLayers.Split(","c).Where(Function(e) bHem AndAlso Val(e) >= 108 AndAlso Val(e) <= 115)
+            Assert.True(lstHem.Any(Function(e) e.Split(" "c)(0) = sLayer), "no hem allowance on " & sLayer)
         Next
         ' Each piece has its seam allowance.
         For Each sLayer In sLayers.Split(","c)
