@@ -258,7 +258,7 @@ Partial Module modEnumerations
 
     Friend Enum eGarmentPieces
         Skirt_Back = lyLBack
-        Skirt_Front = 1
+        Skirt_Front = lyLFront
     End Enum
 
     Friend Enum GarmentType
@@ -287,14 +287,14 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum SeamCode
-        YFront = 0
-        SBFRONT = 1
-        FSidWHip = 2
-        FSidLHip = 3
-        BBACK = 4
-        BSidLHip = 5
-        FRONT = 6
-        FFACING = 7
+        YFront = lyYFront
+        SBFRONT = lyLFront
+        FSidWHip = lyLCFront
+        FSidLHip = lyLSFront
+        BBACK = lyLBack
+        BSidLHip = lyLSBack
+        FRONT = lyLFront
+        FFACING = lyFacingFront
     End Enum
 
     Friend Enum PieceNameText

@@ -437,6 +437,7 @@ Public Class ScreenControlTests
     ''' Waistband and front dart has its front's waist start at the centre front (it started 0.41 beside it,
     ''' leaving the front and its allowance open).
     ''' Pants Sailor with a Tapered leg draws its back's side seam, inseam and hem (the back had none).
+    ''' Dresses Waist Length Circle lies on the skirt front's 108 (it lay on layer 1).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -487,6 +488,7 @@ Public Class ScreenControlTests
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
     <InlineData(6, "optStyle17", "optPantLength5", "optLegCut2", "108,109,112,129,131,139")>
+    <InlineData(3, "optBodLength0", "optBodLength1", "optDressSkirt3", "108")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
