@@ -298,11 +298,11 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum PieceNameText
-        SFRONT = 0
-        WaistTab = 1
-        SBACK = 2
-        BSidLHip = 3
-        FFACING = 4
+        SFRONT = lyLFront
+        WaistTab = lyYFront
+        SBACK = lyLBack
+        BSidLHip = lyLSBack
+        FFACING = lyFacingFront
     End Enum
 
     Friend Enum eLayerTypes

@@ -439,7 +439,8 @@ Public Class ScreenControlTests
     ''' Pants Sailor with a Tapered leg draws its back's side seam, inseam and hem (the back had none).
     ''' Pants Classic with a Tapered leg: with bHem, each skirt or pant piece has its hem allowance; the back's
     ''' (112) is 1 deep as the front's (it had none, its seam allowance running round its hem).
-    ''' Dresses Waist Length Circle lies on the skirt front's 108 (it lay on layer 1).
+    ''' Dresses Waist Length Circle lies on the skirt front's 108 (it lay on layer 1); Eight Panel has its seam
+    ''' allowance on 108 and its facing 129, and their names lie on them (on layers 1 to 7 and 0 to 4).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -492,6 +493,7 @@ Public Class ScreenControlTests
     <InlineData(6, "optStyle17", "optPantLength5", "optLegCut2", "108,109,112,129,131,139")>
     <InlineData(6, "optStyle1", "optPantLength5", "optLegCut2", "108,112,135", 2, True)>
     <InlineData(3, "optBodLength0", "optBodLength1", "optDressSkirt3", "108")>
+    <InlineData(3, "optBodLength1", "optDressSkirt15", "optDressSkirt15", "108,129")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
