@@ -81,19 +81,19 @@ Partial Module modStyleConstants
 
     Friend Const CONST_STRAPS As Integer = lyStraps2
 
-    Friend Const LNFrontLayer As Integer = 1
+    Friend Const LNFrontLayer As Integer = lyLFront
 
-    Friend Const sewLeftFront As Integer = 1
+    Friend Const sewLeftFront As Integer = lyLFront
 
-    Friend Const sewLeftBack As Integer = 5
+    Friend Const sewLeftBack As Integer = lyLBack
 
-    Friend Const layerFrontFacings As Integer = 2
+    Friend Const layerFrontFacings As Integer = Sloper.FrontSide
 
-    Friend Const sewRightFront As Integer = 3
+    Friend Const sewRightFront As Integer = lyLSFront
 
-    Friend Const sewWrapFacingFront As Integer = 4
+    Friend Const sewWrapFacingFront As Integer = lyFacingFront
 
-    Friend Const LNBackLayer As Integer = 2
+    Friend Const LNBackLayer As Integer = lyLBack
 
     Friend Const QTR_INCH As Double = 0.25
 

@@ -483,6 +483,11 @@ Public Class ScreenControlTests
     <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores2", "108,109,110,112,113,114")>
     <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores2", "108,109,110,112,113,114", 2, True)>
     <InlineData(3, "optStyle1,optBodLength1", "optDressSkirt5", "optGores2", "108,109,110,112,113,114", 2, True)>
+    <InlineData(3, "optStyle1,optBodLength1", "optWaistFit1,optDressSkirt1", "optHemSweep3", "108,112", 2, True)>
+    <InlineData(3, "optStyle1,optBodLength1", "optWaistFit1,optDressSkirt2", "optHemSweep1", "108,112", 2, True)>
+    <InlineData(3, "optStyle1,optBodLength1", "optWaistFit1,optDressSkirt18", "optWrapShape2", "108,112,129")>
+    <InlineData(3, "optStyle1,optBodLength1", "optWaistFit1", "optDressSkirt14", "108,109,112,129,139,142")>
+    <InlineData(8, "optStyle1", "optHemSweep1", "optStyle13", "108,109,112,135")>
     <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
