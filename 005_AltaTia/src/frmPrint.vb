@@ -18,8 +18,11 @@ Public Class frmPrint
             gsDrawBackCAD = CAD3
             LoadDrawingSymbolFiles()
 
-            ' Each component is drafted into its own view and written to Contents, then merged.
+            ' Each component is drafted into its own view and written to Contents, then merged. The
+            ' drafts set giComponentFlag; the design screen gets back its tab's flag for its next draw.
+            Dim iComponentFlag As Integer = giComponentFlag
             CreatePatternFiles()
+            giComponentFlag = iComponentFlag
             OpenStyle()
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -29,8 +29,11 @@ Public Class frmSave
             If IO.File.Exists(sFrontView) Then CAD2.LoadLAS(sFrontView)
             If IO.File.Exists(sBackView) Then CAD3.LoadLAS(sBackView)
 
-            ' Each component is drafted into its own view and written to Contents, then merged.
+            ' Each component is drafted into its own view and written to Contents, then merged. The
+            ' drafts set giComponentFlag; the design screen gets back its tab's flag for its next draw.
+            Dim iComponentFlag As Integer = giComponentFlag
             CreatePatternFiles()
+            giComponentFlag = iComponentFlag
             OpenStyle()
 
             txtStyleName.Text = udtStyle.StyleName

@@ -437,6 +437,8 @@ Public Class ScreenControlTests
     ''' Waistband and front dart has its front's waist start at the centre front (it started 0.41 beside it,
     ''' leaving the front and its allowance open).
     ''' Pants Sailor with a Tapered leg draws its back's side seam, inseam and hem (the back had none).
+    ''' After Save or Print (tb...) the Dresses Skirt tab draws the skirt (the bodice was drawn: the
+    ''' save's drafts left their component flag).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -483,6 +485,8 @@ Public Class ScreenControlTests
     <InlineData(3, "optBodLength4", "optDressSkirt5", "optGores2", "108,109,110,112,113,114")>
     <InlineData(3, "optBodLength4", "optDressSkirt5,optHemSweep2", "optGores2", "108,109,110,112,113,114", 2, True)>
     <InlineData(3, "optStyle1,optBodLength1", "optDressSkirt5", "optGores2", "108,109,110,112,113,114", 2, True)>
+    <InlineData(3, "optStyle1,optBodLength1,optDressSkirt1,tbSave", "optDressSkirt5", "optGores2", "108,109,110,112,113,114", 2, True)>
+    <InlineData(3, "optStyle1,optBodLength1,optDressSkirt1,tbPrint", "optDressSkirt5", "optGores2", "108,109,110,112,113,114", 2, True)>
     <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
@@ -490,6 +494,11 @@ Public Class ScreenControlTests
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
+            If sName.StartsWith("tb") Then
+                modMenuItems.GarmentToolbars(sName)
+                If sName = "tbSave" Then Global.AltaTia.My.MyProject.Forms.frmSave.btnSave.PerformClick() Else Global.AltaTia.My.MyProject.Forms.frmPrint.btnDone.PerformClick()
+                Continue For
+            End If
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
