@@ -827,10 +827,12 @@ Partial Module modDressWaistSkirts
     End Sub
 
     ''' <summary>
-    ''' Ten-gore front with straight gores in three pieces (108, 109, 110). FSideWaist.X must
-    ''' already be set.
+    ''' Ten-gore front with straight gores in three pieces (108, 109, 110).
     ''' </summary>
     Friend Sub WaistLengthSkirtTenGoredFront()
+        '--- Waist to Finished lengths lengths
+        FSideWaist.X = -gdFStWaistLen
+        BSideWaist.X = -(gdBodyWidth - gdBStWaistLen)
         FinLength = udtSetting.FinLength
         '----- Define waist and hem for Front
         CfWaistPt.X = 0.0

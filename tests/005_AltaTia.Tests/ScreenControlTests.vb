@@ -904,6 +904,38 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Dresses Waist Length, Unfitted: a 10 Gore front drafted straight after Knife Pleats has its middle
+    ''' (109) and side (110) panels as wide as after 8 Gore (the draft kept the side waist the Knife
+    ''' Pleats had left, 6.625 for -6.625: 109 ran 11.56 wide past the centre front and 110 lay inside
+    ''' the front).
+    ''' </summary>
+    <Fact>
+    Public Sub TenGorePanelsKeepTheirWidthAfterAnotherSkirt()
+        Dim frm = OpenScreen(3)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim lst As New List(Of String)
+        For Each sName In {"optStyle1", "optBodLength1", "optWaistFit3", "optDressSkirt5", "optGores2", "optDressSkirt7", "optDressSkirt5"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Click(opt)
+            Dim sWidths As String = ""
+            For Each iLayer In {109, 110}
+                Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer, dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue
+                Dim bMore As Boolean = cad.First(h)
+                Do While bMore
+                    cad.GetColorRGB(h, r, g, b)
+                    If cad.GetLayer(h) = iLayer AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = If(iLayer = 109, modLayerConstants.colLSFront, modLayerConstants.colLSSFront).ToArgb() AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dLeft = Math.Min(dLeft, x0) : dRight = Math.Max(dRight, x1)
+                    bMore = cad.Next(h)
+                Loop
+                sWidths &= iLayer & " " & Math.Round(dRight - dLeft, 3) & " "
+            Next
+            lst.Add(sWidths)
+        Next
+        Assert.Equal(lst(4), lst(6))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Pants Culottes, Zipper Fly: the front (layer 108) takes the cut-on fly, its waist line 1.5 wide
     ''' beside the centre front (no fly was drawn); Front Zipper draws no fly, as on the other styles.
     ''' </summary>
