@@ -441,6 +441,8 @@ Public Class ScreenControlTests
     ''' (112) is 1 deep as the front's (it had none, its seam allowance running round its hem).
     ''' Dresses Waist Length Circle lies on the skirt front's 108 (it lay on layer 1); Eight Panel has its seam
     ''' allowance on 108 and its facing 129, and their names lie on them (on layers 1 to 7 and 0 to 4).
+    ''' After Save or Print (tb...) the Dresses Skirt tab draws the skirt (the bodice was drawn: the
+    ''' save's drafts left their component flag).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -492,6 +494,8 @@ Public Class ScreenControlTests
     <InlineData(3, "optStyle1,optBodLength1", "optWaistFit1,optDressSkirt18", "optWrapShape2", "108,112,129")>
     <InlineData(3, "optStyle1,optBodLength1", "optWaistFit1", "optDressSkirt14", "108,109,112,129,139,142")>
     <InlineData(8, "optStyle1", "optHemSweep1", "optStyle13", "108,109,112,135")>
+    <InlineData(3, "optStyle1,optBodLength1,optDressSkirt1,tbSave", "optDressSkirt5", "optGores2", "108,109,110,112,113,114", 2, True)>
+    <InlineData(3, "optStyle1,optBodLength1,optDressSkirt1,tbPrint", "optDressSkirt5", "optGores2", "108,109,110,112,113,114", 2, True)>
     <InlineData(6, "optStyle6", "optWaist1", "optFWaistDarts1", "108,112,135")>
     <InlineData(6, "optStyle1", "optWaist1", "optFWaistDarts2", "108,112,135")>
     <InlineData(6, "optStyle13", "optWaist1", "optWaist3", "108,112", 4)>
@@ -502,6 +506,11 @@ Public Class ScreenControlTests
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
+            If sName.StartsWith("tb") Then
+                modMenuItems.GarmentToolbars(sName)
+                If sName = "tbSave" Then Global.AltaTia.My.MyProject.Forms.frmSave.btnSave.PerformClick() Else Global.AltaTia.My.MyProject.Forms.frmPrint.btnDone.PerformClick()
+                Continue For
+            End If
             Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
             OpenTab(opt)
             Assert.True(opt.Enabled, sName)
@@ -907,6 +916,38 @@ Public Class ScreenControlTests
             lst.Add(Math.Round(dTop - dBottom, 3))
         Next
         Assert.Equal(lst(1), lst(2))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Dresses Waist Length, Unfitted: a 10 Gore front drafted straight after Knife Pleats has its middle
+    ''' (109) and side (110) panels as wide as after 8 Gore (the draft kept the side waist the Knife
+    ''' Pleats had left, 6.625 for -6.625: 109 ran 11.56 wide past the centre front and 110 lay inside
+    ''' the front).
+    ''' </summary>
+    <Fact>
+    Public Sub TenGorePanelsKeepTheirWidthAfterAnotherSkirt()
+        Dim frm = OpenScreen(3)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim lst As New List(Of String)
+        For Each sName In {"optStyle1", "optBodLength1", "optWaistFit3", "optDressSkirt5", "optGores2", "optDressSkirt7", "optDressSkirt5"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Click(opt)
+            Dim sWidths As String = ""
+            For Each iLayer In {109, 110}
+                Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer, dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue
+                Dim bMore As Boolean = cad.First(h)
+                Do While bMore
+                    cad.GetColorRGB(h, r, g, b)
+                    If cad.GetLayer(h) = iLayer AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = If(iLayer = 109, modLayerConstants.colLSFront, modLayerConstants.colLSSFront).ToArgb() AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dLeft = Math.Min(dLeft, x0) : dRight = Math.Max(dRight, x1)
+                    bMore = cad.Next(h)
+                Loop
+                sWidths &= iLayer & " " & Math.Round(dRight - dLeft, 3) & " "
+            Next
+            lst.Add(sWidths)
+        Next
+        Assert.Equal(lst(4), lst(6))
         CloseAll(frm)
     End Sub
 
