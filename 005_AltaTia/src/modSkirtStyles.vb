@@ -1217,8 +1217,7 @@ Partial Module modSkirtStyles
         gActiveCAD.SetLayer(-1, LNFrontLayer)
         ' Center Front and CenterBack
         gActiveCAD.SetColor(-1, colLFront)
-        ' Garment types with no branch here, and ULength 1 for dWaist, leave these values at their
-        ' initial 0.
+        ' Garment types with no branch here leave these values at their initial 0.
         Select Case giGarmentType
             Case GarmentType.onePieceKnifeFrontBackSkirt, GarmentType.onePieceKnifePleatedSkirt
                 Select Case udtStyleText.UStyle
@@ -1231,13 +1230,13 @@ Partial Module modSkirtStyles
                         dWaist = (udtMeas.HipCir + udtSetting.HipEase) / 2
                         dLength = udtSetting.FinLength
                 End Select
-            Case GarmentType.AboveKneesDress, GarmentType.LongDress
+            Case 3, 16
                 Select Case udtStyle.ULength
                     Case 3
                         Select Case udtStyleText.LStyle
                             Case "Yoked"
                                 dWaist = (udtMeas.HipCir + udtSetting.HipEase) / 2
-                                dLength = udtSetting.FinLength - udtSetting.HipDepth
+                                dLength = udtSetting.SkirtFinLength - udtSetting.HipDepth
                             Case Else
                                 dWaist = gdEmpireFWaistLength
                                 dLength = udtSetting.FinLength + udtSetting.RaiseWaist
@@ -1249,10 +1248,8 @@ Partial Module modSkirtStyles
                             Case Else
                                 dWaist = (udtMeas.HipCir + udtSetting.HipEase) / 2
                         End Select
-                        ' E.g. FinLength 24, HipDepth 8 and RaiseWaist 1 give 24 - (8 - 1) = 17.
-                        dLength = udtSetting.FinLength - (udtSetting.HipDepth - udtSetting.RaiseWaist)
-                    Case 1
-                        dLength = udtSetting.FinLength
+                        ' E.g. SkirtFinLength 24, HipDepth 8 and RaiseWaist 1 give 24 - (8 - 1) = 17.
+                        dLength = udtSetting.SkirtFinLength - (udtSetting.HipDepth - udtSetting.RaiseWaist)
                     Case Else
                         Select Case udtStyleText.LStyle
                             Case "Yoked"
@@ -1263,9 +1260,9 @@ Partial Module modSkirtStyles
                                 dLength = udtSetting.FinLength
                         End Select
                 End Select
-            Case GarmentType.SkirtwithYokes, GarmentType.SkirtwithYokesPlusFrontBack
+            Case 8
                 dWaist = (udtMeas.HipCir + udtSetting.HipEase) / 2
-                dLength = udtSetting.FinLength - udtSetting.LYokeDepth
+                dLength = udtSetting.SkirtFinLength - udtSetting.LYokeDepth
             Case GarmentType.RaisedWaistDress
             Case GarmentType.DroppedWaistDress
             Case GarmentType.EmpireDress
@@ -1388,7 +1385,7 @@ Partial Module modSkirtStyles
                 dpP0.X = 0 - dSkirtWidth
                 dpP0.Y = -(udtSetting.FinLength + 5)
                 Call SeparatePieces(LNFrontLayer, dpP0)
-            Case GarmentType.AboveKneesDress
+            Case 3, 16
                 Select Case udtStyle.LStyle
                     Case 6
                         dpP0.X = 0 - (dSkirtWidth + 2)
@@ -1399,7 +1396,7 @@ Partial Module modSkirtStyles
                         dpP0.Y = 0
                         Call SeparatePieces(LNFrontLayer, dpP0)
                 End Select
-            Case GarmentType.SkirtwithYokes, GarmentType.SkirtwithYokesPlusFrontBack
+            Case 8
                 dpP0.X = 0 - (dSkirtWidth + 2)
                 dpP0.Y = 0
                 Call SeparatePieces(LNFrontLayer, dpP0)
@@ -3708,7 +3705,7 @@ Partial Module modSkirtStyles
         ' Dresses check the bodice closure BClosure, and skirts check LClosure. The kick pleat
         ' needs no hemline treatment in both.
         Select Case giGarmentType
-            Case GarmentType.AboveKneesDress, GarmentType.LongDress
+            Case 3, 16
                 If udtStyle.BClosure = 1 And udtStyle.HemlineTreatment = 0 And udtStyle.BKickPleat Then Call DrawBackKickPleat(0)
             Case Else
                 If udtStyle.LClosure = 4 And udtStyle.HemlineTreatment = 0 And udtStyle.BKickPleat Then Call DrawBackKickPleat(0)

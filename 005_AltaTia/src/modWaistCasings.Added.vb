@@ -37,7 +37,7 @@ Partial Module modWaistCasings
         ' The piece is moved after drawing. Skirts go to FinLength - 5, at X 15 for Puzzle and X
         ' 10 otherwise; other garments go to gdSideseam - 5 at X 10.
         Select Case giGarmentType
-            Case GarmentType.Skirt
+            Case 8
                 If udtStyleText.LStyle = "Puzzle" Then
                     dpP0.X = 15
                     dpP0.Y = udtSetting.FinLength - 5

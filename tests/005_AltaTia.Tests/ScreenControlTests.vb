@@ -599,6 +599,36 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Dresses Drop Length Knife Pleats, at Mini and Knee: the pleated piece (108) is as long as the skirt from
+    ''' the dropped waist to the Skirt Length's hem, and wider than half the hip (it was drawn flat, 0 long and
+    ''' the pleats alone wide: the ported routine asked 011's garment numbers of a Dress).
+    ''' </summary>
+    <Theory>
+    <InlineData("optSkirtLength1")>
+    <InlineData("optSkirtLength2")>
+    Public Sub KnifePleatedDropSkirtTakesTheSkirtsSize(sLength As String)
+        Dim frm = OpenScreen(3)
+        For Each sName In {"optBodLength4", "optDressSkirt7", sLength}
+            OpenTab(Field(frm, sName))
+            Click(Field(frm, sName))
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double, r, g, b As Integer
+        Dim d() As Double = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) = 108 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colLFront.ToArgb() AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                d = {Math.Min(d(0), x0), Math.Min(d(1), y0), Math.Max(d(2), x1), Math.Max(d(3), y1)}
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(Math.Round(udtSetting.SkirtFinLength - (udtSetting.HipDepth - udtSetting.RaiseWaist), 3), Math.Round(d(3) - d(1), 3))
+        Assert.True(d(2) - d(0) > (udtMeas.HipCir + udtSetting.HipEase) / 2, "width " & (d(2) - d(0)))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' The loose ends of the lines of the given colours (the pieces' outlines and seam allowances) in a
     ''' CAD view, by layer and colour; every line drawn has a place.
     ''' </summary>
