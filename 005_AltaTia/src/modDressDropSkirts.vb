@@ -166,6 +166,7 @@ Partial Module modDressDropSkirts
                 ' The yoked branch always uses the back offset as given. Only the other branch
                 ' moves type 16 down to -3.
                 Call GetSeparatePiecesBackOffset(dpP0)
+                dpP0.X = Math.Min(dpP0.X, Math.Min(FSideWaist.X, FSideHem.X) - Math.Max(BSideWaist.X, BSideHem.X) - 3)
                 Call SeparatePieces(112, dpP0)
             Case Else
                 gsPieceName = "Skirt Back"
@@ -175,6 +176,7 @@ Partial Module modDressDropSkirts
                 DrawText(dpP0, 112)
 
                 Call GetSeparatePiecesBackOffset(dpP0)
+                dpP0.X = Math.Min(dpP0.X, Math.Min(FSideWaist.X, FSideHem.X) - Math.Max(BSideWaist.X, BSideHem.X) - 3)
 
                 Select Case giGarmentType
                     Case 16
@@ -341,6 +343,7 @@ Partial Module modDressDropSkirts
         DrawText(dpP0, 112)
 
         Call GetSeparatePiecesBackOffset(dpP0)
+        dpP0.X = Math.Min(dpP0.X, Math.Min(FSideWaist.X, FSideHem.X) - Math.Max(BSideWaist.X, BSideHem.X) - 6)
         Select Case giGarmentType
             Case 16
                 dpP0.Y = -3
@@ -586,6 +589,7 @@ Partial Module modDressDropSkirts
         gsPieceName = "Skirt Back"
         DrawText(dpP0, 112)
         Call GetSeparatePiecesBackOffset(dpP0)
+        dpP0.X = Math.Min(dpP0.X, Math.Min(FSideWaist.X, FSideHem.X) - Math.Max(BSideWaist.X, BSideHem.X) - 6)
         Call SeparatePieces(113, dpP0)
         dpP0.X = dpP0.X - 5
         Call SeparatePieces(112, dpP0)
@@ -753,6 +757,7 @@ Partial Module modDressDropSkirts
         ' The back panels move in the order 114, 113, 112, each 3 further left than the one
         ' before.
         Call GetSeparatePiecesBackOffset(dpP0)
+        dpP0.X = Math.Min(dpP0.X, Math.Min(FSideWaist.X, FSideHem.X) - Math.Max(BSideWaist.X, BSideHem.X) - 9)
         Call SeparatePieces(114, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0
@@ -1107,6 +1112,7 @@ Partial Module modDressDropSkirts
         DrawText(dpP0, 112)
 
         Call GetSeparatePiecesBackOffset(dpP0)
+        dpP0.X = Math.Min(dpP0.X, Math.Min(FSideWaist.X, FSideHem.X) - Math.Max(BSideWaist.X, BSideHem.X) - 11)
         Call SeparatePieces(114, dpP0)
         dpP0.X = dpP0.X - 3
         dpP0.Y = 0

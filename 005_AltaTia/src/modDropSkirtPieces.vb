@@ -111,6 +111,7 @@ Partial Module modDressDropSkirts
         End If
 
         Call GetSeparatePiecesBackOffset(dpP0)
+        dpP0.X = Math.Min(dpP0.X, Math.Min(FSideWaist.X, FSideHem.X) - Math.Max(BSideWaist.X, BSideHem.X) - 3)
         Select Case giGarmentType
             Case 16
                 dpP0.Y = -3

@@ -560,6 +560,46 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Dresses Drop Length and Skirts Yoked: each skirt back piece (112 to 114) lies clear of every front
+    ''' piece (108 to 110). The backs moved by the bodice back's offset: 10 Gore's 114 lay on 110, 8 Gore
+    ''' Flared's 113 over 109, Flared's and Draped's 112 over 108.
+    ''' </summary>
+    <Theory>
+    <InlineData(3, "optBodLength4,optDressSkirt5,optHemSweep1,optGores2")>
+    <InlineData(3, "optBodLength4,optDressSkirt5,optHemSweep2,optGores1")>
+    <InlineData(3, "optBodLength4,optDressSkirt5,optHemSweep2,optGores2")>
+    <InlineData(3, "optBodLength4,optDressSkirt1,optHemSweep2")>
+    <InlineData(3, "optBodLength4,optDressSkirt17")>
+    <InlineData(8, "optStyle7,optSkirtYoke6")>
+    Public Sub SkirtBacksLieClearOfTheFronts(iGarment As Integer, sPicks As String)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sPicks.Split(","c)
+            OpenTab(Field(frm, sName))
+            Click(Field(frm, sName))
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim dLeft As New Dictionary(Of Integer, Double), dRight As New Dictionary(Of Integer, Double)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim l = cad.GetLayer(h)
+            If l >= 108 AndAlso l <= 114 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                dLeft(l) = If(dLeft.ContainsKey(l), Math.Min(dLeft(l), x0), x0)
+                dRight(l) = If(dRight.ContainsKey(l), Math.Max(dRight(l), x1), x1)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Dim sOver = ""
+        For Each b In dLeft.Keys.Where(Function(k) k >= 112)
+            For Each f In dLeft.Keys.Where(Function(k) k <= 110)
+                If dLeft(b) < dRight(f) AndAlso dRight(b) > dLeft(f) Then sOver &= b & " over " & f & " by " & Math.Round(Math.Min(dRight(b), dRight(f)) - Math.Max(dLeft(b), dLeft(f)), 2) & "; "
+            Next
+        Next
+        Assert.Equal("", sOver)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Skirts Classic (and Gored, 8 and 10 Gore, and Box Pleats) with the Flared sweep and a Waistband, at each
     ''' Skirt Length: the front's (108) and the back's (112) side seam (the side panels' for Gored) runs down to
     ''' the hem, ending within the hem's flare (0 to 2.5) above the centre hem at Y 0 (it was cut at the chart's FinLength, not the Skirt Length: at Mini it ran 4.8 below the
