@@ -422,7 +422,8 @@ Partial Module modEnumerations
     ' compared with udtStyle.HemShape, codes from the optHemShape option tags
     Friend Enum ModbSloper
         ' Bodice, SkirtTrouser and SkirtWrap are also compared with giGarmentType: the slopers (1), dresses (3)
-        ' and skirts (8) screens (SkirtTrouser's branches go by the dress bodice length and component).
+        ' and skirts (8) screens (SkirtTrouser's branches go by the dress bodice length and component);
+        ' Uyoke is compared with udtStyle.ULength: Empire Length (3).
         Bodice = 1
         Curved = 2
         DoubleHip = 7
@@ -436,7 +437,7 @@ Partial Module modEnumerations
         SkirtWrap = 8
         Square = 1
         Triangular = 5
-        Uyoke = 112
+        Uyoke = 3
         Vee = 113
     End Enum
 

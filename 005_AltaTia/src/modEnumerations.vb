@@ -227,12 +227,12 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum BodiceMarkingLayers
-        lFront = 0
-        lBack = 1
-        lSFront = 2
-        lSBack = 3
-        lCFront = 4
-        lCBack = 5
+        lFront = lyLFront
+        lBack = lyLBack
+        lSFront = lyLSFront
+        lSBack = lyLSBack
+        lCFront = lyLCFront
+        lCBack = lyLCBack
     End Enum
 
     Friend Enum GarmentTypes

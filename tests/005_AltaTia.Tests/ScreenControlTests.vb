@@ -443,6 +443,8 @@ Public Class ScreenControlTests
     ''' allowance on 108 and its facing 129, and their names lie on them (on layers 1 to 7 and 0 to 4).
     ''' After Save or Print (tb...) the Dresses Skirt tab draws the skirt (the bodice was drawn: the
     ''' save's drafts left their component flag).
+    ''' Dresses Empire Length Classic and Flounced draw their skirt front and back whole on 108 and 112 with
+    ''' their allowance and names (they lay flat on y 0, with names, darts and Flounced's lines on layers 0 and 1).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle1", "optFDarts0", "optBDarts2", "100,104,105")>
@@ -503,6 +505,8 @@ Public Class ScreenControlTests
     <InlineData(6, "optStyle1", "optPantLength5", "optLegCut2", "108,112,135", 2, True)>
     <InlineData(3, "optBodLength0", "optBodLength1", "optDressSkirt3", "108")>
     <InlineData(3, "optBodLength1", "optDressSkirt15", "optDressSkirt15", "108,129")>
+    <InlineData(3, "optBodLength3", "optWaistFit1,optDressSkirt1", "optHemSweep1", "108,112", 2, True)>
+    <InlineData(3, "optBodLength3", "optDressSkirt16", "optFlounce2", "108,112,142")>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)
