@@ -128,7 +128,7 @@ Partial Module modSlackStyles
             AddLineBP(BMidHip, CbWaistPt)
             gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
 
-            DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, BSideWaist.Y - udtSetting.KneeDepth)
+            DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
             DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
             If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
 

@@ -534,7 +534,7 @@ Partial Module modSlackStyles
 
 
 		'draw back ss and inseam lines
-		DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, BSideWaist.Y - udtSetting.KneeDepth)
+		DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
 
 		DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
 		'add seams

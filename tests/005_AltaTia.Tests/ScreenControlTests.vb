@@ -712,6 +712,38 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Pants Classic, Slim Cut, Side/Waist Drop 1: the back's knee shaping bends on its knee line, at both
+    ''' ends (it bent 1 below it: its knee was taken without the drop).
+    ''' </summary>
+    <Fact>
+    Public Sub BackKneeBendsOnItsKneeLineWithADrop()
+        Dim frm = OpenScreen(6)
+        Click(Field(frm, "optStyle1"))
+        modStructures.udtSetting.SsDrop = 1
+        Click(Field(frm, "optLegCut1"))
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0 As Double, r, g, b As Integer
+        Dim lstKnee As New List(Of String), lstOutline As New List(Of String)
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            cad.GetColorRGB(h, r, g, b)
+            Dim c = Drawing.Color.FromArgb(r, g, b).ToArgb()
+            For i = 0 To If(cad.GetLayer(h) = 112 AndAlso cad.GetKind(h) = 1, 1, -1)
+                cad.GetPoint(h, i, x0, y0)
+                If c = modLayerConstants.colLBack.ToArgb() Then lstOutline.Add(Math.Round(x0, 3) & "," & Math.Round(y0, 3))
+                If c = modGlobals.colMarking.ToArgb() Then lstKnee.Add(Math.Round(x0, 3) & "," & Math.Round(y0, 3))
+            Next
+            bMore = cad.Next(h)
+        Loop
+        ' the knee line is the marking across the leg: its two ends lie on one level, its width apart
+        Dim dKneeWidth As Double = Math.Round(modGlobals.gdBKneeWidth, 3)
+        Dim knee = lstKnee.Where(Function(e) lstKnee.Any(Function(o) o.Split(","c)(1) = e.Split(","c)(1) AndAlso Math.Round(Math.Abs(Val(o) - Val(e)), 3) = dKneeWidth)).ToList()
+        Assert.Equal(2, knee.Count)
+        Assert.Equal(String.Join(" ", knee), String.Join(" ", knee.Where(Function(e) lstOutline.Contains(e))))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Pants Tiered: the tier lines (markings) of the front and the back lie across their own leg,
     ''' within its outline (the back's were drawn where the back lay before it was moved beside the
     ''' front, two stray lines between the pieces).
