@@ -860,7 +860,7 @@ Module modToddlerStyles
             Call AddLineBP(CfWaistPt, FMidHip)
             ' Crotch length is the straight CF from waist to mid hip plus the crotch curve.
             gdFCrotchLength = LINELENGTH(CfWaistPt, FMidHip) + LegLength
-            Call DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, FSideWaist.Y - udtSetting.KneeDepth)
+            Call DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
             Call DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
 
             If udtMeas.SeatedFigure Then
@@ -937,7 +937,7 @@ Module modToddlerStyles
         ' the centre back that belongs to the yoke, even though only BMidHip to BackYokePt is
         ' drawn on this piece.
         gdBCrotchLength = LINELENGTH(CbWaistPt, BMidHip) + LegLength
-        Call DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, BSideWaist.Y - udtSetting.KneeDepth)
+        Call DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
         Call DrawPantsBackHemline(Ss, Inseam, BSideHip, BSideWaist)
 
         If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)

@@ -712,13 +712,15 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
-    ''' Pants Classic, Slim Cut, Side/Waist Drop 1: the back's knee shaping bends on its knee line, at both
+    ''' Pants Classic and Toddlers Jeans, Slim Cut, Side/Waist Drop 1: the back's knee shaping bends on its knee line, at both
     ''' ends (it bent 1 below it: its knee was taken without the drop).
     ''' </summary>
-    <Fact>
-    Public Sub BackKneeBendsOnItsKneeLineWithADrop()
-        Dim frm = OpenScreen(6)
-        Click(Field(frm, "optStyle1"))
+    <Theory>
+    <InlineData(6, "optStyle1")>
+    <InlineData(14, "optStyle13")>
+    Public Sub BackKneeBendsOnItsKneeLineWithADrop(iGarment As Integer, sStyle As String)
+        Dim frm = OpenScreen(iGarment)
+        Click(Field(frm, sStyle))
         modStructures.udtSetting.SsDrop = 1
         Click(Field(frm, "optLegCut1"))
         Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
