@@ -1009,7 +1009,7 @@ Partial Module modSkirtStyles
                         ' Empire uses the sum of both empire waist lengths instead of a quarter
                         ' circumference, and lengthens the piece by RaiseWaist.
                         FWaist = gdEmpireFWaistLength + gdEmpireBWaistLength
-                        dFinLen = udtSetting.FinLength + udtSetting.RaiseWaist
+                        dFinLen = udtSetting.SkirtFinLength + udtSetting.RaiseWaist
                     Case Else
                         FWaist = (udtMeas.WaistCir + udtSetting.WaistEase) / 4
                         dFinLen = udtSetting.FinLength

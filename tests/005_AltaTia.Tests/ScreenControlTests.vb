@@ -673,6 +673,32 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Dresses Empire Length Knife Pleats at Mini: the pleated piece (108) hangs from the empire waist to the
+    ''' Skirt Length's hem (it took the bodice's FinLength, the same length at every Skirt Length).
+    ''' </summary>
+    <Fact>
+    Public Sub KnifePleatedEmpireSkirtTakesTheSkirtLength()
+        Dim frm = OpenScreen(3)
+        For Each sName In {"optBodLength3", "optDressSkirt7", "optSkirtLength1"}
+            OpenTab(Field(frm, sName))
+            Click(Field(frm, sName))
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0, x1, y1, dLow, dHigh As Double, r, g, b As Integer
+        dLow = Double.MaxValue : dHigh = Double.MinValue
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) = 108 AndAlso Drawing.Color.FromArgb(r, g, b).ToArgb() = modLayerConstants.colLFront.ToArgb() AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                dLow = Math.Min(dLow, y0) : dHigh = Math.Max(dHigh, y1)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(Math.Round(udtSetting.SkirtFinLength + udtSetting.RaiseWaist, 3), Math.Round(dHigh - dLow, 3))
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' The loose ends of the lines of the given colours (the pieces' outlines and seam allowances) in a
     ''' CAD view, by layer and colour; every line drawn has a place.
     ''' </summary>
