@@ -423,12 +423,12 @@ Partial Module modEnumerations
     Friend Enum ModbSloper
         ' Bodice, SkirtTrouser and SkirtWrap are also compared with giGarmentType: the slopers (1), dresses (3)
         ' and skirts (8) screens (SkirtTrouser's branches go by the dress bodice length and component);
-        ' Uyoke is compared with udtStyle.ULength: Empire Length (3).
+        ' Uyoke is compared with udtStyle.ULength: Empire Length (3); High with udtStyle.HemlineSweep: Tapered (3).
         Bodice = 1
         Curved = 2
         DoubleHip = 7
         FittedBodice = 103
-        High = 104
+        High = 3
         None = 0
         PartCircular = 105
         Shaped = 106

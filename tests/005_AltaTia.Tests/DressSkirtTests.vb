@@ -61,4 +61,36 @@ Public Class DressSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>A Tapered sweep (tag 3) pulls the front skirt's side hem 1 inside the hip, as the Waist Length skirt's own draft does.</summary>
+    <Theory>
+    <InlineData("optBodLength3")>
+    <InlineData("optBodLength1")>
+    Public Sub TaperedSweepPullsTheSideHemInsideTheHip(sLength As String)
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        Dim frm = oForms.frmDresses
+        For Each sName In {sLength, "optWaistFit1", "optDressSkirt1", "optHemSweep3"}
+            Dim opt = CType(frm.GetType().GetField("_" & sName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DevExpress.XtraEditors.CheckEdit)
+            Dim page = opt.Parent
+            Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+                page = page.Parent
+            Loop
+            CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+            GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+        Next
+        ' The side seam runs from the side hip down to the side hem.
+        Dim dHip As Double = -modGlobals.gdFrontHip, dHem As Double = Double.NaN
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = frm.CAD1.First(h)
+        Do While bMore
+            If frm.CAD1.GetLayer(h) = 108 AndAlso frm.CAD1.GetKind(h) = 1 AndAlso frm.CAD1.GetPoint(h, 0, x0, y0) AndAlso frm.CAD1.GetPoint(h, 1, x1, y1) AndAlso
+                Math.Abs(x0 - dHip) < 0.001 AndAlso y1 < y0 - 1 Then dHem = x1
+            bMore = frm.CAD1.Next(h)
+        Loop
+        Assert.Equal(dHip + 1, dHem, 3)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
