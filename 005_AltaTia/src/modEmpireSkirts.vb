@@ -50,7 +50,7 @@ Partial Module modEmpireSkirts
 
         ' This override comes after CalcFrontSkirtHemline. The hemline is still worked out from
         ' the eased hip point, and only the side seam drawn afterwards uses the straightened X.
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             FSideWaist.X = gdpFSideWaist.X
             FSideHip.X = gdpFSideWaist.X
         End If
@@ -238,7 +238,7 @@ Partial Module modEmpireSkirts
         ' Lines after this point go on a different layer from the center-front lines above.
         GetLayer(iLayerNum, colLayerColor, 7)
 
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             FSideWaist.X = gdpFSideWaist.X
             FSideHip.X = gdpFSideWaist.X
         End If
@@ -564,10 +564,10 @@ Partial Module modEmpireSkirts
             LocatePtArc(FSideWaist, dpP1, FSideHip, Math.Abs(udtSetting.LYokeDepth), FSideHem)
             FSideHem.Y = CfHem.Y
 
-            ' For waist fits 1 and 3, a straight line is used when the waist lies outside the hem
+            ' For waist fits 1 and 2, a straight line is used when the waist lies outside the hem
             ' point or within 0.1 of it horizontally. Within that gap the three arc points are
             ' nearly in one vertical line, so an arc would be almost flat with a huge radius.
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                 If FSideWaist.X < FSideHem.X Then
                     AddLineBP(FSideWaist, FSideHem)
                 ElseIf (Math.Abs(FSideHem.X - FSideWaist.X) < 0.1) Then
@@ -590,7 +590,7 @@ Partial Module modEmpireSkirts
             If FSideHem.Y = CfWaistPt.Y - udtSetting.HipDepth Then
                 FSideHem.Y = CfHem.Y
 
-                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                     If FSideWaist.X < FSideHem.X Then
                         AddLineBP(FSideWaist, FSideHem)
                     ElseIf (Math.Abs(FSideHem.X - FSideWaist.X) < 0.1) Then
@@ -613,7 +613,7 @@ Partial Module modEmpireSkirts
 
 
                 LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.LYokeDepth, FSideHem)
-                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                     If FSideWaist.X < FSideHem.X Then
                         AddLineBP(FSideWaist, FSideHem)
                     ElseIf (Math.Abs(FSideHem.X - FSideWaist.X) < 0.1) Then
@@ -635,7 +635,7 @@ Partial Module modEmpireSkirts
                 dpP1.X = FSideHip.X
                 dpP1.Y = FSideHip.Y + 0.25
 
-                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                     If FSideWaist.X < FSideHem.X Then
                         AddLineBP(FSideWaist, FSideHip)
                     ElseIf (Math.Abs(FSideHem.X - FSideWaist.X) < 0.1) Then
@@ -839,7 +839,7 @@ Partial Module modEmpireSkirts
                 AddLineBP(gdpEmpireBRDart, gdpBSideWaist)
         End Select
 
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             BSideWaist.X = gdpBSideWaist.X
             BSideHip.X = gdpBSideWaist.X
         End If
@@ -992,7 +992,7 @@ Partial Module modEmpireSkirts
 
         GetLayer(iLayerNum, colLayerColor, 8)
 
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             BSideWaist.X = gdpBSideWaist.X
             BSideHip.X = gdpBSideWaist.X
         End If
@@ -1265,7 +1265,7 @@ Partial Module modEmpireSkirts
             LocatePtArc(BSideWaist, dpP1, BSideHip, Math.Abs(udtSetting.LYokeDepth), BSideHem)
             BSideHem.Y = CbHem.Y
 
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                 ' The comparison is reversed from the front because the back opens toward less
                 ' negative X from center back.
                 If BSideWaist.X > BSideHem.X Then
@@ -1285,7 +1285,7 @@ Partial Module modEmpireSkirts
             If BSideHem.Y = CbWaistPt.Y - udtSetting.HipDepth Then
                 BSideHem.Y = CbHem.Y
 
-                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                     If BSideWaist.X > BSideHem.X Then
                         AddLineBP(BSideWaist, BSideHem)
                     ElseIf (Math.Abs(BSideHem.X - BSideWaist.X) < 0.1) Then
@@ -1308,7 +1308,7 @@ Partial Module modEmpireSkirts
                 LocatePtArc(BSideWaist, dpP1, BSideHip, udtSetting.LYokeDepth, BSideHem)
                 BSideHem.Y = CbHem.Y
 
-                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                     If BSideWaist.X > BSideHem.X Then
                         AddLineBP(BSideWaist, BSideHem)
                     ElseIf (Math.Abs(BSideHem.X - BSideWaist.X) < 0.1) Then
@@ -1329,7 +1329,7 @@ Partial Module modEmpireSkirts
                 dpP1.X = BSideHip.X
                 dpP1.Y = BSideHip.Y + 0.25
 
-                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'straight waistline
+                If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then 'straight waistline
                     If BSideWaist.X > dpP1.X Then
                         AddLineBP(BSideWaist, BSideHip)
                     Else
