@@ -189,9 +189,9 @@ Partial Module modDressSundresses
             dpP1.X = -gdBodyWidth
             dpP1.Y = BArmDepth.Y
             AddLineBP(BArmDepth, dpP1)
-            ' Waist fit 2 makes the back side seam vertical. The shared gdpBSideWaist is updated
+            ' Waist fit 3 makes the back side seam vertical. The shared gdpBSideWaist is updated
             ' too, so later steps see the same point.
-            If udtStyle.WaistFit = 2 Then
+            If udtStyle.WaistFit = 3 Then
                 BSideWaist.X = BArmDepth.X
                 gdpBSideWaist.X = BSideWaist.X
             End If

@@ -106,10 +106,10 @@ Partial Module modSheathDolmanStyles
                 ' two pieces instead; with a front yoke this line is left out.
                 If udtStyle.SleeveDetachable = False And udtStyle.FYoke <> True Then Call AddLineBP(BottomWristPt, MidSidePt)
 
-                ' WaistFit 2 straightens the side seam by giving the side waist P0's X. The global
+                ' WaistFit 3 straightens the side seam by giving the side waist P0's X. The global
                 ' gdpFSideWaist is updated as well, and because FSideWaist is ByRef the caller's
                 ' skirt drafting sees the change.
-                If udtStyle.WaistFit = 2 Then
+                If udtStyle.WaistFit = 3 Then
                     FSideWaist.X = P0.X
                     gdpFSideWaist.X = FSideWaist.X
                 End If
@@ -127,7 +127,7 @@ Partial Module modSheathDolmanStyles
                 If Not udtStyle.SleeveDetachable Then Call AddLineBP(BottomWristPt, FArmDepth)
                 Call Locate(FArmDepth, BottomWristPt, udtSetting.SeamAll, dpP0)
                 Call RectangleMarking(dpP0)
-                If udtStyle.WaistFit = 2 Then FSideWaist.X = FArmDepth.X
+                If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
                 Call AddLineBP(FSideWaist, FArmDepth)
                 Call DrawDiamondMarking(FSideWaist)
 
@@ -263,7 +263,7 @@ Partial Module modSheathDolmanStyles
 
                 If udtStyle.SleeveDetachable = False And udtStyle.BYoke <> True Then Call AddLineBP(BottomWristPt, MidSidePt)
 
-                If udtStyle.WaistFit = 2 Then
+                If udtStyle.WaistFit = 3 Then
                     BSideWaist.X = P0.X
                     gdpBSideWaist.X = BSideWaist.X
                 End If
@@ -278,7 +278,7 @@ Partial Module modSheathDolmanStyles
                 If Not udtStyle.SleeveDetachable Then Call AddLineBP(BottomWristPt, BArmDepth)
                 Call Locate(BArmDepth, BottomWristPt, udtSetting.SeamAll, dpP0)
                 Call RectangleMarking(dpP0)
-                If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
+                If udtStyle.WaistFit = 3 Then BSideWaist.X = BArmDepth.X
                 Call AddLineBP(BSideWaist, BArmDepth)
                 Call DrawDiamondMarking(BSideWaist)
 

@@ -78,7 +78,7 @@ Partial Module modSheathSideseams
                                     AddLineBP(FArmDepth, SideTop)
                                     Select Case udtStyle.HemlineSweep
                                         Case 2  'Need an expanded armhole
-                                            If udtStyle.WaistFit = 2 Then
+                                            If udtStyle.WaistFit = 3 Then
                                                 FSideWaist.X = SideBottom.X
                                                 ' The length is only recorded when giFBodySide is 0.
                                                 ' Otherwise gdFSideseamLength keeps its previous
@@ -125,7 +125,7 @@ Partial Module modSheathSideseams
                     Case 2
                         AddLineBP(FArmDepth, SideTop)
                         Select Case udtStyle.WaistFit
-                            Case 2  'needs expanded armhole 
+                            Case 3  'needs expanded armhole 
                                 FSideWaist.X = SideBottom.X
                                 AddLineBP(SideBottom, FSideWaist)
                                 DrawDiamondMarking(FSideWaist)
@@ -142,12 +142,12 @@ Partial Module modSheathSideseams
                     Case Else
                         Select Case udtStyle.HemlineSweep
                             Case 2  'expanded armhole
-                                If udtStyle.WaistFit = 2 Then
+                                If udtStyle.WaistFit = 3 Then
                                     'the waist/hem are one point, so no need to calculate FSideWaist
                                     gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
                                     FSideWaist.X = FArmDepth.X
                                     FSideWaist.Y = FArmDepth.Y
-                                Else    '/ not FWaist Fit = 2
+                                Else    '/ not FWaist Fit = 3
                                     AddLineBP(FArmDepth, FSideWaist)
                                     DrawDiamondMarking(FSideWaist)
                                     gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
@@ -155,7 +155,7 @@ Partial Module modSheathSideseams
 
                             Case Else
                                 Select Case udtStyle.WaistFit
-                                    Case 2  'expanded armhole
+                                    Case 3  'expanded armhole
                                         ' Only X is aligned, which makes the seam vertical before
                                         ' it is measured and drawn.
                                         FSideWaist.X = FArmDepth.X
@@ -228,7 +228,7 @@ Partial Module modSheathSideseams
 
                 '****Select Case for all other Tops**** ********************
                 Select Case udtStyle.WaistFit
-                    Case 2  'sweeps in hem x2
+                    Case 3  'sweeps in hem x2
                         BSideWaist.X = BArmDepth.X
                         Select Case udtStyle.HemlineSweep
                             Case 2

@@ -61,6 +61,36 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Unfitted (WaistFit 3 on 005's screens) bodices drop their side seam straight, as the ported routines
+    ''' meant by 011's WaistFit 2: Dresses Sundress's back (it ran to -10, past the hip), Halter's front (bent
+    ''' at the waist) and the Jumpsuits Dolman back (slanted to the waist).
+    ''' </summary>
+    <Theory>
+    <InlineData(3, "optStyle6,optBodLength1,optWaistFit3,optHemSweep1", 112, "-16.75,14 -16.75,0")>
+    <InlineData(3, "optStyle7,optBodLength0,optWaistFit3,optHemSweep2", 100, "-6.741,5.833 -9.243,-13.848")>
+    <InlineData(5, "optStyle8,optBodLength3,optWaistFit3", 104, "-40.529,2 -40.529,3.33")>
+    Public Sub UnfittedSideSeamRunsStraight(iGarment As Integer, sPicks As String, iLayer As Integer, sLine As String)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sPicks.Split(","c)
+            OpenTab(Field(frm, sName))
+            Click(Field(frm, sName))
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim lstLines As New List(Of String)
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetLayer(h) = iLayer AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
+                lstLines.Add(Math.Round(x0, 3) & "," & Math.Round(y0, 3) & " " & Math.Round(x1, 3) & "," & Math.Round(y1, 3))
+                lstLines.Add(Math.Round(x1, 3) & "," & Math.Round(y1, 3) & " " & Math.Round(x0, 3) & "," & Math.Round(y0, 3))
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.True(lstLines.Contains(sLine), "no side seam " & sLine & " on " & iLayer)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Pants and Toddlers Tights and the Jumpsuits Bodysuit draw whole legs down to the hem: the
     ''' legs reach the hem, the crotch depth plus the pant length below the waist (they were
     ''' near-full circles, or crossing lines at the waist, with the hem ends left at the origin).
