@@ -151,9 +151,9 @@ Partial Module modJacketDolmanLinings
                     Locate(P2, FArmDepth, LegLength / 2, P2)
                     AddArcBP(P0, P2, P1)
                     AddLineBP(BottomWristPt, P1)
-                    ' WaistFit 2 straightens the side seam by moving the waist to the armhole X.
+                    ' WaistFit 3 straightens the side seam by moving the waist to the armhole X.
                     ' P0 has already been placed from the earlier waist point.
-                    If udtStyle.WaistFit = 2 Then FSideWaist.X = FArmDepth.X
+                    If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
                     AddLineBP(FSideWaist, P0)
                     FilledCircleMarking(P0)
                     FilledCircleMarking(P1)
@@ -161,7 +161,7 @@ Partial Module modJacketDolmanLinings
                     ' Square underarm corner. The marking is placed on the line from the midpoint
                     ' of the two 3-long offsets through the corner, 3 beyond the corner.
                     AddLineBP(BottomWristPt, FArmDepth)
-                    If udtStyle.WaistFit = 2 Then FSideWaist.X = FArmDepth.X
+                    If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
                     AddLineBP(FSideWaist, FArmDepth)
                     Locate(FArmDepth, FSideWaist, 3, P0)
                     Locate(FArmDepth, BottomWristPt, 3, P1)
@@ -333,13 +333,13 @@ Partial Module modJacketDolmanLinings
                     Locate(P2, FArmDepth, LegLength / 2, P2)
                     AddArcBP(P0, P2, P1)
                     AddLineBP(BottomWristPt, P1)
-                    If udtStyle.WaistFit = 2 Then FSideWaist.X = FArmDepth.X
+                    If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
                     AddLineBP(FSideWaist, P0)
                     FilledCircleMarking(P0)
                     FilledCircleMarking(P1)
                 Case Is = 2
                     AddLineBP(BottomWristPt, FArmDepth)
-                    If udtStyle.WaistFit = 2 Then FSideWaist.X = FArmDepth.X
+                    If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
                     AddLineBP(FSideWaist, FArmDepth)
                     Locate(FArmDepth, FSideWaist, 3, P0)
                     Locate(FArmDepth, BottomWristPt, 3, P1)
@@ -478,13 +478,13 @@ Partial Module modJacketDolmanLinings
                 Locate(P2, BArmDepth, LegLength / 2, P2)
                 AddArcBP(P0, P2, P1)
                 AddLineBP(BottomWristPt, P1)
-                If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
+                If udtStyle.WaistFit = 3 Then BSideWaist.X = BArmDepth.X
                 AddLineBP(BSideWaist, P0)
                 FilledCircleMarking(P0)
                 FilledCircleMarking(P1)
             Case Is = 2
                 AddLineBP(BottomWristPt, BArmDepth)
-                If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
+                If udtStyle.WaistFit = 3 Then BSideWaist.X = BArmDepth.X
                 AddLineBP(BSideWaist, BArmDepth)
                 Locate(BArmDepth, BSideWaist, 3, P0)
                 Locate(BArmDepth, BottomWristPt, 3, P1)
@@ -668,13 +668,13 @@ Partial Module modJacketDolmanLinings
                 Locate(P2, BArmDepth, LegLength / 2, P2)
                 AddArcBP(P0, P2, P1)
                 AddLineBP(BottomWristPt, P1)
-                If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
+                If udtStyle.WaistFit = 3 Then BSideWaist.X = BArmDepth.X
                 AddLineBP(BSideWaist, P0)
                 FilledCircleMarking(P0)
                 FilledCircleMarking(P1)
             Case Is = 2
                 AddLineBP(BottomWristPt, BArmDepth)
-                If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
+                If udtStyle.WaistFit = 3 Then BSideWaist.X = BArmDepth.X
                 AddLineBP(BSideWaist, BArmDepth)
                 Locate(BArmDepth, BSideWaist, 3, P0)
                 Locate(BArmDepth, BottomWristPt, 3, P1)

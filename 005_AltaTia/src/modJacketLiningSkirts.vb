@@ -156,7 +156,7 @@ Partial Module modJacketLiningSkirts
         gActiveCAD.SetLayer(-1, 139)
         gActiveCAD.SetColor(-1, colFacingBack)
         
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             BSideHip.X = BSideWaist.X
             BSideHip.Y = -udtSetting.HipDepth
         End If
@@ -169,10 +169,10 @@ Partial Module modJacketLiningSkirts
         End If
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
         If BSideHem.Y >= -udtSetting.LBDartLength Then 	'draw straight hemline
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             End If
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 ' For the back, side 0 uses > where the front side 0 uses <, because the two
                 ' pieces are drawn facing opposite ways.
                 Select Case giBBodySide
@@ -204,7 +204,7 @@ Partial Module modJacketLiningSkirts
             BSideHem.Y = BSideHip.Y
             Select Case giBBodySide
                 Case 0
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
                             AddLineBP(BSideWaist, BSideHem)
                         ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
@@ -218,7 +218,7 @@ Partial Module modJacketLiningSkirts
                         AddLineBP(BSideWaist, BSideHem)
                     End If
                 Case 1
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X < BSideHem.X Then
                             AddLineBP(BSideWaist, BSideHem)
                         ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
@@ -233,12 +233,12 @@ Partial Module modJacketLiningSkirts
                     End If
             End Select
         ElseIf BSideHem.Y > -udtSetting.HipDepth Then
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             End If
             Select Case giBBodySide
                 Case 0
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
                             AddLineBP(BSideWaist, BSideHem)
                         ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
@@ -252,7 +252,7 @@ Partial Module modJacketLiningSkirts
                         AddLineBP(BSideWaist, BSideHem)
                     End If
                 Case 1
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X < BSideHem.X Then
                             AddLineBP(BSideWaist, BSideHem)
                         ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
@@ -271,7 +271,7 @@ Partial Module modJacketLiningSkirts
             dpP1.Y = BSideHip.Y + 0.25
             Select Case giBBodySide
                 Case 0
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         ' In the below-hip case, this test compares with dpP1.X, which equals
                         ' BSideHip.X, and has no 0.1 tolerance.
                         If BSideWaist.X > dpP1.X Then
@@ -283,7 +283,7 @@ Partial Module modJacketLiningSkirts
                         AddLineBP(BSideWaist, BSideHip)
                     End If
                 Case 1
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If BSideWaist.X < dpP1.X Then
                             AddLineBP(BSideWaist, BSideHip)
                         Else
@@ -390,10 +390,10 @@ Partial Module modJacketLiningSkirts
         gActiveCAD.SetLayer(-1, 177)
         gActiveCAD.SetColor(-1, colFacingSideFront)
         
-        ' With WaistFit 2 the hip point is placed straight below the side waist, giving a vertical
-        ' side seam. Only fits 1 and 3 get the intersection recalculation and the curve test
+        ' With WaistFit 3 the hip point is placed straight below the side waist, giving a vertical
+        ' side seam. Only fits 1 and 2 get the intersection recalculation and the curve test
         ' further down.
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             FSideHip.X = FSideWaist.X
             FSideHip.Y = -udtSetting.HipDepth
         End If
@@ -401,8 +401,8 @@ Partial Module modJacketLiningSkirts
         ' The branches are tested in order, so a hem at or above the dart length never reaches the
         ' hip-depth tests. Y values are negative, so >= means at or above.
         If FSideHem.Y >= -udtSetting.LFDartLength Then 	'draw straight hemline
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
-                ' With WaistFit 2, FSideHem keeps the value set by CalcFrontSkirtHemline.
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
+                ' With WaistFit 3, FSideHem keeps the value set by CalcFrontSkirtHemline.
                 CalcFrontSideHemInt(FSideWaist, FSideHip, FSideHem)
             End If
             ' Body sides 0 and 1 are mirror images, so the comparison flips between < and >. The
@@ -411,7 +411,7 @@ Partial Module modJacketLiningSkirts
             ' line. Otherwise an arc is drawn.
             Select Case giFBodySide
                 Case 0
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X < FSideHem.X Then
                             AddLineBP(FSideWaist, FSideHem)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -426,7 +426,7 @@ Partial Module modJacketLiningSkirts
                         AddLineBP(FSideWaist, FSideHem)
                     End If
                 Case 1
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X > FSideHem.X Then
                             AddLineBP(FSideWaist, FSideHem)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -444,7 +444,7 @@ Partial Module modJacketLiningSkirts
             FSideHem.Y = FSideHip.Y
             Select Case giFBodySide
                 Case 0
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X < FSideHem.X Then
                             AddLineBP(FSideWaist, FSideHem)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -458,7 +458,7 @@ Partial Module modJacketLiningSkirts
                         AddLineBP(FSideWaist, FSideHem)
                     End If
                 Case 1
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X > FSideHem.X Then
                             AddLineBP(FSideWaist, FSideHem)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -473,12 +473,12 @@ Partial Module modJacketLiningSkirts
                     End If
             End Select
         ElseIf FSideHem.Y > -udtSetting.HipDepth Then
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 CalcFrontSideHemInt(FSideWaist, FSideHip, FSideHem)
             End If
             Select Case giFBodySide
                 Case 0
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X < FSideHem.X Then
                             AddLineBP(FSideWaist, FSideHem)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -492,7 +492,7 @@ Partial Module modJacketLiningSkirts
                         AddLineBP(FSideWaist, FSideHem)
                     End If
                 Case 1
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X > FSideHem.X Then
                             AddLineBP(FSideWaist, FSideHem)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -513,7 +513,7 @@ Partial Module modJacketLiningSkirts
             dpP1.Y = FSideHip.Y + 0.25
             Select Case giFBodySide
                 Case 0
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X < FSideHip.X Then
                             AddLineBP(FSideWaist, FSideHip)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -525,7 +525,7 @@ Partial Module modJacketLiningSkirts
                         AddLineBP(FSideWaist, FSideHip)
                     End If
                 Case 1
-                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
+                    If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                         If FSideWaist.X > FSideHip.X Then
                             AddLineBP(FSideWaist, FSideHip)
                         ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then

@@ -172,7 +172,7 @@ Partial Module modJacketPeplumLinings
                     FSideWaist.X = FArmDepth.X
                 Case Else
             End Select
-            If udtStyle.WaistFit = 2 Then FSideWaist.X = FArmDepth.X
+            If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
 
             AddLineBP(FArmDepth, FSideWaist)
             AddLineBP(FSideWaist, WaistLeftDart)

@@ -340,7 +340,7 @@ Partial Module modNecklineFacingsStyles
             dpP1.Y = 0
             Locate(dpP0, dpP1, udtSetting.Armdrop, FArmDepth)
 
-            If udtStyle.WaistFit = 2 Then
+            If udtStyle.WaistFit = 3 Then
                 FSideWaist.X = FArmDepth.X
             Else
                 FSideWaist.X = -(FHip - 0.75)
@@ -407,10 +407,10 @@ Partial Module modNecklineFacingsStyles
 
             Select Case udtStyle.HemlineSweep
 
-                ' A princess sweep with WaistFit 2 drops straight down from FArmDepth. Every other
+                ' A princess sweep with WaistFit 3 drops straight down from FArmDepth. Every other
                 ' case goes one facing width along the line toward FSideWaist.
                 Case 2 'princess
-                    If udtStyle.WaistFit = 2 Then
+                    If udtStyle.WaistFit = 3 Then
                         FSideWaist.X = FArmDepth.X
                         FSideWaist.Y = FArmDepth.Y - udtSetting.FacingWidth
                     Else
@@ -582,9 +582,9 @@ Partial Module modNecklineFacingsStyles
 
         CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 
-        ' WaistFit 2 keeps the side seam vertical below the arm depth point. Other fits take it in
+        ' WaistFit 3 keeps the side seam vertical below the arm depth point. Other fits take it in
         ' to BHip - 0.75 from the center back.
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             BSideWaist.X = BArmDepth.X
         Else
             BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
@@ -670,7 +670,7 @@ Partial Module modNecklineFacingsStyles
                         ' already placed BSideWaist one facing width along the side seam.
                         BSideWaist.Y = CfNeckPt.Y - BackFinLength
                 End Select
-            Case 2 'princess
+            Case 3 'princess
                 BSideWaist.X = BArmDepth.X
                 BSideWaist.Y = BArmDepth.Y - udtSetting.FacingWidth
                 Select Case udtStyle.BClosure

@@ -91,6 +91,37 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Saved Unfitted (WaistFit 3) jacket linings and Tie Top facings drop their side straight, as the ported
+    ''' routines meant by 011's WaistFit 2: the Dolman lining front's waist at the arm depth's X, the lining
+    ''' skirt back's hip below the side waist, the Peplum princess side front, the Tie Top back facing one
+    ''' facing width deep (it ran to the waist).
+    ''' </summary>
+    <Theory>
+    <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 2, "-10,0 -9.75,2.167")>
+    <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 139, "-7,0 -7,-4.8")>
+    <InlineData(4, "optStyle12,optFDarts1,optLining2,optWaistFit3", 177, "-11.76,4.893 -11.76,0")>
+    <InlineData(2, "optStyle24,optWaistFit3", 139, "-10.75,4.628 -10.75,3.628")>
+    Public Sub UnfittedLiningAndFacingSidesRunStraight(iGarment As Integer, sPicks As String, iLayer As Integer, sLine As String)
+        Dim frm = OpenScreen(iGarment)
+        For Each sName In sPicks.Split(","c)
+            OpenTab(Field(frm, sName))
+            Click(Field(frm, sName))
+        Next
+        modMenuItems.GarmentToolbars("tbSave")
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "p005_facing_" & Guid.NewGuid().ToString("N") & ".las")
+        modControlArrays.CADFacing.SaveLAS(sFile)
+        Global.AltaTia.My.MyProject.Forms.frmSave.btnSave.PerformClick()
+        Dim lstLines As New List(Of String)
+        For Each f In File.ReadAllLines(sFile).Select(Function(s) s.Split(" "c)).Where(Function(e) e(0) = "E" AndAlso e(1) = "1" AndAlso e(2) = CStr(iLayer))
+            Dim p = f.Skip(14).Take(4).Select(Function(v) Math.Round(Double.Parse(v, Globalization.CultureInfo.InvariantCulture), 3)).ToArray()
+            lstLines.Add(p(0) & "," & p(1) & " " & p(2) & "," & p(3))
+            lstLines.Add(p(2) & "," & p(3) & " " & p(0) & "," & p(1))
+        Next
+        Assert.True(lstLines.Contains(sLine), "no side " & sLine & " on " & iLayer)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Pants and Toddlers Tights and the Jumpsuits Bodysuit draw whole legs down to the hem: the
     ''' legs reach the hem, the crotch depth plus the pant length below the waist (they were
     ''' near-full circles, or crossing lines at the waist, with the hem ends left at the origin).
