@@ -1150,7 +1150,7 @@ Partial Module modJumpsuitPantStyles
 			
 			'Left waist modifications
 			Select Case modStructures.udtStyle.WaistFit
-				Case 2
+				Case 3
 					FSideWaist.X = FSideHip.X
 			End Select
 			
@@ -1193,7 +1193,7 @@ Partial Module modJumpsuitPantStyles
 			
 			'Draws the side seam
 			Select Case modStructures.udtStyle.WaistFit
-				Case 2
+				Case 3
 					modFunctionCalls.AddLineBP(FSideWaist, FSideHip)
 				Case Else
 					dpP1.X = FSideHip.X
@@ -1303,7 +1303,7 @@ Partial Module modJumpsuitPantStyles
 		
 		'Left waist modifications
 		Select Case modStructures.udtStyle.WaistFit
-			Case 2
+			Case 3
 				BSideWaist.X = BSideHip.X
 			Case Else
 				BSideWaist.X = BSideHip.X - 0.75
@@ -1335,7 +1335,7 @@ Partial Module modJumpsuitPantStyles
 		
 		'Draws the side seam
 		Select Case modStructures.udtStyle.WaistFit
-			Case 2
+			Case 3
 				modFunctionCalls.AddLineBP(BSideWaist, BSideHip)
 			Case Else
 				dpP1.X = BSideHip.X
@@ -1512,18 +1512,18 @@ Partial Module modJumpsuitPantStyles
             gActiveCAD.SetLayer(-1, 109)
             gActiveCAD.SetColor(-1, modLayerConstants.colLSFront)
 
+            'Left waist modifications
+            If udtStyle.WaistFit = 3 Then
+                FSideWaist.X = FSideHip.X
+            End If
+
             ' The side front waist runs from the left dart leg to the side waist, so the dart
             ' opening is split between the two pieces.
             AddLineBP(WaistLeftDart, FSideWaist)
             AddLineBP(WaistLeftDart, DartPt1)
 
-            'Left waist modifications
-            If udtStyle.WaistFit = 2 Then
-                FSideWaist.X = FSideHip.X
-            End If
-
             'Draws the side seam
-            If udtStyle.WaistFit = 2 Then
+            If udtStyle.WaistFit = 3 Then
                 AddLineBP(FSideWaist, FSideHip)
             Else
                 dpP1.X = FSideHip.X
@@ -1617,7 +1617,7 @@ Partial Module modJumpsuitPantStyles
 		BWDart = ((gdBodyWidth - Math.Abs(BSideHip.X) - 0.75) - BWaist) / udtStyle.NumBTorsoDarts
 		
 		'Left waist modifications
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             BSideWaist.X = BSideHip.X
         End If
 
@@ -1669,7 +1669,7 @@ Partial Module modJumpsuitPantStyles
         AddLineBP(WaistRightDart, DartPt1)
 
         'Left waist modifications
-        If udtStyle.WaistFit = 2 Then
+        If udtStyle.WaistFit = 3 Then
             AddLineBP(BSideWaist, BSideHip)
         Else
             dpP1.X = BSideHip.X

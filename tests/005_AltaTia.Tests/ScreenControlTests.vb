@@ -63,12 +63,14 @@ Public Class ScreenControlTests
     ''' <summary>
     ''' Unfitted (WaistFit 3 on 005's screens) bodices drop their side seam straight, as the ported routines
     ''' meant by 011's WaistFit 2: Dresses Sundress's back (it ran to -10, past the hip), Halter's front (bent
-    ''' at the waist) and the Jumpsuits Dolman back (slanted to the waist).
+    ''' at the waist), the Jumpsuits Dolman back (slanted to the waist) and the Jumpsuits Waist Length pant front
+    ''' (curved in from the hip to -6.5).
     ''' </summary>
     <Theory>
     <InlineData(3, "optStyle6,optBodLength1,optWaistFit3,optHemSweep1", 112, "-16.75,14 -16.75,0")>
     <InlineData(3, "optStyle7,optBodLength0,optWaistFit3,optHemSweep2", 100, "-6.741,5.833 -9.243,-13.848")>
     <InlineData(5, "optStyle8,optBodLength3,optWaistFit3", 104, "-40.529,2 -40.529,3.33")>
+    <InlineData(5, "optStyle1,optBodLength1,optWaistFit3", 108, "-7.25,-5 -7.25,-9.8")>
     Public Sub UnfittedSideSeamRunsStraight(iGarment As Integer, sPicks As String, iLayer As Integer, sLine As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In sPicks.Split(","c)
