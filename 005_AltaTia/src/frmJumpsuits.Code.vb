@@ -112,7 +112,7 @@ Partial Public Class frmJumpsuits
     Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
         Try
             If bIsLoading Then Exit Sub
-            ' The sleeve, collar and pocket tabs draw their component; the other tabs draw the garment.
+            ' The sleeve, collar, pocket and pants tabs draw their component; the other tabs draw the garment.
             Select Case True
                 Case e.Page Is tabSleeve
                     giComponentFlag = 3
@@ -123,6 +123,9 @@ Partial Public Class frmJumpsuits
                 Case e.Page Is tabPocket
                     giComponentFlag = 4
                     SetStyleOptions("PocketTab")
+                Case e.Page Is tabPants
+                    giComponentFlag = 5
+                    SetStyleOptions("PantsTab")
                 Case giComponentFlag <> 1
                     giComponentFlag = 1
                     SetStyleOptions("")

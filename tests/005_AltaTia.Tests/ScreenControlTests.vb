@@ -535,6 +535,7 @@ Public Class ScreenControlTests
     <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts0", "100,104")>
     <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts1", "100,104,105")>
+    <InlineData(5, "optStyle1,optBodLength1,optWaistFit3", "optPStyle2", "tbSave", "100,104,108,109,112,113")>
     <InlineData(14, "optStyle27", "optPantLength3", "optPantLength5", "100,104", 4)>
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
     <InlineData(3, "optStyle7,optBodLength0", "optFNeck4", "optBDarts1", "100,104,105,140", 2, True)>
