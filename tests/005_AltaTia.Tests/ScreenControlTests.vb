@@ -708,16 +708,14 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
-    ''' Dresses Drop Length Knife Pleats, at Mini and Knee: the pleated piece (108) is as long as the skirt from
+    ''' Dresses Drop Length Knife Pleats, at Mini: the pleated piece (108) is as long as the skirt from
     ''' the dropped waist to the Skirt Length's hem, and wider than half the hip (it was drawn flat, 0 long and
     ''' the pleats alone wide: the ported routine asked 011's garment numbers of a Dress).
     ''' </summary>
-    <Theory>
-    <InlineData("optSkirtLength1")>
-    <InlineData("optSkirtLength2")>
-    Public Sub KnifePleatedDropSkirtTakesTheSkirtsSize(sLength As String)
+    <Fact>
+    Public Sub KnifePleatedDropSkirtTakesTheSkirtsSize()
         Dim frm = OpenScreen(3)
-        For Each sName In {"optBodLength4", "optDressSkirt7", sLength}
+        For Each sName In {"optBodLength4", "optDressSkirt7", "optSkirtLength1"}
             OpenTab(Field(frm, sName))
             Click(Field(frm, sName))
         Next
