@@ -39,13 +39,13 @@ Partial Module modStyleConstants
 
     Friend Const brTabBack As Integer = 6
 
-    Friend Const idFacingSideFront As Integer = 2
+    Friend Const idFacingSideFront As Integer = lyFacingSideFront
 
-    Friend Const idFacingFront As Integer = 1
+    Friend Const idFacingFront As Integer = lyFacingFront
 
-    Friend Const idFacingSideBack As Integer = 3
+    Friend Const idFacingSideBack As Integer = lyFacingSideBack
 
-    Friend Const idFacingBack As Integer = 4
+    Friend Const idFacingBack As Integer = lyFacingBack
 
     Friend Const Pant_Tapered As Integer = 2
 

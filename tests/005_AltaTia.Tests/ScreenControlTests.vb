@@ -96,11 +96,13 @@ Public Class ScreenControlTests
     ''' Saved Unfitted (WaistFit 3) jacket linings and Tie Top facings drop their side straight, as the ported
     ''' routines meant by 011's WaistFit 2: the Dolman lining front's waist at the arm depth's X, the lining
     ''' skirt back's hip below the side waist, the Peplum princess side front, the Tie Top back facing one
-    ''' facing width deep (it ran to the waist).
+    ''' facing width deep (it ran to the waist). The Dolman lining front lies on 177 and its lining back on
+    ''' 139 with the skirt back, whose side goes on from the back's side at the waist (they lay on 2 and 4,
+    ''' the skirt back left apart on 139).
     ''' </summary>
     <Theory>
-    <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 2, "-10,0 -9.75,2.167")>
-    <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 139, "-7,0 -7,-4.8")>
+    <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 177, "-10,0 -9.75,2.167")>
+    <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 139, "-40.6,0 -40.6,-4.8")>
     <InlineData(4, "optStyle12,optFDarts1,optLining2,optWaistFit3", 177, "-11.76,4.893 -11.76,0")>
     <InlineData(2, "optStyle24,optWaistFit3", 139, "-10.75,4.628 -10.75,3.628")>
     Public Sub UnfittedLiningAndFacingSidesRunStraight(iGarment As Integer, sPicks As String, iLayer As Integer, sLine As String)
