@@ -142,13 +142,39 @@ Partial Module modJacketLiningSkirts
     Friend Sub DrawLiningPrincessFrontSkirt(ByRef FUDartPoint As Point2d, ByRef WaistRightDart As Point2d, ByRef WaistLeftDart As Point2d, ByRef FSideWaist As Point2d, ByVal FHip As Double)
         
         ' Case Else sends every sweep other than 1 or 3 to the flared princess routine, including
-        ' values that the plain skirt routines ignore.
+        ' values that the plain skirt routines ignore. Drawn as the garment's front (component
+        ' Bodice), they give the dart legs and each panel's hem allowance, on 100 and 102; the
+        ' panels then go to the lining pieces' layers.
+        Dim iComponent As Integer = giComponentFlag
+        giComponentFlag = eComponent.Bodice
         Select Case udtStyle.HemlineSweep
             Case 1, 3	'straight flare, slightly flared
                 SheathPrincessStraightSkirtFront(WaistRightDart, WaistLeftDart, FUDartPoint, FSideWaist, FHip)
             Case Else
                 SheathPrincessFlaredSkirtFront(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
         End Select
+        giComponentFlag = iComponent
+        MoveSkirtToLining(100, colUFront, idFacingFront, colFacingFront)
+        MoveSkirtToLining(102, colUSFront, idFacingSideFront, colFacingSideFront)
+    End Sub
+
+    ''' <summary>
+    ''' Moves a skirt panel drawn on a garment layer to a lining layer. Its outline takes the lining's
+    ''' colour, so AddSeams finds it with the lining piece; hemlines and markings keep theirs.
+    ''' </summary>
+    Private Sub MoveSkirtToLining(lLayerNum As Integer, lLayerColor As Color, lNewLayer As Integer, lNewColor As Color)
+        Dim lEntity As Long = -1
+        Dim bReturnVal As Boolean = gActiveCAD.DeSelectAll
+        bReturnVal = gActiveCAD.SetSelectionFilter(-1, lLayerNum, lLayerColor, -1, -1)
+        gActiveCAD.SetSelectionFilterActive(True)
+        bReturnVal = gActiveCAD.SelectAll AndAlso gActiveCAD.FirstSelected(lEntity)
+        Do While bReturnVal
+            gActiveCAD.SetColor(lEntity, lNewColor)
+            bReturnVal = gActiveCAD.NextSelected(lEntity)
+        Loop
+        gActiveCAD.ClearSelectionFilter()
+        gActiveCAD.SetSelectionFilterActive(False)
+        ChangeJumpsuitLayers(lLayerNum, lNewLayer)
     End Sub
 
     Friend Sub LiningStraightSkirtBack(ByRef BSideWaist As Point2d, ByVal BHip As Double)

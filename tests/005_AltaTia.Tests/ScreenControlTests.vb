@@ -98,11 +98,13 @@ Public Class ScreenControlTests
     ''' skirt back's hip below the side waist, the Peplum princess side front, the Tie Top back facing one
     ''' facing width deep (it ran to the waist). The Dolman lining front lies on 177 and its lining back on
     ''' 139 with the skirt back, whose side goes on from the back's side at the waist (they lay on 2 and 4,
-    ''' the skirt back left apart on 139).
+    ''' the skirt back left apart on 139); the lining skirt front's side panel goes with the Lining Front on
+    ''' 177, its dart leg running from the waist (it lay on 102 without the leg, the Lining Front open).
     ''' </summary>
     <Theory>
     <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 177, "-10,0 -9.75,2.167")>
     <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 139, "-40.6,0 -40.6,-4.8")>
+    <InlineData(4, "optStyle13,optLining2,optWaistFit3,optHemSweep1", 177, "-5.562,0 -5.5,-2")>
     <InlineData(4, "optStyle12,optFDarts1,optLining2,optWaistFit3", 177, "-11.76,4.893 -11.76,0")>
     <InlineData(2, "optStyle24,optWaistFit3", 139, "-10.75,4.628 -10.75,3.628")>
     Public Sub UnfittedLiningAndFacingSidesRunStraight(iGarment As Integer, sPicks As String, iLayer As Integer, sLine As String)
