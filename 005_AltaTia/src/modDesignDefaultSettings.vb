@@ -193,6 +193,7 @@ Module modDesignDefaultSettings
                 udtDefault.SheathLengthName = "Short"
             Case Else
                 udtSetting.SkirtFinLength = udtDefault.SheathKneeLen
+                udtSetting.FinLength = udtDefault.SheathKneeLen
                 udtDefault.SheathFinLength = udtDefault.SheathKneeLen
                 udtDefault.SktFinLength = udtDefault.SheathKneeLen
                 udtStyle.SheathLenOption = 3

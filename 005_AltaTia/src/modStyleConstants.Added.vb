@@ -51,7 +51,7 @@ Partial Module modStyleConstants
 
     Friend Const CONST_LAYER_PIECE As Integer = 1
 
-    Friend Const CONST_STRAIGHT_WAIST As Integer = 2
+    Friend Const CONST_STRAIGHT_WAIST As Integer = 3
 
     Friend Const CONST_FRONT_PIECE As Integer = lyUFront
 
@@ -59,9 +59,9 @@ Partial Module modStyleConstants
 
     Friend Const CONST_SHORT As Integer = 15
 
-    Friend Const CONST_GOWN As Integer = 4
+    Friend Const CONST_GOWN As Integer = eGarmentType.Jumpsuit
 
-    Friend Const CONST_TO_FLOOR As Integer = 16
+    Friend Const CONST_TO_FLOOR As Integer = 1
 
     Friend Const CONST_SIDE_FRONT_PIECE As Integer = 17
 

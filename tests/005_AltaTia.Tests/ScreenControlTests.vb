@@ -68,9 +68,10 @@ Public Class ScreenControlTests
     ''' </summary>
     <Theory>
     <InlineData(3, "optStyle6,optBodLength1,optWaistFit3,optHemSweep1", 112, "-16.75,14 -16.75,0")>
-    <InlineData(3, "optStyle7,optBodLength0,optWaistFit3,optHemSweep2", 100, "-6.741,5.833 -9.243,-13.848")>
+    <InlineData(3, "optStyle7,optBodLength0,optWaistFit3,optHemSweep2", 100, "-6.756,5.833 -9.243,-13.85")>
     <InlineData(5, "optStyle8,optBodLength3,optWaistFit3", 104, "-40.529,2 -40.529,3.33")>
     <InlineData(5, "optStyle1,optBodLength1,optWaistFit3", 108, "-7.25,-5 -7.25,-9.8")>
+    <InlineData(3, "optStyle7,optBodLength0,optWaistFit3,optBDarts1", 105, "-10.814,5.793 -10.814,0")>
     Public Sub UnfittedSideSeamRunsStraight(iGarment As Integer, sPicks As String, iLayer As Integer, sLine As String)
         Dim frm = OpenScreen(iGarment)
         For Each sName In sPicks.Split(","c)
@@ -535,6 +536,7 @@ Public Class ScreenControlTests
     <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts0", "100,104")>
     <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts1", "100,104,105")>
+    <InlineData(5, "optStyle5,optBodLength0", "optWaistFit3", "optBDarts0", "100,104,140", 4)>
     <InlineData(5, "optStyle1,optBodLength1,optWaistFit3", "optPStyle2", "tbSave", "100,104,108,109,112,113")>
     <InlineData(14, "optStyle27", "optPantLength3", "optPantLength5", "100,104", 4)>
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
