@@ -729,7 +729,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum TrainStyles
-        iTrain = 0
+        iTrain = 1
         [On] = 1
     End Enum
 

@@ -572,6 +572,7 @@ Public Class ScreenControlTests
     <InlineData(3, "optBodLength3", "optWaistFit1,optDressSkirt1", "optHemSweep1", "108,112", 2, True)>
     <InlineData(3, "optBodLength3", "optWaistFit3,optDressSkirt1", "optHemSweep1", "108,112", 2, True)>
     <InlineData(3, "optBodLength3", "optDressSkirt16", "optFlounce2", "108,112,142")>
+    <InlineData(3, "optBodLength3", "optDressSkirt4", "tbSave", "108,112", 2, True)>
     Public Sub StylelineIsDrawnWithItsPieces(iGarment As Integer, sStyle As String, sFront As String, sBack As String, sLayers As String, Optional iEnds As Integer = 2, Optional bHem As Boolean = False)
         Dim frm = OpenScreen(iGarment)
         For Each sName In (sStyle & "," & sFront & "," & sBack).Split(","c)

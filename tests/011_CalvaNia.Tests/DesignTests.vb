@@ -204,6 +204,34 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Empire Waist with the Gathered skirt and No Train: the skirt ends at its centre back (X = -gdBodyWidth), its
+    ''' allowance one seam allowance past it; no cut-on train is drawn beyond it (it ran to -49.66, as Cut On draws it).
+    ''' </summary>
+    <Fact>
+    Public Sub EmpireGatheredSkirtDraftsNoTrainUnlessOnePicked()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmDresses")
+        For Each sPick In {"optBodLength3", "tabSkirt", "optDressSkirt4"}
+            Pick(frm, sPick)
+        Next
+        Assert.Equal(0, modStructures.udtStyle.TrainStyle)
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, xMin As Double = Double.MaxValue
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            If cad.GetEntityExtents(h, x1, y1, x2, y2) Then xMin = Math.Min(xMin, x1)
+            bMore = cad.Next(h)
+        Loop
+        Assert.InRange(Math.Round(xMin, 6), -modGlobals.gdBodyWidth - modStructures.udtSetting.SeamAll, 0)
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ClassicBlouseFrontHasItsCentreFrontAndSkirtsDraftOnTheLowerLayers()
         Dim oForms = SloperTests.OpenChart()
