@@ -535,6 +535,10 @@ Module modEmpireSkirts
 
                 End If
         End Select
+        dpP0.X = -(gdBodyWidth - 2)
+        dpP0.Y = -5
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, BodiceMarkingLayers.lBack)
         If udtSetting.SeamAll > 0 Then
             AddSeams(BodiceMarkingLayers.lBack, colLBack, False)
 

@@ -215,19 +215,22 @@ Public Class DesignTests
         modGlobals.giGarmentType = modGlobals.Garment.eDresses
         modStartUp.ChangeGarmentType()
         Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmDresses")
+        modStructures.udtText.PrintText = True
         For Each sPick In {"optBodLength3", "tabSkirt", "optDressSkirt4"}
             Pick(frm, sPick)
         Next
         Assert.Equal(0, modStructures.udtStyle.TrainStyle)
         Dim cad = modGlobals.gActiveCAD
-        Dim h As Long = -1, xMin As Double = Double.MaxValue
+        Dim h As Long = -1, xMin As Double = Double.MaxValue, sNames As String = ""
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             Dim x1, y1, x2, y2 As Double
-            If cad.GetEntityExtents(h, x1, y1, x2, y2) Then xMin = Math.Min(xMin, x1)
+            If cad.GetTextString(h) = "" AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xMin = Math.Min(xMin, x1)
+            sNames &= cad.GetTextString(h) & ";"
             bMore = cad.Next(h)
         Loop
         Assert.InRange(Math.Round(xMin, 6), -modGlobals.gdBodyWidth - modStructures.udtSetting.SeamAll, 0)
+        Assert.Contains("Pattern: Skirt Back;", sNames)
         frm.Dispose()
         oForms.frmMain.Dispose()
     End Sub
