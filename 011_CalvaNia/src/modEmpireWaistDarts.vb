@@ -222,7 +222,7 @@ Module modEmpireWaistDarts
 
         gbFDartHemInt = False
         'Front
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lFront)
         gActiveCAD.SetColor(-1, colLFront)
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
         GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -232,40 +232,40 @@ Module modEmpireWaistDarts
         dpLAngel.Y = 0.0
         'Draw line from right waist to angel to dart point
         If WaistRightDart.Y > RWDart.Y Then
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lFront)
             gActiveCAD.SetColor(-1, colLFront)
             AddLineBP(WaistRightDart, dpRAngel)
             AddLineBP(FLDartPoint, dpRAngel)
 
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             AddLineBP(WaistLeftDart, dpLAngel)
             AddLineBP(FLDartPoint, dpLAngel)
         ElseIf WaistRightDart.Y < RWDart.Y Then
 
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lFront)
             gActiveCAD.SetColor(-1, colLFront)
             ' When the waist is lowered, each side gets just one line, from the tip to its waist
             ' point.
             AddLineBP(FLDartPoint, WaistRightDart)
 
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             AddLineBP(FLDartPoint, WaistLeftDart)
 
         Else  'Equal lengths
-            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lFront)
             gActiveCAD.SetColor(-1, colLFront)
             AddLineBP(RWDart, dpRAngel)
             AddLineBP(FLDartPoint, dpRAngel)
-            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lSFront)
             gActiveCAD.SetColor(-1, colLSFront)
             AddLineBP(dpLAngel, LWDart)
             AddLineBP(FLDartPoint, dpLAngel)
         End If
         ' Restores the front layer and colour so that later drawing does not land on the
         ' side-front layer.
-        gActiveCAD.SetLayer(-1, 108)
+        gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lFront)
         gActiveCAD.SetColor(-1, colLFront)
     End Sub
     '**************************************************************************
@@ -285,35 +285,35 @@ Module modEmpireWaistDarts
         dpLAngel.X = LWDart.X
         dpLAngel.Y = 0.0
         If WaistLeftDart.Y > LWDart.Y Then
-            ' Layer 113 and colLSBack belong to the side back, which takes the right leg. Layer
-            ' 112 and colLBack belong to the back, which takes the left leg.
-            gActiveCAD.SetLayer(-1, 113)
+            ' The side back layer and colLSBack belong to the side back, which takes the right leg.
+            ' The back layer and colLBack belong to the back, which takes the left leg.
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lSBack)
             gActiveCAD.SetColor(-1, colLSBack)
             AddLineBP(WaistRightDart, dpRAngel)
             AddLineBP(dpRAngel, BLDartPoint)
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lBack)
             gActiveCAD.SetColor(-1, colLBack)
             AddLineBP(WaistLeftDart, dpLAngel)
             AddLineBP(dpLAngel, BLDartPoint)
         ElseIf WaistLeftDart.Y < LWDart.Y Then
-            gActiveCAD.SetLayer(-1, 113)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lSBack)
             gActiveCAD.SetColor(-1, colLSBack)
             AddLineBP(BLDartPoint, WaistRightDart)
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lBack)
             gActiveCAD.SetColor(-1, colLBack)
             AddLineBP(BLDartPoint, WaistLeftDart)
         Else  'Equal lengths
-            gActiveCAD.SetLayer(-1, 113)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lSBack)
             gActiveCAD.SetColor(-1, colLSBack)
             AddLineBP(RWDart, dpRAngel)
             AddLineBP(dpRAngel, BLDartPoint)
-            gActiveCAD.SetLayer(-1, 112)
+            gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lBack)
             gActiveCAD.SetColor(-1, colLBack)
             AddLineBP(dpLAngel, LWDart)
             AddLineBP(dpLAngel, BLDartPoint)
         End If
         ' Leaves the CAD on the back layer and colour.
-        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetLayer(-1, BodiceMarkingLayers.lBack)
         gActiveCAD.SetColor(-1, colLBack)
     End Sub
     '**************************************************************************

@@ -44,12 +44,12 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum BodiceMarkingLayers
-        lFront = 0
-        lBack = 1
-        lSFront = 2
-        lSBack = 3
-        lCFront = 4
-        lCBack = 5
+        lFront = lyUFront
+        lBack = lyUBack
+        lSFront = lyUSFront
+        lSBack = lyUSBack
+        lCFront = lyUCFront
+        lCBack = lyUCBack
     End Enum
 
     Friend Enum BodySide

@@ -205,8 +205,8 @@ Public Class DesignTests
     End Sub
 
     ''' <summary>
-    ''' Empire Waist with the Gathered skirt and No Train: the skirt ends at its centre back (X = -gdBodyWidth), its
-    ''' allowance one seam allowance past it; no cut-on train is drawn beyond it (it ran to -49.66, as Cut On draws it).
+    ''' Empire Waist with the Gathered skirt and No Train: the back spans its quarter width and two seam allowances, no
+    ''' cut-on train beyond its centre back (it ran to -49.66, as Cut On draws it); it lies clear of the front, named.
     ''' </summary>
     <Fact>
     Public Sub EmpireGatheredSkirtDraftsNoTrainUnlessOnePicked()
@@ -221,16 +221,22 @@ Public Class DesignTests
         Next
         Assert.Equal(0, modStructures.udtStyle.TrainStyle)
         Dim cad = modGlobals.gActiveCAD
-        Dim h As Long = -1, xMin As Double = Double.MaxValue, sNames As String = ""
+        Dim h As Long = -1, xFront As Double = Double.MaxValue, sNames As String = ""
+        Dim xBack As Double = Double.MaxValue, xBackMax As Double = Double.MinValue, xName As Double = 0
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             Dim x1, y1, x2, y2 As Double
-            If cad.GetTextString(h) = "" AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xMin = Math.Min(xMin, x1)
+            If cad.GetTextString(h) = "" AndAlso cad.GetLayer(h) = lyUFront AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xFront = Math.Min(xFront, x1)
+            If cad.GetTextString(h) = "" AndAlso cad.GetLayer(h) = lyUBack AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xBack = Math.Min(xBack, x1) : xBackMax = Math.Max(xBackMax, x2)
+            If cad.GetTextString(h) = "Pattern: Skirt Back" AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xName = x1
             sNames &= cad.GetTextString(h) & ";"
             bMore = cad.Next(h)
         Loop
-        Assert.InRange(Math.Round(xMin, 6), -modGlobals.gdBodyWidth - modStructures.udtSetting.SeamAll, 0)
+        Dim dQuarter = modStructures.udtSetting.SkirtGathers * (modStructures.udtMeas.WaistCir + modStructures.udtSetting.WaistEase) / 4
+        Assert.InRange(Math.Round(xBackMax - xBack, 6), 0, dQuarter + 2 * modStructures.udtSetting.SeamAll)
         Assert.Contains("Pattern: Skirt Back;", sNames)
+        Assert.InRange(xName, xBack, xBackMax)
+        Assert.True(xBackMax < xFront, "back " & xBack & ".." & xBackMax & " over the front from " & xFront)
         frm.Dispose()
         oForms.frmMain.Dispose()
     End Sub
