@@ -19,7 +19,7 @@ Public Class WizardTests
 
     ''' <summary>A v6 folder: V6/ with each Databases\X.sql run on a copy of the program's X.sdf.</summary>
     Private Shared Function MakeV6Folder() As String
-        Dim sRoot As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim sRoot As String = Path.GetDirectoryName(GetType(WizardTests).Assembly.Location)
         Do Until File.Exists(Path.Combine(sRoot, "Suite.sln"))
             sRoot = Path.GetDirectoryName(sRoot.TrimEnd(Path.DirectorySeparatorChar))
         Loop

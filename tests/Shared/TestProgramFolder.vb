@@ -5,7 +5,7 @@ Imports System.IO
 Public Module TestProgramFolder
 
     Public Function FreshProgramFolder() As String
-        Dim sRoot As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim sRoot As String = Path.GetDirectoryName(GetType(TestProgramFolder).Assembly.Location)
         Do Until File.Exists(Path.Combine(sRoot, "Suite.sln"))
             sRoot = Path.GetDirectoryName(sRoot.TrimEnd(Path.DirectorySeparatorChar))
         Loop
