@@ -733,14 +733,16 @@ Partial Module modEnumerations
         [On] = 1
     End Enum
 
+    ' Product lines of other programs, compared with giGarmentType: no garment of this program is one of them, so
+    ' their values are none of its garment numbers (modGlobals.Garment).
     Friend Enum Types
-        Plus = 0
-        Girls = 1
-        FenmeRaProto = 2
-        ValravioPF64 = 3
-        PlumpBums = 4
-        Welvario = 5
-        WelvarioProto = 6
+        Plus = -1
+        Girls = -2
+        FenmeRaProto = -3
+        ValravioPF64 = -4
+        PlumpBums = -5
+        Welvario = -6
+        WelvarioProto = -7
     End Enum
 
     Friend Enum ULength
@@ -1353,9 +1355,10 @@ Partial Module modEnumerations
         Centimeters = 1
     End Enum
 
+    ' Compared with udtStyle.UClosure: the closure buttons' Tags (Front Zipper 3; Double Breasted and Wrap Front 2).
     Friend Enum enumClosure
-        Zipper = 0
-        LapWrap = 1
+        Zipper = 3
+        LapWrap = 2
     End Enum
 
     ' The front neckline buttons' Tags (optFNeck1-30, 33-35) that FNeckBtns is indexed by: a name with its own caption

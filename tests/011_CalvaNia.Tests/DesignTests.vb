@@ -241,6 +241,38 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The front's hem: a hem line to the centre front and the hem allowance below it (a Waist Length dress's Classic skirt
+    ''' drew neither, a jacket no allowance: the hem routines took this program's garment numbers for other product lines).
+    ''' </summary>
+    <Theory>
+    <InlineData(modGlobals.Garment.eDresses, "frmDresses", "optBodLength1,tabSkirt,optDressSkirt1")>
+    <InlineData(modGlobals.Garment.eJackets, "frmJackets", "optStyle1")>
+    Public Sub FrontHemHasItsLineAndAllowance(iGarment As Integer, sForm As String, sPicks As String)
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = iGarment
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = sForm)
+        For Each sPick In sPicks.Split(","c)
+            Pick(frm, sPick)
+        Next
+        ' The hem-coloured lines level across to the centre front (x = 0).
+        Dim cad = modGlobals.gActiveCAD
+        Dim ys As New List(Of Double)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim r, g, b As Integer, x1, y1, x2, y2 As Double
+            cad.GetColorRGB(h, r, g, b)
+            If System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colHemlineSeam.ToArgb() AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) AndAlso y1 = y2 AndAlso Math.Round(x2, 6) = 0 Then ys.Add(y1)
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(2, ys.Distinct().Count())
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ClassicBlouseFrontHasItsCentreFrontAndSkirtsDraftOnTheLowerLayers()
         Dim oForms = SloperTests.OpenChart()
