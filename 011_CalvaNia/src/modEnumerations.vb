@@ -44,12 +44,12 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum BodiceMarkingLayers
-        lFront = lyUFront
-        lBack = lyUBack
-        lSFront = lyUSFront
-        lSBack = lyUSBack
-        lCFront = lyUCFront
-        lCBack = lyUCBack
+        lFront = lyLFront
+        lBack = lyLBack
+        lSFront = lyLSFront
+        lSBack = lyLSBack
+        lCFront = lyLCFront
+        lCBack = lyLCBack
     End Enum
 
     Friend Enum BodySide

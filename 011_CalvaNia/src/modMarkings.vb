@@ -3005,9 +3005,12 @@ Module modMarkings
         ' an earlier case's value is taken by that earlier case. A combination with no assignment
         ' leaves the caller's iLayerNum and LayerColor as passed, and those are made current
         ' unchanged.
+        ' A dress's skirt (component flag 5) takes a skirt's lower layers, where the first-commit skirt
+        ' drafts of a dress name, seam and separate it; the dress's bodice keeps the dress's upper layers.
+        Dim iGarmentType As Integer = If(giGarmentType = eGarmentType.Dress And giComponentFlag = 5, eGarmentType.Skirt, giGarmentType)
         Select Case iPattern
             Case Sloper.Front
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, Garment.eSlopers
                         Select Case udtStyleText.UStyle
                             ' The fitting skirt and pants styles of a dress go on the lower
@@ -3061,7 +3064,7 @@ Module modMarkings
                         LayerColor = colLFront
                 End Select
             Case Sloper.Back
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, Garment.eSlopers
                         Select Case udtStyleText.UStyle
                             Case "Fitting Skirt", "Fitting Pants"  'Muslin
@@ -3104,7 +3107,7 @@ Module modMarkings
                 End Select
 
             Case Sloper.FrontSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         Select Case giComponentFlag
                             Case eComponentFlag.FullLining
@@ -3151,7 +3154,7 @@ Module modMarkings
                         LayerColor = colLSFront
                 End Select
             Case Sloper.BackSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         iLayerNum = eaLayers.U_BACK_SIDE
                         LayerColor = colUSBack
@@ -3185,7 +3188,7 @@ Module modMarkings
                 End Select
 
             Case Sloper.FrontCenter
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         iLayerNum = eaLayers.U_FRONT_CENTER
                         LayerColor = colUCFront
@@ -3218,7 +3221,7 @@ Module modMarkings
                         LayerColor = colLCFront
                 End Select
             Case Sloper.BackCenter
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Dress, eGarmentType.UnitedFrontBack, eGarmentType.SlantSeam, eGarmentType.Jumpsuit, eGarmentType.Cowl, eGarmentType.Petticoat, Garment.eSlopers, Garment.eBlouses, Garment.eJackets, Garment.eSheaths, Garment.eAccessory, Garment.eHistoric
                         iLayerNum = eaLayers.U_BACK_CENTER
                         LayerColor = colUCBack
@@ -3251,7 +3254,7 @@ Module modMarkings
                         LayerColor = colLCBack
                 End Select
             Case Sloper.FrontSubSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Lehenga
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"
@@ -3281,7 +3284,7 @@ Module modMarkings
                         LayerColor = colLSSFront
                 End Select
             Case Sloper.BackSubSide
-                Select Case giGarmentType
+                Select Case iGarmentType
                     Case eGarmentType.Lehenga
                         Select Case udtStyleText.UStyle
                             Case "Lehenga Skirt"

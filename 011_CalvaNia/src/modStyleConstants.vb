@@ -228,10 +228,10 @@ Module modStyleConstants
     Friend Const idFacingBack As Integer = 4
 
     ' modSkirtStyles.9.vb
-    Friend Const sewLeftFront As Integer = 1
-    Friend Const layerFrontFacings As Integer = 2
-    Friend Const sewRightFront As Integer = 3
-    Friend Const sewWrapFacingFront As Integer = 4
-    Friend Const sewLeftBack As Integer = 5
+    Friend Const sewLeftFront As Integer = lyLFront
+    Friend Const layerFrontFacings As Integer = Sloper.FrontSide
+    Friend Const sewRightFront As Integer = lyLSFront
+    Friend Const sewWrapFacingFront As Integer = lyFacingFront
+    Friend Const sewLeftBack As Integer = lyLBack
 
 End Module

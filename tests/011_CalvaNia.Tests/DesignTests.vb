@@ -226,8 +226,8 @@ Public Class DesignTests
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             Dim x1, y1, x2, y2 As Double
-            If cad.GetTextString(h) = "" AndAlso cad.GetLayer(h) = lyUFront AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xFront = Math.Min(xFront, x1)
-            If cad.GetTextString(h) = "" AndAlso cad.GetLayer(h) = lyUBack AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xBack = Math.Min(xBack, x1) : xBackMax = Math.Max(xBackMax, x2)
+            If cad.GetTextString(h) = "" AndAlso cad.GetLayer(h) = lyLFront AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xFront = Math.Min(xFront, x1)
+            If cad.GetTextString(h) = "" AndAlso cad.GetLayer(h) = lyLBack AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xBack = Math.Min(xBack, x1) : xBackMax = Math.Max(xBackMax, x2)
             If cad.GetTextString(h) = "Pattern: Skirt Back" AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then xName = x1
             sNames &= cad.GetTextString(h) & ";"
             bMore = cad.Next(h)
@@ -237,6 +237,47 @@ Public Class DesignTests
         Assert.Contains("Pattern: Skirt Back;", sNames)
         Assert.InRange(xName, xBack, xBackMax)
         Assert.True(xBackMax < xFront, "back " & xBack & ".." & xBackMax & " over the front from " & xFront)
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A dress's skirt pieces are named and seamed on the layer their outline is drawn on (the skirt's lower layers),
+    ''' Waist Length Classic and Empire Yoked's lower skirt alike: every name lies within its own layer's piece.
+    ''' </summary>
+    <Theory>
+    <InlineData("optBodLength1", "optDressSkirt1")>
+    <InlineData("optBodLength3", "optDressSkirt6")>
+    Public Sub DressSkirtPiecesAreNamedOnTheirOutlinesLayer(sLength As String, sSkirt As String)
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmDresses")
+        modStructures.udtText.PrintText = True
+        For Each sPick In {sLength, "tabSkirt", sSkirt}
+            Pick(frm, sPick)
+        Next
+        Dim cad = modGlobals.gActiveCAD
+        Dim pieces As New Dictionary(Of Integer, Double()), names As New List(Of Tuple(Of Integer, Double, Double))
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            Dim l As Integer = cad.GetLayer(h)
+            If cad.GetEntityExtents(h, x1, y1, x2, y2) AndAlso cad.GetTextString(h) = "" Then
+                Dim b = If(pieces.ContainsKey(l), pieces(l), {x1, y1, x2, y2})
+                pieces(l) = {Math.Min(b(0), x1), Math.Min(b(1), y1), Math.Max(b(2), x2), Math.Max(b(3), y2)}
+            ElseIf cad.GetTextString(h).StartsWith("Pattern: ") Then
+                names.Add(Tuple.Create(l, x1, y1))
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Contains(names, Function(n) n.Item1 = lyLFront)
+        Assert.Contains(names, Function(n) n.Item1 = lyLBack)
+        For Each n In names
+            Assert.True(pieces.ContainsKey(n.Item1) AndAlso n.Item2 >= pieces(n.Item1)(0) AndAlso n.Item2 <= pieces(n.Item1)(2) AndAlso n.Item3 >= pieces(n.Item1)(1) AndAlso n.Item3 <= pieces(n.Item1)(3), "name on layer " & n.Item1 & " off its piece")
+        Next
         frm.Dispose()
         oForms.frmMain.Dispose()
     End Sub
