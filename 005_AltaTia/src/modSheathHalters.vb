@@ -317,6 +317,7 @@ Partial Module modSheathHalters
             Depth = (udtMeas.Cf / 3) * 2
 
             If udtStyle.WaistFit = CONST_STRAIGHT_WAIST Then FSideWaist.X = SideBottom.X
+            If giGarmentType = CONST_GOWN Then Call GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
 
             Call DrawNeckLineFront(FrontFinLength, HemAllowance, CONST_FRONT_PIECE, colUFront)
 
@@ -413,6 +414,7 @@ Partial Module modSheathHalters
 
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
         BSideWaist.Y = 0
+        If giGarmentType = CONST_GOWN Then Call GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
 
         Call Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
@@ -473,8 +475,8 @@ Partial Module modSheathHalters
 
 
         ' A straight waist puts the side waist directly below the underarm, giving a vertical side
-        ' seam.
-        If udtStyle.WaistFit = CONST_STRAIGHT_WAIST Then BSideWaist.X = BArmDepth.X
+        ' seam; a jumpsuit's stays at GetBackSideWaist's, where its pant meets it.
+        If udtStyle.WaistFit = CONST_STRAIGHT_WAIST And giGarmentType <> CONST_GOWN Then BSideWaist.X = BArmDepth.X
 
         Call AddLineBP(BArmDepth, BSideWaist)
         gdpBArmDepth.Y = BArmDepth.Y
@@ -591,6 +593,7 @@ Partial Module modSheathHalters
         ' 9.25) = -10.75.
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
         BSideWaist.Y = 0
+        If giGarmentType = CONST_GOWN Then Call GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
 
         ' The back underarm point is moved along the line from the side waist, at the front side
         ' seam length. This keeps the back side seam equal to the front one, so the front routine

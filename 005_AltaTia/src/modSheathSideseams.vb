@@ -157,8 +157,8 @@ Partial Module modSheathSideseams
                                 Select Case udtStyle.WaistFit
                                     Case 3  'expanded armhole
                                         ' Only X is aligned, which makes the seam vertical before
-                                        ' it is measured and drawn.
-                                        FSideWaist.X = FArmDepth.X
+                                        ' it is measured and drawn (not a jumpsuit's, whose pant meets it).
+                                        If giGarmentType <> CONST_GOWN Then FSideWaist.X = FArmDepth.X
                                         gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
                                         AddLineBP(FArmDepth, FSideWaist)
                                         DrawDiamondMarking(FSideWaist)
@@ -229,7 +229,7 @@ Partial Module modSheathSideseams
                 '****Select Case for all other Tops**** ********************
                 Select Case udtStyle.WaistFit
                     Case 3  'sweeps in hem x2
-                        BSideWaist.X = BArmDepth.X
+                        If giGarmentType <> CONST_GOWN Then BSideWaist.X = BArmDepth.X
                         Select Case udtStyle.HemlineSweep
                             Case 2
                                 'no need to calculate BSideWaist.X-the side waist is the same as the side hem

@@ -478,7 +478,8 @@ Public Class ScreenControlTests
     ''' theirs, and 0.11 at an Unfitted side waist, which their side bust dart moved); at Unfitted the
     ''' Classic front, back and side back meet their pants there too (they were open 0.75), and the
     ''' Toddlers Jumpsuit back its bodice (its seam allowance, iEnds 4, overlaps itself at the side
-    ''' waist and centre, as the front's does). The Halter, which offers no
+    ''' waist and centre, as the front's does), and the Jumpsuits Halter front and back (their side waist
+    ''' was moved in 0.49 and 0.55 from the pant's). The Halter, which offers no
     ''' front styleline, is drawn with the front and back of the other styles (it lay on layers 3 and
     ''' 11, its skirt apart from its bodice) and its front has its armhole; its tie (for a neckline
     ''' other than the halter ones) lies on the straps layer 140 with its seam allowance; its Back
@@ -540,7 +541,7 @@ Public Class ScreenControlTests
     <InlineData(5, "optStyle9,optBodLength0", "optFDarts1", "optBDarts0", "100,102,104")>
     <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts0", "100,104")>
     <InlineData(5, "optStyle1,optBodLength0", "optFDarts0", "optBDarts1", "100,104,105")>
-    <InlineData(5, "optStyle5,optBodLength0", "optWaistFit3", "optBDarts0", "100,104,140", 4)>
+    <InlineData(5, "optStyle5,optBodLength0", "optWaistFit3", "optBDarts0", "100,104,140")>
     <InlineData(5, "optStyle1,optBodLength1,optWaistFit3", "optPStyle2", "tbSave", "100,104,108,109,112,113")>
     <InlineData(14, "optStyle27", "optPantLength3", "optPantLength5", "100,104", 4)>
     <InlineData(2, "optStyle16", "optFNeck1", "optBDarts1", "100,104,105", 2, True)>
