@@ -215,9 +215,9 @@ Module modStyleConstants
 
     ' modDrawHemAllowances.vb
     Friend Const eFrontSection As Integer = 1
-    Friend Const eFrontFourthSection As Integer = 2
-    Friend Const eBackSection As Integer = 3
-    Friend Const eBackFifthSection As Integer = 4
+    Friend Const eFrontFourthSection As Integer = Sloper.FrontSide
+    Friend Const eBackSection As Integer = Sloper.Back
+    Friend Const eBackFifthSection As Integer = Sloper.BackSide
     Friend Const eFrontFifthSection As Integer = 5
     Friend Const eBackSixthSection As Integer = 6
 

@@ -275,11 +275,13 @@ Public Class DesignTests
 
     ''' <summary>
     ''' A dress's skirt pieces are named and seamed on the layer their outline is drawn on (the skirt's lower layers),
-    ''' Waist Length Classic and Empire Yoked's lower skirt alike: every name lies within its own layer's piece.
+    ''' Waist Length Classic, Empire Yoked's lower skirt and Drop Gored's side panels alike: every name lies within its own
+    ''' layer's piece, and no layer (a hem allowance drawn apart from its piece) is left without a name.
     ''' </summary>
     <Theory>
     <InlineData("optBodLength1", "optDressSkirt1")>
     <InlineData("optBodLength3", "optDressSkirt6")>
+    <InlineData("optBodLength4", "optDressSkirt5")>
     Public Sub DressSkirtPiecesAreNamedOnTheirOutlinesLayer(sLength As String, sSkirt As String)
         Dim oForms = SloperTests.OpenChart()
         modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
@@ -310,6 +312,7 @@ Public Class DesignTests
         For Each n In names
             Assert.True(pieces.ContainsKey(n.Item1) AndAlso n.Item2 >= pieces(n.Item1)(0) AndAlso n.Item2 <= pieces(n.Item1)(2) AndAlso n.Item3 >= pieces(n.Item1)(1) AndAlso n.Item3 <= pieces(n.Item1)(3), "name on layer " & n.Item1 & " off its piece")
         Next
+        Assert.True(pieces.Keys.All(Function(l) names.Any(Function(n) n.Item1 = l)), "layers " & String.Join(",", pieces.Keys) & " not all named")
         frm.Dispose()
         oForms.frmMain.Dispose()
     End Sub
