@@ -133,13 +133,13 @@ Module modStyleConstants
 
     ' modSlackStyles.8.vb
 
-    ' modJacketLinings.vb
-    Friend Const Facing_F_LAYER As Integer = 1
-    Friend Const Facing_SIDE_F_LAYER As Integer = 2
+    ' modJacketLinings.vb: the lining pieces take the facing layers their skirts and hems are drawn on.
+    Friend Const Facing_F_LAYER As Integer = lyFacingFront
+    Friend Const Facing_SIDE_F_LAYER As Integer = lyFacingSideFront
     Friend Const FULL_CIRCLE As Integer = 3
     Friend Const NO_FULLNESS As Integer = 4
-    Friend Const Facing_SIDE_B_LAYER As Integer = 5
-    Friend Const Facing_B_LAYER As Integer = 6
+    Friend Const Facing_SIDE_B_LAYER As Integer = lyFacingSideBack
+    Friend Const Facing_B_LAYER As Integer = lyFacingBack
     Friend Const UCLOSURE_CF_WRAP As Integer = 7
 
     ' modCollectionsFacings.vb

@@ -317,6 +317,40 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Jackets Classic with Lining and Facings: the lining front and back are named on the layers their hems and
+    ''' hem allowances are drawn on.
+    ''' </summary>
+    <Fact>
+    Public Sub JacketLiningPiecesAreNamedWithTheirHemAllowance()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eJackets
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmJackets")
+        modStructures.udtText.PrintText = True
+        For Each sPick In {"optStyle1", "tabCollar", "optLining2"}
+            Pick(frm, sPick)
+        Next
+        Dim cad = modGlobals.gActiveCAD
+        Dim names As New List(Of String), hems As New List(Of Integer)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim r, g, b As Integer
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetTextString(h).StartsWith("Pattern: ") Then names.Add(cad.GetLayer(h) & " " & cad.GetTextString(h))
+            If System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colHemlineSeam.ToArgb() Then hems.Add(cad.GetLayer(h))
+            bMore = cad.Next(h)
+        Loop
+        Assert.Contains(lyFacingSideFront & " Pattern: Lining Front", names)
+        Assert.Contains(lyFacingBack & " Pattern: Lining Back", names)
+        Assert.Contains(lyFacingSideFront, hems)
+        Assert.Contains(lyFacingBack, hems)
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub ClassicBlouseFrontHasItsCentreFrontAndSkirtsDraftOnTheLowerLayers()
         Dim oForms = SloperTests.OpenChart()
