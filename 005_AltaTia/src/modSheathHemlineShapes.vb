@@ -302,6 +302,15 @@ Module modSheathHemlineShapes
                                         SideBackFinLength = -udtSetting.SkirtFinLength
                                         HemAllowance = udtSetting.HemWidth
                                 End Select
+                            Case Else
+                                ' The Halter is drawn whole at Drop Length: its hem at the dress length, as at Dress Length.
+                                If udtStyleText.UStyle = "Halter" Then
+                                    FrontFinLength = -udtSetting.FinLength
+                                    SideFrontFinLength = -udtSetting.FinLength
+                                    BackFinLength = -udtSetting.FinLength
+                                    SideBackFinLength = -udtSetting.FinLength
+                                    HemAllowance = udtSetting.HemWidth
+                                End If
                         End Select
 
                 End Select
