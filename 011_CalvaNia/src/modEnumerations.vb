@@ -274,7 +274,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumLowerStyle
-        Classic = 0
+        Classic = 1
     End Enum
 
     Friend Enum EnumLowerWaistline
@@ -302,11 +302,11 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumNumberOfGores
-        SixGore = 0
+        SixGore = 1
     End Enum
 
     Friend Enum EnumNumberOfTiers
-        ThreeTiers = 0
+        ThreeTiers = 1
     End Enum
 
     Friend Enum EnumPantDarts
@@ -371,7 +371,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumTrainHemline
-        Straight = 0
+        Straight = 1
     End Enum
 
     Friend Enum EnumTrainStyle
@@ -402,7 +402,7 @@ Partial Module modEnumerations
     End Enum
 
     Friend Enum EnumYokeSeam
-        Armhole = 0
+        Armhole = 1
     End Enum
 
     Friend Enum EnumYokeStyle

@@ -275,13 +275,16 @@ Public Class DesignTests
 
     ''' <summary>
     ''' A dress's skirt pieces are named and seamed on the layer their outline is drawn on (the skirt's lower layers),
-    ''' Waist Length Classic, Empire Yoked's lower skirt and Drop Gored's side panels alike: every name lies within its own
+    ''' Waist Length Classic, Empire Yoked's lower skirt and Drop Gored's side panels alike, and Waist Length Gored and Tiered at
+    ''' the screen's default count (which drew no gores, and flat tiers): every name lies within its own
     ''' layer's piece, and no layer (a hem allowance drawn apart from its piece) is left without a name.
     ''' </summary>
     <Theory>
     <InlineData("optBodLength1", "optDressSkirt1")>
     <InlineData("optBodLength3", "optDressSkirt6")>
     <InlineData("optBodLength4", "optDressSkirt5")>
+    <InlineData("optBodLength1", "optDressSkirt5")>
+    <InlineData("optBodLength1", "optDressSkirt12")>
     Public Sub DressSkirtPiecesAreNamedOnTheirOutlinesLayer(sLength As String, sSkirt As String)
         Dim oForms = SloperTests.OpenChart()
         modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
