@@ -303,8 +303,8 @@ Module modSheathHemlineShapes
                                         HemAllowance = udtSetting.HemWidth
                                 End Select
                             Case Else
-                                ' The Halter is drawn whole at Drop Length: its hem at the dress length, as at Dress Length.
-                                If udtStyleText.UStyle = "Halter" Then
+                                ' The Halter and the Sundress are drawn whole at Drop Length: their hem at the dress length, as at Dress Length.
+                                If udtStyleText.UStyle = "Halter" Or udtStyleText.UStyle = "Sundress" Then
                                     FrontFinLength = -udtSetting.FinLength
                                     SideFrontFinLength = -udtSetting.FinLength
                                     BackFinLength = -udtSetting.FinLength

@@ -637,6 +637,34 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Dresses Sundress at Drop Length, drawn whole as at Dress Length, after a Jumpsuits Sundress: its centre
+    ''' front and back run down to the dress's hem at -14, as its sides do (they stopped at the jumpsuit's
+    ''' -HipDepth / 2, or at the waist on a fresh start: the lengths the last Sundress draft left).
+    ''' </summary>
+    <Fact>
+    Public Sub SundressAtDropLengthRunsToItsHem()
+        Dim frm = OpenScreen(5)
+        Click(Field(frm, "optStyle6"))
+        CloseAll(frm)
+        frm = OpenScreen(3)
+        For Each sName In {"optStyle6", "optBodLength4"}
+            OpenTab(Field(frm, sName))
+            Click(Field(frm, sName))
+        Next
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim lstLines As New List(Of String)
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then lstLines.Add(cad.GetLayer(h) & " " & x0 & "," & y0 & " " & x1 & "," & y1)
+            bMore = cad.Next(h)
+        Loop
+        Assert.Contains("100 0,-14 0,7.08", lstLines)
+        Assert.Contains("104 -18,7.08 -18,-14", lstLines)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Dresses Drop Length and Skirts Yoked: each skirt back piece (112 to 114) lies clear of every front
     ''' piece (108 to 110). The backs moved by the bodice back's offset: 10 Gore's 114 lay on 110, 8 Gore
     ''' Flared's 113 over 109, Flared's and Draped's 112 over 108.
