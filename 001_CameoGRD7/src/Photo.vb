@@ -6,7 +6,8 @@ Public Class Photo
         Dim g As Graphics = Graphics.FromImage(bm)
         isourcePhoto.SetResolution(96.0F, 96.0F)
         g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
-        g.DrawImage(bm, 0, 0, newSize.Width, newSize.Height)
+        g.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        g.Dispose()
 
         Return bm
 
@@ -17,7 +18,8 @@ Public Class Photo
         Dim g As Graphics = Graphics.FromImage(bm)
         iSourcePhoto.SetResolution(96.0F, 96.0F)
         g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
-        g.DrawImage(bm, 0, 0, newSize.Height, newSize.Width)
+        g.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
+        g.Dispose()
 
         Return bm
 
