@@ -85,10 +85,11 @@ Module modPantStyles
             FHip = HipCir / 4
             FWaist = WaistCir / 4
             FCrotchExt = FHip
-            ' With no darts only FDart is zeroed, and SDart and BDart keep whatever values these
-            ' module fields last held.
+            ' With no darts FDart and SDart are zeroed, and BDart keeps whatever value this
+            ' module field last held.
             If modStructures.udtPatterns.NumDarts(modGlobals.giPieceCounter) = 0 Then
                 FDart = 0
+                SDart = 0
             Else
                 modStyleCalc.CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -218,6 +219,7 @@ Module modPantStyles
             Bhip4 = BHip / 4    ' Hip on BodyType FLine
             If modStructures.udtPatterns.NumDarts(modGlobals.giPieceCounter) = 0 Then
                 BDart = 0
+                SDart = 0
             Else
                 modStyleCalc.CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -443,13 +445,14 @@ Module modPatternsDBRecords
         Dim cnStyles As New SqlServerCe.SqlCeConnection(gsStylesData)
         Dim strSQL As String = ""
         Dim tblStyles As New DataTable
+        Dim daStylesLoad As SqlServerCe.SqlCeDataAdapter = Nothing
 
         Try
             strSQL = "SELECT * FROM Styles " &
                 "WHERE StyleNum = @StyleNum AND BodyType = @BodyType"
 
             Dim rowStyles As DataRow
-            Dim daStylesLoad As New SqlServerCe.SqlCeDataAdapter(strSQL, cnStyles)
+            daStylesLoad = New SqlServerCe.SqlCeDataAdapter(strSQL, cnStyles)
             ' Appending "" passes an empty string instead of Nothing when StyleNum is unset.
             daStylesLoad.SelectCommand.Parameters.AddWithValue("@StyleNum", udtStyle.StyleNum & "")
             daStylesLoad.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
@@ -549,6 +552,11 @@ Module modPatternsDBRecords
             GeneralError(sProcName, ex)
         Finally
             tblStyles.Dispose()
+            If daStylesLoad IsNot Nothing Then
+                daStylesLoad.SelectCommand.Dispose()
+                daStylesLoad.Dispose()
+            End If
+            cnStyles.Dispose()
         End Try
     End Sub
 End Module
