@@ -8,7 +8,8 @@ Partial Public Class frmCreateMGRTable
             For i = 0 To 19
                 If txtSize(i) IsNot Nothing Then
                     txtSize(i).Text = ""
-
+                    txtSize(i).Font = New Font(txtSize(i).Font, FontStyle.Regular)
+                    txtSize(i).ForeColor = Color.Black
                 End If
                 If cboInc(i) IsNot Nothing Then
                     cboInc(i).Properties.Items.Clear()
@@ -74,8 +75,8 @@ Partial Public Class frmCreateMGRTable
                     If lblSizeTo(i).Text = udtSizeRange.BaseSizeName Then
 
                         If i <> 0 Then
-                            lblSizeTo(i - 1).ForeColor = Color.DarkBlue
-                            lblSizeTo(i - 1).Font = New Font(lblSizeTo(i).Font, FontStyle.Bold)
+                            lblSizeTo(i).ForeColor = Color.DarkBlue
+                            lblSizeTo(i).Font = New Font(lblSizeTo(i).Font, FontStyle.Bold)
                         Else
                             lblSizeTo(i).ForeColor = Color.DarkBlue
                             lblSizeTo(i).Font = New Font(lblSizeTo(i).Font, FontStyle.Bold)
@@ -367,7 +368,7 @@ Partial Public Class frmCreateMGRTable
             End If
 
             ' The flag has to stay True across both the master table insert and CopyMGRTable. If
-            ' either one throws, control jumps to Catch and the flag is left True.
+            ' either one throws, control jumps to Catch, which turns the flag off.
             gbCopyTableFlag = True              'Turns on copy table flag. Makes sure that the table's incremenets remained unchanged.
             ' The new name is entered in the master table before the table data is copied under
             ' it.
@@ -382,6 +383,7 @@ Partial Public Class frmCreateMGRTable
             iResponse = CustomBox(sMsg, 1)
 
         Catch ex As Exception
+            gbCopyTableFlag = False
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name(), ex)
         End Try
     End Sub
