@@ -174,7 +174,7 @@ Public Class frmEdit
             Case 2100, 2101
 
             ' Zoom command IDs go to the zoom handler and do not replace the current user tool.
-            Case 2270, 2273
+            Case 2270, 2271, 2272, 2273
                 glCurrZoomTool = CommandID
                 ProcessZoomCommands()
 
@@ -529,9 +529,9 @@ Public Class frmEdit
             btnLabels.Enabled = False
         ElseIf btnNest.Caption = "ReNest" Then
             'Reset pattern to the original location
+            If bRegroupFlag Then ReGroupPattern()
             bSelectAllFlag = True
 
-            If bRegroupFlag Then ReGroupPattern()
             bFlag = gActiveCAD.DeSelectAll()
 
             For lStart = 0 To udtPatterns.NumPieces - 1
