@@ -582,9 +582,11 @@ Public Class frmGradeStyle
             Exit Sub
         Else
             Try
-                ' Only the size columns 3 to SizeCount + 2 are checked. Text that CDbl cannot read
+                ' Only the size columns are checked: 1 to SizeCount for method 1, otherwise 3 to
+                ' SizeCount + 2. Text that CDbl cannot read
                 ' raises and is reported through GeneralError for that cell.
-                If e.Column.AbsoluteIndex > 2 And e.Column.AbsoluteIndex < udtRuleTable.SizeCount + 3 Then
+                Dim iFirstSize As Integer = If(udtRuleTable.GradeMethod = 1, 1, 3)
+                If e.Column.AbsoluteIndex >= iFirstSize And e.Column.AbsoluteIndex < udtRuleTable.SizeCount + iFirstSize Then
                     If System.DBNull.Value.Equals(e.CellValue) = False Then
                         str = e.CellValue.ToString()
                         If str <> "" Then
@@ -617,7 +619,7 @@ Public Class frmGradeStyle
 
             udtGlobal.StyleType = 2
             Select Case udtRuleTable.GradeMethod
-                Case 2
+                Case 2, 3
                     udtGlobal.GradingType = 3
                 Case 1
                     udtGlobal.GradingType = 2
@@ -653,6 +655,7 @@ Public Class frmGradeStyle
 
         Dim row As DataRow
         Dim iLoop As Integer = 0
+        Dim iReversed(udtRuleTable.SizeCount + 3) As Integer
         ' With no focused data row, row is Nothing and the first access goes to the Catch.
         row = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Try
@@ -665,14 +668,13 @@ Public Class frmGradeStyle
                 ElseIf CInt(row(iLoop)) > 0 Then
                     row(iLoop) = 0 - CInt(row(iLoop))
                 End If
-                ' This overwrites the buffer btnCopy uses, so if a copy is pending, the next Paste
-                ' writes this row's reversed values.
-                gsCopyRule(iLoop) = CInt(row(iLoop))  'copy row record to an array
+                ' A local array is used so that a copy pending in btnCopy's buffer is kept.
+                iReversed(iLoop) = CInt(row(iLoop))  'copy row record to an array
             Next iLoop
 
             'paste row record to same table
             For iLoop = 3 To udtRuleTable.SizeCount + 2
-                row(iLoop) = gsCopyRule(iLoop)
+                row(iLoop) = iReversed(iLoop)
             Next iLoop
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
@@ -685,6 +687,7 @@ Public Class frmGradeStyle
         Dim row As DataRow
         Dim iLoop As Integer = 0
         row = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        If row Is Nothing Then Exit Sub
 
         ' One button alternates between Copy and Paste. Only the size columns 3 to SizeCount + 2
         ' are copied, and Paste writes into whichever row has focus at that moment.
@@ -900,7 +903,8 @@ Public Class frmGradeStyle
     ''' on unchanged.
     ''' </summary>
     Private Sub cboTextHeight_ItemClick(sender As Object, e As EventArgs) Handles cboTextHeight.EditValueChanged
-        Dim dValue As Double = cboTextHeight.EditValue
+        Dim dValue As Double
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dValue) Then Exit Sub
         Select Case udtGlobal.iUnits
             Case 1
                 Select Case dValue
