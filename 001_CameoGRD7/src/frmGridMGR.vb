@@ -174,8 +174,7 @@ Public Class frmGridMGR
                             Column.OptionsColumn.AllowEdit = False
                             Column.OptionsColumn.AllowFocus = False
                             Column.AppearanceCell.ForeColor = Color.ForestGreen
-                            Column.AppearanceCell.Font = New Font(Column.AppearanceCell.Font, FontStyle.Bold)
-                            Column.AppearanceCell.Font = New Font("Verdana", 10)
+                            Column.AppearanceCell.Font = New Font("Verdana", 10, FontStyle.Bold)
                         End If
                         Column.SortOrder = DevExpress.Data.ColumnSortOrder.None
                         Column.Width = 75
@@ -184,7 +183,7 @@ Public Class frmGridMGR
                         Column.AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
                         Column.AppearanceHeader.Font = New Font(Column.AppearanceHeader.Font, FontStyle.Bold)
                         Column.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-                        Column.AppearanceCell.Font = New Font("Verdana", 10)
+                        Column.AppearanceCell.Font = New Font("Verdana", 10, If(i - 1 = udtRuleTable.iBaseSize, FontStyle.Bold, FontStyle.Regular))
                     End If
                 Next i
 
@@ -260,13 +259,14 @@ Public Class frmGridMGR
             ' The command builder generates INSERT, UPDATE and DELETE commands from the same
             ' SELECT used to load the grid. Generating UPDATE and DELETE commands requires a
             ' primary key on the table.
-            Dim Adapter As New SqlCeDataAdapter(strSQL, Connection)
-            ' Constructing the builder attaches it to the adapter; the variable is never read.
-            Dim builder As New SqlCeCommandBuilder(Adapter)
-            ' Only changed rows are sent. Afterwards the rows are accepted, so the next save sends
-            ' only later edits.
-            Adapter.Update(SourceDataSet)
-            Adapter.Dispose()
+            Using Adapter As New SqlCeDataAdapter(strSQL, Connection)
+                ' Constructing the builder attaches it to the adapter; the variable is never read.
+                Using builder As New SqlCeCommandBuilder(Adapter)
+                    ' Only changed rows are sent. Afterwards the rows are accepted, so the next
+                    ' save sends only later edits.
+                    Adapter.Update(SourceDataSet)
+                End Using
+            End Using
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try
