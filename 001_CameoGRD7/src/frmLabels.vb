@@ -67,7 +67,7 @@ Public Class frmLabels
                 ' shows it again.
                 If gsPatternLabels(i) <> "" Then
                     txtLabel(i).Text = gsPatternLabels(i)
-                Else
+                ElseIf i = 0 Then
                     txtLabel(0).Text = udtStyle.StyleNum
                 End If
             Next
@@ -174,8 +174,9 @@ Public Class frmLabels
 
             'CREATE ARRAY OF GRADING ATTRIBUTE
             For i = 0 To 9
-                ' giLabelCount counts the non-empty boxes. The write loops read gsPatternLabels
-                ' from index 0 up to that count.
+                ' giLabelCount counts the non-empty boxes. The write loops read all ten entries
+                ' of gsPatternLabels and skip the empty ones.
+                gsPatternLabels(i) = ""
                 If txtLabel(i).Text <> "" Then
                     giLabelCount = giLabelCount + 1
                     gsPatternLabels(i) = Trim(txtLabel(i).Text)    'THIS ARRAY IS USED WHEN SAVING MRI FILE TO SAVE label0 - label9.
@@ -188,6 +189,7 @@ Public Class frmLabels
             gActiveCAD.ExplodeTool()
             gActiveCAD.UnloadUnusedSymbolDefinitions()
             gActiveCAD.PurgeErased()
+            bErrorFlag = gActiveCAD.DeSelectAll     'DESELECT ALL
 
             'FIRST WRITE OUT PATTERN LABELS
             For i = 0 To (udtPatterns.NumPieces - 1)
@@ -227,7 +229,8 @@ Public Class frmLabels
                                     'WRITE OUT ALL LABELS STARTING FROM LABEL 10 
                                     dpStart.X = dpNext.X  'PLACE NEXT TEXT BP JUST BELOW PREVIOUS TEXT
                                     dpStart.Y = dpNext.Y
-                                    For k = 0 To (giLabelCount - 1)
+                                    For k = 0 To 9
+                                        If gsPatternLabels(k) = "" Then Continue For
                                         Call AddTextBP(dpStart, gsPatternLabels(k))
                                         bErrorFlag = gActiveCAD.Last(lResponse)
                                         ' This is string concatenation, not addition. i=2 and j=3
@@ -263,7 +266,8 @@ Public Class frmLabels
                                     dpStart.X = dpNext.X  'PLACE NEXT TEXT BP JUST BELOW PREVIOUS TEXT
                                     dpStart.Y = dpNext.Y
                                     'ADD PATTERN LABELS
-                                    For k = 0 To (giLabelCount - 1)
+                                    For k = 0 To 9
+                                        If gsPatternLabels(k) = "" Then Continue For
                                         Call AddTextBP(dpStart, gsPatternLabels(k))
                                         bErrorFlag = gActiveCAD.Last(lResponse)           'GET HANDLE
                                         lValue = CLng(i + 10 & (50 + j))        'PATTERNNUMBER PLUS SIZE INDEX
@@ -407,7 +411,7 @@ Public Class frmLabels
                 dTextHeight = 0.1
                 Do While dTextHeight <= 3
                     cboHeight.Properties.Items.Add(dTextHeight)
-                    dTextHeight = dTextHeight + 0.1
+                    dTextHeight = Math.Round(dTextHeight + 0.1, 1)
                 Loop
                 cboHeight.Text = "0.5"
 
@@ -452,12 +456,12 @@ Public Class frmLabels
             udtText.TextHeight = (CDbl(cboHeight.Text) / udtGlobal.dUnits)
         End If
 
-        ' Converts udtText.TextAngle in place, so after this call it holds radians.
-        udtText.TextAngle = gActiveCAD.ToRadians(udtText.TextAngle)    'RE-SET ANGLE(I.E CONVERT TO RADIANS)
+        ' udtText.TextAngle holds degrees; it is converted to radians only when passed to the CAD.
+        If txtRotation.Text <> "" Then udtText.TextAngle = CDbl(txtRotation.Text)
 
         gActiveCAD.SetTextFont(-1&, udtText.FontName)
         gActiveCAD.SetTextHeight(-1&, udtText.TextHeight)
-        gActiveCAD.SetTextAngle(-1&, udtText.TextAngle)
+        gActiveCAD.SetTextAngle(-1&, gActiveCAD.ToRadians(udtText.TextAngle))    'CONVERT TO RADIANS
         gActiveCAD.SetColor(-1&, udtText.TextColor)
         ' New text starts on layer 15; cmdApply_Click then moves each label to layer 50 + size
         ' index.
@@ -469,7 +473,7 @@ Public Class frmLabels
     Private Sub chkSelectAll_CheckedChanged(sender As Object, e As EventArgs) Handles chkSelectAll.CheckedChanged
         If bIsLoading = False Then
             For i = 0 To lstPatterns.Items.Count - 1
-                lstPatterns.SetSelected(i, True)
+                lstPatterns.SetSelected(i, chkSelectAll.Checked)
             Next
         End If
     End Sub
@@ -515,7 +519,7 @@ Public Class frmLabels
 
             udtText.TextColor = cboColorEdit.Color
             udtText.FontName = cboFont.Text
-            udtText.TextHeight = CSng(cboHeight.Text)
+            udtText.TextHeight = CSng(cboHeight.Text) / udtGlobal.dUnits
             udtText.TextAngle = CDbl(txtRotation.Text)
 
             ' Persists the values just copied into udtText as the default text settings.
