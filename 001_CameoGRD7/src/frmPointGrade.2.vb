@@ -607,6 +607,8 @@ Partial Public Class frmPointGrade
 
             gsFormFlag = "frmWelcome"
             ShowForm()
+
+            Exit Sub
         End If
 
         If iResponse = gCustomBoxYes Then
