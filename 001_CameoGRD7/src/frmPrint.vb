@@ -185,7 +185,7 @@ Partial Public Class frmPrint
         Select Case CommandID
             ' Zoom command IDs go to the zoom handler and never replace the current user tool. The
             ' space bar therefore still repeats the last drawing command.
-            Case 2270, 2273
+            Case 2270 To 2273
 
                 glCurrZoomTool = CommandID
                 ProcessZoomCommands()
@@ -262,8 +262,6 @@ Partial Public Class frmPrint
                 sMsg = "This program is running in evaluation mode.  This feature has been disabled."
                 iResponse = CustomBox(sMsg, 1)
             Case bOI
-                ' Once either save has run, bSavePatternFlag stays True. After that, neither save
-                ' button writes again while this form is open.
                 If Not bSavePatternFlag Then
                     ' All size layers are shown again first, because lstSizes may have hidden all
                     ' but one.
@@ -279,7 +277,6 @@ Partial Public Class frmPrint
 
                     sMsg = "Style " & udtStyle.StyleNum & " has been saved."
                     iResponse = CustomBox(sMsg, 1)
-                    bSavePatternFlag = True
                 End If
         End Select
     End Sub
@@ -304,7 +301,6 @@ Partial Public Class frmPrint
 
                     sMsg = "Style " & udtStyle.StyleNum & " has been saved as a .DXF formatted file."
                     iResponse = CustomBox(sMsg, 1)
-                    bSavePatternFlag = True
                 End If
         End Select
     End Sub
