@@ -353,9 +353,7 @@ Public Class frmRules
         Try
             ' After the first save, further Save clicks do nothing while this form stays open.
             If bSavedFlag = False Then
-                'update the database record
                 udtPatterns.RulesDone = giPieceCounter + 1
-                UpdateTagsDone()
 
                 'this tells Welcome screen which option, A or B, to default to when the pattern selection screen comes up and the
                 'Modify option is selected
@@ -369,6 +367,15 @@ Public Class frmRules
                 gsSaveFile = gsFilePath & udtStyle.StyleNum & gsFileExt
 
                 Dim bVal As Boolean = gActiveCAD.SaveLAS(gsSaveFile)
+
+                If bVal = False Then
+                    sMsg = "Style " & udtStyle.StyleNum & " could not be saved."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End If
+
+                'update the database record
+                UpdateTagsDone()
 
                 sMsg = "Style " & udtStyle.StyleNum & " has been saved."
                 iResponse = CustomBox(sMsg, 1)
