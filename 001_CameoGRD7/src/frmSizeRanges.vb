@@ -110,7 +110,7 @@ Public Class frmSizeRanges
         Try
             ' Get the size range name.
             If bRangeSelected = True Then
-                udtSizeRange.SizeRangeName = lstSizeRanges.SelectedItem.ToString()
+                udtSizeRange.SizeRangeName = If(lstSizeRanges.SelectedItem Is Nothing, "", lstSizeRanges.SelectedItem.ToString())
             End If
 
             If udtSizeRange.SizeRangeName = "" Then
@@ -302,6 +302,11 @@ Public Class frmSizeRanges
                 Next
 
                 If txtNumSizes.Text <> "" Then
+                    If CInt(txtNumSizes.Text) > 20 Then
+                        sMsg = "Size ranges cannot have more than 20 sizes."
+                        iResponse = CustomBox(sMsg, 1)
+                        Exit Sub
+                    End If
                     udtSizeRange.SizeCount = CInt(txtNumSizes.Text)
                 Else
                     sMsg = "Please enter the number of sizes."
@@ -330,15 +335,6 @@ Public Class frmSizeRanges
                 iResponse = CustomBox(sMsg, 1)
                 Exit Sub
             End If
-
-            ' Check the size names to make sure they contain only legal characters.
-            For i = 0 To udtSizeRange.SizeCount - 1
-                If CheckForInvalidText(txtSize(i).Text) Then
-                    sMsg = "Size names can contain only letters, numbers, and underscores."
-                    iResponse = CustomBox(sMsg, 1)
-                    Exit Sub
-                End If
-            Next
 
             ' Check the range name.
             If txtSizeRangeName.Text = "" Then
@@ -381,6 +377,15 @@ Public Class frmSizeRanges
                 End If
 
             End If
+
+            ' Check the size names to make sure they contain only legal characters.
+            For i = 0 To udtSizeRange.SizeCount - 1
+                If CheckForInvalidText(txtSize(i).Text) Then
+                    sMsg = "Size names can contain only letters, numbers, and underscores."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End If
+            Next
 
             ' Make sure the base size name matches one of the sizes in the range.
             For i = 0 To udtSizeRange.SizeCount - 1
@@ -437,6 +442,7 @@ Public Class frmSizeRanges
                 txtSize(i).Enabled = False
                 udtSizeRange.Sizes(i) = ""
                 cboColor(i).EditValue = Color.Black
+                cboColor(i).Enabled = False
                 udtSizeRange.Colors(i) = Color.Black
             Next
 
