@@ -256,7 +256,9 @@ Public Class frmTagsSetup
                 SetPatternTree((i))
             Next
 
-            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            If tvPatterns.Nodes.Count > 0 Then
+                tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            End If
 
             udtGlobal.GradingType = 1
 
@@ -462,6 +464,7 @@ Public Class frmTagsSetup
             Exit Sub
         End If
         udtShow.ShowGarmentType = cboShowGarment.SelectedItem.ToString()
+        udtStyle.StyleNum = ""
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()
         CAD1.ClearDrawing()
@@ -479,6 +482,7 @@ Public Class frmTagsSetup
         End If
 
         udtShow.ShowSeason = cboShowSeason.SelectedItem.ToString()
+        udtStyle.StyleNum = ""
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()
         CAD1.ClearDrawing()
