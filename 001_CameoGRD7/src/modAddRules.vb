@@ -13,7 +13,17 @@ Module modAddRules
             AddTagIndexes()
             EraseCircle()
 
-            DrawCircle(CInt(glTempHandle(0)))
+            Dim iEntity As Integer
+            Dim jPoint As Integer
+            For iEntity = 0 To giEntityCount - 1
+                For jPoint = 0 To 2
+                    If giPointsDone(iEntity, jPoint) = 0 Then
+                        giPointCounter = jPoint
+                        DrawCircle(CInt(glTempHandle(iEntity)))
+                        Exit Sub
+                    End If
+                Next jPoint
+            Next iEntity
         Catch ex As Exception
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
@@ -37,6 +47,7 @@ Module modAddRules
 
             For iCounter = 0 To iSelectedCount - 1
                 'check for entities in selected array to put into handle array
+                iTempHandleEntityCounter = -1
                 For iEntityCounter = 0 To giEntityCount - 1
                     ' This finds the entity's position in glTempHandle, which is the row used in
                     ' giPointsDone.
@@ -45,6 +56,7 @@ Module modAddRules
                         Exit For
                     End If
                 Next iEntityCounter
+                If iTempHandleEntityCounter < 0 Then Continue For
 
                 ' Rule number text is placed on the rule-modifies layer, apart from the circle's
                 ' layer.
@@ -323,6 +335,9 @@ Module modAddRules
             For iCount = 0 To SelectedCount - 1
                 lKind = gActiveCAD.GetKind(lCurHandle)
                 SelectedHandles(iCount) = lCurHandle
+                CpPoint1 = New Point2d
+                CpPoint2 = New Point2d
+                CpPoint3 = New Point2d
                 Select Case lKind
                     Case eCadEntityType.BAAPOINT
                         GetPointBP(lCurHandle, 0, CpPoint1)
