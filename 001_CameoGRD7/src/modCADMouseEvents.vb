@@ -13,6 +13,7 @@ Module modCADMouseEvents
         Dim p0Rec As Point2d
         Dim p1Rec As Point2d
         Dim lTempKind As Long
+        Dim lSelHandle As Long
 
         Select Case glCurrUserTool
             Case 2133: 'MIRROR TOOL PART TWO
@@ -23,10 +24,14 @@ Module modCADMouseEvents
                 If giClickCount = 0 Then
                     gdpP0.X = X
                     gdpP0.Y = Y
-                    ' The entity under the click point is used, not the current selection, so the
-                    ' kind check applies to what was actually clicked.
+                    ' The entity under the click point is the mirror axis; the kind check applies
+                    ' to every selected entity.
                     glEHandle0 = FindEntityBP(gdpP0)
-                    lTempKind = gActiveCAD.GetKind(glEHandle0)
+                    bRetVal = gActiveCAD.FirstSelected(lSelHandle)
+                    Do While bRetVal AndAlso lTempKind <> 14
+                        lTempKind = gActiveCAD.GetKind(lSelHandle)
+                        bRetVal = gActiveCAD.NextSelected(lSelHandle)
+                    Loop
                     If lTempKind = 14 Then 'GROUPED OBJECT SELECTED
                         sMsg = "Please ungroup selected objects before mirroring."
                         iResponse = CustomBox(sMsg, 1)
