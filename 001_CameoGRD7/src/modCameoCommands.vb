@@ -127,11 +127,11 @@ Module modCameoCommands
                         giUndoLevel -= 1
                         ' The drawing, erased entities and unused symbol definitions are cleared
                         ' first, so the loaded snapshot does not merge with the current entities.
-                        gActiveCAD.ClearDrawing()
-                        gActiveCAD.PurgeErased()
-                        gActiveCAD.UnloadUnusedSymbolDefinitions()
                         Dim sUndoFileName As String = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".las"
                         If IO.File.Exists(sUndoFileName) = True Then
+                            gActiveCAD.ClearDrawing()
+                            gActiveCAD.PurgeErased()
+                            gActiveCAD.UnloadUnusedSymbolDefinitions()
                             bReturnVal = gActiveCAD.LoadLAS(sUndoFileName)
                             gActiveCAD.DeSelectAll()
                             gActiveCAD.ZoomPreviousTool()
@@ -330,7 +330,7 @@ Module modCameoCommands
                         udtText.TextHeight = gActiveCAD.GetTextHeight(lEHandle)
                         udtText.TextAngle = gActiveCAD.GetTextAngle(lEHandle)
                         gActiveCAD.GetColorRGB(lEHandle, lRed, lGreen, lBlue)
-                        udtText.TextColor = Color.FromArgb(CInt(lRed + lGreen + lBlue))
+                        udtText.TextColor = Color.FromArgb(CInt(lRed), CInt(lGreen), CInt(lBlue))
                         GetPointBP(lEHandle, 0, gdpP0)
                         glEHandle0 = lEHandle
                         Exit Do
@@ -533,6 +533,10 @@ Module modCameoCommands
                         ' so that only one length is added per entity.
                         bReturnVal = gActiveCAD.EntityLength(lEHandle, dArea)
                         dLength = 0
+                    ElseIf lELayer = udtToolTypes.SPLINE_CUBIC Then
+                        dLength = 0
+                        bReturnVal = gActiveCAD.EntityLength(lEHandle, dLength)
+                        dArea = 0
                     End If
                     If lELayer = udtToolTypes.LINE OrElse lELayer = udtToolTypes.ARC OrElse lELayer = udtToolTypes.SPLINE_CUBIC Then
                         dTotalArea = dTotalArea + dLength + dArea
