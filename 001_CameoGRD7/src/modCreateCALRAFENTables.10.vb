@@ -82,7 +82,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For dd = cc To (udtRuleTable.iBaseSize - 1)
+					For dd = udtRuleTable.iBaseSize To (cc - 1)
 						Select Case gdSizeIncrements(dd)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -215,7 +215,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For dd = cc To (udtRuleTable.iBaseSize - 1)
+					For dd = udtRuleTable.iBaseSize To (cc - 1)
 						Select Case gdSizeIncrements(dd)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -444,7 +444,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For dd = cc To (udtRuleTable.iBaseSize - 1)
+					For dd = udtRuleTable.iBaseSize To (cc - 1)
 						Select Case gdSizeIncrements(dd)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
