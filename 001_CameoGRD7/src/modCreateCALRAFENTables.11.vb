@@ -83,7 +83,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0.0
                 Else
                     dIncrement = 0.0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -337,7 +337,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0.0
                 Else
                     dIncrement = 0.0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
