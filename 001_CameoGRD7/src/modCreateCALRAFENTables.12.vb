@@ -64,7 +64,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For j = i To udtRuleTable.iBaseSize - 1
+					For j = udtRuleTable.iBaseSize To i - 1
 						Select Case gdSizeIncrements(j)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -167,7 +167,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For j = i To udtRuleTable.iBaseSize - 1
+					For j = udtRuleTable.iBaseSize To i - 1
 						Select Case gdSizeIncrements(j)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -207,7 +207,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For j = i To udtRuleTable.iBaseSize - 1
+					For j = udtRuleTable.iBaseSize To i - 1
 						Select Case gdSizeIncrements(j)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -274,7 +274,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For j = i To udtRuleTable.iBaseSize - 1
+					For j = udtRuleTable.iBaseSize To i - 1
 						Select Case gdSizeIncrements(j)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -339,7 +339,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For j = i To udtRuleTable.iBaseSize - 1
+					For j = udtRuleTable.iBaseSize To i - 1
 						Select Case gdSizeIncrements(j)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -625,7 +625,7 @@ Partial Module modCreateCALRAFENTables
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For j = i To udtRuleTable.iBaseSize - 1
+						For j = udtRuleTable.iBaseSize To i - 1
 							Select Case gdSizeIncrements(j)
 								Case 1, 1.25
 									iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -665,7 +665,7 @@ Partial Module modCreateCALRAFENTables
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For j = i To udtRuleTable.iBaseSize - 1
+						For j = udtRuleTable.iBaseSize To i - 1
 							Select Case gdSizeIncrements(j)
 								Case 1, 1.25
 									iCoor = 0.03125 * udtRuleTable.GradeUnits
