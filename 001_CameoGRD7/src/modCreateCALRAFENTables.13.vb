@@ -55,7 +55,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     'Larger than Base
                     dIncrement = 0
-                    For iSize = iSide To udtRuleTable.iBaseSize - 1
+                    For iSize = udtRuleTable.iBaseSize To iSide - 1
                         Select Case gdSizeIncrements(iSize)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits    '1/32"
@@ -111,7 +111,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     'Larger than Base
                     dIncrement = 0
-                    For iSize = iSide To udtRuleTable.iBaseSize - 1
+                    For iSize = udtRuleTable.iBaseSize To iSide - 1
                         Select Case gdSizeIncrements(iSize)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits    '1/32"
@@ -205,7 +205,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     'Larger than Base
                     dIncrement = 0
-                    For iSize = iSide To udtRuleTable.iBaseSize - 1
+                    For iSize = udtRuleTable.iBaseSize To iSide - 1
                         Select Case gdSizeIncrements(iSize)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits    '1/32"
@@ -297,7 +297,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     'Larger than Base
                     dIncrement = 0
-                    For iSize = iSide To udtRuleTable.iBaseSize - 1
+                    For iSize = udtRuleTable.iBaseSize To iSide - 1
                         Select Case gdSizeIncrements(iSize)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits    '1/32"
@@ -716,7 +716,7 @@ Partial Module modCreateCALRAFENTables
                     Else
                         'Larger than Base
                         dIncrement = 0
-                        For iSize = iSide To udtRuleTable.iBaseSize - 1
+                        For iSize = udtRuleTable.iBaseSize To iSide - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits    '1/32"
@@ -765,7 +765,7 @@ Partial Module modCreateCALRAFENTables
                     Else
                         'Larger than Base
                         dIncrement = 0
-                        For iSize = iSide To udtRuleTable.iBaseSize - 1
+                        For iSize = udtRuleTable.iBaseSize To iSide - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits    '1/32"
