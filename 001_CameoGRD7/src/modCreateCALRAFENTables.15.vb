@@ -64,7 +64,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iCntr2 = iCntr1 To udtRuleTable.iBaseSize - 1
+                    For iCntr2 = udtRuleTable.iBaseSize To iCntr1 - 1
                         Select Case gdSizeIncrements(iCntr2)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -122,7 +122,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iCntr2 = iCntr1 To udtRuleTable.iBaseSize - 1
+                    For iCntr2 = udtRuleTable.iBaseSize To iCntr1 - 1
                         Select Case gdSizeIncrements(iCntr2)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -171,7 +171,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iCntr2 = iCntr1 To udtRuleTable.iBaseSize - 1
+                    For iCntr2 = udtRuleTable.iBaseSize To iCntr1 - 1
                         Select Case gdSizeIncrements(iCntr2)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -217,7 +217,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iCntr2 = iCntr1 To udtRuleTable.iBaseSize - 1
+                    For iCntr2 = udtRuleTable.iBaseSize To iCntr1 - 1
                         Select Case gdSizeIncrements(iCntr2)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -265,7 +265,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iCntr2 = iCntr1 To udtRuleTable.iBaseSize - 1
+                    For iCntr2 = udtRuleTable.iBaseSize To iCntr1 - 1
                         Select Case gdSizeIncrements(iCntr2)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -311,7 +311,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iCntr2 = iCntr1 To udtRuleTable.iBaseSize - 1
+                    For iCntr2 = udtRuleTable.iBaseSize To iCntr1 - 1
                         Select Case gdSizeIncrements(iCntr2)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
