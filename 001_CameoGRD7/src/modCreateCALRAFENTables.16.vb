@@ -57,7 +57,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -122,7 +122,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -175,7 +175,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -218,7 +218,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -260,7 +260,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -302,7 +302,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
