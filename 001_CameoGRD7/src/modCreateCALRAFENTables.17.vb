@@ -48,7 +48,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -101,7 +101,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -147,7 +147,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -189,7 +189,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -236,7 +236,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -278,7 +278,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -382,7 +382,7 @@ Partial Module modCreateCALRAFENTables
                             dIncrement = 0
                         Else
                             dIncrement = 0
-                            For j = i To udtRuleTable.iBaseSize - 1
+                            For j = udtRuleTable.iBaseSize To i - 1
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
                                         iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -455,7 +455,7 @@ Partial Module modCreateCALRAFENTables
                             dIncrement = 0
                         Else
                             dIncrement = 0
-                            For j = i To udtRuleTable.iBaseSize - 1
+                            For j = udtRuleTable.iBaseSize To i - 1
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
                                         iCoor = 0.03125 * udtRuleTable.GradeUnits
