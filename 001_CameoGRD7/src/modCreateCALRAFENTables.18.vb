@@ -60,7 +60,7 @@ Partial Module modCreateCALRAFENTables
                         Else
                             dIncrement = 0
 
-                            For j = iRow To .iBaseSize - 1
+                            For j = .iBaseSize To iRow - 1
 
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
@@ -128,7 +128,7 @@ Partial Module modCreateCALRAFENTables
                         Else
                             dIncrement = 0
 
-                            For j = iRow To .iBaseSize - 1
+                            For j = .iBaseSize To iRow - 1
 
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
@@ -190,7 +190,7 @@ Partial Module modCreateCALRAFENTables
                         Else
                             dIncrement = 0
 
-                            For j = iRow To .iBaseSize - 1
+                            For j = .iBaseSize To iRow - 1
 
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
@@ -247,7 +247,7 @@ Partial Module modCreateCALRAFENTables
                         Else
                             dIncrement = 0
 
-                            For j = iRow To .iBaseSize - 1
+                            For j = .iBaseSize To iRow - 1
 
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
@@ -352,7 +352,7 @@ Partial Module modCreateCALRAFENTables
                         Else
                             dIncrement = 0
 
-                            For j = i To .iBaseSize - 1
+                            For j = .iBaseSize To i - 1
 
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
@@ -430,7 +430,7 @@ Partial Module modCreateCALRAFENTables
                         Else
                             dIncrement = 0
 
-                            For j = i To .iBaseSize - 1
+                            For j = .iBaseSize To i - 1
 
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
