@@ -114,7 +114,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For iSize2 = iSize To udtRuleTable.iBaseSize - 1
+					For iSize2 = udtRuleTable.iBaseSize To iSize - 1
 						Select Case gdSizeIncrements(iSize2)
 							Case 1, 1.25
 								iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -191,7 +191,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For iSize2 = iSize To udtRuleTable.iBaseSize - 1
+					For iSize2 = udtRuleTable.iBaseSize To iSize - 1
 						Select Case gdSizeIncrements(iSize2)
 							Case 1, 1.25
 								iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -270,7 +270,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For iSize2 = iSize To udtRuleTable.iBaseSize - 1
+					For iSize2 = udtRuleTable.iBaseSize To iSize - 1
 						Select Case gdSizeIncrements(iSize2)
 							Case 1, 1.25
 								iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -317,7 +317,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For iSize2 = iSize To udtRuleTable.iBaseSize - 1
+					For iSize2 = udtRuleTable.iBaseSize To iSize - 1
 						Select Case gdSizeIncrements(iSize2)
 							Case 1, 1.25
 								iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -362,7 +362,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For iSize2 = iSize To udtRuleTable.iBaseSize - 1
+					For iSize2 = udtRuleTable.iBaseSize To iSize - 1
 						Select Case gdSizeIncrements(iSize2)
 							Case 1, 1.25
 								iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -408,7 +408,7 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For iSize2 = iSize To udtRuleTable.iBaseSize - 1
+					For iSize2 = udtRuleTable.iBaseSize To iSize - 1
 						Select Case gdSizeIncrements(iSize2)
 							Case 1, 1.25
 								iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
