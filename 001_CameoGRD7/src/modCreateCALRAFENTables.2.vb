@@ -112,7 +112,7 @@ Partial Module modCreateCALRAFENTables
 
                 Else
                     dIncrement = 0
-                    For q = iCnt To udtRuleTable.iBaseSize - 1
+                    For q = udtRuleTable.iBaseSize To iCnt - 1
 
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
@@ -204,7 +204,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0 'Set the jog to a point on the center back line
                 Else
                     dIncrement = 0
-                    For q = iCnt To udtRuleTable.iBaseSize - 1
+                    For q = udtRuleTable.iBaseSize To iCnt - 1
 
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
@@ -354,7 +354,7 @@ Partial Module modCreateCALRAFENTables
 
                 Else
                     dIncrement = 0
-                    For q = iCnt To udtRuleTable.iBaseSize - 1
+                    For q = udtRuleTable.iBaseSize To iCnt - 1
 
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
@@ -421,7 +421,7 @@ Partial Module modCreateCALRAFENTables
 
                 Else
                     dIncrement = 0
-                    For q = iCnt To udtRuleTable.iBaseSize - 1
+                    For q = udtRuleTable.iBaseSize To iCnt - 1
 
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
@@ -537,7 +537,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     dIncrement = 0
 
-                    For q = iCnt To udtRuleTable.iBaseSize - 1
+                    For q = udtRuleTable.iBaseSize To iCnt - 1
 
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
@@ -651,7 +651,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     dIncrement = 0
 
-                    For q = iCnt To udtRuleTable.iBaseSize - 1
+                    For q = udtRuleTable.iBaseSize To iCnt - 1
 
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
@@ -830,7 +830,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     dIncrement = 0
 
-                    For q = iCnt To udtRuleTable.iBaseSize - 1
+                    For q = udtRuleTable.iBaseSize To iCnt - 1
 
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
@@ -1099,7 +1099,7 @@ Partial Module modCreateCALRAFENTables
                     Else
                         dIncrement = 0
 
-                        For q = iCnt To udtRuleTable.iBaseSize - 1
+                        For q = udtRuleTable.iBaseSize To iCnt - 1
 
                             Select Case gdSizeIncrements(q)
                                 Case 1, 1.25
@@ -1167,7 +1167,7 @@ Partial Module modCreateCALRAFENTables
                     Else
                         dIncrement = 0
 
-                        For q = iCnt To udtRuleTable.iBaseSize - 1
+                        For q = udtRuleTable.iBaseSize To iCnt - 1
 
                             Select Case gdSizeIncrements(q)
                                 Case 1, 1.25
