@@ -48,7 +48,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For Index = X To udtRuleTable.iBaseSize - 1
+                    For Index = udtRuleTable.iBaseSize To X - 1
                         dUnits = gdSizeIncrements(Index)
                         If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                             iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -98,7 +98,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For Index = X To udtRuleTable.iBaseSize - 1
+                    For Index = udtRuleTable.iBaseSize To X - 1
                         dUnits = gdSizeIncrements(Index)
                         If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                             iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -183,7 +183,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For Index = X To udtRuleTable.iBaseSize - 1
+                    For Index = udtRuleTable.iBaseSize To X - 1
                         dUnits = gdSizeIncrements(Index)
                         If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                             iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -260,7 +260,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For Index = X To udtRuleTable.iBaseSize - 1
+                    For Index = udtRuleTable.iBaseSize To X - 1
                         dUnits = gdSizeIncrements(Index)
                         If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                             iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -379,7 +379,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For Index = X To udtRuleTable.iBaseSize - 1
+                    For Index = udtRuleTable.iBaseSize To X - 1
                         dUnits = gdSizeIncrements(Index)
                         If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                             iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -554,7 +554,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = X To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To X - 1
                             dUnits = gdSizeIncrements(Index)
                             If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -599,7 +599,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = X To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To X - 1
                             dUnits = gdSizeIncrements(Index)
                             If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits

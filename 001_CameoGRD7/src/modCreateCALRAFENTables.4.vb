@@ -90,7 +90,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -260,7 +260,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -313,7 +313,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -404,7 +404,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -495,7 +495,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -836,7 +836,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -888,7 +888,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)

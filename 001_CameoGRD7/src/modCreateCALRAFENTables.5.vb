@@ -84,7 +84,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0.0
                 Else
                     dIncrement = 0
-                    For j = k To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To k - 1
                         'Add Incrementing parameters for the next size
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
@@ -140,7 +140,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0.0
                 Else
                     dIncrement = 0
-                    For j = k To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To k - 1
                         'Add Incrementing parameters for the next size
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
@@ -240,7 +240,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0.0
                 Else
                     dIncrement = 0
-                    For j = k To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To k - 1
                         'Add Incrementing parameters for the next size
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
@@ -331,7 +331,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0.0
                 Else
                     dIncrement = 0
-                    For j = k To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To k - 1
                         'Add Incrementing parameters for the next size
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
@@ -644,7 +644,7 @@ Partial Module modCreateCALRAFENTables
                             dIncrement = 0.0
                         Else
                             dIncrement = 0.0
-                            For j = k To .iBaseSize - 1
+                            For j = .iBaseSize To k - 1
                                 'Add Incrementing parameters for the next size
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
@@ -700,7 +700,7 @@ Partial Module modCreateCALRAFENTables
                             dIncrement = 0.0
                         Else
                             dIncrement = 0.0
-                            For j = k To .iBaseSize - 1
+                            For j = .iBaseSize To k - 1
                                 'Add Incrementing parameters for the next size
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25

@@ -79,7 +79,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                     dIncrement = 0
-                    For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                    For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                         Select Case gdSizeIncrements(B)
                             Case 1, 1.25
                                 iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)
@@ -153,7 +153,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                     dIncrement = 0
-                    For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                    For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                         Select Case gdSizeIncrements(B)
                             Case 1, 1.25
                                 iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)
@@ -195,7 +195,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                     dIncrement = 0
-                    For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                    For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                         Select Case gdSizeIncrements(B)
                             Case 1, 1.25
                                 iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)
@@ -278,7 +278,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                     dIncrement = 0
-                    For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                    For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                         Select Case gdSizeIncrements(B)
                             Case 1, 1.25
                                 iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)
@@ -348,7 +348,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                     dIncrement = 0
-                    For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                    For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                         Select Case gdSizeIncrements(B)
                             Case 1, 1.25
                                 iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)
@@ -653,7 +653,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                     dIncrement = 0
-                    For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                    For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                         Select Case gdSizeIncrements(B)
                             Case 1, 1.25
                                 iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)
@@ -731,7 +731,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                         dIncrement = 0
-                        For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                        For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                             Select Case gdSizeIncrements(B)
                                 Case 1, 1.25
                                     iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)
@@ -773,7 +773,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
                         dIncrement = 0
-                        For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
+                        For B = udtRuleTable.iBaseSize To A - 1 'Cycle Thru from Base to Current size 
                             Select Case gdSizeIncrements(B)
                                 Case 1, 1.25
                                     iCoor = Math.Round((1 / 32) * udtRuleTable.GradeUnits)

@@ -76,7 +76,7 @@ Partial Module modCreateCALRAFENTables
 
                         dIncrement = 0
 
-                        For iInc = iSize To udtRuleTable.iBaseSize - 1
+                        For iInc = udtRuleTable.iBaseSize To iSize - 1
 
                             Select Case gdSizeIncrements(iInc)
 
@@ -168,7 +168,7 @@ Partial Module modCreateCALRAFENTables
 
                         dIncrement = 0
 
-                        For iInc = iSize To udtRuleTable.iBaseSize - 1
+                        For iInc = udtRuleTable.iBaseSize To iSize - 1
 
                             Select Case gdSizeIncrements(iInc)
 
@@ -317,7 +317,7 @@ Partial Module modCreateCALRAFENTables
 
                         dIncrement = 0
 
-                        For iInc = iSize To udtRuleTable.iBaseSize - 1
+                        For iInc = udtRuleTable.iBaseSize To iSize - 1
 
                             Select Case gdSizeIncrements(iInc)
 
@@ -451,7 +451,7 @@ Partial Module modCreateCALRAFENTables
 
                         dIncrement = 0
 
-                        For iInc = iSize To udtRuleTable.iBaseSize - 1
+                        For iInc = udtRuleTable.iBaseSize To iSize - 1
 
                             Select Case gdSizeIncrements(iInc)
 
@@ -1003,7 +1003,7 @@ Partial Module modCreateCALRAFENTables
 
                         dIncrement = 0
 
-                        For iInc = iSize To udtRuleTable.iBaseSize - 1
+                        For iInc = udtRuleTable.iBaseSize To iSize - 1
 
                             Select Case gdSizeIncrements(iInc)
 
@@ -1132,7 +1132,7 @@ Partial Module modCreateCALRAFENTables
 
                             dIncrement = 0
 
-                            For iInc = iSize To udtRuleTable.iBaseSize - 1
+                            For iInc = udtRuleTable.iBaseSize To iSize - 1
 
                                 Select Case gdSizeIncrements(iInc)
 
@@ -1217,7 +1217,7 @@ Partial Module modCreateCALRAFENTables
 
                             dIncrement = 0
 
-                            For iInc = iSize To udtRuleTable.iBaseSize - 1
+                            For iInc = udtRuleTable.iBaseSize To iSize - 1
 
                                 Select Case gdSizeIncrements(iInc)
 
