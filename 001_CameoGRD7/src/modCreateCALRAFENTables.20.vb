@@ -54,7 +54,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iWork = iSize To udtRuleTable.iBaseSize - 1
+                    For iWork = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iWork)
                             Case 1, 1.25
                                 iCoor = udtRuleTable.GradeUnits * (1 / 32)
@@ -113,7 +113,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iWork = iSize To udtRuleTable.iBaseSize - 1
+                    For iWork = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iWork)
                             Case 1, 1.25
                                 iCoor = udtRuleTable.GradeUnits * (1 / 32)
@@ -165,7 +165,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iWork = iSize To udtRuleTable.iBaseSize - 1
+                    For iWork = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iWork)
                             Case 1, 1.25
                                 iCoor = udtRuleTable.GradeUnits * (1 / 32)
@@ -212,7 +212,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iWork = iSize To udtRuleTable.iBaseSize - 1
+                    For iWork = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iWork)
                             Case 1, 1.25
                                 iCoor = udtRuleTable.GradeUnits * (1 / 32)
@@ -263,7 +263,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iWork = iSize To udtRuleTable.iBaseSize - 1
+                    For iWork = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iWork)
                             Case 1, 1.25
                                 iCoor = udtRuleTable.GradeUnits * (1 / 32)
@@ -310,7 +310,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iWork = iSize To udtRuleTable.iBaseSize - 1
+                    For iWork = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iWork)
                             Case 1, 1.25
                                 iCoor = udtRuleTable.GradeUnits * (1 / 32)

@@ -45,7 +45,7 @@ Partial Module modCreateCALRAFENTables
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
           dIncrement = 0
-          For i = iIncr To udtRuleTable.iBaseSize - 1
+          For i = udtRuleTable.iBaseSize To iIncr - 1
             Select Case gdSizeIncrements(i)
                 Case 1, 1.25
                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -57,8 +57,8 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
             End Select
           Next
-          ' For sizes above the base this loop runs no passes, so iCoor holds the value from the
-          ' previous size; the offset is positive here.
+          ' For sizes above the base the last pass reads the step just below this size;
+          ' the offset is positive here.
           dIncrement = (iIncr - udtRuleTable.iBaseSize) * iCoor
         End If
         ' Scales grade units by dUnits and rounds to RoundUnits decimals, midpoints to even;
@@ -119,7 +119,7 @@ Partial Module modCreateCALRAFENTables
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
           dIncrement = 0
-          For i = iIncr To udtRuleTable.iBaseSize - 1
+          For i = udtRuleTable.iBaseSize To iIncr - 1
             Select Case gdSizeIncrements(i)
                 Case 1, 1.25
                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -182,7 +182,7 @@ Partial Module modCreateCALRAFENTables
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
           dIncrement = 0
-          For i = iIncr To udtRuleTable.iBaseSize - 1
+          For i = udtRuleTable.iBaseSize To iIncr - 1
             Select Case gdSizeIncrements(i)
                 Case 1, 1.25
                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -230,7 +230,7 @@ Partial Module modCreateCALRAFENTables
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
           dIncrement = 0
-          For i = iIncr To udtRuleTable.iBaseSize - 1
+          For i = udtRuleTable.iBaseSize To iIncr - 1
             Select Case gdSizeIncrements(i)
                 Case 1, 1.25
                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -278,7 +278,7 @@ Partial Module modCreateCALRAFENTables
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
           dIncrement = 0
-          For i = iIncr To udtRuleTable.iBaseSize - 1
+          For i = udtRuleTable.iBaseSize To iIncr - 1
             Select Case gdSizeIncrements(i)
                 Case 1, 1.25
                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -325,7 +325,7 @@ Partial Module modCreateCALRAFENTables
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
           dIncrement = 0
-          For i = iIncr To udtRuleTable.iBaseSize - 1
+          For i = udtRuleTable.iBaseSize To iIncr - 1
             Select Case gdSizeIncrements(i)
                 Case 1, 1.25
                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)

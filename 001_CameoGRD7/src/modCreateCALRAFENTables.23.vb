@@ -56,7 +56,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iBaseSize = iCtr To udtRuleTable.iBaseSize - 1
+                        For iBaseSize = udtRuleTable.iBaseSize To iCtr - 1
                             Select Case gdSizeIncrements(iBaseSize)
                                 Case Is = 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -116,7 +116,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iBaseSize = iCtr To udtRuleTable.iBaseSize - 1
+                        For iBaseSize = udtRuleTable.iBaseSize To iCtr - 1
                             Select Case gdSizeIncrements(iBaseSize)
                                 Case Is = 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -169,7 +169,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iBaseSize = iCtr To udtRuleTable.iBaseSize - 1
+                        For iBaseSize = udtRuleTable.iBaseSize To iCtr - 1
                             Select Case gdSizeIncrements(iBaseSize)
                                 Case Is = 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -219,7 +219,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iBaseSize = iCtr To udtRuleTable.iBaseSize - 1
+                        For iBaseSize = udtRuleTable.iBaseSize To iCtr - 1
                             Select Case gdSizeIncrements(iBaseSize)
                                 Case Is = 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -308,7 +308,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iBaseSize = iCtr To udtRuleTable.iBaseSize - 1
+                        For iBaseSize = udtRuleTable.iBaseSize To iCtr - 1
                             Select Case gdSizeIncrements(iBaseSize)
                                 Case Is = 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -378,7 +378,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iBaseSize = iCtr To udtRuleTable.iBaseSize - 1
+                        For iBaseSize = udtRuleTable.iBaseSize To iCtr - 1
                             Select Case gdSizeIncrements(iBaseSize)
                                 Case Is = 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits

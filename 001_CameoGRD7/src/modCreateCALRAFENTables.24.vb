@@ -78,7 +78,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = iSize To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(Index)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -153,7 +153,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = iSize To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(Index)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -222,7 +222,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = iSize To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(Index)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -267,7 +267,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = iSize To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(Index)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -313,7 +313,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = iSize To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(Index)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -356,7 +356,7 @@ Partial Module modCreateCALRAFENTables
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Index = iSize To udtRuleTable.iBaseSize - 1
+                        For Index = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(Index)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
