@@ -85,7 +85,7 @@ Partial Module modCreateCALRAFENTablesCM
                 Else
 
                     dIncrement = 0
-                    For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                    For iIncr = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
                                 dCoor = 0.08
@@ -163,7 +163,7 @@ Partial Module modCreateCALRAFENTablesCM
                 Else
 
                     dIncrement = 0
-                    For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                    For iIncr = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
                                 dCoor = 0.08
@@ -281,7 +281,7 @@ Partial Module modCreateCALRAFENTablesCM
                 Else
 
                     dIncrement = 0
-                    For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                    For iIncr = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
                                 dCoor = 0.08
@@ -336,7 +336,7 @@ Partial Module modCreateCALRAFENTablesCM
                 Else
 
                     dIncrement = 0
-                    For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                    For iIncr = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
                                 dCoor = 0.08
@@ -429,7 +429,7 @@ Partial Module modCreateCALRAFENTablesCM
                 Else
 
                     dIncrement = 0
-                    For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                    For iIncr = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
                                 dCoor = 0.08
@@ -520,7 +520,7 @@ Partial Module modCreateCALRAFENTablesCM
                 Else
 
                     dIncrement = 0
-                    For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                    For iIncr = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
                                 dCoor = 0.08
@@ -660,7 +660,7 @@ Partial Module modCreateCALRAFENTablesCM
                 Else
 
                     dIncrement = 0
-                    For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                    For iIncr = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
                                 dCoor = 0.08
@@ -871,7 +871,7 @@ Partial Module modCreateCALRAFENTablesCM
 
                             Case 1  'Inches
 
-                                For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                                For iIncr = udtRuleTable.iBaseSize To iSize - 1
                                     Select Case gdSizeIncrements(iIncr)
                                         Case (2.5), (3)
                                             dCoor = 0.08
@@ -887,7 +887,7 @@ Partial Module modCreateCALRAFENTablesCM
 
                             Case Else  'Centimeters
 
-                                For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                                For iIncr = udtRuleTable.iBaseSize To iSize - 1
                                     Select Case gdSizeIncrements(iIncr)
                                         Case (1), (1.25)
                                             dCoor = 0.08
@@ -969,7 +969,7 @@ Partial Module modCreateCALRAFENTablesCM
 
                             Case 1  'Inches
 
-                                For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                                For iIncr = udtRuleTable.iBaseSize To iSize - 1
                                     Select Case gdSizeIncrements(iIncr)
                                         Case (2.5), (3)
                                             dCoor = 0.08
@@ -985,7 +985,7 @@ Partial Module modCreateCALRAFENTablesCM
 
                             Case Else  'Centimeters
 
-                                For iIncr = iSize To udtRuleTable.iBaseSize - 1
+                                For iIncr = udtRuleTable.iBaseSize To iSize - 1
                                     Select Case gdSizeIncrements(iIncr)
                                         Case (1), (1.25)
                                             dCoor = 0.08

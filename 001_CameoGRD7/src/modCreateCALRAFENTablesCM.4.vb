@@ -74,7 +74,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For b = a To udtRuleTable.iBaseSize - 1
+                    For b = udtRuleTable.iBaseSize To a - 1
                         Select Case gdSizeIncrements(b)
                             Case 1.0, 1.25
                                 dCoor = 0.080
@@ -190,7 +190,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For b = a To udtRuleTable.iBaseSize - 1
+                    For b = udtRuleTable.iBaseSize To a - 1
                         Select Case gdSizeIncrements(b)
                             Case 1.0, 1.25
                                 dCoor = 0.080
@@ -231,7 +231,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For b = a To udtRuleTable.iBaseSize - 1
+                    For b = udtRuleTable.iBaseSize To a - 1
                         Select Case gdSizeIncrements(b)
                             Case 1.0, 1.25
                                 dCoor = 0.080
@@ -302,7 +302,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For b = a To udtRuleTable.iBaseSize - 1
+                    For b = udtRuleTable.iBaseSize To a - 1
                         Select Case gdSizeIncrements(b)
                             Case 1.0, 1.25
                                 dCoor = 0.080
@@ -370,7 +370,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For b = a To udtRuleTable.iBaseSize - 1
+                    For b = udtRuleTable.iBaseSize To a - 1
                         Select Case gdSizeIncrements(b)
                             Case 1.0, 1.25
                                 dCoor = 0.080
@@ -608,7 +608,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For b = a To udtRuleTable.iBaseSize - 1
+                        For b = udtRuleTable.iBaseSize To a - 1
                             Select Case gdSizeIncrements(b)
                                 Case 1.0, 1.25
                                     dCoor = 0.080
@@ -649,7 +649,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For b = a To udtRuleTable.iBaseSize - 1
+                        For b = udtRuleTable.iBaseSize To a - 1
                             Select Case gdSizeIncrements(b)
                                 Case 1.0, 1.25
                                     dCoor = 0.080

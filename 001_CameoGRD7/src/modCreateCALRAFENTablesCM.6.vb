@@ -79,7 +79,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -166,7 +166,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -213,7 +213,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -302,7 +302,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -380,7 +380,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -726,7 +726,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For j = i To udtRuleTable.iBaseSize - 1
+                    For j = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -810,7 +810,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     dCoor = 0.08
@@ -855,7 +855,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     dCoor = 0.08

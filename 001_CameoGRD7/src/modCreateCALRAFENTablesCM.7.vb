@@ -48,7 +48,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For ii = i To udtRuleTable.iBaseSize - 1
+                    For ii = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(ii)
                             Case 1.0, 1.25
                                 dCoor = 0.08
@@ -97,7 +97,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For ii = i To udtRuleTable.iBaseSize - 1
+                    For ii = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(ii)
                             Case 1.0, 1.25
                                 dCoor = 0.08
@@ -182,7 +182,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For ii = i To udtRuleTable.iBaseSize - 1
+                    For ii = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(ii)
                             Case 1.0, 1.25
                                 dCoor = 0.08
@@ -258,7 +258,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For ii = i To udtRuleTable.iBaseSize - 1
+                    For ii = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(ii)
                             Case 1.0, 1.25
                                 dCoor = 0.08
@@ -609,7 +609,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For ii = i To udtRuleTable.iBaseSize - 1
+                    For ii = udtRuleTable.iBaseSize To i - 1
                         Select Case gdSizeIncrements(ii)
                             Case 1.0, 1.25
                                 dCoor = 0.08
@@ -686,7 +686,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For ii = i To udtRuleTable.iBaseSize - 1
+                        For ii = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(ii)
                                 Case 1.0, 1.25
                                     dCoor = 0.08
@@ -733,7 +733,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For ii = i To udtRuleTable.iBaseSize - 1
+                        For ii = udtRuleTable.iBaseSize To i - 1
                             Select Case gdSizeIncrements(ii)
                                 Case 1.0, 1.25
                                     dCoor = 0.08

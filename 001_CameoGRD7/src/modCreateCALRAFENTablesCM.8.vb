@@ -69,7 +69,7 @@ Partial Module modCreateCALRAFENTablesCM
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For j = i To udtRuleTable.iBaseSize - 1
+					For j = udtRuleTable.iBaseSize To i - 1
 						dCoor = GetIncrement(j)
 					Next j
 					dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
@@ -183,7 +183,7 @@ Partial Module modCreateCALRAFENTablesCM
 					dIncrement = 0
 				Else
 					dIncrement = 0
-					For j = i To udtRuleTable.iBaseSize - 1
+					For j = udtRuleTable.iBaseSize To i - 1
 						Select Case gdSizeIncrements(j)
 							Case 1, 1.25
 								dCoor = 0.08

@@ -76,7 +76,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iLoop2 = iLoop To udtRuleTable.iBaseSize - 1
+                    For iLoop2 = udtRuleTable.iBaseSize To iLoop - 1
                         Select Case gdSizeIncrements(iLoop2)
                             Case 1, 1.25
                                 dCoor = 0.08
