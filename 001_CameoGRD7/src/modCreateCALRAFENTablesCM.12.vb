@@ -71,7 +71,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iNumberOfSizes = iSizeCount To udtRuleTable.iBaseSize - 1
+                    For iNumberOfSizes = udtRuleTable.iBaseSize To iSizeCount - 1
                         Select Case gdSizeIncrements(iNumberOfSizes)
                             Case 1, 1.25 : dCoor = 0.08
                             Case 1.5, 2 : dCoor = 0.16
@@ -196,7 +196,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iNumberOfSizes = iSizeCount To udtRuleTable.iBaseSize - 1
+                    For iNumberOfSizes = udtRuleTable.iBaseSize To iSizeCount - 1
                         Select Case gdSizeIncrements(iNumberOfSizes)
                             Case 1, 1.25 : dCoor = 0.08
                             Case 1.5, 2 : dCoor = 0.16
@@ -235,7 +235,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iNumberOfSizes = iSizeCount To udtRuleTable.iBaseSize - 1
+                    For iNumberOfSizes = udtRuleTable.iBaseSize To iSizeCount - 1
                         Select Case gdSizeIncrements(iNumberOfSizes)
                             Case 1, 1.25 : dCoor = 0.08
                             Case 1.5, 2 : dCoor = 0.16
@@ -305,7 +305,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iNumberOfSizes = iSizeCount To udtRuleTable.iBaseSize - 1
+                    For iNumberOfSizes = udtRuleTable.iBaseSize To iSizeCount - 1
                         Select Case gdSizeIncrements(iNumberOfSizes)
                             Case 1, 1.25 : dCoor = 0.08
                             Case 1.5, 2 : dCoor = 0.16
@@ -375,7 +375,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iNumberOfSizes = iSizeCount To udtRuleTable.iBaseSize - 1
+                    For iNumberOfSizes = udtRuleTable.iBaseSize To iSizeCount - 1
                         Select Case gdSizeIncrements(iNumberOfSizes)
                             Case 1, 1.25 : dCoor = 0.08
                             Case 1.5, 2 : dCoor = 0.16
@@ -763,7 +763,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iNumberOfSizes = iSizeCount To udtRuleTable.iBaseSize - 1
+                        For iNumberOfSizes = udtRuleTable.iBaseSize To iSizeCount - 1
                             Select Case gdSizeIncrements(iNumberOfSizes)
                                 Case 1, 1.25 : dCoor = 0.08
                                 Case 1.5, 2 : dCoor = 0.16
@@ -800,7 +800,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iNumberOfSizes = iSizeCount To udtRuleTable.iBaseSize - 1
+                        For iNumberOfSizes = udtRuleTable.iBaseSize To iSizeCount - 1
                             Select Case gdSizeIncrements(iNumberOfSizes)
                                 Case 1, 1.25 : dCoor = 0.08
                                 Case 1.5, 2 : dCoor = 0.16

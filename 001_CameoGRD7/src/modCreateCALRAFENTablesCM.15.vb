@@ -52,7 +52,7 @@ Partial Module modCreateCALRAFENTablesCM
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
                     dIncrement = 0
 
-                    For z = d To udtRuleTable.iBaseSize - 1
+                    For z = udtRuleTable.iBaseSize To d - 1
                         Select Case gdSizeIncrements(z)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -102,7 +102,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
                     dIncrement = 0
-                    For z = d To (udtRuleTable.iBaseSize - 1)
+                    For z = udtRuleTable.iBaseSize To (d - 1)
                         Select Case gdSizeIncrements(z)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -145,7 +145,7 @@ Partial Module modCreateCALRAFENTablesCM
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
                     dIncrement = 0
 
-                    For z = d To udtRuleTable.iBaseSize - 1
+                    For z = udtRuleTable.iBaseSize To d - 1
                         Select Case gdSizeIncrements(z)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -185,7 +185,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
                     dIncrement = 0
-                    For z = d To (udtRuleTable.iBaseSize - 1)
+                    For z = udtRuleTable.iBaseSize To (d - 1)
                         Select Case gdSizeIncrements(z)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -228,7 +228,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
                     dIncrement = 0
-                    For z = d To udtRuleTable.iBaseSize - 1
+                    For z = udtRuleTable.iBaseSize To d - 1
                         Select Case gdSizeIncrements(z)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -268,7 +268,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
                     dIncrement = 0
-                    For z = d To (udtRuleTable.iBaseSize - 1)
+                    For z = udtRuleTable.iBaseSize To (d - 1)
                         Select Case gdSizeIncrements(z)
                             Case 1, 1.25
                                 dCoor = 0.08

@@ -45,7 +45,7 @@ Partial Module modCreateCALRAFENTablesCM
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For iIndex2 = iIndex1 To udtRuleTable.iBaseSize - 1
+						For iIndex2 = udtRuleTable.iBaseSize To iIndex1 - 1
 							Select Case gdSizeIncrements(iIndex2)
 								Case 1.0, 1.25
 									dCoor = 0.08
@@ -113,7 +113,7 @@ Partial Module modCreateCALRAFENTablesCM
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For iIndex2 = iIndex1 To udtRuleTable.iBaseSize - 1
+						For iIndex2 = udtRuleTable.iBaseSize To iIndex1 - 1
 							Select Case gdSizeIncrements(iIndex2)
 								Case 1.0, 1.25
 									dCoor = 0.08
@@ -174,7 +174,7 @@ Partial Module modCreateCALRAFENTablesCM
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For iIndex2 = iIndex1 To udtRuleTable.iBaseSize - 1
+						For iIndex2 = udtRuleTable.iBaseSize To iIndex1 - 1
 							Select Case gdSizeIncrements(iIndex2)
 								Case 1.0, 1.25
 									dCoor = 0.08
@@ -223,7 +223,7 @@ Partial Module modCreateCALRAFENTablesCM
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For iIndex2 = iIndex1 To udtRuleTable.iBaseSize - 1
+						For iIndex2 = udtRuleTable.iBaseSize To iIndex1 - 1
 							Select Case gdSizeIncrements(iIndex2)
 								Case 1.0, 1.25
 									dCoor = 0.08
@@ -270,7 +270,7 @@ Partial Module modCreateCALRAFENTablesCM
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For iIndex2 = iIndex1 To udtRuleTable.iBaseSize - 1
+						For iIndex2 = udtRuleTable.iBaseSize To iIndex1 - 1
 							Select Case gdSizeIncrements(iIndex2)
 								Case 1.0, 1.25
 									dCoor = 0.08
@@ -317,7 +317,7 @@ Partial Module modCreateCALRAFENTablesCM
 						dIncrement = 0
 					Else
 						dIncrement = 0
-						For iIndex2 = iIndex1 To udtRuleTable.iBaseSize - 1
+						For iIndex2 = udtRuleTable.iBaseSize To iIndex1 - 1
 							Select Case gdSizeIncrements(iIndex2)
 								Case 1.0, 1.25
 									dCoor = 0.08

@@ -47,7 +47,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                    For iIndex = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIndex)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -97,7 +97,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                    For iIndex = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIndex)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -144,7 +144,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                    For iIndex = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIndex)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -184,7 +184,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                    For iIndex = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIndex)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -227,7 +227,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                    For iIndex = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIndex)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -267,7 +267,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                    For iIndex = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iIndex)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -361,7 +361,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                        For iIndex = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(iIndex)
                                 Case 1, 1.25
                                     dCoor = 0.08
@@ -430,7 +430,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iIndex = iSize To udtRuleTable.iBaseSize - 1
+                        For iIndex = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(iIndex)
                                 Case 1, 1.25
                                     dCoor = 0.08

@@ -52,7 +52,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
@@ -110,7 +110,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
@@ -165,7 +165,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
@@ -215,7 +215,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
@@ -319,7 +319,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
@@ -395,7 +395,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
@@ -526,7 +526,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
@@ -620,7 +620,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For j = i To udtRuleTable.iBaseSize - 1
+                        For j = udtRuleTable.iBaseSize To i - 1
                             'Increase from the design size to the largest size
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25

@@ -53,7 +53,7 @@ Partial Module modCreateCALRAFENTablesCM
                         Else
                             dIncrement = 0
 
-                            For iSize = iIncrement To .iBaseSize - 1
+                            For iSize = .iBaseSize To iIncrement - 1
                                 Select Case gdSizeIncrements(iSize)
                                     Case 1.0, 1.25
                                         dCoor = 0.08
@@ -115,7 +115,7 @@ Partial Module modCreateCALRAFENTablesCM
                         Else
                             dIncrement = 0
 
-                            For iSize = iIncrement To .iBaseSize - 1
+                            For iSize = .iBaseSize To iIncrement - 1
                                 Select Case gdSizeIncrements(iSize)
                                     Case 1.0, 1.25
                                         dCoor = 0.08
@@ -168,7 +168,7 @@ Partial Module modCreateCALRAFENTablesCM
                         Else
                             dIncrement = 0
 
-                            For iSize = iIncrement To .iBaseSize - 1
+                            For iSize = .iBaseSize To iIncrement - 1
                                 Select Case gdSizeIncrements(iSize)
                                     Case 1.0, 1.25
                                         dCoor = 0.08
@@ -220,7 +220,7 @@ Partial Module modCreateCALRAFENTablesCM
                         Else
                             dIncrement = 0
 
-                            For iSize = iIncrement To .iBaseSize - 1
+                            For iSize = .iBaseSize To iIncrement - 1
                                 Select Case gdSizeIncrements(iSize)
                                     Case 1.0, 1.25
                                         dCoor = 0.08
@@ -299,7 +299,7 @@ Partial Module modCreateCALRAFENTablesCM
                     Else
                         dIncrement = 0
 
-                        For iSize = iIncrement To .iBaseSize - 1
+                        For iSize = .iBaseSize To iIncrement - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1.0, 1.25
                                         dCoor = 0.08
@@ -350,7 +350,7 @@ Partial Module modCreateCALRAFENTablesCM
                     Else
                         dIncrement = 0
 
-                        For iSize = iIncrement To .iBaseSize - 1
+                        For iSize = .iBaseSize To iIncrement - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1.0, 1.25
                                         dCoor = 0.08
@@ -403,7 +403,7 @@ Partial Module modCreateCALRAFENTablesCM
                     Else
                         dIncrement = 0
 
-                        For iSize = iIncrement To .iBaseSize - 1
+                        For iSize = .iBaseSize To iIncrement - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1.0, 1.25
                                         dCoor = 0.08
@@ -454,7 +454,7 @@ Partial Module modCreateCALRAFENTablesCM
                     Else
                         dIncrement = 0
 
-                        For iSize = iIncrement To .iBaseSize - 1
+                        For iSize = .iBaseSize To iIncrement - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1.0, 1.25
                                         dCoor = 0.08
@@ -507,7 +507,7 @@ Partial Module modCreateCALRAFENTablesCM
                     Else
                         dIncrement = 0
 
-                        For iSize = iIncrement To .iBaseSize - 1
+                        For iSize = .iBaseSize To iIncrement - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1.0, 1.25
                                         dCoor = 0.08
@@ -557,7 +557,7 @@ Partial Module modCreateCALRAFENTablesCM
                     Else
                         dIncrement = 0
 
-                        For iSize = iIncrement To .iBaseSize - 1
+                        For iSize = .iBaseSize To iIncrement - 1
                             Select Case gdSizeIncrements(iSize)
                                 Case 1.0, 1.25
                                         dCoor = 0.08

@@ -56,7 +56,7 @@ Partial Module modCreateCALRAFENTablesCM
             Else
                dIncrement = 0
 
-               For i = iSource To udtRuleTable.iBaseSize - 1
+               For i = udtRuleTable.iBaseSize To iSource - 1
                   Select Case gdSizeIncrements(i)
                      Case 1, 1.25
                         dCoor = 0.08
@@ -137,7 +137,7 @@ Partial Module modCreateCALRAFENTablesCM
             Else
                dIncrement = 0
 
-               For i = iSource To udtRuleTable.iBaseSize - 1
+               For i = udtRuleTable.iBaseSize To iSource - 1
                   Select Case gdSizeIncrements(i)
                      Case 1, 1.25
                         dCoor = 0.08
@@ -209,7 +209,7 @@ Partial Module modCreateCALRAFENTablesCM
             Else
                dIncrement = 0
 
-               For i = iSource To udtRuleTable.iBaseSize - 1
+               For i = udtRuleTable.iBaseSize To iSource - 1
                   Select Case gdSizeIncrements(i)
                      Case 1, 1.25
                         dCoor = 0.08
@@ -266,7 +266,7 @@ Partial Module modCreateCALRAFENTablesCM
             Else
                dIncrement = 0
 
-               For i = iSource To udtRuleTable.iBaseSize - 1
+               For i = udtRuleTable.iBaseSize To iSource - 1
                   Select Case gdSizeIncrements(i)
                      Case 1, 1.25
                         dCoor = 0.08
@@ -323,7 +323,7 @@ Partial Module modCreateCALRAFENTablesCM
             Else
                dIncrement = 0
 
-               For i = iSource To udtRuleTable.iBaseSize - 1
+               For i = udtRuleTable.iBaseSize To iSource - 1
                   Select Case gdSizeIncrements(i)
                      Case 1, 1.25
                         dCoor = 0.08
@@ -377,7 +377,7 @@ Partial Module modCreateCALRAFENTablesCM
             Else
                dIncrement = 0
 
-               For i = iSource To udtRuleTable.iBaseSize - 1
+               For i = udtRuleTable.iBaseSize To iSource - 1
                   Select Case gdSizeIncrements(i)
                      Case 1, 1.25
                         dCoor = 0.08

@@ -49,7 +49,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iRow = iSize To udtRuleTable.iBaseSize - 1
+                    For iRow = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iRow)
                             Case Is = 1, 1.25
                                 dCoor = 0.08
@@ -100,7 +100,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iRow = iSize To udtRuleTable.iBaseSize - 1
+                    For iRow = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iRow)
                             Case Is = 1, 1.25
                                 dCoor = 0.08
@@ -144,7 +144,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iRow = iSize To udtRuleTable.iBaseSize - 1
+                    For iRow = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iRow)
                             Case Is = 1, 1.25
                                 dCoor = 0.08
@@ -187,7 +187,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iRow = iSize To udtRuleTable.iBaseSize - 1
+                    For iRow = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iRow)
                             Case Is = 1, 1.25
                                 dCoor = 0.08
@@ -232,7 +232,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iRow = iSize To udtRuleTable.iBaseSize - 1
+                    For iRow = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iRow)
                             Case Is = 1, 1.25
                                 dCoor = 0.08
@@ -275,7 +275,7 @@ Partial Module modCreateCALRAFENTablesCM
                     dIncrement = 0
                 Else
                     dIncrement = 0
-                    For iRow = iSize To udtRuleTable.iBaseSize - 1
+                    For iRow = udtRuleTable.iBaseSize To iSize - 1
                         Select Case gdSizeIncrements(iRow)
                             Case Is = 1, 1.25
                                 dCoor = 0.08
@@ -378,7 +378,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iRow = iSize To udtRuleTable.iBaseSize - 1
+                        For iRow = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(iRow)
                                 Case Is = 1, 1.25
                                     dCoor = 0.08
@@ -456,7 +456,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For iRow = iSize To udtRuleTable.iBaseSize - 1
+                        For iRow = udtRuleTable.iBaseSize To iSize - 1
                             Select Case gdSizeIncrements(iRow)
                                 Case Is = 1, 1.25
                                     dCoor = 0.08

@@ -46,7 +46,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -93,7 +93,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -136,7 +136,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -178,7 +178,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -251,7 +251,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -306,7 +306,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -400,7 +400,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -469,7 +469,7 @@ Partial Module modCreateCALRAFENTablesCM
           dIncrement = 0.0#
         Else
           dIncrement = 0.0#
-          For iIndex = iSize To udtRuleTable.iBaseSize - 1
+          For iIndex = udtRuleTable.iBaseSize To iSize - 1
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08

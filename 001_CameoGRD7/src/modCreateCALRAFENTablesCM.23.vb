@@ -52,7 +52,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Y = x To udtRuleTable.iBaseSize - 1
+                        For Y = udtRuleTable.iBaseSize To x - 1
                             Select Case gdSizeIncrements(Y)
                                 Case 1, 1.25
                                     dCoor = 0.08
@@ -102,7 +102,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Y = x To udtRuleTable.iBaseSize - 1
+                        For Y = udtRuleTable.iBaseSize To x - 1
                             Select Case gdSizeIncrements(Y)
                                 Case 1, 1.25
                                     dCoor = 0.08
@@ -150,7 +150,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Y = x To udtRuleTable.iBaseSize - 1
+                        For Y = udtRuleTable.iBaseSize To x - 1
                             Select Case gdSizeIncrements(Y)
                                 Case 1, 1.25
                                     dCoor = 0.08
@@ -196,7 +196,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                     Else
                         dIncrement = 0
-                        For Y = x To udtRuleTable.iBaseSize - 1
+                        For Y = udtRuleTable.iBaseSize To x - 1
                             Select Case gdSizeIncrements(Y)
                                 Case 1, 1.25
                                     dCoor = 0.08
