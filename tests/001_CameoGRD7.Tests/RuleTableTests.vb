@@ -53,6 +53,35 @@ Public Class RuleTableTests
     End Sub
 
     ''' <summary>
+    ''' A size above the base takes its step from the gap between it and the base: with 8 to 10
+    ''' at 2 and 10 to 12 at 3, size 12 moves twice as far as size 8 at the pants Center at Waist.
+    ''' </summary>
+    <Fact>
+    Public Sub LargerSizeGradesFromItsOwnIncrement()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        AddSizeRange()
+        Dim frm As frmCreateCALRAFENTable = Forms.frmCreateCALRAFENTable
+        frm.Show()
+        frm.cboSizeRange.Text = "Misses"
+        frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("Misses")
+        StartTests.Click(frm.optTemplate1)
+        frm.cboTableType.SelectedIndex = frm.cboTableType.Properties.Items.IndexOf("Pants")
+        frm.cboInc0.Text = "2"
+        frm.cboInc1.Text = "3"
+        frm.txtTableName.Text = "PantsSteps"
+        modGlobals.intMsgReturn = 2
+        frm.btnSave.PerformClick()
+
+        Dim dSmaller As Double = CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_8] FROM [PantsSteps] WHERE Rules = 1 AND XY = 'Y'"))
+        Dim dLarger As Double = CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_12] FROM [PantsSteps] WHERE Rules = 1 AND XY = 'Y'"))
+        Assert.NotEqual(0.0, dSmaller)
+        Assert.Equal(-2 * dSmaller, dLarger)
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' J4: Next opens the table in frmGridCALRAFEN; the ASTM export writes the D6673 text file.
     ''' </summary>
     <Fact>
