@@ -393,12 +393,6 @@ Public Class frmGridCALRAFEN
                 ElseIf CDbl(dr.Item(iTemp)) > 0 Then
                     dr.Item(iTemp) = 0 - CDbl(dr.Item(iTemp))
                 End If
-                ' This overwrites gsCopyRule, so a rule copied but not yet pasted is replaced by
-                ' these reversed values.
-                gsCopyRule(iTemp) = CDbl(dr.Item(iTemp))
-            Next
-            For iTemp = 3 To udtRuleTable.SizeCount + 2
-                dr.Item(iTemp) = gsCopyRule(iTemp)
             Next
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
