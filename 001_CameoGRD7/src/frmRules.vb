@@ -840,7 +840,8 @@ Public Class frmRules
     End Sub
 
     Private Sub cboTextHeight_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTextHeight.EditValueChanged
-        Dim dNewHeight As Double = cboTextHeight.EditValue
+        Dim dNewHeight As Double
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dNewHeight) Then Exit Sub
 
         Select Case udtGlobal.iUnits
 
