@@ -568,7 +568,7 @@ Partial Public Class frmAlter
     Private Sub cboTextHeight_ItemClick(sender As Object, e As EventArgs) Handles cboTextHeight.EditValueChanged
         Dim dVal As Double
 
-        dVal = CDbl(cboTextHeight.EditValue)
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dVal) Then Exit Sub
 
         Select Case udtGlobal.iUnits
 

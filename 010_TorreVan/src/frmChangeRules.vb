@@ -361,9 +361,9 @@ Public Class frmChangeRules
     Private Sub cboTextHeight_ItemClick(sender As Object, e As EventArgs) Handles cboTextHeight.EditValueChanged
         Dim dTextHeight As Double = 0
 
-        ' EditValue may hold a string, as FillHeightCombo sets it, so this relies on implicit
-        ' conversion to Double.
-        dTextHeight = cboTextHeight.EditValue
+        ' EditValue may hold a string, as FillHeightCombo sets it, so it is parsed as a Double;
+        ' text that is not a number is ignored.
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dTextHeight) Then Exit Sub
 
         'Convert real-world measurement to actual.
         Select Case udtGlobal.iUnits

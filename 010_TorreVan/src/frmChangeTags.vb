@@ -494,7 +494,8 @@ Public Class frmChangeTags
         ' EditValue comes back as text and is converted to Double here. Heights are kept in
         ' inches, so in CM mode the four list values map back to the inch values: 0.6→0.25,
         ' 1.25→0.5, 2→0.75, 2.5→1. Any other CM value passes through unconverted.
-        Dim dNewValue As Double = cboTextHeight.EditValue
+        Dim dNewValue As Double
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dNewValue) Then Exit Sub
 
         Select Case udtGlobal.iUnits
             Case 0 'INCHES

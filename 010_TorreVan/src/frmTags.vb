@@ -549,7 +549,8 @@ Public Class frmTags
         gActiveCAD.SetTextHeight(-1, dCurrentHeight)
     End Sub
     Private Sub cboTextHeight_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTextHeight.EditValueChanged
-        Dim dHeight As Double = CDbl(Me.cboTextHeight.EditValue)
+        Dim dHeight As Double
+        If Not Double.TryParse(Convert.ToString(Me.cboTextHeight.EditValue), dHeight) Then Exit Sub
         ' In centimetres the chosen item maps back to its inch size by the same table, so 1.25
         ' becomes 0.5. A typed value that is not one of the four items is passed on unchanged. In
         ' inches the value is used as it is.
