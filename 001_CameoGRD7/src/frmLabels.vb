@@ -436,7 +436,7 @@ Public Class frmLabels
 
     Private Sub cboHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboHeight.SelectedIndexChanged  '<- This event getting called too often..
         If bIsLoading = False Then
-            udtText.TextHeight = CDbl(cboHeight.Text)
+            udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
         End If
     End Sub
 
