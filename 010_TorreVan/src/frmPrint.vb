@@ -135,10 +135,10 @@ Public Class frmPrint
         glCurrUserTool = 0
     End Sub
     Private Sub CAD1_OnNewCommand(ByVal CommandID As Long) Handles CAD1.NewCommand
-        ' Commands 2270 and 2273 go to zoom handling and leave the user tool unchanged. Any other
+        ' Commands 2270 to 2273 go to zoom handling and leave the user tool unchanged. Any other
         ' command becomes both the current and the previous tool, so the space bar can repeat it.
         Select Case CommandID
-            Case 2270, 2273
+            Case 2270 To 2273
                 glCurrZoomTool = CommandID
                 Call ProcessZoomCommands()
             Case Else
@@ -367,8 +367,6 @@ Public Class frmPrint
                 iResponse = CustomBox(sMsg, 1)
                 Exit Sub
             Case True
-                ' bSavePatternFlag is shared with the DXF save. After either save has run once,
-                ' both save buttons do nothing for the rest of this form's life.
                 If bSavePatternFlag = True Then
                 Else
                     gActiveCAD.RedrawTool()
@@ -381,7 +379,6 @@ Public Class frmPrint
                     gActiveCAD.SaveLAS(gsSaveFile)
                     sMsg = "Style " & udtStyle.StyleNum & " has been saved."
                     iResponse = CustomBox(sMsg, 1)
-                    bSavePatternFlag = True
                 End If
         End Select
 
@@ -404,7 +401,6 @@ Public Class frmPrint
                     gActiveCAD.SaveDXF(gsSaveFile)
                     sMsg = "Style " & udtStyle.StyleNum & " has been saved as a .DXF formatted file."
                     iResponse = CustomBox(sMsg, 1)
-                    bSavePatternFlag = True
                 End If
         End Select
     End Sub
