@@ -62,7 +62,7 @@ Public Class frmLabels
             For i = 0 To 9
                 If gsPatternLabels(i) <> "" Then
                     txtLabel(i).Text = gsPatternLabels(i)
-                Else
+                ElseIf i = 0 Then
                     txtLabel(0).Text = udtStyle.StyleNum
                 End If
             Next i
@@ -150,8 +150,7 @@ Public Class frmLabels
             Call NewTextProperties()
 
             For i = 0 To 9
-                ' An empty box is skipped, so that slot of gsPatternLabels keeps whatever it held
-                ' before.
+                gsPatternLabels(i) = ""
                 If txtLabel(i).Text <> "" Then
                     giLabelCount = giLabelCount + 1
                     gsPatternLabels(i) = Trim(txtLabel(i).Text)
@@ -227,7 +226,7 @@ Public Class frmLabels
 
     Private Sub cboHeight_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboHeight.SelectedIndexChanged
         If Not bIsLoading Then
-            udtText.TextHeight = CDbl(cboHeight.Text)
+            udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
         End If
     End Sub
 
@@ -260,8 +259,7 @@ Public Class frmLabels
 
         If Not bIsLoading Then
             For i = 0 To lstPatterns.Items.Count - 1
-                ' This only selects items; clearing the box never deselects any.
-                lstPatterns.SetSelected(i, True)
+                lstPatterns.SetSelected(i, chkSelectAll.Checked)
             Next i
         End If
     End Sub
@@ -298,7 +296,7 @@ Public Class frmLabels
 
                     udtText.TextColor = cboColorEdit.Color
                     udtText.FontName = cboFont.Text
-                    udtText.TextHeight = cboHeight.Text
+                    udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
                     udtText.TextAngle = txtRotation.Text
 
                     Call UpdateMTFSettings()

@@ -1494,7 +1494,8 @@ Module modAlterStyles
                         'labels are centered horixontally, directly below
                         'label above.
                         'add labels above this anchor
-                        For j = 0 To giLabelCount - 1
+                        For j = 0 To 9
+                            If gsPatternLabels(j) = "" Then Continue For
                             ' Each text moves the anchor down, with Y decreasing, by dTextHt +
                             ' 0.1. With a height of 0.25, each line sits 0.35 below the previous
                             ' one. The order is client name, then pattern labels, then piece name.
