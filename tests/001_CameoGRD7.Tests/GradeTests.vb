@@ -257,6 +257,72 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' Issue 122: a label in the third box with the second box left empty is still written on
+    ''' every size.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelsAfterAnEmptyBoxAreWritten()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST120").Dispose()
+        Dim st As frmGradeStyle = OpenGradeStyle("ST120")
+        st.btnGrade.PerformClick()
+        st.btnSave.PerformClick()
+        st.Dispose()
+        Dim es As frmEditSetup = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST120")
+        StartTests.Click(es.btnEdit)
+        Dim ed As frmEdit = Forms.frmEdit
+
+        StartTests.OnDialog = Sub(f)
+                                  Dim lb As frmLabels = CType(f, frmLabels)
+                                  lb.txtLabel0.Text = "CUT 2"
+                                  lb.txtLabel1.Text = ""
+                                  lb.txtLabel2.Text = "SELF"
+                                  lb.lstPatterns.SetSelected(0, True)
+                                  lb.btnApply.PerformClick()
+                                  lb.btnDone.PerformClick()
+                              End Sub
+        ed.btnLabels.PerformClick()
+
+        ed.CAD1.SelectAll()
+        ed.CAD1.ExplodeTool()
+        Dim h As Integer = 0
+        Dim sizes As New List(Of Integer)
+        Dim bOK As Boolean = ed.CAD1.First(h)
+        Do While bOK
+            If ed.CAD1.GetKind(h) = 7 AndAlso ed.CAD1.GetTextString(h) = "SELF" Then sizes.Add(ed.CAD1.GetLayer(h))
+            bOK = ed.CAD1.Next(h)
+        Loop
+        Assert.Equal({50, 51, 52}, sizes.OrderBy(Function(x) x).ToArray())
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 122: the print screen's Save writes the nest again on a second click.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintScreenSavesAgain()
+        OpenEditor("ST121").Dispose()
+        Dim sNest As String = Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST121")
+        Dim es As frmEditSetup = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST121")
+        StartTests.Click(es.btnPrint)
+        Dim pr As frmPrint = Forms.frmPrint
+        pr.btnSave.PerformClick()
+        File.Delete(sNest & ".grd")
+        pr.btnSave.PerformClick()
+        Assert.True(File.Exists(sNest & ".grd"))
+        StartTests.AssertNoErrors()
+        pr.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' The ruled style graded and saved, opened from Edit Patterns, with the FRONT of size 0 selected.
     ''' </summary>
     Friend Shared Function OpenEditor(sStyle As String) As frmEdit
