@@ -157,6 +157,39 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' Grade Rule Table tab: Copy Rule on one row, Reverse Signs on another, then Paste Rule pastes the copied row.
+    ''' </summary>
+    <Fact>
+    Public Sub PasteAfterReverseWritesCopiedRule()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST121").Dispose()
+
+        Dim st As frmGradeStyle = OpenGradeStyle("ST121")
+        st.tabAll.SelectedTabPage = st.tabTable
+        Dim r0 As DataRow = st.GridView1.GetDataRow(0)
+        Dim r1 As DataRow = st.GridView1.GetDataRow(1)
+        For i As Integer = 3 To 5
+            r0(i) = i
+            r1(i) = 10 * i
+        Next
+        st.GridView1.FocusedRowHandle = 0
+        st.btnCopy.PerformClick()
+        st.GridView1.FocusedRowHandle = 1
+        st.btnReverse.PerformClick()
+        st.GridView1.FocusedRowHandle = 2
+        st.btnCopy.PerformClick()
+
+        Dim r2 As DataRow = st.GridView1.GetDataRow(2)
+        Assert.Equal({3.0, 4.0, 5.0}, {CDbl(r2(3)), CDbl(r2(4)), CDbl(r2(5))})
+        Assert.Equal({-30.0, -40.0, -50.0}, {CDbl(r1(3)), CDbl(r1(4)), CDbl(r1(5))})
+        StartTests.AssertNoErrors()
+        st.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' J15/J16: the graded nest opened from the welcome screen's Edit and Print buttons; Edit saves
     ''' it back as LAS and DXF, Print sends it to the printer (the stand-in writes a PNG page).
     ''' </summary>
