@@ -439,6 +439,32 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' Issue 122: a text placed, its undo snapshot gone (temp files deleted), then Undo: the
+    ''' drawing stays as it is instead of being cleared.
+    ''' </summary>
+    <Fact>
+    Public Sub UndoWithoutSnapshotKeepsDrawing()
+        Dim ed As frmEdit = OpenEditor("ST117")
+        Dim iLines As Integer = 0
+        Drawn(ed, iLines)
+        Assert.True(iLines > 0)
+        ed.btnText.PerformClick()
+        ed.CAD1.ClickAt(100, 100)
+        Forms.frmTextEditor.txtText.Text = "CUT 1"
+        Forms.frmTextEditor.btnApply.PerformClick()
+        Dim sUndo As String = gsSystemPath & "\Contents\Undo\TempUndo" & (giUndoLevel - 1) & ".las"
+        Assert.True(File.Exists(sUndo))
+        File.Delete(sUndo)
+
+        ed.btnUndo.PerformClick()
+        Dim iAfter As Integer = 0
+        Assert.Equal({"CUT 1 0.5"}, Drawn(ed, iAfter))
+        Assert.Equal(iLines, iAfter)
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Issue 68: Copy with the FRONT selected opens its panel; 2 copies, Apply and the offset's
     ''' two picks give two more outlines.
     ''' </summary>
