@@ -129,11 +129,11 @@ Module modCameoCommands
                     ' level 0 there is nothing older and the drawing is left alone.
                     If giUndoLevel > 0 Then
                         giUndoLevel = giUndoLevel - 1
-                        gActiveCAD.ClearDrawing()
-                        gActiveCAD.PurgeErased()
-                        gActiveCAD.UnloadUnusedSymbolDefinitions()
                         Dim sUndoFile As String = gsSystemPath & "\Contents\Undo\TempUndo" & CStr(giUndoLevel) & ".las"
                         If Exists(sUndoFile) Then
+                            gActiveCAD.ClearDrawing()
+                            gActiveCAD.PurgeErased()
+                            gActiveCAD.UnloadUnusedSymbolDefinitions()
                             bReturnVal = gActiveCAD.LoadLAS(sUndoFile)
                             gActiveCAD.DeSelectAll()
                             gActiveCAD.ZoomPreviousTool()
