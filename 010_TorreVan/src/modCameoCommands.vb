@@ -337,7 +337,7 @@ Module modCameoCommands
                         udtText.TextHeight = gActiveCAD.GetTextHeight(lEHandle)
                         udtText.TextAngle = gActiveCAD.GetTextAngle(lEHandle)
                         gActiveCAD.GetColorRGB(lEHandle, lRed, lGreen, lBlue)
-                        udtText.TextColor = Color.FromArgb(lRed + lGreen + lBlue)
+                        udtText.TextColor = Color.FromArgb(lRed, lGreen, lBlue)
 
                         GetPointBP(lEHandle, 0, gdpP0)
 
