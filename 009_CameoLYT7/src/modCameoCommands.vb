@@ -60,10 +60,12 @@ Module modCameoCommands
                     ' Undo steps back to the snapshot written before the last recorded command.
                     If giUndoLevel > 0 Then
                         giUndoLevel = giUndoLevel - 1
-                        gActiveCAD.ClearDrawing()
-                        gActiveCAD.PurgeErased()
                         Dim sUndoFile As String = gsSystemPath & "\Contents\Undo\TempUndo" & CStr(giUndoLevel) & ".las"
-                        If IO.File.Exists(sUndoFile) Then gActiveCAD.LoadLAS(sUndoFile)
+                        If IO.File.Exists(sUndoFile) Then
+                            gActiveCAD.ClearDrawing()
+                            gActiveCAD.PurgeErased()
+                            gActiveCAD.LoadLAS(sUndoFile)
+                        End If
                         gActiveCAD.RedrawTool()
                     End If
                     glCurrUserTool = 0
