@@ -248,14 +248,13 @@ Module modEditorCommands
                 Case 2163
                     If giUndoLevel > 0 Then
                         giUndoLevel = giUndoLevel - 1
-                        ' The drawing is cleared before the file check, so if the snapshot file is
-                        ' missing the canvas stays empty and the level is still lowered.
-                        gActiveCAD.ClearDrawing()
-                        gActiveCAD.PurgeErased()
-                        gActiveCAD.UnloadUnusedSymbolDefinitions()
-
+                        ' The drawing is cleared only when the snapshot file is there; if it is
+                        ' missing the drawing stays and the level is still lowered.
                         sUndoFileName = gsSystemPath & "\Contents\Undo\TempUndo" & giUndoLevel & ".pat"
                         If File.Exists(sUndoFileName) Then
+                            gActiveCAD.ClearDrawing()
+                            gActiveCAD.PurgeErased()
+                            gActiveCAD.UnloadUnusedSymbolDefinitions()
                             iReturnCode = gActiveCAD.LoadLAS(sUndoFileName)
                             gActiveCAD.DeSelectAll()
                             gActiveCAD.ZoomPreviousTool()
