@@ -15,9 +15,15 @@ Module modCADMouseEvents
                     gdpP0.X = X
                     gdpP0.Y = Y
                     glEHandle0 = FindEntityBP(gdpP0)
-                    ' Kind 14 entities are refused with the ungroup message. Count and tool id are
-                    ' reset so the next click starts the tool over.
-                    If gActiveCAD.GetKind(glEHandle0) = 14 Then
+                    ' A selection holding a kind 14 entity is refused with the ungroup message.
+                    ' Count and tool id are reset so the next click starts the tool over.
+                    Dim lSelHandle As Long, lKind As Long
+                    Dim bSel As Boolean = gActiveCAD.FirstSelected(lSelHandle)
+                    Do While bSel AndAlso lKind <> 14
+                        lKind = gActiveCAD.GetKind(lSelHandle)
+                        bSel = gActiveCAD.NextSelected(lSelHandle)
+                    Loop
+                    If lKind = 14 Then
                         sMsg = "Please ungroup selected objects before mirroring."
                         iResponse = CustomBox(sMsg, 1)
                         giClickCount = 0
