@@ -24,6 +24,7 @@ Friend Module CADMouseEvents
         Dim pt1, pt2, ptIntrs As Point2d
         Dim sngRadius, sngAngle, sngScale, sngStartAng, sngEndAng, ang1, ang2, objAngle As Double
         Dim lObjKind As Long = -1
+        Dim lSelHandle As Long = -1
         Dim lEHandle As Long = -1
         Dim ax, ay As Double
         Dim lSourceHandle As Long = -1
@@ -133,7 +134,11 @@ Friend Module CADMouseEvents
                         gdpP0.X = X
                         gdpP0.Y = Y
                         glEHandle0 = FindEntityBP(gdpP0)
-                        lObjKind = gActiveCAD.GetKind(glEHandle0)
+                        lRetStatus = gActiveCAD.FirstSelected(lSelHandle)
+                        Do While lRetStatus AndAlso lObjKind <> 14
+                            lObjKind = gActiveCAD.GetKind(lSelHandle)
+                            lRetStatus = gActiveCAD.NextSelected(lSelHandle)
+                        Loop
 
                         ' Kind 14 is rejected before any point is read or anything is erased. The
                         ' drawing is left untouched and the tool is cleared.
