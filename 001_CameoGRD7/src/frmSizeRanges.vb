@@ -362,16 +362,16 @@ Public Class frmSizeRanges
                 iResponse = CustomBox(sMsg, 1)
                 Exit Sub
             Else
-                udtSizeRange.SizeCount = CInt(txtNumSizes.Text)
-
-                If udtSizeRange.SizeCount < 2 Then
-                    sMsg = "Please enter at least two sizes."
+                If CInt(txtNumSizes.Text) > 20 Then
+                    sMsg = "Size ranges cannot have more than 20 sizes."
                     iResponse = CustomBox(sMsg, 1)
                     Exit Sub
                 End If
 
-                If udtSizeRange.SizeCount > 20 Then
-                    sMsg = "Size ranges cannot have more than 20 sizes."
+                udtSizeRange.SizeCount = CInt(txtNumSizes.Text)
+
+                If udtSizeRange.SizeCount < 2 Then
+                    sMsg = "Please enter at least two sizes."
                     iResponse = CustomBox(sMsg, 1)
                     Exit Sub
                 End If
