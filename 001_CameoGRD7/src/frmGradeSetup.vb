@@ -497,6 +497,7 @@ Public Class frmGradeSetup
         If bIsLoading = True Then Exit Sub
 
         udtShow.ShowGarmentType = cboShowGarment.SelectedItem.ToString
+        udtStyle.StyleNum = ""
 
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()
@@ -526,6 +527,7 @@ Public Class frmGradeSetup
         If bIsLoading = True Then Exit Sub
 
         udtShow.ShowSeason = cboShowSeason.SelectedItem.ToString
+        udtStyle.StyleNum = ""
 
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()
