@@ -257,16 +257,17 @@ Module modAddTags
             With gActiveCAD
                 'Loop through selected entities and find the matching Entity Handle
                 For i = 0 To iSelectedCount - 1
+                    iEntityHandle = -1
                     For iEntityLoop = 0 To giEntityCount - 1
                         ' glSelectedHandles is in current selection order and glTempHandle is in
                         ' X-Y sorted order, so the sorted row is looked up here for giPointsDone.
-                        ' iEntityHandle is not reset per entity, so with no match it keeps the
-                        ' last row found, or 0 at first.
+                        ' An entity with no row, such as one of another piece, is not tagged.
                         If (glSelectedHandles(i) = glTempHandle(iEntityLoop)) Then
                             iEntityHandle = iEntityLoop
                             Exit For
                         End If
                     Next iEntityLoop
+                    If iEntityHandle < 0 Then Continue For
 
                     ' Point 0 is tested before 1 and 2, and the chain stops at the first hit, so
                     ' one entity gets at most one tag per call. Every selected entity sharing the
@@ -1173,6 +1174,9 @@ Module modAddTags
                     lObjectType = .GetKind(lTempHandle)
                     'Store Selected Entities in a Array
                     glSelectedHandles(iArrayIndex) = lTempHandle
+                    pPointP1 = New Point2d
+                    pPointP2 = New Point2d
+                    pPointP3 = New Point2d
 
                     'Get the Entity Points and store them in 3 Point Arrays
                     'NOTE:  Cameo Object Types
