@@ -370,8 +370,8 @@ Public Class frmTagsSetup
 
         LoadTagsSetupListBox()
 
-        ' Cleared after a body type change so Next asks for a new style. The garment and season
-        ' filters leave it as it is.
+        ' Cleared after a body type change so Next asks for a new style, as the garment and
+        ' season filters do.
         udtStyle.StyleNum = ""
 
     End Sub
@@ -384,6 +384,7 @@ Public Class frmTagsSetup
 
         ' The item text is stored, so "All" from Load and from the list compare the same way.
         udtShow.ShowGarmentType = cboShowGarment.SelectedItem.ToString
+        udtStyle.StyleNum = ""
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()
 
@@ -401,6 +402,7 @@ Public Class frmTagsSetup
         End If
 
         udtShow.ShowSeason = cboShowSeason.SelectedItem.ToString
+        udtStyle.StyleNum = ""
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()
 
