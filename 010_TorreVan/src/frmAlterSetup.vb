@@ -193,9 +193,9 @@ Public Class frmAlterSetup
             For I = 0 To udtPatterns.NumPieces - 1
                 Call SetPatternTree(I)
             Next I
-            ' With zero pieces, Nodes(0) throws. The Catch reports it, and the rest of this block
-            ' is skipped, so no drawing is loaded.
-            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            If tvPatterns.Nodes.Count > 0 Then
+                tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            End If
 
             udtGlobal.ModuleType = 1
             Call GetPatternFilePath()

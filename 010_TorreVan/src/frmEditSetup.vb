@@ -262,9 +262,9 @@ Public Class frmEditSetup
                 SetPatternTree(i)
             Next
 
-            ' Throws when NumPieces is 0. GeneralError then reports it and the drawing is not
-            ' reloaded.
-            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            If tvPatterns.Nodes.Count > 0 Then
+                tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            End If
             udtGlobal.ModuleType = 5
             GetPatternFilePath()
             sPath = gsFilePath & gsClientNames(0) & gsFileExt
