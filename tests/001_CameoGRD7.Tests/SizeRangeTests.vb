@@ -42,6 +42,25 @@ Public Class SizeRangeTests
         frm.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' More than twenty sizes typed and the box left: the count is refused, and a body type
+    ''' clicked after it still clears the screen and reloads the list.
+    ''' </summary>
+    <Fact>
+    Public Sub SizeCountAboveTwentyIsRefused()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        Dim frm As frmSizeRanges = Forms.frmSizeRanges
+        frm.Show()
+        frm.txtNumSizes.Text = "25"
+        GetType(System.Windows.Forms.Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.txtNumSizes, {EventArgs.Empty})
+        Assert.Contains("more than 20 sizes", Forms.frmDialog.lblInfo.Text)
+        StartTests.Click(frm.optBodyType0)
+        Assert.Equal("", frm.txtNumSizes.Text)
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
     <Fact>
     Public Sub SaveWritesTheSizeRange()
         StartTests.StartUp()
