@@ -777,6 +777,37 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' J8: a style picked, then the season filter changed so the style is no longer listed: Next
+    ''' asks for a style and opens no rules screen on the hidden one.
+    ''' </summary>
+    <Fact>
+    Public Sub TagsSetupAsksForStyleAfterFilterChange()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        RuleTableTests.CreateTable("SkirtRules", "Skirt").Dispose()
+        AddStyle("ST120")
+        SizeRangeTests.Scalar(gsStylesData, "INSERT INTO Seasons (Season) VALUES ('Fall')")
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod2.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags1.Checked = True
+        PickStyle(ts.tvStyles, "ST120")
+        ts.cboRuleTable.SelectedIndex = ts.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        ts.cboShowSeason.SelectedIndex = ts.cboShowSeason.Properties.Items.IndexOf("Fall")
+        ts.btnNext.PerformClick()
+
+        Assert.Equal("Please select a style.", Forms.frmDialog.lblInfo.Text)
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmRules)
+        StartTests.AssertNoErrors()
+        ts.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Grade Patterns, Point Grading, the style and a table: the zero rule put on the first line
     ''' of the pattern with Skip (a grading that leaves fewer handles than the pattern has).
     ''' </summary>
