@@ -267,7 +267,7 @@ Public Class frmGradeSetup
                 For i = 0 To udtPatterns.NumPieces - 1
                     SetPatternTree(i)
                 Next
-                tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+                If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
             End If
 
             ' GradingType is set to point grade here whatever the grade method. gsFilePath is read

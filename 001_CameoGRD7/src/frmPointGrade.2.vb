@@ -150,7 +150,7 @@ Partial Public Class frmPointGrade
             Next i
 
             'Set the node
-            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
 
             ' The grid has slots 0 to 19. Rows past the rule table's size count are disabled so no
             ' value can be entered for a size that does not exist. If SizeCount is 20 or more, the

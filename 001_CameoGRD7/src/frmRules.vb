@@ -165,9 +165,7 @@ Public Class frmRules
                 For icount = 0 To udtPatterns.NumPieces - 1
                     SetPatternTree(icount)
                 Next icount
-                ' When NumPieces is 0 there is no node at index 0. The exception goes to the Catch
-                ' below.
-                tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+                If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
 
                 'Firm Expand All based on user settings
                 chkShowDetails.Checked = udtShow.StylesExpand
