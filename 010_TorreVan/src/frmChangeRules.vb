@@ -82,9 +82,7 @@ Public Class frmChangeRules
             For iPieceCounter = 0 To udtPatterns.NumPieces - 1
                 SetPatternTree(iPieceCounter)
             Next
-            ' This throws when NumPieces is 0; the Catch reports it and skips the rest of the
-            ' load, so the expand state and gbChange are not set.
-            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
 
             chkShowDetails.Checked = udtShow.StylesExpand
             Select Case udtShow.StylesExpand

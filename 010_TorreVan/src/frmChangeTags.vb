@@ -96,9 +96,7 @@ Public Class frmChangeTags
             For i = 0 To udtPatterns.NumPieces - 1
                 SetPatternTree(i)
             Next i
-            ' With NumPieces = 0 there is no node 0, so this throws and the Catch below reports
-            ' it.
-            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
 
             'Check or uncheck detail boxes
             chkShowDetails.Checked = udtShow.StylesExpand
