@@ -86,6 +86,7 @@ Module modPantStyles
             FCrotchExt = FHip
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0
+                SDart = 0
             Else
                 CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -186,6 +187,7 @@ Module modPantStyles
             Bhip4 = BHip / 4
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 BDart = 0
+                SDart = 0
             Else
                 CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If

@@ -87,6 +87,7 @@ Module modPantStylesClient
             FCrotchExt = FHip
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0
+                SDart = 0
             Else
                 CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -168,6 +169,7 @@ Module modPantStylesClient
             Bhip4 = BHip / 4
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 BDart = 0
+                SDart = 0
             Else
                 CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
