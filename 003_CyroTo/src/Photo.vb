@@ -22,7 +22,8 @@ Public Class Photo
         g.InterpolationMode = InterpolationMode.HighQualityBicubic
         ' Draw the created graphic without
         ' the background.
-        g.DrawImage(CType(resizedPhoto, Image), 0, 0, newSize.Width, newSize.Height)
+        g.DrawImage(CType(isourcePhoto, Image), 0, 0, newSize.Width, newSize.Height)
+        g.Dispose()
 
         ' Return the new, resized graphic.
         Return resizedPhoto
