@@ -14,7 +14,8 @@ Public Class Photo
         ' This changes the DPI of the caller's source bitmap, not the DPI of the returned one.
         isourcePhoto.SetResolution(96, 96)
         graphicImage.InterpolationMode = InterpolationMode.HighQualityBicubic
-        graphicImage.DrawImage(newPhoto, 0, 0, newSize.Width, newSize.Height)
+        graphicImage.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        graphicImage.Dispose()
 
         Return newPhoto
 
