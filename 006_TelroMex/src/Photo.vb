@@ -6,7 +6,8 @@ Public Class Photo
         isourcePhoto.SetResolution(96, 96)
 
         gr.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        gr.DrawImage(newphoto, 0, 0, newSize.Width, newSize.Height)
+        gr.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        gr.Dispose()
         Return newphoto
     End Function
     Public Function ResizePhoto1(iSourcePhoto As Bitmap, ByVal newSize As Size) As Bitmap
@@ -16,7 +17,8 @@ Public Class Photo
         iSourcePhoto.SetResolution(96, 96)
 
         gr.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        gr.DrawImage(iNewPhoto, 0, 0, newSize.Height, newSize.Width)
+        gr.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
+        gr.Dispose()
         Return iNewPhoto
     End Function
     Public Function CropPhoto(inputPhoto As Bitmap, cropShape As Rectangle) As Bitmap 'crop image
