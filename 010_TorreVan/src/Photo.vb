@@ -7,7 +7,8 @@ Public Class Photo
         Dim photoGraph = Graphics.FromImage(targetPhoto)
         isourcePhoto.SetResolution(96, 96)
         photoGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        photoGraph.DrawImage(targetPhoto, 0, 0, newSize.Width, newSize.Height)
+        photoGraph.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        photoGraph.Dispose()
         Return targetPhoto
     End Function
 
@@ -17,7 +18,8 @@ Public Class Photo
         Dim photoGraph = Graphics.FromImage(targetPhoto)
         iSourcePhoto.SetResolution(96, 96)
         photoGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        photoGraph.DrawImage(targetPhoto, 0, 0, newSize.Height, newSize.Width)
+        photoGraph.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
+        photoGraph.Dispose()
         Return targetPhoto
     End Function
 
