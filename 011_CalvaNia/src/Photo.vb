@@ -20,6 +20,7 @@ Public Class Photo
         ' the source (if necessary) to fit into the destination rectangle
         ' Do the "paint" job.
         destG.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
+        destG.Dispose()
         ' Return the resized bitmap.
         Return destination
     End Function
