@@ -240,6 +240,7 @@ Partial Public Class frmCreateCALRAFENTable
             End If
 
         Catch ex As Exception
+            gbCopyTableFlag = False
             Dim CurrentMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(CurrentMethod, ex)
         Finally
