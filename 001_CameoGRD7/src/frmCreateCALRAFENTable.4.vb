@@ -41,6 +41,8 @@ Partial Public Class frmCreateCALRAFENTable
                 lblSizeFrom(i).ForeColor = Color.Black
                 lblSizeTo(i).ForeColor = Color.Black
             Next i
+            txtSize(19).Font = New Font(txtSize(19).Font, FontStyle.Regular)
+            txtSize(19).ForeColor = Color.Black
 
             'update the size range name in the structure
             udtSizeRange.SizeRangeName = cboSizeRange.Text
@@ -96,8 +98,8 @@ Partial Public Class frmCreateCALRAFENTable
                         lblSizeTo(i).ForeColor = Color.DarkBlue
                         lblSizeTo(i).Font = New Font(lblSizeTo(i).Font, FontStyle.Bold)
                     Else
-                        lblSizeTo(i - 1).ForeColor = Color.DarkBlue
-                        lblSizeTo(i - 1).Font = New Font(lblSizeTo(i - 1).Font, FontStyle.Bold)
+                        lblSizeTo(i).ForeColor = Color.DarkBlue
+                        lblSizeTo(i).Font = New Font(lblSizeTo(i).Font, FontStyle.Bold)
                     End If
 
                 End If
