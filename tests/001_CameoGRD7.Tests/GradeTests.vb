@@ -750,6 +750,27 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' J12 by measurements: a pants front without darts, graded after one with darts, tagged at
+    ''' the side waist, moves out by a quarter of the hip growth per size, whatever the waist does.
+    ''' </summary>
+    <Fact>
+    Public Sub MeasurementGradePantsWithoutDartsAfterDarted()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("PantsMGR")
+        ' The waist grows 1 a size where the hip grows 2, so the side dart differs by size.
+        SizeRangeTests.Scalar(gsGradingData, "UPDATE [PantsMGR] SET [Size_8] = [Size_8] + 1, [Size_12] = [Size_12] - 1 WHERE Measurement = 'Waist Circumference'")
+        AttachTags("ST130", "Sideseam at Waist", "Pants", "Front").Dispose()
+        SizeRangeTests.Scalar(gsStylesData, "UPDATE Styles SET NumDarts = '1,' WHERE StyleNum = 'ST120'")
+        GradeMGR("ST130", "PantsMGR")
+        Forms.frmGradeStyle.Dispose()
+        AttachTags("ST131", "Sideseam at Waist", "Pants", "Front").Dispose()
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST131", "PantsMGR"))
+        StartTests.AssertNoErrors()
+        Forms.frmGradeStyle.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' J8: Attach Tags/Rules, Coordinate Grading, a style and no table picked: Next asks for a
     ''' table, whatever table an earlier screen of the run used, and opens no rules screen.
     ''' </summary>
