@@ -72,4 +72,30 @@ Public Class MGRTableTests
         grid.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A range whose base is its third size: the 'to' label that shows the base size is marked.
+    ''' </summary>
+    <Fact>
+    Public Sub BaseSizeToLabelIsMarked()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        Dim sr As frmSizeRanges = Global.CameoGRD7.My.MyProject.Forms.frmSizeRanges
+        sr.Show()
+        SizeRangeTests.FillRange(sr, "Misses")
+        sr.txtBaseSize.Text = "12"
+        sr.txtSizeRangeName.Text = "Juniors"
+        sr.btnSave.PerformClick()
+        sr.Dispose()
+        StartTests.ShowMain()
+        Dim frm As frmCreateMGRTable = Global.CameoGRD7.My.MyProject.Forms.frmCreateMGRTable
+        frm.Show()
+        frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("Juniors")
+
+        Assert.Equal("12", frm.lblSizeTo1.Text)
+        Assert.Equal(Drawing.Color.DarkBlue, frm.lblSizeTo1.ForeColor)
+        Assert.Equal(Drawing.Color.Black, frm.lblSizeTo0.ForeColor)
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
 End Class
