@@ -159,7 +159,7 @@ Public Class frmEdit
 
             ' Zoom commands go to the zoom handler and never become glPrevUserTool, so the space
             ' bar won't repeat them.
-            Case 2270, 2273
+            Case 2270, 2271, 2272, 2273
                 glCurrZoomTool = CommandID
                 Call ProcessZoomCommands()
 
