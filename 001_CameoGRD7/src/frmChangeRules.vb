@@ -93,9 +93,7 @@ Public Class frmChangeRules
             For iPieceCounter = 0 To udtPatterns.NumPieces - 1
                 SetPatternTree(iPieceCounter)
             Next
-            ' This throws when NumPieces is 0; the Catch reports it and skips the rest of the
-            ' load, so the expand state and gbChange are not set.
-            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+            If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
 
             chkShowDetails.Checked = udtShow.StylesExpand
             Select Case udtShow.StylesExpand
@@ -372,9 +370,9 @@ Public Class frmChangeRules
     Private Sub cboTextHeight_ItemClick(sender As Object, e As EventArgs) Handles cboTextHeight.EditValueChanged
         Dim dTextHeight As Double = 0
 
-        ' EditValue may hold a string, as FillHeightCombo sets it, so this relies on implicit
-        ' conversion to Double.
-        dTextHeight = cboTextHeight.EditValue
+        ' EditValue may hold a string, as FillHeightCombo sets it, so it is parsed as a Double;
+        ' text that is not a number is ignored.
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dTextHeight) Then Exit Sub
 
         'Convert real-world measurement to actual.
         Select Case udtGlobal.iUnits

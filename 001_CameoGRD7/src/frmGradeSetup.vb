@@ -267,7 +267,7 @@ Public Class frmGradeSetup
                 For i = 0 To udtPatterns.NumPieces - 1
                     SetPatternTree(i)
                 Next
-                tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+                If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
             End If
 
             ' GradingType is set to point grade here whatever the grade method. gsFilePath is read
@@ -497,6 +497,7 @@ Public Class frmGradeSetup
         If bIsLoading = True Then Exit Sub
 
         udtShow.ShowGarmentType = cboShowGarment.SelectedItem.ToString
+        udtStyle.StyleNum = ""
 
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()
@@ -526,6 +527,7 @@ Public Class frmGradeSetup
         If bIsLoading = True Then Exit Sub
 
         udtShow.ShowSeason = cboShowSeason.SelectedItem.ToString
+        udtStyle.StyleNum = ""
 
         tvStyles.Nodes.Clear()
         tvPatterns.Nodes.Clear()

@@ -165,9 +165,7 @@ Public Class frmRules
                 For icount = 0 To udtPatterns.NumPieces - 1
                     SetPatternTree(icount)
                 Next icount
-                ' When NumPieces is 0 there is no node at index 0. The exception goes to the Catch
-                ' below.
-                tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+                If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
 
                 'Firm Expand All based on user settings
                 chkShowDetails.Checked = udtShow.StylesExpand
@@ -353,9 +351,7 @@ Public Class frmRules
         Try
             ' After the first save, further Save clicks do nothing while this form stays open.
             If bSavedFlag = False Then
-                'update the database record
                 udtPatterns.RulesDone = giPieceCounter + 1
-                UpdateTagsDone()
 
                 'this tells Welcome screen which option, A or B, to default to when the pattern selection screen comes up and the
                 'Modify option is selected
@@ -369,6 +365,15 @@ Public Class frmRules
                 gsSaveFile = gsFilePath & udtStyle.StyleNum & gsFileExt
 
                 Dim bVal As Boolean = gActiveCAD.SaveLAS(gsSaveFile)
+
+                If bVal = False Then
+                    sMsg = "Style " & udtStyle.StyleNum & " could not be saved."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End If
+
+                'update the database record
+                UpdateTagsDone()
 
                 sMsg = "Style " & udtStyle.StyleNum & " has been saved."
                 iResponse = CustomBox(sMsg, 1)
@@ -833,7 +838,8 @@ Public Class frmRules
     End Sub
 
     Private Sub cboTextHeight_ItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTextHeight.EditValueChanged
-        Dim dNewHeight As Double = cboTextHeight.EditValue
+        Dim dNewHeight As Double
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dNewHeight) Then Exit Sub
 
         Select Case udtGlobal.iUnits
 

@@ -129,11 +129,11 @@ Module modCameoCommands
                     ' level 0 there is nothing older and the drawing is left alone.
                     If giUndoLevel > 0 Then
                         giUndoLevel = giUndoLevel - 1
-                        gActiveCAD.ClearDrawing()
-                        gActiveCAD.PurgeErased()
-                        gActiveCAD.UnloadUnusedSymbolDefinitions()
                         Dim sUndoFile As String = gsSystemPath & "\Contents\Undo\TempUndo" & CStr(giUndoLevel) & ".las"
                         If Exists(sUndoFile) Then
+                            gActiveCAD.ClearDrawing()
+                            gActiveCAD.PurgeErased()
+                            gActiveCAD.UnloadUnusedSymbolDefinitions()
                             bReturnVal = gActiveCAD.LoadLAS(sUndoFile)
                             gActiveCAD.DeSelectAll()
                             gActiveCAD.ZoomPreviousTool()
@@ -337,7 +337,7 @@ Module modCameoCommands
                         udtText.TextHeight = gActiveCAD.GetTextHeight(lEHandle)
                         udtText.TextAngle = gActiveCAD.GetTextAngle(lEHandle)
                         gActiveCAD.GetColorRGB(lEHandle, lRed, lGreen, lBlue)
-                        udtText.TextColor = Color.FromArgb(lRed + lGreen + lBlue)
+                        udtText.TextColor = Color.FromArgb(lRed, lGreen, lBlue)
 
                         GetPointBP(lEHandle, 0, gdpP0)
 

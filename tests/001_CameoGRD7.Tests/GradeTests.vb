@@ -157,6 +157,39 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' Grade Rule Table tab: Copy Rule on one row, Reverse Signs on another, then Paste Rule pastes the copied row.
+    ''' </summary>
+    <Fact>
+    Public Sub PasteAfterReverseWritesCopiedRule()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST121").Dispose()
+
+        Dim st As frmGradeStyle = OpenGradeStyle("ST121")
+        st.tabAll.SelectedTabPage = st.tabTable
+        Dim r0 As DataRow = st.GridView1.GetDataRow(0)
+        Dim r1 As DataRow = st.GridView1.GetDataRow(1)
+        For i As Integer = 3 To 5
+            r0(i) = i
+            r1(i) = 10 * i
+        Next
+        st.GridView1.FocusedRowHandle = 0
+        st.btnCopy.PerformClick()
+        st.GridView1.FocusedRowHandle = 1
+        st.btnReverse.PerformClick()
+        st.GridView1.FocusedRowHandle = 2
+        st.btnCopy.PerformClick()
+
+        Dim r2 As DataRow = st.GridView1.GetDataRow(2)
+        Assert.Equal({3.0, 4.0, 5.0}, {CDbl(r2(3)), CDbl(r2(4)), CDbl(r2(5))})
+        Assert.Equal({-30.0, -40.0, -50.0}, {CDbl(r1(3)), CDbl(r1(4)), CDbl(r1(5))})
+        StartTests.AssertNoErrors()
+        st.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' J15/J16: the graded nest opened from the welcome screen's Edit and Print buttons; Edit saves
     ''' it back as LAS and DXF, Print sends it to the printer (the stand-in writes a PNG page).
     ''' </summary>
@@ -257,6 +290,72 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' Issue 122: a label in the third box with the second box left empty is still written on
+    ''' every size.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelsAfterAnEmptyBoxAreWritten()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST120").Dispose()
+        Dim st As frmGradeStyle = OpenGradeStyle("ST120")
+        st.btnGrade.PerformClick()
+        st.btnSave.PerformClick()
+        st.Dispose()
+        Dim es As frmEditSetup = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST120")
+        StartTests.Click(es.btnEdit)
+        Dim ed As frmEdit = Forms.frmEdit
+
+        StartTests.OnDialog = Sub(f)
+                                  Dim lb As frmLabels = CType(f, frmLabels)
+                                  lb.txtLabel0.Text = "CUT 2"
+                                  lb.txtLabel1.Text = ""
+                                  lb.txtLabel2.Text = "SELF"
+                                  lb.lstPatterns.SetSelected(0, True)
+                                  lb.btnApply.PerformClick()
+                                  lb.btnDone.PerformClick()
+                              End Sub
+        ed.btnLabels.PerformClick()
+
+        ed.CAD1.SelectAll()
+        ed.CAD1.ExplodeTool()
+        Dim h As Integer = 0
+        Dim sizes As New List(Of Integer)
+        Dim bOK As Boolean = ed.CAD1.First(h)
+        Do While bOK
+            If ed.CAD1.GetKind(h) = 7 AndAlso ed.CAD1.GetTextString(h) = "SELF" Then sizes.Add(ed.CAD1.GetLayer(h))
+            bOK = ed.CAD1.Next(h)
+        Loop
+        Assert.Equal({50, 51, 52}, sizes.OrderBy(Function(x) x).ToArray())
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 122: the print screen's Save writes the nest again on a second click.
+    ''' </summary>
+    <Fact>
+    Public Sub PrintScreenSavesAgain()
+        OpenEditor("ST121").Dispose()
+        Dim sNest As String = Path.Combine(gsSystemPath, "Styles", "Patterns", "Nests", "Women", "ST121")
+        Dim es As frmEditSetup = Forms.frmEditSetup
+        es.Show()
+        es.tvStyles.SelectedNode = es.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "ST121")
+        StartTests.Click(es.btnPrint)
+        Dim pr As frmPrint = Forms.frmPrint
+        pr.btnSave.PerformClick()
+        File.Delete(sNest & ".grd")
+        pr.btnSave.PerformClick()
+        Assert.True(File.Exists(sNest & ".grd"))
+        StartTests.AssertNoErrors()
+        pr.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' The ruled style graded and saved, opened from Edit Patterns, with the FRONT of size 0 selected.
     ''' </summary>
     Friend Shared Function OpenEditor(sStyle As String) As frmEdit
@@ -335,6 +434,32 @@ Public Class GradeTests
 
         Assert.Equal({"CUT 4 0.5", "CUT 3 0.5"}, Drawn(ed, iLines))
         Assert.Equal(4, iLines)
+        StartTests.AssertNoErrors()
+        ed.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Issue 122: a text placed, its undo snapshot gone (temp files deleted), then Undo: the
+    ''' drawing stays as it is instead of being cleared.
+    ''' </summary>
+    <Fact>
+    Public Sub UndoWithoutSnapshotKeepsDrawing()
+        Dim ed As frmEdit = OpenEditor("ST117")
+        Dim iLines As Integer = 0
+        Drawn(ed, iLines)
+        Assert.True(iLines > 0)
+        ed.btnText.PerformClick()
+        ed.CAD1.ClickAt(100, 100)
+        Forms.frmTextEditor.txtText.Text = "CUT 1"
+        Forms.frmTextEditor.btnApply.PerformClick()
+        Dim sUndo As String = gsSystemPath & "\Contents\Undo\TempUndo" & (giUndoLevel - 1) & ".las"
+        Assert.True(File.Exists(sUndo))
+        File.Delete(sUndo)
+
+        ed.btnUndo.PerformClick()
+        Dim iAfter As Integer = 0
+        Assert.Equal({"CUT 1 0.5"}, Drawn(ed, iAfter))
+        Assert.Equal(iLines, iAfter)
         StartTests.AssertNoErrors()
         ed.Dispose()
     End Sub
@@ -625,6 +750,27 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' J12 by measurements: a pants front without darts, graded after one with darts, tagged at
+    ''' the side waist, moves out by a quarter of the hip growth per size, whatever the waist does.
+    ''' </summary>
+    <Fact>
+    Public Sub MeasurementGradePantsWithoutDartsAfterDarted()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        CreateMGRTable("PantsMGR")
+        ' The waist grows 1 a size where the hip grows 2, so the side dart differs by size.
+        SizeRangeTests.Scalar(gsGradingData, "UPDATE [PantsMGR] SET [Size_8] = [Size_8] + 1, [Size_12] = [Size_12] - 1 WHERE Measurement = 'Waist Circumference'")
+        AttachTags("ST130", "Sideseam at Waist", "Pants", "Front").Dispose()
+        SizeRangeTests.Scalar(gsStylesData, "UPDATE Styles SET NumDarts = '1,' WHERE StyleNum = 'ST120'")
+        GradeMGR("ST130", "PantsMGR")
+        Forms.frmGradeStyle.Dispose()
+        AttachTags("ST131", "Sideseam at Waist", "Pants", "Front").Dispose()
+        Assert.Equal({9.5, 10.0, 10.5}, GradeMGR("ST131", "PantsMGR"))
+        StartTests.AssertNoErrors()
+        Forms.frmGradeStyle.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' J8: Attach Tags/Rules, Coordinate Grading, a style and no table picked: Next asks for a
     ''' table, whatever table an earlier screen of the run used, and opens no rules screen.
     ''' </summary>
@@ -647,6 +793,37 @@ Public Class GradeTests
         Assert.Contains("Please select a grade rule table.", StartTests.Messages)
         Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmRules)
         Assert.Equal("", CStr(SizeRangeTests.Scalar(gsStylesData, "SELECT CALRAFENTableName FROM Styles WHERE StyleNum = 'ST115'")))
+        StartTests.AssertNoErrors()
+        ts.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' J8: a style picked, then the season filter changed so the style is no longer listed: Next
+    ''' asks for a style and opens no rules screen on the hidden one.
+    ''' </summary>
+    <Fact>
+    Public Sub TagsSetupAsksForStyleAfterFilterChange()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        RuleTableTests.CreateTable("SkirtRules", "Skirt").Dispose()
+        AddStyle("ST120")
+        SizeRangeTests.Scalar(gsStylesData, "INSERT INTO Seasons (Season) VALUES ('Fall')")
+        giWelcomeFlag = 1
+        Dim gm As frmGradeMethod = Forms.frmGradeMethod
+        gm.Show()
+        gm.optGradeMethod2.Checked = True
+        StartTests.Click(gm.btnNext)
+        Dim ts As frmTagsSetup = Forms.frmTagsSetup
+        ts.chkShowTags1.Checked = True
+        PickStyle(ts.tvStyles, "ST120")
+        ts.cboRuleTable.SelectedIndex = ts.cboRuleTable.Properties.Items.IndexOf("SkirtRules")
+        ts.cboShowSeason.SelectedIndex = ts.cboShowSeason.Properties.Items.IndexOf("Fall")
+        ts.btnNext.PerformClick()
+
+        Assert.Equal("Please select a style.", Forms.frmDialog.lblInfo.Text)
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is frmRules)
         StartTests.AssertNoErrors()
         ts.Dispose()
     End Sub
