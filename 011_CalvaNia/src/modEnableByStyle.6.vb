@@ -16,9 +16,9 @@ Partial Module modEnableByStyle
         'Midriff style: balloon or gathered according to Bodice style - ULength 2
         'which is the only one left active.
         'Others are Waist Length and From Waist
+        AllFormSettings.EnableDressWaistLengths(True)
         AllFormSettings.EnableMidriffStyles(False)
-        ' Only button 2 is changed here; the other waist-length buttons keep the state they
-        ' already had.
+        ' All waist-length buttons are enabled first; only button 2 is then disabled.
         ULengthBtns(2).Enabled = False
         If udtStyle.ULength = 2 Then
           'must reset
@@ -46,13 +46,15 @@ Partial Module modEnableByStyle
         AllFormSettings.EnableDressWaistLengths(True)
         Select Case giGarmentType
           Case 5
-            ' With garment type 5 the selection always moves to Waist Length, whatever length was
+            ' With garment type 5 the selection moves to Waist Length when length 0 was
             ' chosen.
             ULengthBtns(0).Enabled = False
-            'must reset
-            udtStyle.ULength = 1
-            udtStyleText.ULength = "Waist Length"
-            ULengthBtns(udtStyle.ULength).Checked = True
+            If udtStyle.ULength = 0 Then
+              'must reset
+              udtStyle.ULength = 1
+              udtStyleText.ULength = "Waist Length"
+              ULengthBtns(udtStyle.ULength).Checked = True
+            End If
         End Select
     End Select
 
