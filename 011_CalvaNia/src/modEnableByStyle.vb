@@ -326,6 +326,7 @@ Partial Friend Module modEnableByStyle
                 Case "Hooded Wrap"
                     udtStyle.ArmholeType = 8
                     udtStyle.SleeveStyle = 23
+                    udtStyleText.SleeveStyle = "Kimono"
                     AllFormSettings.EnableArmShape(False)
                     cmbArmhole.Enabled = False
                     cmbShoulderLength.Enabled = False
