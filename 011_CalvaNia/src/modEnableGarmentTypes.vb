@@ -401,7 +401,7 @@ Module modEnableGarmentTypes
           DressSkirtBtns(20).Enabled = False
 
           Select Case udtStyle.LStyle
-            Case 6, 8, 9, 10, 12, 13, 14, 15, 16, 20, 23
+            Case 6, 8, 9, 10, 12, 13, 14, 15, 16, 19, 20, 23
               udtStyle.LStyle = EnumDressSkirt.Classic
               udtStyleText.LStyle = "Classic"
               DressSkirtBtns(udtStyle.LStyle).Checked = True
@@ -444,6 +444,15 @@ Module modEnableGarmentTypes
         DressSkirtBtns(EnumDressSkirt.Classic).Enabled = True
         DressSkirtBtns(5).Enabled = True
         HemSweepBtns(EnumHemSweep.Curved).Enabled = False
+
+        Select Case udtStyle.LStyle
+          Case 2 To 4, 6 To 20
+            udtStyle.LStyle = EnumDressSkirt.Classic
+            udtStyleText.LStyle = "Classic"
+            DressSkirtBtns(udtStyle.LStyle).Checked = True
+          Case Else
+            'Do nothing
+        End Select
 
         If udtStyle.HemlineSweep = EnumHemSweep.Curved Then
           udtStyle.HemlineSweep = EnumHemSweep.Straight
