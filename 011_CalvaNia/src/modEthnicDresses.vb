@@ -956,7 +956,7 @@ Dim dpFirst, dpSecond As Point2d
             ' This builds the marking at the underarm corner. Points 3 along the side and 3 along
             ' the underarm give the midpoint P2, and P0 lands 3 past FArmDepth on the line from
             ' P2, outside the corner.
-            LOCATE(FArmDepth, FSideWaist, 3, P0)
+            LOCATE(FArmDepth, FSideHem, 3, P0)
             LOCATE(FArmDepth, BottomWristPt, 3, MidSidePt)
             P2 = LocateMid1(P0, MidSidePt)
 
@@ -1081,7 +1081,7 @@ Dim dpFirst, dpSecond As Point2d
 
             AddLineBP(BottomWristPt, SleevePt)
 
-            LOCATE(BArmDepth, BSideWaist, 3, P0)
+            LOCATE(BArmDepth, BSideHem, 3, P0)
             LOCATE(BArmDepth, BottomWristPt, 3, MidSidePt)
             P2 = LocateMid1(P0, MidSidePt)
 
@@ -1244,7 +1244,7 @@ Dim dpFirst, dpSecond As Point2d
         ' point; Y is kept.
         RTopWristPt.X = -(gdBodyWidth + FSideTopDif + NeckDif)
         RTopWristPt.Y = TopWristPt.Y
-        RBottomWristPt.X = TopWristPt.X
+        RBottomWristPt.X = RTopWristPt.X
         RBottomWristPt.Y = BottomWristPt.Y
 
         RMidSidePt.X = -(gdBodyWidth + MidSideDif)
