@@ -685,12 +685,13 @@ Module modEthnicPants
             dpP0.X = FSideHip.X + 3
             dpP0.Y = CfWaistPt.Y - 2
             dpP1.X = dpP0.X
-            dpP1.Y = Ss.Y + 2
+            dpP1.Y = FSideHem.Y + 2
             DrawGrainline(dpP0, dpP1)
             Locate(FMidCrotch, FSidePt, -0.25, dpP0)
             AddArcBP(FMidCrotch, dpP0, FCrotchPt)
             gdFCrotchLength = (LENGTHOFARC(FMidCrotch, dpP0, FCrotchPt))
             AddLineBP(FMidCrotch, FSidePt)
+            AddLineBP(FSideHem, FSidePt)
             gActiveCAD.SetLayer(-1, 109)
             gActiveCAD.SetColor(-1, colLSFront)
             gActiveCAD.SetLayer(-1, 112)
@@ -701,6 +702,7 @@ Module modEthnicPants
             dpP0.X = FSideHip.X / 2
             dpP0.Y = CfWaistPt.Y - 6
             gsPieceName = "Front/Back"
+            DrawStyleText(dpP0, 108)
 
         Catch ex As Exception
             Dim MethodName As String
