@@ -717,6 +717,7 @@ Module modFifteenStyles
             modDartCalculations.GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
             modDartCalculations.GetFrontDartPoint(FUDartPoint, FLDartPoint)
             modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = modCalculations.CalcAngle(FUDartPoint, SideTop, SideBottom)
             'NEED THIS FOR A SOLID FRONT!
             modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, modLayerConstants.colUFront)
 
