@@ -73,7 +73,7 @@ Module modFitDefaultSaveGlobals
             udtDefault.BCrotchWidth = seBPantLeftRight.Text
 
             'Shell Pattern Dimensions
-            udtDefault.ShellFinLength = (cmbShellLength.Text / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+            udtDefault.ShellFinLength = (cmbShellLength.Text / udtGlobal.dUnits) - udtMeas.Cb
             udtDefault.ShellSleeveLength = cmbShellSleeveLength.Text / udtGlobal.dUnits
             udtDefault.ShellSleeveHemCir = cmbShellSleeveHemCir.Text / udtGlobal.dUnits
             udtDefault.ShellKneeWidth = cmbShellKneeWidth.Text / udtGlobal.dUnits
@@ -587,7 +587,7 @@ Module modFitDefaultSaveGlobals
             'Shell Pattern Dimensions
             ' the Bc point is counted from the shoulder point
             'The reverse is done in the FitGarmentDefault Shell module using the cmbshellLength field,
-            cmbShellLength.Text = CInt(CInt(udtDefault.ShellFinLength + udtMeas.Cb) * udtGlobal.dUnits).ToString
+            cmbShellLength.Text = CInt((udtDefault.ShellFinLength + udtMeas.Cb) * udtGlobal.dUnits).ToString
 
             ' Sleeve values are rounded to RoundUnits decimal places, unlike the fields above.
             cmbShellSleeveLength.Text = Math.Round(udtDefault.ShellSleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
