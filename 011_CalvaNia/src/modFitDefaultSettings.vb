@@ -182,8 +182,8 @@ Module modFitDefaultSettings
             udtShell.BNeckSplit = udtShell.NeckSplit
         End If
 
-        ' ShoulderPoint is read as it already stands in udtShell. This routine does not copy it
-        ' from udtDefault.
+        ' ShoulderPoint is copied from udtDefault before it is split into front and back.
+        udtShell.ShoulderPoint = udtDefault.ShoulderPoint
         If udtShell.ShoulderPoint = 0.0# Then
             udtShell.FShoulderPoint = 0.0#
             udtShell.BShoulderPoint = 0.0#
