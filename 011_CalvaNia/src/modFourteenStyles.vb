@@ -594,6 +594,8 @@ Module modFourteenStyles
 
         GetLayer(iLayerNum, colLayerColor, 2)
 
+        GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
+
         GetBackChestHipStraight(BChest, BHip)
 
         Depth = udtMeas.Cf / 3 * 2
@@ -605,8 +607,7 @@ Module modFourteenStyles
         BSideWaist.Y = 0
 
         BSideHem.X = BArmDepth.X
-        ' BackFinLength is read before it is assigned in this routine, so these hems take whatever
-        ' value the module field already holds.
+        ' These hems take the back length set by GetSkirtFinLength above.
         BSideHem.Y = BackFinLength
 
         CbHem.X = -gdBodyWidth
