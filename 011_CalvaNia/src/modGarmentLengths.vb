@@ -65,6 +65,9 @@ Partial Module modGarmentLengths
                                 udtStyle.PantLenOption = 5
                                 udtStyleText.PantLenOption = "Pant"
                                 PantLengthBtns(udtStyle.PantLenOption).Checked = True
+                                GetPantLength()
+                                cmbLength.Text = CInt(udtSetting.PantsFinLength * udtGlobal.dUnits).ToString
+                                cmbHemCir.Text = CInt(udtSetting.PantHemCir * udtGlobal.dUnits).ToString
                         End Select
                 End Select
                 
