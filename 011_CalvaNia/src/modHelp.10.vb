@@ -351,6 +351,7 @@ Partial Module modHelp
             ' the divider images use paths relative to the page. The caption is inserted without
             ' encoding, so any markup characters in it take effect.
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & oImage.Width & """ height=""" & oImage.Height & """ /></div>" & vbCrLf
+            oImage.Dispose()
             ' An empty caption skips both the spacer and the caption line, not just the text.
             If sCaption <> "" Then
                 sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
@@ -390,6 +391,7 @@ Partial Module modHelp
             ' The width and height come from the bitmap loaded above. The src is the path as
             ' given, and the caption below is inserted as raw HTML.
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & oImage.Width & """ height=""" & oImage.Height & """ /></div>" & vbCrLf
+            oImage.Dispose()
             If sCaption <> "" Then
                 sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
                 sBodyText = sBodyText & "<div class=""textCenter txt-lg textBold"">" & sCaption & "</div>" & vbCrLf
