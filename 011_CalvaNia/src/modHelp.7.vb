@@ -340,7 +340,7 @@ Partial Module modHelp
                 sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
                 sBodyText = sBodyText & "<div>The Cameo Print screen automatically saves the layout of your patterns as seen on the Print screen each time you close the Print screen.  Reprint Patterns allows you to recall a style that has been previously printed and reprint it.  You can choose to print one or all patterns. </div>" & vbCrLf
                 sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
-                sBodyText = sBodyText & "<div><span class=""txt-dkred"">NOTE: </strong></span> If settings for the printer you originally selected have changed since saving the selected print layout OR you have a different printer, the printer layout CANNOT reopen exactly the same as it was saved.</div>" & vbCrLf
+                sBodyText = sBodyText & "<div><span class=""txt-dkred""><strong>NOTE: </strong></span> If settings for the printer you originally selected have changed since saving the selected print layout OR you have a different printer, the printer layout CANNOT reopen exactly the same as it was saved.</div>" & vbCrLf
                 sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
 
                 sBodyText = sBodyText & "<ul class=""list-body"">" & vbCrLf
