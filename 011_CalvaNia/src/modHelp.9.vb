@@ -43,7 +43,7 @@ Partial Module modHelp
                 sBodyText = sBodyText & "<div>To generate and print a report:</div>" & vbCrLf
                 sBodyText = sBodyText & "<ul class=""list-body"">" & vbCrLf
                 sBodyText = sBodyText & "<li class=""blue-marker"">Choose the Report button on the selected screen's toolbar.</li>" & vbCrLf
-                sBodyText = sBodyText & "<li class=""blue-marker""><span class=""txt-dkred"">NOTE:  </strong></span>You can also open the Reports Editor from the Reports button at the top of the Cameo Home screen.</li>" & vbCrLf
+                sBodyText = sBodyText & "<li class=""blue-marker""><span class=""txt-dkred""><strong>NOTE:  </strong></span>You can also open the Reports Editor from the Reports button at the top of the Cameo Home screen.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li class=""blue-marker"">If you opened a report from the Measurement Charts, Client Info, Style Sheets, Materials Sheets, Vendor Records, or Specification Sheets screen, the Report Editor will open and display the selected report.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li class=""blue-marker"">If you opened the Report Editor from the Cameo Home screen, the Report Editor will open blank.  </li>" & vbCrLf
                 sBodyText = sBodyText & "<li class=""blue-marker"">Choose Open on the Report Editor toolbar and browse to the location of the report you wish to view.</li>" & vbCrLf
