@@ -783,6 +783,8 @@ Module modHemlineTreatments
 
         dpP0.X = 0
         dpP0.Y = udtSetting.GodetHeight - 0.75
+        p0.X = udtSetting.GodetWidth / 2
+        p0.Y = 0
         dpP1.X = p0.X
         dpP1.Y = p0.Y + udtSetting.GodetHeight
         dpP2.X = udtSetting.GodetWidth
