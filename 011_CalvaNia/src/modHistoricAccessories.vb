@@ -182,7 +182,7 @@ Module modHistoricAccessories
         P2.X = 0
         P2.Y = -udtAccess.Width
         P3.X = -udtAccess.Length
-        P3.Y = udtAccess.Length + udtAccess.Width
+        P3.Y = udtAccess.Length
 
         dpP0.X = -0.25
         dpP0.Y = 0
