@@ -552,6 +552,10 @@ Module modHistoricCalcPantDarts
 
         ' Move the Waist points down a little so that all'
         ' measurements are calculated from them properly'
+        FMidHip.X = CfWaistPt.X
+        FMidHip.Y = FSideWaist.Y - udtSetting.HipDepth
+        BMidHip.X = CbWaistPt.X
+        BMidHip.Y = BSideWaist.Y - udtSetting.HipDepth
         If udtSetting.CfDrop > 0 Then
             Locate(CfWaistPt, FMidHip, udtSetting.CfDrop, CfWaistPt)
         End If
