@@ -358,8 +358,6 @@ Module modHistoricCalcSkirtDarts
 
         HistoricGetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
 
-        LocateMid(RDart1, LDart1, MidDart1)
-
         RDart1.X = -FCwd
         RDart1.Y = CfWaistPt.Y
 
@@ -370,6 +368,8 @@ Module modHistoricCalcSkirtDarts
         ' LFDartLength below the waist.
         LDart1.X = -(FCwd + FDart)
         LDart1.Y = CfWaistPt.Y
+
+        LocateMid(RDart1, LDart1, MidDart1)
 
         dpP0.X = 0
         dpP0.Y = CfWaistPt.Y
@@ -814,9 +814,9 @@ Module modHistoricCalcSkirtDarts
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
 
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
 
-        Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Locate(MidDart2, CenterWaist, (BDart / 2), LDart2)
 
@@ -847,14 +847,14 @@ Module modHistoricCalcSkirtDarts
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
 
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
 
-        Locate(FSideWaist, CenterWaist, LegLength, MidDart3)
-        Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        Locate(BSideWaist, CenterWaist, LegLength, MidDart3)
+        Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Locate(MidDart2, CenterWaist, (BDart / 2), LDart2)
-        Locate(MidDart3, FSideWaist, -(BDart / 2), LDart3)
-        Locate(MidDart3, FSideWaist, (BDart / 2), RDart3)
+        Locate(MidDart3, BSideWaist, -(BDart / 2), LDart3)
+        Locate(MidDart3, BSideWaist, (BDart / 2), RDart3)
 
         LDart1.X = CbWaistPt.X + BCwd
         LDart1.Y = CbWaistPt.Y
