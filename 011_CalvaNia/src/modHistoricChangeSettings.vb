@@ -185,7 +185,7 @@ Module modHistoricChangeSettings
                                 cmbBodiceLength.Properties.Items.Add(iCounter)
                             Next
                             cmbBodiceLength.Text = CInt(udtMeas.Cb + 4).ToString
-                            udtSetting.FinLength = 6
+                            udtSetting.FinLength = 4
                         Case 1
                             cmbBodiceLength.Properties.Items.Clear()
                             Dim iStart As Integer = (udtMeas.Cb + 2) * udtGlobal.dUnits
@@ -194,7 +194,7 @@ Module modHistoricChangeSettings
                                 cmbBodiceLength.Properties.Items.Add(iCounter)
                             Next
                             cmbBodiceLength.Text = CInt((udtMeas.Cb + 4) * udtGlobal.dUnits).ToString
-                            udtSetting.FinLength = 6
+                            udtSetting.FinLength = 4
                     End Select
                     gbLengthChanged = True
             End Select
@@ -427,7 +427,7 @@ Module modHistoricChangeSettings
                                     cmbFNeckDepth.Text = (udtSetting.FNeckDepth * udtGlobal.dUnits).ToString
                                 Else
                                     udtSetting.FNeckDepth = 5
-                                    cmbFNeckDepth.Text = "10"
+                                    cmbFNeckDepth.Text = (udtSetting.FNeckDepth * udtGlobal.dUnits).ToString
                                 End If
                             End If
                     End Select
