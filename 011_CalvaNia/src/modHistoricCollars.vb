@@ -233,7 +233,7 @@ Module modHistoricCollars
         LocatePtArc(CfNeckPt, dpP1, ShldNeckPt, 0.375, P0)
         LinePt(CfNeckPt, P0, 0.375, -gdRAngle, P0)
 
-        LocatePtArc(P0, dpP1, dpP0, udtSetting.CollarPoint, P1)
+        LocatePtArc(P0, dpP1, ShldNeckPt, udtSetting.CollarPoint, P1)
         LinePt(P0, P1, udtSetting.CollarPoint, -gdRAngle, P1)
 
         'marking for button width
@@ -249,7 +249,8 @@ Module modHistoricCollars
         'draw collar neck
         dpP1.X = (ptB.X) + 0.25
         dpP1.Y = ptB.Y
-        AddArcBP(ptB, dpP1, CfNeckPt)
+        AddArcBP(ptB, dpP1, P1)
+        AddLineBP(P1, CfNeckPt)
 
         dpP1.X = (CbNeckPt.X) + 0.25
         dpP1.Y = CbNeckPt.Y
@@ -476,7 +477,7 @@ Module modHistoricCollars
         dpP1.x = ptB.x : dpP1.y = ptB.y + udtSetting.SeamAll
         DrawCB(dpP0, dpP1)
         dpP0.X = 0.125 : dpP0.y = udtSetting.CollarWidth / 2
-        DrawPlaceOnFoldText(dpP0, 0)
+        DrawPlaceOnFoldText(dpP0, gdRAngle)
         'draw collar neck
         dpP1.X = (ptB.X) + 0.25
         dpP1.Y = ptB.Y
