@@ -300,7 +300,7 @@ NoArmhole:
             ' 15th Gown already places its empire waist and skirt symbols, Kalasiris its caftan,
             ' and the mantles and Surcote 1 their whole outline. The generic side and hem would
             ' draw over them.
-            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1"
+            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1", "Pellison 1", "Pellison 2"
             Case Else
                 GetSideAndHemShape(iLength)
         End Select
@@ -308,7 +308,7 @@ NoArmhole:
         Select Case udtStyleText.UStyle
             ' Surcote 2 places its own sleeve symbol above, Cyclas is drawn with the sleeveless
             ' armhole, and Kalasiris and the single-symbol styles have no separate sleeve.
-            Case "Kalasiris", "Cyclas", "Mantle 1", "Mantle 2", "Surcote 1", "Surcote 2"
+            Case "Kalasiris", "Cyclas", "Mantle 1", "Mantle 2", "Surcote 1", "Surcote 2", "Pellison 1", "Pellison 2"
             Case Else
                 GetSleeveDrawing()
         End Select
@@ -328,7 +328,7 @@ NoArmhole:
 
     ''' <summary>
     ''' This routine never calls GetDrawingLength, so the module-level iLength keeps whatever the
-    ''' previous drawing left in it unless the style case below assigns a new value. Surcote 4, both
+    ''' previous drawing left in it unless the style case below assigns a new value. Both
     ''' 17th Early Gowns and 18th Chemise Reine never assign it.
     ''' </summary>
     Friend Sub GetPMB02Drawing()
@@ -530,9 +530,9 @@ NoArmhole:
                 GetSideAndHemShape(iLength)
                 GetSleeveDrawing()
 
-            ' Surcote 4 does not set iLength, so its side and hem length is the value carried over
-            ' from the last front drawing.
+            ' Surcote 4 is long, as Surcote 3 and its back drawing.
             Case "Surcote 4"
+                iLength = 3
                 GetSideAndHemShape(iLength)
                 GetSleeveDrawing()
         End Select
