@@ -231,8 +231,9 @@ Module modHistoricDrawingsBack
 
         Select Case udtStyleText.UStyle
             ' These styles skip the shared side and hem shape. 15th Gown placed its own empire
-            ' skirt above, and the rest draw their body through their own symbols.
-            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1"
+            ' skirt above, Cyclas, Surcote 2 and both Pellisons drew theirs in their own case,
+            ' and the rest draw their body through their own symbols.
+            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1", "Cyclas", "Surcote 2", "Pellison 1", "Pellison 2"
 
             Case Else
                 GetBackSideAndHemShape(iLength)
@@ -240,7 +241,7 @@ Module modHistoricDrawingsBack
 
         Select Case udtStyleText.UStyle
             ' These styles skip the shared sleeve routine.
-            Case "Kalasiris", "Cyclas", "Mantle 1", "Mantle 2", "Surcote 1", "Surcote 2"
+            Case "Kalasiris", "Cyclas", "Mantle 1", "Mantle 2", "Surcote 1", "Surcote 2", "Pellison 1", "Pellison 2"
 
             Case Else
                 GetSleeveBackDrawing()
@@ -480,8 +481,8 @@ Module modHistoricDrawingsBack
 
         Select Case udtStyleText.UStyle
             ' The shared side and hem shape does not run for these styles; each relies on the
-            ' symbols its case placed above.
-            Case "15th Gown", "16th Empire Gown", "16th Mid Gown", "16th Late Gown", "17th Early Gown 1", "17th Early Gown 2", "17th Mid Gown", "18th Chemise Reine", "19th Early Gown", "19th Early Gown", "19th Mid Gown 1", "19th Mid Gown 2", "19th Late Gown", "Cloak"
+            ' symbols or shape its case placed above.
+            Case "15th Gown", "16th Empire Gown", "16th Mid Gown", "16th Late Gown", "17th Early Gown 1", "17th Early Gown 2", "17th Mid Gown", "18th Chemise Reine", "19th Early Gown", "19th Early Gown", "19th Mid Gown 1", "19th Mid Gown 2", "19th Late Gown", "Cloak", "Surcote 3", "Surcote 4"
                 '__________________________________________________________ Draw Side, Princess, and Hemline shape \\
             Case Else
                 GetBackSideAndHemShape(iLength)
