@@ -992,8 +992,8 @@ Module modHistoricHats
         AddArcBP(P2, dpP1, P4)
         ' This is the same locate, turn and trim sequence as the Coif1 back edge. It gives a line
         ' from P4 exactly Depth long, square to the arc end.
-        LocatePtArc(P4, dpP1, P2, udtAccess.Depth, P5)
-        LinePt(P4, P5, udtAccess.Depth, -gdRAngle, P5)
+        LocatePtArc(P4, dpP1, P2, 0.25, P5)
+        LinePt(P4, P5, 0.25, -gdRAngle, P5)
         Locate(P4, P5, udtAccess.Depth, P5)
         AddLineBP(P4, P5)
         AddLineBP(P1, P3)
