@@ -114,7 +114,7 @@ Partial Module modHistoricInitialOptions
 
                     udtSetting.TrainLength = 0
                     txtTrainLength.Text = CInt(udtSetting.TrainLength * udtGlobal.dUnits).ToString
-                    udtSetting.FinLength = udtDefault.SheathMaxiLen
+                    udtSetting.FinLength = udtDefault.SheathMidiLen
                     cmbBodiceLength.Text = CInt((udtMeas.Cb + udtSetting.FinLength) * udtGlobal.dUnits).ToString
 
                 Case "11th Gown"
