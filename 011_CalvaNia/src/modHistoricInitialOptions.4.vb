@@ -273,7 +273,7 @@ Partial Module modHistoricInitialOptions
                     udtSetting.SkirtGathers = 2
                     cmbSkirtGathers.Text = Math.Round(udtSetting.SkirtGathers * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                     udtSetting.SkirtFinLength = udtDefault.SheathMaxiLen
-                    cmbBodiceLength.Text = CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString
+                    cmbSkirtLength.Text = CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString
                     udtSetting.FNeckDepth = 0.5
                     udtSetting.BNeckDepth = 0.5
                     udtSetting.NeckWidth = 0.5
