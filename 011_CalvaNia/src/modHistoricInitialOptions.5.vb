@@ -196,7 +196,7 @@ Partial Module modHistoricInitialOptions
                     udtAccess.Circum = udtMeas.WaistCir * 2.5
                     cmbACircum.Text = Math.Round(udtAccess.Circum * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                     udtAccess.Width = 8
-                    cmbWaistEase.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
+                    cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
                 Case "Panier"
                     udtSetting.SkirtFinLength = udtDefault.FinLength
                     cmbSkirtLength.Text = CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString
