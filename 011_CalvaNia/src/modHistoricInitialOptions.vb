@@ -85,7 +85,7 @@ Partial Module modHistoricInitialOptions
                     udtStyleText.BClosure = "Back Zipper"
                     BClosureBtns(udtStyle.BClosure).Checked = True
 
-                    udtStyle.SleeveStyle = 6
+                    udtStyle.SleeveStyle = 2
                     udtStyleText.SleeveStyle = "Set In"
 
                     udtStyle.SleeveSeam = 1
