@@ -787,6 +787,7 @@ Module modHistoricNavigation
             Case "19th Early Gown"
                 bSleeveChanged = True
                 udtStyle.SleeveCuff = 0
+                udtStyleText.SleeveCuff = "No Finish"
                 udtStyleText.SleeveHemShape = "Straight"
                 cmbSleeveElbowDepth.Enabled = False
                 udtStyle.SleeveSeam = 1
