@@ -405,8 +405,13 @@ Module modHistoricNecklineFacings
                 ' The first result is not used; the second is the back extension, the same as
                 ' v2ext in DrawCenterBackFacing.
                 Call GetExtensions(tempCFD, v1ext)
-                ' These closures take the facing down to the hem plus the train.
-                CbHem.Y = -(udtSetting.FinLength + udtSetting.TrainLength)
+                ' Except with finish 2, these closures take the facing down to the hem plus the
+                ' train.
+                If udtStyle.NeckFinish = 2 Then
+                    CbHem.Y = CbNeckPt.Y - udtSetting.FacingWidth - 6
+                Else
+                    CbHem.Y = -(udtSetting.FinLength + udtSetting.TrainLength)
+                End If
             Case Else
                 CbHem.Y = CbNeckPt.Y - udtSetting.FacingWidth - 6
         End Select
