@@ -1686,7 +1686,7 @@ Module modHistoricPatterns
             ' sloper instead.
             Select Case udtStyleText.UStyle
                 'Skirts
-                Case "Panier", "SpanishFarthingale", "HoopSkirt2", "Hoop Skirt", "Ruffled Petticoat", "Petticoat Bustle", "DartedPetticoat", "DirndlPetticoat"
+                Case "Panier", "SpanishFarthingale", "HoopSkirt2", "Hoop Skirt", "Ruffled Petticoat", "Petticoat Bustle", "DartedPetticoat", "DirndlPetticoat", "Dirndl", "Petticoat", "Wheel Farthingale"
                     Call SkirtSloperFront()
                 Case Else
                     Call GetSloperArmDrop()
