@@ -640,6 +640,7 @@ Module modHistoricSheathSkirts
                 dpP1.X = CfHem.X + 3
                 dpP1.Y = CfHem.Y
                 Call AddArcBP(CfHem, dpP1, FSideHem)
+                gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
         End Select
     End Sub
 	
@@ -944,9 +945,9 @@ Module modHistoricSheathSkirts
 			Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
 			If udtStyle.WaistFit = 1 Then
 				If BSideWaist.X > BSideHem.X Then
-					Call AddLineBP(BSideWaist, BSideHip)
-				ElseIf System.Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then 
-					Call AddLineBP(FSideWaist, BSideHip)
+					Call AddLineBP(BSideWaist, BSideHem)
+				ElseIf System.Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then 
+					Call AddLineBP(BSideWaist, BSideHem)
 				Else
 					dpP1.X = BSideHem.X
 					dpP1.Y = BSideHem.Y + 0.25
@@ -958,9 +959,9 @@ Module modHistoricSheathSkirts
 		ElseIf BSideHem.Y = -udtSetting.HipDepth Then 
 			If udtStyle.WaistFit = 1 Then
 				If BSideWaist.X > BSideHem.X Then
-					Call AddLineBP(BSideWaist, BSideHip)
-				ElseIf System.Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then 
-					Call AddLineBP(FSideWaist, BSideHip)
+					Call AddLineBP(BSideWaist, BSideHem)
+				ElseIf System.Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then 
+					Call AddLineBP(BSideWaist, BSideHem)
 				Else
 					dpP1.X = BSideHem.X
 					dpP1.Y = BSideHem.Y + 0.25
@@ -973,9 +974,9 @@ Module modHistoricSheathSkirts
 			Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
 			If udtStyle.WaistFit = 1 Then
 				If BSideWaist.X > BSideHem.X Then
-					Call AddLineBP(BSideWaist, BSideHip)
-				ElseIf System.Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then 
-					Call AddLineBP(FSideWaist, BSideHip)
+					Call AddLineBP(BSideWaist, BSideHem)
+				ElseIf System.Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then 
+					Call AddLineBP(BSideWaist, BSideHem)
 				Else
 					dpP1.X = BSideHem.X
 					dpP1.Y = BSideHem.Y + 0.25
@@ -1425,7 +1426,7 @@ Module modHistoricSheathSkirts
 			End If
 
 			Call AddArcBP(BSideHem, dpP1, SideBackHem)
-			gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt
+			gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
 			'*** BACK DART CENTER  ****************************************
 			
 			Select Case giGarmentType
@@ -1454,7 +1455,7 @@ Module modHistoricSheathSkirts
 				Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
 				Call AddLineBP(BLDartPoint, BCenterHem)
 
-			ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+			ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 				Call AddLineBP(WaistLeftDart, BLDartPoint)
 				Call FilledCircleMarking(BLDartPoint)
 				BCenterHem.X = BLDartPoint.X
@@ -1479,6 +1480,7 @@ Module modHistoricSheathSkirts
 			' gdHemLength stored here is added into gdFHemline by the front princess flared subs,
 			' so those totals include whatever back centre hem was drawn last.
 			gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+			gdBHemline = gdBHemline + gdHemLength
 			
 		Catch ex As Exception
 			Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -1794,7 +1796,7 @@ Module modHistoricSheathSkirts
 			Call LocatePtArc(FSideWaist, dpP1, SideHip, System.Math.Abs(FrontFinLength), SideHem)
 			If FSideWaist.X > SideHip.X Then
 				Call AddLineBP(FSideWaist, SideHem)
-			ElseIf System.Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then 
+			ElseIf System.Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then 
 				Call AddLineBP(FSideWaist, SideHem)
 			Else
 				Call AddArcBP(FSideWaist, dpP1, SideHem)
@@ -1810,7 +1812,7 @@ Module modHistoricSheathSkirts
 			Call LocatePtArc(FSideWaist, dpP1, SideHip, System.Math.Abs(FrontFinLength), SideHem)
 			If FSideWaist.X > SideHip.X Then
 				Call AddLineBP(FSideWaist, SideHem)
-			ElseIf System.Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then 
+			ElseIf System.Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then 
 				Call AddLineBP(FSideWaist, SideHem)
 			Else
 				Call AddArcBP(FSideWaist, dpP1, SideHem)
@@ -1824,7 +1826,7 @@ Module modHistoricSheathSkirts
 			Call LinePt(DartPoint, SideHip, LegLength, dAngle, SideHip)
 			If FSideWaist.X > dpP1.X Then
 				Call AddLineBP(FSideWaist, SideHip)
-			ElseIf System.Math.Abs(dpP1.X - FSideWaist.X) > 0.1 Then 
+			ElseIf System.Math.Abs(dpP1.X - FSideWaist.X) < 0.1 Then 
 				Call AddLineBP(FSideWaist, SideHip)
 			Else
 				Call AddArcBP(FSideWaist, dpP1, SideHip)
@@ -1879,8 +1881,8 @@ Module modHistoricSheathSkirts
 					Call Locate(SideHem, gdpLeftDartInt1, -udtSetting.SeamAll, SideHem)
 					Call Locate(gdpLeftDartInt1, SideHem, HemAllowance, P0)
 					Call Locate(SideHem, gdpLeftDartInt1, HemAllowance, P1)
-					Call LinePt(gdpLeftDartInt1, P0, -gdRAngle, HemAllowance, P0)
-					Call LinePt(SideHem, P1, gdRAngle, HemAllowance, P1)
+					Call LinePt(gdpLeftDartInt1, P0, HemAllowance, -gdRAngle, P0)
+					Call LinePt(SideHem, P1, HemAllowance, gdRAngle, P1)
 					Call DrawHemlineSeam(P0, P1)
 					Call DrawHemlineSeam(gdpLeftDartInt1, P0)
 					Call DrawHemlineSeam(SideHem, P1)
@@ -1979,7 +1981,7 @@ Module modHistoricSheathSkirts
             dpP1.Y = FrontFinLength - HemAllowance
             Call DrawHemlineSeam(dpP0, dpP1)
             Call LocatePtArc(CenterHem, P0, SideHem, HemAllowance, P1)
-            Call LinePt(CenterHem, P1, gdRAngle, HemAllowance, P1)
+            Call LinePt(CenterHem, P1, HemAllowance, gdRAngle, P1)
             Call Locate(CenterHem, P1, udtSetting.SeamAll, P2)
             Call LinePt(CenterHem, P2, udtSetting.SeamAll, gdRAngle, P2)
             Call Locate(P1, CenterHem, udtSetting.SeamAll, P3)
@@ -2026,9 +2028,9 @@ Module modHistoricSheathSkirts
         If BSideHem.Y >= -udtSetting.LBDartLength Then
             Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If BSideWaist.X > BSideHem.X Then
-                Call AddLineBP(BSideWaist, BSideHip)
-            ElseIf System.Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                Call AddLineBP(FSideWaist, BSideHip)
+                Call AddLineBP(BSideWaist, BSideHem)
+            ElseIf System.Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                Call AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.X = BSideHem.X
                 dpP1.Y = BSideHem.Y + 0.25
@@ -2036,9 +2038,9 @@ Module modHistoricSheathSkirts
             End If
         ElseIf BSideHem.Y = -udtSetting.HipDepth Then
             If BSideWaist.X > BSideHem.X Then
-                Call AddLineBP(BSideWaist, BSideHip)
-            ElseIf System.Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                Call AddLineBP(BSideWaist, BSideHip)
+                Call AddLineBP(BSideWaist, BSideHem)
+            ElseIf System.Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                Call AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.X = BSideHem.X
                 dpP1.Y = BSideHem.Y + 0.25
@@ -2047,9 +2049,9 @@ Module modHistoricSheathSkirts
         ElseIf BSideHem.Y > -udtSetting.HipDepth Then
             Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If BSideWaist.X > BSideHem.X Then
-                Call AddLineBP(BSideWaist, BSideHip)
-            ElseIf System.Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                Call AddLineBP(FSideWaist, BSideHip)
+                Call AddLineBP(BSideWaist, BSideHem)
+            ElseIf System.Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                Call AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.X = BSideHem.X
                 dpP1.Y = BSideHem.Y + 0.25
