@@ -2435,7 +2435,7 @@ Module modHistoricSkirtStyles
         dpP0.Y = CbWaistPt.Y - 6
         LegLength = LINELENGTH(dpP0, CbHem)
         Call Locate(dpP0, CbHem, LegLength * 0.33, P0)
-        Call Locate(CbHem, dpP0, LegLength * 0.36, P1)
+        Call Locate(CbHem, dpP0, LegLength * 0.33, P1)
 
         dpP1.X = BSideWaist.X
         dpP1.Y = P0.Y
