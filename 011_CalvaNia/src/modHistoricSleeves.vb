@@ -402,7 +402,7 @@ Module modHistoricSleeves
             AddLineBP(BUArmPt, BWristPt)
             AddLineBP(FUarmPt, FWristPt)
             AddLineBP(FWristPt, BWristPt)
-            gdFinWrist = LENGTHOFARC(BWristPt, P0, FWristPt)
+            gdFinWrist = LINELENGTH(FWristPt, BWristPt)
             LegLength = LINELENGTH(BUArmPt, BWristPt)
 
             ' Gathering lines cross the full width at even fractions of the side seam: a half,
@@ -1461,8 +1461,8 @@ Module modHistoricSleeves
             dpP1.X = -0.25
             dpP1.Y = SlvLength
             AddArcBP(dpP0, dpP1, B0)
-            BCap3 = LENGTHOFARC(dpP0, dpP1, Cap3)
-            gdBCapLength = BCap1 + BCap2 + BCap3
+            BCap3 = LENGTHOFARC(dpP0, dpP1, B0)
+            gdBCapLength = BCap3
             EaseCircleMarking(B0)
 
             P0.X = 0
