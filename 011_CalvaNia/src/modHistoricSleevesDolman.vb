@@ -1585,6 +1585,8 @@ Module modHistoricSleevesDolman
             FElbowPt.X = FElbow
             FElbowPt.Y = ShldElbow
 
+            Wrist = udtSetting.SleeveHemCir / 2
+
             BWristPt.X = CenterBicep - Wrist
             BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
@@ -1808,6 +1810,8 @@ Module modHistoricSleevesDolman
 
             FElbowPt.X = FElbow
             FElbowPt.Y = ShldElbow
+
+            Wrist = udtSetting.SleeveHemCir / 2
 
             BWristPt.X = CenterBicep - Wrist
             BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
@@ -2190,6 +2194,7 @@ Module modHistoricSleevesDolman
             dpP1.X = BUArmPt.X + 0.25
             dpP1.Y = BUArmPt.Y + 0.1
             AddArcBP(BUArmPt, dpP1, Cap1)
+            BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 
             ' The ease mark sits gdBArmBot along the back cap arc from the lowered underarm point.
             LocatePtArc(BUArmPt, dpP1, Cap1, gdBArmBot, dpEasePt)
@@ -2201,6 +2206,8 @@ Module modHistoricSleevesDolman
             dpP1.Y = SlvLength
 
             AddArcBP(dpP0, dpP1, Cap1)
+            BCap3 = LENGTHOFARC(dpP0, dpP1, Cap1)
+            gdBCapLength = BCap1 + BCap3
 
             Locate(BWristPt, BUArmPt, -1, BWristPt)
             LocateMid(BWristPt, FWristPt, P0)
@@ -2242,12 +2249,15 @@ Module modHistoricSleevesDolman
             dpP1.Y = SlvLength
 
             AddArcBP(dpP0, dpP1, Cap2)
+            FCap1 = LENGTHOFARC(dpP0, dpP1, Cap2)
 
             Locate(FUarmPt, FWristPt, 1, FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y + 0.1
 
             AddArcBP(FUarmPt, dpP1, Cap2)
+            FCap3 = LENGTHOFARC(FUarmPt, dpP1, Cap2)
+            gdFCapLength = FCap1 + FCap3
             LocatePtArc(FUarmPt, dpP1, Cap2, gdFArmBot, dpEasePt)
             EaseCircleMarking(dpEasePt)
 
@@ -3002,6 +3012,20 @@ Module modHistoricSleevesDolman
             Locate(Cap4, Cap5, gdFArmBot - FCap3, dpP1)
             FilledRectangleMarking(dpP1)
 
+            '//Chart differences between cap and arm for Uper and Lower
+            Select Case udtGlobal.iUnits
+                Case 0
+                    gdCapDiff = Math.Round(gdFCapLength - gdFArmLength, 2) '//Find difference to mark width
+                    gdBCapDiff = Math.Round(gdBCapLength - gdBArmLength, 2) '//Find difference to mark width
+                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
+                    gdCapDiff = gdCapDiff + gdBCapDiff
+                Case 1
+                    gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits '//Find difference to mark width
+                    gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits '//Find difference to mark width
+                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
+                    gdCapDiff = Math.Round(gdCapDiff + gdBCapDiff, 2)
+            End Select
+
             dpP0.X = -CapDiff
             dpP0.Y = SlvLength
             dpP1.X = -CapDiff
@@ -3084,20 +3108,6 @@ Module modHistoricSleevesDolman
             dpP1.X = 0
             dpP1.Y = BUArmPt.Y - udtSetting.SleeveHemCir + 2
             DrawGrainline(dpP0, dpP1)
-
-            '//Chart differences between cap and arm for Uper and Lower
-            Select Case udtGlobal.iUnits
-                Case 0
-                    gdCapDiff = Math.Round(gdFCapLength - gdFArmLength, 2) '//Find difference to mark width
-                    gdBCapDiff = Math.Round(gdBCapLength - gdBArmLength, 2) '//Find difference to mark width
-                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
-                    gdCapDiff = gdCapDiff + gdBCapDiff
-                Case 1
-                    gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits '//Find difference to mark width
-                    gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits '//Find difference to mark width
-                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
-                    gdCapDiff = Math.Round(gdCapDiff + gdBCapDiff, 2)
-            End Select
 
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
@@ -3214,6 +3224,7 @@ Module modHistoricSleevesDolman
             dpP1.Y = BUArmPt.Y
 
             AddArcBP(BUArmPt, dpP1, Cap1)
+            BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
             LocatePtArc(BUArmPt, dpP1, Cap1, gdBArmBot, dpEasePt)
             EaseCircleMarking(dpEasePt)
             dpP0.X = 0
@@ -3222,6 +3233,8 @@ Module modHistoricSleevesDolman
             dpP1.Y = SlvLength
 
             AddArcBP(dpP0, dpP1, Cap1)
+            BCap3 = LENGTHOFARC(dpP0, dpP1, Cap1)
+            gdBCapLength = BCap1 + BCap3
 
             LocateMid(TopCap, FUarmPt, Cap2)
 
@@ -3231,11 +3244,14 @@ Module modHistoricSleevesDolman
             dpP1.Y = SlvLength
 
             AddArcBP(dpP0, dpP1, Cap2)
+            FCap1 = LENGTHOFARC(dpP0, dpP1, Cap2)
 
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
 
             AddArcBP(FUarmPt, dpP1, Cap2)
+            FCap3 = LENGTHOFARC(FUarmPt, dpP1, Cap2)
+            gdFCapLength = FCap1 + FCap3
             LocatePtArc(FUarmPt, dpP1, Cap2, gdFArmBot, dpEasePt)
             EaseCircleMarking(dpEasePt)
 
@@ -3243,9 +3259,11 @@ Module modHistoricSleevesDolman
             BWristPt.Y = SlvLength / 3
             dpP0.X = BWristPt.X + 1 / 4
             dpP0.Y = BWristPt.Y
+            LocatePtArc(BUArmPt, dpP0, BWristPt, udtSetting.SleeveLength, BWristPt)
 
             dpP0.X = BWristPt.X + 1 / 4
             dpP0.Y = BWristPt.Y
+            LocatePtArc(BUArmPt, dpP0, BWristPt, udtSetting.SleeveElbowDepth, BElbowPt)
 
             FWristPt.X = SlvLength
             FWristPt.Y = SlvLength / 3
