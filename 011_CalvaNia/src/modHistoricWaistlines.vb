@@ -137,8 +137,7 @@ Module modHistoricWaistlines
 
     ''' <summary>
     ''' FExtension and BExtension are module fields, so any branch below that leaves them unset
-    ''' draws with whatever the previous call stored. "17th Early Gown 2" sets neither, and the Case
-    ''' Else branch sets only BExtension.
+    ''' draws with whatever the previous call stored. Every branch below sets both.
     ''' </summary>
     Friend Sub HistoricPantWaistband()
 
@@ -161,6 +160,8 @@ Module modHistoricWaistlines
 
             Case "17th Early Gown 2"
                 WaistCir = udtMeas.WaistCir + udtSetting.WaistEase
+                FExtension = 0
+                BExtension = 0
 
             Case "Ruffled Bustle", "Half Bustle", "Ruffled Petticoat", "DartedPetticoat", "Petticoat Bustle"
                 WaistCir = (gdFWaistLength + gdBWaistLength) * 2
@@ -169,6 +170,7 @@ Module modHistoricWaistlines
 
             Case Else
                 WaistCir = (gdFWaistLength + gdBWaistLength) * 2
+                FExtension = 0
                 BExtension = 3
 
         End Select
@@ -468,7 +470,7 @@ Module modHistoricWaistlines
         Dim WaistCir As Double = 0
         ' The tie band is always 1 wide, folded from 2, and ignores udtSetting.WaistbandWidth.
         Dim dWidth As Double = 1
-        Dim MidWaist As Integer = 1
+        Dim MidWaist As Double = 1
 
         ' Layer 137 keeps the tie band apart from the 135 waistband, so the two can be moved
         ' independently.
@@ -478,8 +480,8 @@ Module modHistoricWaistlines
         ' The 20 added here is extra length beyond the measured waist, centred on MidWaist. A 28
         ' waist gives a 48 band with its middle at 24.
         WaistCir = udtMeas.WaistCir + 20
-        ' Assigning a Double to an Integer rounds half to even. For example, a 27 waist gives 47
-        ' total, 23.5 rounds to 24, and 24.5 would also round to 24.
+        ' MidWaist is the exact middle of the band. For example, a 27 waist gives 47 total and a
+        ' middle at 23.5.
         MidWaist = WaistCir / 2
         dpP0.X = 0
         dpP0.Y = 0
