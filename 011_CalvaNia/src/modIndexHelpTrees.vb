@@ -697,6 +697,7 @@ Module modIndexHelpTrees
 
 
         RootNode = tvIndex.Nodes.Add("U")
+        RootNode.NodeFont = New Font(tvIndex.Font, FontStyle.Bold)
         RootNode.Tag = "U"
         RootNode.ImageIndex = 0
         RootNode.SelectedImageIndex = 0
@@ -728,7 +729,8 @@ Module modIndexHelpTrees
         RootNode.ExpandAll()
         RootNode.EnsureVisible()
 
-        RootNode = tvIndex.Nodes.Add("V")
+        RootNode = tvIndex.Nodes.Insert(RootNode.Index, "V")
+        RootNode.NodeFont = New Font(tvIndex.Font, FontStyle.Bold)
         RootNode.Tag = "V"
         RootNode.ImageIndex = 0
         RootNode.SelectedImageIndex = 0
