@@ -450,7 +450,7 @@ Module modJacketLiningNecklines
                         AddLineBP(dpP0, dpP1)
 
                         dpP0.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
-                        dpP0.Y = Cb
+                        dpP0.Y = Cb + udtSetting.BNeckHeight
 
                         dpP1.X = -(gdBodyWidth - 0.75) + udtSetting.BNeckWidth
                         dpP1.Y = Cb + udtSetting.BNeckHeight
