@@ -424,7 +424,12 @@ Module modJacketLiningSkirts
         If udtSetting.FlareDepth = 0 Then
             dAngle = INCHtoRAD(FSideWaist, FSideHem, udtSetting.HemFlare)
             LegLength = LINELENGTH(FSideWaist, FSideHem)
-            LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
+            Select Case giFBodySide
+                Case 0
+                    LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
+                Case 1
+                    LinePt(FSideWaist, FSideHem, LegLength, dAngle, FSideHem)
+            End Select
             AddLineBP(FSideWaist, FSideHem)
         ElseIf udtSetting.FlareDepth < udtSetting.HipDepth Then
             dpP1.X = FSideHip.X
@@ -571,7 +576,12 @@ Module modJacketLiningSkirts
             dpP1.Y = BSideHem.Y
             dAngle = INCHtoRAD(BMidHip, dpP1, udtSetting.HemFlare)
             LegLength = LINELENGTH(BMidHip, dpP1)
-            LinePt(BMidHip, dpP1, LegLength, dAngle, BSideHem)
+            Select Case giBBodySide
+                Case 0
+                    LinePt(BMidHip, dpP1, LegLength, dAngle, BSideHem)
+                Case 1
+                    LinePt(BMidHip, dpP1, LegLength, -dAngle, BSideHem)
+            End Select
             AddLineBP(BMidHip, BSideHem)
         End If
         
@@ -712,9 +722,9 @@ Module modJacketLiningSkirts
         If BSideHem.Y >= -udtSetting.LBDartLength Then  'draw straight hemline
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If BSideWaist.X > BSideHem.X Then
-                AddLineBP(BSideWaist, BSideHip)
-            ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                AddLineBP(FSideWaist, BSideHip)
+                AddLineBP(BSideWaist, BSideHem)
+            ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.X = BSideHem.X
                 dpP1.Y = BSideHem.Y + 0.25
@@ -723,9 +733,9 @@ Module modJacketLiningSkirts
         ElseIf BSideHem.Y = -udtSetting.HipDepth Then
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -738,16 +748,15 @@ Module modJacketLiningSkirts
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
                 End If
             Else
-                BSideHem.Y = 0
                 AddLineBP(BSideWaist, BSideHem)
             End If
         Else
