@@ -1309,9 +1309,9 @@ Module modJacketLinings
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
         'draw back armhole r lining back
-        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = (Depth - udtSetting.Armdrop) + 0.5
+        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         gActiveCAD.SetLayer((-1), Facing_SIDE_B_LAYER)
         gActiveCAD.SetColor((-1), colFacingSideBack)
 
@@ -1927,7 +1927,10 @@ Module modJacketLinings
             FWDart = (FHip - 0.75 - FWaist) / 2
             FSideHip.X = -FHip
             FSideHip.Y = FrontFinLength
+            'set hem allowance for top and bottom hemlines
+            HemAllowance = udtSetting.SeamAll
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
             ' ---------------------------------------------
             'get full side seam lengths
@@ -2058,7 +2061,7 @@ Module modJacketLinings
                     dpP1.X = MidFStyleline.X
                     dpP1.Y = FrontFinLength
                     DrawHemline(FacingBotPt, dpP1)
-                    gdHemLength = LINELENGTH(dpP0, dpP1)
+                    gdHemLength = LINELENGTH(FacingBotPt, dpP1)
                     If udtSetting.SeamAll > 0 Then
                         dpP0.X = MidFStyleline.X - udtSetting.SeamAll
                         dpP0.Y = FrontFinLength
@@ -2188,7 +2191,7 @@ Module modJacketLinings
             P1.X = -BHip
             P1.Y = BackFinLength
             dpP1.X = BUDartPoint.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistLeftDart, Int1)
             MidBStyleline.X = Int1.X
@@ -2318,6 +2321,7 @@ Module modJacketLinings
             dpP1.X = MidFStyleline.X
             dpP1.Y = -udtSetting.LFDartLength
             FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
+            AddLineBP(WaistLeftDart, Int1)
             MidFStyleline.X = Int1.X
         Else
             dpP1.X = MidFStyleline.X
@@ -2367,7 +2371,7 @@ Module modJacketLinings
             P1.X = -BHip
             P1.Y = FrontFinLength
             dpP1.X = MidBStyleline.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistRightDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistRightDart, Int1)
             MidBStyleline.X = Int1.X
