@@ -65,6 +65,7 @@ Module modJacketPeplumLinings
             ' This call writes SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter and
             ' SideDartPt. The lines below adjust those results, so they must come after it.
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             ' With no front torso darts, the side waist sits at the full front waist width.
             If udtStyle.NumFTorsoDarts = 0 Then FSideWaist.X = -FWaist
 
@@ -347,6 +348,8 @@ Module modJacketPeplumLinings
             GetChest(FChest, BChest)
             GetHip(FHip, BHip)
             GetWaist(FWaist, BWaist)
+            GetFrontDartPoint(FUDartPoint, FLDartPoint)
+            FWDart = GetFrontDartWidth(FWaist, FHip)
             HemAllowance = udtSetting.SeamAll
 
             Depth = udtMeas.Cf / 3 * 2
@@ -418,7 +421,7 @@ Module modJacketPeplumLinings
 
             ' The side waist starts at the front waist width on Y = 0. It is then carried to the
             ' finished-length level, as in the darted front.
-            FindInt(SideBottom, FSideWaist, MidCfWaist, dpP0, FSideWaist)
+            FindInt(FArmDepth, FSideWaist, MidCfWaist, dpP0, FSideWaist)
 
             Select Case udtStyleText.UStyle
                 Case "Crop Top", "Cropped"
@@ -470,6 +473,8 @@ Module modJacketPeplumLinings
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
         ' WaistFit 1 tapers the side to the back waist width. WaistFit 2 keeps it straight under
@@ -516,19 +521,18 @@ Module modJacketPeplumLinings
 
         DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
 
-        ' This runs before the BackFinLength block, which replaces BSideWaist completely when
-        ' BackFinLength is not 0.
-        Select Case udtStyleText.UStyle
-            Case "Crop Top", "Cropped"
-                BSideWaist.X = BArmDepth.X
-            Case Else
-        End Select
-
         If BackFinLength <> 0 Then
             BSideWaist.X = -(gdBodyWidth - BWaist)
             BSideWaist.Y = 0
             Locate(BSideWaist, BArmDepth, BackFinLength, BSideWaist)
         End If
+
+        ' This runs after the BackFinLength block, so cropped styles keep a vertical side seam.
+        Select Case udtStyleText.UStyle
+            Case "Crop Top", "Cropped"
+                BSideWaist.X = BArmDepth.X
+            Case Else
+        End Select
         AddLineBP(BArmDepth, BSideWaist)
 
         dpP0.X = -gdBodyWidth
@@ -776,6 +780,8 @@ Module modJacketPeplumLinings
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
 
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
 
@@ -971,7 +977,7 @@ Module modJacketPeplumLinings
             End If
 
             Select Case udtStyleText.UStyle
-                Case "Cropped"
+                Case "Crop Top", "Cropped"
                     FSideWaist.X = FArmDepth.X
                 Case Else
             End Select
