@@ -128,6 +128,8 @@ Module modJacketStyles
                                 dpP1.Y = FrontFinLength - udtSetting.FrontHemDepth
                                 Call AddLineBP(dpP0, dpP1)
                                 Call AddLineBP(FSideWaist, dpP1)
+                                dpP0.X = dpP1.X
+                                dpP0.Y = dpP1.Y
 
                             Case Else
                                 dpP0.X = 0
@@ -679,7 +681,7 @@ Module modJacketStyles
         dpP1.Y = FArmPoint.Y - 0.25
         Call AddArcBP(FArmPoint, dpP1, FArmDepth)
         gdFArmBot = LENGTHOFARC(FArmPoint, dpP1, FArmDepth)
-        gdBArmLength = gdFArmTop + gdFArmBot
+        gdFArmLength = gdFArmTop + gdFArmBot
 
         Call FilledRectangleMarking(FArmPoint)
         dpP1.X = FArmPoint.X - 0.25
@@ -995,7 +997,7 @@ Module modJacketStyles
                 udtSetting.SleeveLength = udtDefault.SleeveWristLen
             End If
             ShrugLength = udtSetting.SleeveLength
-            BottomNeckDepth = (NeckPt.Y / 4)
+            BottomNeckDepth = (gdpFNeckPt.Y / 4)
             ' The tuck extends 2 in for SingleSnaps and 4 in for DoubleSnaps. Any other closure
             ' leaves it at 0, and the tuck line then ends at center front.
             Select Case udtStyle.UClosure
@@ -1444,7 +1446,7 @@ Module modJacketStyles
             Call AddLineBP(gdpFNeckPt, ShoulderPt)
             gdFShLth = LINELENGTH(gdpFNeckPt, ShoulderPt)
 
-            Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UArmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            Call DrawFrontArmhole(gdpFNeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UArmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             ' The side waist sits 1 in toward center front from the underarm.
             FSideWaist.X = FArmDepth.X + 1
@@ -1580,7 +1582,7 @@ Module modJacketStyles
             FHip = ((udtMeas.HipCir + udtSetting.HipEase) / 4) + 3
             FChest = ((udtMeas.ChestCir + udtSetting.ChestEase) / 4) + 3
 
-            BackShoulderHeight = NeckPt.Y / 2
+            BackShoulderHeight = gdpFNeckPt.Y / 2
 
             ' For example, FChest 13 and NeckWidth 2 give 8.5 in from the neck point to the side.
             sbsa = FChest - 2.5 - udtSetting.NeckWidth
@@ -1727,7 +1729,7 @@ Module modJacketStyles
         dpP1.X = NeckPt.X + sbsa
         dpP1.Y = BackFinLength
         Call AddLineBP(dpP0, dpP1)
-        gdFHemline = LINELENGTH(dpP0, dpP1)
+        gdBHemline = LINELENGTH(dpP0, dpP1)
 
         dpP0.X = NeckPt.X + sbsa
         dpP0.Y = NeckPt.Y - BArmDepth.Y
