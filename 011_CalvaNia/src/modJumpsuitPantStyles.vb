@@ -442,7 +442,7 @@ Module modJumpsuitPantStyles
 						dpP0.X = FSideHip.X
 						dpP0.Y = FSideHip.Y - (1 + modStructures.udtSetting.HipShape)
 						dpP1.X = FCrotchExt - 0.75
-						dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+						dpP1.Y = FCrotchPt.Y - FCrotchExt
 						modPantLengths.RolledCuff((dpP0), Ss, (dpP1), Inseam)
 					Case 1, 4 ' Straight
 						dpP0.X = FSideHip.X + FGrain + FHem / 2 + modStructures.udtSetting.KneeCir
@@ -1594,6 +1594,7 @@ Module modJumpsuitPantStyles
 				dpP1.X = (-modGlobals.gdBodyWidth) - BackExtension
 				dpP1.Y = dpPivot1.Y
 				modFunctionCalls.AddLineBP(dpP0, dpP1)
+				dpP0.Y = BMidHip.Y
 			Case Else
 				modFunctionCalls.AddLineBP(dpP0, dpPivot1)
 		End Select
@@ -2230,9 +2231,11 @@ Module modJumpsuitPantStyles
 
             'Left waist modifications
             FSideWaist.X = FSideHip.X + 0.75
-            ' There is no count check here, unlike the other princess front routine. Example: side
+            ' The width is set only when a dart count is given, otherwise it stays 0. Example: side
             ' waist X -9.75, FWaist 7.75 and 2 darts give 1 per dart.
-            FUniformDart = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
+            If udtStyle.NumFTorsoDarts > 0 Then
+                FUniformDart = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
+            End If
             ' The dart point, and with it the princess line, sits BustPoint from centre front on
             ' the negative X side.
             DartPt1.X = -udtMeas.BustPoint
@@ -2407,7 +2410,11 @@ Module modJumpsuitPantStyles
 		BSideWaist.X = BSideHip.X - 0.75
 		' Uses the same dart-width formula as JumpsuitPrincessSeamPantBack. Example: gdBodyWidth
 		' 20, BSideHip.X -9, BWaist 8.25 and 2 darts give 1 each.
-		BWDart = ((gdBodyWidth - Math.Abs(BSideHip.X) - 0.75) - BWaist) / udtStyle.NumBTorsoDarts
+		If udtStyle.NumBTorsoDarts > 0 Then
+			BWDart = ((gdBodyWidth - Math.Abs(BSideHip.X) - 0.75) - BWaist) / udtStyle.NumBTorsoDarts
+		Else
+			BWDart = 0
+		End If
 		
 		'Left waist modifications
         If udtStyle.WaistFit = 2 Then
@@ -2761,7 +2768,7 @@ Module modJumpsuitPantStyles
         dpP1.X = BMidHip.X
         dpP1.Y = BMidHip.Y - 0.25
 		modFunctionCalls.AddArcBP(BCrotchPt, dpP1, BMidHip)
-		gdBCrotchLength = LENGTHOFARC(BCrotchPt, dpP1, BMidHip)
+		gdBCrotchLength = LENGTHOFARC(BCrotchPt, dpP1, BMidHip) + LINELENGTH(BMidHip, CbWaistPt)
 		
 		dpP0.X = -(modGlobals.gdBodyWidth - 2)
 		dpP0.Y = 2
