@@ -304,11 +304,9 @@ Module modLearningHelpTrees
                     Nodx2 = Nodx.Nodes.Add("2: Alter Style")
                     Nodx2.ImageIndex = 14
                     Nodx2.SelectedImageIndex = 14
-                    ' Expansion sits inside the project check here, so under View All this section
-                    ' stays collapsed even when HelpExpand is set.
-                    If udtGlobal.HelpExpand Then RootNode.ExpandAll()
-                    If udtGlobal.HelpExpand Then RootNode.EnsureVisible()
                 End If
+                If udtGlobal.HelpExpand Then RootNode.ExpandAll()
+                If udtGlobal.HelpExpand Then RootNode.EnsureVisible()
             End If
 
             ' Show Grading
@@ -559,6 +557,9 @@ Module modLearningHelpTrees
         Nodx = RootNode.Nodes.Add("Style Manager Project")
         Nodx.ImageIndex = 16
         Nodx.SelectedImageIndex = 16
+        Nodx2 = Nodx.Nodes.Add("1: Create Tech Drawing")
+        Nodx2.ImageIndex = 14
+        Nodx2.SelectedImageIndex = 14
         Nodx2 = Nodx.Nodes.Add("2: Create Style Sheet")
         Nodx2.ImageIndex = 14
         Nodx2.SelectedImageIndex = 14
