@@ -14,10 +14,10 @@ Module modLibraryHelp
     Dim sCSSFile As String = ""
     Dim sImageName As String = ""
     ''' <summary>
-    ''' Set once, when the module's fields are initialized, from gsSystemPath as it stands at that
-    ''' moment, so gsSystemPath must already hold the program folder by then. The Pattern Editor
-    ''' topics overwrite this field with the PEHelp folder, and nothing in this module sets it back.
-    ''' Any topic handled after one of them builds its image names from PEHelp.
+    ''' Set when the module's fields are initialized, from gsSystemPath as it stands at that
+    ''' moment, and set again from gsSystemPath at the start of every topic. The Pattern Editor
+    ''' topics overwrite this field with the PEHelp folder, and the next topic sets it back.
+    ''' Any library topic handled after one of them builds its image names from LIBHelp.
     ''' </summary>
     Dim sImagePath As String = gsSystemPath & "\Help\Images\LIBHelp\"
     ''' <summary>
@@ -38,6 +38,7 @@ Module modLibraryHelp
         ' this one.
         sImageName = ""
         sCaption = ""
+        sImagePath = gsSystemPath & "\Help\Images\LIBHelp\"
         ' The heading is written before the topic is looked up, so even an unknown item produces
         ' it. sHelpItem goes into the markup unencoded, so a name containing < or & becomes part
         ' of the HTML.
@@ -745,7 +746,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">SNAP to the second point on the selected objects.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">SNAP to the first point on the target objects.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">SNAP to the second point on the target objects.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
 
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
@@ -761,7 +762,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">CLICK or SNAP to place the start point for the arc.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK, SNAP, or ENTER a distance to place the end point of the arc.  A rubberbanding arc will appear to guide you in placing the mid point.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK, SNAP, or ENTER a distance for the arc mid point.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Change Prop (CH)"
@@ -771,7 +772,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">To change the color, style, or width of existing objects, select the desired objects to change and choose Change Object Properties (CH) from the Utilities menu.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Check the box next to each property that you wish to change to enable it.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Make the desired changes and press Apply.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Clicking"
@@ -816,7 +817,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">On the keyboard, type the desired length of the line and press the ENTER key.  The length entered will appear on the command line and the line will be drawn the specified length.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Direct distance entry will work the same way for moving objects specific distances.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Watch the Command Line for direct distance entry prompts in other tools.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Flip Horizontal (FH)"
@@ -826,7 +827,7 @@ Module modLibraryHelp
                 sBodyText &= "<ul class=""list-body"">" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Select the objects to be flipped.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Choose Flip Horizontal (FH) from the Tools menu or the top toolbar.  The objects will be flipped up side down or right side up around horizontal axis.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Flip Vertical (FV)"
@@ -837,7 +838,7 @@ Module modLibraryHelp
                 sBodyText &= "<ul class=""list-body"">" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Select the objects to be flipped.  </li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Choose Flip Vertical (FV) from the Tools menu or the top toolbar.  The objects will be flipped left to right or right to left around a vertical axis.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Group (GP)"
@@ -850,7 +851,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">The selected objects will be grouped and can be moved around on the screen as one unit.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">The construction points will disappear when the pattern has been grouped successfully.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Grouped objects cannot be edited into other shapes. Objects must be ungrouped before they can be edited.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Intersect (IN)"
@@ -862,7 +863,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">CLICK on the object to be trimmed or extended.   CLICK directly on the object and not on a construction point.  The side of the object clicked will be the side of the object retained after Intersect.  </li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK on the object to trim or extend to. </li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">The first object will be trimmed or extended to the second object.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 sBodyText &= "<div><span class=""txt-dkred textBold"">NOTE:  </span> Intersect does not function with the Parabola or Curve objects.</div>" & vbCrLf
                 sBodyText &= "<div>&nbsp;</div>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
@@ -892,7 +893,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">Choose Line (LI) from the Create menu or top toolbar.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK or SNAP to place the first point.  A rubberbanding line will appear.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK, SNAP, or ENTER a distance for the second point.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Measure"
@@ -916,7 +917,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">SNAP to the first end point.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">SNAP to the second end point.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">The angle is displayed in the Measure Angle docker.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Measure Distance (MS)"
@@ -925,7 +926,7 @@ Module modLibraryHelp
                 sBodyText &= "<ul class=""list-body"">" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Choose Measure Distance from the Measures menu.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">SNAP to each point to measure.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Move Objects"
@@ -937,7 +938,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">CLICK or SNAP to a point on any of the objects.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Drag the mouse in the direction to move the selected objects.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK, SNAP, or ENTER a distance to move the objects.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Move Point (MP)"
@@ -951,14 +952,14 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">CLICK on the object containing the point to be moved.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">SNAP to the point to be moved.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK, SNAP or ENTER a distance to set the point in the new location.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 sBodyText &= "<div>To move a point shared by two or more objects:</div>" & vbCrLf
                 sBodyText &= "<ul class=""list-body"">" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Choose the Move Point (MP) command from the Tools menu or top toolbar.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">SNAP to the point shared by two or more objects to be moved.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">After the points are selected, all objects with points at the location defined in step 2 will drag with the cursor to provide a dynamic preview of the objects.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">CLICK, SNAP, or ENTER a distance to set the points in a new location. The point is moved to the new location and the size and/or shape of the selected objects are changed.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Open Files (FO)"
@@ -969,7 +970,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">If necessary, change the path and drive to locate the file you wish to open and then select the desired file to open.  A preview will appear in the preview window.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Uncheck the ""Ungroup All Patterns"" box if you do not wish to ungroup the patterns when they are opened onto the Pattern Editor drawing screen.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Select the file name from the list box and press Open.  The dialog box closes and the selected file opens.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Ortho Mode"
@@ -989,7 +990,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">Select All (SA) selects all visible objects in the drawing.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Select Crossing (SC) selects all visible objects inside or touching a user-drawn rectangle.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">Select by Color selects all objects the same color as the first selected object.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 sBodyText &= "<div>It is sometimes easier to select a larger set of objects and then deselect unwanted objects than it is to avoid selecting unwanted objects in the first place.   Use the Shift key and click with the left mouse button to build selection sets. To deselect objects, hold down the Shift key and click on the object with the Left mouse button.</div>" & vbCrLf
                 sBodyText &= "<div>&nbsp;</div>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
@@ -1030,7 +1031,7 @@ Module modLibraryHelp
                 sBodyText &= "<li class=""blue-marker"">Choose the UnGroup Objects (CTRL U) command from the Utilities menu or top toolbar.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">The objects will be ungrouped and ready for editing.</li>" & vbCrLf
                 sBodyText &= "<li class=""blue-marker"">If the Construction Points are on and grouped objects are ungrouped, you will now see the Construction Points.</li>" & vbCrLf
-                sBodyText &= "</ol>" & vbCrLf
+                sBodyText &= "</ul>" & vbCrLf
                 If sImageName <> "" Then PlaceHelpImageBelow(sImageName, sCaption)
 
             Case "Zoom All (ZA)", "Zoom Window (ZW)"
@@ -1067,7 +1068,7 @@ Module modLibraryHelp
         If System.IO.File.Exists(sImageName) Then
             ' The bitmap is loaded only to read its width and height. The page refers to the file
             ' by its path.
-            Dim bmp As New Bitmap(sImageName)
+            Using bmp As New Bitmap(sImageName)
             ' This is a relative path, resolved against the location the HTML page is loaded from.
             ' The screenshot, by contrast, uses the full path it was given.
             sBorderImage = "images/grdGreenLg.png"
@@ -1078,7 +1079,7 @@ Module modLibraryHelp
             sBodyText &= "<tr>" & vbCrLf
             sBodyText &= "<td colspan=""3"">" & vbCrLf
             ' The green border image sits in its own row above each screenshot as a divider.
-            sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+            sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""" & " /></div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
             ' Only images wider than 700 pixels are shrunk. Narrower ones are never enlarged.
@@ -1097,6 +1098,7 @@ Module modLibraryHelp
             sBodyText &= "<div><img src=""" & sImageName & """class=""center""" & "alt="""" width=""" & CInt(bmp.Width / iResize) & """ height=""" & CInt(bmp.Height / iResize) & """ /></div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
+            End Using
         End If
     End Sub
 
