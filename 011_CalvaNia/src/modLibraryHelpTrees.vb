@@ -215,7 +215,7 @@ Module modLibraryHelpTrees
 			Nodx2 = Nodx.Nodes.Add("Change Settings (CH)")
 			Nodx2.ImageIndex = 5
 			Nodx2.SelectedImageIndex = 5
-			Nodx.Tag = "PDS"
+			Nodx2.Tag = "PDS"
 
 
 			Nodx2 = Nodx.Nodes.Add("Clicking")
@@ -396,7 +396,7 @@ Module modLibraryHelpTrees
 		Nodx.Tag = "PRN"
 
 		Nodx = RootNode.Nodes.Add("Print to PDF")
-		Nodx.ImageIndex = 1
+		Nodx.ImageIndex = 5
 		Nodx.SelectedImageIndex = 5
 		Nodx.Tag = "PRN"
 
