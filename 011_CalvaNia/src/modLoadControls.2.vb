@@ -8,8 +8,8 @@ Partial Module modLoadControls
     '******************************************************************************
     Friend Sub LoadBlouseControls()
         Try
-            ' This flag is raised before any control is filled and cleared only after
-            ' SetStyleOptions returns. Code that checks gbLoadStyle can then tell loading apart
+            ' This flag is raised before any control is filled and cleared after
+            ' SetStyleOptions returns or when loading fails. Code that checks gbLoadStyle can then tell loading apart
             ' from user edits.
             gbLoadStyle = True
 
@@ -252,6 +252,7 @@ Partial Module modLoadControls
             ' The exception goes to GeneralError with this method's name instead of being thrown
             ' to the caller.
             Dim ThisMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            gbLoadStyle = False
             GeneralError(ThisMethod, ex)
         End Try
     End Sub
