@@ -243,10 +243,10 @@ Partial Module modLoadControls
                 KimonoStyleBtns(udtStyle.KimonoStyle).Checked = True
 
             If FDartStyleBtns(udtStyle.FDartShape) IsNot Nothing Then _
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                FDartStyleBtns(udtStyle.FDartShape).Checked = True
 
             If BDartStyleBtns(udtStyle.BDartShape) IsNot Nothing Then _
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                BDartStyleBtns(udtStyle.BDartShape).Checked = True
 
             'Collar
             If CollarBtns(udtStyle.CollarStyle) IsNot Nothing Then
