@@ -3,7 +3,7 @@ Partial Module modLoadControls
         Try
 
             ' This flag stays True while every control below is filled and through the Set and
-            ' Enable calls, and it is lowered only at the end. Code that reads gbLoadStyle during
+            ' Enable calls, and it is lowered at the end or when the load fails. Code that reads gbLoadStyle during
             ' the load sees True.
             gbLoadStyle = True
 
@@ -255,6 +255,7 @@ Partial Module modLoadControls
             ' A failure on any line above stops the load at that point. Controls already filled
             ' keep their new values, and later ones keep what they had. The error is passed on
             ' with this method's name.
+            gbLoadStyle = False
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
         End Try
