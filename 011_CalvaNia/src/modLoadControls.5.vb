@@ -181,8 +181,8 @@ Module modLoadControls
             If BWaistDartBtns(udtStyle.NumBWaistDarts) IsNot Nothing Then BWaistDartBtns(udtStyle.NumBWaistDarts).Checked = True
             If UBDartBtns(udtStyle.BDarts) IsNot Nothing Then UBDartBtns(udtStyle.BDarts).Checked = True
             If KimonoStyleBtns(udtStyle.KimonoStyle) IsNot Nothing Then KimonoStyleBtns(udtStyle.KimonoStyle).Checked = True
-            If FDartStyleBtns(udtStyle.FDartShape) IsNot Nothing Then FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
-            If BDartStyleBtns(udtStyle.BDartShape) IsNot Nothing Then FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+            If FDartStyleBtns(udtStyle.FDartShape) IsNot Nothing Then FDartStyleBtns(udtStyle.FDartShape).Checked = True
+            If BDartStyleBtns(udtStyle.BDartShape) IsNot Nothing Then BDartStyleBtns(udtStyle.BDartShape).Checked = True
 
             If GodetStyleBtns(udtStyle.GodetStyle) IsNot Nothing Then GodetStyleBtns(udtStyle.GodetStyle).Checked = True
             If ULengthBtns(udtStyle.ULength) IsNot Nothing Then ULengthBtns(udtStyle.ULength).Checked = True
@@ -264,10 +264,11 @@ Module modLoadControls
             ' SetStyleOptions also runs while gbLoadStyle is still True.
             SetStyleOptions("Style")
 
-            ' The flag is cleared here only when every step above completes. The Catch path does
-            ' not reset it.
+            ' The flag is cleared here when every step above completes. The Catch path also
+            ' resets it.
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' The method name reported is the current method's, so the error report names
             ' LoadJumpsuitControls. The exception is handled here and does not reach the caller.
             Dim stMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
