@@ -3,8 +3,8 @@ Partial Module modLoadControls
     Friend Sub LoadPantControls()
         Try
 
-            ' Stays set while every control below is filled and is cleared only after
-            ' SetStyleOptions has run.
+            ' Stays set while every control below is filled and is cleared after
+            ' SetStyleOptions has run, or when any step fails.
             gbLoadStyle = True
 
             'General settings
@@ -209,6 +209,7 @@ Partial Module modLoadControls
             ' The name of this method is passed to the error report, so a failure is logged as
             ' coming from LoadPantControls.
             Dim StrObjName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            gbLoadStyle = False
             GeneralError(StrObjName, ex)
         End Try
     End Sub
