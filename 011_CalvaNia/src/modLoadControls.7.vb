@@ -5,9 +5,9 @@ Partial Module modLoadControls
     Friend Sub LoadSheathControls()
         Try
 
-            ' The flag is raised before any control is touched and lowered only after
-            ' SetStyleOptions, so every assignment below, including the dependent enable/disable
-            ' pass, happens while it is set.
+            ' The flag is raised before any control is touched and lowered after
+            ' SetStyleOptions (or in the Catch), so every assignment below, including the
+            ' dependent enable/disable pass, happens while it is set.
             gbLoadStyle = True
 
             'neck and armholes
@@ -269,8 +269,9 @@ Partial Module modLoadControls
 
         Catch ex As Exception
             ' The reported name is this method's own name. A failure partway through leaves the
-            ' controls filled only up to the failing line, and the remaining steps, including the
-            ' final flag reset, do not run.
+            ' controls filled only up to the failing line, and the remaining steps do not run;
+            ' the load flag is lowered here instead.
+            gbLoadStyle = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
         End Try
