@@ -143,8 +143,6 @@ Partial Module modLoadControls
             CType(cmbACircum, TextEdit).Text = (Math.Round(udtAccess.Circum * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbOpenHeight, TextEdit).Text = (Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbOpenWidth, TextEdit).Text = (Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            CType(cmbPocketHeight(1), TextEdit).Text = (Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
 
             'set default options
             If StyleBtns(udtStyle.UStyle) IsNot Nothing Then StyleBtns(udtStyle.UStyle).Checked = True
@@ -156,6 +154,8 @@ Partial Module modLoadControls
             CType(cmbPocketHeight(5), TextEdit).Text = (Math.Round(udtSetting.PktHeight5 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.PktWidth1 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbPocketWidth(5), TextEdit).Text = (Math.Round(udtSetting.PktWidth5 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
+            CType(cmbPocketHeight(1), TextEdit).Text = (Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
+            CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             ' A pocket value above 0 enables its size editors. At 0, their enabled state is left
             ' as it was before this method ran.
             If udtStyle.Pocket1 > 0 Then
