@@ -104,6 +104,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' Passes this method's name to the shared handler, so the error report names
             ' LoadSloperControls.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod.Name
