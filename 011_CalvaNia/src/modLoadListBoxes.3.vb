@@ -474,7 +474,7 @@ Partial Module modLoadListBoxes
                     lstFNeckStyles.Items.Add("Crew", lItem)
                     lstFNeckStyles.Items.Add("Scoop", lItem)
                     lstFNeckStyles.Items.Add("Straight Vee", lItem)
-                    lstFNeckStyles.Items.Add("Sweetheart", lItem)
+                    lstFNeckStyles.Items.Add("Curved Vee", lItem)
                     lstFNeckStyles.Items.Add("Boat", lItem)
                     lstFNeckStyles.Items.Add("Vee Boat", lItem)
                     lstFNeckStyles.Items.Add("Sweetheart", lItem)
