@@ -303,6 +303,7 @@ Partial Module modLoadListBoxes
                     bEnableSleeve = False
                     udtStyle.SleeveStyle = 0
                     udtStyleText.SleeveStyle = "No Sleeve"
+                    gdCapDiff = 0
                 ' A single-shoulder neckline keeps every sleeve except Full Off Shoulder.
                 Case NecklineH.SingleShoulder
                     If udtStyle.SleeveStyle = SleeveType.FullOffSholuder Then
