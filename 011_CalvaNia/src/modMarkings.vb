@@ -1789,6 +1789,9 @@ Module modMarkings
         For i = 0 To lSelectionCount - 1
             iObjKind = gActiveCAD.GetKind(lObjHandle)
             lLayer = gActiveCAD.GetLayer(lObjHandle)
+            dEntityLength = 0.0
+            dEntityArea = 0.0
+            dCircleCirc = 0.0
             If iObjKind = ModEntities.kLine Then
                 bReturnVal = gActiveCAD.EntityLength(lObjHandle, dEntityLength)
                 dEntityArea = 0.0
@@ -2556,8 +2559,10 @@ Module modMarkings
                 dpP2.Y = FinLength + udtSetting.KickPleatHeight
             Case Else
                 If FinLength + udtSetting.KickPleatHeight > BSideHip.Y Then
-                    dpP2.X = BSideHip.X
-                    dpP2.Y = 0
+                    dVentLength = (FinLength + udtSetting.KickPleatHeight) - BSideHip.Y
+                    dpP3.X = BSideHip.X
+                    dpP3.Y = BSideHip.Y + 1 / 4
+                    LocatePtArc(BSideHip, dpP3, BSideWaist, dVentLength, dpP2)
                 Else
                     dpP2.X = BSideHem.X
                     dpP2.Y = FinLength + udtSetting.KickPleatHeight
