@@ -73,6 +73,8 @@ Module modMeasureHelp
                 sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Bicep Circumference</div>" & vbNewLine
             Case 11
                 sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Height</div>" & vbNewLine
+            Case 23
+                sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Weight</div>" & vbNewLine
             Case 24
                 sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Seated Figure</div>" & vbNewLine
             Case 25
@@ -150,6 +152,7 @@ Module modMeasureHelp
     ' Measurements Help Items
     ' ---------------------------------------------------------------------------------------------------------
     Friend Sub GetMeasureItem(ByRef sBodyText As String)
+        sImageName = ""
 
         'Select Image Path based on body type
         Select Case udtGlobal.BodyType
@@ -507,7 +510,7 @@ Module modMeasureHelp
         If IO.File.Exists(sImageName) = True Then
             ' The bitmap is loaded only to read its pixel width and height for the img tag. The
             ' src attribute uses the same path string that was checked with File.Exists.
-            Dim file As New Bitmap(sImageName)
+            Using file As New Bitmap(sImageName)
 
             'Add Green Border Image 
             PlaceMeasHelpBorderImage("images/grdGreen.png")
@@ -528,6 +531,7 @@ Module modMeasureHelp
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "</tr>" & vbNewLine
 
+            End Using
         End If
     End Sub
     ' ---------------------------------------------------------------------------------------------------------
