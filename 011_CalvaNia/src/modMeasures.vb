@@ -126,8 +126,8 @@ Module modMeasures
             'The chart date should not be blank, test for a date and put today's date in if there isn't one.
             If udtMeas.DateEntered <> "" Then
                 Dim dtTestDate As Date
-                ' Only a non-empty date that fails to parse is replaced with today's date. An
-                ' empty DateEntered leaves txtDate untouched. The replacement is only shown;
+                ' A date that fails to parse, or an empty DateEntered, is replaced with today's
+                ' date. The replacement is only shown;
                 ' udtMeas.DateEntered keeps its old text until GetMeasures reads the box.
                 If Date.TryParse(udtMeas.DateEntered, dtTestDate) = True Then
                     If udtMeas.DateEntered <> "" Then
@@ -136,6 +136,8 @@ Module modMeasures
                 Else
                     frmMeasure.txtDate.Text = Today.ToShortDateString
                 End If
+            Else
+                frmMeasure.txtDate.Text = Today.ToShortDateString
             End If
 
         Catch ex As Exception
