@@ -87,7 +87,7 @@ Module modNeckineBackFacings
         End Select
 
         ';-----------OutSide Edge Upper  back  ------------
-        DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
+        DrawBackUpperOutsideEdge(CbNeckPt, (BackFinLength - udtSetting.CbExtension))
 
 
         ';----------OutSide Edge Lower back  -------------------
@@ -216,10 +216,14 @@ Module modNeckineBackFacings
             gActiveCAD.SetLayer(-1, 139)
             gActiveCAD.SetColor(-1, colFacingBack)
 
-            ' The halter relocates from BNeckPt and BShoulderPt as DrawFacingBackShoulderLine last
-            ' left them in module state.
+            ' The halter relocates from the raw neck and shoulder points, as
+            ' DrawFacingBackShoulderLine does.
             Select Case udtStyle.FNeckline
                 Case 20
+                    BNeckPt.X = gdpBNeckPt.X
+                    BNeckPt.Y = gdpBNeckPt.Y
+                    BShoulderPt.X = gdpBShldPt.X
+                    BShoulderPt.Y = gdpBShldPt.Y
                     Locate(BNeckPt, BShoulderPt, gdBLegLength, BShoulderPt)
                 Case Else
                     ' Reloading from gdpBShldPt before Locate measures the facing width from the
