@@ -108,7 +108,7 @@ Module modNecklineCalculations
                 CbNeckPt.X = -gdBodyWidth
                 CbNeckPt.Y = udtMeas.Cb + 0.5#
                 ' Keeps this neckline at least 1 below the back shoulder height.
-                If CbNeckPt.Y > gdpBShldPt.Y Then
+                If CbNeckPt.Y > gdpBShldPt.Y - 1 Then
                     CbNeckPt.Y = gdpBShldPt.Y - 1
                 End If
             Case 4
