@@ -74,7 +74,7 @@ Module modNecklineClosuresFront
 			Case "Asymmetry 1", "Asymmetry 2", "Asymmetry 3", "Squared Away", "Triangles 1", "Diamond Chemise", "Deep Vee", "Circles 1", "Lightning", "Yoked with Shirring", "Chevron", "Curved Yokes", "Pie Wedge Top", "Rectangles 2", "Flower Power 1", "Flower Power 2", "Flower Power 3", "Rectangles 1"
 				Exit Sub
 			Case "Katori Blouse Double"
-				GetFrontDartPoint(dpP0, dpP1)
+				GetFrontDartPoint(FUDartPoint, dpP1)
 				gActiveCAD.SetLayer(- 1, 101)
 				gActiveCAD.SetColor(- 1, colUCFront)
 				dpP0.X = CfNeckPt.X
@@ -736,7 +736,7 @@ Module modNecklineClosuresFront
 				LocateMid(CfNeckPt, gdpCenterBottom, gdpCenterBottom)
 				LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
 				LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
-				LegLength = LINELENGTH(FUDartPoint, gdpCenterTop)
+				LegLength = LINELENGTH(FUDartPoint, gdpCenterBottom)
 				LinePt(FUDartPoint, gdpCenterBottom, LegLength, SideDartAngle, gdpCenterTop)
 				AddLineBP(CfNeckPt, gdpCenterTop)
 				
@@ -976,7 +976,7 @@ Module modNecklineClosuresFront
 			' Lap width is half the button plus 0.5. ButtonWidth 0.75 gives 0.875, so the marking
 			' sits at FExtension + 0.875.
 			LapWid = (udtSetting.ButtonWidth / 2) + 0.5
-			DrawCF(CfNeckPt, CfNeckPt)
+			DrawCF(CfNeckPt, CfHem)
 			gdFinCFLength = LINELENGTH(CfNeckPt, CfHem)
 			dpP0.X = 3
 			dpP0.Y = CfNeckPt.Y
@@ -1564,6 +1564,8 @@ Module modNecklineClosuresFront
 		gActiveCAD.SetColor(- 1, LayerColor)
 		
 		Call GetHemAllowance(dHemAll)
+		Neckpt.X = gdpFNeckPt.X
+		Neckpt.Y = gdpFNeckPt.Y
 		CfLPt.X = CfNeckPt.X
 		' The hem sits udtSetting.CfExtension above FinLength. For example, FinLength 11 and
 		' CfExtension 2 put the hem at Y 9. gdpCfHem is updated to match.
