@@ -908,13 +908,13 @@ Module modNecklineFacings
                         End If
                     Case 0, 5
                         Select Case udtStyle.FNeckline
-                            Case 3, 5, 6, 16, 17, 19, 22, 23, 26, 28, 38, 44, 45, 49, 50, 51, 53, 55
+                            Case 3, 5, 6, 16, 17, 19, 22, 23, 26, 28, 38, 44, 49, 50, 51, 53, 55
                                 dpP0.X = FExtension
                                 dpP0.Y = CfNeckPt.Y - ExtendFacing
                                 dpP1.X = -ExtendFacing
                                 dpP1.Y = CfNeckPt.Y - ExtendFacing
                                 AddLineBP(dpP0, dpP1)
-                            Case 41, 43, 46, 47, 48, 52, 54
+                            Case 41, 45, 46, 47, 48, 52, 54
                                 dpP0.X = FExtension
                                 dpP0.Y = CfNeckPt.Y - ExtendFacing
                                 dpP1.X = FShoulderPt.X
