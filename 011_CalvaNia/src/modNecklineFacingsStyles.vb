@@ -1542,13 +1542,13 @@ Module modNecklineFacingsStyles
         ' measurement-based widths, BChest and BHip - 0.75 in from the center back.
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
         '***************************************************************
-        BSideWaist.Y = BackFinLength
         Select Case udtStyle.BClosure
             Case 3 'zipper
                 BackFinLength = -udtSetting.FinLength
             Case Else
                 BackFinLength = BArmDepth.Y - udtSetting.FacingWidth
         End Select
+        BSideWaist.Y = BackFinLength
         HemAllowance = udtSetting.SeamAll
 
         '*************************************************************************************************************************************************
@@ -2907,9 +2907,9 @@ Module modNecklineFacingsStyles
                     DrawHemlineSeam(dpP0, dpP1)
 
                     dpP0.X = -gdBodyWidth
-                    dpP0.Y = FrontFinLength - HemAllowance
+                    dpP0.Y = BackFinLength - HemAllowance
                     dpP1.X = -gdBodyWidth - BExtension - udtSetting.SeamAll
-                    dpP1.Y = FrontFinLength - HemAllowance
+                    dpP1.Y = BackFinLength - HemAllowance
                     DrawHemlineSeam(dpP0, dpP1)
                 End If
 
@@ -2929,9 +2929,9 @@ Module modNecklineFacingsStyles
                         dpP1.Y = BackFinLength - HemAllowance
                         DrawHemlineSeam(dpP0, dpP1)
                         dpP0.X = -gdBodyWidth
-                        dpP0.Y = FrontFinLength - HemAllowance
+                        dpP0.Y = BackFinLength - HemAllowance
                         dpP1.X = -gdBodyWidth - udtSetting.SeamAll
-                        dpP1.Y = FrontFinLength - HemAllowance
+                        dpP1.Y = BackFinLength - HemAllowance
                         DrawHemlineSeam(dpP0, dpP1)
                     End If
                 End If
@@ -3498,6 +3498,9 @@ Module modNecklineFacingsStyles
 
                         Call DrawMarkings(P0, Int1)
                         Call DrawCF(CfNeckPt, Int1)
+                        dpP0.X = RDartPt.X
+                        dpP0.Y = RDartPt.Y + 0.25
+                        LocatePtArc(RDartPt, dpP0, CenterTop, 2, TopNt)
                         Locate(CenterTop, TopNt, udtSetting.SeamAll, TmpRCF)
                         LinePt(CenterTop, TmpRCF, udtSetting.SeamAll, -gdRAngle, TmpRCF)
                         Call DrawMarkings(P0, TmpRCF)
