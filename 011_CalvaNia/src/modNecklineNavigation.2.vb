@@ -105,8 +105,8 @@ Partial Module modNecklineNavigation
                 Case "Straight Arm"
                     ' No changes to Front Necklines
                     EnableFrontNecklines(True)
-                    ' Buttons 34 and 35 are disabled for Straight Arm, but a selection of either
-                    ' is not in the reset list below.
+                    ' Buttons 34 and 35 are disabled for Straight Arm, and a selection of either
+                    ' is in the reset list below.
                     FNeckBtns(24).Enabled = False
                     FNeckBtns(25).Enabled = False
                     FNeckBtns(23).Enabled = False
@@ -116,7 +116,7 @@ Partial Module modNecklineNavigation
                     FNeckBtns(34).Enabled = False
                     FNeckBtns(35).Enabled = False
                     Select Case udtStyle.FNeckline
-                        Case 7, 15, 22, 23, 24, 25
+                        Case 7, 15, 22, 23, 24, 25, 34, 35
                             ResetFrontNecklineOption()
                     End Select
                 Case "Tee Shirt"
@@ -303,6 +303,7 @@ Partial Module modNecklineNavigation
                     FNeckBtns(20).Enabled = False
                     FNeckBtns(21).Enabled = False
                     FNeckBtns(30).Enabled = False
+                    FNeckBtns(14).Enabled = False
                     Select Case udtStyle.FNeckline
                         Case 8, 14, 20, 21, 30
                             ResetFrontNecklineOption()
@@ -448,6 +449,12 @@ Partial Module modNecklineNavigation
                     FNeckBtns(3).Enabled = True
                     FNeckBtns(5).Enabled = True
                     FNeckBtns(6).Enabled = True
+                    Select Case udtStyle.FNeckline
+                        Case 1, 2, 3, 5, 6
+                            ' do nothing
+                        Case Else
+                            ResetFrontNecklineOption()
+                    End Select
                 ' These styles disable the buttons without resetting, so the existing selection is
                 ' kept.
                 Case "Layered Cape", "Crossover Wrap", "Deco Cape", "Pleated Capelet", "Petal Capelet",
@@ -464,7 +471,7 @@ Partial Module modNecklineNavigation
                     FNeckBtns(24).Enabled = False
                     FNeckBtns(25).Enabled = False
                     Select Case udtStyle.FNeckline
-                        Case 20, 21, 22, 23
+                        Case 20, 21, 22, 23, 24, 25
                             ResetFrontNecklineOption()
                     End Select
                 Case "Sundress"
@@ -499,7 +506,7 @@ Partial Module modNecklineNavigation
                     FNeckBtns(24).Enabled = False
                     FNeckBtns(25).Enabled = False
                     Select Case udtStyle.FNeckline
-                        Case 7, 8, 11, 12, 14, 15, 20, 21, 22, 23, 24, 34, 35
+                        Case 7, 8, 11, 12, 14, 15, 20, 21, 22, 23, 24, 25, 34, 35
                             ResetFrontNecklineOption()
                     End Select
                 Case "Dolman", "Kimono", "Jumper"
@@ -513,7 +520,7 @@ Partial Module modNecklineNavigation
                     FNeckBtns(24).Enabled = False
                     FNeckBtns(25).Enabled = False
                     Select Case udtStyle.FNeckline
-                        Case 8, 20, 21, 22, 23, 24
+                        Case 8, 20, 21, 22, 23, 24, 25
                             ResetFrontNecklineOption()
                     End Select
                 Case "Raglan"
@@ -543,7 +550,7 @@ Partial Module modNecklineNavigation
                     FNeckBtns(34).Enabled = False
                     FNeckBtns(35).Enabled = False
                     Select Case udtStyle.FNeckline
-                        Case 4, 7, 8, 12, 13, 14, 17, 19, 20, 21, 22, 23, 26, 27, 28, 30, 34, 35
+                        Case 4, 7, 8, 12, 13, 14, 15, 17, 19, 20, 21, 22, 23, 24, 25, 26, 27, 28, 30, 34, 35
                             ResetFrontNecklineOption()
                     End Select
                 Case "Strapped", "Off Shoulder"
@@ -574,6 +581,7 @@ Partial Module modNecklineNavigation
                     ' reset to scoop
                     udtStyle.FNeckline = 2
                     udtStyleText.FNeckline = "Scoop"
+                    FNeckBtns(2).Checked = True
                     ' Set default front neck depth
                     udtSetting.FNeckDepth = 4
                     cmbFNeckDepth.Text = Math.Round(udtSetting.FNeckDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
