@@ -91,7 +91,8 @@ Partial Module modNecklineNavigation
 			End Select
 
 			' These front necklines disable every back button and clear the back choice even
-			' during a style load, including 7, 15, 22 and 23, which were skipped above.
+			' during a style load, including 7, 15, 22 and 23, which were skipped above. Front 33
+			' paired with back 17 keeps its back choice.
 			Select Case udtStyle.FNeckline 'make sure these buttons are disabled, or reset option
 				Case 4, 7, 11, 12, 14, 15, 17, 19, 22, 23, 33, 34, 35
 					bEnabled = False
@@ -106,7 +107,9 @@ Partial Module modNecklineNavigation
 					BNeckBtns(9).Enabled = bEnabled
 					BNeckBtns(7).Enabled = bEnabled
 
-					ResetBackNecklineOption()
+					If Not (udtStyle.FNeckline = 33 And udtStyle.BNeckline = 17) Then
+						ResetBackNecklineOption()
+					End If
 			End Select
 			
 			' Runs last so the lists follow the final button states.
