@@ -79,7 +79,7 @@ Partial Module modNecklineNavigation
                     cmbCollar.Enabled = True
                     BClosureBtns(4).Enabled = False 'Disable sides as option
                     BClosureBtns(2).Enabled = False 'Disable princess keyhole and invisible zipper as options
-                    Select Case udtStyle.UClosure
+                    Select Case udtStyle.BClosure
                         Case 2, 4 '************ Buttons and loops and keyhole *********
                             ResetBackClosureOption()
                     End Select
@@ -345,6 +345,7 @@ Partial Module modNecklineNavigation
                     LapelBtns(3).Enabled = False
                     If udtStyle.LapelStyle = 3 Then
                         udtStyle.LapelStyle = 1
+                        udtStyleText.LapelStyle = "Traditional"
                         LapelBtns(1).Checked = True
                     End If
                     CollarRollBtns(1).Enabled = ShowCollarBandTab
