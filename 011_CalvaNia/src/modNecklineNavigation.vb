@@ -165,6 +165,10 @@ Partial Module modNecklineNavigation
             ' While True, SetFrontNeckStyles skips EnableBackNecklinesByStyle.
             gbSetBackNeck = True
 
+            If gbSetBackClosure = False Then EnableBackClosuresByStyle()  'Enable appropriate closures
+
+            If gbSetBackDarts = False Then EnableBackDartsByStyle()  'Enable appropriate Back darts
+
             Select Case udtStyle.BNeckline
                 Case 1
                     EnableBackClosuresByStyle()
@@ -240,10 +244,6 @@ Partial Module modNecklineNavigation
                     End Select
 
             End Select
-
-            If gbSetBackClosure = False Then EnableBackClosuresByStyle()  'Enable appropriate closures
-
-            If gbSetBackDarts = False Then EnableBackDartsByStyle()  'Enable appropriate Back darts
 
             ' The depth follows the final back neckline.
             ChangeBackNeckDepth()
