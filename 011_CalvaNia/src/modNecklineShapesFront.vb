@@ -744,7 +744,7 @@ Module modNecklineShapesFront
                         dpP0.Y = FNeckPt.Y
                         FBackCorner.X = dpP0.X - 0.6875 - udtSetting.FNeckWidth
                         FBackCorner.Y = CfNeckPt.Y + 1.75 + 0.0625 + udtSetting.FNeckHeight
-                        FTemp3.X = FBackCorner.X + 1.0# + udtSetting.FNeckWidth
+                        FTemp3.X = FBackCorner.X + 1.0# - udtSetting.FNeckWidth
                         FTemp3.Y = FBackCorner.Y + udtSetting.FNeckHeight
                         Call AddLineBP(dpP0, FTemp3)
                         Call AddLineBP(FTemp3, FBackCorner)
@@ -1008,8 +1008,6 @@ Module modNecklineShapesFront
                                             LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
                                             LegLength = LINELENGTH(FUDartPoint, FNeckPt)
                                             LinePt(FUDartPoint, FNeckPt, LegLength, SideDartAngle, FNeckPt)
-                                            LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
-                                            LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
                                         End If
 
                                         Call AddLineBP(CfNeckPt, FNeckPt)
@@ -2823,7 +2821,7 @@ Module modNecklineShapesFront
                         dpP1.Y = FCF1.Y
                         ' The CF arc ends at the unmoved split point. It is 0.6875 and 0.8125 (11
                         ' and 13 × 0.0625) from the neck and CF points, mirrored.
-                        dpP2.X = FCornerExtension.X - 0.0625 * 11 - udtSetting.FNeckWidth
+                        dpP2.X = -gdpFNeckPt.X - 0.0625 * 11 - udtSetting.FNeckWidth
                         dpP2.Y = FCF1.Y + 0.0625 * 13 + udtSetting.FNeckHeight
                         Call AddArcBP(FCF1, dpP1, dpP2)
                         gdFNeckLength = gdFNeckLength + LENGTHOFARC(FCF1, dpP1, dpP2)
@@ -2880,8 +2878,8 @@ Module modNecklineShapesFront
                 ' define the begining angle for the shoulder location
                 dAngle = INCHtoRAD(gdpBShldPt, FNeckPlace, 1.0#)
                 ' define the shoulder drop by the line length and angle
-                LegLength = LINELENGTH(dpP1, FNeckPlace)
-                LinePt(dpP1, FNeckPlace, LegLength, dAngle, FNeckPlace)
+                LegLength = LINELENGTH(FCornerChest, FNeckPlace)
+                LinePt(FCornerChest, FNeckPlace, LegLength, dAngle, FNeckPlace)
                 ' define the split intersection and arc points
                 Call Locate(FCornerExtension, FNeckPlace, 0.25, dpP1)
                 dpP1.Y = dpP1.Y - 0.1
@@ -2903,18 +2901,21 @@ Module modNecklineShapesFront
                 gdFNeckLength = LINELENGTH(FCF1, FCornerExtension)
                 'Drop to bottom of basic line style when complete
             Case 58    ' Stand dive outer collar
-                FCornerMidPt2.X = FCornerMidPt90.X + 1.0# + udtSetting.FNeckWidth
+                FCornerMidPt90.X = FCornerExtension.X - 0.0625 * 11 - udtSetting.FNeckWidth
+                FCornerMidPt90.Y = FCF1.Y + 1.8125 + udtSetting.FNeckHeight
+                FCornerMidPt2.X = FCornerMidPt90.X + 1.0# - udtSetting.FNeckWidth
                 FCornerMidPt2.Y = FCornerMidPt90.Y + udtSetting.FNeckHeight
                 Call AddLineBP(FCornerExtension, FCornerMidPt2)
                 Call AddLineBP(FCornerMidPt2, FCornerMidPt90)
                 gdpFNeckPt.X = FCornerExtension.X
                 gdpFNeckPt.Y = FCornerExtension.Y
-                gdFNeckLength = gdFNeckLength + LINELENGTH(FCornerExtension, FCornerMidPt2) + LINELENGTH(FCornerMidPt2, FCornerMidPt90)
+                gdFNeckLength = LINELENGTH(FCornerExtension, FCornerMidPt2) + LINELENGTH(FCornerMidPt2, FCornerMidPt90)
                 dpP1.X = 0.25
                 dpP1.Y = FCF1.Y
                 dpP2.X = FCornerExtension.X - 0.0625 * 11 - udtSetting.FNeckWidth
                 dpP2.Y = FCF1.Y + 1.8125 + udtSetting.FNeckHeight
                 Call AddArcBP(FCF1, dpP1, dpP2)
+                gdFNeckLength = gdFNeckLength + LENGTHOFARC(FCF1, dpP1, dpP2)
 
             Case 2  ' 2 inch Projected Outer Collar
                 'Add projected shoulder seam by arc
@@ -2964,37 +2965,37 @@ Module modNecklineShapesFront
                 TempHeight = gdpFNeckPt.Y - FCF1.Y
                 TempWidth = Abs(gdpFNeckPt.X)
 
-                dpP1.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP1.X = FCornerExtension.X - udtSetting.FNeckWidth
                 dpP1.Y = gdpFNeckPt.Y - TempHeight * 0.3
                 Call AddLineBP(FCornerExtension, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP0.X = FCornerExtension.X - udtSetting.FNeckWidth
                 dpP0.Y = gdpFNeckPt.Y - TempHeight * 0.3
-                dpP1.X = gdpFNeckPt.X + TempWidth * 0.3
+                dpP1.X = FCornerExtension.X - TempWidth * 0.3
                 dpP1.Y = gdpFNeckPt.Y - TempHeight * 0.3
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + TempWidth * 0.3
+                dpP0.X = FCornerExtension.X - TempWidth * 0.3
                 dpP0.Y = gdpFNeckPt.Y - TempHeight * 0.3
-                dpP1.X = gdpFNeckPt.X + TempWidth * 0.3
+                dpP1.X = FCornerExtension.X - TempWidth * 0.3
                 dpP1.Y = gdpFNeckPt.Y - TempHeight * 0.67
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + TempWidth * 0.3
+                dpP0.X = FCornerExtension.X - TempWidth * 0.3
                 dpP0.Y = gdpFNeckPt.Y - TempHeight * 0.67
-                dpP1.X = gdpFNeckPt.X + TempWidth * 0.67
+                dpP1.X = FCornerExtension.X - TempWidth * 0.67
                 dpP1.Y = gdpFNeckPt.Y - TempHeight * 0.67
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + TempWidth * 0.67
+                dpP0.X = FCornerExtension.X - TempWidth * 0.67
                 dpP0.Y = gdpFNeckPt.Y - TempHeight * 0.67
-                dpP1.X = gdpFNeckPt.X + TempWidth * 0.67
+                dpP1.X = FCornerExtension.X - TempWidth * 0.67
                 dpP1.Y = FCF1.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1)
 
                 dpP0.X = 0.0#
                 dpP0.Y = FCF1.Y
-                dpP1.X = gdpFNeckPt.X + TempWidth * 0.67
+                dpP1.X = FCornerExtension.X - TempWidth * 0.67
                 dpP1.Y = FCF1.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1) ' from the dart apex to the waist cf corner
 
