@@ -430,9 +430,9 @@ Module modNineteenStyles
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
 
+        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         CalcBackArmscyePrincessDarts(ArmscyeTop, ArmscyeBottom)
         DrawBackShoulderLine(NeckPt, ShoulderPt)
-        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
 
         dpP1.X = BUDartPoint.X + 0.1
         dpP1.Y = BUDartPoint.Y + 0.25
@@ -598,10 +598,10 @@ Module modNineteenStyles
         CbWaistPt.X = -gdBodyWidth
         CbWaistPt.Y = BackFinLength
 
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
-
         BSideWaist.X = BArmDepth.X
         BSideWaist.Y = BackFinLength
+
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         DrawNecklineBack(BackFinLength, 104, colUBack)
 
@@ -924,7 +924,7 @@ Module modNineteenStyles
             DrawStyleText(dpP0, 100)
             dpP0.X = FArmDepth.X + 1
             dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front"
+            gsPieceName = "Side Front"
             DrawText(dpP0, 102)
             dpP0.X = 0
             ' The vertical spread is CInt(1.75 × default FinLength), so a default of 20 gives 35.
