@@ -1214,7 +1214,7 @@ Module modNotchedCollars
         ' about NotchPt by the angle INCHtoRAD gives for dRollAmount.
         Call Locate(NotchPt, FNeckPt, dUCollarLength + gdBNeckLength + 0.125, P0)
 
-        dUCollarLength = gdBNeckLength + 0.125
+        dUCollarLength = dUCollarLength + gdBNeckLength + 0.125
 
         dAngle = INCHtoRAD(NotchPt, P0, dRollAmount)
 
