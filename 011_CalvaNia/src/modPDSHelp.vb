@@ -774,7 +774,7 @@ Module modPDSHelp
                 sBodyText = sBodyText & "<div>Ortho Mode is the ability to draw a line exactly horizontal or exactly vertical.</div>" & vbCrLf
                 sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
 
-                sBodyText = sBodyText & "<div>To toggle Ortho Mode, hold the Control key down to draw a perfectly straight line.</li>" & vbCrLf
+                sBodyText = sBodyText & "<div>To toggle Ortho Mode, hold the Control key down to draw a perfectly straight line.</div>" & vbCrLf
                 sBodyText = sBodyText & "<ul class=""list-body"">" & vbCrLf
                 sBodyText = sBodyText & "<li class=""green-marker"">The Control key constrains the cursor to move orthogonally (Ortho Mode) - exactly horizontal or exactly vertical. </li>" & vbCrLf
                 sBodyText = sBodyText & "<li class=""green-marker"">In addition, you can use the built in ""trap angle"" to draw orthogonal lines.</li>" & vbCrLf
@@ -1199,7 +1199,7 @@ Module modPDSHelp
                 sBodyText = sBodyText & "<li>Select the line or arc to square.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>Choose Square Line (SQ) from the Tools menu or top toolbar.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>SNAP to the end point of the line from which to square the new line. The Square Line box will appear.</li>" & vbCrLf
-                sBodyText = sBodyText & "<li>Enter the length of the squared line from the point selected in step 2.</li>" & vbCrLf
+                sBodyText = sBodyText & "<li>Enter the length of the squared line from the point selected in step 3.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>Press Apply to draw the squared line.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>Press Flip to change the direction of the squared line.</li>" & vbCrLf
                 sBodyText = sBodyText & "</ol>" & vbCrLf
@@ -1385,10 +1385,13 @@ Module modPDSHelp
                 ' reached.
                 If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then
                     ' On .NET Framework a bare file path is opened by the shell's associated
-                    ' application. If nothing handles .pdf, Process.Start throws and nothing here
-                    ' catches it. The call does not wait for the viewer, so this sub returns at
-                    ' once.
-                    Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    ' application. If nothing handles .pdf, Process.Start throws and the page
+                    ' keeps just the heading. The call does not wait for the viewer, so this sub
+                    ' returns at once.
+                    Try
+                        Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    Catch ex As System.ComponentModel.Win32Exception
+                    End Try
                 End If
 
             ' Unknown names land here and get a prompt plus the welcome image, captioned with the
