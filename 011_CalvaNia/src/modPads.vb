@@ -145,7 +145,7 @@ Module modPads
         dpP0.X = -(diameter + width - 1.0#)
         dpP0.Y = (width - 1.0#)
         gsPieceName = "Hip Roll"
-        DrawStyleText(dpP0, LayerNum.PATTERN)
+        DrawStyleText(dpP0, 113)
 
         'seams
         If udtSetting.SeamAll > 0.0# Then
@@ -331,9 +331,9 @@ Module modPads
         dLineLength = dLineLength + LENGTHOFARC(P2, P5, P6)
         dArcLength = LENGTHOFARC(P2, P4, P3)
         dLegLength = dLineLength + dArcLength
-        ' Math.Abs followed by negation makes the distance zero or negative, whichever way the
-        ' total is off.
-        LocatePtArc(P6, P5, P2, -Math.Abs((udtAccess.Circum / 2) - dLegLength), P6)
+        ' The shortfall is passed in negated, so the top end moves in or out depending on which
+        ' way the total is off.
+        LocatePtArc(P6, P5, P2, -((udtAccess.Circum / 2) - dLegLength), P6)
         AddLineBP(pOrigin, P3)
         AddArcBP(P2, P4, P3)
         AddArcBP(P6, P5, P2)
