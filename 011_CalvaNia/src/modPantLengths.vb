@@ -2934,7 +2934,7 @@ Module modPantLengths
             DrawDartLeg(LDart2, dpP0)
 
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + FWaistBand
             DrawDartLeg(dpP0, dpP1)
@@ -2960,7 +2960,7 @@ Module modPantLengths
             DrawDartLeg(LDart3, dpP0)
 
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + FWaistBand
             DrawDartLeg(dpP0, dpP1)
