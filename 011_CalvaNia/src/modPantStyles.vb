@@ -245,7 +245,7 @@ Module modPantStyles
             'Separate pattern pieces
             dpP0.X = 8
             dpP0.Y = 0.0#
-            SeparatePieces(109, dpP0)
+            SeparatePieces(108, dpP0)
 
             ' The back layer moves 8 to the left.
             dpP0.X = -8
@@ -1870,7 +1870,7 @@ Module modPantStyles
             Inseam.Y = 0.0#
 
             'Draw front waist
-            DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
+            DrawPantsFrontCasing(CfWaistPt, FSideWaist, Ss)
 
             'Draw side seam
             dpP0.X = 0.0#
