@@ -53,7 +53,7 @@ Module modPantsNavigation
                 cmbLength.Enabled = False
                 cmbHemCir.Enabled = False
                 cmbPantFlare.Enabled = True
-                cmbLength.Text = udtDefault.PantAnkleLen.ToString
+                cmbLength.Text = CInt(udtDefault.PantAnkleLen * udtGlobal.dUnits).ToString
                 udtSetting.PantsFinLength = udtDefault.PantAnkleLen
                 udtSetting.PantFlare = 3
                 cmbPantFlare.Text = System.Math.Round(udtSetting.PantFlare * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -610,9 +610,9 @@ Module modPantsNavigation
                 LDartBtns(2).Enabled = False
                 LDartBtns(3).Enabled = True
                 LDartBtns(4).Enabled = False
-                ' Culottes move a lower dart choice of 3 or 4 back to 1 ("Darts").
+                ' Culottes move a lower dart choice of 2 or 4 back to 1 ("Darts").
                 Select Case udtStyle.LDarts
-                    Case 3, 4
+                    Case 2, 4
                         udtStyle.LDarts = 1
                         udtStyleText.LDarts = "Darts"
                         LDartBtns(udtStyle.LDarts).Checked = True
