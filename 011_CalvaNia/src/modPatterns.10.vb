@@ -377,11 +377,11 @@ Partial Module modPatterns
                             Case "Hip Hugger" : HipHuggerFacing()
                             Case Else : SkirtFacing()
                         End Select
-                    ' With waist 3, only the styles listed add a band. Gathered adds one only when
-                    ' it is flared (sweep 2).
+                    ' With waist 3, only the styles listed add a band. Classic and Gathered add one only
+                    ' when flared (sweep 2); the straight Classic draft carries its own casing.
                     Case 3
                         Select Case udtStyleText.LStyle
-                            Case "Classic" : If udtStyle.LWaist <> 3 Then ElasticWaistband()
+                            Case "Classic" : If udtStyle.HemlineSweep = 2 Then ElasticWaistband()
                             Case "Circle", "Handkerchief" : PantWaistband()
                             Case "Gathered" : If udtStyle.HemlineSweep = 2 Then PantWaistband()
                             Case "A-Line" : ElasticWaistband()
