@@ -50,13 +50,14 @@ Partial Module modPatterns
 
                 ' The glove seams use a narrow 0.125 allowance. This must be set before the
                 ' AddSeams calls.
+                Dim dSavedSeamAll As Double = udtSetting.SeamAll
                 udtSetting.SeamAll = 0.125
                 AddSeams(100, colUFront, True)                       'back
                 AddSeams(102, colUSFront, True)                      'side
                 AddSeams(101, colUCFront, True)                      'center
                 AddSeams(104, colUBack, True)                        'back
-                ' This puts back a fixed 0.375, not whatever value SeamAll held before.
-                udtSetting.SeamAll = 0.375
+                ' This puts back whatever value SeamAll held before.
+                udtSetting.SeamAll = dSavedSeamAll
 
             Case "Thumbed Mitts"
                 Call ThumbedMitts()
