@@ -586,6 +586,16 @@ Partial Module modPatterns
                                     DressGathersFront()
                                 Case 13
                                     DressPrincessPanelFront()
+                                Case 10
+                                    DressPanelStyleFront()
+                                Case 14
+                                    BodiceAsymmetricDartsFront()
+                                Case 15
+                                    BodiceIntersectingDartsFront()
+                                Case 17
+                                    DressXDartFront()
+                                Case Else
+                                    DressFront()
                             End Select
 
                             ''back 
