@@ -195,7 +195,7 @@ Partial Module modPatterns
                         CircleSkirt()
                     Case "Gathered"
                         Select Case udtStyle.HemlineSweep
-                            Case 1
+                            Case 1, 3
                                 StraightGatheredSkirtFront()
                                 StraightGatheredSkirtBack()
                             Case 2
