@@ -239,7 +239,7 @@ Partial Module modPatterns
                                 SheathNoDartShoulderYokeBack()
                             Case Else
                                 ' Select Back Darts
-                                Select Case udtStyle.FDarts
+                                Select Case udtStyle.BDarts
                                     Case 0  ' No Dart Back Yoke
                                         SheathNoDartArmscyeYokeBack()
                                     Case Else
