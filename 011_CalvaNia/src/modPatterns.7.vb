@@ -351,7 +351,7 @@ Partial Module modPatterns
 										Case 2
 											SheathNoDartShoulderYokeBack()
 										Case Else
-											Select Case udtStyle.FDarts
+											Select Case udtStyle.BDarts
 												Case 0
 													SheathNoDartArmscyeYokeBack()
 												Case Else
@@ -448,9 +448,24 @@ Partial Module modPatterns
 									Case 13
 										DressPrincessPanelFront()
 								End Select
-								' Without a front yoke, the dress length always uses the yoked
-								' back, whatever BYoke or BDarts hold.
-								DressYokedBack()
+								' Without a front yoke, the dress length uses the yoked back when
+								' BYoke is set. Otherwise the back is chosen by BDarts.
+								If udtStyle.BYoke = True Then
+									DressYokedBack()
+								Else
+									Select Case udtStyle.BDarts
+										Case 5
+											DressShoulderPrincessBack()
+										Case 6
+											DressArmscyePrincessBack()
+										Case 7
+											DressNecklinePrincessBack()
+										Case 8
+											DressPrincessPanelBack()
+										Case Else
+											DressBack()
+									End Select
+								End If
 							End If
 							
 					End Select
@@ -676,9 +691,9 @@ Partial Module modPatterns
 				Case "Strapless"
 					'* Sheath to the Hips
 					Select Case udtStyle.ULength
-						' Only ULength 4 picks the sheath-length strapless pieces. Every other
-						' value, 0 included, takes the dress-length pieces.
-						Case 4
+						' Only ULength 0 picks the sheath-length strapless pieces. Every other
+						' value takes the dress-length pieces.
+						Case 0
 							Select Case udtStyle.Styleline
 								Case 1
 									StraplessSheathBraTopFront()
@@ -738,7 +753,7 @@ Partial Module modPatterns
 						' This list of bodice styles is separate from the bodice Select above.
 						' Only styles named here get pants at ULength 0, so a new bodice style
 						' needs adding in both places.
-						Case "Classic", "Tee Shirt", "Sleeveless", "Yoked", "Halter", "Sundress", "Raglan", "Dolman", "Kimono", "Jumper", "Tie Top", "Strapped", "Off Shoulder", "One Shoulder", "Asian"
+						Case "Classic", "Tee Shirt", "Sleeveless", "Princess", "Yoked", "Halter", "Sundress", "Raglan", "Dolman", "Kimono", "Jumper", "Tie Top", "Strapped", "Off Shoulder", "One Shoulder", "Asian"
 							Select Case udtStyleText.LStyle
 								Case "Classic"
 									'****** front *****
