@@ -1274,6 +1274,8 @@ Module modPeplumPrincessStyles
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
         '- Draw U-side Shoulderline; Trace the back shoulderline and back neckline (when
         '             the measurement is not 0)
         AddLineBP(BUDartPoint, gdpRightBackDt)
@@ -1471,6 +1473,10 @@ Module modPeplumPrincessStyles
                 ' otherwise it holds only the centre dart.
                 dDartWidth = dDartWidth + LINELENGTH(SideWaistRightDart, SideWaistLeftDart)
             End If
+            WaistRightDart.Y = FrontFinLength
+            WaistLeftDart.Y = FrontFinLength
+            SideWaistRightDart.Y = FrontFinLength
+            SideWaistLeftDart.Y = FrontFinLength
 
             ' Traces the front neckline curve. Param sends the Future U-Neckline value 
             ' argument as 0 because no direct input on the GarmentMeasure Form.
@@ -1723,7 +1729,7 @@ Module modPeplumPrincessStyles
         ' Calculate the horizontal and vertical positions of Front of Sheath Waist 
         ' with vertical
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
-        BSideWaist.Y = 0
+        BSideWaist.Y = BackFinLength
 
         DrawNecklineBack(BackFinLength, cnUBack, colUBack)
 
