@@ -53,6 +53,7 @@ Module modPeplumStyles
             ' The armhole depth is two thirds of the Cf measurement; Cf 15 gives 10.
             Depth = udtMeas.Cf / 3 * 2
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
             ' The side waist sits 0.75 inside the hip width, with CF at X 0 and the front running
             ' toward negative X. FHip 10 puts it at X −9.25.
@@ -561,6 +562,7 @@ Module modPeplumStyles
             BustCupAdjustment(BustAdj)
 
             GetDressWaistLength(FrontFinLength, BackFinLength)
+            GetFrontDartPoint(FUDartPoint, FLDartPoint)
             GetChest(FChest, BChest)
             GetHip(FHip, BHip)
             GetWaist(FWaist, BWaist)
@@ -969,6 +971,8 @@ Module modPeplumStyles
         Locate(BArmDepth, BSideWaist, 1.5, BArmDepth)
 
         Locate(BArmDepth, BSideWaist, gdFSideseamLength, BSideHem)
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
@@ -997,7 +1001,7 @@ Module modPeplumStyles
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
         BSideWaist.Y = BackFinLength
         gdEmpireBWaistLength = LINELENGTH(dpP0, BSideWaist)
-        If udtStyle.BeltedFront Then
+        If udtStyle.BeltedBack Then
             dpP0.X = -gdBodyWidth
             dpP0.Y = BackFinLength
             dpP1.X = -(gdBodyWidth - (BHip - 0.75))
@@ -1130,7 +1134,7 @@ Module modPeplumStyles
         SeparatePieces(131, dpP0)
     End Sub
     Friend Sub StraightPeplumBack(BSideWaist As Point2d, BHip As Double)
-        Dim FinLength As Integer = 0
+        Dim FinLength As Double = 0
 
         gActiveCAD.SetLayer(-1, 132)
         gActiveCAD.SetColor(-1, colYBack)
@@ -1467,7 +1471,7 @@ Module modPeplumStyles
         dpP0.X = nFinLength - dRadius - udtSetting.FinLength - udtSetting.RaiseWaist
         dpP0.Y = nFinLength
         dpP1.X = nFinLength
-        dpP1.Y = nFinLength - dRadius - udtSetting.FinLength + udtSetting.RaiseWaist
+        dpP1.Y = nFinLength - dRadius - udtSetting.FinLength - udtSetting.RaiseWaist
         dpP2.X = nFinLength + dRadius + udtSetting.FinLength + udtSetting.RaiseWaist
         dpP2.Y = nFinLength
 
@@ -1822,6 +1826,7 @@ Module modPeplumStyles
         dpP0.Y = dDepth
         dpP1.X = TotalWidth - udtSetting.PleatWidth / 2
         dpP1.Y = 0
+        DrawDartLeg(dpP0, dpP1)
 
         ' The first pleat centre sits at TotalWidth / nPleats, and each later one sits a further
         ' TotalWidth / (nPleats + 1) along. With 21 and 3 pleats the centres are 7, 12.25 and
@@ -2216,9 +2221,7 @@ Module modPeplumStyles
 
         Select Case giGarmentType
             Case 3, 5
-                If udtStyle.ULength = 2 Then
-                    dTorsoRise = udtSetting.RaiseWaist
-                End If
+                dTorsoRise = udtSetting.RaiseWaist
             Case Else
                 dTorsoRise = udtSetting.BeltWidth
         End Select
@@ -2227,7 +2230,7 @@ Module modPeplumStyles
         If udtStyle.WaistFit = 2 Then
             dTorsoStWaistLen = dTorsoWaist
         Else
-            dTorsoStWaistLen = gdFWaistLength
+            dTorsoStWaistLen = gdBWaistLength
         End If
 
         Select Case udtStyleText.MidriffStyle
