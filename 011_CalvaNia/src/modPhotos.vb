@@ -46,6 +46,8 @@ Module modPhotos
 
             End If
 
+            bmp.Dispose()
+
         Catch myException As Exception
 
             Dim ErrProc As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -86,6 +88,8 @@ Module modPhotos
 
             End If
 
+            bmp.Dispose()
+
         Catch myException As Exception
 
             Dim ErrProc As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -116,27 +120,37 @@ Module modPhotos
                     ' When FileInUse returns True the save is skipped without an error. This is
                     ' the same in every branch below.
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Jpeg)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Jpeg)
+                        End Using
                     End If
 
                 ElseIf fName.EndsWith(".gif") Then
 
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Gif)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Gif)
+                        End Using
                     End If
 
                 ElseIf fName.EndsWith(".bmp") Then
 
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Bmp)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Bmp)
+                        End Using
                     End If
 
                 ElseIf fName.EndsWith(".png") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Png)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Png)
+                        End Using
                     End If
 
                 End If
+
+                iSourceImage.Dispose()
 
             End If
 
@@ -229,23 +243,25 @@ Module modPhotos
 
         Try
 
-            Dim conn As SqlCeConnection = New SqlCeConnection(gsPhotosData)
+            Using conn As SqlCeConnection = New SqlCeConnection(gsPhotosData)
 
-            Dim cmd As SqlCeCommand = New SqlCeCommand("SELECT " & sField & " FROM StylePhotos WHERE StyleName = @StyleName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", conn)
+                Dim cmd As SqlCeCommand = New SqlCeCommand("SELECT " & sField & " FROM StylePhotos WHERE StyleName = @StyleName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", conn)
 
-            cmd.Parameters.AddWithValue("@StyleName", If(udtStyle.StyleName, ""))
-            cmd.Parameters.AddWithValue("@GarmentType", giGarmentType)
-            cmd.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+                cmd.Parameters.AddWithValue("@StyleName", If(udtStyle.StyleName, ""))
+                cmd.Parameters.AddWithValue("@GarmentType", giGarmentType)
+                cmd.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
 
-            conn.Open()
-            ' No matching row returns Nothing, and New MemoryStream then throws. A NULL column
-            ' fails this cast. Neither error is a SqlCeException, so both reach the caller.
-            Dim Image() As Byte = CType(cmd.ExecuteScalar, Byte())
-            conn.Close()
+                conn.Open()
+                ' No matching row returns Nothing, and New MemoryStream then throws. A NULL column
+                ' fails this cast. Neither error is a SqlCeException, so both reach the caller.
+                Dim Image() As Byte = CType(cmd.ExecuteScalar, Byte())
+                conn.Close()
 
-            Using ms As MemoryStream = New MemoryStream(Image)
-                picPhoto(iImage).Image = System.Drawing.Image.FromStream(ms)
-                picPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
+                Using ms As MemoryStream = New MemoryStream(Image)
+                    picPhoto(iImage).Image = System.Drawing.Image.FromStream(ms)
+                    picPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
+                End Using
+
             End Using
 
         Catch myException As SqlCeException
@@ -332,12 +348,12 @@ Module modPhotos
             Dim conn As SqlCeConnection = New SqlCeConnection(gsPhotosData)
 
             Dim command As SqlCeCommand
-            command = New SqlCeCommand("UPDATE StylePhotos SET " & sField & " = @Image1Data WHERE StyleName = @StyleName AND GarmentType = @GarmentType AND Program = @Program", conn)
+            command = New SqlCeCommand("UPDATE StylePhotos SET " & sField & " = @Image1Data WHERE StyleName = @StyleName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", conn)
 
             command.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = DBNull.Value
             command.Parameters.AddWithValue("@StyleName", If(udtStyle.StyleName, ""))
             command.Parameters.AddWithValue("@GarmentType", giGarmentType)
-            command.Parameters.AddWithValue("@Program", If(udtGlobal.Program, ""))
+            command.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
 
             conn.Open()
             command.ExecuteNonQuery()
