@@ -197,13 +197,16 @@ Friend Module modPocketNavigation
                                 dCtr = dCtr + 0.5
                             Loop Until dCtr > 15
 
-                            '   Verify the Setting.BagDepth is within max range for pocket type
-                            '   If the max is exceeded, assign to an acceptable minimum
-                            If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+                            If gbLoadStyle = False Then
 
-                            ' The BagDepth correction just above runs whether or not a style is
-                            ' loading. In the iUnits 0 branch the same correction is skipped
-                            ' during a load.
+                                '   Verify the Setting.BagDepth is within max range for pocket type
+                                '   If the max is exceeded, assign to an acceptable minimum
+                                If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+
+                            End If
+
+                            ' The BagDepth correction just above is skipped while a style is
+                            ' loading, as in the iUnits 0 branch.
                             cmbPktBag.Text = Math.Round(udtSetting.BagDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                     End Select
@@ -739,7 +742,7 @@ Friend Module modPocketNavigation
                             '   If the max is exceeded, assign to an acceptable minimum
                             If gbLoadStyle = False Then
                                 If udtSetting.PktOpen < 3 Then udtSetting.PktOpen = 4
-                                If udtSetting.PktDepth > 3 Then udtSetting.PktDepth = 3
+                                If udtSetting.PktDepth < 4 Then udtSetting.PktDepth = 5
                                 If udtSetting.BagDepth > 4 Then udtSetting.BagDepth = 2
                             End If
 
@@ -1272,9 +1275,9 @@ Friend Module modPocketNavigation
 
             Case Else
 
-                ' Only button 3 is switched on again here. Button 8 keeps whatever state it
-                ' already had.
+                ' Buttons 3 and 8 are switched on again here.
                 LPockets(3).Enabled = True
+                LPockets(8).Enabled = True
 
         End Select
 
