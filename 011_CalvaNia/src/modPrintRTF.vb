@@ -76,8 +76,7 @@ Module modPrintRTF
         'PURPOSE: Sub to load the RTF editor with a document (RTF file) created with another application: i.e., Microsoft Word
         Try
 
-            Dim tempServer As DevExpress.XtraRichEdit.RichEditDocumentServer
-            tempServer = New DevExpress.XtraRichEdit.RichEditDocumentServer()
+            Using tempServer As DevExpress.XtraRichEdit.RichEditDocumentServer = New DevExpress.XtraRichEdit.RichEditDocumentServer()
 
             tempServer.LoadDocument(filePath)
             Dim cnt As Integer = 0
@@ -121,6 +120,7 @@ Module modPrintRTF
 
                 rtfEdit.LoadDocument(msPrint, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
             End Using
+            End Using
 
         Catch ex As Exception
             Dim SubName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -163,8 +163,8 @@ Module modPrintRTF
             'Set the footer for all the sections
             For i As Integer = 1 To rtfEdit.Document.Sections.Count - 1
                 Dim section As DevExpress.XtraRichEdit.API.Native.Section = rtfEdit.Document.Sections(i)
-                ' 0.25 is read in the document's current unit.
-                section.Margins.Top = 0.25
+                ' 0.25 inch, converted when the document unit is millimetres.
+                section.Margins.Top = If(rtfEdit.Document.Unit = DevExpress.Office.DocumentUnit.Millimeter, 0.25F * 25.4F, 0.25F)
                 ' Section 0 has nothing before it to link to, so the loop starts at 1.
                 section.LinkFooterToPrevious()
                 section.DifferentFirstPage = False
