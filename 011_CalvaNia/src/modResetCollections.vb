@@ -65,7 +65,7 @@ Module modResetCollections
             udtStyle.UYoke = 0
             udtStyleText.UYoke = "No Yoke"
             udtStyle.LYoke = 0
-            udtStyleText.LYoke = "Straight"
+            udtStyleText.LYoke = "No Yoke"
             udtStyle.YokeSeam = 1
             udtStyleText.YokeSeam = "Armhole"
             udtStyle.YokeStyle = 1
