@@ -1233,8 +1233,8 @@ Module modSaris
 
     ''' <summary>
     ''' Halter front. The shoulder is cut to a 1.5 strap at the neck, and the armhole becomes an arc
-    ''' from a lowered underarm to the strap end. SideDartAngle is not recomputed here, so
-    ''' DrawNecklineFront gets the value already in the field.
+    ''' from a lowered underarm to the strap end. SideDartAngle is recomputed here before
+    ''' DrawNecklineFront uses it.
     ''' </summary>
     Friend Sub SariHalterFront()
         'Sari Halter Top (V-Neck) Front
@@ -1260,6 +1260,7 @@ Module modSaris
             If udtStyle.FWaistStyle = Waistlines.ElasticWaist Then
                 FrontFinLength = FrontFinLength + 1
             End If
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             'Draw the Neckline
             Call modNecklines.DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
             NeckPt.X = gdpFNeckPt.X
@@ -1334,12 +1335,12 @@ Module modSaris
         'Calculate Front Shoulder Point
         Depth = (udtMeas.Cf / 3) * 2
 
+        BArmDepth.X = -(gdBodyWidth - (BChest - 0.5))
+        BArmDepth.Y = Depth
         Call modDartCalculations.CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         ' Replaces both finished lengths after the back darts were calculated. The darts use the
         ' dress waist length and the waistline uses the empire one.
         modEmpireWaistlines.GetEmpireFinLength(FrontFinLength, BackFinLength)
-        BArmDepth.X = -(gdBodyWidth - (BChest - 0.5))
-        BArmDepth.Y = Depth
         Call modDartCalculations.CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
         If udtStyle.BWaistStyle = Waistlines.ElasticWaist Then
             BackFinLength = BackFinLength + 1
@@ -1571,7 +1572,7 @@ Module modSaris
         Call modEmpireWaistlines.EmpireSariBackWaistline(BackFinLength)
 
         dpP0.X = -(gdBodyWidth - 3)
-        dpP0.Y = FArmDepth.Y
+        dpP0.Y = BArmDepth.Y
         gsPieceName = "Back"
         Call modText.DrawText(dpP0, 104)
         If udtSetting.SeamAll > 0 Then
