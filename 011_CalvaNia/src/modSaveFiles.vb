@@ -33,6 +33,7 @@ Module modSaveFiles
 			' gbTorsoFile is set only when the pattern file saved; bReturnVal is then reused for
 			' the two sketch saves.
 			If bReturnVal Then gbTorsoFile = True
+			Dim bPatternSaved As Boolean = bReturnVal
 			' Erased objects and unused symbol definitions are purged from both sketches so they
 			' are not written into the sketch files.
 			CAD2.PurgeErased()
@@ -48,9 +49,11 @@ Module modSaveFiles
 			CAD2.ClearDrawing()
 			CAD3.ClearDrawing()
 			LoadDrawingSymbolFiles()
-			gbPatternsSaved = True
-			udtGlobal.OpenStyleName = udtStyle.StyleName
-			UpdateSettings()
+			If bPatternSaved Then
+				gbPatternsSaved = True
+				udtGlobal.OpenStyleName = udtStyle.StyleName
+				UpdateSettings()
+			End If
 		Catch ex As Exception
 			' If any step throws, the remaining steps are skipped, so gbPatternsSaved and
 			' OpenStyleName are left unchanged.
