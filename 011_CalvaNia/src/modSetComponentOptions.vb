@@ -161,7 +161,9 @@ Module modSetComponentOptions
 
                 ' For a brief bodice the waist dart counts simply follow the torso dart counts.
                 udtStyle.NumFWaistDarts = udtStyle.NumFTorsoDarts
+                FWaistDartBtns(udtStyle.NumFWaistDarts).Checked = True
                 udtStyle.NumBWaistDarts = udtStyle.NumBTorsoDarts
+                BWaistDartBtns(udtStyle.NumBWaistDarts).Checked = True
                 ' The pedestal base hem is removed for a brief bodice, and a current pedestal
                 ' choice returns to Straight.
                 HemShapeBtns(eHemShape.PedestalBase).Enabled = False
@@ -1239,7 +1241,7 @@ Module modSetComponentOptions
                             LClosureBtns(eClosure.AsymmetricTie).Enabled = True
                             LClosureBtns(eClosure.SingleSide).Enabled = True
                             LClosureBtns(eClosure.DoubleSide).Enabled = True
-                            If udtStyle.LClosure <> eClosure.SingleSide Then
+                            If udtStyle.LClosure <> eClosure.SingleSide And udtStyle.LClosure <> eClosure.AsymmetricTie And udtStyle.LClosure <> eClosure.DoubleSide Then
                                 udtStyle.LClosure = eClosure.SingleSide
                                 udtStyleText.LClosure = "Back Zipper"
                                 LClosureBtns(udtStyle.LClosure).Checked = True
