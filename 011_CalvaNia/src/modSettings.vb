@@ -199,6 +199,7 @@ Module modSettings
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             cn.Close()
+            cm.Dispose()
         End Try
 
         'do the backup
@@ -383,6 +384,7 @@ Module modSettings
             Exit Sub
         Finally
             cn.Close()
+            cm.Dispose()
         End Try
 
     End Sub
@@ -501,6 +503,7 @@ Module modSettings
         Finally
             'cleanup
             dtData.Dispose()
+            cn.Dispose()
         End Try
 
 
@@ -518,7 +521,7 @@ Module modSettings
 
         Try
 
-            If udtGlobal.DefaultFolder = "" Or Directory.Exists(udtGlobal.DefaultFolder) = False Then udtGlobal.DefaultFolder = "C:\Cameo 6.0\BackUp"
+            If udtGlobal.DefaultFolder = "" Or Directory.Exists(udtGlobal.DefaultFolder) = False Then udtGlobal.DefaultFolder = gsSystemPath & "\BackUp"
 
 
             'backup folder
@@ -556,6 +559,8 @@ Module modSettings
             ' Errors are reported without a dialog. Any source folder after the one that failed is
             ' not copied on this run.
             GeneralErrorNoDialog(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            frmMain.Cursor = Cursors.Default
         End Try
 
     End Sub
