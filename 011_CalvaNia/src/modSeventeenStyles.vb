@@ -283,7 +283,7 @@ Module modSeventeenStyles
         NeckPt.Y = gdpBNeckPt.Y
         ' The back shoulder is trimmed to the front shoulder length measured from the neck point,
         ' so the shoulder seams match.
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
 
@@ -1542,6 +1542,7 @@ Module modSeventeenStyles
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
         BSideWaist.X = -(gdBodyWidth - BWaist)
+        BSideWaist.Y = BackFinLength
         CbNeckPt.X = -gdBodyWidth
         CbNeckPt.Y = udtMeas.Cb - udtSetting.BNeckDepth
         CbWaistPt.X = -gdBodyWidth
