@@ -199,12 +199,12 @@ Module modSheathDolmanStyles
         BArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
 
+        Call DrawNecklineBack(BackFinLength, 104, colUBack)
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        Call DrawNecklineBack(BackFinLength, 104, colUBack)
         Call GetLayer(iLayerNum, colLayerColor, 2)
         ' gdFShLth is the front shoulder length set by a front routine, so the back sleeve reaches
         ' exactly as far from the neck as the front one. Example: a front shoulder of 5 and
@@ -791,7 +791,7 @@ Module modSheathDolmanStyles
             Call AddArcBP(P0, P2, LeftDartPt)
 
             Call FilledRectangleMarking(P0)
-            Call FilledRectangleMarking(P1)
+            Call FilledRectangleMarking(LeftDartPt)
             Call AddLineBP(ShoulderLeft, ShoulderPt)
             Call FilledRectangleMarking(ShoulderPt)
 
@@ -1106,7 +1106,7 @@ Module modSheathDolmanStyles
 
         Call Locate(NeckPt, ShoulderPt, udtDefault.SleeveShortLen + 6 + gdFShLth, ShortTopPt)
         Call Locate(ShortTopPt, NeckPt, udtSetting.SleeveHemCir / 2, ShortBottomPt)
-        Call LinePt(ShortTopPt, ShortBottomPt, udtSetting.SleeveHemCir / 2, -gdRAngle, ShortBottomPt)
+        Call LinePt(ShortTopPt, ShortBottomPt, udtSetting.SleeveHemCir / 2, gdRAngle, ShortBottomPt)
 
         Select Case udtStyle.KimonoStyle
             Case 1 ' Kimono Sleeve
@@ -1537,15 +1537,17 @@ Module modSheathDolmanStyles
         FArmDepth.X = -FChest
         FArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
-        ' ShoulderPt comes from the parameter; every other mirrored point is read from the module
-        ' fields the left side left behind.
+        ' ShoulderPt and NeckPt come from the parameters; every other mirrored point is read from
+        ' the module fields the left side left behind.
         Call CalculateDolmanFrontRightSidePoints(ShoulderPt)
+        RNeckPt.X = -NeckPt.X
+        RNeckPt.Y = NeckPt.Y
         Call FilledRectangleMarking(RShoulderPt)
         Call AddLineBP(RShoulderPt, RTopWristPt)
         Call DolmanRightUnderarmSeamFront(RFArmDepth, RFSideWaist, RBottomWristPt, RMidSidePt, iLayerNum, LayerColor)
 
         If udtStyle.SleeveDetachable = True Then
-            Call ConvertibleDolmanSleeveFront(RNeckPt, RShoulderPt, RTopWristPt, RBottomWristPt, RShoulderPt, RMidSidePt, FArmDepth)
+            Call ConvertibleDolmanSleeveFront(RNeckPt, RShoulderPt, RTopWristPt, RBottomWristPt, RShoulderPt, RMidSidePt, RFArmDepth)
         Else
             If udtStyle.SleeveCuff = 0 Then
                 Call DrawHemline(RTopWristPt, RBottomWristPt)
