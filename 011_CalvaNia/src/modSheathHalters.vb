@@ -81,6 +81,8 @@ Module modSheathHalters
             Call GetHip(FHip, BHip)
             Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
+
             ' Raises the underarm by twice the bust adjustment and lowers it by the arm drop. For
             ' example, BustAdj 0.25 and Armdrop 1 give 0.5 - 1, so the point moves 0.5 lower.
             FArmDepth.Y = FArmDepth.Y + BustAdj * 2 - udtSetting.Armdrop
@@ -769,7 +771,7 @@ Module modSheathHalters
 
                 gdBHemline = LENGTHOFARC(dpP0, dpP1, BSideHem) + gdBHemlineExt
 
-                If udtSetting.SeamAll > 0 Then Call DrawSheathFlaredBackHemline(BArmDepth, BSideHem, BackFinLength)
+                If udtSetting.SeamAll > 0 Then Call DrawSheathFlaredBackHemline(gdpBArmDepth, BSideHem, BackFinLength)
         End Select
 
         If giGarmentType <> CONST_GOWN And udtSetting.SeamAll > 0 Then Call AddSeams(CONST_BACK_PIECE, colUBack, True)
@@ -1013,6 +1015,10 @@ Module modSheathHalters
 
         BUDartPoint.Y = BArmDepth.Y
 
+        CbNeckPt.X = -gdBodyWidth
+        CbNeckPt.Y = BArmDepth.Y
+
+        Call GetExtensions(FExtension, BExtension)
         Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, BExtension, CONST_BACK_PIECE, colUBack)
 
         dpP1.X = -gdBodyWidth
