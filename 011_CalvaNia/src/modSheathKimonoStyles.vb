@@ -854,14 +854,13 @@ Module modSheathKimonoStyles
 
 			Call Locate(FUDartPoint, ShoulderLeft, 2, P0)
 			' The left dart point has its own variable because EmpirePrincessFrontWaistline needs
-			' it. P1 still holds the right-leg notch, which is marked again on the side-front
-			' layer.
+			' it. Its notch is marked on the side-front layer.
 			Call Locate(FUDartPoint, WaistLeftDart, 2, dpLeftDartPt)
 			Call Locate(FUDartPoint, WaistLeftDart, 1.75, P2)
 			Call AddLineBP(ShoulderLeft, P0)
 			Call AddArcBP(P0, P2, dpLeftDartPt)
 			Call FilledRectangleMarking(P0)
-			Call FilledRectangleMarking(P1)
+			Call FilledRectangleMarking(dpLeftDartPt)
 			Call AddLineBP(ShoulderLeft, ShoulderPt)
 			Call AddLineBP(ShoulderPt, TopWristPt)
 
@@ -1462,7 +1461,7 @@ Module modSheathKimonoStyles
 		Call AddLineBP(dpArcCenter0, dpP1)
 
 		'Locate Neck ESE ======================================================
-		LegLength = LINELENGTH(dpP0, dpP1)
+		LegLength = LINELENGTH(dpArcCenter0, dpP1)
 		dpP0.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
 		dpP0.Y = Cb + udtSetting.BNeckHeight
 		dpP1.X = -(gdBodyWidth - 0.75) + udtSetting.BNeckWidth
@@ -1650,7 +1649,7 @@ Module modSheathKimonoStyles
 		dblTemp1 = (((udtMeas.NeckCir + 1) / 2 - 1) / 2) + 0.375
 		FHip = ((udtMeas.HipCir + udtSetting.HipEase) / 4) + 3
 		FChest = ((udtMeas.ChestCir + udtSetting.ChestEase) / 4) + 3
-		dblTemp2 = gdpFNeckPt.y * 0.67
+		dblTemp2 = dblTemp0 * 0.67
 		dblTempW = FHip
 		' These numbers are for making basic front neckline and armholes
 
