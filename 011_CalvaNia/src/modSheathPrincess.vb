@@ -278,9 +278,9 @@ Module modSheathPrincess
         ' And binds tighter than Or, so the ease marks appear for (curved dart shape and shoulder
         ' front darts) or for activewear. Each mark sits 0.5 in from one end of the shoulder.
         If udtStyle.FDartShape = modFDartShape.cDartCurve And udtStyle.FDarts = modFrontDarts.cShoulder Or giGarmentType = modGarmentConstants.cActivewear Then
-            modCalculations.Locate(BNeckPt, ShoulderPt, 0.5, P1)
+            modCalculations.Locate(NeckPt, ShoulderPt, 0.5, P1)
             modMarkings.FilledEaseCircleMarking(P1)
-            modCalculations.Locate(ShoulderPt, BNeckPt, 0.5, P1)
+            modCalculations.Locate(ShoulderPt, NeckPt, 0.5, P1)
             modMarkings.FilledEaseCircleMarking(P1)
         End If
         ' This control point, 0.1 right of and 1/4 above the back dart point, shapes both style
@@ -780,7 +780,7 @@ Module modSheathPrincess
         Select Case udtStyle.ArmholeType
 
             Case modStructures.prnBack
-                modArmholeCalculations.DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+                modArmholeCalculations.DrawBackArmhole(gdpBNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
             Case Else
                 modArmholeCalculations.DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
                 modArmholeCalculations.DrawLowerBackArmhole(ArmscyeTop, BArmDepth, LArmMid)
@@ -1064,7 +1064,7 @@ Module modSheathPrincess
             P1.X = -BHip
             P1.Y = BackFinLength
             dpP1.X = BUDartPoint.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             modCalculations.FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
             modFunctionCalls.AddLineBP(WaistLeftDart, Int1)
             MidBStyleline.X = Int1.X
@@ -1187,7 +1187,7 @@ Module modSheathPrincess
 		modFunctionCalls.AddLineBP(WaistLeftDart, MidFStyleline)
 		modMarkings.FilledRectangleMarking(WaistLeftDart)
 		
-		' In the first branch only the hem-end X of MidFStyleline is updated.
+		' In the first branch the line ends at the hem crossing, whose X becomes MidFStyleline's X.
 		If FrontFinLength > -udtSetting.LFDartLength Then
 			P0.X = 0
 			P0.Y = FrontFinLength
@@ -1196,6 +1196,7 @@ Module modSheathPrincess
 			dpP1.X = MidFStyleline.X
 			dpP1.Y = -udtSetting.LFDartLength
 			modCalculations.FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
+			modFunctionCalls.AddLineBP(WaistLeftDart, Int1)
 			MidFStyleline.X = Int1.X
 		Else
 			dpP1.X = MidFStyleline.X
@@ -1253,7 +1254,7 @@ Module modSheathPrincess
             P1.X = -BHip
             P1.Y = FrontFinLength
             dpP1.X = MidBStyleline.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             modCalculations.FindInt(WaistRightDart, dpP1, P0, P1, Int1)
             modFunctionCalls.AddLineBP(WaistRightDart, Int1)
             MidBStyleline.X = Int1.X
