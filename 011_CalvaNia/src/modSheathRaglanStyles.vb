@@ -191,6 +191,7 @@ Module modSheathRaglanStyles
             LinePt(gdpFMidChest, P0, 0.375, -gdRAngle, gdpFMidChest)
             DrawBustPt(BustAdj)
             AddArcBP(gdpRaglanFMidNeck, gdpFMidChest, gdpFMidArm)
+            gdFUpperArmLength = LENGTHOFARC(gdpRaglanFMidNeck, gdpFMidChest, gdpFMidArm)
             AddArcBP(gdpFMidArm, gdpFLowerArm, FArmDepth)
             gdFLowerArmLength = LENGTHOFARC(gdpFMidArm, gdpFLowerArm, FArmDepth)
             FilledRectangleMarking(gdpFMidArm)
@@ -291,7 +292,7 @@ Module modSheathRaglanStyles
         gdpBArmDepth.X = BArmDepth.X
         gdpBArmDepth.Y = BArmDepth.Y
         GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
-        CalcBackArmhole(gdpBShldPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeTop)
+        CalcBackArmhole(gdpBShldPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         ' The mid-arm and lower-arm points lie on the arc from BArmDepth through UarmMid to the
         ' shoulder, at half the back arm length less 1 and less 1.25, so they are 0.25 apart. The
         ' arc lengths stored after drawing are the ones the sleeve is matched to.
@@ -343,7 +344,7 @@ Module modSheathRaglanStyles
         SeparatePieces(104, dpP0)
         ' gdBackXOffset is read only after SeparatePieces has been given dpP0.
         gdBackXOffset = dpP0.X
-        CalcBackArmhole(gdpBShldPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeTop)
+        CalcBackArmhole(gdpBShldPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
 
     End Sub
 
@@ -621,6 +622,7 @@ Module modSheathRaglanStyles
 
                 Locate(FSideHem, FArmDepth, -udtSetting.HemWidth, P0)
                 DrawHemlineSeam(FSideHem, P0)
+                HemAllowance = udtSetting.HemWidth
                 dpP0.X = 0
                 dpP0.Y = FrontFinLength - HemAllowance
                 dpP1.X = -0.25
