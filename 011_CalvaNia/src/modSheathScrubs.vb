@@ -1313,12 +1313,15 @@ Module modSheathScrubs
 
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
+        GetHip(FHip, BHip)
 
         '*** calculate the base points ***
         'this is the 0,0 starting point for the garment
         Depth = (udtMeas.Cf / 3) * 2
         BArmDepth.X = 0 - (gdBodyWidth - BChest)
         BArmDepth.Y = Depth
+        BSideWaist.X = 0 - (gdBodyWidth - (BHip - 3 / 4))
+        BSideWaist.Y = 0
 
         'calculate the armhole, and sideseams
         'this is the armhole to sleeves for back
