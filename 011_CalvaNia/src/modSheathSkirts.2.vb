@@ -482,6 +482,8 @@ Partial Module modSheathSkirts
                                 Else
                                     DrawHemlineCurve(CfHem, dpP1, FSideHem)
                                 End If
+
+                                gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
                         End Select
                 End Select
         End Select
