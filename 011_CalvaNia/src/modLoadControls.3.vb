@@ -12,8 +12,8 @@ Partial Module modLoadControls
         Try
 
             ' Stays True while every control below is filled and while the refresh calls at the
-            ' end run. It is set back to False only by the last line of the Try. If any step
-            ' throws, control jumps to the Catch and this flag keeps the value True.
+            ' end run. It is set back to False by the last line of the Try, or in the Catch when
+            ' any step throws.
             gbLoadStyle = True
 
             'General Setting Edit controls
@@ -405,6 +405,7 @@ Partial Module modLoadControls
 
 
         Catch ff As Exception
+            gbLoadStyle = False
             ' Passes this method's own name to GeneralError so the report identifies where the
             ' load failed.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name

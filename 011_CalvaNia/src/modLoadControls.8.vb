@@ -5,8 +5,8 @@ Partial Module modLoadControls
     Friend Sub LoadSkirtControls()
         Try
 
-            ' gbLoadStyle stays True for the whole load and is set back to False only after the
-            ' last step succeeds. If any step throws, it is left True.
+            ' gbLoadStyle stays True for the whole load and is set back to False after the last
+            ' step succeeds, or in the Catch if any step throws.
             gbLoadStyle = True
 
             'set default spinners
@@ -118,6 +118,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The name reported is this method's own name, LoadSkirtControls.
             Dim sProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
@@ -128,8 +129,8 @@ Partial Module modLoadControls
     Friend Sub LoadAccessoriesControls()
         Try
 
-            ' The flag is raised the same way as in LoadSkirtControls and is cleared only when the
-            ' load succeeds.
+            ' The flag is raised the same way as in LoadSkirtControls and is cleared when the load
+            ' ends, in the Catch too.
             gbLoadStyle = True
 
             'set default spinners
@@ -172,6 +173,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The name reported is LoadAccessoriesControls.
             Dim sProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
