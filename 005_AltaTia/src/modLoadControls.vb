@@ -96,6 +96,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' Passes this method's name to the shared handler, so the error report names
             ' LoadSloperControls.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod.Name
@@ -113,8 +114,8 @@ Partial Module modLoadControls
     '******************************************************************************
     Friend Sub LoadBlouseControls()
         Try
-            ' This flag is raised before any control is filled and cleared only after
-            ' SetStyleOptions returns. Code that checks gbLoadStyle can then tell loading apart
+            ' This flag is raised before any control is filled and cleared after
+            ' SetStyleOptions returns or when loading fails. Code that checks gbLoadStyle can then tell loading apart
             ' from user edits.
             gbLoadStyle = True
             ' The screen's handlers skip while its lists are written, as during its Load.
@@ -350,6 +351,7 @@ Partial Module modLoadControls
             ' The exception goes to GeneralError with this method's name instead of being thrown
             ' to the caller.
             Dim ThisMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            gbLoadStyle = False
             GeneralError(ThisMethod, ex)
         End Try
     End Sub
@@ -364,8 +366,8 @@ Partial Module modLoadControls
         Try
 
             ' Stays True while every control below is filled and while the refresh calls at the
-            ' end run. It is set back to False only by the last line of the Try. If any step
-            ' throws, control jumps to the Catch and this flag keeps the value True.
+            ' end run. It is set back to False by the last line of the Try, or in the Catch when
+            ' any step throws.
             gbLoadStyle = True
             ' The screen's handlers skip while its lists are written, as during its Load.
             frmDresses.bIsLoading = True
@@ -750,6 +752,7 @@ Partial Module modLoadControls
 
 
         Catch ff As Exception
+            gbLoadStyle = False
             ' Passes this method's own name to GeneralError so the report identifies where the
             ' load failed.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -762,7 +765,7 @@ Partial Module modLoadControls
         Try
 
             ' This flag stays True while every control below is filled and through the Set and
-            ' Enable calls, and it is lowered only at the end. Code that reads gbLoadStyle during
+            ' Enable calls, and it is lowered at the end or when the load fails. Code that reads gbLoadStyle during
             ' the load sees True.
             gbLoadStyle = True
             ' The screen's handlers skip while its lists are written, as during its Load.
@@ -1007,6 +1010,7 @@ Partial Module modLoadControls
             ' A failure on any line above stops the load at that point. Controls already filled
             ' keep their new values, and later ones keep what they had. The error is passed on
             ' with this method's name.
+            gbLoadStyle = False
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
         End Try
@@ -1266,10 +1270,11 @@ Partial Module modLoadControls
             ' SetStyleOptions also runs while gbLoadStyle is still True.
             SetStyleOptions("Style")
 
-            ' The flag is cleared here only when every step above completes. The Catch path does
-            ' not reset it.
+            ' The flag is cleared here when every step above completes. The Catch path also
+            ' resets it.
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' The method name reported is the current method's, so the error report names
             ' LoadJumpsuitControls. The exception is handled here and does not reach the caller.
             Dim stMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -1281,8 +1286,8 @@ Partial Module modLoadControls
     Friend Sub LoadPantControls()
         Try
 
-            ' Stays set while every control below is filled and is cleared only after
-            ' SetStyleOptions has run.
+            ' Stays set while every control below is filled and is cleared after
+            ' SetStyleOptions has run, or when any step fails.
             gbLoadStyle = True
 
             'General settings
@@ -1486,6 +1491,7 @@ Partial Module modLoadControls
             ' The name of this method is passed to the error report, so a failure is logged as
             ' coming from LoadPantControls.
             Dim StrObjName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            gbLoadStyle = False
             GeneralError(StrObjName, ex)
         End Try
     End Sub
@@ -1493,8 +1499,8 @@ Partial Module modLoadControls
     Friend Sub LoadSkirtControls()
         Try
 
-            ' gbLoadStyle stays True for the whole load and is set back to False only after the
-            ' last step succeeds. If any step throws, it is left True.
+            ' gbLoadStyle stays True for the whole load and is set back to False after the last
+            ' step succeeds, or in the Catch if any step throws.
             gbLoadStyle = True
             ' The screen's handlers skip while its lists are written, as during its Load.
             frmSkirts.bIsLoading = True
@@ -1609,6 +1615,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The name reported is this method's own name, LoadSkirtControls.
             Dim sProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
@@ -1660,6 +1667,7 @@ Partial Module modLoadControls
             SetSwimwearStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadSwimwearControls".
             GeneralError(ErrorCurrentMethod, excError)
@@ -1669,8 +1677,8 @@ Partial Module modLoadControls
     Friend Sub LoadAccessoriesControls()
         Try
 
-            ' The flag is raised the same way as in LoadSkirtControls and is cleared only when the
-            ' load succeeds.
+            ' The flag is raised the same way as in LoadSkirtControls and is cleared when the load
+            ' ends, in the Catch too.
             gbLoadStyle = True
             ' The screen's size and pocket handlers skip while its lists are written, as during its Load.
             frmAccessories.bIsLoading = True
@@ -1717,6 +1725,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The name reported is LoadAccessoriesControls.
             Dim sProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
