@@ -589,10 +589,10 @@ Partial Module modLoadControls
                 KimonoStyleBtns(udtStyle.KimonoStyle).Checked = True
 
             If FDartStyleBtns(udtStyle.FDartShape) IsNot Nothing Then _
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                FDartStyleBtns(udtStyle.FDartShape).Checked = True
 
             If BDartStyleBtns(udtStyle.BDartShape) IsNot Nothing Then _
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                BDartStyleBtns(udtStyle.BDartShape).Checked = True
 
             'Collar
             If CollarBtns(udtStyle.CollarStyle) IsNot Nothing Then
@@ -1187,8 +1187,8 @@ Partial Module modLoadControls
             If BWaistDartBtns(udtStyle.NumBWaistDarts) IsNot Nothing Then BWaistDartBtns(udtStyle.NumBWaistDarts).Checked = True
             If UBDartBtns(udtStyle.BDarts) IsNot Nothing Then UBDartBtns(udtStyle.BDarts).Checked = True
             If KimonoStyleBtns(udtStyle.KimonoStyle) IsNot Nothing Then KimonoStyleBtns(udtStyle.KimonoStyle).Checked = True
-            If FDartStyleBtns(udtStyle.FDartShape) IsNot Nothing Then FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
-            If BDartStyleBtns(udtStyle.BDartShape) IsNot Nothing Then FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+            If FDartStyleBtns(udtStyle.FDartShape) IsNot Nothing Then FDartStyleBtns(udtStyle.FDartShape).Checked = True
+            If BDartStyleBtns(udtStyle.BDartShape) IsNot Nothing Then BDartStyleBtns(udtStyle.BDartShape).Checked = True
 
             If GodetStyleBtns(udtStyle.GodetStyle) IsNot Nothing Then GodetStyleBtns(udtStyle.GodetStyle).Checked = True
             If ULengthBtns(udtStyle.ULength) IsNot Nothing Then ULengthBtns(udtStyle.ULength).Checked = True
