@@ -1694,8 +1694,6 @@ Partial Module modLoadControls
             CType(cmbACircum, TextEdit).Text = (Math.Round(udtAccess.Circum * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbOpenHeight, TextEdit).Text = (Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbOpenWidth, TextEdit).Text = (Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            CType(cmbPocketHeight(1), TextEdit).Text = (Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
 
             'set default options
             If StyleBtns(udtStyle.UStyle) IsNot Nothing Then StyleBtns(udtStyle.UStyle).Checked = True
@@ -1706,6 +1704,8 @@ Partial Module modLoadControls
             CType(cmbPocketHeight(5), TextEdit).Text = (Math.Round(udtSetting.PktHeight5 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.PktWidth1 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbPocketWidth(5), TextEdit).Text = (Math.Round(udtSetting.PktWidth5 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
+            CType(cmbPocketHeight(1), TextEdit).Text = (Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
+            CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             cmbPocket(1).SelectedIndex = udtStyle.Pocket1
             cmbPocket(5).SelectedIndex = udtStyle.Pocket5
             ' A pocket value above 0 enables its size editors. At 0, their enabled state is left
