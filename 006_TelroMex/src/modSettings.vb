@@ -519,7 +519,7 @@ Module modSettings
 
         Try
 
-            If udtGlobal.DefaultFolder = "" Or Directory.Exists(udtGlobal.DefaultFolder) = False Then udtGlobal.DefaultFolder = "C:\Cameo 6.0\BackUp"
+            If udtGlobal.DefaultFolder = "" Or Directory.Exists(udtGlobal.DefaultFolder) = False Then udtGlobal.DefaultFolder = gsSystemPath & "\BackUp"
 
 
             'backup folder
@@ -557,6 +557,8 @@ Module modSettings
             ' Errors are reported without a dialog. Any source folder after the one that failed is
             ' not copied on this run.
             GeneralErrorNoDialog(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            frmMain.Cursor = Cursors.Default
         End Try
 
     End Sub
