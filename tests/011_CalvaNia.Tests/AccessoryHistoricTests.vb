@@ -42,4 +42,18 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub EleventhCenturyTunicKeepsItsMidiLength()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        Dim frm = oForms.frmHistoric
+        frm.btnPMB01.PerformClick()
+        frm.lstStyles.SelectedIndex = frm.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList().IndexOf("11th Tunic")
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.lstStyles, New Object() {EventArgs.Empty})
+        Assert.Equal("11th Tunic", modStructures.udtStyleText.UStyle)
+        Assert.Equal(modDefaultsStructures.udtDefault.SheathMidiLen, modStructures.udtSetting.FinLength)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class

@@ -38,6 +38,21 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub YokedDressOffersTheWaistLengthsAWrapDressTookAway()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        ' Wrap Dress switches every waist length off; Yoked offers them all but length 2.
+        Click(Opt(frm, "optStyle17"))
+        Assert.False(Opt(frm, "optBodLength3").Enabled)
+        Click(Opt(frm, "optStyle4"))
+        Assert.True(Opt(frm, "optBodLength0").Enabled)
+        Assert.True(Opt(frm, "optBodLength3").Enabled)
+        Assert.False(Opt(frm, "optBodLength2").Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(modGlobals.Garment.eBlouses, "frmBlouses")>
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
