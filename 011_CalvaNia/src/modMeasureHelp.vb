@@ -445,6 +445,7 @@ Module modMeasureHelp
     ' Optional Measurements Measurements Help Items
     ' ---------------------------------------------------------------------------------------------------------
     Friend Sub GetOptionalMeasureItem(ByRef sBodyText As String, ByVal iMeas As Int32)
+        sImageName = ""
 
         'Select Image Path based on body type
         Select Case udtGlobal.BodyType
