@@ -423,9 +423,12 @@ Partial Module modHelp
                 ' joined. If the file is missing, nothing is opened and no message is added.
                 If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then
                     ' Process.Start with a document path opens it in the program Windows
-                    ' associates with .pdf. An exception thrown here, for example when no program
-                    ' is associated, is not caught in this method.
-                    System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    ' associates with .pdf. When no program is associated it throws, and the page
+                    ' keeps just the heading.
+                    Try
+                        System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    Catch ex As System.ComponentModel.Win32Exception
+                    End Try
                 End If
 
             ' Two Upgrade Wizard screenshots: the tab on the Settings screen is placed inline, and

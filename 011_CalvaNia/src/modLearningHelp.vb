@@ -38,8 +38,14 @@ Module modLearningHelp
             ' opened here instead.
             Case "Reference Card"
                 ' Process.Start on a file path hands the PDF to the program Windows associates
-                ' with it. When the file is missing nothing opens and no message is shown.
-                If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                ' with it. When the file is missing, or no program handles .pdf, nothing opens
+                ' and no message is shown.
+                If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then
+                    Try
+                        System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    Catch ex As System.ComponentModel.Win32Exception
+                    End Try
+                End If
             Case "Pattern Design Steps"
                 sHelpFilename = "PDSGetStarted.htm"
             Case "Navigation"
