@@ -762,7 +762,7 @@ Module modPDSHelp
             Case "Ortho Mode"
                 sBodyText = sBodyText & "<div>Ortho Mode is the ability to draw a line exactly horizontal or exactly vertical.</div>" & vbCrLf
                 sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
-                sBodyText = sBodyText & "<div>To toggle Ortho Mode, hold the Control key down to draw a perfectly straight line.</li>" & vbCrLf
+                sBodyText = sBodyText & "<div>To toggle Ortho Mode, hold the Control key down to draw a perfectly straight line.</div>" & vbCrLf
                 sBodyText = sBodyText & "<ul class=""list-body"">" & vbCrLf
                 sBodyText = sBodyText & "<li class=""green-marker"">The Control key constrains the cursor to move orthogonally (Ortho Mode) - exactly horizontal or exactly vertical. </li>" & vbCrLf
                 sBodyText = sBodyText & "<li class=""green-marker"">In addition, you can use the built in ""trap angle"" to draw orthogonal lines.</li>" & vbCrLf
@@ -1164,7 +1164,7 @@ Module modPDSHelp
                 sBodyText = sBodyText & "<li>Select the line or arc to square.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>Choose Square Line (SQ) from the Tools menu or top toolbar.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>SNAP to the end point of the line from which to square the new line. The Square Line box will appear.</li>" & vbCrLf
-                sBodyText = sBodyText & "<li>Enter the length of the squared line from the point selected in step 2.</li>" & vbCrLf
+                sBodyText = sBodyText & "<li>Enter the length of the squared line from the point selected in step 3.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>Press Apply to draw the squared line.</li>" & vbCrLf
                 sBodyText = sBodyText & "<li>Press Flip to change the direction of the squared line.</li>" & vbCrLf
                 sBodyText = sBodyText & "</ol>" & vbCrLf
@@ -1330,9 +1330,12 @@ Module modPDSHelp
                 If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then
                     ' Process.Start with a document path hands the PDF to the program Windows has
                     ' registered for .pdf, because the .NET Framework starts it through the shell,
-                    ' and it returns without waiting for that program. An exception from it, for
-                    ' example when no program is registered for .pdf, goes back to the caller.
-                    System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    ' and it returns without waiting for that program. When no program is
+                    ' registered for .pdf it throws, and the page keeps just the title header.
+                    Try
+                        System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    Catch ex As System.ComponentModel.Win32Exception
+                    End Try
                 End If
             Case Else
                 ' The welcome image and the prompt below go with any unlisted topic. The title
