@@ -916,7 +916,7 @@ Module modPDSHelp
 
                 sBodyText &= "<div>Ortho Mode is the ability to draw a line exactly horizontal or exactly vertical.</div>" & vbCrLf
                 sBodyText &= "<div>&nbsp;</div>" & vbCrLf
-                sBodyText &= "<div>To toggle Ortho Mode, hold the Control key down to draw a perfectly straight line.</li>" & vbCrLf
+                sBodyText &= "<div>To toggle Ortho Mode, hold the Control key down to draw a perfectly straight line.</div>" & vbCrLf
                 sBodyText &= "<ul class=""list-body"">" & vbCrLf
                 sBodyText &= "<li class=""green-marker"">The Control key constrains the cursor to move orthogonally (Ortho Mode) - exactly horizontal or exactly vertical. </li>" & vbCrLf
                 sBodyText &= "<li class=""green-marker"">In addition, you can use the built in ""trap angle"" to draw orthogonal lines.</li>" & vbCrLf
@@ -1415,7 +1415,7 @@ Module modPDSHelp
                 sBodyText &= "<li>Select the line or arc to square.</li>" & vbCrLf
                 sBodyText &= "<li>Choose Square Line (SQ) from the Tools menu or top toolbar.</li>" & vbCrLf
                 sBodyText &= "<li>SNAP to the end point of the line from which to square the new line. The Square Line box will appear.</li>" & vbCrLf
-                sBodyText &= "<li>Enter the length of the squared line from the point selected in step 2.</li>" & vbCrLf
+                sBodyText &= "<li>Enter the length of the squared line from the point selected in step 3.</li>" & vbCrLf
                 sBodyText &= "<li>Press Apply to draw the squared line.</li>" & vbCrLf
                 sBodyText &= "<li>Press Flip to change the direction of the squared line.</li>" & vbCrLf
                 sBodyText &= "</ol>" & vbCrLf
@@ -1619,10 +1619,12 @@ Module modPDSHelp
                 ' absent, nothing opens and no message is added.
                 If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then
                     ' With a document path, the .NET Framework starts the application associated
-                    ' with .pdf through the shell and returns without waiting. If the file cannot
-                    ' be opened, Process.Start throws, and the exception leaves this method before
-                    ' the tail runs.
-                    System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    ' with .pdf through the shell and returns without waiting. If no program
+                    ' opens the file, Process.Start throws and the page keeps just the heading.
+                    Try
+                        System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    Catch ex As System.ComponentModel.Win32Exception
+                    End Try
                 End If
 
             ' Reached by any label no Case matches. The welcome picture comes from SysMgrHelp, and
