@@ -44,7 +44,7 @@ Module modMeasureHelp
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td class=""textHeader"" colspan=""3"">" & vbNewLine
 
-        ' Indexes with no case here, such as 20 to 23, leave the header with only the border row
+        ' Indexes with no case here, such as 20 to 22, leave the header with only the border row
         ' below it. Cases 12 to 19 add no newline, which changes only the layout of the written
         ' file.
         Select Case giMeasIndex
@@ -70,6 +70,8 @@ Module modMeasureHelp
                 sBodyText = sBodyText & "<div class=""textLabel"">Bicep Circumference</div>" & vbNewLine
             Case 11
                 sBodyText = sBodyText & "<div class=""textLabel"">Height</div>" & vbNewLine
+            Case 23
+                sBodyText = sBodyText & "<div class=""textLabel"">Weight</div>" & vbNewLine
             Case 24
                 sBodyText = sBodyText & "<div class=""textLabel"">Seated Figure</div>" & vbNewLine
             Case 25
@@ -466,7 +468,7 @@ Module modMeasureHelp
         If System.IO.File.Exists(sImageName) Then
             ' The bitmap is loaded only to read its pixel size for the width and height
             ' attributes.
-            Dim objImage As New System.Drawing.Bitmap(sImageName)
+            Using objImage As New System.Drawing.Bitmap(sImageName)
             Call PlaceMeasHelpBorderImage("images/grdGreen.png")
             sBodyText = sBodyText & "<tr>" & vbNewLine
 
@@ -484,6 +486,7 @@ Module modMeasureHelp
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & CInt(objImage.Width / iDiv) & """ height=""" & CInt(objImage.Height / iDiv) & """ /></div>" & vbNewLine
             sBodyText = sBodyText & "</td>" & vbNewLine
             sBodyText = sBodyText & "</tr>" & vbNewLine
+            End Using
         End If
     End Sub
 
