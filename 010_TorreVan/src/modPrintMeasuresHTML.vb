@@ -478,7 +478,7 @@ Module modPrintMeasuresHTML
             If File.Exists(sImageName) Then
                 ' The bitmap is opened only to read its pixel size for the width and height
                 ' attributes.
-                Dim bPicture As New Bitmap(sImageName)
+                Using bPicture As New Bitmap(sImageName)
                 iY = 1
                 iX = 1
 
@@ -497,6 +497,7 @@ Module modPrintMeasuresHTML
                 sBodyText &= "<td " & sFooterClass & "colspan=""3""" & " align=""center"">" & vbCrLf
                 sBodyText &= "<div>" & "<img src=" & """" & sImageName & """" & "alt=""vendor.example"" " & "width=" & """" & bPicture.Width / iX & """" & " height=" & """" & bPicture.Height / iY & """" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
+                End Using
             End If
         End If
         sBodyText &= "</tr>" & vbCrLf
@@ -511,7 +512,7 @@ Module modPrintMeasuresHTML
         Dim iY As Double = 1
         If File.Exists(sImageName) Then
             ' The bitmap is opened only to read its size. The page links to the file itself.
-            Dim bPicture As New Bitmap(sImageName)
+            Using bPicture As New Bitmap(sImageName)
             ' Only the width is capped. A width over 700 gives a factor of width / 700, and both
             ' sides are divided by it, so a 1400 by 1050 photo is written as 700 by 525 and keeps
             ' its shape. Height is never limited, so a narrow, tall photo prints at full height.
@@ -527,6 +528,7 @@ Module modPrintMeasuresHTML
             sBodyText &= "<div class=""textImage"">" & sImageTitle & "</div>"
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
+            End Using
         End If
     End Sub
 
