@@ -41,6 +41,7 @@ Module modPhotos
                 cHeight = iSource.Height
                 resizeImage(sFileName, destFolder, destFileName, cWidth, cHeight)
             End If
+            iSource.Dispose()
         Catch ex As Exception
             Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
@@ -69,6 +70,7 @@ Module modPhotos
                 cHeight = iSource.Height
                 resizeImage(sFileName, destFolder, destFileName, cWidth, cHeight)
             End If
+            iSource.Dispose()
         Catch ex As Exception
             Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
@@ -89,25 +91,37 @@ Module modPhotos
                 If fName.EndsWith(".jpg") Or fName.EndsWith(".jpeg") Or fName.EndsWith(".JPG") Or fName.EndsWith(".JPEG") Then
                     ' If the destination is in use, the existing file is left unchanged.
                     If FileInUse(fName) = False Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Drawing.Imaging.ImageFormat.Jpeg)
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, Drawing.Imaging.ImageFormat.Jpeg)
+                        End Using
                     End If
                 Else
                     If fName.EndsWith(".gif") Then
-                        If FileInUse(fName) = False Then _
-                            newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Drawing.Imaging.ImageFormat.Gif)
+                        If FileInUse(fName) = False Then
+                            Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                                resized.Save(fName, Drawing.Imaging.ImageFormat.Gif)
+                            End Using
+                        End If
                     Else
                         If fName.EndsWith(".bmp") Then
-                            If FileInUse(fName) = False Then _
-                                newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Drawing.Imaging.ImageFormat.Bmp)
+                            If FileInUse(fName) = False Then
+                                Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                                    resized.Save(fName, Drawing.Imaging.ImageFormat.Bmp)
+                                End Using
+                            End If
 
                         Else
                             If fName.EndsWith(".png") Then
-                                If FileInUse(fName) = False Then _
-                                    newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, Drawing.Imaging.ImageFormat.Png)
+                                If FileInUse(fName) = False Then
+                                    Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                                        resized.Save(fName, Drawing.Imaging.ImageFormat.Png)
+                                    End Using
+                                End If
                             End If
                         End If
                     End If
                 End If
+                iSourceImage.Dispose()
             End If
         Catch ex As Exception
             Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
