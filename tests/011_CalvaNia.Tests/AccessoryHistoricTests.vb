@@ -56,4 +56,26 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Historic design settings of a style with a ruffled hem: the Skirt Length row shows the skirt
+    ''' finish length plus the ruffle, not the bodice finish length plus the ruffle.
+    ''' </summary>
+    <Fact>
+    Public Sub HistoricSkirtLengthWithARuffleAddsItToTheSkirtLength()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        oForms.frmHistoric.btnPMB02.PerformClick()
+        modStructures.udtSumDetails.SkirtLength = True
+        modStructures.udtStyle.HemlineTreatment = 1
+        modStructures.udtSetting.SkirtFinLength = 30
+        modStructures.udtSetting.FinLength = 16
+        modStructures.udtSetting.RuffleWidth = 2
+        modStructures.udtGlobal.dUnits = 1
+        Dim sBody As String = ""
+        modHistoricDesignSettingsHTML.HistoricPMB02DesignSettingsHTML(sBody)
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(sBody, "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains("Skirt Length: 32 ", sText)
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
