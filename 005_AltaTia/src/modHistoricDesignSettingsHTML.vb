@@ -898,7 +898,7 @@ Partial Module modHistoricDesignSettingsHTML
             ' ruffles can cause settings to change. Check for that
             If udtStyle.HemlineTreatment > 0 Then
                 ' this style calls for a ruffle on the hem. Adjust accordingly
-                iFinLength = CInt(udtSetting.FinLength + udtSetting.RuffleWidth)
+                iFinLength = CInt(udtSetting.SkirtFinLength + udtSetting.RuffleWidth)
             Else
                 ' no ruffles
                 iFinLength = CInt(udtSetting.SkirtFinLength)
@@ -931,7 +931,7 @@ Partial Module modHistoricDesignSettingsHTML
                     sBodyText = sBodyText & "</td>" & vbCrLf
                     sBodyText = sBodyText & "<td>" & vbCrLf
                     ' iFinLength was already rounded to a whole number in stored units, so the
-                    ' skirt length is rounded twice. With a ruffle, FinLength 30.4 plus
+                    ' skirt length is rounded twice. With a ruffle, SkirtFinLength 30.4 plus
                     ' RuffleWidth 2.3 gives 32.7, held as 33; at a factor of 2.54 that is 83.82,
                     ' shown as 84. Without a ruffle (HemlineTreatment zero or less) the row shows
                     ' SkirtFinLength alone and no ruffle width is added.
