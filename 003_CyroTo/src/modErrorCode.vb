@@ -23,8 +23,7 @@ Module modErrorCode
             routineName & ControlChars.CrLf
         ErrorMsg = ErrorMsg & "Error: " & theError.Message & ControlChars.CrLf
         If theError.InnerException IsNot Nothing Then
-            ' No line break follows the inner message, so Source is written on the same line.
-            ErrorMsg = ErrorMsg & "Error - Inner: " & theError.InnerException.Message
+            ErrorMsg = ErrorMsg & "Error - Inner: " & theError.InnerException.Message & ControlChars.CrLf
         End If
         ErrorMsg = ErrorMsg & "Source: " & theError.Source & ControlChars.CrLf
 
