@@ -24,7 +24,7 @@ Module modErrorCodes
 		strMessage = strMessage & "Date: " & DateString & " Time: " & TimeString & vbCrLf & vbCrLf
 		strMessage = strMessage & "Error " & Err.Number & ": " & routineName & vbCrLf
 		strMessage = strMessage & "Error: " & theError.Message & vbCrLf
-        If Not (theError.InnerException Is Nothing) Then strMessage = strMessage & "Error - Inner: " & theError.InnerException.Message
+        If Not (theError.InnerException Is Nothing) Then strMessage = strMessage & "Error - Inner: " & theError.InnerException.Message & vbCrLf
         strMessage = strMessage & "Source: " & theError.Source & vbCrLf
 		strMessageB = vbCrLf & "This program has generated an error message.  To contact us, please choose Create Support Ticket from the Help menu and follow the instructions.  Please DO NOT uninstall your program unless instructed by our support staff."
 
