@@ -25,7 +25,7 @@ Module modErrorCodes
         sMsg = sMsg + "Date: " + DateString + " Time: " + TimeString + vbCrLf + vbCrLf
         sMsg = sMsg + "Error " + CStr(Err.Number) + ": " + routineName + vbCrLf
         sMsg = sMsg + "Error: " + theError.Message + vbCrLf
-        If Not theError.InnerException Is Nothing Then sMsg = sMsg + "Error - Inner: " + theError.InnerException.Message
+        If Not theError.InnerException Is Nothing Then sMsg = sMsg + "Error - Inner: " + theError.InnerException.Message + vbCrLf
         sMsg = sMsg + "Source: " + theError.Source + vbCrLf
 
         sReportError = vbCrLf + "This program has generated an error message.  To contact us, please choose Create Support Ticket from the Help menu and follow the instructions.  Please DO NOT uninstall your program unless instructed by our support staff."
