@@ -50,9 +50,9 @@ Module modFitDefaultSaveGlobals
             udtDefault.FCrotchWidth = seFPantLeftRight.Text
             udtDefault.BCrotchHeight = seBPantUpDown.Text
             udtDefault.BCrotchWidth = seBPantLeftRight.Text
-            ' The shell length is stored relative to Cb rounded by CInt. For example, with dUnits
-            ' 1, an entry of 30 and Cb 16.5, CInt gives 16 and 14 is stored.
-            udtDefault.ShellFinLength = cmbShellLength.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
+            ' The shell length is stored relative to Cb. For example, with dUnits 1, an entry of
+            ' 30 and Cb 16.5 gives 13.5, which the whole-number field stores as 14.
+            udtDefault.ShellFinLength = cmbShellLength.Text / udtGlobal.dUnits - udtMeas.Cb
             udtDefault.ShellSleeveLength = cmbShellSleeveLength.Text / udtGlobal.dUnits
             udtDefault.ShellSleeveHemCir = cmbShellSleeveHemCir.Text / udtGlobal.dUnits
             udtDefault.ShellKneeWidth = cmbShellKneeWidth.Text / udtGlobal.dUnits
@@ -417,7 +417,7 @@ Module modFitDefaultSaveGlobals
 
             ' The shell fields are read from their controls here, not written to them, so they
             ' keep what is typed on screen. Each value is converted as on save.
-            udtDefault.ShellFinLength = cmbShellLength.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
+            udtDefault.ShellFinLength = cmbShellLength.Text / udtGlobal.dUnits - udtMeas.Cb
             udtDefault.ShellSleeveLength = cmbShellSleeveLength.Text / udtGlobal.dUnits
             udtDefault.ShellSleeveHemCir = cmbShellSleeveHemCir.Text / udtGlobal.dUnits
             udtDefault.ShellKneeWidth = cmbShellKneeWidth.Text / udtGlobal.dUnits

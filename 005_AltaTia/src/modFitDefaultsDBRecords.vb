@@ -596,7 +596,7 @@ Partial Module modFitDefaultsDBRecords
                       & ", FNeckDepth = " & udtDefault.FNeckDepth.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", BNeckDepth = " & udtDefault.BNeckDepth.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", NeckPoint = " & udtDefault.NeckPoint.ToString(Globalization.CultureInfo.InvariantCulture) _
-                      & ", NeckSplit = " & udtSetting.NeckSplit.ToString(Globalization.CultureInfo.InvariantCulture) _
+                      & ", NeckSplit = " & udtDefault.NeckSplit.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", NeckWidth = " & udtDefault.NeckWidth.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", FLDart = " & udtDefault.LFDartLength.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", BLDart = " & udtDefault.LBDartLength.ToString(Globalization.CultureInfo.InvariantCulture) _
@@ -717,6 +717,9 @@ Partial Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim strProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(strProcName, ex)
+        Finally
+            ' Release the objects.
+            cn.Close()
         End Try
 
     End Sub
@@ -744,6 +747,9 @@ Partial Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim strProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(strProcName, ex)
+        Finally
+            ' Release the objects.
+            cn.Close()
         End Try
 
     End Sub
@@ -1183,6 +1189,14 @@ Partial Module modFitDefaultsDBRecords
 
                 If Not DBNull.Value.Equals(dr("BTorsoDarts")) Then
                     udtDefault.NumBTorsoDarts = dr("BTorsoDarts")
+                End If
+
+                If Not DBNull.Value.Equals(dr("FWaistDarts")) Then
+                    udtDefault.NumFWaistDarts = dr("FWaistDarts")
+                End If
+
+                If Not DBNull.Value.Equals(dr("BWaistDarts")) Then
+                    udtDefault.NumBWaistDarts = dr("BWaistDarts")
                 End If
 
                 If Not DBNull.Value.Equals(dr("FChestLevel")) Then

@@ -119,8 +119,8 @@ Module modMeasures
                 frmMeasure.txtChartName.Text = .ChartName
                 frmMeasure.rtfNotes.Text = .Notes
 
-                ' An empty date leaves txtDate as it is. A date that cannot be parsed is replaced
-                ' on screen by today's date, but udtMeas.DateEntered is not changed.
+                ' An empty date, or one that cannot be parsed, is replaced on screen by today's
+                ' date, but udtMeas.DateEntered is not changed.
                 If udtMeas.DateEntered <> "" Then
                     Dim MyDate As Date
                     Dim bIsDate As Boolean = Date.TryParse(udtMeas.DateEntered, MyDate)
@@ -133,6 +133,8 @@ Module modMeasures
                         frmMeasure.txtDate.Text = Today.ToShortDateString
                     End If
 
+                Else
+                    frmMeasure.txtDate.Text = Today.ToShortDateString
                 End If
 
                 ' Matching is exact text, so these strings must stay identical to the items added

@@ -312,6 +312,8 @@ LoadSuccess:
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name()
             GeneralError(sProcName, ex)
+        Finally
+            uMeasCon.Close()
         End Try
         Call LoadMeasurementChartListBox()
     End Sub

@@ -1441,7 +1441,7 @@ Module modNecklineNavigation
                     cmbCollar.Enabled = True
                     BClosureBtns(4).Enabled = False
                     BClosureBtns(2).Enabled = False
-                    Select Case udtStyle.UClosure
+                    Select Case udtStyle.BClosure
                         Case 2, 4
                             ResetBackClosureOption()
                     End Select
@@ -1708,6 +1708,7 @@ Module modNecklineNavigation
                     LapelBtns(3).Enabled = False
                     If udtStyle.LapelStyle = 3 Then
                         udtStyle.LapelStyle = 1
+                        udtStyleText.LapelStyle = "Traditional"
                         LapelBtns(1).Checked = True
                     End If
 

@@ -88,7 +88,7 @@ Module modPantsNavigation
                 cmbLength.Enabled = False
                 cmbHemCir.Enabled = False
                 cmbPantFlare.Enabled = True
-                cmbLength.Text = udtDefault.PantAnkleLen.ToString
+                cmbLength.Text = CInt(udtDefault.PantAnkleLen * udtGlobal.dUnits).ToString
                 udtSetting.PantsFinLength = udtDefault.PantAnkleLen
                 udtSetting.PantFlare = 3
                 cmbPantFlare.Text = Math.Round(udtSetting.PantFlare * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -841,7 +841,7 @@ Module modPantsNavigation
                 LDartBtns(3).Enabled = True
                 LDartBtns(4).Enabled = False
                 Select Case udtStyle.LDarts
-                    Case 3, 4
+                    Case 2, 4
                         udtStyle.LDarts = 1
                         udtStyleText.LDarts = "Darts"
                         LDartBtns(udtStyle.LDarts).Checked = True
