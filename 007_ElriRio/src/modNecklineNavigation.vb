@@ -183,6 +183,11 @@ Module modNecklineNavigation
         Try
 
             gbSetBackNeck = True
+
+            If gbSetBackClosure = False Then EnableBackClosuresByStyle()
+
+            If gbSetBackDarts = False Then EnableBackDartsByStyle()
+
             Select Case udtStyle.BNeckline
                 Case 1, 4, 17
                     EnableBackClosuresByStyle()
@@ -213,9 +218,6 @@ Module modNecklineNavigation
                     EnableYokesByStyle()
             End Select
 
-            If gbSetBackClosure = False Then EnableBackClosuresByStyle()
-
-            If gbSetBackDarts = False Then EnableBackDartsByStyle()
             ' Back depth is recalculated last, after the neckline and its dependents are settled.
             ChangeBackNeckDepth()
             EnableNecklineCombos()
@@ -738,7 +740,7 @@ Module modNecklineNavigation
                     cmbCollar.Enabled = True
                     BClosureBtns(4).Enabled = False 'ZIPPER
                     BClosureBtns(2).Enabled = False 'OPENCLOSURE
-                    Select Case udtStyle.UClosure
+                    Select Case udtStyle.BClosure
                         Case 2, 4
                             ResetBackClosureOption()
                     End Select
