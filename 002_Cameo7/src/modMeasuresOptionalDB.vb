@@ -259,9 +259,9 @@ Module modMeasuresOptionalDB
             oSqlCmd.Connection = oSqlConn
             oSqlConn.Open()
 
-            ' These five fields are formatted with InvariantCulture, so 12.5 is written as 12.5
-            ' and not as 12,5 under a culture that uses a comma for decimals. The comma would
-            ' otherwise be read as a column separator.
+            ' These five fields and Meas1 to Meas10 are formatted with InvariantCulture, so 12.5
+            ' is written as 12.5 and not as 12,5 under a culture that uses a comma for decimals.
+            ' The comma would otherwise be read as a column separator.
             sSQL = "UPDATE OptionalData SET " & _
                     "ShortLength = " & udtOptionalChart.ShortLength & ", " & _
                     "KneeLength = " & udtOptionalChart.KneeLength & ", " & _
@@ -273,16 +273,16 @@ Module modMeasuresOptionalDB
                     "HighHipCir = " & udtOptionalChart.HighHipCir.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _
                     "KneeDepth = " & udtOptionalChart.KneeDepth.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _
                     "SideseamFloor = " & udtOptionalChart.SideseamFloor & ", " & _
-                    "Meas1 = '" & udtOptionalChart.Meas1 & "', " & _
-                    "Meas2 = '" & udtOptionalChart.Meas2 & "', " & _
-                    "Meas3 = '" & udtOptionalChart.Meas3 & "', " & _
-                    "Meas4 = '" & udtOptionalChart.Meas4 & "', " & _
-                    "Meas5 = '" & udtOptionalChart.Meas5 & "', " & _
-                    "Meas6 = '" & udtOptionalChart.Meas6 & "', " & _
-                    "Meas7 = '" & udtOptionalChart.Meas7 & "', " & _
-                    "Meas8 = '" & udtOptionalChart.Meas8 & "', " & _
-                    "Meas9 = '" & udtOptionalChart.Meas9 & "', " & _
-                    "Meas10 = '" & udtOptionalChart.Meas10 & "', " & _
+                    "Meas1 = '" & udtOptionalChart.Meas1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas2 = '" & udtOptionalChart.Meas2.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas3 = '" & udtOptionalChart.Meas3.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas4 = '" & udtOptionalChart.Meas4.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas5 = '" & udtOptionalChart.Meas5.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas6 = '" & udtOptionalChart.Meas6.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas7 = '" & udtOptionalChart.Meas7.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas8 = '" & udtOptionalChart.Meas8.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas9 = '" & udtOptionalChart.Meas9.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
+                    "Meas10 = '" & udtOptionalChart.Meas10.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', " & _
                     "Meas1Text = @Meas1Text, " & _
                     "Meas2Text = @Meas2Text, " & _
                     "Meas3Text = @Meas3Text, " & _
@@ -342,6 +342,8 @@ Module modMeasuresOptionalDB
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
+        Finally
+            oSqlConn.Close()
         End Try
 
     End Sub
