@@ -246,6 +246,8 @@ Friend Module modMeasuresOptionalDB
         Catch ex As Exception
 
             GeneralError(System.Reflection.MethodInfo.GetCurrentMethod.Name, ex)
+        Finally
+            SqlConnectionObj.Close()
         End Try
     End Sub
 
