@@ -1009,6 +1009,14 @@ Module modFitDefaultsDBRecords
                     udtDefault.NumBTorsoDarts = dr("BTorsoDarts")
                 End If
 
+                If Not DBNull.Value.Equals(dr("FWaistDarts")) Then
+                    udtDefault.NumFWaistDarts = dr("FWaistDarts")
+                End If
+
+                If Not DBNull.Value.Equals(dr("BWaistDarts")) Then
+                    udtDefault.NumBWaistDarts = dr("BWaistDarts")
+                End If
+
                 If Not DBNull.Value.Equals(dr("FChestLevel")) Then
                     udtDefault.FChestLevel = dr("FChestLevel")
                 End If
@@ -1220,7 +1228,7 @@ Module modFitDefaultsDBRecords
                       & ", FNeckDepth = " & udtDefault.FNeckDepth.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", BNeckDepth = " & udtDefault.BNeckDepth.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", NeckPoint = " & udtDefault.NeckPoint.ToString(Globalization.CultureInfo.InvariantCulture) _
-                      & ", NeckSplit = " & udtSetting.NeckSplit.ToString(Globalization.CultureInfo.InvariantCulture) _
+                      & ", NeckSplit = " & udtDefault.NeckSplit.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", NeckWidth = " & udtDefault.NeckWidth.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", FLDart = " & udtDefault.LFDartLength.ToString(Globalization.CultureInfo.InvariantCulture) _
                       & ", BLDart = " & udtDefault.LBDartLength.ToString(Globalization.CultureInfo.InvariantCulture) _
