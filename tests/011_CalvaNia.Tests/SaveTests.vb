@@ -31,6 +31,27 @@ Public Class SaveTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SaveThatCannotWriteThePatternLeavesTheStyleUnsaved()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSkirts
+        modStartUp.ChangeGarmentType()
+
+        modMenuItems.GarmentToolbars("tbSave")
+        Dim frm = oForms.frmSave
+        ' Without its folder the pattern file cannot be written; SaveLAS reports False.
+        Directory.Delete(Path.Combine(modGlobals.gsSystemPath, "Patterns", "Women", "Skirts"), True)
+        frm.txtStyleName.Text = "Lost Skirt"
+        frm.btnSave.PerformClick()
+
+        Assert.False(modGlobals.gbPatternsSaved)
+        Assert.NotEqual("Lost_Skirt", modStructures.udtGlobal.OpenStyleName)
+        Assert.True(frm.Visible)
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     ''' <summary>
     ''' A historic style: Save writes the pieces drafted into its pattern, and Print from the next steps
     ''' prints them (behind the licence check, which skips the paper run in evaluation mode).
