@@ -1065,6 +1065,10 @@ Partial Module modCalcPantDarts
 		BSideHip.X = -(gdBodyWidth - BHip)
 		BSideHip.Y = BSideWaist.Y - udtSetting.HipDepth
 		
+		FMidHip.X = CfWaistPt.X
+		FMidHip.Y = FSideWaist.Y - udtSetting.HipDepth
+		BMidHip.X = CbWaistPt.X
+		BMidHip.Y = BSideWaist.Y - udtSetting.HipDepth
 		' Only positive drops are applied here; zero or negative settings leave the points
 		' unmoved.
 		If udtSetting.CfDrop > 0 Then
