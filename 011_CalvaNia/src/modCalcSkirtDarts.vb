@@ -1152,9 +1152,9 @@ Module modCalcSkirtDarts
 
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
 
-        Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
 
         Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Locate(MidDart2, CenterWaist, BDart / 2, LDart2)
@@ -1186,19 +1186,19 @@ Module modCalcSkirtDarts
 
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
 
         ' The third dart centre sits one third back from the far end, so the centres fall at 1/3
         ' and 2/3 of LegLength * 3.
-        Locate(FSideWaist, CenterWaist, LegLength, MidDart3)
+        Locate(BSideWaist, CenterWaist, LegLength, MidDart3)
 
-        Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
 
         Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Locate(MidDart2, CenterWaist, BDart / 2, LDart2)
 
-        Locate(MidDart3, FSideWaist, -(BDart / 2), LDart3)
-        Locate(MidDart3, FSideWaist, BDart / 2, RDart3)
+        Locate(MidDart3, BSideWaist, -(BDart / 2), LDart3)
+        Locate(MidDart3, BSideWaist, BDart / 2, RDart3)
 
         LDart1.X = CbWaistPt.X + BCwd
         LDart1.Y = CbWaistPt.Y
