@@ -777,8 +777,8 @@ Module modCalcSkirtDarts
         End Select
 
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart)) : CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
-        Call Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
+        Call Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Call Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Call Locate(MidDart2, CenterWaist, (BDart / 2), LDart2)
         DartPt2.X = MidDart2.X : DartPt2.Y = BSideWaist.Y - udtSetting.LBDartLength
@@ -804,13 +804,13 @@ Module modCalcSkirtDarts
         End Select
 
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart)) : CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
-        Call Locate(FSideWaist, CenterWaist, LegLength, MidDart3)
-        Call Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
+        Call Locate(BSideWaist, CenterWaist, LegLength, MidDart3)
+        Call Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Call Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Call Locate(MidDart2, CenterWaist, (BDart / 2), LDart2)
-        Call Locate(MidDart3, FSideWaist, -(BDart / 2), LDart3)
-        Call Locate(MidDart3, FSideWaist, (BDart / 2), RDart3)
+        Call Locate(MidDart3, BSideWaist, -(BDart / 2), LDart3)
+        Call Locate(MidDart3, BSideWaist, (BDart / 2), RDart3)
 
         LDart1.X = CbWaistPt.X + BCwd : LDart1.Y = CbWaistPt.Y
         DartPt1.X = -(gdBodyWidth - (BCwd + BDart / 2)) : DartPt1.Y = BSideWaist.Y - udtSetting.LBDartLength
