@@ -298,9 +298,10 @@ NoArmhole:
 
         Select Case udtStyleText.UStyle
             ' 15th Gown already places its empire waist and skirt symbols, Kalasiris its caftan,
-            ' and the mantles and Surcote 1 their whole outline. The generic side and hem would
+            ' and the mantles and Surcote 1 their whole outline; Cyclas, Surcote 2 and both
+            ' Pellisons drew their side and hem in their own case. The generic side and hem would
             ' draw over them.
-            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1", "Pellison 1", "Pellison 2"
+            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1", "Cyclas", "Surcote 2", "Pellison 1", "Pellison 2"
             Case Else
                 GetSideAndHemShape(iLength)
         End Select
@@ -554,10 +555,10 @@ NoArmhole:
         End Select
 
         Select Case udtStyleText.UStyle
-            ' Every listed style places its own skirt or lower-body symbol above. The generic side
-            ' and hem is added only for the rest, including 16th Early Gown, 18th Early Gown and
-            ' both Surcotes.
-            Case "16th Empire Gown", "16th Mid Gown", "16th Late Gown", "17th Early Gown 1", "17th Early Gown 2", "17th Mid Gown", "17th Mantua", "18th Late Gown", "19th Early Gown", "19th Mid Gown 1", "19th Mid Gown 2", "19th Late Gown", "Cloak", "18th Chemise Reine"
+            ' Every listed style places its own skirt or lower-body symbol above, and both
+            ' Surcotes their side and hem. The generic side and hem is added only for the rest,
+            ' including 16th Early Gown and 18th Early Gown.
+            Case "16th Empire Gown", "16th Mid Gown", "16th Late Gown", "17th Early Gown 1", "17th Early Gown 2", "17th Mid Gown", "17th Mantua", "18th Late Gown", "19th Early Gown", "19th Mid Gown 1", "19th Mid Gown 2", "19th Late Gown", "Cloak", "18th Chemise Reine", "Surcote 3", "Surcote 4"
 
             Case Else
                 GetSideAndHemShape(iLength)
