@@ -78,4 +78,31 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub HistoricPointedCollarDrawsItsTipDownToTheFrontNeck()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        oForms.frmHistoric.btnPMB02.PerformClick()
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        Dim dSeam As Double = modStructures.udtSetting.SeamAll
+        modStructures.udtSetting.SeamAll = 0
+        modHistoricCollars.PointedCollar()
+        modStructures.udtSetting.SeamAll = dSeam
+        ' Besides the centre back fold line (on X = 0) and the short marking strokes, the collar
+        ' has one straight edge: from its pointed tip down to the front neck point.
+        Dim nLong As Integer = 0
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetLayer(h) = 116 AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
+                If Math.Abs(x0) + Math.Abs(x1) > 0.001 AndAlso Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) > 1 Then nLong += 1
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(1, nLong)
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
