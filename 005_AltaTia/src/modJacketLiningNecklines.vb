@@ -284,7 +284,7 @@ Module modJacketLiningNecklines
                 dpP1.Y = Cb + udtSetting.BNeckHeight
                 AddLineBP(dpP0, dpP1)
                 dpP0.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
-                dpP0.Y = Cb
+                dpP0.Y = Cb + udtSetting.BNeckHeight
                 dpP1.X = -(gdBodyWidth - 0.75) + udtSetting.BNeckWidth
                 dpP1.Y = Cb + udtSetting.BNeckHeight
                 AddArcBP(dpP0, dpP1, BNeckPt)
