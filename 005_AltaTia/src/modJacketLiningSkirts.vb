@@ -393,7 +393,12 @@ Partial Module modJacketLiningSkirts
             dpP1.Y = BSideHem.Y
             dAngle = INCHtoRAD(BMidHip, dpP1, udtSetting.HemFlare)
             LegLength = LINELENGTH(BMidHip, dpP1)
-            LinePt(BMidHip, dpP1, LegLength, dAngle, BSideHem)
+            Select Case giBBodySide
+                Case 0
+                    LinePt(BMidHip, dpP1, LegLength, dAngle, BSideHem)
+                Case 1
+                    LinePt(BMidHip, dpP1, LegLength, -dAngle, BSideHem)
+            End Select
             AddLineBP(BMidHip, BSideHem)
         End If
         
@@ -588,7 +593,12 @@ Partial Module modJacketLiningSkirts
         If udtSetting.FlareDepth = 0 Then
             dAngle = INCHtoRAD(FSideWaist, FSideHem, udtSetting.HemFlare)
             LegLength = LINELENGTH(FSideWaist, FSideHem)
-            LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
+            Select Case giFBodySide
+                Case 0
+                    LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
+                Case 1
+                    LinePt(FSideWaist, FSideHem, LegLength, dAngle, FSideHem)
+            End Select
             AddLineBP(FSideWaist, FSideHem)
         ElseIf udtSetting.FlareDepth < udtSetting.HipDepth Then
             dpP1.X = FSideHip.X
