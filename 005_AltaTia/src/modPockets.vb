@@ -369,14 +369,22 @@ Partial Module modPockets
             Case Else
                 dpP1.X = FSideHip.X
                 dpP1.Y = FSideHip.Y + 0.25
-                LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
+                If FSideWaist.X = FSideHip.X Then
+                    LegLength = LINELENGTH(FSideWaist, FSideHip)
+                Else
+                    LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
+                End If
                 ' If the side is shorter than PktDepth, the point stops 0.25 short of the hip.
                 ' This keeps PktAtSide from landing on FSideHip and the line at 341 from
                 ' collapsing to nothing.
                 If LegLength > udtSetting.PktDepth Then
-                    LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.PktDepth, PktAtSide)
+                    LegLength = udtSetting.PktDepth
                 Else
                     LegLength = LegLength - 0.25
+                End If
+                If FSideWaist.X = FSideHip.X Then
+                    Locate(FSideWaist, FSideHip, LegLength, PktAtSide)
+                Else
                     LocatePtArc(FSideWaist, dpP1, FSideHip, LegLength, PktAtSide)
                 End If
         End Select
