@@ -692,7 +692,7 @@ Partial Module modPockets
         If udtSetting.SeamAll > 0 Then AddSeams(147, colLPocket, True)
         dpP0.X = FSideHip.X + 2
         dpP0.Y = FSideHip.Y
-        gsPieceName = "Jeans Pocket Bag"
+        gsPieceName = "Pointed Pocket Bag"
         DrawText(dpP0, 147)
         dpP0.X = 15
         dpP0.Y = 0
