@@ -1503,13 +1503,10 @@ Module modPeplumStyles
         gActiveCAD.SetColor(-1, colBPeplum)
 
         GetExtensions(FExtension, BExtension)
-        ' For garment types 3 and 5, the height is set only when ULength is 2; otherwise it stays
-        ' 0.
+        ' As in BeltFront, garment types 3 and 5 take RaiseWaist as the height.
         Select Case giGarmentType
             Case 3, 5
-                If udtStyle.ULength = 2 Then
-                    BRaiseWaist = udtSetting.RaiseWaist
-                End If
+                BRaiseWaist = udtSetting.RaiseWaist
             Case Else
                 BRaiseWaist = udtSetting.BeltWidth
         End Select
