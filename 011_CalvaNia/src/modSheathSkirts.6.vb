@@ -5,9 +5,8 @@ Partial Module modSheathSkirts
 	
     ''' <summary>
     ''' Draws the back on layer 6. The parameters BSideWaist and BHip hide the module fields of the
-    ''' same names, so those fields are not changed here. FSideWaist below is the module field, set
-    ''' in the front routine. BSideHip, BSideHem, BLDartPoint, BCenterHem and dpP1 are module fields
-    ''' and keep their values after the call.
+    ''' same names, so those fields are not changed here. BSideHip, BSideHem, BLDartPoint,
+    ''' BCenterHem and dpP1 are module fields and keep their values after the call.
     ''' </summary>
     Friend Sub SheathPrincessPanelStraightSkirtBack(ByVal BUDartPoint As modStructures.Point2d, ByVal SideBUDartPoint As modStructures.Point2d, _
                                                 ByVal WaistRightDart As modStructures.Point2d, ByVal WaistLeftDart As modStructures.Point2d, _
@@ -50,9 +49,9 @@ Partial Module modSheathSkirts
             If giGarmentType <> 3 And udtStyle.ULength <> 4 Then BSideHem.Y = -udtSetting.FinLength
 
             If BSideWaist.X > BSideHem.X Then
-                AddLineBP(BSideWaist, BSideHip)
-            ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                AddLineBP(FSideWaist, BSideHip)
+                AddLineBP(BSideWaist, BSideHem)
+            ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                AddLineBP(BSideWaist, BSideHem)
             Else	'Hip width > waist plus Radius
                 ' dpP1 sits 0.25 above the hem on the same X and is passed as the middle point of
                 ' AddArcBP.
@@ -65,9 +64,9 @@ Partial Module modSheathSkirts
 
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'Flared or A-Line
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else	'Hip width > waist plus Radius
                     dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -87,9 +86,9 @@ Partial Module modSheathSkirts
 
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'Flared or A-Line
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else	'Hip width > waist plus Radius
                     dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
