@@ -355,6 +355,31 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub KnifePleatedPeplumMarksTheHalfPleatAtBothEdges()
+        StartTests.StartUp()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        ' A waist of 7 + 7 with 8 pleats 2 wide: 3 full pleats a side, a piece 14 + 4 * 2 - 1 = 21 wide.
+        modGlobals.gdFWaistLength = 7 : modGlobals.gdBWaistLength = 7
+        modStructures.udtStyle.NumPleats = 8 : modStructures.udtStyle.UClosure = 4
+        modStructures.udtSetting.PleatWidth = 2 : modStructures.udtSetting.FinLength = 6 : modStructures.udtSetting.RaiseWaist = 0
+        modPeplumStyles.PeplumKnifePleatedSkirt()
+        Dim cad = modGlobals.gActiveCAD
+        Dim legs As New List(Of Double)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            Dim r, g, b As Integer
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) = 108 AndAlso cad.GetKind(h) = 1 AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colMarking.ToArgb() _
+                AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso x1 - x0 < 0.001 AndAlso Math.Abs(y1 - y0 - 6) < 0.001 Then legs.Add(x0)
+            bMore = cad.Next(h)
+        Loop
+        ' The half-pleat legs sit half a pleat in from each edge, so the outermost legs are 21 - 2 apart.
+        Assert.Equal(19.0, legs.Max() - legs.Min(), 3)
+    End Sub
+
+    <Fact>
     Public Sub ClassicBlouseFrontHasItsCentreFrontAndSkirtsDraftOnTheLowerLayers()
         Dim oForms = SloperTests.OpenChart()
         modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
