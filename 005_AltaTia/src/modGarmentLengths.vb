@@ -44,6 +44,9 @@ Module modGarmentLengths
                                 ' THE BUTTON ARRAYS ARE INDEXED BY THE ENUM VALUE, SO THE ARRAY
                                 ' ORDER MUST MATCH THE PANTLEN, SKIRTLEN AND OTHER ENUM VALUES.
                                 PantLengthBtns(udtStyle.PantLenOption).Checked = True
+                                GetPantLength()
+                                cmbPantLength.Text = CInt(udtSetting.PantsFinLength * udtGlobal.dUnits).ToString
+                                cmbHemCir.Text = CInt(udtSetting.PantHemCir * udtGlobal.dUnits).ToString
                         End Select
 
                 End Select
