@@ -678,7 +678,7 @@ Module modJumpsuitPantStyles
 						dpP0.X = FSideHip.X
 						dpP0.Y = FSideHip.Y - (1 + modStructures.udtSetting.HipShape)
 						dpP1.X = FCrotchExt - 0.75
-						dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+						dpP1.Y = FCrotchPt.Y - FCrotchExt
 						modPantLengths.RolledCuff((dpP0), Ss, (dpP1), Inseam)
 					Case 1, 4 ' Straight
 						dpP0.X = FSideHip.X + FGrain + FHem / 2 + modStructures.udtSetting.KneeCir
@@ -1493,7 +1493,7 @@ Module modJumpsuitPantStyles
 						dpP0.X = FSideHip.X
 						dpP0.Y = FSideHip.Y - (1 + modStructures.udtSetting.HipShape)
 						dpP1.X = FCrotchExt - 0.75
-						dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+						dpP1.Y = FCrotchPt.Y - FCrotchExt
 						modPantLengths.RolledCuff((dpP0), Ss, (dpP1), Inseam)
 					Case 1, 4 ' Straight
 						dpP0.X = FSideHip.X + FGrain + FHem / 2 + modStructures.udtSetting.KneeCir
@@ -2171,7 +2171,7 @@ Module modJumpsuitPantStyles
                         dpP0.X = FSideHip.X
                         dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                         dpP1.X = FCrotchExt - 0.75
-                        dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+                        dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff((dpP0), Ss, (dpP1), Inseam)
                     Case 1, 4 ' Straight
                         dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
