@@ -213,7 +213,7 @@ Partial Module modJumpsuitPantStyles
                         dpP0.X = FSideHip.X
                         dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                         dpP1.X = FCrotchExt - 0.75
-                        dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+                        dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff((dpP0), Ss, (dpP1), Inseam)
                     Case 1, 4 ' Straight
                         dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
@@ -305,7 +305,7 @@ Partial Module modJumpsuitPantStyles
 						dpP0.X = FSideHip.X
 						dpP0.Y = FSideHip.Y - (1 + modStructures.udtSetting.HipShape)
 						dpP1.X = FCrotchExt - 0.75
-						dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+						dpP1.Y = FCrotchPt.Y - FCrotchExt
 						modPantLengths.RolledCuff((dpP0), Ss, (dpP1), Inseam)
 					Case 1, 4 ' Straight
 						dpP0.X = FSideHip.X + FGrain + FHem / 2 + modStructures.udtSetting.KneeCir
@@ -1244,7 +1244,7 @@ Partial Module modJumpsuitPantStyles
 						dpP0.X = FSideHip.X
 						dpP0.Y = FSideHip.Y - (1 + modStructures.udtSetting.HipShape)
 						dpP1.X = FCrotchExt - 0.75
-						dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+						dpP1.Y = FCrotchPt.Y - FCrotchExt
 						modPantLengths.RolledCuff((dpP0), Ss, (dpP1), Inseam)
 					Case 1, 4 ' Straight
 						dpP0.X = FSideHip.X + FGrain + FHem / 2 + modStructures.udtSetting.KneeCir
@@ -2576,7 +2576,7 @@ Partial Module modJumpsuitPantStyles
 						dpP0.X = FSideHip.X
 						dpP0.Y = FSideHip.Y - (1 + modStructures.udtSetting.HipShape)
 						dpP1.X = FCrotchExt - 0.75
-						dpP1.Y = FSideWaist.Y - Crotch - FCrotchExt
+						dpP1.Y = FCrotchPt.Y - FCrotchExt
 						modPantLengths.RolledCuff((dpP0), Ss, (dpP1), Inseam)
 					Case 1, 4 ' Straight
 						dpP0.X = FSideHip.X + FGrain + FHem / 2 + modStructures.udtSetting.KneeCir
