@@ -2677,6 +2677,7 @@ Partial Module modJumpsuitPantStyles
 				dpP1.X = (-modGlobals.gdBodyWidth) - BackExtension
 				dpP1.Y = dpPivot1.Y
 				modFunctionCalls.AddLineBP(dpP0, dpP1)
+				dpP0.Y = BMidHip.Y
 			Case Else
 				modFunctionCalls.AddLineBP(dpP0, dpPivot1)
 		End Select
