@@ -1437,9 +1437,11 @@ Partial Module modJumpsuitPantStyles
 
             'Left waist modifications
             FSideWaist.X = FSideHip.X + 0.75
-            ' There is no count check here, unlike the other princess front routine. Example: side
+            ' The width is set only when a dart count is given, otherwise it stays 0. Example: side
             ' waist X -9.75, FWaist 7.75 and 2 darts give 1 per dart.
-            FUniformDart = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
+            If udtStyle.NumFTorsoDarts > 0 Then
+                FUniformDart = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
+            End If
             ' The dart point, and with it the princess line, sits BustPoint from centre front on
             ' the negative X side.
             DartPt1.X = -udtMeas.BustPoint
@@ -1614,7 +1616,11 @@ Partial Module modJumpsuitPantStyles
 		BSideWaist.X = BSideHip.X - 0.75
 		' Uses the same dart-width formula as JumpsuitPrincessSeamPantBack. Example: gdBodyWidth
 		' 20, BSideHip.X -9, BWaist 8.25 and 2 darts give 1 each.
-		BWDart = ((gdBodyWidth - Math.Abs(BSideHip.X) - 0.75) - BWaist) / udtStyle.NumBTorsoDarts
+		If udtStyle.NumBTorsoDarts > 0 Then
+			BWDart = ((gdBodyWidth - Math.Abs(BSideHip.X) - 0.75) - BWaist) / udtStyle.NumBTorsoDarts
+		Else
+			BWDart = 0
+		End If
 		
 		'Left waist modifications
         If udtStyle.WaistFit = 3 Then
