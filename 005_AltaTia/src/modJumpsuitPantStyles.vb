@@ -1973,7 +1973,7 @@ Partial Module modJumpsuitPantStyles
         dpP1.X = BMidHip.X
         dpP1.Y = BMidHip.Y - 0.25
 		modFunctionCalls.AddArcBP(BCrotchPt, dpP1, BMidHip)
-		gdBCrotchLength = LENGTHOFARC(BCrotchPt, dpP1, BMidHip)
+		gdBCrotchLength = LENGTHOFARC(BCrotchPt, dpP1, BMidHip) + LINELENGTH(BMidHip, CbWaistPt)
 		
 		dpP0.X = -(modGlobals.gdBodyWidth - 2)
 		dpP0.Y = 2
