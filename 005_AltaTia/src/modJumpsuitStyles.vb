@@ -187,10 +187,10 @@ Module modJumpsuitStyles
       DrawMarkings(dpP2, dpP3)
       dpP2.X = -(gdBodyWidth - BChest)
       dpP2.y = 0.5
-      dpP3.X = -((gdBodyWidth - BHip) - (udtSetting.ButtonWidth * 2)) + udtSetting.SeamAll
+      dpP3.X = -((gdBodyWidth - BChest) - (udtSetting.ButtonWidth * 2)) + udtSetting.SeamAll
       dpP3.y = 0.5
       AddLineBP(dpP2, dpP3)
-      dpP2.X = -((gdBodyWidth - BHip) - (udtSetting.ButtonWidth * 2)) + udtSetting.SeamAll
+      dpP2.X = -((gdBodyWidth - BChest) - (udtSetting.ButtonWidth * 2)) + udtSetting.SeamAll
       dpP2.y = 0.5
       dpP3.X = -((gdBodyWidth - BHip) - (udtSetting.ButtonWidth * 2)) + udtSetting.SeamAll
       dpP3.y = -(udtSetting.HipDepth + 1)
