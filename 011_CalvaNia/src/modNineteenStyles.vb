@@ -613,7 +613,7 @@ Module modNineteenStyles
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
 
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
 
@@ -780,7 +780,7 @@ Module modNineteenStyles
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
 
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
 

@@ -420,7 +420,7 @@ Module modSixteenStyles
         NeckPt.Y = gdpBNeckPt.Y
         'Shorten shoulder for backs
         'Move shoulderpoint toward center back neckpoint
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
