@@ -107,6 +107,7 @@ Module modSixteenStyles
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront) ' Draw neckline
             CalcFrontShoulderPt(NeckPt, ShoulderPt)                    ' Locate front shoulder point
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom) ' Calculate armhole location
