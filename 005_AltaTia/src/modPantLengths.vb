@@ -3459,7 +3459,7 @@ Partial Module modPantLengths
             DrawDartLeg(LDart2, dpP0)
 
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + FWaistBand
             DrawDartLeg(dpP0, dpP1)
@@ -3485,7 +3485,7 @@ Partial Module modPantLengths
             DrawDartLeg(LDart3, dpP0)
 
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + FWaistBand
             DrawDartLeg(dpP0, dpP1)
