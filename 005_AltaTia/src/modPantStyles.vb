@@ -428,7 +428,7 @@ Partial Module modPantStyles
             Inseam.Y = 0.0#
 
             'Draw front waist
-            DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
+            DrawPantsFrontCasing(CfWaistPt, FSideWaist, Ss)
 
             'Draw side seam
             dpP0.X = 0.0#
