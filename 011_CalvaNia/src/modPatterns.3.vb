@@ -475,9 +475,7 @@ Partial Module modPatterns
                                     Case 2
                                         SheathNoDartShoulderYokeBack()
                                     Case Else
-                                        ' In this branch the back yoke's armscye piece is chosen
-                                        ' when the front has no darts (FDarts 0), not by BDarts.
-                                        Select Case udtStyle.FDarts
+                                        Select Case udtStyle.BDarts
                                             Case 0
                                                 SheathNoDartArmscyeYokeBack()
                                             Case Else
