@@ -501,7 +501,7 @@ Partial Module modPatterns
                     Case Else
                         ' For other lengths with a front yoke, the front piece depends on YokeSeam
                         ' 1 to 5. Without a front yoke, the dart-coded dress front is drawn and
-                        ' the back is always DressYokedBack, whatever BYoke or BDarts hold.
+                        ' the back is the yoked back when BYoke is set, else chosen by BDarts.
                         If udtStyle.FYoke = b_rags Then
                             '' Front Yokes
                             Select Case udtStyle.YokeSeam
@@ -597,7 +597,22 @@ Partial Module modPatterns
                             End Select
 
                             ''back 
-                            DressYokedBack()
+                            If udtStyle.BYoke = b_rags Then
+                                DressYokedBack()
+                            Else
+                                Select Case udtStyle.BDarts
+                                    Case 5
+                                        DressShoulderPrincessBack()
+                                    Case 6
+                                        DressArmscyePrincessBack()
+                                    Case 7
+                                        DressNecklinePrincessBack()
+                                    Case 8
+                                        DressPrincessPanelBack()
+                                    Case Else
+                                        DressBack()
+                                End Select
+                            End If
                         End If
                 End Select
 
