@@ -32,7 +32,7 @@ Partial Module modPatterns
                         WaistLengthSkirtFlared()
                     Case "Gathered"
                         Select Case udtStyle.HemlineSweep
-                            Case 1 'straight
+                            Case 1, 3 'straight
                                 StraightGatheredSkirtFront()
                                 StraightGatheredSkirtBack()
                             Case 2 'flared
