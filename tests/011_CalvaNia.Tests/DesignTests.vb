@@ -417,4 +417,53 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub RoundedGodetTopArcRisesJustAboveItsSides()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = False
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtSetting.GodetWidth = 6
+        modStructures.udtSetting.GodetHeight = 10
+        modHemlineTreatments.DrawRoundedGodet()
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, bMore As Boolean = cad.First(h), iArcs As Integer
+        Do While bMore
+            Dim cx, cy, r, a0, span As Double
+            If cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) Then
+                iArcs += 1
+                ' The top runs from side top to side top (Y 9.25) through the middle at the full height.
+                Assert.Equal(10, cy + r, 3)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(1, iArcs)
+    End Sub
+
+    <Fact>
+    Public Sub PatiyalaSalwaarClosesItsHemAndCarriesItsLabel()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = True
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtMeas.HipCir = 38
+        modStructures.udtSetting.HipEase = 2
+        modStructures.udtSetting.PantsFinLength = 30
+        modStructures.udtSetting.HipDepth = 8
+        modStructures.udtSetting.PantHemCir = 16
+        modGlobals.gdCrotchDepth = 10
+        modEthnicPants.PatiyalaSalwaarPants()
+        Dim cad = modGlobals.gActiveCAD
+        Dim hems As Integer, texts As Integer
+        Dim h As Long = -1, bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            If cad.GetLayer(h) = lyLFront AndAlso cad.GetTextString(h).StartsWith("Pattern: ") Then texts += 1
+            ' The hem: a line along Y 0 from the side hem (X -20) to the hem point (X -12).
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x1, y1) AndAlso cad.GetPoint(h, 1, x2, y2) AndAlso
+                Math.Abs(y1) < 0.001 AndAlso Math.Abs(y2) < 0.001 AndAlso Math.Abs(Math.Abs(x2 - x1) - 8) < 0.001 Then hems += 1
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(1, hems)
+        Assert.Equal(1, texts)
+    End Sub
+
 End Class
