@@ -136,7 +136,7 @@ Module modNecklineFacings
                         Call DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 139, colFacingBack)
                         Call DrawCenterBackFacing(BackFinLength - udtSetting.CbExtension, BExtension)
                         Call DrawFacingBackShoulderLine(CbNeckPt)
-                        Call DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
+                        Call DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
                         Call DrawBackLowerOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
                         If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
 
