@@ -3541,6 +3541,9 @@ Module modNecklineFacingsStyles
                         FindArcInt(dpP0, dpP1, P2, SeamPt, P0, Int1, ArcPt, lReturn)
                         Call DrawArcMarkings(P0, SeamPt, Int1)
                         Call DrawCF(CfNeckPt, Int1)
+                        dpP0.X = RDartPt.X
+                        dpP0.Y = RDartPt.Y + 0.25
+                        LocatePtArc(RDartPt, dpP0, CenterTop, 2, TopNt)
                         Locate(CenterTop, TopNt, udtSetting.SeamAll, TmpRCF)
                         LinePt(CenterTop, TmpRCF, udtSetting.SeamAll, -gdRAngle, TmpRCF)
                         Call DrawMarkings(P0, TmpRCF)
