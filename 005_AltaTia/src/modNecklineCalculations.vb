@@ -108,7 +108,7 @@ Friend Module modNecklineCalculations
                 CbNeckPt.X = -gdBodyWidth
                 CbNeckPt.Y = udtMeas.Cb + 0.5
                 ' Keeps the raised back neck point below the back shoulder point.
-                If CbNeckPt.Y > gdpBShldPt.Y Then
+                If CbNeckPt.Y > gdpBShldPt.Y - 1 Then
                     CbNeckPt.Y = gdpBShldPt.Y - 1
                 End If
 
