@@ -132,6 +132,10 @@ Module modNecklineShapesBack
                         BShoulderPt.X = -gdBodyWidth - (gdBodyWidth - Abs(BShoulderPt.X))
                         dpP1.X = CBNeckPt.X - 0.5
                         dpP1.Y = CBNeckPt.Y
+                        dpP0.X = BShoulderPt.X + 1
+                        dpP0.Y = BShoulderPt.Y
+                        AddLineBP(BShoulderPt, dpP0)
+                        AddArcBP(CBNeckPt, dpP1, dpP0)
                     Case Else
                         dpP1.X = CBNeckPt.X + 0.5
                         dpP1.Y = CBNeckPt.Y
