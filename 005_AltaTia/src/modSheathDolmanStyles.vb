@@ -308,7 +308,7 @@ Partial Module modSheathDolmanStyles
 
         Call Locate(NeckPt, ShoulderPt, udtDefault.SleeveShortLen + 6 + gdFShLth, ShortTopPt)
         Call Locate(ShortTopPt, NeckPt, udtSetting.SleeveHemCir / 2, ShortBottomPt)
-        Call LinePt(ShortTopPt, ShortBottomPt, udtSetting.SleeveHemCir / 2, -gdRAngle, ShortBottomPt)
+        Call LinePt(ShortTopPt, ShortBottomPt, udtSetting.SleeveHemCir / 2, gdRAngle, ShortBottomPt)
 
         Select Case udtStyle.KimonoStyle
             Case 1 ' Kimono Sleeve
