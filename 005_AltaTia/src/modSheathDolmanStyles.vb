@@ -855,12 +855,12 @@ Partial Module modSheathDolmanStyles
         BArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
 
+        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        Call DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
         Call GetLayer(iLayerNum, colLayerColor, 2)
         ' gdFShLth is the front shoulder length set by a front routine, so the back sleeve reaches
         ' exactly as far from the neck as the front one. Example: a front shoulder of 5 and
