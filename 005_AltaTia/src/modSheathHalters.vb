@@ -432,6 +432,7 @@ Partial Module modSheathHalters
         CbNeckPt.X = -gdBodyWidth
         CbNeckPt.Y = BArmDepth.Y
 
+        Call GetExtensions(FExtension, BExtension)
         ' The fold drops to the back skirt's own hem allowance: a dress's straight or tapered skirt
         ' (DrawSheathPrincessBackSkirt below) draws it at the seam allowance, not the front's hem width.
         Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, If(giGarmentType = 3 And udtStyle.HemlineSweep <> 2, udtSetting.SeamAll, HemAllowance), BExtension, CONST_BACK_PIECE, colUBack)
