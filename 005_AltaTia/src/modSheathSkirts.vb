@@ -1050,6 +1050,7 @@ Module modSheathSkirts
                 dpP1.X = CfHem.X + 3
                 dpP1.Y = CfHem.Y
                 DrawHemlineCurve(CfHem, dpP1, FSideHem)
+                gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
         End Select
 
         ' Neckline style 29 extends the center front edge from (dExtension, 0) down to the hem.
