@@ -2436,8 +2436,6 @@ Module modNecklineShapesFront
                                             LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
                                             LegLength = LINELENGTH(FUDartPoint, FNeckPt)
                                             LinePt(FUDartPoint, FNeckPt, LegLength, SideDartAngle, FNeckPt)
-                                            LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
-                                            LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
                                         End If
 
                                         Call AddLineBP(CfNeckPt, FNeckPt)
