@@ -64,6 +64,24 @@ Public Class DraftNecklinesTests
     End Sub
 
     <Fact>
+    Public Sub SquareBackNecklineOnTheMirroredSideDrawsItsShoulderLineAndArc()
+        SetUp()
+        modGlobals.gdpBShldPt.X = -2 : modGlobals.gdpBShldPt.Y = 18
+        modStructures.udtStyle.BNeckline = 13
+        modGlobals.giBBodySide = 1
+        Try
+            modNecklineShapesBack.DrawBackNeckline(0, 104, modLayerConstants.colUBack)
+        Finally
+            modGlobals.giBBodySide = 0
+        End Try
+        ' The shoulder (-2, 18) mirrored about the centre back at -9 lands at -16; the line runs
+        ' 1 toward the centre and the arc joins it to the centre back neck (-9, 16.5).
+        Dim s As String = Outline(modGlobals.gActiveCAD)
+        Assert.Contains("(-16.00,18.00)(-15.00,18.00)|", s)
+        Assert.Contains("(-9.00,16.50)", s)
+    End Sub
+
+    <Fact>
     Public Sub EachFrontNecklineAndHemShapeDrawsItsOwnShape()
         Dim seen As New HashSet(Of String)
         For Each iStyle As Integer In {40, 41, 42, 43, 44, 45, 46, 47, 48, 49, 50, 51, 52, 53, 54, 55, 56, 59}
