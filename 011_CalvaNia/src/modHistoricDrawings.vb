@@ -298,9 +298,10 @@ NoArmhole:
 
         Select Case udtStyleText.UStyle
             ' 15th Gown already places its empire waist and skirt symbols, Kalasiris its caftan,
-            ' and the mantles and Surcote 1 their whole outline. The generic side and hem would
+            ' and the mantles and Surcote 1 their whole outline; Cyclas, Surcote 2 and both
+            ' Pellisons drew their side and hem in their own case. The generic side and hem would
             ' draw over them.
-            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1"
+            Case "15th Gown", "Kalasiris", "Mantle 1", "Mantle 2", "Surcote 1", "Cyclas", "Surcote 2", "Pellison 1", "Pellison 2"
             Case Else
                 GetSideAndHemShape(iLength)
         End Select
@@ -308,7 +309,7 @@ NoArmhole:
         Select Case udtStyleText.UStyle
             ' Surcote 2 places its own sleeve symbol above, Cyclas is drawn with the sleeveless
             ' armhole, and Kalasiris and the single-symbol styles have no separate sleeve.
-            Case "Kalasiris", "Cyclas", "Mantle 1", "Mantle 2", "Surcote 1", "Surcote 2"
+            Case "Kalasiris", "Cyclas", "Mantle 1", "Mantle 2", "Surcote 1", "Surcote 2", "Pellison 1", "Pellison 2"
             Case Else
                 GetSleeveDrawing()
         End Select
@@ -328,7 +329,7 @@ NoArmhole:
 
     ''' <summary>
     ''' This routine never calls GetDrawingLength, so the module-level iLength keeps whatever the
-    ''' previous drawing left in it unless the style case below assigns a new value. Surcote 4, both
+    ''' previous drawing left in it unless the style case below assigns a new value. Both
     ''' 17th Early Gowns and 18th Chemise Reine never assign it.
     ''' </summary>
     Friend Sub GetPMB02Drawing()
@@ -530,9 +531,9 @@ NoArmhole:
                 GetSideAndHemShape(iLength)
                 GetSleeveDrawing()
 
-            ' Surcote 4 does not set iLength, so its side and hem length is the value carried over
-            ' from the last front drawing.
+            ' Surcote 4 is long, as Surcote 3 and its back drawing.
             Case "Surcote 4"
+                iLength = 3
                 GetSideAndHemShape(iLength)
                 GetSleeveDrawing()
         End Select
@@ -554,10 +555,10 @@ NoArmhole:
         End Select
 
         Select Case udtStyleText.UStyle
-            ' Every listed style places its own skirt or lower-body symbol above. The generic side
-            ' and hem is added only for the rest, including 16th Early Gown, 18th Early Gown and
-            ' both Surcotes.
-            Case "16th Empire Gown", "16th Mid Gown", "16th Late Gown", "17th Early Gown 1", "17th Early Gown 2", "17th Mid Gown", "17th Mantua", "18th Late Gown", "19th Early Gown", "19th Mid Gown 1", "19th Mid Gown 2", "19th Late Gown", "Cloak", "18th Chemise Reine"
+            ' Every listed style places its own skirt or lower-body symbol above, and both
+            ' Surcotes their side and hem. The generic side and hem is added only for the rest,
+            ' including 16th Early Gown and 18th Early Gown.
+            Case "16th Empire Gown", "16th Mid Gown", "16th Late Gown", "17th Early Gown 1", "17th Early Gown 2", "17th Mid Gown", "17th Mantua", "18th Late Gown", "19th Early Gown", "19th Mid Gown 1", "19th Mid Gown 2", "19th Late Gown", "Cloak", "18th Chemise Reine", "Surcote 3", "Surcote 4"
 
             Case Else
                 GetSideAndHemShape(iLength)

@@ -38,8 +38,14 @@ Module modLearningHelp
             ' opened here instead.
             Case "Reference Card"
                 ' Process.Start on a file path hands the PDF to the program Windows associates
-                ' with it. When the file is missing nothing opens and no message is shown.
-                If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                ' with it. When the file is missing, or no program handles .pdf, nothing opens
+                ' and no message is shown.
+                If System.IO.File.Exists(gsSystemPath & "\Help\CameoPDSRefCard.pdf") Then
+                    Try
+                        System.Diagnostics.Process.Start(gsSystemPath & "\Help\CameoPDSRefCard.pdf")
+                    Catch ex As System.ComponentModel.Win32Exception
+                    End Try
+                End If
             Case "Pattern Design Steps"
                 sHelpFilename = "PDSGetStarted.htm"
             Case "Navigation"
@@ -98,7 +104,7 @@ Module modLearningHelp
             Case "11: Add Drill Holes"
                 sHelpFilename = "PDS11.htm"
             Case "12: Add Grainlines"
-                sHelpFilename = "PDS4.htm"
+                sHelpFilename = "PDS12.htm"
             Case "13: Print Patterns"
                 sHelpFilename = "PDS13.htm"
             Case "Style Manager   "
@@ -168,7 +174,7 @@ Module modLearningHelp
             Case "11: Find New Coordinates"
                 sHelpFilename = "GRD11.htm"
             Case "12: Grade Reference Line"
-                sHelpFilename = "GRD4.htm"
+                sHelpFilename = "GRD12.htm"
             Case "Intro to Marker Layout", "Marker Layout   "
                 sHelpFilename = "LYTIntro.htm"
             Case "Marker Layout Steps"

@@ -12,8 +12,8 @@ Partial Module modLoadControls
         Try
 
             ' Stays True while every control below is filled and while the refresh calls at the
-            ' end run. It is set back to False only by the last line of the Try. If any step
-            ' throws, control jumps to the Catch and this flag keeps the value True.
+            ' end run. It is set back to False by the last line of the Try, or in the Catch when
+            ' any step throws.
             gbLoadStyle = True
 
             'General Setting Edit controls
@@ -243,10 +243,10 @@ Partial Module modLoadControls
                 KimonoStyleBtns(udtStyle.KimonoStyle).Checked = True
 
             If FDartStyleBtns(udtStyle.FDartShape) IsNot Nothing Then _
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                FDartStyleBtns(udtStyle.FDartShape).Checked = True
 
             If BDartStyleBtns(udtStyle.BDartShape) IsNot Nothing Then _
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                BDartStyleBtns(udtStyle.BDartShape).Checked = True
 
             'Collar
             If CollarBtns(udtStyle.CollarStyle) IsNot Nothing Then
@@ -405,6 +405,7 @@ Partial Module modLoadControls
 
 
         Catch ff As Exception
+            gbLoadStyle = False
             ' Passes this method's own name to GeneralError so the report identifies where the
             ' load failed.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name

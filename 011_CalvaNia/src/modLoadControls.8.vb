@@ -5,8 +5,8 @@ Partial Module modLoadControls
     Friend Sub LoadSkirtControls()
         Try
 
-            ' gbLoadStyle stays True for the whole load and is set back to False only after the
-            ' last step succeeds. If any step throws, it is left True.
+            ' gbLoadStyle stays True for the whole load and is set back to False after the last
+            ' step succeeds, or in the Catch if any step throws.
             gbLoadStyle = True
 
             'set default spinners
@@ -118,6 +118,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The name reported is this method's own name, LoadSkirtControls.
             Dim sProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
@@ -128,8 +129,8 @@ Partial Module modLoadControls
     Friend Sub LoadAccessoriesControls()
         Try
 
-            ' The flag is raised the same way as in LoadSkirtControls and is cleared only when the
-            ' load succeeds.
+            ' The flag is raised the same way as in LoadSkirtControls and is cleared when the load
+            ' ends, in the Catch too.
             gbLoadStyle = True
 
             'set default spinners
@@ -143,8 +144,6 @@ Partial Module modLoadControls
             CType(cmbACircum, TextEdit).Text = (Math.Round(udtAccess.Circum * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbOpenHeight, TextEdit).Text = (Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbOpenWidth, TextEdit).Text = (Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            CType(cmbPocketHeight(1), TextEdit).Text = (Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
-            CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
 
             'set default options
             If StyleBtns(udtStyle.UStyle) IsNot Nothing Then StyleBtns(udtStyle.UStyle).Checked = True
@@ -156,6 +155,8 @@ Partial Module modLoadControls
             CType(cmbPocketHeight(5), TextEdit).Text = (Math.Round(udtSetting.PktHeight5 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.PktWidth1 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             CType(cmbPocketWidth(5), TextEdit).Text = (Math.Round(udtSetting.PktWidth5 * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
+            CType(cmbPocketHeight(1), TextEdit).Text = (Math.Round(udtSetting.UPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
+            CType(cmbPocketWidth(1), TextEdit).Text = (Math.Round(udtSetting.UPocketWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
             ' A pocket value above 0 enables its size editors. At 0, their enabled state is left
             ' as it was before this method ran.
             If udtStyle.Pocket1 > 0 Then
@@ -172,6 +173,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The name reported is LoadAccessoriesControls.
             Dim sProcName As String = MethodBase.GetCurrentMethod.Name
             GeneralError(sProcName, ex)

@@ -475,9 +475,7 @@ Partial Module modPatterns
                                     Case 2
                                         SheathNoDartShoulderYokeBack()
                                     Case Else
-                                        ' In this branch the back yoke's armscye piece is chosen
-                                        ' when the front has no darts (FDarts 0), not by BDarts.
-                                        Select Case udtStyle.FDarts
+                                        Select Case udtStyle.BDarts
                                             Case 0
                                                 SheathNoDartArmscyeYokeBack()
                                             Case Else
@@ -503,7 +501,7 @@ Partial Module modPatterns
                     Case Else
                         ' For other lengths with a front yoke, the front piece depends on YokeSeam
                         ' 1 to 5. Without a front yoke, the dart-coded dress front is drawn and
-                        ' the back is always DressYokedBack, whatever BYoke or BDarts hold.
+                        ' the back is the yoked back when BYoke is set, else chosen by BDarts.
                         If udtStyle.FYoke = b_rags Then
                             '' Front Yokes
                             Select Case udtStyle.YokeSeam
@@ -586,10 +584,35 @@ Partial Module modPatterns
                                     DressGathersFront()
                                 Case 13
                                     DressPrincessPanelFront()
+                                Case 10
+                                    DressPanelStyleFront()
+                                Case 14
+                                    BodiceAsymmetricDartsFront()
+                                Case 15
+                                    BodiceIntersectingDartsFront()
+                                Case 17
+                                    DressXDartFront()
+                                Case Else
+                                    DressFront()
                             End Select
 
                             ''back 
-                            DressYokedBack()
+                            If udtStyle.BYoke = b_rags Then
+                                DressYokedBack()
+                            Else
+                                Select Case udtStyle.BDarts
+                                    Case 5
+                                        DressShoulderPrincessBack()
+                                    Case 6
+                                        DressArmscyePrincessBack()
+                                    Case 7
+                                        DressNecklinePrincessBack()
+                                    Case 8
+                                        DressPrincessPanelBack()
+                                    Case Else
+                                        DressBack()
+                                End Select
+                            End If
                         End If
                 End Select
 

@@ -107,6 +107,7 @@ Module modSixteenStyles
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront) ' Draw neckline
             CalcFrontShoulderPt(NeckPt, ShoulderPt)                    ' Locate front shoulder point
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom) ' Calculate armhole location
@@ -420,7 +421,7 @@ Module modSixteenStyles
         NeckPt.Y = gdpBNeckPt.Y
         'Shorten shoulder for backs
         'Move shoulderpoint toward center back neckpoint
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)

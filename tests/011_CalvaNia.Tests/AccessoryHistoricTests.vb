@@ -42,4 +42,67 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub EleventhCenturyTunicKeepsItsMidiLength()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        Dim frm = oForms.frmHistoric
+        frm.btnPMB01.PerformClick()
+        frm.lstStyles.SelectedIndex = frm.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList().IndexOf("11th Tunic")
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.lstStyles, New Object() {EventArgs.Empty})
+        Assert.Equal("11th Tunic", modStructures.udtStyleText.UStyle)
+        Assert.Equal(modDefaultsStructures.udtDefault.SheathMidiLen, modStructures.udtSetting.FinLength)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Historic design settings of a style with a ruffled hem: the Skirt Length row shows the skirt
+    ''' finish length plus the ruffle, not the bodice finish length plus the ruffle.
+    ''' </summary>
+    <Fact>
+    Public Sub HistoricSkirtLengthWithARuffleAddsItToTheSkirtLength()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        oForms.frmHistoric.btnPMB02.PerformClick()
+        modStructures.udtSumDetails.SkirtLength = True
+        modStructures.udtStyle.HemlineTreatment = 1
+        modStructures.udtSetting.SkirtFinLength = 30
+        modStructures.udtSetting.FinLength = 16
+        modStructures.udtSetting.RuffleWidth = 2
+        modStructures.udtGlobal.dUnits = 1
+        Dim sBody As String = ""
+        modHistoricDesignSettingsHTML.HistoricPMB02DesignSettingsHTML(sBody)
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(sBody, "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains("Skirt Length: 32 ", sText)
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub HistoricPointedCollarDrawsItsTipDownToTheFrontNeck()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        oForms.frmHistoric.btnPMB02.PerformClick()
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        Dim dSeam As Double = modStructures.udtSetting.SeamAll
+        modStructures.udtSetting.SeamAll = 0
+        modHistoricCollars.PointedCollar()
+        modStructures.udtSetting.SeamAll = dSeam
+        ' Besides the centre back fold line (on X = 0) and the short marking strokes, the collar
+        ' has one straight edge: from its pointed tip down to the front neck point.
+        Dim nLong As Integer = 0
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetLayer(h) = 116 AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
+                If Math.Abs(x0) + Math.Abs(x1) > 0.001 AndAlso Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) > 1 Then nLong += 1
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(1, nLong)
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class

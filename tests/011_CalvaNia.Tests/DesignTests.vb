@@ -355,6 +355,31 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub KnifePleatedPeplumMarksTheHalfPleatAtBothEdges()
+        StartTests.StartUp()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        ' A waist of 7 + 7 with 8 pleats 2 wide: 3 full pleats a side, a piece 14 + 4 * 2 - 1 = 21 wide.
+        modGlobals.gdFWaistLength = 7 : modGlobals.gdBWaistLength = 7
+        modStructures.udtStyle.NumPleats = 8 : modStructures.udtStyle.UClosure = 4
+        modStructures.udtSetting.PleatWidth = 2 : modStructures.udtSetting.FinLength = 6 : modStructures.udtSetting.RaiseWaist = 0
+        modPeplumStyles.PeplumKnifePleatedSkirt()
+        Dim cad = modGlobals.gActiveCAD
+        Dim legs As New List(Of Double)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            Dim r, g, b As Integer
+            cad.GetColorRGB(h, r, g, b)
+            If cad.GetLayer(h) = 108 AndAlso cad.GetKind(h) = 1 AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colMarking.ToArgb() _
+                AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso x1 - x0 < 0.001 AndAlso Math.Abs(y1 - y0 - 6) < 0.001 Then legs.Add(x0)
+            bMore = cad.Next(h)
+        Loop
+        ' The half-pleat legs sit half a pleat in from each edge, so the outermost legs are 21 - 2 apart.
+        Assert.Equal(19.0, legs.Max() - legs.Min(), 3)
+    End Sub
+
+    <Fact>
     Public Sub ClassicBlouseFrontHasItsCentreFrontAndSkirtsDraftOnTheLowerLayers()
         Dim oForms = SloperTests.OpenChart()
         modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
@@ -390,6 +415,55 @@ Public Class DesignTests
         Assert.Equal({lyLFront, lyLBack, lyWaistband}, SloperTests.LayerCounts(modGlobals.gActiveCAD).Keys.OrderBy(Function(k) k))
         oForms.frmSkirts.Dispose()
         oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RoundedGodetTopArcRisesJustAboveItsSides()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = False
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtSetting.GodetWidth = 6
+        modStructures.udtSetting.GodetHeight = 10
+        modHemlineTreatments.DrawRoundedGodet()
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, bMore As Boolean = cad.First(h), iArcs As Integer
+        Do While bMore
+            Dim cx, cy, r, a0, span As Double
+            If cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) Then
+                iArcs += 1
+                ' The top runs from side top to side top (Y 9.25) through the middle at the full height.
+                Assert.Equal(10, cy + r, 3)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(1, iArcs)
+    End Sub
+
+    <Fact>
+    Public Sub PatiyalaSalwaarClosesItsHemAndCarriesItsLabel()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = True
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtMeas.HipCir = 38
+        modStructures.udtSetting.HipEase = 2
+        modStructures.udtSetting.PantsFinLength = 30
+        modStructures.udtSetting.HipDepth = 8
+        modStructures.udtSetting.PantHemCir = 16
+        modGlobals.gdCrotchDepth = 10
+        modEthnicPants.PatiyalaSalwaarPants()
+        Dim cad = modGlobals.gActiveCAD
+        Dim hems As Integer, texts As Integer
+        Dim h As Long = -1, bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            If cad.GetLayer(h) = lyLFront AndAlso cad.GetTextString(h).StartsWith("Pattern: ") Then texts += 1
+            ' The hem: a line along Y 0 from the side hem (X -20) to the hem point (X -12).
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x1, y1) AndAlso cad.GetPoint(h, 1, x2, y2) AndAlso
+                Math.Abs(y1) < 0.001 AndAlso Math.Abs(y2) < 0.001 AndAlso Math.Abs(Math.Abs(x2 - x1) - 8) < 0.001 Then hems += 1
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(1, hems)
+        Assert.Equal(1, texts)
     End Sub
 
 End Class
