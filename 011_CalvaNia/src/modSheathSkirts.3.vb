@@ -306,10 +306,10 @@ Partial Module modSheathSkirts
             Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'Waist darts taken out linearly
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then 'The length at the waist and Hem is about the same.
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                         AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -338,10 +338,10 @@ Partial Module modSheathSkirts
                 Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem) 'Find the side hip
                 If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then 'Waist darts taken out linearly
                     If BSideWaist.X > BSideHem.X Then
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     Else
                         If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then 'The length at the waist and Hem is about the same.
-                            AddLineBP(BSideWaist, BSideHip)
+                            AddLineBP(BSideWaist, BSideHem)
                         Else
                             dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                             AddArcBP(BSideWaist, dpP1, BSideHem)
