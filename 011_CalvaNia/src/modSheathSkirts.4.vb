@@ -321,7 +321,8 @@ Partial Module modSheathSkirts
                 FCenterHem.Y = FrontFinLength
                 LegLength = LINELENGTH(FLDartPoint, FCenterHem)
                 LinePt(FLDartPoint, FCenterHem, LegLength, -dAngle, FCenterHem)
-                ' Only this case draws the center line without snapping FCenterHem.Y to CfHem.Y.
+                ' As in the other cases, FCenterHem.Y is snapped to CfHem.Y.
+                FCenterHem.Y = CfHem.Y
                 AddLineBP(FLDartPoint, FCenterHem)
             Case Else
                 Select Case giGarmentType
@@ -558,6 +559,7 @@ Partial Module modSheathSkirts
                     FilledCircleMarking(BLDartPoint)
                 Else
                     'big revision here, rotate from top hip point to move both darts
+                    BellOpenPoint.X = BLDartPoint.X
                     BellOpenPoint.Y = BLDartPoint.Y
                     'draw line from rotated top corner to side front hem
                     LegLength = LINELENGTH(BellOpenPoint, SideBackHem)
@@ -619,13 +621,12 @@ Partial Module modSheathSkirts
                 dpP0.X = SideBackHem.X + 0.25
                 dpP0.Y = SideBackHem.Y
                 AddArcBP(BSideHem, dpP0, SideBackHem)
-                ' gdHemLength is read here before the non-train path below reassigns it, so this
-                ' sum uses whatever value gdHemLength held when the method was entered.
-                ' gdBHemlineExt is added as it stands.
-                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdHemLength + gdBHemlineExt
+                ' The center back hem length is added by the non-train path below once it is
+                ' known. gdBHemlineExt is added as it stands.
+                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdBHemlineExt
             Else
                 DrawHemline(BSideHem, SideBackHem)
-                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdHemLength + gdBHemlineExt
+                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdBHemlineExt
             End If
 
             ' Layer 2 receives the back center lines, as layer 1 does for the front.
@@ -645,7 +646,7 @@ Partial Module modSheathSkirts
                 LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 BCenterHem.Y = CbHem.Y
                 AddLineBP(BLDartPoint, BCenterHem)
-            Case Is <= udtSetting.LFDartLength
+            Case Is <= udtSetting.LBDartLength
                 AddLineBP(WaistLeftDart, BLDartPoint)
                 FilledCircleMarking(BLDartPoint)
 
@@ -682,6 +683,7 @@ Partial Module modSheathSkirts
                     CbHem.Y = BackFinLength
                     DrawHemline(CbHem, BCenterHem)
                     gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                    gdBHemline = gdBHemline + gdHemLength
 
                     ' As on the front, the hem allowance is drawn only when SeamAll is positive.
                     If udtSetting.SeamAll > 0 Then
