@@ -256,8 +256,8 @@ Partial Module modSheathSkirts
 
                     Call Locate(gdpLeftDartInt1, FSideHem, HemAllowance, P0)
                     Call Locate(FSideHem, gdpLeftDartInt1, HemAllowance, P1)
-                    Call LinePt(gdpLeftDartInt1, P0, -gdRAngle, HemAllowance, P0)
-                    Call LinePt(FSideHem, P1, gdRAngle, HemAllowance, P1)
+                    Call LinePt(gdpLeftDartInt1, P0, HemAllowance, -gdRAngle, P0)
+                    Call LinePt(FSideHem, P1, HemAllowance, gdRAngle, P1)
 
                     Call DrawHemlineSeam(P0, P1)
 
@@ -361,7 +361,7 @@ Partial Module modSheathSkirts
             Call DrawHemlineSeam(dpP0, dpP1)
 
             Call LocatePtArc(FCenterHem, P0, FSideHem, HemAllowance, P1)
-            Call LinePt(FCenterHem, P1, gdRAngle, HemAllowance, P1)
+            Call LinePt(FCenterHem, P1, HemAllowance, gdRAngle, P1)
 
             Call Locate(FCenterHem, P1, udtSetting.SeamAll, P2)
             Call LinePt(FCenterHem, P2, udtSetting.SeamAll, gdRAngle, P2)
