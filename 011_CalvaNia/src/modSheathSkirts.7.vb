@@ -347,7 +347,7 @@ Partial Module modSheathSkirts
             Call AddLineBP(SideWaistRightDart, SideBLDartPoint)
 
             LegLength = LINELENGTH(bLine1Pt2, cLine1Pt3) 'Jump over previous line
-            Call LinePt(bLine1Pt2, cLine1Pt3, LegLength, -dAngle, cLine1Pt3) 'Calculate center back leg
+            Call LinePt(bLine1Pt2, cLine1Pt3, LegLength, dAngle, cLine1Pt3) 'Calculate center back leg
             cLine1Pt3.Y = CbHem.Y
             Call AddLineBP(bLine1Pt2, cLine1Pt3)
 
@@ -361,7 +361,7 @@ Partial Module modSheathSkirts
             Call AddLineBP(BLDartPoint, bLine1Pt2)
 
             LegLength = LINELENGTH(bLine1Pt2, SideBackHem) 'Jump over previous line
-            Call LinePt(bLine1Pt2, SideBackHem, LegLength, dAngle, SideBackHem) 'Calculate center back leg
+            Call LinePt(bLine1Pt2, SideBackHem, LegLength, -dAngle, SideBackHem) 'Calculate center back leg
             SideBackHem.Y = cLine1Pt3.Y
 
             Call AddLineBP(bLine1Pt2, SideBackHem)
@@ -400,7 +400,7 @@ Partial Module modSheathSkirts
             Call AddLineBP(BLDartPoint, BCenterHem)
 
             'Flare depth is less than the secondary square Dart
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(WaistLeftDart, BLDartPoint)
             'Draw Dart poin
             Call FilledCircleMarking(BLDartPoint)
