@@ -88,7 +88,7 @@ Partial Module modSheathSkirts
 
             ' LegLength now holds the hem arc length, not the seam length; it feeds gdBHemline
             ' along with the straight center segment and gdBHemlineExt.
-            LegLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+            LegLength = LENGTHOFARC(BSideHem, dpP1, BCenterHem)
             Call GetLayer(iLayerNum, colLayerColor, 2)
 
             ' Draw the hemline
@@ -188,10 +188,9 @@ Partial Module modSheathSkirts
 
             Call modCalcSkirtLengths.CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)  ' Recalculate the Front without the side dart
 
-            ' CInt rounds half to even, so the front fin line lands on a whole number: FinLength
-            ' 24 with CfExtension 1.5 gives -25.5, stored as -26, while SideFrontFinLength and
-            ' FSideHem keep the unrounded -24.
-            FrontFinLength = CInt(FrontFinLength - udtSetting.CfExtension)
+            ' The front fin line keeps the fractional extension: FinLength 24 with CfExtension
+            ' 1.5 gives -25.5, while SideFrontFinLength and FSideHem keep -24.
+            FrontFinLength = FrontFinLength - udtSetting.CfExtension
 
             SideFrontHem.X = FLDartPoint.X
             SideFrontHem.Y = FrontFinLength
