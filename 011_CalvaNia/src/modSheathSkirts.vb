@@ -605,7 +605,7 @@ Partial Module modSheathSkirts
                         If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                             If FSideWaist.X < FSideHip.X Then
                                 AddLineBP(FSideWaist, FSideHip)
-                            ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                            ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                 AddLineBP(FSideWaist, FSideHip)
                             Else
                                 AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -617,7 +617,7 @@ Partial Module modSheathSkirts
                         If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                             If FSideWaist.X > FSideHip.X Then
                                 AddLineBP(FSideWaist, FSideHip)
-                            ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                            ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                 AddLineBP(FSideWaist, FSideHip)
                             Else
                                 AddArcBP(FSideWaist, dpP1, FSideHip)
