@@ -490,7 +490,7 @@ Module modSheathStyles
 
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
 
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             ' Garment type 3 flares by the side dart angle. Other types turn HemFlare * 1.3 over
             ' the centre front length into an angle; HemFlare 2 gives 2.6.
@@ -964,7 +964,7 @@ Module modSheathStyles
         AddLineBP(P0, dpNeck)
 
         dpP0.x = -gdBodyWidth : dpP0.y = dpNeck.y
-        DrawMarkings(NeckPt, dpP0)
+        DrawMarkings(dpNeck, dpP0)
 
         dpP0.x = -(gdBodyWidth + 0.25) : dpP0.y = dpNeck.y + (udtSetting.FacingWidth * 2)
         dpP1.x = -gdBodyWidth : dpP1.y = dpNeck.y + (udtSetting.FacingWidth * 2)
@@ -1302,9 +1302,9 @@ Module modSheathStyles
         gActiveCAD.SetLayer(-1, 104)
         gActiveCAD.SetColor(-1, colUBack)
 
-        ' With WaistFit 2 the side waist takes both coordinates of the arm depth point before the
-        ' waist darts are drawn.
-        If udtStyle.WaistFit = 2 Then BSideWaist.x = BArmDepth.x : BSideWaist.y = BArmDepth.y
+        ' With WaistFit 2 the side waist sits straight below the arm depth point on the waist line
+        ' before the waist darts are drawn.
+        If udtStyle.WaistFit = 2 Then BSideWaist.x = BArmDepth.x : BSideWaist.y = 0
 
         If udtStyle.NumBTorsoDarts > 0 Then SheathBackWaistDarts()
 
@@ -1331,9 +1331,9 @@ Module modSheathStyles
         Select Case udtStyle.HemlineSweep
             Case 1, 3 : dpP0.x = -FHip : dpP0.y = 0
             Case 2 : dpP0.x = 0 - (udtSetting.HemFlare * 5) : dpP0.y = 0
+            Case Else : dpP0.x = -FHip : dpP0.y = 0
         End Select
 
-        dpP0.x = -FHip : dpP0.y = 0
         SeparatePieces(105, dpP0)
         gdBackXOffset = dpP0.x
 
