@@ -537,8 +537,7 @@ Module modSheathSundress
     End Sub
 
     ''' <summary>
-    ''' Draws the gathered sheath back. BHip is not reloaded here and carries the value from the
-    ''' last GetHip call in this module.
+    ''' Draws the gathered sheath back.
     ''' </summary>
     Friend Sub SheathSundressGathersBack()
 
@@ -546,6 +545,7 @@ Module modSheathSundress
 
         modDartCalculations.GetChest(FChest, BChest)
         modDartCalculations.GetWaist(FWaist, BWaist)
+        modDartCalculations.GetHip(FHip, BHip)
         modDartCalculations.GetBackDartPoint(BUDartPoint, dpP0)
 
         modCalcSkirtLengths.GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength,
@@ -792,7 +792,7 @@ Module modSheathSundress
             dpP0.y = -3
 
             gsPieceName = "Skirt Front"
-            modText.DrawText(dpP0, 100)
+            modText.DrawText(dpP0, 102)
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then
                 modMarkings.AddSeams(100, colUFront, True)
@@ -830,7 +830,7 @@ Module modSheathSundress
         Cb = Depth + 1 - udtMeas.Cb / 2 + udtMeas.Cb - 0.625
 
         BSideWaist.x = -(gdBodyWidth - (BHip - 0.75))
-        BSideWaist.y = Depth
+        BSideWaist.y = 0
 
         FArmDepth.x = -(gdBodyWidth - BChest)
 
@@ -876,7 +876,7 @@ Module modSheathSundress
         ' The back skirt uses FrontFinLength, so both skirt pieces are the same length.
         dpP1.y = FrontFinLength
 
-        modMarkings.DrawCF(dpP0, dpP1)
+        modMarkings.DrawCB(dpP0, dpP1)
 
 
         dpP0.x = -(gdBodyWidth - 0.125)
@@ -1052,8 +1052,7 @@ Module modSheathSundress
     End Sub
 
     ''' <summary>
-    ''' Draws the princess-style back. BSideWaist is not set here, so the side seam and skirt use
-    ''' the value left by an earlier routine.
+    ''' Draws the princess-style back.
     ''' </summary>
     Friend Sub SundressSheathPrincessBack()
 
@@ -1072,6 +1071,8 @@ Module modSheathSundress
 
         ' The arm point is placed at gdFSideseamLength from the hip-based side waist, then lowered
         ' by Armdrop.
+        BSideWaist.x = dpP1.x
+        BSideWaist.y = dpP1.y
         modCalculations.Locate(dpP1, dpP0, gdFSideseamLength, BArmDepth)
 
         BArmDepth.y = BArmDepth.y - modStructures.udtSetting.Armdrop
