@@ -142,7 +142,7 @@ Partial Module modSheathWaistDarts
                 FSideHip.Y = -(udtSetting.HipDepth)
 
             Case 1
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = FrontFinLength ' Front Side Waist 
 
                 FSideHip.X = FHip
@@ -412,11 +412,11 @@ Partial Module modSheathWaistDarts
                                         Case 1
 
                                             dpP2.X = WaistRightDart.X
-                                            dpP2.Y = WaistRightDart.Y + 0.25
+                                            dpP2.Y = WaistRightDart.Y - 0.25
                                             DrawCurvedUpperDartLeg(gdpRightDartInt1, dpP2, WaistRightDart)
 
                                             dpP2.X = WaistLeftDart.X
-                                            dpP2.Y = WaistLeftDart.Y + 0.25
+                                            dpP2.Y = WaistLeftDart.Y - 0.25
                                             DrawCurvedUpperDartLeg(gdpLeftDartInt1, dpP2, WaistLeftDart)
 
                                         Case Else
