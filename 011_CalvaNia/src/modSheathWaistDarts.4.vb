@@ -287,6 +287,8 @@ Partial Module modSheathWaistDarts
                         ' set stays vertical.
                         FUDartPoint.X = FLDartPoint.X - TempDart
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt1.X - TempDart
+                        gdpRightDartInt2.X = gdpRightDartInt1.X - TempDart
                     Case BodySide.leftside
                         WaistLeftDart.X = WaistLeftDart.X + TempDart
                         WaistRightDart.X = WaistRightDart.X + TempDart
@@ -295,6 +297,8 @@ Partial Module modSheathWaistDarts
                         gdpLeftDartInt2.X = gdpLeftDartInt1.X + TempDart
                         gdpRightDartInt2.X = gdpRightDartInt1.X + TempDart
                 End Select
+                gdpLeftDartInt2.Y = gdpLeftDartInt1.Y
+                gdpRightDartInt2.Y = gdpRightDartInt1.Y
 
                 temppoint.X = FUDartPoint.X + sd / 2
                 temppoint.Y = FUDartPoint.Y
@@ -364,13 +368,15 @@ Partial Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - TempDart
                         FUDartPoint.X = FLDartPoint.X - TempDart
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X - TempDart
+                        gdpRightDartInt2.X = gdpRightDartInt2.X - TempDart
                     Case BodySide.leftside
                         WaistLeftDart.X = WaistLeftDart.X + TempDart
                         WaistRightDart.X = WaistRightDart.X + TempDart
                         FUDartPoint.X = FLDartPoint.X + TempDart
                         FLDartPoint.X = FLDartPoint.X + TempDart
-                        gdpLeftDartInt2.X = gdpLeftDartInt1.X + TempDart
-                        gdpRightDartInt2.X = gdpRightDartInt1.X + TempDart
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X + TempDart
+                        gdpRightDartInt2.X = gdpRightDartInt2.X + TempDart
                 End Select
 
                 temppoint.X = FUDartPoint.X + sd / 2
@@ -436,13 +442,15 @@ Partial Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - TempDart
                         FUDartPoint.X = FLDartPoint.X - TempDart
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X - TempDart
+                        gdpRightDartInt2.X = gdpRightDartInt2.X - TempDart
                     Case BodySide.leftside
                         WaistLeftDart.X = WaistLeftDart.X + TempDart
                         WaistRightDart.X = WaistRightDart.X + TempDart
                         FUDartPoint.X = FLDartPoint.X + TempDart
                         FLDartPoint.X = FLDartPoint.X + TempDart
-                        gdpLeftDartInt2.X = gdpLeftDartInt1.X + TempDart
-                        gdpRightDartInt2.X = gdpRightDartInt1.X + TempDart
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X + TempDart
+                        gdpRightDartInt2.X = gdpRightDartInt2.X + TempDart
                 End Select
 
                 temppoint.X = FUDartPoint.X + sd / 2
