@@ -33,9 +33,9 @@ Partial Module modSheathWaistDarts
         BustCupAdjustment(BustAdj)
 
         With FSideWaist
-            ' The side waist sits 0.75 beyond the hip width, matching the 0.75 taken off the hip
+            ' The side waist sits 0.75 inside the hip width, matching the 0.75 taken off the hip
             ' in the dart width below.
-            .X = FHip + 0.75
+            .X = FHip - 0.75
             .Y = FrontFinLength
         End With
         With FSideHip
@@ -115,7 +115,7 @@ Partial Module modSheathWaistDarts
             End If
             FUDartPoint.X = FUDartPoint.X + 2.25
             FUDartPoint.Y = FUDartPoint.Y - udtSetting.UFDartLength - 1
-            FLDartPoint.X = FUDartPoint.X + 2.25
+            FLDartPoint.X = FUDartPoint.X
             FLDartPoint.Y = -udtSetting.LFDartLength
             LegLength = LINELENGTH(FUDartPoint, FUDartPoint)
             LinePt(FUDartPoint, FUDartPoint, LegLength, dAngle, FUDartPoint)
