@@ -315,7 +315,7 @@ Partial Module modSheathWaistDarts
         GetHip(FHip, BHip)
         BustCupAdjustment(BustAdj)
         FSideWaist.X = -(FHip - 0.75)
-        FSideWaist.Y = udtSetting.FinLength
+        FSideWaist.Y = CfWaistPt.Y
         FSideHip.X = -FHip
         FSideHip.Y = CfWaistPt.Y - udtSetting.HipDepth
         DartWidth = GetFrontDartWidth(FWaist, FHip)
