@@ -178,7 +178,7 @@ Partial Module modSheathWaistDarts
                 FSideHip.X = -(FHip)
                 FSideHip.Y = -udtSetting.HipDepth
             Case 1
-                FSideWaist.X = FHip + 3 / 4
+                FSideWaist.X = FHip - 3 / 4
                 FSideWaist.Y = 0
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
