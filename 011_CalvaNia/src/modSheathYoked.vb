@@ -175,7 +175,7 @@ Module modSheathYoked
 		' armhole Y values below are lowered by this amount.
 		CbWaist = Depth + 1 - udtMeas.Cb / 2
 		YokeDepth = udtMeas.Cb - udtSetting.BNeckDepth - udtSetting.BYokeDepth
-		If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 1 / 4
+		If YokeDepth < Depth Then YokeDepth = Depth + 1 / 4
 		PtChk.X = -gdBodyWidth
 		' The center back of the lower back starts at the yoke seam.
 		PtChk.Y = YokeDepth
