@@ -741,6 +741,7 @@ Module modSheathYokedNoDarts
 			Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
 			Call BustCupAdjustment(BustAdj)
 			Call GetChest(FChest, BChest)
+			Call GetWaist(FWaist, BWaist)
 			Call GetHip(FHip, BHip)
 			Call GetExtensions(FExtension, BExtension)
 			Call CalcNeckline()
