@@ -838,7 +838,7 @@ Module modSheathsBothSides
         dpP0.X = CbNeckPt.X + 0.5
         dpP0.Y = CbNeckPt.Y
         Call AddArcBP(CbNeckPt, dpP0, BNeckPt)
-        Call DrawBackShoulderLine(NeckPt, ShoulderPt)
+        Call DrawBackShoulderLine(BNeckPt, ShoulderPt)
         Call CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         Call CalculateBackLeftSidePoints()
         Call DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
@@ -927,7 +927,7 @@ Module modSheathsBothSides
             giFBodySide = RIGHT_PATTERN_NUM
             Call DrawBustPt(BustAdj)
             Call DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
-            Call DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            Call DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
             Call DrawSheathFrontSideseam(RFArmDepth, RSideTop, RSideBottom, RFSideWaist)
 
             If udtStyle.NumFTorsoDarts > 0 Then
@@ -935,7 +935,7 @@ Module modSheathsBothSides
             End If
 
             If giGarmentType <> BRIDAL Then
-                Call DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
+                Call DrawSheathFrontSkirt(RFSideWaist, FHip, iLayerNum, colLayerColor)
             End If
 
             dpP0.X = ShoulderPt.X + 2
@@ -1026,6 +1026,7 @@ Module modSheathsBothSides
             Call DrawStyleText(dpP0, PIECE_BODICE_FRONT)
 
             giFBodySide = RIGHT_PATTERN_NUM
+            Call CalculateDolmanFrontRightSidePoints()
 
             Call DrawBustPt(BustAdj)
             Call AddLineBP(NeckPt, TopWristPt)
@@ -1132,7 +1133,7 @@ Module modSheathsBothSides
             SheathBackWaistDarts()
         End If
         If giGarmentType <> BRIDAL Then
-            Call DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
+            Call DrawSheathBackSkirt(RBSideWaist, BHip, iLayerNum, colLayerColor)
         End If
         If giGarmentType <> BRIDAL And udtSetting.SeamAll > 0 Then AddSeams(PIECE_BODICE_BACK, colUBack, True)
         ' Back pieces move left by twice SleeveLength + 10, e.g. sleeve 20 gives X -60. The offset
@@ -1405,8 +1406,8 @@ Module modSheathsBothSides
             Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
             Call AddLineBP(FArmDepth, SideTop)
             ACPLth0 = LINELENGTH(FArmDepth, SideTop)
-            Call AddLineBP(SideBottom, MidSideWaist)
-            ACPLth1 = LINELENGTH(SideBottom, MidSideWaist)
+            Call AddLineBP(SideBottom, FSideWaist)
+            ACPLth1 = LINELENGTH(SideBottom, FSideWaist)
             ' The side seam length is the two drawn pieces added, so the dart opening between
             ' SideTop and SideBottom is left out.
             gdFSideseamLength = ACPLth0 + ACPLth1
@@ -1475,7 +1476,12 @@ Module modSheathsBothSides
         FSideHem.Y = FrontFinLength
         ' The side seam length skips the side-dart opening: arm depth to dart top plus dart bottom
         ' to waist, e.g. 3 + 4 = 7.
-        gdFSideseamLength = LINELENGTH(FArmDepth, SideTop) + LINELENGTH(SideBottom, FSideWaist)
+        Select Case udtStyle.FDarts
+            Case 0
+                gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
+            Case Else
+                gdFSideseamLength = LINELENGTH(FArmDepth, SideTop) + LINELENGTH(SideBottom, FSideWaist)
+        End Select
 
         ' Right-front points are the left-front points mirrored about centre front at X = 0. They
         ' copy whatever the shoulder, armhole and dart calculations left in the shared fields, so
@@ -1512,7 +1518,7 @@ Module modSheathsBothSides
         Select Case udtStyle.WaistFit
             Case FIT_FITTED
                 ''Right Side
-                FSideWaist.X = SideBottom.X
+                If udtStyle.FDarts <> 0 Then FSideWaist.X = SideBottom.X
 
                 ''Left Side
                 RFSideHip.X = RFSideWaist.X
@@ -1628,6 +1634,11 @@ Module modSheathsBothSides
         BottomWristPt.X = TopWristPt.X
 
         MidSidePt.X = -(gdBodyWidth + FlatMidSide)
+
+        RBArmDepth.X = -(gdBodyWidth + BChest)
+        RBArmDepth.Y = BArmDepth.Y
+        RBSideWaist.X = -(gdBodyWidth + FlatSideWaist)
+        RBSideWaist.Y = BSideWaist.Y
 
     End Sub
 #End Region
