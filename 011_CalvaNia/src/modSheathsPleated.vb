@@ -537,7 +537,7 @@ Module modSheathsPleated
 
         dpP0.X = 0
         dpP0.Y = udtMeas.Cf
-        dpP1.X = (-FChest - (1 / 4))
+        dpP1.X = (-(FChest - (1 / 4)))
         dpP1.Y = udtMeas.Cf - 6
         dpP2.X = (-FChest)
         dpP2.Y = udtMeas.Cf - 6
