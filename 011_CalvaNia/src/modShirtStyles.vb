@@ -107,7 +107,7 @@ Module modShirtStyles
             Else
                 FSideWaist.X = -FChest
                 FSideWaist.Y = 0
-                FHip = -FChest
+                FHip = FChest
             End If
 
             gdFrontChest = FChest
@@ -200,10 +200,10 @@ Module modShirtStyles
         Else
             BSideWaist.X = -(gdBodyWidth - BChest)
             BSideWaist.Y = 0
-            BHip = -BChest
+            BHip = BChest
         End If
 
-        gdBackChest = FChest
+        gdBackChest = BChest
         gdBackWaist = BHip
         gdBackHip = BHip
 
@@ -563,7 +563,7 @@ Module modShirtStyles
         Call FilledRectangleMarking(BSideWaist)
 
         If udtStyle.BKickPleat = True Then
-            Call DrawBackKickPleat(FrontFinLength)
+            Call DrawBackKickPleat(BackFinLength)
         End If
 
         dpP0.X = -(gdBodyWidth - 2)
@@ -1523,8 +1523,9 @@ Module modShirtStyles
 
         BShoulderPt.X = gdpBShldPt.X
         BShoulderPt.Y = gdpBShldPt.Y
-        ' BNeckPt is not refreshed here, so it still holds the value left by the previous back
-        ' draft.
+        ' BNeckPt is refreshed from the back neck point of this draft.
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
         Call Locate(BNeckPt, BShoulderPt, gdFShLth, BShoulderPt)
         If udtSetting.ShoulderLength > 0 Then
             BShoulderPt.Y = BShoulderPt.Y + udtSetting.ShoulderLength / 2
@@ -2165,6 +2166,8 @@ Module modShirtStyles
             FSideHem.X = FArmDepth.X
             FSideHem.Y = FrontFinLength
 
+            FSideWaist.X = FArmDepth.X
+            FSideWaist.Y = 0
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 
             Call DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, NAME_TEXT, colUFront)
@@ -2680,7 +2683,7 @@ Module modShirtStyles
             Call AddLineBP(NeckPt, ShoulderPt)
 
 
-            Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             FSideWaist.X = FArmDepth.X
             FSideWaist.Y = 0
