@@ -1182,9 +1182,10 @@ Module modShowAllPatterns
                     bLoadStatus = CAD2.LoadDXFDefs(sSpecSymbols)
                     bLoadStatus = CAD3.LoadDXFDefs(sSpecSymbols)
 
-                    ' AccessoriesSymbols is loaded into CAD2 only.
+                    ' AccessoriesSymbols is loaded into CAD2 and CAD3.
                     sSpecSymbols = gsDrawingsPath & "Historic\AccessoriesSymbols.las"
                     bLoadStatus = CAD2.LoadDXFDefs(sSpecSymbols)
+                    bLoadStatus = CAD3.LoadDXFDefs(sSpecSymbols)
 
                     ' A CollectionName that matches none of these cases opens no drawing.
                     Select Case udtStyle.CollectionName
