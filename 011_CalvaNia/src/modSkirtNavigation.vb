@@ -567,7 +567,7 @@ Module modSkirtNavigation
                 udtSetting.CfDrop = 1.5
                 udtSetting.CbDrop = 1.5
                 ResetWaistDropCombos(udtSetting.CfDrop, udtSetting.CbDrop, udtSetting.SsDrop)                      'reset drops
-            Case "Hip Huggers"
+            Case "Hip Hugger"
                 udtSetting.SsDrop = 3.0#
                 udtSetting.CfDrop = 3.0#
                 udtSetting.CbDrop = 3.0#
