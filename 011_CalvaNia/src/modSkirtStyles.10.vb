@@ -421,8 +421,9 @@ Partial Friend Module modSkirtStyles
             Call DrawMarkings(CfHem, dpP0)
         End If
         Call AddLineBP(CbWaistPt, CbHem)
-        ' FSideHem is not assigned in this routine; the line uses the value the module field
-        ' already holds.
+        ' The side hem lies on the hem level directly below the centre-back waist.
+        FSideHem.X = CbWaistPt.X
+        FSideHem.Y = CfHem.Y
         Call AddLineBP(CfHem, FSideHem)
         If udtSetting.TrainLength > 0 Then
             Call LocateMid(FSideHem, CbHem, P0)
