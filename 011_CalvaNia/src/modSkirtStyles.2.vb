@@ -321,7 +321,7 @@ Partial Module modSkirtStyles
 		Call DrawGrainline(dpP0, dpP1)
 		dpP0.X = DartPt1.X + 0.5
 		dpP0.Y = CbWaistPt.Y - 4
-		gsPieceName = "Skirt Side Back"
+		gsPieceName = "Center Back"
 		Call DrawText(dpP0, 113)
 		
 		gActiveCAD.SetLayer(-1, 114)
