@@ -305,9 +305,9 @@ Partial Module modSkirtStyles
                     End If
 
                 Case 3 'fan
-                    dpP1.X = FSideHip.X + 1
-                    dpP1.Y = 0
-                    Call AddLineBP(FSideWaist, dpP1)
+                    FSideHem.X = FSideHip.X + 1
+                    FSideHem.Y = 0
+                    Call AddLineBP(FSideWaist, FSideHem)
                     Select Case udtStyle.TrainStyle
                         Case 1
                             Call CutOnTrainStraightFront(CfHem, FSideHem)
