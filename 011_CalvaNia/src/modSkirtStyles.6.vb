@@ -251,7 +251,7 @@ Partial Module modSkirtStyles
             AddArcBP(dpP1, P0, CE)
 
             If udtStyleText.LStyle = "Yoked" Then
-                LegLength = LENGTHOFARC(dpP1, P0, dpP2)
+                LegLength = LENGTHOFARC(dpP1, P0, CE)
                 LocatePtArc(dpP1, P0, CE, LegLength / 2, dpP0)
             End If
 
@@ -702,13 +702,13 @@ Partial Module modSkirtStyles
             Select Case udtStyle.NumTiers
                 Case 1
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 5)
+                    SetNumCopiesXData(glEHandle0, 2)
                 Case 2
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 6)
+                    SetNumCopiesXData(glEHandle0, 3)
                 Case 3
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 7)
+                    SetNumCopiesXData(glEHandle0, 4)
             End Select
 
             AddLineBP(BSideWaist, P2)
