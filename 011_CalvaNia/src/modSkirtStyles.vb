@@ -324,6 +324,7 @@ Partial Module modSkirtStyles
     '##############################################
     Friend Sub StraightGoredSkirtFront()
         Try
+            Call GetLayer(iLayerNum, colLayerColor, 1)
             gActiveCAD.SetLayer(-1, 108)
             gActiveCAD.SetColor(-1, colLFront)
             ' Refills the shared dimension points; the hemline and dart point below are derived
@@ -543,6 +544,7 @@ Partial Module modSkirtStyles
     '---Subv-St-GoDr---                     Revised
     '##############################################
     Friend Sub StraightGoredSkirtBack()
+        Call GetLayer(iLayerNum, colLayerColor, 2)
         gActiveCAD.SetLayer(-1, 112)
         gActiveCAD.SetColor(-1, colLBack)
 
