@@ -796,7 +796,7 @@ Module modSkirtsFlaredElastic
             DrawHemline(FSideHem, SideFrontHem)
 
             gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) +
-            gdHemLength + gdFHemlineExt
+            gdFHemlineExt
 
             ' The layer is switched back so the center-front piece is drawn as LeftFront1.
             GetLayer(iLayerNum, colLayerColor, LayerIndex.Front)
@@ -880,7 +880,7 @@ Module modSkirtsFlaredElastic
                     AddLineBP(BackFHem, FCenterHem)
             End Select
 
-            gdFHemline = LINELENGTH(BackFHem, FCenterHem) + gdFHemlineExt
+            gdFHemline = gdFHemline + LINELENGTH(BackFHem, FCenterHem)
 
             If udtSetting.SeamAll > 0 Then
                 DrawFlaredGoredFrontHemline(BackFHem, DartPt1, DartPt1, FSideHip, FCenterHem, SideFrontHem, FSideHem, 0)
@@ -1120,7 +1120,7 @@ Module modSkirtsFlaredElastic
         dpP1.Y = SideBackHem.Y - 0.25
         DrawHemline(BSideHem, SideBackHem)
 
-        gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt
+        gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
 
         ' The back waist total starts with the side-back piece, and the center piece is added
         ' after the layer switch.
@@ -1201,9 +1201,9 @@ Module modSkirtsFlaredElastic
 
         DrawHemline(CbHem, BCenterHem)
 
-        ' This is the center-back gore hem length. The gored front adds gdHemLength to its
-        ' side-front hem total.
+        ' This is the center-back gore hem length.
         gdHemLength = LINELENGTH(CbHem, BCenterHem)
+        gdBHemline = gdBHemline + gdHemLength
 
         If udtSetting.SeamAll > 0 Then
             DrawFlaredGoredBackHemline(CbHem, DartPt1, DartPt1, BackBSide, BCenterHem, SideBackHem, BSideHem, 0)
@@ -1600,6 +1600,8 @@ Module modSkirtsFlaredElastic
             gsPieceName = "Skirt Center Front"
             DrawText(dpP0, PieceCode.LeftSideFront2)
 
+            gdFWaistLength = gdFWaistLength + LINELENGTH(CfWaistPt, RDart1)
+
 
             GetLayer(iLayerNum, colLayerColor, LayerIndex.Front)
 
@@ -1621,8 +1623,6 @@ Module modSkirtsFlaredElastic
                     AddLineBP(CfWaistPt, RDart1)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
             End Select
-
-            gdFWaistLength = gdFWaistLength + LINELENGTH(CfWaistPt, RDart1)
 
             ' dAngle is the last value computed for the side or middle piece. The center-front
             ' gore edge turns by -dAngle against the middle piece's +dAngle.
