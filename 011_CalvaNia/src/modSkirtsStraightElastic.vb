@@ -943,7 +943,7 @@ Module modSkirtsStraightElastic
 
         dpP0.X = DartPt1.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4
-        gsPieceName = "Skirt Side Back"
+        gsPieceName = "Skirt Center Back"
         DrawText(dpP0, 113)
 
 
