@@ -374,11 +374,11 @@ Module modSkirtsYoked
 		Dim dpP0 As New Point2d
 		Dim dpP1 As New Point2d
 		Try
-			GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
-			SkirtYokeFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
 			GetLayer(iLayerNum, colLayerColor, 9)
-			' CfHem is not computed in this routine. The hip line takes whatever CfHem the module
-			' last held.
+			GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+			GetSkirtYokeFrontHemline(CfWaistPt, FSideHip, CfHem, FSideHem)
+			SkirtYokeFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
+			' The hip line is moved to the centre front hem computed above.
 			FSideHip.y = CfHem.y
 			Select Case udtStyle.LClosure
 				Case 1, 2
@@ -432,8 +432,11 @@ Module modSkirtsYoked
 
 		GetLayer(iLayerNum, colLayerColor, 10)
 		GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+		GetSkirtYokeBackHemline(CbWaistPt, BSideHip, CbHem, BSideHem)
 		CalcTwoBackSkirtDartPoints(RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2)
 		SkirtYokeBackSeams(CbWaistPt, CbHem, iLayerNum, colLayerColor)
+		' The hip line is moved to the centre back hem computed above, as on the front.
+		BSideHip.y = CbHem.y
 		dpP0.x = CbWaistPt.x + BCwd
 		' This uses the same offset as the other waist arcs, but with a 0.05 dip.
 		dpP0.y = CbWaistPt.y - 0.05
@@ -492,7 +495,7 @@ Module modSkirtsYoked
 					dClosureSeam = (udtSetting.ButtonWidth / 2 + dButtonPlacketExt) * 2 + 2 + udtSetting.SeamAll
 				End If
 			Case 2
-				dClosureSeam = BCwd * 2 + 2
+				dClosureSeam = FCwd * 2 + 2
 			Case 3, 9, 10
 				dClosureSeam = udtSetting.SeamAll
 			Case Else
