@@ -47,8 +47,8 @@ Partial Module modSlackStyles
             LegLength = LINELENGTH(BSideHip, BSideWaist)
             LinePt(BSideHip, BSideWaist, LegLength, -dAngle, BSideWaist)
 
-            AddLineBP(CbWaistPt, BSideWaist)
-            gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
+            AddArcBP(CbWaistPt, dpP1, BSideWaist)
+            gdBWaistLength = LENGTHOFARC(CbWaistPt, dpP1, BSideWaist)
 
             Select Case udtStyle.LClosure
                 Case 21
@@ -232,7 +232,7 @@ Partial Module modSlackStyles
                             RolledCuff(dpP0, Ss, dpP1, Inseam)
 
                         Case 1, 4 'Straight legged.
-                            dpP0.X = FSideHip.X + FGrain + (FHem / 2) + udtSetting.KneeCir
+                            dpP0.X = FSideHip.X + FGrain + (FHem / 2) - udtSetting.KneeCir
                             dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                             dpP1.X = FSideHip.X + FGrain - (FHem / 2) + udtSetting.KneeCir
                             dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
