@@ -156,21 +156,27 @@ Partial Module modSlackStyles
         Select Case giGarmentType
             Case 5
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X - 3.0#
                         dpP0.Y = -(CfWaistPt.Y + 3.0#)
                     Case 2
                         dpP0.X = FSideHip.X - 3.0#
                         dpP0.Y = -(CfWaistPt.Y + 7.0#)
+                    Case Else
+                        dpP0.X = FSideHip.X - 3.0#
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
                 SeparatePieces(112, dpP0)
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 3.0#)
                     Case 2
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 7.0#)
+                    Case Else
+                        dpP0.X = FSideHip.X
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
                 SeparatePieces(113, dpP0)
             Case Else
@@ -247,9 +253,9 @@ Partial Module modSlackStyles
                     DrawPantsGoredFrontCasing(CfWaistPt, FSideWaist, RDart1, LDart1, FSideHip)
                 Case 1, 9, 13
                     AddLineBP(CfWaistPt, RDart1)
-                    ' This is the straight span from centre front to side waist. It includes the
-                    ' dart, which here has zero width at the waist.
-                    gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
+                    ' This adds the two panel waist edges and leaves out the dart intake.
+                    gdFWaistLength = LINELENGTH(CfWaistPt, RDart1)
+                    gdFWaistLength += LINELENGTH(LDart1, FSideWaist)
             End Select
             gActiveCAD.SetLayer(-1, 108)
             gActiveCAD.SetColor(-1, colLFront)
