@@ -507,7 +507,7 @@ Partial Module modSlackStyles
         dpP1.X = FSideHip.X
         dpP1.Y = FSideHip.Y + 0.25
 
-        If BSideHip.Y < BSideWaist.Y + 0.25 Then AddLineBP(FSideWaist, FSideHip) Else AddArcBP(FSideWaist, dpP1, FSideHip)
+        If FSideHip.Y < FSideWaist.Y + 0.25 Then AddLineBP(FSideWaist, FSideHip) Else AddArcBP(FSideWaist, dpP1, FSideHip)
 
         FilledRectangleMarking(FSideHip)
 
@@ -560,7 +560,7 @@ Partial Module modSlackStyles
                     dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
                     dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                    dpP1.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
+                    dpP1.X = FSideHip.X + FGrain - FHem / 2 - udtSetting.KneeCir
                     dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                     StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
