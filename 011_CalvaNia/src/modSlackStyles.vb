@@ -237,12 +237,6 @@ Partial Module modSlackStyles
             dpP0.Y = FCrotchPt.Y
             gsPieceName = "Crotch Line"
 
-            If udtMeas.SeatedFigure Then
-
-                Call DrawPantsCrotchTuck(FMidHip, FSideHip)
-
-            End If
-
             If (udtStyle.LClosure = SMALLBUTTON) Then
 
                 ' Draw the small unbuttoned buttonhole in the sideseam.
@@ -587,7 +581,7 @@ Partial Module modSlackStyles
                     ' -9.5 and -1.5.
                     dpP0.X = BSideHip.X - BGrain - BHem / 2.0 - udtSetting.KneeCir
                     dpP0.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                    dpP1.X = BSideHip.X - BGrain + BHem / 2.0 + udtSetting.KneeCir
+                    dpP1.X = BSideHip.X - BGrain + BHem / 2.0 - udtSetting.KneeCir
 
                     dpP1.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
