@@ -33,6 +33,13 @@ Partial Module modSleeves
             FBicep = Math.Sqrt(FCapline ^ 2 - Cap ^ 2)
             Bicep = BBicep + FBicep
 
+            ' The elbow never exceeds the measured bicep less 0.125.
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - 0.125
+            Else
+                Elbow = Bicep - 0.25
+            End If
+
             FElbow = udtSetting.SleeveElbowCir / 2
             BElbow = udtSetting.SleeveElbowCir / 2
 
@@ -324,6 +331,7 @@ Partial Module modSleeves
                 FilledCircleMarking(P0)
             End If
             'Marking the Grainline on the Sleeve
+            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = (BWristPt.Y) + 1
             dpP1.X = -CapDiff
@@ -331,7 +339,6 @@ Partial Module modSleeves
             DrawGrainline(dpP0, dpP1)
 
             'Adding Front and Back Front Hem Notch
-            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = SlvLength
             dpP1.X = -CapDiff
@@ -568,7 +575,7 @@ Partial Module modSleeves
         Try
             gbShirtSleeve = False
 
-            Dim SlvLen As Integer = 0
+            Dim SlvLen As Double = 0
             Dim BSleeveCir As Double = 0
 
             gActiveCAD.SetLayer(-1, 119)
