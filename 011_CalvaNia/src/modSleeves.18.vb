@@ -181,7 +181,7 @@ Partial Module modSleeves
                             LegLength = LINELENGTH(bPt, FWristPt)
                             LinePt(bPt, FWristPt, LegLength, Ang, FWristPt)
                             AddLineBP(FElbowPt, FWristPt)
-                            LegLength = LINELENGTH(bPt, FWristPt)
+                            LegLength = LINELENGTH(bPt, cPt)
                             LinePt(bPt, cPt, LegLength, -Ang, cPt)
 
                             Locate(iPt, bPt, 2, P1)
