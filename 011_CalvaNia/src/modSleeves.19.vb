@@ -136,6 +136,7 @@ Partial Module modSleeves
                             'DOLMAN
                             '==========================================
                             Locate(BWristPt, FWristPt, 2, p2)
+                            Locate(BWristPt, FWristPt, 2, pt5)
                             p4.X = BElbowPt.X + 2
                             p4.Y = BElbowPt.Y
                             dpP1.X = p4.X
@@ -154,8 +155,10 @@ Partial Module modSleeves
                             AddLineBP(p7, FWristPt)
                             AddLineBP(p7, p6)
 
-                            LegLength = LINELENGTH(p4, FWristPt)
+                            LegLength = LINELENGTH(p4, p2)
                             LinePt(p4, p2, LegLength, -Angle, p2)
+                            LegLength = LINELENGTH(p4, pt5)
+                            LinePt(p4, pt5, LegLength, Angle, pt5)
                             Locate(pt5, p4, 2, P1)
                             Locate(p2, p4, 2, P2)
                             AddLineBP(P1, P2)
@@ -315,10 +318,10 @@ Partial Module modSleeves
                     dpP1.X = BWristPt.X
                     dpP1.Y = BWristPt.Y + 0.25
                     LocatePtArc(BWristPt, dpP1, BUArmPt, udtSetting.FacingWidth, p6)
+                    AddArcBP(p6, dpP1, BWristPt)
                     dpP1.X = FWristPt.X
                     dpP1.Y = FWristPt.Y + 0.25
                     LocatePtArc(FWristPt, dpP1, FUarmPt, udtSetting.FacingWidth, p7)
-                    AddArcBP(p6, dpP1, BWristPt)
                     AddArcBP(p7, dpP1, FWristPt)
                     AddLineBP(BWristPt, FWristPt)
             End Select
