@@ -161,6 +161,8 @@ Partial Module modSleeves
 			Locate(MidPt, BNo, ShldElbow, BNo)
 			Locate(BNo, MidPt, udtSetting.SleeveHemCir / 2, P0)
 			LinePt(BNo, P0, udtSetting.SleeveHemCir / 2, gdRAngle, BWristPt)
+			LegLength = LineLength(BUArmPt, BElbowPt)
+			LegLength = LegLength + LineLength(BElbowPt, BWristPt)
 
 			Locate(BNo, MidPt, -(udtSetting.SleeveLength - LegLength), BNo)
 
@@ -399,7 +401,7 @@ Partial Module modSleeves
 		dpP0.X = UppArmPt.X + 2
 		dpP0.Y = UppArmPt.Y - 4
 		gsPieceName = udtStyleText.SleeveStyle
-		Call DrawText(dpP0, 120)
+		Call DrawText(dpP0, 119)
 
 
 		'Adding seams
