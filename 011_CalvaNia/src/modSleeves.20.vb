@@ -118,7 +118,7 @@ Partial Module modSleeves
 							If udtStyleText.SleeveHemShape = "Straight" Or udtStyleText.UStyle = "Side Placket" Then
 								Call AddLineBP(BWristPt, FWristPt)
 							End If
-							Call DrawShirtSleeveHem()
+							If udtStyleText.SleeveHemShape = "Straight" Then Call DrawShirtSleeveHem()
 						End If
 						
 						If udtStyleText.SleeveHemShape = "Straight" And udtStyleText.UStyle <> "Side Placket" Then Call AddSleeveHem(FWristPt, BWristPt, udtSetting.SleeveHemWidth)
@@ -411,13 +411,13 @@ Partial Module modSleeves
 					
 					dArcLen = LENGTHOFARC((BWristPt), (dpP1), (dpP2))
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 2, HemPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 2, HemPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3, ReversePt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3, ReversePt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 1.5, RectTopLeftPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 1.5, RectTopLeftPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3.5, RectBotRightPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3.5, RectBotRightPt)
 			End Select
 			
 			Select Case (udtStyleText.SleevePlacket)
