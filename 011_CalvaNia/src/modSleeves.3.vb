@@ -545,10 +545,10 @@ Partial Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     Call AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    ' In this Extreme case the whole arc length goes to the front and the back cap
-                    ' length is set to 0, unlike the bell sleeve.
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    ' In this Extreme case the cap is a single arc from underarm to underarm.
+                    ' Half its length is given to the front and half to the back, as in the bell sleeve.
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
             End Select
             AddLineBP(BUArmPt, BWristPt)
             AddLineBP(FUarmPt, FWristPt)
