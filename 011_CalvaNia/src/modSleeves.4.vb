@@ -581,7 +581,7 @@ Partial Module modSleeves
 
             LegLength = LINELENGTH(BPInt, Cap2)
             LinePt(BPInt, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(BPInt, Cap1)
+            LegLength = LINELENGTH(BPInt, Cap3)
             LinePt(BPInt, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
 
@@ -616,7 +616,7 @@ Partial Module modSleeves
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
 
-            LegLength = LINELENGTH(BPInt, FUarmPt)
+            LegLength = LINELENGTH(FPInt, FUarmPt)
             LinePt(FPInt, FUarmPt, LegLength, -(DartAngle), FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
