@@ -163,7 +163,7 @@ Partial Module modSleeves
 		LinePt(DnBand, Cap4, LegLength, -DartAngle, Cap4)
 		AddLineBP(Cap4, Cap5)
 		FCap2 = LINELENGTH(Cap4, Cap5)
-		LegLength = LINELENGTH(UpBand, FUArmPt)
+		LegLength = LINELENGTH(DnBand, FUArmPt)
 		LinePt(DnBand, FUarmPt, LegLength, -DartAngle, FUarmPt)
 		dpP1.X = FUarmPt.X - 0.25
 		dpP1.Y = FUarmPt.Y
