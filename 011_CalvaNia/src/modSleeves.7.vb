@@ -282,6 +282,7 @@ Partial Friend Module modSleeves
 			AddArcBP(FUarmPt, dpP1, Cap6)
 			AddLineBP(FSE, Cap6)
 
+			XOffset = 0
 			Call DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
 			'Draw the Grainline
