@@ -358,7 +358,7 @@ Partial Module modSleeves
         AddLineBP(dpP0, dPt2)
 
         dpP0.X = -3
-        dpP0.Y = SlvLength - 3
+        dpP0.Y = dPt1.Y - 3
         gsPieceName = "Sleeve"
         DrawText(dpP0, 119)
 
