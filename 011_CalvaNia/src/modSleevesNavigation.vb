@@ -1925,7 +1925,7 @@ Module modSleevesNavigation
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
@@ -1963,7 +1963,7 @@ Module modSleevesNavigation
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
@@ -1994,7 +1994,7 @@ Module modSleevesNavigation
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
@@ -2071,7 +2071,7 @@ Module modSleevesNavigation
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                     udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                    Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                    cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                 Case 5, 6 'Pointed, Scallop
                     ' Shapes 5 and 6 clear the cuff and placket outright, even while loading; the
@@ -2085,7 +2085,7 @@ Module modSleevesNavigation
                     SleeveCuffBtns(udtStyle.SleeveCuff).Checked = True
 
                     udtStyle.SleevePlacket = 0
-                    udtStyleText.SleevePlacket = "None"
+                    udtStyleText.SleevePlacket = "No Placket"
                     SleevePlacketBtns(udtStyle.SleevePlacket).Checked = True
 
                 Case 3 'Straight
