@@ -340,6 +340,7 @@ Partial Module modSloperStyles
 				End Select
 			Case Else
 				BSideWaist.X = BSideHip.X - 0.75
+				AddLineBP(CbWaistPt, BSideWaist)
 		End Select
 		Inseam.X = BSideHip.X - BGrain - (BHem / 2) + udtShell.PantHemMove
 		Ss.X = BSideHip.X - BGrain + (BHem / 2) + udtShell.PantHemMove
