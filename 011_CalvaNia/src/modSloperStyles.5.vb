@@ -285,11 +285,14 @@ Partial Module modSloperStyles
         Else
             ' The drops changed the waist line lengths. LowWaist grows by twice the change in
             ' front plus back, e.g. 0.2 longer gives 0.4 more, and the dart uptake is recalculated
-            ' from it. The value is stored back in udtShell.LowWaist, so a later call starts from
-            ' the adjusted value.
+            ' from it. The adjusted value is used only for that recalculation, and udtShell.LowWaist
+            ' is then restored, so a later call starts from
+            ' the stored value.
+            Dim SavedLowWaist As Double = udtShell.LowWaist
             udtShell.LowWaist = udtShell.LowWaist + ((FWaistLen + BWaistLen) - (FWaistLenBefore + BWaistLenBefore)) * 2
 
             CalcSloperSkirtDartUptake(FDart, BDart, SDart)
+            udtShell.LowWaist = SavedLowWaist
         End If
 
     End Sub
