@@ -91,9 +91,10 @@ Partial Module modSloperStyles
         TempPt.Y = CbWaistPt.Y
         LegLength = LINELENGTH(TempPt, BSideWaist) / 3 ' use the side point to get the drafting lenght
 
-        ' Returns 0 when NumBWaistDarts is 0 or outside 0 to 3.
+        ' Returns 0 when NumBWaistDarts is outside 0 to 3.
         Select Case udtShell.NumBWaistDarts
             Case 0
+                SloperWaistLen = LINELENGTH(CbWaistPt, BSideWaist)
 
             Case 1
 
@@ -429,7 +430,7 @@ Partial Module modSloperStyles
         BackWaist = ((udtMeas.WaistCir + udtShell.WaistEase)) / 4
         BWaist = ((udtMeas.WaistCir + udtShell.WaistEase)) / 4
 
-        FHip = ((udtMeas.HipCir + udtShell.HipEase)) / 4
+        FHip = ((udtMeas.HipCir + udtShell.HipEase)) / 4 + udtShell.SideHipPoint
         BHip = ((udtMeas.HipCir + udtShell.HipEase)) / 4
 
         FSw = SloperFWidth / 2
@@ -608,7 +609,7 @@ Partial Module modSloperStyles
         SbCwdMarker.Y = SloperCf + 2.75 - udtShell.ShldBust
 
         If Cwd >= (udtShell.BustApex / 1) Then
-            Cwd = SbCwdMarker.X - 0.125
+            Cwd = (udtShell.BustApex / 1) - 0.125
         End If
 
         ' front sideseam at waist location
