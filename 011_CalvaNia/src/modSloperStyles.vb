@@ -169,9 +169,9 @@ Partial Module modSloperStyles
 		Call CalcSloperDropArmhole(SloperDropArmHole)
 		
 		' Each pass lowers the armhole by 0.125 and re-checks. Every check also shrinks the cap
-		' factor by 0.02, so both changes lengthen the computed cap. Nothing inside the loop
-		' changes ArmDropSetting, so the loop ends only when the check returns False.
-		Do While SloperDropArmHole And udtShell.ArmDropSetting <= 4
+		' factor by 0.02, so both changes lengthen the computed cap. The loop ends when the check
+		' returns False or the total drop passes 4.
+		Do While SloperDropArmHole And udtShell.ArmDrop <= 4
 			udtShell.ArmDrop = udtShell.ArmDrop + 0.125
 			SloperArmDrop = udtShell.ArmDrop
 			BodiceSloperFrontArmhole()
