@@ -215,6 +215,10 @@ Module modStraplessSheaths
 
         End Select
 
+        dpP0.X = RDartPt.X
+        dpP0.Y = RDartPt.Y + 0.25
+        LocatePtArc(RDartPt, dpP0, dpPBArmDepth, 2, TopNt)
+
         Select Case udtStyle.FNeckline
 
             ' Straight neckline. With UClosure 0 or 5 it is drawn as markings plus a
@@ -617,6 +621,7 @@ Module modStraplessSheaths
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
         CalcNeckline()
+        BustCupAdjustment(BustAdj)
         CalcNeckShoulderPoints(BustAdj)
 
         Select Case giGarmentType
@@ -1677,12 +1682,12 @@ Module modStraplessSheaths
 
         dpP0.X = CBraTop.X - 3
         dpP0.Y = CBraTop.Y
-        gsPieceName = "Bra Bottom"
+        gsPieceName = "Bra Top"
         Call DrawText(dpP0, 103)
 
         dpP0.X = CBraBot.X - 3
         dpP0.Y = CBraBot.Y
-        gsPieceName = "Bra Top"
+        gsPieceName = "Bra Bottom"
         Call DrawText(dpP0, 101)
 
         Call EmpireSariPrincessFrontWaistline(FrontFinLength, BLContour, BRContour)
