@@ -60,6 +60,7 @@ Module modStrappedDressBodices
             Depth = udtMeas.Cf / 3.0# * 2.0#
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             ' FrontFinLength here still holds the value from GetDressWaistLength, because
             ' GetEmpireFinLength is only called afterwards. Keep this order if the darts must use
             ' the dress waist length.
