@@ -82,6 +82,7 @@ Module modStrappedSheaths
             GetWaist(FWaist, BWaist)
             GetHip(FHip, BHip)
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             ' Adds twice the bust cup adjustment to the arm depth Y after CalcSheathSideBustDart
             ' has used FArmDepth (BustAdj 0.5 lowers it by 1.0).
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
@@ -565,7 +566,7 @@ Module modStrappedSheaths
         dpP0.X = BArmDepth.X - 3
         dpP0.Y = BArmDepth.Y
         dpP1.X = BArmDepth.X - 3
-        dpP1.Y = FrontFinLength + 3
+        dpP1.Y = BackFinLength + 3
         DrawGrainline(dpP0, dpP1)
         If udtStyle.NumBTorsoDarts > 0 Then
             SheathBackWaistDarts()
