@@ -250,6 +250,8 @@ Module modStylePhotosDBRecords
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(sProcName, ex)
+        Finally
+            oSqlConn.Close()
         End Try
 
     End Sub
