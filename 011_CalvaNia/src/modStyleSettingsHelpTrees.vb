@@ -609,7 +609,7 @@ Module modStyleSettingsHelpTrees
         ' this group's ExpandAll and EnsureVisible, and before the final selection.
         RootNode = modControlArrays.tvSettings.Nodes.Add("Y")
         RootNode.NodeFont = New Drawing.Font(modControlArrays.tvSettings.Font, FontStyle.Bold)
-        RootNode.Tag = "Z"
+        RootNode.Tag = "Y"
         RootNode.ImageIndex = 2
         RootNode.SelectedImageIndex = 2
 
