@@ -731,15 +731,15 @@ Module modSurcotes
             modDartCalculations.GetChest(FChest, BChest)
 
             'bust Cup control
+            modDartCalculations.BustCupAdjustment(BustAdj)
 
             ' draw center front
             Depth = CDbl(udtMeas.Cb / 2)
             FArmDepth.X = -FChest
             FArmDepth.Y = Depth - udtSetting.Armdrop
 
-            ' BustAdj is not computed in this sub; the arm depth uses whatever the module field
-            ' holds at this point, and each unit raises it by 2. Example: BustAdj 0.5 lifts
-            ' FArmDepth.Y by 1.
+            ' BustAdj is computed above by BustCupAdjustment, and each unit raises the arm depth
+            ' by 2. Example: BustAdj 0.5 lifts FArmDepth.Y by 1.
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
             FSideHem.X = FArmDepth.X
             FSideHem.Y = FrontFinLength
@@ -866,9 +866,8 @@ Module modSurcotes
             Dim dpFacingShoulder As modStructures.Point2d
             gActiveCAD.SetLayer(-1, ePieces.FacingFront)
             gActiveCAD.SetColor(-1, colFacingFront)
-            ' This sets the module BustAdj, which the arm depth lift in Surcote3Front and
-            ' Surcote4Front also reads, so running a lining sub changes what a later front sub
-            ' draws.
+            ' This sets the module BustAdj, which Surcote3Front and Surcote4Front also compute
+            ' for their arm depth lift.
             modDartCalculations.BustCupAdjustment(BustAdj)
             modDartCalculations.GetChest(FChest, BChest)
             modDartCalculations.GetHip(FHip, BHip)
@@ -973,6 +972,7 @@ Module modSurcotes
             FArmDepth.X = -FChest
             FArmDepth.Y = Depth - udtSetting.Armdrop
 
+            modDartCalculations.BustCupAdjustment(BustAdj)
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
             FSideHem.X = FArmDepth.X
             FSideHem.Y = FrontFinLength
