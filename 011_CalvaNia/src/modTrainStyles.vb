@@ -334,7 +334,7 @@ Module modTrainStyles
         Dim ePoint4 As New Point2d
         Dim PFTHem As New Point2d
         Dim ePivot As New Point2d
-        GetLayer(iLayerNum, colLayerColor, 1)
+        GetLayer(iLayerNum, colLayerColor, 7)
         ePivot.X = FSideHem.X
         ePivot.Y = FSideHem.Y - udtSetting.TrainLength / 2
         LocateMid(CfHem, ePivot, PFTHem)
@@ -441,7 +441,7 @@ Module modTrainStyles
         ' P3 sits 0.25 along the arc from ePivot, and 395 uses it as the through point, so the
         ' centre back piece follows the same curve as the full train arc.
         LocatePtArc(ePivot, ePoint2, ePoint, 0.25, P3)
-        AddLineBP(ePoint, ePParHem)
+        AddArcBP(ePoint, P2, ePParHem)
         AddLineBP(ePParHem, BCenterHem)
 
         eEndLine.X = -gdBodyWidth
@@ -681,11 +681,11 @@ Module modTrainStyles
         dpP0.X = 0 : dpP0.Y = udtSetting.GodetHeight + udtSetting.TrainLength
         dpP1.X = 0 : dpP1.Y = 0
 
-        ' Legs of GodetHeight length spread 20° to each side of the line from the apex to the
+        ' Legs of GodetHeight + TrainLength length spread 20° to each side of the line from the apex to the
         ' origin, and the hem arc passes through the origin. GodetHeight 10 and TrainLength 20 put
-        ' the apex at Y = 30, giving a centre height of 30 with legs 10 long.
-        LinePt(dpP0, dpP1, udtSetting.GodetHeight, DEG2RAD(20), Left2)
-        LinePt(dpP0, dpP1, udtSetting.GodetHeight, DEG2RAD(-20), Right2)
+        ' the apex at Y = 30, giving a centre height of 30 with legs 30 long.
+        LinePt(dpP0, dpP1, udtSetting.GodetHeight + udtSetting.TrainLength, DEG2RAD(20), Left2)
+        LinePt(dpP0, dpP1, udtSetting.GodetHeight + udtSetting.TrainLength, DEG2RAD(-20), Right2)
         AddLineBP(dpP0, Left2)
         AddLineBP(dpP0, Right2)
         AddArcBP(Left2, dpP1, Right2)
@@ -741,8 +741,8 @@ Module modTrainStyles
 
         dpP0.X = (udtSetting.GodetHeight + udtSetting.TrainLength) * 2 : dpP0.Y = 0
         ' The base runs from the origin to 2 × (GodetHeight + TrainLength) on the X axis, and this
-        ' arc closes it back to the origin through (GodetHeight, GodetHeight).
-        dpP1.X = udtSetting.GodetHeight : dpP1.Y = udtSetting.GodetHeight
+        ' arc closes it back to the origin through the top of the semicircle over that base.
+        dpP1.X = udtSetting.GodetHeight + udtSetting.TrainLength : dpP1.Y = udtSetting.GodetHeight + udtSetting.TrainLength
         dpP2.X = 0 : dpP2.Y = 0
         AddArcBP(dpP0, dpP1, dpP2)
 
