@@ -483,7 +483,7 @@ Module modTwelveStyles
         Call AddArcBP(dpP0, dpP1, dpP2)
         dpP0.X = -1
         dpP0.Y = 5
-        dpP1.X = dpP0.X / 2
+        dpP1.X = FWaist + BWaist
         ' The top and bottom edges bow 0.125 beyond the straight line at 5.
         dpP1.Y = 5.125
         dpP2.X = (FWaist + BWaist) * 2 + 1
@@ -491,7 +491,7 @@ Module modTwelveStyles
         Call AddArcBP(dpP0, dpP1, dpP2)
         dpP0.X = -1
         dpP0.Y = -5
-        dpP1.X = dpP0.X / 2
+        dpP1.X = FWaist + BWaist
         dpP1.Y = -5.125
         dpP2.X = (FWaist + BWaist) * 2 + 1
         dpP2.Y = -5
@@ -672,11 +672,13 @@ Module modTwelveStyles
         Call AddLineBP(NeckPt, ShoulderPt)
         Call AddLineBP(BArmDepth, ShoulderPt)
         Call FilledRectangleMarking(ShoulderPt)
-        LegLength = LINELENGTH(BSideWaist, BSideHem)
-        ' The flare is applied here whatever HemlineSweep is.
-        dAngle = INCHtoRAD(BSideWaist, BSideHem, udtSetting.HemFlare)
+        If udtStyle.HemlineSweep = 2 Then
+            LegLength = LINELENGTH(BSideWaist, BSideHem)
+            ' The flare is applied only when HemlineSweep is 2, as on the front.
+            dAngle = INCHtoRAD(BSideWaist, BSideHem, udtSetting.HemFlare)
 
-        Call LinePt(BSideWaist, BSideHem, LegLength, dAngle, BSideHem)
+            Call LinePt(BSideWaist, BSideHem, LegLength, dAngle, BSideHem)
+        End If
 
         Call AddLineBP(BArmDepth, BSideHem)
 
@@ -981,8 +983,8 @@ Module modTwelveStyles
 
         Call AddLineBP(TopWristPt, BottomWristPt)
 
-        ' Negated to mirror the front underarm point, since the back runs toward +X.
-        P0.X = -(TopWristPt.X / 2)
+        ' Halfway between centre back and the wrist X, mirroring the front underarm point.
+        P0.X = (TopWristPt.X - gdBodyWidth) / 2
         P0.Y = BottomWristPt.Y
         Call AddLineBP(P0, BArmDepth)
         Call AddLineBP(BottomWristPt, P0)
