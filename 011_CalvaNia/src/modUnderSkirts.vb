@@ -524,8 +524,8 @@ Module modUnderSkirts
     ' ^Make Seams
     If udtSetting.SeamAll > 0 Then AddSeams(LayerConstant.UFront, colUFront, False)
     If udtSetting.SeamAll > 0 Then AddSeams(LayerConstant.USFront, colUSFront, False)
-    If udtSetting.SeamAll > 0 Then AddSeams(LayerConstant.UBack, colLBack, False)
-    If udtSetting.SeamAll > 0 Then AddSeams(LayerConstant.USBack, colLSBack, False)
+    If udtSetting.SeamAll > 0 Then AddSeams(LayerConstant.UBack, colUBack, False)
+    If udtSetting.SeamAll > 0 Then AddSeams(LayerConstant.USBack, colUSBack, False)
 
     ' ^Separate Pieces
     dpP0.X = -25
@@ -851,7 +851,7 @@ Module modUnderSkirts
     DrawStyleText(dpP0, LayerConstant.LFront)
 
     'make seams
-    If udtSetting.SeamAll > 0 Then AddSeams(LayerConstant.UFront, colUFront, True)
+    If udtSetting.SeamAll > 0 Then AddSeams(iLayerNum, colLayerColor, True)
   End Sub
   '*********** End Of Dirndl *********
 End Module
