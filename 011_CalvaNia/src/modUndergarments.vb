@@ -1033,7 +1033,7 @@ Module modUndergarments
             CalcFrontShoulderPt(NeckPt, ShoulderPt)
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             If udtStyle.HemlineSweep = 2 Then
                 LegLength = LINELENGTH(FArmDepth, FSideHem)
@@ -1170,7 +1170,7 @@ Module modUndergarments
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
-            ShoulderPt.Y = gdpFNeckPt.Y
+            ShoulderPt.Y = gdpFShldPt.Y
 
             ' ShoulderPt is re-placed using -ShoulderLength before gdFShLth is measured, so the
             ' stored length includes that change.
@@ -1256,6 +1256,13 @@ Module modUndergarments
         ' The back adds BChestWidth because its side extends right from centre back.
         ArmscyeTop.X = ShoulderPt.X + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
+        ' The arcs' middle points are set here as CalcBackArmhole sets them, since no earlier call
+        ' of this draft does.
+        UarmMid.X = ShoulderPt.X - 0.125
+        UarmMid.Y = ShoulderPt.Y - 0.75
+        gdpBArmDepth = BArmDepth
+        GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
+        DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
 
         If udtStyle.HemlineSweep = 2 Then
             LegLength = LINELENGTH(BArmDepth, BSideHem)
