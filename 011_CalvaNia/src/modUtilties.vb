@@ -318,10 +318,10 @@ Module modUtilties
             frmDialog.Visible = False
         End If
 
-        ' ShowDialog blocks until the dialog closes, while Show returns at once, before any button
-        ' is pressed.
+        ' ShowDialog blocks until a button closes the dialog, so intMsgReturn holds that button's
+        ' answer whether or not the main screen shows.
         If frmMain.Visible = False Then
-            frmDialog.Show()
+            frmDialog.ShowDialog()
         Else
             frmDialog.ShowDialog()
         End If
@@ -762,17 +762,17 @@ Module modUtilties
     End Function
 
     ''' <summary>
-    ''' Frame 1 is the caller of this method. The line number comes from frame 0, this method
-    ''' itself, and is 0 without debug symbols.
+    ''' Frame 1 is the caller of this method. The line number comes from frame 1, the caller,
+    ''' and is 0 without debug symbols.
     ''' </summary>
     Friend Function MeAndMyCaller() As String
 
-        Dim st As New System.Diagnostics.StackTrace
+        Dim st As New System.Diagnostics.StackTrace(True)
         ' local function info
         Dim sFunction As String = st.GetFrame(0).GetMethod.Name
         ' calling function info
         Dim sCallingFunction As String = st.GetFrame(1).GetMethod.Name
-        Dim sLineNum As String = " Line: " & st.GetFrame(0).GetFileLineNumber.ToString
+        Dim sLineNum As String = st.GetFrame(1).GetFileLineNumber.ToString
 
         Return "Method: " & sCallingFunction & Environment.NewLine & " Line: " & sLineNum
 

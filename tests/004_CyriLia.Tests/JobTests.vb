@@ -83,9 +83,13 @@ Public Class JobTests
         Dim sPrinter As String = Path.Combine(modGlobals.gsSystemPath, "printer")
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrinter)
         modMenuItems.GarmentToolbars("tbPrint")
-        ' With the main window hidden the error box does not wait for a click.
-        Global.CyriLia.My.MyProject.Forms.frmMain.Hide()
-        Click(Global.CyriLia.My.MyProject.Forms.frmPrint.btnPrint)
+        ' The error box waits for its OK, as for a user.
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Dim tmrOk As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tmrOk.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn0.PerformClick()
+        tmrOk.Start()
+        Click(oForms.frmPrint.btnPrint)
+        tmrOk.Stop()
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", Nothing)
         Assert.False(Directory.Exists(sPrinter))
         Assert.Contains("PrintStyle", File.ReadAllText(ErrorLog()))

@@ -29,6 +29,7 @@ Public Class StartTests
         modGlobals.gsCollectionsData = "Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoCollections" & modGlobals.gsChartsExt
         modGlobals.gsDrawingsPath = modGlobals.gsSystemPath & "\Drawings\VELROVEX7\"
         ' Set from the program folder when modGlobals starts.
+        modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
         modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoMeasures.htm"
         modGlobals.gsPrintHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoPrintHelp.htm"
         modGlobals.gsReprintPath = modGlobals.gsSystemPath & "\Contents\Reprints\VELROVEX\"

@@ -29,8 +29,13 @@ Public Class SupportTests
                                  End With
                              End Sub
         tmr.Start()
+        ' The ticket's closing message waits for its OK, as for a user.
+        Dim tmrOk As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tmrOk.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn0.PerformClick()
+        tmrOk.Start()
 
         oForms.frmHelp.tbSupport.PerformClick()
+        tmrOk.Stop()
         Dim sDoc = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "TechSupport.txt"))
         Assert.Contains("Registered Owner: Ann Tester", sDoc)
         Assert.Contains("Comments: Sleeve will not draft", sDoc)
