@@ -207,7 +207,7 @@ Module modVests
         Depth = udtMeas.Cf / 3 * 2
         CbWaist = Depth + 1 - udtMeas.Cb / 2
 
-        BWDart = (BHip - 0.75 - FWaist) / 2
+        BWDart = (BHip - 0.75 - BWaist) / 2
 
         DrawNecklineBack(FinLength, 104, colUBack)
 
