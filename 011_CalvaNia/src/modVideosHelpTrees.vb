@@ -94,7 +94,7 @@ Module modVideosHelpTrees
             SetLibrariesVideosTree()
             SetMeasVideosTree()
         End If
-        If udtVideos.Meas Or udtVideos.All Then
+        If udtVideos.Meas And Not (udtVideos.Libraries Or udtVideos.All) Then
             SetMeasVideosTree()
         End If
         If udtVideos.Print Or udtVideos.All Then
@@ -689,6 +689,8 @@ Module modVideosHelpTrees
         Nodx2.ImageIndex = 2
         Nodx2.SelectedImageIndex = 2
         Nodx2.Tag = "PDS"
+        If udtGlobal.HelpExpand Then RootNode.ExpandAll()
+        If udtGlobal.HelpExpand Then RootNode.EnsureVisible()
         ' This root reuses the "Style Manager   " caption of SetStyleMgrVideosTree but holds only
         ' the project videos, and its own tag is empty.
         RootNode = tvVideos.Nodes.Add("Style Manager   ")
