@@ -1645,10 +1645,9 @@ Module modWaistCasings
                         CbMidPt.Y = CbWaistPt.Y + 0.5
                     Case 5
                         Select Case udtStyleText.LStyle
-                            ' In this level branch only Side Panel and Boyfriend skip the 1-unit
-                            ' shift. Churidaar Pants is shifted here, although the sloped branch
-                            ' above exempts it.
-                            Case "Side Panel", "Boyfriend"
+                            ' In this level branch Side Panel, Boyfriend and Churidaar Pants skip
+                            ' the 1-unit shift, as in the sloped branch above.
+                            Case "Side Panel", "Boyfriend", "Churidaar Pants"
                                 SsTopPt.X = BSideWaist.X
                                 SsTopPt.Y = BSideWaist.Y + dWaistHeight
                             Case Else
