@@ -1276,7 +1276,7 @@ Module modWaistlineFacings
 		
 		'Back of Dart
         GetLayer(iLayerNum, colLayerColor, 10)
-        CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
+        CalcTwoBackPantDartPoints(RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2)
 
         BSideWaist.X = BSideWaist.X - 0.5
         dpP0.X = CbWaistPt.X
@@ -1534,7 +1534,7 @@ Module modWaistlineFacings
 		HipPt2.X = HipPt1.X
 		HipPt2.Y = HipPt1.Y + 0.25
 		
-		LocatePtArc(BSideWaist, HipPt2, HipPt1, 2, HipPt1)
+		LocatePtArc(BSideWaist, HipPt2, HipPt1, udtSetting.FacingWidth, HipPt1)
 		HipPt2.X = HipPt1.X
 		HipPt2.Y = HipPt1.Y + 0.25
 		SPt.X = CbWaistPt.X
@@ -1768,7 +1768,7 @@ Module modWaistlineFacings
                 DrawDartLeg(LDart2, dpP0)
 
                 dpP0.X = P0.X
-                dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+                dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
                 dpP1.X = P0.X
                 dpP1.Y = CbWaistPt.Y + W
                 DrawDartLeg(dpP0, dpP1)
@@ -1787,7 +1787,7 @@ Module modWaistlineFacings
             DrawDartLeg(LDart2, dpP0)
 
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + W
             DrawDartLeg(dpP0, dpP1)
@@ -1802,7 +1802,7 @@ Module modWaistlineFacings
             DrawDartLeg(LDart3, dpP0)
 
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + W
             DrawDartLeg(dpP0, dpP1)
