@@ -293,8 +293,8 @@ Module modWaistlines
                             dpP0.x = -(gdFWaistLength + gdFWaistLength / 2) : dpP0.y = udtSetting.WaistbandWidth
                             Call DrawDiamondMarking(dpP0)
                         End If
-                        dpP0.x = -((gdFWaistLength + gdBWaistLength) * 2 - gdBWaistLength) : dpP0.y = 0
-                        dpP1.x = -((gdFWaistLength + gdBWaistLength) * 2 - gdBWaistLength) : dpP1.y = 0.25
+                        dpP0.x = -((gdFWaistLength + gdBWaistLength) * 2 - gdFWaistLength) : dpP0.y = 0
+                        dpP1.x = -((gdFWaistLength + gdBWaistLength) * 2 - gdFWaistLength) : dpP1.y = 0.25
                         Call DrawNotch(dpP0, dpP1)  '   draws notches on the foldline to indicate the side seam length
                         If udtStyle.BeltLoops Then  ' if the garment has belt loops
                             dpP0.y = udtSetting.WaistbandWidth
@@ -304,8 +304,8 @@ Module modWaistlines
                             dpP0.x = -((gdFWaistLength + gdBWaistLength) * 2 - (gdFWaistLength + gdFWaistLength / 2)) : dpP0.y = udtSetting.WaistbandWidth
                             Call DrawDiamondMarking(dpP0)
                         End If
-                        dpP0.x = -(gdFWaistLength * 2) : dpP0.y = 0
-                        dpP1.x = -(gdFWaistLength * 2) : dpP1.y = udtSetting.WaistbandWidth * 2
+                        dpP0.x = -(gdFWaistLength + gdBWaistLength) : dpP0.y = 0
+                        dpP1.x = -(gdFWaistLength + gdBWaistLength) : dpP1.y = udtSetting.WaistbandWidth * 2
                         Call DrawNotch(dpP0, dpP1)  '   draws notches on the foldline to indicate the side seam length
                         If udtStyle.BeltLoops Then  ' if the garment has belt loops
                             dpP0.x = -(gdFWaistLength + gdBWaistLength) : dpP0.y = udtSetting.WaistbandWidth
