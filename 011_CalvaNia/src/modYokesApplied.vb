@@ -63,7 +63,7 @@ Module modYokesApplied
             dpP1.Y = YokeDepth
             FindArcInt(dpP0, dpP1, ArmscyeTop, LArmMid, FArmDepth, YokePt, P0, lReturnVal)
             AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
-            gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, YokePt)
+            gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
             LegLength = LINELENGTH(ArmscyeTop, YokePt)
             ' The middle point at half the chord length keeps the cut arc on the original lower
             ' curve.
