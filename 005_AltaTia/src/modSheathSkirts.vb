@@ -1614,9 +1614,9 @@ Module modSheathSkirts
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 'Check for skirt with a hip hugging curvature.
                 If (BSideWaist.X > BSideHem.X) Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -1649,9 +1649,9 @@ Module modSheathSkirts
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 'Check for skirt with a hip hugging curvature.
                 If (BSideWaist.X > BSideHem.X) Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
