@@ -1331,12 +1331,11 @@ Module modCollectionsSheathsSkirts
 
             Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
 
-            ' When the seam is straight, the back draws waist to hip rather than waist to hem.
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -1364,9 +1363,9 @@ Module modCollectionsSheathsSkirts
 
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
