@@ -1870,7 +1870,7 @@ Module modCollectionsSheathsSkirts
                     AddLineBP(SideBDartPt, SideBackHem)
                     FilledCircleMarking(BLDartPoint)
                 Else
-                    SideBDartPt.Y = BLDartPoint.Y
+                    SideBDartPt.X = BLDartPoint.X : SideBDartPt.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideBDartPt, SideBackHem)
                     LinePt(SideBDartPt, SideBackHem, LegLength, -dAngle, SideBackHem)
 
