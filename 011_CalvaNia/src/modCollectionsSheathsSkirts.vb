@@ -1913,13 +1913,11 @@ Module modCollectionsSheathsSkirts
                 ' The extension arc is bowed by a point 0.25 toward larger X.
                 dpP0.X = SideBackHem.X + 0.25 : dpP0.Y = SideBackHem.Y
                 AddArcBP(BSideHem, dpP0, SideBackHem)
-                ' gdHemLength is added here before it is reassigned near the end of this sub, so
-                ' this sum uses the value left from before this call, plus gdBHemlineExt.
-                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdHemLength + gdBHemlineExt
+                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdBHemlineExt
 
             Else
                 DrawHemline(BSideHem, SideBackHem)
-                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdHemLength + gdBHemlineExt
+                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdBHemlineExt
             End If
 
             ' The center-back panel is drawn after a GetLayer call with 2.
@@ -1976,9 +1974,9 @@ Module modCollectionsSheathsSkirts
                     CbHem.X = -gdBodyWidth : CbHem.Y = BackFinLength
                     DrawHemline(CbHem, BCenterHem)
 
-                    ' gdHemLength is assigned only on the non-train path and after gdBHemline was
-                    ' already summed above. dpP1 holds whatever the last flare step set.
+                    ' dpP1 holds whatever the last flare step set.
                     gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                    gdBHemline = gdBHemline + gdHemLength
 
                     If udtSetting.SeamAll > 0.0# Then
                         DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, BDartPt1, BCenterHem,
