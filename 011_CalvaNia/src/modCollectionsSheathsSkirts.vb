@@ -1938,7 +1938,7 @@ Module modCollectionsSheathsSkirts
                 BCenterHem.Y = CbHem.Y
                 AddLineBP(BLDartPoint, BCenterHem)
 
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 
                 AddLineBP(WaistLeftDart, BLDartPoint)
 
