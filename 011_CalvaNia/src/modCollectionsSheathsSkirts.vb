@@ -1697,6 +1697,7 @@ Module modCollectionsSheathsSkirts
                 FCenterHem.X = FLDartPoint.X : FCenterHem.Y = FrontFinLength
                 LegLength = LINELENGTH(FLDartPoint, FCenterHem)
                 LinePt(FLDartPoint, FCenterHem, LegLength, -dAngle, FCenterHem)
+                FCenterHem.Y = CfHem.Y
                 AddLineBP(FLDartPoint, FCenterHem)
             Else
 
