@@ -2279,7 +2279,7 @@ Module modSheathSkirts
                 LegLength = LINELENGTH(BLDartPoint, BCenterHem)
                 LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
                 AddLineBP(WaistLeftDart, BLDartPoint)
                 FilledCircleMarking(BLDartPoint)
                 BCenterHem.X = BLDartPoint.X
