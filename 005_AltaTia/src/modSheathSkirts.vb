@@ -2237,14 +2237,11 @@ Module modSheathSkirts
 
 
             End If
-            ' gdHemLength is added into this total before it is reassigned from the center back
-            ' hem below. The front princess flared routine also adds gdHemLength. Each total
-            ' therefore uses the value left by an earlier back drawing, so drawing order changes
-            ' the recorded hemline lengths.
+            ' The center back hem length is added below once it is known.
             dpP1.X = SideBackHem.X + 3
             dpP1.Y = BackFinLength
             DrawHemlineCurve(BSideHem, dpP1, SideBackHem)
-            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt             '8/25/08
+            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt             '8/25/08
 
 
             'Draw the center back side of the pattern
@@ -2304,9 +2301,10 @@ Module modSheathSkirts
             dpP1.X = CbHem.X + 0.25
             dpP1.Y = CbHem.Y
             DrawHemlineCurve(CbHem, dpP1, BCenterHem)
-            ' This is the only place gdHemLength is set. Both princess flared routines read it, so
-            ' the back must be drawn before any front that should include it.
+            ' This is the only place gdHemLength is set. The front princess flared routine reads it,
+            ' so the back must be drawn before any front that should include it.
             gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem) '8/25/08
+            gdBHemline = gdBHemline + gdHemLength
             If udtSetting.SeamAll > 0 Then
                 DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, midWaistPoint, BCenterHem, SideBackHem, BSideHem, BackFinLength)
             End If
