@@ -3018,7 +3018,7 @@ Module modSheathSkirts
             End If
 
             ' LegLength now holds an arc length, which feeds gdBHemline below.
-            LegLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+            LegLength = LENGTHOFARC(BSideHem, dpP1, BCenterHem)
 
             gActiveCAD.SetLayer(-1, 104)
             gActiveCAD.SetColor(-1, colUBack)
