@@ -495,7 +495,7 @@ Module modSheathSkirts
                     If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) Then
                         If (FSideWaist.X < FSideHip.X) Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                        ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, _
@@ -509,7 +509,7 @@ Module modSheathSkirts
                     If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) Then
                         If (FSideWaist.X > FSideHip.X) Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                        ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, dpP1, FSideHip)
