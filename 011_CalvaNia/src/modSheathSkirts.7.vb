@@ -585,7 +585,7 @@ Partial Module modSheathSkirts
                 If FSideWaist.X < FSideHip.X Then
                     Call AddLineBP(FSideWaist, FSideHip)
                 Else
-                    If Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                    If Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                         Call AddLineBP(FSideWaist, FSideHip)
                     Else
                         Call AddArcBP(FSideWaist, dpP1, FSideHip)
