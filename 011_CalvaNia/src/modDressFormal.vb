@@ -376,7 +376,7 @@ Module modDressFormal
 
         dpP0.X = -gdBodyWidth
         dpP0.Y = NeckPt2.Y
-        DrawMarkings(NeckPt, dpP0)
+        DrawMarkings(NeckPt2, dpP0)
 
         dpP0.X = -(gdBodyWidth + 0.25)
         dpP0.Y = NeckPt2.Y + udtSetting.FacingWidth * 2
