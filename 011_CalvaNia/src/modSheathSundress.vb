@@ -420,6 +420,7 @@ Module modSheathSundress
             modDartCalculations.GetFrontDartPoint(FUDartPoint, FLDartPoint)
             modDartCalculations.GetChest(FChest, BChest)
             modDartCalculations.GetWaist(FWaist, BWaist)
+            modDartCalculations.GetHip(FHip, BHip)
 
             HemAllowance = modStructures.udtSetting.SeamAll
             Depth = modStructures.udtMeas.Cf / 3 * 2
