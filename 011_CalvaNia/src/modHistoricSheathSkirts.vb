@@ -1048,11 +1048,7 @@ Module modHistoricSheathSkirts
 			End Select
 
 			Call CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
-			' The centre hem is rounded by CInt, which rounds halves to even. For example,
-			' FinLength 30.4 with CfExtension 0.1 gives -30.5, which becomes -30, while
-			' CfExtension 0.5 gives -30.9, which becomes -31. SideFrontFinLength keeps the
-			' unrounded value, so the two hems can differ.
-			FrontFinLength = CInt(FrontFinLength - udtSetting.CfExtension)
+			FrontFinLength = FrontFinLength - udtSetting.CfExtension
 			
 			SideFrontHem.X = FLDartPoint.X
 			SideFrontHem.Y = FrontFinLength
@@ -1293,8 +1289,7 @@ Module modHistoricSheathSkirts
 			CbHem.Y = CbHem.Y - udtSetting.TrainLength
 
 
-			' CInt rounds halves to even, as for the front.
-			BackFinLength = CInt(BackFinLength - udtSetting.CbExtension)
+			BackFinLength = BackFinLength - udtSetting.CbExtension
 			
 			SideBackHem.X = BLDartPoint.X
 			SideBackHem.Y = BackFinLength
@@ -1512,7 +1507,7 @@ Module modHistoricSheathSkirts
 			gActiveCAD.SetColor(-1, colUSFront)
 			
 			Call CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
-			FrontFinLength = CInt(FrontFinLength - udtSetting.CfExtension)
+			FrontFinLength = FrontFinLength - udtSetting.CfExtension
 			SideFrontHem.X = FLDartPoint.X
 			SideFrontHem.Y = FrontFinLength
 			If SideFrontHem.Y >= FLDartPoint.Y Then FLDartPoint.Y = FLDartPoint.Y + 0.5
