@@ -1,0 +1,93 @@
+Imports CalvaNia
+
+''' <summary>
+''' Sheath skirt pieces drafted on their own from the sheath screen's first style: each seam ends on the
+''' hem it runs to.
+''' </summary>
+Public Class SheathSkirtTests
+
+    Private Shared Function OpenSheaths() As Global.CalvaNia.My.MyProject.MyForms
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSheaths
+        modStartUp.ChangeGarmentType()
+        modGlobals.gActiveCAD.ClearDrawing()
+        modStructures.udtSetting.SeamAll = 0
+        Return oForms
+    End Function
+
+    ''' <summary>The far ends of the lines drawn from a point.</summary>
+    Private Shared Function LineEndsFrom(cad As CADEngine.NET.CADControl, x As Double, y As Double) As List(Of Double())
+        Dim ends As New List(Of Double())
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
+                If Math.Abs(x0 - x) < 0.001 AndAlso Math.Abs(y0 - y) < 0.001 Then ends.Add({x1, y1})
+                If Math.Abs(x1 - x) < 0.001 AndAlso Math.Abs(y1 - y) < 0.001 Then ends.Add({x0, y0})
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Return ends
+    End Function
+
+    ''' <summary>
+    ''' A princess straight skirt back whose hem lies above the back dart end (and so above the hip line):
+    ''' its straight side seam runs from the side waist down to the side hem, not on to the hip line below.
+    ''' </summary>
+    <Fact>
+    Public Sub PrincessStraightSkirtBackSideSeamStopsAtAHemAboveTheDart()
+        Dim oForms = OpenSheaths()
+        modStructures.udtStyle.WaistFit = 1
+        modStructures.udtStyle.TrainStyle = 0
+        modStructures.udtSetting.HipDepth = 8
+        modStructures.udtSetting.LBDartLength = 6
+        modStructures.udtSetting.FinLength = 4
+        Dim dFHip, dBHip As Double
+        modDartCalculations.GetHip(dFHip, dBHip)
+        Dim side, dart, rightLeg, leftLeg As modStructures.Point2d
+        side.X = -(modGlobals.gdBodyWidth - dBHip) + 0.5 : side.Y = 0
+        dart.X = -(modGlobals.gdBodyWidth - 3) : dart.Y = -6
+        rightLeg.X = dart.X + 0.5 : leftLeg.X = dart.X - 0.5
+        modSheathSkirts.SheathPrincessStraightSkirtBack(dart, rightLeg, leftLeg, side, dBHip)
+        Dim ends = LineEndsFrom(modGlobals.gActiveCAD, side.X, side.Y)
+        Assert.NotEmpty(ends)
+        Assert.All(ends, Sub(e) Assert.InRange(e(1), -4.5, -3.5))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = modGlobals.gsFormFlag).Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A princess panel flared skirt back whose flare starts above the back dart end: at each dart end
+    ''' the two panels meeting there flare apart, so their legs end on two different hem points.
+    ''' </summary>
+    <Fact>
+    Public Sub PrincessPanelFlaredSkirtBackPanelsFlareApartAtEachDart()
+        Dim oForms = OpenSheaths()
+        modStructures.udtSetting.HipDepth = 8
+        modStructures.udtSetting.LBDartLength = 6
+        modStructures.udtSetting.FlareDepth = 3
+        modStructures.udtSetting.FinLength = 24
+        modStructures.udtSetting.HemFlare = 2
+        Dim dFHip, dBHip As Double
+        modDartCalculations.GetHip(dFHip, dBHip)
+        Dim side, dart, sideDart, rightLeg, leftLeg, sideRightLeg, sideLeftLeg As modStructures.Point2d
+        side.X = -(modGlobals.gdBodyWidth - dBHip) + 0.5 : side.Y = 0
+        dart.X = -(modGlobals.gdBodyWidth - 3)
+        sideDart.X = -(modGlobals.gdBodyWidth - 6.5)
+        rightLeg.X = dart.X + 0.5 : leftLeg.X = dart.X - 0.5
+        sideRightLeg.X = sideDart.X + 0.5 : sideLeftLeg.X = sideDart.X - 0.5
+        modSheathSkirts.SheathPrincessPanelFlaredSkirtBack(dart, sideDart, leftLeg, rightLeg, sideRightLeg, sideLeftLeg, side, dBHip)
+        For Each x In {dart.X, sideDart.X}
+            Dim legs = LineEndsFrom(modGlobals.gActiveCAD, x, -6).Where(Function(e) e(1) < -20).ToList()
+            Assert.Equal(2, legs.Count)
+            Assert.True(Math.Abs(legs(0)(0) - legs(1)(0)) > 0.1, "both legs from the dart at " & x & " end at " & legs(0)(0))
+        Next
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = modGlobals.gsFormFlag).Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+End Class
