@@ -73,14 +73,14 @@ Partial Module modSheathWaistDarts
 
             Case BodySide.RightSide
                 ' Right side works in negative X and left side in positive X. For FHip = 10, the
-                ' side waist X is -9.25 on the right and 10.75 on the left.
+                ' side waist X is -9.25 on the right and 9.25 on the left.
                 FSideWaist.X = -(FHip - 0.75)
                 FSideWaist.Y = FrontFinLength
                 FSideHip.X = -FHip
                 FSideHip.Y = -udtSetting.HipDepth
 
             Case BodySide.leftside
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = FrontFinLength
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
