@@ -374,7 +374,7 @@ Module modSheathYoked
 		Depth = udtMeas.Cf / 3 * 2
 		CbWaist = Depth + 1 - udtMeas.Cb / 2
 		YokeDepth = udtMeas.Cb - udtSetting.BNeckDepth - udtSetting.BYokeDepth
-		If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 1 / 4
+		If YokeDepth < Depth Then YokeDepth = Depth + 1 / 4
 		PtChk.X = -gdBodyWidth
 		PtChk.Y = YokeDepth
 		BArmDepth.X = -(gdBodyWidth - BChest)
