@@ -233,8 +233,7 @@ Module modDressBodicesYoked
     ''' <summary>
     ''' Draws the yoked back on layer 104, then moves it aside with SeparatePieces. There is no Try
     ''' block, so exceptions reach the caller. BWaist, BustAdj and FrontFinLength are not refreshed
-    ''' here and keep their values from the last front draft. BArmDepth is read in the yoke clamp
-    ''' before this routine sets it, so the clamp uses the value left by the previous draft.
+    ''' here and keep their values from the last front draft.
     ''' </summary>
     Friend Sub DressYokedBack()
         Dim Ease As Double = 0
@@ -263,9 +262,9 @@ Module modDressBodicesYoked
         'Set Yoke Depth
         YokeDepth = udtMeas.Cb - udtSetting.BNeckDepth - (udtSetting.BYokeDepth)
         ' YokeDepth is Cb - BNeckDepth - BYokeDepth, for example 16 - 1 - 7 = 8. It is never left
-        ' smaller than BArmDepth.Y: with BArmDepth.Y at 9, the yoke moves to 9.25.
-        If YokeDepth < BArmDepth.Y Then
-            YokeDepth = BArmDepth.Y + 0.25
+        ' smaller than the arm depth Depth: with Depth at 9, the yoke moves to 9.25.
+        If YokeDepth < Depth Then
+            YokeDepth = Depth + 0.25
         End If
 
         Select Case udtStyle.ULength
