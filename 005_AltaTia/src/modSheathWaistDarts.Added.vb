@@ -58,7 +58,7 @@ Partial Module modSheathWaistDarts
                 FSideHip.X = -FHip
                 FSideHip.Y = -udtSetting.HipDepth
             Case 1
-                FSideWaist.X = (FHip + 0.75) 'FRONT WAIST POINT
+                FSideWaist.X = (FHip - 0.75) 'FRONT WAIST POINT
                 FSideWaist.Y = FrontFinLength 'FRACTIONAL WAIST HEIGHT
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth

@@ -1016,7 +1016,7 @@ Friend Module modSheathWaistDarts
                 FSideHip.X = -FHip
                 FSideHip.Y = -udtSetting.HipDepth
             Case 1
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = FrontFinLength
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
@@ -1874,7 +1874,7 @@ Friend Module modSheathWaistDarts
                 FSideHip.X = -FHip
                 FSideHip.Y = -udtSetting.HipDepth
             Case 1
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = 0
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
@@ -2118,7 +2118,7 @@ Friend Module modSheathWaistDarts
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
         'Waist Front Side Third Point
-        FSideWaist.X = FHip + 0.75
+        FSideWaist.X = FHip - 0.75
         FSideWaist.Y = FrontFinLength
         FSideHip.X = FHip
         FSideHip.Y = -udtSetting.HipDepth
