@@ -2180,7 +2180,7 @@ Friend Module modSheathWaistDarts
             End Select
             FUDartPoint.X = FUDartPoint.X + 2.25
             FUDartPoint.Y = FUDartPoint.Y - udtSetting.UFDartLength - 1
-            FLDartPoint.X = FUDartPoint.X + 2.25
+            FLDartPoint.X = FUDartPoint.X
             FLDartPoint.Y = -udtSetting.LFDartLength
             LegLength = LINELENGTH(FUDartPoint, FUDartPoint)
             LinePt(FUDartPoint, FUDartPoint, LegLength, dAngle, FUDartPoint)
