@@ -3234,7 +3234,7 @@ Friend Module modSheathWaistDarts
         Call GetHip(FHip, BHip)
         'Waist Front Side Third Point
         FSideWaist.X = -(FHip - 0.75)
-        FSideWaist.Y = udtSetting.FinLength
+        FSideWaist.Y = CfWaistPt.Y
         FSideHip.X = -FHip
         FSideHip.Y = CfWaistPt.Y - udtSetting.HipDepth
 
