@@ -1182,6 +1182,8 @@ Friend Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - FDartaAdj
                         FUDartPoint.X = FLDartPoint.X - FDartaAdj
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt1.X - FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt1.X - FDartaAdj
                     Case 1
                         WaistLeftDart.X = WaistLeftDart.X + FDartaAdj
                         WaistRightDart.X = WaistRightDart.X + FDartaAdj
@@ -1191,6 +1193,8 @@ Friend Module modSheathWaistDarts
                         gdpLeftDartInt2.X = gdpLeftDartInt1.X + FDartaAdj
                         gdpRightDartInt2.X = gdpRightDartInt1.X + FDartaAdj
                 End Select
+                gdpLeftDartInt2.Y = gdpLeftDartInt1.Y
+                gdpRightDartInt2.Y = gdpRightDartInt1.Y
                 'Two Dart Legs
                 FdpP3.X = FUDartPoint.X + (FDartDistance / 2)
                 FdpP3.Y = FUDartPoint.Y
@@ -1251,14 +1255,16 @@ Friend Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - FDartaAdj
                         FUDartPoint.X = FLDartPoint.X - FDartaAdj
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X - FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X - FDartaAdj
                     Case 1
                         WaistLeftDart.X = WaistLeftDart.X + FDartaAdj
                         WaistRightDart.X = WaistRightDart.X + FDartaAdj
                         FUDartPoint.X = FLDartPoint.X + FDartaAdj
                         FLDartPoint.X = FLDartPoint.X + FDartaAdj
                         'New Dart Settings for Left Sides
-                        gdpLeftDartInt2.X = gdpLeftDartInt1.X + FDartaAdj
-                        gdpRightDartInt2.X = gdpRightDartInt1.X + FDartaAdj
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X + FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X + FDartaAdj
                 End Select
                 'Two Dart Legs
                 FdpP3.X = FUDartPoint.X + (FDartDistance / 2)
@@ -1319,14 +1325,16 @@ Friend Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - FDartaAdj
                         FUDartPoint.X = FLDartPoint.X - FDartaAdj
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X - FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X - FDartaAdj
                     Case 1
                         WaistLeftDart.X = WaistLeftDart.X + FDartaAdj
                         WaistRightDart.X = WaistRightDart.X + FDartaAdj
                         FUDartPoint.X = FLDartPoint.X + FDartaAdj
                         FLDartPoint.X = FLDartPoint.X + FDartaAdj
                         'New Dart Settings for Left Sides
-                        gdpLeftDartInt2.X = gdpLeftDartInt1.X + FDartaAdj
-                        gdpRightDartInt2.X = gdpRightDartInt1.X + FDartaAdj
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X + FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X + FDartaAdj
                 End Select
                 'Two Dart Legs
                 FdpP3.X = FUDartPoint.X + (FDartDistance / 2)
