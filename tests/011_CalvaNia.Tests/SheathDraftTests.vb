@@ -1,0 +1,67 @@
+Imports System.Reflection
+Imports CalvaNia
+
+''' <summary>
+''' Sheath pieces drafted from the sample chart: the Belted sheath's diamond belt and the yoked
+''' sheath back.
+''' </summary>
+Public Class SheathDraftTests
+
+    ''' <summary>Opens the sample chart on sheaths, with no seam allowance, on a fresh CAD view.</summary>
+    Private Shared Sub OpenSheaths()
+        SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSheaths
+        modStartUp.ChangeGarmentType()
+        modStructures.udtSetting.SeamAll = 0
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+    End Sub
+
+    <Fact>
+    Public Sub DiamondBeltEdgesAreShortCurves()
+        OpenSheaths()
+        ' The Belted style drafts its front, then the belt on the chest that front took.
+        modSheathsPleated.SheathBeltedFront()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modSheathsPleated.DiamondBelt()
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, iArcs As Integer = 0
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim cx, cy, r, a0, span As Double
+            If cad.GetLayer(h) = 143 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) Then
+                iArcs += 1
+                ' Each belt edge bows gently from centre front to the side, far from a circle.
+                Assert.InRange(Math.Abs(span), 0, Math.PI / 2)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(2, iArcs)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub YokedBackKeepsItsYokeBelowTheArmholeOnAFirstDraft()
+        OpenSheaths()
+        ' A first draft: no earlier back has left an arm depth in the module.
+        GetType(modSheathYoked).GetField("BArmDepth", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, New modStructures.Point2d())
+        ' A yoke asked for far down the back, below the armhole depth (two thirds of Cf).
+        modStructures.udtSetting.BYokeDepth = modStructures.udtMeas.Cb
+        Dim dDepth As Double = modStructures.udtMeas.Cf / 3 * 2
+        modSheathYoked.SheathYokedBack()
+        ' The yoke seam runs level from the armhole to centre back, just above the armhole depth,
+        ' on the back as it was moved aside.
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, dYoke As Double = Double.NaN
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            cad.GetPoint(h, 0, x0, y0) : cad.GetPoint(h, 1, x1, y1)
+            If cad.GetLayer(h) = 104 AndAlso cad.GetKind(h) = 1 AndAlso Math.Abs(y1 - y0) < 0.001 AndAlso Math.Abs(x1 + modGlobals.gdBodyWidth - modGlobals.gdSloperXOffset) < 0.001 Then dYoke = y1 - modGlobals.gdSloperYOffset
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(dDepth + 0.25, dYoke, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+End Class
