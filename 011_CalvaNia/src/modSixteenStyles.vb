@@ -411,8 +411,8 @@ Module modSixteenStyles
         ' Slides BArmDepth along the side seam so the back side seam has the same length as the
         ' front's gdFSideseamLength. That length is only set if SixteenKirtlePrincessBodiceFront
         ' ran first.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.Y -= udtSetting.Blousing
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         'Armhole and shoulder lines
         ShoulderPt.X = gdpBShldPt.X
