@@ -466,4 +466,45 @@ Public Class DesignTests
         Assert.Equal(1, texts)
     End Sub
 
+    ''' <summary>
+    ''' The Casual shirt sheath with a waist fit other than fitted (1) or straight (2): its skirt hangs from each piece's own side,
+    ''' so neither piece spans more than the half body width the two share (the hip width was taken negative, so the skirt's
+    ''' side ran out past the centre front and past the centre back).
+    ''' </summary>
+    <Fact>
+    Public Sub CasualShirtSheathHangsItsSkirtFromEachPiecesSide()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSheaths
+        modStartUp.ChangeGarmentType()
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtStyle.WaistFit = 3
+        modStructures.udtStyle.HemShape = 1
+        modStructures.udtStyle.HemlineSweep = 1
+        modShirtStyles.CasualShirtFront()
+        Dim xMin As New Dictionary(Of Integer, Double), xMax As New Dictionary(Of Integer, Double)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            Dim l = cad.GetLayer(h)
+            If cad.GetTextString(h) = "" AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then
+                xMin(l) = Math.Min(If(xMin.ContainsKey(l), xMin(l), Double.MaxValue), x1)
+                xMax(l) = Math.Max(If(xMax.ContainsKey(l), xMax(l), Double.MinValue), x2)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Dim dChest = modGlobals.gdFrontChest
+        Assert.Equal(dChest, modGlobals.gdFrontHip)
+        Assert.Equal(modGlobals.gdBackChest, modGlobals.gdBackHip)
+        ' Front and back share the half body width: neither piece spans it.
+        Assert.InRange(xMax(lyUFront) - xMin(lyUFront), dChest, modGlobals.gdBodyWidth)
+        Assert.InRange(xMax(lyUBack) - xMin(lyUBack), modGlobals.gdBackChest, modGlobals.gdBodyWidth)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmSheaths").Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
