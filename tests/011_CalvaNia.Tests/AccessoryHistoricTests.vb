@@ -105,4 +105,27 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The 16th century late gown's princess bodice with blousing: the front's side seam takes the
+    ''' blousing below its waist, and the back's, matched to the front's length, does the same, so the
+    ''' back arm depth stays where it is without blousing (not raised by it).
+    ''' </summary>
+    <Fact>
+    Public Sub SixteenthCenturyPrincessBackTakesTheBlousingBelowItsWaist()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        oForms.frmHistoric.btnPMB02.PerformClick()
+        Dim dArmDepth As New List(Of Double)
+        For Each dBlousing In {0.0, 2.0}
+            modGlobals.gActiveCAD.ClearDrawing()
+            modStructures.udtSetting.Blousing = dBlousing
+            modSixteenStyles.SixteenKirtlePrincessBodiceFront()
+            modSixteenStyles.SixteenKirtlePrincessBodiceBack()
+            dArmDepth.Add(modGlobals.gdpBArmDepth.Y)
+        Next
+        Assert.InRange(dArmDepth(1) - dArmDepth(0), -0.25, 0.25)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
