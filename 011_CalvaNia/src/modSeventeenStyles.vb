@@ -1137,8 +1137,8 @@ Module modSeventeenStyles
         BSideWaist.X = -(gdBodyWidth - BWaist)
         BSideWaist.Y = 0
         CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
