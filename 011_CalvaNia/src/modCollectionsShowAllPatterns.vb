@@ -128,6 +128,7 @@ Module modCollectionsShowAllPatterns
 
       ActualFilename = gsDrawingsPath & "Historic\AccessoriesSymbols.las"
       ReturnVal = CAD2.LoadDXFDefs(ActualFilename)
+      ReturnVal = CAD3.LoadDXFDefs(ActualFilename)
 
       Select Case udtStyle.CollectionName
         Case "PMB01-C"
