@@ -861,8 +861,8 @@ Partial Module modSkirtClosures
 		' BExtension is forced to 0 and GetExtensions is not called. The closure 6 extension lines
 		' therefore sit at X = -gdBodyWidth.
 		BExtension = 0
-		' Casing is cleared for every waist style except 3 and for "Pull On". For waist style 3
-		' with any other style it keeps the value left in the module field.
+		' Casing starts at 0 for every waist style and style. Only "Paper Bag" sets it below.
+		Casing = 0
 		If udtStyle.LWaist <> 3 Then
 			Casing = 0
 		End If
@@ -1365,9 +1365,10 @@ Partial Module modSkirtClosures
 						dpP0.Y = CfWaistPt.Y
 						dpP1.X = FExtension
 						dpP1.Y = CfWaistPt.Y - 0.25
-                        ' FSideHem is not assigned anywhere in EmpireFrontSeams. This arc
-                        ' therefore ends at whatever point SkirtFrontSeams last stored in the
-                        ' module field.
+                        ' The side hem point is placed at -FHip on Y = 0, as in SkirtFrontSeams.
+                        GetHip(FHip, 0)
+                        FSideHem.X = -FHip
+                        FSideHem.Y = 0
                         AddArcBP(dpP0, dpP1, FSideHem)
                     Case 5
                         Dim FlareLineSegment As Double = 0
@@ -1484,7 +1485,7 @@ Partial Module modSkirtClosures
 	                            Else
 	                                If udtStyle.HemlineTreatment > 0 And udtStyleText.HemlineTreatment <> "Godets" Then
 	                                    dpP1.X = 0
-	                                    dpP1.Y = CfHem.Y - udtSetting.CfExtension + udtSetting.SeamAll
+	                                    dpP1.Y = CfHem.Y - udtSetting.CfExtension - udtSetting.SeamAll
 	                                    DrawHemlineSeam(CfHem, dpP1)
 	                                Else
 	                                    dpP1.X = 0
@@ -1592,7 +1593,7 @@ Partial Module modSkirtClosures
 				Case Else
 					Select Case udtStyle.HemShape
 						Case 1
-							If udtStyle.HemlineTreatment > 0 And udtStyleText.HemShape <> "Godets" Then
+							If udtStyle.HemlineTreatment > 0 And udtStyleText.HemlineTreatment <> "Godets" Then
 								HemAllowance = udtSetting.SeamAll
 							Else
 								HemAllowance = udtSetting.HemWidth
@@ -1715,12 +1716,12 @@ Partial Module modSkirtClosures
 									dpP0.Y = CbHem.Y
 									dpP1.X = -(gdBodyWidth + udtSetting.PleatWidth + udtSetting.SeamAll)
 									dpP1.Y = CbHem.Y - (udtSetting.CbExtension + HemAllowance)
-									DrawHemline(dpP0, dpP1)
+									DrawHemlineSeam(dpP0, dpP1)
 									dpP0.X = CbHem.X
 									dpP0.Y = CbHem.Y - (udtSetting.CbExtension + HemAllowance)
 									dpP1.X = -(gdBodyWidth + udtSetting.PleatWidth + udtSetting.SeamAll)
 									dpP1.Y = CbHem.Y - (udtSetting.CbExtension + HemAllowance)
-									DrawHemline(dpP0, dpP1)
+									DrawHemlineSeam(dpP0, dpP1)
 								End If
 							End If
 						Else
