@@ -1006,9 +1006,9 @@ Partial Module modSkirtStyles
             Case 3, 16
                 Select Case udtStyle.ULength
                     Case 3
-                        ' Empire uses the sum of both empire waist lengths instead of a quarter
+                        ' Empire uses half the sum of both empire waist lengths instead of a quarter
                         ' circumference, and lengthens the piece by RaiseWaist.
-                        FWaist = gdEmpireFWaistLength + gdEmpireBWaistLength
+                        FWaist = (gdEmpireFWaistLength + gdEmpireBWaistLength) / 2
                         dFinLen = udtSetting.SkirtFinLength + udtSetting.RaiseWaist
                     Case Else
                         FWaist = (udtMeas.WaistCir + udtSetting.WaistEase) / 4
@@ -2214,7 +2214,7 @@ Partial Module modSkirtStyles
 
             'display the styling on the screen
             dpP0.X = CbWaistPt.X + 4
-            dpP0.Y = CfWaistPt.Y - 4
+            dpP0.Y = CbWaistPt.Y - 4
             gsPieceName = "Skirt Back"
             Call DrawText(dpP0, eGarmentPieces.Skirt_Back)
 
