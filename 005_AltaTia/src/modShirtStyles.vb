@@ -554,7 +554,7 @@ Module modShirtStyles
         'add filled rectangle marking to BSideWaist
         FilledRectangleMarking(BSideWaist)
         If udtStyle.BKickPleat = True Then
-            DrawBackKickPleat(FrontFinLength)
+            DrawBackKickPleat(BackFinLength)
         End If
         dpP0.X = -(gdBodyWidth - 2)
         dpP0.Y = Depth
