@@ -490,8 +490,8 @@ Module modDressDolman
         ' The front princess stores gdFSideseamLength. Placing BArmDepth that far from the side
         ' waist, along the existing side line, makes the back side seam the same length as the
         ' front. The front must be drafted first.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
 
         gActiveCAD.SetLayer(-1, 104)
@@ -1115,8 +1115,8 @@ Module modDressDolman
         CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         ' BArmDepth is moved so the back side seam matches the gdFSideseamLength measured on the
         ' front princess piece. This relies on the front routine having run.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
 
         gActiveCAD.SetLayer(-1, 104)
