@@ -438,9 +438,9 @@ Friend Module modDressHalters
         BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
 
         Call CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
-        Call Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+        Call Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         CbNeckPt.X = -gdBodyWidth
         ' The halter back top is straight across at dart-point height, from the centre back to the
