@@ -2076,13 +2076,13 @@ Module modDecoDressSkirts
         Select Case udtStyle.NumTiers
             Case 1
                 bReturnVal = gActiveCAD.Last(glEHandle0)
-                Call SetNumCopiesXData(glEHandle0, 5)
+                Call SetNumCopiesXData(glEHandle0, 2)
             Case 2
                 bReturnVal = gActiveCAD.Last(glEHandle0)
-                Call SetNumCopiesXData(glEHandle0, 6)
+                Call SetNumCopiesXData(glEHandle0, 3)
             Case 3
                 bReturnVal = gActiveCAD.Last(glEHandle0)
-                Call SetNumCopiesXData(glEHandle0, 7)
+                Call SetNumCopiesXData(glEHandle0, 4)
         End Select
 
         Call AddLineBP(BSideWaist, FinTopRight)
