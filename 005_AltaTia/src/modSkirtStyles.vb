@@ -592,7 +592,7 @@ Partial Module modSkirtStyles
             AddArcBP(dpP1, P0, CE)
 
             If udtStyleText.LStyle = "Yoked" Then
-                LegLength = LENGTHOFARC(dpP1, P0, dpP2)
+                LegLength = LENGTHOFARC(dpP1, P0, CE)
                 LocatePtArc(dpP1, P0, CE, LegLength / 2, dpP0)
             End If
 
