@@ -5034,13 +5034,13 @@ Partial Module modSkirtStyles
             Select Case udtStyle.NumTiers
                 Case 1
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 5)
+                    SetNumCopiesXData(glEHandle0, 2)
                 Case 2
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 6)
+                    SetNumCopiesXData(glEHandle0, 3)
                 Case 3
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 7)
+                    SetNumCopiesXData(glEHandle0, 4)
             End Select
 
             AddLineBP(BSideWaist, P2)
