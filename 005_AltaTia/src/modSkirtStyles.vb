@@ -3249,12 +3249,8 @@ Partial Module modSkirtStyles
             ' FSideHip.X.
             gdFHemline = LINELENGTH(FSideHem, dpP1)
 
-            ' With no seam allowance, both the waist extension and the seam pass are skipped.
+            ' With no seam allowance, the seam pass is skipped.
             If udtSetting.SeamAll > 0 Then
-                'Mark the waist seam allowance.
-                dpP0.X = CfWaistPt.X
-                dpP0.Y = CfWaistPt.Y + udtSetting.SeamAll
-                DrawCF(CfWaistPt, dpP0)
                 AddSeams(108, colLFront, True)
             End If
 
