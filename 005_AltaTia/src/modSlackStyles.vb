@@ -3351,7 +3351,7 @@ Partial Module modSlackStyles
 		
 		'UPGRADE_WARNING: Couldn't resolve default property of object udtMeas.SeatedFigure. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		If udtMeas.SeatedFigure Then
-			Call DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
+			Call DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
 		End If
 		
 		'UPGRADE_WARNING: Couldn't resolve default property of object udtSetting.SeamAll. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
