@@ -2196,15 +2196,17 @@ Partial Module modSlackStyles
             End If
 
 
-            ' If ULength is neither 1 nor 2, dpP0 keeps the Side Front text position set above.
             If giGarmentType = 5 Then
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = 0
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
 
                 SeparatePieces(108, dpP0)
@@ -2214,12 +2216,15 @@ Partial Module modSlackStyles
 
             If giGarmentType = 5 Then
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = -3
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.X = -3
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = -3
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
             Else
                 ' Outside garment type 5, the Front layer is not separated and only the Side Front
@@ -2387,21 +2392,27 @@ Partial Module modSlackStyles
         Select Case giGarmentType
             Case 5
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X - 3.0#
                         dpP0.Y = -(CfWaistPt.Y + 3.0#)
                     Case 2
                         dpP0.X = FSideHip.X - 3.0#
                         dpP0.Y = -(CfWaistPt.Y + 7.0#)
+                    Case Else
+                        dpP0.X = FSideHip.X - 3.0#
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
                 SeparatePieces(112, dpP0)
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 3.0#)
                     Case 2
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 7.0#)
+                    Case Else
+                        dpP0.X = FSideHip.X
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
                 SeparatePieces(113, dpP0)
             Case Else
