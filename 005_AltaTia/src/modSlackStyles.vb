@@ -714,8 +714,8 @@ Partial Module modSlackStyles
             LegLength = LINELENGTH(BSideHip, BSideWaist)
             LinePt(BSideHip, BSideWaist, LegLength, -dAngle, BSideWaist)
 
-            AddLineBP(CbWaistPt, BSideWaist)
-            gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
+            AddArcBP(CbWaistPt, dpP1, BSideWaist)
+            gdBWaistLength = LENGTHOFARC(CbWaistPt, dpP1, BSideWaist)
 
             Select Case udtStyle.LClosure
                 Case 21
