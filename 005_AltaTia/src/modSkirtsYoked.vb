@@ -1296,8 +1296,7 @@ Module modSkirtsYoked
                     Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
             End Select
 
-            ' This routine does not recompute the hem. CfHem is the module-level value set by the
-            ' last routine that assigned it.
+            Call GetSkirtYokeFrontHemline(CfWaistPt, CfHem, FSideHem)
             Call SkirtYokeFrontSeams(CfWaistPt, CfHem)
 
             ' The side hip point moves to hem level, so the yoke bottom is one straight line at
@@ -1390,8 +1389,11 @@ Module modSkirtsYoked
                 Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
         End Select
 
+        Call GetSkirtYokeBackHemline(CbWaistPt, CbHem, BSideHem)
         Call CalcTwoBackSkirtDartPoints(RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2)
         Call SkirtYokeBackSeams(CbWaistPt, CbHem)
+        ' The side hip point moves to hem level, as on the front.
+        BSideHip.Y = CbHem.Y
 
         ThisPoint.X = CbWaistPt.X + BCwd
         ' The arc midpoint drops 0.05 here, where other routines use 0.01, to keep the three waist
