@@ -311,10 +311,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
@@ -529,10 +529,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)

@@ -132,9 +132,9 @@ Partial Module modSlackStyles
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4
                         'paper bag and loose fit
-                        dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir 'knee line
+                        dpP0.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir 'knee line
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir 'knee line
+                        dpP1.X = FSideHip.X + FGrain + FHem / 2 - udtSetting.KneeCir 'knee line
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
