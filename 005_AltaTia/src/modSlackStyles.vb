@@ -420,9 +420,9 @@ Partial Module modSlackStyles
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4
                         'paper bag and loose fit
-                        dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir 'knee line
+                        dpP0.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir 'knee line
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir 'knee line
+                        dpP1.X = FSideHip.X + FGrain + FHem / 2 - udtSetting.KneeCir 'knee line
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
@@ -646,10 +646,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
@@ -1977,10 +1977,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
@@ -2885,10 +2885,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
