@@ -507,4 +507,100 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>Opens the skirts screen, which drafts its first style, and starts a fresh CAD view.</summary>
+    Private Shared Sub OpenSkirts()
+        SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSkirts
+        modStartUp.ChangeGarmentType()
+        modStructures.udtSetting.SeamAll = 0
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+    End Sub
+
+    ''' <summary>The height from the lowest to the highest end of the lines on a layer.</summary>
+    Private Shared Function LineDepth(iLayer As Integer) As Double
+        Dim cad = modGlobals.gActiveCAD
+        Dim dLow As Double = Double.MaxValue, dHigh As Double = Double.MinValue
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetLayer(h) = iLayer AndAlso cad.GetKind(h) = 1 Then
+                For i = 0 To 1
+                    Dim x, y As Double
+                    cad.GetPoint(h, i, x, y)
+                    dLow = Math.Min(dLow, y) : dHigh = Math.Max(dHigh, y)
+                Next
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Return dHigh - dLow
+    End Function
+
+    ''' <summary>
+    ''' The elastic yoke skirt: the yoke front and back each reach the yoke depth less its centre
+    ''' drop, the back's lower edge level with the end of its centre back.
+    ''' </summary>
+    <Fact>
+    Public Sub ElasticYokeFrontAndBackReachTheYokeDepth()
+        OpenSkirts()
+        ' Waist 4 pairs the elastic yoke front with its elastic back.
+        modStructures.udtStyle.LWaist = 4
+        modStructures.udtStyle.LClosure = 1
+        modSkirtsYoked.DartedSkirtElasticYokeFront()
+        With modStructures.udtSetting
+            Assert.Equal(.LYokeDepth - .CfDrop, LineDepth(lyYFront), 6)
+            Assert.Equal(.LYokeDepth - .CbDrop, LineDepth(lyYBack), 6)
+        End With
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    ''' <summary>The extents (left, bottom, right, top) of the entities on each layer.</summary>
+    Private Shared Function LayerExtents() As Dictionary(Of Integer, Double())
+        Dim cad = modGlobals.gActiveCAD
+        Dim ext As New Dictionary(Of Integer, Double())
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            If cad.GetEntityExtents(h, x1, y1, x2, y2) Then
+                Dim e As Double() = Nothing
+                If ext.TryGetValue(cad.GetLayer(h), e) Then
+                    ext(cad.GetLayer(h)) = {Math.Min(e(0), x1), Math.Min(e(1), y1), Math.Max(e(2), x2), Math.Max(e(3), y2)}
+                Else
+                    ext(cad.GetLayer(h)) = {x1, y1, x2, y2}
+                End If
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Return ext
+    End Function
+
+    ''' <summary>
+    ''' A jumpsuit's princess seam pants: with no waistline (upper length 0) the four panels move as
+    ''' for a waist length (1), only 3 less far down; with upper length 3 they move as for 1.
+    ''' </summary>
+    <Fact>
+    Public Sub JumpsuitPrincessPantPanelsMoveForEachUpperLength()
+        SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eJumpsuits
+        modStartUp.ChangeGarmentType()
+        modStructures.udtSetting.SeamAll = 0
+        Dim drafts As New Dictionary(Of Integer, Dictionary(Of Integer, Double()))
+        For Each iLength In {1, 0, 3}
+            modStructures.udtStyle.ULength = iLength
+            modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+            modSlackStyles.PrincessSeamPantFront()
+            modSlackStyles.PrincessSeamPantBack()
+            drafts(iLength) = LayerExtents()
+        Next
+        For Each iLayer In {lyLFront, lyLSFront, lyLBack, lyLSBack}
+            For k = 0 To 3
+                Assert.Equal(drafts(1)(iLayer)(k) + If(k Mod 2 = 1, 3, 0), drafts(0)(iLayer)(k), 6)
+                Assert.Equal(drafts(1)(iLayer)(k), drafts(3)(iLayer)(k), 6)
+            Next
+        Next
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class
