@@ -166,6 +166,7 @@ Partial Module modSleeves
                             AddLineBP(FUarmPt, FElbowPt)
                             AddLineBP(BUArmPt, BElbowPt)
                             Locate(BWristPt, FWristPt, 2, cPt)
+                            Locate(BWristPt, FWristPt, 2, iPt)
 
                             bPt.X = BElbowPt.X + 2
                             bPt.Y = BElbowPt.Y
@@ -183,6 +184,8 @@ Partial Module modSleeves
                             AddLineBP(FElbowPt, FWristPt)
                             LegLength = LINELENGTH(bPt, cPt)
                             LinePt(bPt, cPt, LegLength, -Ang, cPt)
+                            LegLength = LINELENGTH(bPt, iPt)
+                            LinePt(bPt, iPt, LegLength, Ang, iPt)
 
                             Locate(iPt, bPt, 2, P1)
                             Locate(cPt, bPt, 2, P2)
