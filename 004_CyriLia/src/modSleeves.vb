@@ -7656,6 +7656,7 @@ Module modSleeves
                             AddLineBP(FUarmPt, FElbowPt)
                             AddLineBP(BUArmPt, BElbowPt)
                             Locate(BWristPt, FWristPt, 2, cPt)
+                            Locate(BWristPt, FWristPt, 2, iPt)
 
                             bPt.X = BElbowPt.X + 2
                             bPt.Y = BElbowPt.Y
@@ -7671,8 +7672,10 @@ Module modSleeves
                             LegLength = LINELENGTH(bPt, FWristPt)
                             LinePt(bPt, FWristPt, LegLength, Ang, FWristPt)
                             AddLineBP(FElbowPt, FWristPt)
-                            LegLength = LINELENGTH(bPt, FWristPt)
+                            LegLength = LINELENGTH(bPt, cPt)
                             LinePt(bPt, cPt, LegLength, -Ang, cPt)
+                            LegLength = LINELENGTH(bPt, iPt)
+                            LinePt(bPt, iPt, LegLength, Ang, iPt)
 
                             Locate(iPt, bPt, 2, P1)
                             Locate(cPt, bPt, 2, P2)
