@@ -8186,6 +8186,7 @@ Module modSleeves
                             'DOLMAN
                             '==========================================
                             Locate(BWristPt, FWristPt, 2, p2)
+                            Locate(BWristPt, FWristPt, 2, pt5)
                             p4.X = BElbowPt.X + 2
                             p4.Y = BElbowPt.Y
                             dpP1.X = p4.X
@@ -8204,8 +8205,10 @@ Module modSleeves
                             AddLineBP(p7, FWristPt)
                             AddLineBP(p7, p6)
 
-                            LegLength = LINELENGTH(p4, FWristPt)
+                            LegLength = LINELENGTH(p4, p2)
                             LinePt(p4, p2, LegLength, -Angle, p2)
+                            LegLength = LINELENGTH(p4, pt5)
+                            LinePt(p4, pt5, LegLength, Angle, pt5)
                             Locate(pt5, p4, 2, P1)
                             Locate(p2, p4, 2, P2)
                             AddLineBP(P1, P2)
