@@ -7976,10 +7976,10 @@ Module modSleeves
                     dpP1.X = BWristPt.X
                     dpP1.Y = BWristPt.Y + 0.25
                     LocatePtArc(BWristPt, dpP1, BUArmPt, udtSetting.FacingWidth, p6)
+                    AddArcBP(p6, dpP1, BWristPt)
                     dpP1.X = FWristPt.X
                     dpP1.Y = FWristPt.Y + 0.25
                     LocatePtArc(FWristPt, dpP1, FUarmPt, udtSetting.FacingWidth, p7)
-                    AddArcBP(p6, dpP1, BWristPt)
                     AddArcBP(p7, dpP1, FWristPt)
                     AddLineBP(BWristPt, FWristPt)
             End Select
