@@ -4267,6 +4267,13 @@ Module modSleeves
             FBicep = Math.Sqrt(FCapline ^ 2 - Cap ^ 2)
             Bicep = BBicep + FBicep
 
+            ' The elbow never exceeds the measured bicep less 0.125.
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - 0.125
+            Else
+                Elbow = Bicep - 0.25
+            End If
+
             FElbow = udtSetting.SleeveElbowCir / 2
             BElbow = udtSetting.SleeveElbowCir / 2
 
