@@ -4565,6 +4565,7 @@ Module modSleeves
                 FilledCircleMarking(P0)
             End If
             'Marking the Grainline on the Sleeve
+            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = (BWristPt.Y) + 1
             dpP1.X = -CapDiff
@@ -4572,7 +4573,6 @@ Module modSleeves
             DrawGrainline(dpP0, dpP1)
 
             'Adding Front and Back Front Hem Notch
-            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = SlvLength
             dpP1.X = -CapDiff
