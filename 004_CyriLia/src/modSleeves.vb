@@ -4169,7 +4169,7 @@ Module modSleeves
         Try
             gbShirtSleeve = False
 
-            Dim SlvLen As Integer = 0
+            Dim SlvLen As Double = 0
             Dim BSleeveCir As Double = 0
 
             gActiveCAD.SetLayer(-1, 119)
