@@ -293,7 +293,7 @@ Module modSleeveCuffs
         AddArcBP(P6, P0, P7)
         dpP0.X = 2
         dpP0.Y = CuffWidth - 0.25
-        gsPieceName = "Stand Out Cuff"
+        gsPieceName = "Petal Cuff"
         DrawText(dpP0, 124)
         If udtSetting.SeamAll > 0 Then
             AddSeams(124, colCuff, 0)
