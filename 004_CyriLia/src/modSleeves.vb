@@ -5727,7 +5727,7 @@ Module modSleeves
 			P0.X = Cap3.X - 4
 			P0.Y = Cap3.Y
 			AddLineBP(Cap1, P0)
-			BCap2 = LINELENGTH(Cap1, Cap3)
+			BCap2 = LINELENGTH(Cap1, P0)
 			' The notch distance is gdBArmBot less the arc BCap1 already used, so it counts on
 			' from the end of the underarm arc.
 			Locate(Cap1, P0, gdBArmBot - BCap1, dpP0)
@@ -5768,7 +5768,7 @@ Module modSleeves
 			P1.X = Cap5.X + 4
 			P1.Y = Cap5.Y
 			AddLineBP(Cap4, P1)
-			FCap2 = LINELENGTH(Cap4, Cap5)
+			FCap2 = LINELENGTH(Cap4, P1)
 			dpP1.X = FUarmPt.X - 0.25
 			dpP1.Y = FUarmPt.Y
 			AddArcBP(Cap4, dpP1, FUarmPt)
