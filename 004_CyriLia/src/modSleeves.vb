@@ -689,6 +689,8 @@ Module modSleeves
 			Locate(MidPt, BNo, ShldElbow, BNo)
 			Locate(BNo, MidPt, udtSetting.SleeveHemCir / 2, P0)
 			LinePt(BNo, P0, udtSetting.SleeveHemCir / 2, gdRAngle, BWristPt)
+			LegLength = LineLength(BUArmPt, BElbowPt)
+			LegLength = LegLength + LineLength(BElbowPt, BWristPt)
 
 			Locate(BNo, MidPt, -(udtSetting.SleeveLength - LegLength), BNo)
 
