@@ -8442,7 +8442,7 @@ Module modSleeves
 							If udtStyleText.SleeveHemShape = "Straight" Or udtStyleText.UStyle = "Side Placket" Then
 								Call AddLineBP(BWristPt, FWristPt)
 							End If
-							Call DrawShirtSleeveHem()
+							If udtStyleText.SleeveHemShape = "Straight" Then Call DrawShirtSleeveHem()
 						End If
 						
 						If udtStyleText.SleeveHemShape = "Straight" And udtStyleText.UStyle <> "Side Placket" Then Call AddSleeveHem(FWristPt, BWristPt, udtSetting.SleeveHemWidth)
