@@ -8638,13 +8638,13 @@ Module modSleeves
 					
 					dArcLen = LENGTHOFARC((BWristPt), (dpP1), (dpP2))
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 2, HemPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 2, HemPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3, ReversePt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3, ReversePt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 1.5, RectTopLeftPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 1.5, RectTopLeftPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3.5, RectBotRightPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3.5, RectBotRightPt)
 			End Select
 			
 			Select Case (udtStyleText.SleevePlacket)
