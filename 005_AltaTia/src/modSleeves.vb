@@ -3102,7 +3102,7 @@ Partial Module modSleeves
 		LinePt(DnBand, Cap4, LegLength, -DartAngle, Cap4)
 		AddLineBP(Cap4, Cap5)
 		FCap2 = LINELENGTH(Cap4, Cap5)
-		LegLength = LINELENGTH(UpBand, FUArmPt)
+		LegLength = LINELENGTH(DnBand, FUArmPt)
 		LinePt(DnBand, FUarmPt, LegLength, -DartAngle, FUarmPt)
 		dpP1.X = FUarmPt.X - 0.25
 		dpP1.Y = FUarmPt.Y
@@ -3870,7 +3870,7 @@ Partial Module modSleeves
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
 
-            LegLength = LINELENGTH(BPInt, FUarmPt)
+            LegLength = LINELENGTH(FPInt, FUarmPt)
             LinePt(FPInt, FUarmPt, LegLength, -(DartAngle), FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
