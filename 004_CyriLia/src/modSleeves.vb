@@ -1842,7 +1842,7 @@ Module modSleeves
 
             LegLength = LINELENGTH(BPInt, Cap2)
             LinePt(BPInt, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(BPInt, Cap1)
+            LegLength = LINELENGTH(BPInt, Cap3)
             LinePt(BPInt, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
 
@@ -2536,7 +2536,7 @@ Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddArcBP(Cap1, Cap2, Cap3)
 		LocatePtArc(Cap1, Cap2, Cap3, gdBArmBot - BCap1, P0)
@@ -2766,7 +2766,7 @@ Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddLineBP(Cap1, Cap3)
 		BCap2 = LINELENGTH(Cap1, Cap3)
