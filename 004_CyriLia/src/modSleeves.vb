@@ -1877,7 +1877,7 @@ Module modSleeves
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
 
-            LegLength = LINELENGTH(BPInt, FUarmPt)
+            LegLength = LINELENGTH(FPInt, FUarmPt)
             LinePt(FPInt, FUarmPt, LegLength, -(DartAngle), FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
@@ -2797,7 +2797,7 @@ Module modSleeves
 		LinePt(DnBand, Cap4, LegLength, -DartAngle, Cap4)
 		AddLineBP(Cap4, Cap5)
 		FCap2 = LINELENGTH(Cap4, Cap5)
-		LegLength = LINELENGTH(UpBand, FUArmPt)
+		LegLength = LINELENGTH(DnBand, FUArmPt)
 		LinePt(DnBand, FUarmPt, LegLength, -DartAngle, FUarmPt)
 		dpP1.X = FUarmPt.X - 0.25
 		dpP1.Y = FUarmPt.Y
