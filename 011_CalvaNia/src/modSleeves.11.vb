@@ -373,6 +373,7 @@ Partial Module modSleeves
             Select Case udtStyleText.SleeveTreatment
 
                 Case "Dart Seam Flounce", "Dart Seam Ruffle", "Back Flounce Inset", "Back Ruffle Inset", "Back Wing Inset"
+                    XOffset = 0
                     DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
             End Select
 

@@ -190,6 +190,7 @@ Partial Module modSleeves
             AddArcBP(Cap3, dpP0, Cap5)
 
 
+            XOffset = 0
             DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
             gdSleeveSloperYOffset = SlvLength

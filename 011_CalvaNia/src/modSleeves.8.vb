@@ -298,6 +298,7 @@ Partial Module modSleeves
             gdBNeckLength += LINELENGTH(BNeckPt, BMidNeck)
             AddArcBP(BMidNeck, BMidChest, Cap2)
 
+            XOffset = 0
             DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
             dpP0.X = 0
