@@ -4926,6 +4926,7 @@ Partial Module modSleeves
             gdBNeckLength += LINELENGTH(BNeckPt, BMidNeck)
             AddArcBP(BMidNeck, BMidChest, Cap2)
 
+            XOffset = 0
             DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
             dpP0.X = 0
@@ -5659,6 +5660,7 @@ Partial Module modSleeves
 			AddArcBP(FUarmPt, dpP1, Cap6)
 			AddLineBP(FSE, Cap6)
 
+			XOffset = 0
 			Call DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
 			'Draw the Grainline
@@ -7655,6 +7657,7 @@ Partial Module modSleeves
             Select Case udtStyleText.SleeveTreatment
 
                 Case "Dart Seam Flounce", "Dart Seam Ruffle", "Back Flounce Inset", "Back Ruffle Inset", "Back Wing Inset"
+                    XOffset = 0
                     DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
             End Select
 
