@@ -2155,6 +2155,7 @@ Module modSleeves
             AddArcBP(Cap3, dpP0, Cap5)
 
 
+            XOffset = 0
             DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
             gdSleeveSloperYOffset = SlvLength
@@ -4609,6 +4610,7 @@ Module modSleeves
             Select Case udtStyleText.SleeveTreatment
 
                 Case "Dart Seam Flounce", "Dart Seam Ruffle", "Back Flounce Inset", "Back Ruffle Inset", "Back Wing Inset"
+                    XOffset = 0
                     DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
             End Select
 
