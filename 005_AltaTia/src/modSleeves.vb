@@ -4140,11 +4140,15 @@ Partial Module modSleeves
                     ' wrist seam (232) it is centred on the fold line.
                     BWristPt.X = CenterBicep - dHalfWrist
                     BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.X = CenterBicep + dHalfWrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
                 Case 2 'Bicep
                     'Calculate the wrist from the shoulder Point
                     BWristPt.X = BUArmPt.X
                     BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.X = FUarmPt.X
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
                 Case 3 'Wrist
                     If Bicep > udtSetting.SleeveHemCir Then
@@ -4173,6 +4177,8 @@ Partial Module modSleeves
                     End If
                     BWristPt.X = -(dHalfWrist)
                     BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.X = dHalfWrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
             End Select
 
