@@ -809,7 +809,7 @@ Module modCollectionsSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False      'chest
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False      'elbow
@@ -828,7 +828,7 @@ Module modCollectionsSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False      'chest
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False      'elbow
@@ -853,7 +853,7 @@ Module modCollectionsSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False      'chest
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False      'elbow
@@ -906,7 +906,7 @@ Module modCollectionsSleevesNavigation
                     udtStyleText.SleeveLenOption = "Wrist"
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                     udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                    Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                    cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                 ' Gathered and pleated hems clear both cuff and placket. The placket radio group
                 ' is set to button 0, which stands for None.
                 Case 5, 6 'gathered and pleated hem
