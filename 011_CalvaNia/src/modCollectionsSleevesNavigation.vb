@@ -917,7 +917,7 @@ Module modCollectionsSleevesNavigation
                     udtStyle.SleeveCuff = 0                        'set the cuff to nothing
                     udtStyleText.SleeveCuff = "No Cuff"             'sets the array selection to the zero
                     udtStyle.SleevePlacket = 0                     'set the placket to nothing
-                    udtStyleText.SleevePlacket = "None"            'sets the array selection to the zero
+                    udtStyleText.SleevePlacket = "No Placket"            'sets the array selection to the zero
                     SleevePlacketBtns(udtStyle.SleevePlacket).Checked = True
                 Case 3
                     cmbSleeveHemCir.Enabled = False
