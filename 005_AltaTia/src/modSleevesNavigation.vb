@@ -1761,7 +1761,7 @@ Module modSleevesNavigation
                     udtStyleText.SleeveCuff = "No Cuff"
                     SleeveCuffBtns(udtStyle.SleeveCuff).Checked = True
                     udtStyle.SleevePlacket = eSleevePlacketType.NoPlacket
-                    udtStyleText.SleevePlacket = "None"
+                    udtStyleText.SleevePlacket = "No Placket"
                     SleevePlacketBtns(udtStyle.SleevePlacket).Checked = True
 
                 Case eSleeveHemType.Gathered
