@@ -91,15 +91,15 @@ Partial Module modSleeves
             Cap5.X = Cap5.X + XOffset
             BackUArmPt.X = XOffset
             BackUArmPt.Y = SlvLength
-            ' A low armhole is one arc from back to front underarm. All of its length is counted
-            ' as front, and the back length is zero.
+            ' A low armhole is one arc from back to front underarm. Half of its length is counted
+            ' as front and half as back.
             Select Case udtStyle.ArmholeType
                 Case 3 '   Low
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
                 Case Else
                     ' This control point sits 0.25 inside the underarm so the arc leaves it nearly
                     ' horizontal.

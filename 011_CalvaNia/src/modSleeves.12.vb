@@ -141,10 +141,10 @@ Partial Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    ' With a single arc, the whole cap length goes into gdFCapLength and the back
-                    ' share is zero. Readers of these totals must add both.
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    ' With a single arc, half the cap length goes into gdFCapLength and half into
+                    ' gdBCapLength.
+                    gdBCapLength = gdFCapLength
             End Select
 
             AddLineBP(BUArmPt, BElbowPt)
@@ -491,8 +491,8 @@ Partial Module modSleeves
                     FilledRectangleMarking(dpP1)
                     LocatePtArc(FUarmPt, dpP0, BUArmPt, gdFArmBot, dpP1)
                     FilledRectangleMarking(dpP1)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
             End Select
 
             ' Seams are added only after all three gores are drawn, one call per layer.

@@ -423,8 +423,8 @@ Partial Module modSleeves
 			gActiveCAD.SetLayer(-1, 119)
 			gActiveCAD.SetColor(-1, colSleeve)
 			
-			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; its
-			' whole length goes to gdFCapLength and gdBCapLength is 0.
+			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; half
+			' its length goes to gdFCapLength and half to gdBCapLength.
 			Select Case udtStyle.ArmholeType
 				Case 3
 					
@@ -433,8 +433,8 @@ Partial Module modSleeves
 					dpP1.X = -0.25
 					dpP1.Y = SlvLength
 					AddArcBP(dpP0, dpP1, BUArmPt)
-					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-					gdBCapLength = 0
+					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+					gdBCapLength = gdFCapLength
 				Case Else
 					dpP1.X = -BBicep + 0.25
 					dpP1.Y = BUArmPt.Y

@@ -237,10 +237,10 @@ Partial Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    ' A single arc spans the whole cap, so all of its length goes to the front and
-                    ' the back length is zero.
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    ' A single arc spans the whole cap, so half of its length goes to the front and
+                    ' half to the back.
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
 
             End Select
             CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
