@@ -312,10 +312,10 @@ Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    ' A single arc spans the whole cap, so all of its length goes to the front and
-                    ' the back length is zero.
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    ' A single arc spans the whole cap, so half of its length goes to the front and
+                    ' half to the back.
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
 
             End Select
             CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
@@ -1665,10 +1665,10 @@ Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     Call AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    ' In this Extreme case the whole arc length goes to the front and the back cap
-                    ' length is set to 0, unlike the bell sleeve.
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    ' In this Extreme case the cap is a single arc from underarm to underarm.
+                    ' Half its length is given to the front and half to the back, as in the bell sleeve.
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
             End Select
             AddLineBP(BUArmPt, BWristPt)
             AddLineBP(FUarmPt, FWristPt)
@@ -4072,15 +4072,15 @@ Module modSleeves
             Cap5.X = Cap5.X + XOffset
             BackUArmPt.X = XOffset
             BackUArmPt.Y = SlvLength
-            ' A low armhole is one arc from back to front underarm. All of its length is counted
-            ' as front, and the back length is zero.
+            ' A low armhole is one arc from back to front underarm. Half of its length is counted
+            ' as front and half as back.
             Select Case udtStyle.ArmholeType
                 Case 3 '   Low
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
                 Case Else
                     ' This control point sits 0.25 inside the underarm so the arc leaves it nearly
                     ' horizontal.
@@ -4943,10 +4943,10 @@ Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    ' With a single arc, the whole cap length goes into gdFCapLength and the back
-                    ' share is zero. Readers of these totals must add both.
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    ' With a single arc, half the cap length goes into gdFCapLength and half into
+                    ' gdBCapLength.
+                    gdBCapLength = gdFCapLength
             End Select
 
             AddLineBP(BUArmPt, BElbowPt)
@@ -5293,8 +5293,8 @@ Module modSleeves
                     FilledRectangleMarking(dpP1)
                     LocatePtArc(FUarmPt, dpP0, BUArmPt, gdFArmBot, dpP1)
                     FilledRectangleMarking(dpP1)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
             End Select
 
             ' Seams are added only after all three gores are drawn, one call per layer.
@@ -5422,8 +5422,8 @@ Module modSleeves
 			gActiveCAD.SetLayer(-1, 119)
 			gActiveCAD.SetColor(-1, colSleeve)
 			
-			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; its
-			' whole length goes to gdFCapLength and gdBCapLength is 0.
+			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; half
+			' its length goes to gdFCapLength and half to gdBCapLength.
 			Select Case udtStyle.ArmholeType
 				Case 3
 					
@@ -5432,8 +5432,8 @@ Module modSleeves
 					dpP1.X = -0.25
 					dpP1.Y = SlvLength
 					AddArcBP(dpP0, dpP1, BUArmPt)
-					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-					gdBCapLength = 0
+					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+					gdBCapLength = gdFCapLength
 				Case Else
 					dpP1.X = -BBicep + 0.25
 					dpP1.Y = BUArmPt.Y
