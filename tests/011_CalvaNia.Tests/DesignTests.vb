@@ -603,4 +603,51 @@ Public Class DesignTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>
+    ''' Hem shape 8 (dolman) cuts a slit from 2 right of the back elbow down to the hem, 2 in from the back
+    ''' wrist, and swings the back and front wrists apart about its top: the loop marks 2 up each slit
+    ''' edge sit level, on the sleeve and on its hem facing alike.
+    ''' </summary>
+    <Fact>
+    Public Sub DolmanHemSlitMarksSitLevelAcrossTheSlit()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = False
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtSetting.SleeveLength = 20
+        modStructures.udtSetting.SleeveHemCir = 10
+        modStructures.udtSetting.FacingWidth = 2
+        modStructures.udtStyle.SleeveSeam = 1
+        modStructures.udtStyle.SleeveHemShape = 8
+        modStructures.udtStyle.SleeveCuff = 0
+        modStructures.udtStyle.SleeveDetachable = False
+        modStructures.udtStyleText.UStyle = ""
+        Dim tSleeves = GetType(modSleeves)
+        Dim Pt = Function(x As Double, y As Double) New modStructures.Point2d With {.X = x, .Y = y}
+        For Each kv In {("BBicep", CObj(7.0)), ("FBicep", CObj(6.0)), ("Bicep", CObj(13.0)),
+                        ("BUArmPt", CObj(Pt(-7, 20))), ("FUarmPt", CObj(Pt(6, 20))),
+                        ("BElbowPt", CObj(Pt(-5.5, 8))), ("FElbowPt", CObj(Pt(5.5, 8)))}
+            tSleeves.GetField(kv.Item1, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, kv.Item2)
+        Next
+        ' The sleeve's underarm seam and hem, which draws the hem facing (layer 124) as well.
+        modSleeves.DrawSleeveUnderarmSeam(20, 0)
+        ' Each piece (the sleeve on its layer, the facing on 124) has its two marks level, 2 up the two
+        ' edges of the slit that opened symmetrically about its top.
+        Dim cad = modGlobals.gActiveCAD
+        Dim marks As New Dictionary(Of Integer, List(Of Double))
+        Dim h As Long = -1, bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim cx, cy As Double
+            If cad.GetKind(h) = 3 AndAlso cad.GetPoint(h, 0, cx, cy) Then
+                If Not marks.ContainsKey(cad.GetLayer(h)) Then marks(cad.GetLayer(h)) = New List(Of Double)
+                marks(cad.GetLayer(h)).Add(cy)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.NotEmpty(marks)
+        For Each ys In marks.Values
+            Assert.Equal(2, ys.Count)
+            Assert.Equal(ys(0), ys(1), 3)
+        Next
+    End Sub
+
 End Class
