@@ -1183,6 +1183,9 @@ Module modStraplessSheaths
 
         gActiveCAD.SetLayer(-1, 100)
         gActiveCAD.SetColor(-1, colUFront)
+        dpP0.X = RDartPt.X
+        dpP0.Y = RDartPt.Y + 0.25
+        LocatePtArc(RDartPt, dpP0, dpPBArmDepth, 2, TopNt)
         Select Case udtStyle.FNeckline
 
             Case 3
@@ -1814,6 +1817,9 @@ Module modStraplessSheaths
 
         gActiveCAD.SetLayer(-1, 100)
         gActiveCAD.SetColor(-1, colUFront)
+        dpP0.X = RDartPt.X
+        dpP0.Y = RDartPt.Y + 0.25
+        LocatePtArc(RDartPt, dpP0, dpPBArmDepth, 2, TopNt)
         Select Case udtStyle.FNeckline
 
 
