@@ -345,6 +345,8 @@ Module modPhotosUpdate
             Dim Error_Name As String = Reflection.MethodInfo.GetCurrentMethod.Name
 
             GeneralErrorNoDialog(Error_Name, ex)
+        Finally
+            MyConn.Dispose()
         End Try
     End Sub
 End Module
