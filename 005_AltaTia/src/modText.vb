@@ -15,8 +15,8 @@ Module modText
 	Dim EHandle As Long = -1
 	Dim bReturnVal As Boolean = False
 	''' <summary>
-	''' Evaluated once, when the module is first used, so it is half the text height in effect then.
-	''' Later changes to udtText.TextHeight do not update it. With TextHeight 0.25 it is 0.125, so
+	''' Half the text height, set again from udtText.TextHeight by each label routine before use.
+	''' It follows later changes to udtText.TextHeight. With TextHeight 0.25 it is 0.125, so
 	''' each label line steps down 0.375.
 	''' </summary>
 	Dim dTextHeight As Double = udtText.TextHeight / 2
@@ -57,6 +57,7 @@ Module modText
             ' value set earlier, and the next label drawn gets 207.
             giBodySideXData = 207
 
+            dTextHeight = udtText.TextHeight / 2
             '-------Chart Name------
             If gbIsCameoFabricsVersion Then
                 sText = "Chart: " & udtMeas.ChartName
@@ -128,6 +129,7 @@ Module modText
             SetBodySideXData(glEHandle0, giBodySideXData)
             giBodySideXData = 207
 
+            dTextHeight = udtText.TextHeight / 2
             '----------Chart Name------
             If gbIsCameoFabricsVersion Then
                 sText = "Chart: " & udtMeas.ChartName
