@@ -36,8 +36,8 @@ Module modText
 	Dim bReturnVal As Boolean = False
 
 	''' <summary>
-	''' Evaluated once, when the module is first used, so it is half the text height in effect then.
-	''' Later changes to udtText.TextHeight do not update it. With TextHeight 0.25 it is 0.125, so
+	''' Half the text height, set again from udtText.TextHeight by each label routine before use.
+	''' It follows later changes to udtText.TextHeight. With TextHeight 0.25 it is 0.125, so
 	''' each label line steps down 0.375.
 	''' </summary>
 	Dim dTextHeight As Double = udtText.TextHeight / 2
@@ -68,6 +68,7 @@ Module modText
             SetBodySideXData(glEHandle0, giBodySideXData)
             giBodySideXData = 207
 
+            dTextHeight = udtText.TextHeight / 2
             '----------Chart Name------
             If gbIsCameoFabricsVersion Then
                 sText = "Chart: " & udtMeas.ChartName
