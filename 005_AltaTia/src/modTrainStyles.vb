@@ -37,7 +37,7 @@ Partial Module modTrainStyles
         Dim ePoint4 As New Point2d
         Dim PFTHem As New Point2d
         Dim ePivot As New Point2d
-        GetLayer(iLayerNum, colLayerColor, 1)
+        GetLayer(iLayerNum, colLayerColor, 7)
         ePivot.X = FSideHem.X
         ePivot.Y = FSideHem.Y - udtSetting.TrainLength / 2
         LocateMid(CfHem, ePivot, PFTHem)
@@ -297,7 +297,7 @@ Partial Module modTrainStyles
         ' P3 sits 0.25 along the arc from ePivot, and 395 uses it as the through point, so the
         ' centre back piece follows the same curve as the full train arc.
         LocatePtArc(ePivot, ePoint2, ePoint, 0.25, P3)
-        AddLineBP(ePoint, ePParHem)
+        AddArcBP(ePoint, P2, ePParHem)
         AddLineBP(ePParHem, BCenterHem)
 
         eEndLine.X = -gdBodyWidth
