@@ -1351,6 +1351,7 @@ Module modSloperStyles
                     End If
                 Case Else
                     FSideWaist.X = FSideHip.X + 0.75
+                    Call AddLineBP(CfWaistPt, FSideWaist)
             End Select
 
 
@@ -1536,6 +1537,7 @@ Module modSloperStyles
             Case Else
                 ' Types other than 6 have no back darts; the side waist sits 0.75 in from the hip.
                 BSideWaist.X = BSideHip.X - 0.75
+                Call AddLineBP(CbWaistPt, BSideWaist)
         End Select
 
         ' Written back into udtShell after this piece's points are already computed, so the
