@@ -3252,7 +3252,7 @@ Module modSloperStyles
     End Function
 
     ''' <summary>
-    ''' Back counterpart. With no back darts it returns 0.
+    ''' Back counterpart. With no back darts it returns the centre back to side waist length.
     ''' </summary>
     Friend Function ShellCalcBackWaistLength(ByRef CbWaistPt As Point2d, ByRef BSideWaist As Point2d, ByRef BDart As Double) As Double
 
@@ -3285,6 +3285,7 @@ Module modSloperStyles
             Select Case .NumBWaistDarts
 
                 Case 0
+                    BWaistLen = LINELENGTH(CbWaistPt, BSideWaist)
 
                 Case 1
 
