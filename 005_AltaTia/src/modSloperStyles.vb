@@ -232,10 +232,10 @@ Module modSloperStyles
         Call BodiceSloperFrontArmhole()
         Call CalcSloperDropArmhole(Done)
         ' The loop runs only while CalcSloperDropArmhole reports a short elbow level (Done True)
-        ' and ArmDropSetting is at most 4. Each pass lowers the armhole by 0.125 and, through
-        ' CalcSloperDropArmhole, shrinks the cap factor by another 0.01. A setting above 4 skips
-        ' the search and keeps the first drop.
-        Do Until Done = False Or udtShell.ArmDropSetting > 4
+        ' and ArmDrop is at most 4. Each pass lowers the armhole by 0.125 and, through
+        ' CalcSloperDropArmhole, shrinks the cap factor by another 0.01. A drop above 4 ends
+        ' the search.
+        Do Until Done = False Or udtShell.ArmDrop > 4
             udtShell.ArmDrop = udtShell.ArmDrop + 0.125
             SloperArmDrop = udtShell.ArmDrop
             Call BodiceSloperFrontArmhole()
