@@ -171,7 +171,7 @@ Module modSloperStyles
 
         ' Each pass lowers the armhole 1/8" and rebuilds both arm lengths before checking again.
         ' The loop ends when the pattern bicep reaches udtMeas.Bicep.
-        While SloperDropArmHole = True And udtShell.ArmDropSetting <= 4
+        While SloperDropArmHole = True And udtShell.ArmDrop <= 4
             udtShell.ArmDrop += 0.125
             SloperArmDrop = udtShell.ArmDrop
             BodiceSloperFrontArmhole()
