@@ -439,6 +439,31 @@ Public Class DesignTests
         Assert.Equal(1, iArcs)
     End Sub
 
+    ''' <summary>
+    ''' The half circle train godet of a train 20 long and 10 high: its hem is a half circle over its 60 wide base, an
+    ''' arc of the full height (30) as radius.
+    ''' </summary>
+    <Fact>
+    Public Sub TrainSemiCircleGodetHemIsAHalfCircleOverItsBase()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = False
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtSetting.GodetHeight = 10
+        modStructures.udtSetting.TrainLength = 20
+        modTrainStyles.DrawTrainSemiCircleGodet()
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, bMore As Boolean = cad.First(h), iArcs As Integer
+        Do While bMore
+            Dim cx, cy, r, a0, span As Double
+            If cad.GetLayer(h) = 146 AndAlso cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) Then
+                iArcs += 1
+                Assert.Equal(30, r, 3)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.True(iArcs > 0)
+    End Sub
+
     <Fact>
     Public Sub PatiyalaSalwaarClosesItsHemAndCarriesItsLabel()
         modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
