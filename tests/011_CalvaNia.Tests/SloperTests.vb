@@ -127,4 +127,37 @@ Public Class SloperTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A jumpsuit shown with its sloper: the pants sloper back, like its front, is closed by its waist line, a line
+    ''' across the top of the piece from centre back to the side waist.
+    ''' </summary>
+    <Fact>
+    Public Sub JumpsuitPantsSloperBackIsClosedAtTheWaist()
+        Dim oForms = OpenChart()
+        modStructures.udtGlobal.ShowSloper = True
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eJumpsuits
+        modStartUp.ChangeGarmentType()
+        modStructures.udtGlobal.ShowSloper = False
+        Dim cad = modGlobals.gActiveCAD
+        For Each iLayer In {197, 198}
+            Dim lines As New List(Of Double())
+            Dim dTop As Double = Double.MinValue
+            Dim h As Long = -1
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetLayer(h) = iLayer AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                    dTop = Math.Max(dTop, y1)
+                    If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then lines.Add({x0, y0, x1, y1})
+                End If
+                bMore = cad.Next(h)
+            Loop
+            Assert.Equal(1, lines.Where(Function(l) dTop - l(1) < 2 AndAlso dTop - l(3) < 2 AndAlso Math.Abs(l(2) - l(0)) > 3).Count())
+        Next
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmJumpsuits.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
