@@ -1181,6 +1181,12 @@ Module modUndergarments
             ' plus FChestLevel. Shoulder Y 16 and arm depth 8 give 12 + FChestLevel.
             ArmscyeTop.X = ShoulderPt.X - udtSetting.FChestWidth
             ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - FArmDepth.Y) / 2 + udtSetting.FChestLevel
+            ' The arcs' middle points and the lower curve's start are set here as CalcFrontArmhole
+            ' sets them, since no earlier call of this draft does.
+            UarmMid.X = ShoulderPt.X + 0.125
+            UarmMid.Y = ShoulderPt.Y - 0.75
+            ArmscyeBottom = ArmscyeTop
+            GetFrontLowerArmholePoint(ArmscyeTop, FArmDepth, LArmMid)
             AddLineBP(NeckPt, ShoulderPt)
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
