@@ -148,7 +148,7 @@ Module modVests
     BackFinLength = -udtSetting.FinLength
     WDartLength = BackFinLength + 0.1
     Depth = udtMeas.Cb * 0.44
-    BWDart = (BHip - 0.75 - FWaist) / 2
+    BWDart = (BHip - 0.75 - BWaist) / 2
 
     HemAllowance = udtSetting.SeamAll
 
@@ -324,7 +324,7 @@ Module modVests
     GetBackDartPoint(BUDartPoint, dpP0)
     FinLength = -udtSetting.FinLength
     Depth = udtMeas.Cb * 0.44
-    BWDart = (BHip - 0.75 - FWaist) / 2
+    BWDart = (BHip - 0.75 - BWaist) / 2
 
     'Backneckpoints
     BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
