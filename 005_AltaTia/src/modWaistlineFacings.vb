@@ -1044,7 +1044,7 @@ Module modWaistlineFacings
         'Now for the back facing
         gActiveCAD.SetLayer(-1, 139)
         gActiveCAD.SetColor(-1, colFacingBack)
-        CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
+        CalcTwoBackPantDartPoints(RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2)
         'left back waistline (outside, back, pattern)
         BSideWaist.X = BSideWaist.X - 0.5
         'for back waistline remainder to lower left, back, waist corner
