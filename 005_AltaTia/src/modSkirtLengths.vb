@@ -1532,7 +1532,7 @@ Module modSkirtLengths
             dpP0.Y = CbWaistPt.Y + WaistbandWidth
             Call DrawDartLeg(LDart1, dpP0)
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + WaistbandWidth
             Call DrawDartLeg(dpP0, dpP1)
@@ -1551,7 +1551,7 @@ Module modSkirtLengths
                 dpP0.Y = CbWaistPt.Y + WaistbandWidth
                 Call DrawDartLeg(LDart2, dpP0)
                 dpP0.X = P0.X
-                dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+                dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
                 dpP1.X = P0.X
                 dpP1.Y = CbWaistPt.Y + WaistbandWidth
                 Call DrawDartLeg(dpP0, dpP1)
@@ -1567,7 +1567,7 @@ Module modSkirtLengths
             dpP0.Y = CbWaistPt.Y + WaistbandWidth
             Call DrawDartLeg(LDart2, dpP0)
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + WaistbandWidth
             Call DrawDartLeg(dpP0, dpP1)
@@ -1581,7 +1581,7 @@ Module modSkirtLengths
             dpP0.Y = CbWaistPt.Y + WaistbandWidth
             Call DrawDartLeg(LDart3, dpP0)
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + WaistbandWidth
             Call DrawDartLeg(dpP0, dpP1)
