@@ -167,7 +167,7 @@ Partial Module modYokes
         If udtSetting.SeamAll > 0.0 Then AddSeams(131, colYFront, True)
 
         'set up the location of the next separate piece
-        GetSeparatePiecesBackOffset(dpP0)
+        dpP0.X = 0.0
         Select Case giGarmentType
             Case 5
                 dpP0.Y = 10.0
