@@ -464,9 +464,9 @@ Module modWaistlines
                             DrawDiamondMarking(dpP0)
                         End If
 
-                        dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdBWaistLength)
+                        dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdFWaistLength)
                         dpP0.Y = 0!
-                        dpP1.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdBWaistLength)
+                        dpP1.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdFWaistLength)
                         dpP1.Y = 0.25
                         DrawNotch(dpP0, dpP1)
                         If udtStyle.BeltLoops = True Then
@@ -480,9 +480,9 @@ Module modWaistlines
                             DrawDiamondMarking(dpP0)
                         End If
 
-                        dpP0.X = -(gdFWaistLength * 2)
+                        dpP0.X = -(gdFWaistLength + gdBWaistLength)
                         dpP0.Y = 0!
-                        dpP1.X = -(gdFWaistLength * 2)
+                        dpP1.X = -(gdFWaistLength + gdBWaistLength)
                         dpP1.Y = udtSetting.WaistbandWidth * 2
                         DrawNotch(dpP0, dpP1)
                         If udtStyle.BeltLoops = True Then
