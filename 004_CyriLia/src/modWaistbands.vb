@@ -367,16 +367,14 @@ Module modWaistbands
                         dpP1.X = -gdFWaistLength
                         dpP1.Y = 0.25
                         Call DrawNotch(dpP0, dpP1)
-                        dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdBWaistLength)
+                        dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdFWaistLength)
                         dpP0.Y = 0
-                        dpP1.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdBWaistLength)
+                        dpP1.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdFWaistLength)
                         dpP1.Y = 0.25
                         Call DrawNotch(dpP0, dpP1)
-                        ' Unlike the other closures, the third notch sits at twice the front
-                        ' length rather than at the band midpoint.
-                        dpP0.X = -(gdFWaistLength * 2)
+                        dpP0.X = -(gdFWaistLength + gdBWaistLength)
                         dpP0.Y = 0
-                        dpP1.X = -(gdFWaistLength * 2)
+                        dpP1.X = -(gdFWaistLength + gdBWaistLength)
                         dpP1.Y = udtSetting.WaistbandWidth * 2
                         Call DrawNotch(dpP0, dpP1)
 
