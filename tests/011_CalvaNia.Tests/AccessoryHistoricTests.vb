@@ -128,4 +128,69 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The 12th century hip girdle: its top and bottom edges bow 0.125 past the straight line, at the
+    ''' middle of the band, not some 2 near its left end.
+    ''' </summary>
+    <Fact>
+    Public Sub HipGirdleEdgesBowAnEighthAtTheirMiddle()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        modStructures.udtSetting.SeamAll = 0
+        modTwelveStyles.HipGirdle()
+        ' The two long arcs are the edges: the height of each bow over its chord.
+        Dim nEdges As Integer = 0
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim cx, cy, r, a0, span As Double
+            If cad.GetLayer(h) = lyLFront AndAlso cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) AndAlso 2 * r * Math.Sin(Math.Abs(span) / 2) > 20 Then
+                nEdges += 1
+                Assert.Equal(0.125, r * (1 - Math.Cos(span / 2)), 3)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(2, nEdges)
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The sleeveless chemise: the front and the back outline each close, the armhole running from
+    ''' the shoulder down to the underarm, where the side seam starts.
+    ''' </summary>
+    <Fact>
+    Public Sub SleevelessChemiseOutlinesCloseRoundTheirArmholes()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        modStructures.udtSetting.SeamAll = 0
+        modUndergarments.SleevelessChemiseFront()
+        modUndergarments.SleevelessChemiseBack()
+        For Each iLayer In {lyUFront, lyUBack}
+            ' Every end of the piece's lines and arcs (markings, drawn in black, aside) meets another.
+            Dim ends As New Dictionary(Of String, Integer)
+            Dim h As Long = -1
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                Dim r, g, b As Integer
+                cad.GetColorRGB(h, r, g, b)
+                If cad.GetLayer(h) = iLayer AndAlso (cad.GetKind(h) = 1 OrElse cad.GetKind(h) = 8) AndAlso r + g + b > 0 Then
+                    For i = 0 To 1
+                        Dim x, y As Double
+                        cad.GetPoint(h, i, x, y)
+                        Dim sKey = Math.Round(x, 3).ToString() & "," & Math.Round(y, 3).ToString()
+                        ends(sKey) = If(ends.ContainsKey(sKey), ends(sKey), 0) + 1
+                    Next
+                End If
+                bMore = cad.Next(h)
+            Loop
+            Assert.True(ends.Count > 4)
+            Assert.Empty(ends.Where(Function(o) o.Value < 2).Select(Function(o) iLayer & ": " & o.Key))
+        Next
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
