@@ -675,4 +675,44 @@ Public Class DesignTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Skirts, Dirndl and Crinoline with a seam allowance: the dirndl piece gets its allowance on the
+    ''' layer it is drawn on (from the Skirts screen and as a historic petticoat alike), and so do the
+    ''' crinoline's back and side back.
+    ''' </summary>
+    <Fact>
+    Public Sub PetticoatPiecesGetTheirSeamAllowance()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSkirts
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmSkirts")
+        Dim Seams = Function(iLayer As Integer) As Integer
+                        Dim n As Integer = 0
+                        Dim h As Long = -1
+                        Dim bMore As Boolean = modGlobals.gActiveCAD.First(h)
+                        Do While bMore
+                            Dim r, g, b As Integer
+                            modGlobals.gActiveCAD.GetColorRGB(h, r, g, b)
+                            If modGlobals.gActiveCAD.GetLayer(h) = iLayer AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colSeams.ToArgb() Then n += 1
+                            bMore = modGlobals.gActiveCAD.Next(h)
+                        Loop
+                        Return n
+                    End Function
+        Pick(frm, "optStyle24")
+        Assert.True(modStructures.udtSetting.SeamAll > 0)
+        Assert.True(Seams(lyLFront) > 0)
+        Pick(frm, "optStyle22")
+        Assert.True(Seams(lyUBack) > 0)
+        Assert.True(Seams(lyUSBack) > 0)
+        ' The historic collection's dirndl is drawn on the upper front layer.
+        modGlobals.giGarmentType = modGlobals.Garment.eHistoric
+        modGlobals.gActiveCAD.ClearDrawing()
+        modUnderSkirts.DirndlPetticoat()
+        Assert.True(Seams(lyUFront) > 0)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
