@@ -54,7 +54,7 @@ Module modUtilities
         If frmDialog.Visible = True Then frmDialog.Visible = False
 
         If frmMain.Visible = False Then
-            frmDialog.Show()
+            frmDialog.ShowDialog()
         Else
             frmDialog.ShowDialog()
         End If
