@@ -41,10 +41,10 @@ Module modUtilties
         If frmDialog.Visible = True Then
             frmDialog.Visible = False
         End If
-        ' With frmMain hidden the dialog is modeless, so intMsgReturn is read before any button is
-        ' pressed.
+        ' ShowDialog blocks until a button closes the dialog, so intMsgReturn holds that button's
+        ' answer whether or not the main screen shows.
         If frmMain.Visible = False Then
-            frmDialog.Show()
+            frmDialog.ShowDialog()
         Else
             frmDialog.ShowDialog()
         End If
