@@ -312,10 +312,10 @@ Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    ' A single arc spans the whole cap, so all of its length goes to the front and
-                    ' the back length is zero.
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    ' A single arc spans the whole cap, so half of its length goes to the front and
+                    ' half to the back.
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
 
             End Select
             CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
@@ -689,6 +689,8 @@ Module modSleeves
 			Locate(MidPt, BNo, ShldElbow, BNo)
 			Locate(BNo, MidPt, udtSetting.SleeveHemCir / 2, P0)
 			LinePt(BNo, P0, udtSetting.SleeveHemCir / 2, gdRAngle, BWristPt)
+			LegLength = LineLength(BUArmPt, BElbowPt)
+			LegLength = LegLength + LineLength(BElbowPt, BWristPt)
 
 			Locate(BNo, MidPt, -(udtSetting.SleeveLength - LegLength), BNo)
 
@@ -1663,10 +1665,10 @@ Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     Call AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    ' In this Extreme case the whole arc length goes to the front and the back cap
-                    ' length is set to 0, unlike the bell sleeve.
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    ' In this Extreme case the cap is a single arc from underarm to underarm.
+                    ' Half its length is given to the front and half to the back, as in the bell sleeve.
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
             End Select
             AddLineBP(BUArmPt, BWristPt)
             AddLineBP(FUarmPt, FWristPt)
@@ -1840,7 +1842,7 @@ Module modSleeves
 
             LegLength = LINELENGTH(BPInt, Cap2)
             LinePt(BPInt, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(BPInt, Cap1)
+            LegLength = LINELENGTH(BPInt, Cap3)
             LinePt(BPInt, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
 
@@ -1875,7 +1877,7 @@ Module modSleeves
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
 
-            LegLength = LINELENGTH(BPInt, FUarmPt)
+            LegLength = LINELENGTH(FPInt, FUarmPt)
             LinePt(FPInt, FUarmPt, LegLength, -(DartAngle), FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
@@ -2153,6 +2155,7 @@ Module modSleeves
             AddArcBP(Cap3, dpP0, Cap5)
 
 
+            XOffset = 0
             DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
             gdSleeveSloperYOffset = SlvLength
@@ -2534,7 +2537,7 @@ Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddArcBP(Cap1, Cap2, Cap3)
 		LocatePtArc(Cap1, Cap2, Cap3, gdBArmBot - BCap1, P0)
@@ -2764,7 +2767,7 @@ Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddLineBP(Cap1, Cap3)
 		BCap2 = LINELENGTH(Cap1, Cap3)
@@ -2795,7 +2798,7 @@ Module modSleeves
 		LinePt(DnBand, Cap4, LegLength, -DartAngle, Cap4)
 		AddLineBP(Cap4, Cap5)
 		FCap2 = LINELENGTH(Cap4, Cap5)
-		LegLength = LINELENGTH(UpBand, FUArmPt)
+		LegLength = LINELENGTH(DnBand, FUArmPt)
 		LinePt(DnBand, FUarmPt, LegLength, -DartAngle, FUarmPt)
 		dpP1.X = FUarmPt.X - 0.25
 		dpP1.Y = FUarmPt.Y
@@ -4069,15 +4072,15 @@ Module modSleeves
             Cap5.X = Cap5.X + XOffset
             BackUArmPt.X = XOffset
             BackUArmPt.Y = SlvLength
-            ' A low armhole is one arc from back to front underarm. All of its length is counted
-            ' as front, and the back length is zero.
+            ' A low armhole is one arc from back to front underarm. Half of its length is counted
+            ' as front and half as back.
             Select Case udtStyle.ArmholeType
                 Case 3 '   Low
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
                 Case Else
                     ' This control point sits 0.25 inside the underarm so the arc leaves it nearly
                     ' horizontal.
@@ -4169,7 +4172,7 @@ Module modSleeves
         Try
             gbShirtSleeve = False
 
-            Dim SlvLen As Integer = 0
+            Dim SlvLen As Double = 0
             Dim BSleeveCir As Double = 0
 
             gActiveCAD.SetLayer(-1, 119)
@@ -4266,6 +4269,13 @@ Module modSleeves
             BBicep = Math.Sqrt(BCapline ^ 2 - Cap ^ 2)
             FBicep = Math.Sqrt(FCapline ^ 2 - Cap ^ 2)
             Bicep = BBicep + FBicep
+
+            ' The elbow never exceeds the measured bicep less 0.125.
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - 0.125
+            Else
+                Elbow = Bicep - 0.25
+            End If
 
             FElbow = udtSetting.SleeveElbowCir / 2
             BElbow = udtSetting.SleeveElbowCir / 2
@@ -4558,6 +4568,7 @@ Module modSleeves
                 FilledCircleMarking(P0)
             End If
             'Marking the Grainline on the Sleeve
+            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = (BWristPt.Y) + 1
             dpP1.X = -CapDiff
@@ -4565,7 +4576,6 @@ Module modSleeves
             DrawGrainline(dpP0, dpP1)
 
             'Adding Front and Back Front Hem Notch
-            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = SlvLength
             dpP1.X = -CapDiff
@@ -4600,6 +4610,7 @@ Module modSleeves
             Select Case udtStyleText.SleeveTreatment
 
                 Case "Dart Seam Flounce", "Dart Seam Ruffle", "Back Flounce Inset", "Back Ruffle Inset", "Back Wing Inset"
+                    XOffset = 0
                     DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
             End Select
 
@@ -4932,10 +4943,10 @@ Module modSleeves
                     dpP0.X = 0
                     dpP0.Y = SlvLength
                     AddArcBP(BUArmPt, dpP0, FUarmPt)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    ' With a single arc, the whole cap length goes into gdFCapLength and the back
-                    ' share is zero. Readers of these totals must add both.
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    ' With a single arc, half the cap length goes into gdFCapLength and half into
+                    ' gdBCapLength.
+                    gdBCapLength = gdFCapLength
             End Select
 
             AddLineBP(BUArmPt, BElbowPt)
@@ -5282,8 +5293,8 @@ Module modSleeves
                     FilledRectangleMarking(dpP1)
                     LocatePtArc(FUarmPt, dpP0, BUArmPt, gdFArmBot, dpP1)
                     FilledRectangleMarking(dpP1)
-                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-                    gdBCapLength = 0
+                    gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+                    gdBCapLength = gdFCapLength
             End Select
 
             ' Seams are added only after all three gores are drawn, one call per layer.
@@ -5411,8 +5422,8 @@ Module modSleeves
 			gActiveCAD.SetLayer(-1, 119)
 			gActiveCAD.SetColor(-1, colSleeve)
 			
-			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; its
-			' whole length goes to gdFCapLength and gdBCapLength is 0.
+			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; half
+			' its length goes to gdFCapLength and half to gdBCapLength.
 			Select Case udtStyle.ArmholeType
 				Case 3
 					
@@ -5421,8 +5432,8 @@ Module modSleeves
 					dpP1.X = -0.25
 					dpP1.Y = SlvLength
 					AddArcBP(dpP0, dpP1, BUArmPt)
-					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-					gdBCapLength = 0
+					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+					gdBCapLength = gdFCapLength
 				Case Else
 					dpP1.X = -BBicep + 0.25
 					dpP1.Y = BUArmPt.Y
@@ -5720,7 +5731,7 @@ Module modSleeves
 			P0.X = Cap3.X - 4
 			P0.Y = Cap3.Y
 			AddLineBP(Cap1, P0)
-			BCap2 = LINELENGTH(Cap1, Cap3)
+			BCap2 = LINELENGTH(Cap1, P0)
 			' The notch distance is gdBArmBot less the arc BCap1 already used, so it counts on
 			' from the end of the underarm arc.
 			Locate(Cap1, P0, gdBArmBot - BCap1, dpP0)
@@ -5761,7 +5772,7 @@ Module modSleeves
 			P1.X = Cap5.X + 4
 			P1.Y = Cap5.Y
 			AddLineBP(Cap4, P1)
-			FCap2 = LINELENGTH(Cap4, Cap5)
+			FCap2 = LINELENGTH(Cap4, P1)
 			dpP1.X = FUarmPt.X - 0.25
 			dpP1.Y = FUarmPt.Y
 			AddArcBP(Cap4, dpP1, FUarmPt)
@@ -7656,6 +7667,7 @@ Module modSleeves
                             AddLineBP(FUarmPt, FElbowPt)
                             AddLineBP(BUArmPt, BElbowPt)
                             Locate(BWristPt, FWristPt, 2, cPt)
+                            Locate(BWristPt, FWristPt, 2, iPt)
 
                             bPt.X = BElbowPt.X + 2
                             bPt.Y = BElbowPt.Y
@@ -7671,8 +7683,10 @@ Module modSleeves
                             LegLength = LINELENGTH(bPt, FWristPt)
                             LinePt(bPt, FWristPt, LegLength, Ang, FWristPt)
                             AddLineBP(FElbowPt, FWristPt)
-                            LegLength = LINELENGTH(bPt, FWristPt)
+                            LegLength = LINELENGTH(bPt, cPt)
                             LinePt(bPt, cPt, LegLength, -Ang, cPt)
+                            LegLength = LINELENGTH(bPt, iPt)
+                            LinePt(bPt, iPt, LegLength, Ang, iPt)
 
                             Locate(iPt, bPt, 2, P1)
                             Locate(cPt, bPt, 2, P2)
@@ -7973,10 +7987,10 @@ Module modSleeves
                     dpP1.X = BWristPt.X
                     dpP1.Y = BWristPt.Y + 0.25
                     LocatePtArc(BWristPt, dpP1, BUArmPt, udtSetting.FacingWidth, p6)
+                    AddArcBP(p6, dpP1, BWristPt)
                     dpP1.X = FWristPt.X
                     dpP1.Y = FWristPt.Y + 0.25
                     LocatePtArc(FWristPt, dpP1, FUarmPt, udtSetting.FacingWidth, p7)
-                    AddArcBP(p6, dpP1, BWristPt)
                     AddArcBP(p7, dpP1, FWristPt)
                     AddLineBP(BWristPt, FWristPt)
             End Select
@@ -8183,6 +8197,7 @@ Module modSleeves
                             'DOLMAN
                             '==========================================
                             Locate(BWristPt, FWristPt, 2, p2)
+                            Locate(BWristPt, FWristPt, 2, pt5)
                             p4.X = BElbowPt.X + 2
                             p4.Y = BElbowPt.Y
                             dpP1.X = p4.X
@@ -8201,8 +8216,10 @@ Module modSleeves
                             AddLineBP(p7, FWristPt)
                             AddLineBP(p7, p6)
 
-                            LegLength = LINELENGTH(p4, FWristPt)
+                            LegLength = LINELENGTH(p4, p2)
                             LinePt(p4, p2, LegLength, -Angle, p2)
+                            LegLength = LINELENGTH(p4, pt5)
+                            LinePt(p4, pt5, LegLength, Angle, pt5)
                             Locate(pt5, p4, 2, P1)
                             Locate(p2, p4, 2, P2)
                             AddLineBP(P1, P2)
@@ -8427,7 +8444,7 @@ Module modSleeves
 							If udtStyleText.SleeveHemShape = "Straight" Or udtStyleText.UStyle = "Side Placket" Then
 								Call AddLineBP(BWristPt, FWristPt)
 							End If
-							Call DrawShirtSleeveHem()
+							If udtStyleText.SleeveHemShape = "Straight" Then Call DrawShirtSleeveHem()
 						End If
 						
 						If udtStyleText.SleeveHemShape = "Straight" And udtStyleText.UStyle <> "Side Placket" Then Call AddSleeveHem(FWristPt, BWristPt, udtSetting.SleeveHemWidth)
@@ -8623,13 +8640,13 @@ Module modSleeves
 					
 					dArcLen = LENGTHOFARC((BWristPt), (dpP1), (dpP2))
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 2, HemPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 2, HemPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3, ReversePt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3, ReversePt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 1.5, RectTopLeftPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 1.5, RectTopLeftPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3.5, RectBotRightPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3.5, RectBotRightPt)
 			End Select
 			
 			Select Case (udtStyleText.SleevePlacket)

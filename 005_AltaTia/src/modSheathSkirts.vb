@@ -495,7 +495,7 @@ Module modSheathSkirts
                     If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) Then
                         If (FSideWaist.X < FSideHip.X) Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                        ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, _
@@ -509,7 +509,7 @@ Module modSheathSkirts
                     If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) Then
                         If (FSideWaist.X > FSideHip.X) Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                        ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -1614,9 +1614,9 @@ Module modSheathSkirts
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 'Check for skirt with a hip hugging curvature.
                 If (BSideWaist.X > BSideHem.X) Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -1649,9 +1649,9 @@ Module modSheathSkirts
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 'Check for skirt with a hip hugging curvature.
                 If (BSideWaist.X > BSideHem.X) Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -2237,14 +2237,11 @@ Module modSheathSkirts
 
 
             End If
-            ' gdHemLength is added into this total before it is reassigned from the center back
-            ' hem below. The front princess flared routine also adds gdHemLength. Each total
-            ' therefore uses the value left by an earlier back drawing, so drawing order changes
-            ' the recorded hemline lengths.
+            ' The center back hem length is added below once it is known.
             dpP1.X = SideBackHem.X + 3
             dpP1.Y = BackFinLength
             DrawHemlineCurve(BSideHem, dpP1, SideBackHem)
-            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt             '8/25/08
+            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt             '8/25/08
 
 
             'Draw the center back side of the pattern
@@ -2279,7 +2276,7 @@ Module modSheathSkirts
                 LegLength = LINELENGTH(BLDartPoint, BCenterHem)
                 LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
                 AddLineBP(WaistLeftDart, BLDartPoint)
                 FilledCircleMarking(BLDartPoint)
                 BCenterHem.X = BLDartPoint.X
@@ -2304,9 +2301,10 @@ Module modSheathSkirts
             dpP1.X = CbHem.X + 0.25
             dpP1.Y = CbHem.Y
             DrawHemlineCurve(CbHem, dpP1, BCenterHem)
-            ' This is the only place gdHemLength is set. Both princess flared routines read it, so
-            ' the back must be drawn before any front that should include it.
+            ' This is the only place gdHemLength is set. The front princess flared routine reads it,
+            ' so the back must be drawn before any front that should include it.
             gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem) '8/25/08
+            gdBHemline = gdBHemline + gdHemLength
             If udtSetting.SeamAll > 0 Then
                 DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, midWaistPoint, BCenterHem, SideBackHem, BSideHem, BackFinLength)
             End If
@@ -3020,7 +3018,7 @@ Module modSheathSkirts
             End If
 
             ' LegLength now holds an arc length, which feeds gdBHemline below.
-            LegLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+            LegLength = LENGTHOFARC(BSideHem, dpP1, BCenterHem)
 
             gActiveCAD.SetLayer(-1, 104)
             gActiveCAD.SetColor(-1, colUBack)

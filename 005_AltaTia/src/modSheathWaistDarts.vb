@@ -1016,7 +1016,7 @@ Friend Module modSheathWaistDarts
                 FSideHip.X = -FHip
                 FSideHip.Y = -udtSetting.HipDepth
             Case 1
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = FrontFinLength
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
@@ -1182,6 +1182,8 @@ Friend Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - FDartaAdj
                         FUDartPoint.X = FLDartPoint.X - FDartaAdj
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt1.X - FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt1.X - FDartaAdj
                     Case 1
                         WaistLeftDart.X = WaistLeftDart.X + FDartaAdj
                         WaistRightDart.X = WaistRightDart.X + FDartaAdj
@@ -1191,6 +1193,8 @@ Friend Module modSheathWaistDarts
                         gdpLeftDartInt2.X = gdpLeftDartInt1.X + FDartaAdj
                         gdpRightDartInt2.X = gdpRightDartInt1.X + FDartaAdj
                 End Select
+                gdpLeftDartInt2.Y = gdpLeftDartInt1.Y
+                gdpRightDartInt2.Y = gdpRightDartInt1.Y
                 'Two Dart Legs
                 FdpP3.X = FUDartPoint.X + (FDartDistance / 2)
                 FdpP3.Y = FUDartPoint.Y
@@ -1251,14 +1255,16 @@ Friend Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - FDartaAdj
                         FUDartPoint.X = FLDartPoint.X - FDartaAdj
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X - FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X - FDartaAdj
                     Case 1
                         WaistLeftDart.X = WaistLeftDart.X + FDartaAdj
                         WaistRightDart.X = WaistRightDart.X + FDartaAdj
                         FUDartPoint.X = FLDartPoint.X + FDartaAdj
                         FLDartPoint.X = FLDartPoint.X + FDartaAdj
                         'New Dart Settings for Left Sides
-                        gdpLeftDartInt2.X = gdpLeftDartInt1.X + FDartaAdj
-                        gdpRightDartInt2.X = gdpRightDartInt1.X + FDartaAdj
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X + FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X + FDartaAdj
                 End Select
                 'Two Dart Legs
                 FdpP3.X = FUDartPoint.X + (FDartDistance / 2)
@@ -1319,14 +1325,16 @@ Friend Module modSheathWaistDarts
                         WaistRightDart.X = WaistRightDart.X - FDartaAdj
                         FUDartPoint.X = FLDartPoint.X - FDartaAdj
                         FLDartPoint.X = FUDartPoint.X
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X - FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X - FDartaAdj
                     Case 1
                         WaistLeftDart.X = WaistLeftDart.X + FDartaAdj
                         WaistRightDart.X = WaistRightDart.X + FDartaAdj
                         FUDartPoint.X = FLDartPoint.X + FDartaAdj
                         FLDartPoint.X = FLDartPoint.X + FDartaAdj
                         'New Dart Settings for Left Sides
-                        gdpLeftDartInt2.X = gdpLeftDartInt1.X + FDartaAdj
-                        gdpRightDartInt2.X = gdpRightDartInt1.X + FDartaAdj
+                        gdpLeftDartInt2.X = gdpLeftDartInt2.X + FDartaAdj
+                        gdpRightDartInt2.X = gdpRightDartInt2.X + FDartaAdj
                 End Select
                 'Two Dart Legs
                 FdpP3.X = FUDartPoint.X + (FDartDistance / 2)
@@ -1874,7 +1882,7 @@ Friend Module modSheathWaistDarts
                 FSideHip.X = -FHip
                 FSideHip.Y = -udtSetting.HipDepth
             Case 1
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = 0
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
@@ -2118,7 +2126,7 @@ Friend Module modSheathWaistDarts
         Call GetWaist(FWaist, BWaist)
         Call GetHip(FHip, BHip)
         'Waist Front Side Third Point
-        FSideWaist.X = FHip + 0.75
+        FSideWaist.X = FHip - 0.75
         FSideWaist.Y = FrontFinLength
         FSideHip.X = FHip
         FSideHip.Y = -udtSetting.HipDepth
@@ -2180,7 +2188,7 @@ Friend Module modSheathWaistDarts
             End Select
             FUDartPoint.X = FUDartPoint.X + 2.25
             FUDartPoint.Y = FUDartPoint.Y - udtSetting.UFDartLength - 1
-            FLDartPoint.X = FUDartPoint.X + 2.25
+            FLDartPoint.X = FUDartPoint.X
             FLDartPoint.Y = -udtSetting.LFDartLength
             LegLength = LINELENGTH(FUDartPoint, FUDartPoint)
             LinePt(FUDartPoint, FUDartPoint, LegLength, dAngle, FUDartPoint)
@@ -3234,7 +3242,7 @@ Friend Module modSheathWaistDarts
         Call GetHip(FHip, BHip)
         'Waist Front Side Third Point
         FSideWaist.X = -(FHip - 0.75)
-        FSideWaist.Y = udtSetting.FinLength
+        FSideWaist.Y = CfWaistPt.Y
         FSideHip.X = -FHip
         FSideHip.Y = CfWaistPt.Y - udtSetting.HipDepth
 

@@ -592,7 +592,7 @@ Partial Module modSkirtStyles
             AddArcBP(dpP1, P0, CE)
 
             If udtStyleText.LStyle = "Yoked" Then
-                LegLength = LENGTHOFARC(dpP1, P0, dpP2)
+                LegLength = LENGTHOFARC(dpP1, P0, CE)
                 LocatePtArc(dpP1, P0, CE, LegLength / 2, dpP0)
             End If
 
@@ -1006,9 +1006,9 @@ Partial Module modSkirtStyles
             Case 3, 16
                 Select Case udtStyle.ULength
                     Case 3
-                        ' Empire uses the sum of both empire waist lengths instead of a quarter
+                        ' Empire uses half the sum of both empire waist lengths instead of a quarter
                         ' circumference, and lengthens the piece by RaiseWaist.
-                        FWaist = gdEmpireFWaistLength + gdEmpireBWaistLength
+                        FWaist = (gdEmpireFWaistLength + gdEmpireBWaistLength) / 2
                         dFinLen = udtSetting.SkirtFinLength + udtSetting.RaiseWaist
                     Case Else
                         FWaist = (udtMeas.WaistCir + udtSetting.WaistEase) / 4
@@ -2214,7 +2214,7 @@ Partial Module modSkirtStyles
 
             'display the styling on the screen
             dpP0.X = CbWaistPt.X + 4
-            dpP0.Y = CfWaistPt.Y - 4
+            dpP0.Y = CbWaistPt.Y - 4
             gsPieceName = "Skirt Back"
             Call DrawText(dpP0, eGarmentPieces.Skirt_Back)
 
@@ -3249,12 +3249,8 @@ Partial Module modSkirtStyles
             ' FSideHip.X.
             gdFHemline = LINELENGTH(FSideHem, dpP1)
 
-            ' With no seam allowance, both the waist extension and the seam pass are skipped.
+            ' With no seam allowance, the seam pass is skipped.
             If udtSetting.SeamAll > 0 Then
-                'Mark the waist seam allowance.
-                dpP0.X = CfWaistPt.X
-                dpP0.Y = CfWaistPt.Y + udtSetting.SeamAll
-                DrawCF(CfWaistPt, dpP0)
                 AddSeams(108, colLFront, True)
             End If
 
@@ -5034,13 +5030,13 @@ Partial Module modSkirtStyles
             Select Case udtStyle.NumTiers
                 Case 1
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 5)
+                    SetNumCopiesXData(glEHandle0, 2)
                 Case 2
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 6)
+                    SetNumCopiesXData(glEHandle0, 3)
                 Case 3
                     bReturnVal = gActiveCAD.Last(glEHandle0)
-                    SetNumCopiesXData(glEHandle0, 7)
+                    SetNumCopiesXData(glEHandle0, 4)
             End Select
 
             AddLineBP(BSideWaist, P2)

@@ -420,9 +420,9 @@ Partial Module modSlackStyles
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4
                         'paper bag and loose fit
-                        dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir 'knee line
+                        dpP0.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir 'knee line
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-                        dpP1.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir 'knee line
+                        dpP1.X = FSideHip.X + FGrain + FHem / 2 - udtSetting.KneeCir 'knee line
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
                 End Select
@@ -646,10 +646,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
@@ -714,8 +714,8 @@ Partial Module modSlackStyles
             LegLength = LINELENGTH(BSideHip, BSideWaist)
             LinePt(BSideHip, BSideWaist, LegLength, -dAngle, BSideWaist)
 
-            AddLineBP(CbWaistPt, BSideWaist)
-            gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
+            AddArcBP(CbWaistPt, dpP1, BSideWaist)
+            gdBWaistLength = LENGTHOFARC(CbWaistPt, dpP1, BSideWaist)
 
             Select Case udtStyle.LClosure
                 Case 21
@@ -1576,7 +1576,7 @@ Partial Module modSlackStyles
         dpP1.X = FSideHip.X
         dpP1.Y = FSideHip.Y + 0.25
 
-        If BSideHip.Y < BSideWaist.Y + 0.25 Then AddLineBP(FSideWaist, FSideHip) Else AddArcBP(FSideWaist, dpP1, FSideHip)
+        If FSideHip.Y < FSideWaist.Y + 0.25 Then AddLineBP(FSideWaist, FSideHip) Else AddArcBP(FSideWaist, dpP1, FSideHip)
 
         FilledRectangleMarking(FSideHip)
 
@@ -1977,10 +1977,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
@@ -2196,15 +2196,17 @@ Partial Module modSlackStyles
             End If
 
 
-            ' If ULength is neither 1 nor 2, dpP0 keeps the Side Front text position set above.
             If giGarmentType = 5 Then
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.X = 0
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = 0
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
 
                 SeparatePieces(108, dpP0)
@@ -2214,12 +2216,15 @@ Partial Module modSlackStyles
 
             If giGarmentType = 5 Then
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = -3
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.X = -3
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = -3
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
             Else
                 ' Outside garment type 5, the Front layer is not separated and only the Side Front
@@ -2387,21 +2392,27 @@ Partial Module modSlackStyles
         Select Case giGarmentType
             Case 5
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X - 3.0#
                         dpP0.Y = -(CfWaistPt.Y + 3.0#)
                     Case 2
                         dpP0.X = FSideHip.X - 3.0#
                         dpP0.Y = -(CfWaistPt.Y + 7.0#)
+                    Case Else
+                        dpP0.X = FSideHip.X - 3.0#
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
                 SeparatePieces(112, dpP0)
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 3.0#)
                     Case 2
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 7.0#)
+                    Case Else
+                        dpP0.X = FSideHip.X
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
                 SeparatePieces(113, dpP0)
             Case Else
@@ -2874,10 +2885,10 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case 1, 4 'Straight Slack
-                        dpP0.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP0.X = FSideHip.X + FGrain - (FHem * 0.5) + udtSetting.KneeCir 'waist band height
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
-                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) + udtSetting.KneeCir 'waist band height
+                        dpP1.X = FSideHip.X + FGrain + (FHem * 0.5) - udtSetting.KneeCir 'waist band height
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
                         StraightLegRolledCuff(dpP0, Ss, dpP1, Inseam)
@@ -3351,7 +3362,7 @@ Partial Module modSlackStyles
 		
 		'UPGRADE_WARNING: Couldn't resolve default property of object udtMeas.SeatedFigure. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		If udtMeas.SeatedFigure Then
-			Call DrawBackHipDart(BSideWaist, BSideHip, 112, colLBack)
+			Call DrawBackHipDart(BSideWaist, BSideHip, 113, colLSBack)
 		End If
 		
 		'UPGRADE_WARNING: Couldn't resolve default property of object udtSetting.SeamAll. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'

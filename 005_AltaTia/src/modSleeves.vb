@@ -2233,7 +2233,7 @@ Partial Module modSleeves
         Try
             gbShirtSleeve = False
 
-            Dim SlvLen As Integer = 0
+            Dim SlvLen As Double = 0
             Dim BSleeveCir As Double = 0
 
             gActiveCAD.SetLayer(-1, 119)
@@ -3071,7 +3071,7 @@ Partial Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddLineBP(Cap1, Cap3)
 		BCap2 = LINELENGTH(Cap1, Cap3)
@@ -3102,7 +3102,7 @@ Partial Module modSleeves
 		LinePt(DnBand, Cap4, LegLength, -DartAngle, Cap4)
 		AddLineBP(Cap4, Cap5)
 		FCap2 = LINELENGTH(Cap4, Cap5)
-		LegLength = LINELENGTH(UpBand, FUArmPt)
+		LegLength = LINELENGTH(DnBand, FUArmPt)
 		LinePt(DnBand, FUarmPt, LegLength, -DartAngle, FUarmPt)
 		dpP1.X = FUarmPt.X - 0.25
 		dpP1.Y = FUarmPt.Y
@@ -3835,7 +3835,7 @@ Partial Module modSleeves
 
             LegLength = LINELENGTH(BPInt, Cap2)
             LinePt(BPInt, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(BPInt, Cap1)
+            LegLength = LINELENGTH(BPInt, Cap3)
             LinePt(BPInt, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
 
@@ -3870,7 +3870,7 @@ Partial Module modSleeves
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
 
-            LegLength = LINELENGTH(BPInt, FUarmPt)
+            LegLength = LINELENGTH(FPInt, FUarmPt)
             LinePt(FPInt, FUarmPt, LegLength, -(DartAngle), FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
@@ -4140,11 +4140,15 @@ Partial Module modSleeves
                     ' wrist seam (232) it is centred on the fold line.
                     BWristPt.X = CenterBicep - dHalfWrist
                     BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.X = CenterBicep + dHalfWrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
                 Case 2 'Bicep
                     'Calculate the wrist from the shoulder Point
                     BWristPt.X = BUArmPt.X
                     BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.X = FUarmPt.X
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
                 Case 3 'Wrist
                     If Bicep > udtSetting.SleeveHemCir Then
@@ -4173,6 +4177,8 @@ Partial Module modSleeves
                     End If
                     BWristPt.X = -(dHalfWrist)
                     BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.X = dHalfWrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
             End Select
 
@@ -4926,6 +4932,7 @@ Partial Module modSleeves
             gdBNeckLength += LINELENGTH(BNeckPt, BMidNeck)
             AddArcBP(BMidNeck, BMidChest, Cap2)
 
+            XOffset = 0
             DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
             dpP0.X = 0
@@ -5227,7 +5234,7 @@ Partial Module modSleeves
             Select Case udtStyleText.SleeveSeam
                 Case "Straight"
                     FWristPt.X = FUarmPt.X
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.Y = FUarmPt.Y - udtSetting.SleeveLength
                     AddLineBP(FUarmPt, FWristPt)
 
                     dpP0.X = pgc.X
@@ -5659,6 +5666,7 @@ Partial Module modSleeves
 			AddArcBP(FUarmPt, dpP1, Cap6)
 			AddLineBP(FSE, Cap6)
 
+			XOffset = 0
 			Call DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
 			'Draw the Grainline
@@ -6581,7 +6589,7 @@ Partial Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddArcBP(Cap1, Cap2, Cap3)
 		LocatePtArc(Cap1, Cap2, Cap3, gdBArmBot - BCap1, P0)
@@ -7315,6 +7323,13 @@ Partial Module modSleeves
             FBicep = Math.Sqrt(FCapline ^ 2 - Cap ^ 2)
             Bicep = BBicep + FBicep
 
+            ' The elbow never exceeds the measured bicep less 0.125.
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - 0.125
+            Else
+                Elbow = Bicep - 0.25
+            End If
+
             FElbow = udtSetting.SleeveElbowCir / 2
             BElbow = udtSetting.SleeveElbowCir / 2
 
@@ -7606,6 +7621,7 @@ Partial Module modSleeves
                 FilledCircleMarking(P0)
             End If
             'Marking the Grainline on the Sleeve
+            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = (BWristPt.Y) + 1
             dpP1.X = -CapDiff
@@ -7613,7 +7629,6 @@ Partial Module modSleeves
             DrawGrainline(dpP0, dpP1)
 
             'Adding Front and Back Front Hem Notch
-            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = SlvLength
             dpP1.X = -CapDiff
@@ -7648,6 +7663,7 @@ Partial Module modSleeves
             Select Case udtStyleText.SleeveTreatment
 
                 Case "Dart Seam Flounce", "Dart Seam Ruffle", "Back Flounce Inset", "Back Ruffle Inset", "Back Wing Inset"
+                    XOffset = 0
                     DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
             End Select
 
@@ -7766,7 +7782,7 @@ Partial Module modSleeves
 			P0.X = Cap3.X - 4
 			P0.Y = Cap3.Y
 			AddLineBP(Cap1, P0)
-			BCap2 = LINELENGTH(Cap1, Cap3)
+			BCap2 = LINELENGTH(Cap1, P0)
 			' The notch distance is gdBArmBot less the arc BCap1 already used, so it counts on
 			' from the end of the underarm arc.
 			Locate(Cap1, P0, gdBArmBot - BCap1, dpP0)
@@ -7807,7 +7823,7 @@ Partial Module modSleeves
 			P1.X = Cap5.X + 4
 			P1.Y = Cap5.Y
 			AddLineBP(Cap4, P1)
-			FCap2 = LINELENGTH(Cap4, Cap5)
+			FCap2 = LINELENGTH(Cap4, P1)
 			dpP1.X = FUarmPt.X - 0.25
 			dpP1.Y = FUarmPt.Y
 			AddArcBP(Cap4, dpP1, FUarmPt)
@@ -9437,6 +9453,7 @@ Partial Module modSleeves
                             AddLineBP(FUarmPt, FElbowPt)
                             AddLineBP(BUArmPt, BElbowPt)
                             Locate(BWristPt, FWristPt, 2, cPt)
+                            Locate(BWristPt, FWristPt, 2, iPt)
 
                             bPt.X = BElbowPt.X + 2
                             bPt.Y = BElbowPt.Y
@@ -9452,8 +9469,10 @@ Partial Module modSleeves
                             LegLength = LINELENGTH(bPt, FWristPt)
                             LinePt(bPt, FWristPt, LegLength, Ang, FWristPt)
                             AddLineBP(FElbowPt, FWristPt)
-                            LegLength = LINELENGTH(bPt, FWristPt)
+                            LegLength = LINELENGTH(bPt, cPt)
                             LinePt(bPt, cPt, LegLength, -Ang, cPt)
+                            LegLength = LINELENGTH(bPt, iPt)
+                            LinePt(bPt, iPt, LegLength, Ang, iPt)
 
                             Locate(iPt, bPt, 2, P1)
                             Locate(cPt, bPt, 2, P2)
@@ -9821,7 +9840,7 @@ Partial Module modSleeves
 							If udtStyleText.SleeveHemShape = "Straight" Or udtStyleText.UStyle = "Side Placket" Then
 								Call AddLineBP(BWristPt, FWristPt)
 							End If
-							Call DrawShirtSleeveHem()
+							If udtStyleText.SleeveHemShape = "Straight" Then Call DrawShirtSleeveHem()
 						End If
 						
 						If udtStyleText.SleeveHemShape = "Straight" And udtStyleText.UStyle <> "Side Placket" Then Call AddSleeveHem(FWristPt, BWristPt, udtSetting.SleeveHemWidth)
@@ -10017,13 +10036,13 @@ Partial Module modSleeves
 					
 					dArcLen = LENGTHOFARC((BWristPt), (dpP1), (dpP2))
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 2, HemPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 2, HemPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3, ReversePt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3, ReversePt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 1.5, RectTopLeftPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 1.5, RectTopLeftPt)
 					
-					LocatePtArc(dpP0, dpP1, dpP2, 3.5, RectBotRightPt)
+					LocatePtArc(BWristPt, dpP1, dpP2, 3.5, RectBotRightPt)
 			End Select
 			
 			Select Case (udtStyleText.SleevePlacket)
@@ -10394,6 +10413,7 @@ Partial Module modSleeves
                             'DOLMAN
                             '==========================================
                             Locate(BWristPt, FWristPt, 2, p2)
+                            Locate(BWristPt, FWristPt, 2, pt5)
                             p4.X = BElbowPt.X + 2
                             p4.Y = BElbowPt.Y
                             dpP1.X = p4.X
@@ -10412,8 +10432,10 @@ Partial Module modSleeves
                             AddLineBP(p7, FWristPt)
                             AddLineBP(p7, p6)
 
-                            LegLength = LINELENGTH(p4, FWristPt)
+                            LegLength = LINELENGTH(p4, p2)
                             LinePt(p4, p2, LegLength, -Angle, p2)
+                            LegLength = LINELENGTH(p4, pt5)
+                            LinePt(p4, pt5, LegLength, Angle, pt5)
                             Locate(pt5, p4, 2, P1)
                             Locate(p2, p4, 2, P2)
                             AddLineBP(P1, P2)

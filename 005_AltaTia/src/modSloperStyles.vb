@@ -232,10 +232,10 @@ Module modSloperStyles
         Call BodiceSloperFrontArmhole()
         Call CalcSloperDropArmhole(Done)
         ' The loop runs only while CalcSloperDropArmhole reports a short elbow level (Done True)
-        ' and ArmDropSetting is at most 4. Each pass lowers the armhole by 0.125 and, through
-        ' CalcSloperDropArmhole, shrinks the cap factor by another 0.01. A setting above 4 skips
-        ' the search and keeps the first drop.
-        Do Until Done = False Or udtShell.ArmDropSetting > 4
+        ' and ArmDrop is at most 4. Each pass lowers the armhole by 0.125 and, through
+        ' CalcSloperDropArmhole, shrinks the cap factor by another 0.01. A drop above 4 ends
+        ' the search.
+        Do Until Done = False Or udtShell.ArmDrop > 4
             udtShell.ArmDrop = udtShell.ArmDrop + 0.125
             SloperArmDrop = udtShell.ArmDrop
             Call BodiceSloperFrontArmhole()
@@ -1351,6 +1351,7 @@ Module modSloperStyles
                     End If
                 Case Else
                     FSideWaist.X = FSideHip.X + 0.75
+                    Call AddLineBP(CfWaistPt, FSideWaist)
             End Select
 
 
@@ -1536,6 +1537,7 @@ Module modSloperStyles
             Case Else
                 ' Types other than 6 have no back darts; the side waist sits 0.75 in from the hip.
                 BSideWaist.X = BSideHip.X - 0.75
+                Call AddLineBP(CbWaistPt, BSideWaist)
         End Select
 
         ' Written back into udtShell after this piece's points are already computed, so the
@@ -3250,7 +3252,7 @@ Module modSloperStyles
     End Function
 
     ''' <summary>
-    ''' Back counterpart. With no back darts it returns 0.
+    ''' Back counterpart. With no back darts it returns the centre back to side waist length.
     ''' </summary>
     Friend Function ShellCalcBackWaistLength(ByRef CbWaistPt As Point2d, ByRef BSideWaist As Point2d, ByRef BDart As Double) As Double
 
@@ -3283,6 +3285,7 @@ Module modSloperStyles
             Select Case .NumBWaistDarts
 
                 Case 0
+                    BWaistLen = LINELENGTH(CbWaistPt, BSideWaist)
 
                 Case 1
 

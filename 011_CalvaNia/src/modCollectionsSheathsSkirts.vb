@@ -1331,12 +1331,11 @@ Module modCollectionsSheathsSkirts
 
             Call CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
 
-            ' When the seam is straight, the back draws waist to hip rather than waist to hem.
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -1364,9 +1363,9 @@ Module modCollectionsSheathsSkirts
 
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -1698,6 +1697,7 @@ Module modCollectionsSheathsSkirts
                 FCenterHem.X = FLDartPoint.X : FCenterHem.Y = FrontFinLength
                 LegLength = LINELENGTH(FLDartPoint, FCenterHem)
                 LinePt(FLDartPoint, FCenterHem, LegLength, -dAngle, FCenterHem)
+                FCenterHem.Y = CfHem.Y
                 AddLineBP(FLDartPoint, FCenterHem)
             Else
 
@@ -1871,7 +1871,7 @@ Module modCollectionsSheathsSkirts
                     AddLineBP(SideBDartPt, SideBackHem)
                     FilledCircleMarking(BLDartPoint)
                 Else
-                    SideBDartPt.Y = BLDartPoint.Y
+                    SideBDartPt.X = BLDartPoint.X : SideBDartPt.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideBDartPt, SideBackHem)
                     LinePt(SideBDartPt, SideBackHem, LegLength, -dAngle, SideBackHem)
 
@@ -1914,13 +1914,11 @@ Module modCollectionsSheathsSkirts
                 ' The extension arc is bowed by a point 0.25 toward larger X.
                 dpP0.X = SideBackHem.X + 0.25 : dpP0.Y = SideBackHem.Y
                 AddArcBP(BSideHem, dpP0, SideBackHem)
-                ' gdHemLength is added here before it is reassigned near the end of this sub, so
-                ' this sum uses the value left from before this call, plus gdBHemlineExt.
-                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdHemLength + gdBHemlineExt
+                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdBHemlineExt
 
             Else
                 DrawHemline(BSideHem, SideBackHem)
-                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdHemLength + gdBHemlineExt
+                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdBHemlineExt
             End If
 
             ' The center-back panel is drawn after a GetLayer call with 2.
@@ -1941,7 +1939,7 @@ Module modCollectionsSheathsSkirts
                 BCenterHem.Y = CbHem.Y
                 AddLineBP(BLDartPoint, BCenterHem)
 
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 
                 AddLineBP(WaistLeftDart, BLDartPoint)
 
@@ -1977,9 +1975,9 @@ Module modCollectionsSheathsSkirts
                     CbHem.X = -gdBodyWidth : CbHem.Y = BackFinLength
                     DrawHemline(CbHem, BCenterHem)
 
-                    ' gdHemLength is assigned only on the non-train path and after gdBHemline was
-                    ' already summed above. dpP1 holds whatever the last flare step set.
+                    ' dpP1 holds whatever the last flare step set.
                     gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                    gdBHemline = gdBHemline + gdHemLength
 
                     If udtSetting.SeamAll > 0.0# Then
                         DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, BDartPt1, BCenterHem,

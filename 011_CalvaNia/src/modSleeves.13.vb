@@ -110,7 +110,7 @@ Partial Module modSleeves
 			P0.X = Cap3.X - 4
 			P0.Y = Cap3.Y
 			AddLineBP(Cap1, P0)
-			BCap2 = LINELENGTH(Cap1, Cap3)
+			BCap2 = LINELENGTH(Cap1, P0)
 			' The notch distance is gdBArmBot less the arc BCap1 already used, so it counts on
 			' from the end of the underarm arc.
 			Locate(Cap1, P0, gdBArmBot - BCap1, dpP0)
@@ -151,7 +151,7 @@ Partial Module modSleeves
 			P1.X = Cap5.X + 4
 			P1.Y = Cap5.Y
 			AddLineBP(Cap4, P1)
-			FCap2 = LINELENGTH(Cap4, Cap5)
+			FCap2 = LINELENGTH(Cap4, P1)
 			dpP1.X = FUarmPt.X - 0.25
 			dpP1.Y = FUarmPt.Y
 			AddArcBP(Cap4, dpP1, FUarmPt)
@@ -423,8 +423,8 @@ Partial Module modSleeves
 			gActiveCAD.SetLayer(-1, 119)
 			gActiveCAD.SetColor(-1, colSleeve)
 			
-			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; its
-			' whole length goes to gdFCapLength and gdBCapLength is 0.
+			' ArmholeType 3 draws the cap as one arc from the back underarm over the top; half
+			' its length goes to gdFCapLength and half to gdBCapLength.
 			Select Case udtStyle.ArmholeType
 				Case 3
 					
@@ -433,8 +433,8 @@ Partial Module modSleeves
 					dpP1.X = -0.25
 					dpP1.Y = SlvLength
 					AddArcBP(dpP0, dpP1, BUArmPt)
-					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt)
-					gdBCapLength = 0
+					gdFCapLength = LENGTHOFARC(BUArmPt, dpP0, FUarmPt) / 2
+					gdBCapLength = gdFCapLength
 				Case Else
 					dpP1.X = -BBicep + 0.25
 					dpP1.Y = BUArmPt.Y

@@ -190,6 +190,7 @@ Partial Module modSleeves
             AddArcBP(Cap3, dpP0, Cap5)
 
 
+            XOffset = 0
             DrawSleeveTreatment(SlvLength, FUarmPt, BUArmPt, XOffset)
 
             gdSleeveSloperYOffset = SlvLength
@@ -581,7 +582,7 @@ Partial Module modSleeves
 
             LegLength = LINELENGTH(BPInt, Cap2)
             LinePt(BPInt, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(BPInt, Cap1)
+            LegLength = LINELENGTH(BPInt, Cap3)
             LinePt(BPInt, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
 
@@ -616,7 +617,7 @@ Partial Module modSleeves
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
 
-            LegLength = LINELENGTH(BPInt, FUarmPt)
+            LegLength = LINELENGTH(FPInt, FUarmPt)
             LinePt(FPInt, FUarmPt, LegLength, -(DartAngle), FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y

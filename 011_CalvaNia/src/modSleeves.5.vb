@@ -132,7 +132,7 @@ Partial Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddLineBP(Cap1, Cap3)
 		BCap2 = LINELENGTH(Cap1, Cap3)
@@ -163,7 +163,7 @@ Partial Module modSleeves
 		LinePt(DnBand, Cap4, LegLength, -DartAngle, Cap4)
 		AddLineBP(Cap4, Cap5)
 		FCap2 = LINELENGTH(Cap4, Cap5)
-		LegLength = LINELENGTH(UpBand, FUArmPt)
+		LegLength = LINELENGTH(DnBand, FUArmPt)
 		LinePt(DnBand, FUarmPt, LegLength, -DartAngle, FUarmPt)
 		dpP1.X = FUarmPt.X - 0.25
 		dpP1.Y = FUarmPt.Y
@@ -443,7 +443,7 @@ Partial Module modSleeves
 		BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
 		LegLength = LINELENGTH(UpBand, Cap2)
 		LinePt(UpBand, Cap2, LegLength, DartAngle, Cap2)
-		LegLength = LINELENGTH(UpBand, Cap1)
+		LegLength = LINELENGTH(UpBand, Cap3)
 		LinePt(UpBand, Cap3, LegLength, DartAngle, Cap3)
 		AddArcBP(Cap1, Cap2, Cap3)
 		LocatePtArc(Cap1, Cap2, Cap3, gdBArmBot - BCap1, P0)

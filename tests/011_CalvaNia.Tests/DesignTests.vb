@@ -439,6 +439,31 @@ Public Class DesignTests
         Assert.Equal(1, iArcs)
     End Sub
 
+    ''' <summary>
+    ''' The half circle train godet of a train 20 long and 10 high: its hem is a half circle over its 60 wide base, an
+    ''' arc of the full height (30) as radius.
+    ''' </summary>
+    <Fact>
+    Public Sub TrainSemiCircleGodetHemIsAHalfCircleOverItsBase()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = False
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtSetting.GodetHeight = 10
+        modStructures.udtSetting.TrainLength = 20
+        modTrainStyles.DrawTrainSemiCircleGodet()
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, bMore As Boolean = cad.First(h), iArcs As Integer
+        Do While bMore
+            Dim cx, cy, r, a0, span As Double
+            If cad.GetLayer(h) = 146 AndAlso cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) Then
+                iArcs += 1
+                Assert.Equal(30, r, 3)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.True(iArcs > 0)
+    End Sub
+
     <Fact>
     Public Sub PatiyalaSalwaarClosesItsHemAndCarriesItsLabel()
         modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
@@ -464,6 +489,230 @@ Public Class DesignTests
         Loop
         Assert.Equal(1, hems)
         Assert.Equal(1, texts)
+    End Sub
+
+    ''' <summary>
+    ''' The Casual shirt sheath with a waist fit other than fitted (1) or straight (2): its skirt hangs from each piece's own side,
+    ''' so neither piece spans more than the half body width the two share (the hip width was taken negative, so the skirt's
+    ''' side ran out past the centre front and past the centre back).
+    ''' </summary>
+    <Fact>
+    Public Sub CasualShirtSheathHangsItsSkirtFromEachPiecesSide()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSheaths
+        modStartUp.ChangeGarmentType()
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtStyle.WaistFit = 3
+        modStructures.udtStyle.HemShape = 1
+        modStructures.udtStyle.HemlineSweep = 1
+        modShirtStyles.CasualShirtFront()
+        Dim xMin As New Dictionary(Of Integer, Double), xMax As New Dictionary(Of Integer, Double)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            Dim l = cad.GetLayer(h)
+            If cad.GetTextString(h) = "" AndAlso cad.GetEntityExtents(h, x1, y1, x2, y2) Then
+                xMin(l) = Math.Min(If(xMin.ContainsKey(l), xMin(l), Double.MaxValue), x1)
+                xMax(l) = Math.Max(If(xMax.ContainsKey(l), xMax(l), Double.MinValue), x2)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Dim dChest = modGlobals.gdFrontChest
+        Assert.Equal(dChest, modGlobals.gdFrontHip)
+        Assert.Equal(modGlobals.gdBackChest, modGlobals.gdBackHip)
+        ' Front and back share the half body width: neither piece spans it.
+        Assert.InRange(xMax(lyUFront) - xMin(lyUFront), dChest, modGlobals.gdBodyWidth)
+        Assert.InRange(xMax(lyUBack) - xMin(lyUBack), modGlobals.gdBackChest, modGlobals.gdBodyWidth)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmSheaths").Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>Opens the skirts screen, which drafts its first style, and starts a fresh CAD view.</summary>
+    Private Shared Sub OpenSkirts()
+        SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSkirts
+        modStartUp.ChangeGarmentType()
+        modStructures.udtSetting.SeamAll = 0
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+    End Sub
+
+    ''' <summary>The height from the lowest to the highest end of the lines on a layer.</summary>
+    Private Shared Function LineDepth(iLayer As Integer) As Double
+        Dim cad = modGlobals.gActiveCAD
+        Dim dLow As Double = Double.MaxValue, dHigh As Double = Double.MinValue
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetLayer(h) = iLayer AndAlso cad.GetKind(h) = 1 Then
+                For i = 0 To 1
+                    Dim x, y As Double
+                    cad.GetPoint(h, i, x, y)
+                    dLow = Math.Min(dLow, y) : dHigh = Math.Max(dHigh, y)
+                Next
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Return dHigh - dLow
+    End Function
+
+    ''' <summary>
+    ''' The elastic yoke skirt: the yoke front and back each reach the yoke depth less its centre
+    ''' drop, the back's lower edge level with the end of its centre back.
+    ''' </summary>
+    <Fact>
+    Public Sub ElasticYokeFrontAndBackReachTheYokeDepth()
+        OpenSkirts()
+        ' Waist 4 pairs the elastic yoke front with its elastic back.
+        modStructures.udtStyle.LWaist = 4
+        modStructures.udtStyle.LClosure = 1
+        modSkirtsYoked.DartedSkirtElasticYokeFront()
+        With modStructures.udtSetting
+            Assert.Equal(.LYokeDepth - .CfDrop, LineDepth(lyYFront), 6)
+            Assert.Equal(.LYokeDepth - .CbDrop, LineDepth(lyYBack), 6)
+        End With
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    ''' <summary>The extents (left, bottom, right, top) of the entities on each layer.</summary>
+    Private Shared Function LayerExtents() As Dictionary(Of Integer, Double())
+        Dim cad = modGlobals.gActiveCAD
+        Dim ext As New Dictionary(Of Integer, Double())
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x1, y1, x2, y2 As Double
+            If cad.GetEntityExtents(h, x1, y1, x2, y2) Then
+                Dim e As Double() = Nothing
+                If ext.TryGetValue(cad.GetLayer(h), e) Then
+                    ext(cad.GetLayer(h)) = {Math.Min(e(0), x1), Math.Min(e(1), y1), Math.Max(e(2), x2), Math.Max(e(3), y2)}
+                Else
+                    ext(cad.GetLayer(h)) = {x1, y1, x2, y2}
+                End If
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Return ext
+    End Function
+
+    ''' <summary>
+    ''' A jumpsuit's princess seam pants: with no waistline (upper length 0) the four panels move as
+    ''' for a waist length (1), only 3 less far down; with upper length 3 they move as for 1.
+    ''' </summary>
+    <Fact>
+    Public Sub JumpsuitPrincessPantPanelsMoveForEachUpperLength()
+        SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eJumpsuits
+        modStartUp.ChangeGarmentType()
+        modStructures.udtSetting.SeamAll = 0
+        Dim drafts As New Dictionary(Of Integer, Dictionary(Of Integer, Double()))
+        For Each iLength In {1, 0, 3}
+            modStructures.udtStyle.ULength = iLength
+            modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+            modSlackStyles.PrincessSeamPantFront()
+            modSlackStyles.PrincessSeamPantBack()
+            drafts(iLength) = LayerExtents()
+        Next
+        For Each iLayer In {lyLFront, lyLSFront, lyLBack, lyLSBack}
+            For k = 0 To 3
+                Assert.Equal(drafts(1)(iLayer)(k) + If(k Mod 2 = 1, 3, 0), drafts(0)(iLayer)(k), 6)
+                Assert.Equal(drafts(1)(iLayer)(k), drafts(3)(iLayer)(k), 6)
+            Next
+        Next
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    ''' <summary>
+    ''' Hem shape 8 (dolman) cuts a slit from 2 right of the back elbow down to the hem, 2 in from the back
+    ''' wrist, and swings the back and front wrists apart about its top: the loop marks 2 up each slit
+    ''' edge sit level, on the sleeve and on its hem facing alike.
+    ''' </summary>
+    <Fact>
+    Public Sub DolmanHemSlitMarksSitLevelAcrossTheSlit()
+        modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+        modStructures.udtText.PrintText = False
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtSetting.SleeveLength = 20
+        modStructures.udtSetting.SleeveHemCir = 10
+        modStructures.udtSetting.FacingWidth = 2
+        modStructures.udtStyle.SleeveSeam = 1
+        modStructures.udtStyle.SleeveHemShape = 8
+        modStructures.udtStyle.SleeveCuff = 0
+        modStructures.udtStyle.SleeveDetachable = False
+        modStructures.udtStyleText.UStyle = ""
+        Dim tSleeves = GetType(modSleeves)
+        Dim Pt = Function(x As Double, y As Double) New modStructures.Point2d With {.X = x, .Y = y}
+        For Each kv In {("BBicep", CObj(7.0)), ("FBicep", CObj(6.0)), ("Bicep", CObj(13.0)),
+                        ("BUArmPt", CObj(Pt(-7, 20))), ("FUarmPt", CObj(Pt(6, 20))),
+                        ("BElbowPt", CObj(Pt(-5.5, 8))), ("FElbowPt", CObj(Pt(5.5, 8)))}
+            tSleeves.GetField(kv.Item1, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, kv.Item2)
+        Next
+        ' The sleeve's underarm seam and hem, which draws the hem facing (layer 124) as well.
+        modSleeves.DrawSleeveUnderarmSeam(20, 0)
+        ' Each piece (the sleeve on its layer, the facing on 124) has its two marks level, 2 up the two
+        ' edges of the slit that opened symmetrically about its top.
+        Dim cad = modGlobals.gActiveCAD
+        Dim marks As New Dictionary(Of Integer, List(Of Double))
+        Dim h As Long = -1, bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim cx, cy As Double
+            If cad.GetKind(h) = 3 AndAlso cad.GetPoint(h, 0, cx, cy) Then
+                If Not marks.ContainsKey(cad.GetLayer(h)) Then marks(cad.GetLayer(h)) = New List(Of Double)
+                marks(cad.GetLayer(h)).Add(cy)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.NotEmpty(marks)
+        For Each ys In marks.Values
+            Assert.Equal(2, ys.Count)
+            Assert.Equal(ys(0), ys(1), 3)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Skirts, Dirndl and Crinoline with a seam allowance: the dirndl piece gets its allowance on the
+    ''' layer it is drawn on (from the Skirts screen and as a historic petticoat alike), and so do the
+    ''' crinoline's back and side back.
+    ''' </summary>
+    <Fact>
+    Public Sub PetticoatPiecesGetTheirSeamAllowance()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eSkirts
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmMain.MdiChildren.Single(Function(f) f.Name = "frmSkirts")
+        Dim Seams = Function(iLayer As Integer) As Integer
+                        Dim n As Integer = 0
+                        Dim h As Long = -1
+                        Dim bMore As Boolean = modGlobals.gActiveCAD.First(h)
+                        Do While bMore
+                            Dim r, g, b As Integer
+                            modGlobals.gActiveCAD.GetColorRGB(h, r, g, b)
+                            If modGlobals.gActiveCAD.GetLayer(h) = iLayer AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colSeams.ToArgb() Then n += 1
+                            bMore = modGlobals.gActiveCAD.Next(h)
+                        Loop
+                        Return n
+                    End Function
+        Pick(frm, "optStyle24")
+        Assert.True(modStructures.udtSetting.SeamAll > 0)
+        Assert.True(Seams(lyLFront) > 0)
+        Pick(frm, "optStyle22")
+        Assert.True(Seams(lyUBack) > 0)
+        Assert.True(Seams(lyUSBack) > 0)
+        ' The historic collection's dirndl is drawn on the upper front layer.
+        modGlobals.giGarmentType = modGlobals.Garment.eHistoric
+        modGlobals.gActiveCAD.ClearDrawing()
+        modUnderSkirts.DirndlPetticoat()
+        Assert.True(Seams(lyUFront) > 0)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
     End Sub
 
 End Class
