@@ -28,8 +28,7 @@ Partial Module modCreateCALRAFENTables
                         ' iCoor is an Integer, so each product is rounded to a whole number when
                         ' assigned, with ties going to even. With GradeUnits = 100 the four bands
                         ' give 3.125 -> 3, 6.25 -> 6, 12.5 -> 12 and 25 -> 25. A step value
-                        ' outside the listed cases leaves iCoor as it was before, including a
-                        ' value kept from an earlier call.
+                        ' outside the listed cases adds 0.
                         Select Case gdSizeIncrements(intRowCtr)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -39,14 +38,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
 
                     Next
-                    ' iCoor is overwritten on every pass, so only the last step's band (the one
-                    ' next to the base) counts, multiplied by the number of steps. For example,
-                    ' with base 3 and size 1, the step at index 2 sets iCoor to 6, so the result
-                    ' is -(3 - 1) * 6 = -12.
-                    dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                    ' Each step adds its own band. For example, with base 3 and size 1, the
+                    ' bands of the steps at indexes 1 and 2 are summed, and the sum is negated.
+                    dIncrement = -dIncrement
                 ElseIf iCtr = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
