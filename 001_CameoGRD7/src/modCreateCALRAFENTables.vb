@@ -14,6 +14,7 @@ Partial Module modCreateCALRAFENTables
     Dim dIncrement As Double = 0
     Dim sSizes As String = ""
     Dim iCoor As Integer = 0
+    Dim bTableCreated As Boolean = False
 
     Friend Sub AddNewCALRAFENTableToMasterTable()
         'Create new CALRAFEN table from scratch
@@ -66,9 +67,17 @@ Partial Module modCreateCALRAFENTables
                 cmd.ExecuteNonQuery()
             Next
 
-            ' This runs while this sub's connection is still open, and it traps its own errors, so
-            ' the RuleTables row and sizes stay even if the table creation fails.
+            ' This runs while this sub's connection is still open, and it traps its own errors. If
+            ' the table creation fails, the RuleTables row just added is removed again.
             CreateNewCALRAFENTable()
+            If Not bTableCreated Then
+                cmd.CommandText = "DELETE FROM RuleTables WHERE ID IN (SELECT MAX(ID) FROM RuleTables WHERE TableName = @TableName AND BodyType = @BodyType AND GradeMethod = @GradeMethod)"
+                cmd.Parameters.Clear()
+                cmd.Parameters.AddWithValue("@TableName", If(udtRuleTable.TableName, ""))
+                cmd.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+                cmd.Parameters.AddWithValue("@GradeMethod", udtRuleTable.GradeMethod)
+                cmd.ExecuteNonQuery()
+            End If
         Catch ex As Exception
             Dim errName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(errName, ex)
@@ -148,6 +157,7 @@ Partial Module modCreateCALRAFENTables
         Dim i As Integer = 0
         Dim iSizeCount As Integer = 0
 
+        bTableCreated = False
         Try
             sTblStr = ""
 
@@ -197,10 +207,12 @@ Partial Module modCreateCALRAFENTables
                                     " VALUES ('', 0, 'Y', " & sRuleStr & ")"
                 cmd.ExecuteNonQuery()
             End If
+            bTableCreated = True
 
         Catch ex As Exception
             Dim errName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(errName, ex)
+            Return
         Finally
             conn.Close()
 
@@ -209,8 +221,7 @@ Partial Module modCreateCALRAFENTables
 
         'Add the template rules if CALRAFEN table type = 1
         If gbCopyTableFlag = False And giRuleTableType = 1 Then
-            ' This runs after the connection is closed and after any error has been caught, so
-            ' templates are seeded even when the steps above failed.
+            ' This runs after the connection is closed, and only when the steps above succeeded.
             CreateTemplateTable()
         End If
 
