@@ -60,8 +60,7 @@ Partial Module modCreateCALRAFENTables
 					For dd = cc To (udtRuleTable.iBaseSize - 1)
 						' iCoor is an Integer, so each product is rounded to a whole number on
 						' assignment. For example, GradeUnits 100 gives 0.03125 * 100 = 3.125,
-						' stored as 3. An increment matching no Case leaves iCoor at its previous
-						' value.
+						' stored as 3. An increment matching no Case sets iCoor to 0.
 						Select Case gdSizeIncrements(dd)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -71,12 +70,14 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next dd
-					' Only the iCoor from the last size step (dd = base - 1) is used, multiplied
-					' by the number of sizes between cc and the base. For example, base 3, cc 1
-					' and iCoor 6 give -(2 * 6) = -12.
-					dIncrement = -((udtRuleTable.iBaseSize - cc) * iCoor)
+					' The iCoor of every size step between cc and the base is summed and negated.
+					' For example, base 3, cc 1 and two steps of iCoor 6 give -(6 + 6) = -12.
+					dIncrement = -dIncrement
 
 				ElseIf cc = udtRuleTable.iBaseSize Then
 					dIncrement = 0
@@ -92,9 +93,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next dd
-					dIncrement = ((cc - udtRuleTable.iBaseSize) * iCoor)
 				End If
 				' Rows built from the iCoor steps are scaled by udtGlobal.dUnits and rounded to
 				' RoundUnits places. Rows built from summed increments are written as whole grade
@@ -207,9 +210,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next dd
-					dIncrement = -((udtRuleTable.iBaseSize - cc) * iCoor)
+					dIncrement = -dIncrement
 
 				ElseIf cc = udtRuleTable.iBaseSize Then
 					dIncrement = 0
@@ -225,9 +231,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next dd
-					dIncrement = ((cc - udtRuleTable.iBaseSize) * iCoor)
 				End If
 				sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If cc <> udtRuleTable.SizeCount - 1 Then
@@ -436,9 +444,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next dd
-					dIncrement = -((udtRuleTable.iBaseSize - cc) * iCoor)
+					dIncrement = -dIncrement
 
 				ElseIf cc = udtRuleTable.iBaseSize Then
 					dIncrement = 0
@@ -454,9 +465,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next dd
-					dIncrement = ((cc - udtRuleTable.iBaseSize) * iCoor)
 				End If
 				sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If cc <> udtRuleTable.SizeCount - 1 Then

@@ -62,9 +62,8 @@ Partial Module modCreateCALRAFENTables
                 If i < udtRuleTable.iBaseSize Then
                     dIncrement = 0.0
                     For j = i To udtRuleTable.iBaseSize - 1
-                        ' iCoor is overwritten on every step, so only the step nearest the base
-                        ' size decides the vertical step. An increment that matches none of these
-                        ' cases leaves iCoor unchanged.
+                        ' Each step adds its own iCoor. An increment that matches none of these
+                        ' cases adds 0.
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -74,11 +73,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' Example: with GradeUnits 1000 and the last step below the base at 2, iCoor =
-                    ' CInt(62.5) = 62, and size 0 gets -(2 * 62) = -124 before scaling.
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * iCoor)
+                    ' Example: with GradeUnits 1000 and two steps of 2 below the base, iCoor =
+                    ' CInt(62.5) = 62, and size 0 gets -(62 + 62) = -124 before scaling.
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0.0
                 Else
@@ -93,9 +95,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
                 End If
                 ' Y values are scaled by udtGlobal.dUnits and rounded to udtGlobal.RoundUnits
                 ' decimals. The X values are written as whole grade units.
@@ -330,9 +334,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0.0
                 Else
@@ -347,9 +354,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
                 End If
                 ' The crotch Y is scaled and rounded in the same way as the waist Y.
                 sCoor = sCoor & CStr(System.Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))

@@ -42,9 +42,8 @@ Partial Module modCreateCALRAFENTables
 				If i < udtRuleTable.iBaseSize Then
 					dIncrement = 0
 					For j = i To udtRuleTable.iBaseSize - 1
-						' Each pass overwrites iCoor, so the step used comes from the last gap
-						' walked, gdSizeIncrements(iBaseSize - 1). A gap outside the listed cases
-						' leaves iCoor at whatever it last held.
+						' Each pass adds the step of its gap. A gap outside the listed cases
+						' adds 0.
 						Select Case gdSizeIncrements(j)
 							Case 1, 1.25
 								iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -54,12 +53,15 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					' Here the fixed step is multiplied by the number of sizes away from the base.
-					' With the base at index 3, i = 1, a gap of 2 and GradeUnits 1000, the step is
-					' 62.5 and the result is -125.
-					dIncrement = -(udtRuleTable.iBaseSize - i) * iCoor
+					' Here the fixed steps are summed. With the base at index 3, i = 1, gaps of 2
+					' and GradeUnits 1000, each step is 62.5, stored as 62 in the Integer iCoor,
+					' and the result is -124.
+					dIncrement = -dIncrement
 				ElseIf i = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -74,9 +76,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
 				End If
 				' These step-based rows are scaled by udtGlobal.dUnits and rounded to RoundUnits
 				' decimals. The sum-based rows below are only rounded to whole numbers with CInt.
@@ -158,11 +162,13 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					' This X row takes the opposite sign to the Y row that follows: smaller sizes
-					' move positive in X and negative in Y.
-					dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
+					' The sum is kept positive: this X row takes the opposite sign to the Y row
+					' that follows, so smaller sizes move positive in X and negative in Y.
 				ElseIf i = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -177,9 +183,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+					dIncrement = -dIncrement
 				End If
 				sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -200,9 +209,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -(udtRuleTable.iBaseSize - i) * iCoor
+					dIncrement = -dIncrement
 				ElseIf i = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -217,9 +229,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
 				End If
 				sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -267,9 +281,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -(udtRuleTable.iBaseSize - i) * iCoor
+					dIncrement = -dIncrement
 				ElseIf i = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -284,9 +301,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
 				End If
 				sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -332,9 +351,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -(udtRuleTable.iBaseSize - i) * iCoor
+					dIncrement = -dIncrement
 				ElseIf i = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -349,9 +371,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = 0.125 * udtRuleTable.GradeUnits
 							Case 3.5, 4
 								iCoor = 0.25 * udtRuleTable.GradeUnits
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
 				End If
 				sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -616,11 +640,13 @@ Partial Module modCreateCALRAFENTables
 									iCoor = 0.125 * udtRuleTable.GradeUnits
 								Case 3.5, 4
 									iCoor = 0.25 * udtRuleTable.GradeUnits
+								Case Else
+									iCoor = 0
 							End Select
+							dIncrement = dIncrement + iCoor
 						Next
-						' Both rows of the dart point use the same sign: smaller sizes move
-						' positive in X and in Y.
-						dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
+						' The sum is kept positive: both rows of the dart point use the same sign,
+						' so smaller sizes move positive in X and in Y.
 					ElseIf i = udtRuleTable.iBaseSize Then
 						dIncrement = 0
 					Else
@@ -635,9 +661,12 @@ Partial Module modCreateCALRAFENTables
 									iCoor = 0.125 * udtRuleTable.GradeUnits
 								Case 3.5, 4
 									iCoor = 0.25 * udtRuleTable.GradeUnits
+								Case Else
+									iCoor = 0
 							End Select
+							dIncrement = dIncrement + iCoor
 						Next
-						dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+						dIncrement = -dIncrement
 					End If
 					sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 					If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -658,9 +687,11 @@ Partial Module modCreateCALRAFENTables
 									iCoor = 0.125 * udtRuleTable.GradeUnits
 								Case 3.5, 4
 									iCoor = 0.25 * udtRuleTable.GradeUnits
+								Case Else
+									iCoor = 0
 							End Select
+							dIncrement = dIncrement + iCoor
 						Next
-						dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
 					ElseIf i = udtRuleTable.iBaseSize Then
 						dIncrement = 0
 					Else
@@ -675,9 +706,12 @@ Partial Module modCreateCALRAFENTables
 									iCoor = 0.125 * udtRuleTable.GradeUnits
 								Case 3.5, 4
 									iCoor = 0.25 * udtRuleTable.GradeUnits
+								Case Else
+									iCoor = 0
 							End Select
+							dIncrement = dIncrement + iCoor
 						Next
-						dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+						dIncrement = -dIncrement
 					End If
 					sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 					If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "

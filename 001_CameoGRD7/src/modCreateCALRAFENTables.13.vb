@@ -22,17 +22,15 @@ Partial Module modCreateCALRAFENTables
         ' iRule keeps whatever it had reached.
         Try
 
-            ' This is the fixed-step method. One step from the lookup table is multiplied by the
-            ' number of sizes away from base, then scaled by dUnits and rounded to RoundUnits
-            ' places.
+            ' This is the fixed-step method. The lookup-table steps between a size and base are
+            ' summed, then scaled by dUnits and rounded to RoundUnits places.
             For iSide = 0 To udtRuleTable.SizeCount - 1
                 '**** Back Pattern - X COOR -> Neck at Shoulder Seam - Back Width
                 If iSide < udtRuleTable.iBaseSize Then
                     'Smaller than Base Size
                     dIncrement = 0
-                    ' Each pass overwrites iCoor, so the step that counts is the one for the size
-                    ' just below base. Case matching is exact on Double values, so an increment
-                    ' such as 1.75 matches nothing and leaves iCoor as it was.
+                    ' Each pass adds its step. Case matching is exact on Double values, so an
+                    ' increment such as 1.75 matches nothing and adds 0.
                     For iSize = iSide To udtRuleTable.iBaseSize - 1
                         Select Case gdSizeIncrements(iSize)
                             Case 1, 1.25
@@ -43,12 +41,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    ' Worked example: with base 4, iSide 1, an increment of 2 at index 3 and
-                    ' GradeUnits 100, iCoor is 6.25 and the offset is -(3 * 6.25) = -18.75 before
-                    ' dUnits and rounding.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSide) * iCoor)
+                    ' Worked example: with base 4, iSide 1, increments of 2 at indexes 1 to 3 and
+                    ' GradeUnits 100, iCoor is 6 (6.25 rounded into the Integer) and the offset is
+                    ' -(6 + 6 + 6) = -18 before dUnits and rounding.
+                    dIncrement = -dIncrement
                 ElseIf iSide = udtRuleTable.iBaseSize Then
                     'Base
                     dIncrement = 0
@@ -65,9 +66,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = (iSide - udtRuleTable.iBaseSize) * iCoor
                 End If
 
                 ' Rows built this way are in dUnits-scaled, rounded values. The summed-increment
@@ -102,9 +105,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = -((udtRuleTable.iBaseSize - iSide) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSide = udtRuleTable.iBaseSize Then
                     'Base
                     dIncrement = 0
@@ -121,9 +127,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = (iSide - udtRuleTable.iBaseSize) * iCoor
                 End If
 
                 sCoor &= Math.Round(CDbl(dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
@@ -196,9 +204,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = -((udtRuleTable.iBaseSize - iSide) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSide = udtRuleTable.iBaseSize Then
                     'Base
                     dIncrement = 0
@@ -215,9 +226,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = (iSide - udtRuleTable.iBaseSize) * iCoor
                 End If
 
                 sCoor &= Math.Round(CDbl(dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
@@ -288,9 +301,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = -((udtRuleTable.iBaseSize - iSide) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSide = udtRuleTable.iBaseSize Then
                     'Base
                     dIncrement = 0
@@ -307,9 +323,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = (iSide - udtRuleTable.iBaseSize) * iCoor
                 End If
 
                 sCoor &= Math.Round(CDbl(dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
@@ -707,9 +725,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iSize
-                        dIncrement = -((udtRuleTable.iBaseSize - iSide) * iCoor)
+                        dIncrement = -dIncrement
                     ElseIf iSide = udtRuleTable.iBaseSize Then
                         'Base
                         dIncrement = 0
@@ -726,9 +747,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iSize
-                        dIncrement = (iSide - udtRuleTable.iBaseSize) * iCoor
                     End If
 
                     sCoor &= Math.Round(CDbl(dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
@@ -754,11 +777,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iSize
-                        ' The Y offset of the dart point has the opposite sign to its X offset.
-                        ' Smaller sizes get a positive value and larger sizes a negative one.
-                        dIncrement = (udtRuleTable.iBaseSize - iSide) * iCoor
+                        ' The sum is kept positive: the Y offset of the dart point has the
+                        ' opposite sign to its X offset, so smaller sizes get a positive value and
+                        ' larger sizes a negative one.
                     ElseIf iSide = udtRuleTable.iBaseSize Then
                         'Base
                         dIncrement = 0
@@ -775,9 +801,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits      '1/8"
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits       '1/4"
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iSize
-                        dIncrement = -((iSide - udtRuleTable.iBaseSize) * iCoor)
+                        dIncrement = -dIncrement
                     End If
 
                     sCoor &= Math.Round(CDbl(dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)

@@ -97,10 +97,9 @@ Partial Module modCreateCALRAFENTables
                     For iSize = iSCnt To udtRuleTable.iBaseSize - 1
                         Select Case gdSizeIncrements(iSize)
                             Case 1, 1.25
-                                ' Only the listed step values set iCoor: 1 and 1.25 give a 32nd,
+                                ' The listed step values set iCoor: 1 and 1.25 give a 32nd,
                                 ' 1.5 and 2 a 16th, 2.5 and 3 an 8th, 3.5 and 4 a quarter of
-                                ' GradeUnits. Any other step value leaves iCoor as it was, which
-                                ' can be a value carried over from an earlier row.
+                                ' GradeUnits. Any other step value sets iCoor to 0.
                                 iCoor = 1 / 32 * udtRuleTable.GradeUnits
                             Case 1.5, 2
                                 iCoor = 1 / 16 * udtRuleTable.GradeUnits
@@ -108,12 +107,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    ' The shift is iCoor times the number of sizes between this size and the base,
-                    ' not a sum of the steps. Worked numbers: iCoor of 1 two sizes below the base
+                    ' The shift is the sum of iCoor over the steps between this size and the base,
+                    ' negated. Worked numbers: iCoor of 1 on each of two steps below the base
                     ' gives -2.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSCnt) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSCnt = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -128,11 +130,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    ' Above the base the same distance rule gives a positive shift. Worked
-                    ' numbers: iCoor of 1 three sizes above the base gives 3.
-                    dIncrement = (iSCnt - udtRuleTable.iBaseSize) * iCoor
+                    ' Above the base the sum is kept as a positive shift. Worked numbers: iCoor
+                    ' of 1 on each of three steps above the base gives 3.
                 End If
                 ' Unlike the CInt rows, these entries are scaled by udtGlobal.dUnits and rounded
                 ' to udtGlobal.RoundUnits decimals, so they can be fractional. Math.Round rounds
@@ -162,11 +166,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
                     ' Mid Front Sleeve Cap Y uses the same sign as its X row: negative below the
                     ' base, positive above.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSCnt) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSCnt = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -181,9 +188,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = (iSCnt - udtRuleTable.iBaseSize) * iCoor
                 End If
                 ' Same scaling and rounding as the X row, so the X and Y entries for this point
                 ' are in the same units.
@@ -212,11 +221,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    ' Mid Back Sleeve Cap X has the reverse sign of Mid Front Sleeve Cap X:
-                    ' positive below the base and negative above.
-                    dIncrement = (udtRuleTable.iBaseSize - iSCnt) * iCoor
+                    ' Mid Back Sleeve Cap X has the reverse sign of Mid Front Sleeve Cap X: the
+                    ' sum is kept positive below the base and negated above.
                 ElseIf iSCnt = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -231,11 +242,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
                     ' Above the base the Mid Back X shift is negative. Worked numbers: iCoor of 1
-                    ' two sizes above the base gives -2.
-                    dIncrement = -((iSCnt - udtRuleTable.iBaseSize) * iCoor)
+                    ' on each of two steps above the base gives -2.
+                    dIncrement = -dIncrement
                 End If
                 sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                 If iSCnt <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -261,11 +275,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
                     ' The Mid Back Y row does not reverse its sign: it is negative below the base
                     ' and positive above, like Mid Front Y.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSCnt) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSCnt = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -280,9 +297,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 1 / 8 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 1 / 4 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iSize
-                    dIncrement = (iSCnt - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                 If iSCnt <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "

@@ -41,7 +41,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                     For iCntr2 = iCntr1 To udtRuleTable.iBaseSize - 1
                         ' The step is matched as an exact Double against the listed values. A step
-                        ' that matches none of them leaves iCoor as it was.
+                        ' that matches none of them sets iCoor to 0.
                         Select Case gdSizeIncrements(iCntr2)
                             Case 1, 1.25
                                 ' The fractions are turned into whole grade units. With GradeUnits
@@ -54,12 +54,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' Sizes below the base grade by a positive amount: steps from the base times
-                    ' iCoor. With iBaseSize = 3, iCntr1 = 1 and iCoor = 2 this gives 4.
-                    dIncrement = ((udtRuleTable.iBaseSize - iCntr1) * iCoor)
+                    ' Sizes below the base grade by a positive amount: the sum of iCoor over the
+                    ' steps to the base. With iBaseSize = 3, iCntr1 = 1 and iCoor = 2 on both
+                    ' steps this gives 4.
                 ElseIf iCntr1 = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -74,12 +77,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' Sizes above the base get the same rule with the sign flipped. With iCntr1 =
-                    ' 5, iBaseSize = 3 and iCoor = 2 this gives -4.
-                    dIncrement = -((iCntr1 - udtRuleTable.iBaseSize) * iCoor)
+                    ' Sizes above the base get the same sum with the sign flipped. With iCntr1 =
+                    ' 5, iBaseSize = 3 and iCoor = 2 on both steps this gives -4.
+                    dIncrement = -dIncrement
                 End If
                 ' Converts grade units with dUnits and rounds to RoundUnits decimals. Math.Round
                 ' also rounds halves to even here.
@@ -114,10 +120,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - iCntr1) * iCoor)
                 ElseIf iCntr1 = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -132,10 +140,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iCntr1 - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCntr1 <> udtRuleTable.SizeCount - 1 Then
@@ -163,10 +174,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - iCntr1) * iCoor)
                 ElseIf iCntr1 = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -181,10 +194,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iCntr1 - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCntr1 <> udtRuleTable.SizeCount - 1 Then
@@ -209,10 +225,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - iCntr1) * iCoor)
                 ElseIf iCntr1 = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -227,10 +245,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iCntr1 - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCntr1 <> udtRuleTable.SizeCount - 1 Then
@@ -257,10 +278,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - iCntr1) * iCoor)
                 ElseIf iCntr1 = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -275,10 +298,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iCntr1 - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCntr1 <> udtRuleTable.SizeCount - 1 Then
@@ -303,10 +329,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - iCntr1) * iCoor)
                 ElseIf iCntr1 = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -321,10 +349,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iCntr1 - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCntr1 <> udtRuleTable.SizeCount - 1 Then

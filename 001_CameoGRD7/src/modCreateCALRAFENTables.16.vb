@@ -32,12 +32,10 @@ Partial Module modCreateCALRAFENTables
                 ' the base size itself always gets 0.
                 If i < udtRuleTable.iBaseSize Then
                     dIncrement = 0
-                    ' Each pass overwrites iCoor, so the value that remains comes from the last
-                    ' step before the base, at j = iBaseSize - 1.
                     For j = i To udtRuleTable.iBaseSize - 1
                         ' Select Case matches only these exact increments: 1 or 1.25 gives 1/32 of
                         ' GradeUnits, 1.5 or 2 gives 1/16, 2.5 or 3 gives 1/8, and 3.5 or 4 gives
-                        ' 1/4. Any other increment leaves iCoor as it was.
+                        ' 1/4. Any other increment gives 0.
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -47,12 +45,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    ' The offset is the number of size steps to the base times the per-step
-                    ' amount. For example, with a base of 3, i = 1, GradeUnits = 1000 and a last
-                    ' step of 3.5, iCoor is 250 and the offset is (3 - 1) * 250 = 500.
-                    dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
+                    ' The offset is the sum of the per-step amounts. For example, with a base of
+                    ' 3, i = 1, GradeUnits = 1000 and steps of 3.5 and 4, iCoor is 250 for each
+                    ' and the offset is 250 + 250 = 500.
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -67,11 +67,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
                     ' Above the base the offset has the same size per step but the opposite sign.
-                    ' For example, with a base of 3, i = 5 and iCoor = 250, the offset is -500.
-                    dIncrement = 0 - (i - udtRuleTable.iBaseSize) * iCoor
+                    ' For example, with a base of 3, i = 5 and iCoor = 250 on both steps, the
+                    ' offset is -500.
+                    dIncrement = -dIncrement
                 End If
                 ' The offset is scaled by dUnits and rounded to RoundUnits decimals. Math.Round
                 ' without a mode rounds a midpoint to even, so 0.125 at 2 places becomes 0.12.
@@ -115,9 +119,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -132,9 +138,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = 0 - (i - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(System.Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -168,9 +177,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -185,9 +196,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = 0 - (i - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(System.Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -211,9 +225,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -228,9 +244,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = 0 - (i - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(System.Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -253,9 +272,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -270,9 +291,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = 0 - (i - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(System.Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -295,9 +319,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -312,9 +338,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next j
-                    dIncrement = 0 - (i - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(System.Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "

@@ -30,8 +30,7 @@ Partial Module modCreateCALRAFENTables
                             ' Maps a size step to a fixed share of GradeUnits: 1 or 1.25 gives
                             ' 1/32, 1.5 or 2 gives 1/16, 2.5 or 3 gives 1/8, and 3.5 or 4 gives
                             ' 1/4. With GradeUnits = 64 these are 2, 4, 8 and 16. A step that is
-                            ' not listed leaves iCoor as it was. iCoor is module-level, so it may
-                            ' still hold a value from an earlier size or row.
+                            ' not listed gives 0.
                             Select Case gdSizeIncrements(j)
                                 Case 1, 1.25
                                     iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -41,9 +40,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -58,9 +59,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
                     End If
                     ' Converts grade units to output units and rounds to RoundUnits decimal
                     ' places. Math.Round rounds midpoints to even, so 2.5 becomes 2 at zero
@@ -92,11 +96,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
                         ' Uses the same magnitude as the X row with the opposite sign: negative
                         ' below the base, positive above it.
-                        dIncrement = -(udtRuleTable.iBaseSize - i) * iCoor
+                        dIncrement = -dIncrement
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -111,9 +118,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -139,10 +148,13 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        ' The left dart uses the same signs as the right dart, not mirrored ones.
-                        dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
+                        ' Like the right dart, the left dart keeps the sum positive below the
+                        ' base; its signs are not mirrored.
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -157,9 +169,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -182,9 +197,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = -(udtRuleTable.iBaseSize - i) * iCoor
+                        dIncrement = -dIncrement
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -199,9 +217,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -229,9 +249,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -246,9 +268,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -271,9 +296,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = -(udtRuleTable.iBaseSize - i) * iCoor
+                        dIncrement = -dIncrement
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -288,9 +316,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next j
-                        dIncrement = (i - udtRuleTable.iBaseSize) * iCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -375,9 +405,11 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * udtRuleTable.GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next j
-                            dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                         ElseIf i = udtRuleTable.iBaseSize Then
                             dIncrement = 0
                         Else
@@ -392,9 +424,12 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * udtRuleTable.GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next j
-                            dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+                            dIncrement = -dIncrement
                         End If
                         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                         If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -448,9 +483,11 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * udtRuleTable.GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next j
-                            dIncrement = (udtRuleTable.iBaseSize - i) * iCoor
                         ElseIf i = udtRuleTable.iBaseSize Then
                             dIncrement = 0
                         Else
@@ -465,9 +502,12 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * udtRuleTable.GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next j
-                            dIncrement = -(i - udtRuleTable.iBaseSize) * iCoor
+                            dIncrement = -dIncrement
                         End If
                         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                         If i <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "

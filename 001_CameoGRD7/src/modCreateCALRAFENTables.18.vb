@@ -30,10 +30,8 @@ Partial Module modCreateCALRAFENTables
                         If iRow < .iBaseSize Then
                             dIncrement = 0
 
-                            ' Each pass overwrites iCoor rather than adding to it, so the step
-                            ' comes from the last listed increment, normally at index iBaseSize -
-                            ' 1. An increment that matches none of the cases, such as 1.75, leaves
-                            ' iCoor at whatever it held before, including from an earlier call.
+                            ' Each pass adds its own iCoor. An increment that matches none of the
+                            ' cases, such as 1.75, adds 0.
                             For j = iRow To .iBaseSize - 1
 
                                 Select Case gdSizeIncrements(j)
@@ -48,13 +46,16 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            ' The shift grows linearly with the distance from the base size. For
-                            ' example, iBaseSize = 2, gdSizeIncrements(1) = 2 and GradeUnits = 16
-                            ' give iCoor = 1, so size 0 gets 2 and size 1 gets 1.
-                            dIncrement = (.iBaseSize - iRow) * iCoor
+                            ' The shift is the sum of iCoor over the steps to the base size. For
+                            ' example, iBaseSize = 2, gdSizeIncrements(0) and (1) = 2 and
+                            ' GradeUnits = 16 give iCoor = 1 per step, so size 0 gets 2 and size 1
+                            ' gets 1.
                         ElseIf iRow = .iBaseSize Then
                             dIncrement = 0
                         Else
@@ -71,11 +72,14 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
 
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = -((iRow - .iBaseSize) * iCoor)
+                            dIncrement = -dIncrement
 
                         End If
 
@@ -116,12 +120,15 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
                             ' The signs are reversed from the X row: smaller sizes move negative
                             ' and larger sizes move positive.
-                            dIncrement = -((.iBaseSize - iRow) * iCoor)
+                            dIncrement = -dIncrement
 
                         ElseIf iRow = .iBaseSize Then
                             dIncrement = 0
@@ -139,10 +146,11 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
-
-                            dIncrement = (iRow - .iBaseSize) * iCoor
 
                         End If
 
@@ -181,10 +189,12 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = (.iBaseSize - iRow) * iCoor
                         ElseIf iRow = .iBaseSize Then
                             dIncrement = 0
                         Else
@@ -201,10 +211,13 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = -((iRow - .iBaseSize) * iCoor)
+                            dIncrement = -dIncrement
                         End If
 
                         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -237,10 +250,13 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = -((.iBaseSize - iRow) * iCoor)
+                            dIncrement = -dIncrement
 
                         ElseIf iRow = .iBaseSize Then
                             dIncrement = 0
@@ -258,10 +274,11 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
-
-                            dIncrement = (iRow - .iBaseSize) * iCoor
 
                         End If
 
@@ -343,10 +360,12 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = (.iBaseSize - i) * iCoor
                         ElseIf i = .iBaseSize Then
                             dIncrement = 0
                         Else
@@ -363,11 +382,14 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
 
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = -((i - .iBaseSize) * iCoor)
+                            dIncrement = -dIncrement
 
                         End If
 
@@ -421,10 +443,12 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = (.iBaseSize - i) * iCoor
                         ElseIf i = .iBaseSize Then
                             dIncrement = 0
                         Else
@@ -441,10 +465,13 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = (0.125 * .GradeUnits)
                                     Case 3.5, 4
                                         iCoor = (0.25 * .GradeUnits)
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = -((i - .iBaseSize) * iCoor)
+                            dIncrement = -dIncrement
                         End If
 
                         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)

@@ -91,14 +91,12 @@ Partial Module modCreateCALRAFENTables
 					dIncrement = 0
 					For iSize2 = iSize To udtRuleTable.iBaseSize - 1
 						' An increment that is not 1, 1.25, 1.5, 2, 2.5, 3, 3.5 or 4 matches no
-						' case and leaves iCoor at its previous value. iCoor is module-level, so
-						' that value can come from an earlier size or an earlier dart.
+						' case and sets iCoor to 0.
 						Select Case gdSizeIncrements(iSize2)
 							Case 1, 1.25
 								' This gives one step size chosen from the increment, such as
-								' CInt(0.0625 * 1000) = 62, since 62.5 rounds to even. The step is
-								' then multiplied by the number of sizes between this size and the
-								' base.
+								' CInt(0.0625 * 1000) = 62, since 62.5 rounds to even. The step sizes
+								' of every step between this size and the base are then summed.
 								iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
 							Case 1.5, 2
 								iCoor = CInt(0.0625 * udtRuleTable.GradeUnits)
@@ -106,10 +104,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					' Y offsets are positive below the base size and negative above it.
-					dIncrement = (udtRuleTable.iBaseSize - iSize) * iCoor
+					' Y offsets keep the sum positive below the base size and negate it above.
 				ElseIf iSize = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -124,9 +124,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+					dIncrement = -dIncrement
 				End If
 				' Only Y values are multiplied by dUnits and rounded to RoundUnits decimals, and X
 				' values stay whole grade units. Math.Round without a mode rounds halves to even.
@@ -184,9 +187,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iSize) * iCoor
 				ElseIf iSize = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -201,9 +206,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+					dIncrement = -dIncrement
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If iSize <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -263,9 +271,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iSize) * iCoor
 				ElseIf iSize = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -280,9 +290,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+					dIncrement = -dIncrement
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If iSize <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -308,11 +321,14 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
 					' For neck darts, Y takes the opposite sign to X, so it is negative below the
 					' base size and positive above it.
-					dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+					dIncrement = -dIncrement
 				ElseIf iSize = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -327,9 +343,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If iSize <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -355,9 +373,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iSize) * iCoor
 				ElseIf iSize = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -372,9 +392,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+					dIncrement = -dIncrement
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If iSize <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -401,9 +424,12 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+					dIncrement = -dIncrement
 				ElseIf iSize = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -418,9 +444,11 @@ Partial Module modCreateCALRAFENTables
 								iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
 							Case 3.5, 4
 								iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+							Case Else
+								iCoor = 0
 						End Select
+						dIncrement = dIncrement + iCoor
 					Next
-					dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
 				If iSize <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "

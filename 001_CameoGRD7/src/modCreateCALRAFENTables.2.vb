@@ -85,8 +85,7 @@ Partial Module modCreateCALRAFENTables
 
                         ' Tier table: a step of 1 or 1.25 gives 1/32 of GradeUnits, 1.5 or 2 gives
                         ' 1/16, 2.5 or 3 gives 1/8, and 3.5 or 4 gives 1/4. A step matching none
-                        ' of these leaves iCoor as it was. Each pass overwrites iCoor, so the last
-                        ' step read, gdSizeIncrements(iBaseSize - 1), picks the tier.
+                        ' of these gives 0. Each step's tier is added to dIncrement.
                         Select Case gdSizeIncrements(q)
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
@@ -96,14 +95,17 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    ' The offset is the number of sizes from the base times one step's tier, not a
-                    ' sum of steps. Example: iBaseSize 2, iCnt 0, GradeUnits 100 and
-                    ' gdSizeIncrements(1) = 2 give iCoor 6.25 and dIncrement -12.5.
-                    dIncrement = -(udtRuleTable.iBaseSize - iCnt) * iCoor
+                    ' The offset is the sum of the steps' tiers, negated. Example: iBaseSize 2,
+                    ' iCnt 0, GradeUnits 100 and steps of 2 and 2 give iCoor 6 (6.25 rounded to
+                    ' Integer) each and dIncrement -12.
+                    dIncrement = -dIncrement
 
                 ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -123,11 +125,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
-
-                    dIncrement = (iCnt - udtRuleTable.iBaseSize) * iCoor
 
                 End If
 
@@ -192,13 +195,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    ' This is the opposite sign to the neck Y row: smaller sizes get positive Y
-                    ' and larger sizes negative Y.
-                    dIncrement = (udtRuleTable.iBaseSize - iCnt) * iCoor
+                    ' The sum is kept positive, the opposite sign to the neck Y row: smaller sizes
+                    ' get positive Y and larger sizes negative Y.
 
                 ElseIf iCnt = udtRuleTable.iBaseSize Then
                     dIncrement = 0 'Set the jog to a point on the center back line
@@ -215,11 +220,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    dIncrement = -(iCnt - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
 
                 End If
 
@@ -341,12 +349,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    ' Smaller sizes move positive in X here and negative in Y in the next row.
-                    dIncrement = (udtRuleTable.iBaseSize - iCnt) * iCoor
+                    ' The sum is kept positive: smaller sizes move positive in X here and negative
+                    ' in Y in the next row.
 
                 ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -365,11 +376,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    dIncrement = -(iCnt - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
 
                 End If
 
@@ -408,12 +422,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
                     ' Smaller sizes are negative in Y, the reverse of the X row above.
-                    dIncrement = -(udtRuleTable.iBaseSize - iCnt) * iCoor
+                    dIncrement = -dIncrement
 
                 ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -432,11 +449,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
-
-                    dIncrement = (iCnt - udtRuleTable.iBaseSize) * iCoor
 
                 End If
 
@@ -522,13 +540,16 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
                     ' The armscye shoulder Y row uses the tier table with smaller sizes negative,
                     ' like the neck shoulder Y row.
-                    dIncrement = -(udtRuleTable.iBaseSize - iCnt) * iCoor
+                    dIncrement = -dIncrement
 
                 ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -548,11 +569,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
-
-                    dIncrement = (iCnt - udtRuleTable.iBaseSize) * iCoor
 
                 End If
 
@@ -638,11 +660,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    dIncrement = -(udtRuleTable.iBaseSize - iCnt) * iCoor
+                    dIncrement = -dIncrement
 
                 ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -662,11 +687,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
-
-                    dIncrement = (iCnt - udtRuleTable.iBaseSize) * iCoor
 
                 End If
 
@@ -816,12 +842,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    ' Smaller sizes are positive in Y here, the same sign as this point's X row.
-                    dIncrement = (udtRuleTable.iBaseSize - iCnt) * iCoor
+                    ' The sum is kept positive: smaller sizes are positive in Y here, the same sign
+                    ' as this point's X row.
 
                 ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -841,11 +870,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next q
 
-                    dIncrement = -(iCnt - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
 
                 End If
 
@@ -1084,13 +1116,15 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next q
 
-                        ' Both axes of the front dart point use the same sign: smaller sizes are
-                        ' positive in X and in Y.
-                        dIncrement = (udtRuleTable.iBaseSize - iCnt) * iCoor
+                        ' Both axes of the front dart point use the same sign: the sum is kept
+                        ' positive, so smaller sizes are positive in X and in Y.
 
                     ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -1110,11 +1144,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next q
 
-                        dIncrement = -(iCnt - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
 
                     End If
 
@@ -1152,13 +1189,15 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next q
 
-                        ' The same formula as the X row above, so X and Y offsets are equal for
-                        ' each size.
-                        dIncrement = (udtRuleTable.iBaseSize - iCnt) * iCoor
+                        ' The same sum as the X row above, so X and Y offsets are equal for each
+                        ' size.
 
                     ElseIf iCnt = udtRuleTable.iBaseSize Then
 
@@ -1178,11 +1217,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next q
 
-                        dIncrement = -(iCnt - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
 
                     End If
 

@@ -32,7 +32,7 @@ Partial Module modCreateCALRAFENTables
                     dIncrement = 0
                     For iWork = iSize To udtRuleTable.iBaseSize - 1
                         ' The Case lists match exact Double values only, so a step such as 1.75
-                        ' matches no branch and leaves iCoor as it was.
+                        ' matches no branch and adds 0.
                         Select Case gdSizeIncrements(iWork)
                             Case 1, 1.25
                                 ' iCoor is an Integer, so the product is rounded to a whole grade
@@ -45,11 +45,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
                     ' X grows with size, so sizes below the base get a negative value. With base
-                    ' 2, size 0 and iCoor 31, the value is -(2 * 31) = -62.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                    ' 2, size 0 and iCoor 31 at each step, the value is -(31 + 31) = -62.
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -64,11 +67,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' Sizes above the base get a positive X. With base 2, size 4 and iCoor 31, the
-                    ' value is 62.
-                    dIncrement = ((iSize - udtRuleTable.iBaseSize) * iCoor)
+                    ' Sizes above the base keep the positive sum as X. With base 2, size 4 and
+                    ' iCoor 31 at each step, the value is 31 + 31 = 62.
                 End If
 
                 ' The offset is scaled by dUnits and then rounded to RoundUnits decimals, with
@@ -103,12 +108,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
                     ' The Y signs are the reverse of X: smaller sizes get positive values and
-                    ' larger sizes get negative ones. With base 2, size 0 and iCoor 31, the value
-                    ' is 62.
-                    dIncrement = ((udtRuleTable.iBaseSize - iSize) * iCoor)
+                    ' larger sizes get negative ones. With base 2, size 0 and iCoor 31 at each
+                    ' step, the value is 31 + 31 = 62.
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -123,9 +130,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -158,9 +168,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -175,9 +188,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((iSize - udtRuleTable.iBaseSize) * iCoor)
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -205,9 +220,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - iSize) * iCoor)
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -222,9 +239,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -256,9 +276,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -273,9 +296,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((iSize - udtRuleTable.iBaseSize) * iCoor)
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -303,9 +328,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - iSize) * iCoor)
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -320,9 +347,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = udtRuleTable.GradeUnits * (1 / 8)
                             Case 3.5, 4
                                 iCoor = udtRuleTable.GradeUnits * (1 / 4)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)

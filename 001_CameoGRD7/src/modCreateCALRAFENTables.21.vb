@@ -20,8 +20,7 @@ Partial Module modCreateCALRAFENTables
         If iIncr < udtRuleTable.iBaseSize Then       '<--- Determine if we are to the left of the bases size.
           dIncrement = 0     'Loop through all of the increments from the base size to the size we are 
           For i = iIncr To udtRuleTable.iBaseSize - 1   'working with.
-            ' An increment matching none of the listed values leaves iCoor as it was, from an
-            ' earlier size or rule.
+            ' An increment matching none of the listed values adds 0.
             Select Case gdSizeIncrements(i)
                 Case 1, 1.25
                     ' CInt rounds to nearest with ties to even: 0.03125 * 100 = 3.125 gives 3,
@@ -33,13 +32,14 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          ' iCoor is not summed over the loop; it keeps only the step from the last pass, the one
-          ' for gdSizeIncrements(iBaseSize - 1). That step times the size distance gives the
-          ' offset, e.g. GradeUnits 1000 and step 1 give iCoor 31, so base 3 and size 1 give -(3 -
-          ' 1) * 31 = -62.
-          dIncrement = 0 - ((udtRuleTable.iBaseSize - iIncr) * iCoor)
+          ' Each pass adds its step's iCoor and the sum is negated, e.g. with GradeUnits 1000 each
+          ' step of 1 gives iCoor 31, so base 3 and size 1 give -(31 + 31) = -62.
+          dIncrement = -dIncrement
         ElseIf iIncr = udtRuleTable.iBaseSize Then  '<--- Determine if the base size.
           ' The base size is the reference point and is never offset.
           dIncrement = 0
@@ -55,11 +55,12 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          ' For sizes above the base the last pass reads the step just below this size;
-          ' the offset is positive here.
-          dIncrement = (iIncr - udtRuleTable.iBaseSize) * iCoor
+          ' For sizes above the base the sum is kept as is; the offset is positive here.
         End If
         ' Scales grade units by dUnits and rounds to RoundUnits decimals, midpoints to even;
         ' Math.Round throws if RoundUnits is outside 0 to 15, which lands in the Catch.
@@ -112,9 +113,12 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = 0 - ((udtRuleTable.iBaseSize - iIncr) * iCoor)
+          dIncrement = -dIncrement
         ElseIf iIncr = udtRuleTable.iBaseSize Then  '<--- Determine if the base size.
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
@@ -129,9 +133,11 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = (iIncr - udtRuleTable.iBaseSize) * iCoor
         End If
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
         If iIncr <> udtRuleTable.SizeCount - 1 Then
@@ -175,9 +181,12 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = 0 - ((udtRuleTable.iBaseSize - iIncr) * iCoor)
+          dIncrement = -dIncrement
         ElseIf iIncr = udtRuleTable.iBaseSize Then  '<--- Determine if the base size.
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
@@ -192,9 +201,11 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = (iIncr - udtRuleTable.iBaseSize) * iCoor
         End If
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
         If iIncr <> udtRuleTable.SizeCount - 1 Then
@@ -221,11 +232,13 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
           ' The upper dart point Y row takes the opposite signs to its X row: sizes below the base
-          ' move by a positive amount, sizes above by a negative one.
-          dIncrement = (udtRuleTable.iBaseSize - iIncr) * iCoor
+          ' keep the positive sum, sizes above get it negated.
         ElseIf iIncr = udtRuleTable.iBaseSize Then  '<--- Determine if the base size.
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
@@ -240,9 +253,12 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = 0 - (iIncr - udtRuleTable.iBaseSize) * iCoor
+          dIncrement = -dIncrement
         End If
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
         If iIncr <> udtRuleTable.SizeCount - 1 Then
@@ -271,9 +287,12 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = 0 - ((udtRuleTable.iBaseSize - iIncr) * iCoor)
+          dIncrement = -dIncrement
         ElseIf iIncr = udtRuleTable.iBaseSize Then  '<--- Determine if the base size.
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
@@ -288,9 +307,11 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = (iIncr - udtRuleTable.iBaseSize) * iCoor
         End If
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
         If iIncr <> udtRuleTable.SizeCount - 1 Then
@@ -317,10 +338,12 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
           ' Same reversed signs as the upper dart point Y row.
-          dIncrement = (udtRuleTable.iBaseSize - iIncr) * iCoor
         ElseIf iIncr = udtRuleTable.iBaseSize Then  '<--- Determine if the base size.
           dIncrement = 0
         Else       '<--- The size must be greater than the base size.
@@ -335,9 +358,12 @@ Partial Module modCreateCALRAFENTables
                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                 Case 3.5, 4
                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                Case Else
+                    iCoor = 0
             End Select
+            dIncrement = dIncrement + iCoor
           Next
-          dIncrement = 0 - (iIncr - udtRuleTable.iBaseSize) * iCoor
+          dIncrement = -dIncrement
         End If
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
         If iIncr <> udtRuleTable.SizeCount - 1 Then

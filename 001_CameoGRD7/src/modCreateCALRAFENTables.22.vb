@@ -52,7 +52,7 @@ Partial Module modCreateCALRAFENTables
                 Else
                     dIncrement = 0
                     ' For a size above the base, this covers the steps from the base up to the
-                    ' step just below this size. The last one, at iCtr - 1, sets iCoor.
+                    ' step just below this size. Each step adds its own band.
                     For intRowCtr = udtRuleTable.iBaseSize To iCtr - 1
                         Select Case gdSizeIncrements(intRowCtr)
                             Case 1, 1.25
@@ -63,11 +63,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' Sizes above the base get positive offsets and sizes below get negative ones.
-                    dIncrement = (iCtr - udtRuleTable.iBaseSize) * iCoor
+                    ' Sizes above the base keep the positive sum; sizes below get it negated.
                 End If
                 ' The grade-unit offset is scaled by dUnits and rounded to RoundUnits decimals.
                 ' Math.Round rounds midpoints to even by default, so 2.5 at 0 decimals gives 2.
@@ -100,10 +102,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iCtr = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -118,10 +123,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (iCtr - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & (Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCtr <> udtRuleTable.SizeCount - 1 Then
@@ -150,10 +157,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iCtr = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -168,10 +178,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (iCtr - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & (Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCtr <> udtRuleTable.SizeCount - 1 Then
@@ -197,10 +209,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iCtr = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -215,10 +230,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (iCtr - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & (Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCtr <> udtRuleTable.SizeCount - 1 Then
@@ -246,10 +263,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iCtr = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -264,10 +284,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (iCtr - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & (Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCtr <> udtRuleTable.SizeCount - 1 Then
@@ -293,10 +315,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iCtr = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -311,10 +336,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (iCtr - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & (Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If iCtr <> udtRuleTable.SizeCount - 1 Then
@@ -350,8 +377,7 @@ Partial Module modCreateCALRAFENTables
                     If iCtr < udtRuleTable.iBaseSize Then
                         dIncrement = 0
                         For iRowCtr = iCtr To udtRuleTable.iBaseSize - 1
-                            ' This adds up the raw step values rather than their bands, so every
-                            ' step counts, not just the last one.
+                            ' This adds up the raw step values rather than their bands.
                             dIncrement = dIncrement + gdSizeIncrements(iRowCtr)
                         Next
                         ' For sizes below the base, the product is divided by 4 and then rounded,
@@ -399,12 +425,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
                         ' The Y sign is reversed compared with the waist darts. Sizes below the
-                        ' base get positive offsets and sizes above get negative ones.
-                        dIncrement = (udtRuleTable.iBaseSize - iCtr) * iCoor
+                        ' base keep the positive sum and sizes above get it negated.
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -419,12 +447,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-                        ' The magnitude still comes from the last step's band times the step
-                        ' count. Only the sign is reversed.
-                        dIncrement = (-(iCtr - udtRuleTable.iBaseSize) * iCoor)
+                        ' The magnitude is the sum of the step bands. Only the sign is reversed.
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & (Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                     If iCtr <> udtRuleTable.SizeCount - 1 Then
@@ -482,10 +512,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - iCtr) * iCoor
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -500,10 +532,13 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (-(iCtr - udtRuleTable.iBaseSize) * iCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & (Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                     If iCtr <> udtRuleTable.SizeCount - 1 Then

@@ -23,16 +23,13 @@ Partial Module modCreateCALRAFENTables
                 sCoor = ""
                 '2) set X-Coord for half back construction
                 For iCtr = 0 To udtRuleTable.SizeCount - 1
-                    ' Sizes below the base size get negative offsets, scaled by how many sizes
-                    ' they are from the base.
+                    ' Sizes below the base size get negative offsets, summed over the steps
+                    ' between them and the base.
                     If iCtr < udtRuleTable.iBaseSize Then
                         dIncrement = 0
-                        ' Each pass overwrites iCoor, so only the step for
-                        ' gdSizeIncrements(iBaseSize - 1), the size just below the base, survives
-                        ' the loop.
+                        ' Each pass adds the band of its step.
                         For iBaseSize = iCtr To udtRuleTable.iBaseSize - 1
-                            ' An increment not listed in any Case, such as 0.75, leaves iCoor at
-                            ' whatever value it last held.
+                            ' An increment not listed in any Case, such as 0.75, adds 0.
                             Select Case gdSizeIncrements(iBaseSize)
                                 Case Is = 1, 1.25
                                     ' iCoor is an Integer, so the product is rounded to a whole
@@ -45,11 +42,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        ' For example, with base 3, size 1, a step of 2 and GradeUnits 16: iCoor =
-                        ' 1, so dIncrement = -(3 - 1) * 1 = -2.
-                        dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                        ' For example, with base 3, size 1, steps of 2 and GradeUnits 16: iCoor =
+                        ' 1 per step, so dIncrement = -(1 + 1) = -2.
+                        dIncrement = -dIncrement
 
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         ' The base size is the reference point, so its offset is always 0.
@@ -66,11 +66,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        ' Sizes above the base get positive offsets, scaled by their distance from
-                        ' the base.
-                        dIncrement = ((iCtr - udtRuleTable.iBaseSize) * iCoor)
+                        ' Sizes above the base keep the positive sum of their steps.
 
                     End If
 
@@ -108,9 +109,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -126,9 +130,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = ((iCtr - udtRuleTable.iBaseSize) * iCoor)
 
                     End If
 
@@ -161,9 +167,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -179,9 +188,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = ((iCtr - udtRuleTable.iBaseSize) * iCoor)
 
                     End If
 
@@ -211,9 +222,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -229,9 +243,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = ((iCtr - udtRuleTable.iBaseSize) * iCoor)
 
                     End If
 
@@ -300,9 +316,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = (-(udtRuleTable.iBaseSize - iCtr) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -318,9 +337,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
-                        dIncrement = ((iCtr - udtRuleTable.iBaseSize) * iCoor)
 
                     End If
 
@@ -368,11 +389,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
                         ' The bottom dart's Y signs are the reverse of the top dart's: smaller
-                        ' sizes move positive. With base 3, size 1 and iCoor 1, the result is +2.
-                        dIncrement = ((udtRuleTable.iBaseSize - iCtr) * iCoor)
+                        ' sizes move positive. With base 3, size 1 and iCoor 1 per step, the result
+                        ' is 1 + 1 = +2.
 
                     ElseIf iCtr = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -388,10 +412,13 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = 0.125 * udtRuleTable.GradeUnits
                                 Case Is = 3.5, 4
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next iBaseSize
                         ' Sizes above the base move negative on the bottom dart.
-                        dIncrement = (-(iCtr - udtRuleTable.iBaseSize) * iCoor)
+                        dIncrement = -dIncrement
 
                     End If
 

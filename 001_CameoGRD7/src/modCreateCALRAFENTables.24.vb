@@ -55,10 +55,8 @@ Partial Module modCreateCALRAFENTables
                     If iSize < udtRuleTable.iBaseSize Then
                         dIncrement = 0
                         For Index = iSize To udtRuleTable.iBaseSize - 1
-                            ' Only the last increment in the range, the one just below the base
-                            ' size, decides iCoor, because each pass overwrites it. An increment
-                            ' outside the listed cases, such as 1.75, matches nothing and leaves
-                            ' iCoor at whatever it held before, since iCoor lives at module level.
+                            ' Each pass adds the band of its increment. An increment outside the
+                            ' listed cases, such as 1.75, matches nothing and adds 0.
                             Select Case gdSizeIncrements(Index)
                                 Case 1, 1.25
                                     iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -68,12 +66,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        ' The Y step does not grow with the size of each increment. It is the
-                        ' chosen step times the number of sizes from the base. For example, with
-                        ' the base at index 3, size 1 and iCoor 31, the result is 2 * 31 = 62.
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * iCoor
+                        ' The Y offset is the sum of the step bands, kept positive below the base.
+                        ' For example, with the base at index 3, size 1 and iCoor 31 at each step,
+                        ' the result is 31 + 31 = 62.
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -88,9 +88,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = -(iSize - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
                     End If
                     ' Y values are scaled by dUnits and rounded to RoundUnits decimals. The X
                     ' values above are stored as whole grade units without that scaling.
@@ -146,9 +149,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * iCoor
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -163,9 +168,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = -(iSize - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If iSize <> udtRuleTable.SizeCount - 1 Then
@@ -213,11 +221,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
                         ' For neck darts, X is negative below the base size and positive above it.
                         ' For armscye darts, Y has the opposite signs.
-                        dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                        dIncrement = -dIncrement
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -232,9 +243,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If iSize <> udtRuleTable.SizeCount - 1 Then
@@ -258,11 +271,14 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
                         ' The neck Y offsets use the same signs and magnitudes as the neck X
                         ' offsets above.
-                        dIncrement = -(udtRuleTable.iBaseSize - iSize) * iCoor
+                        dIncrement = -dIncrement
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -277,9 +293,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If iSize <> udtRuleTable.SizeCount - 1 Then
@@ -306,9 +324,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                        dIncrement = -dIncrement
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -323,9 +344,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If iSize <> udtRuleTable.SizeCount - 1 Then
@@ -349,9 +372,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = -(udtRuleTable.iBaseSize - iSize) * iCoor
+                        dIncrement = -dIncrement
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -366,9 +392,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
                     If iSize <> udtRuleTable.SizeCount - 1 Then

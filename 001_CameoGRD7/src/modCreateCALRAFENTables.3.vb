@@ -28,7 +28,7 @@ Partial Module modCreateCALRAFENTables
                         dUnits = gdSizeIncrements(Index)
                         ' Maps one step value to a fraction of GradeUnits. These are exact Double
                         ' comparisons, so only these eight values match. Any other step, such as
-                        ' 0.5 or 5, leaves iCoor holding whatever it last held.
+                        ' 0.5 or 5, gives 0.
                         If dUnits = 1 Or dUnits = 1.25 Then                                 '1/32
                             iCoor = 0.03125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 1.5 Or dUnits = 2 Then                              '1/16
@@ -37,12 +37,14 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' iCoor ends up set from the last step in the loop, the one next to the base,
-                    ' and is multiplied by the number of sizes from the base. With GradeUnits
-                    ' 1600, a step of 2 gives iCoor 100, so a size two below base writes -200.
-                    dIncrement = -(((udtRuleTable.iBaseSize) - X) * iCoor)
+                    ' Each step's iCoor is summed and the sum negated. With GradeUnits 1600, steps
+                    ' of 2 and 2 give 100 + 100, so a size two below base writes -200.
+                    dIncrement = -dIncrement
                 ElseIf X = udtRuleTable.iBaseSize Then
                     ' The base size always grades 0.
                     dIncrement = 0
@@ -58,9 +60,11 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (X - udtRuleTable.iBaseSize) * iCoor
                 End If
                 ' Scales by udtGlobal.dUnits, which is not the local dUnits step, then rounds to
                 ' RoundUnits decimals. Math.Round sends halves to the even digit, so 2.5 at zero
@@ -91,9 +95,12 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -(((udtRuleTable.iBaseSize) - X) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf X = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -108,9 +115,11 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (X - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
                 If X <> udtRuleTable.SizeCount - 1 Then
@@ -174,11 +183,14 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
                     ' Shoulder at armscye Y uses the fractional step lookup with the same signs as
                     ' the shoulder at neck rows.
-                    dIncrement = -(((udtRuleTable.iBaseSize) - X) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf X = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -193,9 +205,11 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (X - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
                 If X <> udtRuleTable.SizeCount - 1 Then
@@ -251,11 +265,14 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
                     ' Mid armscye Y: negative below base, positive above, as for the shoulder
                     ' rows.
-                    dIncrement = -(((udtRuleTable.iBaseSize) - X) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf X = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -270,9 +287,11 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (X - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
                 If X <> udtRuleTable.SizeCount - 1 Then
@@ -370,11 +389,13 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
                     ' Waist Y is signed the other way from the shoulder and armscye Y rows: sizes
-                    ' below base get positive values, sizes above base negative.
-                    dIncrement = ((udtRuleTable.iBaseSize) - X) * iCoor
+                    ' below base keep the positive sum, sizes above base are negated.
                 ElseIf X = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -389,9 +410,12 @@ Partial Module modCreateCALRAFENTables
                             iCoor = 0.125 * udtRuleTable.GradeUnits
                         ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                             iCoor = 0.25 * udtRuleTable.GradeUnits
+                        Else
+                            iCoor = 0
                         End If
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -(((X) - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
                 If X <> udtRuleTable.SizeCount - 1 Then
@@ -545,11 +569,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Else
+                                iCoor = 0
                             End If
+                            dIncrement = dIncrement + iCoor
                         Next
                         ' Dart point X: negative below base, positive above, with the same
                         ' fractional step lookup as the shoulder rows.
-                        dIncrement = -(((udtRuleTable.iBaseSize) - X) * iCoor)
+                        dIncrement = -dIncrement
                     ElseIf X = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -564,9 +591,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Else
+                                iCoor = 0
                             End If
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = ((X - udtRuleTable.iBaseSize) * iCoor)
                     End If
                     sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
                     If X <> udtRuleTable.SizeCount - 1 Then
@@ -590,11 +619,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Else
+                                iCoor = 0
                             End If
+                            dIncrement = dIncrement + iCoor
                         Next
-                        ' Dart point Y is signed like the waist Y: positive below base, negative
-                        ' above.
-                        dIncrement = ((udtRuleTable.iBaseSize) - X) * iCoor
+                        ' Dart point Y is signed like the waist Y: the sum stays positive below base
+                        ' and is negated above.
                     ElseIf X = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -609,9 +640,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             ElseIf dUnits = 3.5 Or dUnits = 4 Then                              '1/4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Else
+                                iCoor = 0
                             End If
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = -((X - udtRuleTable.iBaseSize) * iCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits)
                     If X <> udtRuleTable.SizeCount - 1 Then

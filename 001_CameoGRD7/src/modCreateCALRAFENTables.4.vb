@@ -69,8 +69,7 @@ Partial Module modCreateCALRAFENTables
                         ' Each size step maps to a fixed fraction of GradeUnits. Steps of 1 or
                         ' 1.25 give 1/32, 1.5 or 2 give 1/16, 2.5 or 3 give 1/8, and 3.5 or 4 give
                         ' 1/4. CInt rounds half to even, so with GradeUnits = 100 the 1/8 bracket
-                        ' gives CInt(12.5) = 12, not 13. A step not in these lists leaves iCoor as
-                        ' it was.
+                        ' gives CInt(12.5) = 12, not 13. A step not in these lists gives 0.
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 iCoor = CInt(0.03125 * udtRuleTable.GradeUnits)
@@ -80,12 +79,15 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' Only the last step's bracket sets iCoor, and that is multiplied by the count
-                    ' of steps to the base. With GradeUnits = 100, base index 2 and steps of 2:
-                    ' iCoor = CInt(6.25) = 6, so size 0 gets -(2 * 6) = -12 before scaling.
-                    dIncrement = (-(udtRuleTable.iBaseSize - i) * iCoor)
+                    ' Each step's bracket is added and the sum negated. With GradeUnits = 100, base
+                    ' index 2 and steps of 2: iCoor = CInt(6.25) = 6 per step, so size 0 gets
+                    ' -(6 + 6) = -12 before scaling.
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -100,9 +102,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * iCoor)
                 End If
 
                 ' Rows built from the bracket table are scaled by dUnits and rounded to RoundUnits
@@ -252,9 +256,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - i) * iCoor)
 
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -270,9 +276,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(i - udtRuleTable.iBaseSize) * iCoor)
+                    dIncrement = -dIncrement
                 End If
 
                 ' Same dUnits scaling and RoundUnits rounding as the neck Y row, so these two rows
@@ -305,9 +314,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - i) * iCoor)
+                    dIncrement = -dIncrement
 
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -323,9 +335,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * iCoor)
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -396,9 +410,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - i) * iCoor)
+                    dIncrement = -dIncrement
 
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -414,9 +431,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * iCoor)
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -487,9 +506,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (-(udtRuleTable.iBaseSize - i) * iCoor)
+                    dIncrement = -dIncrement
 
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -505,9 +527,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * iCoor)
                 End If
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -826,11 +850,13 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        ' In the dart point X row, sizes below the base are positive, the same
-                        ' sign as the shoulder-at-neck X row.
-                        dIncrement = ((udtRuleTable.iBaseSize - i) * iCoor)
+                        ' In the dart point X row, sizes below the base keep the positive sum, the
+                        ' same sign as the shoulder-at-neck X row.
 
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -846,9 +872,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (-(i - udtRuleTable.iBaseSize) * iCoor)
+                        dIncrement = -dIncrement
                     End If
 
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -878,11 +907,13 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        ' In the dart point Y row, sizes below the base are also positive. This is
-                        ' the opposite of the neck Y row, which has the same magnitude.
-                        dIncrement = ((udtRuleTable.iBaseSize - i) * iCoor)
+                        ' In the dart point Y row, sizes below the base also keep the positive sum.
+                        ' This is the opposite of the neck Y row, which has the same magnitude.
 
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -898,9 +929,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = CInt(0.125 * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = CInt(0.25 * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (-(i - udtRuleTable.iBaseSize) * iCoor)
+                        dIncrement = -dIncrement
                     End If
 
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)

@@ -61,12 +61,10 @@ Partial Module modCreateCALRAFENTables
                     For j = k To udtRuleTable.iBaseSize - 1
                         'Add Incrementing parameters for the next size
                         Select Case gdSizeIncrements(j)
-                            ' Only the last j, which is always iBaseSize - 1 (the step just below
-                            ' the base size), sets iCoor. The row value is that one per-step
-                            ' amount times the number of sizes away from base. For example, with
-                            ' gdSizeIncrements(iBaseSize - 1) = 2 and GradeUnits = 1000, iCoor is
-                            ' 62.5, and a size two below base gets -125. An increment outside the
-                            ' listed cases leaves iCoor as it was.
+                            ' Each step adds its own per-step amount to the row value. For example,
+                            ' with steps of 2 and 2 and GradeUnits = 1000, iCoor is 62 (62.5 rounded
+                            ' to Integer) per step, and a size two below base gets -124. An
+                            ' increment outside the listed cases adds 0.
                             Case 1, 1.25
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
                             Case 1.5, 2
@@ -75,10 +73,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
                     'Reverse sign for
-                    dIncrement = -((udtRuleTable.iBaseSize - k) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf k = udtRuleTable.iBaseSize Then
                     'Do not add to the base size string because it is the beginning point for all of the sizes
                     dIncrement = 0.0
@@ -95,9 +96,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (k - udtRuleTable.iBaseSize) * iCoor
                 End If 'Base Size comparison
 
                 ' Rows built from the Select table are scaled by dUnits and rounded to RoundUnits
@@ -131,10 +134,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
                     'Reverse sign for
-                    dIncrement = -((udtRuleTable.iBaseSize - k) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf k = udtRuleTable.iBaseSize Then
                     'Do not add to the base size string because it is the beginning point for all of the sizes
                     dIncrement = 0.0
@@ -151,9 +157,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (k - udtRuleTable.iBaseSize) * iCoor
                 End If 'Base Size comparison
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -231,10 +239,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
                     'Reverse sign for
-                    dIncrement = -((udtRuleTable.iBaseSize - k) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf k = udtRuleTable.iBaseSize Then
                     'Do not add to the base size string because it is the beginning point for all of the sizes
                     dIncrement = 0.0
@@ -251,9 +262,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (k - udtRuleTable.iBaseSize) * iCoor
                 End If 'Base Size comparison
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -322,10 +335,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
                     'Reverse sign for
-                    dIncrement = -((udtRuleTable.iBaseSize - k) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf k = udtRuleTable.iBaseSize Then
                     'Do not add to the base size string because it is the beginning point for all of the sizes
                     dIncrement = 0.0
@@ -342,9 +358,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (k - udtRuleTable.iBaseSize) * iCoor
                 End If 'Base Size comparison
 
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -626,8 +644,8 @@ Partial Module modCreateCALRAFENTables
                                 'Add Incrementing parameters for the increments for the next larger size
                                 Select Case gdSizeIncrements(j)
                                     Case 1, 1.25
-                                        ' As above, only the step just below the base size decides
-                                        ' iCoor, and unlisted increments leave it unchanged.
+                                        ' As above, each step adds its own iCoor, and unlisted
+                                        ' increments add 0.
                                         iCoor = 0.03125 * .GradeUnits
                                     Case 1.5, 2
                                         iCoor = 0.0625 * .GradeUnits
@@ -635,10 +653,13 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * .GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * .GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
                             'Reverse sign for
-                            dIncrement = -((.iBaseSize - k) * iCoor)
+                            dIncrement = -dIncrement
                         ElseIf k = .iBaseSize Then
                             'Do not add to the base size string because it is the beginning point for all of the sizes
                             dIncrement = 0.0
@@ -655,9 +676,11 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * .GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * .GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
-                            dIncrement = (k - .iBaseSize) * iCoor
                         End If 'Base Size comparison
 
                         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -691,10 +714,12 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * .GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * .GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
-                            'Positive for smaller sizes than the base size
-                            dIncrement = ((.iBaseSize - k) * iCoor)
+                            'Keep the sum positive for smaller sizes than the base size
                         ElseIf k = .iBaseSize Then
                             'Do not add to the base size string because it is the beginning point for all of the sizes
                             dIncrement = 0.0
@@ -711,9 +736,12 @@ Partial Module modCreateCALRAFENTables
                                         iCoor = 0.125 * .GradeUnits
                                     Case 3.5, 4
                                         iCoor = 0.25 * .GradeUnits
+                                    Case Else
+                                        iCoor = 0
                                 End Select
+                                dIncrement = dIncrement + iCoor
                             Next
-                            dIncrement = -((k - .iBaseSize) * iCoor)
+                            dIncrement = -dIncrement
                         End If 'Base Size comparison
 
                         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits)

@@ -55,7 +55,7 @@ Partial Module modCreateCALRAFENTables
                     For B = A To udtRuleTable.iBaseSize - 1 'Cycle Thru from Base to Current size 
                         ' This maps the size increment to a fixed step fraction of GradeUnits: 1
                         ' or 1.25 gives 1/32, 1.5 or 2 gives 1/16, 2.5 or 3 gives 1/8, and 3.5 or
-                        ' 4 gives 1/4. An increment outside these values leaves iCoor as it was.
+                        ' 4 gives 1/4. An increment outside these values gives 0.
                         Select Case gdSizeIncrements(B)
                             Case 1, 1.25
                                 ' In VB "/" always divides as floating point, so 1/32 is 0.03125
@@ -68,13 +68,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' Each pass overwrites iCoor, so only the band of the last increment read,
-                    ' gdSizeIncrements(iBaseSize - 1), sets the step. The shift is that one step
-                    ' times the number of sizes between A and the base. Example: step 62 and A two
-                    ' below the base gives -(2) * 62 = -124.
-                    dIncrement = -(udtRuleTable.iBaseSize - A) * iCoor
+                    ' Each increment's band is added, and the shift is the sum negated. Example:
+                    ' steps of 62 and 62 with A two below the base give -(62 + 62) = -124.
+                    dIncrement = -dIncrement
                 ElseIf A = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -89,9 +90,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (A - udtRuleTable.iBaseSize) * iCoor
                 End If
 
                 ' Step-table shifts are scaled by dUnits and then rounded to RoundUnits decimal
@@ -144,11 +147,13 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' For this X row, sizes below the base get a positive shift and sizes above it
-                    ' a negative one, the reverse of the Y rows built the same way.
-                    dIncrement = (udtRuleTable.iBaseSize - A) * iCoor
+                    ' For this X row, sizes below the base keep the positive sum and sizes above it
+                    ' are negated, the reverse of the Y rows built the same way.
                 ElseIf A = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -163,9 +168,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -(A - udtRuleTable.iBaseSize) * iCoor
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If A <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -188,9 +196,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -(udtRuleTable.iBaseSize - A) * iCoor
+                    dIncrement = -dIncrement
                 ElseIf A = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -205,9 +216,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (A - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If A <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -271,9 +284,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -(udtRuleTable.iBaseSize - A) * iCoor
+                    dIncrement = -dIncrement
                 ElseIf A = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -288,9 +304,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (A - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If A <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -341,9 +359,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -(udtRuleTable.iBaseSize - A) * iCoor
+                    dIncrement = -dIncrement
                 ElseIf A = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -358,9 +379,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (A - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If A <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -646,9 +669,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = -(udtRuleTable.iBaseSize - A) * iCoor
+                    dIncrement = -dIncrement
                 ElseIf A = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -663,9 +689,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                             Case 3.5, 4
                                 iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (A - udtRuleTable.iBaseSize) * iCoor
                 End If
                 sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                 If A <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -724,9 +752,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - A) * iCoor
                     ElseIf A = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -741,9 +771,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = -(A - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                     If A <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -766,9 +799,11 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - A) * iCoor
                     ElseIf A = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else 'For the sizes below go the opposite direction and do the multiplication to the current size.
@@ -783,9 +818,12 @@ Partial Module modCreateCALRAFENTables
                                     iCoor = Math.Round((1 / 8) * udtRuleTable.GradeUnits)
                                 Case 3.5, 4
                                     iCoor = Math.Round((1 / 4) * udtRuleTable.GradeUnits)
+                                Case Else
+                                    iCoor = 0
                             End Select
+                            dIncrement = dIncrement + iCoor
                         Next
-                        dIncrement = -(A - udtRuleTable.iBaseSize) * iCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & CStr(Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits))
                     If A <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "

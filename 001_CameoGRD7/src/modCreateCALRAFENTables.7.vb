@@ -35,10 +35,8 @@ Partial Module modCreateCALRAFENTables
 
                         For iInc = iSize To udtRuleTable.iBaseSize - 1
 
-                            ' Each matching case overwrites iCoor, and this loop always ends at
-                            ' iBaseSize - 1. So whenever gdSizeIncrements(iBaseSize - 1) is one of
-                            ' the listed values, that entry alone sets the step. Any other value
-                            ' leaves iCoor as it was before, possibly from an earlier point.
+                            ' Each matching case sets iCoor to this step's band, which is added to
+                            ' dIncrement below. Any other value gives 0.
                             Select Case gdSizeIncrements(iInc)
 
                                 Case 1, 1.25
@@ -57,14 +55,17 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
 
-                        ' The step is multiplied by the number of sizes below base. With
-                        ' GradeUnits 1000 and gdSizeIncrements(iBaseSize - 1) = 2, iCoor is 62.5,
-                        ' so a size two below base gets -125.
-                        dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                        ' The summed bands are negated. With GradeUnits 1000 and increments 2 and
+                        ' 2, iCoor is 62 (62.5 rounded to Integer) per step, so a size two below
+                        ' base gets -124.
+                        dIncrement = -dIncrement
 
                     ElseIf iSize = udtRuleTable.iBaseSize Then
 
@@ -96,11 +97,12 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 
                     End If
 
@@ -154,11 +156,14 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
 
-                        dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iSize = udtRuleTable.iBaseSize Then
 
@@ -188,11 +193,12 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 
                     End If
 
@@ -303,11 +309,14 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
 
-                        dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iSize = udtRuleTable.iBaseSize Then
 
@@ -337,11 +346,12 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 
                     End If
 
@@ -437,11 +447,14 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
 
-                        dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iSize = udtRuleTable.iBaseSize Then
 
@@ -471,11 +484,12 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 
                     End If
 
@@ -989,11 +1003,14 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
 
-                        dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                        dIncrement = -dIncrement
 
                     ElseIf iSize = udtRuleTable.iBaseSize Then
 
@@ -1023,11 +1040,12 @@ Partial Module modCreateCALRAFENTables
 
                                     iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                Case Else
+                                    iCoor = 0
                             End Select
 
+                            dIncrement = dIncrement + iCoor
                         Next
-
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 
                     End If
 
@@ -1118,11 +1136,14 @@ Partial Module modCreateCALRAFENTables
 
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                    Case Else
+                                        iCoor = 0
                                 End Select
 
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = -((udtRuleTable.iBaseSize - iSize) * iCoor)
+                            dIncrement = -dIncrement
 
                         ElseIf iSize = udtRuleTable.iBaseSize Then
 
@@ -1152,11 +1173,12 @@ Partial Module modCreateCALRAFENTables
 
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                    Case Else
+                                        iCoor = 0
                                 End Select
 
+                                dIncrement = dIncrement + iCoor
                             Next
-
-                            dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
 
                         End If
 
@@ -1201,13 +1223,15 @@ Partial Module modCreateCALRAFENTables
 
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                    Case Else
+                                        iCoor = 0
                                 End Select
 
+                                dIncrement = dIncrement + iCoor
                             Next
 
                             ' Back Dart Point Y has the opposite signs from its X row: smaller
-                            ' sizes get positive values and larger sizes negative.
-                            dIncrement = (udtRuleTable.iBaseSize - iSize) * iCoor
+                            ' sizes keep the positive sum and larger sizes are negated.
 
                         ElseIf iSize = udtRuleTable.iBaseSize Then
 
@@ -1237,11 +1261,14 @@ Partial Module modCreateCALRAFENTables
 
                                         iCoor = 0.25 * udtRuleTable.GradeUnits
 
+                                    Case Else
+                                        iCoor = 0
                                 End Select
 
+                                dIncrement = dIncrement + iCoor
                             Next
 
-                            dIncrement = -((iSize - udtRuleTable.iBaseSize) * iCoor)
+                            dIncrement = -dIncrement
 
                         End If
 

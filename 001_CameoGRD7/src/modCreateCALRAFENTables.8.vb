@@ -73,8 +73,7 @@ Partial Module modCreateCALRAFENTables
                             Case 1, 1.25
                                 ' iCoor is an Integer, so the product is rounded on assignment.
                                 ' With GradeUnits 1000 and a step of 2, 62.5 becomes 62 under
-                                ' banker's rounding. Each pass overwrites iCoor, so only the last
-                                ' step in the range sets the per-size amount.
+                                ' banker's rounding. Each step in the range adds its own amount.
                                 iCoor = 0.03125 * udtRuleTable.GradeUnits
                             Case 1.5, 2
                                 iCoor = 0.0625 * udtRuleTable.GradeUnits
@@ -82,14 +81,16 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next iCount
 
-                    ' Sizes below the base move negative by their distance from the base times
-                    ' iCoor. With iCoor 62, two sizes below gives -124.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) _
-                    * iCoor)
+                    ' Sizes below the base move negative by the summed steps. Two steps of 62
+                    ' give -124.
+                    dIncrement = -dIncrement
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -106,11 +107,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iCount
-
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) _
-                    * iCoor
 
                 End If
 
@@ -257,12 +258,14 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + iCoor
                     Next iCount
 
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) _
-                    * iCoor)
+                    dIncrement = -dIncrement
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -279,11 +282,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next iCount
-
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) _
-                    * iCoor
 
                 End If
 

@@ -53,8 +53,8 @@ Partial Module modCreateCALRAFENTables
                 If iSize < udtRuleTable.iBaseSize Then
                     dIncrement = 0
                     For i = iSize To udtRuleTable.iBaseSize - 1
-                        ' iCoor keeps only the bracket of the last increment in the loop. An
-                        ' increment outside these cases leaves iCoor at its earlier value.
+                        ' Each increment adds its bracket to dIncrement. An increment outside
+                        ' these cases adds 0.
                         Select Case gdSizeIncrements(i)
                             Case 1, 1.25
                                 ' iCoor is an Integer, so each product is rounded when it is
@@ -66,11 +66,12 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    ' The step count times one bracket value, so mixed increments are not summed
-                    ' as they are for X.
-                    dIncrement = 0 - ((udtRuleTable.iBaseSize - iSize) * iCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -85,9 +86,11 @@ Partial Module modCreateCALRAFENTables
                                 iCoor = 0.125 * udtRuleTable.GradeUnits
                             Case 3.5, 4
                                 iCoor = 0.25 * udtRuleTable.GradeUnits
+                            Case Else
+                                iCoor = 0
                         End Select
+                        dIncrement = dIncrement + iCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * iCoor
                 End If
                 ' Unlike the X rows, which hold integers, Y values are scaled by dUnits and
                 ' rounded to RoundUnits places.

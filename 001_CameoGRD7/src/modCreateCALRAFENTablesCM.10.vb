@@ -55,10 +55,9 @@ Partial Module modCreateCALRAFENTablesCM
 
                     dIncrement = 0
 
-                    ' Only the table value for the last step in range survives this loop: x =
-                    ' iBaseSize - 1 here, x = i - 1 in the upper branch. That one amount is then
-                    ' applied to every step. Example: base index 2, i = 0, increments 1 and 2
-                    ' leave dCoor 0.16, giving -(2 - 0) * 0.16 = -0.32 before scaling.
+                    ' Each step in range adds its table value, here and in the upper branch.
+                    ' Example: base index 2, i = 0, increments 1 and 2 give -(0.08 + 0.16) =
+                    ' -0.24 before scaling.
                     For x = i To udtRuleTable.iBaseSize - 1
 
                         Select Case gdSizeIncrements(x)
@@ -76,11 +75,14 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    dIncrement = -(udtRuleTable.iBaseSize - i) * dCoor
+                    dIncrement = -dIncrement
 
 
                 ElseIf i = udtRuleTable.iBaseSize Then
@@ -107,11 +109,12 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
-
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
 
 
                 End If
@@ -262,11 +265,14 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    dIncrement = -(udtRuleTable.iBaseSize - i) * dCoor
+                    dIncrement = -dIncrement
 
 
                 ElseIf i = udtRuleTable.iBaseSize Then
@@ -293,11 +299,12 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
-
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
 
 
                 End If
@@ -620,11 +627,14 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    dIncrement = -(udtRuleTable.iBaseSize - i) * dCoor
+                    dIncrement = -dIncrement
 
 
                 ElseIf i = udtRuleTable.iBaseSize Then
@@ -651,11 +661,12 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
-
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
 
 
                 End If

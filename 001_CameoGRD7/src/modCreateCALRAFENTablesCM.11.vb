@@ -68,7 +68,7 @@ Partial Module modCreateCALRAFENTablesCM
                     For iX = i To udtRuleTable.iBaseSize - 1
                         ' The step comes from the increment's band, not its exact value: 0.08 for
                         ' 1.0 and 1.25, 0.16 for 1.5 and 2.0, 0.3 for 2.5 and 3.0, 0.6 for 3.5 and
-                        ' 4.0. An increment outside these values leaves dCoor unchanged.
+                        ' 4.0. An increment outside these values gives 0.
                         Select Case gdSizeIncrements(iX)
                             Case 1.0, 1.25
                                 dCoor = 0.08
@@ -78,13 +78,15 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4.0
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' Only the step of the last increment visited survives the loop, and it is
-                    ' multiplied by the number of sizes between this size and the base. Example:
-                    ' base 3, size 1, increments 1.5 and 2.0 at indexes 1 and 2 give dCoor 0.16
-                    ' and a shift of -(2 * 0.16) = -0.32.
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    ' The steps of all increments visited are summed. Example: base 3, size 1,
+                    ' increments 1.5 and 2.0 at indexes 1 and 2 give a shift of -(0.16 + 0.16) =
+                    ' -0.32.
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0.0
                 Else
@@ -100,9 +102,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4.0
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
                 ' Unlike the X rows, Y values are scaled by dUnits and rounded to RoundUnits
                 ' places before they are written.
@@ -365,9 +369,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4.0
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0.0
                 Else
@@ -383,9 +390,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4.0
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 'If this is not the last item

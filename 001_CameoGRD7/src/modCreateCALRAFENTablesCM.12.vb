@@ -46,10 +46,9 @@ Partial Module modCreateCALRAFENTablesCM
         sDesc = ""
         sCoor = ""
 
-        ' Lookup grading for the neck Y. Each size step between this size and the base maps to a
+        ' Lookup grading for the neck Y. Each size step between this size and the base adds a
         ' fixed step value: an increment of 1 or 1.25 maps to 0.08, 1.5 or 2 to 0.16, 2.5 or 3 to
-        ' 0.3, and 3.5 or 4 to 0.6. The match is exact, so an increment outside this list leaves
-        ' dCoor as it was.
+        ' 0.3, and 3.5 or 4 to 0.6. The match is exact, so an increment outside this list adds 0.
         For iSizeCount = 0 To udtRuleTable.SizeCount - 1
             If iSizeCount < udtRuleTable.iBaseSize Then
                 dIncrement = 0
@@ -59,13 +58,13 @@ Partial Module modCreateCALRAFENTablesCM
                         Case 1.5, 2 : dCoor = 0.16
                         Case 2.5, 3 : dCoor = 0.3
                         Case 3.5, 4 : dCoor = 0.6
+                        Case Else : dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next
-                ' dCoor holds the value for the last step looked at, which is the gap just below
-                ' the base, and it is multiplied by the number of sizes away. For example, two
-                ' sizes below the base with that gap at 2 gives -(2 * 0.16) = -0.32. Smaller sizes
-                ' get a negative Y at the neck.
-                dIncrement = -((udtRuleTable.iBaseSize - iSizeCount) * dCoor)
+                ' For example, two sizes below the base with gaps 1.5 and 2 give -(0.16 + 0.16) =
+                ' -0.32. Smaller sizes get a negative Y at the neck.
+                dIncrement = -dIncrement
             Else
                 If (iSizeCount = udtRuleTable.iBaseSize) Then
                     dIncrement = 0
@@ -77,9 +76,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((iSizeCount - udtRuleTable.iBaseSize) * dCoor)
                 End If
             End If
             ' Lookup-based values are multiplied by udtGlobal.dUnits and rounded to
@@ -186,11 +186,12 @@ Partial Module modCreateCALRAFENTablesCM
                         Case 1.5, 2 : dCoor = 0.16
                         Case 2.5, 3 : dCoor = 0.3
                         Case 3.5, 4 : dCoor = 0.6
+                        Case Else : dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next
-                ' The shoulder-at-neck X has the opposite sign to the neck Y: smaller sizes move
-                ' positive here.
-                dIncrement = (udtRuleTable.iBaseSize - iSizeCount) * dCoor
+                ' The sum is kept positive: the shoulder-at-neck X has the opposite sign to the
+                ' neck Y, so smaller sizes move positive here.
             Else
                 If (iSizeCount = udtRuleTable.iBaseSize) Then
                     dIncrement = 0
@@ -202,9 +203,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((iSizeCount - udtRuleTable.iBaseSize) * dCoor)
+                    dIncrement = -dIncrement
                 End If
             End If
             sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -225,11 +228,13 @@ Partial Module modCreateCALRAFENTablesCM
                         Case 1.5, 2 : dCoor = 0.16
                         Case 2.5, 3 : dCoor = 0.3
                         Case 3.5, 4 : dCoor = 0.6
+                        Case Else : dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next
                 ' The shoulder-at-neck Y uses the same sign as the neck Y, so the shoulder point
                 ' moves with the neck point vertically.
-                dIncrement = -((udtRuleTable.iBaseSize - iSizeCount) * dCoor)
+                dIncrement = -dIncrement
             Else
                 If (iSizeCount = udtRuleTable.iBaseSize) Then
                     dIncrement = 0
@@ -241,9 +246,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSizeCount - udtRuleTable.iBaseSize) * dCoor
                 End If
             End If
             sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -297,9 +303,11 @@ Partial Module modCreateCALRAFENTablesCM
                         Case 1.5, 2 : dCoor = 0.16
                         Case 2.5, 3 : dCoor = 0.3
                         Case 3.5, 4 : dCoor = 0.6
+                        Case Else : dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next
-                dIncrement = -((udtRuleTable.iBaseSize - iSizeCount) * dCoor)
+                dIncrement = -dIncrement
             Else
                 If (iSizeCount = udtRuleTable.iBaseSize) Then
                     dIncrement = 0
@@ -311,9 +319,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSizeCount - udtRuleTable.iBaseSize) * dCoor
                 End If
             End If
             sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -367,9 +376,11 @@ Partial Module modCreateCALRAFENTablesCM
                         Case 1.5, 2 : dCoor = 0.16
                         Case 2.5, 3 : dCoor = 0.3
                         Case 3.5, 4 : dCoor = 0.6
+                        Case Else : dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next
-                dIncrement = -((udtRuleTable.iBaseSize - iSizeCount) * dCoor)
+                dIncrement = -dIncrement
             Else
                 If (iSizeCount = udtRuleTable.iBaseSize) Then
                     dIncrement = 0
@@ -381,9 +392,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSizeCount - udtRuleTable.iBaseSize) * dCoor
                 End If
             End If
             sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -752,12 +764,13 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' The front dart point moves in the same direction on both axes. Smaller sizes
-                    ' get positive X and positive Y, which differs from the neck point, where Y is
-                    ' negative for smaller sizes.
-                    dIncrement = (udtRuleTable.iBaseSize - iSizeCount) * dCoor
+                    ' The sum is kept positive: the front dart point moves in the same direction on
+                    ' both axes. Smaller sizes get positive X and positive Y, which differs from the
+                    ' neck point, where Y is negative for smaller sizes.
                 Else
                     If iSizeCount = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -769,9 +782,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 1.5, 2 : dCoor = 0.16
                                 Case 2.5, 3 : dCoor = 0.3
                                 Case 3.5, 4 : dCoor = 0.6
+                                Case Else : dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((iSizeCount - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -792,9 +807,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (udtRuleTable.iBaseSize - iSizeCount) * dCoor
                 Else
                     If iSizeCount = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -806,9 +822,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 1.5, 2 : dCoor = 0.16
                                 Case 2.5, 3 : dCoor = 0.3
                                 Case 3.5, 4 : dCoor = 0.6
+                                Case Else : dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((iSizeCount - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)

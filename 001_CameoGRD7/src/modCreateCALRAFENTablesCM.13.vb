@@ -26,21 +26,21 @@ Partial Module modCreateCALRAFENTablesCM
             For iSize = 0 To udtRuleTable.SizeCount - 1
                 If iSize < udtRuleTable.iBaseSize Then
                     dIncrement = 0
-                    ' dCoor is overwritten on every pass, so only the step nearest the base
-                    ' (below) or nearest the size (above) sets it. A step value not listed in the
-                    ' cases leaves dCoor as it was from the previous size or point.
+                    ' Each pass adds the dCoor of its step, below and above the base. A step value
+                    ' not listed in the cases adds 0.
                     For iSegment = iSize To udtRuleTable.iBaseSize - 1
                         Select Case gdSizeIncrements(iSegment)
                             Case 1, 1.25 : dCoor = 0.08
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' That one dCoor is multiplied by the number of steps. With base 2, size 0 and
-                    ' steps 1 then 2, dCoor ends at 0.16, giving 2 * 0.16 * -1 = -0.32 before unit
-                    ' scaling.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    ' With base 2, size 0 and steps 1 then 2, the sum is 0.08 + 0.16, giving -0.24
+                    ' before unit scaling.
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -51,9 +51,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((iSize - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 ' These fixed-table rows are scaled by dUnits and rounded to RoundUnits.
                 ' InvariantCulture keeps "." as the decimal mark, so a decimal comma cannot be
@@ -78,9 +79,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -91,9 +94,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((iSize - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 sCoor = String.Concat(sCoor, Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(Globalization.CultureInfo.InvariantCulture))
                 If Not iSize = udtRuleTable.SizeCount - 1 Then sCoor = String.Concat(sCoor, ", ")
@@ -147,9 +151,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -160,9 +166,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((iSize - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 sCoor = String.Concat(sCoor, Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(Globalization.CultureInfo.InvariantCulture))
                 If Not iSize = udtRuleTable.SizeCount - 1 Then sCoor = String.Concat(sCoor, ", ")
@@ -209,9 +216,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -222,9 +231,10 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 1.5, 2 : dCoor = 0.16
                             Case 2.5, 3 : dCoor = 0.3
                             Case 3.5, 4 : dCoor = 0.6
+                            Case Else : dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((iSize - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 sCoor = String.Concat(sCoor, Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(Globalization.CultureInfo.InvariantCulture))
                 If Not iSize = udtRuleTable.SizeCount - 1 Then sCoor = String.Concat(sCoor, ", ")
@@ -497,8 +507,7 @@ Partial Module modCreateCALRAFENTablesCM
             If Not udtRuleTable.DartTypes(5) And Not udtRuleTable.DartTypes(6) Then
                 iRule += 1
 
-                ' In X, the dart point uses the same fixed dCoor table as the shoulder at neck,
-                ' including the rule that the last step visited sets dCoor.
+                ' In X, the dart point uses the same fixed dCoor table as the shoulder at neck.
                 sDesc = "Back Dart Point"
                 sCoor = ""
                 For iSize = 0 To udtRuleTable.SizeCount - 1
@@ -511,9 +520,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 1.5, 2 : dCoor = 0.16
                                 Case 2.5, 3 : dCoor = 0.3
                                 Case 3.5, 4 : dCoor = 0.6
+                                Case Else : dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                        dIncrement = -dIncrement
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -525,9 +536,10 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 1.5, 2 : dCoor = 0.16
                                 Case 2.5, 3 : dCoor = 0.3
                                 Case 3.5, 4 : dCoor = 0.6
+                                Case Else : dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((iSize - udtRuleTable.iBaseSize) * dCoor)
                     End If
                     ' Rounded and scaled by dUnits like the other dCoor rows.
                     sCoor = String.Concat(sCoor, Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(Globalization.CultureInfo.InvariantCulture))
@@ -548,11 +560,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 1.5, 2 : dCoor = 0.16
                                 Case 2.5, 3 : dCoor = 0.3
                                 Case 3.5, 4 : dCoor = 0.6
+                                Case Else : dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        ' The Y row reverses the X sign: sizes below the base get +dCoor per step
-                        ' and sizes above get -dCoor per step.
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                        ' The Y row reverses the X sign: the sum is kept positive below the base and
+                        ' negated above it.
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -564,11 +577,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 1.5, 2 : dCoor = 0.16
                                 Case 2.5, 3 : dCoor = 0.3
                                 Case 3.5, 4 : dCoor = 0.6
+                                Case Else : dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        ' With base 2, size 4 and steps 1 then 1.25, dCoor is 0.08, giving 2 *
-                        ' 0.08 * -1 = -0.16 before unit scaling.
-                        dIncrement = ((iSize - udtRuleTable.iBaseSize) * dCoor * -1)
+                        ' With base 2, size 4 and steps 1 then 1.25, the sum is 0.08 + 0.08, giving
+                        ' -0.16 before unit scaling.
+                        dIncrement = -dIncrement
                     End If
                     sCoor = String.Concat(sCoor, Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(Globalization.CultureInfo.InvariantCulture))
                     If Not iSize = udtRuleTable.SizeCount - 1 Then sCoor = String.Concat(sCoor, ", ")

@@ -114,9 +114,7 @@ Partial Module modCreateCALRAFENTablesCM
                     For j = i To udtRuleTable.iBaseSize - 1
 
                         ' Only increments of 1, 1.25, 1.5, 2, 2.5, 3, 3.5 and 4 match a case. Any
-                        ' other value leaves dCoor as it was, either from the previous step or
-                        ' from earlier use of the shared variable, so the result depends on what
-                        ' ran before.
+                        ' other value sets dCoor to 0.
                         Select Case gdSizeIncrements(j)
 
                             Case 1, 1.25
@@ -135,14 +133,16 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    ' The per-step value is the one picked for the last increment visited,
-                    ' multiplied by the number of size steps to the base. Example: base index 2, i
-                    ' = 0, gdSizeIncrements(1) = 1.5 gives dCoor 0.16, so the offset is -(2 *
-                    ' 0.16) = -0.32.
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    ' The offset is the sum of the per-step values, negated. Example: base index
+                    ' 2, i = 0, gdSizeIncrements(0) = 2 and gdSizeIncrements(1) = 1.5 give dCoor
+                    ' 0.16 each, so the offset is -(0.16 + 0.16) = -0.32.
+                    dIncrement = -dIncrement
 
                 ElseIf i = udtRuleTable.iBaseSize Then
 
@@ -170,10 +170,11 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * dCoor)
 
                 End If
                 ' Unlike the GradeUnits rows, the cap-midpoint rows are multiplied by
@@ -216,10 +217,13 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
 
                 ElseIf i = udtRuleTable.iBaseSize Then
 
@@ -247,10 +251,11 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * dCoor)
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -291,12 +296,14 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    ' Mid back X has the sign opposite to mid front X: positive below the base and
-                    ' negative above it. Its Y row keeps the mid front sign.
-                    dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
+                    ' Mid back X has the sign opposite to mid front X: the sum is kept positive
+                    ' below the base and negated above it. Its Y row keeps the mid front sign.
 
                 ElseIf i = udtRuleTable.iBaseSize Then
 
@@ -324,10 +331,13 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    dIncrement = -((i - udtRuleTable.iBaseSize) * dCoor)
+                    dIncrement = -dIncrement
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -367,12 +377,15 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
 
                     ' Same sign convention as the mid front vertical row, so front and back
                     ' midpoints move together vertically.
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
 
                 ElseIf i = udtRuleTable.iBaseSize Then
 
@@ -401,10 +414,11 @@ Partial Module modCreateCALRAFENTablesCM
 
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-
-                    dIncrement = ((i - udtRuleTable.iBaseSize) * dCoor)
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)

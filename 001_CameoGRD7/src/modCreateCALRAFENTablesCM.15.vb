@@ -25,13 +25,11 @@ Partial Module modCreateCALRAFENTablesCM
             For d = 0 To udtRuleTable.SizeCount - 1
                 If d < udtRuleTable.iBaseSize Then                      'Sizes smaller than Basic
                     dIncrement = 0
-                    ' Each step overwrites dCoor, so the step nearest the base size (z = iBaseSize
-                    ' - 1) decides its value. The whole distance below is then multiplied by that
-                    ' one value. gdSizeIncrements must hold at least iBaseSize entries.
+                    ' Each step adds its own dCoor. gdSizeIncrements must hold at least iBaseSize
+                    ' entries.
                     For z = d To (udtRuleTable.iBaseSize - 1)           'modGlobals.gdSizeIncrements() : Collection of size incrememtns
                         ' Select Case on a Double matches only these exact values. Any other step
-                        ' leaves dCoor unchanged, and since dCoor is module-level it keeps the
-                        ' value from an earlier size, row or call.
+                        ' sets dCoor to 0.
                         Select Case gdSizeIncrements(z)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -41,11 +39,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    ' Example: iBaseSize 3, d 1, and the step at index 2 is 2, so dCoor is 0.16
-                    ' and the offset is (3 - 1) * 0.16 = 0.32 before unit scaling.
-                    dIncrement = (udtRuleTable.iBaseSize - d) * (dCoor) 'Number of sizes from Basic X size
+                    ' Example: iBaseSize 3, d 1, and the steps at index 1 and 2 are 1.5 and 2, so
+                    ' the offset is 0.16 + 0.16 = 0.32 before unit scaling.
                 ElseIf d = udtRuleTable.iBaseSize Then
                     ' The base size always grades to 0.
                     dIncrement = 0 : End If
@@ -62,11 +62,14 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    ' Bigger sizes get the negated value, so two sizes above base with dCoor 0.16
-                    ' gives -0.32.
-                    dIncrement = (-1) * ((d - udtRuleTable.iBaseSize) * (dCoor))
+                    ' Bigger sizes get the negated sum, so two steps above base with dCoor 0.16
+                    ' each give -0.32.
+                    dIncrement = -dIncrement
                 End If
                 ' The value is scaled by dUnits and rounded to RoundUnits decimals.
                 ' InvariantCulture keeps a '.' decimal point, so under a comma-decimal locale a
@@ -95,9 +98,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (udtRuleTable.iBaseSize - d) * (dCoor) 'Number of sizes from Basic X size
                 ElseIf d = udtRuleTable.iBaseSize Then
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
@@ -112,9 +117,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (-1) * ((d - udtRuleTable.iBaseSize) * (dCoor))
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If d <> (udtRuleTable.SizeCount - 1) Then sCoor = sCoor & ", "
@@ -137,9 +145,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (udtRuleTable.iBaseSize - d) * (dCoor) 'Number of sizes from Basic X size
                 ElseIf d = udtRuleTable.iBaseSize Then
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
@@ -155,9 +165,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (-1) * ((d - udtRuleTable.iBaseSize) * (dCoor))
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If d <> (udtRuleTable.SizeCount - 1) Then sCoor = sCoor & ", "
@@ -178,9 +191,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (udtRuleTable.iBaseSize - d) * (dCoor) 'Number of sizes from Basic X size
                 ElseIf d = udtRuleTable.iBaseSize Then
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
@@ -195,9 +210,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (-1) * ((d - udtRuleTable.iBaseSize) * (dCoor))
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If d <> (udtRuleTable.SizeCount - 1) Then sCoor = sCoor & ", "
@@ -221,9 +239,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (udtRuleTable.iBaseSize - d) * (dCoor) 'Number of sizes from Basic X size
                 ElseIf d = udtRuleTable.iBaseSize Then
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
@@ -238,9 +258,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (-1) * ((d - udtRuleTable.iBaseSize) * (dCoor))
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If d <> (udtRuleTable.SizeCount - 1) Then sCoor = sCoor & ", "
@@ -261,9 +284,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (udtRuleTable.iBaseSize - d) * (dCoor) 'Number of sizes from Basic X size
                 ElseIf d = udtRuleTable.iBaseSize Then
                     dIncrement = 0 : End If
                 If d > udtRuleTable.iBaseSize Then                      'Bigger than Basic
@@ -278,9 +303,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next z
-                    dIncrement = (-1) * ((d - udtRuleTable.iBaseSize) * (dCoor))
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If d <> (udtRuleTable.SizeCount - 1) Then sCoor = sCoor & ", "

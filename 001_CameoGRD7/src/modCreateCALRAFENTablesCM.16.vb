@@ -32,14 +32,14 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4.0
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next
-					' The inner loop overwrites dCoor each pass, so only the last matched
-					' increment is used, scaled by the distance from base. For example, with
-					' iBaseSize 3, iIndex1 1 and gdSizeIncrements(2) = 1.5, the result is 2 * 0.16
-					' = 0.32. An increment outside the listed cases leaves dCoor at its previous
-					' value.
-					dIncrement = (udtRuleTable.iBaseSize - iIndex1) * dCoor
+					' The inner loop adds the dCoor of each step. For example, with iBaseSize 3,
+					' iIndex1 1 and steps of 1.5 and 2, the result is 0.16 + 0.16 = 0.32. An
+					' increment outside the listed cases adds 0.
 				Else
 					If iIndex1 = udtRuleTable.iBaseSize Then
 						dIncrement = 0
@@ -55,10 +55,13 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4.0
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next
-						' Sizes above the base get the negative of distance times dCoor.
-						dIncrement = -((iIndex1 - udtRuleTable.iBaseSize) * dCoor)
+						' Sizes above the base get the negative of the summed dCoor.
+						dIncrement = -dIncrement
 					End If
 				End If
 				' InvariantCulture keeps the decimal point a period. A locale comma would clash
@@ -105,9 +108,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4.0
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iIndex1) * dCoor
 				Else
 					If iIndex1 = udtRuleTable.iBaseSize Then
 						dIncrement = 0
@@ -123,9 +128,12 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4.0
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next
-						dIncrement = -((iIndex1 - udtRuleTable.iBaseSize) * dCoor)
+						dIncrement = -dIncrement
 					End If
 				End If
 				sCoor = sCoor & Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -166,9 +174,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4.0
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iIndex1) * dCoor
 				Else
 					If iIndex1 = udtRuleTable.iBaseSize Then
 						dIncrement = 0
@@ -184,9 +194,12 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4.0
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next
-						dIncrement = -((iIndex1 - udtRuleTable.iBaseSize) * dCoor)
+						dIncrement = -dIncrement
 					End If
 				End If
 				sCoor = sCoor & Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -215,9 +228,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4.0
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iIndex1) * dCoor
 				Else
 					If iIndex1 = udtRuleTable.iBaseSize Then
 						dIncrement = 0
@@ -233,9 +248,12 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4.0
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next
-						dIncrement = -((iIndex1 - udtRuleTable.iBaseSize) * dCoor)
+						dIncrement = -dIncrement
 					End If
 				End If
 				sCoor = sCoor & Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -262,9 +280,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4.0
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iIndex1) * dCoor
 				Else
 					If iIndex1 = udtRuleTable.iBaseSize Then
 						dIncrement = 0
@@ -280,9 +300,12 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4.0
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next
-						dIncrement = -((iIndex1 - udtRuleTable.iBaseSize) * dCoor)
+						dIncrement = -dIncrement
 					End If
 				End If
 				sCoor = sCoor & Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -309,9 +332,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4.0
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next
-					dIncrement = (udtRuleTable.iBaseSize - iIndex1) * dCoor
 				Else
 					If iIndex1 = udtRuleTable.iBaseSize Then
 						dIncrement = 0
@@ -327,9 +352,12 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4.0
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next
-						dIncrement = -((iIndex1 - udtRuleTable.iBaseSize) * dCoor)
+						dIncrement = -dIncrement
 					End If
 				End If
 				sCoor = sCoor & Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)

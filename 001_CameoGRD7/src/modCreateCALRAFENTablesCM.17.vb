@@ -25,8 +25,7 @@ Partial Module modCreateCALRAFENTablesCM
                     ' gdSizeIncrements(i) is read as the step between size i and size i + 1. The
                     ' sizes below the base use the indexes from iSize up to iBaseSize - 1.
                     For iIndex = iSize To udtRuleTable.iBaseSize - 1
-                        ' An increment that matches none of these cases leaves dCoor at whatever
-                        ' value it held before, including a value from an earlier call.
+                        ' An increment that matches none of these cases sets dCoor to 0.
                         Select Case gdSizeIncrements(iIndex)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -36,12 +35,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    ' dCoor holds the value set on the last pass, at index iBaseSize - 1. Example:
-                    ' base 2, size 0, last step 1.5 gives dCoor 0.16 and an X of (2 - 0) * 0.16 =
-                    ' 0.32.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                    ' X is the sum of dCoor over the steps. Example: base 2, size 0, steps 2 and
+                    ' 1.5 give dCoor 0.16 each and an X of 0.16 + 0.16 = 0.32.
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     ' The base size never moves, so its entry is always 0.
                     dIncrement = 0
@@ -57,9 +57,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = -((iSize - udtRuleTable.iBaseSize) * dCoor)
+                    dIncrement = -dIncrement
                 End If
                 ' The value is scaled into the user's units and rounded to RoundUnits digits.
                 ' Math.Round rounds a midpoint to the even digit: 0.125 to two digits gives 0.12.
@@ -89,10 +92,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
                     ' Y uses the opposite sign to X. In the example above, size 0 gets -0.32 here.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -107,9 +113,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -135,11 +143,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    ' Same signs as the right dart: X is positive below the base and negative
-                    ' above it.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                    ' Same signs as the right dart: X keeps the sum positive below the base and
+                    ' negates it above.
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -154,9 +164,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = -((iSize - udtRuleTable.iBaseSize) * dCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -177,9 +190,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -194,9 +210,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -220,9 +238,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -237,9 +257,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = -((iSize - udtRuleTable.iBaseSize) * dCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -260,9 +283,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -277,9 +303,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next iIndex
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -344,7 +372,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                         For iIndex = iSize To udtRuleTable.iBaseSize - 1
                             ' The Y movement uses the same stepped table as the waist darts. An
-                            ' increment outside the listed cases leaves dCoor unchanged.
+                            ' increment outside the listed cases sets dCoor to 0.
                             Select Case gdSizeIncrements(iIndex)
                                 Case 1, 1.25
                                     dCoor = 0.08
@@ -354,9 +382,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next iIndex
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -371,9 +401,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next iIndex
-                        dIncrement = -((iSize - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                     ' Only the Y rows are scaled to the user's units and rounded. The X rows above
                     ' are written as computed.
@@ -423,9 +456,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next iIndex
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -440,9 +475,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next iIndex
-                        dIncrement = -((iSize - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                     If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "

@@ -42,12 +42,14 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        ' The depth is the number of sizes below base times the per-size step. For
-                        ' example, with base 3, size 1 and a last step of 2, dCoor is 0.16 and the
-                        ' offset is 2 * 0.16 = 0.32, which is then scaled by dUnits.
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
+                        ' The depth is the sum of the per-size steps below base. For example, with
+                        ' base 3, size 1 and steps of 1.5 and 2, dCoor is 0.16 for each and the
+                        ' offset is 0.16 + 0.16 = 0.32, which is then scaled by dUnits.
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -63,9 +65,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((i - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
 
 
@@ -101,11 +106,14 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
                         ' In the Y row, smaller sizes are negative and larger sizes positive, the
                         ' opposite of the X row above. Both rows share one rule number.
-                        dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -121,9 +129,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((i - udtRuleTable.iBaseSize) * dCoor)
                     End If
 
 
@@ -158,9 +168,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -176,9 +188,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((i - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
 
 
@@ -208,9 +223,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -226,9 +244,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((i - udtRuleTable.iBaseSize) * dCoor)
                     End If
 
 
@@ -310,11 +330,13 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        ' Unlike the shoulder Y rows, the centre Y rows put smaller sizes positive
-                        ' and larger sizes negative.
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
+                        ' Unlike the shoulder Y rows, the centre Y rows keep the sum positive for
+                        ' smaller sizes and negate it for larger sizes.
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -330,9 +352,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((i - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
 
 
@@ -388,9 +413,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -406,9 +433,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((i - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
 
 
@@ -517,11 +547,13 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
                         ' The Y depth uses the same step table and scaling as the shoulder and
-                        ' centre darts, with smaller sizes positive.
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
+                        ' centre darts, keeping the sum positive for smaller sizes.
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -537,9 +569,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((i - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
 
 
@@ -613,9 +648,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -631,9 +668,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((i - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
 
 

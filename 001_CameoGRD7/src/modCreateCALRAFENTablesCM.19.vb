@@ -20,18 +20,16 @@ Partial Module modCreateCALRAFENTablesCM
                     ' Builds one value per size, in size order, with the base size at index
                     ' iBaseSize. With four sizes the result has the form "a, b, c, d".
                     For iIncrement = 0 To .SizeCount - 1
-                        ' Sizes below the base are graded by how many steps they lie from it.
+                        ' Sizes below the base are graded by the steps between them and it.
                         If iIncrement < .iBaseSize Then
                             dIncrement = 0
 
                             ' gdSizeIncrements is read from this size up to the step just before
-                            ' the base, so it must hold at least iBaseSize entries. Each match
-                            ' overwrites dCoor, so the last listed step before the base decides
-                            ' the rate used.
+                            ' the base, so it must hold at least iBaseSize entries. Each step
+                            ' adds its own dCoor.
                             For iSize = iIncrement To .iBaseSize - 1
                                 ' Select Case compares exact Double values. A step such as 1.75
-                                ' matches no case and leaves dCoor with whatever value it held
-                                ' before.
+                                ' matches no case and sets dCoor to 0.
                                 Select Case gdSizeIncrements(iSize)
                                     Case 1.0, 1.25
                                         dCoor = 0.08
@@ -41,12 +39,14 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
-                            ' Steps from the base times the per-step rate. For example, with base
-                            ' 3, size 1 and gdSizeIncrements(2) = 2.0, the rate is 0.16 and the
-                            ' result is (3 - 1) * 0.16 = 0.32.
-                            dIncrement = (.iBaseSize - iIncrement) * dCoor
+                            ' The sum of the per-step rates. For example, with base 3, size 1 and
+                            ' steps of 1.5 and 2.0, the rate is 0.16 for each and the result is
+                            ' 0.16 + 0.16 = 0.32.
                         ElseIf iIncrement = .iBaseSize Then
                             ' The base size is the reference point and always gets 0.
                             dIncrement = 0
@@ -63,9 +63,12 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
-                            dIncrement = -((iIncrement - .iBaseSize) * dCoor)
+                            dIncrement = -dIncrement
                         End If
                         ' The offset is scaled by dUnits and rounded to RoundUnits decimals.
                         ' Math.Round(Double, Integer) rounds halves to even, and throws if the
@@ -104,12 +107,15 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
                             ' Y uses the opposite sign to X. For a given size, the X and Y offsets
                             ' of this dart always have opposite signs: smaller sizes move +X and
                             ' -Y.
-                            dIncrement = -((.iBaseSize - iIncrement) * dCoor)
+                            dIncrement = -dIncrement
                         ElseIf iIncrement = .iBaseSize Then
                             dIncrement = 0
                         Else
@@ -125,9 +131,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
-                            dIncrement = (iIncrement - .iBaseSize) * dCoor
                         End If
                         sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         If iIncrement <> .SizeCount - 1 Then
@@ -160,9 +168,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
-                            dIncrement = (.iBaseSize - iIncrement) * dCoor
                         ElseIf iIncrement = .iBaseSize Then
                             dIncrement = 0
                         Else
@@ -178,9 +188,12 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
-                            dIncrement = -((iIncrement - .iBaseSize) * dCoor)
+                            dIncrement = -dIncrement
                         End If
                         sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         If iIncrement <> .SizeCount - 1 Then
@@ -210,11 +223,14 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
                             ' Same sign rule as the left dart's Y row: negative below the base
                             ' size.
-                            dIncrement = -((.iBaseSize - iIncrement) * dCoor)
+                            dIncrement = -dIncrement
                         ElseIf iIncrement = .iBaseSize Then
                             dIncrement = 0
                         Else
@@ -230,9 +246,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                     Case 3.5, 4.0
                                         dCoor = 0.6
+                                    Case Else
+                                        dCoor = 0
                                 End Select
+                                dIncrement = dIncrement + dCoor
                             Next
-                            dIncrement = (iIncrement - .iBaseSize) * dCoor
                         End If
                         sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         If iIncrement <> .SizeCount - 1 Then
@@ -289,11 +307,14 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        ' With base 3, size 1 and a 2.0 step before the base, this gives -(3 - 1)
-                        ' * 0.16 = -0.32.
-                        dIncrement = -((.iBaseSize - iIncrement) * dCoor)
+                        ' With base 3, size 1 and steps of 1.5 and 2.0 before the base, this gives
+                        ' -(0.16 + 0.16) = -0.32.
+                        dIncrement = -dIncrement
                     ElseIf iIncrement = .iBaseSize Then
                         dIncrement = 0
                     Else
@@ -309,9 +330,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (iIncrement - .iBaseSize) * dCoor
                     End If
                     sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     If iIncrement <> .SizeCount - 1 Then
@@ -342,9 +365,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (.iBaseSize - iIncrement) * dCoor
                     ElseIf iIncrement = .iBaseSize Then
                         dIncrement = 0
                     Else
@@ -360,9 +385,12 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((iIncrement - .iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     If iIncrement <> .SizeCount - 1 Then
@@ -395,9 +423,12 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((.iBaseSize - iIncrement) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf iIncrement = .iBaseSize Then
                         dIncrement = 0
                     Else
@@ -413,9 +444,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (iIncrement - .iBaseSize) * dCoor
                     End If
                     sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     If iIncrement <> .SizeCount - 1 Then
@@ -446,9 +479,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (.iBaseSize - iIncrement) * dCoor
                     ElseIf iIncrement = .iBaseSize Then
                         dIncrement = 0
                     Else
@@ -464,9 +499,12 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((iIncrement - .iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     If iIncrement <> .SizeCount - 1 Then
@@ -499,9 +537,12 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((.iBaseSize - iIncrement) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf iIncrement = .iBaseSize Then
                         dIncrement = 0
                     Else
@@ -517,9 +558,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (iIncrement - .iBaseSize) * dCoor
                     End If
                     sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     If iIncrement <> .SizeCount - 1 Then
@@ -549,9 +592,11 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (.iBaseSize - iIncrement) * dCoor
                     ElseIf iIncrement = .iBaseSize Then
                         dIncrement = 0
                     Else
@@ -567,9 +612,12 @@ Partial Module modCreateCALRAFENTablesCM
                                         dCoor = 0.3
                                 Case 3.5, 4.0
                                         dCoor = 0.6
+                                Case Else
+                                        dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((iIncrement - .iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor += Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     If iIncrement <> .SizeCount - 1 Then

@@ -58,9 +58,8 @@ Partial Module modCreateCALRAFENTablesCM
                 If iSize < udtRuleTable.iBaseSize Then
                     dIncrement = 0
 
-                    ' Table-based grade. dCoor is set, not added up, on each pass, so the step at
-                    ' index iBaseSize - 1 decides the value. A step not in the list (e.g. 1.75)
-                    ' leaves dCoor as it was before. Matching is exact Double equality.
+                    ' Table-based grade. Each step's dCoor is added up. A step not in the list
+                    ' (e.g. 1.75) adds 0. Matching is exact Double equality.
                     For iIncr = iSize To udtRuleTable.iBaseSize - 1
                         Select Case gdSizeIncrements(iIncr)
                             Case (1), (1.25)
@@ -71,14 +70,16 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    ' The number of sizes from the base scales this, not the sum of the steps.
-                    ' Example: base index 3, size 1, dCoor 0.16 gives (3 - 1) * 0.16 * -1 = -0.32,
-                    ' before scaling by dUnits and rounding.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    ' The sum is negated. Example: base index 3, size 1, steps 1.5 and 2 give
+                    ' -(0.16 + 0.16) = -0.32, before scaling by dUnits and rounding.
+                    dIncrement = -dIncrement
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -95,11 +96,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' Sizes above the base: (iSize - iBaseSize) * dCoor. Example: two sizes up at
-                    ' 0.16 gives 0.32.
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
+                    ' Sizes above the base keep the sum. Example: two sizes up at 0.16 each give
+                    ' 0.16 + 0.16 = 0.32.
 
                 End If
                 ' Scaled by dUnits and rounded to RoundUnits decimal places. Math.Round rounds
@@ -150,13 +153,15 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    ' Center at Waist moves opposite to Center at Neck: here smaller sizes are
-                    ' positive, while at the neck they are negative.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                    ' Center at Waist moves opposite to Center at Neck: here smaller sizes keep the
+                    ' positive sum, while at the neck it is negated.
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -173,10 +178,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
                     ' Larger sizes are negative here, the reverse of the neck row.
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor * -1
+                    dIncrement = -dIncrement
 
                 End If
 
@@ -268,13 +276,15 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    ' Shoulder at Neck X: smaller sizes positive, larger sizes negative. The Y row
-                    ' below uses the opposite signs.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                    ' Shoulder at Neck X: smaller sizes keep the positive sum, larger sizes are
+                    ' negated. The Y row below uses the opposite signs.
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -291,9 +301,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor * -1
+                    dIncrement = -dIncrement
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -324,12 +337,15 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
                     ' Opposite sign to this point's X row: smaller sizes move negative.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    dIncrement = -dIncrement
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -346,9 +362,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -415,13 +433,16 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
                     ' Y for the shoulder at armscye uses the table-based grade, negative for
                     ' smaller sizes.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    dIncrement = -dIncrement
 
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
@@ -439,9 +460,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -508,11 +531,14 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor * -1
+                    dIncrement = -dIncrement
 
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
@@ -530,9 +556,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -648,12 +676,15 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
 
+                        dIncrement = dIncrement + dCoor
                     Next
 
-                    ' Waist sideseam Y follows the Center at Waist signs: smaller sizes positive.
-                    dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                    ' Waist sideseam Y follows the Center at Waist signs: smaller sizes keep the
+                    ' positive sum.
 
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -670,9 +701,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case (3.5), (4)
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor * -1
+                    dIncrement = -dIncrement
 
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -825,7 +859,7 @@ Partial Module modCreateCALRAFENTablesCM
                         dIncrement = 0
                         ' The step table depends on units. iUnits 1 (inches) matches steps 2.5 to
                         ' 6; any other value uses the centimeter steps 1 to 4. A step outside the
-                        ' chosen table leaves dCoor unchanged.
+                        ' chosen table adds 0.
                         Select Case udtGlobal.iUnits
 
                             Case 1  'Inches
@@ -840,7 +874,10 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (5.5), (6)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
 
                                 Next
 
@@ -856,13 +893,15 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (3.5), (4)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
                                 Next
                         End Select
 
-                        ' For the dart point, X and Y take the same signs: smaller sizes positive,
-                        ' larger sizes negative.
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                        ' For the dart point, X and Y take the same signs: smaller sizes keep the
+                        ' positive sum, larger sizes are negated.
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -881,7 +920,10 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (5.5), (6)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
 
                                 Next
 
@@ -897,13 +939,16 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (3.5), (4)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
 
                                 Next
 
                         End Select
 
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor * -1
+                        dIncrement = -dIncrement
                     End If
                     ' Scaled and rounded the same way as the other table-based rows.
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -937,7 +982,10 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (5.5), (6)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
 
                                 Next
 
@@ -953,12 +1001,14 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (3.5), (4)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
                                 Next
                         End Select
 
-                        ' Same signs as the X row above: smaller sizes positive.
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+                        ' Same signs as the X row above: smaller sizes keep the positive sum.
 
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
@@ -979,7 +1029,10 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (5.5), (6)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
 
                                 Next
 
@@ -995,11 +1048,14 @@ Partial Module modCreateCALRAFENTablesCM
                                             dCoor = 0.3
                                         Case (3.5), (4)
                                             dCoor = 0.6
+                                        Case Else
+                                            dCoor = 0
                                     End Select
+                                    dIncrement = dIncrement + dCoor
                                 Next
 
                         End Select
-                        dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor * -1
+                        dIncrement = -dIncrement
 
                     End If
                     ' Scaled and rounded the same way as the X row.

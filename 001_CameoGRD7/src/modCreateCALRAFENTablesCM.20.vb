@@ -33,8 +33,7 @@ Partial Module modCreateCALRAFENTablesCM
 
                For i = iSource To udtRuleTable.iBaseSize - 1
                   ' The Double is compared for exact equality, so an increment such as 1.1 matches
-                  ' no case and leaves dCoor as it was. dCoor is overwritten on each pass rather
-                  ' than summed, so the last matching increment below the base size sets the step.
+                  ' no case and adds 0.
                   Select Case gdSizeIncrements(i)
                      Case 1, 1.25
                         dCoor = 0.08
@@ -44,13 +43,16 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               ' This is the step times the number of sizes from the base. For example, with base
-               ' 3, size 1, increments(1) = 1.5 and increments(2) = 2, dCoor is 0.16 and the
-               ' result is -(2 × 0.16) = -0.32.
-               dIncrement = 0 - ((udtRuleTable.iBaseSize - iSource) * dCoor)
+               ' This is the sum of the steps' bands. For example, with base 3, size 1,
+               ' increments(1) = 1.5 and increments(2) = 2, dCoor is 0.16 for each and the result
+               ' is -(0.16 + 0.16) = -0.32.
+               dIncrement = -dIncrement
             ElseIf iSource = udtRuleTable.iBaseSize Then
                dIncrement = 0
             Else
@@ -66,10 +68,12 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = (iSource - udtRuleTable.iBaseSize) * dCoor
             End If
 
             ' InvariantCulture always writes a period as the decimal mark, so a comma-decimal
@@ -128,10 +132,13 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = 0 - ((udtRuleTable.iBaseSize - iSource) * dCoor)
+               dIncrement = -dIncrement
             ElseIf iSource = udtRuleTable.iBaseSize Then
                dIncrement = 0
             Else
@@ -147,10 +154,12 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = (iSource - udtRuleTable.iBaseSize) * dCoor
             End If
 
             sCoor = sCoor & Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -200,10 +209,13 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = 0 - ((udtRuleTable.iBaseSize - iSource) * dCoor)
+               dIncrement = -dIncrement
             ElseIf iSource = udtRuleTable.iBaseSize Then
                dIncrement = 0
             Else
@@ -219,10 +231,12 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = (iSource - udtRuleTable.iBaseSize) * dCoor
             End If
 
             sCoor = sCoor & Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -255,12 +269,14 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
                ' In Y the sign is the reverse of X. Sizes below the base move positive here, while
                ' their X shift is negative.
-               dIncrement = (udtRuleTable.iBaseSize - iSource) * dCoor
             ElseIf iSource = udtRuleTable.iBaseSize Then
                dIncrement = 0
             Else
@@ -276,12 +292,15 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
                ' Sizes above the base get a negative Y shift, the mirror of the positive X shift
                ' they get.
-               dIncrement = (0 - (iSource - udtRuleTable.iBaseSize)) * dCoor
+               dIncrement = -dIncrement
             End If
 
             sCoor = sCoor & Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -314,10 +333,13 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = 0 - ((udtRuleTable.iBaseSize - iSource) * dCoor)
+               dIncrement = -dIncrement
             ElseIf iSource = udtRuleTable.iBaseSize Then
                dIncrement = 0
             Else
@@ -333,10 +355,12 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = (iSource - udtRuleTable.iBaseSize) * dCoor
             End If
 
             sCoor = sCoor & Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -368,10 +392,12 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = (udtRuleTable.iBaseSize - iSource) * dCoor
             ElseIf iSource = udtRuleTable.iBaseSize Then
                dIncrement = 0
             Else
@@ -387,10 +413,13 @@ Partial Module modCreateCALRAFENTablesCM
                         dCoor = 0.3
                      Case 3.5, 4
                         dCoor = 0.6
+                     Case Else
+                        dCoor = 0
                   End Select
+                  dIncrement = dIncrement + dCoor
                Next
 
-               dIncrement = (0 - (iSource - udtRuleTable.iBaseSize)) * dCoor
+               dIncrement = -dIncrement
             End If
 
             sCoor = sCoor & Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)

@@ -27,9 +27,8 @@ Partial Module modCreateCALRAFENTablesCM
                     ' at least iBaseSize entries.
                     For iRow = iSize To udtRuleTable.iBaseSize - 1
                         ' Maps a size step to a per-size dart offset: 1 or 1.25 gives 0.08, 1.5 or
-                        ' 2 gives 0.16, 2.5 or 3 gives 0.3, and 3.5 or 4 gives 0.6. There is no
-                        ' Case Else, so any other step (for example 1.75) leaves dCoor at its
-                        ' earlier value.
+                        ' 2 gives 0.16, 2.5 or 3 gives 0.3, and 3.5 or 4 gives 0.6. Any other step
+                        ' (for example 1.75) gives 0.
                         Select Case gdSizeIncrements(iRow)
                             Case Is = 1, 1.25
                                 dCoor = 0.08
@@ -39,12 +38,15 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' Sizes below the base get a negative offset equal to their distance in sizes
-                    ' times the per-size amount. With base index 3, size index 1 and a step of 2,
-                    ' this gives -(2 * 0.16) = -0.32.
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    ' Sizes below the base get a negative offset equal to the sum of the per-size
+                    ' amounts. With base index 3, size index 1 and steps of 2, this gives
+                    ' -(0.16 + 0.16) = -0.32.
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -59,9 +61,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 ' Scales to the chosen units and rounds to RoundUnits decimals. Math.Round uses
                 ' banker's rounding by default, so an exact midpoint goes to the even digit.
@@ -93,9 +97,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -110,9 +117,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -137,9 +146,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -154,9 +166,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -180,9 +194,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -197,9 +214,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -225,9 +244,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -242,9 +264,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -268,9 +292,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - iSize) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf iSize = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -285,9 +312,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case Is = 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -369,11 +398,13 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case Is = 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
                         ' Here the sign is the reverse of the waist darts: sizes below the base
                         ' get a positive Y offset and sizes above it a negative one.
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -388,11 +419,14 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case Is = 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        ' The minus applies to the size distance, so larger sizes move in the
+                        ' The minus applies to the summed bands, so larger sizes move in the
                         ' negative direction.
-                        dIncrement = -(iSize - udtRuleTable.iBaseSize) * dCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                     If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -449,9 +483,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case Is = 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
                     ElseIf iSize = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -466,9 +502,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case Is = 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -(iSize - udtRuleTable.iBaseSize) * dCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                     If iSize <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "

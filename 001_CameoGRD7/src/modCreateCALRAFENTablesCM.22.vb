@@ -24,9 +24,7 @@ Partial Module modCreateCALRAFENTablesCM
         If iSize < udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
           For iIndex = iSize To udtRuleTable.iBaseSize - 1
-            ' Only the last pass of this loop decides dCoor, so the band comes from
-            ' gdSizeIncrements(iBaseSize - 1). An increment outside these eight values leaves
-            ' dCoor as it was, even a value left over from an earlier row or call.
+            ' Each pass adds its own band. An increment outside these eight values adds 0.
             Select Case gdSizeIncrements(iIndex)
               Case Is = 1, 1.25
                 dCoor = 0.08
@@ -36,11 +34,14 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          ' Sizes below the base move by a negative amount. For example, with base 3, size 1 and a
-          ' last step of 1.5 (band 0.16), the shift is -2 * 0.16 = -0.32 before unit scaling.
-          dIncrement = -1 * (udtRuleTable.iBaseSize - iSize) * dCoor
+          ' Sizes below the base move by a negative amount. For example, with base 3, size 1 and
+          ' steps of 1.5 (band 0.16), the shift is -(0.16 + 0.16) = -0.32 before unit scaling.
+          dIncrement = -dIncrement
         ElseIf iSize = udtRuleTable.iBaseSize Then
           ' The base size never moves.
           dIncrement = 0.0#
@@ -56,9 +57,11 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
         End If
 
         ' The value is scaled to output units and rounded to RoundUnits places. InvariantCulture
@@ -86,9 +89,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = -1 * (udtRuleTable.iBaseSize - iSize) * dCoor
+          dIncrement = -dIncrement
         ElseIf iSize = udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
         Else
@@ -103,9 +109,11 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
         End If
 
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -129,9 +137,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = -1 * (udtRuleTable.iBaseSize - iSize) * dCoor
+          dIncrement = -dIncrement
         ElseIf iSize = udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
         Else
@@ -146,9 +157,11 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
         End If
 
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -171,9 +184,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = -1 * (udtRuleTable.iBaseSize - iSize) * dCoor
+          dIncrement = -dIncrement
         ElseIf iSize = udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
         Else
@@ -188,9 +204,11 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
         End If
 
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -244,9 +262,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = -1 * (udtRuleTable.iBaseSize - iSize) * dCoor
+          dIncrement = -dIncrement
         ElseIf iSize = udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
         Else
@@ -261,9 +282,11 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = (iSize - udtRuleTable.iBaseSize) * dCoor
         End If
 
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -297,11 +320,14 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
           ' For the bottom dart the sign is reversed from the top dart, so sizes below the base
-          ' get a positive Y shift. For example, base 3, size 1 and band 0.16 give +0.32.
-          dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+          ' get a positive Y shift. For example, base 3, size 1 and band 0.16 at each step give
+          ' 0.16 + 0.16 = +0.32.
         ElseIf iSize = udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
         Else
@@ -316,9 +342,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = -1 * (iSize - udtRuleTable.iBaseSize) * dCoor
+          dIncrement = -dIncrement
         End If
 
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -350,7 +379,7 @@ Partial Module modCreateCALRAFENTablesCM
         If iSize < udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
           For iIndex = iSize To udtRuleTable.iBaseSize - 1
-            ' Adds every increment between this size and the base, not just the last one.
+            ' Adds every increment between this size and the base.
             dIncrement = dIncrement + gdSizeIncrements(iIndex)
           Next iIndex
           ' For example, increments 1 and 1.5 below the base with GradeUnits 1 give -(2.5) * 1 / 8
@@ -391,11 +420,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          ' Armscye Y uses the reversed sign too, so smaller sizes move up by (base - size) *
-          ' band.
-          dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
+          ' Armscye Y uses the reversed sign too, so smaller sizes move up by the summed bands.
         ElseIf iSize = udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
         Else
@@ -410,9 +440,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = -1 * (iSize - udtRuleTable.iBaseSize) * dCoor
+          dIncrement = -dIncrement
         End If
 
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
@@ -462,9 +495,11 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = (udtRuleTable.iBaseSize - iSize) * dCoor
         ElseIf iSize = udtRuleTable.iBaseSize Then
           dIncrement = 0.0#
         Else
@@ -479,9 +514,12 @@ Partial Module modCreateCALRAFENTablesCM
                 dCoor = 0.3
               Case Is = 3.5, 4
                 dCoor = 0.6
+              Case Else
+                dCoor = 0
             End Select
+            dIncrement = dIncrement + dCoor
           Next iIndex
-          dIncrement = -1 * (iSize - udtRuleTable.iBaseSize) * dCoor
+          dIncrement = -dIncrement
         End If
 
         sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)

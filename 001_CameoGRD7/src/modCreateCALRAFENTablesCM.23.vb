@@ -27,10 +27,7 @@ Partial Module modCreateCALRAFENTablesCM
                 For x = 0 To udtRuleTable.SizeCount - 1
                     If x < udtRuleTable.iBaseSize Then
                         dIncrement = 0
-                        ' After this loop, dCoor holds the band of the step just below the base
-                        ' size, because each match overwrites it. An increment outside the listed
-                        ' cases leaves dCoor at its earlier value, which is module-level and so
-                        ' can carry over from a previous call.
+                        ' Each step adds its own band. A step outside the listed cases adds 0.
                         For Y = x To udtRuleTable.iBaseSize - 1
                             Select Case gdSizeIncrements(Y)
                                 Case 1, 1.25
@@ -41,12 +38,15 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
                         ' Sizes below the base get a negative offset that grows with distance. For
-                        ' example, base index 2 and gdSizeIncrements(1) = 2 give dCoor 0.16, so x
-                        ' = 0 yields -(2 * 0.16) = -0.32.
-                        dIncrement = -((udtRuleTable.iBaseSize - x) * dCoor)
+                        ' example, base index 2 and gdSizeIncrements(0) = gdSizeIncrements(1) = 2
+                        ' give dCoor 0.16 each, so x = 0 yields -(0.16 + 0.16) = -0.32.
+                        dIncrement = -dIncrement
                     ElseIf x = udtRuleTable.iBaseSize Then
                         ' The base size itself always has a zero offset.
                         dIncrement = 0
@@ -62,9 +62,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((x - udtRuleTable.iBaseSize) * dCoor)
                     End If
 
                     ' InvariantCulture keeps a dot as the decimal mark on any locale, so a decimal
@@ -95,9 +97,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((udtRuleTable.iBaseSize - x) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf x = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -112,9 +117,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((x - udtRuleTable.iBaseSize) * dCoor)
                     End If
 
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -143,9 +150,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((udtRuleTable.iBaseSize - x) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf x = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -160,9 +170,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((x - udtRuleTable.iBaseSize) * dCoor)
                     End If
 
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -189,9 +201,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((udtRuleTable.iBaseSize - x) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf x = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -206,9 +221,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((x - udtRuleTable.iBaseSize) * dCoor)
                     End If
 
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)

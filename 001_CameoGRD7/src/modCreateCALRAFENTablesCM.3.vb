@@ -22,11 +22,9 @@ Partial Module modCreateCALRAFENTablesCM
 			For I = 0 To udtRuleTable.SizeCount - 1
 				If I < udtRuleTable.iBaseSize Then
 					dIncrement = 0.0#
-					' Each pass overwrites dCoor, so only the last increment in the range picks
-					' the step. That step is then multiplied by the distance in sizes.
+					' Each increment in the range adds its own step to the shift.
 					For J = I To udtRuleTable.iBaseSize - 1
-						' An increment not listed here leaves dCoor as it was from an earlier pass
-						' or point.
+						' An increment not listed here adds 0.
 						Select Case gdSizeIncrements(J)
 							Case 1, 1.25
 								dCoor = 0.08
@@ -36,11 +34,14 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					' Example: with base size 2, size 0 and gdSizeIncrements(1) = 2, dCoor is 0.16
-					' and the shift is -(2 * 0.16) = -0.32 before the dUnits scaling.
-					dIncrement = -((udtRuleTable.iBaseSize - I) * dCoor)
+					' Example: with base size 2, size 0 and increments 2 and 2, dCoor is 0.16 for
+					' each and the shift is -(0.16 + 0.16) = -0.32 before the dUnits scaling.
+					dIncrement = -dIncrement
 				ElseIf I = udtRuleTable.iBaseSize Then
 					dIncrement = 0.0#
 				Else
@@ -57,9 +58,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = (I - udtRuleTable.iBaseSize) * dCoor
 				End If
 				' Rounds to RoundUnits digits and uses invariant culture, so the decimal point
 				' does not depend on the Windows locale.
@@ -88,9 +91,12 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = -((udtRuleTable.iBaseSize - I) * dCoor)
+					dIncrement = -dIncrement
 				ElseIf I = udtRuleTable.iBaseSize Then
 					dIncrement = 0.0#
 				Else
@@ -105,9 +111,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = (I - udtRuleTable.iBaseSize) * dCoor
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
 				If Not I = udtRuleTable.SizeCount - 1 Then
@@ -163,9 +171,12 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = -((udtRuleTable.iBaseSize - I) * dCoor)
+					dIncrement = -dIncrement
 				ElseIf I = udtRuleTable.iBaseSize Then
 					dIncrement = 0.0#
 				Else
@@ -180,9 +191,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = (I - udtRuleTable.iBaseSize) * dCoor
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
 				If Not I = udtRuleTable.SizeCount - 1 Then
@@ -234,9 +247,12 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = -((udtRuleTable.iBaseSize - I) * dCoor)
+					dIncrement = -dIncrement
 				ElseIf I = udtRuleTable.iBaseSize Then
 					dIncrement = 0.0#
 				Else
@@ -251,9 +267,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = (I - udtRuleTable.iBaseSize) * dCoor
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
 				If Not I = udtRuleTable.SizeCount - 1 Then
@@ -348,11 +366,13 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					' The sign here is the reverse of the shoulder rows, so smaller sizes move
-					' positive and larger sizes move negative on Y.
-					dIncrement = (udtRuleTable.iBaseSize - I) * dCoor
+					' The sign here is the reverse of the shoulder rows, so smaller sizes keep the
+					' positive sum and larger sizes are negated on Y.
 				ElseIf I = udtRuleTable.iBaseSize Then
 					dIncrement = 0.0#
 				Else
@@ -367,9 +387,12 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next J
-					dIncrement = -((I - udtRuleTable.iBaseSize) * dCoor)
+					dIncrement = -dIncrement
 				End If
 				sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
 				If Not I = udtRuleTable.SizeCount - 1 Then
@@ -508,9 +531,12 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next J
-						dIncrement = -((udtRuleTable.iBaseSize - I) * dCoor)
+						dIncrement = -dIncrement
 					ElseIf I = udtRuleTable.iBaseSize Then
 						dIncrement = 0.0#
 					Else
@@ -525,9 +551,11 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next J
-						dIncrement = (I - udtRuleTable.iBaseSize) * dCoor
 					End If
 					sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
 					If Not I = udtRuleTable.SizeCount - 1 Then
@@ -551,11 +579,13 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next J
-						' As at the waist, the Y sign is reversed against X: smaller sizes move
-						' positive.
-						dIncrement = (udtRuleTable.iBaseSize - I) * dCoor
+						' As at the waist, the Y sign is reversed against X: smaller sizes keep the
+						' positive sum.
 					ElseIf I = udtRuleTable.iBaseSize Then
 						dIncrement = 0.0#
 					Else
@@ -570,9 +600,12 @@ Partial Module modCreateCALRAFENTablesCM
 									dCoor = 0.3
 								Case 3.5, 4
 									dCoor = 0.6
+								Case Else
+									dCoor = 0
 							End Select
+							dIncrement = dIncrement + dCoor
 						Next J
-						dIncrement = -((I - udtRuleTable.iBaseSize) * dCoor)
+						dIncrement = -dIncrement
 					End If
 					sCoor &= Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
 					If Not I = udtRuleTable.SizeCount - 1 Then

@@ -47,11 +47,9 @@ Partial Module modCreateCALRAFENTablesCM
 
             sDesc = ""
             sCoor = ""
-            ' Stepped rule: each size below base moves by (iBaseSize - a) times one step taken
-            ' from the table below. The inner loop overwrites dCoor on each pass, so the step used
-            ' is the one for the last increment scanned, gdSizeIncrements(iBaseSize - 1). The
-            ' increments are not added together. An increment not listed in the Select Case leaves
-            ' dCoor as it was.
+            ' Stepped rule: each size below base moves by the sum of the steps, taken from the table
+            ' below, for each increment between it and the base. An increment not listed in the
+            ' Select Case adds 0.
             For a = 0 To udtRuleTable.SizeCount - 1
                 If a < udtRuleTable.iBaseSize Then
                     dIncrement = 0
@@ -65,11 +63,14 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' Example: iBaseSize = 3, a = 1, gdSizeIncrements(2) = 2.0. The step is 0.160,
-                    ' and 2 steps give -0.32 before scaling by dUnits.
-                    dIncrement = -((udtRuleTable.iBaseSize - a) * dCoor)
+                    ' Example: iBaseSize = 3, a = 1, increments 2.0 and 2.0. Each step is 0.160,
+                    ' and the 2 steps give -(0.16 + 0.16) = -0.32 before scaling by dUnits.
+                    dIncrement = -dIncrement
                 ElseIf a = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -84,9 +85,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((a - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 ' Only the stepped rows are multiplied by dUnits and rounded. Math.Round uses
                 ' banker's rounding by default, so a midpoint value goes to the even digit.
@@ -183,9 +186,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((udtRuleTable.iBaseSize - a) * dCoor)
                 ElseIf a = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -200,9 +205,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((a - udtRuleTable.iBaseSize) * dCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If a <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -224,9 +232,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - a) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf a = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -241,9 +252,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((a - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If a <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -295,9 +308,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - a) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf a = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -312,9 +328,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((a - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If a <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -363,9 +381,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = -((udtRuleTable.iBaseSize - a) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf a = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -380,9 +401,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.300
                             Case 3.5, 4.0
                                 dCoor = 0.600
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((a - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If a <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -601,9 +624,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.300
                                 Case 3.5, 4.0
                                     dCoor = 0.600
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((udtRuleTable.iBaseSize - a) * dCoor)
                     ElseIf a = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -618,9 +643,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.300
                                 Case 3.5, 4.0
                                     dCoor = 0.600
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((a - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                     If a <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "
@@ -642,9 +670,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.300
                                 Case 3.5, 4.0
                                     dCoor = 0.600
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = ((udtRuleTable.iBaseSize - a) * dCoor)
                     ElseIf a = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -659,9 +689,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.300
                                 Case 3.5, 4.0
                                     dCoor = 0.600
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = -((a - udtRuleTable.iBaseSize) * dCoor)
+                        dIncrement = -dIncrement
                     End If
                     sCoor &= Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                     If a <> udtRuleTable.SizeCount - 1 Then sCoor &= ", "

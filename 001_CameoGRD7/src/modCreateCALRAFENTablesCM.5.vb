@@ -23,10 +23,9 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
             If intSizes < udtRuleTable.iBaseSize Then           'determine increments for the smaller sizes
                 dIncrement = 0
                 For intColorwaySizes = intSizes To udtRuleTable.iBaseSize - 1
-                    ' Each size step falls into a band that sets dCoor, and dCoor is then
-                    ' multiplied by how many sizes this one lies from the base. For example, a
-                    ' band value of 0.16 for a size two steps above base gives 2 * 0.16 = 0.32
-                    ' before unit scaling.
+                    ' Each size step falls into a band that sets dCoor, and the dCoor of every
+                    ' step is added up. For example, band values of 0.16 for a size two steps
+                    ' above base give 0.16 + 0.16 = 0.32 before unit scaling.
                     Select Case gdSizeIncrements(intColorwaySizes)
                         Case 1, 1.25
                             dCoor = 0.08
@@ -36,11 +35,14 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
                 ' Smaller sizes take the negative of the larger-size value, so the grade runs both
                 ' ways from the base, which stays 0.
-                dIncrement = -((udtRuleTable.iBaseSize - intSizes) * dCoor)
+                dIncrement = -dIncrement
             ElseIf intSizes = udtRuleTable.iBaseSize Then        'determine increments for the base size
                 dIncrement = 0
             Else                                                'determine increments for the larger sizes
@@ -55,9 +57,11 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
-                dIncrement = (intSizes - udtRuleTable.iBaseSize) * dCoor
             End If
             ' Values are scaled by udtGlobal.dUnits and rounded to udtGlobal.RoundUnits digits.
             ' For example, 0.32 with dUnits 10 and RoundUnits 1 gives 3.2. The invariant culture
@@ -92,9 +96,12 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
-                dIncrement = -((udtRuleTable.iBaseSize - intSizes) * dCoor)
+                dIncrement = -dIncrement
             ElseIf intSizes = udtRuleTable.iBaseSize Then        'determine increments for the base size
                 dIncrement = 0
             Else                                                'determine increments for the larger sizes
@@ -109,9 +116,11 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
-                dIncrement = (intSizes - udtRuleTable.iBaseSize) * dCoor
             End If
             sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
             If intSizes <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -174,9 +183,12 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
-                dIncrement = -((udtRuleTable.iBaseSize - intSizes) * dCoor)
+                dIncrement = -dIncrement
             ElseIf intSizes = udtRuleTable.iBaseSize Then        'determine increments for the base size
                 dIncrement = 0
             Else                                                'determine increments for the larger sizes
@@ -191,9 +203,11 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
-                dIncrement = (intSizes - udtRuleTable.iBaseSize) * dCoor
             End If
             sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
             If intSizes <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -250,9 +264,12 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
-                dIncrement = -((udtRuleTable.iBaseSize - intSizes) * dCoor)
+                dIncrement = -dIncrement
             ElseIf intSizes = udtRuleTable.iBaseSize Then        'determine increments for the base size
                 dIncrement = 0
             Else                                                'determine increments for the larger sizes
@@ -267,9 +284,11 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                             dCoor = 0.3
                         Case 3.5, 4
                             dCoor = 0.6
+                        Case Else
+                            dCoor = 0
                     End Select
+                    dIncrement = dIncrement + dCoor
                 Next intColorwaySizes
-                dIncrement = (intSizes - udtRuleTable.iBaseSize) * dCoor
             End If
             sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
             If intSizes <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -520,9 +539,12 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next intColorwaySizes
-                    dIncrement = -((udtRuleTable.iBaseSize - intSizes) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf intSizes = udtRuleTable.iBaseSize Then        'determine increments for the base size
                     dIncrement = 0
                 Else                                                'determine increments for the larger sizes
@@ -537,9 +559,11 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next intColorwaySizes
-                    dIncrement = (intSizes - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 If intSizes <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "
@@ -564,12 +588,14 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next intColorwaySizes
-                    ' The Y row of the dart point reverses the usual sign, so smaller sizes move
-                    ' positive and larger sizes negative. For example, a band value of 0.16 one
-                    ' size below base gives +0.16 here and -0.16 on the X row.
-                    dIncrement = (udtRuleTable.iBaseSize - intSizes) * dCoor
+                    ' The Y row of the dart point reverses the usual sign, so smaller sizes keep the
+                    ' positive sum and larger sizes are negated. For example, a band value of 0.16
+                    ' one size below base gives +0.16 here and -0.16 on the X row.
                 ElseIf intSizes = udtRuleTable.iBaseSize Then        'determine increments for the base size
                     dIncrement = 0
                 Else                                                'determine increments for the larger sizes
@@ -584,9 +610,12 @@ Friend Sub TorsoBackCALRAFENTableCM(ByRef iRule As Integer)
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next intColorwaySizes
-                    dIncrement = -((intSizes - udtRuleTable.iBaseSize) * dCoor)
+                    dIncrement = -dIncrement
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 If intSizes <> udtRuleTable.SizeCount - 1 Then sCoor = sCoor & ", "

@@ -56,10 +56,8 @@ Partial Module modCreateCALRAFENTablesCM
                 If i < udtRuleTable.iBaseSize Then
                     dIncrement = 0
                     For j = i To udtRuleTable.iBaseSize - 1
-                        ' Each pass overwrites dCoor, so only the last pass counts. That pass
-                        ' reads gdSizeIncrements(iBaseSize - 1), the increment just below the base
-                        ' size. An increment outside the listed values leaves dCoor at whatever it
-                        ' held before.
+                        ' Each pass adds the dCoor of its increment. An increment outside the listed
+                        ' values gives 0.
                         Select Case gdSizeIncrements(j)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -69,12 +67,15 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' Worked example: iBaseSize 3, i = 1, last increment 2 gives dCoor 0.16. The
-                    ' shift is (3 - 1) * 0.16 * -1 = -0.32, before unit scaling. Sizes below the
-                    ' base move negative on this row.
-                    dIncrement = (udtRuleTable.iBaseSize - i) * dCoor * -1
+                    ' Worked example: iBaseSize 3, i = 1, increments 2 and 2 give dCoor 0.16 each.
+                    ' The shift is -(0.16 + 0.16) = -0.32, before unit scaling. Sizes below the base
+                    ' move negative on this row.
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -89,11 +90,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' Sizes above the base take the sign opposite to those below, scaled by how
-                    ' many sizes they lie past the base.
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
+                    ' Sizes above the base keep the positive sum, the sign opposite to those below.
                 End If
 
                 ' Step-table rows are scaled by udtGlobal.dUnits and rounded to
@@ -157,11 +159,13 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' On this X row, sizes below the base move positive and sizes above move
-                    ' negative. That is the reverse of the Y rows around it.
-                    dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
+                    ' On this X row, sizes below the base keep the positive sum and sizes above are
+                    ' negated. That is the reverse of the Y rows around it.
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -176,9 +180,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor * -1
+                    dIncrement = -dIncrement
                 End If
 
                 sCoor = sCoor & System.Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -204,11 +211,14 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
                     ' Same step rule as the center-at-neck Y row: smaller sizes shift negative,
                     ' larger sizes positive.
-                    dIncrement = (udtRuleTable.iBaseSize - i) * dCoor * -1
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -223,9 +233,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
 
                 sCoor = sCoor & System.Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -295,9 +307,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (udtRuleTable.iBaseSize - i) * dCoor * -1
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -312,9 +327,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
 
                 sCoor = sCoor & System.Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -373,9 +390,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (udtRuleTable.iBaseSize - i) * dCoor * -1
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -390,9 +410,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
 
                 sCoor = sCoor & System.Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -719,9 +741,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (udtRuleTable.iBaseSize - i) * dCoor * -1
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -736,9 +761,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
 
                 sCoor = sCoor & System.Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -801,11 +828,13 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
                         ' The fallback dart point uses the step table on both axes. Smaller sizes
-                        ' move positive in X and Y, and larger sizes move negative.
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
+                        ' keep the positive sum in X and Y, and larger sizes are negated.
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -820,9 +849,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (i - udtRuleTable.iBaseSize) * dCoor * -1
+                        dIncrement = -dIncrement
                     End If
 
                     sCoor = sCoor & System.Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -848,9 +880,11 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -865,9 +899,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next
-                        dIncrement = (i - udtRuleTable.iBaseSize) * dCoor * -1
+                        dIncrement = -dIncrement
                     End If
 
                     sCoor = sCoor & System.Math.Round((dIncrement * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)

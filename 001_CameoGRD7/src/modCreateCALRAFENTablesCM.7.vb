@@ -23,11 +23,9 @@ Partial Module modCreateCALRAFENTablesCM
             ' size, whose entry is 0. Each row holds one value per size, in size order, separated
             ' by ", ", with no separator after the last.
             For i = 0 To udtRuleTable.SizeCount - 1
-                ' For sizes below the base, dCoor comes from the table of step sizes. The steps
-                ' are scanned from i up to the base, so when several steps match a case, the last
-                ' matching one decides. The result is dCoor times the number of steps to the base,
-                ' negated. Example: base 3, i 1, steps 1.5 and 2 give dCoor 0.16 and -(2 * 0.16) =
-                ' -0.32 before scaling.
+                ' For sizes below the base, each step from i up to the base takes its dCoor from the
+                ' table of step sizes (0 if it matches no case), and the sum is negated. Example:
+                ' base 3, i 1, steps 1.5 and 2 give -(0.16 + 0.16) = -0.32 before scaling.
                 If i < udtRuleTable.iBaseSize Then
                     dIncrement = 0
                     For ii = i To udtRuleTable.iBaseSize - 1
@@ -41,9 +39,12 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -59,9 +60,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
                 ' Only the table-based rows are multiplied by dUnits and rounded to RoundUnits
                 ' places. The invariant culture keeps the decimal point as "." in every locale,
@@ -90,9 +93,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -108,9 +114,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If i <> udtRuleTable.SizeCount - 1 Then
@@ -175,9 +183,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -193,9 +204,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If i <> udtRuleTable.SizeCount - 1 Then
@@ -251,9 +264,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -269,9 +285,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If i <> udtRuleTable.SizeCount - 1 Then
@@ -602,9 +620,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                    dIncrement = -dIncrement
                 ElseIf i = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -620,9 +641,11 @@ Partial Module modCreateCALRAFENTablesCM
                             Case 3.5, 4
                                 dCoor = 0.6
 
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next ii
-                    dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                 End If
                 sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                 If i <> udtRuleTable.SizeCount - 1 Then
@@ -679,9 +702,12 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next ii
-                        dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+                        dIncrement = -dIncrement
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -697,9 +723,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 3.5, 4
                                     dCoor = 0.6
 
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next ii
-                        dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                     If i <> udtRuleTable.SizeCount - 1 Then
@@ -723,12 +751,14 @@ Partial Module modCreateCALRAFENTablesCM
                                     dCoor = 0.3
                                 Case 3.5, 4
                                     dCoor = 0.6
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next ii
-                        ' Unlike the X row just above, the Y row here is positive for sizes below
-                        ' the base, so the dart point moves in opposite directions on the two
-                        ' axes.
-                        dIncrement = (udtRuleTable.iBaseSize - i) * dCoor
+                        ' Unlike the X row just above, the Y row here keeps the positive sum for
+                        ' sizes below the base, so the dart point moves in opposite directions on
+                        ' the two axes.
                     ElseIf i = udtRuleTable.iBaseSize Then
                         dIncrement = 0
                     Else
@@ -744,9 +774,12 @@ Partial Module modCreateCALRAFENTablesCM
                                 Case 3.5, 4
                                     dCoor = 0.6
 
+                                Case Else
+                                    dCoor = 0
                             End Select
+                            dIncrement = dIncrement + dCoor
                         Next ii
-                        dIncrement = -(i - udtRuleTable.iBaseSize) * dCoor
+                        dIncrement = -dIncrement
                     End If
                     sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(CultureInfo.InvariantCulture)
                     If i <> udtRuleTable.SizeCount - 1 Then

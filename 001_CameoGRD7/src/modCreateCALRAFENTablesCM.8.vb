@@ -47,9 +47,9 @@ Partial Module modCreateCALRAFENTablesCM
 			sDesc = ""
 			sCoor = ""
 			For i = 0 To udtRuleTable.SizeCount - 1
-				' Below the base size, Y is a fixed step per size. The step comes from the
-				' increment nearest the base (the last j), multiplied by the number of sizes away.
-				' Example: base index 2, i = 0, last increment 2 gives -(2 * 0.16) = -0.32.
+				' Below the base size, Y is minus the sum of one fixed step per increment
+				' between the size and the base.
+				' Example: base index 2, i = 0, increments 1.5 and 2 give -(0.16 + 0.16) = -0.32.
 				If i < udtRuleTable.iBaseSize Then
 					dIncrement = 0
 					For j = i To udtRuleTable.iBaseSize - 1
@@ -62,17 +62,20 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next j
-					dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+					dIncrement = -dIncrement
 				ElseIf i = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
 					dIncrement = 0
 					For j = udtRuleTable.iBaseSize To i - 1
 						dCoor = GetIncrement(j)
+						dIncrement = dIncrement + dCoor
 					Next j
-					dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
 				End If
 				' Y values are scaled by dUnits and rounded to RoundUnits. Invariant culture keeps
 				' '.' as the decimal mark, since ", " separates the sizes.
@@ -176,9 +179,12 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next j
-					dIncrement = -((udtRuleTable.iBaseSize - i) * dCoor)
+					dIncrement = -dIncrement
 				ElseIf i = udtRuleTable.iBaseSize Then
 					dIncrement = 0
 				Else
@@ -193,9 +199,11 @@ Partial Module modCreateCALRAFENTablesCM
 								dCoor = 0.3
 							Case 3.5, 4
 								dCoor = 0.6
+							Case Else
+								dCoor = 0
 						End Select
+						dIncrement = dIncrement + dCoor
 					Next j
-					dIncrement = (i - udtRuleTable.iBaseSize) * dCoor
 				End If
 				' Scaled and rounded in the same way as the waist Y row.
 				sCoor = sCoor & Math.Round(dIncrement * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -426,6 +434,8 @@ Partial Module modCreateCALRAFENTablesCM
 					dCoor = 0.3
 				Case 3.5, 4
 					dCoor = 0.6
+				Case Else
+					dCoor = 0
 			End Select
 		Else
 			Select Case gdSizeIncrements(k)
@@ -437,6 +447,8 @@ Partial Module modCreateCALRAFENTablesCM
 					dCoor = 0.3
 				Case 3.5, 4
 					dCoor = 0.6
+				Case Else
+					dCoor = 0
 			End Select
 		End If
 		Return dCoor

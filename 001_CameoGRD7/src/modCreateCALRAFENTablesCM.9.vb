@@ -56,8 +56,8 @@ Partial Module modCreateCALRAFENTablesCM
                 If iLoop < udtRuleTable.iBaseSize Then
                     dIncrement = 0
                     For iLoop2 = iLoop To udtRuleTable.iBaseSize - 1
-                        ' The step size picks a fixed Y offset per size. An increment outside the
-                        ' listed values leaves dCoor unchanged.
+                        ' The step size picks a fixed Y offset per step. An increment outside the
+                        ' listed values gives 0.
                         Select Case gdSizeIncrements(iLoop2)
                             Case 1, 1.25
                                 dCoor = 0.08
@@ -67,11 +67,14 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    ' The offset is multiplied by the number of size steps. For example, with base
-                    ' 2, size 0 and dCoor 0.16, the result is -(2 * 0.16) = -0.32.
-                    dIncrement = -((udtRuleTable.iBaseSize - iLoop) * dCoor)
+                    ' The offsets of the steps are summed. For example, with base 2, size 0 and
+                    ' increments 1.5 and 2, the result is -(0.16 + 0.16) = -0.32.
+                    dIncrement = -dIncrement
                 ElseIf iLoop = udtRuleTable.iBaseSize Then
                     dIncrement = 0
                 Else
@@ -86,9 +89,11 @@ Partial Module modCreateCALRAFENTablesCM
                                 dCoor = 0.3
                             Case 3.5, 4
                                 dCoor = 0.6
+                            Case Else
+                                dCoor = 0
                         End Select
+                        dIncrement = dIncrement + dCoor
                     Next
-                    dIncrement = ((iLoop - udtRuleTable.iBaseSize) * dCoor)
                 End If
                 ' Unlike the X rows, waist Y values are scaled by dUnits and rounded to
                 ' RoundUnits.
