@@ -143,4 +143,48 @@ Public Class RuleTableTests
         frm.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Each size step adds its own band: with 6 to 8 at 2, 8 to 10 at 3, 10 to 12 at 2 and 12 to
+    ''' 14 at 4 (base 10), size 6 moves the 3 band plus the 2 band, not twice the 3 band.
+    ''' </summary>
+    <Fact>
+    Public Sub SizeTwoStepsFromTheBaseAddsEachStepsBand()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        Dim frmRange As frmSizeRanges = Forms.frmSizeRanges
+        frmRange.Show()
+        frmRange.txtSizeRangeName.Text = "Steps"
+        frmRange.txtNumSizes.Text = "5"
+        frmRange.txtBaseSize.Text = "10"
+        frmRange.txtSize0.Text = "6"
+        frmRange.txtSize1.Text = "8"
+        frmRange.txtSize2.Text = "10"
+        frmRange.txtSize3.Text = "12"
+        frmRange.txtSize4.Text = "14"
+        frmRange.btnSave.PerformClick()
+        frmRange.Dispose()
+        Dim frm As frmCreateCALRAFENTable = Forms.frmCreateCALRAFENTable
+        frm.Show()
+        frm.cboSizeRange.Text = "Steps"
+        frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("Steps")
+        StartTests.Click(frm.optTemplate1)
+        frm.cboTableType.SelectedIndex = frm.cboTableType.Properties.Items.IndexOf("Pants")
+        frm.cboInc0.Text = "2"
+        frm.cboInc1.Text = "3"
+        frm.cboInc2.Text = "2"
+        frm.cboInc3.Text = "4"
+        frm.txtTableName.Text = "PantsBands"
+        modGlobals.intMsgReturn = 2
+        frm.btnSave.PerformClick()
+
+        Dim dSize(4) As Double
+        For i As Integer = 0 To 4
+            dSize(i) = CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_" & (6 + 2 * i) & "] FROM [PantsBands] WHERE Rules = 1 AND XY = 'Y'"))
+        Next
+        Assert.Equal(1.5 * dSize(1), dSize(0))
+        Assert.Equal(5 * dSize(3), dSize(4))
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
 End Class
