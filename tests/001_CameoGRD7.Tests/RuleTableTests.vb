@@ -187,4 +187,42 @@ Public Class RuleTableTests
         frm.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A size range whose last two sizes are both named 10 gives two Size_10 columns, so the rule
+    ''' table can't be made: Save then leaves no RuleTables entry for it and seeds no template rules.
+    ''' </summary>
+    <Fact>
+    Public Sub FailedTableLeavesNoEntryAndNoTemplateRules()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        Dim frmRange As frmSizeRanges = Forms.frmSizeRanges
+        frmRange.Show()
+        frmRange.txtSizeRangeName.Text = "SameSizes"
+        frmRange.txtNumSizes.Text = "3"
+        frmRange.txtBaseSize.Text = "8"
+        frmRange.txtSize0.Text = "8"
+        frmRange.txtSize1.Text = "10"
+        frmRange.txtSize2.Text = "10"
+        frmRange.btnSave.PerformClick()
+        frmRange.Dispose()
+        Assert.Equal("10", CStr(SizeRangeTests.Scalar(gsGradingData, "SELECT Size2 FROM SizeRanges WHERE SizeRangeName = 'SameSizes'")))
+
+        Dim frm As frmCreateCALRAFENTable = Forms.frmCreateCALRAFENTable
+        frm.Show()
+        frm.cboSizeRange.Text = "SameSizes"
+        frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("SameSizes")
+        StartTests.Click(frm.optTemplate1)
+        frm.cboTableType.SelectedIndex = frm.cboTableType.Properties.Items.IndexOf("Skirt")
+        frm.txtTableName.Text = "SameSizeRules"
+        modGlobals.intMsgReturn = 2
+        frm.btnSave.PerformClick()
+
+        Assert.Equal(0L, CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(*) FROM RuleTables WHERE TableName = 'SameSizeRules'")))
+        ' the failed CREATE TABLE is the one error; no template rule insert was tried after it
+        Dim sLog As String = File.ReadAllText(Path.Combine(gsSystemPath, "error.txt"))
+        Assert.Contains("CreateNewCALRAFENTable", sLog)
+        Assert.DoesNotContain("AddNewCALRAFENRow", sLog)
+        frm.Dispose()
+    End Sub
+
 End Class
