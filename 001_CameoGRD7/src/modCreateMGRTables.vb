@@ -196,8 +196,8 @@ Module modCreateMGRTables
 
     ''' <summary>
     ''' Creates the grade table named by udtRuleTable.TableName with a Measurement text column, one
-    ''' FLOAT column per size and an identity key. It then fills the table unless gbCopyTableFlag is
-    ''' set.
+    ''' FLOAT column per size and an identity key. It then fills the table unless the creation fails
+    ''' or gbCopyTableFlag is set.
     ''' </summary>
     Friend Sub CreateNewMGRTable()
         Dim dbCon As New SqlServerCe.SqlCeConnection(gsGradingData)
@@ -236,6 +236,7 @@ Module modCreateMGRTables
 
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+            Return
 
         Finally
 
