@@ -10,8 +10,7 @@ Module modExportRuleTables
     Dim sImagePath As String = ""
 
     ''' <summary>
-    ''' These hold one value per size at indexes 0 to 20, so a table with more than 21 sizes
-    ''' overflows them.
+    ''' These hold one value per size and are resized to the table's size count for each rule.
     ''' </summary>
     Dim XRule(20) As Double
     Dim YRule(20) As Double
@@ -151,6 +150,8 @@ Module modExportRuleTables
         Dim iCntr As Integer = 0
         Dim iCount As Integer = 0
 
+        ReDim XRule(udtRuleTable.SizeCount - 1)
+        ReDim YRule(udtRuleTable.SizeCount - 1)
         Try
             strSQL = "SELECT * FROM " & udtRuleTable.TableName & " WHERE Rules = " & iRuleNumber
             Dim da As SqlCeDataAdapter = New SqlCeDataAdapter(strSQL, Conn)
@@ -176,13 +177,14 @@ Module modExportRuleTables
         Catch ex As Exception
             Dim strProcName As String = MethodBase.GetCurrentMethod().Name
             Call GeneralError(strProcName, ex)
+            Return
         Finally
             dt.Dispose()
         End Try
 
         For iCntr = 0 To udtRuleTable.SizeCount - 1
             ' Each size is written as an X,Y pair followed by a tab.
-            sRuleList = sRuleList & " " & CStr(XRule(iCntr)) & ".0000," & CStr(YRule(iCntr)) & ".0000" & vbTab
+            sRuleList = sRuleList & " " & XRule(iCntr).ToString("0.0000", Globalization.CultureInfo.InvariantCulture) & "," & YRule(iCntr).ToString("0.0000", Globalization.CultureInfo.InvariantCulture) & vbTab
         Next
 
     End Sub
