@@ -387,7 +387,7 @@ Module modGRDMiscellaneous
     ''' <summary>
     ''' Looks only at the first selected entity. Kind 14 is read as a symbol.
     ''' </summary>
-    Friend Sub GetSymbolSelected(SymName As String)
+    Friend Sub GetSymbolSelected(ByRef SymName As String)
 
         Dim bRetVal As Boolean = False
         Dim lRetVal As Long = -1
@@ -485,7 +485,6 @@ Module modGRDMiscellaneous
                             bRetVal = gActiveCAD.SetSelected(glEHandle, True)
                         End If
                     End If
-                    glEHandle = iCounter1
                     bRetVal = gActiveCAD.Next(glEHandle)
                 Loop
                 ' One symbol per piece, named from udtPatterns.PieceNames. Its contents are
@@ -701,6 +700,9 @@ Module modGRDMiscellaneous
                 dArcLength = LENGTHOFARC(ptStart, ptEnd, ptCtr)
                 dLineLength = 0
                 sDesc = "Arc"
+            Else
+                dLineLength = 0
+                dArcLength = 0
             End If
             dLength = dLength + dLineLength + dArcLength
             bRetVal = gActiveCAD.NextSelected(lHandle)
