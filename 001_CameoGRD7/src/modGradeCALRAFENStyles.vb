@@ -16,8 +16,8 @@ Module modGradeCALRAFENStyles
 
     ''' <summary>
     ''' Index 0 to 20 leaves room for 21 sizes; a larger SizeCount throws an index error that goes
-    ''' to GeneralError. These arrays are shared by all entities, so an axis with no matching row
-    ''' keeps the values read for the previous entity.
+    ''' to GeneralError. These arrays are shared by all entities and are cleared before each rule
+    ''' is read, so an axis with no matching row gives zero offsets.
     ''' </summary>
     Dim XCoor1(20) As Double
     Dim YCoor1(20) As Double
@@ -90,6 +90,8 @@ Module modGradeCALRAFENStyles
         Dim ok As Boolean = False
 
         rule = gActiveCAD.GetXData(HandleIndex, 1)
+        Array.Clear(XCoor1, 0, XCoor1.Length)
+        Array.Clear(YCoor1, 0, YCoor1.Length)
         Dim da As SqlCeDataAdapter
         Try
             ' A table name cannot be a SQL parameter, so it is joined into the text; only the rule
@@ -140,6 +142,8 @@ Module modGradeCALRAFENStyles
         Dim sql As String = ""
         Dim dtRule As New DataTable
         rule = gActiveCAD.GetXData(HandleIndex, 2)
+        Array.Clear(XCoor2, 0, XCoor2.Length)
+        Array.Clear(YCoor2, 0, YCoor2.Length)
         Dim dr As Data.DataRow
         Dim da As SqlCeDataAdapter
         Dim numrows As Integer
@@ -187,6 +191,8 @@ Module modGradeCALRAFENStyles
         Dim sql As String = ""
         Dim dtRule As New DataTable
         rule = gActiveCAD.GetXData(HandleIndex, 3)
+        Array.Clear(XCoor3, 0, XCoor3.Length)
+        Array.Clear(YCoor3, 0, YCoor3.Length)
         Dim dr As Data.DataRow
         Dim da As SqlCeDataAdapter
         Dim numrows As Integer
@@ -296,26 +302,25 @@ Module modGradeCALRAFENStyles
                         gActiveCAD.SetColor(-1, color)
                         gActiveCAD.SetLineType(-1, LineType)
                         LineLength1 = LINELENGTH(GradeP1, GradeP2)
-                        ' Zero-length copies are not drawn. Last below then returns the entity
-                        ' added before, and this size's XData is written onto that one.
+                        ' Zero-length copies are not drawn and get no XData.
                         If LineLength1 > 0.0 Then
                             Call AddLineBP(GradeP1, GradeP2)
-                        End If
-                        gActiveCAD.Last(EntityCount)
-                        gActiveCAD.SetCurrentEntity(EntityCount)
-                        newpiece2 = giPieceCounter + 10
-                        ' The & operator binds looser than +, so this joins the piece prefix to 50
-                        ' + LoopIndex as text and stores the digits as an Integer. With
-                        ' giPieceCounter 0 and LoopIndex 2 it gives "10" & "52" = 1052.
-                        ' SelectPieces and ShowGradeRules read the first two digits back as the
-                        ' piece prefix.
-                        newentity = newpiece2 & 50 + LoopIndex
-                        newpiece = gActiveCAD.SetXData(EntityCount, 0, newentity)
-                        newpiece = gActiveCAD.SetXData(EntityCount, 4, 50 + LoopIndex) 'NOTE: 50 is arbitrary, but it matches layer numbers for sizes
-                        ' Only line copies carry the Level from slot 5; arcs, circles, points,
-                        ' text and symbols drop it.
-                        If Level > 0 Then
-                            newpiece = gActiveCAD.SetXData(EntityCount, 5, Level)
+                            gActiveCAD.Last(EntityCount)
+                            gActiveCAD.SetCurrentEntity(EntityCount)
+                            newpiece2 = giPieceCounter + 10
+                            ' The & operator binds looser than +, so this joins the piece prefix to 50
+                            ' + LoopIndex as text and stores the digits as an Integer. With
+                            ' giPieceCounter 0 and LoopIndex 2 it gives "10" & "52" = 1052.
+                            ' SelectPieces and ShowGradeRules read the first two digits back as the
+                            ' piece prefix.
+                            newentity = newpiece2 & 50 + LoopIndex
+                            newpiece = gActiveCAD.SetXData(EntityCount, 0, newentity)
+                            newpiece = gActiveCAD.SetXData(EntityCount, 4, 50 + LoopIndex) 'NOTE: 50 is arbitrary, but it matches layer numbers for sizes
+                            ' Only line copies carry the Level from slot 5; arcs, circles, points,
+                            ' text and symbols drop it.
+                            If Level > 0 Then
+                                newpiece = gActiveCAD.SetXData(EntityCount, 5, Level)
+                            End If
                         End If
                     Next LoopIndex
 
@@ -344,14 +349,14 @@ Module modGradeCALRAFENStyles
                         LineLength2 = LENGTHOFARC(GradeP1, GradeP2, GradeP3)
                         If LineLength2 > 0.0 Then
                             Call AddArcBP(GradeP1, GradeP2, GradeP3)
-                        End If
 
-                        gActiveCAD.Last(EntityCount)
-                        gActiveCAD.SetCurrentEntity(EntityCount)
-                        newpiece2 = giPieceCounter + 10
-                        newentity = newpiece2 & 50 + LoopIndex
-                        newpiece = gActiveCAD.SetXData(EntityCount, 0, newentity)
-                        newpiece = gActiveCAD.SetXData(EntityCount, 4, 50 + LoopIndex) 'NOTE: 50 is arbitrary, but it matches layer numbers for sizes
+                            gActiveCAD.Last(EntityCount)
+                            gActiveCAD.SetCurrentEntity(EntityCount)
+                            newpiece2 = giPieceCounter + 10
+                            newentity = newpiece2 & 50 + LoopIndex
+                            newpiece = gActiveCAD.SetXData(EntityCount, 0, newentity)
+                            newpiece = gActiveCAD.SetXData(EntityCount, 4, 50 + LoopIndex) 'NOTE: 50 is arbitrary, but it matches layer numbers for sizes
+                        End If
                     Next LoopIndex
 
                 ElseIf Index1 = 3 Then ' is a circle
