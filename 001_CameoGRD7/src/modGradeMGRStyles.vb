@@ -168,6 +168,8 @@ Module modGradeMGRStyles
                             ' A line whose ends coincide after grading is not drawn.
                             If dLineLth > 0 Then
                                 Call AddLineBP(TmpStartPoint, TmpEndPoint)
+                            Else
+                                Continue For
                             End If
 
                             ' Only line copies carry the piece number in XData 5, and only when it
