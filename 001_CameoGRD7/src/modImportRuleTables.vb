@@ -25,8 +25,8 @@ Module modImportRuleTables
         Dim iDeltaCount As Integer = 0
         Dim l As Integer = 0
 
+        Dim fs As StreamReader = Nothing
         Try
-            Dim fs As StreamReader
             fs = New StreamReader(sFileName)
             Dim csLine As String = ""
             csLine = fs.ReadLine()
@@ -166,6 +166,8 @@ Module modImportRuleTables
         Catch ex As Exception
             Dim currentMethod As MethodBase = MethodInfo.GetCurrentMethod()
             GeneralError(currentMethod.Name, ex)
+        Finally
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
     ''' <summary>
@@ -220,41 +222,45 @@ Module modImportRuleTables
 
         ASTMRules.Clear()
         fStream = New StreamReader(sFileName)
-        Do
-            sFileBuffer = fStream.ReadLine()
-            ' At end of file ReadLine returns Nothing, and VB string comparison treats Nothing as
-            ' equal to "". So the body is skipped and the loop condition ends the loop. Blank
-            ' lines are skipped the same way.
-            If sFileBuffer <> "" Then
-                iDeltaPos = InStr(1, sFileBuffer, "DELTA", CompareMethod.Text)
-                sSeparator = GetSeparator(sFileBuffer)
-                If iDeltaPos > 0 Then
-                    sRow = ""
-                    For i = 0 To udtRuleTable.SizeCount
-                        If iStartPos = 0 Then
-                            iStartPos = 1
-                        Else
-                            iStartPos = iEndPos + 1
-                        End If
-                        iEndPos = InStr(iStartPos, sFileBuffer, sSeparator, CompareMethod.Binary)
-                        If sFileBuffer <> "" Then
-                            sCoord = Mid(sFileBuffer, iStartPos, iEndPos - iStartPos)
-                        End If
-                        If i = 0 Then
-                            sDesc = Trim(sCoord)
-                        Else
-                            sRow = sRow & ", " & Math.Round(Val(sCoord) * udtGlobal.dUnits, udtGlobal.RoundUnits)
-                        End If
-                    Next
-                    ASTMRules.Add({sDesc, Mid(sRow, 3)})
-                    ' Reset so the next DELTA line is parsed from its first character.
-                    iStartPos = 0
-                    iEndPos = 0
+        Try
+            Do
+                sFileBuffer = fStream.ReadLine()
+                ' At end of file ReadLine returns Nothing, and VB string comparison treats Nothing as
+                ' equal to "". So the body is skipped and the loop condition ends the loop. Blank
+                ' lines are skipped the same way.
+                If sFileBuffer <> "" Then
+                    iDeltaPos = InStr(1, sFileBuffer, "DELTA", CompareMethod.Text)
+                    sSeparator = GetSeparator(sFileBuffer)
+                    If iDeltaPos > 0 Then
+                        sRow = ""
+                        For i = 0 To udtRuleTable.SizeCount
+                            If iStartPos = 0 Then
+                                iStartPos = 1
+                            Else
+                                iStartPos = iEndPos + 1
+                            End If
+                            iEndPos = InStr(iStartPos, sFileBuffer, sSeparator, CompareMethod.Binary)
+                            If iEndPos = 0 Then iEndPos = Len(sFileBuffer) + 1
+                            If sFileBuffer <> "" Then
+                                sCoord = Mid(sFileBuffer, iStartPos, iEndPos - iStartPos)
+                            End If
+                            If i = 0 Then
+                                sDesc = Trim(sCoord)
+                            Else
+                                sRow = sRow & ", " & Math.Round(Val(sCoord) * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            End If
+                        Next
+                        ASTMRules.Add({sDesc, Mid(sRow, 3)})
+                        ' Reset so the next DELTA line is parsed from its first character.
+                        iStartPos = 0
+                        iEndPos = 0
+                    End If
                 End If
-            End If
-        Loop Until sFileBuffer Is Nothing
+            Loop Until sFileBuffer Is Nothing
 
-        fStream.Close()
+        Finally
+            fStream.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Writes the rules read by GetGradeRules into the table Save has just created, rule n from
