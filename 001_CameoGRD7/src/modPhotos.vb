@@ -20,7 +20,7 @@ Module modPhotos
 
         Dim newWidth As Integer = 0
         Dim newHeight As Integer = 0
-        Dim iSourceImage1 As Bitmap
+        Dim iSourceImage1 As Bitmap = Nothing
 
         Try
             picMeasPhoto(senderTag).Load(sFileName)
@@ -43,6 +43,8 @@ Module modPhotos
         Catch ex As Exception
             Dim st As String = MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
+        Finally
+            If iSourceImage1 IsNot Nothing Then iSourceImage1.Dispose()
         End Try
 
     End Sub
@@ -55,6 +57,7 @@ Module modPhotos
             If Directory.Exists(destFolder) Then
                 ' This is plain concatenation, so destFolder must end with a path separator.
                 fName = destFolder & destFileName
+                If iSourceImage IsNot Nothing Then iSourceImage.Dispose()
                 iSourceImage = Image.FromFile(sourceFileName)
 
                 ' Only JPEG names match in both cases. .gif, .bmp and .png must be lower case, and
@@ -62,19 +65,27 @@ Module modPhotos
                 If fName.EndsWith(".jpg") Or fName.EndsWith(".jpeg") Or fName.EndsWith(".JPG") Or fName.EndsWith(".JPEG") Then
                     ' A target file that is in use is left as it is.
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Jpeg)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Jpeg)
+                        End Using
                     End If
                 ElseIf fName.EndsWith(".gif") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Gif)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Gif)
+                        End Using
                     End If
                 ElseIf fName.EndsWith(".bmp") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Bmp)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Bmp)
+                        End Using
                     End If
                 ElseIf fName.EndsWith(".png") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Png)
+                        Using resized As Image = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Png)
+                        End Using
                     End If
                 End If
             End If
@@ -99,19 +110,20 @@ Module modPhotos
             sFileName1 = sFolder & sImage
             If File.Exists(sFileName1) Then
                 ' Create the connection
-                Dim Con As New SqlCeConnection(gsStylesData)
+                Using Con As New SqlCeConnection(gsStylesData)
 
-                ' Create a command to insert the file
-                Dim cmdIns As New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", Con)
+                    ' Create a command to insert the file
+                    Dim cmdIns As New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", Con)
 
-                ' Create a parameter, open the connection and save the file to the Name
-                cmdIns.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = File.ReadAllBytes(sFileName1)
-                cmdIns.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
-                ' sField goes into the SQL text because a column name cannot be a parameter, so it
-                ' must name a column of Charts. If no row has this chart name, nothing is updated.
-                Con.Open()
-                cmdIns.ExecuteNonQuery()
-                Con.Close()
+                    ' Create a parameter, open the connection and save the file to the Name
+                    cmdIns.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = File.ReadAllBytes(sFileName1)
+                    cmdIns.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+                    ' sField goes into the SQL text because a column name cannot be a parameter, so it
+                    ' must name a column of Charts. If no row has this chart name, nothing is updated.
+                    Con.Open()
+                    cmdIns.ExecuteNonQuery()
+                    Con.Close()
+                End Using
             End If
 
         Catch ex As SqlCeException
@@ -128,27 +140,30 @@ Module modPhotos
 
         Try
             ' Create the connection
-            Dim Con As New SqlCeConnection(gsStylesData)
+            Using Con As New SqlCeConnection(gsStylesData)
 
-            ' Create a command to retrieve the image from the database
-            Dim cmdLoad As New SqlCeCommand("SELECT " & sField & " FROM Charts WHERE ChartName = @ChartName", Con)
-            cmdLoad.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+                ' Create a command to retrieve the image from the database
+                Dim cmdLoad As New SqlCeCommand("SELECT " & sField & " FROM Charts WHERE ChartName = @ChartName", Con)
+                cmdLoad.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
 
-            ' Open the connection and get the image as a byte array
-            Con.Open()
-            ' If no row matches, the result is Nothing, and a NULL column gives DBNull. Neither
-            ' yields a byte array the MemoryStream can take, and the exception raised is not a
-            ' SqlCeException, so it reaches the caller.
-            Dim imageData As Byte() = DirectCast(cmdLoad.ExecuteScalar(), Byte())
-            Con.Close()
+                ' Open the connection and get the image as a byte array
+                Con.Open()
+                ' If no row matches, the result is Nothing, and a NULL column gives DBNull. Neither
+                ' yields a byte array the MemoryStream can take, and the exception raised is not a
+                ' SqlCeException, so it reaches the caller.
+                Dim imageData As Byte() = DirectCast(cmdLoad.ExecuteScalar(), Byte())
+                Con.Close()
 
-            ' Create a new MemoryStream object to hold the body of the image returned as a byte() array.
-            Using ms As New MemoryStream(imageData)
-                ' Load the image into the PictureBox
-                picMeasPhoto(iImage).Image = Image.FromStream(ms)
+                ' Create a new MemoryStream object to hold the body of the image returned as a byte() array.
+                Using ms As New MemoryStream(imageData)
+                    ' Load the image into the PictureBox
+                    Using img As Image = Image.FromStream(ms)
+                        picMeasPhoto(iImage).Image = New Bitmap(img)
+                    End Using
 
-                ' Set the size mode for the PictureBox
-                picMeasPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
+                    ' Set the size mode for the PictureBox
+                    picMeasPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
+                End Using
             End Using
         Catch ex As SqlCeException
             Dim st As String = MethodBase.GetCurrentMethod().Name
