@@ -364,9 +364,12 @@ Module modPointGrade
                 frmPointGrade.CAD1.SetLayer(-1, 1)
                 frmPointGrade.btnGrade.Enabled = False
                 frmPointGrade.btnAttach.Enabled = False
+                frmPointGrade.btnStart.Enabled = True
                 frmPointGrade.CAD1.RedrawTool()
+                gbStart = True
                 gbGrade = False
                 gbAttach = False
+                giPointCounter = 0
             Else
                 Exit Sub
             End If
