@@ -50,8 +50,8 @@ Module modPrintTools
 				iKind = gActiveCAD.GetKind(eAtom)
 				
 				' Check for a symbol selected.
-				' If a symbol is selected set the x scale
-				' value to minus one.
+				' If a symbol is selected swap the sign of
+				' the x scale value.
 				If iKind = 14 Then
 					' The return of GetSymScale lands in bAtom but is replaced by NextSelected
 					' before the loop tests it, so a failed read does not stop the walk.
@@ -62,7 +62,7 @@ Module modPrintTools
 					If pCurrentScale.x = -1 Then
 						pCurrentScale.x = 1
 					Else
-						pCurrentScale.x = -1
+						pCurrentScale.x = -pCurrentScale.x
 					End If
 					
 					' Set symbols to negative sign value.
@@ -114,8 +114,8 @@ Module modPrintTools
 				iKind = gActiveCAD.GetKind(eAtom)
 				
 				' Check for a symbol selected.
-				' If a symbol is selected set the y scale
-				' value to minus one.
+				' If a symbol is selected swap the sign of
+				' the y scale value.
 				If iKind = 14 Then
 					bAtom = gActiveCAD.GetSymScale(eAtom, pCurrentScale.x, pCurrentScale.y)
 					
@@ -124,7 +124,7 @@ Module modPrintTools
 					If pCurrentScale.y = -1 Then
 						pCurrentScale.y = 1
 					Else
-						pCurrentScale.y = -1
+						pCurrentScale.y = -pCurrentScale.y
 					End If
 					
 					' Set symbols to negative sign value.
