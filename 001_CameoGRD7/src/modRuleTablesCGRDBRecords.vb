@@ -80,7 +80,7 @@ Module modRuleTablesCGRDBRecords
             For Each row In rsRules.Rows
                 row = rsRules.Rows(i)
                 If CStr(row.Item("XY")) = "X" Then
-                    If CStr(row.Item("Description")) <> "" Then
+                    If Not DBNull.Value.Equals(row.Item("Description")) AndAlso CStr(row.Item("Description")) <> "" Then
                         Rule = row.Item("Description")
                         RuleNum = row.Item("Rules")
                         lstRules.Items.Add(RuleNum & " " & Rule)
@@ -219,6 +219,8 @@ Module modRuleTablesCGRDBRecords
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
 
+        Finally
+            Conn.Close()
         End Try
 
     End Sub
@@ -264,7 +266,7 @@ Module modRuleTablesCGRDBRecords
                     For i = 0 To udtRuleTable.SizeCount - 1
                         ' XRule and YRule hold 21 values (0 to 20), so SizeCount must not exceed
                         ' 21.
-                        If Not DBNull.Value.Equals(row.Item("Size_" & udtRuleTable.Sizes(i))) Then XRule(i) = CDbl(row.Item("Size_" & udtRuleTable.Sizes(i)))
+                        If Not DBNull.Value.Equals(row.Item("Size_" & udtRuleTable.Sizes(i))) Then XRule(i) = CDbl(row.Item("Size_" & udtRuleTable.Sizes(i))) Else XRule(i) = 0
                         ' Invariant culture keeps the decimal point a '.', so 0.25 stays "0.25"
                         ' and cannot be confused with the ", " list separator.
                         Rule += XRule(i).ToString(System.Globalization.CultureInfo.InvariantCulture)
@@ -278,7 +280,7 @@ Module modRuleTablesCGRDBRecords
                     ' Y rows are always written with an empty description.
                     sDesc = ""
                     For i = 0 To udtRuleTable.SizeCount - 1
-                        If Not DBNull.Value.Equals(row.Item("Size_" & udtRuleTable.Sizes(i))) Then YRule(i) = CDbl(row.Item("Size_" & udtRuleTable.Sizes(i)))
+                        If Not DBNull.Value.Equals(row.Item("Size_" & udtRuleTable.Sizes(i))) Then YRule(i) = CDbl(row.Item("Size_" & udtRuleTable.Sizes(i))) Else YRule(i) = 0
                         Rule += YRule(i).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         If i <> udtRuleTable.SizeCount - 1 Then Rule += ", "
                     Next
@@ -321,17 +323,19 @@ Module modRuleTablesCGRDBRecords
                     ' number.
                     OldRule = row.Item("Rules")
                     OurRuleNum = RecCount
-                    UpdateRuleNumbers(OurRuleNum, OldRule)
+                    UpdateRuleNumbersByID(rsRules, OurRuleNum, OldRule)
                 End If
 
                 If CStr(row.Item("XY")) = "Y" Then
                     OurRuleNum = RecCount
-                    UpdateRuleNumbers(OurRuleNum, OldRule)
+                    UpdateRuleNumbersByID(rsRules, OurRuleNum, OldRule)
                     ' The counter advances only after a Y row, so an X/Y pair shares one number.
                     RecCount += 1
                 End If
                 i += 1
             Next
+            sMsg = "Table " & udtRuleTable.TableName & " has been renumbered."
+            iResponse = CustomBox(sMsg, 1)
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -339,38 +343,24 @@ Module modRuleTablesCGRDBRecords
 
         Finally
             rsRules.Dispose()
-            sMsg = "Table " & udtRuleTable.TableName & " has been renumbered."
-            iResponse = CustomBox(sMsg, 1)
         End Try
 
     End Sub
 
-    Private Sub UpdateRuleNumbers(ByVal sRuleNum As String, ByVal sOldRule As String)
-
-        ' This local connection hides the module Conn and is opened and closed on each call.
-        Dim Conn As New SqlCeConnection(gsGradingData)
-        Dim sqlCmd As New SqlCeCommand
-        Dim sSql As String = Nothing
-
-        Try
-
-            sqlCmd.Connection = Conn
-            Conn.Open()
-
-            ' Updates every row carrying the old number, both X and Y, in one statement.
-            sSql = "UPDATE " & QuoteIdentifier(udtRuleTable.TableName) & " SET Rules = @NewRule WHERE Rules = @OldRule"
-            sqlCmd.CommandText = sSql
-            sqlCmd.Parameters.AddWithValue("@NewRule", If(sRuleNum, ""))
-            sqlCmd.Parameters.AddWithValue("@OldRule", If(sOldRule, ""))
-            sqlCmd.ExecuteNonQuery()
-
-        Catch ex As Exception
-            Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
-            GeneralError(sProcName, ex)
-
-        Finally
-            Conn.Close()
-        End Try
+    Private Sub UpdateRuleNumbersByID(ByVal rsRules As DataTable, ByVal sRuleNum As String, ByVal sOldRule As String)
+        ' Rows are matched by their number as first read and updated by ID.
+        Using cn As New SqlCeConnection(gsGradingData)
+            cn.Open()
+            For Each r As DataRow In rsRules.Rows
+                If r.Item("Rules").ToString = sOldRule Then
+                    Using sqlCmd As New SqlCeCommand("UPDATE " & QuoteIdentifier(udtRuleTable.TableName) & " SET Rules = @NewRule WHERE ID = @ID", cn)
+                        sqlCmd.Parameters.AddWithValue("@NewRule", If(sRuleNum, ""))
+                        sqlCmd.Parameters.AddWithValue("@ID", r.Item("ID"))
+                        sqlCmd.ExecuteNonQuery()
+                    End Using
+                End If
+            Next
+        End Using
     End Sub
 
     ''' <summary>
