@@ -26,6 +26,10 @@ Module modRuleTablesMGRDBRecords
     ''' GetOldRule fills it and CopyMGRTable reads it.
     ''' </summary>
     Private dMeas(20) As Double
+    ''' <summary>
+    ''' Set by GetOldRule to True only when the requested rule was read in full.
+    ''' </summary>
+    Private bOldRuleRead As Boolean = False
 
 
     '*** this gets the grading rule table headers and loads the controls
@@ -62,8 +66,9 @@ Module modRuleTablesMGRDBRecords
                     SetMGRRuleTableTree(dr.Item("TableName"), dr.Item("SizeRangeName"), dr.Item("BaseSize"), dr.Item("SizeCount"))
                 End If
 
-                ' Reset so that a NULL BodyType in the next row cannot match on this row's value.
+                ' Reset so that a NULL BodyType or GradeMethod in the next row cannot match on this row's value.
                 iBodyTypeCode = -1
+                iGradingMethod = -1
 
                 iRec += 1
             Next
@@ -101,8 +106,8 @@ Module modRuleTablesMGRDBRecords
 
                 dr = dt.Rows(iRec)
 
-                If Not System.DBNull.Value.Equals(dr.Item("BodyType")) And CInt(dr.Item("BodyType")) = udtGlobal.BodyType And
-                    Not System.DBNull.Value.Equals(dr.Item("GradeMethod")) And CInt(dr.Item("GradeMethod")) = 1 Then
+                If Not System.DBNull.Value.Equals(dr.Item("BodyType")) AndAlso CInt(dr.Item("BodyType")) = udtGlobal.BodyType AndAlso
+                    Not System.DBNull.Value.Equals(dr.Item("GradeMethod")) AndAlso CInt(dr.Item("GradeMethod")) = 1 Then
                     cboRuleTables.Properties.Items.Add(CStr(dr.Item("TableName")))
                 End If
 
@@ -220,6 +225,7 @@ Module modRuleTablesMGRDBRecords
             LoadMGRRuleTablesListBox()
 
         Catch ex As Exception
+            If Conn.State = ConnectionState.Open Then Conn.Close()
             GeneralError(Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         End Try
     End Sub
@@ -267,7 +273,7 @@ Module modRuleTablesMGRDBRecords
                 If Not j = udtRuleTable.SizeCount - 1 Then sMeas = sMeas & ", "
 
             Next
-            modCreateMGRTables.AddNewMGRRow(sDesc, sSizes, sMeas)
+            If bOldRuleRead Then modCreateMGRTables.AddNewMGRRow(sDesc, sSizes, sMeas)
 
         Next
     End Sub
@@ -282,8 +288,10 @@ Module modRuleTablesMGRDBRecords
 
         Try
 
-            ' Fetches one row by ID. CopyMGRTable asks for IDs 1 up to the record count.
-            sqlCommand = "SELECT * FROM " & sOldRuleTable & " WHERE ID = " & iRuleNumber
+            bOldRuleRead = False
+
+            ' Reads the rows in ID order and takes the one at position iRuleNumber. CopyMGRTable asks for positions 1 up to the record count.
+            sqlCommand = "SELECT * FROM " & sOldRuleTable & " ORDER BY ID"
 
             Dim mySqlDa As New SqlCeDataAdapter(sqlCommand, Conn)
 
@@ -292,11 +300,14 @@ Module modRuleTablesMGRDBRecords
             For Each dr In dt.Rows
                 dr = dt.Rows(i)
 
-                For j = 0 To udtRuleTable.SizeCount - 1
-                    sDesc = dr.Item("Measurement")
-                    ' A NULL cell leaves dMeas(j) holding the value from the previously read rule.
-                    If Not System.DBNull.Value.Equals(dr.Item("Size_" & udtRuleTable.Sizes(j))) Then dMeas(j) = dr.Item("Size_" & udtRuleTable.Sizes(j))
-                Next
+                If i = iRuleNumber - 1 Then
+                    For j = 0 To udtRuleTable.SizeCount - 1
+                        sDesc = dr.Item("Measurement")
+                        ' A NULL cell is copied as 0.
+                        If Not System.DBNull.Value.Equals(dr.Item("Size_" & udtRuleTable.Sizes(j))) Then dMeas(j) = dr.Item("Size_" & udtRuleTable.Sizes(j)) Else dMeas(j) = 0
+                    Next
+                    bOldRuleRead = True
+                End If
                 i += 1
             Next
 
