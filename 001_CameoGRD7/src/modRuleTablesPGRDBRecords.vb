@@ -102,7 +102,7 @@ Module modRuleTablesPGRDBRecords
                 ' twice.
                 If CStr(dr.Item("XY")) = "X" Then
 
-                    If CStr(dr.Item("Description")) <> "" Then
+                    If dr.Item("Description").ToString() <> "" Then
 
                         '*** desc is blank
                         If Not System.DBNull.Value.Equals(dr.Item("Description")) Then sDesc = dr.Item("Description")
@@ -138,7 +138,7 @@ Module modRuleTablesPGRDBRecords
 
         Try
             sqlCommand = _
-                "SELECT * FROM " & udtRuleTable.TableName
+                "SELECT * FROM " & udtRuleTable.TableName & " ORDER BY Rules"
 
             Dim mySqlDa As New SqlCeDataAdapter(sqlCommand, Conn)
 
@@ -172,6 +172,7 @@ Module modRuleTablesPGRDBRecords
             cmd.Connection = Conn
 
             Conn.Open()
+            cmd.Transaction = Conn.BeginTransaction()
 
             '*** load the dynamic Sizes
             For iIndex As Integer = 0 To udtRuleTable.SizeCount - 1
@@ -206,7 +207,7 @@ Module modRuleTablesPGRDBRecords
                 '*** build the first part (column names of the sql command
                 sqlPointsCommand = sqlPointsCommand & "@Size" & iIndex
                 ' A Y value that fails to parse throws after the X row has already been inserted,
-                ' and that X row stays in the table.
+                ' and that X row is rolled back.
                 cmd.Parameters("@Size" & iIndex).Value = ParseCoordinate(txtYCoor(iIndex).Text)
                 '*** see if cosma point or not
                 If Not iIndex = udtRuleTable.SizeCount - 1 Then sqlPointsCommand = sqlPointsCommand & ", "
@@ -217,8 +218,10 @@ Module modRuleTablesPGRDBRecords
                 " VALUES (@Description, '" & iRuleNum & "', 'Y', " & sqlPointsCommand & ")"
 
             cmd.ExecuteNonQuery()
+            cmd.Transaction.Commit()
 
         Catch ex As Exception
+            If cmd.Transaction IsNot Nothing Then cmd.Transaction.Rollback()
             GeneralError(Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             ' The connection closes even on failure, and the combo box is reloaded either way.
@@ -229,9 +232,10 @@ Module modRuleTablesPGRDBRecords
     End Sub
 
     Private Function ParseCoordinate(sValue As String) As Double
-        ' Invariant culture makes "." the decimal separator whatever the locale, so "1.25" gives
-        ' 1.25. Float does not allow thousands separators, so "1,25" throws FormatException.
-        Return Double.Parse(sValue, NumberStyles.Float, CultureInfo.InvariantCulture)
+        ' The boxes hold numbers in the current culture, as they are filled and as grading reads
+        ' them. Float does not allow thousands separators, so "1,25" throws where "." is the
+        ' decimal separator.
+        Return Double.Parse(sValue, NumberStyles.Float, CultureInfo.CurrentCulture)
     End Function
 
     ''*** updates an existing grading rule in the selected rule table
@@ -243,6 +247,7 @@ Module modRuleTablesPGRDBRecords
         Dim i As Integer = 0
         Dim j As Integer = 0
         Dim bRecordFound As Boolean = False
+        Dim tx As System.Data.Common.DbTransaction = Nothing
 
 
         Try
@@ -255,6 +260,12 @@ Module modRuleTablesPGRDBRecords
             ' table.
             Dim saveData As New SqlCeCommandBuilder(mySqlDa)
 
+            Conn.Open()
+            tx = Conn.BeginTransaction()
+            mySqlDa.SelectCommand.Transaction = tx
+            mySqlDa.UpdateCommand = saveData.GetUpdateCommand()
+            mySqlDa.UpdateCommand.Transaction = tx
+
             mySqlDa.Fill(dt)
 
             For Each dr In dt.Rows
@@ -265,7 +276,7 @@ Module modRuleTablesPGRDBRecords
                     '*** load the X Coordinates for this Layout Rule
                     If CStr(dr.Item("XY")) = "X" Then
                         For j = 0 To udtRuleTable.SizeCount - 1
-                            dr.Item("Size_" & udtRuleTable.Sizes(j)) = txtXCoor(j).Text
+                            dr.Item("Size_" & udtRuleTable.Sizes(j)) = ParseCoordinate(txtXCoor(j).Text)
                             bRecordFound = True
                         Next
                     End If
@@ -294,7 +305,7 @@ Module modRuleTablesPGRDBRecords
                     '*** load the Y Coordinates for this Layout Rule
                     If CStr(dr.Item("XY")) = "Y" Then
                         For j = 0 To udtRuleTable.SizeCount - 1
-                            dr.Item("Size_" & udtRuleTable.Sizes(j)) = txtYCoor(j).Text
+                            dr.Item("Size_" & udtRuleTable.Sizes(j)) = ParseCoordinate(txtYCoor(j).Text)
                             bRecordFound = True
                         Next
                     End If
@@ -308,10 +319,13 @@ Module modRuleTablesPGRDBRecords
             Next
 
             Call mySqlDa.Update(dt)
+            tx.Commit()
 
         Catch ex As Exception
+            If tx IsNot Nothing Then tx.Rollback()
             GeneralError(Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
+            Conn.Close()
             dt.Dispose()
         End Try
 
