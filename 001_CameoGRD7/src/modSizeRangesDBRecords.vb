@@ -402,6 +402,8 @@ Module modSizeRangesDBRecords
 		Catch ex As Exception
 			Dim S_PROC As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 			GeneralError(S_PROC, ex)
+		Finally
+			ocn.Close()
 		End Try
 	End Sub
 End Module
