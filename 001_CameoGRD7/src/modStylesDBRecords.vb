@@ -53,6 +53,7 @@ Module modStylesDBRecords
                 ' style listed by this routine.
                 udtPatterns.TagsDone = -1
                 bTagsDone = False
+                sPieceTypes = ""
 
                 ' VB's And evaluates both sides, so a DBNull in either StyleActive or PatternSheet
                 ' makes CBool raise. The Catch then ends the whole load, and no later rows are
@@ -93,7 +94,7 @@ Module modStylesDBRecords
                                             ' also hides the style.
                                             iFrom = InStr(sPieceTypes, "UPGRADED", vbTextCompare)
                                             If iFrom = 0 Then
-                                                SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, CInt(drSchema.Item("TagsDone")), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
+                                                SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, If(TypeOf drSchema.Item("TagsDone") Is DBNull, 0, CInt(drSchema.Item("TagsDone"))), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
                                             End If
                                         End If
                                     End If
@@ -127,12 +128,12 @@ Module modStylesDBRecords
                                     If CStr(drSchema.Item("Season").ToString) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
                                         If CStr(drSchema.Item("GarmentType").ToString) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
                                             ' Starts as finished and is cleared only when TagsDone
-                                            ' is below NumPieces. A count above NumPieces (say 13
+                                            ' is null or below NumPieces. A count above NumPieces (say 13
                                             ' of 12) is therefore treated as finished and hidden
                                             ' here.
                                             bTagsDone = True
-                                            If Not (TypeOf drSchema.Item("TagsDone") Is DBNull) And Not (TypeOf drSchema.Item("NumPieces") Is DBNull) Then
-                                                If CInt(drSchema.Item("TagsDone")) < CInt(drSchema.Item("NumPieces")) Then
+                                            If Not (TypeOf drSchema.Item("NumPieces") Is DBNull) Then
+                                                If TypeOf drSchema.Item("TagsDone") Is DBNull OrElse CInt(drSchema.Item("TagsDone")) < CInt(drSchema.Item("NumPieces")) Then
                                                     bTagsDone = False
                                                 End If
 
@@ -142,7 +143,7 @@ Module modStylesDBRecords
 
                                                 iFrom = InStr(sPieceTypes, "UPGRADED", vbTextCompare)
                                                 If bTagsDone = False And iFrom = 0 Then
-                                                    SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, CInt(drSchema.Item("TagsDone")), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
+                                                    SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, If(TypeOf drSchema.Item("TagsDone") Is DBNull, 0, CInt(drSchema.Item("TagsDone"))), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
                                                 End If
                                             End If
                                         End If
@@ -168,7 +169,7 @@ Module modStylesDBRecords
 
                                         iFrom = InStr(sPieceTypes, "UPGRADED", vbTextCompare)
                                         If iFrom = 0 Then
-                                            SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, CInt(drSchema.Item("TagsDone")), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
+                                            SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, If(TypeOf drSchema.Item("TagsDone") Is DBNull, 0, CInt(drSchema.Item("TagsDone"))), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
                                         End If
                                     End If
                                 End If
@@ -199,8 +200,8 @@ Module modStylesDBRecords
                                 If CStr(drSchema.Item("Season").ToString) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
                                     If CStr(drSchema.Item("GarmentType").ToString) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
                                         bTagsDone = True
-                                        If Not TypeOf drSchema.Item("TagsDone") Is DBNull And Not TypeOf drSchema.Item("NumPieces") Is DBNull Then
-                                            If CInt(drSchema.Item("TagsDone")) < CInt(drSchema.Item("NumPieces")) Then
+                                        If Not TypeOf drSchema.Item("NumPieces") Is DBNull Then
+                                            If TypeOf drSchema.Item("TagsDone") Is DBNull OrElse CInt(drSchema.Item("TagsDone")) < CInt(drSchema.Item("NumPieces")) Then
                                                 bTagsDone = False
                                             End If
 
@@ -210,7 +211,7 @@ Module modStylesDBRecords
 
                                             iFrom = InStr(sPieceTypes, "UPGRADED", vbTextCompare)
                                             If bTagsDone = False And iFrom = 0 Then
-                                                SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, CInt(drSchema.Item("TagsDone")), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
+                                                SetStyleTree(CStr(drSchema.Item("StyleNum")), bTagsDone, If(TypeOf drSchema.Item("TagsDone") Is DBNull, 0, CInt(drSchema.Item("TagsDone"))), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
                                             End If
                                         End If
                                     End If
@@ -276,7 +277,7 @@ Module modStylesDBRecords
                                                     bRulesDone = True
                                                 End If
                                             End If
-                                            SetStyleTree(CStr(drSchema.Item("StyleNum")), bRulesDone, CInt(drSchema.Item("RulesDone")), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
+                                            SetStyleTree(CStr(drSchema.Item("StyleNum")), bRulesDone, If(TypeOf drSchema.Item("RulesDone") Is DBNull, 0, CInt(drSchema.Item("RulesDone"))), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
                                         End If
                                     End If
                                 End If
@@ -330,7 +331,7 @@ Module modStylesDBRecords
                                                 bRulesDone = True
                                             End If
                                         End If
-                                        SetStyleTree(CStr(drSchema.Item("StyleNum")), bRulesDone, CInt(drSchema.Item("RulesDone")), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
+                                        SetStyleTree(CStr(drSchema.Item("StyleNum")), bRulesDone, If(TypeOf drSchema.Item("RulesDone") Is DBNull, 0, CInt(drSchema.Item("RulesDone"))), CStr(drSchema.Item("GarmentType")), CStr(drSchema.Item("Season")))
                                     End If
                                 End If
                             End If
