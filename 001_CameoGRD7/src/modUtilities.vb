@@ -570,7 +570,7 @@ Module modUtilities
             ' 3.
             If istart = 1 Then sDate = sDate.Insert(0, "0")
             If iend - istart = 2 Then sDate = sDate.Insert(3, "0")
-            If sDate.Length <> 10 Then sDate = sDate.Insert(sDate.Length - (iend + 1), "20")
+            If sDate.Length <> 10 Then sDate = sDate.Insert(sDate.LastIndexOf("/") + 1, "20")
         End If
 
         Dim sDay(1) As Char
