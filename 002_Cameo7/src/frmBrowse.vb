@@ -11,6 +11,7 @@ Imports DevExpress.Utils
 
 Public Class frmBrowse
     Private bIsLoading As Boolean = True
+    Private sPrevDefaultFolder As String
     Dim SearchNode As TreeNode
     Dim varDirectory As String
     Dim sMsg As String
@@ -24,6 +25,7 @@ Public Class frmBrowse
                 Me.Height = Me.Height + 40
                 Me.Width = Me.Width + 25
         End Select
+        sPrevDefaultFolder = udtGlobal.DefaultFolder
         FillTree()
         bIsLoading = False
     End Sub
@@ -117,6 +119,7 @@ Public Class frmBrowse
         Dim sProcName As String
         Try
             strSelectedFolder = TreeView.SelectedNode.Tag
+            If strSelectedFolder = "My Computer" Then Exit Sub
             ' Paths of 246 characters or more are rejected. The default folder falls back to the
             ' BackUp folder under gsSystemPath, and OK then writes that fallback.
             If strSelectedFolder.Length > 245 Then
@@ -131,7 +134,7 @@ Public Class frmBrowse
             If Not strSelectedFolder Is Nothing Then
                 Call subDirs(strSelectedFolder)
             End If
-            ' Every selection updates the global default folder, and Cancel does not restore it.
+            ' Every selection updates the global default folder, and Cancel restores the previous one.
             udtGlobal.DefaultFolder = strSelectedFolder
             TreeView.SelectedImageIndex = 6
         Catch ex As Exception
@@ -202,6 +205,7 @@ Public Class frmBrowse
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        udtGlobal.DefaultFolder = sPrevDefaultFolder
         Me.Dispose()
     End Sub
 End Class
