@@ -76,6 +76,9 @@ Public Class frmClients
             txtEmail.Text = udtClient.Email
             txtURL.Text = udtClient.URL
             txtNotes.Text = udtClient.Notes
+            bIsLoading = True
+            chkChartActive.Checked = udtClient.ChartActive
+            bIsLoading = False
 
             ' Only the file name is stored, and it is joined to the client path. If the file is
             ' missing, the picture stays as the caller left it, so callers clear the picture
