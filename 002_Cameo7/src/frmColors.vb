@@ -46,7 +46,7 @@ Public Class frmColors
         Else
             ' Ten slots exist (0 to 9), so only 1 to 10 is accepted. A value outside that range
             ' clears the box and sets NumColors to 0.
-            If CInt(txtNumColors.Text) < 1 Or CInt(txtNumColors.Text) > 10 Then
+            If Not IsNumeric(txtNumColors.Text) OrElse (CInt(txtNumColors.Text) < 1 Or CInt(txtNumColors.Text) > 10) Then
                 sMsg = "Please enter a number between 1 and 10."
                 iResponse = CustomBox(sMsg, 1)
                 txtNumColors.Text = ""
@@ -59,10 +59,10 @@ Public Class frmColors
             Dim i As Integer
 
             ' Only the first NumColors slots are enabled here.
-            For i = 0 To udtColor.NumColors - 1
-                cboColor(i).Enabled = True
-                txtColorCodes(i).Enabled = True
-                txtColorNames(i).Enabled = True
+            For i = 0 To 9
+                cboColor(i).Enabled = (i < udtColor.NumColors)
+                txtColorCodes(i).Enabled = (i < udtColor.NumColors)
+                txtColorNames(i).Enabled = (i < udtColor.NumColors)
             Next
         End If
 
