@@ -218,9 +218,11 @@ Partial Public Class frmCosting
             Exit Sub
         End If
 
-        ' SaveCostSheet reports its own errors and returns normally, so the message and flags
-        ' below follow even when the save failed.
+        ' SaveCostSheet reports its own errors and clears bSaveCostSheet when the save fails, so
+        ' the message and flags below follow only a successful save.
+        bSaveCostSheet = True
         SaveCostSheet()
+        If bSaveCostSheet = False Then Exit Sub
         sMsg = "The cost sheet has been saved."
         iResponse = CustomBox(sMsg, BoxStyle.OkOnly)
         ' The next time this form opens, it reloads the stored sheet instead of starting empty.
@@ -296,6 +298,7 @@ Partial Public Class frmCosting
             UpdateStyleRecord()
 
         Catch ex As Exception
+            bSaveCostSheet = False
             Dim sProcName As String = Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
         End Try
