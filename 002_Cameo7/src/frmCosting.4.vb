@@ -74,41 +74,72 @@ Partial Public Class frmCosting
 
     Private Sub txtMaterials_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMaterials.Leave
 
-        ' CDbl throws on empty or non-numeric text. This handler has no Try block, so the error
-        ' does not reach GeneralError.
-        udtCosting.MaterialsCost = Math.Round(CDbl(txtMaterials.Text), 2)
-        ' Labor is recalculated before the manufacturing total, and both run before
-        ' LoadCostFields, which only shows what is already stored in udtCosting.
-        CalcLaborCost()
-        CalcTotalMfgCost()
-        LoadCostFields()
+        Try
+
+            ' CDbl throws on empty or non-numeric text. The error is passed to GeneralError.
+            udtCosting.MaterialsCost = Math.Round(CDbl(txtMaterials.Text), 2)
+            ' Labor is recalculated before the manufacturing total, and both run before
+            ' LoadCostFields, which only shows what is already stored in udtCosting.
+            CalcLaborCost()
+            CalcTotalMfgCost()
+            LoadCostFields()
+
+        Catch ex As Exception
+
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+
+        End Try
 
     End Sub
 
     Private Sub txtIDLabor_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIDLabor.Leave
 
-        udtCosting.ILabor = Math.Round(CDbl(txtIDLabor.Text), 2)
-        CalcLaborCost()
-        CalcTotalMfgCost()
-        LoadCostFields()
+        Try
+
+            udtCosting.ILabor = Math.Round(CDbl(txtIDLabor.Text), 2)
+            CalcLaborCost()
+            CalcTotalMfgCost()
+            LoadCostFields()
+
+        Catch ex As Exception
+
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+
+        End Try
 
     End Sub
 
     Private Sub txtIDCosts_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIDCosts.Leave
 
-        udtCosting.ICosts = Math.Round(CDbl(txtIDCosts.Text), 2)
-        CalcLaborCost()
-        CalcTotalMfgCost()
-        LoadCostFields()
+        Try
+
+            udtCosting.ICosts = Math.Round(CDbl(txtIDCosts.Text), 2)
+            CalcLaborCost()
+            CalcTotalMfgCost()
+            LoadCostFields()
+
+        Catch ex As Exception
+
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+
+        End Try
 
     End Sub
 
     Private Sub txtMargin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMargin.Leave
 
-        udtCosting.Margin = Math.Round(CDbl(txtMargin.Text), 2)
-        CalcLaborCost()
-        CalcTotalMfgCost()
-        LoadCostFields()
+        Try
+
+            udtCosting.Margin = Math.Round(CDbl(txtMargin.Text), 2)
+            CalcLaborCost()
+            CalcTotalMfgCost()
+            LoadCostFields()
+
+        Catch ex As Exception
+
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+
+        End Try
 
     End Sub
 
