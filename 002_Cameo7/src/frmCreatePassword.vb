@@ -10,7 +10,7 @@ Public Class frmCreatePassword
     Private sMsg As String = ""
     Private iResponse As Integer = 0
     ''' <summary>
-    ''' Set once in Load. It chooses whether Save creates a new login or changes the existing one.
+    ''' Set in Load and cleared by Delete. It chooses whether Save creates a new login or changes the existing one.
     ''' </summary>
     Private bChangePasswordFlag As Boolean = False
 
@@ -93,6 +93,10 @@ Public Class frmCreatePassword
                     ' Both values are cleared together so that the next Load opens in create mode.
                     udtGlobal.AdminPassword = ""
                     udtGlobal.AdminName = ""
+                    bChangePasswordFlag = False
+                    btnSave.Text = "Save"
+                    lblPassword1.Text = "Enter Password:"
+                    lblPassword2.Text = "Confirm Password:"
 
                     'if nothing went wrong, continue saving
                     UpdateGlobalSettings()
@@ -110,7 +114,7 @@ Public Class frmCreatePassword
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        ' The flag is only set in Load, so the mode cannot change while the dialog is open.
+        ' The flag is set in Load and cleared when the password is deleted.
         Select Case True
             Case bChangePasswordFlag = False
                 SavePassword()
