@@ -465,6 +465,8 @@ Partial Public Class frmMaterials
         ' Only a reply of 2 clears anything. The palette and text stay as they were otherwise.
         If iResponse = 2 Then
             txtColors.Text = ""
+            udtMaterial.Colors = ""
+            udtMaterial.ColorName = ""
 
             'Reset numcolors
             udtColor.NumColors = 0
@@ -603,6 +605,7 @@ Partial Public Class frmMaterials
             udtMaterial.Price = 0.0#
             udtMaterial.Quantity = 0.0#
             udtMaterial.StripePlaidName = ""
+            udtStripe.StripePlaidName = ""
             udtMaterial.Units = ""
             udtMaterial.VendorName = ""
             udtMaterial.Width = 0.0#
