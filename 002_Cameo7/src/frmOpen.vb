@@ -173,10 +173,9 @@ Public Class frmOpen
         Dim tmpFolder As String = TreeView.SelectedNode.Tag
 
         Try
-            Me.Hide()
-
             '----load the dxf-----
             tmpFileName = tmpFolder & "\" & lvwFiles.SelectedItems(0).Text
+            Me.Hide()
             ' sPathName is the folder that getFiles listed last.
             udtGlobal.LastOpenPath = sPathName
             UpdateGlobalSettings()
