@@ -159,7 +159,6 @@ Public Class frmPatternInfo
     End Sub
 
     Private Sub btnDone_Click(sender As Object, e As System.EventArgs) Handles btnDone.ItemClick
-        giPieceCounter = 0
         Try
             ' The unsaved prompt appears only in retail mode when nothing has been saved since the
             ' form opened.
@@ -173,6 +172,7 @@ Public Class frmPatternInfo
                         gbChange = False
                         gbDelete = False
                         gbSave = False
+                        giPieceCounter = 0
                         Me.Dispose()
                         gsFormFlag = "frmWelcome"
                         ShowForm()
@@ -180,6 +180,7 @@ Public Class frmPatternInfo
                         Exit Sub
                 End Select
             Else
+                giPieceCounter = 0
                 Me.Dispose()
                 gsFormFlag = "frmWelcome"
                 ShowForm()
@@ -444,6 +445,7 @@ Public Class frmPatternInfo
                         Next
                         iChangeFlag = False
                         iChangeIndex = -1
+                        bPatternSelected = False
                         bResult = CAD1.DeSelectAll()
                         sMsg = "Pattern information has been changed."
                         iResponse = CustomBox(sMsg, 1)
@@ -698,7 +700,7 @@ Public Class frmPatternInfo
         Try
             If gbChange Or gbDelete Then
                 ' Picks are taken only in change or delete mode.
-                iChangeIndex = CType(e.Node.Tag, Integer)
+                iChangeIndex = CType(If(e.Node.Parent Is Nothing, e.Node, e.Node.Parent).Tag, Integer)
                 ReloadControls()
                 Me.bPatternSelected = True
             End If
@@ -813,6 +815,7 @@ Public Class frmPatternInfo
                         ReDim udtPatterns.PieceNames(udtPatterns.NumPieces)
                         ReDim udtPatterns.PieceTypes(udtPatterns.NumPieces)
                         ReDim udtPatterns.BodySide(udtPatterns.NumPieces)
+                        udtPatterns.BodySide(0) = -1
                         ReDim udtPatterns.NumDarts(udtPatterns.NumPieces)
                         ReDim udtPatterns.CenterDart(udtPatterns.NumPieces)
                         ReDim udtPatterns.NeckDart(udtPatterns.NumPieces)
