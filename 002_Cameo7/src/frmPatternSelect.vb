@@ -97,6 +97,11 @@ Public Class frmPatternSelect
             Call CheckForInvalidObjects()
             sFileName = gsFilePath & udtStyle.StyleNum & gsFileExt
             bOK = gActiveCAD.SaveLAS(sFileName)
+            If Not bOK Then
+                sMsg = "Unable to save the pattern file."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
+            End If
             ' The handler keeps running after Dispose, and only other forms are touched from here
             ' on.
             Me.Dispose()
