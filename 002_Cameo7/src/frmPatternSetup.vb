@@ -109,6 +109,12 @@ Public Class frmPatternSetup
     End Sub
 
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.ItemClick
+        If udtStyle.StyleNum = "" Then
+            sMsg = "Please select a style."
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End If
+
         'HAVE USER ENTER THE NEW STYLE NUMBER
         gsNewStyleNum = InputBox("Please enter the new style number for this style.", udtGlobal.ProgramTitle, "")
         ' InputBox returns an empty string both on Cancel and on a blank entry, so either one
