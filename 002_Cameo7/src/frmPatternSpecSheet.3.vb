@@ -22,8 +22,8 @@ Partial Public Class frmPatternSpecSheet
 
     ''' <summary>
     ''' Raised for the whole load so the tree, combo and selection handlers, which all exit while it
-    ''' is set, ignore the events fired as controls are filled. It is cleared only on the last line
-    ''' of the Try.
+    ''' is set, ignore the events fired as controls are filled. It is cleared on the last line
+    ''' of the Try, or in the Catch if the load fails.
     ''' </summary>
     Private Sub frmPatternSpecSheet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -135,7 +135,7 @@ Partial Public Class frmPatternSpecSheet
                 End If
 
                 If udtPatternSpecSheet.DateCreated <> "" Then
-                    txtDateCreated.Text = udtSpecSheet.DateCreated
+                    txtDateCreated.Text = udtPatternSpecSheet.DateCreated
                 End If
 
                 If udtPatternSpecSheet.Comments <> "" Then
@@ -143,7 +143,7 @@ Partial Public Class frmPatternSpecSheet
                 End If
             End If
 
-            If udtSpecSheet.DateCreated = "" Then
+            If txtDateCreated.Text = "" Then
                 txtDateCreated.Text = GetDate(Today.Date.ToString())
             End If
 
@@ -172,6 +172,7 @@ Partial Public Class frmPatternSpecSheet
             bIsLoading = False
 
         Catch ex As Exception
+            bIsLoading = False
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -706,6 +707,12 @@ Partial Public Class frmPatternSpecSheet
 
                 If txtPatternComments.Text <> "" Then
                     sPatternComments = txtPatternComments.Text
+                End If
+
+                If udtPatternSpecSheet.PatternCount > UBound(udtPatternSpecSheet.PieceNames) Then
+                    sMsg = "No more patterns can be added to this sheet."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
                 End If
 
                 lvwItem = New ListViewItem
