@@ -39,7 +39,13 @@ Partial Public Class frmPatternSpecSheet
             If txtTrimQty.Text <> "" Then
                 ' Visual Basic converts the text to Double here, so a non-empty quantity must be
                 ' numeric.
-                dTrimQty = txtTrimQty.Text
+                Try
+                    dTrimQty = txtTrimQty.Text
+                Catch ex As InvalidCastException
+                    sMsg = "Please enter a numeric quantity."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End Try
             End If
             If txtTrimSize.Text <> "" Then
                 sTrimSize = txtTrimSize.Text
