@@ -711,7 +711,8 @@ Partial Public Class frmSettings
     End Sub
     Private Sub cmbBackUpInt_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbBackUpInt.SelectedIndexChanged
         If bIsLoading = False Then
-            udtGlobal.BackUpInt = CInt(cmbBackUpInt.Text)
+            Dim iInterval As Integer
+            If Integer.TryParse(cmbBackUpInt.Text, iInterval) Then udtGlobal.BackUpInt = iInterval
         End If
     End Sub
     ''' <summary>
