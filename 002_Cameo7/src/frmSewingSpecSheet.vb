@@ -426,9 +426,14 @@ Public Class frmSewingSpecSheet
 
     Private Sub gridView1_InitNewRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) Handles GridView1.InitNewRow
 
-        ' This seeds the "ID" column of the new row from the grid's row count, so the spec table
-        ' must have a column named "ID".
-        GridView1.SetRowCellValue(e.RowHandle, "ID", GridView1.RowCount)
+        ' This seeds the "ID" column of the new row from the highest ID in the table, or from the
+        ' grid's row count when the table is empty, so the spec table must have a column named "ID".
+        Dim maxID As Object = SourceDataSet.Tables(0).Compute("MAX(ID)", "")
+        If IsDBNull(maxID) Then
+            GridView1.SetRowCellValue(e.RowHandle, "ID", GridView1.RowCount)
+        Else
+            GridView1.SetRowCellValue(e.RowHandle, "ID", Convert.ToInt32(maxID) + 1)
+        End If
 
     End Sub
 
@@ -583,11 +588,13 @@ Public Class frmSewingSpecSheet
             iResponse = CustomBox(sMsg, 1)
         Else
             'save grid and set public variable
+            bSaveGrid = False
             SaveGrid()
-            sMsg = "The specification sheet has been saved."
-            iResponse = CustomBox(sMsg, 1)
-            ' Only an explicit Save sets this flag. Every editing action sets it back to False.
-            bSaveGrid = True
+            ' Only a completed save sets this flag. Every editing action sets it back to False.
+            If bSaveGrid Then
+                sMsg = "The specification sheet has been saved."
+                iResponse = CustomBox(sMsg, 1)
+            End If
         End If
 
     End Sub
@@ -599,9 +606,7 @@ Public Class frmSewingSpecSheet
         Try
 
             'save the comments 
-            If txtNotes.Text <> "" Then
-                udtSpecSheet.Comments = Trim(txtNotes.Text)
-            End If
+            udtSpecSheet.Comments = Trim(txtNotes.Text)
 
             'update spec table name in the master table
             UpdateSpecSheetInMasterTable()
@@ -623,6 +628,7 @@ Public Class frmSewingSpecSheet
             ' by BindDataSQL. Updates and deletes therefore need the spec table to have a primary
             ' key.
             Adapter.Update(SourceDataSet)
+            bSaveGrid = True
             Adapter.Dispose()
 
 
