@@ -24,6 +24,7 @@ Public Class frmSpecSheet
     Dim RowNum As Integer = 0
     Dim sHTMLName As String = ""
     Dim strSQL As String = ""
+    Dim bSaveSucceeded As Boolean = False
 
     ''' <summary>
     ''' The connection is created when the form is built, from gsSpecsData. Each data adapter opens
@@ -469,13 +470,16 @@ Public Class frmSpecSheet
             Exit Sub
         End If
         SaveGrid()
-        sMsg = "The specification sheet has been saved."
-        iResponse = CustomBox(sMsg, 1)
-        bSaveGrid = True
+        If bSaveSucceeded Then
+            sMsg = "The specification sheet has been saved."
+            iResponse = CustomBox(sMsg, 1)
+            bSaveGrid = True
+        End If
     End Sub
 
     Private Sub SaveGrid()
         ' Pending window messages are processed before the text boxes and grid are read.
+        bSaveSucceeded = False
         Windows.Forms.Application.DoEvents()
         ' Blank notes or a blank date never overwrite the stored values. Clearing the box keeps
         ' the old text.
@@ -495,6 +499,7 @@ Public Class frmSpecSheet
                 Dim CommandBuilder As New SqlCeCommandBuilder(Adapter)
                 Adapter.Update(SourceDataSet)
                 Adapter.Dispose()
+                bSaveSucceeded = True
             Catch ex As Exception
                 GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
             End Try
