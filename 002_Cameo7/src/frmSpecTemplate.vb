@@ -115,13 +115,13 @@ Public Class frmSpecTemplate
         Try
             ' The command builder derives INSERT, UPDATE and DELETE from strSQL, so the table
             ' needs a primary key for edited or deleted rows to be written back.
-            Dim Adapter As New SqlCeDataAdapter(strSQL, Connection)
-            Dim CB As New SqlCeCommandBuilder(Adapter)
-            Adapter.Update(SourceDataSet)
-            Adapter.Dispose()
+            Using Adapter As New SqlCeDataAdapter(strSQL, Connection), CB As New SqlCeCommandBuilder(Adapter)
+                Adapter.Update(SourceDataSet)
+            End Using
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
+            Return
         End Try
         sMsg = "The template has been saved."
         iResponse = CustomBox(sMsg, 1)
@@ -139,7 +139,10 @@ Public Class frmSpecTemplate
     End Sub
     Private Sub gridView1_InitNewRow(ByVal sender As Object, ByVal e As InitNewRowEventArgs) Handles GridView1.InitNewRow
         ' Requires a column named "ID" in the template table.
-        GridView1.SetRowCellValue(e.RowHandle, "ID", GridView1.RowCount)
+        Dim oMaxID As Object = SourceDataSet.Tables(0).Compute("MAX(ID)", "")
+        Dim iNewID As Integer = GridView1.RowCount
+        If Not IsDBNull(oMaxID) Then iNewID = Math.Max(iNewID, CInt(oMaxID) + 1)
+        GridView1.SetRowCellValue(e.RowHandle, "ID", iNewID)
     End Sub
     Private Sub btnHelp_Click(sender As Object, e As EventArgs) Handles btnHelp.ItemClick
         frmHelp.Show()
@@ -151,6 +154,7 @@ Public Class frmSpecTemplate
             ' Only a response of 2 saves; any other answer leaves without saving.
             If iResponse = 2 Then
                 SaveGrid()
+                If bSaveGrid = False Then Return
             End If
         End If
         Me.Dispose()
@@ -166,9 +170,9 @@ Public Class frmSpecTemplate
             GridView1.DeleteRow(iFocusedRowHandle)
             tblTemplate.RefreshDataSource()
             Try
-                Dim Adapter As New SqlCeDataAdapter(strSQL, Connection)
-                Dim CB As New SqlCeCommandBuilder(Adapter)
-                Adapter.Update(SourceDataSet)
+                Using Adapter As New SqlCeDataAdapter(strSQL, Connection), CB As New SqlCeCommandBuilder(Adapter)
+                    Adapter.Update(SourceDataSet)
+                End Using
             Catch ex As Exception
                 Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
                 Call GeneralError(sProcName, ex)
