@@ -112,11 +112,16 @@ Public Class frmStripes
             Exit Sub
         End If
         ' Empty text keeps the previous count rather than setting zero.
+        Dim bValid As Boolean = True
         If Not txtNumHStripes.Text = "" Then
-            udtStripe.NumHorzStripes = CInt(txtNumHStripes.Text)
+            Try
+                udtStripe.NumHorzStripes = CInt(txtNumHStripes.Text)
+            Catch ex As InvalidCastException
+                bValid = False
+            End Try
         End If
         ' There are ten boxes per direction (0 to 9), so a count above 10 is reset to 0.
-        If udtStripe.NumHorzStripes > 10 Then
+        If Not bValid OrElse udtStripe.NumHorzStripes > 10 Then
             sMsg = "Please enter a number between 1 and 10."
             iResponse = CustomBox(sMsg, 1)
             txtNumHStripes.Text = "0"
@@ -130,10 +135,15 @@ Public Class frmStripes
         If bIsLoading Then
             Exit Sub
         End If
+        Dim bValid As Boolean = True
         If Not txtNumVStripes.Text = "" Then
-            udtStripe.NumVertStripes = CInt(txtNumVStripes.Text)
+            Try
+                udtStripe.NumVertStripes = CInt(txtNumVStripes.Text)
+            Catch ex As InvalidCastException
+                bValid = False
+            End Try
         End If
-        If udtStripe.NumVertStripes > 10 Then
+        If Not bValid OrElse udtStripe.NumVertStripes > 10 Then
             sMsg = "Please enter a number between 1 and 10."
             iResponse = CustomBox(sMsg, 1)
             txtNumVStripes.Text = "0"
