@@ -192,7 +192,7 @@ Public Class frmVendors
 
         sMsg = "This command cannot be undone. Clear Vendor information?"
         iResponse = CustomBox(sMsg, 2)
-        If iResponse = 2 Then ClearVendorInfo()
+        If iResponse = 2 Then ClearVendorInfo() : bVendorSaved = False
 
     End Sub
 
@@ -260,7 +260,6 @@ Public Class frmVendors
                 UpdateVendorRecord()
             Else
                 SaveVendorRecord()
-                ClearVendorInfo()
             End If
 
             GetHTMLPath("Vendor", sHTMLName)
