@@ -310,6 +310,8 @@ Module modClientsDB
 
         Catch excpError As Exception
             GeneralError(MethodBase.GetCurrentMethod().Name, excpError)
+        Finally
+            Conn.Close()
         End Try
 
         'Reload the client listbox
