@@ -262,6 +262,10 @@ Module modColorPalettes
 			Dim sCurrentProcedure = Reflection.MethodBase.GetCurrentMethod().Name
 			GeneralError(sCurrentProcedure, myException)
 
+		Finally
+
+			cnADO.Close()
+
 		End Try
 
 	End Sub
