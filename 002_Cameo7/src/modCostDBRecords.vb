@@ -476,6 +476,8 @@ Module modCostDBRecords
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(sProcName, ex)
+        Finally
+            sConn.Close()
         End Try
 
     End Sub
