@@ -129,6 +129,8 @@ Module modCreateTemplates
         Catch ex As Exception
             Dim sCurrentMethod As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(sCurrentMethod, ex)
+        Finally
+            ET.Close()
         End Try
     End Sub
 
@@ -276,6 +278,7 @@ Module modCreateTemplates
             cmd.ExecuteNonQuery()
         Catch er As SqlServerCe.SqlCeException
             Dim sCurrentMethod As String = System.Reflection.MethodBase.GetCurrentMethod.Name
+            Call GeneralError(sCurrentMethod, er)
         Finally
             Conn.Close()
         End Try
