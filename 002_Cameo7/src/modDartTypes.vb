@@ -397,7 +397,7 @@ Module modDartTypes
 
     ''' <summary>
     ''' Rebuilds every dart list over giPrevPieceNum pieces, leaving out the entry at
-    ''' giPieceIndexDeleted, and places the new lists in the fetched Styles row.
+    ''' giPieceIndexDeleted, and writes the new lists to the current Styles row.
     ''' </summary>
     Friend Sub RemoveDartTypesFromArray()
         Dim cnx As New SqlServerCe.SqlCeConnection(gsStylesData)
@@ -510,6 +510,19 @@ Module modDartTypes
             Next
             dr("NumDarts") = Value
             Value = ""
+            ' The rebuilt lists are written back to the database in one UPDATE.
+            Dim cmd As New SqlCeCommand("UPDATE Styles SET CenterDart = @CenterDart, NeckDart = @NeckDart, " &
+                        "ShoulderDart = @ShoulderDart, ArmscyeDart = @ArmscyeDart, SideDart = @SideDart, " &
+                        "AboveWaistDart = @AboveWaistDart, BelowWaistDart = @BelowWaistDart, NumDarts = @NumDarts " &
+                        "WHERE StyleNum = @StyleNum AND BodyType = @BodyType", cnx)
+            For Each sCol As String In New String() {"CenterDart", "NeckDart", "ShoulderDart", "ArmscyeDart",
+                                                     "SideDart", "AboveWaistDart", "BelowWaistDart", "NumDarts"}
+                cmd.Parameters.AddWithValue("@" & sCol, dr(sCol))
+            Next
+            cmd.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
+            cmd.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+            cnx.Open()
+            cmd.ExecuteNonQuery()
             ' giPieceCounter is reset only after all eight lists are rebuilt. An exception leaves
             ' it unchanged.
             giPieceCounter = 0
@@ -519,6 +532,7 @@ Module modDartTypes
             GeneralError(sProcName, ex)
         Finally
             dt.Dispose()
+            cnx.Close()
         End Try
     End Sub
 
