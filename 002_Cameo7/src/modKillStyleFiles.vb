@@ -58,6 +58,7 @@ Module modKillStyleFiles
             Case eBodyType.Children
                 FilePath = gsSystemPath & "\Styles\Patterns\Base\Children\" & udtStyle.StyleNum & ".gst"
         End Select
+        If File.Exists(FilePath) Then Kill(FilePath)
 
         Select Case udtGlobal.BodyType
             Case eBodyType.Women
@@ -67,6 +68,7 @@ Module modKillStyleFiles
             Case eBodyType.Children
                 FilePath = gsSystemPath & "\Styles\Patterns\Tags\Children\" & udtStyle.StyleNum & ".tag"
         End Select
+        If File.Exists(FilePath) Then Kill(FilePath)
 
         Select Case udtGlobal.BodyType
             Case eBodyType.Women
@@ -76,6 +78,7 @@ Module modKillStyleFiles
             Case eBodyType.Children
                 FilePath = gsSystemPath & "\Styles\Patterns\Rules\Children\" & udtStyle.StyleNum & ".rul"
         End Select
+        If File.Exists(FilePath) Then Kill(FilePath)
 
         Select Case udtGlobal.BodyType
             Case eBodyType.Women
