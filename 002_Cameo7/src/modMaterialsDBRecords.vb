@@ -333,6 +333,8 @@ Module modMaterialsDBRecords
         Catch exError As Exception
             Dim sName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sName, exError)
+        Finally
+            cnSELRADEX.Close()
         End Try
 
         'Reload the materials List Box
