@@ -741,6 +741,8 @@ EndOfField12:
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            mySqlConnection.Close()
         End Try
 
     End Sub
