@@ -1611,11 +1611,11 @@ Module modPrintMeasuresHTML
         ' The logo cell shares the row with the text cell, so it appears to the right of the
         ' company details.
         sBodyText += "<td " & sStyleClass & "colspan=" & Chr(34) & "3" & Chr(34) & " align=" & Chr(34) & "center" & Chr(34) & ">" & vbCrLf
-        ' The sizes are Doubles joined into the text using the current culture, so a non-integer
-        ' result can appear with many decimals or with a comma separator. The src is the full
+        ' The sizes are rounded to whole pixels with CInt, so they carry no decimal separator. The src is the full
         ' file-system path built above, not a path relative to the page.
-        sBodyText += "<div><img src=" & Chr(34) & sImageName & Chr(34) & "alt=" & Chr(34) & "vendor.example" & Chr(34) & " width=" & Chr(34) & bm.Width / dWidthFactor & Chr(34) & " height=" & Chr(34) & bm.Height / dHeightFactor & Chr(34) & " /></div>" & vbCrLf
+        sBodyText += "<div><img src=" & Chr(34) & sImageName & Chr(34) & "alt=" & Chr(34) & "vendor.example" & Chr(34) & " width=" & Chr(34) & CInt(bm.Width / dWidthFactor) & Chr(34) & " height=" & Chr(34) & CInt(bm.Height / dHeightFactor) & Chr(34) & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
+        bm.Dispose()
 
       End If
     End If
@@ -1657,6 +1657,7 @@ Module modPrintMeasuresHTML
       sBodyText += "<div class=" & Chr(34) & "textImage" & Chr(34) & ">" & sImageTitle & "</div>"
       sBodyText += "</td>" & vbCrLf
       sBodyText += "</tr>" & vbCrLf
+      bm.Dispose()
     End If
 
   End Sub
