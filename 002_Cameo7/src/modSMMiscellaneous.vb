@@ -19,10 +19,10 @@ Module modSMMiscellaneous
             'get rid of any objects shorter than 0.15 or longer than 10000 and other invalid objects
             'such as Slab blocks that we do not graph or items without geometry (such as parabolas)
 
-            bResult = gActiveCAD.First(lEntityID)
             ' The selection is cleared first so that only objects marked in this pass are erased
             ' below.
             bResult = gActiveCAD.DeSelectAll()
+            bResult = gActiveCAD.First(lEntityID)
 
             Do While bResult = True
 
@@ -247,7 +247,7 @@ Module modSMMiscellaneous
         End Try
     End Function
 
-    Friend Sub GetSymbolSelected(ByVal SymName As String)
+    Friend Sub GetSymbolSelected(ByRef SymName As String)
 
         Dim bResult As Boolean
         Dim lEntityID As Long
