@@ -1014,6 +1014,9 @@ Module modSettings
             Dim sFunction As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sFunction, ex)
 
+        Finally
+            cn.Close()
+
         End Try
 
         LoadSeasonListBox()
@@ -1042,6 +1045,9 @@ Module modSettings
         Catch ex As Exception
             Dim sFunction As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sFunction, ex)
+
+        Finally
+            cn.Close()
 
         End Try
 
@@ -1428,6 +1434,7 @@ Module modSettings
         Catch ex As Exception
             Dim sFunction As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralErrorNoDialog(sFunction, ex)
+            frmMain.Cursor = Cursors.Default
         End Try
 
     End Sub
