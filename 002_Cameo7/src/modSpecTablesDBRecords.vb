@@ -90,16 +90,16 @@ Module modSpecTablesDBRecords
                 ' the inclusive ShowFrom to ShowTo range. Any other view applies only the body
                 ' type, season and garment filters.
                 If udtShow.ShowView = 1 Then
-                    If Not (DBNull.Value.Equals(dr("StyleActive"))) And CBool(dr("StyleActive")) = True Then
-                        If Not (DBNull.Value.Equals(dr("BodyType"))) And CInt(dr("BodyType")) = udtShow.ShowBodyType Then
-                            ' And binds tighter than Or, so "All" accepts every row, including
+                    If Not (DBNull.Value.Equals(dr("StyleActive"))) AndAlso CBool(dr("StyleActive")) = True Then
+                        If Not (DBNull.Value.Equals(dr("BodyType"))) AndAlso CInt(dr("BodyType")) = udtShow.ShowBodyType Then
+                            ' AndAlso binds tighter than Or, so "All" accepts every row, including
                             ' rows whose Season is null.
-                            If Not (DBNull.Value.Equals(dr("Season"))) And CStr(dr("Season")) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
+                            If Not (DBNull.Value.Equals(dr("Season"))) AndAlso CStr(dr("Season")) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
                                 ' The same precedence applies here: "All" accepts any GarmentType,
                                 ' including null.
-                                If Not (DBNull.Value.Equals(dr("GarmentType"))) And CStr(dr("GarmentType")) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
+                                If Not (DBNull.Value.Equals(dr("GarmentType"))) AndAlso CStr(dr("GarmentType")) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
                                     SetSpecStyleTree(CStr(dr("StyleNum")), CBool(dr("StyleActive")),
-                                                     CStr(dr("GarmentType")), CStr(dr("Season")),
+                                                     dr("GarmentType").ToString, dr("Season").ToString,
                                                      CBool(dr("SpecSheet")), CBool(dr("SewingSpecSheet")),
                                                      CBool(dr("CostSheet")), CBool(dr("PatternSpecSheet")))
                                 End If
@@ -108,11 +108,11 @@ Module modSpecTablesDBRecords
                     End If
                 ElseIf udtShow.ShowView = 2 Then
                     If CDate(dr("DateCreated")) >= udtShow.ShowFrom And CDate(dr("DateCreated")) <= udtShow.ShowTo Then
-                        If Not (DBNull.Value.Equals(dr("BodyType"))) And CInt(dr("BodyType")) = udtShow.ShowBodyType Then
-                            If Not (DBNull.Value.Equals(dr("Season"))) And CStr(dr("Season")) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
-                                If Not (DBNull.Value.Equals(dr("GarmentType"))) And CStr(dr("GarmentType")) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
-                                    SetSpecStyleTree(CStr(dr("StyleNum")), CBool(dr("StyleActive")),
-                                                     CStr(dr("GarmentType")), CStr(dr("Season")),
+                        If Not (DBNull.Value.Equals(dr("BodyType"))) AndAlso CInt(dr("BodyType")) = udtShow.ShowBodyType Then
+                            If Not (DBNull.Value.Equals(dr("Season"))) AndAlso CStr(dr("Season")) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
+                                If Not (DBNull.Value.Equals(dr("GarmentType"))) AndAlso CStr(dr("GarmentType")) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
+                                    SetSpecStyleTree(CStr(dr("StyleNum")), Not (DBNull.Value.Equals(dr("StyleActive"))) AndAlso CBool(dr("StyleActive")),
+                                                     dr("GarmentType").ToString, dr("Season").ToString,
                                                      CBool(dr("SpecSheet")), CBool(dr("SewingSpecSheet")),
                                                      CBool(dr("CostSheet")), CBool(dr("PatternSpecSheet")))
                                 End If
@@ -120,11 +120,11 @@ Module modSpecTablesDBRecords
                         End If
                     End If
                 Else
-                    If Not (DBNull.Value.Equals(dr("BodyType"))) And CInt(dr("BodyType")) = udtShow.ShowBodyType Then
-                        If Not (DBNull.Value.Equals(dr("Season"))) And CStr(dr("Season")) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
-                            If Not (DBNull.Value.Equals(dr("GarmentType"))) And CStr(dr("GarmentType")) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
-                                SetSpecStyleTree(CStr(dr("StyleNum")), CBool(dr("StyleActive")),
-                                                     CStr(dr("GarmentType")), CStr(dr("Season")),
+                    If Not (DBNull.Value.Equals(dr("BodyType"))) AndAlso CInt(dr("BodyType")) = udtShow.ShowBodyType Then
+                        If Not (DBNull.Value.Equals(dr("Season"))) AndAlso CStr(dr("Season")) = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
+                            If Not (DBNull.Value.Equals(dr("GarmentType"))) AndAlso CStr(dr("GarmentType")) = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
+                                SetSpecStyleTree(CStr(dr("StyleNum")), Not (DBNull.Value.Equals(dr("StyleActive"))) AndAlso CBool(dr("StyleActive")),
+                                                     dr("GarmentType").ToString, dr("Season").ToString,
                                                      CBool(dr("SpecSheet")), CBool(dr("SewingSpecSheet")),
                                                      CBool(dr("CostSheet")), CBool(dr("PatternSpecSheet")))
                             End If
