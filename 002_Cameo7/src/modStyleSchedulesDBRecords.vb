@@ -230,6 +230,7 @@ Module modStyleSchedulesDBRecords
 			dtTarget(I).Text = udtStyleSchedule.Target(I)
 			dtActual(I).Text = udtStyleSchedule.Actual(I)
 			txtBy(I).Text = udtStyleSchedule.By(I)
+			If udtStyleSchedule.Milestone(I) IsNot Nothing Then txtMilestone(I).Text = udtStyleSchedule.Milestone(I)
 		Next I
 	End Sub
 	'******************************************************************************************
