@@ -137,9 +137,9 @@ Module modStylesDBRecords
                 Else
                     oItem.SubItems.Add("No")
                 End If
-                ' "Yes" means either grading is done. In VB, And binds tighter than Or, so each
+                ' "Yes" means either grading is done. In VB, AndAlso binds tighter than OrElse, so each
                 ' null check pairs with its own CBool.
-                If Not System.DBNull.Value.Equals(rsStyles!CALRAFENGradingDone) And CBool(rsStyles!CALRAFENGradingDone) Or Not System.DBNull.Value.Equals(rsStyles!MGRGradingDone) And CBool(rsStyles!MGRGradingDone) Then
+                If Not System.DBNull.Value.Equals(rsStyles!CALRAFENGradingDone) AndAlso CBool(rsStyles!CALRAFENGradingDone) OrElse Not System.DBNull.Value.Equals(rsStyles!MGRGradingDone) AndAlso CBool(rsStyles!MGRGradingDone) Then
                     oItem.SubItems.Add("Yes")
                 Else
                     oItem.SubItems.Add("No")
@@ -531,6 +531,8 @@ Module modStylesDBRecords
             Dim sPrcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sPrcName, ex)
             Exit Sub
+        Finally
+            cnStyles.Close()
         End Try
 
     End Sub
