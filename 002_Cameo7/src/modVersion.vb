@@ -14,33 +14,38 @@ Module modVersion
         Dim sFile As String = gsSystemPath + "/version.txt"
         Try 'Put all in try/catch block to handle timeouts
             Dim httpRequest As HttpWebRequest = WebRequest.Create(sUpdateLink.ToString())
-            Dim httpResponse As HttpWebResponse = httpRequest.GetResponse()
-            Dim responseStream As Stream = httpResponse.GetResponseStream()
-            Dim size As Integer = 100000
-            ' New Byte(size) has upper bound size, so the buffer holds 100001 bytes. A longer
-            ' response is cut off there.
-            Dim readArr As Byte() = New Byte(size) {}
-            Dim totalSize As Integer = readArr.Length
-            Dim totalRead As Integer = 0
-            Do While totalSize > 0
-                Dim read As Integer = responseStream.Read(readArr, totalRead, totalSize)
-                If read = 0 Then
-                    Exit Do
-                End If
-                totalRead += read
-                totalSize -= read
-            Loop
+            Using httpResponse As HttpWebResponse = httpRequest.GetResponse()
+                Using responseStream As Stream = httpResponse.GetResponseStream()
+                    Dim size As Integer = 100000
+                    ' New Byte(size) has upper bound size, so the buffer holds 100001 bytes. A longer
+                    ' response is cut off there.
+                    Dim readArr As Byte() = New Byte(size) {}
+                    Dim totalSize As Integer = readArr.Length
+                    Dim totalRead As Integer = 0
+                    Do While totalSize > 0
+                        Dim read As Integer = responseStream.Read(readArr, totalRead, totalSize)
+                        If read = 0 Then
+                            Exit Do
+                        End If
+                        totalRead += read
+                        totalSize -= read
+                    Loop
 
-            Dim saveFS As New FileStream(sFile, FileMode.OpenOrCreate, FileAccess.Write)
-            saveFS.Write(readArr, 0, totalRead)
-            responseStream.Close()
-            saveFS.Close()
+                    Using saveFS As New FileStream(sFile, FileMode.Create, FileAccess.Write)
+                        saveFS.Write(readArr, 0, totalRead)
+                        responseStream.Close()
+                        saveFS.Close()
+                    End Using
+                End Using
+            End Using
 
-            Dim sr As New StreamReader(sFile)
-            Dim intVersion As Integer = CInt(sr.ReadToEnd.Replace(".", "").Substring(0, 4))
-            sr.Close()
+            Dim intVersion As Integer
+            Using sr As New StreamReader(sFile)
+                intVersion = CInt(sr.ReadToEnd.Replace(".", "").Substring(0, 4))
+                sr.Close()
+            End Using
 
-            iVersion = CInt(Application.ProductVersion.Replace(".", ""))
+            iVersion = CInt(Application.ProductVersion.Replace(".", "").Substring(0, 4))
 
             If intVersion > iVersion Then
                 Return True
