@@ -129,15 +129,17 @@ Public Class frmBrowse
     End Sub
 
     ''' <summary>
-    ''' Children are cleared and reloaded on every selection, including selections made in code. The
-    ''' selected tag always becomes gsCameoPrevPath.
+    ''' Children are cleared and reloaded on every selection except My Computer, including selections
+    ''' made in code. The selected tag always becomes gsCameoPrevPath.
     ''' </summary>
     Private Sub folderTree_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeView.AfterSelect
 
         Dim sPath As String = TreeView.SelectedNode.Tag
-        TreeView.SelectedNode.Nodes.Clear()
+        If sPath <> "My Computer" Then
+            TreeView.SelectedNode.Nodes.Clear()
 
-        If Not (sPath) Is Nothing Then subDirs(sPath)
+            If Not (sPath) Is Nothing Then subDirs(sPath)
+        End If
         gsCameoPrevPath = sPath
         TreeView.SelectedImageIndex = 6
     End Sub
