@@ -28,10 +28,11 @@ Public Class frmUpgrade
       Dim lTop As Integer = 0
       Dim lLeft As Integer = 0
 
-      ' The form's top-left goes to half its own size, e.g. width 545 gives 272 (272.5 rounds to
-      ' even).
-      lLeft = Me.Width
-      lTop = Me.Height
+      ' The form is shown inside frmMain, so its top-left goes to half the free space of the
+      ' parent's client area on each side (halves round to even).
+      If Me.Parent Is Nothing Then Exit Sub
+      lLeft = Me.Parent.ClientSize.Width - Me.Width
+      lTop = Me.Parent.ClientSize.Height - Me.Height
       lLeft = lLeft / 2
       lTop = lTop / 2
 
