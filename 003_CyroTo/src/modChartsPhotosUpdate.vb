@@ -64,14 +64,14 @@ Module modChartsPhotosUpdate
             If dTable.Rows.Count = 0 Then Exit Sub
             For Each dRow In dTable.Rows
                 dRow = dTable.Rows(i)
-                ' A DBNull column leaves the value from the previous row in place, so that row's
+                ' A DBNull column clears the value, so nothing from the previous row's
                 ' name, type or photo carries over to this one.
-                If Not DBNull.Value.Equals(dRow.Item("ChartName")) Then udtMeas.ChartName = CType(dRow.Item("ChartName"), String)
-                If Not DBNull.Value.Equals(dRow.Item("BodyType")) Then udtGlobal.BodyType = CType(dRow.Item("BodyType"), Integer)
-                If Not DBNull.Value.Equals(dRow.Item("ChartType")) Then udtMeas.ChartType = CType(dRow.Item("ChartType"), Integer)
-                If Not DBNull.Value.Equals(dRow.Item("Photo1")) Then udtMeas.Photo1 = dRow.Item("Photo1").ToString()
-                If Not DBNull.Value.Equals(dRow.Item("Photo2")) Then udtMeas.Photo2 = dRow.Item("Photo2").ToString()
-                If Not DBNull.Value.Equals(dRow.Item("Photo3")) Then udtMeas.Photo3 = dRow.Item("Photo3").ToString()
+                If Not DBNull.Value.Equals(dRow.Item("ChartName")) Then udtMeas.ChartName = CType(dRow.Item("ChartName"), String) Else udtMeas.ChartName = Nothing
+                If Not DBNull.Value.Equals(dRow.Item("BodyType")) Then udtGlobal.BodyType = CType(dRow.Item("BodyType"), Integer) Else udtGlobal.BodyType = Nothing
+                If Not DBNull.Value.Equals(dRow.Item("ChartType")) Then udtMeas.ChartType = CType(dRow.Item("ChartType"), Integer) Else udtMeas.ChartType = Nothing
+                If Not DBNull.Value.Equals(dRow.Item("Photo1")) Then udtMeas.Photo1 = dRow.Item("Photo1").ToString() Else udtMeas.Photo1 = ""
+                If Not DBNull.Value.Equals(dRow.Item("Photo2")) Then udtMeas.Photo2 = dRow.Item("Photo2").ToString() Else udtMeas.Photo2 = ""
+                If Not DBNull.Value.Equals(dRow.Item("Photo3")) Then udtMeas.Photo3 = dRow.Item("Photo3").ToString() Else udtMeas.Photo3 = ""
 
                 If udtMeas.Photo1 <> "" And File.Exists(sourceFolder & udtMeas.Photo1) = True Then 'load only if exist
                     bUpdateChartPhotos(1) = True
@@ -147,19 +147,21 @@ Module modChartsPhotosUpdate
         Try
             Dim fileName As String = sourceFolder & sImage.ToUpper
             If File.Exists(fileName) = True Then
-                Dim con As New SqlCeConnection(gsPhotosData)
-                ' sField goes into the SQL text, so it must only be one of the column names passed
-                ' from UpdateChartPhotos.
-                Dim cmd As New SqlCeCommand("UPDATE ChartPhotos SET " & sField & " = @Image1Data" & _
-                    " WHERE ChartName = @ChartName" & _
-                    " AND BodyType = " & udtGlobal.BodyType & " AND ChartType = " & udtMeas.ChartType.ToString, con)
-                cmd.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = File.ReadAllBytes(fileName)
-                cmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
-                con.Open()
-                cmd.ExecuteNonQuery()
-                con.Close()
+                Using con As New SqlCeConnection(gsPhotosData)
+                    ' sField goes into the SQL text, so it must only be one of the column names passed
+                    ' from UpdateChartPhotos.
+                    Using cmd As New SqlCeCommand("UPDATE ChartPhotos SET " & sField & " = @Image1Data" & _
+                        " WHERE ChartName = @ChartName" & _
+                        " AND BodyType = " & udtGlobal.BodyType & " AND ChartType = " & udtMeas.ChartType.ToString, con)
+                        cmd.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = File.ReadAllBytes(fileName)
+                        cmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+                        con.Open()
+                        cmd.ExecuteNonQuery()
+                        con.Close()
+                    End Using
+                End Using
             End If
-        Catch ex As SqlCeException
+        Catch ex As Exception
             Call GeneralErrorNoDialog(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
     End Sub
