@@ -129,19 +129,20 @@ Module modHelp
         If Not System.IO.File.Exists(sImageName) Then
             Exit Sub
         Else
-            Dim tImage As New System.Drawing.Bitmap(sImageName)
+            Using tImage As New System.Drawing.Bitmap(sImageName)
 
-            sBodyText &= "<tr>" + vbCrLf
-            sBodyText &= "<td colspan=""3"">" + vbCrLf
-            sBodyText &= "<div><img src=""images/grdGreenLg.png""" + "class=""center""" + "alt=""""" + """ /></div>" + vbCrLf
-            sBodyText &= "<div>" + "&nbsp;" + "</div>" + vbCrLf
-            sBodyText &= "</td>" + vbCrLf
-            sBodyText &= "</tr>" + vbCrLf
-            sBodyText &= "<tr>" + vbCrLf
-            sBodyText &= "<td colspan=""3"">" + vbCrLf
-            sBodyText &= "<div><img src=""" + sImageName + """class=""center""" + "alt=""""" + " width=""" + tImage.Width.ToString + """ height=""" + tImage.Height.ToString + """ /></div>" + vbCrLf
-            sBodyText &= "</td>" + vbCrLf
-            sBodyText &= "</tr>" + vbCrLf
+                sBodyText &= "<tr>" + vbCrLf
+                sBodyText &= "<td colspan=""3"">" + vbCrLf
+                sBodyText &= "<div><img src=""images/grdGreenLg.png""" + "class=""center""" + "alt=""""" + """ /></div>" + vbCrLf
+                sBodyText &= "<div>" + "&nbsp;" + "</div>" + vbCrLf
+                sBodyText &= "</td>" + vbCrLf
+                sBodyText &= "</tr>" + vbCrLf
+                sBodyText &= "<tr>" + vbCrLf
+                sBodyText &= "<td colspan=""3"">" + vbCrLf
+                sBodyText &= "<div><img src=""" + sImageName + """class=""center""" + "alt=""""" + " width=""" + tImage.Width.ToString + """ height=""" + tImage.Height.ToString + """ /></div>" + vbCrLf
+                sBodyText &= "</td>" + vbCrLf
+                sBodyText &= "</tr>" + vbCrLf
+            End Using
         End If
 
     End Sub
