@@ -62,7 +62,7 @@ Module modHelp
             ' hidden until Div1 is clicked; clicking Div2 swaps them back. The ids in each onclick
             ' must match these div ids.
             fileReader = fileReader & "                            <div id=""Div1"" style=""display:block;visibility:visible;"">" & vbNewLine
-            fileReader = fileReader & "                                        <a style=""cursor: hand; color:#000000; text-decoration: none;"" onclick=""return WindowOpen('Div1','Div2','img1')"" onmouseover=""ChangeColorText('tab1')"" onmouseout=""ChangeColorTextBack('tab1')"">" & vbNewLine
+            fileReader = fileReader & "                                        <a id=""tab1"" style=""cursor: hand; color:#000000; text-decoration: none;"" onclick=""return WindowOpen('Div1','Div2','img1')"" onmouseover=""ChangeColorText('tab1')"" onmouseout=""ChangeColorTextBack('tab1')"">" & vbNewLine
             fileReader = fileReader & "                                        <img alt="""" id=""img1"" src=""images/Close.gif"">" & vbNewLine
             fileReader = fileReader & "                                        Contents:" & vbNewLine
             fileReader = fileReader & "                                        </a>" & vbNewLine
@@ -75,7 +75,7 @@ Module modHelp
             ' the style attribute, where CSS treats them as whitespace.
             fileReader = fileReader & "                            <div id=""Div2"" style=""display:none;visibility:hidden;position: absolute; 
     width: 800px; height: 5000px; z-index: 2;"">" & vbNewLine
-            fileReader = fileReader & "                                        <a style=""cursor: hand; color:#000000; text-decoration: none;"" onclick=""return WindowClose('Div2','Div1','img1')"" onmouseover=""ChangeColorText('tab1')"" onmouseout=""ChangeColorTextBack('tab1')"">" & vbNewLine
+            fileReader = fileReader & "                                        <a id=""tab2"" style=""cursor: hand; color:#000000; text-decoration: none;"" onclick=""return WindowClose('Div2','Div1','img1')"" onmouseover=""ChangeColorText('tab2')"" onmouseout=""ChangeColorTextBack('tab2')"">" & vbNewLine
             fileReader = fileReader & "                                        <img alt="""" id=""img1"" src=""images/Open.gif"">" & vbNewLine
             fileReader = fileReader & "                                        Contents:" & vbNewLine
             fileReader = fileReader & "                                        </a>" & vbNewLine
