@@ -24,6 +24,7 @@ Module modLoadLayouts
             ' explicit Open is needed.
             daLayouts.Fill(dtLayouts)
             For Each drLayouts In dtLayouts.Rows
+                Try
                 With drLayouts
                     ' Each field is set only when its column is not DBNull, so a null column keeps
                     ' what udtLayout already held, which can be the previous row's value.
@@ -120,8 +121,8 @@ Module modLoadLayouts
                                 sValue = Mid(sList, iStartPos, iPosition - iStartPos)
                             End If
 
-                            ' A blank or non-numeric entry makes CInt throw. The Catch then ends
-                            ' the whole loop, so this layout and all later ones are left unsaved.
+                            ' A blank or non-numeric entry makes CInt throw. The row's Catch then
+                            ' skips it, so this layout is left unsaved and the loop moves on.
                             ' The other CInt and CBool parses below behave the same way.
                             udtLayout.ModuleList(i) = CInt(sValue)
                         Next i
@@ -316,6 +317,10 @@ Module modLoadLayouts
                     i += 1
 
                 End With
+                Catch exRow As Exception
+                    Dim ThisMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+                    GeneralError(ThisMethod, exRow)
+                End Try
             Next drLayouts
 
         Catch ex As Exception
@@ -325,6 +330,8 @@ Module modLoadLayouts
             GeneralError(ThisMethod, ex)
         Finally
             dtLayouts.Dispose()
+            If daLayouts IsNot Nothing Then daLayouts.Dispose()
+            cnnDB.Dispose()
         End Try
 
     End Sub
@@ -452,6 +459,8 @@ Module modLoadLayouts
             GeneralError(ThisMethod, ex)
         Finally
             dtSettings.Dispose()
+            If daSettings IsNot Nothing Then daSettings.Dispose()
+            cnnDB.Dispose()
         End Try
 
     End Sub
