@@ -29,39 +29,39 @@ Module modLoadStyles
                 ' RowNum rises once per pass, so this fetches the same row that For Each already
                 ' supplies.
                 myRow = myTable.Rows.Item(RowNum)
-                ' A DBNull column skips the assignment, so the field keeps what the shared
-                ' structure already holds, which may be the previous row's value. Column lookup by
+                ' A DBNull column sets the field to its default value, so nothing carries over
+                ' from the previous row. Column lookup by
                 ' name ignores case when only one column matches, so "Stylenum" reads the StyleNum
                 ' column.
-                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum")
-                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
-                If Not System.DBNull.Value.Equals(myRow("StyleName")) Then modStructures.udtStyle.StyleName = myRow("StyleName")
-                If Not System.DBNull.Value.Equals(myRow("Season")) Then modStructures.udtStyle.Season = myRow("Season")
-                If Not System.DBNull.Value.Equals(myRow("GarmentType")) Then modStructures.udtStyle.sGarmentType = myRow("GarmentType")
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum") Else modStructures.udtStyle.StyleNum = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType") Else modStructures.udtGlobal.BodyType = Nothing
+                If Not System.DBNull.Value.Equals(myRow("StyleName")) Then modStructures.udtStyle.StyleName = myRow("StyleName") Else modStructures.udtStyle.StyleName = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Season")) Then modStructures.udtStyle.Season = myRow("Season") Else modStructures.udtStyle.Season = Nothing
+                If Not System.DBNull.Value.Equals(myRow("GarmentType")) Then modStructures.udtStyle.sGarmentType = myRow("GarmentType") Else modStructures.udtStyle.sGarmentType = Nothing
                 ' Trim turns the value into a string and drops leading and trailing spaces before
                 ' it is stored.
-                If Not System.DBNull.Value.Equals(myRow("DateCreated")) Then modStructures.udtStyle.DateCreated = Trim(myRow("DateCreated"))
-                If Not System.DBNull.Value.Equals(myRow("StyleActive")) Then modStructures.udtStyle.StyleActive = myRow("StyleActive")
-                If Not System.DBNull.Value.Equals(myRow("SizeRange")) Then modStructures.udtStyle.SizeRange = myRow("SizeRange")
-                If Not System.DBNull.Value.Equals(myRow("CALRAFENTableName")) Then modStructures.udtStyle.CALRAFENTableName = myRow("CALRAFENTableName")
-                If Not System.DBNull.Value.Equals(myRow("MGRTableName")) Then modStructures.udtStyle.MGRTableName = myRow("MGRTableName")
-                If Not System.DBNull.Value.Equals(myRow("CALRAFENGradingDone")) Then modStructures.udtStyle.CALRAFENGradingDone = myRow("CALRAFENGradingDone")
-                If Not System.DBNull.Value.Equals(myRow("MGRGradingDone")) Then modStructures.udtStyle.MGRGradingDone = myRow("MGRGradingDone")
-                If Not System.DBNull.Value.Equals(myRow("CALRAFENGradeMethod")) Then modStructures.udtStyle.CALRAFENGradeMethod = myRow("CALRAFENGradeMethod")
-                If Not System.DBNull.Value.Equals(myRow("MGRGradeMethod")) Then modStructures.udtStyle.MGRGradeMethod = myRow("MGRGradeMethod")
-                If Not System.DBNull.Value.Equals(myRow("MTFDone")) Then modStructures.udtStyle.MTFDone = myRow("MTFDone")
-                If Not System.DBNull.Value.Equals(myRow("Description")) Then modStructures.udtStyle.Description = myRow("Description")
-                If Not System.DBNull.Value.Equals(myRow("Sketch")) Then modStructures.udtStyle.Sketch = myRow("Sketch")
-                If Not System.DBNull.Value.Equals(myRow("TechDrawing")) Then modStructures.udtStyle.TechDrawing = myRow("TechDrawing")
-                If Not System.DBNull.Value.Equals(myRow("PatternSheet")) Then modStructures.udtStyle.PatternSheet = myRow("PatternSheet")
-                If Not System.DBNull.Value.Equals(myRow("SpecSheet")) Then modStructures.udtStyle.SpecSheet = myRow("SpecSheet")
-                If Not System.DBNull.Value.Equals(myRow("SewingSpecSheet")) Then modStructures.udtStyle.SewingSpecSheet = myRow("SewingSpecSheet")
-                If Not System.DBNull.Value.Equals(myRow("CostSheet")) Then modStructures.udtStyle.CostSheet = myRow("CostSheet")
-                If Not System.DBNull.Value.Equals(myRow("Schedule")) Then modStructures.udtStyle.Schedule = myRow("Schedule")
-                If Not System.DBNull.Value.Equals(myRow("Colors")) Then modStructures.udtStyle.Colors = myRow("Colors")
-                If Not System.DBNull.Value.Equals(myRow("ColorPalette")) Then modStructures.udtStyle.ColorPaletteName = myRow("ColorPalette")
-                If Not System.DBNull.Value.Equals(myRow("Upgraded")) Then modStructures.udtStyle.Upgraded = myRow("Upgraded")
-                If Not System.DBNull.Value.Equals(myRow("StyleType")) Then modStructures.udtStyle.StyleType = myRow("StyleType")
+                If Not System.DBNull.Value.Equals(myRow("DateCreated")) Then modStructures.udtStyle.DateCreated = Trim(myRow("DateCreated")) Else modStructures.udtStyle.DateCreated = Nothing
+                If Not System.DBNull.Value.Equals(myRow("StyleActive")) Then modStructures.udtStyle.StyleActive = myRow("StyleActive") Else modStructures.udtStyle.StyleActive = Nothing
+                If Not System.DBNull.Value.Equals(myRow("SizeRange")) Then modStructures.udtStyle.SizeRange = myRow("SizeRange") Else modStructures.udtStyle.SizeRange = Nothing
+                If Not System.DBNull.Value.Equals(myRow("CALRAFENTableName")) Then modStructures.udtStyle.CALRAFENTableName = myRow("CALRAFENTableName") Else modStructures.udtStyle.CALRAFENTableName = Nothing
+                If Not System.DBNull.Value.Equals(myRow("MGRTableName")) Then modStructures.udtStyle.MGRTableName = myRow("MGRTableName") Else modStructures.udtStyle.MGRTableName = Nothing
+                If Not System.DBNull.Value.Equals(myRow("CALRAFENGradingDone")) Then modStructures.udtStyle.CALRAFENGradingDone = myRow("CALRAFENGradingDone") Else modStructures.udtStyle.CALRAFENGradingDone = Nothing
+                If Not System.DBNull.Value.Equals(myRow("MGRGradingDone")) Then modStructures.udtStyle.MGRGradingDone = myRow("MGRGradingDone") Else modStructures.udtStyle.MGRGradingDone = Nothing
+                If Not System.DBNull.Value.Equals(myRow("CALRAFENGradeMethod")) Then modStructures.udtStyle.CALRAFENGradeMethod = myRow("CALRAFENGradeMethod") Else modStructures.udtStyle.CALRAFENGradeMethod = Nothing
+                If Not System.DBNull.Value.Equals(myRow("MGRGradeMethod")) Then modStructures.udtStyle.MGRGradeMethod = myRow("MGRGradeMethod") Else modStructures.udtStyle.MGRGradeMethod = Nothing
+                If Not System.DBNull.Value.Equals(myRow("MTFDone")) Then modStructures.udtStyle.MTFDone = myRow("MTFDone") Else modStructures.udtStyle.MTFDone = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Description")) Then modStructures.udtStyle.Description = myRow("Description") Else modStructures.udtStyle.Description = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Sketch")) Then modStructures.udtStyle.Sketch = myRow("Sketch") Else modStructures.udtStyle.Sketch = Nothing
+                If Not System.DBNull.Value.Equals(myRow("TechDrawing")) Then modStructures.udtStyle.TechDrawing = myRow("TechDrawing") Else modStructures.udtStyle.TechDrawing = Nothing
+                If Not System.DBNull.Value.Equals(myRow("PatternSheet")) Then modStructures.udtStyle.PatternSheet = myRow("PatternSheet") Else modStructures.udtStyle.PatternSheet = Nothing
+                If Not System.DBNull.Value.Equals(myRow("SpecSheet")) Then modStructures.udtStyle.SpecSheet = myRow("SpecSheet") Else modStructures.udtStyle.SpecSheet = Nothing
+                If Not System.DBNull.Value.Equals(myRow("SewingSpecSheet")) Then modStructures.udtStyle.SewingSpecSheet = myRow("SewingSpecSheet") Else modStructures.udtStyle.SewingSpecSheet = Nothing
+                If Not System.DBNull.Value.Equals(myRow("CostSheet")) Then modStructures.udtStyle.CostSheet = myRow("CostSheet") Else modStructures.udtStyle.CostSheet = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Schedule")) Then modStructures.udtStyle.Schedule = myRow("Schedule") Else modStructures.udtStyle.Schedule = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Colors")) Then modStructures.udtStyle.Colors = myRow("Colors") Else modStructures.udtStyle.Colors = Nothing
+                If Not System.DBNull.Value.Equals(myRow("ColorPalette")) Then modStructures.udtStyle.ColorPaletteName = myRow("ColorPalette") Else modStructures.udtStyle.ColorPaletteName = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Upgraded")) Then modStructures.udtStyle.Upgraded = myRow("Upgraded") Else modStructures.udtStyle.Upgraded = Nothing
+                If Not System.DBNull.Value.Equals(myRow("StyleType")) Then modStructures.udtStyle.StyleType = myRow("StyleType") Else modStructures.udtStyle.StyleType = Nothing
 
                 ' The save runs only when CheckForStyleRecord returns False, so a style already in
                 ' the target is not written again. Neither call takes arguments, so this step must
@@ -285,10 +285,11 @@ Module modLoadStyles
                 If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
 
 
+                If Not System.DBNull.Value.Equals(myRow("NumPieces")) Then modStructures.udtPatterns.NumPieces = myRow("NumPieces") Else modStructures.udtPatterns.NumPieces = Nothing
                 If Not System.DBNull.Value.Equals(myRow("NumDarts")) Then sTemp = myRow("NumDarts").ToString
                 ' ReDim without Preserve clears the array and gives NumPieces + 1 slots, 0 to
-                ' NumPieces, while the loop below fills only 0 to NumPieces - 1. NumPieces is not
-                ' read from this row, so it holds whatever udtPatterns last received.
+                ' NumPieces, while the loop below fills only 0 to NumPieces - 1. NumPieces is
+                ' read from this row just above.
                 ReDim modStructures.udtPatterns.NumDarts(modStructures.udtPatterns.NumPieces) ' holds the number of darts for each pattern piece
                 For RowNum = 0 To modStructures.udtPatterns.NumPieces - 1
                     ' Zero marks the first piece of a column, which starts at character 1. Each
@@ -476,6 +477,9 @@ Module modLoadStyles
                         If sTemp2 <> "" Then modStructures.udtPatterns.BelowWaistDart(RowNum) = sTemp2
                     End If
                 Next
+                iCurrentLocation = 0
+                sTemp = ""
+                sTemp2 = ""
 
                 ' The parsed dart arrays are written only when CheckForPatternRecord returns True.
                 If modSaveStyles.CheckForPatternRecord = True Then modSaveStyles.UpdateDartTypesRecord()
