@@ -351,8 +351,8 @@ Module modSaveSettiings
                          "PLWidth = " & CStr(objCameo.PLWidth) & ", PLColor = " & CStr(objCameo.PLColor.ToArgb) & ", FEStyle = " & CStr(objCameo.FEStyle) & ", " &
                          "FEWidth = " & CStr(objCameo.FEWidth) & ", FEColor = " & CStr(objCameo.FEColor.ToArgb) & ", NEWidth = " & CStr(objCameo.NEWidth) & ", " &
                          "NEColor = " & CStr(objCameo.NEColor.ToArgb) & ", DHWidth = " & CStr(objCameo.DHWidth) & ", DHColor = " & CStr(objCameo.DHColor.ToArgb) & ", " &
-                         "SYWidth = " & CStr(objCameo.SYWidth) & ", SYColor = " & CStr(objCameo.SYColor.ToArgb) & ", TextHeight = " & CStr(udtText.TextHeight) & ", " &
-                         "TextColor = " & CStr(udtText.TextColor.ToArgb) & ", TextAngle = " & CStr(udtText.TextAngle) & ", Justify = " & CStr(udtText.Justify) & ", SeamAll = " & CStr(udtGlobal.SeamAll) & ", " &
+                         "SYWidth = " & CStr(objCameo.SYWidth) & ", SYColor = " & CStr(objCameo.SYColor.ToArgb) & ", TextHeight = " & udtText.TextHeight.ToString(Globalization.CultureInfo.InvariantCulture) & ", " &
+                         "TextColor = " & CStr(udtText.TextColor.ToArgb) & ", TextAngle = " & udtText.TextAngle.ToString(Globalization.CultureInfo.InvariantCulture) & ", Justify = " & CStr(udtText.Justify) & ", SeamAll = " & udtGlobal.SeamAll.ToString(Globalization.CultureInfo.InvariantCulture) & ", " &
                          "LineStyle = " & CStr(Obj.Style) & ", LineColor = " & CStr(Obj.Color.ToArgb) & ", LineWidth = " & CStr(Obj.Width) & ", LineType = " & CStr(Obj.Type) &
                          " WHERE ID = " & CStr(0)
             End With
