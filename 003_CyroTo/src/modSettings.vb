@@ -123,11 +123,15 @@ Module modSettings
 
         oEng = New System.Data.SqlServerCe.SqlCeEngine(sSourceData)
 
-        ' Nothing as the destination compacts the database in place with its current settings.
-        oEng.Compact(Nothing)
-        ' An empty Data Source compacts in place again, this time applying the password from
-        ' GetV7Codes.
-        oEng.Compact("Data Source=; Password =" & sPassword & ";")
+        Try
+            ' Nothing as the destination compacts the database in place with its current settings.
+            oEng.Compact(Nothing)
+            ' An empty Data Source compacts in place again, this time applying the password from
+            ' GetV7Codes.
+            oEng.Compact("Data Source=; Password =" & sPassword & ";")
+        Finally
+            oEng.Dispose()
+        End Try
 
     End Sub
 
