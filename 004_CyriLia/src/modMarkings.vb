@@ -1789,6 +1789,9 @@ Module modMarkings
         For i = 0 To lSelectionCount - 1
             iObjKind = gActiveCAD.GetKind(lObjHandle)
             lLayer = gActiveCAD.GetLayer(lObjHandle)
+            dEntityLength = 0.0
+            dEntityArea = 0.0
+            dCircleCirc = 0.0
             If iObjKind = ModEntities.kLine Then
                 bReturnVal = gActiveCAD.EntityLength(lObjHandle, dEntityLength)
                 dEntityArea = 0.0
