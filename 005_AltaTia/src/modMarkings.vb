@@ -1625,6 +1625,10 @@ Module modMarkings
                     dLineLength = 0
                     dCircleLength = 0
 
+                Case Else
+                    dLineLength = 0
+                    dCircleLength = 0
+                    dArcLength = 0
 
             End Select
 
