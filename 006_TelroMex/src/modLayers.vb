@@ -379,6 +379,10 @@ Module modLayers
 				bRet = gActiveCAD.EntityLength(lHandle, dLH)
 				dLR = 0
 				dLL = 0
+			Else
+				dLR = 0
+				dLL = 0
+				dLH = 0
             End If
             dTotal = dTotal + dLR + dLL + dLH
 			bRet = gActiveCAD.NextSelected(lHandle)
