@@ -18,8 +18,8 @@ Module modGradeCALRAFENStyles
     Dim sSql As String = Nothing
     ''' <summary>
     ''' Offsets for the first, second and third defining point of an entity, already divided by
-    ''' udtGlobal.dUnits. They are module-level, so a lookup that returns no rows leaves the
-    ''' previous entity's values in place.
+    ''' udtGlobal.dUnits. They are module-level and cleared before each lookup, so a lookup that
+    ''' returns no rows gives zero offsets.
     ''' </summary>
     Dim XCoor1(20) As Double
     Dim YCoor1(20) As Double
@@ -65,6 +65,8 @@ Module modGradeCALRAFENStyles
         ' RuleNum is an Integer, so only digits are joined into the query text below; the chart
         ' name goes in as a parameter.
         RuleNum = gActiveCAD.GetXData(EHandle, 1)
+        Array.Clear(XCoor1, 0, XCoor1.Length)
+        Array.Clear(YCoor1, 0, YCoor1.Length)
 
         Try
 
@@ -119,6 +121,8 @@ Module modGradeCALRAFENStyles
         Dim MD As New DataTable()
 
         RuleNum = gActiveCAD.GetXData(EHandle, 2)
+        Array.Clear(XCoor2, 0, XCoor2.Length)
+        Array.Clear(YCoor2, 0, YCoor2.Length)
 
         Try
 
@@ -168,6 +172,8 @@ Module modGradeCALRAFENStyles
         Dim MD As New DataTable()
 
         RuleNum = gActiveCAD.GetXData(EHandle, 3)
+        Array.Clear(XCoor3, 0, XCoor3.Length)
+        Array.Clear(YCoor3, 0, YCoor3.Length)
 
         Try
 
