@@ -45,6 +45,7 @@ Module modPhotos
                 ResizeImage(sFileName, destFolder, destFileName, iNewWidth, iNewHeight)
 
             End If
+            bmp.Dispose()
 
         Catch myException As Exception
 
@@ -85,6 +86,7 @@ Module modPhotos
                 ResizeImage(sFileName, destFolder, destFileName, iNewWidth, iNewHeight)
 
             End If
+            bmp.Dispose()
 
         Catch myException As Exception
 
@@ -116,27 +118,36 @@ Module modPhotos
                     ' When FileInUse returns True the save is skipped without an error. This is
                     ' the same in every branch below.
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Jpeg)
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Jpeg)
+                        End Using
                     End If
 
                 ElseIf fName.EndsWith(".gif") Then
 
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Gif)
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Gif)
+                        End Using
                     End If
 
                 ElseIf fName.EndsWith(".bmp") Then
 
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Bmp)
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Bmp)
+                        End Using
                     End If
 
                 ElseIf fName.EndsWith(".png") Then
                     If Not FileInUse(fName) Then
-                        newImage.ResizePhoto(iSourceImage, New Size(x, y)).Save(fName, ImageFormat.Png)
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Png)
+                        End Using
                     End If
 
                 End If
+                iSourceImage.Dispose()
 
             End If
 
@@ -163,22 +174,23 @@ Module modPhotos
             Dim sLibImageFileName As String = sImagesFolder & sImage
             If File.Exists(sLibImageFileName) Then
 
-                Dim conn As SqlCeConnection = New SqlCeConnection(gsLibStylesData)
+                Using conn As SqlCeConnection = New SqlCeConnection(gsLibStylesData)
 
-                Dim command As SqlCeCommand
-                ' A column name cannot be a parameter, so sField goes into the SQL text and must
-                ' name an existing column of Charts.
-                command = New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", conn)
+                    Dim command As SqlCeCommand
+                    ' A column name cannot be a parameter, so sField goes into the SQL text and must
+                    ' name an existing column of Charts.
+                    command = New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", conn)
 
-                ' The Value assignment replaces the argument given to AddWithValue, so the
-                ' parameter carries the file's bytes.
-                command.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = System.IO.File.ReadAllBytes(sLibImageFileName)
-                ' A Nothing chart name is sent as an empty string.
-                command.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName(0), ""))
+                    ' The Value assignment replaces the argument given to AddWithValue, so the
+                    ' parameter carries the file's bytes.
+                    command.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = System.IO.File.ReadAllBytes(sLibImageFileName)
+                    ' A Nothing chart name is sent as an empty string.
+                    command.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName(0), ""))
 
-                conn.Open()
-                command.ExecuteNonQuery()
-                conn.Close()
+                    conn.Open()
+                    command.ExecuteNonQuery()
+                    conn.Close()
+                End Using
 
             End If
 
@@ -199,17 +211,18 @@ Module modPhotos
 
         Try
 
-            Dim conn As SqlCeConnection = New SqlCeConnection(gsLibStylesData)
+            Using conn As SqlCeConnection = New SqlCeConnection(gsLibStylesData)
 
-            Dim command As SqlCeCommand
-            command = New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", conn)
+                Dim command As SqlCeCommand
+                command = New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", conn)
 
-            command.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = DBNull.Value
-            command.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName(0), ""))
+                command.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = DBNull.Value
+                command.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName(0), ""))
 
-            conn.Open()
-            command.ExecuteNonQuery()
-            conn.Close()
+                conn.Open()
+                command.ExecuteNonQuery()
+                conn.Close()
+            End Using
 
         Catch myException As SqlCeException
 
