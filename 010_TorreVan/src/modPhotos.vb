@@ -59,6 +59,7 @@ Module modPhotos
                 resizeImage(sFileName, destFolder, destFileName, width, height)
 
             End If
+            bmp.Dispose()
 
         Catch ex As Exception
 
@@ -86,33 +87,38 @@ Module modPhotos
                 If fName.EndsWith(".jpg") Or fName.EndsWith(".jpeg") Or fName.EndsWith(".JPG") Or fName.EndsWith(".JPEG") Then
 
                     ' When FileInUse reports the target in use, the resized copy is not saved.
-                    If FileInUse(fName) = False Then _
-                        newImage.ResizePhoto(iSourceImage,
-                           New Size(x, y)).
-                           Save(fName, ImageFormat.Jpeg)
+                    If FileInUse(fName) = False Then
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Jpeg)
+                        End Using
+                    End If
 
                 ElseIf fName.EndsWith(".gif") Then
 
-                    If FileInUse(fName) = False Then _
-                        newImage.ResizePhoto(iSourceImage,
-                           New Size(x, y)).
-                           Save(fName, ImageFormat.Gif)
+                    If FileInUse(fName) = False Then
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Gif)
+                        End Using
+                    End If
 
                 ElseIf fName.EndsWith(".bmp") Then
 
-                    If FileInUse(fName) = False Then _
-                        newImage.ResizePhoto(iSourceImage,
-                           New Size(x, y)).
-                           Save(fName, ImageFormat.Bmp)
+                    If FileInUse(fName) = False Then
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Bmp)
+                        End Using
+                    End If
 
                 ElseIf fName.EndsWith(".png") Then
 
-                    If FileInUse(fName) = False Then _
-                        newImage.ResizePhoto(iSourceImage,
-                           New Size(x, y)).
-                           Save(fName, ImageFormat.Png)
+                    If FileInUse(fName) = False Then
+                        Using resized As Bitmap = newImage.ResizePhoto(iSourceImage, New Size(x, y))
+                            resized.Save(fName, ImageFormat.Png)
+                        End Using
+                    End If
 
                 End If
+                iSourceImage.Dispose()
 
             End If
 
@@ -140,20 +146,21 @@ Module modPhotos
                 Exit Sub      ' bail if image doesn't exist
             End If
 
-            Dim cn As New SqlCeConnection(gsStylesData)
-            ' sField is spliced into the SQL text because a parameter cannot name a column, so it
-            ' must be an existing column of Charts.
-            Dim cm As New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", cn)
+            Using cn As New SqlCeConnection(gsStylesData)
+                ' sField is spliced into the SQL text because a parameter cannot name a column, so it
+                ' must be an existing column of Charts.
+                Dim cm As New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", cn)
 
-            ' Only SqlCeException is caught below, so an error reading the file propagates to the
-            ' caller.
-            Dim data As Byte() = IO.File.ReadAllBytes(sFile)
-            cm.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = data
-            cm.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+                ' Only SqlCeException is caught below, so an error reading the file propagates to the
+                ' caller.
+                Dim data As Byte() = IO.File.ReadAllBytes(sFile)
+                cm.Parameters.AddWithValue("@Image1Data", DbType.Binary).Value = data
+                cm.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
 
-            cn.Open()
-            cm.ExecuteNonQuery()
-            cn.Close()
+                cn.Open()
+                cm.ExecuteNonQuery()
+                cn.Close()
+            End Using
 
         Catch ex As SqlCeException
 
@@ -172,17 +179,20 @@ Module modPhotos
 
         Try
 
-            Dim cn As New SqlCeConnection(gsStylesData)
-            Dim cm As New SqlCeCommand("SELECT " & sField & " FROM Charts WHERE ChartName = @ChartName", cn)
-            cm.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
+            Using cn As New SqlCeConnection(gsStylesData)
+                Dim cm As New SqlCeCommand("SELECT " & sField & " FROM Charts WHERE ChartName = @ChartName", cn)
+                cm.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
 
-            cn.Open()
-            Dim data As Byte() = cm.ExecuteScalar()
-            cn.Close()
+                cn.Open()
+                Dim data As Byte() = cm.ExecuteScalar()
+                cn.Close()
 
-            Using ms As New MemoryStream(data)
-                picMeasPhoto(iImage).Image = Image.FromStream(ms)
-                picMeasPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
+                Using ms As New MemoryStream(data)
+                    Using img As Image = Image.FromStream(ms)
+                        picMeasPhoto(iImage).Image = New Bitmap(img)
+                    End Using
+                    picMeasPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
+                End Using
             End Using
 
         Catch ex As SqlCeException
