@@ -144,6 +144,34 @@ Public Class RuleTableTests
     End Sub
 
     ''' <summary>
+    ''' DELTA lines whose last value has no separator after it are read whole: Save makes the
+    ''' table with the file's rules, the last size included.
+    ''' </summary>
+    <Fact>
+    Public Sub ImportReadsRuleLinesWithoutTrailingSeparator()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        StartTests.ShowMain()
+        Dim sFile As String = Path.Combine(gsSystemPath, "Import3.rul")
+        File.WriteAllLines(sFile, {"VERSION: D 6673-04", "AUTHOR: STUDIO", "CREATION DATE: 14-12-2026", "CREATION TIME: 12:00",
+            "UNITS: ENGLISH", "UNIT FORMAT: 16", "GRADE RULE TABLE: Import3", "SAMPLE SIZE: 10", "NUMBER OF SIZES: 3",
+            "SIZE LIST: 8 10 12", "RULE: DELTA 1,-4,0,4", "RULE: DELTA 1,-1,0,1"})
+        Dim frm As frmCreateCALRAFENTable = Forms.frmCreateCALRAFENTable
+        frm.Show()
+        StartTests.OnDialog = Sub(f)
+                                  f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
+                                  CType(f.AcceptButton, Button).PerformClick()
+                              End Sub
+        frm.btnImport.PerformClick()
+        frm.btnSave.PerformClick()
+
+        Assert.Equal(4.0, CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_12] FROM [Import3] WHERE Rules = 1 AND XY = 'X'")))
+        Assert.Equal(1.0, CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_12] FROM [Import3] WHERE Rules = 1 AND XY = 'Y'")))
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Each size step adds its own band: with 6 to 8 at 2, 8 to 10 at 3, 10 to 12 at 2 and 12 to
     ''' 14 at 4 (base 10), size 6 moves the 3 band plus the 2 band, not twice the 3 band.
     ''' </summary>
