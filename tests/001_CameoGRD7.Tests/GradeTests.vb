@@ -157,6 +157,51 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
+    ''' A line whose rule is no longer in the table is graded by no rule: each size's copy of
+    ''' the piece's right edge stays where it is, and does not move by the bottom edge's rule.
+    ''' </summary>
+    <Fact>
+    Public Sub LineWithRuleMissingFromTableIsNotMoved()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        StartTests.ShowMain()
+        AttachRules(1, "ST123").Dispose()
+        Dim sRules As String = Path.Combine(gsSystemPath, "Styles", "Patterns", "Rules", "Women", "ST123.rul")
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.LoadLAS(sRules)
+        Dim h As Integer = 0
+        Dim x0, y0, x1, y1 As Double
+        Dim bOK As Boolean = cad.First(h)
+        Do While bOK
+            cad.GetPoint(h, 0, x0, y0)
+            cad.GetPoint(h, 1, x1, y1)
+            If cad.GetKind(h) = 1 AndAlso x0 = 10 AndAlso x1 = 10 Then
+                cad.SetXData(h, 1, 99)
+                cad.SetXData(h, 2, 99)
+            End If
+            bOK = cad.Next(h)
+        Loop
+        cad.SaveLAS(sRules)
+        cad.Dispose()
+
+        Dim st As frmGradeStyle = OpenGradeStyle("ST123")
+        st.btnGrade.PerformClick()
+        Dim iUnmoved(2) As Integer
+        bOK = st.CAD1.First(h)
+        Do While bOK
+            Dim iSize As Integer = st.CAD1.GetXData(h, 4) - 50
+            st.CAD1.GetPoint(h, 0, x0, y0)
+            st.CAD1.GetPoint(h, 1, x1, y1)
+            If iSize >= 0 And iSize <= 2 And st.CAD1.GetKind(h) = 1 AndAlso x0 = 10 AndAlso x1 = 10 AndAlso y0 = 0 AndAlso y1 = 20 Then iUnmoved(iSize) += 1
+            bOK = st.CAD1.Next(h)
+        Loop
+        Assert.Equal({1, 1, 1}, iUnmoved)
+        StartTests.AssertNoErrors()
+        st.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Grade Rule Table tab: Copy Rule on one row, Reverse Signs on another, then Paste Rule pastes the copied row.
     ''' </summary>
     <Fact>
