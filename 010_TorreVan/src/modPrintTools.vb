@@ -8,8 +8,7 @@ Module modPrintTools
     Private iResponse As Integer = 0
     
     ''' <summary>
-    ''' Mirrors each selected kind 14 symbol left to right by toggling its X scale: -1 becomes 1 and
-    ''' any other value becomes -1.
+    ''' Mirrors each selected kind 14 symbol left to right by swapping the sign of its X scale.
     ''' </summary>
     Friend Sub FlipHorizontalForPrint()
         Dim nKind As Long = -1
@@ -35,7 +34,7 @@ Module modPrintTools
                     If ptScale.X = -1 Then
                         ptScale.X = 1
                     Else
-                        ptScale.X = -1
+                        ptScale.X = -ptScale.X
                     End If
                     SetSymbolScaleBP(lID, ptScale)
                 End If
@@ -79,7 +78,7 @@ Module modPrintTools
                     If ptScale.Y = -1 Then
                         ptScale.Y = 1
                     Else
-                        ptScale.Y = -1
+                        ptScale.Y = -ptScale.Y
                     End If
                     SetSymbolScaleBP(lID, ptScale)
                 End If

@@ -880,13 +880,12 @@ Module modSymbolTools
                 ' Only entities whose kind is 14 are changed; other selected entities are skipped.
                 If lCurrType = 14 Then
                     bRet = gActiveCAD.GetSymScale(glCEHandle, dpScale.X, dpScale.Y)
-                    ' Only an exact -1 becomes 1. Any other X scale, including one set by
-                    ' ScaleSymbols such as 1.1, becomes -1, so the flip drops the magnitude. The Y
-                    ' scale is written back as it was read.
+                    ' The X scale changes sign and keeps its magnitude, so one set by ScaleSymbols
+                    ' such as 1.1 becomes -1.1. The Y scale is written back as it was read.
                     If dpScale.X = -1 Then
                         dpScale.X = 1
                     Else
-                        dpScale.X = -1
+                        dpScale.X = -dpScale.X
                     End If
                     Call SetSymbolScaleBP(glCEHandle, dpScale)
                 End If
@@ -923,7 +922,7 @@ Module modSymbolTools
                     If dpScale.Y = -1 Then
                         dpScale.Y = 1
                     Else
-                        dpScale.Y = -1
+                        dpScale.Y = -dpScale.Y
                     End If
                     Call SetSymbolScaleBP(glCEHandle, dpScale)
                 End If
