@@ -39,12 +39,12 @@ Module modEditorSymbolTools
                 If (iKind = P_SYM) Then
                     bReturn = gActiveCAD.GetSymScale(pEHandle, dp.X, dp.Y)
 
-                    ' Only -1 turns back into 1. Every other X scale, such as 2 or 0.5, becomes
-                    ' -1, and the Y scale is written back as read.
+                    ' The X scale changes sign, so 2 becomes -2, and the Y scale is written back
+                    ' as read.
                     If dp.X = -1 Then
                         dp.X = 1
                     Else
-                        dp.X = -1
+                        dp.X = -dp.X
                     End If
 
                     SetSymbolScaleBP(pEHandle, dp)
@@ -90,7 +90,7 @@ Module modEditorSymbolTools
                     If dp.Y = -1 Then
                         dp.Y = 1
                     Else
-                        dp.Y = -1
+                        dp.Y = -dp.Y
                     End If
 
                     SetSymbolScaleBP(pEHandle, dp)
