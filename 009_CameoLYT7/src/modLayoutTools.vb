@@ -69,9 +69,8 @@ Module modLayoutTools
     End Sub
 
     ''' <summary>
-    ''' Mirrors each selected kind-14 symbol top to bottom by toggling its Y scale between -1 and 1
-    ''' and resetting X to 1. Any Y scale other than -1 becomes -1, so a Y of 0.9 ends as -1, not
-    ''' -0.9.
+    ''' Mirrors each selected kind-14 symbol top to bottom by swapping the sign of its Y scale, so a
+    ''' Y of 0.9 ends as -0.9, and resetting X to 1.
     ''' </summary>
     Friend Sub FlipVertical()
         Dim iKind As Long = -1
@@ -87,7 +86,7 @@ Module modLayoutTools
 
                 If (iKind = 14) Then
                     bRetVal = gActiveCAD.GetSymScale(lEHandle, dpScale.X, dpScale.Y)
-                    If dpScale.Y = -1 Then dpScale.Y = 1 Else dpScale.Y = -1
+                    dpScale.Y = -dpScale.Y
                     dpScale.X = 1
                     SetSymbolScaleBP(lEHandle, dpScale)
                 End If
@@ -103,8 +102,8 @@ Module modLayoutTools
     End Sub
 
     ''' <summary>
-    ''' Mirrors each selected kind-14 symbol left to right by toggling its X scale between -1 and 1
-    ''' and resetting Y to 1. Any X other than -1 becomes -1.
+    ''' Mirrors each selected kind-14 symbol left to right by swapping the sign of its X scale and
+    ''' resetting Y to 1.
     ''' </summary>
     Friend Sub FlipHorizontal()
         Dim iKind As Long = -1
@@ -120,7 +119,7 @@ Module modLayoutTools
                 iKind = gActiveCAD.GetKind(lEHandle)
                 If (iKind = 14) Then
                     bRetVal = gActiveCAD.GetSymScale(lEHandle, dpScale.X, dpScale.Y)
-                    If dpScale.X = -1 Then dpScale.X = 1 Else dpScale.X = -1
+                    dpScale.X = -dpScale.X
                     dpScale.Y = 1
                     SetSymbolScaleBP(lEHandle, dpScale)
                 End If
