@@ -216,6 +216,30 @@ Public Class RuleTableTests
     End Sub
 
     ''' <summary>
+    ''' Renumber on a table whose rules run from the highest number down: the first pair's new
+    ''' number 0 is still the last pair's old number, and each pair keeps a number of its own.
+    ''' </summary>
+    <Fact>
+    Public Sub RenumberKeepsPairsApartWhenNumbersRunDown()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        AddSizeRange()
+        Dim frm = CreateTable("DownRules", "Skirt")
+        SizeRangeTests.Scalar(gsGradingData, "UPDATE [DownRules] SET Rules = (SELECT MAX(Rules) FROM [DownRules]) - Rules")
+        Dim nRows As Long = CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(*) FROM [DownRules]"))
+        Assert.True(nRows > 2)
+
+        modGlobals.intMsgReturn = 2
+        frm.btnRenumber.PerformClick()
+
+        Assert.Equal(nRows \ 2, CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(DISTINCT Rules) FROM [DownRules]")))
+        Assert.Equal(nRows \ 2 - 1, CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT MAX(Rules) FROM [DownRules]")))
+        Assert.Equal("Zero", CStr(SizeRangeTests.Scalar(gsGradingData, "SELECT Description FROM [DownRules] WHERE Rules = 0 AND XY = 'X'")))
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' A size range whose last two sizes are both named 10 gives two Size_10 columns, so the rule
     ''' table can't be made: Save then leaves no RuleTables entry for it and seeds no template rules.
     ''' </summary>
