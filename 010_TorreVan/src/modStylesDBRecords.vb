@@ -135,6 +135,7 @@ Module modStylesDBRecords
 
 			For Each DR In DT.Rows
 				DR = DT.Rows(iRow)
+				sPieceTypes = ""
 
 				If CBool(DR.Item("StyleActive")) And CBool(DR.Item("PatternSheet")) Then
 					If udtShow.ShowView = 1 Then
@@ -152,8 +153,8 @@ Module modStylesDBRecords
 											bStyleExist = False
 											' In this both-ways mode a row with a null TagsDone or
 											' NumPieces is still listed, with the not-done icon;
-											' the single-mode branches below skip such rows
-											' entirely.
+											' the done-only branch below skips such rows, and the
+											' not-done branch lists a null TagsDone as not done.
 											If Not IsDBNull(DR.Item("TagsDone")) And Not IsDBNull(DR.Item("NumPieces")) Then
 												If CInt(DR.Item("TagsDone")) = CInt(DR.Item("NumPieces")) Then
 													bStyleExist = True
@@ -199,11 +200,11 @@ Module modStylesDBRecords
 									If DR.Item("Season").ToString = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
 										If DR.Item("GarmentType").ToString = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
 											bStyleExist = True
-											If Not IsDBNull(DR.Item("TagsDone")) And Not IsDBNull(DR.Item("NumPieces")) Then
-												' Only a tag count below NumPieces counts as not
-												' done; a count above it keeps bStyleExist True, so
-												' the row is left out of this not-done list.
-												If CInt(DR.Item("TagsDone")) < CInt(DR.Item("NumPieces")) Then
+											If Not IsDBNull(DR.Item("NumPieces")) Then
+												' Only no tag count or one below NumPieces counts as
+												' not done; a count above it keeps bStyleExist True,
+												' so the row is left out of this not-done list.
+												If IsDBNull(DR.Item("TagsDone")) OrElse CInt(DR.Item("TagsDone")) < CInt(DR.Item("NumPieces")) Then
 													bStyleExist = False
 												End If
 												If Not IsDBNull(DR.Item("PieceTypes")) Then sPieceTypes = DR.Item("PieceTypes").ToString
@@ -262,8 +263,8 @@ Module modStylesDBRecords
 								If DR.Item("Season").ToString = udtShow.ShowSeason Or udtShow.ShowSeason = "All" Then
 									If DR.Item("GarmentType").ToString = udtShow.ShowGarmentType Or udtShow.ShowGarmentType = "All" Then
 										bStyleExist = True
-										If Not IsDBNull(DR.Item("TagsDone")) And Not IsDBNull(DR.Item("NumPieces")) Then
-											If CInt(DR.Item("TagsDone")) < CInt(DR.Item("NumPieces")) Then
+										If Not IsDBNull(DR.Item("NumPieces")) Then
+											If IsDBNull(DR.Item("TagsDone")) OrElse CInt(DR.Item("TagsDone")) < CInt(DR.Item("NumPieces")) Then
 												bStyleExist = False
 											End If
 											If Not IsDBNull(DR.Item("PieceTypes")) Then sPieceTypes = DR.Item("PieceTypes").ToString
