@@ -73,6 +73,40 @@ Public Class MGRTableTests
     End Sub
 
     ''' <summary>
+    ''' Copy of a size table whose first row was deleted: every row left is copied once, in order.
+    ''' </summary>
+    <Fact>
+    Public Sub CopyTakesEveryRowAfterADeletedOne()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        RuleTableTests.AddSizeRange()
+        AddBaseChart()
+        StartTests.ShowMain()
+        Dim frm As frmCreateMGRTable = Global.CameoGRD7.My.MyProject.Forms.frmCreateMGRTable
+        frm.Show()
+        frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("Misses")
+        frm.cboBaseChart.SelectedIndex = frm.cboBaseChart.Properties.Items.IndexOf("Base10")
+        frm.txtTableName.Text = "GapMGR"
+        modGlobals.intMsgReturn = 2
+        frm.btnSave.PerformClick()
+        Dim sConn As String = modGlobals.gsGradingData
+        SizeRangeTests.Scalar(sConn, "DELETE FROM [GapMGR] WHERE ID = 1")
+
+        frm.txtTableName.Text = "GapMGR"
+        StartTests.OnDialog = Sub(f)
+                                  Dim inp As frmInput = CType(f, frmInput)
+                                  inp.txtInput.Text = "CopyMGR"
+                                  inp.btnSelect.PerformClick()
+                              End Sub
+        frm.btnCopy.PerformClick()
+
+        Dim sOld As String = "SELECT GROUP_CONCAT(Measurement || ':' || [Size_8] || ':' || [Size_12], '|') FROM (SELECT * FROM [{0}] ORDER BY ID)"
+        Assert.Equal(CStr(SizeRangeTests.Scalar(sConn, String.Format(sOld, "GapMGR"))), CStr(SizeRangeTests.Scalar(sConn, String.Format(sOld, "CopyMGR"))))
+        StartTests.AssertNoErrors()
+        frm.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' A range whose base is its third size: the 'to' label that shows the base size is marked.
     ''' </summary>
     <Fact>
