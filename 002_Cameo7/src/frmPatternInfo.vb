@@ -533,7 +533,7 @@ Public Class frmPatternInfo
 
     Private Sub SavePatternSheet()
         Dim sNewFilePath As String = ""
-        Dim bResult As Boolean = False
+        Dim bResult As Boolean = True
         Dim lImageHeight As Long = 0
         Dim lImageWidth As Long = 0
 
@@ -564,14 +564,19 @@ Public Class frmPatternInfo
                 udtGlobal.ModuleType = 2
                 GetPatternFilePath()
                 sNewFilePath = gsFilePath & udtStyle.StyleNum & gsFileExt
-                gActiveCAD.SaveLAS(sNewFilePath)
+                bResult = gActiveCAD.SaveLAS(sNewFilePath)
                 EraseRulesLayer()
             End If
             udtGlobal.ModuleType = 1
             ' gsFilePath is read again after GetPatternFilePath, once ModuleType is back at 1.
             GetPatternFilePath()
             sNewFilePath = gsFilePath & udtStyle.StyleNum & gsFileExt
-            gActiveCAD.SaveLAS(sNewFilePath)
+            If Not (gActiveCAD.SaveLAS(sNewFilePath) And bResult) Then
+                sMsg = "Unable to save the pattern file."
+                iResponse = CustomBox(sMsg, 1)
+                iSaveDataFlag = 0
+                Exit Sub
+            End If
             GetReportsFilePath("Patterns", sReportPath, sImagePath)
             ' The preview is named after the style, so style 1234 becomes 1234_Pattern.png in the
             ' reports image folder.
