@@ -70,6 +70,7 @@ Partial Public Class frmMeasure
             If (udtMeas.ChartName(0) <> vbNullString) Then
                 If (CheckforMeasurementRecord() = True) Then
                     Call OpenMeasurementChart()
+                    chkChartActive.Checked = udtMeas.ChartActive
                     Call OpenOptionalMeasurementChart()
 
                     bChartSaved = True
@@ -403,6 +404,7 @@ Partial Public Class frmMeasure
         If (lstCharts.SelectedItems.Count = 1) Then
             udtMeas.ChartName(0) = lstCharts.SelectedItems(0).ToString
             Call OpenMeasurementChart()
+            chkChartActive.Checked = udtMeas.ChartActive
             Call OpenOptionalMeasurementChart()
 
             If (udtGlobal.MeasLabelDefaults) Then
