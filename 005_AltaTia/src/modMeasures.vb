@@ -118,6 +118,7 @@ Module modMeasures
 
                 frmMeasure.txtChartName.Text = .ChartName
                 frmMeasure.rtfNotes.Text = .Notes
+                frmMeasure.chkChartActive.Checked = .ChartActive
 
                 ' An empty date, or one that cannot be parsed, is replaced on screen by today's
                 ' date, but udtMeas.DateEntered is not changed.
