@@ -67,6 +67,7 @@ Partial Public Class frmMeasure
             If (udtMeas.ChartName <> vbNullString) Then
                 If (CheckforMeasurementRecord() = True) Then
                     Call OpenMeasurementChart()
+                    chkChartActive.Checked = udtMeas.ChartActive
                     Call OpenOptionalMeasurementChart()
 
                     bChartSaved = True
@@ -401,6 +402,7 @@ Partial Public Class frmMeasure
         If (lstCharts.SelectedItems.Count = 1) Then
             udtMeas.ChartName = lstCharts.SelectedItems(0).ToString
             Call OpenMeasurementChart()
+            chkChartActive.Checked = udtMeas.ChartActive
             Call OpenOptionalMeasurementChart()
 
             If (udtGlobal.MeasLabelDefaults) Then
