@@ -495,6 +495,7 @@ Public Class frmSewingSpecSheet
 
                 'save grid and set public variable
                 SaveGrid()
+                If bSaveGrid = False Then Exit Sub
 
             End If
 

@@ -412,6 +412,7 @@ Public Class frmSpecSheet
             iResponse = CustomBox(sMsg, 2)
             If iResponse = 2 Then
                 SaveGrid()
+                If Not bSaveSucceeded Then Exit Sub
             End If
         End If
         ' After Dispose, the lines below use only global state and other forms.
