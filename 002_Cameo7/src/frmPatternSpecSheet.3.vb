@@ -555,11 +555,7 @@ Partial Public Class frmPatternSpecSheet
     Private Sub btnSave_ItemClick(sender As Object, e As EventArgs) Handles btnSave.ItemClick
 
         Try
-            ' Empty notes are not copied, so clearing the notes box keeps the comments already
-            ' stored on the sheet.
-            If rtfNotes.Text <> "" Then
-                udtPatternSpecSheet.Comments = rtfNotes.Text
-            End If
+            udtPatternSpecSheet.Comments = rtfNotes.Text
 
             udtPatternSpecSheet.DateCreated = txtDateCreated.Text.ToString
 

@@ -482,11 +482,8 @@ Public Class frmSpecSheet
         ' Pending window messages are processed before the text boxes and grid are read.
         bSaveSucceeded = False
         Windows.Forms.Application.DoEvents()
-        ' Blank notes or a blank date never overwrite the stored values. Clearing the box keeps
-        ' the old text.
-        If txtNotes.Text <> "" Then
-            udtSpecSheet.Comments = Trim(txtNotes.Text)
-        End If
+        ' A blank date never overwrites the stored value. Clearing the box keeps the old date.
+        udtSpecSheet.Comments = Trim(txtNotes.Text)
         If txtDateCreated.Text <> "" Then
             udtSpecSheet.DateCreated = txtDateCreated.Text
         End If
