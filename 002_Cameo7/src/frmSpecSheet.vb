@@ -346,8 +346,10 @@ Public Class frmSpecSheet
 
     Private Sub gridView1_InitNewRow(sender As Object, e As InitNewRowEventArgs) Handles GridView1.InitNewRow
         Try
-            ' The ID column is filled from the view's row count when the new row starts.
-            GridView1.SetRowCellValue(e.RowHandle, "ID", Me.GridView1.RowCount)
+            ' The ID column is filled from the highest ID in the table, or from the view's row
+            ' count when the table is empty, when the new row starts.
+            Dim oMaxID As Object = SourceDataSet.Tables(0).Compute("MAX(ID)", "")
+            GridView1.SetRowCellValue(e.RowHandle, "ID", If(IsDBNull(oMaxID), Me.GridView1.RowCount, CInt(oMaxID) + 1))
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try
