@@ -60,6 +60,11 @@ Partial Public Class frmPatternSpecSheet
                 sComments = txtTrimComments.Text
             End If
 
+            If udtPatternSpecSheet.TrimCount > UBound(udtPatternSpecSheet.TrimName) Then
+                sMsg = "No more trims can be added to this sheet."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
+            End If
 
             itmX = New ListViewItem
             itmX.Text = sTrimName
