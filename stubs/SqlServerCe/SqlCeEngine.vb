@@ -6,6 +6,7 @@ Imports Mono.Data.Sqlite
 Namespace System.Data.SqlServerCe
 
     Public Class SqlCeEngine
+        Implements IDisposable
 
         Private ReadOnly msConnectionString As String
 
@@ -45,6 +46,10 @@ Namespace System.Data.SqlServerCe
                     End Using
                 End If
             End Using
+        End Sub
+
+        ''' <summary>Each call above opens and closes its own connection, so there is nothing left to release.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
