@@ -116,8 +116,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoStyles.sdf;Password=" & sPassword & ";"
             If File.Exists(gsNewDBPath & "\Databases\CameoStyles.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -126,8 +127,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoGrading.sdf;Password=" & sPassword & ";"
             If File.Exists(gsNewDBPath & "\Databases\CameoGrading.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -136,8 +138,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoMaterials.sdf;"
             If File.Exists(gsNewDBPath & "\Databases\CameoMaterials.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -146,8 +149,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoMTF.sdf;Password=" & sPassword & ";"
             If File.Exists(gsNewDBPath & "\Databases\CameoMTF.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -156,8 +160,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoPhotos.sdf;"
             If File.Exists(gsNewDBPath & "\Databases\CameoPhotos.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -166,8 +171,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoSpecs.sdf;"
             If File.Exists(gsNewDBPath & "\Databases\CameoSpecs.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -176,8 +182,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoSpecTemplates.sdf;"
             If File.Exists(gsNewDBPath & "\Databases\CameoSpecTemplates.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -186,8 +193,9 @@ Module modUpgrade
         Try
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoLibStyles.sdf;Password=" & sPassword & ";"
             If File.Exists(gsNewDBPath & "\Databases\CameoLibStyles.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Upgrade(sSourceDB)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Upgrade(sSourceDB)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -203,9 +211,10 @@ Module modUpgrade
             
             sSourceDB = "Data Source=" & gsNewDBPath & "\Databases\CameoGrading.sdf;Password=" & oldPWD & ";"
             If File.Exists(gsNewDBPath & "\Databases\CameoGrading.sdf") Then
-                Dim engine As New SqlCeEngine(sSourceDB)
-                engine.Compact(Nothing)
-                engine.Compact("Data Source=; Password=" & newPWD)
+                Using engine As New SqlCeEngine(sSourceDB)
+                    engine.Compact(Nothing)
+                    engine.Compact("Data Source=; Password=" & newPWD)
+                End Using
             End If
         Catch ex As Exception
             Dim sProcName As String = sSourceDB & " " & System.Reflection.MethodBase.GetCurrentMethod().Name
