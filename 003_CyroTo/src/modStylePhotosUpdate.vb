@@ -78,8 +78,7 @@ Module modStylePhotosUpdate
     ''' <summary>
     ''' For each StyleOptions row in the source database, copies the style into udtLibStyle. For
     ''' each view whose file is in sourceFolder, it makes sure a StylePhotos row exists and stores
-    ''' the image bytes in it. An exception that is not a SqlCeException, such as a file read error,
-    ''' ends the loop for all remaining rows.
+    ''' the image bytes in it.
     ''' </summary>
     Private Sub LoadStylePhotosRecord(ByVal sSourceDB As String)
         Using negCn As SqlCeConnection = New SqlCeConnection(sSourceDB)
@@ -103,15 +102,14 @@ Module modStylePhotosUpdate
                     ' row.
                     negRow = negDt.Rows(lRecCount)
 
-                    ' A DBNull column leaves udtLibStyle holding the value from the previous row.
-                    ' A style with a null view name can therefore reuse the last style's file
-                    ' name.
-                    If Not DBNull.Value.Equals(negRow.Item("StyleName")) Then udtLibStyle.StyleName = CStr(negRow.Item("StyleName")) ' This should be set before StylePhotos
-                    If Not DBNull.Value.Equals(negRow.Item("GarmentType")) Then udtLibStyle.GarmentType = CInt(negRow.Item("GarmentType"))
-                    If Not DBNull.Value.Equals(negRow.Item("ProgramFlag")) Then udtLibStyle.ProgramFlag = CInt(negRow.Item("ProgramFlag"))
-                    If Not DBNull.Value.Equals(negRow.Item("FrontView")) Then udtLibStyle.FrontView = CStr(negRow.Item("FrontView"))
-                    If Not DBNull.Value.Equals(negRow.Item("BackView")) Then udtLibStyle.BackView = CStr(negRow.Item("BackView"))
-                    If Not DBNull.Value.Equals(negRow.Item("SideView")) Then udtLibStyle.SideView = CStr(negRow.Item("SideView"))
+                    ' A DBNull column clears the value, so nothing from the previous row's
+                    ' name, key or view file carries over to this one.
+                    If Not DBNull.Value.Equals(negRow.Item("StyleName")) Then udtLibStyle.StyleName = CStr(negRow.Item("StyleName")) Else udtLibStyle.StyleName = Nothing ' This should be set before StylePhotos
+                    If Not DBNull.Value.Equals(negRow.Item("GarmentType")) Then udtLibStyle.GarmentType = CInt(negRow.Item("GarmentType")) Else udtLibStyle.GarmentType = Nothing
+                    If Not DBNull.Value.Equals(negRow.Item("ProgramFlag")) Then udtLibStyle.ProgramFlag = CInt(negRow.Item("ProgramFlag")) Else udtLibStyle.ProgramFlag = Nothing
+                    If Not DBNull.Value.Equals(negRow.Item("FrontView")) Then udtLibStyle.FrontView = CStr(negRow.Item("FrontView")) Else udtLibStyle.FrontView = ""
+                    If Not DBNull.Value.Equals(negRow.Item("BackView")) Then udtLibStyle.BackView = CStr(negRow.Item("BackView")) Else udtLibStyle.BackView = ""
+                    If Not DBNull.Value.Equals(negRow.Item("SideView")) Then udtLibStyle.SideView = CStr(negRow.Item("SideView")) Else udtLibStyle.SideView = ""
 
                     ' these must come from StyleOptions
                     If udtLibStyle.FrontView <> "" And IO.File.Exists(sourceFolder + udtLibStyle.FrontView) Then
@@ -214,8 +212,8 @@ Module modStylePhotosUpdate
 
     ''' <summary>
     ''' sField is concatenated into the SQL as a column name, so it must be one of the three fixed
-    ''' names passed by UpdateStylePhotos. Only SqlCeException is caught here, and IO errors go up
-    ''' to the caller.
+    ''' names passed by UpdateStylePhotos. Any error, a file read error included, is logged and
+    ''' the caller goes on with the next view.
     ''' </summary>
     Private Sub SaveStyleImageToDB(ByVal sourceFolder As String, ByVal sField As String, ByVal sImage As String)
 
@@ -226,24 +224,26 @@ Module modStylePhotosUpdate
             Dim sFilename As String = sourceFolder & sImage.ToUpper
             If IO.File.Exists(sFilename) Then
 
-                Dim cn As New SqlCeConnection(gsPhotosData)
-                Dim sql As New SqlCeCommand("UPDATE StylePhotos SET " & sField & " = @Image1Data " &
-                                            "WHERE StyleName = @StyleName " &
-                                            "AND GarmentType = @GarmentType " &
-                                            "AND ProgramFlag = @ProgramFlag", cn)
-                ' The value set here straight away replaces the one passed to AddWithValue. The
-                ' parameter name stays @Image1Data whichever column sField names.
-                sql.Parameters.AddWithValue("@Image1Data", System.Data.DbType.Binary).Value = IO.File.ReadAllBytes(sFilename)
-                sql.Parameters.AddWithValue("@StyleName", If(udtLibStyle.StyleName, ""))
-                sql.Parameters.AddWithValue("@GarmentType", udtLibStyle.GarmentType)
-                sql.Parameters.AddWithValue("@ProgramFlag", udtLibStyle.ProgramFlag)
-                cn.Open()
-                sql.ExecuteNonQuery()
-                cn.Close()
+                Using cn As New SqlCeConnection(gsPhotosData)
+                    Using sql As New SqlCeCommand("UPDATE StylePhotos SET " & sField & " = @Image1Data " &
+                                                "WHERE StyleName = @StyleName " &
+                                                "AND GarmentType = @GarmentType " &
+                                                "AND ProgramFlag = @ProgramFlag", cn)
+                        ' The value set here straight away replaces the one passed to AddWithValue. The
+                        ' parameter name stays @Image1Data whichever column sField names.
+                        sql.Parameters.AddWithValue("@Image1Data", System.Data.DbType.Binary).Value = IO.File.ReadAllBytes(sFilename)
+                        sql.Parameters.AddWithValue("@StyleName", If(udtLibStyle.StyleName, ""))
+                        sql.Parameters.AddWithValue("@GarmentType", udtLibStyle.GarmentType)
+                        sql.Parameters.AddWithValue("@ProgramFlag", udtLibStyle.ProgramFlag)
+                        cn.Open()
+                        sql.ExecuteNonQuery()
+                        cn.Close()
+                    End Using
+                End Using
 
             End If
 
-        Catch ex As SqlCeException
+        Catch ex As Exception
             Dim MethodName As String = MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(MethodName, ex)
 
