@@ -19,36 +19,36 @@ Module modLoadCharts
             myDataAdaptor.Fill(myTable)
 
             For Each myRow In myTable.Rows
-                If Not System.DBNull.Value.Equals(myRow("ChartName")) Then udtMeas.ChartName = myRow("ChartName")
-                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then udtGlobal.BodyType = myRow("BodyType")
-                If Not System.DBNull.Value.Equals(myRow("ChartType")) Then udtMeas.ChartType = myRow("ChartType")
-                If Not System.DBNull.Value.Equals(myRow("Chest")) Then udtMeas.ChestCir = myRow("Chest")
-                If Not System.DBNull.Value.Equals(myRow("Cb")) Then udtMeas.Cb = myRow("Cb")
-                If Not System.DBNull.Value.Equals(myRow("BWidth")) Then udtMeas.BWidth = myRow("BWidth")
-                If Not System.DBNull.Value.Equals(myRow("BSlope")) Then udtMeas.BSlope = myRow("BSlope")
-                If Not System.DBNull.Value.Equals(myRow("Neck")) Then udtMeas.NeckCir = myRow("Neck")
-                If Not System.DBNull.Value.Equals(myRow("Waist")) Then udtMeas.WaistCir = myRow("Waist")
-                If Not System.DBNull.Value.Equals(myRow("Hip")) Then udtMeas.HipCir = myRow("Hip")
-                If Not System.DBNull.Value.Equals(myRow("CrotchLength")) Then udtMeas.CrotchLength = myRow("CrotchLength")
-                If Not System.DBNull.Value.Equals(myRow("ShWrist")) Then udtMeas.ShWrist = myRow("ShWrist")
-                If Not System.DBNull.Value.Equals(myRow("Bicep")) Then udtMeas.Bicep = myRow("Bicep")
-                If Not System.DBNull.Value.Equals(myRow("Height")) Then udtMeas.Height = myRow("Height")
-                If Not System.DBNull.Value.Equals(myRow("BustDepth")) Then udtMeas.BustDepth = myRow("BustDepth")
-                If Not System.DBNull.Value.Equals(myRow("BustPt")) Then udtMeas.BustApex = myRow("BustPt")
-                If Not System.DBNull.Value.Equals(myRow("BraSize")) Then udtMeas.BraCupSize = myRow("BraSize")
-                If Not System.DBNull.Value.Equals(myRow("BraBustCir")) Then udtMeas.BraBustCir = myRow("BraBustCir")
-                If Not System.DBNull.Value.Equals(myRow("BraBustPt")) Then udtMeas.BraBustPt = myRow("BraBustPt")
-                If Not System.DBNull.Value.Equals(myRow("BustMound")) Then udtMeas.BustMound = myRow("BustMound")
-                If Not System.DBNull.Value.Equals(myRow("BustCurve")) Then udtMeas.BustCurve = myRow("BustCurve")
-                If Not System.DBNull.Value.Equals(myRow("BustRadius")) Then udtMeas.BustRadius = myRow("BustRadius")
-                If Not System.DBNull.Value.Equals(myRow("Age")) Then udtMeas.Age = myRow("Age")
-                If Not System.DBNull.Value.Equals(myRow("Units")) Then udtMeas.Units = myRow("Units")
-                If Not System.DBNull.Value.Equals(myRow("DateEntered")) Then udtMeas.DateEntered = myRow("DateEntered")
-                If Not System.DBNull.Value.Equals(myRow("ChartActive")) Then udtMeas.ChartActive = myRow("ChartActive")
-                If Not System.DBNull.Value.Equals(myRow("Photo1")) Then udtMeas.Photo1 = myRow("Photo1")
-                If Not System.DBNull.Value.Equals(myRow("Photo2")) Then udtMeas.Photo2 = myRow("Photo2")
-                If Not System.DBNull.Value.Equals(myRow("Photo3")) Then udtMeas.Photo3 = myRow("Photo3")
-                If Not System.DBNull.Value.Equals(myRow("Notes")) Then udtMeas.Notes = myRow("Notes")
+                If Not System.DBNull.Value.Equals(myRow("ChartName")) Then udtMeas.ChartName = myRow("ChartName") Else udtMeas.ChartName = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then udtGlobal.BodyType = myRow("BodyType") Else udtGlobal.BodyType = Nothing
+                If Not System.DBNull.Value.Equals(myRow("ChartType")) Then udtMeas.ChartType = myRow("ChartType") Else udtMeas.ChartType = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Chest")) Then udtMeas.ChestCir = myRow("Chest") Else udtMeas.ChestCir = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Cb")) Then udtMeas.Cb = myRow("Cb") Else udtMeas.Cb = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BWidth")) Then udtMeas.BWidth = myRow("BWidth") Else udtMeas.BWidth = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BSlope")) Then udtMeas.BSlope = myRow("BSlope") Else udtMeas.BSlope = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Neck")) Then udtMeas.NeckCir = myRow("Neck") Else udtMeas.NeckCir = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Waist")) Then udtMeas.WaistCir = myRow("Waist") Else udtMeas.WaistCir = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Hip")) Then udtMeas.HipCir = myRow("Hip") Else udtMeas.HipCir = Nothing
+                If Not System.DBNull.Value.Equals(myRow("CrotchLength")) Then udtMeas.CrotchLength = myRow("CrotchLength") Else udtMeas.CrotchLength = Nothing
+                If Not System.DBNull.Value.Equals(myRow("ShWrist")) Then udtMeas.ShWrist = myRow("ShWrist") Else udtMeas.ShWrist = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Bicep")) Then udtMeas.Bicep = myRow("Bicep") Else udtMeas.Bicep = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Height")) Then udtMeas.Height = myRow("Height") Else udtMeas.Height = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BustDepth")) Then udtMeas.BustDepth = myRow("BustDepth") Else udtMeas.BustDepth = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BustPt")) Then udtMeas.BustApex = myRow("BustPt") Else udtMeas.BustApex = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BraSize")) Then udtMeas.BraCupSize = myRow("BraSize") Else udtMeas.BraCupSize = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BraBustCir")) Then udtMeas.BraBustCir = myRow("BraBustCir") Else udtMeas.BraBustCir = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BraBustPt")) Then udtMeas.BraBustPt = myRow("BraBustPt") Else udtMeas.BraBustPt = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BustMound")) Then udtMeas.BustMound = myRow("BustMound") Else udtMeas.BustMound = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BustCurve")) Then udtMeas.BustCurve = myRow("BustCurve") Else udtMeas.BustCurve = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BustRadius")) Then udtMeas.BustRadius = myRow("BustRadius") Else udtMeas.BustRadius = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Age")) Then udtMeas.Age = myRow("Age") Else udtMeas.Age = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Units")) Then udtMeas.Units = myRow("Units") Else udtMeas.Units = Nothing
+                If Not System.DBNull.Value.Equals(myRow("DateEntered")) Then udtMeas.DateEntered = myRow("DateEntered") Else udtMeas.DateEntered = Nothing
+                If Not System.DBNull.Value.Equals(myRow("ChartActive")) Then udtMeas.ChartActive = myRow("ChartActive") Else udtMeas.ChartActive = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Photo1")) Then udtMeas.Photo1 = myRow("Photo1") Else udtMeas.Photo1 = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Photo2")) Then udtMeas.Photo2 = myRow("Photo2") Else udtMeas.Photo2 = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Photo3")) Then udtMeas.Photo3 = myRow("Photo3") Else udtMeas.Photo3 = Nothing
+                If Not System.DBNull.Value.Equals(myRow("Notes")) Then udtMeas.Notes = myRow("Notes") Else udtMeas.Notes = Nothing
 
                 If modSaveCharts.CheckforChartRecord = False Then modSaveCharts.SaveMeasurementChart()
             Next
