@@ -101,16 +101,16 @@ Module modLoadStyles
             myDataAdaptor.Fill(myTable)
 
             For Each myRow In myTable.Rows
-                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("StyleNum")
-                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("StyleNum") Else modStructures.udtStyle.StyleNum = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType") Else modStructures.udtGlobal.BodyType = Nothing
                 RowNum = 0
                 ' Do...Loop While runs the body before the test, so RowNum takes 0 to 11. That
                 ' covers twelve columns, Milestone0 to Milestone11, and each schedule array needs
                 ' an upper bound of at least 11.
                 Do
-                    ' A null column leaves that slot as it was, which may be the value from the
-                    ' previous schedule row.
-                    If Not System.DBNull.Value.Equals(myRow("Milestone" & RowNum)) Then modStructures.udtStyleSchedule.Milestone(RowNum) = myRow("Milestone" & RowNum)
+                    ' A null column clears that slot, so nothing carries over from the previous
+                    ' schedule row.
+                    If Not System.DBNull.Value.Equals(myRow("Milestone" & RowNum)) Then modStructures.udtStyleSchedule.Milestone(RowNum) = myRow("Milestone" & RowNum) Else modStructures.udtStyleSchedule.Milestone(RowNum) = Nothing
                     RowNum = RowNum + 1
                 Loop While RowNum <= 11
 
@@ -118,25 +118,25 @@ Module modLoadStyles
                 ' columns are read.
                 RowNum = 0
                 Do
-                    If Not System.DBNull.Value.Equals(myRow("Target" & RowNum)) Then modStructures.udtStyleSchedule.Target(RowNum) = myRow("Target" & RowNum)
+                    If Not System.DBNull.Value.Equals(myRow("Target" & RowNum)) Then modStructures.udtStyleSchedule.Target(RowNum) = myRow("Target" & RowNum) Else modStructures.udtStyleSchedule.Target(RowNum) = Nothing
                     RowNum = RowNum + 1
                 Loop While RowNum <= 11
 
                 RowNum = 0
                 Do
-                    If Not System.DBNull.Value.Equals(myRow("Actual" & RowNum)) Then modStructures.udtStyleSchedule.Actual(RowNum) = myRow("Actual" & RowNum)
+                    If Not System.DBNull.Value.Equals(myRow("Actual" & RowNum)) Then modStructures.udtStyleSchedule.Actual(RowNum) = myRow("Actual" & RowNum) Else modStructures.udtStyleSchedule.Actual(RowNum) = Nothing
                     RowNum = RowNum + 1
                 Loop While RowNum <= 11
 
                 RowNum = 0
                 Do
-                    If Not System.DBNull.Value.Equals(myRow("By" & RowNum)) Then modStructures.udtStyleSchedule.By(RowNum) = myRow("By" & RowNum)
+                    If Not System.DBNull.Value.Equals(myRow("By" & RowNum)) Then modStructures.udtStyleSchedule.By(RowNum) = myRow("By" & RowNum) Else modStructures.udtStyleSchedule.By(RowNum) = Nothing
                     RowNum = RowNum + 1
                 Loop While RowNum <= 11
 
                 RowNum = 0
                 Do
-                    If Not System.DBNull.Value.Equals(myRow("UseDate" & RowNum)) Then modStructures.udtStyleSchedule.UseDate(RowNum) = myRow("UseDate" & RowNum)
+                    If Not System.DBNull.Value.Equals(myRow("UseDate" & RowNum)) Then modStructures.udtStyleSchedule.UseDate(RowNum) = myRow("UseDate" & RowNum) Else modStructures.udtStyleSchedule.UseDate(RowNum) = Nothing
                     RowNum = RowNum + 1
                 Loop While RowNum <= 11
 
@@ -177,15 +177,15 @@ Module modLoadStyles
 
             For Each myRow In myTable.Rows
                 myRow = myTable.Rows.Item(RowNum)
-                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum")
-                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
-                If Not System.DBNull.Value.Equals(myRow("NumPieces")) Then modStructures.udtPatterns.NumPieces = myRow("NumPieces")
-                If Not System.DBNull.Value.Equals(myRow("TagsDone")) Then modStructures.udtPatterns.TagsDone = myRow("TagsDone")
-                If Not System.DBNull.Value.Equals(myRow("RulesDone")) Then modStructures.udtPatterns.RulesDone = myRow("RulesDone")
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum") Else modStructures.udtStyle.StyleNum = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType") Else modStructures.udtGlobal.BodyType = Nothing
+                If Not System.DBNull.Value.Equals(myRow("NumPieces")) Then modStructures.udtPatterns.NumPieces = myRow("NumPieces") Else modStructures.udtPatterns.NumPieces = Nothing
+                If Not System.DBNull.Value.Equals(myRow("TagsDone")) Then modStructures.udtPatterns.TagsDone = myRow("TagsDone") Else modStructures.udtPatterns.TagsDone = Nothing
+                If Not System.DBNull.Value.Equals(myRow("RulesDone")) Then modStructures.udtPatterns.RulesDone = myRow("RulesDone") Else modStructures.udtPatterns.RulesDone = Nothing
                 ' ToString stores the text form of the column, whatever its type.
-                If Not System.DBNull.Value.Equals(myRow("PieceNames")) Then modStructures.udtPatterns.sPieceNames = myRow("PieceNames").ToString
-                If Not System.DBNull.Value.Equals(myRow("PieceTypes")) Then modStructures.udtPatterns.sPieceTypes = myRow("PieceTypes").ToString
-                If Not System.DBNull.Value.Equals(myRow("BodySide")) Then modStructures.udtPatterns.sBodySide = myRow("BodySide")
+                If Not System.DBNull.Value.Equals(myRow("PieceNames")) Then modStructures.udtPatterns.sPieceNames = myRow("PieceNames").ToString Else modStructures.udtPatterns.sPieceNames = Nothing
+                If Not System.DBNull.Value.Equals(myRow("PieceTypes")) Then modStructures.udtPatterns.sPieceTypes = myRow("PieceTypes").ToString Else modStructures.udtPatterns.sPieceTypes = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BodySide")) Then modStructures.udtPatterns.sBodySide = myRow("BodySide") Else modStructures.udtPatterns.sBodySide = Nothing
 
                 ' Here the test is reversed. A row is written only when a pattern record already
                 ' exists, and rows without one are skipped.
@@ -224,18 +224,18 @@ Module modLoadStyles
 
             For Each myRow In myTable.Rows
                 myRow = myTable.Rows.Item(RowNum)
-                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum")
-                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType")
+                If Not System.DBNull.Value.Equals(myRow("StyleNum")) Then modStructures.udtStyle.StyleNum = myRow("Stylenum") Else modStructures.udtStyle.StyleNum = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BodyType")) Then modStructures.udtGlobal.BodyType = myRow("BodyType") Else modStructures.udtGlobal.BodyType = Nothing
 
                 ' Each dart column is copied whole as text; nothing here splits it per piece.
-                If Not System.DBNull.Value.Equals(myRow("NumDarts")) Then modStructures.udtPatterns.sNumDarts = myRow("NumDarts").ToString
-                If Not System.DBNull.Value.Equals(myRow("CenterDart")) Then modStructures.udtPatterns.sCenterDart = myRow("CenterDart").ToString
-                If Not System.DBNull.Value.Equals(myRow("NeckDart")) Then modStructures.udtPatterns.sNeckDart = myRow("NeckDart").ToString
-                If Not System.DBNull.Value.Equals(myRow("ShoulderDart")) Then modStructures.udtPatterns.sShoulderDart = myRow("ShoulderDart").ToString
-                If Not System.DBNull.Value.Equals(myRow("ArmscyeDart")) Then modStructures.udtPatterns.sArmscyeDart = myRow("ArmscyeDart").ToString
-                If Not System.DBNull.Value.Equals(myRow("SideDart")) Then modStructures.udtPatterns.sSideDart = myRow("SideDart").ToString
-                If Not System.DBNull.Value.Equals(myRow("AboveWaistDart")) Then modStructures.udtPatterns.sAboveWaistDart = myRow("AboveWaistDart").ToString
-                If Not System.DBNull.Value.Equals(myRow("BelowWaistDart")) Then modStructures.udtPatterns.sBelowWaistDart = myRow("BelowWaistDart").ToString
+                If Not System.DBNull.Value.Equals(myRow("NumDarts")) Then modStructures.udtPatterns.sNumDarts = myRow("NumDarts").ToString Else modStructures.udtPatterns.sNumDarts = Nothing
+                If Not System.DBNull.Value.Equals(myRow("CenterDart")) Then modStructures.udtPatterns.sCenterDart = myRow("CenterDart").ToString Else modStructures.udtPatterns.sCenterDart = Nothing
+                If Not System.DBNull.Value.Equals(myRow("NeckDart")) Then modStructures.udtPatterns.sNeckDart = myRow("NeckDart").ToString Else modStructures.udtPatterns.sNeckDart = Nothing
+                If Not System.DBNull.Value.Equals(myRow("ShoulderDart")) Then modStructures.udtPatterns.sShoulderDart = myRow("ShoulderDart").ToString Else modStructures.udtPatterns.sShoulderDart = Nothing
+                If Not System.DBNull.Value.Equals(myRow("ArmscyeDart")) Then modStructures.udtPatterns.sArmscyeDart = myRow("ArmscyeDart").ToString Else modStructures.udtPatterns.sArmscyeDart = Nothing
+                If Not System.DBNull.Value.Equals(myRow("SideDart")) Then modStructures.udtPatterns.sSideDart = myRow("SideDart").ToString Else modStructures.udtPatterns.sSideDart = Nothing
+                If Not System.DBNull.Value.Equals(myRow("AboveWaistDart")) Then modStructures.udtPatterns.sAboveWaistDart = myRow("AboveWaistDart").ToString Else modStructures.udtPatterns.sAboveWaistDart = Nothing
+                If Not System.DBNull.Value.Equals(myRow("BelowWaistDart")) Then modStructures.udtPatterns.sBelowWaistDart = myRow("BelowWaistDart").ToString Else modStructures.udtPatterns.sBelowWaistDart = Nothing
 
                 ' Dart values are written only when CheckForPatternRecord returns True; styles
                 ' without a pattern record are skipped.
