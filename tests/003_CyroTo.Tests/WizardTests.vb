@@ -267,4 +267,50 @@ Public Class WizardTests
         Assert.Equal(4, modGlobals.giSizesQty(1, 0))
     End Sub
 
+    ''' <summary>A copy of the v6 CameoStyles database with the given rows added; returns its connection string.</summary>
+    Private Shared Function V6StylesWith(ByVal sName As String, ParamArray sInserts() As String) As String
+        Dim sFile As String = sV6 & "." & sName & ".sdf"
+        File.Copy(Path.Combine(sV6, "Databases", "CameoStyles.sdf"), sFile, True)
+        Dim cn As New SqlCeConnection("Data Source=" & sFile)
+        cn.Open()
+        For Each sSQL As String In sInserts
+            Call New SqlCeCommand(sSQL, cn).ExecuteNonQuery()
+        Next
+        cn.Close()
+        Return "Data Source=" & sFile
+    End Function
+
+    <Fact>
+    Public Sub ChartPhotosKeepEachChartsOwnPhoto()
+        modGlobals.gsSystemPath = sV7
+        modGlobals.gsCameoPrevPath = sV6
+        modGlobals.gsPhotosData = "Data Source=" & sV7 & "\Databases\CameoPhotos.sdf"
+        Dim sSource As String = V6StylesWith("charts",
+            "INSERT INTO Charts (ChartName, BodyType, ChartType, Photo1) VALUES ('Cy Moe', 0, 1, 'PHOTO1.PNG')",
+            "INSERT INTO Charts (ChartName, BodyType, ChartType) VALUES ('Di Moe', 0, 1)")
+
+        modChartsPhotosUpdate.ChartsPhotosUpdate(sSource)
+
+        Assert.Equal(70, CInt(Query("CameoPhotos", "SELECT length(Image1Data) FROM ChartPhotos WHERE ChartName = 'Cy Moe'")))
+        ' Di Moe has no photo, so no photo row is made for it.
+        Assert.Equal(0, CInt(Query("CameoPhotos", "SELECT COUNT(*) FROM ChartPhotos WHERE ChartName = 'Di Moe'")))
+    End Sub
+
+    <Fact>
+    Public Sub StylesKeepEachStylesOwnValues()
+        modGlobals.gsSystemPath = sV7
+        modGlobals.gsStylesData = "Data Source=" & sV7 & "\Databases\CameoStyles.sdf"
+        Dim sSource As String = V6StylesWith("styles",
+            "INSERT INTO Styles (StyleNum, BodyType, StyleName, Season, Description) VALUES ('S300', 0, 'Vest', 'Fall 2019', 'Lined')",
+            "INSERT INTO Styles (StyleNum, BodyType, StyleName) VALUES ('S400', 0, 'Cape')")
+
+        Dim seen As List(Of String) = Answering(Sub() modLoadStyles.LoadStyles(sSource))
+
+        Assert.Empty(seen)
+        Assert.Equal("Lined", Query("CameoStyles", "SELECT Description FROM Styles WHERE StyleNum = 'S300'"))
+        ' S400 has no season or description of its own.
+        Assert.Equal("", If(Query("CameoStyles", "SELECT Season FROM Styles WHERE StyleNum = 'S400'"), "").ToString())
+        Assert.Equal("", If(Query("CameoStyles", "SELECT Description FROM Styles WHERE StyleNum = 'S400'"), "").ToString())
+    End Sub
+
 End Class
