@@ -1456,7 +1456,7 @@ Module modPrintMeasuresHTML
                 End If
 
                 sBodyText &= "<td " & sFooterClass & "colspan=""3""" & " align=""center"">" & vbCrLf
-                sBodyText &= "<div>" & "<img src=" & """" & sImageName & """" & "alt=""vendor.example"" " & "width=" & """" & bPicture.Width / iX & """" & " height=" & """" & bPicture.Height / iY & """" & " /></div>" & vbCrLf
+                sBodyText &= "<div>" & "<img src=" & """" & sImageName & """" & "alt=""vendor.example"" " & "width=" & """" & CInt(bPicture.Width / iX) & """" & " height=" & """" & CInt(bPicture.Height / iY) & """" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 End Using
             End If
