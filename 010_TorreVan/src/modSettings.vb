@@ -851,6 +851,7 @@ Module modSettings
             ' Failures are passed to GeneralErrorNoDialog. Any folder not yet copied when the
             ' error occurs is skipped.
             Call GeneralErrorNoDialog(sProcName, ex)
+            frmMain.Cursor = Cursors.Default
         End Try
 
     End Sub
