@@ -26,16 +26,18 @@ Module modVersion
         Try
 
             'StreamReader used to read the version file.
-            Dim sr As StreamReader = New StreamReader(gsCameoPrevPath & "/version.txt")
+            Dim line As Integer
+            Using sr As StreamReader = New StreamReader(gsCameoPrevPath & "/version.txt")
 
-            ' Reads the Version through the stream reader.
-            Dim line As Integer = sr.ReadToEnd.Replace(".", "").Substring(0, 4)
+                ' Reads the Version through the stream reader.
+                line = sr.ReadToEnd.Replace(".", "").Substring(0, 4)
 
-            ' The version is read as an integer after stripping out the dots
-            ' and taking the first four characters of the string.
+                ' The version is read as an integer after stripping out the dots
+                ' and taking the first four characters of the string.
 
-            ' Close the StreamReader. your read line is cached into a variable and available at any point. 
-            sr.Close()
+                ' Close the StreamReader. your read line is cached into a variable and available at any point. 
+                sr.Close()
+            End Using
 
             ' This is the current Cameo6 version.
             iCameo6Version = 1041
