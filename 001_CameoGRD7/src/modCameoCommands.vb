@@ -670,8 +670,8 @@ Module modCameoCommands
 
         Try
 
-            bSuccess = gActiveCAD.First(lEHandle)
             bSuccess = gActiveCAD.DeSelectAll()
+            bSuccess = gActiveCAD.First(lEHandle)
 
             Do While bSuccess
 
