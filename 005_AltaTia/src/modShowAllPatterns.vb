@@ -1009,9 +1009,9 @@ Module modShowAllPatterns
     Dim lCount As Integer = 0
     Dim x As Long = 0
     Try
-      bRet = gActiveCAD.First(lEntID)
       ' Clears any earlier selection so that only the short entities found below are erased.
       bRet = gActiveCAD.DeSelectAll()
+      bRet = gActiveCAD.First(lEntID)
       While bRet
         lType = gActiveCAD.GetKind(lEntID)
         Select Case lType
