@@ -1010,10 +1010,10 @@ Module modEditorCommands
 
         Try
 
-            bIsItem = gActiveCAD.First(lEHandle)
             ' Everything is deselected first, so only the entities flagged by this loop are
             ' erased.
             bIsItem = gActiveCAD.DeSelectAll()
+            bIsItem = gActiveCAD.First(lEHandle)
 
             While bIsItem
                 lType = gActiveCAD.GetKind(lEHandle)
