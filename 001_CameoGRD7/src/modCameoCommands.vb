@@ -736,8 +736,8 @@ Module modCameoCommands
         Dim lXDataType As Long = 1
 
         Try
-            bOK = gActiveCAD.First(lEHandle)
             bOK = gActiveCAD.DeSelectAll()
+            bOK = gActiveCAD.First(lEHandle)
 
             Do While bOK
                 lEKind = gActiveCAD.GetKind(lEHandle)
