@@ -1077,8 +1077,8 @@ Module modEditorCommands
 
         Try
 
-            bIsitem = gActiveCAD.First(lEHandle)
             bIsitem = gActiveCAD.DeSelectAll()
+            bIsitem = gActiveCAD.First(lEHandle)
 
             While bIsitem
                 lType = gActiveCAD.GetKind(lEHandle)
