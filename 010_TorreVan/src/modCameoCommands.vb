@@ -700,8 +700,8 @@ Module modCameoCommands
 
         Try
 
-            bReturnVal = gActiveCAD.First(lEHandle)
             bReturnVal = gActiveCAD.DeSelectAll()
+            bReturnVal = gActiveCAD.First(lEHandle)
 
             While bReturnVal
                 lId = gActiveCAD.GetKind(lEHandle)
