@@ -754,6 +754,8 @@ Module modMeasures
             cmbBraSize.Properties.Items.Add("M")
             cmbBraSize.Properties.Items.Add("N")
             cmbBraSize.Properties.Items.Add("O")
+            cmbBraSize.Properties.Items.Add("P")
+            cmbBraSize.Properties.Items.Add("Q")
             cmbBraSize.Text = udtMeas.BraCupSize
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
