@@ -767,6 +767,8 @@ Module modMeasures
          cmbBraSize.Properties.Items.Add("M")
          cmbBraSize.Properties.Items.Add("N")
          cmbBraSize.Properties.Items.Add("O")
+         cmbBraSize.Properties.Items.Add("P")
+         cmbBraSize.Properties.Items.Add("Q")
 
          cmbBraSize.Text = udtMeas.BraCupSize
 
@@ -1137,6 +1139,8 @@ Module modMeasures
       cboBBraSize.Properties.Items.Add("M")
       cboBBraSize.Properties.Items.Add("N")
       cboBBraSize.Properties.Items.Add("O")
+      cboBBraSize.Properties.Items.Add("P")
+      cboBBraSize.Properties.Items.Add("Q")
 
       cboBBraSize.Text = udtMeas.BraCupSize
 
