@@ -872,6 +872,8 @@ Module modMeasures
             cmbBraSize.Properties.Items.Add("M")
             cmbBraSize.Properties.Items.Add("N")
             cmbBraSize.Properties.Items.Add("O")
+            cmbBraSize.Properties.Items.Add("P")
+            cmbBraSize.Properties.Items.Add("Q")
             ' Set after the items are loaded so the stored cup shows in the combo.
             cmbBraSize.Text = udtMeas.BraCupSize
         Catch ex As Exception
