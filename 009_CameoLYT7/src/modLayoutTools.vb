@@ -17,11 +17,11 @@ Module modLayoutTools
         Dim dpP As New Point2d
 
         Try
-            'send the find all command
-            bRetVal = gActiveCAD.First(lEHandle)
             ' Any earlier selection is cleared so that only objects flagged by this loop are
             ' erased.
             bRetVal = gActiveCAD.DeSelectAll()
+            'send the find all command
+            bRetVal = gActiveCAD.First(lEHandle)
             Do While bRetVal
                 iKind = gActiveCAD.GetKind(lEHandle)
                 Select Case iKind
