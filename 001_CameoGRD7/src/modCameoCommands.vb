@@ -670,8 +670,8 @@ Module modCameoCommands
 
         Try
 
-            bSuccess = gActiveCAD.First(lEHandle)
             bSuccess = gActiveCAD.DeSelectAll()
+            bSuccess = gActiveCAD.First(lEHandle)
 
             Do While bSuccess
 
@@ -736,8 +736,8 @@ Module modCameoCommands
         Dim lXDataType As Long = 1
 
         Try
-            bOK = gActiveCAD.First(lEHandle)
             bOK = gActiveCAD.DeSelectAll()
+            bOK = gActiveCAD.First(lEHandle)
 
             Do While bOK
                 lEKind = gActiveCAD.GetKind(lEHandle)

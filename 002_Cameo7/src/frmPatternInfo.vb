@@ -159,7 +159,6 @@ Public Class frmPatternInfo
     End Sub
 
     Private Sub btnDone_Click(sender As Object, e As System.EventArgs) Handles btnDone.ItemClick
-        giPieceCounter = 0
         Try
             ' The unsaved prompt appears only in retail mode when nothing has been saved since the
             ' form opened.
@@ -173,6 +172,7 @@ Public Class frmPatternInfo
                         gbChange = False
                         gbDelete = False
                         gbSave = False
+                        giPieceCounter = 0
                         Me.Dispose()
                         gsFormFlag = "frmWelcome"
                         ShowForm()
@@ -180,6 +180,7 @@ Public Class frmPatternInfo
                         Exit Sub
                 End Select
             Else
+                giPieceCounter = 0
                 Me.Dispose()
                 gsFormFlag = "frmWelcome"
                 ShowForm()
@@ -444,6 +445,7 @@ Public Class frmPatternInfo
                         Next
                         iChangeFlag = False
                         iChangeIndex = -1
+                        bPatternSelected = False
                         bResult = CAD1.DeSelectAll()
                         sMsg = "Pattern information has been changed."
                         iResponse = CustomBox(sMsg, 1)
@@ -531,7 +533,7 @@ Public Class frmPatternInfo
 
     Private Sub SavePatternSheet()
         Dim sNewFilePath As String = ""
-        Dim bResult As Boolean = False
+        Dim bResult As Boolean = True
         Dim lImageHeight As Long = 0
         Dim lImageWidth As Long = 0
 
@@ -562,14 +564,19 @@ Public Class frmPatternInfo
                 udtGlobal.ModuleType = 2
                 GetPatternFilePath()
                 sNewFilePath = gsFilePath & udtStyle.StyleNum & gsFileExt
-                gActiveCAD.SaveLAS(sNewFilePath)
+                bResult = gActiveCAD.SaveLAS(sNewFilePath)
                 EraseRulesLayer()
             End If
             udtGlobal.ModuleType = 1
             ' gsFilePath is read again after GetPatternFilePath, once ModuleType is back at 1.
             GetPatternFilePath()
             sNewFilePath = gsFilePath & udtStyle.StyleNum & gsFileExt
-            gActiveCAD.SaveLAS(sNewFilePath)
+            If Not (gActiveCAD.SaveLAS(sNewFilePath) And bResult) Then
+                sMsg = "Unable to save the pattern file."
+                iResponse = CustomBox(sMsg, 1)
+                iSaveDataFlag = 0
+                Exit Sub
+            End If
             GetReportsFilePath("Patterns", sReportPath, sImagePath)
             ' The preview is named after the style, so style 1234 becomes 1234_Pattern.png in the
             ' reports image folder.
@@ -698,7 +705,7 @@ Public Class frmPatternInfo
         Try
             If gbChange Or gbDelete Then
                 ' Picks are taken only in change or delete mode.
-                iChangeIndex = CType(e.Node.Tag, Integer)
+                iChangeIndex = CType(If(e.Node.Parent Is Nothing, e.Node, e.Node.Parent).Tag, Integer)
                 ReloadControls()
                 Me.bPatternSelected = True
             End If
@@ -813,6 +820,7 @@ Public Class frmPatternInfo
                         ReDim udtPatterns.PieceNames(udtPatterns.NumPieces)
                         ReDim udtPatterns.PieceTypes(udtPatterns.NumPieces)
                         ReDim udtPatterns.BodySide(udtPatterns.NumPieces)
+                        udtPatterns.BodySide(0) = -1
                         ReDim udtPatterns.NumDarts(udtPatterns.NumPieces)
                         ReDim udtPatterns.CenterDart(udtPatterns.NumPieces)
                         ReDim udtPatterns.NeckDart(udtPatterns.NumPieces)

@@ -39,7 +39,13 @@ Partial Public Class frmPatternSpecSheet
             If txtTrimQty.Text <> "" Then
                 ' Visual Basic converts the text to Double here, so a non-empty quantity must be
                 ' numeric.
-                dTrimQty = txtTrimQty.Text
+                Try
+                    dTrimQty = txtTrimQty.Text
+                Catch ex As InvalidCastException
+                    sMsg = "Please enter a numeric quantity."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End Try
             End If
             If txtTrimSize.Text <> "" Then
                 sTrimSize = txtTrimSize.Text
@@ -54,6 +60,11 @@ Partial Public Class frmPatternSpecSheet
                 sComments = txtTrimComments.Text
             End If
 
+            If udtPatternSpecSheet.TrimCount > UBound(udtPatternSpecSheet.TrimName) Then
+                sMsg = "No more trims can be added to this sheet."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
+            End If
 
             itmX = New ListViewItem
             itmX.Text = sTrimName

@@ -24,6 +24,7 @@ Public Class frmSpecSheet
     Dim RowNum As Integer = 0
     Dim sHTMLName As String = ""
     Dim strSQL As String = ""
+    Dim bSaveSucceeded As Boolean = False
 
     ''' <summary>
     ''' The connection is created when the form is built, from gsSpecsData. Each data adapter opens
@@ -345,8 +346,10 @@ Public Class frmSpecSheet
 
     Private Sub gridView1_InitNewRow(sender As Object, e As InitNewRowEventArgs) Handles GridView1.InitNewRow
         Try
-            ' The ID column is filled from the view's row count when the new row starts.
-            GridView1.SetRowCellValue(e.RowHandle, "ID", Me.GridView1.RowCount)
+            ' The ID column is filled from the highest ID in the table, or from the view's row
+            ' count when the table is empty, when the new row starts.
+            Dim oMaxID As Object = SourceDataSet.Tables(0).Compute("MAX(ID)", "")
+            GridView1.SetRowCellValue(e.RowHandle, "ID", If(IsDBNull(oMaxID), Me.GridView1.RowCount, CInt(oMaxID) + 1))
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try
@@ -411,6 +414,7 @@ Public Class frmSpecSheet
             iResponse = CustomBox(sMsg, 2)
             If iResponse = 2 Then
                 SaveGrid()
+                If Not bSaveSucceeded Then Exit Sub
             End If
         End If
         ' After Dispose, the lines below use only global state and other forms.
@@ -469,19 +473,19 @@ Public Class frmSpecSheet
             Exit Sub
         End If
         SaveGrid()
-        sMsg = "The specification sheet has been saved."
-        iResponse = CustomBox(sMsg, 1)
-        bSaveGrid = True
+        If bSaveSucceeded Then
+            sMsg = "The specification sheet has been saved."
+            iResponse = CustomBox(sMsg, 1)
+            bSaveGrid = True
+        End If
     End Sub
 
     Private Sub SaveGrid()
         ' Pending window messages are processed before the text boxes and grid are read.
+        bSaveSucceeded = False
         Windows.Forms.Application.DoEvents()
-        ' Blank notes or a blank date never overwrite the stored values. Clearing the box keeps
-        ' the old text.
-        If txtNotes.Text <> "" Then
-            udtSpecSheet.Comments = Trim(txtNotes.Text)
-        End If
+        ' A blank date never overwrites the stored value. Clearing the box keeps the old date.
+        udtSpecSheet.Comments = Trim(txtNotes.Text)
         If txtDateCreated.Text <> "" Then
             udtSpecSheet.DateCreated = txtDateCreated.Text
         End If
@@ -495,6 +499,7 @@ Public Class frmSpecSheet
                 Dim CommandBuilder As New SqlCeCommandBuilder(Adapter)
                 Adapter.Update(SourceDataSet)
                 Adapter.Dispose()
+                bSaveSucceeded = True
             Catch ex As Exception
                 GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
             End Try

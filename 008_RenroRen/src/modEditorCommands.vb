@@ -1010,10 +1010,10 @@ Module modEditorCommands
 
         Try
 
-            bIsItem = gActiveCAD.First(lEHandle)
             ' Everything is deselected first, so only the entities flagged by this loop are
             ' erased.
             bIsItem = gActiveCAD.DeSelectAll()
+            bIsItem = gActiveCAD.First(lEHandle)
 
             While bIsItem
                 lType = gActiveCAD.GetKind(lEHandle)
@@ -1077,8 +1077,8 @@ Module modEditorCommands
 
         Try
 
-            bIsitem = gActiveCAD.First(lEHandle)
             bIsitem = gActiveCAD.DeSelectAll()
+            bIsitem = gActiveCAD.First(lEHandle)
 
             While bIsitem
                 lType = gActiveCAD.GetKind(lEHandle)
