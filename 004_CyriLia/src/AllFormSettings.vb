@@ -898,6 +898,12 @@ Module AllFormSettings
                     udtStyleText.PantLenOption = "Pant"
                     PantLengthBtns(udtStyle.PantLenOption).Checked = True
                     cmbHemCir.Enabled = False
+                    cmbCuffWidth.Enabled = True
+                    'assigns default values if none are set
+                    If udtSetting.PantCuffWidth = 0 Then
+                        udtSetting.PantCuffWidth = 1
+                        cmbCuffWidth.Text = Math.Round((udtSetting.PantCuffWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
+                    End If
                 Case eHemlineTreatment.Godet
                     GodetStyleBtns(1).Enabled = True
 
