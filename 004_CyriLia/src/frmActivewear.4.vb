@@ -453,7 +453,7 @@ Partial Public Class frmActivewear
         If bIsLoading = True Then
             Exit Sub
         End If
-        udtSetting.SleeveElbowCir = cmbSleeveElbowCirc.Text / udtGlobal.dUnits
+        udtSetting.SleeveElbowCir = cmbSleeveElbow.Text / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
