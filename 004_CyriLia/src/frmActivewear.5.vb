@@ -291,8 +291,10 @@ Partial Public Class frmActivewear
 	End Sub
 
 	Private Sub cmbCrotchEase_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCrotchEase.SelectedIndexChanged
-		udtSetting.CrotchEase = cmbCrotchEase.Text / udtGlobal.dUnits
-		EnableSettingsByStyle()
+		If Not bIsLoading Then
+			udtSetting.CrotchEase = cmbCrotchEase.Text / udtGlobal.dUnits
+			EnableSettingsByStyle()
+		End If
 	End Sub
 
 	Private Sub optHem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optHem1.Click,
