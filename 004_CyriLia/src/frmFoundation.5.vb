@@ -226,10 +226,8 @@ Partial Public Class frmFoundation
 
         If bIsLoading = False Then
 
-            ' CInt rounds twice, both times to the nearest even number on a tie. For example, "25"
-            ' with dUnits 2 gives 12.5 and is stored as 12, while "25.5" first becomes 26 and is
-            ' stored as 13. FinLength always ends up a whole number.
-            udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits)
+            ' The typed value is divided by udtGlobal.dUnits and rounded once, as FinLength is whole.
+            udtSetting.FinLength = CDbl(cmbLength.Text) / udtGlobal.dUnits
             EnableSettingsByStyle("")
 
         End If
@@ -490,9 +488,9 @@ Partial Public Class frmFoundation
 
         If bIsLoading = False Then
 
-            udtSetting.StretchType = cmbStretch.SelectedIndex
+            udtSetting.StretchType = cmbStretchType.SelectedIndex
 
-            udtStyleText.StretchFactor = cmbStretch.Text
+            udtStyleText.StretchFactor = cmbStretchType.Text
             EnableSettingsByStyle("StretchType")
 
         End If
