@@ -578,7 +578,7 @@ Partial Class frmSkirts
         Me.optStyle10.Size = New System.Drawing.Size(120, 19)
         Me.optStyle10.TabIndex = 15
         Me.optStyle10.TabStop = False
-        Me.optStyle10.Tag = "9"
+        Me.optStyle10.Tag = "10"
         '
         'optStyle9
         '
