@@ -71,7 +71,7 @@ Module modActivewearNavigation
                     End If
 
                     udtStyle.LWaist = 1
-                    udtStyleText.LStyle = "Casing"
+                    udtStyleText.LWaistline = "Casing"
 
                     udtStyle.LStyle = 1
                     udtStyleText.LStyle = "Classic"
