@@ -39,8 +39,8 @@ Module modArmholeCalculations
         Locate(P1, ShoulderPt, -0.25, P0)
         dpP0.X = BArmDepth.X - 0.25
         dpP0.Y = BArmDepth.Y
-        AddArcBP(P1, P0, BArmDepth)
-        gdBArmBot = LENGTHOFARC(P1, P0, BArmDepth)
+        AddArcBP(P1, dpP0, BArmDepth)
+        gdBArmBot = LENGTHOFARC(P1, dpP0, BArmDepth)
         gdBArmLength = gdBArmTop + gdBArmBot
     End Sub
 
@@ -286,6 +286,7 @@ Module modArmholeCalculations
                     Locate(P0, ArmscyeTop, 0.25, P2)
                     P2.Y = P2.Y - 0.05
                     AddArcBP(P0, P2, ArmscyeTop)
+                    gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
                 Else
                     Select Case udtStyle.ArmholeType
                         Case ArmholeTypes.Strapless
