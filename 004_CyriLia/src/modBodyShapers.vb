@@ -327,12 +327,14 @@ Module modBodyShapers
         dpP1.X = P0.X - 1.5
         dpP1.Y = P0.Y
         Call Locate(dpP0, dpP1, 2, P1)
+        Call CircleMarking(P1)
 
         dpP0.X = -FChest
         dpP0.Y = Depth + 2
         dpP1.X = P0.X - 1.5
         dpP1.Y = P0.Y
         Call Locate(dpP1, dpP0, 1, P1)
+        Call CircleMarking(P1)
 
         dpP0.X = 0
         dpP0.Y = FUDartPoint.Y + 3 - (udtMeas.BustRadius + 2)
