@@ -93,6 +93,7 @@ Module modBraDartCalculations
         WaistRight.X = -Cwd
         WaistRight.Y = 0.0
         Dim DartPoint As modStructures.Point2d
+        GetFrontDartPoint(DartPoint, dpP0)
         DartLength = LINELENGTH(DartPoint, WaistRight)
         Locate(SideWaist, WaistRight, FWaist - Cwd, P0)
         Locate(DartPoint, P0, DartLength, WaistLeft)
