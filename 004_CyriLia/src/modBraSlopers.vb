@@ -702,6 +702,10 @@ Module modBraSlopers
             CurveLength4 = CurveLength1 + CurveLength2 + CurveLength3 + udtSetting.BraCfHeight
             If CurveLength4 - udtMeas.BustCurve < 1 / 4 Then
                 'Do not adjust Bust Curve
+                UFSSMid.X = FSSMid.X
+                UFSSMid.Y = FSSMid.Y
+                LFSSMid.X = FSSMid.X
+                LFSSMid.Y = FSSMid.Y
             ElseIf CurveLength4 - udtMeas.BustCurve >= 1 / 4 Then
                 CurveAdj = (CurveLength4 - udtMeas.BustCurve) / 6
 
