@@ -326,7 +326,7 @@ Module modBraStyles
                 End If
             End If
 
-            If udtStyle.BraCupSeam = 2 Then
+            If udtStyle.BraCupSeam = 2 And udtStyle.NursingStyle = False Then
                 Call DrawBraLowerCupDiagonal() 'Draw Diagonal Bra Lower Cup Seaming Option
             ElseIf udtStyle.BraNumCupSeams = 2 Then
                 Call LowerBraCupHorizontalTwoPc() 'Draw Lower Bra Two Cup Seaming Option
@@ -1016,6 +1016,7 @@ Module modBraStyles
         Call AddLineBP(P7, P10)
 
         Call Locate(FUDartPoint, CFUpperMid, nBCupAdj, MidBustCurve)
+        dBraCupSeamLen = LENGTHOFARC(CFUpperMid, MidBustCurve, UFSSMid)
         Call AddArcBP(CFUpperMid, MidBustCurve, UFSSMid)
 
         If udtStyle.BraCupShape = 4 Then
@@ -1404,9 +1405,9 @@ Module modBraStyles
                 Call AddLineBP(P2, P3)
 
                 Call Locate(CfTop, TopArcPt, 1 / 4, P0)
-                TopArcPt.Y = TopArcPt.Y - 1 / 10
-                Call AddArcBP(CfTop, TopArcPt, P2)
-                gdNecklineElastic = LENGTHOFARC(CfTop, TopArcPt, P2)
+                P0.Y = P0.Y - 1 / 10
+                Call AddArcBP(CfTop, P0, P2)
+                gdNecklineElastic = LENGTHOFARC(CfTop, P0, P2)
 
                 Call Locate(FSSTop, P1, 1 / 4, P1)
                 P1.Y = P1.Y - 1 / 10
@@ -1416,7 +1417,7 @@ Module modBraStyles
                 Call LocatePtArc(FSSTop, P1, P3, LegLength / 3 + 1 / 4, MidLtDiagTop)
 
                 Call AddArcBP(LtDiagTop, MidLtDiagTop, P3)
-                gdFLTopBand = LENGTHOFARC(FSSTop, P1, P3)
+                gdFLTopBand = LENGTHOFARC(LtDiagTop, MidLtDiagTop, P3)
 
             Case 3 'DK
                 LegLength = LENGTHOFARC(CfTop, dpP0, FSSTop)
@@ -1440,7 +1441,13 @@ Module modBraStyles
         Call Locate(FUDartPoint, RtDiagBottom, nBCupAdj, MidBustCurve)
 
         UpperBustSeamLength = Math.Round(LENGTHOFARC(RtDiagBottom, MidBustCurve, LtDiagTop), 1)
+        Dim SavedDiagBottom As New Point2d
+        SavedDiagBottom.X = LtDiagBottom.X
+        SavedDiagBottom.Y = LtDiagBottom.Y
         LowerBustSeamLength = GetLowerBustlineSeamLength()
+        ' The estimate rotates LtDiagBottom; the lower cup applies that rotation itself.
+        LtDiagBottom.X = SavedDiagBottom.X
+        LtDiagBottom.Y = SavedDiagBottom.Y
 
         If UpperBustSeamLength < LowerBustSeamLength Then
             ' The upper diagonal seam has to come out strictly longer than the lower seam
@@ -2050,7 +2057,11 @@ Module modBraStyles
             ' Unlike the base pattern, this test has no Math.Abs. Only a curve longer than
             ' BustCurve by 1/4 or more is corrected, and a shorter one is left as is.
             If CurveLength4 - udtMeas.BustCurve < 1 / 4 Then
-                'Do nothing
+                'Side seam points stay at FSSMid
+                UFSSMid.X = FSSMid.X
+                UFSSMid.Y = FSSMid.Y
+                LFSSMid.X = FSSMid.X
+                LFSSMid.Y = FSSMid.Y
             ElseIf CurveLength4 - udtMeas.BustCurve >= 1 / 4 Then
                 ' The template spreads the excess over six rather than four. For example, an
                 ' excess of 1.2 gives wAmt = 0.2.
