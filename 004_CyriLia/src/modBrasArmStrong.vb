@@ -144,7 +144,7 @@ Module modBrasArmstrong
             LinePt(DartPoint, SideseamInt, LegLength, BotAngle, TempBotPoint)
 
             AddLineBP(BRContour, SBContour)
-            gdFLBottomBand = LINELENGTH(CBContour, BRContour)
+            gdFLBottomBand = LINELENGTH(BRContour, SBContour)
             AddLineBP(SBContour, TempBotPoint)
 
             Locate(DartPoint, TempBotPoint, 1, P1)
@@ -229,6 +229,8 @@ Module modBrasArmstrong
         Try
 
             GetContourPoints(DartPoint, CTContour, CBContour, CBraTop, CBraBot, LContour, RContour, BLContour, BRContour, STContour, SBContour, SideseamInt, TopAngle, BotAngle, CfAngle)
+
+            GetChest(FChest, BChest)
 
             SideDist = Math.Abs(-(gdBodyWidth - (BChest - 0.5)) - STContour.X)
             TempTopPoint.X = STContour.X - SideDist
@@ -377,7 +379,7 @@ Module modBrasArmstrong
             dpP0.X = FArmDepth.X + 0.5
             dpP0.Y = DartPoint.Y + (udtMeas.BustRadius + 0.25)
             dpP1.X = FArmDepth.X + 0.4
-            dpP1.Y = DartPoint.Y - udtMeas.BustRadius
+            dpP1.Y = DartPoint.Y
             dpP2.X = FArmDepth.X + 0.5
             dpP2.Y = DartPoint.Y - (udtMeas.BustRadius + 0.25)
             ' The side edge bulges 0.1 outward at the bust and joins the ends of the top and
