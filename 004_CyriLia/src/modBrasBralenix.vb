@@ -337,7 +337,6 @@ Module modBrasBralenix
       CalcBraBodiceSideBustDart(WaistLeft, WaistRight, SideDartAngle, SideWaist, ArmDepth)
 
       'Pasties Front
-      SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
       SideDartAngle = SideDartAngle * 2
 
       Locate(FUDartPoint, ShoulderRight, udtSetting.BraHeight, ShoulderRight)
