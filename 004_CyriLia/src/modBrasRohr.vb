@@ -106,6 +106,7 @@ Module modBrasRohr
             Depth = udtMeas.Cb / 2 'Left and Right Cup Adjust
             BWDart = BraBackDartWidth()
             CalcBodiceSideBustDart(WaistLeftDart, WaistRightDart, SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt, WaistDartCenter, WaistDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             WaistDartAngle = CalcAngle(FUDartPoint, WaistRightDart, WaistLeftDart)
             dpP0.X = 0 'Front Cup Height
             ' The cup height point sits 0.25 below the CF height; dpP0 is reset just after so
@@ -531,7 +532,7 @@ Module modBrasRohr
         gdBRTopBand = LENGTHOFARC(CenterTop, dpP1, BArmDepth)
 
         AddLineBP(CenterBottom, BSideWaist)
-        gdBRBottomBand = LENGTHOFARC(CenterBottom, WaistRightDart, BSideWaist)
+        gdBRBottomBand = LINELENGTH(CenterBottom, BSideWaist)
         'Draw the dart DOGS
         dpP0.x = CenterBottom.x + 1
         dpP0.y = CenterBottom.y + 1
