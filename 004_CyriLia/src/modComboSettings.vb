@@ -137,8 +137,8 @@ Module modComboSettings
 
             Case 1 ' Regular waistline, adjust all drops
                 udtSetting.SsDrop = CDbl(cmbSsDrop.Text) / udtGlobal.dUnits
-                cmbCfDrop.Text = udtSetting.SsDrop.ToString
-                cmbCbDrop.Text = udtSetting.SsDrop.ToString
+                cmbCfDrop.Text = Math.Round(udtSetting.SsDrop * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                cmbCbDrop.Text = Math.Round(udtSetting.SsDrop * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                 udtSetting.CfDrop = udtSetting.SsDrop
                 udtSetting.CbDrop = udtSetting.SsDrop
 
