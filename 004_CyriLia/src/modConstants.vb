@@ -510,7 +510,7 @@ Module modConstants
     Friend Const DolmanSlv = 33
     Friend Const KimonoSlv = 34
     Friend Const OffsetCircleSlv = 35
-    Friend Const ShirredSlv = 35
+    Friend Const ShirredSlv = 36
     Friend Const TwoPieceSlv = 37
     Friend Const JulietPointedSlv = 38
     Friend Const OverarmSeamSlv = 39
@@ -678,7 +678,7 @@ Module modConstants
 
     Friend Const HemStraight = 1
     Friend Const HemFlared = 2
-    Friend Const HemCurved = 2
+    Friend Const HemCurved = 3
 
     Friend Const YokeSeamArmscye = 1
     Friend Const YokeSeamShoulder = 2
