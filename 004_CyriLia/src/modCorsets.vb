@@ -1054,7 +1054,7 @@ Module modCorsets
         dpP0.X = FUDartPoint.X - 0.25
         dpP0.Y = FUDartPoint.Y
         AddArcBP(FUDartPoint, dpP0, P0)
-        CircleMarking(dpP0)
+        CircleMarking(FUDartPoint)
         AddLineBP(FArmDepth, FSideWaist)
         gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 
@@ -2593,7 +2593,7 @@ Module modCorsets
         dpP0.X = SidePanelCenterHem.X
         dpP0.Y = SidePanelRightHem.Y
         SidePanelRightHem.Y = SidePanelRightHem.Y - udtSetting.CfWaistDepth * 0.25
-        SidePanelLeftHem.Y = SidePanelLeftHem.Y + udtSetting.CbWaistDepth * 0.67
+        SidePanelLeftHem.Y = SidePanelLeftHem.Y - udtSetting.CbWaistDepth * 0.67
         dpP0.X = SidePanelRightHem.X - 0.25
         dpP0.Y = SidePanelRightHem.Y
         AddArcBP(SidePanelRightHem, dpP0, SidePanelLeftHem)
@@ -2625,8 +2625,8 @@ Module modCorsets
 
         AddLineBP(SideBackLeftTop, SideBackRightTop)
 
-        SideBackRightHem.Y = SideBackRightHem.Y + udtSetting.CbWaistDepth * 0.67
-        SideBackLeftHem.Y = SideBackLeftHem.Y + udtSetting.CbWaistDepth * 0.33
+        SideBackRightHem.Y = SideBackRightHem.Y - udtSetting.CbWaistDepth * 0.67
+        SideBackLeftHem.Y = SideBackLeftHem.Y - udtSetting.CbWaistDepth * 0.33
 
         AddLineBP(SideBackLeftHem, SideBackRightHem)
 
@@ -2679,7 +2679,7 @@ Module modCorsets
         dpP0.Y = CbNeckPt.Y
         AddArcBP(CbNeckPt, dpP0, CbRightTop)
 
-        CbRightHem.Y = CbRightHem.Y + udtSetting.CbWaistDepth * 0.33
+        CbRightHem.Y = CbRightHem.Y - udtSetting.CbWaistDepth * 0.33
 
         AddLineBP(CbHem, CbRightHem)
         AddArcBP(CbRightTop, CbRightWaist, CbRightHem)
@@ -4057,6 +4057,8 @@ Module modCorsets
                 dpP1.X = CbHem.X - 1
                 dpP1.Y = CbHem.Y
                 AddLineBP(CbHem, dpP1)
+            Case Else
+                AddLineBP(CbNeckPt, CbHem)
         End Select
 
 
