@@ -243,7 +243,7 @@ Module modDartCalculations
         FSwd = Depth + 1 - udtMeas.Cb / 2
         BustPoint.X = -(udtMeas.BustPoint / 2)
         BustPoint.Y = udtMeas.Cf + 2.75 - udtMeas.BustDepth
-        If Cwd >= udtMeas.BustPoint Then Cwd = BustPoint.X - 1 / 8
+        If Cwd >= udtMeas.BustPoint Then Cwd = -BustPoint.X - 1 / 8
         ' Reads the module-level BHip as the last caller left it, and writes the module-level
         ' BWDart; GetChest or GetHip must have run first.
         BWaistDart = GetBackDartWidth(BWaist, BHip)
