@@ -220,9 +220,14 @@ Module modDartsNavigation
                     End If
                 Case THREE
                     Call EnableBackNecklines(False)
-                    ' All back necklines are switched off. Scoop is switched back on only when the
-                    ' stored back neckline is something else.
-                    If udtStyle.BNeckline <> modStructures.udtNecklineType.Scoop Then BNeckBtns(modStructures.udtNecklineType.Scoop).Enabled = True
+                    ' All back necklines are switched off, then Scoop is switched back on. A stored
+                    ' back neckline of another kind falls back to Scoop.
+                    BNeckBtns(modStructures.udtNecklineType.Scoop).Enabled = True
+                    If udtStyle.BNeckline <> modStructures.udtNecklineType.Scoop Then
+                        udtStyle.BNeckline = modStructures.udtNecklineType.Scoop
+                        udtStyleText.BNeckline = "Jewel"
+                        BNeckBtns(udtStyle.BNeckline).Checked = True
+                    End If
                     'Enable the hem flare arrows
                     If udtStyleText.HemShape = "Straight" Then cmbFlare.Enabled = True
 
