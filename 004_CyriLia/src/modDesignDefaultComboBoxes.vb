@@ -695,7 +695,7 @@ Module modDesignDefaultComboBoxes
                     cmbSleeveElbowDepth.Text = (udtDefault.SleeveElbowDepth).ToString
                 Case enumUnits.Centimeters
 
-                    Dim dEnd As Double = Math.Round((CInt(gdShWrist - 8) * udtGlobal.dUnits), udtGlobal.RoundUnits)
+                    Dim dEnd As Double = Math.Round((CInt(gdShWrist - 10) * udtGlobal.dUnits), udtGlobal.RoundUnits)
                     dTemp = 7
                     Do While dTemp <= dEnd
                         cmbSleeveElbowDepth.Properties.Items.Add(RoundQtr(dTemp))
