@@ -298,8 +298,8 @@ Partial Module modDesignSettingsHTML
 			sBodyText = sBodyText & "<div class=""textLabel"">Notch Angle:</div>" & vbNewLine
 			sBodyText = sBodyText & "</td>" & vbNewLine
 			sBodyText = sBodyText & "<td>" & vbNewLine
-			' Angles go through the same dUnits scaling and rounding as the length measurements.
-			sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtSetting.NotchAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
+			' Angles are not scaled by dUnits, but use the same rounding as the length measurements.
+			sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtSetting.NotchAngle, udtGlobal.RoundUnits) & "</div>" & vbNewLine
 			sBodyText = sBodyText & "</td>" & vbNewLine
 			sBodyText = sBodyText & "</tr>" & vbNewLine
 
@@ -317,7 +317,7 @@ Partial Module modDesignSettingsHTML
 			sBodyText = sBodyText & "<div class=""textLabel"">Lapel Angle:</div>" & vbNewLine
 			sBodyText = sBodyText & "</td>" & vbNewLine
 			sBodyText = sBodyText & "<td>" & vbNewLine
-			sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtSetting.LapelAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
+			sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtSetting.LapelAngle, udtGlobal.RoundUnits) & "</div>" & vbNewLine
 			sBodyText = sBodyText & "</td>" & vbNewLine
 			sBodyText = sBodyText & "</tr>" & vbNewLine
 
