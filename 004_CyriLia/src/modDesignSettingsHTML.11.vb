@@ -199,8 +199,8 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<div class=""textLabel"">Shoulder to Wrist:</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        ' ShWrist is written as stored, without unit scaling or rounding.
-        sBodyText = sBodyText & "<div class=""textData"">" & udtMeas.ShWrist & "</div>" & vbCrLf
+        ' ShWrist is scaled by dUnits and rounded like the other lengths.
+        sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtMeas.ShWrist * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
@@ -233,14 +233,14 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "</tr>" & vbCrLf
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point:</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
         sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtMeas.BraBustPt * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth:</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
         sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
