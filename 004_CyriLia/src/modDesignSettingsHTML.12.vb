@@ -18,10 +18,10 @@ Partial Module modDesignSettingsHTML
         ' Chr(34) is the double-quote character. It is joined in so attribute values come out
         ' quoted in the HTML.
         sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbNewLine
-        sBodyText += "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) + Chr(34) + Chr(34) + " /></div>" & vbNewLine
+        sBodyText += "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) + Chr(34) + " /></div>" & vbNewLine
 
         sBodyText += "<div class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "2" & Chr(34) & ">Optional Data</div>" & vbNewLine
-        sBodyText += "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) + Chr(34) + Chr(34) + " /></div>" & vbNewLine
+        sBodyText += "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) + Chr(34) + " /></div>" & vbNewLine
         sBodyText += "</td>" & vbNewLine
         sBodyText += "</tr>" & vbNewLine
 
@@ -104,7 +104,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "</tr>" & vbNewLine
         End If
 
-        If modStructures.udtOptionalChart.DartPtVert <> 0 Then
+        If modStructures.udtOptionalChart.UnderBust <> 0 Then
             sBodyText += "<tr>" & vbNewLine
             sBodyText += "<td>" & vbNewLine
             sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">&nbsp;Underbust Circumference:" & "</div>" & vbNewLine
@@ -400,7 +400,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Front Armhole Shape Up:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.FChestLevel & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.FChestLevel & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             Else
@@ -409,7 +409,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Front Armhole Shape Down:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.FChestLevel & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.FChestLevel & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             End If
@@ -424,7 +424,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Front Armhole Shape Left:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.FChestWidth & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.FChestWidth & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             Else
@@ -433,7 +433,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Front Armhole Shape Right:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.FChestWidth & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.FChestWidth & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             End If
@@ -445,7 +445,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Armhole Shape Up:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.BChestLevel & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.BChestLevel & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             Else
@@ -454,7 +454,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Armhole Shape Down:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.BChestLevel & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.BChestLevel & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             End If
@@ -469,7 +469,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Armhole Shape Right:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.BChestWidth & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.BChestWidth & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             Else
@@ -478,7 +478,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Armhole Shape Left:</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "<td>" & vbNewLine
-                sBodyText += "<div>" & modStructures.udtSetting.BChestWidth & " clicks"
+                sBodyText += "<div>" & modStructures.udtSetting.BChestWidth & " clicks</div>" & vbNewLine
                 sBodyText += "</td>" & vbNewLine
                 sBodyText += "</tr>" & vbNewLine
             End If
