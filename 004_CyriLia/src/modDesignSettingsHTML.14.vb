@@ -54,6 +54,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<td>" & vbNewLine
         sBodyText &= "<div class=""textData"">" & udtStyle.NumBTorsoDarts & "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
+        sBodyText &= "</tr>" & vbNewLine
 
         ' FDarts 0 and 15 never get the upper and lower front dart length rows, even when
         ' NumFTorsoDarts is above zero. Every other FDarts value shows them, but only when
@@ -237,6 +238,7 @@ Partial Module modDesignSettingsHTML
                 ' This repeats the form check made by the caller, so the sketches stay limited to
                 ' these three forms even if the sub is called from elsewhere.
                 Case "frmCatalog", "frmPrint", "frmSave"
+                    Dim bRowOpen As Boolean = False
                     If gbOpenStyle Then
                         sImageName = sStylePath & udtStyle.StyleName & "_Front.png"
                     Else
@@ -259,10 +261,12 @@ Partial Module modDesignSettingsHTML
                         Dim imgTech As Bitmap = New Bitmap(sImageName)
                         sImageTitle = "Front View"
                         sBodyText &= "<tr>" & vbNewLine
+                        bRowOpen = True
                         sBodyText &= "<td colspan=" & """" & "1" & """" & ">" & vbNewLine
                         ' The src attribute is the full file system path, not a path relative to
                         ' the HTML folder, so the page only resolves on the machine that wrote it.
                         sBodyText &= "<div><img src=""" & sImageName & """" & "alt=" & """""" & " width=" & """" & imgTech.Width / dSize & """" & " height=" & """" & imgTech.Height / dSize & """" & " /></div>" & vbNewLine
+                        imgTech.Dispose()
                         sBodyText &= "<div class=""textImage"">" & sImageTitle & "</div>" & vbNewLine
                         sBodyText &= "</td>" & vbNewLine
                     End If
@@ -274,12 +278,19 @@ Partial Module modDesignSettingsHTML
                     If File.Exists(sImageName) Then
                         Dim imgTech As Bitmap = New Bitmap(sImageName)
                         sImageTitle = "Back View"
+                        If Not bRowOpen Then
+                            sBodyText &= "<tr>" & vbNewLine
+                            bRowOpen = True
+                        End If
                         sBodyText &= "<td colspan=" & """" & "1" & """" & ">" & vbNewLine
                         sBodyText &= "<div><img src=""" & sImageName & """" & "alt=" & """""" & " width=" & """" & imgTech.Width / dSize & """" & " height=" & """" & imgTech.Height / dSize & """" & " /></div>" & vbNewLine
+                        imgTech.Dispose()
                         sBodyText &= "<div class=""textImage"">" & sImageTitle & "</div>" & vbNewLine
+                        sBodyText &= "</td>" & vbNewLine
                     End If
-                    sBodyText &= "</td>" & vbNewLine
-                    sBodyText &= "</tr>" & vbNewLine
+                    If bRowOpen Then
+                        sBodyText &= "</tr>" & vbNewLine
+                    End If
             End Select
 
         Catch ex As Exception
