@@ -112,7 +112,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Opening Height:</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
-            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round(udtAccess.Length * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "</tr>" & vbCrLf
 
@@ -125,7 +125,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Opening Width:</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
-            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round(udtAccess.Width * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "</tr>" & vbCrLf
 
@@ -228,7 +228,7 @@ Partial Module modDesignSettingsHTML
 
 
             'resize
-            Dim bolImage = New Bitmap(sImageName)
+            Using bolImage = New Bitmap(sImageName)
 
 
             sBodyText += "<tr>" & vbCrLf
@@ -255,6 +255,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "</td>" & vbCrLf
             sBodyText += "</tr>" & vbCrLf
 
+            End Using
         End If
     End Sub
 End Module
