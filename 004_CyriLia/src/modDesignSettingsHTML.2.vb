@@ -500,7 +500,7 @@ Partial Module modDesignSettingsHTML
                 If udtStyle.WildCut = True Then
                     sBodyText &= "<tr>" & vbCrLf
                     sBodyText &= "<td>" & vbCrLf
-                    sBodyText &= "<div class=" & """textLabel""" & ">Back Crotch:"
+                    sBodyText &= "<div class=" & """textLabel""" & ">Back Crotch:</div>" & vbCrLf
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "<td>" & vbCrLf
                     sBodyText &= "<div class=" & """textData""" & ">Wild Cut</div>" & vbCrLf
