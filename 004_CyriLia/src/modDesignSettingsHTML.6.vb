@@ -133,7 +133,7 @@ Partial Module modDesignSettingsHTML
 
 					sBodyText &= "<tr>" & vbCrLf
 					sBodyText &= "<td>" & vbCrLf
-					sBodyText &= "<div class=""textLabel"">Back Crotch:"
+					sBodyText &= "<div class=""textLabel"">Back Crotch:</div>" & vbCrLf
 					sBodyText &= "</td>" & vbCrLf
 					sBodyText &= "<td>" & vbCrLf
 					sBodyText &= "<div class=""textData"">Wild Cut</div>" & vbCrLf
@@ -524,7 +524,7 @@ Partial Module modDesignSettingsHTML
 		sBodyText &= "</td>" & vbCrLf
 		sBodyText &= "</tr>" & vbCrLf
 
-		If udtStyleText.LStyle = " Stretch Yoke Pants" Then
+		If udtStyleText.LStyle = "Stretch Yoke" Then
 
 			'Pants Yoke Depth Value is saved in the selected unit.
 			sBodyText &= "<tr>" & vbCrLf
@@ -532,7 +532,7 @@ Partial Module modDesignSettingsHTML
 			sBodyText &= "<div class=""textLabel"">Yoke Depth:</div>" & vbCrLf
 			sBodyText &= "</td>" & vbCrLf
 			sBodyText &= "<td>" & vbCrLf
-			sBodyText &= "<div class=""textData"">" & Math.Round(udtSetting.FYokeDepth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
+			sBodyText &= "<div class=""textData"">" & Math.Round(udtSetting.LYokeDepth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbCrLf
 			sBodyText &= "</td>" & vbCrLf
 			sBodyText &= "</tr>" & vbCrLf
 
