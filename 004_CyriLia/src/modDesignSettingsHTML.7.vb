@@ -530,9 +530,8 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "</td>" & vbNewLine
 
             sBodyText = sBodyText & "<td>" & vbNewLine
-            ' Panel width also goes through CInt rather than Math.Round, so it always shows as a
-            ' whole number. For example, 1.75 * 2.54 = 4.445 shows as 4.
-            sBodyText = sBodyText & "<div class=""textData"">" & CInt(udtSetting.PantPanelWidth * udtGlobal.dUnits) & "</div>" & vbNewLine
+            ' Panel width is rounded to udtGlobal.RoundUnits places, like the other rows.
+            sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtSetting.PantPanelWidth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
             sBodyText = sBodyText & "</td>" & vbNewLine
 
             sBodyText = sBodyText & "</tr>" & vbNewLine
@@ -595,13 +594,12 @@ Partial Module modDesignSettingsHTML
 
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
+        Dim dFinLength As Double = udtSetting.FinLength
         If udtStyle.HemlineTreatment > 0 And udtStyle.HemlineTreatment <> 6 Then
             ' Only treatments other than 0 and 6 add RuffleWidth to the length. For example,
             ' FinLength 24 and RuffleWidth 3 give 27 when HemlineTreatment is 2, but 24 when it is
-            ' 0 or 6. CInt rounds half to even, so a sum of 26.5 gives 26.
-            iFinLength = CInt(udtSetting.FinLength + udtSetting.RuffleWidth)
-        Else
-            iFinLength = udtSetting.FinLength
+            ' 0 or 6.
+            dFinLength = udtSetting.FinLength + udtSetting.RuffleWidth
         End If
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -611,9 +609,9 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "</td>" & vbNewLine
 
         sBodyText = sBodyText & "<td>" & vbNewLine
-        ' CInt gives a whole number here, ignoring udtGlobal.RoundUnits. For example, 27 * 2.54 =
-        ' 68.58 shows as 69, while the rows above keep their decimals.
-        sBodyText = sBodyText & "<div class=""textData"">" & CInt(iFinLength * udtGlobal.dUnits) & "</div>" & vbNewLine
+        ' The length is converted first, then rounded to udtGlobal.RoundUnits places like the
+        ' rows above.
+        sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(dFinLength * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
 
         sBodyText = sBodyText & "</tr>" & vbNewLine
