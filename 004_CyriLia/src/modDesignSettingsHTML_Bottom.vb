@@ -142,6 +142,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "<td>" & vbNewLine
             sBodyText = sBodyText & "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round(udtSetting.PktWidth3 * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
             sBodyText = sBodyText & "</td>" & vbNewLine
+            sBodyText = sBodyText & "</tr>" & vbNewLine
 
         End If
 
