@@ -207,8 +207,8 @@ Module modDraw
                             If gbCrotchToolFlag = False Then gActiveCAD.ZoomAllTool()
                     End Select
 
-                    ' No zoom while an armhole or neck tool is in use, so the user's view is kept.
-                    If gbArmholeFlag = False And gbNeckFlag = False Then gActiveCAD.ZoomAllTool()
+                    ' No zoom while an armhole, neck or crotch tool is in use, so the user's view is kept.
+                    If gbArmholeFlag = False And gbNeckFlag = False And gbCrotchToolFlag = False Then gActiveCAD.ZoomAllTool()
                     ' This shows the setting, not the lowered Armdrop, converted to display units.
                     cmbArmhole.Text = Math.Round(udtSetting.ArmDropSetting * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
 
