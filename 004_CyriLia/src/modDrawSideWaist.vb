@@ -132,8 +132,8 @@ Module modDrawSideWaist
                 dpP0.Y = BackFinLength
                 modFunctionCalls.AddLineBP(dpP0, WaistLeftDart)
 
-                modGlobals.gActiveCAD.SetLayer(-1, 104)
-                modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
+                modGlobals.gActiveCAD.SetLayer(-1, 105)
+                modGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colUSBack)
                 modFunctionCalls.AddLineBP(WaistRightDart, BSideWaist)
             End If
         End If
