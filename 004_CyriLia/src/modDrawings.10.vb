@@ -23,7 +23,7 @@ Partial Module modDrawings
         ' before adding or moving a number. A style number with no Case gets only the gusset, if
         ' one applies.
         Select Case udtStyle.SleeveStyle
-            Case 1, 100 'Offshoulder added to these constructions
+            Case 1 'Offshoulder added to these constructions
             ' Ruched ignores SleeveSeam; only the length picks the symbol.
             Case 23 'Ruched Only
                 Select Case iLength
