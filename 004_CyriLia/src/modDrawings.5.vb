@@ -308,7 +308,7 @@ Partial Module modDrawings
                 Case 2
                     SymbolName = "Waistband"
                     PlaceDrawingSymbolBP(SymbolName, dpP0)
-                    Select Case udtStyle.WaistFit
+                    Select Case If(udtStyleText.LStyle = "One Seam", 0, udtStyle.WaistFit)
                         Case 2
                             SymbolName = "SemiFittedGathers"
                             PlaceDrawingSymbolBP(SymbolName, dpP0)
