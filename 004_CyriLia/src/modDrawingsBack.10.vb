@@ -15,27 +15,38 @@ Partial Module modDrawingsBack
         iLength = udtStyle.SleeveLenOption
         ' iLength is read once and used for both sleeves. Values 1 to 4 pick the Short, Elbow, Med
         ' and Long variants. Any other value places none of the length-dependent symbols, but the
-        ' left seam darts and the wingtip hem are still placed. Example: SleeveLenOption 2 with a
+        ' wingtip hem is still placed. Example: SleeveLenOption 2 with a
         ' Tailored placket places PlacketElbowL and, on the right, PlacketElbowR.
         Select Case udtStyle.SleeveSeam
-            ' On the left, seam 4 places the long wrist dart at every iLength, including 1 and 2.
-            ' On the right, a wrist dart is placed only for lengths 3 and 4.
+            ' On both sleeves, seam 4 places a wrist dart only for lengths 3 and 4.
             Case 4
-                SymbolName = "WristDartLongL"
-                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-            ' On the left, seam 5 also ignores iLength. Only the sleeve style chooses between the
-            ' off-shoulder dart and the regular long elbow dart. Seam codes other than 4 and 5
-            ' place no dart.
+                Select Case iLength
+                    Case 3
+                        SymbolName = "WristDartThreeQtrL"
+                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 4
+                        SymbolName = "WristDartLongL"
+                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                End Select
+            ' Seam 5 places nothing for lengths 1 and 2 and the three-quarter elbow dart for
+            ' length 3. Only at length 4 does the sleeve style choose between the off-shoulder
+            ' dart and the regular long elbow dart. Seam codes other than 4 and 5 place no dart.
             Case 5
-                Select Case udtStyle.SleeveStyle
-                    ' Styles 17 and 100 take the off-shoulder elbow dart. Style 100 is also in the
-                    ' list further down that holds back the straight hem.
-                    Case 17, 100
-                        SymbolName = "OffShoulderElbowDartL"
+                Select Case iLength
+                    Case 3
+                        SymbolName = "ElbowDartThreeQtrL"
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                    Case Else
-                        SymbolName = "ElbowDartLongL"
-                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 4
+                        Select Case udtStyle.SleeveStyle
+                            ' Styles 17 and 100 take the off-shoulder elbow dart. Style 100 is also in the
+                            ' list further down that holds back the straight hem.
+                            Case 17, 100
+                                SymbolName = "OffShoulderElbowDartL"
+                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                            Case Else
+                                SymbolName = "ElbowDartLongL"
+                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                        End Select
                 End Select
         End Select
 
@@ -525,7 +536,7 @@ Partial Module modDrawingsBack
             Select Case udtStyle.SleeveSeam
                 ' This part is reached only when BodiceStyle is not exactly "One Shoulder" and
                 ' SleeveDetachable is false. On the right, seam 4 places a dart only for lengths 3
-                ' and 4, and length 3 uses a three-quarter dart that has no left counterpart here.
+                ' and 4, and length 3 uses a three-quarter dart, as on the left.
                 Case 4
                     Select Case iLength
                         Case 3
