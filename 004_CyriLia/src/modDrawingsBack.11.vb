@@ -164,8 +164,10 @@ Partial Module modDrawingsBack
                 Case "Box"
                     PocketBPstring = "LBox"
                     Call PlaceBackDrawingSymbolBP(PocketBPstring, sym)
-                ' This list has no "Cargo" case between Box and Chevron, so a Cargo style places
-                ' no patch symbol for lower garments.
+                ' "Cargo" sits between Box and Chevron, as in the pants routine.
+                Case "Cargo"
+                    PocketBPstring = "LCargo"
+                    Call PlaceBackDrawingSymbolBP(PocketBPstring, sym)
                 Case "Chevron"
                     PocketBPstring = "LChevron"
                     Call PlaceBackDrawingSymbolBP(PocketBPstring, sym)
