@@ -21,11 +21,9 @@ Partial Module modDrawingsBack
                 ' treatment falls back to the plain hem by PantLenOption.
                 Select Case udtStyle.HemlineTreatment
                     Case 8
-                        ' This branch switches on the module-level iLength, not on
-                        ' udtStyle.PantLenOption, and this method does not set it. The symbol
-                        ' depends on the value left by an earlier call. Values 4 and 5 match only
-                        ' if iLength holds them at call time; any other value draws nothing.
-                        Select Case iLength
+                        ' This branch switches on udtStyle.PantLenOption. Any value outside 1 to 5
+                        ' draws nothing.
+                        Select Case udtStyle.PantLenOption
                             Case 1
                                 sSymbol = "SweatPantsRibbingShorts"
                                 ' Parentheses around the argument pass a copy, so even a ByRef
@@ -46,9 +44,8 @@ Partial Module modDrawingsBack
                         End Select
 
                     Case 2
-                        ' Like the ribbing branch, this reads iLength as left by an earlier call,
-                        ' not PantLenOption.
-                        Select Case iLength
+                        ' Like the ribbing branch, this reads PantLenOption.
+                        Select Case udtStyle.PantLenOption
                             Case 1
                                 sSymbol = "SweatPantsBandShorts"
                                 PlaceBackDrawingSymbolBP((sSymbol), pInsertPoint)
@@ -421,8 +418,7 @@ Partial Module modDrawingsBack
     ''' to 3 place nothing but still update iLength.
     ''' </summary>
     Friend Sub GetSideShapeBackDrawing()
-        ' Must run before the placements below. GetPantsBackHemlineDrawing reads this value later
-        ' without setting it, so calling order matters.
+        ' Must run before the placements below, which read this value.
         iLength = GetDrawingLength() '1=Short, 2=Knee, 3=Long
 
         Select Case udtStyle.WaistFit
@@ -631,7 +627,7 @@ Partial Module modDrawingsBack
     ''' </summary>
     Friend Sub GetHemShapeBackDrawing()
         ' Recomputed here so the hem follows the current length even if GetSideShapeBackDrawing
-        ' has not run. It also overwrites the value GetPantsBackHemlineDrawing will read.
+        ' has not run. It also overwrites the module-level value.
         iLength = GetDrawingLength() '1=Short, 2=Knee, 3=Long
 
         Select Case udtStyle.HemShape
