@@ -235,8 +235,8 @@ Partial Module modDrawingsBack
                 ' Gathers are placed before the waistband so the band is drawn over their top
                 ' edge.
                 Case 2
-                    'place gathers if necessary
-                    Select Case udtStyle.WaistFit
+                    'place gathers if necessary (One Seam has its gathers placed with its lower pieces)
+                    Select Case If(udtStyleText.LStyle = "One Seam", 0, udtStyle.WaistFit)
                         Case 2
                             SymbolName = "SemiFittedGathers"
                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
