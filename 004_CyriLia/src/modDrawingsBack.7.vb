@@ -347,6 +347,7 @@ End Select
 		Catch ex As Exception
 			Dim strProcName As String = (System.Reflection.MethodBase.GetCurrentMethod().Name)
 			Call GeneralError(strProcName, ex)
+			gsDrawBackCAD.Visible = True
 		End Try
 
 	End Sub
