@@ -29,9 +29,9 @@ Partial Module modDrawingsBack
 
             ' Set-in sleeves place no sleeve symbol in this method; only the gusset above can
             ' appear for them.
-            Case 1, 100 'Set-In Sleeve
+            Case 1 'Set-In Sleeve
 
-        Case 17 'Off Shoulder Sleeve
+        Case 17, 100 'Off Shoulder Sleeve
 
             If udtStyle.SleeveStyle = 100 Then
 
