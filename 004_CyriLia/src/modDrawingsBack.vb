@@ -337,10 +337,12 @@ Partial Module modDrawingsBack
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End Select
                             Case "One Shoulder"
-                                ' This places the same symbol that the bodice step placed for
-                                ' one-shoulder leotards and bodysuits.
-                                SymbolName = "OneShoulderBack"
-                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                ' The bodice step already placed this symbol for one-shoulder
+                                ' leotards and bodysuits, so only the classic style places it here.
+                                If .UStyle = "Classic" Then
+                                    SymbolName = "OneShoulderBack"
+                                    PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                End If
                             Case Else
                                 modDrawingsBackNecklines.GetNecklineBackDrawing()
                         End Select
@@ -383,6 +385,7 @@ Partial Module modDrawingsBack
 
         Catch ex As Exception
             ' The error is reported under this method's name. The drawing is not retried.
+            gsDrawBackCAD.Visible = True
             Dim StrProcName As String = CStr(System.Reflection.MethodInfo.GetCurrentMethod().Name)
             GeneralError(StrProcName, ex)
         End Try
