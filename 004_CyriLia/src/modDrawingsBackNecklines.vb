@@ -62,7 +62,7 @@ Module modDrawingsBackNecklines
                                 If udtStyle.BClosure = Afastened Then
                                     SymbolName = "ZipSpaghettiBack"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                                    GetNecklineExtensionBackDrawing()
+                                    If udtStyleText.UStyle = "Sports Top" Then GetNecklineExtensionBackDrawing()
                                 End If
                             Case "Bandeau"
                                 Select Case udtStyle.BClosure
