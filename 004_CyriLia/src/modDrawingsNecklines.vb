@@ -413,7 +413,7 @@ Module modDrawingsNecklines
                 Case 0, 38
                     Select Case udtStyleText.UStyle
                         Case "Sundress", "Off Shoulder"
-                            If udtStyleText.UStyle = "Sundress" And udtStyle.FNeckline <> 4 Or udtStyle.FNeckline <> 18 Then udtStyle.FNeckline = 4
+                            If udtStyleText.UStyle = "Sundress" And udtStyle.FNeckline <> 4 And udtStyle.FNeckline <> 18 Then udtStyle.FNeckline = 4
                             'the following are placement keys for off shoulder/sundress parts
                             If udtStyleText.UStyle = "Sundress" Then sClosure = "Sundress" & sClosure
                             ' The prefix makes these names placement keys for off-shoulder and
@@ -636,10 +636,13 @@ Module modDrawingsNecklines
                         ' and 0, 3 and 7 give the FOpen variant.
                         Case 4, 5, 6, 37, 41 'mandarin (gets band)
                             Select Case udtStyle.UClosure
-                                Case 1, 2: SymbolName = "TriangleExtForBand"
-                                Case 0, 3, 7: SymbolName = "FOpenTriangleExtForBand"
+                                Case 1, 2
+                                    SymbolName = "TriangleExtForBand"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
+                                Case 0, 3, 7
+                                    SymbolName = "FOpenTriangleExtForBand"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case 16, 17, 39
                             Select Case udtStyle.UClosure
                                 Case 1, 2: SymbolName = "TriangleExtForHood"
@@ -1270,8 +1273,7 @@ Module modDrawingsNecklines
 
         Try
 
-            ' Necklines not listed here get no case, so SymbolName keeps its previous value before
-            ' the placement below.
+            ' Necklines not listed here place no back neckline symbol.
             Select Case udtStyle.FNeckline
                 Case 1
                     SymbolName = "BackJewel"
@@ -1293,8 +1295,10 @@ Module modDrawingsNecklines
                     SymbolName = "BackSquare"
                 Case 18
                     SymbolName = "BackStraight"
+                Case Else
+                    SymbolName = ""
             End Select
-            PlaceDrawingSymbolBP(SymbolName, dpP0)
+            If SymbolName <> "" Then PlaceDrawingSymbolBP(SymbolName, dpP0)
 
             ' Leg style 5 at ULength 0 places the front opening for necklines 1 to 9 and 28, then
             ' BackEmpire. At ULength 2 it places only BackEmpire.
