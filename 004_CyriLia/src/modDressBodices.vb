@@ -402,7 +402,7 @@ Module modDressBodices
         BArmDepth.y = Depth
         ' The back side seam is given the length the front stored in gdFSideseamLength, so the
         ' side seams match only if the front was drawn first.
-        Call Locate(BArmDepth, BSideWaist, gdFSideseamLength, BArmDepth)
+        Call Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         Call CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         ' The blousing drop is applied after CalcEmpireBackDarts, so the darts are worked from the
         ' waist point before it is lowered.
