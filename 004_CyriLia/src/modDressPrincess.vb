@@ -313,7 +313,7 @@ Module modDressPrincess
 		
         Call AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
         Call AddLineBP(ShoulderPt, gdpRightBackDt)
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 		dpP1.X = BUDartPoint.X
         dpP1.Y = BUDartPoint.Y + 0.25
         Call AddArcBP(gdpBShoulderDtPt, dpP1, BUDartPoint)
@@ -760,7 +760,7 @@ Module modDressPrincess
         LArmMid.Y = ArmscyeTop.Y - 0.25
 		
 
-		Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+		Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 		
 		'Mark the right dart Point
 		Call FilledCircleMarking(BUDartPoint)
@@ -869,7 +869,7 @@ Module modDressPrincess
 		UarmMid.X = ShoulderPt.X - 0.125
 		UarmMid.Y = ShoulderPt.Y - 0.75
 		ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
-		ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel - udtSetting.Armdrop
+		ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel
 		LArmMid.X = ArmscyeTop.X
 		LArmMid.Y = ArmscyeTop.Y - 0.25
 		
