@@ -389,9 +389,6 @@ Module modEmpireWaistlines
                 AddLineBP(BRDartEndPt, BSideEndPt)
 
                 AddLineBP(BRDartEndPt, BUDartPoint)
-                ' This uses the stored right dart point from before this call, because it is only
-                ' overwritten below.
-                AddLineBP(BRDartEndPt, gdpEmpireBRDart)
 
                 gActiveCAD.SetLayer(-1, 104)
                 gActiveCAD.SetColor(-1, colUBack)
