@@ -170,6 +170,11 @@ Module modEnableByStyle
 
             End Select
 
+            ' Check the button for the sleeve style that the branches above settled on.
+            If gbLoadStyle = False And SleeveBtns(udtStyle.SleeveStyle) IsNot Nothing Then
+                SleeveBtns(udtStyle.SleeveStyle).Checked = True
+            End If
+
             ' Clearing the flag here limits the shoulder length suppression to this single call.
             gbResetShoulderLength = False
         Catch ex As System.Exception
