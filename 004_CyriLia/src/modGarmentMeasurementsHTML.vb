@@ -923,21 +923,21 @@ Module modGarmentMeasurementsHTML
                 sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Front Hem Width:</div>" + vbCrLf
                 sBodyText = sBodyText + "</td>" + vbCrLf
                 sBodyText = sBodyText + "<td>" + vbCrLf
-                sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & gdFHemline & "</div>" + vbCrLf
+                sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round(gdFHemline * udtGlobal.dUnits, 1) & "</div>" + vbCrLf
                 sBodyText = sBodyText + "</tr>" + vbCrLf
                 sBodyText = sBodyText + "<tr>" + vbCrLf
                 sBodyText = sBodyText + "<td>" + vbCrLf
                 sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Back Hem Width:</div>" + vbCrLf
                 sBodyText = sBodyText + "</td>" + vbCrLf
                 sBodyText = sBodyText + "<td>" + vbCrLf
-                sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & gdBHemline & "</div>" + vbCrLf
+                sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round(gdBHemline * udtGlobal.dUnits, 1) & "</div>" + vbCrLf
                 sBodyText = sBodyText + "</tr>" + vbCrLf
                 sBodyText = sBodyText + "<tr>" + vbCrLf
                 sBodyText = sBodyText + "<td>" + vbCrLf
                 sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Total Hem Width:</div>" + vbCrLf
                 sBodyText = sBodyText + "</td>" + vbCrLf
                 sBodyText = sBodyText + "<td>" + vbCrLf
-                sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & gdFHemline + gdBHemline & "</div>" + vbCrLf
+                sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round(gdFHemline * udtGlobal.dUnits, 1) + Math.Round(gdBHemline * udtGlobal.dUnits, 1) & "</div>" + vbCrLf
                 sBodyText = sBodyText + "</tr>" + vbCrLf
                 sBodyText = sBodyText + "<tr>" + vbCrLf
                 sBodyText = sBodyText + "<td>" & "&nbsp;" + "</td>" + vbCrLf
@@ -1198,7 +1198,7 @@ Module modGarmentMeasurementsHTML
                     sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Total Waistline Length:</div>" + vbCrLf
                     sBodyText = sBodyText + "</td>" + vbCrLf
                     sBodyText = sBodyText + "<td>" + vbCrLf
-                    sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round(gdUFWaistLength * udtGlobal.dUnits * 2, 1) + Math.Round(gdUBWaistLength * udtGlobal.dUnits * 2, 1) & "</div>" + vbCrLf
+                    sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round(gdFWaistLength * 2 * udtGlobal.dUnits, udtGlobal.RoundUnits) + Math.Round(gdBWaistLength * 2 * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" + vbCrLf
                     sBodyText = sBodyText + "</tr>" + vbCrLf
                     sBodyText = sBodyText + "<tr>" + vbCrLf
                     sBodyText = sBodyText + "<td>" & "&nbsp;" + "</td>" + vbCrLf
@@ -1291,7 +1291,7 @@ Module modGarmentMeasurementsHTML
                         sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Front Top Band:</div>" + vbCrLf + vbCrLf
                         sBodyText = sBodyText + "</td>" + vbCrLf
                         sBodyText = sBodyText + "<td>" + vbCrLf
-                        sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round(gdFNeckLength + gdFArmLength + gdBNeckLength * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" + vbCrLf
+                        sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round((gdFNeckLength + gdFArmLength + gdBNeckLength) * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" + vbCrLf
                         sBodyText = sBodyText + "</td>" + vbCrLf
                         sBodyText = sBodyText + "</tr>" + vbCrLf
                         sBodyText = sBodyText + "<tr>" + vbCrLf
@@ -1299,14 +1299,15 @@ Module modGarmentMeasurementsHTML
                         sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Bottom Band:</div>" + vbCrLf + vbCrLf + vbCrLf
                         sBodyText = sBodyText + "</td>" + vbCrLf
                         sBodyText = sBodyText + "<td>" + vbCrLf
-                        sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round(gdFRBottomBand + gdFLBottomBand + gdBRBottomBand, 3)
+                        sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" & Math.Round((gdFRBottomBand + gdFLBottomBand + gdBRBottomBand) * udtGlobal.dUnits, 3) & "</div>" + vbCrLf
                         sBodyText = sBodyText + "</td>" + vbCrLf
+                        sBodyText = sBodyText + "</tr>" + vbCrLf
 
                     ' Seamless shows two band lengths computed on the spot rather than read
                     ' directly.
                     Case "Seamless"
                         'Top band length
-                        gdTopElastic = Math.Round((gdFNeckLength * 2) + (gdBNeckLength * 2 * udtGlobal.dUnits), 1)
+                        gdTopElastic = Math.Round((gdFNeckLength * 2 * udtGlobal.dUnits) + (gdBNeckLength * 2 * udtGlobal.dUnits), 1)
                         ' gdTopElastic, set just above, is not local, so the value stays available
                         ' after this sub returns.
                         sBodyText = sBodyText + "<tr>" + vbCrLf
