@@ -501,6 +501,8 @@ Module modLeotardLegStyles
                             LocatePtArc(dpP2, dpP1, P1, 4.5, LBInseamPt)
 
                             AddArcBP(LBInseamPt, P1, P0)
+                            BInseamPt.X = -(gdBodyWidth + (gdBodyWidth + LBInseamPt.X))
+                            BInseamPt.Y = LBInseamPt.Y
 
                     End Select
 
@@ -572,6 +574,8 @@ Module modLeotardLegStyles
                             LocatePtArc(dpP2, dpP1, P1, 4.5, LBInseamPt)
 
                             AddArcBP(LBInseamPt, P1, P0)
+                            BInseamPt.X = -(gdBodyWidth + (gdBodyWidth + LBInseamPt.X))
+                            BInseamPt.Y = LBInseamPt.Y
 
                     End Select
 
@@ -630,6 +634,8 @@ Module modLeotardLegStyles
                             dpP1.X = P0.X + 0.25
                             dpP1.Y = P0.Y - 0.25
                             AddArcBP(LBInseamPt, dpP1, P0)
+                            BInseamPt.X = -(gdBodyWidth + (gdBodyWidth + LBInseamPt.X))
+                            BInseamPt.Y = LBInseamPt.Y
 
                     End Select
 
@@ -1590,6 +1596,7 @@ Module modLeotardLegStyles
                     dpP1.X = P0.X - 0.25
                     dpP1.Y = P0.Y - 0.25
                     AddArcBP(BInseamPt, dpP1, P0)
+                    gdBLegLength = LENGTHOFARC(BInseamPt, dpP1, P0)
                     AddArcBP(Int1, P3, BInseamPt)
 
                     dpP0.X = RDart1.X + BWDart
@@ -1792,7 +1799,7 @@ Module modLeotardLegStyles
                 dpP1.Y = -(Crotch - 0.25)
                 AddArcBP(FInseamPt, dpP1, Int1)
                 ' The leg length adds the centre-piece segment to the side segment measured above.
-                gdFLegLength = LENGTHOFARC(dpP0, dpP1, Int1) + LegLength
+                gdFLegLength = LENGTHOFARC(FInseamPt, dpP1, Int1) + LegLength
 
             Case 2
 
@@ -1842,7 +1849,7 @@ Module modLeotardLegStyles
                 dpP1.X = -FInseam
                 dpP1.Y = -(Crotch - 0.25)
                 AddArcBP(FInseamPt, dpP1, Int1)
-                gdFLegLength = LENGTHOFARC(dpP0, dpP1, Int1) + LegLength
+                gdFLegLength = LENGTHOFARC(FInseamPt, dpP1, Int1) + LegLength
 
                 dpP0.X = RDart1.X + FWDart
                 dpP0.Y = RDart1.Y
@@ -1892,7 +1899,7 @@ Module modLeotardLegStyles
                 dpP1.X = -FInseam
                 dpP1.Y = -(Crotch - 0.25)
                 AddArcBP(FInseamPt, dpP1, Int1)
-                gdFLegLength = LENGTHOFARC(dpP0, dpP1, Int1) + LegLength
+                gdFLegLength = LENGTHOFARC(FInseamPt, dpP1, Int1) + LegLength
 
                 dpP0.X = RDart1.X + FWDart
                 dpP0.Y = RDart1.Y
@@ -1942,7 +1949,7 @@ Module modLeotardLegStyles
                 dpP1.X = -(FInseam - 0.1)
                 dpP1.Y = -(Crotch - 0.25)
                 AddArcBP(FInseamPt, dpP1, Int1)
-                gdFLegLength = LENGTHOFARC(dpP0, dpP1, Int1) + LegLength
+                gdFLegLength = LENGTHOFARC(FInseamPt, dpP1, Int1) + LegLength
 
                 dpP0.X = RDart1.X + FWDart
                 dpP0.Y = RDart1.Y
@@ -2348,6 +2355,8 @@ Module modLeotardLegStyles
                                         dpP1.X = BCrotchPt.X
                                         dpP1.Y = BCrotchPt.Y - udtSetting.SeamAll
                                         DrawCB(dpP0, dpP1)
+                                        bReturnVal = gActiveCAD.Last(glEHandle0)
+                                        Call SetMirrorLineXData(glEHandle0)
                                     Case Else
                                         AddLineBP(CbWaistPt, BCrotchPt)
                                 End Select
