@@ -88,6 +88,7 @@ Module modLoadControls
             ' this line does not run.
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             ' GetCurrentMethod inside the handler still names this routine, so the error is
             ' reported under "LoadSloperControls".
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -215,9 +216,8 @@ Module modLoadControls
             ' Hem circumference is shown as a whole number by CInt, with halves going to the even
             ' number.
             cmbHemCir.Text = CInt(udtSetting.PantHemCir * udtGlobal.dUnits).ToString
-            ' CDbl does no rounding, so this shows every digit of the converted Double rather than
-            ' RoundUnits places.
-            cmbKneeDepth.Text = CDbl(udtSetting.KneeDepth * udtGlobal.dUnits).ToString
+            ' Rounded to RoundUnits places, like the neighbouring combos.
+            cmbKneeDepth.Text = Math.Round(udtSetting.KneeDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbChestEase.Text = Math.Round(udtSetting.ChestEase * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbWaistEase.Text = Math.Round(udtSetting.WaistEase * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbHipEase.Text = Math.Round(udtSetting.HipEase * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
