@@ -766,7 +766,7 @@ Module modMaillotStyles
 
         CrotchWidth = udtSetting.CrotchWidth / 2
 
-        Depth = (udtMeas.Cf / 3) * 2
+        Depth = udtMeas.Cb / 2
 
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
@@ -792,7 +792,7 @@ Module modMaillotStyles
         dpP1.X = BArmDepth.X - 0.25
         dpP1.Y = BArmDepth.Y - 1
         Call AddArcBP(BArmDepth, dpP1, dpTNotch)
-        gdBNeckLength = LENGTHOFARC(BArmDepth, dpP1, dpTNotch)
+        gdBArmLength = LENGTHOFARC(BArmDepth, dpP1, dpTNotch)
 
         dpP1.X = -(gdBodyWidth - BHip)
         dpP1.Y = -(udtSetting.HipDepth - 0.5)
@@ -865,9 +865,9 @@ Module modMaillotStyles
             ' Neckline height above the waist. For example, Cb 16, BustDepth 9 and BustRadius 3
             ' give 17 - 9 - 3 = 5.
             Neckline = (udtMeas.Cb + 1) - udtMeas.BustDepth - udtMeas.BustRadius
-            Call DrawNecklineFront(0, Neckline, BustAdj, udtSetting.SeamAll, 100, colUFront)
+            Call DrawNecklineFront(0, Neckline, BustAdj, udtSetting.SeamAll, 101, colUCFront)
 
-            ' DrawNecklineFront was given layer 100, so the shelf bra's layer 101 and colour are
+            ' DrawNecklineFront may change the active layer, so the shelf bra's layer 101 and colour are
             ' set again before drawing continues.
             gActiveCAD.SetLayer(-1, 101)
             gActiveCAD.SetColor(-1, colUCFront)
