@@ -45,6 +45,7 @@ Module modNavBars
                 bActive = CBool(mrc("Active"))
                 If udtGlobal.ShowAllStyles = True Or bActive = True Then
                     navbarGarments.BeginUpdate()
+                    Try
                     NavBarItem = New DevExpress.XtraNavBar.NavBarItem(CStr(mrc("StyleName")))
                     If Not bActive Then
                         NavBarItem.SmallImageIndex = 0
@@ -83,7 +84,9 @@ Module modNavBars
                             frmCatalog.barAccessory.LargeImageIndex = 9
                             frmCatalog.barAccessory.Visible = True
                     End Select
-                    navbarGarments.EndUpdate()
+                    Finally
+                        navbarGarments.EndUpdate()
+                    End Try
                 End If
                 rCtr += 1
             Next mrc
@@ -102,6 +105,8 @@ Module modNavBars
             Exit Sub
         Finally
             ctb.Dispose()
+            If da IsNot Nothing Then da.Dispose()
+            cn.Dispose()
         End Try
         '
     End Sub
