@@ -304,9 +304,9 @@ Module modNecklineCalculations
         ' Back points take the bust adjustment only when the front has no darts.
         If udtStyle.FDarts = 0 Then
             gdpBNeckPt.Y = gdpBNeckPt.Y + BustAdj * 2
-            ' This replaces the Y set above instead of adding to it, so the half ease is not kept
+            ' This adds to the Y set above, so the half ease is kept
             ' when there are no front darts.
-            gdpBShldPt.Y = fpLocBackLocation.Y + BustAdj * 2
+            gdpBShldPt.Y = gdpBShldPt.Y + BustAdj * 2
         End If
         Select Case udtStyleText.UStyle
 
