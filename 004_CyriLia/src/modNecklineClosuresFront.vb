@@ -51,7 +51,7 @@ Module modNecklineClosuresFront
                 If udtStyle.BraClosure = 6 Then     'Backless
                     dpP0.X = 0
                     dpP0.Y = FinLength
-                    AddLineBP(dpCfNeckPt, dpP1)
+                    AddLineBP(dpCfNeckPt, dpP0)
                 Else
                     ' Both ends are pushed out by SeamAll: past the hem (lower Y) and past the
                     ' neck (higher Y).
