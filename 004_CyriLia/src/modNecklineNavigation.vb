@@ -91,7 +91,7 @@ Module modNecklineNavigation
                     udtStyle.BNeckline = 43 ' Sport
                     If gbSetFrontClosure = False Then EnableClosuresByStyle()
                     UFDartBtns(3).Enabled = False ' Miter dart
-                    If udtStyle.FNeckline = 3 Then ' Scoop
+                    If udtStyle.FDarts = 3 Then ' Miter dart
                         ResetFrontDartOption()
                     End If
                 Case 10, 11, 12
@@ -872,7 +872,7 @@ Module modNecklineNavigation
                     Else
                         CollarBtns(24).Enabled = True ' Tab
                         ' Unless on option screen -- can reset option???
-                        ResetCollarOption()
+                        If udtStyle.CollarStyle <> 24 And udtStyle.CollarStyle <> 29 Then ResetCollarOption()
                     End If
                 ' These front necklines offer no collar buttons, but the stored collar is not
                 ' cleared here.
