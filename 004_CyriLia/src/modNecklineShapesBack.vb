@@ -116,6 +116,10 @@ Module modNecklineShapesBack
                         dpBackShldPt.X = -(gdBodyWidth + (gdBodyWidth - Math.Abs(dpBackShldPt.X)))
                         dpP1.X = dpBack.X - 0.5
                         dpP1.Y = dpBack.Y
+                        dpP0.X = dpBackShldPt.X + 1
+                        dpP0.Y = dpBackShldPt.Y
+                        AddLineBP(dpBackShldPt, dpP0)
+                        AddArcBP(dpBack, dpP1, dpP0)
                     Case Else
                         dpP1.X = dpBack.X + 0.5
                         dpP1.Y = dpBack.Y
@@ -520,6 +524,7 @@ Module modNecklineShapesBack
 
     Friend Sub DrawRaglanBackNeckline()
         Dim Pt1 As New Point2d
+        GetCbNeckPoint(Pt1)
         gActiveCAD.SetLayer(-1, 104)
         gActiveCAD.SetColor(-1, colUBack)
         dpP1.X = -(gdBodyWidth - 0.5)
