@@ -1729,6 +1729,10 @@ Module modNecklineShapesFront
                 ' is found along that arc instead of the center-front arc.
                 Call LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1.25, gdpFMidNeck)
                 Call DrawTriangleNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
+                dpP0.X = 0
+                dpP0.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
+                dpP1.X = -0.25
+                dpP1.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
                 gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
             Case 11
                 dpP0.X = 0
@@ -1737,6 +1741,10 @@ Module modNecklineShapesFront
                 dpP1.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
                 Call LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1.25, gdpFMidNeck)
                 Call DrawKeyholeNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
+                dpP0.X = 0
+                dpP0.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
+                dpP1.X = -0.25
+                dpP1.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
                 gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
             Case 12
                 dpP0.X = 0
@@ -1745,10 +1753,13 @@ Module modNecklineShapesFront
                 dpP1.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
                 Call LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1.25, gdpFMidNeck)
                 Call DrawDiamondNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
+                dpP0.X = 0
+                dpP0.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
+                dpP1.X = -0.25
+                dpP1.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
                 gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
             Case 3
                 Call DrawScoopNeckline(BustAdj, FUDartPoint, gdpFMidNeck, 0)
-                gdFNeckLength = LegLength + LINELENGTH(dpP2, gdpFMidNeck)
             Case 8
                 Call DrawSweetHeartNeckline(BustAdj, FUDartPoint, gdpFMidNeck, 0)
             Case 9
@@ -1934,22 +1945,24 @@ Module modNecklineShapesFront
                 dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
                 dpP1.X = 2.25 - udtSetting.FNeckWidth
                 dpP1.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
-                Call AddArcBP(dpP0, dpP1, gdpFNeckPt)
+                Call AddArcBP(dpP0, dpP1, FNeckPt)
                 dpP0.X = 2 - udtSetting.FNeckWidth
                 dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
-                dpP1.X = -0.25
+                dpP1.X = 0.25
                 dpP1.Y = CfNeckPt.Y
                 Call AddArcBP(dpP0, dpP1, CfNeckPt)
             'unreleased vintage neckline here
 
             Case 18
                 Call CalcFrontUpperArmscyeInt(CfNeckPt.Y)
-                Call AddLineBP(CfNeckPt, gdpFArmscyeInt)
+                dpP1.X = -gdpFArmscyeInt.X
+                dpP1.Y = CfNeckPt.Y
+                Call AddLineBP(CfNeckPt, dpP1)
             Case 21
                 Call Locate(FShoulderPt, FNeckPt, ((udtMeas.ShLth / 2) + 1.5), NeckPt)
                 dAngle = INCHtoRAD(gdpBShldPt, NeckPt, 1)
-                LegLength = LINELENGTH(dpP1, NeckPt)
-                Call LinePt(dpP1, NeckPt, LegLength, dAngle, NeckPt)
+                LegLength = LINELENGTH(FShoulderPt, NeckPt)
+                Call LinePt(FShoulderPt, NeckPt, LegLength, dAngle, NeckPt)
 
                 Call Locate(FNeckPt, NeckPt, 0.25, dpP1)
                 dpP1.Y = dpP1.Y - 0.1
@@ -2014,37 +2027,37 @@ Module modNecklineShapesFront
 
                 NeckHeight = gdpFNeckPt.Y - CfNeckPt.Y
                 NeckWidth = Math.Abs(gdpFNeckPt.X)
-                dpP1.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP1.X = FNeckPt.X - udtSetting.FNeckWidth
                 dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
                 Call AddLineBP(FNeckPt, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP0.X = FNeckPt.X - udtSetting.FNeckWidth
                 dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
-                dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+                dpP1.X = FNeckPt.X - (NeckWidth * 0.3)
                 dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+                dpP0.X = FNeckPt.X - (NeckWidth * 0.3)
                 dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
-                dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+                dpP1.X = FNeckPt.X - (NeckWidth * 0.3)
                 dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+                dpP0.X = FNeckPt.X - (NeckWidth * 0.3)
                 dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
-                dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+                dpP1.X = FNeckPt.X - (NeckWidth * 0.67)
                 dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+                dpP0.X = FNeckPt.X - (NeckWidth * 0.67)
                 dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
-                dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+                dpP1.X = FNeckPt.X - (NeckWidth * 0.67)
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1)
 
                 dpP0.X = 0
                 dpP0.Y = CfNeckPt.Y
-                dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+                dpP1.X = FNeckPt.X - (NeckWidth * 0.67)
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1)
 
