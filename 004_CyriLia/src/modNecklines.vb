@@ -187,10 +187,10 @@ Module modNecklines
         gdpBNeckPt.Y = gdpFNeckPt.Y
 
         'DRAW THE BACK NECKLINE
-        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack)
+        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, iLayerNum, LayerColor)
 
         'DRAW CB
-        DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)
+        DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, iLayerNum, LayerColor)
 
     End Sub
     ''' <summary>
@@ -281,9 +281,11 @@ Module modNecklines
             CurveAdj = gdpBNeckPt.Y - 0.5
         End If
         ' This sub has no HemAllowance parameter, so this sets the module-level field. The centre
-        ' back below reads udtSetting.SeamAll directly. BExtension is not refreshed here and keeps
-        ' whatever the last GetExtensions call left, or 0.
+        ' back below reads udtSetting.SeamAll directly. BExtension is refreshed here by
+        ' GetExtensions.
         HemAllowance = udtSetting.SeamAll
+        'Get center front and center back extensions
+        GetExtensions(FExtension, BExtension)
         CalcNeckShoulderPoints(BustAdj)
         'Draw the front neckline
         DrawFrontNeckline(BustAdj, SideDartAngle, FrontFinLength, 100, colUFront)
