@@ -1368,6 +1368,8 @@ Module modPantStyles
             FWaist = (udtSetting.LowWaist + udtSetting.WaistEase) / 4
             ' For WaistFit 2 the waist is taken halfway toward the hip; for 3 it equals the hip.
             BWaist = (udtSetting.LowWaist + udtSetting.WaistEase) / 4
+            FHip = udtMeas.HipCir / 4
+            BHip = udtMeas.HipCir / 4
             Select Case udtStyle.WaistFit
                 Case 2 '2-3 NEEDED DARTS
                     FWaist = FWaist + ((FHip - FWaist) / 2)
@@ -1425,9 +1427,9 @@ Module modPantStyles
             Call DrawMarkings(FSideWaist, dpP1)
             Call AddLineBP(CfWaistPt, FSideWaist)
             Call AddLineBP(FSideWaist, CbWaistPt)
-            ' The waist is measured over the curve through the side point, so this one value
+            ' The waist is measured along both lines through the side point, so this one value
             ' covers front and back waist together.
-            gdFWaistLength = LENGTHOFARC(CfWaistPt, FSideWaist, CbWaistPt)
+            gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist) + LINELENGTH(FSideWaist, CbWaistPt)
             dpP1.X = 0
             dpP1.Y = -Crotch + FCrotchExt
             Call AddLineBP(CfWaistPt, dpP1)
