@@ -780,10 +780,10 @@ Module modPanties
             FHip = udtMeas.HipCir / 4 * udtSetting.PantyStretchReduction
             BHip = udtMeas.HipCir / 4 * udtSetting.PantyStretchReduction
             Crotch = (gdCrotchDepth + 1.5) * udtSetting.FourWayStretchReduction
-            ' Operator precedence means only the 2.75 is scaled by the stretch reduction. With a
-            ' crotch depth of 10 and a reduction of 0.9 this gives 10 + 2.475 = 12.475. Crotch
+            ' The stretch reduction scales the whole sum. With a crotch depth of 10 and a
+            ' reduction of 0.9 this gives (10 + 2.75) * 0.9 = 11.475. Crotch likewise
             ' scales the whole sum: (10 + 1.5) * 0.9 = 10.35.
-            BCrotch = gdCrotchDepth + 2.75 * udtSetting.FourWayStretchReduction
+            BCrotch = (gdCrotchDepth + 2.75) * udtSetting.FourWayStretchReduction
 
             '**********BEGIN DRAWING PATTERN PIECES***********
 
@@ -1040,7 +1040,7 @@ Module modPanties
             FHip = udtMeas.HipCir / 4 * udtSetting.PantyStretchReduction
             BHip = FHip
             Crotch = (gdCrotchDepth + 1.5) * udtSetting.FourWayStretchReduction
-            BCrotch = gdCrotchDepth + 2.75 * udtSetting.FourWayStretchReduction
+            BCrotch = (gdCrotchDepth + 2.75) * udtSetting.FourWayStretchReduction
 
             '**********BEGIN DRAWING PATTERN PIECES***********
 
@@ -1206,7 +1206,7 @@ Module modPanties
             DrawStyleText(dpP0, 108)
             dpP0.X = -(gdBodyWidth - 4)
             dpP0.Y = -2
-            gsPieceName = "Pantes Back"
+            gsPieceName = "Panties Back"
             DrawText(dpP0, 112)
 
             dpP0.X = -1.5
