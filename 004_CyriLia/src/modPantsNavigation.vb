@@ -708,7 +708,7 @@ Module modPantsNavigation
                 WaistBtns(udtStyle.LWaist).Checked = True
 
                 udtStyle.WaistFit = 3
-                udtStyleText.WaistDart = "Unfitted"
+                udtStyleText.WaistFit = "Unfitted"
                 WaistFitBtns(3).Checked = True
         End Select
 
@@ -901,7 +901,7 @@ Module modPantsNavigation
                 Case "Boyfriend", "No Ss Boyfriend"
                     HemBtns(1).Enabled = False
                     Select Case udtStyle.HemlineTreatment
-                        Case 5
+                        Case 1
                             udtStyle.HemlineTreatment = 0
                             udtStyleText.HemlineTreatment = "None"
                             HemBtns(udtStyle.HemlineTreatment).Checked = True
