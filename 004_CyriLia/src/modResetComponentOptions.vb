@@ -61,7 +61,7 @@ Module modResetComponentOptions
                         ' L/C closure never stays with the new neckline.
                         udtStyle.UClosure = 1
                         udtStyleText.UClosure = "Single Breasted"
-                        UClosureBtns(udtStyle.UClosure).Checked = True
+                        If udtGlobal.InterfaceStyle = 1 Then UClosureBtns(udtStyle.UClosure).Checked = True
 
                 End Select
 
