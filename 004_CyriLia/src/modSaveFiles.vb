@@ -31,6 +31,7 @@ Module modSaveFiles
             If bReturnVal Then
                 gbTorsoFile = True
             End If
+            Dim bAllSaved As Boolean = bReturnVal
             '
             CAD2.PurgeErased()
             CAD2.UnloadUnusedSymbolDefinitions()
@@ -39,8 +40,16 @@ Module modSaveFiles
             '
             sFileName = udtStyle.StyleName & "_FrontView" & ".tdr"
             bReturnVal = CAD2.SaveLAS(sFilePath & sFileName)
+            bAllSaved = bAllSaved And bReturnVal
             sFileName = udtStyle.StyleName & "_BackView" & ".tdr"
             bReturnVal = CAD3.SaveLAS(sFilePath & sFileName)
+            bAllSaved = bAllSaved And bReturnVal
+            If Not bAllSaved Then
+                sTitle = "Save Patterns"
+                sMsg = "The pattern files could not be saved."
+                MsgBox(sMsg, MsgBoxStyle.Exclamation, sTitle)
+                Exit Sub
+            End If
             ' Both drawings are cleared only after both saves. Moving this earlier would save
             ' empty technical drawings.
             CAD2.ClearDrawing()
