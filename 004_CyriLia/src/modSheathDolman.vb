@@ -821,7 +821,7 @@ Module modSheathDolman
         SeparatePieces(104, dpP0)
 
         gdBackXOffset = dpP0.X
-        gdSideBackXOffset = dpP0.X
+        gdSideBackXOffset = dpP0.X + 3
     End Sub
     Friend Sub DrawDolmanSleeveHemAllowance(ByVal TopWristPt As Point2d, ByVal BottomWristPt As Point2d, ByVal MidSidePt As Point2d)
 
