@@ -761,8 +761,8 @@ Module modSheathHemlineShapes
     End Sub
 
     ''' <summary>
-    ''' Back version of the drop skirt hem. Only codes 1 and 4 place the hem at Y = 0, so for code 0
-    ''' the passed points are left as they are.
+    ''' Back version of the drop skirt hem. Codes 0, 1 and 4 place the hem at Y = 0, as on the
+    ''' front.
     ''' </summary>
     Friend Sub CalcBackDropSkirtHemline(ByRef CbHem As modStructures.Point2d, ByRef BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
         '----------------------------------------------------------------------------------------
@@ -772,7 +772,7 @@ Module modSheathHemlineShapes
         Call GetDressWaistLength(FrontFinLength, BackFinLength, HemAllowance)
 
         Select Case udtStyle.ULength
-            Case 1, 4
+            Case 0, 1, 4
                 CbHem.X = -gdBodyWidth
                 CbHem.Y = 0.0#
                 BSideHem.X = BSideHip.X
