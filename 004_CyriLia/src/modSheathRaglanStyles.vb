@@ -88,6 +88,7 @@ Module modSheathRaglanStyles
             gActiveCAD.SetColor(-1, colUFront)
             dpP1.X = gdpFShldPt.X + 1 / 8
             dpP1.Y = gdpFShldPt.Y - 3 / 4
+            CalcRaglanSleeveFrontArmhole(FArmDepth)
 
             ' The two distances differ by 1/4, so the mid-arm and lower-arm notches lie 1/4 apart
             ' along the armhole. The back uses the same offsets.
@@ -124,8 +125,8 @@ Module modSheathRaglanStyles
             gsPieceName = "Front"
             DrawStyleText(dpP0, 100)
 
-            ' This sets gdFArmLength only after the armhole notches are placed. The LocatePtArc
-            ' calls above read whatever value gdFArmLength held when they ran.
+            ' This measures gdFArmLength again. It was first set before the armhole notches were
+            ' placed, so the LocatePtArc calls above read the current arm length.
             CalcRaglanSleeveFrontArmhole(FArmDepth)
 
         Catch ex As Exception
@@ -151,16 +152,17 @@ Module modSheathRaglanStyles
         ' exceeds gdBSlope, Math.Sqrt returns NaN, and every point built from BShHt carries it.
         BShHt = Math.Sqrt(gdBSlope ^ 2 - (udtMeas.BWidth / 2) ^ 2) + gdDesignEase / 2
 
+        BArmDepth.X = -(gdBodyWidth - BChest)
+        BArmDepth.Y = Depth
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
+        CalcRaglanSleeveBackArmhole(BArmDepth)
+
         UarmMid.X = -(gdBodyWidth - (Bsw - 1 / 2)) + udtSetting.BChestWidth
         UarmMid.Y = BShHt - 2.5 + udtSetting.BChestLevel - udtSetting.Armdrop
         ArmscyeTop.X = -(gdBodyWidth - (Bsw - 1 / 2)) + udtSetting.BChestWidth
         ' ArmscyeTop sits 60% of the way down from shoulder height to Depth. BShHt 18 and Depth 8
         ' give 18 - 6 = 12, before the chest-level and arm-drop settings are applied.
         ArmscyeTop.Y = BShHt - (BShHt - Depth) * 0.6 + udtSetting.BChestLevel - udtSetting.Armdrop
-
-        BArmDepth.X = -(gdBodyWidth - BChest)
-        BArmDepth.Y = Depth
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         LocatePtArc(BArmDepth, UarmMid, gdpBShldPt, gdBArmLength / 2 - 1, gdpBMidArm)
         LocatePtArc(BArmDepth, UarmMid, gdpBShldPt, gdBArmLength / 2 - 1.25, gdpBLowerArm)
@@ -188,8 +190,8 @@ Module modSheathRaglanStyles
         SeparatePieces(104, dpP0)
         gdBackXOffset = dpP0.X
 
-        ' Sets gdBArmLength after the back notches are placed. The LocatePtArc calls above used
-        ' the value it held before.
+        ' Measures gdBArmLength again. It was first set before the back notches were placed, so
+        ' the LocatePtArc calls above used the current arm length.
         CalcRaglanSleeveBackArmhole(BArmDepth)
 
     End Sub
