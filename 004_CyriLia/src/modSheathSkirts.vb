@@ -973,10 +973,10 @@ Module modSheathSkirts
         If BSideHem.Y = -udtSetting.HipDepth Then
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If BSideWaist.X > BSideHem.X Then
-                    Call AddLineBP(BSideWaist, BSideHip)
+                    Call AddLineBP(BSideWaist, BSideHem)
                 Else
-                    If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                        Call AddLineBP(FSideWaist, BSideHip)
+                    If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                        Call AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -991,8 +991,8 @@ Module modSheathSkirts
                 If BSideWaist.X > BSideHem.X Then
                     Call AddLineBP(BSideWaist, BSideHip)
                 Else
-                    If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                        Call AddLineBP(FSideWaist, BSideHip)
+                    If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                        Call AddLineBP(BSideWaist, BSideHip)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -1283,7 +1283,6 @@ Module modSheathSkirts
                 LegLength = LINELENGTH(FirstArcEndPoint, dpP1)
                 Call LinePt(FirstArcEndPoint, dpP1, LegLength, dAngle, BSideHem)
                 Call AddLineBP(FirstArcEndPoint, BSideHem)
-                Call AddLineBP(WaistRightDart, BLDartPoint)
                 If udtSetting.FlareDepth >= udtSetting.LBDartLength Then
                     DartEndPt.X = BLDartPoint.X
                     DartEndPt.Y = BLDartPoint.Y
@@ -1367,7 +1366,7 @@ Module modSheathSkirts
                 LegLength = LINELENGTH(BLDartPoint, BCenterHem)
                 Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 Call AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
                 Call AddLineBP(WaistLeftDart, BLDartPoint)     'Split dart
                 Call FilledCircleMarking(BLDartPoint)
                 BCenterHem.X = BLDartPoint.X
@@ -1557,8 +1556,8 @@ Module modSheathSkirts
             If BSideWaist.X > BSideHem.X Then
                 Call AddLineBP(BSideWaist, BSideHip)
             Else
-                If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    Call AddLineBP(FSideWaist, BSideHip)
+                If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    Call AddLineBP(BSideWaist, BSideHip)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -1573,8 +1572,8 @@ Module modSheathSkirts
                 If BSideWaist.X > BSideHem.X Then
                     Call AddLineBP(BSideWaist, BSideHip)
                 Else
-                    If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                        Call AddLineBP(FSideWaist, BSideHip)
+                    If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                        Call AddLineBP(BSideWaist, BSideHip)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -1582,10 +1581,10 @@ Module modSheathSkirts
                     End If
                 End If
             Else
-                ' FrontFinLength here is the module value last set by a flared front routine in
-                ' this module, or 0 if none has run.
+                ' For lengths other than 3 the back hem sits at -FinLength, as in the other
+                ' branches.
                 If udtStyle.ULength <> 3 Then
-                    BSideHem.Y = FrontFinLength
+                    BSideHem.Y = 0 - udtSetting.FinLength
                 End If
                 Call AddLineBP(BSideWaist, BSideHem)
             End If
@@ -1597,8 +1596,8 @@ Module modSheathSkirts
                 If BSideWaist.X > BSideHem.X Then
                     Call AddLineBP(BSideWaist, BSideHip)
                 Else
-                    If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                        Call AddLineBP(FSideWaist, BSideHip)
+                    If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                        Call AddLineBP(BSideWaist, BSideHip)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -1607,7 +1606,7 @@ Module modSheathSkirts
                 End If
             Else
                 If udtStyle.ULength <> 3 Then
-                    BSideHem.Y = FrontFinLength
+                    BSideHem.Y = 0 - udtSetting.FinLength
                 End If
                 Call AddLineBP(BSideWaist, BSideHem)
             End If
@@ -2063,16 +2062,16 @@ Module modSheathSkirts
             DartEndPt.Y = SideBLDartPoint.Y
             FirstArcEndPoint.X = SideBLDartPoint.X
             FirstArcEndPoint.Y = SideBLDartPoint.Y
-            Call AddLineBP(SideWaistRightDart, SideBLDartPoint)
+            Call AddLineBP(SideWaistLeftDart, SideBLDartPoint)
             LegLength = LINELENGTH(DartEndPt, CenterHip)
-            Call LinePt(DartEndPt, CenterHip, LegLength, -dAngle, CenterHip)
+            Call LinePt(DartEndPt, CenterHip, LegLength, dAngle, CenterHip)
             Call AddLineBP(DartEndPt, CenterHip)
             DartEndPt.X = BLDartPoint.X
             DartEndPt.Y = BLDartPoint.Y
-            Call AddLineBP(BLDartPoint, WaistLeftDart)
+            Call AddLineBP(BLDartPoint, WaistRightDart)
             Call AddLineBP(BLDartPoint, DartEndPt)
             LegLength = LINELENGTH(DartEndPt, SideBackHem)
-            Call LinePt(DartEndPt, SideBackHem, LegLength, dAngle, SideBackHem)
+            Call LinePt(DartEndPt, SideBackHem, LegLength, -dAngle, SideBackHem)
             Call AddLineBP(DartEndPt, SideBackHem)
             Call FilledRectangleMarking(BLDartPoint)
             Call FilledRectangleMarking(SideBLDartPoint)
@@ -2091,7 +2090,7 @@ Module modSheathSkirts
             LegLength = LINELENGTH(BLDartPoint, BCenterHem)
             Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
             Call AddLineBP(BLDartPoint, BCenterHem)
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(WaistLeftDart, BLDartPoint)
             Call FilledCircleMarking(BLDartPoint)
             BCenterHem.X = BLDartPoint.X
