@@ -244,8 +244,8 @@ Module modSheathStyles
 
 		BNeckPt.x = gdpBNeckPt.x
 		BNeckPt.y = gdpBNeckPt.y
-		ShoulderPt.x = ShoulderPt.x
-		ShoulderPt.y = ShoulderPt.y
+		ShoulderPt.x = gdpBShldPt.x
+		ShoulderPt.y = gdpBShldPt.y
 
 		DrawBackShoulderLine(BNeckPt, ShoulderPt)
 		UarmMid.x = ShoulderPt.x - 0.125
@@ -434,6 +434,12 @@ Module modSheathStyles
 			If udtSetting.ShoulderLength > 0 Then ShoulderPt.y = gdpFShldPt.y + 0.25
 			Locate(ShoulderPt, NeckPt, -udtSetting.ShoulderLength, ShoulderPt)
 			gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
+			UarmMid.x = ShoulderPt.x + 0.125
+			UarmMid.y = ShoulderPt.y - 0.75
+			ArmscyeTop.x = UarmMid.x + 0.25 - udtSetting.FChestWidth
+			ArmscyeTop.y = ShoulderPt.y - ((ShoulderPt.y - FArmDepth.y) / 2) + udtSetting.FChestLevel
+			ArmscyeBottom.x = ArmscyeTop.x
+			ArmscyeBottom.y = ArmscyeTop.y
 			'==========================draw view===============================
 			DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
 			DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
@@ -511,7 +517,7 @@ Module modSheathStyles
 		UarmMid.y = ShoulderPt.y - 0.75
 		ArmscyeTop.x = UarmMid.x - 0.25 + udtSetting.BChestWidth
 		ArmscyeTop.y = ShoulderPt.y - ((ShoulderPt.y - BArmDepth.y) / 2) + udtSetting.BChestLevel
-		DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+		DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 		If udtStyle.WaistFit = 3 Then BSideWaist.x = BArmDepth.x
 		AddLineBP(BArmDepth, BSideWaist)
 		DrawSheathBackSkirt(BSideWaist, BHip)
@@ -689,7 +695,7 @@ Module modSheathStyles
 		ShoulderPt.x = gdpBShldPt.x
 		ShoulderPt.y = gdpBShldPt.y
 
-		DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+		DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 		DrawBackSideWaist(BSideWaist, BArmDepth, BackFinLength)
 		DrawSheathBackSkirt(BSideWaist, BHip)
 		If udtStyle.Casing Then DrawBackWaistCasing(BChest)
@@ -706,9 +712,10 @@ Module modSheathStyles
 		bReturnVal = gActiveCAD.Last(glEHandle0)
 		SetDoNotCopyXData(glEHandle0)
 		gdBNeckLength = LENGTHOFARC(gdpBNeckPt, dpP0, LBArmDepth)
-		' Unlike the ballerina back, there is no WaistFit 3 branch here. For WaistFit 3,
-		' LBSideWaist.x keeps its previous value.
+		' As in the ballerina back, WaistFit 3 puts LBSideWaist.x directly below LBArmDepth.
 		Select Case udtStyle.WaistFit
+			Case 3
+				LBSideWaist.x = LBArmDepth.x
 			Case 1
 				LBSideWaist.x = -(gdBodyWidth + BWaist)
 			Case 2
