@@ -142,7 +142,7 @@ Module modShirtStyles
 
 		Call DrawBackShoulderLine(BackNeckPt, ShoulderPt)
 
-		Call DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
+		Call DrawBackArmhole(BackNeckPt, ShoulderPt, BArmDepth)
 
 		dpP1.X = BArmDepth.X - 0.5
 		dpP1.Y = 0
@@ -464,7 +464,7 @@ Module modShirtStyles
 			Dim dWide As Double
 			Dim dUp As Double
 
-			dUp = gdpFNeckPt.Y / 2
+			dUp = Ff / 2
 			' Width from the neck point to the side edge. Example: FChest 13 and NeckWidth 1.5
 			' give 9.
 			dWide = FChest - 2.5 - udtSetting.NeckWidth
