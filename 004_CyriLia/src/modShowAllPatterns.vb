@@ -567,7 +567,7 @@ Module modShowAllPatterns
                     frmPrint.CADAll.PrintFile(sFile)
                 End If
             End If
-            Kill(sFile)
+            If sFile <> "" Then Kill(sFile)
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try

@@ -83,7 +83,7 @@ Public Class JobTests
         Dim sPrinter As String = Path.Combine(modGlobals.gsSystemPath, "printer")
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrinter)
         modMenuItems.GarmentToolbars("tbPrint")
-        ' The error box waits for its OK, as for a user.
+        ' A box that comes up waits for its OK, as for a user.
         Dim oForms = Global.CyriLia.My.MyProject.Forms
         Dim tmrOk As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler tmrOk.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn0.PerformClick()
@@ -92,7 +92,7 @@ Public Class JobTests
         tmrOk.Stop()
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", Nothing)
         Assert.False(Directory.Exists(sPrinter))
-        Assert.Contains("PrintStyle", File.ReadAllText(ErrorLog()))
+        Assert.False(File.Exists(ErrorLog()))
         Done()
     End Sub
 
