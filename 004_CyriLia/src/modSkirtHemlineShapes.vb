@@ -150,15 +150,16 @@ Module modSkirtHemlineShapes
                         dpP1.Y = CbHem.Y
                     End If
                     AddArcBP(dpP0, dpP1, BSideHem)
+                    gdBHemline = LENGTHOFARC(BSideHem, dpP1, CbHem) + gdBHemlineExt
                 Else
                     If udtStyleText.HemlineTreatment = "None" Then
                         DrawHemline(CbHem, BSideHem)
                     Else
                         AddLineBP(CbHem, BSideHem)
                     End If
-                End If
 
-                gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
+                    gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
+                End If
 
                 If giGarmentType <> 1 Then
                     If udtSetting.SeamAll > 0 Then
