@@ -383,7 +383,7 @@ Module modSkirtStyles
                         ' Set the x-value for point 0 to the extension with SeamAllowance.
                         dpP0.X = FExtension + udtSetting.SeamAll
                         ' Set the y-value for point 1 to the center front.
-                        dpP0.Y = CfHem.X
+                        dpP0.Y = CfHem.Y
                         ' Set the x-value for point 1 to the extension with SeamAllowance.
                         dpP1.X = FExtension + udtSetting.SeamAll
                         ' Set the y-value for point 1 to the negative SeamAllowance.
@@ -2861,9 +2861,9 @@ Module modSkirtStyles
         Select Case udtStyle.LWaist
             ' Waistband or casing.
             Case 1, 3 ' Call the subroutine to draw the waistband or waistband casing.
-                ' The casing call receives the back layer, the back color and BSideHip, so the
+                ' The casing call receives the side-panel layer, its color and BSideHip; the
                 ' side-panel layer is set again below before the panel edges are drawn.
-                DrawSkirtBackCasing(dpP0, dpP1, BSideHip, LBACKSEAM, colLBack)
+                DrawSkirtBackCasing(dpP0, dpP1, BSideHip, LSBACKSEAM, colLSBack)
                 ' Finished.
             Case Else
                 ' Draw a line from the point of the CF to the point at the side seam.
