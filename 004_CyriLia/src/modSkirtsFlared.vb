@@ -258,7 +258,7 @@ Module modSkirtsFlared
             LegLength = LINELENGTH(DartPt1, FCenterHem)
             AddLineBP(DartPt1, FCenterHem)
             DrawMarkings(bdPt3, FCenterHem)
-            gdFHemline = LINELENGTH(bdPt3, FCenterHem) + gdFHemlineExt
+            gdHemLength = LINELENGTH(bdPt3, FCenterHem)
 
             gActiveCAD.SetLayer(-1, lSdFrntSL)
             gActiveCAD.SetColor(-1, colLSFront)
@@ -297,8 +297,8 @@ Module modSkirtsFlared
             dpP1.X = SideFrontHem.X - 1
             dpP1.Y = SideFrontHem.Y
             DrawHemlineCurve(FSideHem, dpP1, SideFrontHem)
-            ' gdHemLength is not set in this routine. The value left by an earlier call is what
-            ' gets added.
+            ' gdHemLength holds the centre front panel's hem length set above, and it is added
+            ' here.
             gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdHemLength + gdFHemlineExt
 
             If udtSetting.SeamAll > 0 Then
