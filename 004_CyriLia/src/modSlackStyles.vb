@@ -1154,7 +1154,9 @@ Module modSlackStyles
                         Case 4
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 7)
-
+                        Case Else
+                            dpP0.X = 0
+                            dpP0.Y = -CfWaistPt.Y
                     End Select
 
                     SeparatePieces(108, dpP0)
@@ -1287,7 +1289,9 @@ Module modSlackStyles
                     Case 4
                         dpP0.X = gdBackXOffset
                         dpP0.Y = -(CfWaistPt.Y + 7)
-
+                    Case Else
+                        dpP0.X = gdBackXOffset
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
             ' FSideHip here is the unshifted value reloaded at the top of this routine.
             Case Else
@@ -1855,7 +1859,7 @@ Module modSlackStyles
                             dpP0.Y = -CfWaistPt.Y
                     End Select
                     SeparatePieces(109, dpP0)
-                    gdSloperYOffset = -CfWaistPt.Y
+                    gdSloperYOffset = CfWaistPt.Y
 
                     If udtStyle.ULength = 0 Then ChangeJumpsuitLayers(108, 100)
                     If udtStyle.ULength = 0 Then ChangeJumpsuitLayers(109, 102)
@@ -1934,7 +1938,7 @@ Module modSlackStyles
                 DrawPantsGoredBackCasing(CbWaistPt, BSideWaist, LDart1, RDart1, BSideHip)
 
             Case 2, 4
-                AddLineBP(CbWaistPt, RDart1)
+                AddLineBP(CbWaistPt, LDart1)
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
 
