@@ -567,10 +567,10 @@ Module modTeddyStyles
             dLength = LINELENGTH(dP0, dpP1)
             Locate(dP0, dpP1, dLength / 3.0, dPth)
 
-            dpP0.X = -FShRise
-            dpP0.Y = Ff + BustAdj * 2.0
-            dpP1.X = -FSw
-            dpP1.Y = FShHt + BustAdj * 2.0
+            dpP0.X = NeckPt.X
+            dpP0.Y = NeckPt.Y
+            dpP1.X = ShoulderPt.X
+            dpP1.Y = ShoulderPt.Y
             LocateMid(dpP0, dpP1, MidShlth)
             dpP0.X = 0
             dpP0.Y = ArmscyeTop.Y
