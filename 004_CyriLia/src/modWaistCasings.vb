@@ -1765,7 +1765,8 @@ Friend Module modWaistCasings
                 dpP0.X = RDartPt.X
                 dpP0.Y = 0
                 FindInt(dpP0, RDartPt, gdpEmpireFSideWaist, CfWaistPt, RDartPt)
-                FindInt(dpP0, RDartPt, gdpEmpireFSideWaist, CfWaistPt, LDartPt)
+                dpP0.X = LDartPt.X
+                FindInt(dpP0, LDartPt, gdpEmpireFSideWaist, CfWaistPt, LDartPt)
             Case 3
                 CfWaistPt.Y = CfWaistPt.Y - udtSetting.CfWaistDepth
                 RDartPt.Y = RDartPt.Y - (udtSetting.CfWaistDepth / 2)
@@ -1773,7 +1774,8 @@ Friend Module modWaistCasings
                 dpP0.X = RDartPt.X
                 dpP0.Y = 0
                 FindInt(dpP0, RDartPt, gdpEmpireFSideWaist, CfWaistPt, RDartPt)
-                FindInt(dpP0, RDartPt, gdpEmpireFSideWaist, CfWaistPt, LDartPt)
+                dpP0.X = LDartPt.X
+                FindInt(dpP0, LDartPt, gdpEmpireFSideWaist, CfWaistPt, LDartPt)
         End Select
 
         ' dpP0 is reset to the origin for the CF line drawn below.
@@ -1875,7 +1877,8 @@ Friend Module modWaistCasings
                 dpP0.X = RDartPt.X
                 dpP0.Y = 0
                 FindInt(dpP0, RDartPt, gdpEmpireBSideWaist, CbWaistPt, RDartPt)
-                FindInt(dpP0, RDartPt, gdpEmpireBSideWaist, CbWaistPt, LDartPt)
+                dpP0.X = LDartPt.X
+                FindInt(dpP0, LDartPt, gdpEmpireBSideWaist, CbWaistPt, LDartPt)
             Case 3
                 CbWaistPt.Y = CbWaistPt.Y - udtSetting.CbWaistDepth
                 RDartPt.Y = RDartPt.Y - (udtSetting.CbWaistDepth / 2)
@@ -1883,7 +1886,8 @@ Friend Module modWaistCasings
                 dpP0.X = RDartPt.X
                 dpP0.Y = 0
                 FindInt(dpP0, RDartPt, gdpEmpireBSideWaist, CbWaistPt, RDartPt)
-                FindInt(dpP0, RDartPt, gdpEmpireBSideWaist, CbWaistPt, LDartPt)
+                dpP0.X = LDartPt.X
+                FindInt(dpP0, LDartPt, gdpEmpireBSideWaist, CbWaistPt, LDartPt)
         End Select
 
         Select Case udtStyle.BClosure
@@ -2254,6 +2258,10 @@ Friend Module modWaistCasings
                     dpP1.Y = dRaiseWaist
                     AddLineBP(dpP0, dpP1)
                 Else
+                    dpP0.X = -gdBodyWidth
+                    dpP0.Y = -udtSetting.SeamAll
+                    dpP1.X = -gdBodyWidth
+                    dpP1.Y = dRaiseWaist + udtSetting.SeamAll
                     DrawCB(dpP0, dpP1)
                 End If
         End Select
