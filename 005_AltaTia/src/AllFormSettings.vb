@@ -1067,7 +1067,7 @@ Module AllFormSettings
             ' a back yoke, and a current closure 4 is reset.
             If Not gbSetBackClosure Then EnableBackClosuresByStyle()
             BClosureBtns(4).Enabled = Not udtStyle.BYoke
-            If udtStyle.BClosure = 4 Then ResetBackClosureOption()
+            If udtStyle.BYoke And udtStyle.BClosure = 4 And Not gbLoadStyle Then ResetBackClosureOption()
 
             If udtStyle.BYoke Then
                 If udtStyle.YokeSeam = 1 Then
