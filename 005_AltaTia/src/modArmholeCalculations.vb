@@ -258,7 +258,7 @@ Module modArmholeCalculations
         Select Case udtStyle.BNeckline
             Case Is = 16
                 AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
                 Exit Sub
         End Select
 
