@@ -92,7 +92,7 @@ Friend Module modArmholeFacings
         LinePt(UarmMid, ShoulderPt, 0.25, -gdRAngle, P2)
         Locate(UarmMid, P2, udtSetting.FacingWidth, P2)
 
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 1 / 4, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 1 / 4, P3)
         LinePt(ArmscyeTop, P3, 1 / 4, -gdRAngle, P3)
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3)
         AddLineBP(P3, P0)
@@ -153,7 +153,7 @@ Friend Module modArmholeFacings
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
         NeckPt.X = gdpBNeckPt.X : NeckPt.Y = gdpBNeckPt.Y
 
-        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = gdpBNeckPt.Y - 0.5
 
         ' The back shoulder takes the front shoulder length gdFShLth, so the two shoulder seams
         ' match.
