@@ -400,7 +400,7 @@ Module modBags
         dpP0.X = Temp : dpP0.Y = udtAccess.Depth / 2
         dpP1.X = Temp : dpP1.Y = 0
         AddLineBP(dpP0, dpP1)
-        CircleMarking(dpP1)
+        CircleMarking(dpP0)
 
         dpP0.X = Temp : dpP0.Y = 0
         dpP1.X = 0 : dpP1.Y = 0
@@ -416,7 +416,7 @@ Module modBags
         FilledRectangleMarking(dpP1)
 
         dpP0.X = Temp / 2 - (udtAccess.Width / 2 - 3) : dpP0.Y = 0.125
-        sText = "Zipper Placement"
+        gsPieceName = "Zipper Placement"
         DrawText(dpP0, SF)
 
         dpP0.X = udtAccess.Width / 2 : dpP0.Y = udtAccess.Depth / 2 / 2
