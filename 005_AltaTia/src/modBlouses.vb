@@ -201,6 +201,7 @@ Module modBlouses
 
         If udtSetting.ShoulderLength > 0 Then
             gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+            ShoulderPt.Y = gdpBShldPt.Y
         End If
 
         ' The back shoulder is placed at the front shoulder length from BlouseFront, so the
