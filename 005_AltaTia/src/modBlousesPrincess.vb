@@ -586,10 +586,10 @@ Module modBlousesPrincess
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = ShoulderPt.Y + 0.25
 
-        ' ShoulderPt was copied before the line above, so that change to gdpBShldPt does not
-        ' affect this shoulder.
+        ' The shoulder slope is applied to the local ShoulderPt only, as in the shoulder
+        ' variant.
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt) 'when calc'd gsShoulderLength = 3.81
         AddLineBP(BNeckPt, ShoulderPt)
 
