@@ -80,7 +80,7 @@ Module modBodySuits
             dpP0.X = -FHip
             dpP0.Y = -udtSetting.HipDepth
             dpP1.X = -(FHip - FGrain + ((FHem / 2) + udtSetting.KneeCir))
-            dpP1.Y = -(KneeDepth * udtSetting.StretchReduction)
+            dpP1.Y = -(KneeDepth)
             Call Locate(dpP0, dpP1, 2, FSideHip)
 
             'call the front neckline
@@ -472,7 +472,7 @@ Module modBodySuits
         dpP0.X = -(gdBodyWidth + 2)
         dpP0.Y = Depth
         gsPieceName = "Back"
-        Call DrawText(dpP0, 100)
+        Call DrawText(dpP0, 104)
 
         If udtSetting.SeamAll > 0 Then
             Call AddSeams(104, colUBack, True)
