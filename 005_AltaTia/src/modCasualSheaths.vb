@@ -245,10 +245,10 @@ Module modCasualSheaths
 
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
+        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
         ' Uses the front shoulder length saved in gdFShLth, so the back shoulder matches the
         ' front. TieBlouseFront must therefore run before this routine.
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
