@@ -498,8 +498,11 @@ Module modClosureNavigation
                     End If
                     UClosureBtns(8).Enabled = False 'Hook
                     UClosureBtns(7).Enabled = False 'loop closure
-                    ' These necklines always reset the front closure, whatever was chosen.
-                    ResetFrontClosureOption()
+                    ' These necklines reset the front closure, unless a knit closure 13 or 14 is
+                    ' held with its matching neckline.
+                    If Not ((udtStyle.FNeckline = 13 Or udtStyle.FNeckline = 14) And udtStyle.UClosure = udtStyle.FNeckline) Then
+                        ResetFrontClosureOption()
+                    End If
 
                 Case Else
                     UClosureBtns(7).Enabled = False 'loop closure
