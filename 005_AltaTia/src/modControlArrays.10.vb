@@ -26,7 +26,7 @@ Partial Module modControlArrays
             tbZoomWin = frmJumpsuits.tbZoomWin
             tbFullScreen = frmJumpsuits.tbFullScreen
             tbEase = frmJumpsuits.tbEase
-            tbDecimal = frmJumpsuits.tbEase
+            tbDecimal = frmJumpsuits.tbDecimal
             ' The three drawing views are shared as CAD1 to CAD3, so drawing code reaches this
             ' screen's views through these fields.
             CAD1 = frmJumpsuits.CAD1
