@@ -28,7 +28,7 @@ Partial Module modControlArrays
             tbZoomWin = frmPants.tbZoomWin
             tbFullScreen = frmPants.tbFullScreen
             tbEase = frmPants.tbEase
-            tbDecimal = frmPants.tbEase
+            tbDecimal = frmPants.tbDecimal
             CAD1 = frmPants.CAD1
             CAD2 = frmPants.CAD2
             CAD3 = frmPants.CAD3
