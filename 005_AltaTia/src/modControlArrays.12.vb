@@ -42,7 +42,7 @@ Partial Module modControlArrays
             tbZoomWin = frmSkirts.tbZoomWin
             tbFullScreen = frmSkirts.tbFullScreen
             tbEase = frmSkirts.tbEase
-            tbDecimal = frmSkirts.tbEase
+            tbDecimal = frmSkirts.tbDecimal
 
             CAD1 = frmSkirts.CAD1
             CAD2 = frmSkirts.CAD2
@@ -131,7 +131,7 @@ Partial Module modControlArrays
             StyleBtns(13) = frmSkirts.optStyle13
             StyleBtns(14) = frmSkirts.optStyle14
             StyleBtns(15) = frmSkirts.optStyle15
-            StyleBtns(16) = frmSkirts.optStyle19
+            StyleBtns(16) = frmSkirts.optStyle16
             StyleBtns(17) = frmSkirts.optStyle17
             StyleBtns(18) = frmSkirts.optStyle18
             StyleBtns(19) = frmSkirts.optStyle19
