@@ -21,7 +21,7 @@ Partial Module modControlArrays
             tbZoomWin = frmAccessories.tbZoomWin
             tbFullScreen = frmAccessories.tbFullScreen
             tbEase = frmAccessories.tbEase
-            tbDecimal = frmAccessories.tbEase
+            tbDecimal = frmAccessories.tbDecimal
 
             CAD1 = frmAccessories.CAD1
             CAD2 = frmAccessories.CAD2
