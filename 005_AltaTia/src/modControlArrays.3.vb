@@ -216,7 +216,7 @@ Partial Module modControlArrays
             tbZoomWin = frmSlopers.tbZoomWin
             tbFullScreen = frmSlopers.tbFullScreen
             tbEase = frmSlopers.tbEase
-            tbDecimal = frmSlopers.tbEase
+            tbDecimal = frmSlopers.tbDecimal
             ' The three canvases are separate references, so code drawing on one does not touch
             ' the others.
             CAD1 = frmSlopers.CAD1
