@@ -22,7 +22,7 @@ Partial Module modControlArrays
             tbZoomWin = frmSwimwear.tbZoomWin
             tbFullScreen = frmSwimwear.tbFullScreen
             tbEase = frmSwimwear.tbEase
-            tbDecimal = frmSwimwear.tbEase
+            tbDecimal = frmSwimwear.tbDecimal
 
             CAD1 = frmSwimwear.CAD1
             CAD2 = frmSwimwear.CAD2
