@@ -39,7 +39,7 @@ Partial Module modControlArrays
             tbZoomWin = frmDresses.tbZoomWin
             tbFullScreen = frmDresses.tbFullScreen
             tbEase = frmDresses.tbEase
-            tbDecimal = frmDresses.tbEase
+            tbDecimal = frmDresses.tbDecimal
 
             CAD1 = frmDresses.CAD1
             CAD2 = frmDresses.CAD2
