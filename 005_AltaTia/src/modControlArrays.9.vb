@@ -25,7 +25,7 @@ Partial Module modControlArrays
             tbZoomWin = frmJackets.tbZoomWin
             tbFullScreen = frmJackets.tbFullScreen
             tbEase = frmJackets.tbEase
-            tbDecimal = frmJackets.tbEase
+            tbDecimal = frmJackets.tbDecimal
             'Ocx handles
             CAD1 = frmJackets.CAD1
             CAD2 = frmJackets.CAD2
