@@ -594,6 +594,11 @@ skipfrzip:
 
         FilledCircleMarking(dpP0)
 
+        CenterHem.x = CbWaistPt.x - BCrotchExt
+        CenterHem.y = 0.0
+        InseamDiff = LINELENGTH(CenterHem, BCrotchPt)
+        Locate(CenterHem, BCrotchPt, InseamDiff - udtSetting.PantsFinLength, CenterHem)
+
         dpP0.x = CbWaistPt.x
         dpP0.y = CbWaistPt.y - 4.5
         dpP1.x = CbWaistPt.x
@@ -930,12 +935,12 @@ skipFZ3:
         ' below the final side waist, not the rotated one.
         Locate(BSideWaist, BSideHem, udtSetting.HipDepth, BSideHip)
 
-        ' The back casing list includes cContour but not cPulledUp. A waist code missing here
+        ' The back casing list includes cContour and cPulledUp. A waist code missing here
         ' leaves gdBWaistLength = BWaist with no waist line drawn.
         Select Case udtStyle.LWaist
             Case LWaistCode.cCasing, LWaistCode.cButtonFlyCasing, LWaistCode.cElasticCasing, LWaistCode.cPleated
                 DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
-            Case LWaistCode.cPants, LWaistCode.cContour, LWaistCode.cTwastyPants, LWaistCode.cFoldedOverElastic
+            Case LWaistCode.cPants, LWaistCode.cContour, LWaistCode.cTwastyPants, LWaistCode.cFoldedOverElastic, LWaistCode.cPulledUp
                 AddLineBP(CbWaistPt, BSideWaist)    'draw Side Waist
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
@@ -1277,7 +1282,7 @@ skipFZ3:
 
                 dpP0.x = FSideHip.x - udtSetting.SeamAll
                 dpP0.y = Ss.y - udtSetting.HemWidth
-                dpP1.x = -RDart1.x + -RDart1.x + udtSetting.SeamAll
+                dpP1.x = DartPosition + udtSetting.SeamAll
                 dpP1.y = Ss.y - udtSetting.HemWidth
                 DrawHemlineSeam(dpP0, dpP1)
 
