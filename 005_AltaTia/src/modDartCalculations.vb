@@ -99,7 +99,7 @@ Module modDartCalculations
             ' The back side hem starts at -gdBodyWidth, not at 0 as on the front.
             SideHem.X = -gdBodyWidth
             SideHem.Y = BackFinLength
-            dpP0.X = -20
+            dpP0.X = SideHem.X - 20
             dpP0.Y = BackFinLength
             FindInt(BArmDepth, BSideWaist, SideHem, dpP0, BSideWaist)
         End If
@@ -412,6 +412,7 @@ Module modDartCalculations
                 Select Case giGarmentType
                     Case 5
                         BSideWaist.X = -(gdBodyWidth - BHip)
+                        gdBackWaist = BHip
                     Case 6, 8
                         BSideWaist.X = -(gdBodyWidth - BHip)
                         gdBackWaist = BHip
