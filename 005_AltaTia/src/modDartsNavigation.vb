@@ -50,6 +50,7 @@ Module modDartsNavigation
                     SleeveBtns(20).Enabled = False ' DOLMAN
                     ' CHECK IF SLEEVE = NO DART OR DOLMAN AND RESET TO NONE
                     If udtStyle.SleeveStyle = 16 Or udtStyle.SleeveStyle = 20 Then
+                        If udtStyle.SleeveStyle = 20 Then gdCapDiff = 0
                         udtStyle.SleeveStyle = 0
                         udtStyleText.SleeveStyle = "No Sleeve"
                         SleeveBtns(udtStyle.SleeveStyle).Checked = True
