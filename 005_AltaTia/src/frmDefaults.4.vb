@@ -282,7 +282,7 @@ Partial Public Class frmDefaults
 
             ' Save the settings to the database
             SaveFitDefaultGlobals()
-            SaveDesignDefaultGlobals()
+            If Not SaveDesignDefaultGlobals() Then Exit Sub
 
             'If slopers is being saved then the defaults are being saved for fit and red
             If gbSaveSlopers Then

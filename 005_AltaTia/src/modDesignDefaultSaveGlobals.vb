@@ -4,7 +4,7 @@ Module modDesignDefaultSaveGlobals
     ''' Reads every field from the defaults form, converts it to stored units, refreshes the working
     ''' globals, then writes one record for each garment type flag that is set.
     ''' </summary>
-    Friend Sub SaveDesignDefaultGlobals()
+    Friend Function SaveDesignDefaultGlobals() As Boolean
         Try
 
             ' With iUnits 0 the seam text is stored as typed. With iUnits 1 it goes through the
@@ -189,13 +189,15 @@ Module modDesignDefaultSaveGlobals
                 udtDefault.GarmentType = 14
                 If CheckforDesignDefaultsRecord() = True Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
             End If
+            Return True
         Catch excError As Exception
             Dim strProcName As String
             strProcName = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(strProcName, excError)
+            CustomBox("The design defaults were not saved. Please enter a number in every field and save again.", 1)
         End Try
 
-    End Sub
+    End Function
 
 
     ''' <summary>
