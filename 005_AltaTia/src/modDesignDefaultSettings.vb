@@ -20,6 +20,7 @@ Module modDesignDefaultSettings
         If gdShWrist = 0 Then gdShWrist = udtMeas.Height * 0.3
         ' Height 64 with Cb 16 gives 64 - 16 - 7 = 41.
         If gdSideseam = 0 Then gdSideseam = udtMeas.Height - udtMeas.Cb - 7
+        Dim bWristGuessed As Boolean = (gdWristCir = 0)
         If gdWristCir = 0 Then gdWristCir = 8   'guess
 
         '* Set default settings
@@ -140,9 +141,9 @@ Module modDesignDefaultSettings
             udtSetting.SleeveCuffWidth = 1
             udtSetting.SleeveCuffLength = gdWristCir + 1.5
             udtSetting.SleeveGathers = 2
-            ' The earlier cuff lengths already used the old wrist value. gdWristCir is now
-            ' nonzero, so a later call for any garment keeps 5 instead of falling back to 8.
-            gdWristCir = 5
+            ' The earlier cuff lengths already used the old wrist value. Only a guessed wrist
+            ' is replaced; it is then nonzero, so a later call keeps 5 instead of falling back to 8.
+            If bWristGuessed Then gdWristCir = 5
         End If
 
         ' Keep this order. These loaders read udtSetting.SleeveElbowDepth, udtSetting.KneeDepth
