@@ -1282,16 +1282,15 @@ Module modDraw
                     If Kind = 7 Then
                         szString = .GetTextString(id)
                         ' Only text that does not contain "Pattern:" (compared case-insensitively)
-                        ' is parsed.
-                        If InStr(szString, "Pattern:", CompareMethod.Text) = 0 Then   'part of pattern name text
+                        ' and has a colon before its last character is parsed.
+                        If InStr(szString, "Pattern:", CompareMethod.Text) = 0 And InStr(StrReverse(szString), ":") > 1 Then   'part of pattern name text
                             szNewString = StrReverse(szString)
                             ' Reversing lets InStr find the last colon. The reversed prefix is cut
                             ' one character short and reversed back, so the result is the text
                             ' after the last colon minus its first character. For "Front: Bodice"
                             ' the reversed colon sits at 8, Left keeps 6 characters, and the
-                            ' result is "Bodice". Text with no colon, or ending in one, gives Left
-                            ' a negative length; that throws and lands in the Catch, so
-                            ' CreateBlocks is not reached.
+                            ' result is "Bodice". Text with no colon, or ending in one, is passed
+                            ' over by the test above.
                             szPatternName = StrReverse(Microsoft.VisualBasic.Left(szNewString, InStr(1, szNewString, ":") - 2))
                             k = k + 1
                             szString = ""
