@@ -36,7 +36,7 @@ Partial Module modDrawingsBack
                     Case "Cropped"
                         Return 0
                     Case "Cloak"
-                        iLength = 3
+                        Return 3
                 End Select
                 If udtGlobal.InterfaceStyle = 0 Then
                     ' SheathLenOption 2 and 3 both draw at knee. Codes outside 1 to 5 return 0.
