@@ -98,7 +98,7 @@ Partial Module modDrawingsBack
                             SymbolName = "Culottes"
                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                     End Select
-                    If udtStyleText.LDarts = "Box Pleats then" Then
+                    If udtStyleText.LDarts = "Box Pleats" Then
                         Select Case iLength
                             Case 1
                                 SymbolName = "PleatedCulottesShorts"
