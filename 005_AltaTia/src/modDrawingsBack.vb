@@ -142,9 +142,6 @@ Partial Module modDrawingsBack
                 ' shirt-tail piece placed earlier.
                 Case "Classic", "Dress Shirt", "Tee Shirt", "Casual Shirt", "Oversized Shirt", "Sleeveless", "Sundress", "Halter", "Peasant", "Dolman", "Kimono", "Jumper", "Tie Top", "Criss Cross", "Raglan", "Ballerina", "Sweatshirt", "Puzzle", "Ribbing Inset", "Deco", "Side Placket"
                     GetSideShapeBackDrawing()
-                Case "Caftan"
-                    SymbolName = "StraightShortHem"
-                    PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             End Select
 
             Select Case udtStyleText.UStyle
