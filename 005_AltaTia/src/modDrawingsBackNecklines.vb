@@ -172,9 +172,13 @@ Module modDrawingsBackNecklines
         Call GetBackNeckClosure(sClosure, sNeck, sCollar, sOpenExt)
         Select Case udtStyle.BNeckline
             Case 7, 14
-                ' Diamond and keyhole back necklines always use the "Back" prefix, whatever the
-                ' closure.
-                SymbolName = "Back" & sCollar
+                ' Diamond and keyhole back necklines use the "Back" prefix, whatever the
+                ' closure, unless the collar symbol carries its own closure.
+                If sClosure = "" Then
+                    SymbolName = sCollar
+                Else
+                    SymbolName = "Back" & sCollar
+                End If
                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             Case Else
                 ' Example: collar 30 with a zip closure gives "Zip" & "BDarted" = "ZipBDarted".
