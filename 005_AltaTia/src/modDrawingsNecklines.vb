@@ -938,12 +938,13 @@ Module modDrawingsNecklines
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForBand"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForBand"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 					Case 16, 17, 39 '--- Fitted Hood
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
@@ -1005,12 +1006,16 @@ Module modDrawingsNecklines
 				Select Case modGlobals.giGarmentType
 					Case 3, 5
 						Select Case modStructures.udtStyle.ULength
+							Case 0
+								sClosure = "DiagonalJumpsuit"
 							Case 1
 								sClosure = "DiagonalWaist"
 							Case 2, 3
 								sClosure = "DiagonalEmpire"
 							Case 4
 								sClosure = "DiagonalShort"
+							Case Else
+								Exit Sub
 						End Select
 					Case Else
 						Select Case iLength
@@ -1025,6 +1030,8 @@ Module modDrawingsNecklines
 								sClosure = "DiagonalKnee"
 							Case 3
 								sClosure = "DiagonalLong"
+							Case Else
+								Exit Sub
 						End Select
 				End Select
 				SymbolName = sClosure
@@ -1330,7 +1337,7 @@ Module modDrawingsNecklines
 					
 				Case 40
 					Select Case modStructures.udtStyle.FNeckline
-						Case 1
+						Case 1, 21
 							SymbolName = "RaglanHenleyJewel"
 						Case 2
 							SymbolName = "RaglanHenleyScoop"
