@@ -173,7 +173,7 @@ Module modDressBodices
         BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y ' End of neckline calculations
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = gdpBNeckPt.Y - 0.5
         Call modCalculations.Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         modDrawShoulderlines.DrawBackShoulderLine(BNeckPt, ShoulderPt)
@@ -243,9 +243,11 @@ Module modDressBodices
             ' a gap of 1 gives 0.15, so 0.25 is used.
             ArmShelf = System.Math.Abs((FChest - Chest) * 0.15)
             If ArmShelf < 0.25 Then ArmShelf = 0.25
-            Call modDartCalculations.CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
+            FArmDepth.X = -FChest : FArmDepth.Y = udtMeas.Cf - (udtMeas.Cb * 0.44) - udtSetting.Armdrop 'Armhole bottom side
+            Call modDartCalculations.CalcEmpireFrontDarts(FArmDepth, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
             FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
             Call GetEmpireFinLength(FrontFinLength, BackFinLength)
+            HemAllowance = udtSetting.SeamAll
             Call modNecklines.DrawNecklineFront(FrontFinLength, HemAllowance, 100, colUFront)
             NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X : ShoulderPt.Y = gdpFShldPt.Y
@@ -273,8 +275,6 @@ Module modDressBodices
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 1
-
-            FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
 
             ' The right half is the left half mirrored across centre front at X = 0, so only X is
             ' negated and every Y is reused. Any point drawn after this must also be flipped, or
@@ -430,6 +430,7 @@ Module modDressBodices
         ' back shoulder seam takes its length from that value.
         Call modCalculations.Locate(gdpBShldPt, gdpBNeckPt, gdFShLth, gdpBNeckPt)
         gdpBNeckPt.Y = gdpBNeckPt.Y - 0.25
+        BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
 
 
         Call modFunctionCalls.AddLineBP(gdpBNeckPt, gdpBShldPt)
