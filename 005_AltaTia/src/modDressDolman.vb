@@ -154,6 +154,8 @@ Module modDressDolman
             ShoulderPt.X = gdpFShldPt.X
             ShoulderPt.Y = gdpFShldPt.Y
 
+            gdFShLth = LineLength(NeckPt, ShoulderPt)
+
             ' The wrist corner lies on the neck-to-shoulder line at sleeve length plus 6 plus
             ' shoulder length from the neck. For example, 20 + 6 + 5 = 31.
             Locate(NeckPt, ShoulderPt, udtSetting.SleeveLength + 6 + gdFShLth, TopWristPt)
@@ -235,7 +237,7 @@ Module modDressDolman
         ' The back centre line is at X = -gdBodyWidth and the side is BChest in from it. For
         ' example, gdBodyWidth 24 and BChest 10 put the armhole depth at X = -14.
         BArmDepth.X = -(gdBodyWidth - BChest)
-        BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
+        BArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
         HemAllowance = udtSetting.SeamAll
 
@@ -252,7 +254,6 @@ Module modDressDolman
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
         ' The dart ends move by the same blousing amount as the side waist, so the waistline and
         ' dart legs stay level.
         WaistLeftDart.Y = WaistLeftDart.Y - udtSetting.Blousing
@@ -948,7 +949,6 @@ Module modDressDolman
 
             CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
 
-            FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
             WaistRightDart.X = gdpEmpireFRDart.X
             WaistRightDart.Y = gdpEmpireFRDart.Y
             WaistLeftDart.X = gdpEmpireFLDart.X

@@ -69,7 +69,7 @@ Public Class ScreenControlTests
     <Theory>
     <InlineData(3, "optStyle6,optBodLength1,optWaistFit3,optHemSweep1", 112, "-16.75,14 -16.75,0")>
     <InlineData(3, "optStyle7,optBodLength0,optWaistFit3,optHemSweep2", 100, "-6.756,5.833 -9.243,-13.85")>
-    <InlineData(5, "optStyle8,optBodLength3,optWaistFit3", 104, "-40.529,2 -40.529,3.33")>
+    <InlineData(5, "optStyle8,optBodLength3,optWaistFit3", 104, "-40.563,2 -40.563,2.42")>
     <InlineData(5, "optStyle1,optBodLength1,optWaistFit3", 108, "-7.25,-5 -7.25,-9.8")>
     <InlineData(3, "optStyle7,optBodLength0,optWaistFit3,optBDarts1", 105, "-10.814,5.793 -10.814,0")>
     Public Sub UnfittedSideSeamRunsStraight(iGarment As Integer, sPicks As String, iLayer As Integer, sLine As String)
