@@ -233,7 +233,7 @@ Module modDressRaglan
 		gdBLowerArmLength = LENGTHOFARC(gdpBMidArm, gdpBLowerArm, gdpBArmDepth)
 		FilledCircleMarking(gdpBMidArm)
 
-		AddLineBP(BArmDepth, BSideWaist)
+		AddLineBP(gdpBArmDepth, BSideWaist)
 		'back straight waistline
 		dpP0.X = -gdBodyWidth
 		dpP0.Y = BSideWaist.Y
