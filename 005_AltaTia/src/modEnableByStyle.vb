@@ -156,7 +156,7 @@ Module modEnableByStyle
                     cmbSideArmPoint.Enabled = False
                     cmbSideArmPoint.Text = "0"
                     udtSetting.SideArmPoint = 0
-                Case "Jeans", "Motorcyle"
+                Case "Jeans", "Motorcyle", "Motorcycle"
                     udtStyle.ArmholeType = 2
                     AllFormSettings.EnableArmShape(False)
                     ' Only an exact zero is replaced. A negative length is kept, unlike the <= 0
@@ -779,7 +779,7 @@ Module modEnableByStyle
                         EnablePantsHemlines(False)
                         udtStyle.PantsHemline = cnHemNone
                         udtStyleText.PantsHemline = "None"
-                        HemBtns(udtStyle.PantsHemline).Checked = True
+                        PantHemBtns(udtStyle.PantsHemline).Checked = True
 
                     Case Else
                         EnablePantsHemlines(True)
@@ -795,7 +795,7 @@ Module modEnableByStyle
                             Case cnHemShorts, cnHemPegged
                                 udtStyle.PantsHemline = cnHemNone
                                 udtStyleText.PantsHemline = "None"
-                                HemBtns(udtStyle.PantsHemline).Checked = True
+                                PantHemBtns(udtStyle.PantsHemline).Checked = True
                         End Select
                 End Select
             Case Else
