@@ -237,7 +237,7 @@ Module modEnableToddlerFormSettings
             ResetFrontNecklineOption()  'Reset front neck width and neck point if these have been overridden
         End If
         ' Runs last on every call, after the neckline code has been settled by the steps above.
-        ChangeFrontNeckDepth()   'Set default depths
+        ChangeToddlerFrontNeckDepth()   'Set default depths
     End Sub
 
     Friend Sub EnableToddlerClosures(bEnabled As Boolean)
@@ -630,7 +630,7 @@ Module modEnableToddlerFormSettings
                         End If
                     End If
             End Select
-            modControlArrays.cmbFNeckDepth.Text = Math.Round(CInt(modStructures.udtSetting.FNeckDepth * modStructures.udtGlobal.dUnits), modStructures.udtGlobal.RoundUnits).ToString
+            modControlArrays.cmbFNeckDepth.Text = Math.Round(modStructures.udtSetting.FNeckDepth * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits).ToString
         Catch ex As Exception
             Dim Sname As String
             Sname = System.Reflection.MethodInfo.GetCurrentMethod.Name
