@@ -94,7 +94,7 @@ Module modGarmentLengths
                             ' COMBO IS REWRITTEN SO THE DISPLAY MATCHES THE STORED VALUE.
                             If udtSetting.FinLength - 3 < udtSetting.FlareDepth Then
                                 udtSetting.FinLength = udtSetting.FlareDepth + 3
-                                cmbLength.Text = CInt(udtSetting.FinLength * udtGlobal.dUnits).ToString
+                                cmbLength.Text = CInt((CInt(udtMeas.Cb) + udtSetting.FinLength) * udtGlobal.dUnits).ToString
                             End If
                         End If
                     Case Else
