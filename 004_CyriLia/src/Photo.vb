@@ -11,8 +11,8 @@ Public Class Photo
 
         Dim newPhoto As New Bitmap(isourcePhoto, newSize.Width, newSize.Height)
         Dim graphicImage As Graphics = Graphics.FromImage(newPhoto)
-        ' This changes the DPI of the caller's source bitmap, not the DPI of the returned one.
-        isourcePhoto.SetResolution(96, 96)
+        ' This sets the DPI of the returned bitmap and leaves the caller's source bitmap as it was.
+        newPhoto.SetResolution(96, 96)
         graphicImage.InterpolationMode = InterpolationMode.HighQualityBicubic
         graphicImage.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
         graphicImage.Dispose()
