@@ -57,6 +57,23 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub SkirtOneSeamIsStoredAsItsOwnStyleAndShowsAgain()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSkirts)
+        Dim f = oForms.frmSkirts
+        Click(f.optStyle10)
+        Assert.Equal("One Seam", modStructures.udtStyleText.LStyle)
+        ' The style number is what a saved style keeps; reloading the screen checks its button.
+        Assert.Equal(10, modStructures.udtStyle.LStyle)
+        modLoadControls.LoadSkirtControls()
+        Assert.True(f.optStyle10.Checked)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ActivewearDraftsTheBodiceThenTheChosenSleeveAndCuff()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
