@@ -520,6 +520,35 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub BodyShaperBraLiningsCarryTheirSideNotchesOnBothStylelines()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnFoundation)
+        Dim f = oForms.frmFoundation
+        Dim Circles = Function() As Integer
+                          Dim h As Long, n As Integer
+                          Dim bMore As Boolean = f.CAD1.First(h)
+                          While bMore
+                              If f.CAD1.GetLayer(h) = lyYFront And f.CAD1.GetKind(h) = 3 Then n += 1
+                              bMore = f.CAD1.Next(h)
+                          End While
+                          Return n
+                      End Function
+        Click(f.optStyle12)
+        Click(f.optBraStyleline2)
+        Assert.Equal("Vee Front", modStructures.udtStyleText.Styleline)
+        Dim iVee As Integer = Circles()
+        Assert.True(iVee >= 2)
+        ' The straight front's lining has the same two side-seam notches as the vee front's.
+        Click(f.optBraStyleline1)
+        Assert.Equal("Straight", modStructures.udtStyleText.Styleline)
+        Assert.Equal(iVee, Circles())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ActivewearHemHangsTheFinBelowTheHipline()
         StartTests.StartUp()
         modGlobals.giGarmentType = gtActivewear
