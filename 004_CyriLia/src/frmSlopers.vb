@@ -262,8 +262,10 @@ Partial Public Class frmSlopers
     End Sub
 
     Private Sub cmbCrotchEase_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCrotchEase.SelectedIndexChanged
-        udtSetting.CrotchEase = cmbCrotchEase.Text / udtGlobal.dUnits
-        EnableSettingsByStyle()
+        If Not bIsLoading Then
+            udtSetting.CrotchEase = cmbCrotchEase.Text / udtGlobal.dUnits
+            EnableSettingsByStyle()
+        End If
     End Sub
 
     Private Sub cmbCrotchWidth_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCrotchWidth.SelectedIndexChanged
