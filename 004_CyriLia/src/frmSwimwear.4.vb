@@ -217,9 +217,8 @@ Partial Public Class frmSwimwear
         If bIsLoading Then
             Exit Sub
         End If
-        ' CInt rounds before the division, using banker's rounding: "12.5" becomes 12 and "13.5"
-        ' becomes 14. Fractions in this list are therefore lost.
-        udtSetting.FinLength = CInt(cmbLength.Text) / udtGlobal.dUnits
+        ' The typed value is divided by udtGlobal.dUnits and rounded once, as FinLength is whole.
+        udtSetting.FinLength = CDbl(cmbLength.Text) / udtGlobal.dUnits
         EnableSettingsByStyle("")
     End Sub
 
