@@ -2031,8 +2031,7 @@ Module modBraStyles
         WaistRight.Y = 0
 
         Dim DartPoint As Point2d
-        ' DartPoint is a fresh local structure at the origin and WaistRight is (-Cwd, 0), so
-        ' DartLength always equals Cwd.
+        GetFrontDartPoint(DartPoint, dpP0)
         DartLength = LINELENGTH(DartPoint, WaistRight)
         Locate(SideWaist, WaistRight, FWaist - Cwd, P0)
         Locate(DartPoint, P0, DartLength, WaistLeft)
