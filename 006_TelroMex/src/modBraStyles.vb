@@ -1250,11 +1250,11 @@ Module modBraStyles
                 ' if notch exists, select Notch point
                 ' Line from CfTop to top of notch
                 Locate(CfTop, TopCurvePt, 0.25, P0)
-                TopCurvePt.Y = TopCurvePt.Y - 0.1
+                P0.Y = P0.Y - 0.1
 
                 ' Arc from top of notch to bottom of notch.
-                AddArcBP(CfTop, TopCurvePt, P2)
-                gdNecklineElastic = LENGTHOFARC(CfTop, TopCurvePt, P2)
+                AddArcBP(CfTop, P0, P2)
+                gdNecklineElastic = LENGTHOFARC(CfTop, P0, P2)
 
                 ' Strap contour ( top of Notch).
                 Locate(FSSTop, P1, 0.25, P1)
@@ -1263,7 +1263,7 @@ Module modBraStyles
                 LocatePtArc(FSSTop, P1, P3, LegLength / 3, LtDiagTop)
                 LocatePtArc(FSSTop, P1, P3, (LegLength / 3) + 0.25, MidLtDiagTop)
                 AddArcBP(LtDiagTop, MidLtDiagTop, P3)
-                gdFLTopBand = LENGTHOFARC(FSSTop, P1, P3)
+                gdFLTopBand = LENGTHOFARC(LtDiagTop, MidLtDiagTop, P3)
 
             Case 3 ' Not with No Elastic
 
