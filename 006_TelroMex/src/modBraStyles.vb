@@ -1289,7 +1289,10 @@ Module modBraStyles
 
         ' Lengths are rounded to 0.1 before they are compared.
         UpperBustSeamLength = Round(LENGTHOFARC(RtDiagBottom, MidBustCurve, LtDiagTop), 1)
+        Dim SavedDiagBottom As Point2d = LtDiagBottom
         LowerBustSeamLength = GetLowerBustlineSeamLength()
+        ' The estimate rotates LtDiagBottom; the lower cup applies that rotation itself.
+        LtDiagBottom = SavedDiagBottom
 
         If UpperBustSeamLength < LowerBustSeamLength Then
             ' The midpoint drops 0.1 at a time until the upper seam is strictly longer; equal
@@ -1344,8 +1347,7 @@ Module modBraStyles
         RectangleMarking(LtDiagTop)
 
         LegLength = LINELENGTH(FUDartPoint, LtDiagBottom)
-        ' LtDiagBottom was already turned once inside GetLowerBustlineSeamLength, so this turns it
-        ' by a further SSDartAngle.
+        ' The upper cup put LtDiagBottom back after its estimate, so it is turned once here.
         LinePt(FUDartPoint, LtDiagBottom, LegLength, -SSDartAngle, LtDiagBottom)
         LegLength = LINELENGTH(FUDartPoint, LtDiagBottom)
         Select Case udtStyle.BraCupShape
