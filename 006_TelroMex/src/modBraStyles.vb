@@ -1861,7 +1861,10 @@ Module modBraStyles
             ' Unlike the base draft, only a drafted curve at least 0.25 too long is corrected,
             ' spread over six instead of four. A short curve leaves the points unchanged.
             If CurveLength4 - udtMeas.BustCurve < 0.25 Then
-
+                UFSSMid.X = FSSMid.X
+                UFSSMid.Y = FSSMid.Y
+                LFSSMid.X = FSSMid.X
+                LFSSMid.Y = FSSMid.Y
             ElseIf CurveLength4 - udtMeas.BustCurve >= 0.25 Then
                 CurveAdj = (CurveLength4 - udtMeas.BustCurve) / 6
                 Locate(FSSTop, FSSMid, 0.15, FSSTop)
