@@ -207,8 +207,8 @@ Module modChangeSettings
                             ' stored value.
                             udtSetting.CollarWidth = 1
                         Case 1
-                            ' With no Step the increment is 1, so this offers 2.5, 3.5 and 4.5.
-                            For dCollar = 2.5 To 5
+                            ' A step of 1.25 offers 2.5, 3.75 and 5.
+                            For dCollar = 2.5 To 5 Step 1.25
                                 cmbCollar.Properties.Items.Add(Math.Round(dCollar, 1))
                             Next
                             cmbCollar.Text = "2.5"
@@ -239,9 +239,9 @@ Module modChangeSettings
                             End Select
                         Case Else
 
-                            ' Only the upper limit is checked; widths up to 5 are kept, though the
-                            ' list runs to 6.
-                            If udtSetting.CollarWidth > 5 Then udtSetting.CollarWidth = 2
+                            ' Only the upper limit is checked; widths up to 6, the top of the list,
+                            ' are kept.
+                            If udtSetting.CollarWidth > 6 Then udtSetting.CollarWidth = 2
 
                             Select Case udtGlobal.iUnits
                                 Case 0
@@ -321,12 +321,10 @@ Module modChangeSettings
                                         cmbFNeckDepth.Properties.Items.Add(dFNeckDepth)
                                     Next
                             End Select
+                            ' For the other styles a depth above 2 is replaced by the default
+                            ' unless a style is loading.
+                            If gbLoadStyle = False And udtSetting.FNeckDepth > 2 Then udtSetting.FNeckDepth = udtDefault.FNeckDepth
                     End Select
-                    ' This runs after the style checks above for every neckline in this case. So
-                    ' for the strapless and corset styles too, a depth above 2 is replaced by the
-                    ' default unless a style is loading, even when the inner check kept a value up
-                    ' to 8.
-                    If gbLoadStyle = False And udtSetting.FNeckDepth > 2 Then udtSetting.FNeckDepth = udtDefault.FNeckDepth
                 ' These necklines keep their previous list and stored depth; only the text is
                 ' refreshed at the end.
                 Case 6, 16
@@ -404,12 +402,12 @@ Module modChangeSettings
                     cmbSleeveHemCir.Properties.Items.Clear()
                     Select Case udtGlobal.iUnits
                         Case 0
-                            ' The list starts at 4, but a stored value below 5 is reset to 8, so
-                            ' picks from 4 to 4.75 are replaced the next time this runs.
+                            ' The list runs from 4 to 10, and a stored value outside that range is
+                            ' reset to 8.
                             For dValue = 4 To 10 Step 0.25
                                 cmbSleeveHemCir.Properties.Items.Add(dValue)
                             Next
-                            If udtSetting.SleeveHemCir < 5 Or udtSetting.SleeveHemCir > 10 Then
+                            If udtSetting.SleeveHemCir < 4 Or udtSetting.SleeveHemCir > 10 Then
                                 udtSetting.SleeveHemCir = 8
                             End If
                             cmbSleeveHemCir.Text = udtSetting.SleeveHemCir.ToString
@@ -419,7 +417,7 @@ Module modChangeSettings
                             Next
                             ' The setting is held in inches, so the centimetre branch checks it
                             ' against the same inch limits and converts only for display.
-                            If udtSetting.SleeveHemCir < 5 Or udtSetting.SleeveHemCir > 10 Then
+                            If udtSetting.SleeveHemCir < 4 Or udtSetting.SleeveHemCir > 10 Then
                                 udtSetting.SleeveHemCir = 8
                             End If
                             cmbSleeveHemCir.Text = Math.Round(udtSetting.SleeveHemCir * udtGlobal.dUnits, 1).ToString
@@ -434,7 +432,7 @@ Module modChangeSettings
                                     For dValue = 4 To 10 Step 0.25
                                         cmbSleeveHemCir.Properties.Items.Add(dValue)
                                     Next
-                                    If udtSetting.SleeveHemCir < 5 Or udtSetting.SleeveHemCir > 10 Then
+                                    If udtSetting.SleeveHemCir < 4 Or udtSetting.SleeveHemCir > 10 Then
                                         udtSetting.SleeveHemCir = 8
                                     End If
                                     cmbSleeveHemCir.Text = udtSetting.SleeveHemCir.ToString
@@ -442,7 +440,7 @@ Module modChangeSettings
                                     For dValue = 10 To 25 Step 0.5
                                         cmbSleeveHemCir.Properties.Items.Add(Math.Round(dValue, 1))
                                     Next
-                                    If udtSetting.SleeveHemCir < 5 Or udtSetting.SleeveHemCir > 10 Then
+                                    If udtSetting.SleeveHemCir < 4 Or udtSetting.SleeveHemCir > 10 Then
                                         udtSetting.SleeveHemCir = 8
                                     End If
                                     cmbSleeveHemCir.Text = Math.Round(udtSetting.SleeveHemCir * udtGlobal.dUnits, 1).ToString
@@ -492,9 +490,9 @@ Module modChangeSettings
                                 cmbSleeveLength.Text = udtSetting.SleeveLength.ToString
                             End If
                         Case 1
-                            ' The centimetre list starts from gdShWrist - 6, while the check below
-                            ' still tests the inch setting against gdShWrist - 8.
-                            For dSleeveLen = Math.Round(((gdShWrist - 6) * udtGlobal.dUnits), udtGlobal.RoundUnits) To Math.Round(((gdShWrist - 3) * udtGlobal.dUnits), udtGlobal.RoundUnits) Step 1.25
+                            ' The centimetre list starts from gdShWrist - 8, the same bound the
+                            ' check below tests the inch setting against.
+                            For dSleeveLen = Math.Round(((gdShWrist - 8) * udtGlobal.dUnits), udtGlobal.RoundUnits) To Math.Round(((gdShWrist - 3) * udtGlobal.dUnits), udtGlobal.RoundUnits) Step 1.25
                                 cmbSleeveLength.Properties.Items.Add(Math.Round(dSleeveLen, 1))
                             Next
                             If udtSetting.SleeveLength < CInt(gdShWrist - 8) Then
