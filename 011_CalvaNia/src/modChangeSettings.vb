@@ -137,9 +137,8 @@ Module modChangeSettings
                             Next
                         Case eUnits.eCentimeters
 
-                            ' No Step is given, so this counts by 1: 2.5, 3.5, 4.5. The end value
-                            ' 5 is never reached.
-                            For dWidth = 2.5 To 5
+                            ' A step of 1.25 offers 2.5, 3.75 and 5.
+                            For dWidth = 2.5 To 5 Step 1.25
                                 cmbCollar.Properties.Items.Add(Math.Round(dWidth, 1))
                             Next
                     End Select
@@ -167,7 +166,7 @@ Module modChangeSettings
                             End Select
                         Case Else
                             'Bow Tie
-                            If udtSetting.CollarWidth > 5 Then
+                            If udtSetting.CollarWidth > 6 Then
                                 udtSetting.CollarWidth = 2
                             End If
 
@@ -353,7 +352,7 @@ Module modChangeSettings
                                 cmbSleeveLength.Properties.Items.Add(dLength)
                             Next
                         Case eUnits.eCentimeters
-                            l = Math.Round((gdShWrist - 6) * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            l = Math.Round((gdShWrist - 8) * udtGlobal.dUnits, udtGlobal.RoundUnits)
                             For dLength As Double = l To Math.Round((gdShWrist - 3) * udtGlobal.dUnits, udtGlobal.RoundUnits) Step 1.25
                                 cmbSleeveLength.Properties.Items.Add(Math.Round(dLength, 1))
                             Next
@@ -483,7 +482,7 @@ Module modChangeSettings
                                 dHemMin += 0.5
                             Loop
                     End Select
-                    If udtSetting.SleeveHemCir < 5 Or udtSetting.SleeveHemCir > 10 Then
+                    If udtSetting.SleeveHemCir < 4 Or udtSetting.SleeveHemCir > 10 Then
                         udtSetting.SleeveHemCir = 8
                     End If
                 Case Else
@@ -504,7 +503,7 @@ Module modChangeSettings
                                         dHemMin += 0.5
                                     Loop
                             End Select
-                            If udtSetting.SleeveHemCir < 5 Or udtSetting.SleeveHemCir > 10 Then
+                            If udtSetting.SleeveHemCir < 4 Or udtSetting.SleeveHemCir > 10 Then
                                 udtSetting.SleeveHemCir = 8
                             End If
                         Case Else
