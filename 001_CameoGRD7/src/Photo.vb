@@ -4,7 +4,7 @@ Public Class Photo
     Public Function ResizePhoto(ByVal isourcePhoto As Bitmap, ByVal newSize As System.Drawing.Size) As Bitmap
         Dim bm As New Bitmap(isourcePhoto, newSize.Width, newSize.Height)
         Dim g As Graphics = Graphics.FromImage(bm)
-        isourcePhoto.SetResolution(96.0F, 96.0F)
+        bm.SetResolution(96.0F, 96.0F)
         g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
         g.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
         g.Dispose()
@@ -16,7 +16,7 @@ Public Class Photo
         ' Height and width are swapped, so a requested 300x200 size returns a 200x300 bitmap.
         Dim bm As New Bitmap(iSourcePhoto, newSize.Height, newSize.Width)
         Dim g As Graphics = Graphics.FromImage(bm)
-        iSourcePhoto.SetResolution(96.0F, 96.0F)
+        bm.SetResolution(96.0F, 96.0F)
         g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
         g.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
         g.Dispose()
