@@ -3,8 +3,7 @@ Imports System.Drawing.Drawing2D
 
 Public Class Photo
     ''' <summary>
-    ''' Scales the whole source to newSize with no aspect-ratio check. SetResolution below changes
-    ''' the caller's own source bitmap.
+    ''' Scales the whole source to newSize with no aspect-ratio check.
     ''' </summary>
     Public Function ResizePhoto(ByVal isourcePhoto As System.Drawing.Bitmap, _
         ByVal newSize As Size) As System.Drawing.Bitmap
@@ -17,7 +16,7 @@ Public Class Photo
         ' Create the new graphic
         Dim g As Graphics = Graphics.FromImage(CType(resizedPhoto, Image))
         ' Ensure the resolution is set at 96 dpi.
-        isourcePhoto.SetResolution(96, 96)
+        resizedPhoto.SetResolution(96, 96)
         'Define the way images are scaled                                 
         g.InterpolationMode = InterpolationMode.HighQualityBicubic
         ' Draw the created graphic without
