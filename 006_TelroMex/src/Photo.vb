@@ -3,7 +3,7 @@ Public Class Photo
         ' The constructor scales the source to the requested pixel size.
         Dim newphoto As New Bitmap(isourcePhoto, newSize.Width, newSize.Height)
         Dim gr As Graphics = Graphics.FromImage(newphoto)
-        isourcePhoto.SetResolution(96, 96)
+        newphoto.SetResolution(96, 96)
 
         gr.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         gr.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
@@ -14,7 +14,7 @@ Public Class Photo
         ' Width and height trade places: a 300x200 request yields 200x300.
         Dim iNewPhoto As New Bitmap(iSourcePhoto, newSize.Height, newSize.Width)
         Dim gr As Graphics = Graphics.FromImage(iNewPhoto)
-        iSourcePhoto.SetResolution(96, 96)
+        iNewPhoto.SetResolution(96, 96)
 
         gr.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         gr.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
