@@ -5,7 +5,7 @@ Public Class Photo
     Public Function ResizePhoto(isourcePhoto As Bitmap, newSize As Size) As Bitmap
         Dim targetPhoto = New Bitmap(isourcePhoto, newSize.Width, newSize.Height)
         Dim photoGraph = Graphics.FromImage(targetPhoto)
-        isourcePhoto.SetResolution(96, 96)
+        targetPhoto.SetResolution(96, 96)
         photoGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         photoGraph.DrawImage(isourcePhoto, 0, 0, newSize.Width, newSize.Height)
         photoGraph.Dispose()
@@ -16,7 +16,7 @@ Public Class Photo
         ' Width and height are swapped, so a requested 800x600 gives a 600x800 bitmap.
         Dim targetPhoto = New Bitmap(iSourcePhoto, newSize.Height, newSize.Width)
         Dim photoGraph = Graphics.FromImage(targetPhoto)
-        iSourcePhoto.SetResolution(96, 96)
+        targetPhoto.SetResolution(96, 96)
         photoGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         photoGraph.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
         photoGraph.Dispose()
