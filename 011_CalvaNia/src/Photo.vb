@@ -12,8 +12,8 @@ Public Class Photo
         Dim destination As New Bitmap(isourcePhoto, newSize.Width, newSize.Height)
         ' Create the Graphics object we will use as the "destination."
         Dim destG As Graphics = Graphics.FromImage(destination)
-        ' Set the source resolution to 96 dpi.
-        isourcePhoto.SetResolution(96, 96)
+        ' Set the resized bitmap's resolution to 96 dpi.
+        destination.SetResolution(96, 96)
         ' Select the highest quality interpolation mode.
         destG.InterpolationMode = InterpolationMode.HighQualityBicubic
         ' Draw the source image to the destination area, stretching 
