@@ -570,9 +570,7 @@ Partial Module modDesignSettingsHTML
 
         End If
 
-        ' The test compares the display text exactly, including its leading space. An LStyle
-        ' without that space, or with other text, skips the Yoke Depth row.
-        If udtStyleText.LStyle = " Stretch Yoke" Then
+        If udtStyleText.LStyle = "Stretch Yoke" Then
             sBodyText = sBodyText & "<tr>" & vbNewLine
 
             sBodyText = sBodyText & "<td>" & vbNewLine
@@ -580,7 +578,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "</td>" & vbNewLine
 
             sBodyText = sBodyText & "<td>" & vbNewLine
-            sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtSetting.FYokeDepth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
+            sBodyText = sBodyText & "<div class=""textData"">" & Math.Round(udtSetting.LYokeDepth * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & vbNewLine
             sBodyText = sBodyText & "</td>" & vbNewLine
 
             sBodyText = sBodyText & "</tr>" & vbNewLine
