@@ -27,7 +27,7 @@ Partial Module modDrawings
         iLength = udtStyle.SleeveLenOption      'iValue : 1-Short, 2-Elbow, 3-Med, 4-Long 
 
         ' The gusset goes in before the style switch, so it is added even when the style places no
-        ' sleeve (1, 100, 36, 41 or any unlisted number). Or evaluates both sides, and either a
+        ' sleeve (1, 36, 41 or any unlisted number). Or evaluates both sides, and either a
         ' gusset flag or kimono style 2 is enough to add it.
         If udtStyle.SleeveGusset = True Or udtStyle.KimonoStyle = 2 Then
             SymbolName = "SleeveGussetR"
@@ -38,7 +38,7 @@ Partial Module modDrawings
 
             ' Nothing is drawn for these styles here, but the gusset above, the left sleeve and
             ' the cuff below still run.
-            Case 1, 100 'No Sleeve, Off Shoulder Sleeve
+            Case 1 'No Sleeve
 
             ' All these styles share one set of symbols. The style number only matters for the
             ' extra cap on style 3.
@@ -833,7 +833,7 @@ Partial Module modDrawings
                 End Select
 
 
-            Case 17 'Off Shoulder & Off Shoulder Sleeve
+            Case 17, 100 'Off Shoulder & Off Shoulder Sleeve
 
                 If udtStyle.SleeveStyle = 100 Then
                     SymbolName = "FullOffShoulderR"
