@@ -20,10 +20,9 @@ Partial Module modDrawingsBack
 
         'SYMBOL 1
         Select Case udtStyle.SleeveStyle
-            ' Styles 1 and 100 place no sleeve symbol here, but the right sleeve and cuff steps
-            ' below still run for them.
+            ' Style 1 places no sleeve symbol here, but the right sleeve and cuff steps below
+            ' still run for it.
             Case 1 'Suit Jacket
-            Case 100 'Cami
             Case 2, 3, 29, 32
                 ' Style 3 shares the set-in handling with 2, 29 and 32, but first adds its darted
                 ' cap so the cap sits under the sleeve body.
@@ -680,7 +679,7 @@ Partial Module modDrawingsBack
                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                         End Select
                 End Select
-            Case 17
+            Case 17, 100
                 If udtStyle.SleeveStyle = 100 Then
                     SymbolName = "FullOffShoulderL"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
