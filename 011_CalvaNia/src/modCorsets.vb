@@ -450,7 +450,7 @@ Module modCorsets
         AddArcBP(FArmDepth, dpP0, P0)
         dpP0.x = FUDartPoint.x - 0.25 : dpP0.y = FUDartPoint.y
         AddArcBP(FUDartPoint, dpP0, P0)
-        CircleMarking(dpP0)
+        CircleMarking(FUDartPoint)
 
         AddLineBP(FArmDepth, FSideWaist)
         gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
