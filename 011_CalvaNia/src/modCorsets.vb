@@ -872,9 +872,9 @@ Module modCorsets
         AddArcBP(dp16, dp10, dp17)
         dpP0.x = dp11.x : dpP0.y = dp31.y
         dp31.y = dp31.y - udtSetting.CfWaistDepth * 0.25
-        ' Back hem points rise by thirds of CbWaistDepth: 0.67 at the side back seam and 0.33 at
+        ' Back hem points drop by thirds of CbWaistDepth: 0.67 at the side back seam and 0.33 at
         ' the back seam. Each pair across a seam gets the same value.
-        dp32.y = dp32.y + udtSetting.CbWaistDepth * 0.67
+        dp32.y = dp32.y - udtSetting.CbWaistDepth * 0.67
         dpP0.x = dp31.x - 0.25 : dpP0.y = dp31.y
         AddArcBP(dp31, dpP0, dp32)
         AddArcBP(dp16, FSideWaist, dp31)
@@ -891,8 +891,8 @@ Module modCorsets
         DrawMarkings(dp14a, dp14b)
         dp16b.y = dp16b.y - 0.5
         AddLineBP(dp16a, dp16b)
-        dp17b.y = dp17b.y + udtSetting.CbWaistDepth * 0.67
-        dp17a.y = dp17a.y + udtSetting.CbWaistDepth * 0.33
+        dp17b.y = dp17b.y - udtSetting.CbWaistDepth * 0.67
+        dp17a.y = dp17a.y - udtSetting.CbWaistDepth * 0.33
         AddLineBP(dp17a, dp17b)
         AddArcBP(dp16b, dp14b, dp17b)
         AddArcBP(dp16a, dp14a, dp17a)
@@ -927,7 +927,7 @@ Module modCorsets
         DrawMarkings(dpP0, dp33)
         dpP0.x = CbNeckPt.x + 0.25 : dpP0.y = CbNeckPt.y
         AddArcBP(CbNeckPt, dpP0, dp34)
-        dp35.y = dp35.y + udtSetting.CbWaistDepth * 0.33
+        dp35.y = dp35.y - udtSetting.CbWaistDepth * 0.33
         AddLineBP(CbHem, dp35)
         AddArcBP(dp34, dp33, dp35)
         'Add the text for the back
