@@ -510,9 +510,7 @@ Module modDesignDefaultComboBoxes
                     modControlArrays.cmbSleeveElbowDepth.Text = modDefaultsStructures.udtDefault.SleeveElbowDepth.ToString()
                 Case modEnumerators.eUnits.Metric
                     dValue = 7
-                    ' The Metric bound subtracts 8 before converting, where the Imperial bound
-                    ' subtracts 10, so the two units do not cover the same span.
-                    Do While dValue <= Math.Round(CInt(gdShWrist - 8) * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits)
+                    Do While dValue <= Math.Round(CInt(gdShWrist - 10) * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits)
                         modControlArrays.cmbSleeveElbowDepth.Properties.Items.Add(modUtilties.RoundQtr(dValue))
                         dValue = dValue + 1
                     Loop
