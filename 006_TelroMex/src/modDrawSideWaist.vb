@@ -112,8 +112,8 @@ Module modDrawSideWaist
 				
 				AddLineBP(dpP0, WaistLeftDart)
 				
-				gActiveCAD.SetLayer(- 1, 1)
-				gActiveCAD.SetColor(- 1, colUBack)
+				gActiveCAD.SetLayer(- 1, 3)
+				gActiveCAD.SetColor(- 1, colUSBack)
 				AddLineBP(WaistRightDart, BSideWaist)
 			End If
 		End If
