@@ -330,7 +330,7 @@ Partial Module modDesignSettingsHTML
 			sBodyText &= "<div class=""textLabel"">Notch Angle:</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "<td>" & ControlChars.NewLine
-			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.NotchAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
+			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.NotchAngle, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "</tr>" & ControlChars.NewLine
 
@@ -348,7 +348,7 @@ Partial Module modDesignSettingsHTML
 			sBodyText &= "<div class=""textLabel"">Lapel Angle:</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "<td>" & ControlChars.NewLine
-			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.LapelAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
+			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.LapelAngle, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "</tr>" & ControlChars.NewLine
 
