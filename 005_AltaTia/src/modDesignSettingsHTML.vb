@@ -7950,9 +7950,7 @@ IgnoreFinLength4:
         sBodyText = sBodyText & "<div class=""textLabel"">Shoulder to Wrist:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        ' This value is appended exactly as stored in udtMeas. Unlike the rows around it, it gets
-        ' no dUnits conversion and no rounding.
-        sBodyText = sBodyText & "<div class=""textData"">" & udtMeas.ShWrist & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.ShWrist * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -7990,7 +7988,7 @@ IgnoreFinLength4:
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BraBustPt * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
@@ -7998,7 +7996,7 @@ IgnoreFinLength4:
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustDepth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
