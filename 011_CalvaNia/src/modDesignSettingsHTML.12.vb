@@ -262,9 +262,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<div class=""textLabel"">Shoulder to Wrist:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        ' This value is appended exactly as stored in udtMeas. Unlike the rows around it, it gets
-        ' no dUnits conversion and no rounding.
-        sBodyText = sBodyText & "<div class=""textData"">" & udtMeas.ShWrist & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.ShWrist * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -288,7 +286,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<div class=""textLabel"">Bra Cup Size:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        ' The cup size is also written as stored, with no conversion or rounding.
+        ' The cup size is written as stored, with no conversion or rounding.
         sBodyText = sBodyText & "<div class=""textData"">" & udtMeas.BraCupSize & "</div>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
@@ -302,7 +300,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BraBustPt * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
@@ -310,7 +308,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustDepth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
