@@ -137,7 +137,7 @@ Partial Module modDesignSettingsHTML
             'Bust Depth
             sBodyText += "<tr>" & vbCrLf
             sBodyText += "<td class=""textLabel"">" & vbCrLf
-            sBodyText += "<div><b>&nbsp;&nbsp;&nbsp;Bust Depth: "
+            sBodyText += "<div><b>&nbsp;&nbsp;&nbsp;Bust Depth:</b></div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td class=""textData"">" & vbCrLf
             sBodyText += "<div>" & CStr(System.Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)) & "</div>" & vbCrLf
@@ -186,7 +186,7 @@ Partial Module modDesignSettingsHTML
             'Bra Bust Point
             sBodyText += "<tr>" & vbCrLf
             sBodyText += "<td class=""textLabel"">" & vbCrLf
-            sBodyText += "<div><b>&nbsp;&nbsp;&nbsp;Bra Bust Point: "
+            sBodyText += "<div><b>&nbsp;&nbsp;&nbsp;Bra Bust Point:</b></div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td class=""textData"">" & vbCrLf
             sBodyText += "<div>" & CStr(System.Math.Round(udtMeas.BraBustPt * udtGlobal.dUnits, udtGlobal.RoundUnits)) & "</div>" & vbCrLf
