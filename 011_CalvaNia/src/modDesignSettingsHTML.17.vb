@@ -221,7 +221,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Opening Height:</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "<td>" + vbCrLf
-            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.Length * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
+            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
         End If
@@ -231,7 +231,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Opening Width:</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "<td>" + vbCrLf
-            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.Width * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
+            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
         End If
