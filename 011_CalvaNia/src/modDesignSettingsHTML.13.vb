@@ -15,9 +15,9 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
         ' The same border image is drawn above and below the section title, framing it.
-        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
+        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
         sBodyText += "<div class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "2" & Chr(34) & ">" & "Optional Data" & "</div>" & vbCrLf
-        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
+        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -89,7 +89,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.SideseamFloor * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
             sBodyText += "</tr>" & vbCrLf
         End If
-        If udtOptionalChart.DartPtVert Then
+        If udtOptionalChart.UnderBust Then
             sBodyText += "<tr>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
             sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Underbust Circumference:" & "</div>" & vbCrLf
