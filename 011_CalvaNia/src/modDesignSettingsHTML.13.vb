@@ -374,7 +374,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Up:" & "</div>" & vbCrLf     'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks"               'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks</div>" & vbCrLf               'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -383,7 +383,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Down:" & "</div>" & vbCrLf    'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks"           'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks</div>" & vbCrLf           'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
@@ -395,7 +395,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Left:" & "</div>" & vbCrLf      'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks"          'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks</div>" & vbCrLf          'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -404,7 +404,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Right:" & "</div>" & vbCrLf     'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks"         'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks</div>" & vbCrLf         'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
@@ -416,7 +416,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Up:" & "</div>" & vbCrLf         'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks"           'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks</div>" & vbCrLf           'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -425,7 +425,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Down:" & "</div>" & vbCrLf         'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks"           'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks</div>" & vbCrLf           'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
@@ -440,7 +440,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Right:" & "</div>" & vbCrLf         'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks"           'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks</div>" & vbCrLf           'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -449,7 +449,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Left:" & "</div>" & vbCrLf          'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks"            'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks</div>" & vbCrLf            'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
