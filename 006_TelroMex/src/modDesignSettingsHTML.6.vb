@@ -134,7 +134,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Armhole Shape Up:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestLevel : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestLevel : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -143,7 +143,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Armhole Shape Down:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestLevel : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestLevel : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
@@ -156,7 +156,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Armhole Shape Left:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestWidth : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -165,7 +165,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Armhole Shape Right:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestWidth : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FChestWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
@@ -177,7 +177,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Armhole Shape Up:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestLevel : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestLevel : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -186,7 +186,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Armhole Shape Down:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestLevel : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestLevel : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
@@ -200,7 +200,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Armhole Shape Right:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestWidth : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -209,7 +209,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Armhole Shape Left:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestWidth : sBodyText = sBodyText & " clicks"
+                        sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BChestWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
