@@ -590,7 +590,7 @@ Partial Module modDesignSettingsHTML
                 If udtStyle.WildCut = True Then
                     sBodyText += "<tr>" & vbCrLf
                     sBodyText += "<td>" & vbCrLf
-                    sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Crotch:"
+                    sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Crotch:</div>" & vbCrLf
                     sBodyText += "</td>" & vbCrLf
                     sBodyText += "<td>" & vbCrLf
                     sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">Wild Cut</div>" & vbCrLf
@@ -830,7 +830,7 @@ Partial Module modDesignSettingsHTML
                 If udtStyle.WildCut = True Then
                     sBodyText += "<tr>" & vbCrLf
                     sBodyText += "<td>" & vbCrLf
-                    sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Crotch:"
+                    sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Back Crotch:</div>" & vbCrLf
                     sBodyText += "</td>" & vbCrLf
                     sBodyText += "<td>" & vbCrLf
                     sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">Wild Cut</div>" & vbCrLf
