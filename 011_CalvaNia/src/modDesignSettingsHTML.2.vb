@@ -843,7 +843,7 @@ Partial Module modDesignSettingsHTML
                 If udtStyle.WildCut = True Then
                     sBodyText &= "<tr>" & vbNewLine
                     sBodyText &= "<td>" & vbNewLine
-                    sBodyText &= "<div class=""textLabel"">Back Crotch:"
+                    sBodyText &= "<div class=""textLabel"">Back Crotch:</div>" & vbNewLine
                     sBodyText &= "</td>" & vbNewLine
 
                     sBodyText &= "<td>" & vbNewLine
