@@ -7,8 +7,7 @@ Partial Module modDesignSettingsHTML
     ''' Appends the skirt rows of the report to sBodyText, so the caller must already have opened
     ''' the table these rows belong to. Every row holds two cells (label, then value) or one cell
     ''' spanning both columns. The sub reads udtStyle, udtStyleText, udtSetting and udtGlobal as
-    ''' they stand and changes nothing but sBodyText, sBorderImage, iFinLength and
-    ''' udtStyleText.SkirtLenOption.
+    ''' they stand and changes nothing but sBodyText, sBorderImage and udtStyleText.SkirtLenOption.
     ''' </summary>
     Friend Sub SkirtDesignSettingsHTML()
 
@@ -645,10 +644,9 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</tr>" + vbCrLf
 
             '  Print Finished Length
+            Dim dFinLength As Double = udtSetting.FinLength
             If udtStyle.HemlineTreatment > 0 And udtStyleText.HemlineTreatment <> "Godets" Then
-                iFinLength = udtSetting.FinLength + udtSetting.RuffleWidth
-            Else
-                iFinLength = udtSetting.FinLength
+                dFinLength = udtSetting.FinLength + udtSetting.RuffleWidth
             End If
             sBodyText &= "<tr>" + vbCrLf
             sBodyText &= "<td>" + vbCrLf
@@ -657,7 +655,7 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "<td>" + vbCrLf
             sBodyText &= "<div class=" & chr(34) & "textData" & chr(34) & ">" + _
-                         CStr(CInt(iFinLength * udtGlobal.dUnits)) & "</div>" + vbCrLf
+                         CStr(Math.Round(dFinLength * udtGlobal.dUnits, udtGlobal.RoundUnits)) & "</div>" + vbCrLf
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "</tr>" + vbCrLf
 
