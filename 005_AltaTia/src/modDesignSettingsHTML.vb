@@ -5500,6 +5500,7 @@ EndOfProc:
         sBodyText = sBodyText & "<td>" & vbCrLf
         sBodyText = sBodyText & "<div class=""textData"">" & udtStyle.NumBTorsoDarts & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
+        sBodyText = sBodyText & "</tr>" & vbCrLf
 
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>"
