@@ -88,6 +88,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<td>" & vbCrLf
         sBodyText = sBodyText & "<div class=""textData"">" & udtStyle.NumBTorsoDarts & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
+        sBodyText = sBodyText & "</tr>" & vbCrLf
 
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>"
