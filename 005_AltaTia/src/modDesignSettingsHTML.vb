@@ -7750,6 +7750,7 @@ IgnoreFinLength4:
         Try
             Select Case gsFormFlag
                 Case "frmCatalog", "frmPrint", "frmSave"
+                    Dim bRowOpen As Boolean = False
                     If gbOpenStyle Then
                         sImageName = sImageFilePath & udtStyle.StyleName & "_Front.png"
                     Else
@@ -7775,8 +7776,10 @@ IgnoreFinLength4:
                         sImageTitle = "Front View"
 
                         sBodyText = sBodyText & "<tr>" & vbCrLf
+                        bRowOpen = True
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & k.Width / d & """ height=""" & k.Height / d & """ /></div>" & vbCrLf
+                        k.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
@@ -7790,12 +7793,19 @@ IgnoreFinLength4:
                     If File.Exists(sImageName) Then
                         Dim t As New Bitmap(sImageName)
                         sImageTitle = "Back View"
+                        If Not bRowOpen Then
+                            sBodyText = sBodyText & "<tr>" & vbCrLf
+                            bRowOpen = True
+                        End If
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & t.Width / d & """ height=""" & t.Height / d & """ /></div>" & vbCrLf
+                        t.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
-                    sBodyText = sBodyText & "</td>" & vbCrLf
-                    sBodyText = sBodyText & "</tr>" & vbCrLf
+                    If bRowOpen Then
+                        sBodyText = sBodyText & "</tr>" & vbCrLf
+                    End If
 
             End Select
 
@@ -8365,6 +8375,7 @@ IgnoreFinLength4:
             sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & " width=" + Chr(34) & CStr(CInt(ImgPnt.Width / iRatio)) & Chr(34) & " height=" + Chr(34) & CStr(CInt(ImgPnt.Height / iRatio)) & Chr(34) + " /></div>" & vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
+            ImgPnt.Dispose()
         End If
     End Sub
 
