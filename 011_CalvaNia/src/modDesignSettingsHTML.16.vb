@@ -368,6 +368,7 @@ Partial Module modDesignSettingsHTML
         Try
             Select Case gsFormFlag
                 Case "frmCatalog", "frmPrint", "frmSave"
+                    Dim bRowOpen As Boolean = False
                     If gbOpenStyle Then
                         sImageName = sImageFilePath & udtStyle.StyleName & "_Front.png"
                     Else
@@ -393,8 +394,10 @@ Partial Module modDesignSettingsHTML
                         sImageTitle = "Front View"
 
                         sBodyText = sBodyText & "<tr>" & vbCrLf
+                        bRowOpen = True
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & k.Width / d & """ height=""" & k.Height / d & """ /></div>" & vbCrLf
+                        k.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
@@ -408,12 +411,19 @@ Partial Module modDesignSettingsHTML
                     If File.Exists(sImageName) Then
                         Dim t As New Bitmap(sImageName)
                         sImageTitle = "Back View"
+                        If Not bRowOpen Then
+                            sBodyText = sBodyText & "<tr>" & vbCrLf
+                            bRowOpen = True
+                        End If
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & t.Width / d & """ height=""" & t.Height / d & """ /></div>" & vbCrLf
+                        t.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
-                    sBodyText = sBodyText & "</td>" & vbCrLf
-                    sBodyText = sBodyText & "</tr>" & vbCrLf
+                    If bRowOpen Then
+                        sBodyText = sBodyText & "</tr>" & vbCrLf
+                    End If
 
             End Select
 

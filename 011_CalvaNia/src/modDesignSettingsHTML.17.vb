@@ -332,6 +332,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & " width=" + Chr(34) & CStr(CInt(ImgPnt.Width / iRatio)) & Chr(34) & " height=" + Chr(34) & CStr(CInt(ImgPnt.Height / iRatio)) & Chr(34) + " /></div>" & vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
+            ImgPnt.Dispose()
         End If
     End Sub
     ''' <summary>
