@@ -72,6 +72,7 @@ Partial Module modDesignSettingsHTML
             ' unchanged.
             Select Case gsFormFlag
                 Case "frmCatalog", "frmPrint", "frmSave"
+                    Dim bRowOpen As Boolean = False
                     '--> Add front image to table
                     If gbOpenStyle Then
                         sImageName = sDrawingDir & udtStyle.StyleName & "_Front.png"
@@ -95,8 +96,10 @@ Partial Module modDesignSettingsHTML
 
                     sImageTitle = "Front View"
                     sBodyText = sBodyText & "<tr>" & vbNewLine
+                    bRowOpen = True
                     sBodyText = sBodyText & "<td colspan=""1"">" & vbNewLine
                     sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & objBitmap.Width / iScale & """ height=""" & objBitmap.Height / iScale & """ /></div>" & vbNewLine
+                    objBitmap.Dispose()
                     sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
 NextName:
@@ -107,18 +110,24 @@ NextName:
                         sImageName = sDrawingDir & "Temp_Back.png"
                     End If
 
-                    ' A missing back sketch jumps to NextPage, so the closing cell and row tags
-                    ' are still written.
+                    ' A missing back sketch jumps to NextPage, where a row left open is closed.
                     If Not File.Exists(sImageName) Then GoTo NextPage
                     objBitmap = New Bitmap(sImageName)
 
                     sImageTitle = "Back View"
+                    If Not bRowOpen Then
+                        sBodyText = sBodyText & "<tr>" & vbNewLine
+                        bRowOpen = True
+                    End If
                     sBodyText = sBodyText & "<td colspan=""1"">" & vbNewLine
                     sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & objBitmap.Width / iScale & """ height=""" & objBitmap.Height / iScale & """ /></div>" & vbNewLine
+                    objBitmap.Dispose()
                     sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbNewLine
-NextPage:
                     sBodyText = sBodyText & "</td>" & vbNewLine
-                    sBodyText = sBodyText & "</tr>" & vbNewLine
+NextPage:
+                    If bRowOpen Then
+                        sBodyText = sBodyText & "</tr>" & vbNewLine
+                    End If
             End Select
 
         Catch ex As Exception
@@ -258,6 +267,7 @@ NextPage:
         sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & CInt(objBitmap.Width / iScale) & """ height=""" & CInt(objBitmap.Height / iScale) & """ /></div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
+        objBitmap.Dispose()
 
     End Sub
     Friend Sub GenerateCatalogHTML()
