@@ -399,6 +399,24 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub StretchYokeSummaryGivesTheYokeDepthChosen()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optStyle6)
+        Assert.Equal("Stretch Yoke", modStructures.udtStyleText.LStyle)
+        f.cmbLYokeDepth.Text = "3"
+        Dim tab = CType(f.Controls.Find("tabPatterns", True)(0), DevExpress.XtraTab.XtraTabControl)
+        tab.SelectedTabPage = tab.TabPages(1)
+        Dim sPage As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm"))
+        Assert.Matches("Yoke Depth:</div>\s*</td>\s*<td>\s*<div class=""textData"">3<", sPage)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SkortPanelOpensItsShapesAndDraftsThePanel()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
