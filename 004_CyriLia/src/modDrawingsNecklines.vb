@@ -647,20 +647,23 @@ Module modDrawingsNecklines
                             Select Case udtStyle.UClosure
                                 Case 1, 2: SymbolName = "TriangleExtForHood"
                                 Case 0, 3, 7: SymbolName = "FOpenTriangleExtForHood"
+                                Case Else: SymbolName = ""
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            If SymbolName <> "" Then PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case 1, 2, 42
                             Select Case udtStyle.UClosure
                                 Case 1, 2: SymbolName = "TriangleExtForShirt"
                                 Case 0, 3, 7: SymbolName = "FOpenTriangleExtForShirt"
+                                Case Else: SymbolName = ""
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            If SymbolName <> "" Then PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case 7, 8, 30, 35, 36, 43
                             Select Case udtStyle.UClosure
                                 Case 1, 2: SymbolName = "TriangleExtForDarted"
                                 Case 0, 3, 7: SymbolName = "FOpenTriangleExtForDarted"
+                                Case Else: SymbolName = ""
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            If SymbolName <> "" Then PlaceDrawingSymbolBP(SymbolName, dpP0)
                     End Select
             End Select
 
