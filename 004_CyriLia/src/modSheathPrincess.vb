@@ -1525,7 +1525,7 @@ Module modSheathPrincess
 		UarmMid.X = ShoulderPt.X - 0.125
 		UarmMid.Y = ShoulderPt.Y - 0.75
 		ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
-		ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel - udtSetting.Armdrop
+		ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel
 		LArmMid.X = ArmscyeTop.X
 		LArmMid.Y = ArmscyeTop.Y - 0.25
 		
