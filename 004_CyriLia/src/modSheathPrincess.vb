@@ -324,7 +324,7 @@ Module modSheathPrincess
 		
         Call AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
         Call AddLineBP(ShoulderPt, gdpRightBackDt)
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 		dpP1.X = BUDartPoint.X
         dpP1.Y = BUDartPoint.Y + 0.25
         Call AddArcBP(gdpBShoulderDtPt, dpP1, BUDartPoint)
@@ -789,7 +789,7 @@ Module modSheathPrincess
         LArmMid.Y = ArmscyeTop.Y - 0.25
 		
 
-		Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+		Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 		
 		'Mark the right dart Point
 		Call FilledCircleMarking(BUDartPoint)
