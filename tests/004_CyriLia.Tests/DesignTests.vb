@@ -300,6 +300,27 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub MetricFlaredSkirtDimensionsGiveTheHemWidthsInCentimetres()
+        Home()
+        Dim dUnits As Double = modStructures.udtGlobal.dUnits
+        modStructures.udtGlobal.dUnits = 2.54
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSkirts)
+        Dim f = oForms.frmSkirts
+        Click(f.optStyle9)
+        modStructures.udtGlobal.dUnits = dUnits
+        Assert.Equal("Flared", modStructures.udtStyleText.LStyle)
+        Dim sPage As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Dimensions.htm"))
+        For Each oRow In {("Front", modGlobals.gdFHemline), ("Back", modGlobals.gdBHemline)}
+            Dim sWidth As String = Text.RegularExpressions.Regex.Match(sPage, oRow.Item1 & " Hem Width:</div>\s*</td>\s*<td>\s*<div class=""textData"">([^<]*)<").Groups(1).Value
+            Assert.Equal(Math.Round(oRow.Item2 * 2.54, 1), CDbl(sWidth))
+        Next
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SweatshirtRuffleWidthIsStoredWithTheShownGathers()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
