@@ -957,8 +957,9 @@ Partial Module modDrawings
             Exit Sub
 
         Catch ex As Exception
-            ' Any failure above ends here. Showing the front drawing, zooming and building the
-            ' back drawing are then all skipped. The error is reported under this method's name.
+            ' Any failure above ends here. The front drawing is shown again, but zooming and building
+            ' the back drawing are skipped. The error is reported under this method's name.
+            gsDrawFrontCAD.Visible = True
             GeneralError(Reflection.MethodInfo.GetCurrentMethod.Name, ex)
             Exit Sub
         End Try

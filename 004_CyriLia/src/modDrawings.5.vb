@@ -377,6 +377,7 @@ Partial Module modDrawings
             ' reports it under this method's name.
             GetSkirtBackDrawing()
         Catch ex As Exception
+            gsDrawFrontCAD.Visible = True
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try

@@ -442,7 +442,8 @@ Partial Module modDrawings
 
             ' Exceptions that escape the helpers called here, including the back drawing, are
             ' reported under this method's name, and any exception skips the remaining steps, so
-            ' the canvas may stay hidden and the back may not be drawn.
+            ' the back may not be drawn. The canvas is shown again.
+            gsDrawFrontCAD.Visible = True
             mthName = System.Reflection.MethodBase.GetCurrentMethod().Name
 
             'Capture the error.

@@ -1296,8 +1296,8 @@ Partial Module modDrawings
             ' selected.
             ReturnVal = gsDrawFrontCAD.DeSelectAll()
 
-            ' The view becomes visible only here, after all placing is done. If an exception
-            ' occurs before this line, the view stays hidden and the back is not drawn.
+            ' The view becomes visible here, after all placing is done. If an exception occurs
+            ' before this line, the Catch shows the view and the back is not drawn.
             gsDrawFrontCAD.Visible = True
             ' Fitting runs after the view is shown again and after all symbols are placed, so the
             ' fit covers the full front drawing. The back drawing follows, and any exception it
@@ -1310,7 +1310,8 @@ Partial Module modDrawings
 
         Catch ex As Exception
             ' Errors are passed on with this method's name and are not rethrown, so the caller
-            ' always returns normally. The front view may be left hidden and partly drawn.
+            ' always returns normally. The front view is shown again, and may be partly drawn.
+            gsDrawFrontCAD.Visible = True
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try
     End Sub

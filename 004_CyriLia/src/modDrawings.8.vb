@@ -243,8 +243,8 @@ Partial Module modDrawings
     ''' Rebuilds the front sloper drawing from scratch and then builds the back drawing. The canvas
     ''' is hidden and cleared first, so the new symbols replace the previous drawing instead of
     ''' adding to it. It is shown and zoomed again only after every symbol has been placed. If any
-    ''' step throws, control jumps to the Catch: the canvas stays hidden and the back drawing is not
-    ''' built.
+    ''' step throws, control jumps to the Catch: the canvas is shown again and the back drawing is
+    ''' not built.
     ''' </summary>
     Friend Sub GetSloperDrawing()
 
@@ -326,6 +326,7 @@ Partial Module modDrawings
             Call modDrawingsBack.GetSloperBackDrawing()
 
         Catch ex As Exception
+            gsDrawFrontCAD.Visible = True
             Dim ErrString As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call modErrorCodes.GeneralError(ErrString, ex)
         End Try

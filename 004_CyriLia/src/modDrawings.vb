@@ -368,6 +368,7 @@ Partial Module modDrawings
         Catch ex As Exception
             ' Any exception skips the remaining steps, including the back drawing, and is reported
             ' under this method's name.
+            gsDrawFrontCAD.Visible = True
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
         End Try

@@ -4,8 +4,7 @@ Partial Module modDrawingsBack
     ''' Rebuilds the back view from scratch for the current style. Style families are keyed by the
     ''' text in udtStyleText.LStyle, and options by the numbers in udtStyle. Every symbol goes in at
     ''' the same point, dpP0, so the shapes stack into one back view. Any exception goes to
-    ''' GeneralError, and the control then stays hidden, because only the last lines of the Try show
-    ''' it again.
+    ''' GeneralError, and the Catch shows the control again.
     ''' </summary>
     Friend Sub GetPantsBackDrawing()
 
@@ -937,6 +936,7 @@ Partial Module modDrawingsBack
         Catch ex As Exception
             ' The current method's name is passed so that GeneralError can report where the
             ' failure happened.
+            gsDrawBackCAD.Visible = True
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(strProcName, ex)
         End Try

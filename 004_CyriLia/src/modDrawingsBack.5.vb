@@ -305,6 +305,7 @@ Partial Module modDrawingsBack
         Catch ex As System.Exception
             ' The method name comes from reflection, so the error is reported as
             ' GetSkirtBackDrawing without a hard-coded string.
+            gsDrawBackCAD.Visible = True
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
