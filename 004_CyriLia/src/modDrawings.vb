@@ -308,9 +308,8 @@ Partial Module modDrawings
                                     SymbolName = "CrissCrossFlounce"
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
+                        ' The bodice step already placed the one-shoulder symbol.
                         Case "One Shoulder"
-                            SymbolName = "OneShoulder"
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case Else
                             GetNecklineDrawing()
                     End Select
