@@ -202,10 +202,11 @@ Module modArmholeCalculations
                 Select Case udtStyle.FNeckline
                     Case Is = 22
                         AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                        gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
                     Case Else
                         AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                        gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                 End Select
-                gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
             Case Is = 5
                 Select Case udtStyle.FNeckline
                     Case Is = 22
