@@ -220,10 +220,11 @@ Module modArmholeCalculations
                     Select Case udtStyle.FNeckline
                         Case FrontNeckline.DipNecklineE
                             AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                            gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
                         Case Else
                             AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                     End Select
-                    gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                 ' The drop shoulder branch does not set gdFArmTop, so it keeps its earlier value.
                 Case udtStyle.ArmholeType = ArmholeType.DropShoulder
                     Select Case udtStyle.FNeckline
@@ -270,7 +271,7 @@ Module modArmholeCalculations
         Select Case udtStyle.BNeckline
             Case BackNeckline.DipNecklineE
                 AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
             Case Else
                 If udtStyle.SleeveStyle = 27 Then
                     'Notch
