@@ -185,10 +185,11 @@ Module modArmholeCalculations
                 Select Case udtStyle.FNeckline
                     Case 22 'Flat
                         AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                        gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
                     Case Else
                         AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                        gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                 End Select
-                gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
         End Select
     End Sub
     '----------------------------------------------------------------
@@ -207,7 +208,7 @@ Module modArmholeCalculations
         Select Case udtStyle.BNeckline
             Case 16
                 AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
                 Exit Sub
         End Select
         If udtStyle.SleeveStyle = 27 Then 'CROSS
