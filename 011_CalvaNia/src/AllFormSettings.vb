@@ -1181,7 +1181,7 @@ Module AllFormSettings
             Call EnableBackClosures(True)
             ' Back closure 4 is not offered while there is a back yoke.
             BClosureBtns(4).Enabled = Not (udtStyle.BYoke)
-            If udtStyle.BClosure = 4 Then
+            If udtStyle.BYoke And udtStyle.BClosure = 4 And Not gbLoadStyle Then
                 udtStyle.BClosure = NOCLOSURE
                 udtStyleText.BClosure = "No Closure"
                 BClosureBtns(NOCLOSURE).Checked = True
