@@ -46,7 +46,7 @@ Partial Module modControlArrays
             tbZoomWin = frmInfants.tbZoomWin
             tbFullScreen = frmInfants.tbFullScreen
             tbEase = frmInfants.tbEase
-            tbDecimal = frmInfants.tbEase
+            tbDecimal = frmInfants.tbDecimal
 
             CAD1 = frmInfants.CAD1
             CAD2 = frmInfants.CAD2

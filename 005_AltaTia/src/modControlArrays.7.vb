@@ -29,7 +29,7 @@ Partial Module modControlArrays
             tbZoomWin = frmToddlers.tbZoomWin
             tbFullScreen = frmToddlers.tbFullScreen
             tbEase = frmToddlers.tbEase
-            tbDecimal = frmToddlers.tbEase 'tbDecimal
+            tbDecimal = frmToddlers.tbDecimal
             CAD1 = frmToddlers.CAD1
             CAD2 = frmToddlers.CAD2
             CAD3 = frmToddlers.CAD3
