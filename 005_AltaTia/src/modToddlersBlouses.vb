@@ -587,11 +587,9 @@ Module modToddlersBlouses
 
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
+        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        ' ShoulderPt was copied just above, so this change reaches only later readers of
-        ' gdpBShldPt, not the shoulder drawn here.
-        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         AddLineBP(BNeckPt, ShoulderPt)
 
@@ -737,9 +735,9 @@ Module modToddlersBlouses
         gActiveCAD.SetColor(-1, colUBack)
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
+        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(BNeckPt, ShoulderPt)

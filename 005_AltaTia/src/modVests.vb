@@ -488,8 +488,8 @@ Module modVests
     BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
 
     BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
-    ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
     If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+    ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
     Call Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
     UarmMid.X = ShoulderPt.X - 0.125
     UarmMid.Y = ShoulderPt.Y - 0.75
