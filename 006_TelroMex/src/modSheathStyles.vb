@@ -672,11 +672,11 @@ Module modSheathStyles
         HemAllowance = udtSetting.SeamAll
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
-        ShoulderPt.X = gdpBShldPt.X
-        ShoulderPt.Y = gdpBShldPt.Y
         If udtSetting.ShoulderLength > 0 Then
             gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
         End If
+        ShoulderPt.X = gdpBShldPt.X
+        ShoulderPt.Y = gdpBShldPt.Y
         ' The back shoulder is measured to gdFShLth so that its length matches the front shoulder
         ' seam.
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
