@@ -766,9 +766,9 @@ Module modClosuresNavigation
                     End Select
 
 
-                ' For these necklines the closure is reset whatever its current value. When
-                ' bEnabled is True this leaves only 0 and 5 enabled, and not 15 when the garment
-                ' type is 4.
+                ' For these necklines the closure is reset, unless a knit closure 13 or 14 is held
+                ' with its matching neckline. When bEnabled is True this leaves only 0 and 5
+                ' enabled, and not 15 when the garment type is 4.
                 Case 8, 13, 14, 20, 21 ' added jackets 7/7/2011
 
                     UClosureBtns(1).Enabled = False
@@ -778,7 +778,7 @@ Module modClosuresNavigation
 
                     UClosureBtns(8).Enabled = False
                     UClosureBtns(7).Enabled = False
-                    ResetFrontClosureOption()
+                    If Not ((udtStyle.FNeckline = 13 Or udtStyle.FNeckline = 14) And udtStyle.UClosure = udtStyle.FNeckline) Then ResetFrontClosureOption()
 
                 ' These necklines leave 0, 3 and 5, plus 15 for garment type 4, and always reset
                 ' the closure.
