@@ -300,13 +300,13 @@ Module modCalcSkirtDarts
                 Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
         End Select
 
-        Call LocateMid(RDart1, LDart1, MidDart1)
         ' The right leg sits FCwd from center front, the left leg one dart width further out, and
         ' the point is centred between them LFDartLength down. Example: FCwd 3 and FDart 1 give
         ' legs at -3 and -4 and the point at -3.5.
         RDart1.X = -FCwd : RDart1.Y = CfWaistPt.Y
         DartPt1.X = -(FCwd + FDart / 2) : DartPt1.Y = CfWaistPt.Y - udtSetting.LFDartLength
         LDart1.X = -(FCwd + FDart) : LDart1.Y = CfWaistPt.Y
+        Call LocateMid(RDart1, LDart1, MidDart1)
         ' Style 5 (high waist) draws the waistline as markings rather than as a cutting line.
         If udtStyle.LWaist = 5 Then
             'mark high waist line
