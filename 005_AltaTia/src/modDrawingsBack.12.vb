@@ -412,7 +412,7 @@ Partial Module modDrawingsBack
 							Case 3
 								Select Case udtStyle.SleeveSeam
 									Case FlaredSeam
-										SymbolName = "FlaredMedR"
+										SymbolName = "FlaredSleeveMedR"
 										PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 										
 									Case Else
@@ -470,7 +470,7 @@ Partial Module modDrawingsBack
 							Case 3
 								Select Case udtStyle.SleeveSeam
 									Case FlaredSeam
-										SymbolName = "FlaredMedR"
+										SymbolName = "FlaredSleeveMedR"
 										PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 										
 									Case Else
