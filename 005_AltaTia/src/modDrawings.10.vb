@@ -292,6 +292,7 @@ Partial Module modDrawings
             ' The method name is passed so the log shows where the error came from.
             Dim strCurrentMethod As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(strCurrentMethod, ex)
+            gsDrawFrontCAD.Visible = True
         End Try
 
     End Sub

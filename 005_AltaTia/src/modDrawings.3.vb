@@ -365,13 +365,14 @@ Partial Module modDrawings
             Exit Sub
 
         Catch ex As Exception
-            ' An exception anywhere above lands here, leaving the front canvas hidden and the back
+            ' An exception anywhere above lands here, showing the front canvas again with the back
             ' view not built; the error is logged under this method's name with no dialog.
             Dim ErrorString As String
 
             ErrorString = System.Reflection.MethodBase.GetCurrentMethod().Name
 
             Call modErrorCodes.GeneralErrorNoDialog(ErrorString, ex)
+            gsDrawFrontCAD.Visible = True
 
         End Try
 

@@ -275,6 +275,7 @@ Partial Module modDrawings
         Catch excError As Exception
             Dim sCurrentProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sCurrentProcedureName, excError)
+            gsDrawFrontCAD.Visible = True
         End Try
     End Sub
 

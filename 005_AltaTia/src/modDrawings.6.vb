@@ -245,12 +245,13 @@ Partial Module modDrawings
             GetJumpsuitBackDrawing()
         Catch ex As Exception
             ' Exceptions are passed with the method name to GeneralErrorNoDialog and not rethrown.
-            ' A failure before the canvas is shown again leaves gsDrawFrontCAD hidden and skips
-            ' the back view. Errors inside GetJumpsuitPantsDrawing are caught there, so the front
+            ' A failure before the canvas is shown again skips the back view; gsDrawFrontCAD is
+            ' shown again below. Errors inside GetJumpsuitPantsDrawing are caught there, so the front
             ' build carries on past the pants.
             Dim strProcName As String =
                 System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(strProcName, ex)
+            gsDrawFrontCAD.Visible = True
         End Try
     End Sub
 

@@ -1191,6 +1191,7 @@ Partial Module modDrawings
             ' The method name is taken by reflection for the log entry.
             ProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralErrorNoDialog(ProcName, Ex)
+            gsDrawFrontCAD.Visible = True
         End Try
     End Sub
 

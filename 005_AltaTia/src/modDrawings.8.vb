@@ -1383,11 +1383,12 @@ Partial Module modDrawings
             GetSkirtBackDrawing()
             Exit Sub
         Catch ex As Exception
-            ' Any exception ends up here and is logged with no dialog. At that point the front
-            ' drawing is still hidden from the Visible = False step above, and the back drawing is
+            ' Any exception ends up here and is logged with no dialog. The front drawing, hidden by
+            ' the Visible = False step above, is shown again, but the back drawing is
             ' never built, because GetSkirtBackDrawing comes after the last statement that can
             ' throw in the front sequence.
             GeneralErrorNoDialog(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+            gsDrawFrontCAD.Visible = True
         End Try
     End Sub
 

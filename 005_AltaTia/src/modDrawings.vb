@@ -71,6 +71,7 @@ Partial Module modDrawings
             GetSloperBackDrawing()
         Catch ex As Exception
             GeneralErrorNoDialog(System.Reflection.MethodInfo.GetCurrentMethod.Name, ex)
+            gsDrawFrontCAD.Visible = True
         End Try
     End Sub
 

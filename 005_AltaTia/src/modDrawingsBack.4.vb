@@ -238,10 +238,11 @@ Partial Module modDrawingsBack
             End With
 
         Catch ex As Exception
-            ' If any step throws, the rest of the Try is skipped, including Visible = True and the
-            ' zoom, so the drawing stays hidden. The exception goes to GeneralErrorNoDialog and is
+            ' If any step throws, the rest of the Try is skipped, including the zoom; the drawing
+            ' is shown again here. The exception goes to GeneralErrorNoDialog and is
             ' not rethrown.
             GeneralErrorNoDialog(MethodBase.GetCurrentMethod().Name, ex)
+            gsDrawBackCAD.Visible = True
         End Try
 
     End Sub
