@@ -1103,7 +1103,7 @@ Module modCulottes
 
                 dpP0.X = FSideHip.X - udtSetting.SeamAll
                 dpP0.Y = Ss.Y - udtSetting.HemWidth
-                dpP1.X = (-RDart1.X) + (-RDart1.X) + udtSetting.SeamAll
+                dpP1.X = dPanelDart1 + udtSetting.SeamAll
                 dpP1.Y = Ss.Y - udtSetting.HemWidth
                 DrawHemlineSeam(dpP0, dpP1)
                 dpP0.X = dPanelDart1 + udtSetting.SeamAll
