@@ -496,7 +496,7 @@ Partial Module modVELROVEXDrawings
                             Case 3 'medsleeveLen
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedL"
@@ -546,7 +546,7 @@ Partial Module modVELROVEXDrawings
                             Case 3 'medsleeveLen
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedL"

@@ -383,7 +383,7 @@ Partial Module modVELROVEXDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         Call PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"
@@ -439,7 +439,7 @@ Partial Module modVELROVEXDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         Call PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"

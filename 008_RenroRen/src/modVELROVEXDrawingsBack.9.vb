@@ -572,7 +572,7 @@ Partial Module modVELROVEXDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         'shape symbol . drop position is (0,0)
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
@@ -636,7 +636,7 @@ Partial Module modVELROVEXDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         'shape symbol . drop position is (0,0)
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else

@@ -257,7 +257,7 @@ Partial Module modVELSANIADrawings
                             Case 3  '   MID SLEEVE
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                     Case Else
                                         SymbolName = "SetInMedR"
                                 End Select
@@ -300,7 +300,7 @@ Partial Module modVELSANIADrawings
                             Case 3  '   MID SLEEVE
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                     Case Else
                                         SymbolName = "SetInMedR"
                                 End Select

@@ -433,7 +433,7 @@ Partial Module modVELSANIADrawingsBack
 							Case 3
 								Select Case udtStyle.SleeveSeam
 									Case FlaredSeam
-										SymbolName = "FlaredMedR"
+										SymbolName = "FlaredSleeveMedR"
 										PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 										
 									Case Else
@@ -491,7 +491,7 @@ Partial Module modVELSANIADrawingsBack
 							Case 3
 								Select Case udtStyle.SleeveSeam
 									Case FlaredSeam
-										SymbolName = "FlaredMedR"
+										SymbolName = "FlaredSleeveMedR"
 										PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 										
 									Case Else
