@@ -230,7 +230,7 @@ Partial Module modVELSANIADrawings
                                 SymbolName = "TaperedKneeHem"
                                 PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Else 'Short
-                                SymbolName = "StraightShortHem"
+                                SymbolName = "TaperedShortHem"
                                 PlaceDrawingSymbolBP(SymbolName, dpP0)
                         End Select
                 End Select
