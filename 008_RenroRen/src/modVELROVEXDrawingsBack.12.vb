@@ -141,8 +141,7 @@ Partial Module modVELROVEXDrawingsBack
 
         If modStructures.udtStyle.Pocket1 > 0 Or modStructures.udtStyle.Pocket2 > 0 Or modStructures.udtStyle.Pocket3 > 0 Or modStructures.udtStyle.Pocket4 > 0 Then
 
-            ' The case list repeats the pants routine but has no Cargo case, so Cargo text places
-            ' nothing here.
+            ' The case list repeats the pants routine, Cargo included.
             Select Case sText
                 Case Is = "Accordion"
                     SymbolName = "LAccordion"
@@ -161,6 +160,9 @@ Partial Module modVELROVEXDrawingsBack
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case Is = "Box"
                     SymbolName = "LBox"
+                    PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                Case Is = "Cargo"
+                    SymbolName = "LCargo"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case Is = "Chevron"
                     SymbolName = "LChevron"

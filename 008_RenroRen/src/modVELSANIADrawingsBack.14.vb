@@ -140,7 +140,7 @@ Partial Module modVELSANIADrawingsBack
 
         If udtStyle.Pocket1 > 0 Or udtStyle.Pocket2 > 0 Or udtStyle.Pocket3 > 0 Or _
             udtStyle.Pocket4 > 0 Then
-            ' This list has no Cargo case, so a Cargo style places nothing on a lower garment.
+            ' This list has a Cargo case, so a Cargo style places the cargo symbol on a lower garment.
             Select Case PocketStyle
                 Case "Accordion"
                     SymbolName = "LAccordion"
@@ -159,6 +159,9 @@ Partial Module modVELSANIADrawingsBack
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case "Box"
                     SymbolName = "LBox"
+                    PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                Case "Cargo"
+                    SymbolName = "LCargo"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case "Chevron"
                     SymbolName = "LChevron"
