@@ -658,7 +658,7 @@ Partial Module modVELROVEXDrawings
             ' LWaist 1, 4, 6 and 8 share the waistband group. 8 also gets FacedGathers further
             ' down.
             Case Is = 1, 4, 6, 8
-                If udtStyleText.LStyle = "Classic Jeans" Or udtStyleText.LStyle = "Hip Huggers" And udtStyle.SkortPanel = False Then
+                If (udtStyleText.LStyle = "Classic Jeans" Or udtStyleText.LStyle = "Hip Huggers") And udtStyle.SkortPanel = False Then
                     SymbolName = "HipHuggerWaistband"
                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                     If udtStyle.BeltLoops = True Then

@@ -701,16 +701,15 @@ Partial Module modVELROVEXDrawingsBack
 
         Select Case udtStyle.LWaist
 
-            ' And binds tighter than Or in VB, so this reads as Classic Jeans Or (Hip Huggers And
-            ' Not SkortPanel). Classic Jeans always gets the hip-hugger waistband, belt loops and
-            ' zipper here, even when SkortPanel is True. Only Hip Huggers falls through to the
-            ' plain Waistband when SkortPanel is set. Wrap Pants places no waistband in this case,
+            ' Classic Jeans and Hip Huggers get the hip-hugger waistband, belt loops and zipper
+            ' here unless SkortPanel is True, when they fall through to the plain Waistband. Wrap
+            ' Pants places no waistband in this case,
             ' because its waist already comes from WrapPantsWaistBack.
             Case 1, 6, 7, 8 ' waist - gets the waistband for all taper pant, classic and culottes styles
                 ' for taper pant, classic pant and culottes sewing
                 ' all other styles just using for sizing
-                If udtStyleText.LStyle = "Classic Jeans" Or _
-                    udtStyleText.LStyle = "Hip Huggers" And _
+                If (udtStyleText.LStyle = "Classic Jeans" Or _
+                    udtStyleText.LStyle = "Hip Huggers") And _
                     Not udtStyle.SkortPanel Then
                     SymbolName = "HipHuggerWaistband"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)

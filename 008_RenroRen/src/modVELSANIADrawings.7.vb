@@ -959,7 +959,7 @@ Partial Module modVELSANIADrawings
             ' closure.
             Select Case udtStyle.LWaist
                 Case 1, 4, 6, 8
-                    If udtStyleText.LStyle = "Classic Jeans" Or udtStyleText.LStyle = "Hip Huggers" And Not udtStyle.SkortPanel Then
+                    If (udtStyleText.LStyle = "Classic Jeans" Or udtStyleText.LStyle = "Hip Huggers") And Not udtStyle.SkortPanel Then
                         SymbolName = "HipHuggerWaistband"
                         Call PlaceDrawingSymbolBP(SymbolName, dpP0)
                         If udtStyle.BeltLoops = True Then
