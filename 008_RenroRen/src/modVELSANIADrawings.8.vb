@@ -85,10 +85,10 @@ Partial Module modVELSANIADrawings
                                     End Select
                                 Case 2
                                     Select Case iLength
-                                        Case 1
+                                        Case 2
                                             SymbolName = "FlaredPleatedKnee"
                                             PlaceDrawingSymbolBP(SymbolName, dpP0)
-                                        Case 2
+                                        Case 3
                                             SymbolName = "FlaredPleatedLong"
                                             PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     End Select

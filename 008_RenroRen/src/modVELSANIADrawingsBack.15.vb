@@ -104,10 +104,10 @@ Partial Module modVELSANIADrawingsBack
                             ' places no lower side symbol. The choice rests on iLength alone.
                             If udtStyle.LDarts = 2 Then
                                 Select Case iLength
-                                    Case 1
+                                    Case 2
                                         SymbolName = "FlaredPleatedKnee"
                                         modFunctionCalls.PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                                    Case 2
+                                    Case 3
                                         SymbolName = "FlaredPleatedLong"
                                         modFunctionCalls.PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End Select
