@@ -10,7 +10,7 @@ Partial Module modVELSANIADrawingsBack
 
         ' The length option picks the variant of most symbols: 1 short, 2 elbow, 3 medium, 4 long.
         ' Any other value places none of the length-dependent symbols and raises no error. Only
-        ' the wing tip hem, the mittens and the left-sleeve darts are placed whatever the length.
+        ' the wing tip hem and the mittens are placed whatever the length.
         iLength = udtStyle.SleeveLenOption
 
         ' Only seam codes 4 and 5 place a dart; every other seam code places none here.
@@ -18,18 +18,30 @@ Partial Module modVELSANIADrawingsBack
             Case 4 ' wrist dart
                 ' After the sub returns, SymbolName holds the last name placed. If nothing was
                 ' placed, it keeps the value it had before the call.
-                SymbolName = "WristDartLongL"
-                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                Select Case iLength
+                    Case 3 ' three quarter
+                        SymbolName = "WristDartThreeQtrL"
+                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 4 ' long
+                        SymbolName = "WristDartLongL"
+                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                End Select
             Case 5 ' elbow dart
-                ' For elbow darts, style 100 swaps in the off-shoulder symbol; every other style
-                ' gets the long elbow dart.
-                Select Case udtStyle.SleeveStyle
-                    Case 100 ' Wrist & elbow dart for off shoulder otherwise elbow dart
-                        SymbolName = "OffShoulderElbowDartL"
+                ' For long elbow darts, style 100 swaps in the off-shoulder symbol; every other
+                ' style gets the long elbow dart.
+                Select Case iLength
+                    Case 3 ' three quarter
+                        SymbolName = "ElbowDartThreeQtrL"
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                    Case Else
-                        SymbolName = "ElbowDartLongL"
-                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 4 ' long
+                        Select Case udtStyle.SleeveStyle
+                            Case 100 ' Wrist & elbow dart for off shoulder otherwise elbow dart
+                                SymbolName = "OffShoulderElbowDartL"
+                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                            Case Else
+                                SymbolName = "ElbowDartLongL"
+                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                        End Select
                 End Select
         End Select
         ' The placket is matched on the style text, not on a numeric code. Any text other than
@@ -506,7 +518,7 @@ Partial Module modVELSANIADrawingsBack
 
         ' Right-sleeve block, skipped when the style text is "One Shoulder" or the sleeve is
         ' detachable. It follows the same order and exclusions as the left sleeve, apart from the
-        ' dart lengths and the missing mittens case.
+        ' missing mittens case.
         If udtStyleText.UStyle <> "One Shoulder" And udtStyle.SleeveDetachable = False Then
             ' Right-sleeve darts depend on length: medium (3) places the ThreeQtr symbol and long
             ' (4) the Long symbol. Short and elbow place no dart on this side.
