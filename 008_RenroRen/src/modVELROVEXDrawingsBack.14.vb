@@ -504,13 +504,13 @@ Partial Module modVELROVEXDrawingsBack
                                     End If
                                 End If
 
-                            Case 6 ' Front side drape
+                            Case 6 ' Side drape
                                 Select Case iLength
                                     Case 2     '--- Knee Huglength
-                                        SymbolName = "SideDrapeFront"
+                                        SymbolName = "SideDrapeBack"
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case 3
-                                        SymbolName = "SideDrapeFrontLong"
+                                        SymbolName = "SideDrapeBackLong"
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End Select
 

@@ -474,10 +474,10 @@ Partial Module modVELSANIADrawingsBack
                             Case 6
                                 Select Case iLength
                                     Case 2
-                                        SymbolName = "SideDrapeFront"
+                                        SymbolName = "SideDrapeBack"
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case 3
-                                        SymbolName = "SideDrapeFrontLong"
+                                        SymbolName = "SideDrapeBackLong"
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End Select
                             ' Every length other than 3, including 1, gets the knee circle piece.
