@@ -21,7 +21,7 @@ Partial Module modVELSANIADrawings
 			iLength = VELSANIAGetDrawingLength
 			
 			' The canvas stays hidden while symbols are placed and is shown again only after the
-			' last pocket step. If an exception occurs, the Catch does not make it visible.
+			' last pocket step. If an exception occurs, the Catch makes it visible again.
 			gsDrawFrontCAD.Visible = False
 			gsDrawFrontCAD.ClearDrawing()
 
@@ -430,6 +430,7 @@ Partial Module modVELSANIADrawings
             ' The method name from reflection labels the logged error.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sProcName, ex)
+            gsDrawFrontCAD.Visible = True
         End Try
 		
 	End Sub
