@@ -978,16 +978,18 @@ Partial Module modVELSANIADrawings
 
 
                         Case 2 ' Fluted 
-                            ' FlaredKnee is placed here for every length, including 1.
-                            SymbolName = "FlaredKnee"
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            ' FlaredKnee is placed here only for lengths other than knee and long,
+                            ' including 1. The first pass already placed it, and FlaredLong, for
+                            ' knee and long.
+                            If iLength <> 2 And iLength <> 3 Then
+                                SymbolName = "FlaredKnee"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
+                            End If
                             Select Case iLength
                                 Case 2 ' Knee Length
                                     SymbolName = "FlaredKneeHem"
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 3 ' Long Length
-                                    SymbolName = "FlaredLong"
-                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     SymbolName = "FlaredLongHem"
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
