@@ -454,7 +454,7 @@ Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"
@@ -502,7 +502,7 @@ Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"
@@ -4063,7 +4063,7 @@ Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         'shape symbol . drop position is (0,0)
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
@@ -4127,7 +4127,7 @@ Module modDrawingsBack
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         'shape symbol . drop position is (0,0)
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
