@@ -899,27 +899,37 @@ Module modDrawingsBack
     Private Sub GetSleeveCuffBackDrawing()
         ' Every length Select below keys on iLength: 1 picks Short, 2 Elbow, 3 Med and 4 Long. Any
         ' other value matches no Case, so no length-dependent symbol is placed for either side.
-        ' The wing tip hem and the left-side darts still draw, because they do not read iLength.
+        ' The wing tip hem still draws, because it does not read iLength.
         iLength = udtStyle.SleeveLenOption
         ' Only seam codes 4 and 5 draw a dart on the left back. All other seam codes, including 6,
-        ' draw none here. The left-side darts ignore iLength, so a short sleeve still gets the
-        ' long dart symbol.
+        ' draw none here. As on the right, a dart is drawn only for lengths 3 and 4.
         Select Case udtStyle.SleeveSeam
             Case 4
                 'long wrist dart
-                SymbolName = "WristDartLongL"
-                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                Select Case iLength
+                    Case 3
+                        SymbolName = "WristDartThreeQtrL"
+                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 4
+                        SymbolName = "WristDartLongL"
+                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                End Select
             Case 5
                 'elbow dart
-                Select Case udtStyle.SleeveStyle
-                    ' Styles 38 and 42 take the off-shoulder elbow dart instead of the plain one.
-                    ' The right side makes the same choice, but only for length 4.
-                    Case 38, 42
-                        SymbolName = "OffShoulderElbowDartL"
+                Select Case iLength
+                    Case 3
+                        SymbolName = "ElbowDartThreeQtrL"
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                    Case Else
-                        SymbolName = "ElbowDartLongL"
-                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 4
+                        Select Case udtStyle.SleeveStyle
+                            ' Styles 38 and 42 take the off-shoulder elbow dart instead of the plain one.
+                            Case 38, 42
+                                SymbolName = "OffShoulderElbowDartL"
+                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                            Case Else
+                                SymbolName = "ElbowDartLongL"
+                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                        End Select
                 End Select
         End Select
 
@@ -1403,8 +1413,7 @@ Module modDrawingsBack
         ' must equal "One Shoulder" for this test to match. Or evaluates both sides, which is
         ' harmless with two plain comparisons.
         If udtStyleText.UStyle = "One Shoulder" Or (udtStyle.SleeveDetachable = True) Then Exit Sub
-        ' On the right, a dart is drawn only for lengths 3 and 4. Lengths 1 and 2 draw no dart on
-        ' this side, even though the left side drew one for any length. Length 3 uses the
+        ' On the right, as on the left, a dart is drawn only for lengths 3 and 4. Length 3 uses the
         ' "ThreeQtr" symbol names rather than the "Med" word used elsewhere.
         Select Case udtStyle.SleeveSeam
             Case 4
