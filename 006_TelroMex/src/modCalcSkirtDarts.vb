@@ -680,9 +680,9 @@ Module modCalcSkirtDarts
         End Select
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3.0
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3.0
 
-        Call Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        Call Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Call Locate(MidDart2, CenterWaist, -(BDart / 2.0), RDart2)
         Call Locate(MidDart2, CenterWaist, BDart / 2.0, LDart2)
         ' The dart 2 apex is straight below its centre, at the same depth as dart 1.
@@ -712,15 +712,15 @@ Module modCalcSkirtDarts
         End Select
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3.0
-        ' MidDart3 is LegLength in from FSideWaist, and MidDart2 is LegLength out from
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3.0
+        ' MidDart3 is LegLength in from BSideWaist, and MidDart2 is LegLength out from
         ' CenterWaist.
-        Call Locate(FSideWaist, CenterWaist, LegLength, MidDart3)
-        Call Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        Call Locate(BSideWaist, CenterWaist, LegLength, MidDart3)
+        Call Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Call Locate(MidDart2, CenterWaist, -(BDart / 2.0), RDart2)
         Call Locate(MidDart2, CenterWaist, BDart / 2.0, LDart2)
-        Call Locate(MidDart3, FSideWaist, -(BDart / 2.0), LDart3)
-        Call Locate(MidDart3, FSideWaist, BDart / 2.0, RDart3)
+        Call Locate(MidDart3, BSideWaist, -(BDart / 2.0), LDart3)
+        Call Locate(MidDart3, BSideWaist, BDart / 2.0, RDart3)
         LDart1.X = CbWaistPt.X + BCwd
         LDart1.Y = CbWaistPt.Y
         DartPt1.X = -(gdBodyWidth - (BCwd + (BDart / 2.0)))
