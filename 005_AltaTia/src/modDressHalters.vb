@@ -278,6 +278,7 @@ Friend Module modDressHalters
             Call GetFrontDartPoint(FUDartPoint, dpP0)
             Call GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
 
+            HemAllowance = udtSetting.SeamAll
 
             Depth = udtMeas.Cb * 0.44
             FArmDepth.X = -FChest
@@ -448,6 +449,8 @@ Friend Module modDressHalters
         CbNeckPt.Y = BUDartPoint.Y
 
         Call GetEmpireFinLength(FrontFinLength, BackFinLength)
+        Dim ExtensionZero As Double = 0
+        Call GetExtensions(ExtensionZero, BExtension)
         Call DrawAlternateCenterBack(CbNeckPt, BackFinLength, HemAllowance, BExtension, 104, colUBack)
 
         Call AddLineBP(BUDartPoint, CbNeckPt)
