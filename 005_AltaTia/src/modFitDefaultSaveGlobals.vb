@@ -415,15 +415,15 @@ Module modFitDefaultSaveGlobals
             seBPantUpDown.Text = udtDefault.BCrotchHeight
             seBPantLeftRight.Text = udtDefault.BCrotchWidth
 
-            ' The shell fields are read from their controls here, not written to them, so they
-            ' keep what is typed on screen. Each value is converted as on save.
-            udtDefault.ShellFinLength = cmbShellLength.Text / udtGlobal.dUnits - udtMeas.Cb
-            udtDefault.ShellSleeveLength = cmbShellSleeveLength.Text / udtGlobal.dUnits
-            udtDefault.ShellSleeveHemCir = cmbShellSleeveHemCir.Text / udtGlobal.dUnits
-            udtDefault.ShellKneeWidth = cmbShellKneeWidth.Text / udtGlobal.dUnits
-            udtDefault.ShellKneeDepth = cmbShellKneeDepth.Text / udtGlobal.dUnits
-            udtDefault.ShellPantLength = CInt(cmbShellPantLength.Text) / udtGlobal.dUnits
-            udtDefault.ShellPantHemCir = cmbShellPantHemCir.Text / udtGlobal.dUnits
+            ' The shell fields are written to their controls, inverting the conversion used on
+            ' save.
+            cmbShellLength.Text = (udtDefault.ShellFinLength + udtMeas.Cb) * udtGlobal.dUnits
+            cmbShellSleeveLength.Text = udtDefault.ShellSleeveLength * udtGlobal.dUnits
+            cmbShellSleeveHemCir.Text = udtDefault.ShellSleeveHemCir * udtGlobal.dUnits
+            cmbShellKneeWidth.Text = udtDefault.ShellKneeWidth * udtGlobal.dUnits
+            cmbShellKneeDepth.Text = udtDefault.ShellKneeDepth * udtGlobal.dUnits
+            cmbShellPantLength.Text = udtDefault.ShellPantLength * udtGlobal.dUnits
+            cmbShellPantHemCir.Text = udtDefault.ShellPantHemCir * udtGlobal.dUnits
 
             ' The button arrays are indexed by dart count. A count with no button is skipped. A
             ' count outside the array throws, which the Catch below handles.
