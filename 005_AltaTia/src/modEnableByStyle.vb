@@ -973,7 +973,7 @@ Module modEnableByStyle
             End Select
 
             Select Case udtStyleText.UStyle
-                Case "Scarf Wrap", "Puzzle", "Pinafore", "Pinafore Vest", "Deco", "Ribbing Inset", "Ballerina", "Capelet", "Box", "Sweatshirt", "Cropped", "Shrug", "Hoodie", "Hooded Wrap", "Kimono Robe", "Motorcyle", "Layered Cape", "Poncho", "Petal Capelet", "Cloak", "Deco Cape", "Pleated Shrug", "Crossover Wrap"
+                Case "Scarf Wrap", "Puzzle", "Pinafore", "Pinafore Vest", "Deco", "Ribbing Inset", "Ballerina", "Capelet", "Box", "Sweatshirt", "Cropped", "Shrug", "Hoodie", "Hooded Wrap", "Kimono Robe", "Motorcycle", "Layered Cape", "Poncho", "Petal Capelet", "Cloak", "Deco Cape", "Pleated Shrug", "Crossover Wrap"
                     chkFKickPleat.Enabled = False
                     chkFKickPleat.Checked = False
                     udtStyle.FKickPleat = False
