@@ -949,32 +949,35 @@ Module modDrawingsNecklines
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForHood"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForHood"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 					Case 1, 2, 42 '--- Convertible or DressShirt
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForShirt"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForShirt"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 					Case 7, 8, 30, 35, 36, 43 '--- Wingtip or Rounded or Darted, ShirtTail or Employee or StandAndFall
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForDarted"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForDarted"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 				End Select
 		End Select
 		
