@@ -827,6 +827,7 @@ Partial Module modDrawingsBack
             ' not rethrown. A caller cannot tell the sketch failed.
             Dim ErrorString As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(ErrorString, ex)
+            gsDrawBackCAD.Visible = True
         End Try
 
     End Sub

@@ -1015,10 +1015,11 @@ Partial Module modDrawingsBack
 
             ' Reflection returns this method's own name, GetSkirtBackDrawing, for the log. The
             ' exception is not rethrown, so the caller cannot tell the drawing stopped. Symbols
-            ' placed before the failure stay on the canvas. The show and zoom at the end are
-            ' skipped, so the canvas stays hidden.
+            ' placed before the failure stay on the canvas, which is shown again here; the zoom
+            ' at the end is skipped.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sProcName, ex)
+            gsDrawBackCAD.Visible = True
 
         End Try
 

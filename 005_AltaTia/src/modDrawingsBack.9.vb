@@ -1062,6 +1062,7 @@ Partial Module modDrawingsBack
             ' built.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sProcName, ex)
+            gsDrawBackCAD.Visible = True
         End Try
     End Sub
 

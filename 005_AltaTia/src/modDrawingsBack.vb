@@ -181,6 +181,7 @@ Partial Module modDrawingsBack
         Catch ex As System.Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(strProcName, ex)
+            gsDrawBackCAD.Visible = True
         End Try
     End Sub
 
