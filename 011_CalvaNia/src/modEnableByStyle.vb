@@ -301,7 +301,7 @@ Partial Friend Module modEnableByStyle
                     cmbSideHipPoint.Enabled = False
                     cmbSideHipPoint.Text = "0"
                     udtSetting.SideHipPoint = 0
-                Case "Jeans", "Motorcyle"
+                Case "Jeans", "Motorcyle", "Motorcycle"
                     udtStyle.ArmholeType = 2
                     AllFormSettings.EnableArmShape(False)
                     If Not gbLoadStyle Then
