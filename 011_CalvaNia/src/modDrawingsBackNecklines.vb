@@ -227,11 +227,16 @@ Module modDrawingsBackNecklines
 
         Call GetBackNeckClosure(sClosure, sNeck, sCollar, sOpenExt)
 
-        ' Back necklines 7 and 14 always use the "Back" prefix. Example: BClosure 1 with collar 4
-        ' gives "ZipBStand", but "BackBStand" for neckline 7.
+        ' Back necklines 7 and 14 use the "Back" prefix unless the collar symbol carries its own
+        ' closure. Example: BClosure 1 with collar 4 gives "ZipBStand", but "BackBStand" for
+        ' neckline 7.
         Select Case udtStyle.BNeckline
             Case 7, 14
-                SymbolName = "Back" & sCollar
+                If sClosure = "" Then
+                    SymbolName = sCollar
+                Else
+                    SymbolName = "Back" & sCollar
+                End If
                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
             Case Else
