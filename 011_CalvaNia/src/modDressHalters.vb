@@ -671,6 +671,7 @@ Module modDressHalters
     CbNeckPt.X = -gdBodyWidth
     CbNeckPt.Y = BArmDepth.Y
     GetEmpireFinLength(FrontFinLength, BackFinLength)
+    GetExtensions(FExtension, BExtension)
     DrawAlternateCenterBack(CbNeckPt, BackFinLength, BExtension, StyleLayers.UBack, colUBack)
 
     'Bust Dart for side back
