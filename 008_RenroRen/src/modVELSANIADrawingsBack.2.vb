@@ -353,6 +353,7 @@ Partial Friend Module modVELSANIADrawingsBack
             ' before the failure stays on the canvas.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralErrorNoDialog(st, ex)
+            gsDrawBackCAD.Visible = True
         End Try
 
     End Sub
