@@ -237,6 +237,7 @@ Partial Module modVELSANIADrawingsBack
             ' came from without showing a dialog.
             Dim currentMethodName As String = MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(currentMethodName, ex)
+            If gsDrawBackCAD IsNot Nothing Then gsDrawBackCAD.Visible = True
         End Try
 
     End Sub
