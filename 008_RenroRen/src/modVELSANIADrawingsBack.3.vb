@@ -274,6 +274,7 @@ Partial Module modVELSANIADrawingsBack
             ' happened.
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sProcName, ex)
+            gsDrawBackCAD.Visible = True
         End Try
 
     End Sub
