@@ -421,9 +421,9 @@ Partial Module modVELSANIADrawingsBack
 
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            ' Errors are reported without a dialog. A failure before the canvas is shown again
-            ' leaves it hidden.
+            ' Errors are reported without a dialog, and the canvas is shown again.
             Call GeneralErrorNoDialog(sProcName, ex)
+            gsDrawBackCAD.Visible = True
         End Try
 
     End Sub
