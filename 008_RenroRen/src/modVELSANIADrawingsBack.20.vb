@@ -153,6 +153,9 @@ Partial Module modVELSANIADrawingsBack
                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 SymbolName = "TaperedKnee"
                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                            Case Else
+                                SymbolName = "SemiFittedLowerSide"
+                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                         End Select
 
                 End Select
