@@ -527,8 +527,8 @@ Partial Module modVELSANIADrawings
                             End Select
                         Case 3 'Planning Note: Semi-Straight, like what a fitted jacket can have, might be an item we add back in the future.
                             ' For a tapered hem, lengths 3 and 2 start from different lower sides:
-                            ' SemiFittedLowerSide and FittedLowerSide. Any other length places no
-                            ' lower side, so only the upper side is drawn.
+                            ' SemiFittedLowerSide and FittedLowerSide. Any other length places
+                            ' SemiFittedLowerSide alone.
                             Select Case iLength
                                 Case 3
                                     SymbolName = "SemiFittedLowerSide"
@@ -541,6 +541,9 @@ Partial Module modVELSANIADrawings
                                     SymbolName = "FittedLowerSide"
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     SymbolName = "TaperedKnee"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
+                                Case Else
+                                    SymbolName = "SemiFittedLowerSide"
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
                     End Select
