@@ -521,7 +521,7 @@ Partial Module modVELSANIADrawingsBack
                                     SymbolName = "TaperedPleatsKnee"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 Else
-                                    SymbolName = "TaperedPleatsKnee"
+                                    SymbolName = "TaperedPleatsShort"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End If
                         End Select
