@@ -24,7 +24,7 @@ Partial Module modVELSANIADrawingsBack
                     Case "Cropped"
                         Return 0
                     Case "Cloak"
-                        iLength = 3
+                        Return 3
                 End Select
                 ' SheathLenOption 2 and 3 both draw at knee. Codes outside 1 to 5 return 0.
                 Select Case udtStyle.SheathLenOption
