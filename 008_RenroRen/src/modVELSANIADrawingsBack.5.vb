@@ -98,7 +98,7 @@ Partial Module modVELSANIADrawingsBack
                             SymbolName = "Culottes"
                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                     End Select
-                    If udtStyleText.LDarts = "Box Pleats then" Then
+                    If udtStyleText.LDarts = "Box Pleats" Then
                         Select Case iLength
                             Case 1
                                 SymbolName = "PleatedCulottesShorts"
@@ -827,6 +827,7 @@ Partial Module modVELSANIADrawingsBack
             ' not rethrown. A caller cannot tell the sketch failed.
             Dim ErrorString As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(ErrorString, ex)
+            gsDrawBackCAD.Visible = True
         End Try
 
     End Sub
