@@ -52,8 +52,8 @@ Partial Module modVELSANIADrawingsBack
                         Case 2
                             ' With the flared sweep the side depends on LDarts. Values 0 and 1 get
                             ' the usual side and flared symbols. Value 2 gets pleated flare with
-                            ' no side symbol: length 1 places FlaredPleatedKnee, 2 places
-                            ' FlaredPleatedLong, and 3 places nothing.
+                            ' no side symbol: length 2 places FlaredPleatedKnee, 3 places
+                            ' FlaredPleatedLong, and any other length places nothing.
                             Select Case udtStyle.LDarts
                                 Case 0, 1
                                     If udtStyleText.LStyle = "Jeans" Or udtStyleText.LStyle = "Hip Hugger" Then
@@ -73,9 +73,9 @@ Partial Module modVELSANIADrawingsBack
                                     End Select
                                 Case 2
                                     Select Case iLength
-                                        Case 1
-                                            SymbolName = "FlaredPleatedKnee" : PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                         Case 2
+                                            SymbolName = "FlaredPleatedKnee" : PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                        Case 3
                                             SymbolName = "FlaredPleatedLong" : PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     End Select
                             End Select
@@ -1015,10 +1015,11 @@ Partial Module modVELSANIADrawingsBack
 
             ' Reflection returns this method's own name, VELSANIAGetSkirtBackDrawing, for the log. The
             ' exception is not rethrown, so the caller cannot tell the drawing stopped. Symbols
-            ' placed before the failure stay on the canvas. The show and zoom at the end are
-            ' skipped, so the canvas stays hidden.
+            ' placed before the failure stay on the canvas, which is shown again here; the zoom
+            ' at the end is skipped.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sProcName, ex)
+            gsDrawBackCAD.Visible = True
 
         End Try
 
