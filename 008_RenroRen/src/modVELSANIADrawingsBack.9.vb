@@ -931,7 +931,7 @@ Partial Module modVELSANIADrawingsBack
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                     SymbolName = "PantCrotch"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                    SymbolName = "FrontCrotch"
+                    SymbolName = "BackCrotch"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 ' Skort always takes a waistband, whatever LWaist is set.
                 Case "Skort"
@@ -1036,7 +1036,7 @@ Partial Module modVELSANIADrawingsBack
             ' Listed styles never get sleeves; the empty case is what skips them. Every other
             ' style gets sleeves only when SleeveStyle is above 0.
             Select Case udtStyleText.UStyle
-                Case "Vest", "Tie Top", "Cape", "Capelet", "Playsuit", "Overalls", "Classic Pants", "Jeams", "Panel Pants", "Briefs", "Bloomers", "Tights", "Culottes", "Sweat Pants", "Skort", "Sundress", "Jumper"
+                Case "Vest", "Tie Top", "Cape", "Capelet", "Playsuit", "Overalls", "Classic Pants", "Jeans", "Panel Pants", "Briefs", "Bloomers", "Tights", "Culottes", "Sweat Pants", "Skort", "Sundress", "Jumper"
                 Case Else
                     If udtStyle.SleeveStyle > 0 Then
                         VELSANIAGetSleeveBackDrawing()
@@ -1062,6 +1062,7 @@ Partial Module modVELSANIADrawingsBack
             ' built.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sProcName, ex)
+            gsDrawBackCAD.Visible = True
         End Try
     End Sub
 
