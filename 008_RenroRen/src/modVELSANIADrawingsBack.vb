@@ -142,9 +142,6 @@ Partial Module modVELSANIADrawingsBack
                 ' shirt-tail piece placed earlier.
                 Case "Classic", "Dress Shirt", "Tee Shirt", "Casual Shirt", "Oversized Shirt", "Sleeveless", "Sundress", "Halter", "Peasant", "Dolman", "Kimono", "Jumper", "Tie Top", "Criss Cross", "Raglan", "Ballerina", "Sweatshirt", "Puzzle", "Ribbing Inset", "Deco", "Side Placket"
                     VELSANIAGetSideShapeBackDrawing()
-                Case "Caftan"
-                    SymbolName = "StraightShortHem"
-                    PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             End Select
 
             Select Case udtStyleText.UStyle
@@ -184,6 +181,7 @@ Partial Module modVELSANIADrawingsBack
         Catch ex As System.Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(strProcName, ex)
+            gsDrawBackCAD.Visible = True
         End Try
     End Sub
 
