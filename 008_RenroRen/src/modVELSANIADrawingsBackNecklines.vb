@@ -171,9 +171,13 @@ Module modVELSANIADrawingsBackNecklines
 
         Select Case udtStyle.BNeckline
             Case 7, 14
-                ' Diamond and keyhole always use the "Back" prefix whatever the closure, e.g.
-                ' collar 2 gives "BackBFlat".
-                SymbolName = "Back" & sCollar
+                ' Diamond and keyhole use the "Back" prefix whatever the closure, e.g. collar 2
+                ' gives "BackBFlat", unless the collar symbol carries its own closure.
+                If sClosure = "" Then
+                    SymbolName = sCollar
+                Else
+                    SymbolName = "Back" & sCollar
+                End If
                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             Case Else
                 SymbolName = sClosure & sCollar 'uses the closure and the collar to get this
