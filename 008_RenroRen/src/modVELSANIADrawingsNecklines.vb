@@ -938,42 +938,46 @@ Module modVELSANIADrawingsNecklines
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForBand"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForBand"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 					Case 16, 17, 39 '--- Fitted Hood
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForHood"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForHood"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 					Case 1, 2, 42 '--- Convertible or DressShirt
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForShirt"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForShirt"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 					Case 7, 8, 30, 35, 36, 43 '--- Wingtip or Rounded or Darted, ShirtTail or Employee or StandAndFall
 						Select Case modStructures.udtStyle.UClosure
 							Case 1, 3 '--- close extension for single breasted or zipper
 								SymbolName = "TriangleExtForDarted"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 0, 5, 17 '--- open all others
 								SymbolName = "FOpenTriangleExtForDarted"
+								PlaceDrawingSymbolBP(SymbolName, dpP0)
 							Case 2
 							Case 4
 						End Select
-						PlaceDrawingSymbolBP(SymbolName, dpP0)
 				End Select
 		End Select
 		
@@ -1005,12 +1009,16 @@ Module modVELSANIADrawingsNecklines
 				Select Case modGlobals.giGarmentType
 					Case 3, 5
 						Select Case modStructures.udtStyle.ULength
+							Case 0
+								sClosure = "DiagonalJumpsuit"
 							Case 1
 								sClosure = "DiagonalWaist"
 							Case 2, 3
 								sClosure = "DiagonalEmpire"
 							Case 4
 								sClosure = "DiagonalShort"
+							Case Else
+								Exit Sub
 						End Select
 					Case Else
 						Select Case iLength
@@ -1025,6 +1033,8 @@ Module modVELSANIADrawingsNecklines
 								sClosure = "DiagonalKnee"
 							Case 3
 								sClosure = "DiagonalLong"
+							Case Else
+								Exit Sub
 						End Select
 				End Select
 				SymbolName = sClosure
@@ -1330,7 +1340,7 @@ Module modVELSANIADrawingsNecklines
 					
 				Case 40
 					Select Case modStructures.udtStyle.FNeckline
-						Case 1
+						Case 1, 21
 							SymbolName = "RaglanHenleyJewel"
 						Case 2
 							SymbolName = "RaglanHenleyScoop"
