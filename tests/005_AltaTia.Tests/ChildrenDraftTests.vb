@@ -44,6 +44,41 @@ Public Class ChildrenDraftTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>The toddler Sweat Pants back sketch takes the back crotch, not the front one, and toddler Jeans get no sleeves.</summary>
+    <Fact>
+    Public Sub ToddlerPantsBacksTakeTheBackCrotchAndNoSleeves()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Toddler")
+        oForms.frmWelcome.btnToddlers.PerformClick()
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(oForms.frmToddlers.optStyle33, New Object() {EventArgs.Empty})
+        Assert.Equal("Sweat Pants", modStructures.udtStyleText.UStyle)
+        Dim sBack As String = BackSymbols(oForms.frmToddlers.CAD3)
+        Assert.Contains(" BackCrotch ", sBack)
+        Assert.DoesNotContain(" FrontCrotch ", sBack)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(oForms.frmToddlers.optStyle13, New Object() {EventArgs.Empty})
+        Assert.Equal("Jeans", modStructures.udtStyleText.UStyle)
+        Dim sJeans As String = BackSymbols(oForms.frmToddlers.CAD3)
+        modStructures.udtStyle.SleeveStyle = 2
+        modStructures.udtStyle.SleeveLenOption = 1
+        modDrawingsBack.GetToddlerBackDrawing()
+        Assert.Equal(sJeans, BackSymbols(oForms.frmToddlers.CAD3))
+        oForms.frmToddlers.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>The symbols a back sketch places, in order, each between spaces.</summary>
+    Private Shared Function BackSymbols(cad As CADEngine.NET.CADControl) As String
+        Dim sb As New System.Text.StringBuilder(" ")
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            sb.Append(cad.GetSymbolName(h) & " ")
+            bMore = cad.Next(h)
+        Loop
+        Return sb.ToString
+    End Function
+
     ''' <summary>Tops after the infants screen (Bunting) opens without an error box and draws as it did first.</summary>
     <Fact>
     Public Sub TopsAfterInfantsDrawAsFirst()
