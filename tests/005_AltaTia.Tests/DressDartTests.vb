@@ -34,4 +34,35 @@ Public Class DressDartTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Cowl front, drafted with blousing 1 as the first piece of the session, runs both side seams
+    ''' from the arm depth (X -7 and 7 at Y 4.66) to the side waist lowered once by the blousing (Y -1).
+    ''' </summary>
+    <Fact>
+    Public Sub CowlFrontSideSeamsMeetTheBlousedWaistOnBothHalves()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        Dim frm = oForms.frmDresses
+        frm.optBodLength1.Checked = True
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.optBodLength1, New Object() {EventArgs.Empty})
+        modStructures.udtSetting.Blousing = 1
+        frm.optFNeck20.Checked = True
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.optFNeck20, New Object() {EventArgs.Empty})
+        Assert.Equal(20, modStructures.udtStyle.FNeckline)
+        Dim lstLines As New List(Of String)
+        Dim h As Long = -1
+        Dim bMore As Boolean = frm.CAD1.First(h)
+        Do While bMore
+            Dim a, b, c, d As Double
+            If frm.CAD1.GetKind(h) = 1 AndAlso frm.CAD1.GetLayer(h) = 100 AndAlso frm.CAD1.GetPoint(h, 0, a, b) AndAlso frm.CAD1.GetPoint(h, 1, c, d) Then
+                lstLines.Add(Math.Round(a, 3) & "," & Math.Round(b, 3) & " " & Math.Round(c, 3) & "," & Math.Round(d, 3))
+            End If
+            bMore = frm.CAD1.Next(h)
+        Loop
+        Assert.Contains("-7,4.66 -6.5,-1", lstLines)
+        Assert.Contains("7,4.66 6.5,-1", lstLines)
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
