@@ -321,6 +321,22 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub DesignEaseRaisesTheBackShoulderWithTheFront()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Assert.Equal(0, modStructures.udtStyle.FDarts)
+        ' Chest ease above 3 adds design ease: half of it goes on both shoulder heights.
+        f.cmbChestEase.SelectedIndex = f.cmbChestEase.Properties.Items.IndexOf("4")
+        Assert.Equal(0.125, modGlobals.gdDesignEase)
+        Assert.Equal(modGlobals.gdpFShldPt.Y, modGlobals.gdpBShldPt.Y)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SweatshirtRuffleWidthIsStoredWithTheShownGathers()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
