@@ -505,6 +505,24 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub UnfittedLeggingsTakeTheHipAtTheWaistAndMeasureTheWaistDrawn()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optStyle7)
+        Click(f.optWaistFit3)
+        Assert.Equal(3, modStructures.udtStyle.WaistFit)
+        ' The front waist runs from the side to centre front, then on to centre back.
+        Dim lst = DrawnLengths(lyLFront)
+        Assert.Equal(modStructures.udtMeas.HipCir / 4 * modStructures.udtSetting.StretchReduction, lst(1), 3)
+        Assert.Equal(lst(1) + lst(2), modGlobals.gdFWaistLength, 3)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     Private Shared Function DrawingSignature(cad As CADEngine.NET.CADControl) As Double
         Dim h As Long, x0, y0, x1, y1, dSum As Double
         Dim bMore As Boolean = cad.First(h)
