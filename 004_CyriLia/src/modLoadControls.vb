@@ -3,7 +3,7 @@
 ''' udtStyle, udtMeas and udtAccess. Stored lengths are multiplied by udtGlobal.dUnits for display
 ''' and rounded to udtGlobal.RoundUnits decimal places. For example, 1.5 with dUnits 2.54 is 3.81,
 ''' which shows as 3.8 when RoundUnits is 1. Every loader raises gbLoadStyle for the whole fill and
-''' lowers it only after SetStyleOptions has run.
+''' lowers it after SetStyleOptions has run, or in its Catch when the fill fails.
 ''' </summary>
 Module modLoadControls
     ''' <summary>
@@ -101,7 +101,7 @@ Module modLoadControls
     ''' </summary>
     Friend Sub LoadFoundationControls()
         Try
-            ' Raised before any control is touched and lowered only at the end of the Try.
+            ' Raised before any control is touched and lowered at the end of the Try or in the Catch.
             gbLoadStyle = True
 
             ' Each button collection is indexed by its stored style value; the Nothing test covers
@@ -149,6 +149,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             ' Reports the failure under "LoadFoundationControls".
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(ErrorCurrentMethod, excError)
@@ -344,6 +345,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             ' Reports the failure under "LoadActivewearControls".
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(ErrorCurrentMethod, excError)
@@ -477,6 +479,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadPantControls".
             GeneralError(ErrorCurrentMethod, excError)
@@ -572,6 +575,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadSkirtControls".
             GeneralError(ErrorCurrentMethod, excError)
@@ -641,6 +645,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadSwimwearControls".
             GeneralError(ErrorCurrentMethod, excError)
@@ -697,6 +702,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadAccessoriesControls".
             GeneralError(ErrorCurrentMethod, excError)
