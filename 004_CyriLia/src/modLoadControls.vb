@@ -609,8 +609,7 @@ Module modLoadControls
             cmbStrapWidth.Text = Math.Round(udtSetting.StrapWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbRaiseWaist.Text = Math.Round(udtSetting.RaiseWaist * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbLength.Text = CInt(udtSetting.FinLength * udtGlobal.dUnits).ToString()
-            ' CDbl does no rounding, so this shows the full converted Double.
-            cmbHipDepth.Text = CDbl(udtSetting.HipDepth * udtGlobal.dUnits).ToString()
+            cmbHipDepth.Text = Math.Round(udtSetting.HipDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
             cmbArmhole.Text = Math.Round(udtSetting.ArmDropSetting * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbLength.Text = Math.Round(udtSetting.FinLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbCfExtension.Text = Math.Round(udtSetting.CfExtension * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
