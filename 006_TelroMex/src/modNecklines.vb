@@ -212,7 +212,7 @@ Module modNecklines
         If udtStyle.FDarts = 0 Then gdpBNeckPt.Y = gdpBNeckPt.Y + BustAdj * 2
 
         ' Adjust back shoulder height for first bust adjustment
-        If udtStyle.FDarts = 0 Then gdpBShldPt.Y = bSecnd.Y + BustAdj * 2
+        If udtStyle.FDarts = 0 Then gdpBShldPt.Y = gdpBShldPt.Y + BustAdj * 2
 
     End Sub
 
