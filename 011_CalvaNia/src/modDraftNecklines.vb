@@ -661,6 +661,7 @@ Module modDraftNecklines
                 dpMid1.X = -dpMid1.X
                 dpMid2.X = -dpMid2.X
                 dpV.X = -dpV.X
+                dpOffset.X = -dpOffset.X
         End Select
 
         AddLineBP(FNeckPt, dpMid1)
@@ -783,9 +784,8 @@ Module modDraftNecklines
         LegLength = LENGTHOFARC(CfNeckPt, dpP1, FNeckPt)
         LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1, dpP4)
         LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1.25, P1)
-        ' P0 is not set yet in this routine, so this length uses whatever P0 the last drawing step
-        ' left behind.
-        gdFNeckLength = LENGTHOFARC(P0, P1, FNeckPt)
+        ' The length runs along the drawn arc from dpP4 through P1 to FNeckPt.
+        gdFNeckLength = LENGTHOFARC(dpP4, P1, FNeckPt)
         CfWaistPt.X = CfNeckPt.X
         CfWaistPt.Y = FrontFinLength
         ' The output is the same variable as the second input, so CfWaistPt is overwritten with
@@ -1002,15 +1002,18 @@ Module modDraftNecklines
         LinePt(P0, CfNeckPt, dAdj, -gdRAngle, P0)
         LinePt(P1, dp2, dAdj, -gdRAngle, P1)
         LinePt(P2, dp1, dAdj, -gdRAngle, P2)
-        AddArcBP(CfNeckPt, P0, dp2)
-        AddArcBP(dp2, P1, dp1)
-        AddArcBP(FNeckPt, P2, dp1)
         Select Case giFBodySide
             Case 1
                 FNeckPt.X = -FNeckPt.X
                 dp1.X = -dp1.X
                 dp2.X = -dp2.X
+                P0.X = -P0.X
+                P1.X = -P1.X
+                P2.X = -P2.X
         End Select
+        AddArcBP(CfNeckPt, P0, dp2)
+        AddArcBP(dp2, P1, dp1)
+        AddArcBP(FNeckPt, P2, dp1)
 
     End Sub
     Friend Sub DrawFrontTeardropNeckline(FNeckPt As Point2d, FrontFinLength As Double, iLayerNum As Integer, LayerColor As System.Drawing.Color)
