@@ -1480,6 +1480,10 @@ Module modNecklineShapesFront
                 dpP1.Y = udtMeas.Cf - 0.5
                 Call LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1.25, gdpFMidNeck)
                 Call DrawTriangleNeckline(FrontFinLength, gdpFMidNeck)
+                dpP0.X = 0
+                dpP0.Y = udtMeas.Cf - 0.5
+                dpP1.X = -0.25
+                dpP1.Y = udtMeas.Cf - 0.5
                 ' The length is measured on the jewel arc through Cf-0.5, not on the triangle
                 ' shape just drawn.
                 gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
@@ -1492,6 +1496,10 @@ Module modNecklineShapesFront
                 dpP1.Y = udtMeas.Cf - 0.5
                 Call LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1.25, gdpFMidNeck)
                 Call DrawKeyholeNeckline(FrontFinLength, gdpFMidNeck)
+                dpP0.X = 0
+                dpP0.Y = udtMeas.Cf - 0.5
+                dpP1.X = -0.25
+                dpP1.Y = udtMeas.Cf - 0.5
                 gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
 
             Case 18 'diamond
@@ -1502,11 +1510,14 @@ Module modNecklineShapesFront
                 dpP1.Y = udtMeas.Cf - 0.5
                 Call LocatePtArc(gdpFNeckPt, dpP1, dpP0, 1.25, gdpFMidNeck)
                 Call DrawDiamondNeckline(FrontFinLength, gdpFMidNeck)
+                dpP0.X = 0
+                dpP0.Y = udtMeas.Cf - 0.5
+                dpP1.X = -0.25
+                dpP1.Y = udtMeas.Cf - 0.5
                 gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
 
             Case 2 'scoop    ' DrawUpperArmscyeCurve
                 Call DrawScoopNeckline(FUDartPoint, gdpFMidNeck)
-                gdFNeckLength = LegLength + LINELENGTH(dpP2, gdpFMidNeck)
 
             Case 5 'sweetheart
                 Call DrawSweetHeartNeckline(FUDartPoint, gdpFMidNeck)
