@@ -1519,7 +1519,7 @@ Module modPantsNavigation
                 Case "Boyfriend", "No Ss Boyfriend"
                     PantHemBtns(1).Enabled = False
                     Select Case udtStyle.PantsHemline
-                        Case 5
+                        Case 1
                             udtStyle.PantsHemline = 0
                             udtStyleText.PantsHemline = "None"
                             PantHemBtns(udtStyle.PantsHemline).Checked = True
