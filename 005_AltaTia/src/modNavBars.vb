@@ -40,6 +40,7 @@ Module modNavBars
             IDcommand = "SELECT * FROM StyleOptions ORDER BY StyleName"
             Dim LibDataAdapter = New SqlCeDataAdapter(IDcommand, LibConnect)
             LibDataAdapter.Fill(dtData)
+            LibDataAdapter.Dispose()
 
             ' The next line re-reads the same row by index, so iRowCnt must advance exactly once
             ' per row to stay in step with the For Each.
@@ -182,6 +183,7 @@ Module modNavBars
         Finally
             ' The Finally block disposes the table whether or not the load failed.
             dtData.Dispose()
+            LibConnect.Dispose()
 
         End Try
 
