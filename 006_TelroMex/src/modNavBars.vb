@@ -24,6 +24,7 @@ Module modNavBars
             sSQL = "SELECT * FROM StyleOptions ORDER BY StyleName"
             Dim da As New SqlCeDataAdapter(sSQL, cn)
             da.Fill(dt)
+            da.Dispose()
             For Each dr In dt.Rows
                 ' i goes up once per row at the bottom of the loop, so this fetches the same row
                 ' For Each already gave. Moving or skipping the increment would pick the wrong
@@ -41,6 +42,7 @@ Module modNavBars
                     ' add a transparent image in front of it
                     With navbarGarments
                         .BeginUpdate()
+                        Try
                         ni = New NavBarItem(CStr(dr.Item("StyleName")))
                         ' Inactive styles reach this point only when ShowAllStyles is set. They
                         ' get image 0 and active styles get image 1.
@@ -58,7 +60,9 @@ Module modNavBars
                                 frmCatalog.barSlopers.Visible = True
 
                         End Select
-                        .EndUpdate()
+                        Finally
+                            .EndUpdate()
+                        End Try
                     End With
 
                 End If
@@ -70,6 +74,7 @@ Module modNavBars
             Call GeneralError(Reflection.MethodInfo.GetCurrentMethod.Name, ex)
         Finally
             dt.Dispose()
+            cn.Dispose()
         End Try
 
     End Sub
