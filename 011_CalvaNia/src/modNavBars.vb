@@ -31,6 +31,7 @@ Module modNavBars
 			sSql = "SELECT * FROM StyleOptions ORDER BY StyleName"
 			Dim sqlAdapt As New SqlServerCe.SqlCeDataAdapter(sSql, sqlCon)
 			sqlAdapt.Fill(dt)
+			sqlAdapt.Dispose()
 
 
 			For Each rowCurrent In dt.Rows
@@ -42,6 +43,7 @@ Module modNavBars
 				' active ones get image 1.
 				If udtGlobal.ShowAllStyles Or bActive Then
 					navbarGarments.BeginUpdate()
+					Try
 					navbarItem = New DevExpress.XtraNavBar.NavBarItem(CStr(rowCurrent("StyleName")))
 					If bActive = False Then
 						navbarItem.SmallImageIndex = 0
@@ -93,7 +95,9 @@ Module modNavBars
 							frmCatalog.barHistoric.LargeImageIndex = 1
 							frmCatalog.barHistoric.Visible = True
 					End Select
-					navbarGarments.EndUpdate()
+					Finally
+						navbarGarments.EndUpdate()
+					End Try
 				End If
 				iIndex = iIndex + 1
 			Next rowCurrent
@@ -106,6 +110,7 @@ Module modNavBars
 			' This also runs after the Exit Sub in the catch, so the table is disposed on every
 			' path.
 			dt.Dispose()
+			sqlCon.Dispose()
 		End Try
 	End Sub
 	''' <summary>
