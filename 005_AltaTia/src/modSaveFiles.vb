@@ -43,6 +43,7 @@ Module modSaveFiles
 			' gbTorsoFile is set only when the pattern save reports success. A failed save leaves
 			' it unchanged.
 			If bReturnVal = True Then gbTorsoFile = True
+			Dim bAllSaved As Boolean = bReturnVal
 
 			'Save the two drawing objects
 			CAD2.PurgeErased()
@@ -56,9 +57,17 @@ Module modSaveFiles
 			' Example: style "Tee" saves as "Tee_FrontView.tdr" and "Tee_BackView.tdr".
 			sFileName = udtStyle.StyleName & "_FrontView.tdr"
 			bReturnVal = CAD2.SaveLAS(sReportFilePath & sFileName)
+			bAllSaved = bAllSaved And bReturnVal
 
 			sFileName = udtStyle.StyleName & "_BackView.tdr"
 			bReturnVal = CAD3.SaveLAS(sReportFilePath & sFileName)
+			bAllSaved = bAllSaved And bReturnVal
+			If Not bAllSaved Then
+				sTitle = "Save Patterns"
+				sMsg = "The pattern files could not be saved."
+				MsgBox(sMsg, MsgBoxStyle.Exclamation, sTitle)
+				Exit Sub
+			End If
 
 			' clear the drawing objects of the Torso and replace the dwg files with the style dwg files
 			CAD2.ClearDrawing()
