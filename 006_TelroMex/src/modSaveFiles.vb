@@ -66,6 +66,7 @@ Module modSaveFiles
             bReturnVal = CADAll.SaveLAS(sPatternFile)
             ' gbTorsoFile is only ever set to True here. A failed save leaves its earlier value.
             If bReturnVal = True Then gbTorsoFile = True
+            Dim bAllSaved As Boolean = bReturnVal
 
             ' Purging before saving keeps erased entities and unused symbol definitions out of the
             ' .tdr files.
@@ -75,11 +76,18 @@ Module modSaveFiles
             CAD3.UnloadUnusedSymbolDefinitions()
 
             fName = udtStyle.StyleName & "_FrontView" & ".tdr"
-            ' The two .tdr results overwrite bReturnVal and are not checked.
             bReturnVal = CAD2.SaveLAS(fPath & fName)
+            bAllSaved = bAllSaved And bReturnVal
 
             fName = udtStyle.StyleName & "_BackView" & ".tdr"
             bReturnVal = CAD3.SaveLAS(fPath & fName)
+            bAllSaved = bAllSaved And bReturnVal
+            If Not bAllSaved Then
+                sTitle = "Save Patterns"
+                sMsg = "The pattern files could not be saved."
+                MsgBox(sMsg, MsgBoxStyle.Exclamation, sTitle)
+                Exit Sub
+            End If
 
             ' Clear Camerons 2 and 3
             CAD2.ClearDrawing()
@@ -88,7 +96,6 @@ Module modSaveFiles
             ' Resinstates the Slopers
             Call LoadDrawingSymbolFiles()
 
-            ' This is set whenever no exception occurs, even when a SaveLAS call returned False.
             gbPatternsSaved = True
             udtGlobal.OpenStyleName = udtStyle.StyleName
 
