@@ -42,8 +42,11 @@ Module modSaveFiles
 			CAD3.UnloadUnusedSymbolDefinitions()
 			FileName = udtStyle.StyleName & "_FrontView.tdr"
 			bReturnVal = CAD2.SaveLAS(sTechSketchFile & FileName)
+			bPatternSaved = bPatternSaved And bReturnVal
 			FileName = udtStyle.StyleName & "_BackView.tdr"
 			bReturnVal = CAD3.SaveLAS(sTechSketchFile & FileName)
+			bPatternSaved = bPatternSaved And bReturnVal
+			If Not bPatternSaved Then Exit Sub
 			' Both sketch drawings are cleared once saved, and the symbol files are then loaded
 			' again.
 			CAD2.ClearDrawing()
