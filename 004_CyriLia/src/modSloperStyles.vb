@@ -427,6 +427,8 @@ Module modSloperStyles
                 If ChestDiff < 0 Then
                     ChestDiff = 0
                 End If
+            Else
+                ChestDiff = 0
             End If
             FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff
             FWaist = (udtMeas.WaistCir + udtShell.WaistEase) / 4
@@ -603,7 +605,7 @@ Module modSloperStyles
         Locate(SloperBNeckPt, SloperBShoulderPt, dSloperFShlth, SloperBShoulderPt)
 
         ' Add a small easement for more fit
-        If udtShell.ShoulderLength <> 0 Then SloperBShoulderPt.Y += 0.25
+        If udtShell.ShoulderLength > 0 Then SloperBShoulderPt.Y += 0.25
 
         ' BustAdj is applied to the back only when there are no front darts. This routine does not
         ' recompute BustAdj, so it uses the last value set.
@@ -1293,14 +1295,14 @@ Module modSloperStyles
 
                         Exit Sub
                     Case "Sweat Pants", "Work Out"
-                        SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtSetting.CrotchEase +
+                        SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase +
                                      udtSetting.WaistbandWidth * 2
                         dpP0.X = gdSloperXOffset
                         dpP0.Y = -(CFront - SideLength)
                         SeparatePieces(198, dpP0)
 
                     Case "Tap Shorts"
-                        SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtSetting.CrotchEase +
+                        SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase +
                                      udtSetting.WaistbandWidth * 2
                         dpP0.X = gdSloperXOffset
                         dpP0.Y = -(SideLength - gdSloperYOffset)
@@ -1539,8 +1541,7 @@ Module modSloperStyles
         'Set bottomline of pants
         If udtShell.LowWaist = 0 Then udtShell.LowWaist = udtMeas.WaistCir ' Resets low waist if no input
 
-        ' In the pants branch, WaistFit 2 and 3 read FHip and BHip before they are set below, so
-        ' they use values from an earlier call.
+        ' In the pants branch, FHip and BHip are set before WaistFit 2 and 3 read them.
         Select Case giGarmentType
 
             Case GarmentSet.Bodysuit
@@ -1558,6 +1559,9 @@ Module modSloperStyles
             Case Else
                 FWaist = (udtShell.LowWaist + udtShell.WaistEase) / 4
                 BWaist = (udtShell.LowWaist + udtShell.WaistEase) / 4
+
+                FHip = (udtMeas.HipCir + udtShell.HipEase) / 4
+                BHip = (udtMeas.HipCir + udtShell.HipEase) / 4
 
                 'Revise waist based on waist fit adjustment.
                 Select Case udtShell.WaistFit
@@ -1753,8 +1757,8 @@ Module modSloperStyles
                 ChestDiff = 0
             End If
             FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff
+            FChest += udtShell.SideArmPoint
         End If
-        FChest += udtShell.SideArmPoint
         FHip += udtShell.SideHipPoint
 
         Dim FWaist As Double = (udtMeas.WaistCir + udtShell.WaistEase) / 4
