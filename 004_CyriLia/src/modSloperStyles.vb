@@ -263,7 +263,7 @@ Module modSloperStyles
         ' NaN.
         FShHt = Math.Sqrt(udtMeas.FSlope ^ 2 - FSw ^ 2) + udtShell.ShoulderHeight
         Depth = udtMeas.Cb / 2
-        ' When gbFBSplit is False, ChestDiff keeps the value from the last routine that set it.
+        ' When gbFBSplit is False, ChestDiff is 0.
         If gbFBSplit Then
             ' Example: UnderBust 30 and ChestEase 2 give BChest 9. ChestCir 36 gives 9.5, so 0.5
             ' moves to the front. A negative difference is clamped so the front is never narrowed.
@@ -272,6 +272,8 @@ Module modSloperStyles
             If ChestDiff < 0 Then
                 ChestDiff = 0
             End If
+        Else
+            ChestDiff = 0
         End If
         FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff
         FChest += udtShell.SideArmPoint
