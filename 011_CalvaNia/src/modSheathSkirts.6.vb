@@ -73,10 +73,8 @@ Partial Module modSheathSkirts
                 End If
 
             Else    'straight skirt
-                ' This overrides the value set above, so a straight back side seam ends at the
-                ' front finished length. FrontFinLength is assigned in
-                ' SheathPrincessPanelFlaredSkirtFront.
-                If giGarmentType <> 3 And udtStyle.ULength <> 4 Then BSideHem.Y = FrontFinLength
+                ' A straight back side seam ends at -FinLength, as the front's does.
+                If giGarmentType <> 3 And udtStyle.ULength <> 4 Then BSideHem.Y = -udtSetting.FinLength
                 If BSideWaist.Y <> BSideHem.Y Then AddLineBP(BSideWaist, BSideHem)
             End If
 
@@ -95,7 +93,7 @@ Partial Module modSheathSkirts
                 End If
 
             Else	'straight skirt
-                If giGarmentType <> 3 And udtStyle.ULength <> 4 Then BSideHem.Y = FrontFinLength
+                If giGarmentType <> 3 And udtStyle.ULength <> 4 Then BSideHem.Y = -udtSetting.FinLength
                 If BSideWaist.Y <> BSideHem.Y Then AddLineBP(BSideWaist, BSideHem)
             End If
 
