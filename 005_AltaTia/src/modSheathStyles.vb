@@ -492,7 +492,7 @@ Module modSheathStyles
         UarmMid.Y = ShoulderPt.Y - 0.75
         ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel - udtSetting.Armdrop
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop)
+        Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop)
 
         Select Case udtStyle.HemlineSweep
             Case 1
