@@ -228,7 +228,7 @@ Module modSkirtStyles
                         AddLineBP(dpP0, dpP1)
                     Else
                         dpP0.X = FExtension + udtSetting.SeamAll
-                        dpP0.Y = CfHem.X
+                        dpP0.Y = CfHem.Y
                         dpP1.X = FExtension + udtSetting.SeamAll
                         dpP1.Y = CfHem.Y - HemAllowance
                         DrawHemlineSeam(dpP0, dpP1)
@@ -297,7 +297,7 @@ Module modSkirtStyles
                         AddLineBP(dpP0, dpP1)
                     Else
                         dpP0.X = FExtension + udtSetting.SeamAll
-                        dpP0.Y = CfHem.X
+                        dpP0.Y = CfHem.Y
                         dpP1.X = FExtension + udtSetting.SeamAll
                         dpP1.Y = CfHem.Y - HemAllowance
                         DrawHemlineSeam(dpP0, dpP1)
