@@ -599,8 +599,8 @@ Module modSkirtHemlineShapes
 
     ''' <summary>
     ''' This is the back counterpart of SkirtFrontHemShapes. Hem shape 4 is drawn like Square here,
-    ''' and arcs bend to +0.25 rather than -0.25. In the square branch, gdBHemline is set after
-    ''' every path, arcs included, as the straight chord plus gdBHemlineExt.
+    ''' and arcs bend to +0.25 rather than -0.25. In the square branch, gdBHemline is the straight
+    ''' chord plus gdBHemlineExt, but the arc length where a skirt's CB extension draws an arc.
     ''' </summary>
     Friend Sub SkirtBackHemShapes(ByRef CbHem As Point2d, ByRef BSideHem As Point2d)
 
@@ -673,7 +673,11 @@ Module modSkirtHemlineShapes
                             End If
                         End If
                 End Select
-                gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
+                If giGarmentType <> ModbSloper.SkirtTrouser And udtSetting.CbExtension <> 0 Then
+                    gdBHemline = LENGTHOFARC(BSideHem, dpP1, CbHem) + gdBHemlineExt
+                Else
+                    gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
+                End If
 
                 ' The back seam line skips the front's Shaped-closure test. Outside SkirtTrouser
                 ' it is drawn with no wrap-shape test.
