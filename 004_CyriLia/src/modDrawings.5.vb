@@ -308,7 +308,7 @@ Partial Module modDrawings
                 Case 2
                     SymbolName = "Waistband"
                     PlaceDrawingSymbolBP(SymbolName, dpP0)
-                    Select Case udtStyle.WaistFit
+                    Select Case If(udtStyleText.LStyle = "One Seam", 0, udtStyle.WaistFit)
                         Case 2
                             SymbolName = "SemiFittedGathers"
                             PlaceDrawingSymbolBP(SymbolName, dpP0)
@@ -377,6 +377,7 @@ Partial Module modDrawings
             ' reports it under this method's name.
             GetSkirtBackDrawing()
         Catch ex As Exception
+            gsDrawFrontCAD.Visible = True
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try

@@ -308,9 +308,8 @@ Partial Module modDrawings
                                     SymbolName = "CrissCrossFlounce"
                                     PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
+                        ' The bodice step already placed the one-shoulder symbol.
                         Case "One Shoulder"
-                            SymbolName = "OneShoulder"
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case Else
                             GetNecklineDrawing()
                     End Select
@@ -368,6 +367,7 @@ Partial Module modDrawings
         Catch ex As Exception
             ' Any exception skips the remaining steps, including the back drawing, and is reported
             ' under this method's name.
+            gsDrawFrontCAD.Visible = True
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
         End Try

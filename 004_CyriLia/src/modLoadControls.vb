@@ -3,7 +3,7 @@
 ''' udtStyle, udtMeas and udtAccess. Stored lengths are multiplied by udtGlobal.dUnits for display
 ''' and rounded to udtGlobal.RoundUnits decimal places. For example, 1.5 with dUnits 2.54 is 3.81,
 ''' which shows as 3.8 when RoundUnits is 1. Every loader raises gbLoadStyle for the whole fill and
-''' lowers it only after SetStyleOptions has run.
+''' lowers it after SetStyleOptions has run, or in its Catch when the fill fails.
 ''' </summary>
 Module modLoadControls
     ''' <summary>
@@ -88,6 +88,7 @@ Module modLoadControls
             ' this line does not run.
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             ' GetCurrentMethod inside the handler still names this routine, so the error is
             ' reported under "LoadSloperControls".
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -100,7 +101,7 @@ Module modLoadControls
     ''' </summary>
     Friend Sub LoadFoundationControls()
         Try
-            ' Raised before any control is touched and lowered only at the end of the Try.
+            ' Raised before any control is touched and lowered at the end of the Try or in the Catch.
             gbLoadStyle = True
 
             ' Each button collection is indexed by its stored style value; the Nothing test covers
@@ -148,6 +149,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             ' Reports the failure under "LoadFoundationControls".
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(ErrorCurrentMethod, excError)
@@ -215,9 +217,8 @@ Module modLoadControls
             ' Hem circumference is shown as a whole number by CInt, with halves going to the even
             ' number.
             cmbHemCir.Text = CInt(udtSetting.PantHemCir * udtGlobal.dUnits).ToString
-            ' CDbl does no rounding, so this shows every digit of the converted Double rather than
-            ' RoundUnits places.
-            cmbKneeDepth.Text = CDbl(udtSetting.KneeDepth * udtGlobal.dUnits).ToString
+            ' Rounded to RoundUnits places, like the neighbouring combos.
+            cmbKneeDepth.Text = Math.Round(udtSetting.KneeDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbChestEase.Text = Math.Round(udtSetting.ChestEase * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbWaistEase.Text = Math.Round(udtSetting.WaistEase * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbHipEase.Text = Math.Round(udtSetting.HipEase * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -344,6 +345,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             ' Reports the failure under "LoadActivewearControls".
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(ErrorCurrentMethod, excError)
@@ -477,6 +479,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadPantControls".
             GeneralError(ErrorCurrentMethod, excError)
@@ -572,6 +575,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadSkirtControls".
             GeneralError(ErrorCurrentMethod, excError)
@@ -605,8 +609,7 @@ Module modLoadControls
             cmbStrapWidth.Text = Math.Round(udtSetting.StrapWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbRaiseWaist.Text = Math.Round(udtSetting.RaiseWaist * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbLength.Text = CInt(udtSetting.FinLength * udtGlobal.dUnits).ToString()
-            ' CDbl does no rounding, so this shows the full converted Double.
-            cmbHipDepth.Text = CDbl(udtSetting.HipDepth * udtGlobal.dUnits).ToString()
+            cmbHipDepth.Text = Math.Round(udtSetting.HipDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
             cmbArmhole.Text = Math.Round(udtSetting.ArmDropSetting * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbLength.Text = Math.Round(udtSetting.FinLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             cmbCfExtension.Text = Math.Round(udtSetting.CfExtension * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
@@ -641,6 +644,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadSwimwearControls".
             GeneralError(ErrorCurrentMethod, excError)
@@ -697,6 +701,7 @@ Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch excError As Exception
+            gbLoadStyle = False
             Dim ErrorCurrentMethod = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' Reports the failure under "LoadAccessoriesControls".
             GeneralError(ErrorCurrentMethod, excError)

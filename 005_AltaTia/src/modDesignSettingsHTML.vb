@@ -567,7 +567,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Up:" & "</div>" & vbCrLf     'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks"               'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks</div>" & vbCrLf               'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -576,7 +576,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Down:" & "</div>" & vbCrLf    'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks"           'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestLevel & " clicks</div>" & vbCrLf           'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
@@ -588,7 +588,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Left:" & "</div>" & vbCrLf      'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks"          'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks</div>" & vbCrLf          'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -597,7 +597,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Front Armhole Shape Right:" & "</div>" & vbCrLf     'Front Armhole Shape 3
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks"         'Front Armhole Shape 7
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.FChestWidth & " clicks</div>" & vbCrLf         'Front Armhole Shape 7
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
@@ -609,7 +609,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Up:" & "</div>" & vbCrLf         'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks"           'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks</div>" & vbCrLf           'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -618,7 +618,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Down:" & "</div>" & vbCrLf         'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks"           'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestLevel & " clicks</div>" & vbCrLf           'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
@@ -633,7 +633,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Right:" & "</div>" & vbCrLf         'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks"           'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks</div>" & vbCrLf           'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             Else
@@ -642,7 +642,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "Back Armhole Shape Left:" & "</div>" & vbCrLf          'Back Armhole Shape 13
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "<td>" & vbCrLf
-                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks"            'Back Armhole Shape 17
+                sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & udtSetting.BChestWidth & " clicks</div>" & vbCrLf            'Back Armhole Shape 17
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
             End If
@@ -1657,7 +1657,7 @@ Partial Module modDesignSettingsHTML
                 If udtStyle.WildCut = True Then
                     sBodyText &= "<tr>" & vbNewLine
                     sBodyText &= "<td>" & vbNewLine
-                    sBodyText &= "<div class=""textLabel"">Back Crotch:"
+                    sBodyText &= "<div class=""textLabel"">Back Crotch:</div>" & vbNewLine
                     sBodyText &= "</td>" & vbNewLine
 
                     sBodyText &= "<td>" & vbNewLine
@@ -4113,8 +4113,7 @@ Partial Module modDesignSettingsHTML
     ''' Appends the skirt rows of the report to sBodyText, so the caller must already have opened
     ''' the table these rows belong to. Every row holds two cells (label, then value) or one cell
     ''' spanning both columns. The sub reads udtStyle, udtStyleText, udtSetting and udtGlobal as
-    ''' they stand and changes nothing but sBodyText, sBorderImage, iFinLength and
-    ''' udtStyleText.SkirtLenOption.
+    ''' they stand and changes nothing but sBodyText, sBorderImage and udtStyleText.SkirtLenOption.
     ''' </summary>
     Friend Sub SkirtDesignSettingsHTML()
 
@@ -4751,10 +4750,9 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</tr>" + vbCrLf
 
             '  Print Finished Length
+            Dim dFinLength As Double = udtSetting.FinLength
             If udtStyle.HemlineTreatment > 0 And udtStyleText.HemlineTreatment <> "Godets" Then
-                iFinLength = udtSetting.FinLength + udtSetting.RuffleWidth
-            Else
-                iFinLength = udtSetting.FinLength
+                dFinLength = udtSetting.FinLength + udtSetting.RuffleWidth
             End If
             sBodyText &= "<tr>" + vbCrLf
             sBodyText &= "<td>" + vbCrLf
@@ -4763,7 +4761,7 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "<td>" + vbCrLf
             sBodyText &= "<div class=" & chr(34) & "textData" & chr(34) & ">" + _
-                         CStr(CInt(iFinLength * udtGlobal.dUnits)) & "</div>" + vbCrLf
+                         CStr(Math.Round(dFinLength * udtGlobal.dUnits, udtGlobal.RoundUnits)) & "</div>" + vbCrLf
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "</tr>" + vbCrLf
 
@@ -5286,7 +5284,7 @@ EndOfProc:
             sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Opening Height:</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "<td>" + vbCrLf
-            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.Length * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
+            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
         End If
@@ -5296,7 +5294,7 @@ EndOfProc:
             sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Opening Width:</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "<td>" + vbCrLf
-            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.Width * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
+            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
         End If
@@ -5502,6 +5500,7 @@ EndOfProc:
         sBodyText = sBodyText & "<td>" & vbCrLf
         sBodyText = sBodyText & "<div class=""textData"">" & udtStyle.NumBTorsoDarts & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
+        sBodyText = sBodyText & "</tr>" & vbCrLf
 
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>"
@@ -6286,7 +6285,7 @@ EndOfProc:
 			sBodyText &= "<div class=""textLabel"">Notch Angle:</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "<td>" & ControlChars.NewLine
-			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.NotchAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
+			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.NotchAngle, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "</tr>" & ControlChars.NewLine
 
@@ -6304,7 +6303,7 @@ EndOfProc:
 			sBodyText &= "<div class=""textLabel"">Lapel Angle:</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "<td>" & ControlChars.NewLine
-			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.LapelAngle * udtGlobal.dUnits, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
+			sBodyText &= "<div class=""textData"">" & System.Math.Round(udtSetting.LapelAngle, udtGlobal.RoundUnits) & "</div>" & ControlChars.NewLine
 			sBodyText &= "</td>" & ControlChars.NewLine
 			sBodyText &= "</tr>" & ControlChars.NewLine
 
@@ -7751,6 +7750,7 @@ IgnoreFinLength4:
         Try
             Select Case gsFormFlag
                 Case "frmCatalog", "frmPrint", "frmSave"
+                    Dim bRowOpen As Boolean = False
                     If gbOpenStyle Then
                         sImageName = sImageFilePath & udtStyle.StyleName & "_Front.png"
                     Else
@@ -7776,8 +7776,10 @@ IgnoreFinLength4:
                         sImageTitle = "Front View"
 
                         sBodyText = sBodyText & "<tr>" & vbCrLf
+                        bRowOpen = True
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & k.Width / d & """ height=""" & k.Height / d & """ /></div>" & vbCrLf
+                        k.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
@@ -7791,12 +7793,19 @@ IgnoreFinLength4:
                     If File.Exists(sImageName) Then
                         Dim t As New Bitmap(sImageName)
                         sImageTitle = "Back View"
+                        If Not bRowOpen Then
+                            sBodyText = sBodyText & "<tr>" & vbCrLf
+                            bRowOpen = True
+                        End If
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & t.Width / d & """ height=""" & t.Height / d & """ /></div>" & vbCrLf
+                        t.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "</td>" & vbCrLf
                     End If
-                    sBodyText = sBodyText & "</td>" & vbCrLf
-                    sBodyText = sBodyText & "</tr>" & vbCrLf
+                    If bRowOpen Then
+                        sBodyText = sBodyText & "</tr>" & vbCrLf
+                    End If
 
             End Select
 
@@ -7950,9 +7959,7 @@ IgnoreFinLength4:
         sBodyText = sBodyText & "<div class=""textLabel"">Shoulder to Wrist:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        ' This value is appended exactly as stored in udtMeas. Unlike the rows around it, it gets
-        ' no dUnits conversion and no rounding.
-        sBodyText = sBodyText & "<div class=""textData"">" & udtMeas.ShWrist & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.ShWrist * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
@@ -7990,7 +7997,7 @@ IgnoreFinLength4:
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bra Bust Point:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BraBustPt * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
@@ -7998,7 +8005,7 @@ IgnoreFinLength4:
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth: "
+        sBodyText = sBodyText & "<div class=""textLabel"">Bust Depth:</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textData"">" & Round((udtMeas.BustDepth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbNewLine
@@ -8116,9 +8123,9 @@ IgnoreFinLength4:
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
         ' The same border image is drawn above and below the section title, framing it.
-        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
+        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
         sBodyText += "<div class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "2" & Chr(34) & ">" & "Optional Data" & "</div>" & vbCrLf
-        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
+        sBodyText += "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " />" & "</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -8190,7 +8197,7 @@ IgnoreFinLength4:
             sBodyText += "<div class=" & Chr(34) & "textData" & Chr(34) & ">" & Math.Round((udtOptionalChart.SideseamFloor * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf 'Optional Measurements 
             sBodyText += "</tr>" & vbCrLf
         End If
-        If udtOptionalChart.DartPtVert Then
+        If udtOptionalChart.UnderBust Then
             sBodyText += "<tr>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
             sBodyText += "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">" & "&nbsp;Underbust Circumference:" & "</div>" & vbCrLf
@@ -8368,6 +8375,7 @@ IgnoreFinLength4:
             sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & " width=" + Chr(34) & CStr(CInt(ImgPnt.Width / iRatio)) & Chr(34) & " height=" + Chr(34) & CStr(CInt(ImgPnt.Height / iRatio)) & Chr(34) + " /></div>" & vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
+            ImgPnt.Dispose()
         End If
     End Sub
 

@@ -156,7 +156,7 @@ Module modEnableByStyle
                     cmbSideArmPoint.Enabled = False
                     cmbSideArmPoint.Text = "0"
                     udtSetting.SideArmPoint = 0
-                Case "Jeans", "Motorcyle"
+                Case "Jeans", "Motorcyle", "Motorcycle"
                     udtStyle.ArmholeType = 2
                     AllFormSettings.EnableArmShape(False)
                     ' Only an exact zero is replaced. A negative length is kept, unlike the <= 0
@@ -779,7 +779,7 @@ Module modEnableByStyle
                         EnablePantsHemlines(False)
                         udtStyle.PantsHemline = cnHemNone
                         udtStyleText.PantsHemline = "None"
-                        HemBtns(udtStyle.PantsHemline).Checked = True
+                        PantHemBtns(udtStyle.PantsHemline).Checked = True
 
                     Case Else
                         EnablePantsHemlines(True)
@@ -795,7 +795,7 @@ Module modEnableByStyle
                             Case cnHemShorts, cnHemPegged
                                 udtStyle.PantsHemline = cnHemNone
                                 udtStyleText.PantsHemline = "None"
-                                HemBtns(udtStyle.PantsHemline).Checked = True
+                                PantHemBtns(udtStyle.PantsHemline).Checked = True
                         End Select
                 End Select
             Case Else
@@ -973,7 +973,7 @@ Module modEnableByStyle
             End Select
 
             Select Case udtStyleText.UStyle
-                Case "Scarf Wrap", "Puzzle", "Pinafore", "Pinafore Vest", "Deco", "Ribbing Inset", "Ballerina", "Capelet", "Box", "Sweatshirt", "Cropped", "Shrug", "Hoodie", "Hooded Wrap", "Kimono Robe", "Motorcyle", "Layered Cape", "Poncho", "Petal Capelet", "Cloak", "Deco Cape", "Pleated Shrug", "Crossover Wrap"
+                Case "Scarf Wrap", "Puzzle", "Pinafore", "Pinafore Vest", "Deco", "Ribbing Inset", "Ballerina", "Capelet", "Box", "Sweatshirt", "Cropped", "Shrug", "Hoodie", "Hooded Wrap", "Kimono Robe", "Motorcycle", "Layered Cape", "Poncho", "Petal Capelet", "Cloak", "Deco Cape", "Pleated Shrug", "Crossover Wrap"
                     chkFKickPleat.Enabled = False
                     chkFKickPleat.Checked = False
                     udtStyle.FKickPleat = False

@@ -1250,11 +1250,11 @@ Module modBraStyles
                 ' if notch exists, select Notch point
                 ' Line from CfTop to top of notch
                 Locate(CfTop, TopCurvePt, 0.25, P0)
-                TopCurvePt.Y = TopCurvePt.Y - 0.1
+                P0.Y = P0.Y - 0.1
 
                 ' Arc from top of notch to bottom of notch.
-                AddArcBP(CfTop, TopCurvePt, P2)
-                gdNecklineElastic = LENGTHOFARC(CfTop, TopCurvePt, P2)
+                AddArcBP(CfTop, P0, P2)
+                gdNecklineElastic = LENGTHOFARC(CfTop, P0, P2)
 
                 ' Strap contour ( top of Notch).
                 Locate(FSSTop, P1, 0.25, P1)
@@ -1263,7 +1263,7 @@ Module modBraStyles
                 LocatePtArc(FSSTop, P1, P3, LegLength / 3, LtDiagTop)
                 LocatePtArc(FSSTop, P1, P3, (LegLength / 3) + 0.25, MidLtDiagTop)
                 AddArcBP(LtDiagTop, MidLtDiagTop, P3)
-                gdFLTopBand = LENGTHOFARC(FSSTop, P1, P3)
+                gdFLTopBand = LENGTHOFARC(LtDiagTop, MidLtDiagTop, P3)
 
             Case 3 ' Not with No Elastic
 
@@ -1289,7 +1289,10 @@ Module modBraStyles
 
         ' Lengths are rounded to 0.1 before they are compared.
         UpperBustSeamLength = Round(LENGTHOFARC(RtDiagBottom, MidBustCurve, LtDiagTop), 1)
+        Dim SavedDiagBottom As Point2d = LtDiagBottom
         LowerBustSeamLength = GetLowerBustlineSeamLength()
+        ' The estimate rotates LtDiagBottom; the lower cup applies that rotation itself.
+        LtDiagBottom = SavedDiagBottom
 
         If UpperBustSeamLength < LowerBustSeamLength Then
             ' The midpoint drops 0.1 at a time until the upper seam is strictly longer; equal
@@ -1344,8 +1347,7 @@ Module modBraStyles
         RectangleMarking(LtDiagTop)
 
         LegLength = LINELENGTH(FUDartPoint, LtDiagBottom)
-        ' LtDiagBottom was already turned once inside GetLowerBustlineSeamLength, so this turns it
-        ' by a further SSDartAngle.
+        ' The upper cup put LtDiagBottom back after its estimate, so it is turned once here.
         LinePt(FUDartPoint, LtDiagBottom, LegLength, -SSDartAngle, LtDiagBottom)
         LegLength = LINELENGTH(FUDartPoint, LtDiagBottom)
         Select Case udtStyle.BraCupShape
@@ -1859,7 +1861,10 @@ Module modBraStyles
             ' Unlike the base draft, only a drafted curve at least 0.25 too long is corrected,
             ' spread over six instead of four. A short curve leaves the points unchanged.
             If CurveLength4 - udtMeas.BustCurve < 0.25 Then
-
+                UFSSMid.X = FSSMid.X
+                UFSSMid.Y = FSSMid.Y
+                LFSSMid.X = FSSMid.X
+                LFSSMid.Y = FSSMid.Y
             ElseIf CurveLength4 - udtMeas.BustCurve >= 0.25 Then
                 CurveAdj = (CurveLength4 - udtMeas.BustCurve) / 6
                 Locate(FSSTop, FSSMid, 0.15, FSSTop)
@@ -2031,8 +2036,7 @@ Module modBraStyles
         WaistRight.Y = 0
 
         Dim DartPoint As Point2d
-        ' DartPoint is a fresh local structure at the origin and WaistRight is (-Cwd, 0), so
-        ' DartLength always equals Cwd.
+        GetFrontDartPoint(DartPoint, dpP0)
         DartLength = LINELENGTH(DartPoint, WaistRight)
         Locate(SideWaist, WaistRight, FWaist - Cwd, P0)
         Locate(DartPoint, P0, DartLength, WaistLeft)

@@ -221,7 +221,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Opening Height:</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "<td>" + vbCrLf
-            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.Length * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
+            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.OpenHeight * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
         End If
@@ -231,7 +231,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div class=" + Chr(34) + "textLabel" + Chr(34) + ">Opening Width:</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "<td>" + vbCrLf
-            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.Width * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
+            sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + CStr(Math.Round(udtAccess.OpenWidth * udtGlobal.dUnits, udtGlobal.RoundUnits)) + "</div>" + vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
         End If
@@ -332,6 +332,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & " width=" + Chr(34) & CStr(CInt(ImgPnt.Width / iRatio)) & Chr(34) & " height=" + Chr(34) & CStr(CInt(ImgPnt.Height / iRatio)) & Chr(34) + " /></div>" & vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
+            ImgPnt.Dispose()
         End If
     End Sub
     ''' <summary>

@@ -57,6 +57,23 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub SkirtOneSeamIsStoredAsItsOwnStyleAndShowsAgain()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSkirts)
+        Dim f = oForms.frmSkirts
+        Click(f.optStyle10)
+        Assert.Equal("One Seam", modStructures.udtStyleText.LStyle)
+        ' The style number is what a saved style keeps; reloading the screen checks its button.
+        Assert.Equal(10, modStructures.udtStyle.LStyle)
+        modLoadControls.LoadSkirtControls()
+        Assert.True(f.optStyle10.Checked)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ActivewearDraftsTheBodiceThenTheChosenSleeveAndCuff()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
@@ -283,6 +300,43 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub MetricFlaredSkirtDimensionsGiveTheHemWidthsInCentimetres()
+        Home()
+        Dim dUnits As Double = modStructures.udtGlobal.dUnits
+        modStructures.udtGlobal.dUnits = 2.54
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSkirts)
+        Dim f = oForms.frmSkirts
+        Click(f.optStyle9)
+        modStructures.udtGlobal.dUnits = dUnits
+        Assert.Equal("Flared", modStructures.udtStyleText.LStyle)
+        Dim sPage As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Dimensions.htm"))
+        For Each oRow In {("Front", modGlobals.gdFHemline), ("Back", modGlobals.gdBHemline)}
+            Dim sWidth As String = Text.RegularExpressions.Regex.Match(sPage, oRow.Item1 & " Hem Width:</div>\s*</td>\s*<td>\s*<div class=""textData"">([^<]*)<").Groups(1).Value
+            Assert.Equal(Math.Round(oRow.Item2 * 2.54, 1), CDbl(sWidth))
+        Next
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub DesignEaseRaisesTheBackShoulderWithTheFront()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Assert.Equal(0, modStructures.udtStyle.FDarts)
+        ' Chest ease above 3 adds design ease: half of it goes on both shoulder heights.
+        f.cmbChestEase.SelectedIndex = f.cmbChestEase.Properties.Items.IndexOf("4")
+        Assert.Equal(0.125, modGlobals.gdDesignEase)
+        Assert.Equal(modGlobals.gdpFShldPt.Y, modGlobals.gdpBShldPt.Y)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SweatshirtRuffleWidthIsStoredWithTheShownGathers()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
@@ -382,6 +436,24 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub StretchYokeSummaryGivesTheYokeDepthChosen()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optStyle6)
+        Assert.Equal("Stretch Yoke", modStructures.udtStyleText.LStyle)
+        f.cmbLYokeDepth.Text = "3"
+        Dim tab = CType(f.Controls.Find("tabPatterns", True)(0), DevExpress.XtraTab.XtraTabControl)
+        tab.SelectedTabPage = tab.TabPages(1)
+        Dim sPage As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm"))
+        Assert.Matches("Yoke Depth:</div>\s*</td>\s*<td>\s*<div class=""textData"">3<", sPage)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub SkortPanelOpensItsShapesAndDraftsThePanel()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
@@ -428,6 +500,24 @@ Public Class DesignTests
         With modStructures.udtSetting
             Assert.Equal(-(modGlobals.gdCrotchDepth + .CrotchEase + .PantsFinLength + .SeamAll), dLow, 3)
         End With
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub UnfittedLeggingsTakeTheHipAtTheWaistAndMeasureTheWaistDrawn()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnPants)
+        Dim f = oForms.frmPants
+        Click(f.optStyle7)
+        Click(f.optWaistFit3)
+        Assert.Equal(3, modStructures.udtStyle.WaistFit)
+        ' The front waist runs from the side to centre front, then on to centre back.
+        Dim lst = DrawnLengths(lyLFront)
+        Assert.Equal(modStructures.udtMeas.HipCir / 4 * modStructures.udtSetting.StretchReduction, lst(1), 3)
+        Assert.Equal(lst(1) + lst(2), modGlobals.gdFWaistLength, 3)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         f.Dispose()
         oForms.frmMain.Dispose()
@@ -497,6 +587,35 @@ Public Class DesignTests
         Assert.Equal("Stirrups", modStructures.udtStyleText.HemlineTreatment)
         Assert.Equal(iFront + 1, Arcs(lyLFront))
         Assert.Equal(iBack + 1, Arcs(lyLBack))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub BodyShaperBraLiningsCarryTheirSideNotchesOnBothStylelines()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnFoundation)
+        Dim f = oForms.frmFoundation
+        Dim Circles = Function() As Integer
+                          Dim h As Long, n As Integer
+                          Dim bMore As Boolean = f.CAD1.First(h)
+                          While bMore
+                              If f.CAD1.GetLayer(h) = lyYFront And f.CAD1.GetKind(h) = 3 Then n += 1
+                              bMore = f.CAD1.Next(h)
+                          End While
+                          Return n
+                      End Function
+        Click(f.optStyle12)
+        Click(f.optBraStyleline2)
+        Assert.Equal("Vee Front", modStructures.udtStyleText.Styleline)
+        Dim iVee As Integer = Circles()
+        Assert.True(iVee >= 2)
+        ' The straight front's lining has the same two side-seam notches as the vee front's.
+        Click(f.optBraStyleline1)
+        Assert.Equal("Straight", modStructures.udtStyleText.Styleline)
+        Assert.Equal(iVee, Circles())
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         f.Dispose()
         oForms.frmMain.Dispose()
