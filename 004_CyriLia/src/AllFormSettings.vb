@@ -932,7 +932,7 @@ Module AllFormSettings
                         udtSetting.RuffleWidth = 5
                         cmbRuffleWidth.Text = Math.Round((udtSetting.RuffleWidth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
                     End If
-                Case eHemlineTreatment.PantCuff, eHemlineTreatment.Piping
+                Case eHemlineTreatment.Piping
                     cmbCuffWidth.Enabled = True
                     'assigns default values if none are set
                     If udtSetting.PantCuffWidth = 0 Then
