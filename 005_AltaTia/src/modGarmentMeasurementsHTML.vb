@@ -1904,7 +1904,7 @@ Module modGarmentMeasurementsHTML
                         sBodyText += "<div class=" & vbDoubleQuote & "textLabel" & vbDoubleQuote & ">Strap Length:</div>" & vbCrLf
                         sBodyText += "</td>" & vbCrLf
                         sBodyText += "<td>" & vbCrLf
-                        sBodyText += "<div class=" & vbDoubleQuote & "textData" & vbDoubleQuote & ">" & CStr(Math.Round(((gdBNeckLength + gdFArmLength + (20 * udtGlobal.dUnits)) * 2), 1)) & "</div>" & vbCrLf
+                        sBodyText += "<div class=" & vbDoubleQuote & "textData" & vbDoubleQuote & ">" & CStr(Math.Round((((gdBNeckLength + gdFArmLength) * udtGlobal.dUnits + (20 * udtGlobal.dUnits)) * 2), 1)) & "</div>" & vbCrLf
                         sBodyText += "</tr>" & vbCrLf
 
                         'Front Leg Opening
@@ -2047,7 +2047,7 @@ Module modGarmentMeasurementsHTML
                         sBodyText += "<div class=" & vbDoubleQuote & "textLabel" & vbDoubleQuote & ">Strap Length:</div>" & vbCrLf
                         sBodyText += "</td>" & vbCrLf
                         sBodyText += "<td>" & vbCrLf
-                        sBodyText += "<div class=" & vbDoubleQuote & "textData" & vbDoubleQuote & ">" & CStr(Math.Round(((gdBNeckLength + gdFArmLength + (20 * udtGlobal.dUnits)) * 2), 1)) & "</div>" & vbCrLf
+                        sBodyText += "<div class=" & vbDoubleQuote & "textData" & vbDoubleQuote & ">" & CStr(Math.Round((((gdBNeckLength + gdFArmLength) * udtGlobal.dUnits + (20 * udtGlobal.dUnits)) * 2), 1)) & "</div>" & vbCrLf
                         sBodyText += "</tr>" & vbCrLf
 
 
@@ -2249,7 +2249,7 @@ Module modGarmentMeasurementsHTML
                         sBodyText += "<div class=" & vbDoubleQuote & "textLabel" & vbDoubleQuote & ">Strap Length:</div>" & vbCrLf
                         sBodyText += "</td>" & vbCrLf
                         sBodyText += "<td>" & vbCrLf
-                        sBodyText += "<div class=" & vbDoubleQuote & "textData" & vbDoubleQuote & ">" & CStr(Math.Round(((gdBNeckLength + gdFArmLength + (20 * udtGlobal.dUnits)) * 2), 1)) & "</div>" & vbCrLf
+                        sBodyText += "<div class=" & vbDoubleQuote & "textData" & vbDoubleQuote & ">" & CStr(Math.Round((((gdBNeckLength + gdFArmLength) * udtGlobal.dUnits + (20 * udtGlobal.dUnits)) * 2), 1)) & "</div>" & vbCrLf
                         sBodyText += "</tr>" & vbCrLf
 
                         'Front Waist
