@@ -83,7 +83,7 @@ Module modInfantAccessories
         Length1 = LINELENGTH(dpP0, dpP1)
         LinePt(dpP0, dpP1, Length1, DEG2RAD(45), P0)
         Length2 = LINELENGTH(dpP0, dpP2)
-        LinePt(dpP0, dpP2, Length1, DEG2RAD(45), P1)
+        LinePt(dpP0, dpP2, Length2, DEG2RAD(45), P1)
         AddArcBP(dpP0, P0, P1)
         Locate(P1, dpP0, 0.5, P2)
         LinePt(P1, P2, 0.5, -gdRAngle, P2)
@@ -2696,6 +2696,7 @@ Module modInfantAccessories
         DrawText(dpP0, 100)
         dpP0.Y = dpP0.Y - 0.25
         gsPieceName = "No Seams - Serge All Edges"
+        AddTextBP(dpP0, gsPieceName)
 
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2
