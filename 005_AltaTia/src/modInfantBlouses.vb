@@ -295,6 +295,7 @@ Module modInfantBlouses
         dpP1.X = gdpBShldPt.X
         dpP1.Y = gdpBShldPt.Y - 0.75
 
+        GetBackChestHip(BChest, BHip)
         dpP4.X = -(gdBodyWidth - BChest)
         dpP4.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
 
@@ -847,6 +848,7 @@ Module modInfantBlouses
             AddLineBP(dpP0, SideHem)
 
             FilledRectangleMarking(SideWaist)
+            Depth = udtMeas.Cf - udtMeas.Cb * 0.44
             dpP0.X = -4
             dpP0.Y = Depth
             gsPieceName = "Front"
