@@ -303,7 +303,7 @@ Module modInfantJackets
 		gActiveCAD.SetColor(-1, colUBack)
 		Dim sleevecir As Double = udtSetting.SleeveHemCir / 2
 		Dim SleeveLth As Double = udtSetting.SleeveLength
-		Dim neckdepth As Double = udtMeas.Cb - udtSetting.BNeckDepth
+		Dim neckdepth As Double = udtMeas.Cb
 		' The back neck is put level with the front neck so the shoulder and sleeve top lines meet
 		' at the same height.
 		gdpBNeckPt.Y = gdpFNeckPt.Y
