@@ -56,9 +56,9 @@ Module modInfantJumpsuits
 	Friend Sub InfantOverall()
 		Try
 			modInfants.GetFrontChestHip(FChest, FHip)
-			' CInt rounds HipDepth before halving, with banker's rounding. For example, 6.4 gives
-			' -3 here, while the back uses -(6.4 / 2) - 0.25 = -3.45.
-			FinLength = -(CInt(udtSetting.HipDepth) / 2)
+			' HipDepth is halved as measured. For example, 6.4 gives -3.2 here, while the back
+			' uses -(6.4 / 2) - 0.25 = -3.45.
+			FinLength = -(udtSetting.HipDepth / 2)
 			HemAllowance = udtSetting.HemWidth
 			Chest = ((udtMeas.FWidth / 2) - 0.25) + udtSetting.FChestWidth
 			Call modNecklineCalculations.GetExtensions(FExtension, BExtension)
@@ -82,7 +82,7 @@ Module modInfantJumpsuits
 			dpP0.X = -FChest
 			dpP0.Y = 0.5
 			dpP1.X = -FHip
-			dpP1.Y = -CInt(udtSetting.HipDepth)
+			dpP1.Y = -udtSetting.HipDepth
 			Call AddLineBP(dpP0, dpP1)
 			' A SeamAll of zero or less draws the piece without seam allowance.
 			If udtSetting.SeamAll > 0 Then
