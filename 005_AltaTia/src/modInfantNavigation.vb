@@ -430,9 +430,9 @@ Friend Module modInfantNavigation
                 Case "Two Piece Dress", "Skirt"
                     udtSetting.SkirtFinLength = CInt(cmbLength.Text) / udtGlobal.dUnits
                 Case Else
-                    ' Both CInt calls round, so FinLength is always whole. Text "35", dUnits 2.5
-                    ' and Cb 8.4 give CInt(14) - 8 = 6.
-                    udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+                    ' Text / dUnits less Cb is rounded once, into the Integer FinLength. Text "35",
+                    ' dUnits 2.54 and Cb 8.4 give 13.78 - 8.4 = 5.38, stored as 5.
+                    udtSetting.FinLength = CInt(cmbLength.Text) / udtGlobal.dUnits - udtMeas.Cb
             End Select
         End If
     End Sub
@@ -718,7 +718,7 @@ Friend Module modInfantNavigation
                             cmbFNeckDepth.Text = "2"
                             udtSetting.FNeckDepth = 2
                         ElseIf (udtSetting.FNeckDepth > 2) And _
-                                (udtSetting.FNeckDepth < 5) Then
+                                (udtSetting.FNeckDepth <= 5) Then
                             udtSetting.FNeckDepth = CInt(udtSetting.FNeckDepth)
                             cmbFNeckDepth.Text = CStr(udtSetting.FNeckDepth)
                         Else
@@ -735,7 +735,7 @@ Friend Module modInfantNavigation
                         'Set Default
                         If udtSetting.FNeckDepth > 2 Then
                             udtSetting.FNeckDepth = CInt(udtSetting.FNeckDepth)
-                            cmbFNeckDepth.Text = CStr(udtSetting.FNeckDepth)
+                            cmbFNeckDepth.Text = CStr(Math.Round(udtSetting.FNeckDepth * udtGlobal.dUnits, udtGlobal.RoundUnits))
                         Else
                             cmbFNeckDepth.Text = "5"
                             udtSetting.FNeckDepth = 2
