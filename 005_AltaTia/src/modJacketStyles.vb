@@ -707,7 +707,7 @@ Module modJacketStyles
             End If
             SleeveLength = udtSetting.SleeveLength
 
-            ArmscyeDepth = NeckPt.Y / 4
+            ArmscyeDepth = gdpFNeckPt.Y / 4
             Dim ClosureAdjustment As Double = 0
             ' The overlap extends past centre front by 2 for snaps and 4 for buttons. Any other
             ' closure value gives 0, which means no overlap.
@@ -1661,6 +1661,8 @@ Module modJacketStyles
             dpP0.Y = Depth
             gsPieceName = "Poncho Front"
             Call DrawStyleText(dpP0, 100)
+
+            Call DrawNecklineBack(FrontFinLength, HemAllowance, 104, colUBack)
 
             gActiveCAD.SetLayer(-1, 104)
             gActiveCAD.SetColor(-1, colUBack)
