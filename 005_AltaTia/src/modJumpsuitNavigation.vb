@@ -167,6 +167,12 @@ Module modJumpsuitNavigation
                         PantStyleBtns(3).Enabled = False
                         PantStyleBtns(4).Enabled = True
 
+                        If udtStyle.LStyle = 2 Or udtStyle.LStyle = 3 Then
+                            udtStyle.LStyle = 1
+                            udtStyleText.LStyle = "Classic"
+                            PantStyleBtns(udtStyle.LStyle).Checked = True
+                        End If
+
                         ' *** Changed to: Both Darts Open, Not Both Darts Closed - 6/27/13
                         Select Case udtStyle.FDarts
                             Case 1, 2
