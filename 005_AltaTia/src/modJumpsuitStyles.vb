@@ -75,6 +75,7 @@ Module modJumpsuitStyles
          dpP1.X = -FHip
          dpP1.y = -(udtSetting.HipDepth + 1)
          AddLineBP(dpP0, dpP1)
+         Depth = udtMeas.Cf - (udtMeas.Cb / 3) - 1
          dpP0.X = -3
          dpP0.y = Depth
          gsPieceName = "Front"
@@ -243,6 +244,7 @@ Module modJumpsuitStyles
          gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
          AddLineBP(ShoulderPt, FSideWaist)
          'draw the text at -5 so it does not interfere with any seam allowances or design linework
+         Depth = udtMeas.Cf - (udtMeas.Cb / 3) - 1
          dpP0.X = -5
          dpP0.y = Depth + 4
          gsPieceName = "Front"
@@ -259,7 +261,7 @@ Module modJumpsuitStyles
       Select Case giGarmentType
          Case 5 'sheath bib top
             'get the finished length
-            BackFinLength = -(udtSetting.HipDepth)
+            BackFinLength = -(udtSetting.HipDepth / 2)
             HemAllowance = udtSetting.SeamAll
          ' Only case 5 sets HemAllowance in this routine. For the other types the value left by
          ' the front draft is passed on.
@@ -274,10 +276,10 @@ Module modJumpsuitStyles
       gActiveCAD.SetLayer(-1, 104)
       gActiveCAD.SetColor(-1, colUBack)
       'draw bk shldr from point to point
-      ShoulderPt.X = -(gdBodyWidth - FHip)
+      ShoulderPt.X = -(gdBodyWidth - BHip)
       ShoulderPt.y = gdpFShldPt.y
       AddLineBP(gdpBNeckPt, ShoulderPt)
-      BSideWaist.X = -(gdBodyWidth - FHip)
+      BSideWaist.X = -(gdBodyWidth - BHip)
       BSideWaist.y = -udtSetting.HipDepth
       AddLineBP(BSideWaist, ShoulderPt)
       'draw the text at x=-3 so that it does not interfere with the design linework
