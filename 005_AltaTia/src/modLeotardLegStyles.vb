@@ -245,7 +245,6 @@ Module modLeotardLegStyles
                             ' other drawing out from between these calls.
                             bReturnVal = gActiveCAD.Last(glEhandle0)
                             Call SetMirrorLineXData(glEhandle0)
-                            DrawCF(dpP0, dpP1)
                     End Select
                     gActiveCAD.SetLayer(-1, lLSFRONT)
                     gActiveCAD.SetColor(-1, colLSFRONT)
@@ -360,7 +359,7 @@ Module modLeotardLegStyles
                     dpP0.X = -(gdBodyWidth - (BHip - 2.75)) : dpP0.Y = -(nHipDepth + 2.75)
                     dpP1.X = -(gdBodyWidth - BInseam - 0.25) : dpP1.Y = -(Crotch - 0.5)
                     dpP2.X = -(gdBodyWidth - BInseam) : dpP2.Y = -(Crotch - 0.25)
-                    AddLineBP(dpP0, dpP2)
+                    AddArcBP(dpP0, dpP1, dpP2)
                     TempLegLength = LENGTHOFARC(dpP0, dpP1, dpP2)
 
                     dpP0.X = -(gdBodyWidth - BInseam) : dpP0.Y = -Crotch
@@ -1181,7 +1180,7 @@ Module modLeotardLegStyles
                     dpP2.X = -(gdBodyWidth - BHip) : dpP2.Y = -nHipDepth
                     AddArcBP(BWaistPt, dpP1, dpP2)
 
-                    dpP0.X = -(gdBodyWidth - BHip) : dpP0.Y = -(nHipDepth - 0.125)
+                    dpP0.X = -(gdBodyWidth - BHip) : dpP0.Y = -nHipDepth
                     dpP1.X = -(gdBodyWidth - (BHip - 2)) : dpP1.Y = -(nHipDepth + 2)
                     dpP2.X = -(gdBodyWidth - (BHip - 2.75)) : dpP2.Y = -(nHipDepth + 2.75)
                     AddArcBP(dpP0, dpP1, dpP2)
