@@ -773,6 +773,7 @@ Module modLeotards
         NeckPt.Y = modGlobals.gdpBNeckPt.Y
         ShoulderPt.X = modGlobals.gdpBShldPt.X
         ShoulderPt.Y = modGlobals.gdpBShldPt.Y
+        modCalculations.Locate(NeckPt, ShoulderPt, modGlobals.gdFShLth, ShoulderPt)
         '\\\\\\\\\\\\\\\\\\\BACK ARMSCYE\\\\\\\\\\\\\\\\\\
         dpP0.X = 0 - (modGlobals.gdBodyWidth - BChest)
         dpP0.Y = Depth
