@@ -359,6 +359,7 @@ Module modMaillotStyles
 
             Crotch = (((udtMeas.CrotchLength / 2) - 1.25) * udtSetting.StretchReduction)
             dBinseam = udtSetting.CrotchWidth / 2
+            dHipDepth = (Crotch / 2) - 1
             ' Half the front width. The halter neck ends at two-thirds of it, and
             ' HalterFrontBraLining reads FSw as left here.
             FSw = udtMeas.FWidth / 2
@@ -434,7 +435,7 @@ Module modMaillotStyles
             Call AddArcBP(dpTNotch, dpP0, dpBNotch)
 
             'Draw the DOG
-            dpP0.X = FSideWaist.X / 2
+            dpP0.X = -(FWaist / 2)
             dpP0.Y = 3
             dpP1.X = dpP0.X
             dpP1.Y = -3
@@ -786,7 +787,7 @@ Module modMaillotStyles
                     dpP1.Y = CfWaistPt.Y + udtSetting.SeamAll
                     Call DrawCF(CfWaistPt, dpP1)
             End Select
-            gdCFLength = 6
+            gdCFLength = udtSetting.RaiseWaist
 
             ' The lower side seam drops from the raised waist to the natural side waist, where the
             ' leg cut begins.
@@ -1430,6 +1431,10 @@ Module modMaillotStyles
                             Call SetMirrorLineXData(glEHandle0)
                     End Select
                 Case Else 'Other
+                    dpP0.X = 0
+                    dpP0.Y = 0
+                    dpP1.X = 0
+                    dpP1.Y = FArmDepth.Y + 2
                     Call DrawCF(dpP0, dpP1)
 
                     'Last line drawn
@@ -1528,7 +1533,7 @@ Module modMaillotStyles
         Call Locate(dpP0, dpP1, 0.5, P0)
         BSideWaist.X = -(gdBodyWidth - BWaist)
         BSideWaist.Y = 0
-        Call Locate(BSideWaist, BArmDepth, 1, dpTNotch)
+        Call Locate(BSideWaist, P0, 1, dpTNotch)
 
         dpP1.X = -(gdBodyWidth - BHip)
         dpP1.Y = -(udtSetting.HipDepth - 0.5)
