@@ -74,9 +74,9 @@ Module modNavBars
                         frmCatalog.barInfants.LargeImageIndex = 13
                         frmCatalog.barInfants.Visible = True
 
-                    End If
+                        navbarGarments.EndUpdate()
 
-                    navbarGarments.EndUpdate()
+                    End If
 
                 ElseIf gbToddlerChart = True And iGarmentType = 14 Then
 
@@ -96,9 +96,9 @@ Module modNavBars
                         frmCatalog.barToddlers.LargeImageIndex = 13
                         frmCatalog.barToddlers.Visible = True
 
-                    End If
+                        navbarGarments.EndUpdate()
 
-                    navbarGarments.EndUpdate()
+                    End If
 
                 ElseIf gbToddlerChart = False And gbInfantChart = False Then
 
@@ -160,9 +160,9 @@ Module modNavBars
 
                         End Select
 
-                    End If
+                        navbarGarments.EndUpdate()
 
-                    navbarGarments.EndUpdate()
+                    End If
 
                 End If
 
