@@ -121,7 +121,7 @@ Friend Module modNecklineCalculations
                 ' Unlike the other cases, this starts from the Y the caller passed in, not from
                 ' udtMeas.Cb.
                 CbNeckPt.Y = CbNeckPt.Y - udtSetting.BNeckDepth
-                If CbNeckPt.Y - udtSetting.BNeckDepth < lfDartPoint Then
+                If CbNeckPt.Y < lfDartPoint Then
                     CbNeckPt.Y = lfDartPoint + 1
                 End If
 
