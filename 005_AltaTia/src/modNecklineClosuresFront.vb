@@ -595,11 +595,10 @@ Module modNecklineClosuresFront
 
         DrawCF(CfHem, CfNeckPt)
 
-        ' gdFinCFLength and gdStartButton are taken from dpP1, which this routine has not yet set,
-        ' so they depend on whatever point the previous routine left in the shared module field.
-        gdFinCFLength = LINELENGTH(CfHem, dpP1)
+        ' gdFinCFLength and gdStartButton are taken from the CF neck point.
+        gdFinCFLength = LINELENGTH(CfHem, CfNeckPt)
 
-        gdStartButton = dpP1.Y
+        gdStartButton = CfNeckPt.Y
 
         dpP0.X = -0.125
         dpP0.Y = CfNeckPt.Y / 2
@@ -1081,7 +1080,7 @@ Module modNecklineClosuresFront
             Case 0 'no closure
                 ' CfButton is passed in the hem position, so each closure routine ends the CF line
                 ' at FinLength less the CF extension. The local CfHem is passed in the
-                ' front-neck-point position and is never assigned here.
+                ' front-neck-point position, except to the surplice routine, and is never assigned here.
                 DrawFrontNoClosure(FExtension, CfNeckPt, CfHem, CfButton, HemAllowance, iLayerNum, LayerColor)
             Case 1, 2 'single breasted, straight, angled
                 DrawSingleBreastedClosure(FExtension, CfNeckPt, CfHem, CfButton, HemAllowance, iLayerNum, LayerColor)
@@ -1096,7 +1095,7 @@ Module modNecklineClosuresFront
             Case 14 'front notched or open
                 DrawFrontNoClosure(FExtension, CfNeckPt, CfHem, CfButton, HemAllowance, iLayerNum, LayerColor)
             Case 13 ' surplice
-                DrawSurpliceClosure(FExtension, CfHem, CfButton, HemAllowance, iLayerNum, LayerColor)
+                DrawSurpliceClosure(FExtension, gdpFNeckPt, CfButton, HemAllowance, iLayerNum, LayerColor)
             Case 8 'button placket
                 DrawButtonPlacketClosure(FExtension, CfNeckPt, CfHem, CfButton, HemAllowance, iLayerNum, LayerColor)
             Case 7 'hidden placket
