@@ -289,7 +289,6 @@ Module modNecklineFacings
 
 
             DrawFacingFrontShoulderLine(CfNeckPt, CbNeckPt)
-            DrawUpperOutsideEdge(CfNeckPt, CbNeckPt)
             DrawLowerOutsideEdge(CfNeckPt, CbNeckPt, FinLength - udtSetting.CfExtension, BackFinLength - udtSetting.CbExtension)
             If udtSetting.SeamAll > 0 Then
                 AddSeams(129, colFacingFront, True)
