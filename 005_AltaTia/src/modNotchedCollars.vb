@@ -1535,6 +1535,9 @@ Module modNotchedCollars
         LegLength = LINELENGTH(FNeckPt, LapelPt)
         LinePt(FNeckPt, LapelPt, LegLength, dAngle, LapelPt)
 
+        'locate the point to add the shape
+        Locate(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
+
         DrawMarkings(FNeckPt, dpRollBot)
 
         Select Case udtStyle.LapelShape
@@ -1543,9 +1546,8 @@ Module modNotchedCollars
 
                 Select Case udtStyle.LapelStyle
                     Case GarmentConstants.LG_FLATSHAPED
-                        ' NotchPt is never set in RevereNeckline. Both this line and the line from
-                        ' FNeckPt read the NotchPt left in the module field by whichever routine
-                        ' last wrote it.
+                        ' NotchPt is set NotchWidth along the lapel line from FNeckPt. Both this
+                        ' line and the line from FNeckPt read that point.
                         LapelPt.Y = NotchPt.Y + udtSetting.PeakDepth
                         'add lines and arcs to the existing layer
                         AddLineBP(FNeckPt, NotchPt)
@@ -1597,8 +1599,8 @@ Module modNotchedCollars
 
                 Select Case udtStyle.LapelStyle
                     Case GarmentConstants.LG_FLATSHAPED
-                        ' As in the tall branch, NotchPt here is the leftover module value, not a
-                        ' point derived from this revere lapel.
+                        ' As in the tall branch, NotchPt here is the point set NotchWidth along
+                        ' this revere lapel.
                         LapelPt.Y = NotchPt.Y + udtSetting.PeakDepth
                         'draw the lines and markings
                         AddLineBP(FNeckPt, NotchPt)
@@ -1688,6 +1690,8 @@ Module modNotchedCollars
         LegLength = LINELENGTH(FNeckPt, LapelPt)
         LinePt(FNeckPt, LapelPt, LegLength, dAngle, LapelPt)
 
+        'locate the point to add the shape
+        Locate(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
 
         DrawMarkings(FNeckPt, dpRollBot)
 
@@ -1697,9 +1701,8 @@ Module modNotchedCollars
                 Select Case udtStyle.LapelStyle
 
                     Case GarmentConstants.LG_FLATSHAPED
-                        ' NotchPt is not computed in RevereNecklineFacing either. The flat shaped
-                        ' lapel takes its peak height and its line from the module field's
-                        ' previous value.
+                        ' NotchPt is set along the lapel line above, as in RevereNeckline. The flat
+                        ' shaped lapel takes its peak height and its line from it.
                         LapelPt.Y = NotchPt.Y + udtSetting.PeakDepth
                         'add lines and arcs to the existing layer
                         AddLineBP(FNeckPt, NotchPt)
@@ -1750,8 +1753,7 @@ Module modNotchedCollars
 
                 Select Case udtStyle.LapelStyle
                     Case GarmentConstants.LG_FLATSHAPED
-                        ' Same dependence on a NotchPt left by an earlier routine as in the tall
-                        ' branch above.
+                        ' Same NotchPt as in the tall branch above.
                         LapelPt.Y = NotchPt.Y + udtSetting.PeakDepth
                         'draw the lines and markings
                         AddLineBP(FNeckPt, NotchPt)
