@@ -594,7 +594,7 @@ Module modPanties
             dpP2.X = -(udtSetting.CrotchWidth / 2 + 5 / 2)
             dpP2.Y = CFront - (Crotch + 3.625)
             AddArcBP(dpP0, dpP1, dpP2)
-            gdBLegLength = LENGTHOFARC(dpP0, dpP1, dpP2) + LegLength + TempLegLength
+            gdFLegLength = LENGTHOFARC(dpP0, dpP1, dpP2) + LegLength + TempLegLength
 
             dpP0.X = -6
             dpP0.Y = CFront - 2
