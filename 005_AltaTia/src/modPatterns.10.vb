@@ -81,10 +81,9 @@ Partial Module modPatterns
                                 Case Else
                                     Select Case udtStyle.FDarts
                                         Case 0
-                                            ' Unlike every other facing branch here, only closure
-                                            ' 7 suppresses this facing, so closure 8 still draws
-                                            ' NoDartNecklineFacings.
-                                            If Not udtStyle.UClosure = 7 Then Call NoDartNecklineFacings()
+                                            ' As in every other facing branch here, closures 7
+                                            ' and 8 suppress this facing.
+                                            If Not udtStyle.UClosure = 7 And Not udtStyle.UClosure = 8 Then Call NoDartNecklineFacings()
                                         Case Else
                                             If Not udtStyle.UClosure = 7 And Not udtStyle.UClosure = 8 Then Call SheathNecklineFacings()
                                     End Select
