@@ -259,12 +259,12 @@ Partial Module modPatterns
 
         'Add Sleeve Sloper
         If udtGlobal.ShowSloper Then
-            ' Styles 0 and 1 are sleeveless facings, so they never get a sloper. Styles 16 and 31
+            ' Styles 0 and 1 are sleeveless facings, so they never get a sloper. Styles 16, 20 and 31
             ' to 33 skip it because the sleeve comes from the bodice routines; style 30 skips it
             ' only for Warm Up, which is drawn as a jacket.
             If udtStyle.SleeveStyle > 1 Then
                 Select Case udtStyle.SleeveStyle
-                    Case 16
+                    Case 16, 20
                     Case 30
                         If udtStyleText.UStyle <> "Warm Up" Then SleeveSloper()
                     Case 31, 32, 33
