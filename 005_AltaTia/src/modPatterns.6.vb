@@ -326,8 +326,8 @@ Partial Module modPatterns
 
             Case "Coveralls"
 
-                ' Coveralls draw their own slacks here. At ULength 0 they are left out of the pant
-                ' block below, but at lengths 1 to 3 that block also adds pant pieces by LStyle.
+                ' Coveralls draw their own slacks here, so they are left out of the pant block
+                ' below at every length.
                 Call OversizedCoverallFront()
                 Call CoverallSlacks()
                 Call CoverallSlacksBack()
@@ -380,7 +380,7 @@ Partial Module modPatterns
         End Select
 
         ' Leotard, Skirted Leotard and Bodysuit never get the separate jumpsuit pant pieces.
-        If udtStyleText.UStyle <> "Leotard" And udtStyleText.UStyle <> "Skirted Leotard" And udtStyleText.UStyle <> "Bodysuit" Then
+        If udtStyleText.UStyle <> "Leotard" And udtStyleText.UStyle <> "Skirted Leotard" And udtStyleText.UStyle <> "Bodysuit" And udtStyleText.UStyle <> "Coveralls" Then
             Select Case udtStyle.ULength
                 Case 0
                     Select Case udtStyleText.UStyle
