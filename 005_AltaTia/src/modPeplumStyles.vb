@@ -176,7 +176,7 @@ Module modPeplumStyles
                     Else
                         AddArcBP(FSideWaist, FSideHip1, FSideHem)
                     End If
-                ElseIf udtSetting.FinLength = CInt(udtSetting.HipDepth) Then
+                ElseIf udtSetting.FinLength <= udtSetting.HipDepth Then
                     AddArcBP(FSideWaist, FSideHip1, FSideHem)
                 Else
                     dpP0.X = FSideHip.X
@@ -229,8 +229,8 @@ Module modPeplumStyles
         gActiveCAD.SetLayer(-1, PIECE_PEPLUM_B)
         gActiveCAD.SetColor(-1, colYBack)
 
-        ' Held as an Integer, so the back hem depth and the Split offset are in whole units.
-        Dim BackFinLength As Integer
+        ' Held as a Double, so the back hem depth keeps any fraction, as on the front.
+        Dim BackFinLength As Double
         Dim RaiseWaist As Double
 
         BackFinLength = -udtSetting.FinLength
@@ -980,8 +980,8 @@ Module modPeplumStyles
         gActiveCAD.SetLayer(-1, PIECE_PEPLUM_B)
         gActiveCAD.SetColor(-1, colYBack)
 
-        ' Held as an Integer, so the back depth is a whole number of units.
-        Dim BackFinLength As Integer
+        ' Held as a Double, so the back depth keeps any fraction, as on the front.
+        Dim BackFinLength As Double
         BackFinLength = -udtSetting.FinLength
         HemAllowance = udtSetting.SeamAll
 
@@ -1119,11 +1119,12 @@ Module modPeplumStyles
         dpP0.Y = BPPLength
         dpP1.X = LBodyWidth - (udtSetting.PleatWidth) / 2
         dpP1.Y = 0
+        DrawDartLeg(dpP0, dpP1)
 
-        ' The first pleat centre is at LBodyWidth / BPPPleats, and each later one moves on by
-        ' LBodyWidth / (BPPPleats + 1). For 21.5 and 3 pleats the centres fall near 7.17, 12.54
-        ' and 17.92. PleatOffset starts at 0 because it is a fresh local.
-        PleatStart.X = LBodyWidth / BPPPleats
+        ' The first pleat centre is at LBodyWidth / (BPPPleats + 1), and each later one moves on by
+        ' LBodyWidth / (BPPPleats + 1). For 21.5 and 3 pleats the centres fall near 5.38, 10.75
+        ' and 16.13. PleatOffset starts at 0 because it is a fresh local.
+        PleatStart.X = LBodyWidth / (BPPPleats + 1)
         PleatStart.Y = BPPLength
         For I As Integer = 1 To BPPPleats
             dpP0.X = PleatStart.X + PleatOffset
@@ -1408,25 +1409,24 @@ Module modPeplumStyles
                 dpP0.Y = Int1.Y + X2
                 dpP1.X = -FWaistLen
                 dpP1.Y = Int1.Y + X2
-                ' FindInt writes each intersection with the slanted side edge into Int1. The next
-                ' line's Y is built from that new Int1.Y, so the order of the three FindInt calls
-                ' decides where the legs fall.
-                FindInt(dpP0, dpP1, dpP2, dpP3, Int1)
-                DrawPleatCenter(dpP0, Int1)
+                ' FindInt writes each intersection with the slanted side edge into Int2, so
+                ' Int1.Y stays the base height for all three lines of the pleat.
+                FindInt(dpP0, dpP1, dpP2, dpP3, Int2)
+                DrawPleatCenter(dpP0, Int2)
 
                 dpP0.X = FExtension
                 dpP0.Y = Int1.Y - (udtSetting.PleatWidth / 2) + X2
                 dpP1.X = -FWaistLen
                 dpP1.Y = Int1.Y - (udtSetting.PleatWidth / 2) + X2
-                FindInt(dpP0, dpP1, dpP2, dpP3, Int1)
-                DrawDartLeg(dpP0, Int1)
+                FindInt(dpP0, dpP1, dpP2, dpP3, Int2)
+                DrawDartLeg(dpP0, Int2)
 
                 dpP0.X = FExtension
                 dpP0.Y = Int1.Y + (udtSetting.PleatWidth / 2) + X2
                 dpP1.X = -FWaistLen
                 dpP1.Y = Int1.Y + (udtSetting.PleatWidth / 2) + X2
-                FindInt(dpP0, dpP1, dpP2, dpP3, Int1)
-                DrawDartLeg(dpP0, Int1)
+                FindInt(dpP0, dpP1, dpP2, dpP3, Int2)
+                DrawDartLeg(dpP0, Int2)
                 X2 = X2 + (BRaiseWaist / (X1 + 1))
             Next
 
@@ -1620,22 +1620,22 @@ Module modPeplumStyles
                 dpP0.Y = Int1.Y + X2
                 dpP1.X = -(gdBodyWidth - BWaistLen)
                 dpP1.Y = Int1.Y + X2
-                FindInt(dpP0, dpP1, dpP2, dpP3, Int1)
-                DrawPleatCenter(dpP0, Int1)
+                FindInt(dpP0, dpP1, dpP2, dpP3, Int2)
+                DrawPleatCenter(dpP0, Int2)
 
                 dpP0.X = -(gdBodyWidth + BExtension)
                 dpP0.Y = Int1.Y - (udtSetting.PleatWidth / 2) + X2
                 dpP1.X = -(gdBodyWidth - BWaistLen)
                 dpP1.Y = Int1.Y - (udtSetting.PleatWidth / 2) + X2
-                FindInt(dpP0, dpP1, dpP2, dpP3, Int1)
-                DrawDartLeg(dpP0, Int1)
+                FindInt(dpP0, dpP1, dpP2, dpP3, Int2)
+                DrawDartLeg(dpP0, Int2)
 
                 dpP0.X = -(gdBodyWidth + BExtension)
                 dpP0.Y = Int1.Y + (udtSetting.PleatWidth / 2) + X2
                 dpP1.X = -(gdBodyWidth - BWaistLen)
                 dpP1.Y = Int1.Y + (udtSetting.PleatWidth / 2) + X2
-                FindInt(dpP0, dpP1, dpP2, dpP3, Int1)
-                DrawDartLeg(dpP0, Int1)
+                FindInt(dpP0, dpP1, dpP2, dpP3, Int2)
+                DrawDartLeg(dpP0, Int2)
                 X2 = X2 + (BRaiseWaist / (X1 + 1))
             Next
 
