@@ -129,7 +129,9 @@ Module modPocketNavigation
 								cmbPktBag.Properties.Items.Add(Math.Round(X, 2))
 								X = X + 0.5
 							Loop
-							If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+							If gbLoadStyle = False Then
+								If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+							End If
 							cmbPktBag.Text = Math.Round(udtSetting.BagDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)
 					End Select
 
@@ -430,7 +432,7 @@ Module modPocketNavigation
 							
 							If gbLoadStyle = False Then
 								If udtSetting.PktOpen < 3 Then udtSetting.PktOpen = 3
-								If udtSetting.PktDepth < 4 Then udtSetting.PktDepth = 2
+								If udtSetting.PktDepth > 4 Then udtSetting.PktDepth = 2
 								If udtSetting.BagDepth > 4 Then udtSetting.BagDepth = 2
 							End If
 							
@@ -609,7 +611,9 @@ Module modPocketNavigation
 								cmbPktBag.Properties.Items.Add(Math.Round(X, 2))
 								X = X + 0.5
 							Loop
-							If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+							If gbLoadStyle = False Then
+								If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+							End If
 							cmbPktBag.Text = Math.Round(udtSetting.BagDepth * udtGlobal.dUnits, udtGlobal.RoundUnits)
 					End Select
 
@@ -1264,7 +1268,7 @@ Module modPocketNavigation
 						LPockets(3).Enabled = False
 						LPockets(10).Enabled = False
 						Select Case udtStyle.LPocket
-							Case 3, 5, 6, 7, 9, 10
+							Case 3, 5, 6, 7, 10
 								udtStyle.LPocket = 0
 								udtStyleText.LPocket = "No Pocket"
 								LPockets(udtStyle.LPocket).Checked = True
