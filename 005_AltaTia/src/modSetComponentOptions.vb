@@ -1337,6 +1337,8 @@ Module modSetComponentOptions
 
         Catch ex As Exception
 
+            gbSetHemTreatment = False
+
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name()
             GeneralError(sProcName, ex)
 
