@@ -242,7 +242,7 @@ Module modSetToddlerComponentOptions
                 EnableToddlerClosures(True)
                 cmbSkirtGathers.Enabled = True
             ' Any yoke text not matched here leaves closures unchanged.
-            Case "Circle", "Handlerchief"
+            Case "Circle", "Handkerchief"
                 EnableToddlerClosures(False)
                 'Set Upper and Lower Closures To Back Zipper
                 udtStyle.UClosure = 4
@@ -322,6 +322,7 @@ Module modSetToddlerComponentOptions
                 udtStyle.BClosure = 3
                 udtStyleText.BClosure = "Back Button"
                 udtStyle.LClosure = 6
+                udtStyleText.LClosure = udtStyleText.UClosure
                 cmbButton.Enabled = True
 
             Case 4
@@ -383,13 +384,13 @@ Module modSetToddlerComponentOptions
             Select Case udtStyleText.UStyle
                 Case "Classic Pants", "Jeans", "Culottes", "Skort", "Sweat Pants", "Panel Pants", _
                     "Playsuit", "Overalls"
-                    ' CInt rounds the text to whole display units before dividing, so "20.6"
-                    ' becomes 21. Empty or non-numeric text throws, and nothing here catches it.
-                    udtSetting.PantsFinLength = CInt(cmbPantLength.Text) / udtGlobal.dUnits
+                    ' CDbl keeps the decimal part of the text before dividing, so "20.6" stays
+                    ' 20.6. Empty or non-numeric text throws, and nothing here catches it.
+                    udtSetting.PantsFinLength = CDbl(cmbPantLength.Text) / udtGlobal.dUnits
                 Case "Sleeper"
-                    udtSetting.PantsFinLength = CInt(cmbPantLength.Text) / udtGlobal.dUnits
+                    udtSetting.PantsFinLength = CDbl(cmbPantLength.Text) / udtGlobal.dUnits
                 Case "Two Piece Dress", "Skirt"
-                    udtSetting.FinLength = CInt(cmbSkirtLength.Text) / udtGlobal.dUnits
+                    udtSetting.FinLength = CDbl(cmbSkirtLength.Text) / udtGlobal.dUnits
                 Case Else
                     ' CInt rounds twice: the length box in display units, then the result.
                     ' Example: with dUnits 1, text "30" and Cb 9.6, FinLength = 30 - 10 = 20.
@@ -401,9 +402,9 @@ Module modSetToddlerComponentOptions
             Select Case udtStyleText.UStyle
 
                 Case "Classic Pants", "Jeans", "Culottes", "Skort", "Sweat Pants", "Panel Pants", "Playsuit", "Overalls", "Sleeper"
-                    udtSetting.PantsFinLength = CInt(cmbPantLength.Text) / udtGlobal.dUnits
+                    udtSetting.PantsFinLength = CDbl(cmbPantLength.Text) / udtGlobal.dUnits
                 Case "Two Piece Dress", "Skirt"
-                    udtSetting.FinLength = CInt(cmbSkirtLength.Text) / udtGlobal.dUnits
+                    udtSetting.FinLength = CDbl(cmbSkirtLength.Text) / udtGlobal.dUnits
                 Case Else
                     udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
 
@@ -458,6 +459,8 @@ Module modSetToddlerComponentOptions
                 udtStyle.CollarStyle = 26
 
                 udtStyleText.CollarStyle = "Notched Collar"
+
+                CollarBtns(0).Checked = False
 
                 UClosureBtns(0).Enabled = False
                 UClosureBtns(6).Enabled = False
