@@ -801,9 +801,9 @@ Module modShawlCollars
                 dRollAmount = 3#
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -989,9 +989,9 @@ Module modShawlCollars
             Case 6
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1240,9 +1240,9 @@ Module modShawlCollars
                 dRollAmount = 3#
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1358,9 +1358,9 @@ Module modShawlCollars
                 dRollAmount = 3#
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + BustAdj * 2#
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1701,7 +1701,7 @@ Module modShawlCollars
         ' gdBNeckLength.
         Locate(dpP0, gdpFNeckPt, LegLength + gdBNeckLength + 0.125, P6)
         LegLength = gdBNeckLength + 0.125
-        dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
+        dAngle = INCHtoRAD(gdpFNeckPt, P6, 0.5)
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)
         Locate(gdpFNeckPt, CbNeckPt, gdBNeckLength, CbNeckPt)
 
@@ -1758,6 +1758,8 @@ Module modShawlCollars
                 dpP0.X = 0# : dpP0.Y = udtMeas.Cf - udtSetting.FNeckDepth
                 dpP1.X = 0# : dpP1.Y = FacingFinLength + 3#
                 DrawCF(dpP0, dpP1)
+                CfNeckPt.X = FExtension
+                CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2#)
                 dpP1.X = FExtension
                 dpP1.Y = FacingFinLength + 3#
                 AddLineBP(CfNeckPt, dpP1)
@@ -2114,6 +2116,9 @@ Module modShawlCollars
                 Ja.Y = FacingFinLength
         End Select
 
+        FNeckPt.X = gdpFNeckPt.X
+        FNeckPt.Y = gdpFNeckPt.Y
+
         ' Closure 4 and any closure not listed draw no front here. Only the inner edge and bottom
         ' below are drawn.
         Select Case udtStyle.UClosure
@@ -2288,7 +2293,7 @@ Module modShawlCollars
         GetExtensions(FExtension, BExtension)
 
         GetHip(FHip, BHip)
-        ' Garment types 3 and 5 set FacingFinLength only for ULength 1 and 4. Other lengths, and
+        ' Garment types 3 and 5 set FacingFinLength only for ULength 0 to 4. Other lengths, and
         ' garment type 6, keep the module value from the last routine that set it.
         Select Case giGarmentType
             Case 2, 4, 7, 14
@@ -2296,7 +2301,11 @@ Module modShawlCollars
                 HemAllowance = udtSetting.HemWidth
             Case 3, 5
                 Select Case udtStyle.ULength
-                    Case 1     'Blouse 
+                    Case 3     'Waist 
+                        FacingFinLength = udtSetting.RaiseWaist
+                    Case 0     'Long
+                        FacingFinLength = -udtSetting.FinLength
+                    Case 1, 2     'Blouse 
                         FacingFinLength = -udtSetting.Blousing
                     Case 4     'Hip 
                         FacingFinLength = -udtSetting.HipDepth
