@@ -1333,9 +1333,9 @@ Module modSheathHemlineShapes
         Dim SideDist As Double
         SideDist = 0
 
-        ' BackFinLength already includes CbExtension, and the centre run subtracts it again. With
-        ' FinLength 24 and CbExtension 1 the centre back runs at -26 and the side ends at -22.
-        BackFinLength = -(udtSetting.FinLength + udtSetting.CbExtension)
+        ' BackFinLength is set without CbExtension; the centre run subtracts CbExtension on its
+        ' own. With FinLength 24 and CbExtension 1 the centre back runs at -25 and the side ends at -21.
+        BackFinLength = -udtSetting.FinLength
         If udtStyle.WaistFit <> CONST_STRAIGHT Then SideDist = 0.5
 
         ' First side curve
@@ -1614,7 +1614,7 @@ Module modSheathHemlineShapes
         Select Case giGarmentType
             Case 3, 13
                 Select Case udtStyle.ULength
-                    Case 1, 2, 13
+                    Case 0, 1, 2, 13
                         CbHem.X = -gdBodyWidth
                         CbHem.Y = -udtSetting.CbExtension
                         Select Case udtStyle.HemShape
@@ -2081,7 +2081,7 @@ Module modSheathHemlineShapes
     Friend Sub ScarfHemBack(ByVal BSideWaist As modStructures.Point2d)
 
         ' This local BackFinLength hides the module field, which this procedure leaves unchanged.
-        Dim BackFinLength As Integer
+        Dim BackFinLength As Double
         BackFinLength = -udtSetting.FinLength
 
         HemAllowance = udtSetting.SeamAll
