@@ -235,7 +235,7 @@ Module modSheathRaglan
 
 			dpP1.X = gdpFNeckPt.X + 0.25
 			dpP1.Y = CfNeckPt.Y + 1.75
-			AddLineBP(gdpFNeckPt, FMidNeck)
+			AddArcBP(gdpFNeckPt, dpP1, FMidNeck)
 
 			' The top wrist point lies on the neck-to-shoulder line, extended past the neck by
 			' sleeve length + 6 + shoulder length. With a shoulder of 5 and a sleeve of 20, it
@@ -718,7 +718,7 @@ Module modSheathRaglan
 		dpP1.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
 		dpP1.Y = BNeckBase.Y
 		AddLineBP(BNeckBase, dpP1)
-		LegLength = LINELENGTH(dpP0, dpP1)
+		LegLength = LINELENGTH(BNeckBase, dpP1)
 		dpP0.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
 		dpP0.Y = BNeckBase.Y + udtSetting.BNeckHeight
 		dpP1.X = -(gdBodyWidth - 0.75) + udtSetting.BNeckWidth
