@@ -945,10 +945,10 @@ Module modSheathYoked
 
         Select Case udtStyle.YokeStyle
 
-            ' Styles 2 and 3 lower the center back end; the drop amount is FYokeDepth.
+            ' Styles 2 and 3 lower the center back end; the drop amount is BYokeDepth.
             Case 2, 3
                 dpN.X = -gdBodyWidth
-                dpN.Y = BackSideSeam.Y - udtSetting.FYokeDepth
+                dpN.Y = BackSideSeam.Y - udtSetting.BYokeDepth
 
         End Select
 
