@@ -766,7 +766,7 @@ Module modShirtStyles
         dpP1.X = -gdBodyWidth
         dpP1.Y = BYokeArmPt.Y + udtSetting.SeamAll
         DrawCB(dpP0, dpP1)
-        If udtStyle.CFBoxPleat <> True Then
+        If udtStyle.CbBoxPleat <> True Then
             bReturnVal = gActiveCAD.Last(glEHandle0)
             SetMirrorLineXData(glEHandle0)
         End If
@@ -1106,6 +1106,7 @@ Module modShirtStyles
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
             GetDressWaistLength(FrontFinLength, BackFinLength)
+            HemAllowance = udtSetting.SeamAll
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
             GetChest(FChest, BChest)
             GetHip(FHip, BHip)
