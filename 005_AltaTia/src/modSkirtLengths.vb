@@ -572,7 +572,7 @@ Module modSkirtLengths
                     Case 1
                         'Skirt
                         gActiveCAD.SetLayer(-1, 103)
-                        gActiveCAD.SetColor(-1, colUSFront)
+                        gActiveCAD.SetColor(-1, colUSSFront)
                     Case 5
                         'Skirt Dress
                         gActiveCAD.SetLayer(-1, 110)
@@ -749,7 +749,7 @@ Module modSkirtLengths
         ' must match this value, or the band top, arc and dart legs stop meeting.
         WaistbandWidth = 2.5
         Call Locate(FSideWaist, LeftBot, WaistbandWidth, P0)
-        dpP1.X = dpP0.X - WaistbandWidth
+        dpP1.X = P0.X - WaistbandWidth
         dpP1.Y = FSideWaist.Y
         dAngle = CalcAngle(FSideWaist, P0, dpP1)
         ' P1 lies WaistbandWidth from FSideWaist, along the P0 direction turned by twice dAngle.
@@ -1395,7 +1395,7 @@ Module modSkirtLengths
         'WaistbanD
         WaistbandWidth = udtSetting.WaistbandWidth
         Call Locate(FSideWaist, LeftBot, WaistbandWidth, P0)
-        dpP1.X = dpP0.X - WaistbandWidth
+        dpP1.X = P0.X - WaistbandWidth
         dpP1.Y = FSideWaist.Y
         dAngle = CalcAngle(FSideWaist, P0, dpP1)
         Call LinePt(FSideWaist, P0, WaistbandWidth, dAngle * 2, P1)
