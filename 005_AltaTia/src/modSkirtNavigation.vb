@@ -926,7 +926,7 @@ Module modSkirtNavigation
                 Case 5
                     LClosureBtns(2).Enabled = False
                     LClosureBtns(0).Enabled = False
-                    Select Case udtStyle.LWaist
+                    Select Case udtStyle.LClosure
                         Case 0, 2
                             udtStyle.LClosure = 4
                             udtStyleText.LClosure = "Back Zipper"
@@ -951,7 +951,7 @@ Module modSkirtNavigation
                 Case 9
                     LClosureBtns(2).Enabled = False
                     LClosureBtns(0).Enabled = False
-                    Select Case udtStyle.LWaist
+                    Select Case udtStyle.LClosure
                         Case 0, 2
                             udtStyle.LClosure = 4
                             udtStyleText.LClosure = "Back Zipper"
@@ -980,7 +980,7 @@ Module modSkirtNavigation
                     LClosureBtns(0).Enabled = False
                     LClosureBtns(1).Enabled = False
                     LClosureBtns(2).Enabled = False
-                    Select Case udtStyle.LWaist
+                    Select Case udtStyle.LClosure
                         Case 0, 1, 2
                             udtStyle.LClosure = 4
                             udtStyleText.LClosure = "Back Zipper"
