@@ -1469,7 +1469,7 @@ Module modSkirtsYoked
                 ' and SeamAll 0.625, type 3 gives 1.625 and other types give 4.625.
                 If giGarmentType = 3 Then d = (udtSetting.ButtonWidth / 2 + ClosureWidth) + udtSetting.SeamAll Else d = (udtSetting.ButtonWidth / 2 + ClosureWidth) * 2 + 2 + udtSetting.SeamAll
             Case 2
-                d = BCwd * 2 + 2
+                d = FCwd * 2 + 2
             Case 3, 9, 10
                 d = udtSetting.SeamAll
             Case Else
@@ -1805,7 +1805,7 @@ Module modSkirtsYoked
         Point1.X = FSideWaist.X + 2
         Point1.Y = CfWaistPt.Y - 1
         gsPieceName = "Yoke Side Front"
-        Call DrawText(Point1, 131)
+        Call DrawText(Point1, 133)
 
 
         ' The two front layers get different offsets, (0, 5) and (-3, 4).
@@ -1932,7 +1932,7 @@ Module modSkirtsYoked
         Point1.X = BSideHip.X - 2
         Point1.Y = CbWaistPt.Y - 2
         gsPieceName = "Yoke Side Back"
-        Call DrawText(Point1, 132)
+        Call DrawText(Point1, 134)
 
         Point1.X = -12
         Point1.Y = 5
