@@ -377,9 +377,9 @@ Module modSloperStyles
         If ArmShelf < 0.25 Then ArmShelf = 0.25
 
         FArmDepth.X = -FChest
-        ' Y is left as an earlier pass set it; this routine never assigns the armhole depth
-        ' height, so the result depends on what ran before.
-        FArmDepth.Y = FArmDepth.Y
+        ' Armhole depth height, as BodiceSloperFront sets it, so each search pass uses the
+        ' current drop.
+        FArmDepth.Y = udtMeas.Cf - Depth - udtShell.ArmDrop
         SloperFShoulderPt.X = -FSw
         SloperFShoulderPt.Y = FShHt
 
@@ -2657,9 +2657,8 @@ Module modSloperStyles
     ''' <summary>
     ''' Fills the skirt waist, hip and dart values, and writes defaults back into udtShell:
     ''' FinLength from KneeDepth, LowWaist from WaistCir, dart positions of 3. When a drop changes
-    ''' the waist length, udtShell.LowWaist is raised and the darts are recomputed. Every call with
-    ''' a drop adds to LowWaist again, so the result depends on how often this runs during one
-    ''' draft.
+    ''' the waist length, the darts are recomputed with udtShell.LowWaist raised for that
+    ''' recomputation only; the stored LowWaist is then put back.
     ''' </summary>
     Friend Sub GetSkirtSloperDimensions(ByRef CfWaistPt As Point2d, ByRef CbWaistPt As Point2d, ByRef FSideWaist As Point2d, ByRef BSideWaist As Point2d, ByRef FSideHip As Point2d, ByRef BSideHip As Point2d, ByRef FCwd As Double, ByRef BCwd As Double, ByRef FWaist As Double, ByRef BWaist As Double, ByRef FDart As Double, ByRef BDart As Double)
 
@@ -2771,8 +2770,10 @@ Module modSloperStyles
 
             ' The front and back quarter-waist changes, summed and doubled, give the full-waist
             ' change. Example: front +0.10 and back +0.05 add 0.30 to LowWaist.
+            Dim dStoredLowWaist As Double = udtShell.LowWaist
             udtShell.LowWaist = udtShell.LowWaist + (((FWaistLen) + (BWaistLen)) - ((FWaistLenBefore) + (BWaistLenBefore))) * 2
             Call CalcSloperSkirtDartUptake(FDart, BDart, SDart)
+            udtShell.LowWaist = dStoredLowWaist
 
         End If
 
