@@ -194,8 +194,9 @@ Module modSundressSheaths
             CalcNeckline()
             CalcNeckShoulderPoints()
             FArmDepth.X = -FChest
-            ' Depth is not recalculated in this routine. It holds whatever the module field last
-            ' received.
+            ' Depth is recalculated in this routine from Cb, as in the other routines, so it does
+            ' not depend on whatever the module field last received.
+            Depth = udtMeas.Cb * 0.44
             FArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
             ShoulderPt.X = gdpFShldPt.X
             ShoulderPt.Y = gdpFShldPt.Y
@@ -450,10 +451,9 @@ Module modSundressSheaths
         ' -dAngle.
         Select Case udtStyle.WaistFit
             Case 3
-                ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
+                ArmscyeMid.X = ArmscyeMid.X + udtSetting.YokeGathers
                 ArmscyeBack.X = ArmscyeBack.X + udtSetting.YokeGathers
                 BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
-                BArmDepth.Y = Depth
             Case Else
                 dAngle = INCHtoRAD(BSideWaist, BArmDepth, udtSetting.YokeGathers)
                 LegLength = LINELENGTH(ArmscyeMid, BSideWaist)
