@@ -116,9 +116,11 @@ Module modSwimwearNavigation
 		Select Case udtStyle.Styleline
 			Case 2
 				LeotardLegCutBtns(5).Enabled = False
-				udtStyle.LeotardLegStyle = 1
-				udtStyleText.LeotardLegStyle = "Hip Cut"
-				LeotardLegCutBtns(udtStyle.LeotardLegStyle).Checked = True
+				If udtStyle.LeotardLegStyle = 5 Then
+					udtStyle.LeotardLegStyle = 1
+					udtStyleText.LeotardLegStyle = "Hip Cut"
+					LeotardLegCutBtns(udtStyle.LeotardLegStyle).Checked = True
+				End If
 			Case Else
 				LeotardLegCutBtns(5).Enabled = True
 		End Select
