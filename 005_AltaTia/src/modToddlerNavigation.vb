@@ -613,7 +613,7 @@ Module modToddlerNavigation
     Friend Sub EnableToddlerPleatsByStyle()
         '   enable the controls that adjust the pleats
         Select Case udtStyleText.UStyle
-            Case "Shirt", "Tee Shirt", "Tank", "Raglan", "Tie Top", "Kimono", "Sweat Shirt", "Yoked Dress", "One Piece Dress", "Sundress", "Jumper", "Princess"
+            Case "Shirt", "Tee Shirt", "Tank", "Raglan", "Tie Top", "Kimono", "Sweatshirt", "Yoked Dress", "One Piece Dress", "Sundress", "Jumper", "Princess"
                 ' Closures 1 and 3 block the front pleat, and 4 and 6 block the back pleat. Any
                 ' closure not listed leaves both boxes in their previous enabled state.
                 Select Case udtStyle.UClosure
