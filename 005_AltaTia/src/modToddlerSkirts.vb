@@ -99,7 +99,7 @@ Module modToddlerSkirts
             FMidHip.X = FSideHip.X
             FMidHip.Y = FSideHip.Y + (1 / 4)
             gdpEmpireFRDart.X = RDart1.X
-            gdpEmpireFLDart.X = LDart1.X
+            gdpEmpireFLDart.X = RDart1.X
 
             ' Waist styles 3 and 10 draw a casing across the gored front. Every other style gets a
             ' plain waist line from CF to the panel seam.
@@ -247,13 +247,16 @@ Module modToddlerSkirts
         gActiveCAD.SetLayer(-1, 113)
         gActiveCAD.SetColor(-1, colLSBack)
 
-        ' In styles 3, 10 and 12, BSideHem keeps the point from CalcBackSkirtHemline instead of
-        ' being reset to Y 0 as on the front.
+        ' In styles 3, 10 and 12, BSideHem is reset to the waist X at Y 0 as on the front.
         Select Case udtStyle.LWaist
             Case 3, 10
+                BSideHem.X = BSideWaist.X
+                BSideHem.Y = 0.0
                 AddLineBP(BSideWaist, BSideHem)
             Case 12
                 AddLineBP(LDart1, BSideWaist)
+                BSideHem.X = BSideWaist.X
+                BSideHem.Y = 0.0
                 AddLineBP(BSideWaist, BSideHem)
             Case Else
                 AddLineBP(LDart1, BSideWaist)
