@@ -350,9 +350,6 @@ Module modToddlerStyles
 
         Call DrawToddlerSkirtFrontClosure(HemAllowance)
 
-        bReturnVal = gActiveCAD.Last(glEHandle0)
-        Call SetMirrorLineXData(glEHandle0)
-
         Call AddLineBP(CfWaistPt, FSideWaist)
         Call AddLineBP(FSideWaist, FSideHem)
 
@@ -547,10 +544,9 @@ Module modToddlerStyles
     End Sub
     Friend Sub ToddlerCircleSkirt()
         Dim cir As Double
-        ' This is an Integer, so each fractional length assigned below is rounded to a whole
-        ' number by the Double-to-Integer conversion, with ties going to the even number. The
-        ' handkerchief skirt keeps a Double.
-        Dim FinalFinLength As Integer
+        ' This is a Double, so each fractional length assigned below is kept as given, as in the
+        ' handkerchief skirt.
+        Dim FinalFinLength As Double
 
         gActiveCAD.SetLayer(-1, 108) : gActiveCAD.SetColor(-1, colLFront)
         Call GetExtensions(FExtension, BExtension)
