@@ -518,6 +518,7 @@ Module modToddlersBlouses
             ShoulderPt.Y = gdpFShldPt.Y
             If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = gdpFShldPt.Y + 0.25
             Locate(ShoulderPt, NeckPt, -udtSetting.ShoulderLength, ShoulderPt)
+            gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
 
             UArmMid.X = ShoulderPt.X + 0.125
             UArmMid.Y = ShoulderPt.Y - 0.75
@@ -1220,12 +1221,15 @@ Module modToddlersBlouses
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
 
+        GetEmpireFinLength(FrontFinLength, BackFinLength)
         DrawNecklineBack(BackFinLength, HemAllowance, 104, colUBack)
 
         gActiveCAD.SetLayer(-1, 104)
         gActiveCAD.SetColor(-1, colUBack)
 
+        GetDressWaistLength(FrontFinLength, BackFinLength)
         CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
+        GetEmpireFinLength(FrontFinLength, BackFinLength)
 
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
         BNeckPt.X = gdpBNeckPt.X
