@@ -739,6 +739,7 @@ Module modUnderSkirts
 
 		'mark hip depth
 		Call Locate(CbWaistPt, CbHem, udtSetting.HipDepth, dpP0)
+		RectangleMarking(dpP0)
 
 		AddLineBP(CfWaistPt, CfHem)
 		AddLineBP(CbWaistPt, CbHem)
