@@ -1827,6 +1827,12 @@ Module modWaistCasings
                     If udtStyleText.LStyle <> "Side Panel" Then
                         gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
                     End If
+                Case 3
+                    If udtStyleText.LStyle = "Side Panel" Then
+                        Call EmpireSidePanelBack(CbWaistPt, BSideWaist)
+                    Else
+                        Call EmpireBack(CbWaistPt)
+                    End If
             End Select
 
             If udtStyle.NumBTorsoDarts > 0 And
@@ -2062,6 +2068,9 @@ Module modWaistCasings
                 Call Locate(RDart1, CfWaistPt, dWaistHeight, RDartMidPt)
                 Call LinePt(RDart1, RDartMidPt, dWaistHeight, gdRAngle, RDartMidPt)
 
+                Call Locate(LDart1, CfWaistPt, dWaistHeight, LDartMidPt)
+                Call LinePt(LDart1, LDartMidPt, dWaistHeight, gdRAngle, LDartMidPt)
+
                 Select Case udtStyle.LWaist
                     Case 3
                         Call LocateMid(FSideWaist, SsTopPt, SsMidPt)
@@ -2286,6 +2295,9 @@ Module modWaistCasings
 
                 Call Locate(LDart1, CbWaistPt, dWaistHeight, LDartMidPt)
                 Call LinePt(LDart1, LDartMidPt, dWaistHeight, -gdRAngle, LDartMidPt)
+
+                Call Locate(RDart1, CbWaistPt, dWaistHeight, RDartMidPt)
+                Call LinePt(RDart1, RDartMidPt, dWaistHeight, -gdRAngle, RDartMidPt)
 
                 Select Case udtStyle.LWaist
                     Case 3
@@ -3069,8 +3081,6 @@ Module modWaistCasings
                     'No Waist
             End Select
 
-            ' On the detached back, SsTopPt moves for Side Placket only on the sloped path.
-            If udtStyleText.LStyle = "Side Placket" Then Call Locate(SsTopPt, CbTopPt, -SsSeamAllow, SsTopPt)
         Else
 
             SsTopPt.X = BSideWaist.X
@@ -3116,6 +3126,9 @@ Module modWaistCasings
                     'No Waist
             End Select
         End If
+
+        ' On the detached back, SsTopPt moves for Side Placket on both paths.
+        If udtStyleText.LStyle = "Side Placket" Then Call Locate(SsTopPt, CbTopPt, -SsSeamAllow, SsTopPt)
 
         Call AddLineBP(CbWaistPt, BSideWaist)
 
