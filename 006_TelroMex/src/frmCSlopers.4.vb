@@ -346,6 +346,7 @@ Partial Public Class frmCSlopers
 
                         cmbCrotchEase.Enabled = False
                         chkWildCut.Enabled = False
+                        optWaistFit1.Checked = True
                         optWaistFit1.Enabled = False
                         optWaistFit3.Enabled = False
                         ' A skirt's length comes from the finished length, so the inseam stays
