@@ -478,8 +478,8 @@ Partial Public Class frmCSlopers
                 ' drop, both in the combos and in the settings.
                 Case 3
                     udtSetting.SsDrop = cmbSsDrop.Text / udtGlobal.dUnits
-                    cmbCfDrop.Text = udtSetting.SsDrop
-                    cmbCbDrop.Text = udtSetting.SsDrop
+                    cmbCfDrop.Text = cmbSsDrop.Text
+                    cmbCbDrop.Text = cmbSsDrop.Text
                     udtSetting.CfDrop = udtSetting.SsDrop
                     udtSetting.CbDrop = udtSetting.SsDrop
                 Case Else
