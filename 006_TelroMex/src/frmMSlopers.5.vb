@@ -345,7 +345,7 @@ Partial Public Class frmMSlopers
                 ' For styles other than skirts, the Cb measurement is taken off before conversion,
                 ' and CInt rounds to a whole number. For example, text "60" with Cb 40 and dUnits
                 ' 1 stores 20. Skirt styles store the converted text as it is, also rounded.
-                udtSetting.FinLength = CInt((CInt(cmbLength.Text) - CInt(udtMeas.Cb)) / udtGlobal.dUnits)
+                udtSetting.FinLength = CInt((CDbl(cmbLength.Text) - CDbl(udtMeas.Cb)) / udtGlobal.dUnits)
         End Select
 
         UpdateStyle()
@@ -419,10 +419,12 @@ Partial Public Class frmMSlopers
 
             Case 3
                 udtSetting.SsDrop = CDbl(cmbSsDrop.Text) / udtGlobal.dUnits
-                ' This writes the converted, stored-unit value back as combo text. For example,
-                ' with dUnits 2, text "3" shows up as "1.5" in both drop combos.
-                cmbCfDrop.Text = CStr(udtSetting.SsDrop)
-                cmbCbDrop.Text = CStr(udtSetting.SsDrop)
+                ' This copies the side-seam combo text, in display units, into both drop combos
+                ' without running their handlers.
+                bIsLoading = True
+                cmbCfDrop.Text = cmbSsDrop.Text
+                cmbCbDrop.Text = cmbSsDrop.Text
+                bIsLoading = False
 
                 udtSetting.CfDrop = udtSetting.SsDrop
                 udtSetting.CbDrop = udtSetting.SsDrop
