@@ -266,7 +266,7 @@ Partial Public Class frmWSlopers
                     udtStyle.UClosure = 4
                     udtStyle.LClosure = 4
                     udtStyleText.UClosure = "Back Zipper"
-                    udtStyleText.LClosure = "BackZipper"
+                    udtStyleText.LClosure = "Back Zipper"
 
                     udtStyle.FDarts = 8
                     udtStyle.BDarts = 5
