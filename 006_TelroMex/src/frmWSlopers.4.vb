@@ -283,8 +283,10 @@ Partial Public Class frmWSlopers
     End Sub
 
     Private Sub cmbSideWaistPoint_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSideWaistPoint.SelectedIndexChanged
-        udtSetting.SideWaistPoint = CDbl(DirectCast(cmbSideWaistPoint, TextEdit).Text) / udtGlobal.dUnits
-        UpdateStyle()
+        If Not bIsLoading Then
+            udtSetting.SideWaistPoint = CDbl(DirectCast(cmbSideWaistPoint, TextEdit).Text) / udtGlobal.dUnits
+            UpdateStyle()
+        End If
     End Sub
 
     Private Sub cmbArmhole_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbArmhole.SelectedIndexChanged
@@ -404,7 +406,7 @@ Partial Public Class frmWSlopers
                 Case Else
                     ' Non-skirt lengths are shown as Cb plus the finished length, so Cb is taken
                     ' off before storing. With Cb 16 a choice of 25 stores 9 when dUnits is 1.
-                    udtSetting.FinLength = CInt((CInt(DirectCast(cmbLength, TextEdit).Text) - CInt(udtMeas.Cb)) / udtGlobal.dUnits)
+                    udtSetting.FinLength = CInt((CInt(DirectCast(cmbLength, TextEdit).Text) - CInt(udtMeas.Cb * udtGlobal.dUnits)) / udtGlobal.dUnits)
             End Select 'dress and skirt
             UpdateStyle()
         End If
