@@ -1477,6 +1477,8 @@ Module modCalcPantDarts
 
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, CrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
 
+        BDart = BDart / 2
+
         Dim CenterWaistPt As Point2d
         CenterWaistPt.X = CbWaistPt.X + (udtSetting.BDartPosition + BDart)
         CenterWaistPt.Y = CbWaistPt.Y
