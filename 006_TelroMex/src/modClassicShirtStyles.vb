@@ -228,7 +228,7 @@ Module modClassicShirtStyles
         ShoulderPt.Y = gdpBShldPt.Y
         DrawBackShoulderLine(dpP1, ShoulderPt)
 
-        DrawBackArmhole((NeckPt), (ShoulderPt), BArmDepth)
+        DrawBackArmhole((dpP1), (ShoulderPt), BArmDepth)
 
         'CHECK FOR DARTS IN WAIST
         If udtStyle.NumBTorsoDarts > 0 Then
