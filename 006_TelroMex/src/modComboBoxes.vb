@@ -374,8 +374,8 @@ Module modComboBoxes
                         cmbShoulderPoint.Properties.Items.Add(dblCountValue)
                         dblCountValue += 0.25
                     Loop
-                    ' The shoulder point text is taken from udtDefault, not udtSetting.
-                    cmbShoulderPoint.Text = udtDefault.ShoulderPoint.ToString
+                    ' The shoulder point text is taken from udtSetting.
+                    cmbShoulderPoint.Text = udtSetting.ShoulderPoint.ToString
                     'centimeters
                 Case 1
                     dblCountValue = -5
@@ -383,7 +383,7 @@ Module modComboBoxes
                         cmbShoulderPoint.Properties.Items.Add(dblCountValue)
                         dblCountValue += 0.625
                     Loop
-                    cmbShoulderPoint.Text = ((udtDefault.ShoulderPoint * udtGlobal.dUnits)).ToString
+                    cmbShoulderPoint.Text = ((udtSetting.ShoulderPoint * udtGlobal.dUnits)).ToString
             End Select
 
             'fill shoulder height adjustment combo box
@@ -396,8 +396,8 @@ Module modComboBoxes
                         cmbShoulderHeight.Properties.Items.Add(dblCountValue)
                         dblCountValue += 0.25
                     Loop
-                    ' The shoulder height text is taken from udtDefault, not udtSetting.
-                    cmbShoulderHeight.Text = udtDefault.ShoulderHeight.ToString
+                    ' The shoulder height text is taken from udtSetting.
+                    cmbShoulderHeight.Text = udtSetting.ShoulderHeight.ToString
                     'centimeters
                 Case 1
                     dblCountValue = -5
@@ -405,7 +405,7 @@ Module modComboBoxes
                         cmbShoulderHeight.Properties.Items.Add(dblCountValue)
                         dblCountValue += 0.625
                     Loop
-                    cmbShoulderHeight.Text = ((udtDefault.ShoulderHeight * udtGlobal.dUnits)).ToString
+                    cmbShoulderHeight.Text = ((udtSetting.ShoulderHeight * udtGlobal.dUnits)).ToString
             End Select
 
             'fill hip depth combo box
@@ -1615,9 +1615,7 @@ Module modComboBoxes
                     cmbCrotchWidth.Text = (Math.Round(udtSetting.CrotchWidth * udtGlobal.dUnits, 1)).ToString
             End Select
             'set wild cut checkbox for pants
-            If udtStyle.WildCut = True Then
-                chkWildCut.Checked = True
-            End If
+            chkWildCut.Checked = udtStyle.WildCut
             'fill Crotch Ease amount combo box
             cmbCrotchEase.Properties.Items.Clear()
 
