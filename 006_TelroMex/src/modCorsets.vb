@@ -134,7 +134,7 @@ Module modCorsets
             dpP0.X = -0.375
             dpP0.Y = FUDartPoint.Y
             dpP1.X = -0.375
-            dpP1.Y = FUDartPoint.Y - 1
+            dpP1.Y = FUDartPoint.Y - 0.5
             dAngle = CalcAngle(FUDartPoint, dpP0, dpP1)
 
             dpP0.X = ArmDepth.X + 0.25
