@@ -276,7 +276,7 @@ Module modDartCalculations
         dpDartPt.X = -udtSetting.DartPtHorz
         dpDartPt.Y = (udtMeas.Cf + 2.75) - udtSetting.DartPtVert
         If Cwd >= udtMeas.BustPoint Then
-            Cwd = dpDartPt.X - 0.125
+            Cwd = udtMeas.BustPoint - 0.125
         End If
 
         BWaistDart = GetBackDartWidth(BWaist, BHip)
@@ -1179,6 +1179,7 @@ Module modDartCalculations
         'This calculation should probably be moved to a system setup file
 
         HemAllowance = udtSetting.HemWidth
+        GetHemAllowance = HemAllowance
     End Function
 
     ''' <summary>
