@@ -555,7 +555,7 @@ Partial Module modDesignSettingsHTML
                 If udtStyle.WildCut = True Then
                     sBodyText = sBodyText & "<tr>" & vbNewLine
                     sBodyText = sBodyText & "<td>" & vbNewLine
-                    sBodyText = sBodyText & "<div class=" & """" & "textLabel" & """" & ">" & "Back Crotch:"
+                    sBodyText = sBodyText & "<div class=" & """" & "textLabel" & """" & ">" & "Back Crotch:" & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td>" & vbNewLine
                     sBodyText = sBodyText & "<div class=" & """" & "textData" & """" & ">" & "Wild Cut" & "</div>" & vbNewLine
@@ -776,7 +776,7 @@ Partial Module modDesignSettingsHTML
                 If udtStyle.WildCut = True Then
                     sBodyText = sBodyText & "<tr>" & vbNewLine
                     sBodyText = sBodyText & "<td>" & vbNewLine
-                    sBodyText = sBodyText & "<div class=" & """" & "textLabel" & """" & ">" & "Back Crotch:"
+                    sBodyText = sBodyText & "<div class=" & """" & "textLabel" & """" & ">" & "Back Crotch:" & "</div>" & vbNewLine
                     sBodyText = sBodyText & "</td>" & vbNewLine
                     sBodyText = sBodyText & "<td>" & vbNewLine
                     sBodyText = sBodyText & "<div class=" & """" & "textData" & """" & ">" & "Wild Cut" & "</div>" & vbNewLine
