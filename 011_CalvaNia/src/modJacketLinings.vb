@@ -1180,7 +1180,7 @@ Module modJacketLinings
                             dpP1.X = -udtMeas.BustPoint
                             dpP1.Y = FrontFinLength - udtSetting.FrontHemDepth
                             AddLineBP(dpP0, dpP1)
-                            AddLineBP(FSideWaist, dpP1)
+                            AddLineBP(FacingBotPt, dpP1)
                         Case Else
                             dpP0.X = 0
                             dpP0.Y = FrontFinLength
