@@ -327,7 +327,7 @@ Partial Public Class frmInfants
         Handles cmbLength.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         ' The bodice length is shown with the centre back length added.
-        udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+        udtSetting.FinLength = CInt(cmbLength.Text) / udtGlobal.dUnits - udtMeas.Cb
         EnableSettingsByStyle("ComboLength")
     End Sub
 
