@@ -122,4 +122,38 @@ Public Class ChildrenDraftTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>The infant Shrug back drops its neckline once by the back neck depth, from Cb.</summary>
+    <Fact>
+    Public Sub InfantShrugBackNeckDropsOnceByTheBackNeckDepth()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Infant")
+        oForms.frmWelcome.btnInfants.PerformClick()
+        modStructures.udtSetting.SeamAll = 0
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(oForms.frmInfants.optStyle19, New Object() {EventArgs.Empty})
+        Assert.Equal("Shrug", modStructures.udtStyleText.UStyle)
+        Dim dDepth As Double = modStructures.udtSetting.BNeckDepth
+        Assert.True(dDepth > 0)
+        ' The back's centre back line and neck arc meet at Cb less the depth, not less twice the depth.
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, x As Double, y As Double
+        Dim iOnce As Integer = 0, iTwice As Integer = 0
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetLayer(h) = 104 Then
+                For i As Integer = 0 To 1
+                    If cad.GetPoint(h, i, x, y) Then
+                        If Math.Abs(y - (modStructures.udtMeas.Cb - dDepth)) < 0.001 Then iOnce += 1
+                        If Math.Abs(y - (modStructures.udtMeas.Cb - 2 * dDepth)) < 0.001 Then iTwice += 1
+                    End If
+                Next
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(0, iTwice)
+        Assert.True(iOnce >= 2, iOnce.ToString)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmInfants.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
