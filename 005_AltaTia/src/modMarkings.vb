@@ -1682,6 +1682,8 @@ Module modMarkings
                 sSymbolName = gsDrawFrontCAD.GetSymbolName(lEntity)
             End If
 
+            bStatus = gsDrawFrontCAD.NextSelected(lEntity)
+
         Next i
 
         ' The caption changes only when the last kind read was a symbol (14). An empty selection
@@ -1716,6 +1718,8 @@ Module modMarkings
             If lEKind = 14 Then
                 sSymbolName = gsDrawBackCAD.GetSymbolName(lEntity)
             End If
+
+            bStatus = gsDrawBackCAD.NextSelected(lEntity)
 
         Next i
 
@@ -2749,7 +2753,7 @@ Module modMarkings
 
         Select Case udtStyle.HemlineTreatment
             Case 0
-                If udtSetting.SeamAll > 0 And udtStyle.HemShape = 1 Or udtStyle.HemShape = 4 Or udtStyle.HemShape = 6 Then
+                If udtSetting.SeamAll > 0 And (udtStyle.HemShape = 1 Or udtStyle.HemShape = 4 Or udtStyle.HemShape = 6) Then
                     dpP0.X = dpP3.X + udtSetting.SeamAll
                     dpP0.Y = dpP3.Y
                     dpP1.X = dpP0.X
