@@ -131,6 +131,11 @@ Module modJumpsuitNavigation
                         PantStyleBtns(2).Enabled = False
                         PantStyleBtns(3).Enabled = False
                         PantStyleBtns(4).Enabled = True
+                        If udtStyle.LStyle = 2 Or udtStyle.LStyle = 3 Then
+                            udtStyle.LStyle = 1
+                            udtStyleText.LStyle = "Classic"
+                            PantStyleBtns(udtStyle.LStyle).Checked = True
+                        End If
                         ' At length 0, FDarts 8, 9 or 12 also disable options 1 and 4 and force
                         ' Princess. BDarts 5 to 7 force Princess too but leave 1 and 4 enabled.
                         Select Case udtStyle.FDarts
