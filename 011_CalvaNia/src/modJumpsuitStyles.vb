@@ -9,8 +9,8 @@ Imports System.Windows
 Imports DevExpress.XtraNavBar.ViewInfo
 
 ''' <summary>
-''' Fields are shared by every routine here, so a value a routine does not set itself (Depth in the
-''' overalls and oversized styles, for one) keeps whatever an earlier routine left in it.
+''' Fields are shared by every routine here, so a value a routine does not set itself keeps
+''' whatever an earlier routine left in it.
 ''' </summary>
 Module modJumpsuitStyles
 
@@ -208,6 +208,7 @@ Module modJumpsuitStyles
             dpP1.X = -FHip
             dpP1.Y = -(udtSetting.HipDepth + 1)
             AddLineBP(dpP0, dpP1)
+            Depth = udtMeas.Cb / 2 - 0.625
             dpP0.X = -(4)
             dpP0.Y = Depth
 
@@ -325,6 +326,7 @@ Module modJumpsuitStyles
                 gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
             End If
             AddLineBP(ShoulderPt, FSideWaist)
+            Depth = udtMeas.Cb / 2 - 0.625
             dpP0.X = -5
             dpP0.Y = Depth + 4
             gsPieceName = "Front"
@@ -352,11 +354,10 @@ Module modJumpsuitStyles
         DrawNecklineBack(FinLength, 104, colUBack)
         gActiveCAD.SetLayer(-1, 104)
         gActiveCAD.SetColor(-1, colUBack)
-        ' Back width uses FHip, so both side seams sit the same distance from their centres.
-        ShoulderPt.X = -(gdBodyWidth - FHip)
+        ShoulderPt.X = -(gdBodyWidth - BHip)
         ShoulderPt.Y = gdpBNeckPt.Y
         AddLineBP(gdpBNeckPt, ShoulderPt)
-        BSideWaist.X = -(gdBodyWidth - FHip)
+        BSideWaist.X = -(gdBodyWidth - BHip)
         BSideWaist.Y = -udtSetting.HipDepth
         AddLineBP(BSideWaist, ShoulderPt)
         dpP0.X = -(gdBodyWidth - 3)
