@@ -396,6 +396,8 @@ Module modMeasuresDB
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            MeasConnection.Close()
         End Try
         ' Runs even when the delete failed, so the list always reflects the table.
         LoadMeasurementChartListBox()
