@@ -490,6 +490,8 @@ Module modMeasuresDB
         Catch ex As System.Exception
             Dim str As String = MethodInfo.GetCurrentMethod().Name
             GeneralError(str, ex)
+        Finally
+            ConADO.Close()
         End Try
 
         ' Refresh the listbox
