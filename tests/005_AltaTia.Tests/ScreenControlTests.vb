@@ -356,7 +356,8 @@ Public Class ScreenControlTests
     ''' the clicks (a check box ticked, an option clicked, the tab of the last control opened), the rule
     ''' has set the control it governs: a cuff opens the sleeve plackets, the Skirt tab offers the skirts
     ''' of the bodice length, a curved yoke clears the front styleline, trouser pleats keep two front
-    ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length.
+    ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length, a
+    ''' jumpsuit with no waistline puts a Gathered pant style back to Classic.
     ''' </summary>
     <Theory>
     <InlineData(2, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
@@ -364,6 +365,7 @@ Public Class ScreenControlTests
     <InlineData(2, "optFDarts1,chkFYoke,optYokeStyle2", "optFDarts0.Checked", True)>
     <InlineData(4, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
     <InlineData(5, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(5, "optBodLength3,optPStyle3,optBodLength0", "optPStyle1.Checked", True)>
     <InlineData(6, "optLDarts2", "optFWaistDarts0.Enabled", False)>
     <InlineData(14, "optClosure1", "cmbButton.Enabled", True)>
     <InlineData(14, "optCollar14", "cmbCollar.Enabled", True)>
