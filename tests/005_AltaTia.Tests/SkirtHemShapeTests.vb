@@ -22,4 +22,30 @@ Public Class SkirtHemShapeTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A back side vent with no seam allowance draws no hem seam lines, whatever its hem shape: shapes 4
+    ''' and 6 draw as many entities as the straight hem 1.
+    ''' </summary>
+    <Fact>
+    Public Sub BackSideVentWithoutSeamAllowanceDrawsNoHemSeams()
+        Dim waist, hip, hem As New modStructures.Point2d
+        waist.X = -8 : hip.X = -9 : hip.Y = -7 : hem.X = -9 : hem.Y = -20
+        Dim counts As New List(Of Integer)
+        For Each iShape As Integer In {1, 4, 6}
+            modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+            modStructures.udtSetting.SeamAll = 0
+            modStructures.udtSetting.HemWidth = 1
+            modStructures.udtSetting.KickPleatHeight = 3
+            modStructures.udtSetting.PleatWidth = 1
+            modStructures.udtSetting.TummyAdj = 0
+            modStructures.udtSetting.CbExtension = 0
+            modStructures.udtStyle.HemlineTreatment = 0
+            modStructures.udtStyleText.UStyle = "Sheath"
+            modStructures.udtStyle.HemShape = iShape
+            modMarkings.DrawBackSideVent(hem.Y, waist, hip, hem, 104, modLayerConstants.colUBack)
+            counts.Add(JobTests.EntityCount(modGlobals.gActiveCAD))
+        Next
+        Assert.Equal({counts(0), counts(0), counts(0)}, counts.ToArray)
+    End Sub
+
 End Class
