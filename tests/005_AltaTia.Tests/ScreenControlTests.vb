@@ -667,6 +667,33 @@ Public Class ScreenControlTests
     End Sub
 
     ''' <summary>
+    ''' Jumpsuits Coveralls: the centre back, as the centre front, stops at half the hip depth, where the
+    ''' crotch curve of the slacks starts (it ran on to the full hip depth, past the back crotch).
+    ''' </summary>
+    <Fact>
+    Public Sub CoverallsCentreBackStopsWhereTheCentreFrontDoes()
+        Dim frm = OpenScreen(5)
+        Click(Field(frm, "optStyle11"))
+        Assert.Equal("Coveralls", modStructures.udtStyleText.UStyle)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        ' The centre front is the line at x = 0; the centre back, the leftmost upright back line from
+        ' above the chest.
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim dCf As Double = 0, dCb As Double = 0, dCbX As Double = 0
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) AndAlso Math.Abs(x0 - x1) < 0.001 Then
+                If cad.GetLayer(h) = 100 AndAlso Math.Abs(x0) < 0.001 Then dCf = Math.Min(dCf, Math.Min(y0, y1))
+                If cad.GetLayer(h) = 104 AndAlso Math.Max(y0, y1) > 5 AndAlso x0 < dCbX Then dCbX = x0 : dCb = Math.Min(y0, y1)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(-modStructures.udtSetting.HipDepth / 2, dCf, 3)
+        Assert.Equal(dCf, dCb, 3)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
     ''' Dresses Drop Length and Skirts Yoked: each skirt back piece (112 to 114) lies clear of every front
     ''' piece (108 to 110). The backs moved by the bodice back's offset: 10 Gore's 114 lay on 110, 8 Gore
     ''' Flared's 113 over 109, Flared's and Draped's 112 over 108.
