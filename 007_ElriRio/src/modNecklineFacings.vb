@@ -263,7 +263,6 @@ Module modNecklineFacings
 				Call DrawCenterBackFacing(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension)
 			End If
 			Call DrawFacingFrontShoulderLine(CfNeckPt, CbNeckPt)
-			Call DrawUpperOutsideEdge(CfNeckPt, CbNeckPt)
 			Call DrawLowerOutsideEdge(CfNeckPt, CbNeckPt, FinLength - udtSetting.CfExtension, BackFinLength - udtSetting.CbExtension)
 			If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
 			If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
