@@ -1779,10 +1779,10 @@ Module modNecklineShapesFront
                 dpP0.Y = udtMeas.Cf + 0.5 + udtSetting.FNeckHeight
                 dpP1.X = 2.25 - udtSetting.FNeckWidth
                 dpP1.Y = udtMeas.Cf + 0.5 + udtSetting.FNeckHeight
-                Call AddArcBP(dpP0, dpP1, gdpFNeckPt)
+                Call AddArcBP(dpP0, dpP1, FNeckPt)
                 dpP0.X = 2 - udtSetting.FNeckWidth
                 dpP0.Y = udtMeas.Cf + 0.5 + udtSetting.FNeckHeight
-                dpP1.X = -0.25
+                dpP1.X = 0.25
                 dpP1.Y = CfNeckPt.Y
                 Call AddArcBP(dpP0, dpP1, CfNeckPt)
 
@@ -1849,37 +1849,37 @@ Module modNecklineShapesFront
                 SlopeDepth = gdpFNeckPt.Y - CfNeckPt.Y
                 SlopeWidth = System.Math.Abs(gdpFNeckPt.X)
 
-                dpP1.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP1.X = FNeckPt.X - udtSetting.FNeckWidth
                 dpP1.Y = gdpFNeckPt.Y - SlopeDepth * 0.3
                 Call AddLineBP(FNeckPt, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP0.X = FNeckPt.X - udtSetting.FNeckWidth
                 dpP0.Y = gdpFNeckPt.Y - SlopeDepth * 0.3
-                dpP1.X = gdpFNeckPt.X + SlopeWidth * 0.3
+                dpP1.X = FNeckPt.X - SlopeWidth * 0.3
                 dpP1.Y = gdpFNeckPt.Y - SlopeDepth * 0.3
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + SlopeWidth * 0.3
+                dpP0.X = FNeckPt.X - SlopeWidth * 0.3
                 dpP0.Y = gdpFNeckPt.Y - SlopeDepth * 0.3
-                dpP1.X = gdpFNeckPt.X + SlopeWidth * 0.3
+                dpP1.X = FNeckPt.X - SlopeWidth * 0.3
                 dpP1.Y = gdpFNeckPt.Y - SlopeDepth * 0.67
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + SlopeWidth * 0.3
+                dpP0.X = FNeckPt.X - SlopeWidth * 0.3
                 dpP0.Y = gdpFNeckPt.Y - SlopeDepth * 0.67
-                dpP1.X = gdpFNeckPt.X + SlopeWidth * 0.67
+                dpP1.X = FNeckPt.X - SlopeWidth * 0.67
                 dpP1.Y = gdpFNeckPt.Y - SlopeDepth * 0.67
                 Call AddLineBP(dpP0, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + SlopeWidth * 0.67
+                dpP0.X = FNeckPt.X - SlopeWidth * 0.67
                 dpP0.Y = gdpFNeckPt.Y - SlopeDepth * 0.67
-                dpP1.X = gdpFNeckPt.X + SlopeWidth * 0.67
+                dpP1.X = FNeckPt.X - SlopeWidth * 0.67
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1)
 
                 dpP0.X = 0
                 dpP0.Y = CfNeckPt.Y
-                dpP1.X = gdpFNeckPt.X + SlopeWidth * 0.67
+                dpP1.X = FNeckPt.X - SlopeWidth * 0.67
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1)
 
