@@ -2858,11 +2858,11 @@ Module modNecklineShapesFront
                 dpP0.Y = udtMeas.Cf + 0.5 + BustAdj * 2 + udtSetting.FNeckHeight
                 dpP1.X = 2.25 - udtSetting.FNeckWidth
                 dpP1.Y = udtMeas.Cf + 0.5 + BustAdj * 2 + udtSetting.FNeckHeight
-                Call AddArcBP(dpP0, dpP1, gdpFNeckPt)
+                Call AddArcBP(dpP0, dpP1, FCornerExtension)
 
                 dpP0.X = 2.0# - udtSetting.FNeckWidth
                 dpP0.Y = udtMeas.Cf + 0.5 + BustAdj * 2 + udtSetting.FNeckHeight
-                dpP1.X = -0.25
+                dpP1.X = 0.25
                 dpP1.Y = FCF1.Y
                 Call AddArcBP(dpP0, dpP1, FCF1)
 
