@@ -435,6 +435,9 @@ Module modNotchedCollars
 
         LinePt(FNeckPt, LapelPt, LegLength, dAngle, LapelPt)
 
+        'locate the point to add the shape
+        Call Locate(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
+
         ' The marking runs from the neck point straight to dpRollBot.
         Call DrawMarkings(FNeckPt, dpRollBot)
 
