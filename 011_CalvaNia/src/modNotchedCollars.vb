@@ -1527,6 +1527,9 @@ Module modNotchedCollars
 
         LinePt(FNeckPt, LapelPt, LegLength, dAngle, LapelPt)
 
+        'locate the point to add the shape
+        Call Locate(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
+
         ' The marking runs from the neck point straight to dpRollBot.
         Call DrawMarkings(FNeckPt, dpRollBot)
 
@@ -1672,6 +1675,9 @@ Module modNotchedCollars
         LegLength = LINELENGTH(FNeckPt, LapelPt)
 
         LinePt(FNeckPt, LapelPt, LegLength, dAngle, LapelPt)
+
+        'locate the point to add the shape
+        Call Locate(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
 
         Call DrawMarkings(FNeckPt, dpRollBot)
 
