@@ -1192,7 +1192,10 @@ Module modPantsNavigation
         ' Each call starts from the style's own waistline rules, so a restriction from a
         ' previously picked closure does not linger. The closure rules below only narrow that set
         ' further.
+        Dim bLoading As Boolean = gbLoadStyle
+        gbLoadStyle = True
         EnablePantWaistlinesByStyle()
+        gbLoadStyle = bLoading
 
         Select Case udtStyle.LClosure
             ' A front zipper excludes the waistband insert (7); a back zipper, below, excludes the
@@ -1417,7 +1420,15 @@ Module modPantsNavigation
     ''' </remarks>
     Friend Sub SetPantHemlinesByLegStyle()
         Try
-            EnableLengthOptions(True)
+            ' Styles whose length options EnableInitialPantStyleSettings narrows keep that state.
+            Select Case udtStyleText.LStyle
+                Case "Contoured", "Briefs", "Convertible",
+                                  "Tap Shorts", "Running Shorts",
+                                  "Boxers", "Bloomers",
+                                  "Tiered", "Puzzle", "Pegged"
+                Case Else
+                    EnableLengthOptions(True)
+            End Select
 
             ' Leg style codes 1, 2 and 4 are Slim Cut, Tapered and Straight; 3 and 5 are the codes
             ' that enable the flare box. Hemlines are offered only for 1, 2 and 4, and hem
@@ -2030,8 +2041,8 @@ Module modPantsNavigation
                 LClosureBtns(15).Enabled = False
                 Select Case udtStyle.LClosure
                     Case 0, 15
-                        udtStyle.LClosure = 0
-                        udtStyleText.LClosure = "No Closure"
+                        udtStyle.LClosure = 4
+                        udtStyleText.LClosure = "Back Zipper"
                         LClosureBtns(udtStyle.LClosure).Checked = True
                 End Select
                 cmbWaistEase.Enabled = True
@@ -2047,14 +2058,14 @@ Module modPantsNavigation
                 LClosureBtns(15).Enabled = False
                 Select Case udtStyle.LClosure
                     Case 0, 15
-                        udtStyle.LClosure = 0
-                        udtStyleText.LClosure = "No Closure"
+                        udtStyle.LClosure = 4
+                        udtStyleText.LClosure = "Back Zipper"
                         LClosureBtns(udtStyle.LClosure).Checked = True
                 End Select
                 Select Case udtStyle.LWaist
                     Case 1, 2, 5
                         udtStyle.LWaist = 3
-                        udtStyleText.LWaistline = "Casing"
+                        udtStyleText.LWaistline = "Full Elastic"
                         WaistBtns(udtStyle.LWaist).Checked = True
                 End Select
 
@@ -2066,7 +2077,7 @@ Module modPantsNavigation
                 Select Case udtStyle.LWaist
                     Case 1, 2, 5
                         udtStyle.LWaist = 3
-                        udtStyleText.LWaistline = "Casing"
+                        udtStyleText.LWaistline = "Full Elastic"
                         WaistBtns(udtStyle.LWaist).Checked = True
                 End Select
 
