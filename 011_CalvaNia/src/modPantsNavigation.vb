@@ -799,7 +799,10 @@ Module modPantsNavigation
     ''' and moves a clashing choice to 1.
     ''' </summary>
     Friend Sub SetPantClosureOptions()
+        Dim bLoading As Boolean = gbLoadStyle
+        gbLoadStyle = True
         Call EnablePantWaistlinesByStyle()
+        gbLoadStyle = bLoading
         Select Case udtStyle.LClosure
             Case 3 'Front Zipper
                 WaistBtns(7).Enabled = False
