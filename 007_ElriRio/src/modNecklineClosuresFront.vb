@@ -1282,8 +1282,7 @@ ExitLbl:
         Select Case udtStyle.UClosure
             Case 0, 6, 13
                 ' FNeckPt is passed as Nothing, which gives a zero-valued structure, and
-                ' SideDartAngle is passed as 0.0. The type 3 and 5 surplice paths draw the wrap
-                ' edge from that zero point.
+                ' SideDartAngle is passed as 0.0.
                 DrawFrontNoClosure(FExtension, CfNeckPt, Nothing, CfHem, HemAllowance, 0.0, iLayerNum, LayerColor)
 
             Case 3, 4
@@ -1293,7 +1292,7 @@ ExitLbl:
                 DrawFrontZipperClosure(FExtension, CfNeckPt, Nothing, CfHem, HemAllowance, 0.0, iLayerNum, LayerColor)
 
             Case 12
-                DrawSurpliceClosure(FExtension, Nothing, CfHem, HemAllowance, iLayerNum, LayerColor)
+                DrawSurpliceClosure(FExtension, gdpFNeckPt, CfHem, HemAllowance, iLayerNum, LayerColor)
 
             Case 5
                 DrawButtonPlacketClosure(FExtension, CfNeckPt, Nothing, CfHem, HemAllowance, iLayerNum, LayerColor)
