@@ -57,4 +57,30 @@ Public Class DraftNecklinesTests
         Assert.Equal(6.5, modGlobals.gdpCbWaistPt.Y, 6)
     End Sub
 
+    ''' <summary>
+    ''' The right front's extended armscye (19) and stepped (26) necklines lie on the right of centre
+    ''' front, as its neck point does (their corners were drawn on the left).
+    ''' </summary>
+    <Theory>
+    <InlineData(19)>
+    <InlineData(26)>
+    Public Sub RightFrontNecklineStaysRightOfCentreFront(iStyle As Integer)
+        SetUp()
+        modStructures.udtMeas.Cf = 14
+        modGlobals.gdpFNeckPt.X = -3 : modGlobals.gdpFNeckPt.Y = 16
+        modStructures.udtStyle.FNeckline = iStyle
+        modNecklineShapesFront.DrawRightFrontNeckline(-10)
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, x As Double, y As Double
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim i As Integer = 0
+            Do While cad.GetPoint(h, i, x, y)
+                Assert.True(x > -0.001, Outline(cad))
+                i += 1
+            Loop
+            bMore = cad.Next(h)
+        Loop
+    End Sub
+
 End Class
