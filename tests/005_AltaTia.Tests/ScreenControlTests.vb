@@ -1239,4 +1239,22 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Pants Culottes, Facing, then Side Zipper: the waistline stays Facing (the closure put it back
+    ''' to Waistband).
+    ''' </summary>
+    <Fact>
+    Public Sub ClosureKeepsThePickedWaistline()
+        Dim frm = OpenScreen(6)
+        For Each sName In {"optStyle24", "optWaist2", "optClosure5"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Assert.Equal(2, modStructures.udtStyle.LWaist)
+        Assert.Equal("Facing", modStructures.udtStyleText.LWaistline)
+        CloseAll(frm)
+    End Sub
+
 End Class
