@@ -1257,4 +1257,20 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Pants Convertible offers no length option (the hemline step turned the Capri and Pant lengths
+    ''' back on).
+    ''' </summary>
+    <Fact>
+    Public Sub ConvertibleOffersNoLengthOption()
+        Dim frm = OpenScreen(6)
+        Click(Field(frm, "optStyle7"))
+        Dim sb As New System.Text.StringBuilder
+        For i As Integer = 1 To 5
+            sb.Append(If(Field(frm, "optPantLength" & i).Enabled, "1", "0"))
+        Next
+        Assert.Equal("00000", sb.ToString)
+        CloseAll(frm)
+    End Sub
+
 End Class
