@@ -162,16 +162,16 @@ Partial Module modPatterns
                             Select Case udtStyle.HemlineSweep
                                 Case 2
                                     Select Case udtStyle.NumGores
-                                        Case 2
-                                            WaistLengthSkirtFlaredGoredFront()
                                         Case 1
+                                            WaistLengthSkirtFlaredGoredFront()
+                                        Case 2
                                             WaistLengthSkirtFlaredTenGoredFront()
                                     End Select
                                 Case Else
                                     Select Case udtStyle.NumGores
-                                        Case 2
-                                            WaistLengthSkirtPrincessFront()
                                         Case 1
+                                            WaistLengthSkirtPrincessFront()
+                                        Case 2
                                             WaistLengthSkirtTenGoredFront()
                                     End Select
                             End Select
