@@ -270,7 +270,7 @@ Module modPeplumStyles
                     Else
                         AddArcBP(BSideWaist, BSideHip1, BSideHem)
                     End If
-                ElseIf udtSetting.FinLength = CInt(udtSetting.HipDepth) Then
+                ElseIf udtSetting.FinLength <= udtSetting.HipDepth Then
                     AddArcBP(BSideWaist, BSideHip1, BSideHem)
                 Else
                     dpP0.X = BSideHip.X
@@ -608,7 +608,7 @@ Module modPeplumStyles
                             AddArcBP(FSideWaist, FSideHip1, FSideHem)
                         End If
                     End If
-                ElseIf udtSetting.FinLength = CInt(udtSetting.HipDepth) Then
+                ElseIf udtSetting.FinLength <= udtSetting.HipDepth Then
                     AddArcBP(FSideWaist, FSideHip1, FSideHem)
                 Else
                     dpP0.X = FSideHip.X
