@@ -621,9 +621,9 @@ Module modSheathHemlineShapes
         '----------------------------------------------------------------------------------------
         Dim FinAdjust As Double = 0
 
-        ' This fin already includes CbExtension, and the centre points below subtract CbExtension
-        ' again.
-        BackFinLength = -(udtSetting.FinLength + udtSetting.CbExtension)
+        ' As on the front, the extension is applied to the centre points only, not to the fin
+        ' length itself.
+        BackFinLength = -udtSetting.FinLength
         If udtStyle.WaistFit <> enumWaistFit.Contoured Then FinAdjust = 0.5
 
         '----- Draw Centre Back Hemline
@@ -703,7 +703,7 @@ Module modSheathHemlineShapes
         '----------------------------------------------------------------------------------------
         Dim FinAdjust As Double = 0
 
-        BackFinLength = -(udtSetting.FinLength + udtSetting.CbExtension)
+        BackFinLength = -udtSetting.FinLength
         If udtStyle.WaistFit <> enumWaistFit.Contoured Then FinAdjust = 0.5
 
         '----- Draw Centre Back Hemline
@@ -888,7 +888,7 @@ Module modSheathHemlineShapes
 
         ' This local shadows the module BackFinLength, so this routine leaves the module field
         ' unchanged.
-        Dim BackFinLength As Integer = -udtSetting.FinLength
+        Dim BackFinLength As Double = -udtSetting.FinLength
         HemAllowance = udtSetting.SeamAll
 
         '----- Calculate the point for the scarf hem
