@@ -197,13 +197,14 @@ Friend Module modPocketNavigation
                                 dCtr = dCtr + 0.5
                             Loop Until dCtr > 15
 
-                            '   Verify the Setting.BagDepth is within max range for pocket type
-                            '   If the max is exceeded, assign to an acceptable minimum
-                            If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+                            If gbLoadStyle = False Then
 
-                            ' The BagDepth correction just above runs whether or not a style is
-                            ' loading. In the iUnits 0 branch the same correction is skipped
-                            ' during a load.
+                                '   Verify the Setting.BagDepth is within max range for pocket type
+                                '   If the max is exceeded, assign to an acceptable minimum
+                                If udtSetting.BagDepth > 7 Then udtSetting.BagDepth = 4
+
+                            End If
+
                             cmbPktBag.Text = Math.Round(udtSetting.BagDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                     End Select
