@@ -1083,9 +1083,8 @@ Module modPeplumStyles
         CfWaistPt.Y = dRaiseWaist
         AddLineBP(CfWaistPt, FSideWaist)
         ' The side takes one of three shapes by length. A peplum ending at least 1 above hip depth
-        ' gets a line or a short arc toward the hip; one ending exactly at hip depth gets one arc;
-        ' a longer one gets an arc to the hip and then a straight line to the hem. A FinLength
-        ' between HipDepth − 1 and HipDepth falls to the last branch.
+        ' gets a line or a short arc toward the hip; one ending less than 1 above it, or at it,
+        ' gets one arc; a longer one gets an arc to the hip and then a straight line to the hem.
         If udtSetting.FinLength <= udtSetting.HipDepth - 1 Then
             If FSideWaist.X < FSideHem.X Then
                 AddLineBP(FSideWaist, FSideHip)
@@ -1094,7 +1093,7 @@ Module modPeplumStyles
             Else
                 AddArcBP(FSideWaist, FSideHip1, FSideHem)
             End If
-        ElseIf udtSetting.FinLength = udtSetting.HipDepth Then
+        ElseIf udtSetting.FinLength <= udtSetting.HipDepth Then
             AddArcBP(FSideWaist, FSideHip1, FSideHem)
         Else
             dpP0.X = FSideHip.X
@@ -1169,7 +1168,7 @@ Module modPeplumStyles
             Else
                 AddArcBP(BSideWaist, BSideHip1, BSideHem)
             End If
-        ElseIf udtSetting.FinLength = udtSetting.HipDepth Then
+        ElseIf udtSetting.FinLength <= udtSetting.HipDepth Then
             If BSideWaist.X = BSideHip.X Then
                 AddLineBP(BSideWaist, BSideHip)
             Else
@@ -1523,7 +1522,7 @@ Module modPeplumStyles
             Else
                 AddArcBP(FSideWaist, FSideHip1, FSideHem)
             End If
-        ElseIf udtSetting.FinLength = udtSetting.HipDepth Then
+        ElseIf udtSetting.FinLength <= udtSetting.HipDepth Then
             AddArcBP(FSideWaist, FSideHip1, FSideHem)
         Else
             dpP0.X = FSideHip.X
@@ -1828,10 +1827,10 @@ Module modPeplumStyles
         dpP1.Y = 0
         DrawDartLeg(dpP0, dpP1)
 
-        ' The first pleat centre sits at TotalWidth / nPleats, and each later one sits a further
-        ' TotalWidth / (nPleats + 1) along. With 21 and 3 pleats the centres are 7, 12.25 and
-        ' 17.5. When nPleats is 0 the loop does not run.
-        DivisionPt.X = TotalWidth / nPleats
+        ' The first pleat centre sits at TotalWidth / (nPleats + 1), and each later one sits a
+        ' further TotalWidth / (nPleats + 1) along. With 21 and 3 pleats the centres are 5.25,
+        ' 10.5 and 15.75. When nPleats is 0 the loop does not run.
+        DivisionPt.X = TotalWidth / (nPleats + 1)
         DivisionPt.Y = dDepth
         For i = 1 To nPleats
             dpP0.X = DivisionPt.X + dPleatOffset
