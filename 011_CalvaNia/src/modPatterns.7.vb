@@ -616,8 +616,8 @@ Partial Module modPatterns
 				Case "Overalls"
 					OverallsFront()
 					
-				' Coveralls and Straight Arm draw their own slacks here. The pant Select below has
-				' no case for these styles at ULength 0.
+				' Coveralls and Straight Arm draw their own slacks here, so they are left out of the
+				' pant Select below at every length.
 				Case "Coveralls"
 					CoverallFront()
 					CoverallSlacks()
@@ -745,113 +745,115 @@ Partial Module modPatterns
 			End Select
 			
 			'*** JUMPSUIT PANT STYLES
-			Select Case udtStyle.ULength
+			If udtStyleText.UStyle <> "Coveralls" And udtStyleText.UStyle <> "Straight Arm" Then
+				Select Case udtStyle.ULength
 					
-				Case 0
+					Case 0
 					
-					Select Case udtStyleText.UStyle
-						' This list of bodice styles is separate from the bodice Select above.
-						' Only styles named here get pants at ULength 0, so a new bodice style
-						' needs adding in both places.
-						Case "Classic", "Tee Shirt", "Sleeveless", "Princess", "Yoked", "Halter", "Sundress", "Raglan", "Dolman", "Kimono", "Jumper", "Tie Top", "Strapped", "Off Shoulder", "One Shoulder", "Asian"
-							Select Case udtStyleText.LStyle
-								Case "Classic"
-									'****** front *****
-									'* regular, armscye, or neckline princess seam connection on one pattern piece
-									Select Case udtStyle.FDarts
-										' FDarts 8, 9 and 12 are the princess fronts whose seam
-										' runs on into the pant as one piece. The back does the
-										' same for BDarts 5, 6 and 7.
-										Case 8, 9, 12
-											JumpsuitPrincessSeamPantFront()
-										Case Else
-											JumpsuitSlacks()
-									End Select
-									'****** back *****
-									'* create the new back
-									Select Case udtStyle.BDarts
-										Case 5, 6, 7
-											JumpsuitPrincessSeamPantBack()
-										Case Else
-											JumpsuitSlacksBack()
-									End Select
-								' At ULength 0 the Princess pant style picks its pieces exactly as
-								' Classic does. The two only differ at the waist lengths.
-								Case "Princess"
-									'****** front *****
-									'* regular, armscye, or neckline princess seam connection on one pattern piece
-									Select Case udtStyle.FDarts
-										Case 8, 9, 12
-											JumpsuitPrincessSeamPantFront()
-										Case Else
-											JumpsuitSlacks()
-									End Select
-									'****** back *****
-									'* create the new back
-									Select Case udtStyle.BDarts
-										Case 5, 6, 7
-											JumpsuitPrincessSeamPantBack()
-										Case Else
-											JumpsuitSlacksBack()
-									End Select
+						Select Case udtStyleText.UStyle
+							' This list of bodice styles is separate from the bodice Select above.
+							' Only styles named here get pants at ULength 0, so a new bodice style
+							' needs adding in both places.
+							Case "Classic", "Tee Shirt", "Sleeveless", "Princess", "Yoked", "Halter", "Sundress", "Raglan", "Dolman", "Kimono", "Jumper", "Tie Top", "Strapped", "Off Shoulder", "One Shoulder", "Asian"
+								Select Case udtStyleText.LStyle
+									Case "Classic"
+										'****** front *****
+										'* regular, armscye, or neckline princess seam connection on one pattern piece
+										Select Case udtStyle.FDarts
+											' FDarts 8, 9 and 12 are the princess fronts whose seam
+											' runs on into the pant as one piece. The back does the
+											' same for BDarts 5, 6 and 7.
+											Case 8, 9, 12
+												JumpsuitPrincessSeamPantFront()
+											Case Else
+												JumpsuitSlacks()
+										End Select
+										'****** back *****
+										'* create the new back
+										Select Case udtStyle.BDarts
+											Case 5, 6, 7
+												JumpsuitPrincessSeamPantBack()
+											Case Else
+												JumpsuitSlacksBack()
+										End Select
+									' At ULength 0 the Princess pant style picks its pieces exactly as
+									' Classic does. The two only differ at the waist lengths.
+									Case "Princess"
+										'****** front *****
+										'* regular, armscye, or neckline princess seam connection on one pattern piece
+										Select Case udtStyle.FDarts
+											Case 8, 9, 12
+												JumpsuitPrincessSeamPantFront()
+											Case Else
+												JumpsuitSlacks()
+										End Select
+										'****** back *****
+										'* create the new back
+										Select Case udtStyle.BDarts
+											Case 5, 6, 7
+												JumpsuitPrincessSeamPantBack()
+											Case Else
+												JumpsuitSlacksBack()
+										End Select
 									
-								Case "Culottes"
-									'****** front *****
-									''* create the new front
-									JumpsuitCulottesFront()
-									'****** back *****
-									'* create the new back
-									JumpsuitCulottesBack()
-							End Select
-					End Select
+									Case "Culottes"
+										'****** front *****
+										''* create the new front
+										JumpsuitCulottesFront()
+										'****** back *****
+										'* create the new back
+										JumpsuitCulottesBack()
+								End Select
+						End Select
 					
-				' Waist-length and peplum bodices join the pants at the waist, so they use the
-				' ForWaist pieces. An LStyle with no case here draws no pants.
-				Case 1, 2
-					Select Case udtStyleText.LStyle
-						Case "Classic"
-							'****** front *****
-							'* create the new front
-							JumpsuitSlacksForWaist()
-							'****** back *****
-							'* create the new back
-							JumpsuitSlacksBackForWaist()
-						Case "Princess"
-							'****** front *****
-							'* create the new front
-							JumpsuitPrincessSeamPantFrontForWaist()
-							'* create the new back
-							JumpsuitPrincessSeamPantBackForWaist()
-						Case "Culottes"
-							'****** front *****
-							'* create the new front
-							JumpsuitCulottesFrontForWaist()
-							'****** back *****
-							'* create the new back
-							JumpsuitCulottesBackForWaist()
-						Case Else
-					End Select
+					' Waist-length and peplum bodices join the pants at the waist, so they use the
+					' ForWaist pieces. An LStyle with no case here draws no pants.
+					Case 1, 2
+						Select Case udtStyleText.LStyle
+							Case "Classic"
+								'****** front *****
+								'* create the new front
+								JumpsuitSlacksForWaist()
+								'****** back *****
+								'* create the new back
+								JumpsuitSlacksBackForWaist()
+							Case "Princess"
+								'****** front *****
+								'* create the new front
+								JumpsuitPrincessSeamPantFrontForWaist()
+								'* create the new back
+								JumpsuitPrincessSeamPantBackForWaist()
+							Case "Culottes"
+								'****** front *****
+								'* create the new front
+								JumpsuitCulottesFrontForWaist()
+								'****** back *****
+								'* create the new back
+								JumpsuitCulottesBackForWaist()
+							Case Else
+						End Select
 					
-				' A tunic gets gathered pants only for LStyle "Gathered". Every other LStyle gets
-				' the empire slacks.
-				Case 3
-					Select Case udtStyleText.LStyle
-						Case "Gathered"
-							'****** front *****
-							'* create the new front
-							JumpsuitGatheredPantFront()
-							'****** back *****
-							'* create the new back
-							JumpsuitGatheredPantBack()
-						Case Else
-							'****** front *****
-							'* create the new front
-							EmpireJumpsuitSlacksFront()
-							'****** back *****
-							'* create the new back
-							EmpireJumpsuitSlacksBack()
-					End Select
-			End Select
+					' A tunic gets gathered pants only for LStyle "Gathered". Every other LStyle gets
+					' the empire slacks.
+					Case 3
+						Select Case udtStyleText.LStyle
+							Case "Gathered"
+								'****** front *****
+								'* create the new front
+								JumpsuitGatheredPantFront()
+								'****** back *****
+								'* create the new back
+								JumpsuitGatheredPantBack()
+							Case Else
+								'****** front *****
+								'* create the new front
+								EmpireJumpsuitSlacksFront()
+								'****** back *****
+								'* create the new back
+								EmpireJumpsuitSlacksBack()
+						End Select
+				End Select
+			End If
 			
 			'*Hemline for PANTS
 			Select Case udtStyleText.PantsHemline
