@@ -93,4 +93,38 @@ Public Class DressSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>A fitted waist-length Gored skirt without torso darts draws the 8 Gore pieces for 8 Gore (tag 1) and the more pieces of the 10 Gore for 10 Gore (tag 2).</summary>
+    <Fact>
+    Public Sub DartlessGoredSkirtDrawsTheGoreCountPicked()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        Dim frm = oForms.frmDresses
+        Dim nLayers As New List(Of Integer)
+        For Each sGores In {"optGores1", "optGores2"}
+            modStructures.udtStyle.NumFTorsoDarts = 0
+            For Each sName In {"optBodLength1", "optWaistFit1", "optDressSkirt5", "optHemSweep1", sGores}
+                Dim opt = CType(frm.GetType().GetField("_" & sName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DevExpress.XtraEditors.CheckEdit)
+                Dim page = opt.Parent
+                Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+                    page = page.Parent
+                Loop
+                CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+                GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+            Next
+            Assert.Equal("Gored", modStructures.udtStyleText.LStyle)
+            Dim layers As New HashSet(Of Integer)
+            Dim h As Long = -1
+            Dim bMore As Boolean = frm.CAD1.First(h)
+            Do While bMore
+                layers.Add(CInt(frm.CAD1.GetLayer(h)))
+                bMore = frm.CAD1.Next(h)
+            Loop
+            nLayers.Add(layers.Count)
+        Next
+        Assert.True(nLayers(0) < nLayers(1), "8 Gore " & nLayers(0) & " layers, 10 Gore " & nLayers(1))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
