@@ -156,4 +156,22 @@ Public Class ChildrenDraftTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>A yoked toddler skirt with the Handkerchief yoke, as with the Circle yoke, closes with a back zipper and greys out the closures.</summary>
+    <Fact>
+    Public Sub ToddlerHandkerchiefYokeTakesTheBackZipper()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Toddler")
+        oForms.frmWelcome.btnToddlers.PerformClick()
+        Dim frm = oForms.frmToddlers
+        For Each opt In {frm.optStyle12, frm.optSkirt3, frm.optSkirtYoke3}
+            GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+        Next
+        Assert.Equal("Handkerchief", modStructures.udtStyleText.LYoke)
+        Assert.Equal(4, modStructures.udtStyle.UClosure)
+        Assert.Equal("Back Zipper", modStructures.udtStyleText.LClosure)
+        Assert.False(modControlArrays.UClosureBtns(1).Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
