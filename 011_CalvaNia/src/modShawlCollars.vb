@@ -827,9 +827,9 @@ Module modShawlCollars
                 dRollAmount = 3.0
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1030,9 +1030,9 @@ Module modShawlCollars
                 End Select
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1273,9 +1273,9 @@ Module modShawlCollars
                 dRollAmount = 3.0
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1408,9 +1408,9 @@ Module modShawlCollars
                 dRollAmount = 3.0
         End Select
 
-        dpP1.X = FExtension
-        dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
-        DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
+        DrawMarkings(gdpFNeckPt, CfNeckPt)
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1736,9 +1736,8 @@ Module modShawlCollars
         Locate(dpP0, gdpFNeckPt, LegLength + gdBNeckLength + 0.125, P6)
 
         LegLength = gdBNeckLength + 0.125
-        ' dRollAmount is not set in this routine, so it holds the value left by the last routine
-        ' that set it.
-        dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
+        ' The roll is fixed at 0.5, as in BandNeckline.
+        dAngle = INCHtoRAD(gdpFNeckPt, P6, 0.5)
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)
         Locate(gdpFNeckPt, CbNeckPt, gdBNeckLength, CbNeckPt)
 
@@ -2257,14 +2256,18 @@ Module modShawlCollars
         Else : BustCupAdjustment(BustAdj)
         End If
 
-        ' Garment types 3 and 5 set the facing end only for ULength 1 and 4. Other lengths, and
+        ' Garment types 3 and 5 set the facing end only for ULength 0 to 4. Other lengths, and
         ' other garment types, keep FacingFinLength from before.
         Select Case giGarmentType
             Case 2, 4, 7
                 FacingFinLength = -udtSetting.FinLength
             Case 3, 5
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 3
+                        FacingFinLength = udtSetting.RaiseWaist
+                    Case 0
+                        FacingFinLength = -udtSetting.FinLength
+                    Case 1, 2
                         FacingFinLength = -udtSetting.Blousing
                     Case 4
                         FacingFinLength = -udtSetting.HipDepth
