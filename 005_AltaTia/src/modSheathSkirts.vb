@@ -2142,7 +2142,6 @@ Module modSheathSkirts
                 LinePt(midWaistPoint, dpP1, LegLength, dAngle, BSideHem)
 
                 AddLineBP(midWaistPoint, BSideHem)
-                AddLineBP(WaistRightDart, BLDartPoint)
 
                 If udtSetting.FlareDepth >= udtSetting.LBDartLength Then
                     midDartPoint.X = BLDartPoint.X
@@ -2573,7 +2572,7 @@ Module modSheathSkirts
 
             If FSideWaist.X > SideHip.X Then
                 AddLineBP(FSideWaist, SideHem)
-            ElseIf Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then
+            ElseIf Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then
                 AddLineBP(FSideWaist, SideHem)
             Else
                 AddArcBP(FSideWaist, _
@@ -2598,7 +2597,7 @@ Module modSheathSkirts
 
             If FSideWaist.X > SideHip.X Then
                 AddLineBP(FSideWaist, SideHem)
-            ElseIf Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then
+            ElseIf Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then
                 AddLineBP(FSideWaist, SideHem)
             Else
                 AddArcBP(FSideWaist, _
@@ -2618,7 +2617,7 @@ Module modSheathSkirts
 
             If FSideWaist.X > dpP1.X Then
                 AddLineBP(FSideWaist, SideHip)
-            ElseIf Math.Abs(dpP1.X - FSideWaist.X) > 0.1 Then
+            ElseIf Math.Abs(dpP1.X - FSideWaist.X) < 0.1 Then
                 AddLineBP(FSideWaist, SideHip)
             Else
                 AddArcBP(FSideWaist, _
