@@ -485,9 +485,6 @@ Partial Module modSheathSkirts
 
                 AddLineBP(MP, BSideHem)
 
-                'this line goes one way
-                AddLineBP(WaistRightDart, BLDartPoint)
-
                 If udtSetting.FlareDepth >= udtSetting.LBDartLength Then
                     BellOpenPoint.X = BLDartPoint.X
                     BellOpenPoint.Y = BLDartPoint.Y
