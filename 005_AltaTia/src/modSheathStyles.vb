@@ -313,9 +313,9 @@ Module modSheathStyles
                 Case 3
                     Call AddLineBP(RFSideWaist, LFHipEndPt)
             End Select
-            Call AddLineBP(LFHipEndPt, LFHipHemEndPt)
             bReturnval = gActiveCAD.Last(glEHandle0)
             Call SetDoNotCopyXData(glEHandle0)
+            Call AddLineBP(LFHipEndPt, LFHipHemEndPt)
 
             Call AddLineBP(RFHemEndPt, LFHipHemEndPt)
             Call AddLineBP(FLDartPoint, RFSideWaist)
@@ -567,6 +567,8 @@ Module modSheathStyles
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
             GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
             Depth = udtMeas.Cb * 0.44
+            FArmDepth.X = -FChest
+            FArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
             SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
             ' Draw the neckline and get the NeckPt and ShoulderPt 
@@ -603,15 +605,6 @@ Module modSheathStyles
 
             Dim LShoulderPt As Point2d
             Select Case giGarmentType
-                Case 3     'coat
-                    Select Case udtStyle.ULength
-                        Case 4
-                            Call DrawSheathFrontSkirt(FSideWaist, FHip)
-                        Case Else
-                            dpP0.X = 0.0#
-                            dpP0.Y = FSideWaist.Y
-                            Call AddLineBP(dpP0, FSideWaist)
-                    End Select
                 Case 5     'evening wrap
                     If udtStyle.ULength = 1 Then
                         dpP0.X = 0.0#
@@ -625,7 +618,7 @@ Module modSheathStyles
             ' right side points
             giFBodySide = 1
             Select Case udtStyle.FNeckline
-                Case 20
+                Case Else
                     LNeckPt.X = -NeckPt.X
                     LNeckPt.Y = NeckPt.Y
             End Select
