@@ -793,7 +793,7 @@ Module modSkirtLengths
         Dim WaistbandWidth As Double
         WaistbandWidth = 2.5
         Call Locate(BSideWaist, LeftBot, WaistbandWidth, P0)
-        dpP1.X = dpP0.X - WaistbandWidth
+        dpP1.X = P0.X - WaistbandWidth
         dpP1.Y = BSideWaist.Y
         dAngle = CalcAngle(BSideWaist, P0, dpP1)
         Call LinePt(BSideWaist, P0, WaistbandWidth, dAngle * 2, P1)
@@ -1493,7 +1493,7 @@ Module modSkirtLengths
         'WaistbanD
         WaistbandWidth = udtSetting.WaistbandWidth
         Call Locate(BSideWaist, LeftBot, WaistbandWidth, P0)
-        dpP1.X = dpP0.X - WaistbandWidth
+        dpP1.X = P0.X - WaistbandWidth
         dpP1.Y = BSideWaist.Y
         dAngle = CalcAngle(BSideWaist, P0, dpP1)
         Call LinePt(BSideWaist, P0, WaistbandWidth, dAngle * 2, P1)
