@@ -775,7 +775,7 @@ Module modSkirtsYoked
 		dpP0.x = FSideWaist.x + 2
 		dpP0.y = CfWaistPt.y - 4
 		gsPieceName = "Yoke Side Front"
-		DrawText(dpP0, COLUMN_YOKE_FRONT)
+		DrawText(dpP0, COLUMN_YOKE_SS_F)
 
 		dpP0.x = 0
 		dpP0.y = 5
@@ -880,7 +880,7 @@ Module modSkirtsYoked
 		dpP0.x = BSideHip.x - 2
 		dpP0.y = CbWaistPt.y - 2
 		gsPieceName = "Yoke Side Back"
-		DrawText(dpP0, COLUMN_YOKE_BACK)
+		DrawText(dpP0, COLUMN_YOKE_SS_B)
 
 		dpP0.x = -12
 		dpP0.y = 5
