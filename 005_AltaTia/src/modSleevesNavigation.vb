@@ -1632,6 +1632,7 @@ Module modSleevesNavigation
                             Dim dTmp As Double
                             dTmp = udtSetting.SleeveLength * udtGlobal.dUnits
                             dTmp = Math.Round(dTmp, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = dTmp.ToString
                             SleeveLengthBtns(eSleeveLengthType.VeryShort).Enabled = False
                             SleeveLengthBtns(eSleeveLengthType.Short).Enabled = False
                             SleeveLengthBtns(eSleeveLengthType.Elbow).Enabled = False
@@ -1668,6 +1669,7 @@ Module modSleevesNavigation
                             Dim dTmp As Double
                             dTmp = udtSetting.SleeveLength * udtGlobal.dUnits
                             dTmp = Math.Round(dTmp, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = dTmp.ToString
                             SleeveLengthBtns(eSleeveLengthType.VeryShort).Enabled = False
                             SleeveLengthBtns(eSleeveLengthType.Short).Enabled = False
                             SleeveLengthBtns(eSleeveLengthType.Elbow).Enabled = False
@@ -1695,6 +1697,7 @@ Module modSleevesNavigation
                             Dim dTmp As Double
                             dTmp = udtSetting.SleeveLength * udtGlobal.dUnits
                             dTmp = Math.Round(dTmp, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = dTmp.ToString
                             SleeveLengthBtns(eSleeveLengthType.VeryShort).Enabled = False
                             SleeveLengthBtns(eSleeveLengthType.Short).Enabled = False
                             SleeveLengthBtns(eSleeveLengthType.Elbow).Enabled = False
@@ -1750,6 +1753,7 @@ Module modSleevesNavigation
                     Dim dTmp As Double
                     dTmp = udtSetting.SleeveLength * udtGlobal.dUnits
                     dTmp = Math.Round(dTmp, udtGlobal.RoundUnits)
+                    cmbSleeveLength.Text = dTmp.ToString
                 ' Squared and Pointed hems take no cuff or placket. Both are set here on every
                 ' call, including during a style load, when EnableSleeveCuffs(False) skips its own
                 ' reset.
