@@ -379,7 +379,7 @@ Module modVests
 
     dpP1.X = BUDartPoint.X + BWDart : dpP1.Y = 0
     Call DrawDartLeg(BUDartPoint, dpP1)
-    dpP1.X = BUDartPoint.X : dpP1.Y = BackFinLength
+    dpP1.X = BUDartPoint.X : dpP1.Y = FinLength
     Call DrawDartLeg(BUDartPoint, dpP1)
     dpP1.X = BUDartPoint.X - BWDart : dpP1.Y = 0
     Call DrawDartLeg(BUDartPoint, dpP1)
