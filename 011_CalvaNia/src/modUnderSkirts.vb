@@ -803,6 +803,7 @@ Module modUnderSkirts
     DrawDirndlSkirtFrontCasing(CfWaistPt, CbWaistPt, FSideHip)
 
     Locate(CbWaistPt, CbHem, udtSetting.HipDepth, dpP0)
+    RectangleMarking(dpP0)
     AddLineBP(CfWaistPt, CfHem)
     AddLineBP(CbWaistPt, CbHem)
     AddLineBP(CfHem, CbHem)
