@@ -215,7 +215,7 @@ Partial Module modWaistlineFacings
 		
 		'Back of Dart
         GetLayer(iLayerNum, colLayerColor, 10)
-        CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
+        CalcTwoBackPantDartPoints(RDart1, LDart1, DartPt1, RDart2, LDart2, DartPt2)
 
         BSideWaist.X = BSideWaist.X - 0.5
         dpP0.X = CbWaistPt.X
