@@ -1343,8 +1343,6 @@ Module modSloperStyles
         ' BCwd is the back circumference waist dart 
 
         If udtShell.FinLength = 0 Then udtShell.FinLength = CInt(udtShell.KneeDepth)
-        ' udtShell.LowWaist persists between calls. Every call in which a waist drop changes the
-        ' waist length adds that change to it again.
         If udtShell.LowWaist = 0 Then udtShell.LowWaist = udtMeas.WaistCir
         Sideseam = udtShell.FinLength
         FWaist = (udtShell.LowWaist + udtShell.WaistEase) / 4
@@ -1433,16 +1431,6 @@ Module modSloperStyles
 
         FWaistLen = LINELENGTH(CfWaistPt, FSideWaist)
         BWaistLen = LINELENGTH(CbWaistPt, BSideWaist)
-
-        ' This is an exact Double comparison. It holds when no drop moved a point.
-        If FWaistLen = FWaistLenBefore And BWaistLen = BWaistLenBefore Then
-        Else
-
-            ' Front plus back is half the body, so the change is doubled. Example: 14 becomes
-            ' 13.85, so -0.3 is added.
-            udtShell.LowWaist += ((FWaistLen + BWaistLen) - (FWaistLenBefore + BWaistLenBefore)) * 2
-
-        End If
 
     End Sub
 
