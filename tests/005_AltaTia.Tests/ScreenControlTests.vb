@@ -1306,4 +1306,16 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' Toddlers Sweatshirt: its box pleat boxes stay open, as on the Tee Shirt (the name was spelled
+    ''' "Sweat Shirt", so both boxes were closed and cleared).
+    ''' </summary>
+    <Fact>
+    Public Sub ToddlerSweatshirtKeepsItsBoxPleats()
+        Dim frm = OpenScreen(14)
+        Click(Field(frm, "optStyle22"))
+        Assert.Equal("Sweatshirt", modStructures.udtStyleText.UStyle)
+        Assert.True(Field(frm, "chkCfBoxPleat").Enabled Or Field(frm, "chkCbBoxPleat").Enabled)
+        CloseAll(frm)
+    End Sub
+
 End Class
