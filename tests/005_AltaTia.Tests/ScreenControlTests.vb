@@ -1318,4 +1318,20 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Swimwear, High Cut leg, then the Princess styleline: the leg stays High Cut (any leg was put
+    ''' back to Hip Cut, though only Little Boy is not offered with it).
+    ''' </summary>
+    <Fact>
+    Public Sub SwimwearPrincessKeepsTheChosenLegCut()
+        JobTests.OpenChart("Cameo_Sample_Client_Child").frmWelcome.btnSwimwear.PerformClick()
+        Dim frm = Global.AltaTia.My.MyProject.Forms.frmSwimwear
+        Click(frm.optLegCut3)
+        Click(frm.optStyleline2)
+        Assert.Equal(2, modStructures.udtStyle.Styleline)
+        Assert.Equal(3, modStructures.udtStyle.LeotardLegStyle)
+        Assert.True(frm.optLegCut3.Checked)
+        CloseAll(frm)
+    End Sub
+
 End Class
