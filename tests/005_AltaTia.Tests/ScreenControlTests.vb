@@ -1334,4 +1334,24 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' Skirts with the overlay and a centre front drop: drafting again leaves the stored low waist
+    ''' as it was (each draft added the drop's waist change to it, so the waist grew every time).
+    ''' </summary>
+    <Fact>
+    Public Sub SkirtOverlayLeavesTheLowWaistAsStored()
+        Dim frm = OpenScreen(8)
+        Dim bShown As Boolean = modStructures.udtGlobal.ShowSloper
+        If Not bShown Then modMenuItems.GarmentToolbars("tbSloper")
+        modDefaultsStructures.udtShell.CfDrop = 0.5
+        Click(Field(frm, "optStyle1"))
+        Dim dLowWaist As Double = modDefaultsStructures.udtShell.LowWaist
+        Click(Field(frm, "optStyle1"))
+        Dim dAfter As Double = modDefaultsStructures.udtShell.LowWaist
+        modDefaultsStructures.udtShell.CfDrop = 0
+        If Not bShown Then modMenuItems.GarmentToolbars("tbSloper")
+        Assert.Equal(dLowWaist, dAfter)
+        CloseAll(frm)
+    End Sub
+
 End Class
