@@ -289,6 +289,7 @@ Module modArmholeCalculations
                     P2.Y = P2.Y - 0.05
                     'Draw half arc
                     AddArcBP(P0, P2, ArmscyeTop)
+                    gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
 
                 Else
                     Select Case True
@@ -386,8 +387,8 @@ Module modArmholeCalculations
             ' gdCapIncrement at 0.02 a deep scoop gets 0.5 - 0.02 - 0.02 = 0.46.
             dCapFactor -= gdCapIncrement
             ' The longer of the front and back lengths sets the cap height. If the two are equal
-            ' neither line runs and the height stays 0.
-            If dHalfBShLth > dShCir Then dScyeHalfShCir = (dHalfBShLth * dCapFactor) + (udtSetting.SleeveCapHeight)
+            ' the back length is used.
+            If dHalfBShLth >= dShCir Then dScyeHalfShCir = (dHalfBShLth * dCapFactor) + (udtSetting.SleeveCapHeight)
             If dShCir > dHalfBShLth Then dScyeHalfShCir = (dShCir * dCapFactor) + (udtSetting.SleeveCapHeight)
 
             ' compute twice half length
@@ -423,7 +424,7 @@ Module modArmholeCalculations
             GeneralError(currentMethod, ex)
         End Try
     End Sub
-    Friend Sub GetFrontLowerArmholePoint(ByVal ArmscyeTop As Point2d, ByVal FArmDepth As Point2d, ByRef LArmMid As Point2d)
+    Friend Sub GetFrontLowerArmholePoint(ByVal ArmscyeTop As Point2d, ByRef FArmDepth As Point2d, ByRef LArmMid As Point2d)
 
         ' With a tummy adjustment, the arm depth is turned about ArmscyeTop by an angle taken from
         ' TummyAdj. LegLength keeps its distance from ArmscyeTop.
