@@ -342,10 +342,10 @@ Partial Public Class frmMSlopers
             Case "Skirt", "Knit Skirt"
                 udtSetting.FinLength = CInt(CDbl(cmbLength.Text) / udtGlobal.dUnits)
             Case Else
-                ' For styles other than skirts, the Cb measurement is taken off before conversion,
+                ' For styles other than skirts, Cb in display units is taken off before conversion,
                 ' and CInt rounds to a whole number. For example, text "60" with Cb 40 and dUnits
                 ' 1 stores 20. Skirt styles store the converted text as it is, also rounded.
-                udtSetting.FinLength = CInt((CDbl(cmbLength.Text) - CDbl(udtMeas.Cb)) / udtGlobal.dUnits)
+                udtSetting.FinLength = CInt((CDbl(cmbLength.Text) - CDbl(udtMeas.Cb * udtGlobal.dUnits)) / udtGlobal.dUnits)
         End Select
 
         UpdateStyle()
