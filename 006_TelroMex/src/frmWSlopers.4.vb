@@ -463,8 +463,8 @@ Partial Public Class frmWSlopers
                     ' back drop, both shown and stored, so the three stay equal.
                     Case 3
                         udtSetting.SsDrop = CDbl(DirectCast(cmbSsDrop, TextEdit).Text) / udtGlobal.dUnits
-                        cmbCfDrop.Text = udtSetting.SsDrop
-                        cmbCbDrop.Text = udtSetting.SsDrop
+                        cmbCfDrop.Text = DirectCast(cmbSsDrop, TextEdit).Text
+                        cmbCbDrop.Text = DirectCast(cmbSsDrop, TextEdit).Text
                         ' The stored drops are assigned after the combo text is set, so these
                         ' values are what remain whatever that text change raises.
                         udtSetting.CfDrop = udtSetting.SsDrop
