@@ -43,7 +43,7 @@ Partial Public Class frmCSlopers
                                 cmbLength.Properties.Items.Add(i)
                             Next
                             ' The combo shows the total length Cb + FinLength.
-                            ' cmbLength_SelectedIndexChanged subtracts CInt(Cb) again for
+                            ' cmbLength_SelectedIndexChanged subtracts Cb again for
                             ' non-skirt styles.
                             cmbLength.Text = CInt(udtMeas.Cb + udtSetting.FinLength)
 
@@ -409,9 +409,9 @@ Partial Public Class frmCSlopers
                     udtSetting.FinLength = cmbLength.Text / udtGlobal.dUnits
                 Case Else
                     ' Other styles store the length below udtMeas.Cb, the reverse of the Cb +
-                    ' FinLength shown in ChangeFinishedSheathLength. With Cb 16.4 the subtraction
-                    ' uses CInt(Cb) = 16, so choosing 38 stores FinLength 22.
-                    udtSetting.FinLength = (cmbLength.Text / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+                    ' FinLength shown in ChangeFinishedSheathLength. With Cb 16.6, choosing 38
+                    ' gives 21.4, stored in the whole-number FinLength as 21.
+                    udtSetting.FinLength = (cmbLength.Text / udtGlobal.dUnits) - udtMeas.Cb
 
             End Select
             UpdateStyle()

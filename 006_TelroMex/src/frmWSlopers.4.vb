@@ -406,7 +406,7 @@ Partial Public Class frmWSlopers
                 Case Else
                     ' Non-skirt lengths are shown as Cb plus the finished length, so Cb is taken
                     ' off before storing. With Cb 16 a choice of 25 stores 9 when dUnits is 1.
-                    udtSetting.FinLength = CInt((CInt(DirectCast(cmbLength, TextEdit).Text) - CInt(udtMeas.Cb * udtGlobal.dUnits)) / udtGlobal.dUnits)
+                    udtSetting.FinLength = CInt((CDbl(DirectCast(cmbLength, TextEdit).Text) - CDbl(udtMeas.Cb * udtGlobal.dUnits)) / udtGlobal.dUnits)
             End Select 'dress and skirt
             UpdateStyle()
         End If
