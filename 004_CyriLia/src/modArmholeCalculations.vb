@@ -213,13 +213,12 @@ Module modArmholeCalculations
                 Case ArmholeTypes.Straight, ArmholeTypes.Curved, ArmholeTypes.Deep
                     Select Case udtStyle.FNeckline
                         Case FrontNecklineTypes.Turtleneck
-                            ' The turtleneck draws a straight line to gdpFArmscyeInt, but
-                            ' gdFArmTop below is still measured along the shoulder arc.
                             AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                            gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
                         Case Else
                             AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                     End Select
-                    gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                 Case ArmholeTypes.Racer ' racing/tank top strap style
                     Select Case udtStyle.FNeckline
                         Case FrontNecklineTypes.Turtleneck
@@ -273,7 +272,7 @@ Module modArmholeCalculations
         Select Case udtStyle.BNeckline
             Case BackNecklineTypes.Turtleneck
                 AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
             Case Else
                 If udtStyle.SleeveStyle = SleeveStyle.Cap Then
                     'Draw the Cap mitered
@@ -380,8 +379,8 @@ Module modArmholeCalculations
             ' gdCapIncrement is taken off twice. Each call raises it by 0.01, so the next call's
             ' ratio is 0.02 lower: a shorter cap and a wider sleeve.
             ArmDepthRatio = ArmDepthRatio - gdCapIncrement
-            ' The height uses the longer length. If the two lengths are equal, ArmholeHt stays 0.
-            If Arm1 > Arm2 Then
+            ' The height uses the longer length. If the two lengths are equal, Arm1 is used.
+            If Arm1 >= Arm2 Then
                 ArmholeHt = Arm1 * ArmDepthRatio + udtSetting.SleeveCapHeight
             End If
             If Arm2 > Arm1 Then
