@@ -274,6 +274,7 @@ Module modArmholeCalculations
             Locate(P0, ArmscyeTop, 0.25, P2)
             P2.Y = P2.Y - 0.05
             AddArcBP(P0, P2, ArmscyeTop)
+            gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
             Exit Sub
         End If
 
