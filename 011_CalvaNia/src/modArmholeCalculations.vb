@@ -221,6 +221,7 @@ Module modArmholeCalculations
             Locate(P0, ArmscyeTop, 0.25, P2)
             P2.Y = P2.Y - 0.05
             AddArcBP(P0, P2, ArmscyeTop)
+            gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
             Exit Sub
         End If
         Select Case udtStyle.ArmholeType
@@ -312,9 +313,8 @@ Module modArmholeCalculations
             ' per call. For Tailored, the first call gives 0.5; once gdCapIncrement is 0.01, the
             ' next call gives 0.48. Each repeat call lowers the cap height.
             dCapIncr = dCapIncr - gdCapIncrement
-            ' When the two lengths are exactly equal, neither branch runs, so dHeightOfCap stays 0
-            ' and each straight length equals its arm length.
-            If dTempBArmLength > dTempFArmLength Then 'get the largest armlength
+            ' When the two lengths are exactly equal, the back length is used.
+            If dTempBArmLength >= dTempFArmLength Then 'get the largest armlength
                 dHeightOfCap = dTempBArmLength * dCapIncr + udtSetting.SleeveCapHeight
             End If
             If dTempFArmLength > dTempBArmLength Then
