@@ -111,4 +111,24 @@ Public Class SloperTests
         End Try
     End Sub
 
+    ''' <summary>In centimetres, a Sheath length picked from the list is drafted that long: Cb plus the stored finished length is the pick in inches, to the nearest inch.</summary>
+    <Fact>
+    Public Sub WomenMetricLengthDraftsThePickedLength()
+        StartTests.StartUp(0, 1)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            Dim f As frmWSlopers = Forms.frmWSlopers
+            Assert.Equal("cm", modStructures.udtGlobal.sUnitsAbr)
+            f.cmbLength.SelectedIndex = 0
+            Dim dPicked As Double = CDbl(f.cmbLength.Text) / 2.54
+            Assert.InRange(modStructures.udtMeas.Cb + modStructures.udtSetting.FinLength, dPicked - 0.5, dPicked + 0.5)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -6,8 +6,8 @@ Imports TelroMex
 ''' </summary>
 Public Class StartTests
 
-    ''' <summary>Starts on a fresh program folder whose settings hold the given body type.</summary>
-    Friend Shared Sub StartUp(Optional ByVal iBodyType As Integer = 0)
+    ''' <summary>Starts on a fresh program folder whose settings hold the given body type and units.</summary>
+    Friend Shared Sub StartUp(Optional ByVal iBodyType As Integer = 0, Optional ByVal iUnits As Integer = 0)
         ' the chart, style and settings a new process starts without (the tests share one process)
         modStructures.udtMeas = Nothing : modStructures.udtStyle = Nothing : modStructures.udtSetting = Nothing : modStructures.udtStyleText = Nothing : modStructures.Calc = Nothing : modDefaultsStructures.udtDefault = Nothing : modGlobals.gbReleaseMode = False : modGlobals.gdFCrotch = 0 : modGlobals.gdBCrotch = 0
         modGlobals.gsSystemPath = FreshProgramFolder()
@@ -15,8 +15,9 @@ Public Class StartTests
         modGlobals.gsHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoHelp.htm"
         Using cn As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" & modGlobals.gsSystemPath & "\Databases\CameoStyles.sdf")
             cn.Open()
-            Dim cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Settings SET BodyType = @BodyType", cn)
+            Dim cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Settings SET BodyType = @BodyType, Units = @Units", cn)
             cmd.Parameters.AddWithValue("@BodyType", iBodyType)
+            cmd.Parameters.AddWithValue("@Units", iUnits)
             cmd.ExecuteNonQuery()
         End Using
         GetType(Global.TelroMex.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
