@@ -131,4 +131,28 @@ Public Class SloperTests
         End Try
     End Sub
 
+    ''' <summary>After Unfitted on the children's Top, the Skirt shows Fitted checked, as its stored waist fit says.</summary>
+    <Fact>
+    Public Sub ChildrenSkirtAfterUnfittedTopShowsFitted()
+        StartTests.StartUp(2)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnCFitGarments.PerformClick()
+            Dim c As frmCSlopers = Forms.frmCSlopers
+            c.optWaistFit3.Checked = True
+            Raise(c, "optWaistFit", c.optWaistFit3, EventArgs.Empty)
+            Assert.Equal(3, modStructures.udtStyle.WaistFit)
+            Raise(c, "optStyleBtns", c.optStyle3, EventArgs.Empty)
+            Assert.Equal("Skirt", modStructures.udtStyleText.UStyle)
+            Assert.Equal(1, modStructures.udtStyle.WaistFit)
+            Assert.True(c.optWaistFit1.Checked)
+            Assert.False(c.optWaistFit3.Checked)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class
