@@ -1139,9 +1139,11 @@ Module modBraStyles
             dpP0.X = FUDartPoint.X - 2
             dpP0.Y = FUDartPoint.Y - 2.25
             gsPieceName = "Lower Mastectomy Pocket"
+            AddTextBP(dpP0, gsPieceName)
             dpP0.X = FUDartPoint.X - 2
             dpP0.Y = FUDartPoint.Y - 2.375
             gsPieceName = "Cut Four"
+            AddTextBP(dpP0, gsPieceName)
 
         End If
 
@@ -1269,6 +1271,7 @@ Module modBraStyles
 
                 LegLength = LENGTHOFARC(CfTop, Int2, FSSTop)
                 LocatePtArc(FSSTop, Int2, CfTop, LegLength / 3, LtDiagTop)
+                Locate(Int2, FSSTop, 0.25, TopCurvePt)
                 AddArcBP(CfTop, Int2, LtDiagTop)
                 gdNecklineElastic = LENGTHOFARC(CfTop, Int2, LtDiagTop)
         End Select
@@ -1648,7 +1651,7 @@ Module modBraStyles
                 AddLineBP(FSSTop, UFSSMid)
                 dpP0.X = BDartPoint.X
                 dpP0.Y = BDartPoint.Y + udtSetting.StrapWidth
-                Locate(SSTop, dpP0, 0.25, P0)
+                Locate(FSSTop, dpP0, 0.25, P0)
                 P0.Y = P0.Y - 0.1
                 AddArcBP(dpP0, P0, FSSTop)
                 gdBRTopBand = LENGTHOFARC(dpP0, P0, FSSTop)
@@ -1859,7 +1862,7 @@ Module modBraStyles
             CurveLength4 = CurveLength1 + CurveLength2 + CurveLength3 + udtSetting.BraCfHeight
 
             ' Unlike the base draft, only a drafted curve at least 0.25 too long is corrected,
-            ' spread over six instead of four. A short curve leaves the points unchanged.
+            ' spread over six instead of four. A short curve leaves the side-seam mids at FSSMid.
             If CurveLength4 - udtMeas.BustCurve < 0.25 Then
                 UFSSMid.X = FSSMid.X
                 UFSSMid.Y = FSSMid.Y
@@ -2005,6 +2008,7 @@ Module modBraStyles
     Friend Sub CalcBraWaistDartAngle(ByRef WaistLeft As Point2d, ByRef WaistRight As Point2d, ByRef WaistDartAngle As Double)
 
         Dim Waist As Double
+        Dim SideWaist As Point2d
         ' The smaller of under-bust and waist is used. If it is not below the bra bust, the code
         ' forces it to BraBustCir - 6 so the front and back waist quarters stay under the bust.
         If udtMeas.UnderBust < udtMeas.WaistCir Then
@@ -2079,8 +2083,7 @@ Module modBraStyles
 
         ' *** Calculate Waist Dart Angle.
         Dim WaistDartAngle As Double
-        ' When the caller passes the module field SideWaist, CalcBraWaistDartAngle writes that
-        ' same storage through its own assignments to SideWaist. It also overwrites the module
+        ' CalcBraWaistDartAngle keeps its side waist in a local. It overwrites the module
         ' fields nBodyWidth, BChest, FChest, BWaist, FWaist, Cwd and BWaistDart that were set
         ' above.
         CalcBraWaistDartAngle(WaistLeft, WaistRight, WaistDartAngle)
