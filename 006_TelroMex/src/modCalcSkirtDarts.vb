@@ -857,7 +857,9 @@ Module modCalcSkirtDarts
         If udtStyle.NumFWaistDarts > 0 Then
             FDart = Math.Round((RSWC * RFDartPercent) / udtStyle.NumFWaistDarts, 3)
         End If
-        BDart = Math.Round((RSWC * RBDartPercent) / udtStyle.NumBWaistDarts, 3)
+        If udtStyle.NumBWaistDarts > 0 Then
+            BDart = Math.Round((RSWC * RBDartPercent) / udtStyle.NumBWaistDarts, 3)
+        End If
         SDart = Math.Round((RSWC * RSDartPercent) / 2.0, 3)
 
     End Sub
