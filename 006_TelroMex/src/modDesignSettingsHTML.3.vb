@@ -18,7 +18,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
         ' The divider image sits in a cell spanning both columns, so it runs across the label and
         ' value columns. Its src is read from sBorderImage, set on the line above.
-        sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+        sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -118,7 +118,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
@@ -176,7 +176,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
 
                 sBodyText += "<tr>" & vbCrLf
-                sBodyText += "<tr>" & vbCrLf
                 ' A single non-breaking-space cell gives a blank row between groups of settings.
                 ' The Shirt branch places one after the armhole rows, the shoulder rows, Tummy
                 ' Adjustment, the dart lengths and the dart positions.
@@ -215,7 +214,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
 
                 sBodyText += "<tr>" & vbCrLf
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
                 sBodyText += "</td>" & vbCrLf
@@ -231,7 +229,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
@@ -286,7 +283,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
 
                 sBodyText += "<tr>" & vbCrLf
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
                 sBodyText += "</td>" & vbCrLf
@@ -322,7 +318,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
@@ -400,7 +395,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
@@ -442,7 +437,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
 
                 sBodyText += "<tr>" & vbCrLf
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
                 sBodyText += "</td>" & vbCrLf
@@ -476,7 +470,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
 
                 sBodyText += "<tr>" & vbCrLf
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
                 sBodyText += "</td>" & vbCrLf
@@ -491,7 +484,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
@@ -610,7 +602,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
@@ -851,7 +843,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
@@ -1036,7 +1028,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
@@ -1235,7 +1227,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
@@ -1270,7 +1262,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
 
                 sBodyText += "<tr>" & vbCrLf
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
                 sBodyText += "</td>" & vbCrLf
@@ -1303,7 +1294,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
@@ -1356,7 +1346,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</tr>" & vbCrLf
 
                 sBodyText += "<tr>" & vbCrLf
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
                 sBodyText += "</td>" & vbCrLf
@@ -1389,7 +1378,6 @@ Partial Module modDesignSettingsHTML
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
-                sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td>"
                 sBodyText += "&nbsp;"
@@ -1437,7 +1425,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText += "<tr>" & vbCrLf
                 sBodyText += "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
+                sBodyText = sBodyText + ("<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf)
                 sBodyText += "</td>" & vbCrLf
                 sBodyText += "</tr>" & vbCrLf
 
