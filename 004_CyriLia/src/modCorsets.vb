@@ -3682,10 +3682,10 @@ Module modCorsets
             dpP0.X = -0.375
             dpP0.Y = FUDartPoint.Y
             dpP1.X = -0.375
-            dpP1.Y = FUDartPoint.Y - 1
+            dpP1.Y = FUDartPoint.Y - 0.5
 
-            ' dAngle is recalculated with a 1-deep drop, in place of the 0.5 used for MidCf.
-            ' MidSide is turned by this new value.
+            ' dAngle is recalculated with the same 0.5 drop used for MidCf, so MidSide is turned
+            ' by the same angle.
             dAngle = CalcAngle(FUDartPoint, dpP0, dpP1)
 
             dpP0.X = ok.X + 0.25
