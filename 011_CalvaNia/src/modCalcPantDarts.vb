@@ -1539,6 +1539,8 @@ Module modCalcPantDarts
 
         Call GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
 
+        BDart = BDart / 2
+
         'Center Back dart
         TmpPt.X = CbWaistPt.X + (udtSetting.BDartPosition + BDart)
         TmpPt.Y = CbWaistPt.Y

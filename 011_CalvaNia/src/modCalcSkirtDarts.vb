@@ -1368,7 +1368,9 @@ Module modCalcSkirtDarts
             FDart = Math.Round(Uptake * FrontRatio / udtStyle.NumFWaistDarts, 3)
         End If
 
-        BDart = Math.Round(Uptake * BackRatio / udtStyle.NumBWaistDarts, 3)
+        If udtStyle.NumBWaistDarts > 0 Then
+            BDart = Math.Round(Uptake * BackRatio / udtStyle.NumBWaistDarts, 3)
+        End If
 
         ' The side share is halved because the uptake is for half the body, and each half has one
         ' side seam shaping both the front and back pieces.
