@@ -21,7 +21,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
         ' The border row spans both table columns, so the image sits across the label and value
         ' columns instead of inside one cell.
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -117,7 +117,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -310,7 +310,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -448,7 +448,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -518,7 +518,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -581,7 +581,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -674,7 +674,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -747,7 +747,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -1024,7 +1024,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -1097,7 +1097,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -1264,7 +1264,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -1462,7 +1462,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -1661,7 +1661,7 @@ Partial Module modDesignSettingsHTML
                 sBorderImage = "images/grdGold.png"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 

@@ -45,7 +45,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<td colspan=""2"">" & vbCrLf
         sBodyText &= "<div class=""textHeader"">" & "Style Summary: " & udtStyle.StyleName & "</div>" & vbCrLf
 
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt=""""""" & " />" & "</div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " />" & "</div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -206,7 +206,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<table>" & vbCrLf
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td align=""center"">" & vbCrLf
-        sBodyText &= "<div>" & "<img src=""" & sBorderImage & """class=""center""alt=""""""" & " />" & "</div>" & vbCrLf
+        sBodyText &= "<div>" & "<img src=""" & sBorderImage & """ class=""center"" alt=""""" & " />" & "</div>" & vbCrLf
         sBodyText &= "<div class=""textFooter"">" & "Copyright: 1995-Present Northwind Patterns LLC" & "</div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
