@@ -89,6 +89,26 @@ Public Class SloperTests
         DraftAndRestyle(2, "Cameo_Sample_Client_Child", Function(w) w.btnCFitGarments, Function() Forms.frmCSlopers)
     End Sub
 
+    ''' <summary>The men's Shirt summary opens each row once and writes its dividers as well-formed img tags.</summary>
+    <Fact>
+    Public Sub MenShirtSummaryRowsAndDividersAreWellFormed()
+        StartTests.StartUp(1)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnMFitGarments.PerformClick()
+            Assert.Equal("Shirt", modStructures.udtStyleText.UStyle)
+            Dim sHTML As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents/HTML/Summary.htm"))
+            Assert.DoesNotContain("<tr>" & vbCrLf & "<tr>", sHTML)
+            Assert.Equal(Split(sHTML, "<tr").Length, Split(sHTML, "</tr>").Length)
+            Assert.Contains(""" class=""center"" alt="""" />", sHTML)
+            Assert.DoesNotContain("alt=""""""", sHTML)
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>Restyling the open women's screen (Sheath again, Princess, Bodysuit, Bra) drafts no NaN point and raises no error: the fit defaults, stretch factor and factory bra settings reach the settings.</summary>
     <Fact>
     Public Sub WomenRestylesDraftNoNaNPoint()
