@@ -65,7 +65,7 @@ Module modPrintMeasuresHTML
     sBodyText += "<div class=" & Chr(34) & "textHeader" & Chr(34) & ">Body Measurements: " & modStructures.udtMeas.ChartName(0) & "</div>" & vbCrLf
     ' Each banner is a separate image row that spans the table width. The image chosen is whatever
     ' sBorderImage holds at the moment this line runs.
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
 
@@ -133,7 +133,7 @@ Module modPrintMeasuresHTML
     '-- Bust
     sBodyText += "<tr>" & vbCrLf
     sBodyText += "<td colspan=" & Chr(34) & "3" & Chr(34) & ">" & vbCrLf
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
 
@@ -412,7 +412,7 @@ Module modPrintMeasuresHTML
     sBodyText += "<tr>" & vbCrLf
     sBodyText += "<td class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "3" & Chr(34) & ">" & vbCrLf
     sBodyText += "<div>Optional Data</div>" & vbCrLf
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
 
@@ -669,7 +669,7 @@ Module modPrintMeasuresHTML
     sBodyText += "<td  class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "3" & Chr(34) & ">" & vbCrLf
     ' The blank chart shows no chart name, because it is meant to be filled in by hand.
     sBodyText += "<div>Body Measurements</div>" & vbCrLf
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
 
@@ -726,7 +726,7 @@ Module modPrintMeasuresHTML
     '-- Bust
     sBodyText += "<tr>" & vbCrLf
     sBodyText += "<td colspan=" & Chr(34) & "3" & Chr(34) & ">" & vbCrLf
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
 
@@ -974,7 +974,7 @@ Module modPrintMeasuresHTML
     sBodyText += "<tr>" & vbCrLf
     sBodyText += "<td class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "3" & Chr(34) & ">" & vbCrLf
     sBodyText += "<div>Optional Data</div>" & vbCrLf
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
 
@@ -1197,7 +1197,7 @@ Module modPrintMeasuresHTML
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td>" & vbCrLf
         sBodyText += "<div class=" & Chr(34) & "textHeader" & Chr(34) & ">Body Photos</div>" & vbCrLf
-        sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+        sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -1279,7 +1279,7 @@ Module modPrintMeasuresHTML
     sBodyText += "<td colspan=" & Chr(34) & "3" & Chr(34) & ">" & vbCrLf
     ' The header shows first name then last name, separated by a single space.
     sBodyText += "<div class=" & Chr(34) & "textHeader" & Chr(34) & ">Client Record: " & udtClient.FirstName & " " & udtClient.LastName & "</div>" & vbCrLf
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
 
@@ -1477,7 +1477,7 @@ Module modPrintMeasuresHTML
       Call GetReportsFilePath("Client", sClientPath, sFilePath)
       sBodyText += "<tr>" & vbCrLf
       sBodyText += "<td  class=" & Chr(34) & "textHeader" & Chr(34) & " colspan=" & Chr(34) & "3" & Chr(34) & ">" & vbCrLf
-      sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+      sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
       sBodyText += "</td>" & vbCrLf
       sBodyText += "</tr>" & vbCrLf
 
@@ -1542,7 +1542,7 @@ Module modPrintMeasuresHTML
     sBodyText += "<tr>" & vbCrLf
     sBodyText += "<td colspan=" & Chr(34) & "4" & Chr(34) & ">" & vbCrLf
     sBodyText += "<div>&nbsp;</div>"
-    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+    sBodyText += "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
     sBodyText += "</td>" & vbCrLf
     sBodyText += "</tr>" & vbCrLf
     sBodyText += "</table>" & vbCrLf
