@@ -16,7 +16,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<td colspan=" & """" & "2" & """" & ">" & vbCrLf
         ' The divider image spans both columns, and its alt attribute is emitted as an empty
         ' string, so the image carries no text.
-        sBodyText &= "<div><img src=" & """" & sBorderImage & """" & "class=" & """center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=" & """" & sBorderImage & """" & " class=" & """center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -80,7 +80,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbCrLf
                 sBodyText &= "<td colspan=" & """" & "2" & """" & ">" & vbCrLf
-                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & "class=" & """center""alt=""""""" & " /></div>" & vbCrLf
+                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & " class=" & """center"" alt=""""" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
 
@@ -137,7 +137,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbCrLf
                 sBodyText &= "<td colspan=" & """" & "2" & """" & ">" & vbCrLf
-                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & "class=" & """center""alt=""""""" & " /></div>" & vbCrLf
+                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & " class=" & """center"" alt=""""" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
 
@@ -336,7 +336,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbCrLf
                 sBodyText &= "<td colspan=" & """" & "2" & """" & ">" & vbCrLf
-                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & "class=" & """center""alt=""""""" & " /></div>" & vbCrLf
+                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & " class=" & """center"" alt=""""" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
 
@@ -520,7 +520,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbCrLf
                 sBodyText &= "<td colspan=" & """" & "2" & """" & ">" & vbCrLf
-                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & "class=" & """center""alt=""""""" & " /></div>" & vbCrLf
+                sBodyText &= "<div><img src=" & """" & sBorderImage & """" & " class=" & """center"" alt=""""" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
 

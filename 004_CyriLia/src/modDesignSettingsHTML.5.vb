@@ -15,7 +15,7 @@ Partial Module modDesignSettingsHTML
         ' The border image row spans both columns so it sits across the whole table.
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 

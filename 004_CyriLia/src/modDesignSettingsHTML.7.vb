@@ -30,7 +30,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<tr>" & vbNewLine
 
         sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt=""""""" & " /" & ">" & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /" & ">" & "</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
 
         sBodyText = sBodyText & "</tr>" & vbNewLine
@@ -123,7 +123,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<tr>" & vbNewLine
 
         sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt=""""""" & " /" & ">" & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /" & ">" & "</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
 
         sBodyText = sBodyText & "</tr>" & vbNewLine
@@ -234,7 +234,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<tr>" & vbNewLine
 
         sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt=""""""" & " /" & ">" & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /" & ">" & "</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
 
         sBodyText = sBodyText & "</tr>" & vbNewLine
@@ -387,7 +387,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<tr>" & vbNewLine
 
         sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt=""""""" & " /" & ">" & "</div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /" & ">" & "</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
 
         sBodyText = sBodyText & "</tr>" & vbNewLine

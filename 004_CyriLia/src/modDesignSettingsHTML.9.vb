@@ -22,7 +22,7 @@ Partial Module modDesignSettingsHTML
         ' A span of 2 makes the border and heading run across both the label and value columns of
         ' each row below.
         sBodyText &= "<td colspan=" & Chr(34) & 2 & Chr(34) & ">" & vbNewLine
-        sBodyText &= "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbNewLine
+        sBodyText &= "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 

@@ -16,7 +16,7 @@ Partial Module modDesignSettingsHTML
         ' rows that follow.
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td colspan=" & Chr(34) & "2" & Chr(34) & ">" & vbNewLine
-        sBodyText = sBodyText & "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbNewLine
+        sBodyText = sBodyText & "<div>" & "<img src=" & Chr(34) & sBorderImage & Chr(34) & " class=" & Chr(34) & "center" & Chr(34) & " alt=" & Chr(34) & Chr(34) & " /></div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
