@@ -3249,7 +3249,6 @@ Partial Module modDesignSettingsHTML
 
         'Legs Style
         sBodyText &= "<tr>" & vbNewLine
-        sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
         sBodyText &= "<div class=""textLabel"">Leg Style:</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
@@ -3467,7 +3466,7 @@ Partial Module modDesignSettingsHTML
         ' sBodyText repeats the whole block.
         sBodyText = sBodyText + "<tr>" + vbNewLine
         sBodyText = sBodyText + "<td colspan=""2"">" + vbNewLine
-        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + "class=""center""" + "alt=""""""" + " /></div>" + vbNewLine
+        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + " class=""center""" + " alt=""""" + " /></div>" + vbNewLine
         sBodyText = sBodyText + "</td>" + vbNewLine
         sBodyText = sBodyText + "</tr>" + vbNewLine
         sBodyText = sBodyText + "<tr>" + vbNewLine
@@ -3626,7 +3625,7 @@ Partial Module modDesignSettingsHTML
         ' Style.
         sBodyText = sBodyText + "<tr>" + vbNewLine
         sBodyText = sBodyText + "<td colspan=""2"">" + vbNewLine
-        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + "class=""center""" + "alt=""""""" + " /></div>" + vbNewLine
+        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + " class=""center""" + " alt=""""" + " /></div>" + vbNewLine
         sBodyText = sBodyText + "</td>" + vbNewLine
         sBodyText = sBodyText + "</tr>" + vbNewLine
         'Details Tab
@@ -3666,7 +3665,7 @@ Partial Module modDesignSettingsHTML
         ' A divider closes the Details section after any hemline rows.
         sBodyText = sBodyText + "<tr>" + vbNewLine
         sBodyText = sBodyText + "<td colspan=""2"">" + vbNewLine
-        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + "class=""center""" + "alt=""""""" + " /></div>" + vbNewLine
+        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + " class=""center""" + " alt=""""" + " /></div>" + vbNewLine
         sBodyText = sBodyText + "</td>" + vbNewLine
         sBodyText = sBodyText + "</tr>" + vbNewLine
 
@@ -6705,7 +6704,7 @@ EndOfProc:
 
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""2"">" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -7881,9 +7880,9 @@ IgnoreFinLength4:
         ' copies of the divider image.
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""""" & " /></div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center""" & " alt=""""" & " /></div>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textHeader"" colspan=""2"">Body Measurements</div>" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""""" & " /></div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center""" & " alt=""""" & " /></div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
