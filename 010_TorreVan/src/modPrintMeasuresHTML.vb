@@ -54,7 +54,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td  colspan=""3"">" & vbCrLf
         sBodyText &= "<div class=""textHeader"">Body Measurements: " & udtMeas.ChartName & "</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -117,7 +117,7 @@ Module modPrintMeasuresHTML
 
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""3"">" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -382,7 +382,7 @@ Module modPrintMeasuresHTML
                 sBodyText &= "<tr>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
                 sBodyText &= "<div class=""textHeader"">Body Photos</div>" & vbCrLf
-                sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+                sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
 
@@ -441,7 +441,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td " & "colspan=""4"">" & vbCrLf
         sBodyText &= "<div>&nbsp;</div>"
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
         sBodyText &= "</table>" & vbCrLf
