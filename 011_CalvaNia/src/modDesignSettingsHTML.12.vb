@@ -184,9 +184,9 @@ Partial Module modDesignSettingsHTML
         ' copies of the divider image.
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td colspan=""2"">" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""""" & " /></div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center""" & " alt=""""" & " /></div>" & vbNewLine
         sBodyText = sBodyText & "<div class=""textHeader"" colspan=""2"">Body Measurements</div>" & vbNewLine
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""" & "alt=""""""" & " /></div>" & vbNewLine
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center""" & " alt=""""" & " /></div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 

@@ -174,7 +174,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""2"">" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 

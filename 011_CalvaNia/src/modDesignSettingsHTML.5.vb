@@ -368,7 +368,6 @@ Partial Module modDesignSettingsHTML
 
         'Legs Style
         sBodyText &= "<tr>" & vbNewLine
-        sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
         sBodyText &= "<div class=""textLabel"">Leg Style:</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine

@@ -15,7 +15,7 @@ Partial Module modDesignSettingsHTML
         ' sBodyText repeats the whole block.
         sBodyText = sBodyText + "<tr>" + vbNewLine
         sBodyText = sBodyText + "<td colspan=""2"">" + vbNewLine
-        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + "class=""center""" + "alt=""""""" + " /></div>" + vbNewLine
+        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + " class=""center""" + " alt=""""" + " /></div>" + vbNewLine
         sBodyText = sBodyText + "</td>" + vbNewLine
         sBodyText = sBodyText + "</tr>" + vbNewLine
         sBodyText = sBodyText + "<tr>" + vbNewLine
@@ -174,7 +174,7 @@ Partial Module modDesignSettingsHTML
         ' Style.
         sBodyText = sBodyText + "<tr>" + vbNewLine
         sBodyText = sBodyText + "<td colspan=""2"">" + vbNewLine
-        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + "class=""center""" + "alt=""""""" + " /></div>" + vbNewLine
+        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + " class=""center""" + " alt=""""" + " /></div>" + vbNewLine
         sBodyText = sBodyText + "</td>" + vbNewLine
         sBodyText = sBodyText + "</tr>" + vbNewLine
         'Details Tab
@@ -214,7 +214,7 @@ Partial Module modDesignSettingsHTML
         ' A divider closes the Details section after any hemline rows.
         sBodyText = sBodyText + "<tr>" + vbNewLine
         sBodyText = sBodyText + "<td colspan=""2"">" + vbNewLine
-        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + "class=""center""" + "alt=""""""" + " /></div>" + vbNewLine
+        sBodyText = sBodyText + "<div><img src=""" + sBorderImage + """" + " class=""center""" + " alt=""""" + " /></div>" + vbNewLine
         sBodyText = sBodyText + "</td>" + vbNewLine
         sBodyText = sBodyText + "</tr>" + vbNewLine
 

@@ -54,7 +54,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td  colspan=""3"">" & vbCrLf
         sBodyText &= "<div class=""textHeader"">Body Measurements: " & udtMeas.ChartName & "</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -117,7 +117,7 @@ Module modPrintMeasuresHTML
 
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""3"">" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -382,7 +382,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td class=""textHeader"" colspan=""3"">" & vbCrLf
         sBodyText &= "<div>Optional Data</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -620,7 +620,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td  class=""textHeader"" colspan=""3"">" & vbCrLf
         sBodyText &= "<div>Body Measurements</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -672,7 +672,7 @@ Module modPrintMeasuresHTML
 
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""3"">" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -897,7 +897,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td class=""textHeader"" colspan=""3"">" & vbCrLf
         sBodyText &= "<div>Optional Data</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -1107,7 +1107,7 @@ Module modPrintMeasuresHTML
                 sBodyText &= "<tr>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
                 sBodyText &= "<div class=""textHeader"">Body Photos</div>" & vbCrLf
-                sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+                sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
 
@@ -1174,7 +1174,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""3"">" & vbCrLf
         sBodyText &= "<div class=""textHeader"">Client Record: " & udtClient.FirstName & " " & udtClient.LastName & "</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -1352,7 +1352,7 @@ Module modPrintMeasuresHTML
             GetReportsFilePath("Client", sPhotoPath, sPhotoPathName)
             sBodyText &= "<tr>" & vbCrLf
             sBodyText &= "<td  class=""textHeader""" & " colspan=""3"">" & vbCrLf
-            sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+            sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
             ' The value GetReportsFilePath leaves in sPhotoPathName is put in front of the photo
@@ -1402,7 +1402,7 @@ Module modPrintMeasuresHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td " & "colspan=""4"">" & vbCrLf
         sBodyText &= "<div>&nbsp;</div>"
-        sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""alt=""""""" & " /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
         sBodyText &= "</table>" & vbCrLf
