@@ -357,39 +357,8 @@ Public Class ScreenControlTests
     ''' has set the control it governs: a cuff opens the sleeve plackets, the Skirt tab offers the skirts
     ''' of the bodice length, a curved yoke clears the front styleline, trouser pleats keep two front
     ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length, a
-    ''' jumpsuit with no waistline puts a Gathered pant style back to Classic.
-    ''' </summary>
-    <Theory>
-    <InlineData(2, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
-    <InlineData(3, "", "optDressSkirt20.Enabled", False)>
-    <InlineData(2, "optFDarts1,chkFYoke,optYokeStyle2", "optFDarts0.Checked", True)>
-    <InlineData(4, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
-    <InlineData(5, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
-    <InlineData(5, "optBodLength3,optPStyle3,optBodLength0", "optPStyle1.Checked", True)>
-    <InlineData(6, "optLDarts2", "optFWaistDarts0.Enabled", False)>
-    <InlineData(14, "optClosure1", "cmbButton.Enabled", True)>
-    <InlineData(14, "optCollar14", "cmbCollar.Enabled", True)>
-    <InlineData(14, "optSleeve2,optSlvCuff1", "cmbSleeveCuffLength.Enabled", True)>
-    <InlineData(13, "optClosure3", "cmbButton.Enabled", False)>
-    <InlineData(13, "optCollar14", "cmbCollar.Enabled", True)>
-    <InlineData(13, "optSleeve2,optSlvCuff1", "cmbSleeveCuffLength.Enabled", True)>
-    <InlineData(8, "optClosure1,optWaist11", "optClosure4.Checked", True)>
-    Public Sub OptionRunsItsRule(iGarment As Integer, sClicks As String, sCheck As String, bExpected As Boolean)
-        Dim frm = OpenScreen(iGarment)
-        For Each sName In sClicks.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
-            Dim c = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
-            OpenTab(c)
-            Assert.True(c.Enabled, sName)
-            If sName.StartsWith("chk") Then c.Checked = True Else Click(c)
-        Next
-        Dim sControl As String = sCheck.Split("."c)(0)
-        OpenTab(Field(frm, sControl))
-        Assert.Equal(bExpected, CBool(CallByName(Field(frm, sControl), sCheck.Split("."c)(1), CallType.Get)))
-        CloseAll(frm)
-    End Sub
-
-    ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length, a skirt
-    ''' waistline moves a closure it shuts to Back Zipper.
+    ''' jumpsuit with no waistline puts a Gathered pant style back to Classic, a skirt waistline moves a
+    ''' closure it shuts to Back Zipper.
     ''' </summary>
     <Theory>
     <InlineData(2, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
@@ -1306,6 +1275,7 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
     ''' Toddlers Sweatshirt: its box pleat boxes stay open, as on the Tee Shirt (the name was spelled
     ''' "Sweat Shirt", so both boxes were closed and cleared).
     ''' </summary>
