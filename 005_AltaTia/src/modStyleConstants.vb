@@ -92,10 +92,10 @@ Module modStyleConstants
     Friend Const DRT_ARMSCYE As Integer = 2
     Friend Const DRT_FLAT_PATTERN As Integer = 0
 
-    ' modPatterns.vb, compared with udtStyle.FNeckline
+    ' modPatterns.vb, compared with udtStyle.FNeckline (the Cowl option's Tag is 20, as modPatterns.2.vb and .6.vb draw it)
     Friend Const NEK_HALTONE As Integer = 1
     Friend Const NEK_HALTTWO As Integer = 2
-    Friend Const NEK_COWL As Integer = 3
+    Friend Const NEK_COWL As Integer = 20
 
     ' modPatterns.vb, compared with udtStyle.HemlineTreatment
     Friend Const HEM_NONE As Integer = 0
