@@ -672,6 +672,8 @@ Module modAlterStyles
         Catch Excep As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, Excep)
+        Finally
+            adoConnection.Close()
         End Try
     End Sub
 
