@@ -356,7 +356,9 @@ Public Class ScreenControlTests
     ''' the clicks (a check box ticked, an option clicked, the tab of the last control opened), the rule
     ''' has set the control it governs: a cuff opens the sleeve plackets, the Skirt tab offers the skirts
     ''' of the bodice length, a curved yoke clears the front styleline, trouser pleats keep two front
-    ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length.
+    ''' darts, a closure opens or shuts the button size, a collar its width, a cuff its length, a
+    ''' jumpsuit with no waistline puts a Gathered pant style back to Classic, a skirt waistline moves a
+    ''' closure it shuts to Back Zipper.
     ''' </summary>
     <Theory>
     <InlineData(2, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
@@ -364,6 +366,7 @@ Public Class ScreenControlTests
     <InlineData(2, "optFDarts1,chkFYoke,optYokeStyle2", "optFDarts0.Checked", True)>
     <InlineData(4, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
     <InlineData(5, "optSleeve2,optSlvCuff1", "optPlacket1.Enabled", True)>
+    <InlineData(5, "optBodLength3,optPStyle3,optBodLength0", "optPStyle1.Checked", True)>
     <InlineData(6, "optLDarts2", "optFWaistDarts0.Enabled", False)>
     <InlineData(14, "optClosure1", "cmbButton.Enabled", True)>
     <InlineData(14, "optCollar14", "cmbCollar.Enabled", True)>
@@ -371,6 +374,7 @@ Public Class ScreenControlTests
     <InlineData(13, "optClosure3", "cmbButton.Enabled", False)>
     <InlineData(13, "optCollar14", "cmbCollar.Enabled", True)>
     <InlineData(13, "optSleeve2,optSlvCuff1", "cmbSleeveCuffLength.Enabled", True)>
+    <InlineData(8, "optClosure1,optWaist11", "optClosure4.Checked", True)>
     Public Sub OptionRunsItsRule(iGarment As Integer, sClicks As String, sCheck As String, bExpected As Boolean)
         Dim frm = OpenScreen(iGarment)
         For Each sName In sClicks.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
@@ -661,6 +665,33 @@ Public Class ScreenControlTests
         Loop
         Assert.Contains("100 0,-14 0,7.08", lstLines)
         Assert.Contains("104 -18,7.08 -18,-14", lstLines)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Jumpsuits Coveralls: the centre back, as the centre front, stops at half the hip depth, where the
+    ''' crotch curve of the slacks starts (it ran on to the full hip depth, past the back crotch).
+    ''' </summary>
+    <Fact>
+    Public Sub CoverallsCentreBackStopsWhereTheCentreFrontDoes()
+        Dim frm = OpenScreen(5)
+        Click(Field(frm, "optStyle11"))
+        Assert.Equal("Coveralls", modStructures.udtStyleText.UStyle)
+        Dim cad = CType(Field(frm, "CAD1"), CADEngine.NET.CADControl)
+        ' The centre front is the line at x = 0; the centre back, the leftmost upright back line from
+        ' above the chest.
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim dCf As Double = 0, dCb As Double = 0, dCbX As Double = 0
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) AndAlso Math.Abs(x0 - x1) < 0.001 Then
+                If cad.GetLayer(h) = 100 AndAlso Math.Abs(x0) < 0.001 Then dCf = Math.Min(dCf, Math.Min(y0, y1))
+                If cad.GetLayer(h) = 104 AndAlso Math.Max(y0, y1) > 5 AndAlso x0 < dCbX Then dCbX = x0 : dCb = Math.Min(y0, y1)
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.Equal(-modStructures.udtSetting.HipDepth / 2, dCf, 3)
+        Assert.Equal(dCf, dCb, 3)
         CloseAll(frm)
     End Sub
 
@@ -1207,6 +1238,89 @@ Public Class ScreenControlTests
             bMore = cad.Next(h)
         Loop
         Assert.Equal(bFly, bFound)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Pants Culottes, Facing, then Side Zipper: the waistline stays Facing (the closure put it back
+    ''' to Waistband).
+    ''' </summary>
+    <Fact>
+    Public Sub ClosureKeepsThePickedWaistline()
+        Dim frm = OpenScreen(6)
+        For Each sName In {"optStyle24", "optWaist2", "optClosure5"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Assert.True(opt.Enabled, sName)
+            Click(opt)
+        Next
+        Assert.Equal(2, modStructures.udtStyle.LWaist)
+        Assert.Equal("Facing", modStructures.udtStyleText.LWaistline)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Pants Convertible offers no length option (the hemline step turned the Capri and Pant lengths
+    ''' back on).
+    ''' </summary>
+    <Fact>
+    Public Sub ConvertibleOffersNoLengthOption()
+        Dim frm = OpenScreen(6)
+        Click(Field(frm, "optStyle7"))
+        Dim sb As New System.Text.StringBuilder
+        For i As Integer = 1 To 5
+            sb.Append(If(Field(frm, "optPantLength" & i).Enabled, "1", "0"))
+        Next
+        Assert.Equal("00000", sb.ToString)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Toddlers Sweatshirt: its box pleat boxes stay open, as on the Tee Shirt (the name was spelled
+    ''' "Sweat Shirt", so both boxes were closed and cleared).
+    ''' </summary>
+    <Fact>
+    Public Sub ToddlerSweatshirtKeepsItsBoxPleats()
+        Dim frm = OpenScreen(14)
+        Click(Field(frm, "optStyle22"))
+        Assert.Equal("Sweatshirt", modStructures.udtStyleText.UStyle)
+        Assert.True(Field(frm, "chkCfBoxPleat").Enabled Or Field(frm, "chkCbBoxPleat").Enabled)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Swimwear, High Cut leg, then the Princess styleline: the leg stays High Cut (any leg was put
+    ''' back to Hip Cut, though only Little Boy is not offered with it).
+    ''' </summary>
+    <Fact>
+    Public Sub SwimwearPrincessKeepsTheChosenLegCut()
+        JobTests.OpenChart("Cameo_Sample_Client_Child").frmWelcome.btnSwimwear.PerformClick()
+        Dim frm = Global.AltaTia.My.MyProject.Forms.frmSwimwear
+        Click(frm.optLegCut3)
+        Click(frm.optStyleline2)
+        Assert.Equal(2, modStructures.udtStyle.Styleline)
+        Assert.Equal(3, modStructures.udtStyle.LeotardLegStyle)
+        Assert.True(frm.optLegCut3.Checked)
+        CloseAll(frm)
+    End Sub
+
+    ''' <summary>
+    ''' Skirts with the overlay and a centre front drop: drafting again leaves the stored low waist
+    ''' as it was (each draft added the drop's waist change to it, so the waist grew every time).
+    ''' </summary>
+    <Fact>
+    Public Sub SkirtOverlayLeavesTheLowWaistAsStored()
+        Dim frm = OpenScreen(8)
+        Dim bShown As Boolean = modStructures.udtGlobal.ShowSloper
+        If Not bShown Then modMenuItems.GarmentToolbars("tbSloper")
+        modDefaultsStructures.udtShell.CfDrop = 0.5
+        Click(Field(frm, "optStyle1"))
+        Dim dLowWaist As Double = modDefaultsStructures.udtShell.LowWaist
+        Click(Field(frm, "optStyle1"))
+        Dim dAfter As Double = modDefaultsStructures.udtShell.LowWaist
+        modDefaultsStructures.udtShell.CfDrop = 0
+        If Not bShown Then modMenuItems.GarmentToolbars("tbSloper")
+        Assert.Equal(dLowWaist, dAfter)
         CloseAll(frm)
     End Sub
 

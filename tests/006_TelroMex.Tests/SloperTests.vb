@@ -89,6 +89,26 @@ Public Class SloperTests
         DraftAndRestyle(2, "Cameo_Sample_Client_Child", Function(w) w.btnCFitGarments, Function() Forms.frmCSlopers)
     End Sub
 
+    ''' <summary>The men's Shirt summary opens each row once and writes its dividers as well-formed img tags.</summary>
+    <Fact>
+    Public Sub MenShirtSummaryRowsAndDividersAreWellFormed()
+        StartTests.StartUp(1)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnMFitGarments.PerformClick()
+            Assert.Equal("Shirt", modStructures.udtStyleText.UStyle)
+            Dim sHTML As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents/HTML/Summary.htm"))
+            Assert.DoesNotContain("<tr>" & vbCrLf & "<tr>", sHTML)
+            Assert.Equal(Split(sHTML, "<tr").Length, Split(sHTML, "</tr>").Length)
+            Assert.Contains(""" class=""center"" alt="""" />", sHTML)
+            Assert.DoesNotContain("alt=""""""", sHTML)
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>Restyling the open women's screen (Sheath again, Princess, Bodysuit, Bra) drafts no NaN point and raises no error: the fit defaults, stretch factor and factory bra settings reach the settings.</summary>
     <Fact>
     Public Sub WomenRestylesDraftNoNaNPoint()
@@ -104,6 +124,50 @@ Public Class SloperTests
                 Raise(f, "optStyleBtns", Control(f, sStyle), EventArgs.Empty)
                 AssertNoNaN(cad, sStyle)
             Next
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>In centimetres, a Sheath length picked from the list is drafted that long: Cb plus the stored finished length is the pick in inches, to the nearest inch.</summary>
+    <Fact>
+    Public Sub WomenMetricLengthDraftsThePickedLength()
+        StartTests.StartUp(0, 1)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            Dim f As frmWSlopers = Forms.frmWSlopers
+            Assert.Equal("cm", modStructures.udtGlobal.sUnitsAbr)
+            f.cmbLength.SelectedIndex = 0
+            Dim dPicked As Double = CDbl(f.cmbLength.Text) / 2.54
+            Assert.InRange(modStructures.udtMeas.Cb + modStructures.udtSetting.FinLength, dPicked - 0.5, dPicked + 0.5)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>After Unfitted on the children's Top, the Skirt shows Fitted checked, as its stored waist fit says.</summary>
+    <Fact>
+    Public Sub ChildrenSkirtAfterUnfittedTopShowsFitted()
+        StartTests.StartUp(2)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnCFitGarments.PerformClick()
+            Dim c As frmCSlopers = Forms.frmCSlopers
+            c.optWaistFit3.Checked = True
+            Raise(c, "optWaistFit", c.optWaistFit3, EventArgs.Empty)
+            Assert.Equal(3, modStructures.udtStyle.WaistFit)
+            Raise(c, "optStyleBtns", c.optStyle3, EventArgs.Empty)
+            Assert.Equal("Skirt", modStructures.udtStyleText.UStyle)
+            Assert.Equal(1, modStructures.udtStyle.WaistFit)
+            Assert.True(c.optWaistFit1.Checked)
+            Assert.False(c.optWaistFit3.Checked)
             Assert.Equal("", String.Join(vbLf, oDialogs))
         Finally
             t.Dispose()
