@@ -80,7 +80,7 @@ Module modDraw
 			udtMeas.BSlope = udtMeas.Cb + 0.5
 		End If
 		If udtMeas.BSlope > udtMeas.Cb + 2.0 Then
-			udtMeas.BSlope = udtMeas.Cb + 1.5
+			udtMeas.BSlope = udtMeas.Cb + 2.0
 		End If
 		udtMeas.Cf                = udtMeas.Cb - 1.5
 		udtMeas.FSlope            = udtMeas.Cf + 3.0
