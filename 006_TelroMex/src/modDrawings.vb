@@ -253,7 +253,7 @@ Module modDrawings
 		Select Case udtStyleText.UStyle
 			Case "Shirt"
 				SymbolName = "ShirtBack" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-				Select Case udtStyle.NumFTorsoDarts
+				Select Case udtStyle.NumBTorsoDarts
 					Case 1
 						SymbolName = "SheathWaistDart1" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				End Select
@@ -263,7 +263,7 @@ Module modDrawings
 				SymbolName = "PantSloperBack" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				' As on the front, each waist dart count places one symbol only, and counts
 				' outside 1 to 3 place none.
-				Select Case udtStyle.NumFWaistDarts
+				Select Case udtStyle.NumBWaistDarts
 					Case 1
 						SymbolName = "WaistDart1" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 					Case 2
@@ -361,7 +361,7 @@ Module modDrawings
 		Select Case udtStyleText.UStyle
 			Case "Top"
 				SymbolName = "KnitTopSloperBack" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-				Select Case udtStyle.NumFTorsoDarts
+				Select Case udtStyle.NumBTorsoDarts
 					Case 1
 						SymbolName = "SheathWaistDart1" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				End Select
@@ -379,7 +379,7 @@ Module modDrawings
 			Case "Slacks"
 				SymbolName = "PantSloper" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 				SymbolName = "PantSloperBack" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-				Select Case udtStyle.NumFWaistDarts
+				Select Case udtStyle.NumBWaistDarts
 					Case 1
 						SymbolName = "WaistDart1" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 					Case 2
