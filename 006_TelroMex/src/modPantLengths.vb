@@ -538,9 +538,27 @@ Module modPantLengths
         dpP1.Y = BCenterHem.Y - HemWidth
         DrawHemlineSeam(dpP0, dpP1)
 
-        ' Unlike the first switch, this one does not depend on garment type or flag.
-        gActiveCAD.SetLayer(-1, 3)
-        gActiveCAD.SetColor(-1, colUSBack)
+        ' Like the first switch, this one depends on garment type and flag.
+        Select Case giGarmentType
+            Case 1, 2, 4, 7
+
+                gActiveCAD.SetLayer(-1, 3)
+                gActiveCAD.SetColor(-1, colUSBack)
+
+            Case 3, 8
+                Select Case giComponentFlag
+                    Case 1, 2
+
+                        gActiveCAD.SetLayer(-1, 3)
+                        gActiveCAD.SetColor(-1, colUSBack)
+
+                    Case 5
+
+                        gActiveCAD.SetLayer(-1, 11)
+                        gActiveCAD.SetColor(-1, colLSBack)
+
+                End Select
+        End Select
         '****************************************
         '*              Add Seamline/Hemline    *
         '****************************************
