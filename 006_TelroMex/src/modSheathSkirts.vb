@@ -567,7 +567,7 @@ Module modSheathSkirts
                 dpP1.Y = FSideHip.Y + 0.25
 
                 If udtStyle.WaistFit = esWaistFit.darted Or udtStyle.WaistFit = esWaistFit.DartedOpen Then
-                    If FSideWaist.X < FSideHem.X Then
+                    If FSideWaist.X < FSideHip.X Then
                         AddLineBP(FSideWaist, FSideHip)
                     Else
                         If Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
@@ -632,10 +632,10 @@ Module modSheathSkirts
         If BSideHem.Y = -udtSetting.HipDepth Then
             If udtStyle.WaistFit = esWaistFit.darted Or udtStyle.WaistFit = esWaistFit.DartedOpen Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
@@ -650,10 +650,10 @@ Module modSheathSkirts
             If BSideHem.Y > -udtSetting.HipDepth Then
                 If udtStyle.WaistFit = esWaistFit.darted Or udtStyle.WaistFit = esWaistFit.DartedOpen Then
                     If BSideWaist.X > BSideHem.X Then
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     Else
                         If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                            AddLineBP(BSideWaist, BSideHip)
+                            AddLineBP(BSideWaist, BSideHem)
                         Else
                             dpP1.X = BSideHem.X
                             dpP1.Y = BSideHem.Y + 0.25
@@ -674,7 +674,7 @@ Module modSheathSkirts
                 If BSideWaist.X > dpP1.X Then
                     AddLineBP(BSideWaist, BSideHip)
                 Else
-                    If udtStyle.WaistFit = esWaistFit.dartedNarrow Then
+                    If udtStyle.WaistFit <> esWaistFit.darted And udtStyle.WaistFit <> esWaistFit.DartedOpen Then
                         AddLineBP(BSideWaist, BSideHip)
                     Else
                         AddArcBP(BSideWaist, dpP1, BSideHip)
