@@ -153,7 +153,6 @@ Module modSheathStyles
             ' The side seam is drawn in two pieces, leaving the span from SideTop to SideBottom
             ' open for the side dart.
             AddLineBP(FArmDepth, SideTop)
-            AddLineBP(SideBottom, FSideWaist)
             'set sideseam for waistfit style
             If udtStyle.WaistFit = 3 Then
                 If udtStyle.FDarts = 0 Then
@@ -164,6 +163,7 @@ Module modSheathStyles
                     FSideWaist.Y = 0
                 End If
             End If
+            AddLineBP(SideBottom, FSideWaist)
 
             SideTopLength = LINELENGTH(FArmDepth, SideTop)
 
@@ -459,6 +459,7 @@ Module modSheathStyles
             GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
             Depth = udtMeas.Cb / 2
             FArmDepth.X = -FChest
+            BustAdj = 0
             FArmDepth.Y = (Depth - udtSetting.Armdrop) + (BustAdj * 2)
 
             SheathNecklines(0, FrontFinLength, BackFinLength, 0, HemAllowance)
