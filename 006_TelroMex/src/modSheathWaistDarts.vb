@@ -91,6 +91,7 @@ Module modSheathWaistDarts
         'Side Hem Shape Points
         '------------------------------------------------------------
         FSideHem.X = -FHip
+        SideFrontFinLength = FrontFinLength
         FSideHem.Y = SideFrontFinLength
 
         'Center Front Finished Hemline point
@@ -279,6 +280,7 @@ Module modSheathWaistDarts
         BSideHem.X = -(gdBodyWidth - BHip)
         ' The back is laid out from center back at -gdBodyWidth, so the side lies BHip toward 0
         ' from it.
+        SideBackFinLength = BackFinLength
         BSideHem.Y = SideBackFinLength
 
         'Center Back Hem Points
