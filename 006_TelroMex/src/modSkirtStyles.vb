@@ -104,6 +104,8 @@ Module modSkirtStyles
         CfHem.X = 0.0
         CfHem.Y = CfHem.Y - udtSetting.CfExtension
 
+        HemAllowance = udtSetting.SeamAll
+
         'Draw CF hemline to this point
         Select Case udtStyle.LClosure
             ' Closures 0, 4 and 5 share the plain CF treatment. Gored styles always draw CF as a
@@ -157,9 +159,7 @@ Module modSkirtStyles
                         'Draw shortest hemline
                         'Draw seam allowance line from last point to this point
                         dpP1.X = CfHem.X
-                        ' In this file HemAllowance is assigned only in SkirtBackSeams. The front
-                        ' hem offset here therefore uses whatever value that last left, which is 0
-                        ' before any back piece has been drawn.
+                        ' HemAllowance is set from SeamAll at the start of this routine.
                         dpP1.Y = CfHem.Y - HemAllowance
                         DrawHemlineSeam(CfHem, dpP1)
                     Else
@@ -453,11 +453,10 @@ Module modSkirtStyles
 
             Case 4 'Open
                 If udtStyleText.LStyle = "Gored" Then
-                    ' This hip-line case ends CB at the Y of CfHem, the module's front hem point,
-                    ' not at CbHem. The value is whatever the front computation last stored.
+                    ' This hip-line case ends CB at the Y of CbHem, the back hem point.
                     If udtStyle.HemlineSweep = 2 Then 'hip line
                         dpP1.X = CbWaistPt.X
-                        dpP1.Y = CfHem.Y
+                        dpP1.Y = CbHem.Y
                         AddLineBP(CbWaistPt, dpP1)
                     Else
                         AddLineBP(CbWaistPt, CbHem) 'Draw CB from WL to hemline
