@@ -403,9 +403,9 @@ Module modStraplessSheaths
             DrawHemlineSeam(dpP0, dpP1)
 
             dpP0.X = -gdBodyWidth
-            dpP0.Y = FrontFinLength - HemAllowance
+            dpP0.Y = BackFinLength - HemAllowance
             dpP1.X = -gdBodyWidth - udtSetting.SeamAll
-            dpP1.Y = FrontFinLength - HemAllowance
+            dpP1.Y = BackFinLength - HemAllowance
             DrawHemlineSeam(dpP0, dpP1)
         End If
 
