@@ -27,6 +27,7 @@ Module modUtilties
 
         If sOldDate <> "" Then
             lSpoc = InStr(sOldDate, " ", CompareMethod.Text)
+            If lSpoc = 0 Then lSpoc = Len(sOldDate) + 1
 
             sDate = Mid(sOldDate, 1, lSpoc - 1)
             GetDate = sDate
