@@ -31,6 +31,8 @@ Module modWaistbands
         gActiveCAD.SetLayer(KEEP_VALUE, 32)
         gActiveCAD.SetColor(KEEP_VALUE, colWaistband)
 
+        FExtension = 0
+        BExtension = 0
         Call WaistbandExtensions(FExtension, BExtension)
 
         dpP0.x = FExtension
@@ -55,8 +57,6 @@ Module modWaistbands
         dpP1.y = udtSetting.WaistbandWidth
         DrawMarkings(dpP0, dpP1)
 
-        FExtension = 0
-
         ' Short notches sit one back-waist length in from each end of the band body.
         dpP0.x = -gdBWaistLength
         dpP0.y = 0#
@@ -77,9 +77,9 @@ Module modWaistbands
         dpP1.y = udtSetting.WaistbandWidth * 2
         DrawNotch(dpP0, dpP1)
 
-        dpP0.x = 0#
+        dpP0.x = FExtension
         dpP0.y = udtSetting.WaistbandWidth * 2
-        dpP1.x = 0#
+        dpP1.x = FExtension
         dpP1.y = 0#
         AddLineBP(dpP0, dpP1)
 
