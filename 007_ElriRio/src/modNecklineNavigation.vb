@@ -353,7 +353,7 @@ Module modNecklineNavigation
                     FNeckBtns(24).Enabled = False 'CAP
                     FNeckBtns(25).Enabled = False
                     Select Case udtStyle.FNeckline
-                        Case 20, 22, 23, 24, 25 'KIMONO, SLEEVELESS, CUTAWAYS, CAP,
+                        Case 20, 22, 23, 24, 25, 33 'KIMONO, SLEEVELESS, CUTAWAYS, CAP,
                             ResetFrontNecklineOption()
                     End Select
                 ' Ribbing Inset starts from all buttons enabled, even with a front yoke, then
@@ -404,7 +404,7 @@ Module modNecklineNavigation
                     FNeckBtns(24).Enabled = False
                     FNeckBtns(25).Enabled = False
                     Select Case udtStyle.FNeckline
-                        Case 7, 8, 12, 14, 15, 20, 22, 23, 24, 34, 35
+                        Case 7, 8, 12, 14, 15, 20, 22, 23, 24, 25, 34, 35
                             ResetFrontNecklineOption()
                     End Select
                 Case "Dolman", "Kimono"
@@ -446,7 +446,7 @@ Module modNecklineNavigation
                     FNeckBtns(34).Enabled = False 'ROUNDEDGE
                     FNeckBtns(35).Enabled = False 'EXTENDEDCOLLAR
                     Select Case udtStyle.FNeckline
-                        Case 4, 7, 8, 12, 13, 14, 17, 19, 20, 22, 23, 27, 28,
+                        Case 4, 7, 8, 12, 13, 14, 15, 17, 19, 20, 22, 23, 24, 25, 26, 27, 28,
                              30, 34, 35
                             ResetFrontNecklineOption()
                     End Select
@@ -470,7 +470,7 @@ Module modNecklineNavigation
             ' Listed styles call ResetNeckPoint with False, and every other style with True. A
             ' style name that matches no case falls to Case Else.
             Select Case udtStyleText.UStyle
-                Case "Strapped", "Off Shoulder", "Sundress", "Halter", "Dolman", "Raglan", "Kimono", "Ballerina", "Yoga Top", "Bandeau", "Shoulder Cut", "Shoulder Drape", "Warm Up", "Shrug"
+                Case "Strapped", "Off Shoulder", "Sundress", "Halter", "Dolman", "Raglan", "Kimono", "Ballerina", "Yoga Top", "Bandeau", "Shoulder Cut Out", "Shoulder Drape", "Warm Up", "Shrug"
                     ResetNeckPoint(False)
                 Case Else
                     ResetNeckPoint(True)
@@ -864,7 +864,8 @@ Module modNecklineNavigation
                     UClosureBtns(0).Enabled = True
                     UClosureBtns(6).Enabled = True
                     Select Case udtStyle.UClosure
-                        Case 2, 3, 4, 17
+                        Case 0, 6
+                        Case Else
                             ResetFrontClosureOption()
                     End Select
                     cmbCollar.Enabled = True
@@ -1001,6 +1002,7 @@ Module modNecklineNavigation
             Case Else
                 Select Case udtStyleText.UStyle
                     Case "Off Shoulder"
+                        EnableCollarStyles(False)
                         CollarBtns(0).Enabled = True 'NOCOLLAR
                         CollarBtns(15).Enabled = True
                         ' Off Shoulder keeps only collars 0 and 15. Any other selection becomes 0,
@@ -1082,7 +1084,7 @@ Module modNecklineNavigation
                                         CollarBtns(11).Enabled = False 'NOTCHED
                                     End If
                                     Select Case udtStyle.CollarStyle
-                                        Case 0, 7, 9, 23, 29, 38
+                                        Case 0, 7, 9, 23, 24, 29, 38, 39
                                         Case Else
                                             ResetCollarOption()
                                     End Select
@@ -1141,7 +1143,7 @@ Module modNecklineNavigation
                                     CollarBtns(32).Enabled = True
 
                                     Select Case udtStyle.CollarStyle
-                                        Case 5, 18, 19, 20, 21, 22, 24, 25, 26, 27, 28, 33, 34
+                                        Case 5, 18, 19, 20, 21, 24, 25, 26, 27, 28, 33, 34
                                             ResetCollarOption()
                                         Case 23
                                         Case 29
@@ -1180,6 +1182,8 @@ Module modNecklineNavigation
                                     End Select
                                     Select Case udtStyle.CollarStyle
                                         Case 0, 1, 2, 3, 4, 6, 7, 18, 19, 20, 21, 22, 23, 29, 33, 36
+                                        Case 31, 38
+                                            If Not CollarBtns(udtStyle.CollarStyle).Enabled Then ResetCollarOption()
                                         Case Else
                                             ResetCollarOption()
                                     End Select
@@ -1272,7 +1276,7 @@ Module modNecklineNavigation
 
                                     Select Case udtStyle.CollarStyle
                                         Case 0, 1, 2, 4, 5, 6, 7, 8, 10, 12, 16, 17,
-                                             23, 30, 35, 36, 37
+                                             23, 30, 35, 36, 37, 39
                                         Case Else
                                             ResetCollarOption()
                                     End Select
