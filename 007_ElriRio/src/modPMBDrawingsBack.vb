@@ -1884,12 +1884,12 @@ Friend Module modPMBDrawingsBack
 
                                     Case 1 ' Straight Hemline
 
-                                        ' BDarts 5 to 7 and 8 draw princess godets for knee and
+                                        ' BDarts 1 to 3 and 4 draw princess godets for knee and
                                         ' long only, so a short length with those darts places no
                                         ' godet. Any other BDarts value gets godet plus hem for
                                         ' every length.
                                         Select Case udtStyle.BDarts
-                                            Case 5, 6, 7
+                                            Case 1, 2, 3
                                                 Select Case iLength
                                                     Case 2
                                                         SymbolName = "PrincessGodetKnee"
@@ -1905,9 +1905,9 @@ Friend Module modPMBDrawingsBack
                                                         Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                                 End Select
 
-                                            ' Center darts (8) also add the princess panel godet
+                                            ' Princess panel (4) also adds the princess panel godet
                                             ' before the princess godet.
-                                            Case 8
+                                            Case 4
                                                 Select Case iLength
                                                     Case 2
                                                         SymbolName = "PrincessPanelGodetKnee"
