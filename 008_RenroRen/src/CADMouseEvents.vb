@@ -601,7 +601,7 @@ Friend Module CADMouseEvents
                     Case 2220, 2221, 2222
                         If CmdID = glCurrSnapTool Then
                             lblCmd.Text = ""
-                            glCurrZoomTool = 0
+                            glCurrSnapTool = 0
                         End If
                 End Select
 
