@@ -285,8 +285,13 @@ Public Class frmCDesigner
 
             'reset nav buttons
             giNavFlag = 0
-            navNext.Enabled = True
+            navNext.Enabled = (giGarmentType <> 1 AndAlso giGarmentType <> 9)
             navBack.Enabled = False
+            pnlCAD3.Visible = (giGarmentType <> 9)
+            If giGarmentType = 1 Then
+                navDraft.Enabled = True
+                bResetNavButtons = True
+            End If
 
             'reload designer style gallery and pattern controls
             LoadCDesignerControlArrays()
