@@ -250,6 +250,7 @@ Partial Public Class frmDocker
 
             ' The panel is disposed immediately, so nothing after this line may touch its
             ' controls.
+            CloseDocker()
             Dispose()
         End If
     End Sub
@@ -301,6 +302,7 @@ Partial Public Class frmDocker
             Case ChrW(Keys.Escape)
                 gActiveCAD.SelectionTool()
                 lblCmd.Text = ""
+                CloseDocker()
                 Dispose()
         End Select
     End Sub
@@ -342,7 +344,8 @@ Partial Public Class frmDocker
 
         Select Case udtGlobal.iUnits
             Case 0
-                For dValue As Double = 0.1 To 3.0 Step 0.1
+                For iStep As Integer = 1 To 30
+                    Dim dValue As Double = iStep / 10
                     cboTEChangeHeight.Properties.Items.Add(CStr(dValue))
                 Next
 
