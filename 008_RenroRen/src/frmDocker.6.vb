@@ -102,8 +102,9 @@ Partial Public Class frmDocker
 
     Private Sub cmdSZUp0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSZUp0.Click
         Static h As Double
-        ' Needs numeric text; CDbl raises an exception otherwise.
-        h = CDbl(txtSZ0.Text) + 1
+        ' Non-numeric text reuses the previous value, as the down button does.
+        If IsNumeric(txtSZ0.Text) Then h = CDbl(txtSZ0.Text)
+        h = h + 1
         txtSZ0.Text = CStr(h)
     End Sub
 
@@ -130,8 +131,9 @@ Partial Public Class frmDocker
 
     Private Sub cmdSZ1Up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSZUp1.Click
         Static k As Double
-        ' Needs numeric text; CDbl raises an exception otherwise.
-        k = CDbl(txtSZ1.Text) + 1
+        ' Non-numeric text reuses the previous value, as the down button does.
+        If IsNumeric(txtSZ1.Text) Then k = CDbl(txtSZ1.Text)
+        k = k + 1
         txtSZ1.Text = CStr(k)
     End Sub
 
@@ -357,9 +359,9 @@ Partial Public Class frmDocker
     Private Sub SFWidthButtons_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnSFWidth0.CheckedChanged, chbtnSFWidth1.CheckedChanged, chbtnSFWidth2.CheckedChanged, chbtnSFWidth3.CheckedChanged, chbtnSFWidth4.CheckedChanged
         If bIsLoading = True Then Exit Sub
         Dim eButton As CheckButton = CType(sender, CheckButton)
-        ' CheckedChanged fires on uncheck as well, so a button being unchecked also writes its
+        ' CheckedChanged fires on uncheck as well, so only a checked button writes its
         ' Tag.
-        If eButton IsNot Nothing Then SelFilter.Width = CInt(eButton.Tag)
+        If eButton IsNot Nothing AndAlso eButton.Checked Then SelFilter.Width = CInt(eButton.Tag)
     End Sub
 
     Private Sub CHWidthButtons(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbtnCHWidth0.Click, chbtnCHWidth1.Click, chbtnCHWidth2.Click, chbtnCHWidth3.Click, chbtnCHWidth4.Click
@@ -440,7 +442,7 @@ Partial Public Class frmDocker
     Private Sub btnWidth(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWidth0.CheckedChanged, btnWidth1.CheckedChanged, btnWidth2.CheckedChanged, btnWidth3.CheckedChanged, btnWidth4.CheckedChanged
         If bIsLoading = True Then Exit Sub
         Dim eButton As CheckButton = CType(sender, CheckButton)
-        If eButton IsNot Nothing Then TempWidth = CInt(eButton.Tag)
+        If eButton IsNot Nothing AndAlso eButton.Checked Then TempWidth = CInt(eButton.Tag)
     End Sub
 
     Private Sub cboStyle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboStyle.SelectedIndexChanged
