@@ -737,7 +737,7 @@ Partial Class frmDocker
         Me.btnWidth4.ButtonStyle = DevExpress.XtraEditors.Controls.BorderStyles.HotFlat
         Me.btnWidth4.GroupIndex = 1
         Me.btnWidth4.ImageOptions.Image = CType(resources.GetObject("btnWidth4.ImageOptions.Image"), System.Drawing.Image)
-        Me.btnWidth4.Location = New System.Drawing.Point(189, 238)
+        Me.btnWidth4.Location = New System.Drawing.Point(189, 189)
         Me.btnWidth4.Name = "btnWidth4"
         Me.btnWidth4.Size = New System.Drawing.Size(32, 32)
         Me.btnWidth4.TabIndex = 302
