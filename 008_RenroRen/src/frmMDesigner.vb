@@ -5,8 +5,8 @@ Public Class frmMDesigner
     Private sMsg As String = ""
     Dim iResponse As Integer = 0
     ''' <summary>
-    ''' Set once when the form is built, from whatever giGarmentType holds then. Only the garment
-    ''' menu handler recomputes it, so Load setting giGarmentType to 2 does not change it.
+    ''' Set once when the form is built, from whatever giGarmentType holds then. Load recomputes
+    ''' it after setting giGarmentType to 2, and the garment menu handler recomputes it.
     ''' </summary>
     Private sGarmentType As String = GetMenGarmentTypeForDesigner(giGarmentType)
     Private Sub frmMDesigner_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -21,6 +21,7 @@ Public Class frmMDesigner
                 gsDrawFrontCAD = CAD2
                 gsDrawBackCAD = CAD3
                 giGarmentType = 2
+                sGarmentType = GetMenGarmentTypeForDesigner(giGarmentType)
                 LoadMDesignerControlArrays()
                 ''Need to load all drawing symbols to update Design drawings
                 CYVERALoadDrawingSymbolFiles()
@@ -226,7 +227,8 @@ Public Class frmMDesigner
             RemoveGroups()
             gsPreviousNav = ""
             giNavFlag = 0
-            navNext.Enabled = True
+            navNext.Enabled = (giGarmentType <> 9)
+            pnlCAD3.Visible = (giGarmentType <> 9)
             navBack.Enabled = False
 
             'Need to load all drawing symbols to update Design drawings
