@@ -203,6 +203,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     Case eObjectKind.ARC
                         sEType = "Arc"
@@ -670,6 +671,9 @@ CleanUp:
                         dpP2.Y = dpP2.Y * udtGlobal.dUnits
                         bReturnVal = gActiveCAD.EntityLength(EHandle, dELength)
                         bReturnVal = gActiveCAD.GetArcData(EHandle, ArcCenter.X, ArcCenter.Y, dArcRadius, dArcStartAngle, dArcSpanAngle)
+                        ArcCenter.X = ArcCenter.X * udtGlobal.dUnits
+                        ArcCenter.Y = ArcCenter.Y * udtGlobal.dUnits
+                        dArcRadius = dArcRadius * udtGlobal.dUnits
                         bReturnVal = gActiveCAD.EntityLength(EHandle, dELength)
                         ' The length is scaled once, after the second EntityLength call. Moving
                         ' this line above that call would let the unscaled value overwrite the
