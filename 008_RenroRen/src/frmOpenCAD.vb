@@ -70,6 +70,7 @@ Public Class frmOpenCAD
                 bBackUpFile = False
             ElseIf e.Page Is tabOpen.TabPages(1) Then
                 iTabSelected = 1
+                bRecentFile = (lstRecentFiles.SelectedItems.Count = 1)
                 bBackUpFile = False
             ElseIf e.Page Is tabOpen.TabPages(2) Then
                 iTabSelected = 2
@@ -568,8 +569,8 @@ Public Class frmOpenCAD
         ' A tree node must be selected even when opening from the Recent or Back Up tab.
         sCurrentPath = tvOpenFiles.SelectedNode.Tag.ToString
         Try
-            ' The open goes ahead when any of the three sources has a selection.
-            If lvwFiles.SelectedItems.Count = 0 And bRecentFile = False And bBackUpFile = False Then
+            ' The open goes ahead only when the source in use has a selection.
+            If (lvwFiles.SelectedItems.Count = 0 And bRecentFile = False And bBackUpFile = False) Or (bRecentFile = True And lstRecentFiles.SelectedItems.Count = 0) Or (bBackUpFile = True And lstBackUpFiles.SelectedItems.Count = 0) Then
                 sMsg = "Please select a file to open."
                 iResponse = CustomBox(sMsg, 1)
                 Exit Sub
@@ -591,6 +592,7 @@ Public Class frmOpenCAD
             Else
                 If bBackUpFile = True Then
                     sPath = gsBackUpPath & lstBackUpFiles.Text
+                    udtGlobal.FileExt = GetFileExtension(sPath).ToLower
                     If glCurrUserTool = 2086 Then gsDrawingName = "Drawing 1"
                 Else
                     If glCurrUserTool = 2086 Then gsDrawingName = lvwFiles.SelectedItems(0).Text
