@@ -78,8 +78,6 @@ Public Class frmSave
                 Me.Cursor = Cursors.WaitCursor
                 SaveDrawingFiles(gsSaveFileName)
             End If
-
-            bFileSaved = True
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -138,8 +136,15 @@ Public Class frmSave
             bFrontSaved = CAD2.SaveLAS(sFilePath & sFileName & "_FRONT.tdr")
 
             If giGarmentType <> GarmentType.Shoes Then
-                bFrontSaved = CAD3.SaveLAS(sFilePath & sFileName & "_BACK.tdr")
+                bFrontSaved = CAD3.SaveLAS(sFilePath & sFileName & "_BACK.tdr") AndAlso bFrontSaved
             End If
+
+            If Not bFrontSaved Then
+                sMsg = "The drawings could not be saved."
+                iResponse = CustomBox(sMsg, 1)
+                Exit Sub
+            End If
+            bFileSaved = True
 
             ' The form is hidden, not closed, so it still exists while frmSaveNext runs.
             Me.Hide()
