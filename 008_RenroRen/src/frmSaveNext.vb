@@ -44,7 +44,7 @@ Public Class frmSaveNext
         Try
             ' Window state is copied before UpdateConfigSettings so it can be saved. The End in
             ' Finally exits even if saving fails.
-            udtGlobal.WindowState = Me.WindowState
+            udtGlobal.WindowState = frmMain.WindowState
             If gbShowHelp Then frmHelp.Dispose()
             Call UpdateConfigSettings()
         Catch ex As Exception
