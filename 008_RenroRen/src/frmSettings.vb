@@ -96,6 +96,7 @@ Public Class frmSettings
 
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.ItemClick
+        Try
 
         'redmine 5186 Color is not set to black
         udtText.TextColor = cboTEColorEdit.Color 'redmine 5186
@@ -111,6 +112,10 @@ Public Class frmSettings
         UpdateConfigSettings()
         sMsg = "Settings have been saved."
         iResponse = CustomBox(sMsg, eMessageType.Information)
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
 
     End Sub
 
