@@ -32,6 +32,7 @@ Public Class frmWDesigner
             gsDrawBackCAD = CAD3
 
             giGarmentType = eGarmentTypes.Blouses
+            sGarmentType = modStartUp.GetWomenGarmentTypeForDesigner(giGarmentType)
             LoadWDesignerControlArrays()
 
             ResetStructures()
@@ -257,9 +258,10 @@ Public Class frmWDesigner
             Call RemoveGroups()
             gsPreviousNav = ""
             giNavFlag = 0
-            ' A reset always returns to the first step: Next enabled, Back disabled.
-            navNext.Enabled = True
+            ' A reset always returns to the first step: Next enabled (except for Accessories), Back disabled.
+            navNext.Enabled = giGarmentType <> eGarmentTypes.Accessories
             navBack.Enabled = False
+            pnlCAD3.Visible = giGarmentType <> eGarmentTypes.Accessories
 
             VELROVEXLoadDrawingSymbolFiles()
             ResetStructures()
