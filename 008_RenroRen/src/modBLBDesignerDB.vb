@@ -1366,6 +1366,7 @@ Module modBLBDesignerDB
 
                     'Front clasps for underwire bras only
                     If udtStyleText.UStyle = "Underwire Bra" And udtStyle.BraLowerBand = 2 Then
+                        sImageName = "ClosureFrontClasp"
                         If Not System.IO.File.Exists(sFilePath & sImageName & ".png") Then
                             sImageName = "Blank"
                         End If
