@@ -124,12 +124,13 @@ Module modBLBDesignerPockets
                     SetGalleryItemVisible(GalleryGrp, 6, bVisible)
 
                     Select Case udtStyle.LPocket
-                        Case 3, 5, 6, 7, 9, 10
+                        Case 5, 6, 7, 9
                             udtStyle.LPocket = 0
                             udtStyleText.LPocket = "No Pocket"
                     End Select
 
                 Case "Sarong", "Cabana"
+                    SetGalleryItemVisible(GalleryGrp, 3, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 10, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 7, bVisible)
