@@ -55,7 +55,7 @@ Module modBLBDrawingsBackNecklines
                                 If (modStructures.udtStyle.UClosure = 4) Then 'Zipper
                                     SymbolName = "ZipSpaghettiBack"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                                    BLBGetNecklineExtensionBackDrawing()
+                                    If udtStyleText.UStyle = "Sports Top" Then BLBGetNecklineExtensionBackDrawing()
                                 End If
                             Case "Bandeau"
                                 Select Case modStructures.udtStyle.UClosure
