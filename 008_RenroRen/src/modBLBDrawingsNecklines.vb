@@ -451,7 +451,7 @@ Module modBLBDrawingsNecklines
                     '----------------------------------------------------------------
                     Select Case modStructures.udtStyleText.UStyle
                         Case "Sundress", "Off Shoulder"
-                            If modStructures.udtStyleText.UStyle = "Sundress" And modStructures.udtStyle.FNeckline <> 3 Or modStructures.udtStyle.FNeckline <> 22 Then
+                            If modStructures.udtStyleText.UStyle = "Sundress" And modStructures.udtStyle.FNeckline <> 3 And modStructures.udtStyle.FNeckline <> 22 Then
                                 ' This writes into the shared style record itself, not a copy.
                                 ' sNeck was already worked out from the earlier neckline, so the
                                 ' strap name below still uses it, while the fopen attachment and
@@ -693,20 +693,22 @@ Module modBLBDrawingsNecklines
                             Select Case modStructures.udtStyle.UClosure
                                 Case 1, 3 'snap, zip
                                     SymbolName = "TriangleExtForBand"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 0, 15
                                     SymbolName = "FOpenTriangleExtForBand"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 2
                             End Select
-                            modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case 16, 17, 41 '' hood (ext for non existant collar
                             Select Case modStructures.udtStyle.UClosure
                                 Case 1, 3 'snap, zip
                                     SymbolName = "TriangleExtForHood"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 0, 15
                                     SymbolName = "FOpenTriangleExtForHood"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 2
                             End Select
-                            modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case 1, 2, 3
                             Select Case modStructures.udtStyle.UClosure
                                 Case 1, 3 'snap, zip
@@ -1003,6 +1005,8 @@ Module modBLBDrawingsNecklines
                             SymbolName = "RaglanHenleyScoop"
                         Case 3, 16 'vneck, curved
                             SymbolName = "RaglanHenleyVNeck"
+                        Case Else
+                            SymbolName = "RaglanHenleyJewel"
                     End Select
                 Case 21
                     SymbolName = "RaglanItalianCollar"
@@ -1416,9 +1420,11 @@ Module modBLBDrawingsNecklines
                     SymbolName = "BackSquare"
                 Case 22
                     SymbolName = "BackStraight"
+                Case Else
+                    SymbolName = ""
             End Select
             'back of front fopen neck extension rH 1/g
-            modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
+            If SymbolName <> "" Then modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
 
 
             ' This fopen list is fixed here and does not use sOpenExt, so collar choices do not
