@@ -883,7 +883,7 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
                         gsCurrentNav = "Collar Style"
-                    ElseIf udtCount.LStyle Then
+                    ElseIf udtCount.LStyle And udtCount.PantLegStyle = False And udtCount.PantsHemline = False And udtCount.PantLenOption = False Then
                         gsCurrentNav = "Pant Style"
                         navNext.Enabled = False
                         navDraft.Enabled = True
@@ -1219,6 +1219,14 @@ Module modBLBSetNavigationItems
                             navNext.Enabled = False
                             navDraft.Enabled = True
                         End If
+                    ElseIf udtCount.PantyStyle = True Then
+                        gsCurrentNav = "Panty Style"
+                    ElseIf udtCount.LDarts = True Then
+                        gsCurrentNav = "Panty Styleline"
+                    ElseIf udtCount.LStyle = True Then
+                        gsCurrentNav = "Skirt Style"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Waist Fit"
                     If udtCount.LeotardLegStyle = True Then
@@ -1274,6 +1282,10 @@ Module modBLBSetNavigationItems
                         navDraft.Enabled = True
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Skirt Style"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
+                    Else
+                        gsCurrentNav = "Panty Style"
                         navNext.Enabled = False
                         navDraft.Enabled = True
                     End If
@@ -1382,6 +1394,20 @@ Module modBLBSetNavigationItems
                         navNext.Enabled = False
                         navDraft.Enabled = True
                     End If
+                Case "Wrap Shape"
+                    If udtCount.HemlineTreatment = True Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.LPocket = True Then
+                        gsCurrentNav = "Integrated Pocket"
+                    Else
+                        gsCurrentNav = "Skirt Length"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
+                    End If
+                Case "Pleats"
+                    gsCurrentNav = "Skirt Length"
+                    navNext.Enabled = False
+                    navDraft.Enabled = True
                 Case "Skirt Length"
                     gsCurrentNav = "Skirt Length"
                     navNext.Enabled = False
@@ -1585,8 +1611,8 @@ Module modBLBSetNavigationItems
         End Try
     End Sub
     ''' <summary>
-    ''' Fitting garment: at most two pages, Bra Cup Shape then Waist Fit. Waist Fit is always the
-    ''' last page.
+    ''' Fitting garment: at most two pages, Bra Cup Shape then Waist Fit. Waist Fit is the last page
+    ''' whenever it is flagged.
     ''' </summary>
     Friend Sub BLBGetFitGarmentCurrentNavItem()
         Try
@@ -1604,6 +1630,10 @@ Module modBLBSetNavigationItems
                 Case "Bra Cup Shape"
                     If udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
+                    Else
+                        gsCurrentNav = "Bra Cup Shape"
                         navNext.Enabled = False
                         navDraft.Enabled = True
                     End If
