@@ -396,6 +396,14 @@ Module modBLBSetSleevesVisible
                     SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 6, bVisible)
+
+                    Select Case udtStyle.SleeveSeam
+                        Case 3, 4, 5, 6
+                            udtStyle.SleeveSeam = 1
+                            udtStyleText.SleeveSeam = "Tapered"
+                        Case Else
+
+                    End Select
                 ' Styles 18 and 19 put no limit on seams.
                 Case 18
                 Case 19
