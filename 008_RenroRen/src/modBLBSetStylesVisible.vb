@@ -116,13 +116,14 @@ Module modBLBSetStylesVisible
                             SetGalleryItemVisible(GalleryGrp, 2, bVisible)  'Tight pant leg style
                             SetGalleryItemVisible(GalleryGrp, 3, bVisible)  'Tight pant leg style
                     End Select
-                    ' Values 1 to 3 become 5 whatever the leg style, so by the next block only 0
-                    ' or values above 5 reach its reset.
-                    Select Case udtStyle.PantLenOption
-                        Case 1, 2, 3
-                            udtStyle.PantLenOption = 5         'Set default to Pant
-                            udtStyleText.PantLenOption = "Pant"
-                    End Select
+                    ' With chevron, values 1 to 3 become 5; other leg styles keep them here.
+                    If udtStyleText.LStyle = "Chevron" Then
+                        Select Case udtStyle.PantLenOption
+                            Case 1, 2, 3
+                                udtStyle.PantLenOption = 5         'Set default to Pant
+                                udtStyleText.PantLenOption = "Pant"
+                        End Select
+                    End If
                     Select Case udtStyle.PantLegStyle
                         Case 3, 5
                             SetGalleryItemVisible(GalleryGrp, 1, bVisible)  'Pant upper panels
