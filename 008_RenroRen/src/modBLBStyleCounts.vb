@@ -20,10 +20,13 @@ Module modBLBStyleCounts
             ' key on the lower-style code instead.
             Sql = "SELECT * FROM ActivewearOptionCounts WHERE Tag = " & udtStyle.UStyle
 
-            Dim da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
-            ' Fill opens the closed connection and closes it again. The first matching row is used
-            ' and any further rows are ignored.
-            da.Fill(Rst)
+            Using Cn
+                Using da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
+                    ' Fill opens the closed connection and closes it again. The first matching row is used
+                    ' and any further rows are ignored.
+                    da.Fill(Rst)
+                End Using
+            End Using
             ' With no matching row the method returns before anything changes, including the fixed
             ' False and True values further down. The Finally block still disposes Rst.
             If Rst.Rows.Count = 0 Then Exit Sub
@@ -83,8 +86,11 @@ Module modBLBStyleCounts
 
             Sql = "SELECT * FROM SwimwearOptionCounts WHERE Tag = " & udtStyle.UStyle
 
-            Dim da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
-            da.Fill(Rst)
+            Using Cn
+                Using da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
+                    da.Fill(Rst)
+                End Using
+            End Using
             If Rst.Rows.Count = 0 Then Exit Sub
 
             Rs = Rst.Rows(0)
@@ -131,8 +137,11 @@ Module modBLBStyleCounts
 
             Sql = "SELECT * FROM FoundationOptionCounts WHERE Tag = " & udtStyle.UStyle
 
-            Dim da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
-            da.Fill(Rst)
+            Using Cn
+                Using da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
+                    da.Fill(Rst)
+                End Using
+            End Using
             ' Unlike the other loaders, this one does not return early. The panty and leg counts
             ' below are set even when the style has no row.
             If Rst.Rows.Count <> 0 Then
@@ -191,8 +200,11 @@ Module modBLBStyleCounts
             ' after the lower style code has been set.
             Sql = "SELECT * FROM PantsOptionCounts WHERE Tag = " & udtStyle.LStyle
 
-            Dim da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
-            da.Fill(Rst)
+            Using Cn
+                Using da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
+                    da.Fill(Rst)
+                End Using
+            End Using
             If Rst.Rows.Count = 0 Then Exit Sub
 
             Rs = Rst.Rows(0)
@@ -233,8 +245,11 @@ Module modBLBStyleCounts
             ' Keyed on the lower style code, like the pants loader.
             Sql = "SELECT * FROM SkirtOptionCounts WHERE Tag = " & udtStyle.LStyle
 
-            Dim da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
-            da.Fill(Rst)
+            Using Cn
+                Using da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
+                    da.Fill(Rst)
+                End Using
+            End Using
             If Rst.Rows.Count = 0 Then Exit Sub
 
             Rs = Rst.Rows(0)
@@ -274,8 +289,11 @@ Module modBLBStyleCounts
 
             Sql = "SELECT * FROM FitGarmentOptionCounts WHERE Tag = " & udtStyle.UStyle
 
-            Dim da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
-            da.Fill(Rst)
+            Using Cn
+                Using da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
+                    da.Fill(Rst)
+                End Using
+            End Using
             If Rst.Rows.Count = 0 Then Exit Sub
 
             Rs = Rst.Rows(0)
@@ -325,8 +343,11 @@ Module modBLBStyleCounts
             'Get style IDs for all sizes
             Sql = "SELECT * FROM " & sTable & " WHERE Tag = " & udtStyle.UStyle
 
-            Dim da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
-            da.Fill(Rst)
+            Using Cn
+                Using da As New SqlServerCe.SqlCeDataAdapter(Sql, Cn)
+                    da.Fill(Rst)
+                End Using
+            End Using
             If Rst.Rows.Count = 0 Then Exit Function
 
             Rs = Rst.Rows(0)
