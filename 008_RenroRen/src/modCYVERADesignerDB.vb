@@ -169,7 +169,7 @@ Module modCYVERADesignerDB
                     Select Case giGarmentType
 
                         Case 2, 4
-                            CYVERAChangePleatCaptions(NewGalleryGroup, 1)
+                            CYVERAChangePleatCaptions(NewGalleryGroup, 5)
                             CYVERAChangePleatCaptions(NewGalleryGroup, 2)
                     End Select
 
@@ -491,7 +491,9 @@ Module modCYVERADesignerDB
             Dim ImageFromFile As System.Drawing.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName)))
 
             If File.Exists(sFilePath & sImageName) Then
+                Dim OldImage As System.Drawing.Image = GalleryGrp.Items(iSelectedItem).ImageOptions.Image
                 GalleryGrp.Items(iSelectedItem).ImageOptions.Image = ImageFromFile
+                If OldImage IsNot Nothing AndAlso OldImage IsNot ImageFromFile Then OldImage.Dispose()
             End If
         End If
 
@@ -677,7 +679,9 @@ Module modCYVERADesignerDB
             iInitialItemIndex = GetGalleryItemIndex(NewGalleryGroup, iItemTagFromStyle)
 
             'set the appropriate gallery item checked
-            NewGalleryGroup.Items(iInitialItemIndex).Checked = True
+            If NewGalleryGroup.Items.Count > 0 Then
+                NewGalleryGroup.Items(iInitialItemIndex).Checked = True
+            End If
 
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
@@ -758,7 +762,9 @@ Module modCYVERADesignerDB
             iInitialItemIndex = GetGalleryItemIndex(NewGalleryGroup, iItemTagFromStyle)
 
             'set the appropriate gallery item checked
-            NewGalleryGroup.Items(iInitialItemIndex).Checked = True
+            If NewGalleryGroup.Items.Count > 0 Then
+                NewGalleryGroup.Items(iInitialItemIndex).Checked = True
+            End If
 
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
