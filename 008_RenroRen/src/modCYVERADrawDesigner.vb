@@ -31,6 +31,7 @@ Module modCYVERADrawDesigner
                     ' end up equal.
                     Case "Number Back Torso Darts", "Number Back Waist Darts" 'The latter dart selection does not purposely evoke the Back Waist Dart section of processing
                         udtStyle.NumBTorsoDarts = iItemTag
+                        udtStyle.NumBWaistDarts = iItemTag
                 End Select
 
             Case 2 ' if nGarmenttype = 2 then
