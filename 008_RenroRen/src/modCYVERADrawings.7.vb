@@ -1658,7 +1658,7 @@ Partial Module modCYVERADrawings
                                                 PlaceDrawingSymbolBP(SymbolName, dpP0)
                                             End If
                                         Case cwlSquaredCollarLine
-                                            SymbolName = "DblingTip"
+                                            SymbolName = "DblWingTip"
                                             PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     End Select
                             End Select
