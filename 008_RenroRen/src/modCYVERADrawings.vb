@@ -139,6 +139,7 @@ Partial Module modCYVERADrawings
                                 modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                             Case 2      ' Double-Breasted
+                                SymbolName = "DblFormalVestShawl"
                                 modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                             Case 3      ' Zipper
