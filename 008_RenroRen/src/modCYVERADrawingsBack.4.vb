@@ -570,7 +570,10 @@ Partial Module modCYVERADrawingsBack
                 End Select
         End Select
 
-        If udtStyle.PantGusset Then SymbolName = "PantGusset"
+        If udtStyle.PantGusset Then
+            SymbolName = "PantGusset"
+            PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+        End If
         ' Pockets are placed last for every style, after the waistband.
         CYVERAGetPantsPocketBackDrawing()
 
