@@ -682,7 +682,7 @@ Partial Module modCYVERADrawingsBack
                             Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
 
-                        Case 3, 36, 21, 18, 7, 3, 2
+                        Case 36, 23, 21, 18, 7, 27, 26, 3, 2
                             SymbolName = "FOpenBFlat"
                             Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
