@@ -85,7 +85,7 @@ Module modCYVERASetInitialDesignerOptions
             .BNeckline = "Jewel"
             .UClosure = "Single Breasted"
             .BClosure = "No Closure"
-            .FDarts = "Side"
+            .FDarts = "No Darts"
             .BDarts = "Shoulder"
             .FDartShape = "Straight"
             .BDartShape = "Straight"
@@ -373,6 +373,7 @@ Module modCYVERASetInitialDesignerOptions
                     .BDarts = "No Darts"
                     .UClosure = "No Closure"
                     .BClosure = "No Closure"
+                    .SleeveStyle = "Kimono"
                 End With
 
             Case "Hoodie", "Wrap Shirt", "Leotard", "Bodysuit"
@@ -496,6 +497,7 @@ Module modCYVERASetInitialDesignerOptions
                 udtStyle.LWaist = eLWaist.FullElastic
                 udtStyleText.LWaistline = "Full Elastic"
                 udtStyle.WaistFit = eWaistFit.Unfitted
+                udtStyleText.WaistFit = "Unfitted"
 
             Case "No Sideseam"
                 'Tapered leg style:
@@ -513,6 +515,7 @@ Module modCYVERASetInitialDesignerOptions
             Case "Tights", "Running Shorts", "Boxers", "Bikini Briefs"
                 'No waist darts, fullelastic, no closure
                 udtStyle.NumFWaistDarts = 0
+                udtStyle.NumBWaistDarts = 0
 
                 udtStyle.LClosure = eLClosure.None
                 udtStyleText.LClosure = "No Closure"
