@@ -86,10 +86,10 @@ Module modCYVERASetJumpsuitStylesVisible
                             SetGalleryItemVisible(GalleryGrp, 2, bVisible) 'Pants
                             SetGalleryItemVisible(GalleryGrp, 5, bVisible) 'Bike
                             SetGalleryItemVisible(GalleryGrp, 4, bVisible) 'Shorts
-                            ' Codes 3 to 5 fall back to 1 ("Slim Cut") and that item is checked.
+                            ' Codes 2, 4 and 5 fall back to 1 ("Slim Cut") and that item is checked.
                             ' Other codes leave the current check mark as it is.
                             Select Case udtStyle.PantLegStyle
-                                Case 3 To 5
+                                Case 2, 4, 5
                                     udtStyle.PantLegStyle = 1   'slim style
                                     udtStyleText.PantLegStyle = "Slim Cut"
                                     iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.PantLegStyle)
