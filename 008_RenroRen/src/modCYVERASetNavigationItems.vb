@@ -653,7 +653,7 @@ Module modCYVERASetNavigationItems
                     navNext.Enabled = False
                     navDraft.Enabled = True
                 End If
-            Case "Facing and Linings"
+            Case "Facings and Lining"
                 If udtCount.HemlineSweep Then
                     gsCurrentNav = "Hemline Sweep"
                 ElseIf udtCount.HemShape Then
@@ -1272,7 +1272,7 @@ Module modCYVERASetNavigationItems
                 gsCurrentNav = "Leotard Leg Style"
                 navNext.Enabled = False
                 navDraft.Enabled = True
-            Case "Hemline Treatment"
+            Case "Hemline"
                 If udtCount.PantLenOption Then
                     gsCurrentNav = "Pant Length"
                 Else
@@ -1282,6 +1282,8 @@ Module modCYVERASetNavigationItems
                 End If
             Case "Pant Length"
                 gsCurrentNav = "Integrated Pocket"
+                navNext.Enabled = False
+                navDraft.Enabled = True
             ' Any page without its own Case, Integrated Pocket included, lands on Integrated
             ' Pocket with Draft enabled.
             Case Else
