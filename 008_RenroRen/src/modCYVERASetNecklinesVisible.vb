@@ -163,7 +163,7 @@ Module modCYVERASetNecklinesVisible
                     SetGalleryItemVisible(GalleryGrp, 30, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 34, bVisible)
                     Select Case udtStyle.FNeckline
-                        Case 4, 11, 13, 14, 17, 28, 30, 34
+                        Case 4, 12, 13, 14, 17, 28, 30, 34
                             udtStyle.FNeckline = 1
                             udtStyleText.FNeckline = "Jewel"
                     End Select
@@ -286,9 +286,12 @@ Module modCYVERASetNecklinesVisible
                 udtStyle.BNeckline = 1
                 udtStyleText.BNeckline = "Jewel"
         End Select
-        ' The collar is always cleared. Only front necklines 11 and 12 set a collar again below.
-        udtStyle.CollarStyle = 0
-        udtStyleText.CollarStyle = "No Collar"
+        ' The collar is cleared, except collar 28 with front neckline 11. Only front necklines 11
+        ' and 12 set a collar again below.
+        If Not (udtStyle.FNeckline = 11 And udtStyle.CollarStyle = 28) Then
+            udtStyle.CollarStyle = 0
+            udtStyleText.CollarStyle = "No Collar"
+        End If
 
         Select Case udtStyle.FNeckline
             Case 30
@@ -473,9 +476,12 @@ Module modCYVERASetNecklinesVisible
             SetGalleryItemVisible(GalleryGrp, 4, bVisible)
         End If
 
-        ' Closures 2 and 4 are cleared whatever the checks above decided, so after this call
-        ' neither one is ever the checked back closure.
-        If udtStyle.BClosure = 2 Or udtStyle.BClosure = 4 Then
+        ' Closures 2 and 4 are cleared when the checks above hid them, so after this call a
+        ' hidden one is never the checked back closure.
+        If (udtStyle.BClosure = 2 And (udtStyleText.UStyle = "Cape" Or udtStyle.BNeckline <> 1 Or _
+                udtStyle.BDarts = 4)) Or _
+           (udtStyle.BClosure = 4 And (udtStyleText.UStyle = "Raglan" Or udtStyleText.UStyle = "Cape" Or _
+                udtStyle.BNeckline <> 1 Or udtStyle.BDarts = 4 Or udtStyle.BYoke = True)) Then
             udtStyle.BClosure = 0
             udtStyleText.BClosure = "No Closure"
         End If
