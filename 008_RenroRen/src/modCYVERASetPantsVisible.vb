@@ -165,14 +165,14 @@ Module modCYVERASetPantsVisible
                      SetGalleryItemVisible(GalleryGrp, 1, bVisible)
                      SetGalleryItemVisible(GalleryGrp, 2, bVisible)
                      SetGalleryItemVisible(GalleryGrp, 3, bVisible)
-               End Select
 
-               ' This runs for every style, not only Chevron. For example, length 2 becomes 5
-               ' "Pant" even where items 1 to 3 stay visible.
-               Select Case udtStyle.PantLenOption
-                  Case 1, 2, 3
-                     udtStyle.PantLenOption = 5
-                     udtStyleText.PantLenOption = "Pant"
+                     ' This runs only for Chevron, where items 1 to 3 are hidden. For example,
+                     ' length 2 becomes 5 "Pant".
+                     Select Case udtStyle.PantLenOption
+                        Case 1, 2, 3
+                           udtStyle.PantLenOption = 5
+                           udtStyleText.PantLenOption = "Pant"
+                     End Select
                End Select
 
                Select Case udtStyle.PantLegStyle
@@ -428,6 +428,10 @@ Module modCYVERASetPantsVisible
          ' WaistFit comes from CYVERASetPantCounts: it is 2 only for waistlines 3, 4, 7, 12 and 13.
          If udtStyle.WaistFit <> 2 Then
             SetGalleryItemVisible(GalleryGrp, 21, bVisible)
+            If udtStyle.LClosure = 21 Then
+               udtStyle.LClosure = 3
+               udtStyleText.LClosure = "Front Zipper"
+            End If
          End If
 
 
