@@ -76,6 +76,7 @@ Module modCYVERASetStylesVisible
                     CYVERASetUpperHemShapeVisible()
 
                 Case "IntegratedPocket"
+                    GalleryGrp = galleryStyle.Gallery.Groups(0)
                     iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.LPocket)
                     GalleryGrp.Items(iIndex).Checked = True
 
