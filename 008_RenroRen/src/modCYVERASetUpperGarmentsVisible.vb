@@ -53,7 +53,7 @@ Module modCYVERASetUpperGarmentsVisible
                 Case "Straight Arm"
                     udtStyle.ArmholeType = 5
                     udtStyle.SleeveStyle = 20
-                    udtStyleText.SleeveStyle = "Oversized"
+                    udtStyleText.SleeveStyle = "Straight"
                 Case "Dolman"
                     udtStyle.ArmholeType = 7
                     udtStyle.SleeveStyle = 22
