@@ -248,7 +248,7 @@ Friend Module modCYVERASetUpperOptionsVisible
                     modStructures.udtStyle.BDarts = 0
                     modStructures.udtStyleText.BDarts = "No Darts"
                     modStructures.udtStyle.NumBTorsoDarts = 0
-                    modStructures.udtCount.BDarts = True
+                    modStructures.udtCount.BDarts = Not modStructures.udtStyle.BYoke
                     modStructures.udtCount.NumBTorsoDarts = Not modStructures.udtStyle.BYoke
 
                 End If
@@ -310,7 +310,7 @@ Friend Module modCYVERASetUpperOptionsVisible
                 sImage = "YokeShoulderCurved.png"
                 modCYVERADesignerDB.CYVERAChangeGroupImages(GalleryGrp, sImage, 2)
 
-                sImage = "YokeChestStraight.png"
+                sImage = "YokeShoulderStraight.png"
                 modCYVERADesignerDB.CYVERAChangeGroupImages(GalleryGrp, sImage, 1)
 
         End Select
