@@ -15,12 +15,13 @@ Module modCYVERAStyleCounts
 		Try
 			sql = "SELECT * FROM TopsOptionCounts WHERE Tag = @Tag"
 
-			Dim oDataAdapter As New SqlCeDataAdapter(sql, connection)
+			Using oDataAdapter As New SqlCeDataAdapter(sql, connection)
 			' The lookup key is the style tag in udtStyle, not the display text in udtStyleText.
 			oDataAdapter.SelectCommand.Parameters.AddWithValue("@Tag", udtStyle.UStyle)
 			' Fill opens the closed connection itself and closes it again, so no Open call is
 			' needed.
 			oDataAdapter.Fill(data)
+			End Using
 
 			' Only the first matching row is used. If no row matches or a column is null, that
 			' flag keeps whatever the last load left in udtCount, so flags are not cleared between
@@ -98,6 +99,7 @@ Module modCYVERAStyleCounts
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
 		Finally
 			data.Dispose()
+			connection.Dispose()
 		End Try
 
 	End Sub
@@ -130,9 +132,10 @@ Module modCYVERAStyleCounts
 		Try
 			sql = "SELECT * FROM " & sTable & " WHERE Tag = @Tag"
 
-			Dim oDataAdapter As New SqlCeDataAdapter(sql, connection)
+			Using oDataAdapter As New SqlCeDataAdapter(sql, connection)
 			oDataAdapter.SelectCommand.Parameters.AddWithValue("@Tag", udtStyle.UStyle)
 			oDataAdapter.Fill(data)
+			End Using
 
 			If data.Rows.Count <> 0 Then
 				'Add the elements from the database and assign them to either the screen Styles Type udt
@@ -154,6 +157,7 @@ Module modCYVERAStyleCounts
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
 		Finally
 			data.Dispose()
+			connection.Dispose()
 		End Try
 
 NowExit: 
@@ -171,9 +175,10 @@ NowExit:
 		Try
 			sql = "SELECT * FROM JacketOptionCounts WHERE Tag = @Tag"
 
-			Dim oDataAdapter As New SqlCeDataAdapter(sql, connection)
+			Using oDataAdapter As New SqlCeDataAdapter(sql, connection)
 			oDataAdapter.SelectCommand.Parameters.AddWithValue("@Tag", udtStyle.UStyle)
 			oDataAdapter.Fill(data)
+			End Using
 
 			If data.Rows.Count <> 0 Then
 				'Add the elements from the database and assign them to either the screen Styles Type udt
@@ -244,6 +249,7 @@ NowExit:
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
 		Finally
 			data.Dispose()
+			connection.Dispose()
 		End Try
 
 	End Sub
@@ -259,9 +265,10 @@ NowExit:
 		Try
 			sql = "SELECT * FROM JumpsuitOptionCounts WHERE Tag = @Tag"
 
-			Dim oDataAdapter As New SqlCeDataAdapter(sql, connection)
+			Using oDataAdapter As New SqlCeDataAdapter(sql, connection)
 			oDataAdapter.SelectCommand.Parameters.AddWithValue("@Tag", udtStyle.UStyle)
 			oDataAdapter.Fill(data)
+			End Using
 
 			If data.Rows.Count <> 0 Then
 				'Add the elements from the database and assign them to either the screen Styles Type udt
@@ -328,6 +335,7 @@ NowExit:
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
 		Finally
 			data.Dispose()
+			connection.Dispose()
 		End Try
 
 	End Sub
@@ -342,10 +350,11 @@ NowExit:
 		Try
 			sql = "SELECT * FROM PantsOptionCounts WHERE Tag = @Tag"
 
-			Dim oDataAdapter As New SqlCeDataAdapter(sql, connection)
+			Using oDataAdapter As New SqlCeDataAdapter(sql, connection)
 			' Pants are keyed by the lower-garment style tag LStyle, not UStyle.
 			oDataAdapter.SelectCommand.Parameters.AddWithValue("@Tag", udtStyle.LStyle)
 			oDataAdapter.Fill(data)
+			End Using
 
 			If data.Rows.Count <> 0 Then
 				'Add the elements from the database and assign them to either the screen Styles Type udt
@@ -375,6 +384,7 @@ NowExit:
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
 		Finally
 			data.Dispose()
+			connection.Dispose()
 		End Try
 
 	End Sub
@@ -390,9 +400,10 @@ NowExit:
 		Try
 			sql = "SELECT * FROM FitGarmentOptionCounts WHERE Tag = @Tag"
 
-			Dim oDataAdapter As New SqlCeDataAdapter(sql, connection)
+			Using oDataAdapter As New SqlCeDataAdapter(sql, connection)
 			oDataAdapter.SelectCommand.Parameters.AddWithValue("@Tag", udtStyle.UStyle)
 			oDataAdapter.Fill(data)
+			End Using
 
 			If data.Rows.Count <> 0 Then
 				'Add the elements from the database and assign them to either the screen Styles Type udt
@@ -411,6 +422,7 @@ NowExit:
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
 		Finally
 			data.Dispose()
+			connection.Dispose()
 		End Try
 
 	End Sub
@@ -565,13 +577,14 @@ NowExit:
 
 				Select Case udtStyle.PantsHemline
 					' Hemline 1 fixes the length at 5, "Pant", and hides the choice. Any other
-					' hemline reloads the jumpsuit counts, which turns the length choice back on.
+					' hemline reloads the jumpsuit counts and then reapplies the style settings.
 					Case 1
 						udtCount.PantLenOption = False
 						udtStyle.PantLenOption = 5
 						udtStyleText.PantLenOption = "Pant"
 					Case Else
                         CYVERALoadJumpsuitOptionCounts()
+                        CYVERASetJumpsuitCounts("")
                 End Select
 
 		End Select
