@@ -16,6 +16,7 @@ Module modEditorDockerEvents
         Dim lKind As Long = -1
         Dim bInvalid As Boolean = False
         Dim iNumObjSelect As Integer = 0
+        Dim bHasSymbol As Boolean = False
 
         If gActiveCAD.IsAnythingSelected = False Then
             sMsg = "Please select objects to change."
@@ -30,7 +31,7 @@ Module modEditorDockerEvents
                 Do While bSuccess = True
                     lKind = gActiveCAD.GetKind(eHandle)
                     If lKind = 14 Then
-                        Call ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
+                        bHasSymbol = True
                     Else
                         If iCHWidth <> -1 Then
                             ' The CAD width is one higher than the value passed in; e.g. a width
@@ -51,7 +52,7 @@ Module modEditorDockerEvents
                 Do While bSuccess = True
                     lKind = gActiveCAD.GetKind(eHandle)
                     If lKind = 14 Then
-                        Call ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
+                        bHasSymbol = True
                     Else
                         If iCHStyle <> -1 Then
                             gActiveCAD.SetLineType(eHandle, iCHStyle)
@@ -68,12 +69,16 @@ Module modEditorDockerEvents
             Do While bSuccess = True
                 lKind = gActiveCAD.GetKind(eHandle)
                 If lKind = 14 Then ' check for symbols
-                    Call ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth, bChangeStyle)
+                    bHasSymbol = True
                 Else
                     gActiveCAD.SetColor(eHandle, iCHColor)
                 End If
                 bSuccess = gActiveCAD.NextSelected(eHandle)
             Loop
+        End If
+
+        If bHasSymbol Then
+            Call ChangeSymbolProperties(iCHWidth, iCHStyle, iCHColor, bChangeColor, bChangeWidth AndAlso iCHWidth <> -1, bChangeStyle AndAlso iCHStyle <> -1)
         End If
 
         bSuccess = gActiveCAD.DeSelectAll
@@ -251,7 +256,7 @@ Module modEditorDockerEvents
         Dim dRotationAngle As Double = 0
         Try
             'Check for entry into text box.  If none, assume user wants to use 45 degree combo box values.
-            If frmDocker.txtRA.Text <> "" And frmDocker.txtRA.Text <> 0 Then
+            If frmDocker.txtRA.Text <> "" AndAlso frmDocker.txtRA.Text <> 0 Then
                 dRotationAngle = frmDocker.txtRA.Text
             Else
                 'Check for angle values from combo box  
