@@ -278,9 +278,16 @@ Module modEditorFileTools
                                     End If
 
                                 End If
+                                ' A drawing still marked as changed was not saved, so the exit
+                                ' is cancelled and the program keeps running.
+                                If gbDrawingHasChanged = True Then
+                                    gbProgramClosing = False
+                                    glCurrUserTool = 0
+                                    Exit Sub
+                                End If
                                 ' End in the Finally block stops the process whether the config
-                                ' update succeeds or fails, and whatever the result of the save
-                                ' above. Errors are logged with GeneralErrorNoDialog.
+                                ' update succeeds or fails. Errors are logged with
+                                ' GeneralErrorNoDialog.
                                 Try
                                     udtGlobal.WindowState = frmMain.WindowState
                                     If gbShowHelp = True Then
@@ -762,7 +769,7 @@ Module modEditorFileTools
             UpdateConfigSettings()
             glCurrUserTool = 0
             lblCmd.Text = ""
-            gbDrawingHasChanged = False
+            If bRetVal = True Then gbDrawingHasChanged = False
 
         Catch ex As Exception
             Dim SubName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
