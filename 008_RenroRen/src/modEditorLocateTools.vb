@@ -216,17 +216,17 @@ Module modEditorLocateTools
             dLine0(iNumPoints).X = p2.X
             dLine0(iNumPoints).Y = p2.Y
 
-            ' dLine2 holds each new arc's middle point, 0.125 before the end of its piece; the
-            ' last one is measured from p2. A piece must be longer than 0.125 for that point to
-            ' fall inside it. Example: arc length 3 in 3 pieces gives break points at 1 and 2 and
-            ' middle points at 0.875 and 1.875.
-            LocatePt(iEHandle, p2, 0.125, dLine2(iNumPoints))
+            ' dLine2 holds each new arc's middle point, half a piece before the end of its piece;
+            ' the last one is measured from p2. That point always falls inside its piece.
+            ' Example: arc length 3 in 3 pieces gives break points at 1 and 2 and
+            ' middle points at 0.5 and 1.5.
+            LocatePt(iEHandle, p2, dcsize / 2, dLine2(iNumPoints))
 
             dlen = dcsize
 
             For i = 1 To iNumPoints - 1
                 LocatePt(iEHandle, p0, dlen, dLine0(i))
-                LocatePt(iEHandle, p0, dlen - 0.125, dLine2(i))
+                LocatePt(iEHandle, p0, dlen - (dcsize / 2), dLine2(i))
 
                 dlen = dlen + dcsize
             Next i
@@ -334,10 +334,10 @@ ErrorHandler:
                         dTRemain = dLength
 
                         ' An entity is skipped only when the remaining distance is strictly
-                        ' greater than its length, so an equal distance stops on this entity at
-                        ' its far end. Example: lengths 4, 3 and 5 with distance 9 skip the first
-                        ' two and place the point 2 along the third.
-                        If dTicDistance > dTRemain Then
+                        ' greater than its length and it is not the last entity, so an equal
+                        ' distance stops on this entity at its far end. Example: lengths 4, 3 and
+                        ' 5 with distance 9 skip the first two and place the point 2 along the third.
+                        If dTicDistance > dTRemain And i < iCount - 1 Then
                             ' The next junction is whichever end of this entity is not the current
                             ' one, so entities drawn in either direction chain correctly.
                             If Math.Round(pStart.X, 3) = Math.Round(pLAstOnLine.X, 3) And Math.Round(pStart.Y, 3) = Math.Round(pLAstOnLine.Y, 3) Then
@@ -375,7 +375,7 @@ ErrorHandler:
 
                         dTRemain = dLength
 
-                        If dTicDistance > dTRemain Then
+                        If dTicDistance > dTRemain And i > 0 Then
                             If Math.Round(pStart.X, 3) = Math.Round(pLAstOnLine.X, 3) And Math.Round(pStart.Y, 3) = Math.Round(pLAstOnLine.Y, 3) Then
                                 pLAstOnLine.X = pEnd.X
                                 pLAstOnLine.Y = pEnd.Y
