@@ -410,7 +410,7 @@ Module modResetComponentOptions
                 udtStyleText.PantLenOption = "Pant"
 
                 udtStyle.PantLegStyle = PantStyleType.SLIM_TROUSER
-                udtStyleText.PantLegStyle = "Sliim Cut"
+                udtStyleText.PantLegStyle = "Slim Cut"
                 udtStyle.CrotchPanel = True
 
             Case GarmentTypes.LeotardStyle
