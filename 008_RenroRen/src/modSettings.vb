@@ -202,6 +202,7 @@ Module modSettings
         udtGlobal.formDockerPt = New Point(udtGlobal.formDockerX, udtGlobal.formDockerY)
         udtGlobal.formMainSize = New Size(udtGlobal.formMainWidth, udtGlobal.formMainHeight)
         udtGlobal.formMainPt = New Point(udtGlobal.formMainX, udtGlobal.formMainY)
+        udtGlobal.formHelpPt = New Point(udtGlobal.formHelpX, udtGlobal.formHelpY)
 
     End Sub
 
@@ -535,6 +536,7 @@ Module modSettings
         Finally
             ' Clean up
             dt.Dispose()
+            sqlCon.Dispose()
 
         End Try
 
@@ -554,12 +556,12 @@ Module modSettings
             ' First make sure we got a retail mode
             If gbRetailMode Then
 
-                Dim sFilename As String = GetFileNameWithoutExtension(gsDrawingName)
-
                 ' Make sure gsDrawingname is something even if its just drawing 1
                 If gsDrawingName = "" Or gsDrawingName Is Nothing Then
                     gsDrawingName = "Drawing 1"
                 End If
+
+                Dim sFilename As String = GetFileNameWithoutExtension(gsDrawingName)
 
                 ' gsBackUpPath is joined without a separator, so it must end with one. For example
                 ' "...\Backup\" with the file name "Jacket" gives "...\Backup\Jacket.tdr".
