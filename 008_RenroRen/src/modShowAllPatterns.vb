@@ -66,6 +66,7 @@ Module modShowAllPatterns
                     strDxfFile = gsWDrawingsPath & "BoutiqueAccessories.las"
 
                     blnStatus = CAD2.LoadDXFDefs(strDxfFile)
+                    blnStatus = CAD3.LoadDXFDefs(strDxfFile)
                     VELROVEXGetAccessoriesDrawing()
 
                 ' Blouse, Dress and Sheath load the same twelve libraries in the same order before
@@ -1118,6 +1119,7 @@ Module modShowAllPatterns
 
                     strDxfFile = gsMDrawingsPath & "Historic\AccessoriesSymbols.las"
                     blnStatus = CAD2.LoadDXFDefs(strDxfFile)
+                    blnStatus = CAD3.LoadDXFDefs(strDxfFile)
 
                 Case CYVERAEnum.HistoricFoundations
 
@@ -1199,8 +1201,8 @@ Module modShowAllPatterns
         Try
             ' Unused definitions and erased entities are removed first, so they are not carried
             ' into the symbol or the saved file.
-            gCAD.UnloadUnusedSymbolDefinitions()
             gCAD.PurgeErased()
+            gCAD.UnloadUnusedSymbolDefinitions()
 
             'select it
             blnStatus = gCAD.SelectAll()
