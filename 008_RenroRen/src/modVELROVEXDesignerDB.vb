@@ -87,6 +87,7 @@ Module modVELROVEXDesignerDB
                 ' "Tag". Rows whose caption is null are left out of the gallery.
                 If Not System.DBNull.Value.Equals(dr(sColumn)) Then
 
+                    sImageName = ""
                     If Not System.DBNull.Value.Equals(dr(sColumn & "Image")) Then
                         sImageName = dr(sColumn & "Image")
                     End If
@@ -404,9 +405,9 @@ Module modVELROVEXDesignerDB
                 iItemTag = udtStyle.FDarts
             Case "BDarts"
                 iItemTag = udtStyle.BDarts
-            Case "NumFWaistDarts"
+            Case "NumFWaistDarts", "FWaistDarts"
                 iItemTag = udtStyle.NumFWaistDarts
-            Case "NumBWaistDarts"
+            Case "NumBWaistDarts", "BWaistDarts"
                 iItemTag = udtStyle.NumBWaistDarts
             Case "NumFTorsoDarts"
                 iItemTag = udtStyle.NumFTorsoDarts
@@ -557,7 +558,9 @@ Module modVELROVEXDesignerDB
             Dim Img As System.Drawing.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(sFilePath & sImageName)))
 
             If System.IO.File.Exists(sFilePath & sImageName) = True Then
+                Dim OldImg As System.Drawing.Image = GalleryGrp.Items(iItemIndex).ImageOptions.Image
                 GalleryGrp.Items(iItemIndex).ImageOptions.Image = Img
+                If OldImg IsNot Nothing AndAlso OldImg IsNot Img Then OldImg.Dispose()
             End If
 
         End If
@@ -1095,7 +1098,7 @@ Module modVELROVEXDesignerDB
                 Case 3 '     GARMENT TYPE DRESS
                     Select Case udtStyle.WaistFit
                         Case 2
-                            sImageName = "Dress"
+                            sImageName = "DressUnfittedStraight"
                             If Not IO.File.Exists(sFilePath & sImageName & ".png") Then
                                 sImageName = "Blank"
                             End If
@@ -1103,7 +1106,7 @@ Module modVELROVEXDesignerDB
                             iTag = 1
                             AddItemToGroup(itmPleatsStyles, sImageName, sImageTitle, iTag, True)
 
-                            sImageName = "Dress"
+                            sImageName = "DressUnfittedFlared"
                             If Not IO.File.Exists(sFilePath & sImageName & ".png") Then
                                 sImageName = "Blank"
                             End If
@@ -1111,7 +1114,7 @@ Module modVELROVEXDesignerDB
                             iTag = 2
                             AddItemToGroup(itmPleatsStyles, sImageName, sImageTitle, iTag, True)
 
-                            sImageName = "Dress"
+                            sImageName = "DressUnfittedTapered"
                             If Not IO.File.Exists(sFilePath & sImageName & ".png") Then
                                 sImageName = "Blank"
                             End If
