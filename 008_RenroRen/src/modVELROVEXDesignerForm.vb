@@ -581,7 +581,7 @@ Module modVELROVEXDesignerForm
             Case dciG_Tops_ID, dciG_Jackets_ID, dciG_Sheath_ID
                 Call VELROVEXTopsNavigation(gsCurrentNav)
             Case dciG_Dresses_ID
-                Call VELROVEXDressesNavigation(gsPreviousNav)
+                Call VELROVEXDressesNavigation(gsCurrentNav)
             Case dciG_Jumpsuit_ID
                 Call VELROVEXJumpsuitNavigation(gsCurrentNav)
             Case dciG_Accessories_ID
