@@ -412,6 +412,7 @@ Module modVELROVEXSetInitialDesignerOptions
 
             udtStyle.FDarts = 7
             udtStyle.FNeckline = 3 'straight vee
+            udtStyleText.FNeckline = "Straight Vee"
             udtStyle.BNeckline = 1 'jewel
             udtStyleText.BNeckline = "Jewel"
             udtStyle.UClosure = 0 'no closure
