@@ -154,6 +154,7 @@ Module modVELROVEXSetJumpsuitStylesVisible
                     End Select
 
                 Case "IntegratedPocket"
+                    GalleryGrp = galleryStyle.Gallery.Groups(0)
                     iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.LPocket)
                     GalleryGrp.Items(iIndex).Checked = True
             End Select
