@@ -33,8 +33,8 @@ Partial Module modVELROVEXSetNavigationItems
                         ' sees Peasant or Warm Up when coming from the Style page.
                         Case "Dolman", "Kimono"
                             gsCurrentNav = "Kimono/Dolman Underarm Style"
-                        ' Peplum has its own page here. No Case below handles "Peplum Style", so
-                        ' the call made from that page falls to Case Else.
+                        ' Peplum has its own page here. The call made from "Peplum Style" then
+                        ' follows the Kimono/Dolman Underarm Style chain below.
                         Case "Peplum"
                             gsCurrentNav = "Peplum Style"
                         Case "Strapless"
@@ -170,8 +170,9 @@ Partial Module modVELROVEXSetNavigationItems
                     End If
 
                 ' After the underarm page, Dolman and Kimono follow this chain. Sleeve questions
-                ' come only through the SleeveStyle flag here, with no style-text test.
-                Case "Kimono/Dolman Underarm Style"
+                ' come only through the SleeveStyle flag here, with no style-text test. Peplum
+                ' follows this chain after its Peplum Style page.
+                Case "Kimono/Dolman Underarm Style", "Peplum Style"
                     If udtCount.ULength = True Then
                         gsCurrentNav = "Bodice Length"
                     ElseIf udtCount.FDarts = True Then
