@@ -545,6 +545,20 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle Then
                         gsCurrentNav = "Jumpsuit Pant Style"
+                    ElseIf udtCount.PantLegStyle And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Jumpsuit Pant Leg Style"
+                    ElseIf udtCount.NumFWaistDarts And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.PantsHemline Then
+                        gsCurrentNav = "Hemline"
+                    ElseIf udtCount.PantLenOption Then
+                        gsCurrentNav = "Pant Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
 
                 Case "Front Closure"
