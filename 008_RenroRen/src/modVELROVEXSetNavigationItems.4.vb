@@ -261,8 +261,8 @@ Partial Module modVELROVEXSetNavigationItems
                     navDraft.Enabled = True
                 Case Else
                     ' This fallback serves the style-specific steps and any unrecognised name.
-                    ' Unlike the chain under Style, it never offers Train Style or Pleats. If
-                    ' those are the only options left, it goes straight to Skirt Length.
+                    ' Like the chain under Style, it offers Train Style and Pleats before
+                    ' Skirt Length.
                     If udtCount.LWaist Then
                         gsCurrentNav = "Waistline"
                     ElseIf udtCount.LClosure Then
@@ -279,6 +279,10 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.LPocket Then
                         gsCurrentNav = "Integrated Pocket"
+                    ElseIf udtCount.TrainStyle Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
                     Else
                         gsCurrentNav = "Skirt Length"
                         navNext.Enabled = False
