@@ -182,7 +182,6 @@ Partial Module modVELROVEXSetNavigationItems
                 Case "Pant Leg Style"
                     If udtCount.NumFWaistDarts _
                                                       And udtStyle.LDarts <> 3 _
-                                                      And udtStyle.LDarts <> 4 _
                                                       And udtStyleText.LStyle <> "Culottes" _
                                                       And udtStyle.LWaist <> 3 _
                                                       And udtStyle.LWaist <> 7 _
@@ -295,10 +294,10 @@ Partial Module modVELROVEXSetNavigationItems
                                                     And udtStyle.LWaist <> 9 _
                                                     And udtStyle.LWaist <> 11 Then
                         gsCurrentNav = "Number Back Waist Darts"
-                    ElseIf udtCount.PantLenOption Then
-                        gsCurrentNav = "Pant Length"
                     ElseIf udtCount.PantsHemline Then
                         gsCurrentNav = "Hemline"
+                    ElseIf udtCount.PantLenOption Then
+                        gsCurrentNav = "Pant Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
