@@ -583,10 +583,10 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hem Shape"
                     ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
                         gsCurrentNav = "Hemline Treatment"
-                    ElseIf udtCount.Pleats Then
-                        gsCurrentNav = "Pleats"
                     ElseIf udtCount.TrainStyle Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
                     ElseIf giGarmentType = 4 And udtCount.SheathLenOption Then
                         gsCurrentNav = "Jacket Length"
                     ElseIf giGarmentType = 7 And udtCount.SheathLenOption Then
