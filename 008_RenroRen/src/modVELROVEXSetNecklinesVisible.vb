@@ -1576,8 +1576,8 @@ Module modVELROVEXSetNecklinesVisible
 
                 Select Case udtStyle.BClosure
                     Case 0, 4
-                        udtStyle.BClosure = 0
-                        udtStyleText.BClosure = "No Closure"
+                        udtStyle.BClosure = 1   '' Back Zipper
+                        udtStyleText.BClosure = "Back Zipper"
                 End Select
 
             ' These styles hide 2 and 4 and clear either of them. The final check below would
