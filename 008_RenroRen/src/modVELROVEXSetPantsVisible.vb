@@ -254,16 +254,16 @@ Module modVELROVEXSetPantsVisible
                         SetGalleryItemVisible(GalleryGrp, 1, bVisible) ' Mini
                         SetGalleryItemVisible(GalleryGrp, 2, bVisible) ' Midi
                         SetGalleryItemVisible(GalleryGrp, 3, bVisible) ' Maxi
+
+                        ' This runs only for Chevron, so for Chevron lengths 1 to 3 never survive
+                        ' this step. Example: PantLenOption 2 becomes 5 "Pant".
+                        Select Case (udtStyle.PantLenOption)
+                            Case 1, 2, 3
+                                udtStyle.PantLenOption = 5
+                                udtStyleText.PantLenOption = "Pant"
+
+                        End Select
                     End If
-
-                    ' This runs for every style, not only Chevron, so lengths 1 to 3 never survive
-                    ' this step. Example: PantLenOption 2 becomes 5 "Pant".
-                    Select Case (udtStyle.PantLenOption)
-                        Case 1, 2, 3
-                            udtStyle.PantLenOption = 5
-                            udtStyleText.PantLenOption = "Pant"
-
-                    End Select
 
                     ' Bells, Tapers, slims
                     Select Case (udtStyle.PantLegStyle)
@@ -272,8 +272,8 @@ Module modVELROVEXSetPantsVisible
                             SetGalleryItemVisible(GalleryGrp, 2, bVisible) ' Midi
                             SetGalleryItemVisible(GalleryGrp, 3, bVisible) ' Maxi
 
-                            ' After the reset above, PantLenOption can only reach this test as 4,
-                            ' 5 or a value outside 1 to 5.
+                            ' Only lengths 4 and 5 are kept here; any other value becomes 5
+                            ' "Pant".
                             If (udtStyle.PantLenOption = 4) Or (udtStyle.PantLenOption = 5) Then
                             Else
                                 udtStyle.PantLenOption = 5 ' Pant
@@ -759,8 +759,8 @@ Module modVELROVEXSetPantsVisible
             End Select
 
 
-            ' The style rules run after the waist rules and only ever move the closure to 3 "Front
-            ' Zipper". Example: Hip Huggers with waist 6 and closure 21 becomes 4 at the waist
+            ' The style rules run after the waist rules and move the closure to 3 "Front Zipper",
+            ' or to 4 for waist 7. Example: Hip Huggers with waist 6 and closure 21 becomes 4 at the waist
             ' step, and the style step leaves it at 4.
             Select Case (udtStyleText.LStyle)
                 Case "Pull On"
@@ -779,8 +779,13 @@ Module modVELROVEXSetPantsVisible
 
                     Select Case (udtStyle.LClosure)
                         Case 22, 21
-                            udtStyle.LClosure = 3
-                            udtStyleText.LClosure = "Front Zipper"
+                            If (udtStyle.LWaist = 7) Then
+                                udtStyle.LClosure = 4
+                                udtStyleText.LClosure = "Back Zipper"
+                            Else
+                                udtStyle.LClosure = 3
+                                udtStyleText.LClosure = "Front Zipper"
+                            End If
                     End Select
 
                 Case "No Ss Boyfriend"
@@ -790,8 +795,13 @@ Module modVELROVEXSetPantsVisible
 
                     Select Case (udtStyle.LClosure)
                         Case 5, 21, 22
-                            udtStyle.LClosure = 3
-                            udtStyleText.LClosure = "Front Zipper"
+                            If (udtStyle.LWaist = 7) Then
+                                udtStyle.LClosure = 4
+                                udtStyleText.LClosure = "Back Zipper"
+                            Else
+                                udtStyle.LClosure = 3
+                                udtStyleText.LClosure = "Front Zipper"
+                            End If
                     End Select
 
             End Select
