@@ -1098,6 +1098,7 @@ Module modVELROVEXSetSkirtsVisible
             Case 3, 8
                 iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.SkirtLenOption)
             Case Else
+                If udtStyle.HemShape = 8 And udtStyle.SheathLenOption >= 1 And udtStyle.SheathLenOption <= 3 Then udtStyle.SheathLenOption = 5
                 iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.SheathLenOption)
         End Select
 
@@ -1154,10 +1155,11 @@ Module modVELROVEXSetSkirtsVisible
 
             If udtStyle.HemlineSweep = 2 Then SetGalleryItemVisible(GalleryGrp, 1, False)
 
-            ' The train is reset to 0 on every call, even when item 1 stays visible, so each call
-            ' discards a chosen train.
-            udtStyle.TrainStyle = 0 'NO TRAIN
-            udtStyleText.TrainStyle = "No Train"
+            ' The train is reset to 0 only when the chosen train's item is hidden.
+            If Not GalleryGrp.Items(GetGalleryItemIndex(GalleryGrp, udtStyle.TrainStyle)).Visible Then
+                udtStyle.TrainStyle = 0 'NO TRAIN
+                udtStyleText.TrainStyle = "No Train"
+            End If
 
             'HILITE CUE
             iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.TrainStyle)
