@@ -216,7 +216,7 @@ Module modVELROVEXSetStylesVisible
 
 				Case "IntegratedPocket"
 					'Go to the gallery item entry for each pocket style description
-
+					GalleryGrp = galleryStyle.Gallery.Groups(0)
 					iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.LPocket)
 					GalleryGrp.Items(iIndex).Checked = True
 			End Select
