@@ -118,6 +118,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -228,6 +230,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -344,7 +348,6 @@ Module modVELROVEXStyleCounts
 				udtCount.InsetPleats = False
 				udtCount.TrainStyle = False
 				udtCount.KimonoStyle = False
-				udtCount.CbBackStyle = False
 				udtCount.LPocket = True
 
 			End If
@@ -356,6 +359,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -464,6 +469,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -582,6 +589,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -651,6 +660,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -721,6 +732,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -766,6 +779,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Sub
@@ -841,6 +856,8 @@ Module modVELROVEXStyleCounts
 			GeneralError(st, ex)
 		Finally
 			Data.Dispose()
+			If daTmp IsNot Nothing Then daTmp.Dispose()
+			Conn.Dispose()
 		End Try
 
 	End Function
