@@ -352,7 +352,7 @@ Module modVELSANIADesignerPockets
 						modGalleryItems.SetGalleryItemVisible(GalleryGrp, 6, bVisible)
 						modGalleryItems.SetGalleryItemVisible(GalleryGrp, 3, bVisible)
 						Select Case modStructures.udtStyle.LPocket
-							Case 3, 5, 6, 7, 9
+							Case 3, 5, 6, 7, 10
 								modStructures.udtStyle.LPocket = 0
 								modStructures.udtStyleText.LPocket = "No Pocket"
 						End Select
