@@ -92,7 +92,7 @@ Module modVELSANIASetInitialDesignerOptions
         ' on labels such as UStyle and LStyle, so a code changed without its label leaves the two
         ' out of step.
         udtStyleText.BNeckline = "Jewel"
-        udtStyleText.FDarts = "Side"
+        udtStyleText.FDarts = "No Darts"
         udtStyleText.BDarts = "No Darts"
         udtStyleText.FDartShape = "Straight"
         udtStyleText.BDartShape = "Straight"
@@ -272,7 +272,7 @@ Module modVELSANIASetInitialDesignerOptions
                 udtStyle.WaistFit = 2
                 udtStyleText.WaistFit = "Unfitted"
                 udtStyle.ULength = 0
-                udtStyleText.ULength = "Dress Length"
+                udtStyleText.ULength = "No Waistline"
                 udtStyle.NumFTorsoDarts = 0
                 udtStyle.NumBTorsoDarts = 0
             Case "Dolman"
@@ -743,6 +743,7 @@ Module modVELSANIASetInitialDesignerOptions
                 Case "Panel Pants"
                     udtStyleText.LStyle = udtStyleText.UStyle
                     udtStyle.PantLegStyle = 4
+                    udtStyleText.PantLegStyle = "Straight"
                     udtStyleText.PanelStyle = "Straight Cut"
                 Case "Skort"
                     udtStyleText.LStyle = udtStyleText.UStyle
