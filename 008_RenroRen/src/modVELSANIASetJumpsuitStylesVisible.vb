@@ -59,6 +59,7 @@ Module modVELSANIASetJumpsuitStylesVisible
                     End Select
 
                 Case "IntegratedPocket"
+                    GalleryGrp = galleryStyle.Gallery.Groups(0)
 
                     ' Figure which setting for LPocket
                     ' and select appropriate button
