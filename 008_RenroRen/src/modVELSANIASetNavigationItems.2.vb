@@ -957,15 +957,40 @@ Partial Friend Module modVELSANIASetNavigationItems
                         navNext.Enabled = False
                         navDraft.Enabled = True
                     End If
-                ' Only two exits and no Else. If CollarShawlType is set, Lapel Style is never
-                ' reached from here. If neither flag is set, the step stays "Collar Roll Type".
+                ' Shawl and lapel come first. If CollarShawlType is set, Lapel Style is never
+                ' reached from here. If neither flag is set, the list goes on to the skirt steps.
                 Case "Collar Roll Type"
                     If udtCount.CollarShawlType Then
                         gsCurrentNav = "Shawl Collar Style"
                     ElseIf udtCount.CollarLapelStyle Then
                         gsCurrentNav = "Lapel Style"
+                    ElseIf udtCount.LStyle Then
+                        gsCurrentNav = "Skirt Style"
+                    ElseIf udtCount.HemlineSweep Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts And
+                         udtStyle.HemlineSweep <> 2 And
+                         udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts And
+                         udtStyle.HemlineSweep <> 2 And
+                         udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        'Exit navigation and draw pockets
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
-                ' Shawl and lapel steps share one follow-up, which is the only way from the collar
+                ' Shawl and lapel steps share one follow-up, which leads from the collar
                 ' details back into the skirt steps.
                 Case "Shawl Collar Style", "Lapel Style"
                     If udtCount.LStyle Then
@@ -1068,7 +1093,7 @@ Partial Friend Module modVELSANIASetNavigationItems
                     End If
                 ' The skirt detail cases below all pick up again at Hemline Sweep and share the
                 ' same remaining order.
-                Case "Skirt Wrap Shape"
+                Case "Skirt Wrap Shape", "Wrap Shape"
                     If udtCount.HemlineSweep Then
                         gsCurrentNav = "Hemline Sweep"
                     ElseIf udtCount.NumFWaistDarts And
