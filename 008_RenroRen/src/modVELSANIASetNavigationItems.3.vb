@@ -83,11 +83,15 @@ Partial Module modVELSANIASetNavigationItems
                     End If
                 Case "Leotard Leg Style"
                     ' Only Bodice Length and Front Neckline follow the leotard leg step. If
-                    ' neither flag is set, the step stays the same.
+                    ' neither flag is set, the wizard ends at the pocket step.
                     If udtCount.ULength = True Then
                         gsCurrentNav = "Bodice Length"
                     ElseIf udtCount.FNeck = True Then
                         gsCurrentNav = "Front Neckline"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Yokes"
                     ' Yoke Seam is offered only when a front or back yoke was actually chosen.
@@ -115,6 +119,8 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf "Dolman" = udtStyleText.UStyle Or "Kimono" = udtStyleText.UStyle Or "Peasant" = udtStyleText.UStyle Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle = True Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
@@ -147,6 +153,8 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf "Dolman" = udtStyleText.UStyle Or "Kimono" = udtStyleText.UStyle Or "Peasant" = udtStyleText.UStyle Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle = True Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
@@ -322,8 +330,8 @@ Partial Module modVELSANIASetNavigationItems
                         navDraft.Enabled = True
                     End If
                 Case "Number Back Torso Darts"
-                    ' This case has no Else. If none of these flags is set, the step stays the
-                    ' same, and Next is not disabled.
+                    ' If none of these flags is set, the wizard ends at the pocket step and Next
+                    ' is disabled.
                     If udtCount.FNeck = True Then
                         gsCurrentNav = "Front Neckline"
                     ElseIf udtCount.BNeck = True Then
@@ -342,6 +350,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Front Neckline"
                     If udtCount.BNeck = True Then
@@ -404,8 +416,8 @@ Partial Module modVELSANIASetNavigationItems
                         navDraft.Enabled = True
                     End If
                 Case "Back Closure"
-                    ' This case has no Else. When no later flag is set, the step stays on Back
-                    ' Closure instead of moving to the pocket step.
+                    ' When no later flag is set, the step moves on from Back Closure to the
+                    ' pocket step.
                     If udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
                     ElseIf "Dolman" = udtStyleText.UStyle Or "Kimono" = udtStyleText.UStyle Or "Peasant" = udtStyleText.UStyle Then
@@ -416,6 +428,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Waist Fit"
                     ' Waist Fit is the last bodice step. From here the chain goes straight to the
@@ -446,8 +462,8 @@ Partial Module modVELSANIASetNavigationItems
                     End If
                 Case "Sleeve Style"
                     ' The sleeve detail steps come in the order length, hemline shape, cuff,
-                    ' placket, followed by the collar steps. If no flag is set, the step stays the
-                    ' same.
+                    ' placket, followed by the collar steps. If no flag is set, the wizard ends at
+                    ' the pocket step.
                     If udtCount.SleeveLenOption = True Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveHemShape = True Then
@@ -466,6 +482,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Lapel Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Sleeve Length"
                     If udtCount.SleeveHemShape = True Then
@@ -484,6 +504,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Lapel Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Sleeve Hemline Shape"
                     If udtCount.SleeveCuff = True Then
@@ -500,6 +524,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Lapel Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Sleeve Cuff"
                     If udtCount.SleevePlacket = True Then
@@ -514,6 +542,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Lapel Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Sleeve Placket"
                     If udtCount.CollarStyle = True Then
@@ -526,6 +558,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Lapel Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 Case "Collar Style"
                     ' The collar details follow in the order roll type, shawl, lapel. Pant Style
@@ -658,9 +694,8 @@ Partial Module modVELSANIASetNavigationItems
                     navNext.Enabled = False
                     navDraft.Enabled = True
             End Select
-            ' Runs after every case, including cases with no Else where no flag matched and
-            ' gsCurrentNav kept its value. In that case the same step name is stored again and
-            ' Next stays enabled.
+            ' Runs after every case, once gsCurrentNav holds the step that was just chosen. That
+            ' step name is then stored as the previous step and recorded in the history.
             gsPreviousNav = gsCurrentNav
             ' This routine never changes giNavFlag, so the history slot written is whichever one
             ' the caller has selected. If giNavFlag is outside the bounds of giNavigation, the
