@@ -243,8 +243,8 @@ Partial Module modVELSANIASetNavigationItems
 
                 Case Else
 
-                    ' This chain has no Pleats test. From here, a skirt whose only set flag is
-                    ' Pleats goes straight to Skirt Length.
+                    ' The first udtCount flag that is set picks the next page. If none are set,
+                    ' the wizard jumps to Skirt Length.
                     If udtCount.LWaist Then
                         gsCurrentNav = "Waistline"
                     ElseIf udtCount.LClosure Then
@@ -261,6 +261,8 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.LPocket Then
                         gsCurrentNav = "Integrated Pocket"
+                    ElseIf udtCount.Pleats Then
+                        gsCurrentNav = "Pleats"
                     Else
                         gsCurrentNav = "Skirt Length"
                         navNext.Enabled = False
