@@ -48,7 +48,7 @@ Partial Module modVELSANIASetNavigationItems
                         ' Exit Select leaves gsCurrentNav as "Style", and the lines after End
                         ' Select still record "Style" in the history.
                         Exit Select
-                    ElseIf (udtStyle.SkortPanel = True) And (udtStyle.LWaist <> 3) Then
+                    ElseIf (udtCount.SkortPanel = True) And (udtStyle.LWaist <> 3) Then
                         gsCurrentNav = "Skort Panel"
                     ElseIf udtCount.PantLenOption = True Then
                         gsCurrentNav = "Pant Length"
