@@ -124,10 +124,12 @@ Partial Module modVELSANIASetNavigationItems
                         navDraft.Enabled = True
                     End If
                 Case "Sleeve Cuff"
-                    ' LWaist is not tested after Sleeve Cuff, so Waistline is never offered on
-                    ' this path, even when the flag is set.
+                    ' LWaist is tested after Collar Style, so Waistline is offered on this path
+                    ' when the flag is set.
                     If udtCount.CollarStyle = True And udtStyle.FNeckline <> 11 Then
                         gsCurrentNav = "Collar Style"
+                    ElseIf udtCount.LWaist = True Then
+                        gsCurrentNav = "Waistline"
                     ElseIf udtCount.HemlineSweep = True Then
                         gsCurrentNav = "Hem Sweep"
                     ElseIf udtCount.PantLegStyle = True Then
@@ -216,16 +218,16 @@ Partial Module modVELSANIASetNavigationItems
                         navDraft.Enabled = True
                     End If
                 Case "Hem Sweep"
-                    ' Here HemlineTreatment is tested before the pant pages, unlike the other
+                    ' Here the pant pages are tested before HemlineTreatment, as in the other
                     ' branches. Hemline Treatment leads only to Leotard Leg Style or the end. So
-                    ' the pant leg and pant length pages are skipped whenever HemlineTreatment is
-                    ' set.
-                    If udtCount.HemlineTreatment = True Then
-                        gsCurrentNav = "Hemline Treatment"
-                    ElseIf udtCount.PantLegStyle = True Then
+                    ' the pant leg and pant length pages are shown before Hemline Treatment when
+                    ' their flags are set.
+                    If udtCount.PantLegStyle = True Then
                         gsCurrentNav = "Pant Leg Style"
                     ElseIf udtCount.PantLenOption = True Then
                         gsCurrentNav = "Pant Length"
+                    ElseIf udtCount.HemlineTreatment = True Then
+                        gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.LeotardLegStyle = True Then
                         gsCurrentNav = "Leotard Leg Style"
                     Else
