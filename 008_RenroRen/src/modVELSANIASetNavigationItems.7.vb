@@ -24,6 +24,10 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Number Back Waist Darts"
                         navNext.Enabled = False
                         navDraft.Enabled = True
+                    Else
+                        ' No back waist darts, so front waist darts is the last step.
+                        navNext.Enabled = False
+                        navDraft.Enabled = True
                     End If
                 ' Any other step, including back darts itself, ends on back darts.
                 Case Else
