@@ -504,7 +504,6 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Hem Shape"
                     ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
                         gsCurrentNav = "Hemline Treatment"
-                        gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats = True Then
                         gsCurrentNav = "Pleats"
                     Else
