@@ -219,8 +219,9 @@ Module modVELSANIASetPantsVisible
 
                     End Select
 
-                    ' This applies to every style, not only Chevron. Any length from 1 to 3
+                    ' For Chevron, any length from 1 to 3
                     ' becomes 5 before the lookup below.
+                    If udtStyleText.LStyle = "Chevron" Then
                     Select Case udtStyle.PantLenOption
 
                         Case 1, 2, 3
@@ -228,6 +229,7 @@ Module modVELSANIASetPantsVisible
                             udtStyleText.PantLenOption = "Pant"
 
                     End Select
+                    End If
 
                     ' Matches the hem reset in VELSANIASetPantCounts: leg styles 3 and 5 also lose
                     ' lengths 1 to 3.
