@@ -239,7 +239,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Crotch Shape Up:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchHeight : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchHeight : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -248,7 +248,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Crotch Shape Down:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchHeight : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchHeight : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
@@ -261,7 +261,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Crotch Shape Left:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchWidth : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -270,7 +270,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Front Crotch Shape Right:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchWidth : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.FCrotchWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
@@ -282,7 +282,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Crotch Shape Up:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchHeight : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchHeight : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -291,7 +291,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Crotch Shape Down:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchHeight : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchHeight : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
@@ -305,7 +305,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Crotch Shape Right:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchWidth : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             Else
@@ -314,7 +314,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & "<b>" : sBodyText = sBodyText & "&nbsp;&nbsp;&nbsp;Back Crotch Shape Left:" : sBodyText = sBodyText & "</b>" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "<td class=""textData"">" & vbNewLine
-                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchWidth : sBodyText = sBodyText & " clicks"
+                sBodyText = sBodyText & "<div>" : sBodyText = sBodyText & udtSetting.BCrotchWidth : sBodyText = sBodyText & " clicks" : sBodyText = sBodyText & "</div>" & vbNewLine
                 sBodyText = sBodyText & "</td>" & vbNewLine
                 sBodyText = sBodyText & "</tr>" & vbNewLine
             End If
