@@ -28,7 +28,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Front Crotch Shape Up:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.FCrotchHeight & " clicks"
+                sBodyText &= "<div>" & udtSetting.FCrotchHeight & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             Else
@@ -37,7 +37,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Front Crotch Shape Down:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.FCrotchHeight & " clicks"
+                sBodyText &= "<div>" & udtSetting.FCrotchHeight & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             End If
@@ -50,7 +50,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Front Crotch Shape Left:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.FCrotchWidth & " clicks"
+                sBodyText &= "<div>" & udtSetting.FCrotchWidth & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             Else
@@ -59,7 +59,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Front Crotch Shape Right:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.FCrotchWidth & " clicks"
+                sBodyText &= "<div>" & udtSetting.FCrotchWidth & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             End If
@@ -72,7 +72,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Back Crotch Shape Up:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.BCrotchHeight & " clicks"
+                sBodyText &= "<div>" & udtSetting.BCrotchHeight & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             Else
@@ -81,7 +81,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Back Crotch Shape Down:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.BCrotchHeight & " clicks"
+                sBodyText &= "<div>" & udtSetting.BCrotchHeight & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             End If
@@ -97,7 +97,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Back Crotch Shape Right:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.BCrotchWidth & " clicks"
+                sBodyText &= "<div>" & udtSetting.BCrotchWidth & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             Else
@@ -106,7 +106,7 @@ Partial Module modDesignSettingsHTML
                 sBodyText &= "<div class=""textLabel"">Back Crotch Shape Left:</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "<td>" & vbCrLf
-                sBodyText &= "<div>" & udtSetting.BCrotchWidth & " clicks"
+                sBodyText &= "<div>" & udtSetting.BCrotchWidth & " clicks" & "</div>" & vbCrLf
                 sBodyText &= "</td>" & vbCrLf
                 sBodyText &= "</tr>" & vbCrLf
             End If
