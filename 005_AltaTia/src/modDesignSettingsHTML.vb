@@ -686,7 +686,7 @@ Partial Module modDesignSettingsHTML
 
                     ' The value is printed as a whole number of clicks, with no unit conversion or
                     ' rounding applied.
-                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -698,7 +698,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -717,7 +717,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -729,7 +729,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -747,7 +747,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -759,7 +759,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -779,7 +779,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -791,7 +791,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
