@@ -34,7 +34,7 @@ Partial Module modDesignSettingsHTML
 
                     ' The value is printed as a whole number of clicks, with no unit conversion or
                     ' rounding applied.
-                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -46,7 +46,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -65,7 +65,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -77,7 +77,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .FCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -95,7 +95,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -107,7 +107,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchHeight & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -127,7 +127,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
@@ -139,7 +139,7 @@ Partial Module modDesignSettingsHTML
 
                     sBodyText &= "<td>" & vbCrLf
 
-                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks"
+                    sBodyText &= "<div class=""textData"">" & .BCrotchWidth & " clicks" & "</div>" & vbCrLf
 
                     sBodyText &= "</td>" & vbCrLf
                     sBodyText &= "</tr>" & vbCrLf
