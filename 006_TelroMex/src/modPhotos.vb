@@ -136,7 +136,7 @@ Module modPhotos
             Dim fName As String = destFolder + sImage
             ' If the photo file is absent, no row changes and nothing is reported.
             If System.IO.File.Exists(fName) Then
-                Dim con As New SqlCeConnection(gsLibStylesData)
+                Using con As New SqlCeConnection(gsLibStylesData)
                 ' sField becomes part of the SQL text, so it must be an existing column name in
                 ' Charts.
                 Dim cmd As New SqlCeCommand("UPDATE Charts SET " & sField & " = @Image1Data WHERE ChartName = @ChartName", con)
@@ -149,6 +149,7 @@ Module modPhotos
                 con.Open()
                 cmd.ExecuteNonQuery()
                 con.Close()
+                End Using
             End If
         Catch ex As System.Data.SqlServerCe.SqlCeException
             Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -178,16 +179,18 @@ Module modPhotos
         Dim img() As Byte
 
         Try
-            Dim con As New SqlCeConnection(gsLibStylesData)
+            Using con As New SqlCeConnection(gsLibStylesData)
             Dim cmd As New SqlCeCommand("SELECT " & sField & " FROM Charts WHERE ChartName = @ChartName", con)
             cmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, ""))
             con.Open()
             ' ExecuteScalar returns the first column of the first matching row.
-            img = CType(cmd.ExecuteScalar, Byte())
+            img = TryCast(cmd.ExecuteScalar, Byte())
             con.Close()
+            End Using
 
-            Using ms As New MemoryStream(img)
-                picMeasPhoto(iImage).Image = Bitmap.FromStream(ms)
+            If img Is Nothing Then Exit Sub
+            Using ms As New MemoryStream(img), src As Image = Image.FromStream(ms)
+                picMeasPhoto(iImage).Image = New Bitmap(src)
                 picMeasPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
             End Using
         Catch ex As System.Data.SqlServerCe.SqlCeException
@@ -208,11 +211,12 @@ Module modPhotos
             ' photos per garment type.
             cmd.Parameters.AddWithValue("@GarmentType", giGarmentType)
             con.Open()
-            img = CType(cmd.ExecuteScalar, Byte())
+            img = TryCast(cmd.ExecuteScalar, Byte())
             con.Close()
 
-            Using ms As New MemoryStream(img)
-                picPhoto(iImage).Image = Bitmap.FromStream(ms)
+            If img Is Nothing Then Exit Sub
+            Using ms As New MemoryStream(img), src As Image = Image.FromStream(ms)
+                picPhoto(iImage).Image = New Bitmap(src)
                 picPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
             End Using
         Catch ex As System.Data.SqlServerCe.SqlCeException
@@ -227,7 +231,7 @@ Module modPhotos
             picPhoto(iImage).Load(sFile)
             picPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
 
-        Catch ex As System.Data.SqlServerCe.SqlCeException
+        Catch ex As Exception
             Dim msg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 
             GeneralErrorNoDialog(msg, ex)
@@ -320,12 +324,13 @@ Module modPhotos
             Dim cmd As New SqlCeCommand("SELECT " & sField & " FROM Layouts WHERE LayoutName = @LayoutName", con)
             cmd.Parameters.AddWithValue("@LayoutName", If(udtLayout.LayoutName, ""))
             con.Open()
-            img = CType(cmd.ExecuteScalar, Byte())
+            img = TryCast(cmd.ExecuteScalar, Byte())
             con.Close()
 
-            Using ms As New MemoryStream(img)
+            If img Is Nothing Then Exit Sub
+            Using ms As New MemoryStream(img), src As Image = Image.FromStream(ms)
                 ' The swatch image always goes to picPhoto(4).
-                picPhoto(4).Image = Bitmap.FromStream(ms)
+                picPhoto(4).Image = New Bitmap(src)
                 picPhoto(4).SizeMode = PictureBoxSizeMode.Zoom
             End Using
         Catch ex As System.Data.SqlServerCe.SqlCeException
