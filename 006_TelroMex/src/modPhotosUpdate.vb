@@ -102,12 +102,13 @@ Module modPhotosUpdate
                 ' drTemp.
                 dr = dt.Rows(iRowCnt)
 
-                ' A DBNull column is skipped, so that field keeps the previous row's value.
+                ' A DBNull name or type is skipped, so that field keeps the previous row's value.
+                ' A DBNull view is cleared.
                 If Not DBNull.Value.Equals(dr("StyleName")) Then udtStyle.StyleName = dr("StyleName")
                 If Not DBNull.Value.Equals(dr("GarmentType")) Then udtStyle.GarmentType = dr("GarmentType")
-                If Not DBNull.Value.Equals(dr("FrontView")) Then udtStyle.FrontView = dr("FrontView")
-                If Not DBNull.Value.Equals(dr("BackView")) Then udtStyle.BackView = dr("BackView")
-                If Not DBNull.Value.Equals(dr("SideView")) Then udtStyle.SideView = dr("SideView")
+                If Not DBNull.Value.Equals(dr("FrontView")) Then udtStyle.FrontView = dr("FrontView") Else udtStyle.FrontView = ""
+                If Not DBNull.Value.Equals(dr("BackView")) Then udtStyle.BackView = dr("BackView") Else udtStyle.BackView = ""
+                If Not DBNull.Value.Equals(dr("SideView")) Then udtStyle.SideView = dr("SideView") Else udtStyle.SideView = ""
 
                 sPhotosPath = sPhotoFolder & GetGarmentTypeForSave(giGarmentType) & "\Photos\"
                 sImagesPath = sPhotoFolder & GetGarmentTypeForSave(giGarmentType) & "\Images\"
