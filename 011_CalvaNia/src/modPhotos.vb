@@ -258,7 +258,9 @@ Module modPhotos
                 conn.Close()
 
                 Using ms As MemoryStream = New MemoryStream(Image)
-                    picPhoto(iImage).Image = System.Drawing.Image.FromStream(ms)
+                    Using src As System.Drawing.Image = System.Drawing.Image.FromStream(ms)
+                        picPhoto(iImage).Image = New Bitmap(src)
+                    End Using
                     picPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
                 End Using
 
