@@ -175,4 +175,58 @@ Public Class SloperTests
         End Try
     End Sub
 
+    ''' <summary>The symbol names placed on a drawing.</summary>
+    Private Shared Function SymbolNames(ByVal cad As CADEngine.NET.CADControl) As List(Of String)
+        Dim oNames As New List(Of String)
+        For h As Integer = 1 To cad.GetLastHandle()
+            If cad.IsValid(h) AndAlso cad.GetSymbolName(h) <> "" Then oNames.Add(cad.GetSymbolName(h))
+        Next
+        Return oNames
+    End Function
+
+    ''' <summary>Men's Slacks with one front and two back waist darts: the back view shows two darts, the front view one.</summary>
+    <Fact>
+    Public Sub MenSlacksBackViewTakesTheBackDartCount()
+        StartTests.StartUp(1)
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnMFitGarments.PerformClick()
+            Dim f As frmMSlopers = Forms.frmMSlopers
+            Raise(f, "optStyleBtns", f.optStyle2, EventArgs.Empty)
+            Assert.Equal("Slacks", modStructures.udtStyleText.UStyle)
+            Raise(f, "optFrontDarts", f.optFWaistDarts1, EventArgs.Empty)
+            Raise(f, "optBackDarts", f.optBWaistDarts2, EventArgs.Empty)
+            Assert.Contains("WaistDart1", SymbolNames(f.CAD2))
+            Assert.Contains("WaistDart2", SymbolNames(f.CAD3))
+            Assert.DoesNotContain("WaistDart1", SymbolNames(f.CAD3))
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>A front crotch nudge on the women's Slacks writes its summary row with each div closed.</summary>
+    <Fact>
+    Public Sub WomenCrotchNudgeSummaryClosesItsDivs()
+        StartTests.StartUp()
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            Dim f As frmWSlopers = Forms.frmWSlopers
+            Raise(f, "optStyleBtns", f.optStyle5, EventArgs.Empty)
+            Assert.Equal("Slacks", modStructures.udtStyleText.UStyle)
+            f.seFPantUpDown.UpButton()
+            Dim sHTML As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents/HTML/Summary.htm"))
+            Assert.Contains("Front Crotch Shape Up:", sHTML)
+            Assert.Equal(Split(sHTML, "<div").Length, Split(sHTML, "</div>").Length)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class
