@@ -354,4 +354,35 @@ Public Class MeasureTests
         End Try
     End Sub
 
+    ''' <summary>A women's chart whose back shoulder slope is 3 above centre back is drafted with the slope at the 2 limit, not below it.</summary>
+    <Fact>
+    Public Sub WomensBackSlopeAboveTheLimitIsDraftedAtTheLimit()
+        StartTests.StartUp()
+        modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\Measure.htm"
+        Dim Forms = Global.TelroMex.My.MyProject.Forms
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = SloperTests.AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            Forms.frmWSlopers.tbCharts.PerformClick()
+            Dim f As frmMeasure = Forms.frmMeasure
+            f.btnNew.PerformClick()
+            f.txtChartName.Text = "Kay"
+            Dim sValues() As String = {"38", "16.5", "15", "19.5", "14.5", "30", "40", "28", "23", "11.5", "65", "10", "8.5"}
+            For i As Integer = 0 To 12
+                modControlArrays.txtMeasure(i + 1).Text = sValues(i)
+            Next
+            f.cmbBraSize.Text = "C"
+            f.btnSave.PerformClick()
+            f.btnDone.PerformClick()
+            Assert.True(Forms.frmWSlopers.Visible)
+            Assert.Equal("Kay", modStructures.udtMeas.ChartName)
+            Assert.Equal(18.5, modStructures.udtMeas.BSlope)
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class
