@@ -263,6 +263,10 @@ Module modMarkings
 
         Catch ex As Exception
             GeneralError(System.Reflection.MethodInfo.GetCurrentMethod.Name, ex)
+            gActiveCAD.ClearSelectionFilter()
+            gActiveCAD.SetSelectionFilterActive(False)
+            gActiveCAD.DeSelectAll()
+            gActiveCAD.SetPreviewMode(True)
 
         End Try
 
