@@ -183,8 +183,8 @@ Module modMarkings
 
 
 			' Preview mode is switched off before anything is selected or built, and it is
-			' switched back on only at the end of the success path. If any call throws, the
-			' handler runs and preview mode stays off.
+			' switched back on at the end of the success path. If any call throws, the
+			' handler switches it back on.
 			gActiveCAD.SetPreviewMode(False)
 
 			gActiveCAD.DeSelectAll()
@@ -220,10 +220,14 @@ Module modMarkings
 
 		Catch ex as exception
 			' Any exception goes to GeneralError with this method's name and is not rethrown. The
-			' steps after the failing call do not run, so the filter can stay active and entities
-			' can stay selected.
+			' filter is then cleared and switched off, entities are deselected and preview mode
+			' is switched back on.
 			Dim currentMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 			GeneralError(currentMethodName, ex)		
+			gActiveCAD.ClearSelectionFilter()
+			gActiveCAD.SetSelectionFilterActive(False)
+			gActiveCAD.DeSelectAll()
+			gActiveCAD.SetPreviewMode(True)
 		End Try
 
 	End Sub
