@@ -745,6 +745,10 @@ Module modMarkings
         Catch ex As Exception
             Dim sCurrentMethod As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(sCurrentMethod, ex)
+            gActiveCAD.ClearSelectionFilter()
+            gActiveCAD.SetSelectionFilterActive(False)
+            gActiveCAD.DeSelectAll()
+            gActiveCAD.SetPreviewMode(True)
         End Try
     End Sub
 
