@@ -1002,6 +1002,10 @@ Module modShawlCollars
                 dRollAmount = 3.0
         End Select
 
+        If udtStyle.FDarts = 0 Then
+            BustAdj = 0
+        Else : BustCupAdjustment(BustAdj)
+        End If
         GetHip(FHip, BHip)
 
         Select Case giGarmentType
