@@ -68,4 +68,26 @@ Public Class NavigationTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A crew neck chosen before the Tank style: Tank takes the crew neck away, so the front
+    ''' neckline goes back to its default and the disabled button no longer shows chosen.
+    ''' </summary>
+    <Fact>
+    Public Sub TankTakesAwayAChosenCrewNeck()
+        StartTests.StartUp()
+        Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
+        f.Show()
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Blouses"))
+        StartTests.Click(StartTests.Opt(f, "FNeckline", "Crew Neck"))
+        Assert.Equal(33, modStructures.udtStyle.FNeckline)
+
+        StartTests.Click(StartTests.Opt(f, "UStyle", "Tank"))
+
+        Assert.False(StartTests.Opt(f, "FNeckline", "Crew Neck").Enabled)
+        Assert.NotEqual(33, modStructures.udtStyle.FNeckline)
+        Assert.False(StartTests.Opt(f, "FNeckline", "Crew Neck").Checked)
+        StartTests.AssertNoErrors()
+        f.Dispose()
+    End Sub
+
 End Class

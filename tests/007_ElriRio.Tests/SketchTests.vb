@@ -46,4 +46,28 @@ Public Class SketchTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Godets on the straight knee-length hem of a fitting garment whose back has shoulder
+    ''' princess lines: the back view takes the princess godet seams, not the plain godet and its
+    ''' hem.
+    ''' </summary>
+    <Fact>
+    Public Sub PrincessBackTakesPrincessGodetSeams()
+        StartTests.StartUp()
+        Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
+        f.Show()
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Fitting"))
+        StartTests.Click(StartTests.Opt(f, "UStyle", "Classic"))
+        StartTests.Click(StartTests.Opt(f, "BDarts", "Shoulder Princess"))
+        StartTests.Click(StartTests.Opt(f, "HemlineTreatment", "Godets"))
+        StartTests.Click(StartTests.Opt(f, "HemlineSweep", "Straight"))
+
+        f.btnSketch.PerformClick()
+
+        Assert.Contains("PrincessGodetKnee", Symbols(f.CADBack))
+        Assert.DoesNotContain("StraightKneeHem", Symbols(f.CADBack))
+        StartTests.AssertNoErrors()
+        f.Dispose()
+    End Sub
+
 End Class
