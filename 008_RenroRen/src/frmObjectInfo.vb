@@ -319,6 +319,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         ' dELength is a class field shared by every pass of the loop, and the arc
                         ' case sets it back to 0 after printing.
@@ -399,6 +400,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     ' Points have no length test; every selected point prints its single
                     ' coordinate pair.
@@ -655,6 +657,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     Case eObjectKind.ARC
                         sEType = "Arc"
@@ -776,6 +779,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         ' Same reset as in the inch listing; the field carries over between
                         ' passes.
