@@ -75,6 +75,7 @@ Public Class frmOpenCAD
             ElseIf e.Page Is tabOpen.TabPages(2) Then
                 iTabSelected = 2
                 bRecentFile = False
+                bBackUpFile = (lstBackUpFiles.SelectedItems.Count = 1)
             End If
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
