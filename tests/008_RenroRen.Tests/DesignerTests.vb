@@ -287,4 +287,20 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SaveThatWritesNothingSaysSoAndStaysOnTheSaveForm()
+        OpenWomenDesigner()
+        modGlobals.gbRetailMode = True   ' behind the licence check
+        Directory.Delete(Path.Combine(modGlobals.gsSystemPath, "TechDrawings", "Women"), True)
+        modMenuItems.GarmentToolbars("tbSave")
+        Forms.frmMain.Hide() ' so CustomBox shows its message modeless
+        Forms.frmSave.txtFileName.Text = "My Top"
+        Forms.frmSave.btnSave.PerformClick()
+
+        Assert.Contains("could not be saved", Forms.frmDialog.lblInfo.Text)
+        Assert.False(Forms.frmSaveNext.Visible)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
 End Class

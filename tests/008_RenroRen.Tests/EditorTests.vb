@@ -234,4 +234,35 @@ Public Class EditorTests
         StartTests.Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub OffsetDockerOpensAfterEscapeClosedTheCopyDocker()
+        OpenEditor()
+        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
+        Editor.CAD1.ClickAt(0, 24)   ' the waist line
+        Editor.btnCopy.PerformClick()
+        Dim dk As frmDocker = StartTests.Forms.frmDocker
+        Assert.True(dk.fraCO.Visible)
+        GetType(System.Windows.Forms.Control).GetMethod("OnKeyDown", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(dk, {New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Escape)})
+        Assert.True(dk.IsDisposed)
+
+        Editor.btnOffset.PerformClick()
+        Assert.True(StartTests.Forms.frmDocker.Visible)
+        Assert.True(StartTests.Forms.frmDocker.fraOF.Visible)
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ScaleUpButtonStartsFromOneWhenTheBoxIsEmpty()
+        OpenEditor()
+        Editor.CAD1.ClickAt(0, 24)   ' the waist line
+        Editor.btnScale.PerformClick()
+        Dim dk As frmDocker = StartTests.Forms.frmDocker
+        dk.txtSZ0.Text = ""
+        dk.cmdSZUp0.PerformClick()
+        Assert.Equal("1", dk.txtSZ0.Text)
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
