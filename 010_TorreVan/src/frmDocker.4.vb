@@ -98,6 +98,7 @@ Partial Public Class frmDocker
 
          lblCmdLine.Text = ""
 
+         CloseDocker()
          Me.Dispose()
 
       End If
@@ -143,6 +144,7 @@ Partial Public Class frmDocker
             gActiveCAD.SelectionTool()
             lblCmdLine.Text = ""
 
+            CloseDocker()
             Me.Dispose()
 
 
@@ -251,9 +253,8 @@ Partial Public Class frmDocker
    End Sub
    Private Sub cmdSZUp0_Click(sender As Object, e As System.EventArgs) Handles cmdSZUp0.Click
 
-      ' The text must parse as a number. There is no Try here, so an empty or non-numeric box
-      ' throws.
-      h = CDbl(txtSZ0.Text)
+      ' Non-numeric text reuses the previous value.
+      If IsNumeric(txtSZ0.Text) Then h = CDbl(txtSZ0.Text)
       h = h + 1
       txtSZ0.Text = CStr(h)
 
@@ -284,7 +285,7 @@ Partial Public Class frmDocker
    End Sub
    Private Sub cmdSZ1Up_Click(sender As Object, e As System.EventArgs) Handles cmdSZUp1.Click
 
-      l = CDbl(txtSZ1.Text)
+      If IsNumeric(txtSZ1.Text) Then l = CDbl(txtSZ1.Text)
       l = l + 1
 
       txtSZ1.Text = CStr(l)
