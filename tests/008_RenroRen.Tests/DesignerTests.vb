@@ -205,6 +205,59 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Children, garment menu Accessories: an accessory has no option steps and no back view, so
+    ''' Next Option is off and the back view hidden; Blouses again brings both back.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenAccessoriesFromTheGarmentMenuHasNoNextOptionNorBackView()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmCDesigner.btnAccessories.PerformClick()
+
+        Assert.Equal(9, modGlobals.giGarmentType)
+        Assert.False(Forms.frmCDesigner.btnNext.Enabled)
+        Assert.False(Forms.frmCDesigner.pnlCAD3.Visible)
+        Forms.frmCDesigner.btnBlouses.PerformClick()
+        Assert.True(Forms.frmCDesigner.btnNext.Enabled)
+        Assert.True(Forms.frmCDesigner.pnlCAD3.Visible)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Children, Pants, Classic: a short length picked on the Pant Length step is still the one
+    ''' checked when Previous Option and Next Option come back to that step.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenClassicPantsKeepTheLengthPicked()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmCDesigner.btnPants.PerformClick()
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 1, "Classic")
+        Assert.Equal("Classic", modStructures.udtStyleText.LStyle)
+        Do Until modGlobals.gsCurrentNav = "Pant Length"
+            Dim sStep As String = modGlobals.gsCurrentNav
+            Forms.frmCDesigner.btnNext.PerformClick()
+            Assert.NotEqual(sStep, modGlobals.gsCurrentNav)
+        Loop
+        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmCDesigner.galleryStyle.Gallery.Groups(0)
+        Dim i As DevExpress.XtraBars.Ribbon.GalleryItem = g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(x) CInt(x.Tag) = 2)
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick(g.Caption, 2, i.Caption)
+        Forms.frmCDesigner.btnBack.PerformClick()
+        Forms.frmCDesigner.btnNext.PerformClick()
+
+        Assert.Equal("Pant Length", modGlobals.gsCurrentNav)
+        Assert.Equal(2, modStructures.udtStyle.PantLenOption)
+        g = Forms.frmCDesigner.galleryStyle.Gallery.Groups(0)
+        Assert.Equal(i.Caption, g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Single(Function(x) x.Checked).Caption)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(1, "Classic,Dress Shirt,Tee Shirt")>
     <InlineData(2, "Classic,Tee Shirt,Peasant")>
