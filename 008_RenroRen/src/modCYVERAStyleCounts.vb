@@ -451,6 +451,7 @@ NowExit:
 
                             Case 5
                                 CYVERALoadJumpsuitOptionCounts()
+                                CYVERASetJumpsuitCounts("")
                         End Select
 					End If
 
@@ -478,6 +479,7 @@ NowExit:
 
                             Case 5
                                 CYVERALoadJumpsuitOptionCounts()
+                                CYVERASetJumpsuitCounts("")
                         End Select
 					End If
 
@@ -494,6 +496,7 @@ NowExit:
 
                             Case 5
                                 CYVERALoadJumpsuitOptionCounts()
+                                CYVERASetJumpsuitCounts("")
                         End Select
 					Else
 						udtCount.HemlineTreatment = False
