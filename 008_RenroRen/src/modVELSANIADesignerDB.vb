@@ -666,7 +666,9 @@ Module modVELSANIADesignerDB
 
 
             If File.Exists(sFilePath & sImageName) Then
+                Dim OldImage As Image = GalleryGrp.Items(iIndex).ImageOptions.Image
                 GalleryGrp.Items(iIndex).ImageOptions.Image = imgImage
+                If OldImage IsNot Nothing AndAlso OldImage IsNot imgImage Then OldImage.Dispose()
             End If
         End If
 
