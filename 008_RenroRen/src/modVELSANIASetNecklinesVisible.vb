@@ -863,9 +863,12 @@ Module modVELSANIASetNecklinesVisible
         If udtStyle.BYoke Then
             SetGalleryItemVisible(GalleryGrp, 4, bVisible) 'Strapless
         End If
-        ' Back closures 2 and 4 are always cleared to 0 before the check, whether or not their
-        ' items were hidden. Neither value is ever stored when this procedure ends.
-        If udtStyle.BClosure = 2 Or udtStyle.BClosure = 4 Then
+        ' Back closures 2 and 4 are cleared to 0 when the checks above hid them, so a hidden one
+        ' is never the checked back closure.
+        If (udtStyle.BClosure = 2 Or udtStyle.BClosure = 4) And (udtStyle.BNeckline <> 1 Or _
+                udtStyleText.UStyle = "Sundress" Or udtStyleText.UStyle = "Halter" Or _
+                udtStyleText.UStyle = "Bib Top" Or udtStyleText.UStyle = "Tie Top") Or _
+           (udtStyle.BClosure = 4 And udtStyle.BYoke) Then
             udtStyle.BClosure = 0 'no closure
             udtStyleText.BClosure = "No Closure"
         End If
