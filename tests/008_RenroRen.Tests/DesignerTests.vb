@@ -274,6 +274,54 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Men, Jumpsuits, the first style, then Next Option to the last step, picking the first
+    ''' front dart shown on the way: every step the style offers is reached, the torso dart steps
+    ''' after the front darts and Pant Length after Hemline.
+    ''' </summary>
+    <Theory>
+    <InlineData(False, "Pant Length")>
+    <InlineData(True, "Number Front Torso Darts")>
+    Public Sub MenJumpsuitNextOptionReachesEveryOfferedStep(ByVal bPickFrontDart As Boolean, ByVal sStep As String)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnMen.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        With Forms.frmMDesigner
+            .btnJumpsuits.PerformClick()
+            Dim Click = Sub(i As DevExpress.XtraBars.Ribbon.GalleryItem)
+                            GetType(DevExpress.XtraBars.Ribbon.Gallery.BaseGallery).GetMethod("Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.galleryStyle.Gallery, {i})
+                        End Sub
+            Click(.galleryStyle.Gallery.Groups(0).Items(0))
+            Dim sSteps As New List(Of String)
+            Do
+                .btnNext.PerformClick()
+                If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+                sSteps.Add(modGlobals.gsCurrentNav)
+                If bPickFrontDart AndAlso modGlobals.gsCurrentNav = "Front Darts" Then Click(.galleryStyle.Gallery.Groups(0).Items(0))
+            Loop
+            Assert.True(sSteps.Contains(sStep), String.Join(",", sSteps))
+        End With
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>Men, Accessories, then Shirts: the back sketch is shown again.</summary>
+    <Fact>
+    Public Sub MenShirtsAfterAccessoriesShowTheBackSketch()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnMen.PerformClick()
+        Forms.frmMDesigner.btnAccessories.PerformClick()
+        Assert.False(Forms.frmMDesigner.pnlCAD3.Visible)
+
+        Forms.frmMDesigner.btnShirts.PerformClick()
+        Assert.True(Forms.frmMDesigner.pnlCAD3.Visible)
+        Assert.True(Forms.frmMDesigner.btnNext.Enabled)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub FoundationGarmentUsesTheBLBDesigner()
         OpenWomenDesigner()
