@@ -377,14 +377,14 @@ Module modBLBSetSleevesVisible
 
                     End Select
                 Case 21
-                    ' Style 21 limits seams only when the user style is "Raglan". The reset still
-                    ' covers seams 4, 5 and 6.
+                    ' Style 21 limits seams only when the user style is "Raglan". The reset
+                    ' covers the seams it hides, 4 and 5.
                     If udtStyleText.UStyle = "Raglan" Then
                         SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                         SetGalleryItemVisible(GalleryGrp, 5, bVisible)
 
                         Select Case udtStyle.SleeveSeam
-                            Case 4, 5, 6
+                            Case 4, 5
                                 udtStyle.SleeveSeam = 1
                                 udtStyleText.SleeveSeam = "Tapered"
                             Case Else

@@ -471,7 +471,7 @@ End Try
                         SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                         SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                         Select Case udtStyle.SleeveSeam
-                            Case 4, 5, 6
+                            Case 4, 5
                                 udtStyle.SleeveSeam = 1
                                 udtStyleText.SleeveSeam = "Tapered"
                         End Select
