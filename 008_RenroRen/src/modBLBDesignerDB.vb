@@ -93,6 +93,7 @@ Module modBLBDesignerDB
                 ' A row with a null caption is skipped completely: no item is added and its tag
                 ' can never be preselected.
                 If Not DBNull.Value.Equals(drOption(sColumn)) Then
+                    sImageName = ""
                     If Not DBNull.Value.Equals(drOption(sColumn & "Image")) Then
                         sImageName = CType(drOption(sColumn & "Image"), String)
                     End If

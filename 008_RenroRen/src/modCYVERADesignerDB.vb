@@ -81,6 +81,7 @@ Module modCYVERADesignerDB
 
                 ' A row with a null label produces no item at all.
                 If Not System.DBNull.Value.Equals(MDesignerRow(sColumn)) Then
+                    sImagePrefix = ""
                     If Not System.DBNull.Value.Equals(MDesignerRow(sColumn & "Image")) Then
                         sImagePrefix = CStr(MDesignerRow(sColumn & "Image"))
                     End If
