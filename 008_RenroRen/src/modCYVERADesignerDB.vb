@@ -290,10 +290,10 @@ Module modCYVERADesignerDB
             Case "BDarts"
                 iInitialItem = udtStyle.BDarts
 
-            Case "NumFWaistDarts"
+            Case "NumFWaistDarts", "FWaistDarts"
                 iInitialItem = udtStyle.NumFWaistDarts
 
-            Case "NumBWaistDarts"
+            Case "NumBWaistDarts", "BWaistDarts"
                 iInitialItem = udtStyle.NumBWaistDarts
 
             Case "NumFTorsoDarts"
