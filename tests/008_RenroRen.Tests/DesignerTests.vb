@@ -322,6 +322,40 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Jackets, then Next Option: a jacket whose option counts offer the center back style
+    ''' (JacketOptionCounts.CbStyle) goes on to the Center Back Style step first.
+    ''' </summary>
+    <Fact>
+    Public Sub JacketGoesOnToCenterBackStyle()
+        OpenWomenDesigner()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmWDesigner.btnJackets.PerformClick()
+        Forms.frmWDesigner.btnNext.PerformClick()
+
+        Assert.Equal("Center Back Style", modGlobals.gsCurrentNav)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Accessories from the garment menu hide the back sketch and the option steps; a garment
+    ''' picked after them shows both again.
+    ''' </summary>
+    <Fact>
+    Public Sub AccessoriesHideTheBackSketchAndSteps()
+        OpenWomenDesigner()
+        Forms.frmWDesigner.btnAccessories.PerformClick()
+
+        Assert.False(Forms.frmWDesigner.pnlCAD3.Visible)
+        Assert.False(Forms.frmWDesigner.btnNext.Enabled)
+        Forms.frmWDesigner.btnBlouses.PerformClick()
+        Assert.True(Forms.frmWDesigner.pnlCAD3.Visible)
+        Assert.True(Forms.frmWDesigner.btnNext.Enabled)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub FoundationGarmentUsesTheBLBDesigner()
         OpenWomenDesigner()
