@@ -713,18 +713,20 @@ Module modBLBDrawingsNecklines
                             Select Case modStructures.udtStyle.UClosure
                                 Case 1, 3 'snap, zip
                                     SymbolName = "TriangleExtForShirt"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 0, 15
                                     SymbolName = "FOpenTriangleExtForShirt"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
-                            modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case 7, 8, 30, 35, 36, 39
                             Select Case modStructures.udtStyle.UClosure
                                 Case 1, 3 'snap, zip
                                     SymbolName = "TriangleExtForDarted"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case 0, 15
                                     SymbolName = "FOpenTriangleExtForDarted"
+                                    modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
-                            modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
                         ' These collar values place no triangle extension, the same as values not
                         ' listed at all.
                         Case 9
