@@ -2288,7 +2288,7 @@ Module modVELSANIAStyleCounts
 				udtCount.PantLegStyle = False
 				' Gathered locks the pant leg to SlimCut and sets its caption alongside.
 				udtStyle.PantLegStyle = gEnumPantsLegStyle.SlimCut
-				udtStyleText.PantLegStyle = "Sliim Cut"
+				udtStyleText.PantLegStyle = "Slim Cut"
 				
 			Case "Princess"
 				udtCount.NumFWaistDarts = False
