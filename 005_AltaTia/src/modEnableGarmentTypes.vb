@@ -1527,7 +1527,7 @@ Module modEnableGarmentTypes
                     udtStyle.PantLenOption = 5
                     udtStyleText.PantLenOption = "Pant"
                     udtStyle.PantLegStyle = 1
-                    udtStyleText.PantLegStyle = "Sliim Cut"
+                    udtStyleText.PantLegStyle = "Slim Cut"
 
                 ' Types 13 and 14 take their finished lengths from the hip and knee depths.
                 Case 13, 14
