@@ -245,8 +245,8 @@ Partial Friend Class frmEditor
                 ' erased objects.
                 gActiveCAD.ExplodeTool()
                 bReturnVal = gActiveCAD.DeSelectAll()
-                gActiveCAD.UnloadUnusedSymbolDefinitions()
                 gActiveCAD.PurgeErased()
+                gActiveCAD.UnloadUnusedSymbolDefinitions()
             End If
 
             'Intercept Save Undo Using a Permanent File Name so that it can be referenced by other routines
