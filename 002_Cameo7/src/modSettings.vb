@@ -414,6 +414,7 @@ Module modSettings
             ' udtGlobal already held.
             udtGlobal.formMainSize = New Size(udtGlobal.formMainWidth, udtGlobal.formMainHeight)
             udtGlobal.formMainPt = New Point(udtGlobal.formMainX, udtGlobal.formMainY)
+            udtGlobal.formHelpPt = New Point(udtGlobal.formHelpX, udtGlobal.formHelpY)
 
         Catch ex As Exception
             Dim sFunction As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
