@@ -283,6 +283,7 @@ Module modSettings
             ' These are built outside the row check. With an empty Config table they reflect
             ' whatever the X, Y, width and height fields already held.
             udtGlobal.formMainPt = New Point(udtGlobal.formMainX, udtGlobal.formMainY)
+            udtGlobal.formHelpPt = New Point(udtGlobal.formHelpX, udtGlobal.formHelpY)
 
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
