@@ -687,6 +687,7 @@ Module modSettings
 
         Finally
             dt.Dispose()
+            cn.Dispose()
 
         End Try
 
