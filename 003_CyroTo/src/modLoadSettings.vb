@@ -58,6 +58,7 @@ Module modLoadSettings
             GeneralError(sProcName, ex)
         Finally
             dtTable.Dispose()
+            srcCon.Dispose()
         End Try
 
     End Sub
