@@ -503,6 +503,7 @@ Module modSettings
         Finally
             'cleanup
             dtData.Dispose()
+            cn.Dispose()
         End Try
 
 
