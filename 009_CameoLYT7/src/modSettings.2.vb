@@ -48,6 +48,7 @@ Module modSettings
 
         Finally
             dt.Dispose()
+            cn.Dispose()
 
         End Try
 
