@@ -631,6 +631,7 @@ Module modSettings
             Call GeneralError(sProcName, ex)
         Finally
             rs.Dispose()
+            ConnectionADO.Dispose()
         End Try
 
     End Sub
