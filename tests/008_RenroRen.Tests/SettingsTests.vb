@@ -35,4 +35,30 @@ Public Class SettingsTests
         StartTests.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A help window position stored in Config survives a settings save made before Help is opened.
+    ''' </summary>
+    <Fact>
+    Public Sub SettingsSaveKeepsTheStoredHelpPosition()
+        StartTests.StartUp()
+        Using cn As New SqlCeConnection(modGlobals.gsSettingsData)
+            cn.Open()
+            Call New SqlCeCommand("UPDATE Config SET formHelpX = 300, formHelpY = 200 WHERE ID = 0", cn).ExecuteNonQuery()
+        End Using
+        modSettings.LoadSettings()
+        StartTests.Forms.frmMain.Show()
+        StartTests.Forms.frmWelcome.btnSettings.PerformClick()
+        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
+        StartTests.Forms.frmSettings.btnSave.PerformClick()
+
+        Using cn As New SqlCeConnection(modGlobals.gsSettingsData)
+            Dim dt As New DataTable
+            Call New SqlCeDataAdapter("SELECT formHelpX, formHelpY FROM Config WHERE ID = 0", cn).Fill(dt)
+            Assert.Equal(300, CInt(dt.Rows(0)("formHelpX")))
+            Assert.Equal(200, CInt(dt.Rows(0)("formHelpY")))
+        End Using
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
