@@ -917,44 +917,48 @@ Module modDrawingsNecklines
                         Select Case udtStyle.UClosure
                             Case 1, 3   'single-,zipper-closure
                                 SymbolName = "TriangleExtForBand"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 0, 5, 15 'opening
                                 SymbolName = "FOpenTriangleExtForBand"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 2  'double-breasted
                             Case 4 'Vest Front
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                     Case 16, 17, 41
                         Select Case udtStyle.UClosure
                             Case 1, 3   'single-,zipper-closure
                                 SymbolName = "TriangleExtForHood"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 0, 5, 15 'opening
                                 SymbolName = "FOpenTriangleExtForHood"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 2  'double-breasted
                             Case 4 'Vest Front
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
                     Case 1, 2, 3
                         Select Case udtStyle.UClosure
                             Case 1, 3
                                 SymbolName = "TriangleExtForShirt"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 0, 5, 15
                                 SymbolName = "FOpenTriangleExtForShirt"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 2
                             Case 4 'Vest Front
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                     Case 7, 8, 30, 35, 36, 39
                         Select Case udtStyle.UClosure
                             Case 1, 3
                                 SymbolName = "TriangleExtForDarted"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 0, 5, 15
                                 SymbolName = "FOpenTriangleExtForDarted"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 2
                             Case 4 'Vest Front
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
                 End Select
             Case 28 'jewel
         End Select
