@@ -103,6 +103,7 @@ Module modVELSANIADesignerDB
                 ' never read.
                 If Not DBNull.Value.Equals(drAddons(sColumn)) Then
                     'Get the image name for this item
+                    sImageName = ""
                     If Not DBNull.Value.Equals(drAddons(sColumn & "Image")) Then
                         sImageName = CStr(drAddons(sColumn & "Image"))
                     End If
