@@ -238,12 +238,11 @@ NowExit:
 			udtCount.KimonoStyle = False '#86=Kimono Style
 
             udtCount.LPocket = True 'Make pocket option visible if pant option is picked
-			' SheathLenOption, the torso dart flags and CbBackStyle are read above but set False
+			' SheathLenOption and the torso dart flags are read above but set False
 			' here after the read, so for jackets they always end False.
 			udtCount.SheathLenOption = False
 			udtCount.NumFTorsoDarts = False
 			udtCount.NumBTorsoDarts = False
-			udtCount.CbBackStyle = False '#70=Cb Back Style
 
 		Catch ex As Exception
 			GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)

@@ -1238,9 +1238,6 @@ Module modVELSANIAStyleCounts
 					'Kimono Style
 					udtCount.KimonoStyle = False
 					
-					'Back Style
-					udtCount.CbBackStyle = False
-					
 					'Large Pocket
 					udtCount.LPocket = True
 					
