@@ -565,8 +565,8 @@ Module modEditorCommands
 
                 Case 2101
                     gActiveCAD.ExplodeTool()
-                    gActiveCAD.UnloadUnusedSymbolDefinitions()
                     gActiveCAD.PurgeErased()
+                    gActiveCAD.UnloadUnusedSymbolDefinitions()
                     glCurrUserTool = 0
                     modMenuItems.lblCmd.Text = ""
 
