@@ -913,6 +913,7 @@ Module modDrawingsNecklines
                         Case 1: SymbolName = "RaglanHenleyJewel"
                         Case 3: SymbolName = "RaglanHenleyScoop"
                         Case 4, 5: SymbolName = "RaglanHenleyVNeck"
+                        Case Else: SymbolName = "RaglanHenleyJewel"
                     End Select
                 Case 21 'Italian Dress Collar
                     SymbolName = "RaglanItalianCollar"
