@@ -1346,6 +1346,8 @@ Module modDrawingsNecklines
 							SymbolName = "RaglanHenleyScoop"
 						Case 3, 16
 							SymbolName = "RaglanHenleyVNeck"
+						Case Else
+							SymbolName = "RaglanHenleyJewel"
 					End Select
 					
 				Case 21
