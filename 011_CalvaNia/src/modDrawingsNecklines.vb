@@ -1319,6 +1319,8 @@ Module modDrawingsNecklines
                         SymbolName = "RaglanHenleyScoop"
                     Case 3, 16
                         SymbolName = "RaglanHenleyVNeck"
+                    Case Else
+                        SymbolName = "RaglanHenleyJewel"
                 End Select
             Case 21 'Italian Collar
                 SymbolName = "RaglanItalianCollar"
