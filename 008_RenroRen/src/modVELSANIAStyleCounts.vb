@@ -226,6 +226,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -419,6 +420,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -579,6 +581,7 @@ Module modVELSANIAStyleCounts
 			
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 			
 		End Try
 		
@@ -734,6 +737,7 @@ Module modVELSANIAStyleCounts
 			
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 			
 		End Try
 		
@@ -831,6 +835,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Function
@@ -1052,6 +1057,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1255,6 +1261,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1465,6 +1472,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1562,6 +1570,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1651,6 +1660,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1702,6 +1712,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
