@@ -203,6 +203,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     Case eObjectKind.ARC
                         sEType = "Arc"
@@ -318,6 +319,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         ' dELength is a class field shared by every pass of the loop, and the arc
                         ' case sets it back to 0 after printing.
@@ -398,6 +400,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     ' Points have no length test; every selected point prints its single
                     ' coordinate pair.
@@ -654,6 +657,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     Case eObjectKind.ARC
                         sEType = "Arc"
@@ -670,6 +674,9 @@ CleanUp:
                         dpP2.Y = dpP2.Y * udtGlobal.dUnits
                         bReturnVal = gActiveCAD.EntityLength(EHandle, dELength)
                         bReturnVal = gActiveCAD.GetArcData(EHandle, ArcCenter.X, ArcCenter.Y, dArcRadius, dArcStartAngle, dArcSpanAngle)
+                        ArcCenter.X = ArcCenter.X * udtGlobal.dUnits
+                        ArcCenter.Y = ArcCenter.Y * udtGlobal.dUnits
+                        dArcRadius = dArcRadius * udtGlobal.dUnits
                         bReturnVal = gActiveCAD.EntityLength(EHandle, dELength)
                         ' The length is scaled once, after the second EntityLength call. Moving
                         ' this line above that call would let the unscaled value overwrite the
@@ -772,6 +779,7 @@ CleanUp:
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         ' Same reset as in the inch listing; the field carries over between
                         ' passes.

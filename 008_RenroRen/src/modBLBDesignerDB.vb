@@ -93,6 +93,7 @@ Module modBLBDesignerDB
                 ' A row with a null caption is skipped completely: no item is added and its tag
                 ' can never be preselected.
                 If Not DBNull.Value.Equals(drOption(sColumn)) Then
+                    sImageName = ""
                     If Not DBNull.Value.Equals(drOption(sColumn & "Image")) Then
                         sImageName = CType(drOption(sColumn & "Image"), String)
                     End If
@@ -1366,6 +1367,7 @@ Module modBLBDesignerDB
 
                     'Front clasps for underwire bras only
                     If udtStyleText.UStyle = "Underwire Bra" And udtStyle.BraLowerBand = 2 Then
+                        sImageName = "ClosureFrontClasp"
                         If Not System.IO.File.Exists(sFilePath & sImageName & ".png") Then
                             sImageName = "Blank"
                         End If

@@ -103,6 +103,7 @@ Module modVELSANIADesignerDB
                 ' never read.
                 If Not DBNull.Value.Equals(drAddons(sColumn)) Then
                     'Get the image name for this item
+                    sImageName = ""
                     If Not DBNull.Value.Equals(drAddons(sColumn & "Image")) Then
                         sImageName = CStr(drAddons(sColumn & "Image"))
                     End If
@@ -666,7 +667,9 @@ Module modVELSANIADesignerDB
 
 
             If File.Exists(sFilePath & sImageName) Then
+                Dim OldImage As Image = GalleryGrp.Items(iIndex).ImageOptions.Image
                 GalleryGrp.Items(iIndex).ImageOptions.Image = imgImage
+                If OldImage IsNot Nothing AndAlso OldImage IsNot imgImage Then OldImage.Dispose()
             End If
         End If
 

@@ -226,6 +226,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -419,6 +420,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -579,6 +581,7 @@ Module modVELSANIAStyleCounts
 			
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 			
 		End Try
 		
@@ -734,6 +737,7 @@ Module modVELSANIAStyleCounts
 			
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 			
 		End Try
 		
@@ -831,6 +835,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Function
@@ -1052,6 +1057,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1238,9 +1244,6 @@ Module modVELSANIAStyleCounts
 					'Kimono Style
 					udtCount.KimonoStyle = False
 					
-					'Back Style
-					udtCount.CbBackStyle = False
-					
 					'Large Pocket
 					udtCount.LPocket = True
 					
@@ -1258,6 +1261,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1468,6 +1472,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1565,6 +1570,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1654,6 +1660,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -1705,6 +1712,7 @@ Module modVELSANIAStyleCounts
 		Finally
 			'listen, remember and do this
 			dsEmpData.Dispose()
+			cnEmpData.Dispose()
 		End Try
 		
 	End Sub
@@ -2288,7 +2296,7 @@ Module modVELSANIAStyleCounts
 				udtCount.PantLegStyle = False
 				' Gathered locks the pant leg to SlimCut and sets its caption alongside.
 				udtStyle.PantLegStyle = gEnumPantsLegStyle.SlimCut
-				udtStyleText.PantLegStyle = "Sliim Cut"
+				udtStyleText.PantLegStyle = "Slim Cut"
 				
 			Case "Princess"
 				udtCount.NumFWaistDarts = False

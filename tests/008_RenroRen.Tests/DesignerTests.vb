@@ -205,6 +205,59 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Children, garment menu Accessories: an accessory has no option steps and no back view, so
+    ''' Next Option is off and the back view hidden; Blouses again brings both back.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenAccessoriesFromTheGarmentMenuHasNoNextOptionNorBackView()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmCDesigner.btnAccessories.PerformClick()
+
+        Assert.Equal(9, modGlobals.giGarmentType)
+        Assert.False(Forms.frmCDesigner.btnNext.Enabled)
+        Assert.False(Forms.frmCDesigner.pnlCAD3.Visible)
+        Forms.frmCDesigner.btnBlouses.PerformClick()
+        Assert.True(Forms.frmCDesigner.btnNext.Enabled)
+        Assert.True(Forms.frmCDesigner.pnlCAD3.Visible)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Children, Pants, Classic: a short length picked on the Pant Length step is still the one
+    ''' checked when Previous Option and Next Option come back to that step.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenClassicPantsKeepTheLengthPicked()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmCDesigner.btnPants.PerformClick()
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 1, "Classic")
+        Assert.Equal("Classic", modStructures.udtStyleText.LStyle)
+        Do Until modGlobals.gsCurrentNav = "Pant Length"
+            Dim sStep As String = modGlobals.gsCurrentNav
+            Forms.frmCDesigner.btnNext.PerformClick()
+            Assert.NotEqual(sStep, modGlobals.gsCurrentNav)
+        Loop
+        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmCDesigner.galleryStyle.Gallery.Groups(0)
+        Dim i As DevExpress.XtraBars.Ribbon.GalleryItem = g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(x) CInt(x.Tag) = 2)
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick(g.Caption, 2, i.Caption)
+        Forms.frmCDesigner.btnBack.PerformClick()
+        Forms.frmCDesigner.btnNext.PerformClick()
+
+        Assert.Equal("Pant Length", modGlobals.gsCurrentNav)
+        Assert.Equal(2, modStructures.udtStyle.PantLenOption)
+        g = Forms.frmCDesigner.galleryStyle.Gallery.Groups(0)
+        Assert.Equal(i.Caption, g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Single(Function(x) x.Checked).Caption)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(1, "Classic,Dress Shirt,Tee Shirt")>
     <InlineData(2, "Classic,Tee Shirt,Peasant")>
@@ -217,6 +270,88 @@ Public Class DesignerTests
         Dim cad As CADEngine.NET.CADControl = If(iBody = 1, Forms.frmMDesigner.CAD2, Forms.frmCDesigner.CAD2)
         Assert.Equal(sStyles, String.Join(",", gc.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Select(Function(i) i.Caption)))
         Assert.NotEmpty(Symbols(cad))
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Men, Jumpsuits, the first style, then Next Option to the last step, picking the first
+    ''' front dart shown on the way: every step the style offers is reached, the torso dart steps
+    ''' after the front darts and Pant Length after Hemline.
+    ''' </summary>
+    <Theory>
+    <InlineData(False, "Pant Length")>
+    <InlineData(True, "Number Front Torso Darts")>
+    Public Sub MenJumpsuitNextOptionReachesEveryOfferedStep(ByVal bPickFrontDart As Boolean, ByVal sStep As String)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnMen.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        With Forms.frmMDesigner
+            .btnJumpsuits.PerformClick()
+            Dim Click = Sub(i As DevExpress.XtraBars.Ribbon.GalleryItem)
+                            GetType(DevExpress.XtraBars.Ribbon.Gallery.BaseGallery).GetMethod("Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(.galleryStyle.Gallery, {i})
+                        End Sub
+            Click(.galleryStyle.Gallery.Groups(0).Items(0))
+            Dim sSteps As New List(Of String)
+            Do
+                .btnNext.PerformClick()
+                If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+                sSteps.Add(modGlobals.gsCurrentNav)
+                If bPickFrontDart AndAlso modGlobals.gsCurrentNav = "Front Darts" Then Click(.galleryStyle.Gallery.Groups(0).Items(0))
+            Loop
+            Assert.True(sSteps.Contains(sStep), String.Join(",", sSteps))
+        End With
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>Men, Accessories, then Shirts: the back sketch is shown again.</summary>
+    <Fact>
+    Public Sub MenShirtsAfterAccessoriesShowTheBackSketch()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnMen.PerformClick()
+        Forms.frmMDesigner.btnAccessories.PerformClick()
+        Assert.False(Forms.frmMDesigner.pnlCAD3.Visible)
+
+        Forms.frmMDesigner.btnShirts.PerformClick()
+        Assert.True(Forms.frmMDesigner.pnlCAD3.Visible)
+        Assert.True(Forms.frmMDesigner.btnNext.Enabled)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Jackets, then Next Option: a jacket whose option counts offer the center back style
+    ''' (JacketOptionCounts.CbStyle) goes on to the Center Back Style step first.
+    ''' </summary>
+    <Fact>
+    Public Sub JacketGoesOnToCenterBackStyle()
+        OpenWomenDesigner()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmWDesigner.btnJackets.PerformClick()
+        Forms.frmWDesigner.btnNext.PerformClick()
+
+        Assert.Equal("Center Back Style", modGlobals.gsCurrentNav)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Accessories from the garment menu hide the back sketch and the option steps; a garment
+    ''' picked after them shows both again.
+    ''' </summary>
+    <Fact>
+    Public Sub AccessoriesHideTheBackSketchAndSteps()
+        OpenWomenDesigner()
+        Forms.frmWDesigner.btnAccessories.PerformClick()
+
+        Assert.False(Forms.frmWDesigner.pnlCAD3.Visible)
+        Assert.False(Forms.frmWDesigner.btnNext.Enabled)
+        Forms.frmWDesigner.btnBlouses.PerformClick()
+        Assert.True(Forms.frmWDesigner.pnlCAD3.Visible)
+        Assert.True(Forms.frmWDesigner.btnNext.Enabled)
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
     End Sub
@@ -283,6 +418,22 @@ Public Class DesignerTests
 
         Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "Contents", "TempPrint.pat")))
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SaveThatWritesNothingSaysSoAndStaysOnTheSaveForm()
+        OpenWomenDesigner()
+        modGlobals.gbRetailMode = True   ' behind the licence check
+        Directory.Delete(Path.Combine(modGlobals.gsSystemPath, "TechDrawings", "Women"), True)
+        modMenuItems.GarmentToolbars("tbSave")
+        Forms.frmMain.Hide() ' so CustomBox shows its message modeless
+        Forms.frmSave.txtFileName.Text = "My Top"
+        Forms.frmSave.btnSave.PerformClick()
+
+        Assert.Contains("could not be saved", Forms.frmDialog.lblInfo.Text)
+        Assert.False(Forms.frmSaveNext.Visible)
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
     End Sub
