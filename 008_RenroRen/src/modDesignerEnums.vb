@@ -313,9 +313,9 @@ Module modDesignerEnums
         DressStyle = 5
         BlouseStyle = 6
         ShirtStyle = 7
-        BraStyle = 8
-        PantyStyle = 9
-        LeotardStyle = 10
+        BraStyle = 10
+        PantyStyle = 11
+        LeotardStyle = 12
     End Enum
 
     Friend Enum ClosureType

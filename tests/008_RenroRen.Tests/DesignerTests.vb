@@ -371,6 +371,24 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Swimwear, then Next Option to the last step without picking a style: the steps follow the
+    ''' first style shown, Maillot.
+    ''' </summary>
+    <Fact>
+    Public Sub SwimwearStepsFollowTheFirstStyleShown()
+        OpenWomenDesigner()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmWDesigner.btnSwimwear.PerformClick()
+        Assert.Equal("Maillot", modStructures.udtStyleText.UStyle)
+        Do While Forms.frmWDesigner.btnNext.Enabled
+            Forms.frmWDesigner.btnNext.PerformClick()
+        Loop
+
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub EvaluationModeRefusesDesignerSave()
         OpenWomenDesigner()
