@@ -224,7 +224,7 @@ Module modVELSANIASetSkirtsVisible
                             End Select
                         Case "Trouser Pleats", "Gathered", "Jeans", "Hip Hugger"
                             Call SetGalleryItemVisible(GalleryGrp, 2, bTurnOff)
-                            If udtStyle.HemlineSweep = 3 Then ' Handkerchief
+                            If udtStyle.HemlineSweep = 2 Then ' Tulip
                                 udtStyle.HemlineSweep = 1 : udtStyleText.HemlineSweep = "Straight"
                                 iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.HemlineSweep) : GalleryGrp.Items(iIndex).Checked = True
                             End If
@@ -366,7 +366,7 @@ Module modVELSANIASetSkirtsVisible
                 Case 5
                     Call SetGalleryItemVisible(GalleryGrp, 0, False) : Call SetGalleryItemVisible(GalleryGrp, 9, False)
                     Call SetGalleryItemVisible(GalleryGrp, 10, False)
-                    If udtStyle.LClosure = 0 Then udtStyle.LClosure = 4 : udtStyleText.LClosure = "Back Zipper"
+                    If udtStyle.LClosure = 0 Or udtStyle.LClosure = 9 Or udtStyle.LClosure = 10 Then udtStyle.LClosure = 4 : udtStyleText.LClosure = "Back Zipper"
                 Case 9
                     Call SetGalleryItemVisible(GalleryGrp, 0, False) : Call SetGalleryItemVisible(GalleryGrp, 1, False)
                     Call SetGalleryItemVisible(GalleryGrp, 2, False)
