@@ -122,10 +122,11 @@ Module modVELSANIASetStylesVisible
 
                     VELSANIASetBodiceLengthOptionsVisible()
 
-                ' This branch and IntegratedPocket never reload GalleryGrp. They act on whatever
-                ' group the last routine left in it, which is only the gallery's first group if an
-                ' earlier call assigned it.
+                ' This branch and IntegratedPocket load the gallery's first group into GalleryGrp
+                ' before use.
                 Case "Pant Style"
+
+                    GalleryGrp = galleryStyle.Gallery.Groups(0)
 
                     ' Both cases force LStyle back to 1 "Classic" even when the current choice is
                     ' still visible. Any other ULength keeps LStyle as it is.
@@ -150,6 +151,7 @@ Module modVELSANIASetStylesVisible
 
                 Case "IntegratedPocket"
 
+                    GalleryGrp = galleryStyle.Gallery.Groups(0)
                     iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.LPocket)
                     GalleryGrp.Items(iIndex).Checked = True
 
