@@ -244,7 +244,7 @@ Module modVELSANIASetUpperOptionsVisible
                     udtStyle.BDarts = 0
                     udtStyleText.BDarts = "No Darts"
                     udtStyle.NumBTorsoDarts = 0
-                    udtCount.BDarts = True
+                    udtCount.BDarts = Not udtStyle.BYoke
                     udtCount.NumBTorsoDarts = Not udtStyle.BYoke
                 End If
                 udtCount.FNeck = True
