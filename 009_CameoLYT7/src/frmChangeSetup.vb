@@ -15,7 +15,7 @@ Public Class frmChangeSetup
             If udtLayout.FLength = 0 Then
                 udtLayout.FLength = 72
             End If
-            udtLayout.DisplayLength = Math.Round(udtLayout.FLength * udtGlobal.dUnits, 2)
+            udtLayout.DisplayLength = Math.Round(udtLayout.FLength * udtGlobal.dUnits * If(udtLayout.SpreadType = "Faced", 2, 1), 2)
             txtFLength.Text = udtLayout.DisplayLength.ToString
             txtTop.Text = (udtLayout.TopSelvage * udtGlobal.dUnits).ToString
             txtBottom.Text = (udtLayout.BottomSelvage * udtGlobal.dUnits).ToString
@@ -82,8 +82,8 @@ Public Class frmChangeSetup
         udtLayout.FLength = CDbl(txtFLength.Text) / (udtGlobal.dUnits)
         udtLayout.DisplayLength = CDbl(txtFLength.Text)
         udtLayout.DisplayWidth = CDbl(txtFWidth.Text)
-        udtLayout.TopSelvage = CDbl(txtTop.Text) / (udtGlobal.dUnits)
-        udtLayout.BottomSelvage = CDbl(txtBottom.Text) / (udtGlobal.dUnits)
+        udtLayout.TopSelvage = If(txtTop.Text = "", 0, CDbl(txtTop.Text)) / (udtGlobal.dUnits)
+        udtLayout.BottomSelvage = If(txtBottom.Text = "", 0, CDbl(txtBottom.Text)) / (udtGlobal.dUnits)
         udtLayout.SpreadType = cboSpreadType.Text
         ' Folded, tube and center-selvage spreads store half the entered width, while DisplayWidth
         ' keeps the full value; a folded width entered as 60 with dUnits 1 stores 30.
