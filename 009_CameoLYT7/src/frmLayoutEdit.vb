@@ -124,7 +124,8 @@ Public Class frmLayoutEdit
 
                 LoadLayoutRecord()
 
-                For k = 0 To udtLayout.StylesList(udtLayout.StyleCount) - 1
+                For k = 0 To udtLayout.StyleCount - 1
+                    udtStyle.StyleNum = udtLayout.StylesList(k)
                     udtStyle.LayoutSaved = False
                     UpdateStyleLayoutSaved()
                 Next
