@@ -59,6 +59,7 @@ Public Class frmLayoutSetup
             ReDim udtLayout.ModuleList(100)
             ReDim udtLayout.StylesList(100)
             ReDim udtLayout.SizesList(100)
+            udtLayout.StyleCount = 0
 
             ' CheckedChanged fires only when the value actually changes, so the tree is expanded
             ' or collapsed explicitly as well.
@@ -330,7 +331,7 @@ Public Class frmLayoutSetup
     Private Sub chkSelectAll_Click(sender As Object, e As EventArgs) Handles chkSelectAll.CheckedChanged
         If bIsLoading Then Exit Sub
         For i As Integer = 0 To lstPatterns.Items.Count - 1
-            lstPatterns.SetSelected(i, True)
+            lstPatterns.SetSelected(i, chkSelectAll.Checked)
         Next
     End Sub
     Private Sub chkExpand_Click(sender As Object, e As EventArgs) Handles chkExpand.CheckedChanged
@@ -359,8 +360,8 @@ Public Class frmLayoutSetup
                     udtGlobal.ModuleType = 5 'Types of markers.  5=Client Layout.
                     GetClientFiles()
                 End If
-                ' Unchecking raises CheckedChanged, whose handler selects every piece, so the
-                ' deselect loop has to come after this line.
+                ' Unchecking raises CheckedChanged only when the box was checked, so the
+                ' deselect loop also runs after this line.
                 chkSelectAll.Checked = False
                 For i As Integer = 0 To lstPatterns.Items.Count - 1
                     lstPatterns.SetSelected(i, False)
@@ -421,7 +422,7 @@ Public Class frmLayoutSetup
     ''' </summary>
     Private Sub btnAdd_ItemClick(sender As Object, e As EventArgs) Handles btnAdd.ItemClick
         Dim bLoaded As Boolean = False
-        Dim iExistingStyleCount As Integer = lstSelectedStyles.Items.Count
+        Dim iExistingStyleCount As Integer = udtLayout.StyleCount
         Dim iActiveCount As Integer = 0
         Dim iNumClients As Integer = lstClients.SelectedItems.Count
         Dim iNumPatterns As Integer = lstPatterns.SelectedItems.Count
@@ -522,7 +523,7 @@ Public Class frmLayoutSetup
                     If iActiveCount = 4 Then udtLayout.SizesList(iExistingStyleCount) = udtStyle.SizeRange 'Preset all sizes in size range
                 End If
             End If
-            udtLayout.StyleCount = iExistingStyleCount + 1
+            If udtStyle.StyleNum <> "" And Not bLoaded Then udtLayout.StyleCount = iExistingStyleCount + 1
 
             ' Clearing the style and the previews means another tree click is needed before the
             ' next add.
