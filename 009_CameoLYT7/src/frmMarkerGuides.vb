@@ -29,7 +29,7 @@ Public Class frmMarkerGuides
             ' A saved point of (0, 0) centers the window on screen.
             If udtGlobal.formDockerPt.X = 0 And udtGlobal.formDockerPt.Y = 0 Then
                 Me.StartPosition = FormStartPosition.CenterScreen
-            Else
+            ElseIf udtGlobal.formDockerPt.X >= 0 And udtGlobal.formDockerPt.Y >= 0 Then
                 Me.Location = udtGlobal.formDockerPt
             End If
 
@@ -59,18 +59,19 @@ Public Class frmMarkerGuides
     End Sub
 
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 
     Private Sub btnApplyGuide_Click(sender As Object, e As EventArgs) Handles btnApplyGuide.Click
-        If txtXGuide.Text <> "0" Then
-            gdXGuide = txtXGuide.Text
+        Dim dGuide As Double
+        If txtXGuide.Text <> "0" And Double.TryParse(txtXGuide.Text, dGuide) Then
+            gdXGuide = dGuide
         Else
             gdXGuide = 0
         End If
-        If txtYGuide.Text <> "0" Then
-            gdYGuide = txtYGuide.Text
+        If txtYGuide.Text <> "0" And Double.TryParse(txtYGuide.Text, dGuide) Then
+            gdYGuide = dGuide
         Else
             gdYGuide = 0
         End If
