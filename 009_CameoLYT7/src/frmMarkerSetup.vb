@@ -50,7 +50,7 @@ Public Class frmMarkerSetup
                 LoadPatternRecord()
                 If udtGlobal.ModuleType = 4 Then
                     LoadSizeRangeRecord()
-                    udtLayout.TotalPieceCount = GetTotalPatternCount()
+                    udtLayout.TotalPieceCount = udtLayout.TotalPieceCount + GetTotalPatternCount()
                 ElseIf udtGlobal.ModuleType = 5 Then
                     ' Each client multiplies the style's pieces, and the client count is read from
                     ' the diagonal entry (lRet, lRet), the same one GetMarkerCriteria lists from.
