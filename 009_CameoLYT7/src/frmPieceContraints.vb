@@ -137,6 +137,13 @@ Public Class frmPieceContraints
             End If
         End If
 
+        If Not IsNumeric(txtHorzScale.Text) OrElse Not IsNumeric(txtVertScale.Text) OrElse _
+           Not IsNumeric(txtMaxTilt.Text) OrElse Not IsNumeric(txtMoveAmount.Text) Then
+            sMsg = "Please enter a number in each scale, tilt and move box."
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End If
+
         udtConstraint.AllowFlip = chkAllowFlip.Checked
         udtConstraint.AllowHFlip = chkAllowFlipH.Checked
         udtConstraint.AllowVFlip = chkAllowFlipV.Checked
