@@ -35,7 +35,6 @@ Public Class frmPrintSettings
 
             If udtText.TextHeight <> 0 Then
                 cboHeight.Text = (udtText.TextHeight * udtGlobal.dUnits).ToString
-                cboHeight.Text = udtText.TextHeight.ToString
             Else
                 Select Case udtGlobal.iUnits
                     Case UnitsConstants.Standard
@@ -272,13 +271,18 @@ Public Class frmPrintSettings
                 cboFont.Text = "Arial"
             End If
 
-            udtText.TextColor = cboColorEdit.Color
-            udtText.FontName = cboFont.Text
-            udtText.TextHeight = CDbl(cboHeight.Text)
-            udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
+            Try
+                udtText.TextColor = cboColorEdit.Color
+                udtText.FontName = cboFont.Text
+                udtText.TextHeight = CDbl(cboHeight.Text) / (udtGlobal.dUnits)
+                udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
 
-            'write to pld, this will erase the defaults.pld file
-            UpdateLayoutSettings()
+                'write to pld, this will erase the defaults.pld file
+                UpdateLayoutSettings()
+            Catch ex As Exception
+                Dim MethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+                GeneralError(MethodName, ex)
+            End Try
         End If
 
     End Sub
