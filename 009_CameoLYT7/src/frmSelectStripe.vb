@@ -70,7 +70,9 @@ Public Class frmSelectStripe
     End Sub
 
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnCancel.ItemClick
-        'just destroy form
+        'set active CAD back to yardage sheet
+        gActiveCAD = frmYardage.CAD1
+        'destroy form
         Dispose()
 
     End Sub
