@@ -720,16 +720,25 @@ Partial Public Class frmYardage
 
             bReturnVal = gActiveCAD.FirstSelected(lHandle)
 
-            ' This walks the selection until NextSelected returns False. The erase runs only when
-            ' an entity on layer 22 is reached.
+            ' This walks the selection until NextSelected returns False. Entities on layer 22 are
+            ' collected, then selected on their own and erased.
+            Dim lGuides As New System.Collections.Generic.List(Of Long)
             While bReturnVal
                 lLayer = gActiveCAD.GetLayer(lHandle)
                 If lLayer = 22 Then
-                    gActiveCAD.EraseSelected()
+                    lGuides.Add(lHandle)
                 End If
 
                 bReturnVal = gActiveCAD.NextSelected(lHandle)
             End While
+
+            If lGuides.Count > 0 Then
+                bReturnVal = gActiveCAD.DeSelectAll()
+                For Each lGuide As Long In lGuides
+                    bReturnVal = gActiveCAD.SetSelected(lGuide, True)
+                Next
+                gActiveCAD.EraseSelected()
+            End If
 
             gActiveCAD.RedrawTool()
         Else
