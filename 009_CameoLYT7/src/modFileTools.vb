@@ -76,6 +76,11 @@ Module modFileTools
 
                 '1690 Save the current Layout 
                 bSaved = gActiveCAD.SaveLAS(sSaveName)
+                If bSaved = False Then
+                    sMsg = "Layout " & udtLayout.Name & " could not be saved."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End If
 
                 'Save the image for pgdn
                 Call GetReportsFilePath("Layout", sLftErrMsg, sPngErrMsg)
@@ -167,6 +172,11 @@ PROC_ERR:
 
                 '2058 output dxf
                 bSaved = gActiveCAD.SaveDXF(sFileName)
+                If bSaved = False Then
+                    sMsg = "Layout " & udtLayout.Name & " could not be saved to the .DXF format."
+                    iResponse = CustomBox(sMsg, 1)
+                    Exit Sub
+                End If
 
                 KillTempFiles()
                 glCurrUserTool = 0
@@ -316,7 +326,7 @@ PROC_ERR:
             End Select
 
             ' This deletes the copy written to Contents once printing is done.
-            Kill(sSaveName)
+            If bSaved = True Then Kill(sSaveName)
             glCurrUserTool = 0
 
         Catch ex As Exception
@@ -431,6 +441,10 @@ PROC_ERR:
                                 ' SaveLayout deletes temp files itself, so this branch does not
                                 ' call KillTempFiles.
                                 Call SaveLayout()
+                                If gbLayoutSaved = False Then
+                                    glCurrUserTool = 0
+                                    Exit Sub
+                                End If
                                 ' Call to Save the adjusted Settings
                                 Settings.UpdateLayoutSettings()
                                 'Kill the Yardage form process
