@@ -58,9 +58,8 @@ Module modMaterialsDBRecords
 
                     If CStr(dtRow("MaterialGroup")) = udtLayout.MaterialGroup Then
 
-                        ' CInt rounds the width to a whole number with halves going to even, so
-                        ' 58.5 shows as 58 and 59.5 as 60.
-                        Call SetMaterialsTree(CStr(dtRow("Name")), CStr(dtRow("CodeNum")), CStr(dtRow("Type")), CStr(dtRow("MaterialGroup")), CInt(dtRow("Width")))
+                        ' CDbl keeps the fractional part of the width, so 58.5 shows as 58.5.
+                        Call SetMaterialsTree(CStr(dtRow("Name")), CStr(dtRow("CodeNum")), CStr(dtRow("Type")), CStr(dtRow("MaterialGroup")), CDbl(dtRow("Width")))
 
                     End If
 
