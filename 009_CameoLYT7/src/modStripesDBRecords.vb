@@ -286,8 +286,8 @@ Module modStripesDBRecords
             LoadStripesRecord()
             udtStripe.StripeFLength = udtLayout.FLength
             'NOW determine number to drop down and across.  
-            iNumDropsVert = udtStripe.StripeFLength / udtStripe.StripeRepeatLength
-            iNumDrops = udtLayout.FWidth / udtStripe.StripeRepeatWidth
+            iNumDropsVert = CInt(Math.Floor(udtStripe.StripeFLength / udtStripe.StripeRepeatLength))
+            iNumDrops = CInt(Math.Floor(udtLayout.FWidth / udtStripe.StripeRepeatWidth))
 
             ' Each pass draws all vertical stripes of one repeat, then moves the offset right by
             ' one repeat width.
