@@ -5,6 +5,7 @@ Module modStyleDBRecords
 
     Friend Sub LoadStyleRecord()
         Dim Conn As New SqlServerCe.SqlCeConnection(gsStylesData)
+        Dim da As SqlServerCe.SqlCeDataAdapter = Nothing
         Dim sSQL As String = ""
         Dim dt As New DataTable
         Dim dr As DataRow
@@ -15,7 +16,7 @@ Module modStyleDBRecords
                  & "AND BodyType = " & udtGlobal.BodyType
 
             'column headers are the column name in the table
-            Dim da As New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
+            da = New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
             ' A StyleNum of Nothing is sent as an empty string.
             da.SelectCommand.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
             ' Fill opens the connection itself if it is closed and closes it again afterwards, so
@@ -49,12 +50,15 @@ Module modStyleDBRecords
         Finally
             ' dt is disposed in Finally so it is released whether or not the load fails.
             dt.Dispose()
+            If da IsNot Nothing Then da.Dispose()
+            Conn.Dispose()
 
         End Try
     End Sub
 
     Friend Sub LoadLayoutSetupListbox()
         Dim Conn As New SqlServerCe.SqlCeConnection(gsStylesData)
+        Dim da As SqlServerCe.SqlCeDataAdapter = Nothing
         Dim sSQL As String = ""
         Dim dt As New DataTable
         Dim dr As DataRow
@@ -66,7 +70,7 @@ Module modStyleDBRecords
             tvStyles.Nodes.Clear()
             'get the record from the styles table
             sSQL = "SELECT * FROM Styles ORDER BY StyleNum"
-            Dim da As New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
+            da = New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
             da.Fill(dt)
 
             ' The filter columns are converted with CBool, CDate, CInt and CStr without null
@@ -117,6 +121,8 @@ Module modStyleDBRecords
 
         Finally
             dt.Dispose()
+            If da IsNot Nothing Then da.Dispose()
+            Conn.Dispose()
 
         End Try
 
@@ -125,6 +131,7 @@ Module modStyleDBRecords
     Friend Sub LoadLayoutSetupClientListbox()
         'setup for client approved selections
         Dim Conn As New SqlServerCe.SqlCeConnection(gsStylesData)
+        Dim da As SqlServerCe.SqlCeDataAdapter = Nothing
         Dim sSQL As String = ""
         Dim dt As New DataTable
         Dim dr As DataRow
@@ -134,7 +141,7 @@ Module modStyleDBRecords
             tvStyles.Nodes.Clear()
             'get the record from the styles table
             sSQL = "SELECT * FROM Styles ORDER BY StyleNum"
-            Dim da As New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
+            da = New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
             da.Fill(dt)
 
             For Each dr In dt.Rows
@@ -184,6 +191,8 @@ Module modStyleDBRecords
 
         Finally
             dt.Dispose()
+            If da IsNot Nothing Then da.Dispose()
+            Conn.Dispose()
 
         End Try
     End Sub
@@ -191,6 +200,7 @@ Module modStyleDBRecords
     Friend Sub LoadLayoutSetupGradedListbox()
         'setup for graded selections
         Dim Conn As New SqlServerCe.SqlCeConnection(gsStylesData)
+        Dim da As SqlServerCe.SqlCeDataAdapter = Nothing
         Dim sSQL As String = ""
         Dim dt As New DataTable
         Dim dr As DataRow
@@ -200,7 +210,7 @@ Module modStyleDBRecords
             tvStyles.Nodes.Clear()
             'get the record from the styles table
             sSQL = "SELECT * FROM Styles ORDER BY StyleNum"
-            Dim da As New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
+            da = New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
             da.Fill(dt)
 
             For Each dr In dt.Rows
@@ -253,6 +263,8 @@ Module modStyleDBRecords
 
         Finally
             dt.Dispose()
+            If da IsNot Nothing Then da.Dispose()
+            Conn.Dispose()
 
         End Try
     End Sub
@@ -326,6 +338,7 @@ Module modStyleDBRecords
 
     Friend Sub LoadPatternRecord()
         Dim Conn As New SqlServerCe.SqlCeConnection(gsStylesData)
+        Dim da As SqlServerCe.SqlCeDataAdapter = Nothing
         Dim sSQL As String = ""
         Dim dt As New DataTable
         Dim dr As DataRow
@@ -341,7 +354,7 @@ Module modStyleDBRecords
                  & "AND BodyType = " & udtGlobal.BodyType
 
             'column headers are the column name in the table
-            Dim da As New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
+            da = New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
             da.SelectCommand.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
             da.Fill(dt)
 
@@ -419,12 +432,15 @@ Module modStyleDBRecords
         Finally
             'dispose of data table object
             dt.Dispose()
+            If da IsNot Nothing Then da.Dispose()
+            Conn.Dispose()
 
         End Try
     End Sub
 
     Friend Sub LoadSizeRangeRecord()
         Dim Conn As New SqlServerCe.SqlCeConnection(gsGradingData)
+        Dim da As SqlServerCe.SqlCeDataAdapter = Nothing
         Dim sSQL As String = ""
         Dim dt As New DataTable
 
@@ -435,7 +451,7 @@ Module modStyleDBRecords
                 & "AND BodyType = " & udtGlobal.BodyType
 
             'column headers are the column name in the table
-            Dim da As New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
+            da = New SqlServerCe.SqlCeDataAdapter(sSQL, Conn)
             ' A SizeRangeName of Nothing is sent as an empty string.
             da.SelectCommand.Parameters.AddWithValue("@SizeRangeName", If(udtSizeRange.SizeRangeName, ""))
             da.Fill(dt)
@@ -467,6 +483,8 @@ Module modStyleDBRecords
         Finally
             'dispose of data table object
             dt.Dispose()
+            If da IsNot Nothing Then da.Dispose()
+            Conn.Dispose()
 
         End Try
     End Sub
