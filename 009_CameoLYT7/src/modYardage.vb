@@ -1013,9 +1013,9 @@ Module modYardage
             End If
             If udtPrintInfo.SizeRanges Then
                 For i As Integer = 0 To udtLayout.StyleCount - 1
-                    'Add a Blank Line Between Data
-                    P0.Y = P0.Y - (udtText.TextHeight + 0.15)
                     If udtLayout.ModuleList(i) = 4 Then
+                        'Add a Blank Line Between Data
+                        P0.Y = P0.Y - (udtText.TextHeight + 0.15)
                         sText = "Size Ranges: " & udtLayout.SizesList(i)
                         AddTextBP(P0, sText)
                     End If
@@ -1103,8 +1103,8 @@ Module modYardage
                     Dim bExists As Boolean = File.Exists(sLogoFilename)
                     If bExists Then
                         Dim bAdded As Boolean = gActiveCAD.AddBitmapEntity(sLogoFilename)
+                        frmYardage.btnScaleUp.Enabled = True
                     End If
-                    frmYardage.btnScaleUp.Enabled = True
 
                 End If
             End If
