@@ -168,14 +168,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP0.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
 
                             End If
 
@@ -188,14 +188,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P2: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP1.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             '----------------------------------------------------
@@ -218,6 +218,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                     Case 8 ' Arc Object
@@ -295,14 +296,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP0.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             'Second point of the line (MidPoint)
@@ -315,14 +316,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P2: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP1.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             ' End point of the line
@@ -335,14 +336,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P3: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP2.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP2.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP2.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP2.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP2.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP2.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             'Center of the arc
@@ -383,6 +384,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         ' dELength is cleared after every arc. The other branches leave it holding
                         ' their own last value.
@@ -429,14 +431,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP0.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             ' End point of the line
@@ -449,14 +451,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P2: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP1.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             ' Length of the line
@@ -515,7 +517,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.X & ", "
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                         End If
                         If dpP0.Y = 0.00 Then
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
@@ -524,7 +526,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf & vbLf
                         Else
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.Y & vbCrLf & vbLf
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf & vbLf
                         End If
 
                     ' Text objects list the Size slot (XData slot 4), the insertion point and the
@@ -576,14 +578,14 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.X & ", "
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                         End If
                         If dpP0.Y = 0.00 Then
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                             txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         Else
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         End If
                         '----------------------------------------------------
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
@@ -637,14 +639,14 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.X & ", "
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                         End If
                         If dpP0.Y = 0.00 Then
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                             txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         Else
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         End If
                         '----------------------------------------------------
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
@@ -751,14 +753,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP0.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
 
                             End If
 
@@ -771,14 +773,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P2: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP1.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
 
@@ -797,6 +799,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                     Case 8 ' Arc Object
@@ -822,6 +825,9 @@ Public Class frmObjectInfo
                         bReturnVal = gActiveCAD.EntityLength(EHandle, dELength)
 
                         bReturnVal = gActiveCAD.GetArcData(EHandle, Center.X, Center.Y, dArcRadius, dArcStartAngle, dArcSpanAngle)
+                        Center.X *= udtGlobal.dUnits
+                        Center.Y *= udtGlobal.dUnits
+                        dArcRadius *= udtGlobal.dUnits
 
                         ' Length of the line
                         bReturnVal = gActiveCAD.EntityLength(EHandle, dELength)
@@ -856,14 +862,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP0.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             'Second point of the line (MidPoint)
@@ -876,14 +882,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P2: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP1.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             ' End point of the line
@@ -896,14 +902,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P3: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP2.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP2.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP2.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP2.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP2.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP2.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             'Center of the arc
@@ -945,6 +951,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                         ' Cleared after every arc, as in points mode.
@@ -960,6 +967,7 @@ Public Class frmObjectInfo
                         Call GetPointBP(EHandle, 0, dpP0)
                         Call GetPointBP(EHandle, 1, dpP1)
 
+                        dCircleRadius = LINELENGTH(dpP0, dpP1)
                         dpP0.X *= udtGlobal.dUnits
                         dpP0.Y *= udtGlobal.dUnits
                         dpP1.X *= udtGlobal.dUnits
@@ -969,7 +977,6 @@ Public Class frmObjectInfo
                         ' The circumference is scaled by the same factor as the base points.
                         dELength *= udtGlobal.dUnits
 
-                        dCircleRadius = LINELENGTH(dpP0, dpP1)
                         dCircleRadius *= udtGlobal.dUnits
 
                         'Add text to the text object
@@ -998,7 +1005,7 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
 
                             End If
                             If dpP0.Y = 0.00 Then
@@ -1006,7 +1013,7 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
                             ' End point of the line
@@ -1019,14 +1026,14 @@ Public Class frmObjectInfo
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                                 txtObjectInfo.SelectedText = "P2: " & vbTab & vbTab
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.X & ", "
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.X, udtGlobal.RoundUnits) & ", "
                             End If
                             If dpP1.Y = 0.00 Then
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                                 txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             Else
                                 txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                                txtObjectInfo.SelectedText = dpP1.Y & vbCrLf
+                                txtObjectInfo.SelectedText = Math.Round(dpP1.Y, udtGlobal.RoundUnits) & vbCrLf
                             End If
 
 
@@ -1080,14 +1087,14 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.X & ", "
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                         End If
                         If dpP0.Y = 0.00 Then
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                             txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf & vbLf
                         Else
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.Y & vbCrLf & vbLf
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf & vbLf
                         End If
 
                     Case 7 'Text Object (Truetype Text)
@@ -1124,14 +1131,14 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.X & ", "
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                         End If
                         If dpP0.Y = 0.00 Then
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                             txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         Else
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         End If
                         '----------------------------------------------------
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
@@ -1172,14 +1179,14 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectedText = "P1: " & vbTab & vbTab
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.X & ", "
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.X, udtGlobal.RoundUnits) & ", "
                         End If
                         If dpP0.Y = 0.00 Then
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
                             txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         Else
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Regular)
-                            txtObjectInfo.SelectedText = dpP0.Y & vbCrLf
+                            txtObjectInfo.SelectedText = Math.Round(dpP0.Y, udtGlobal.RoundUnits) & vbCrLf
                         End If
                         '----------------------------------------------------
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
