@@ -449,6 +449,9 @@ Partial Public Class frmAlter
                 btnGrade.Enabled = True
                 btnSave.Enabled = False
 
+                gbNext = False
+                btnNext.Enabled = False
+
                 giClientCounter = giClientCounter + 1
                 sbClientName.Caption = "Client: " & gsClientNames(giClientCounter)
             End If
