@@ -433,6 +433,7 @@ Public Class frmChangeTags
             optBodySide1.Checked = False
             optBodySide0.Enabled = True
             optBodySide1.Enabled = True
+            bSideClickedFlag = False
 
             'CHANGE STATUS BAR LABELS
             sbPatternName.Caption = "Pattern Name: " & udtPatterns.PieceNames(giPieceCounter)
@@ -491,7 +492,7 @@ Public Class frmChangeTags
     Private Sub cboTextHeight_ItemClick(sender As Object, e As EventArgs) Handles cboTextHeight.EditValueChanged
         ' EditValue comes back as text and is converted to Double here. Heights are kept in
         ' inches, so in CM mode the four list values map back to the inch values: 0.6→0.25,
-        ' 1.25→0.5, 2→0.75, 2.5→1. Any other CM value passes through unconverted.
+        ' 1.25→0.5, 2→0.75, 2.5→1. Any other CM value is divided by dUnits to give inches.
         Dim dNewValue As Double
         If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dNewValue) Then Exit Sub
 
@@ -507,6 +508,8 @@ Public Class frmChangeTags
                         dNewValue = 0.75
                     Case 2.5
                         dNewValue = 1.0
+                    Case Else
+                        dNewValue = dNewValue / udtGlobal.dUnits
                 End Select
         End Select
 
