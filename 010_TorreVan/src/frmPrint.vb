@@ -338,9 +338,9 @@ Public Class frmPrint
     End Sub
 
     ''' <summary>
-    ''' This also runs on the registration marks button click, alongside btnPrintMarks_ItemClick.
+    ''' Opens the print settings dialog when the style text button is clicked.
     ''' </summary>
-    Private Sub btnPrintData_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintMarks.ItemClick
+    Private Sub btnPrintData_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStyleText.ItemClick
         frmPrintSettings.ShowDialog()
     End Sub
     Private Sub btnSelect_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.CheckedChanged
