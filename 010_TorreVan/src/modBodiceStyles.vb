@@ -285,8 +285,8 @@ Module modBodiceStyles
             FindInt(BustPt, SideTop, NewTopLeg, SideWaist, SideTop)
             FindInt(BustPt, SideBottom, NewTopLeg, SideWaist, SideBottom)
 
-            dSideDartAngle = CalcAngle(DartPoint, SideTop, SideBottom)
-            dWaistDartAngle = CalcAngle(DartPoint, WaistLeft, WaistRight)
+            dSideDartAngle = CalcAngle(BustPt, SideTop, SideBottom)
+            dWaistDartAngle = CalcAngle(BustPt, WaistLeft, WaistRight)
 
             ' With no darts above the waist, the turn uses the side and waist angles together.
             ' Otherwise it uses only the side angle. Example: a side angle of 0.10 and a waist
@@ -625,8 +625,8 @@ Module modBodiceStyles
             FindInt(BustPt, SideTop, NewTopLeg, SideWaist, SideTop)
             FindInt(BustPt, SideBottom, NewTopLeg, SideWaist, SideBottom)
 
-            dSideDartAngle = CalcAngle(DartPoint, SideTop, SideBottom)
-            dWaistDartAngle = CalcAngle(DartPoint, WaistLeft, WaistRight)
+            dSideDartAngle = CalcAngle(BustPt, SideTop, SideBottom)
+            dWaistDartAngle = CalcAngle(BustPt, WaistLeft, WaistRight)
 
             If iNumAboveWaistDarts = 0 Then
                 dNewDartAngle = dSideDartAngle + dWaistDartAngle
@@ -974,8 +974,8 @@ Module modBodiceStyles
             FindInt(BustPt, SideTop, NewTopLeg, SideWaist, SideTop)
             FindInt(BustPt, SideBottom, NewTopLeg, SideWaist, SideBottom)
 
-            dSideDartAngle = CalcAngle(DartPoint, SideTop, SideBottom)
-            dWaistDartAngle = CalcAngle(DartPoint, WaistLeft, WaistRight)
+            dSideDartAngle = CalcAngle(BustPt, SideTop, SideBottom)
+            dWaistDartAngle = CalcAngle(BustPt, WaistLeft, WaistRight)
 
             If iNumAboveWaistDarts = 0 Then
                 dNewDartAngle = dSideDartAngle + dWaistDartAngle
