@@ -161,9 +161,9 @@ Module modBodiceStylesClient
             FindInt(BustPt, SideTop, NewTopLeg, SideWaist, SideTop)
             FindInt(BustPt, SideBottom, NewTopLeg, SideWaist, SideBottom)
 
-            dSideDartAngle = CalcAngle(DartPoint, SideTop, SideBottom)
+            dSideDartAngle = CalcAngle(BustPt, SideTop, SideBottom)
 
-            dWaistDartAngle = CalcAngle(DartPoint, WaistLeft, WaistRight)
+            dWaistDartAngle = CalcAngle(BustPt, WaistLeft, WaistRight)
             ' With no above-waist darts, the waist dart angle is added to the side dart angle, so
             ' both are pivoted into the new dart. Otherwise only the side dart angle moves and the
             ' waist dart stays where it is.
@@ -380,9 +380,9 @@ Module modBodiceStylesClient
             FindInt(BustPt, SideTop, NewTopLeg, SideWaist, SideTop)
             FindInt(BustPt, SideBottom, NewTopLeg, SideWaist, SideBottom)
 
-            dSideDartAngle = CalcAngle(DartPoint, SideTop, SideBottom)
+            dSideDartAngle = CalcAngle(BustPt, SideTop, SideBottom)
 
-            dWaistDartAngle = CalcAngle(DartPoint, WaistLeft, WaistRight)
+            dWaistDartAngle = CalcAngle(BustPt, WaistLeft, WaistRight)
             If iNumAboveWaistDarts = 0 Then
                 dNewDartAngle = dSideDartAngle + dWaistDartAngle
             Else
@@ -599,9 +599,9 @@ Module modBodiceStylesClient
             FindInt(BustPt, SideTop, NewTopLeg, SideWaist, SideTop)
             FindInt(BustPt, SideBottom, NewTopLeg, SideWaist, SideBottom)
 
-            dSideDartAngle = CalcAngle(DartPoint, SideTop, SideBottom)
+            dSideDartAngle = CalcAngle(BustPt, SideTop, SideBottom)
 
-            dWaistDartAngle = CalcAngle(DartPoint, WaistLeft, WaistRight)
+            dWaistDartAngle = CalcAngle(BustPt, WaistLeft, WaistRight)
             If iNumAboveWaistDarts = 0 Then
                 dNewDartAngle = dSideDartAngle + dWaistDartAngle
             Else
