@@ -245,15 +245,13 @@ Module modBraSlopers
 
             'Calculate Back Curve
             CurveLength2 = LENGTHOFARC(WaistLeft, MidLtWireCurve, FSSMid)
-            ' The arc is added from the points as they stand here, before the curve adjustment
-            ' below moves WaistLeft, WaistRight and CFLowerMid.
-            AddArcBP(WaistLeft, MidLtWireCurve, FSSMid)
+            ' The arcs are added after the curve adjustment below moves WaistLeft, WaistRight and
+            ' CFLowerMid.
 
             'Calculate Front Curve
             Locate(WaistRight, CFBottom, 1 / 4, MidRtWireCurve)
 
             CurveLength3 = LENGTHOFARC(WaistRight, MidRtWireCurve, CFLowerMid)
-            AddArcBP(WaistRight, MidRtWireCurve, CFLowerMid)
 
             ' Total cup edge length: the straight FSSTop–FSSMid piece, both wire arcs, and the
             ' full center front height. It is compared against the measured BustCurve below.
@@ -287,6 +285,9 @@ Module modBraSlopers
                 LocatePtArc(WaistRight, MidRtWireCurve, CFLowerMid, CurveAdj, WaistRight)
                 Locate(FUDartPoint, WaistRight, udtMeas.BustRadius, WaistRight)
             End If
+
+            AddArcBP(WaistLeft, MidLtWireCurve, FSSMid)
+            AddArcBP(WaistRight, MidRtWireCurve, CFLowerMid)
 
             'Create the bust side and front center lines
             AddLineBP(CfTop, CFBottom)
@@ -660,7 +661,11 @@ Module modBraSlopers
 
             CurveLength4 = CurveLength1 + CurveLength2 + CurveLength3 + udtSetting.BraCfHeight
             If CurveLength4 - udtMeas.BustCurve < 1 / 4 Then
-                'Do Nothing
+                'Just to define these points..
+                UFSSMid.X = FSSMid.X
+                UFSSMid.Y = FSSMid.Y
+                LFSSMid.X = FSSMid.X
+                LFSSMid.Y = FSSMid.Y
             ElseIf CurveLength4 - udtMeas.BustCurve >= 1 / 4 Then
                 CurveAdj = (CurveLength4 - udtMeas.BustCurve) / 6
                 Locate(FSSTop, FSSMid, .15, FSSTop)
