@@ -144,7 +144,7 @@ Module modBras
         Locate(qBack, BackX, udtSetting.NeckWidth, gdpBNeckPt)
 
         '***Adjust shoulder length to new neck width
-        udtMeas.ShLth = LINELENGTH(ShOff, FBack)
+        udtMeas.ShLth = LINELENGTH(ShOff, gdpFNeckPt)
         '****Calculate a point to raise the shoulder point
         '****Locate a point 1/2 inch above the shoulder point on a line drawn from the bust
         degreesAngle = INCHtoRAD(BustPoint, FBack, 0.5)
