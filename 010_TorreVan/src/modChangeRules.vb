@@ -11,6 +11,7 @@ Module modChangeRules
         ' The first selected entity gives the target point, its point 0, stored in gdpFirstPoint.
         ActiveCAD = gActiveCAD.First(lEntity)
         ActiveCAD = gActiveCAD.FirstSelected(lEntity)
+        If Not ActiveCAD Then Exit Sub
         lSelected = lEntity
 
         GetPointBP(lSelected, 0, gdpFirstPoint)
