@@ -1297,10 +1297,10 @@ Module modCoveralls
             BaseX(1) = 0 : BaseY(1) = -Outseam
             BaseX(2) = 0 : BaseY(2) = -Crotch
             BaseX(3) = 0 : BaseY(3) = 0
-            ' CenterAtNeck is not assigned in this sub. Slots 4 and 5 take whatever the module
-            ' field last held, which depends on whether CoverallCenterDarts ran earlier.
-            BaseX(4) = CenterAtNeck.X : BaseY(4) = CenterAtNeck.Y
-            BaseX(5) = -CenterAtNeck.X : BaseY(5) = CenterAtNeck.Y
+            ' Slots 4 and 5 hold the centre neck point at (0, Cf), as in the other front subs
+            ' that have no centre dart.
+            BaseX(4) = 0 : BaseY(4) = Cf
+            BaseX(5) = 0 : BaseY(5) = Cf
 
             ' locate points on shoulder
             BaseX(6) = ShoulderAtNeck.X : BaseY(6) = ShoulderAtNeck.Y
@@ -2112,10 +2112,9 @@ Module modCoveralls
             BaseX(29) = -BCrotchExt : BaseY(29) = -Crotch
             BaseX(30) = (Bhem / 2) : BaseY(30) = -Outseam
             BaseX(31) = -(Bhem / 2) : BaseY(31) = -Outseam
-            ' Fhem is not computed in this sub. The knee points use the value left by the last
-            ' front sub that ran in this module, or zero if none has run.
-            BaseX(32) = -(Fhem / 2) : BaseY(32) = KneeDepth
-            BaseX(33) = Fhem / 2 : BaseY(33) = KneeDepth
+            ' The knee points use the back hem width computed above.
+            BaseX(32) = -(Bhem / 2) : BaseY(32) = KneeDepth
+            BaseX(33) = Bhem / 2 : BaseY(33) = KneeDepth
             ' Slots 34/35 sit 1 below ArmAtSide at the waist dart centre's X, in the slots where
             ' the fronts hold the bust point.
             BaseX(34) = -WaistDartCenter.X : BaseY(34) = ArmAtSide.Y - 1
