@@ -1354,6 +1354,10 @@ Module modCoverallsClient
             MidLowerArmscye.X = ArmAtSide.X - 0.25
             MidLowerArmscye.Y = ArmAtSide.Y
 
+            ' Top of the centre front, written to slots 4/5.
+            CenterAtNeck.X = 0.0#
+            CenterAtNeck.Y = Cf
+
             SideWaist.X = FHip - 0.75
             SideWaist.Y = 0.0#
 
@@ -1708,9 +1712,9 @@ Module modCoverallsClient
             ClientY(26) = -Crotch
             ClientX(27) = Fhip4
             ClientY(27) = -Crotch
-            ClientX(28) = (Fhem / 2.0#)
-            ClientY(28) = -Crotch
-            ClientX(29) = -(Fhem / 2.0#)
+            ClientX(28) = -Fhip4 + 0.75
+            ClientY(28) = -Crotch - Fhip4
+            ClientX(29) = -(-Fhip4 + 0.75)
             ClientY(29) = -Crotch - Fhip4
             ClientX(30) = -(Fhem / 2.0#)
             ClientY(30) = -Outseam
@@ -2226,7 +2230,7 @@ Module modCoverallsClient
             ' Locate the depth of the armscye on the Side seam
             If iNumBelowDarts = 0 Then
                 ArmAtSide.X = BChest
-                ArmAtSide.Y = Depth - CbWaist
+                ArmAtSide.Y = Depth
             Else
                 PtA.X = BWaist + BWaistDart
                 PtA.Y = -0.375
@@ -2314,9 +2318,9 @@ Module modCoverallsClient
             ClientY(30) = -Outseam
             ClientX(31) = -(Bhem / 2.0#)
             ClientY(31) = -Outseam
-            ClientX(32) = -(Fhem / 2.0#)
+            ClientX(32) = -(Bhem / 2.0#)
             ClientY(32) = KneeDepth
-            ClientX(33) = (Fhem / 2.0#)
+            ClientX(33) = (Bhem / 2.0#)
             ClientY(33) = KneeDepth
 
             ' Slots 34/35 put the top of the back waist dart line at the dart centre's X, one unit
