@@ -282,7 +282,7 @@ Module modCreateCALRAFENTables
         Next X
 
         'Center at Hem
-        iRule = iRule
+        iRule = 1
         sDesc = "Center at Hem"
         AddNewGridRow(sDesc, iRule, "X", CStr(XCoor(1)))
         sDesc = ""
@@ -385,7 +385,7 @@ Module modCreateCALRAFENTables
             sDesc = "Front Dart Point"
             AddNewGridRow(sDesc, iRule, "X", CStr(XCoor(23)))
             sDesc = ""
-            AddNewGridRow(sDesc, iRule, "X", CStr(YCoor(23)))
+            AddNewGridRow(sDesc, iRule, "Y", CStr(YCoor(23)))
         End If
 
     End Sub
@@ -445,28 +445,28 @@ Module modCreateCALRAFENTables
         sDesc = "Front Right Waist Dart"
         AddNewGridRow(sDesc, iRule, "X", CStr(XCoor(27)))
         sDesc = ""
-        AddNewGridRow(sDesc, iRule, "X", CStr(YCoor(27)))
+        AddNewGridRow(sDesc, iRule, "Y", CStr(YCoor(27)))
 
         'Left Waist Dart
         iRule = iRule + 1
         sDesc = "Front Left Waist Dart"
         AddNewGridRow(sDesc, iRule, "X", CStr(XCoor(31)))
         sDesc = ""
-        AddNewGridRow(sDesc, iRule, "X", CStr(YCoor(31)))
+        AddNewGridRow(sDesc, iRule, "Y", CStr(YCoor(31)))
 
         'Upper Dart Point
         iRule = iRule + 1
         sDesc = "Front Upper Dart Point"
         AddNewGridRow(sDesc, iRule, "X", CStr(XCoor(23)))
         sDesc = ""
-        AddNewGridRow(sDesc, iRule, "X", CStr(YCoor(23)))
+        AddNewGridRow(sDesc, iRule, "Y", CStr(YCoor(23)))
 
         'Dart Center
         iRule = iRule + 1
         sDesc = "Waist Dart Center"
         AddNewGridRow(sDesc, iRule, "X", CStr(XCoor(29)))
         sDesc = ""
-        AddNewGridRow(sDesc, iRule, "X", CStr(YCoor(29)))
+        AddNewGridRow(sDesc, iRule, "Y", CStr(YCoor(29)))
 
     End Sub
 
@@ -692,6 +692,16 @@ Module modCreateCALRAFENTables
 
         End Select
 
+        If SidePanelFlag = 1 Then
+            FChest = ChestCir / 8
+            FWaist = WaistCir / 8
+            FHip = HipCir / 8
+        Else
+            FChest = ChestCir / 4
+            FWaist = WaistCir / 4
+            FHip = HipCir / 4
+        End If
+
         'Convert Waist to Waistline
         Cwd = CWDart(WaistCir)
 
@@ -759,6 +769,7 @@ Module modCreateCALRAFENTables
         dpP1.Y = 0
 
         DartLength = LINELENGTH(dpP0, dpP1)
+        DartAngle = FWDart / DartLength
         DartAngle = DartAngle / 2
 
         'Create Point at Side Dart length for Waist Dart
@@ -917,9 +928,8 @@ Module modCreateCALRAFENTables
 
         'If Side Seam Model
         If SidePanelFlag = 1 Then
-            ' These are assigned after the geometry above has read FChest, FWaist and FHip, so
-            ' those reads see whatever was stored before this call. Example: ChestCir 36 gives
-            ' FChest 4.5 with a side panel and 9 without.
+            ' These repeat the values assigned before the geometry above read FChest, FWaist and
+            ' FHip. Example: ChestCir 36 gives FChest 4.5 with a side panel and 9 without.
             FChest = ChestCir / 8
             FWaist = WaistCir / 8
             FHip = HipCir / 8
@@ -1040,8 +1050,8 @@ Module modCreateCALRAFENTables
     End Sub
 
     ''' <summary>
-    ''' Opens and closes its own connection for every row. RowNum and sCoor are placed into the SQL
-    ''' text as-is, so they must already be numeric literals.
+    ''' Opens and closes its own connection for every row. RowNum is placed into the SQL text
+    ''' as-is, so it must already be a numeric literal. sCoor is read as a number in the current culture.
     ''' </summary>
     Friend Sub AddNewGridRow(ByVal sDesc As String, ByVal RowNum As String, ByVal RuleXY As String, ByVal sCoor As String)
 
@@ -1055,12 +1065,14 @@ Module modCreateCALRAFENTables
 
             ' Any RuleXY other than "X" is written as a Y row.
             If RuleXY = "X" Then
-                comm1.CommandText = "INSERT INTO [" & Replace(udtRuleTable.TableName, "]", "]]") & "](Description, Rules, XY, Coor) VALUES (@Description, " & RowNum & ", 'X', " & sCoor & ")"
+                comm1.CommandText = "INSERT INTO [" & Replace(udtRuleTable.TableName, "]", "]]") & "](Description, Rules, XY, Coor) VALUES (@Description, " & RowNum & ", 'X', @Coor)"
                 comm1.Parameters.AddWithValue("@Description", If(sDesc, ""))
+                comm1.Parameters.AddWithValue("@Coor", CDbl(sCoor))
                 comm1.ExecuteNonQuery()
             Else
-                comm1.CommandText = "INSERT INTO [" & Replace(udtRuleTable.TableName, "]", "]]") & "](Description, Rules, XY, Coor) VALUES (@Description, " & RowNum & ", 'Y', " & sCoor & ")"
+                comm1.CommandText = "INSERT INTO [" & Replace(udtRuleTable.TableName, "]", "]]") & "](Description, Rules, XY, Coor) VALUES (@Description, " & RowNum & ", 'Y', @Coor)"
                 comm1.Parameters.AddWithValue("@Description", If(sDesc, ""))
+                comm1.Parameters.AddWithValue("@Coor", CDbl(sCoor))
                 comm1.ExecuteNonQuery()
             End If
 
