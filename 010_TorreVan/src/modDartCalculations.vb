@@ -101,7 +101,7 @@ Module modDartCalculations
       ' Bands are one unit wide, upper bound included, and rise by 1/16 per band. For example,
       ' chest 36 and waist 28 give 8 and 0.6875. A difference of zero or less falls to the last
       ' branch.
-      If zWidth <> 0 And zWidth <= 1 Then
+      If zWidth > 0 And zWidth <= 1 Then
          Return 0.25
       ElseIf zWidth > 1 And zWidth <= 2 Then
          Return 0.3125
