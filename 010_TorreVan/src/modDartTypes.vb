@@ -31,12 +31,13 @@ Module modDartTypes
             ' This is the same query LoadDartTypesRecord runs. Both key on udtStyle.StyleNum and
             ' udtGlobal.BodyType, so those must be set before either is called.
             sSql = "SELECT * FROM Styles WHERE StyleNum = @StyleNum AND BodyType = @BodyType"
-            Dim da As New SqlCeDataAdapter(sSql, cnMTM)
-            da.SelectCommand.Parameters.AddWithValue("@StyleNum", udtStyle.StyleNum)
-            da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            ' Fill opens a closed connection itself and closes it again afterwards, which is why
-            ' there is no explicit Open here.
-            da.Fill(dt)
+            Using da As New SqlCeDataAdapter(sSql, cnMTM)
+                da.SelectCommand.Parameters.AddWithValue("@StyleNum", udtStyle.StyleNum)
+                da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+                ' Fill opens a closed connection itself and closes it again afterwards, which is why
+                ' there is no explicit Open here.
+                da.Fill(dt)
+            End Using
 
             ' With Option Strict Off the row count is taken as a Boolean, so any nonzero count
             ' passes. Only the first row is ever read.
@@ -52,6 +53,7 @@ Module modDartTypes
 
         Finally
             dt.Dispose()
+            cnMTM.Dispose()
 
         End Try
 
@@ -110,10 +112,11 @@ Module modDartTypes
         Try
 
             sSql = "SELECT * FROM Styles WHERE StyleNum = @StyleNum AND BodyType = @BodyType"
-            Dim da As New SqlCeDataAdapter(sSql, cnMTM)
-            da.SelectCommand.Parameters.AddWithValue("@StyleNum", udtStyle.StyleNum)
-            da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            da.Fill(dt)
+            Using da As New SqlCeDataAdapter(sSql, cnMTM)
+                da.SelectCommand.Parameters.AddWithValue("@StyleNum", udtStyle.StyleNum)
+                da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+                da.Fill(dt)
+            End Using
 
             If dt.Rows.Count Then
 
@@ -444,6 +447,7 @@ Module modDartTypes
         Finally
             ' dt is released whether or not the read succeeded.
             dt.Dispose()
+            cnMTM.Dispose()
 
         End Try
 
