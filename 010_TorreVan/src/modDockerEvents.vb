@@ -213,7 +213,7 @@ Module modDockerEvents
             End If
 
             sFileName = frmDocker.cboYP.Text
-            bResult = gActiveCAD.LoadDXFDefs(gsSystemPath & "\Patterns\Symbols" & sFileName & ".sym")
+            bResult = gActiveCAD.LoadDXFDefs(gsSystemPath & "\Patterns\Symbols\" & sFileName & ".sym")
             bResult = gActiveCAD.DeSelectAll()
             glCurrUserTool = 2182
             ' Setting click count to zero to resetting the tool
@@ -349,7 +349,7 @@ Module modDockerEvents
                     End If
 
                     dlCalc = dLength
-                    If dSumofLength > dlCalc Then
+                    If dSumofLength > dlCalc And itr < iCount - 1 Then
                         If (Math.Round(dStPoint.X, 3) = Math.Round(dGlobalPoint.X, 3)) And (Math.Round(dStPoint.Y, 3) = Math.Round(dGlobalPoint.Y, 3)) Then
                             dGlobalPoint.X = dEdPoint.X
                             dGlobalPoint.Y = dEdPoint.Y
@@ -376,7 +376,7 @@ Module modDockerEvents
                         dLength = LENGTHOFARC(dStPoint, dCntPoint, dEdPoint)
                     End If
                     dlCalc = dLength
-                    If dSumofLength > dlCalc Then
+                    If dSumofLength > dlCalc And itr > 0 Then
 
                         If (Math.Round(dStPoint.X, 3) = Math.Round(dGlobalPoint.X, 3)) And (Math.Round(dStPoint.Y, 3) = Math.Round(dGlobalPoint.Y, 3)) Then
                             dGlobalPoint.X = dEdPoint.X
