@@ -207,8 +207,7 @@ Module modKimonoStyles
             Cwd = CWDart(WaistCir)
             Dart = BackDartWidth(ChestCir, WaistCir)     'Back Dart Width Calc
 
-            ' BodyWid is set here and in the other front routines. KimonoBack reads it without
-            ' assigning it.
+            ' BodyWid is set here, in the other front routines and in KimonoBack.
             BodyWid = ChestCir / 2
             FChest = ChestCir / 4
 
@@ -482,9 +481,9 @@ Module modKimonoStyles
             BaseX(43) = -WaistDartCenter.X
             BaseY(43) = WaistDartCenter.Y
 
-            BaseX(44) = -WaistLeft.X            'Left of Waist Dart
+            BaseX(44) = WaistLeft.X            'Left of Waist Dart
             BaseY(44) = WaistLeft.Y
-            BaseX(45) = WaistLeft.X
+            BaseX(45) = -WaistLeft.X
             BaseY(45) = WaistLeft.Y
 
             '
@@ -1559,8 +1558,8 @@ Module modKimonoStyles
 
             LocateMid(ShldNeck, ShldArm, MidShlth)
 
-            ' BodyWid is not assigned in this routine. It holds ChestCir / 2 only if a front
-            ' routine ran earlier; otherwise it is 0.
+            ' BodyWid is set to ChestCir / 2 here, as in the front routines.
+            BodyWid = ChestCir / 2
             dpP0.X = BodyWid
             dpP0.Y = 0
             ' Passes 3 as the distance from MidShlth toward (BodyWid, 0) to find the shoulder dart
