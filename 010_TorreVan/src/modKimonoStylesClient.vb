@@ -850,7 +850,7 @@ Module modKimonoStylesClient
 
             ClientX(8) = FShrise - 0.6875
             ClientY(8) = Cf + 0.8125
-            ClientX(9) = -FShrise - 0.6875
+            ClientX(9) = -(FShrise - 0.6875)
             ClientY(9) = Cf + 0.8125
 
             ClientX(10) = MidShoulder.X : ClientY(10) = MidShoulder.Y
@@ -913,7 +913,7 @@ Module modKimonoStylesClient
 
             dpP1.X = MidShoulder.X
             dpP1.Y = MidShoulder.Y
-            modCalculations.LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            modCalculations.LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             ClientX(50) = DartLeg.X
             ClientY(50) = DartLeg.Y
             ClientX(51) = -DartLeg.X
@@ -1215,8 +1215,8 @@ Module modKimonoStylesClient
             ClientX(15) = BWristPoint.X : ClientY(15) = BWristPoint.Y
             ClientX(16) = -MidBUnderarm.X : ClientY(16) = MidBUnderarm.Y
             ClientX(17) = MidBUnderarm.X : ClientY(17) = MidBUnderarm.Y
-            ClientX(18) = -SideWaist.X : ClientY(18) = SideWaist.Y
-            ClientX(19) = SideWaist.X : ClientY(19) = SideWaist.Y
+            ClientX(18) = -MidBSideseam.X : ClientY(18) = MidBSideseam.Y
+            ClientX(19) = MidBSideseam.X : ClientY(19) = MidBSideseam.Y
             ClientX(20) = -SideWaist.X : ClientY(20) = SideWaist.Y
             ClientX(21) = SideWaist.X : ClientY(21) = SideWaist.Y
 
