@@ -546,7 +546,7 @@ Module modLeotardStyles
             BaseX(17) = -(FChest - 2)
             BaseY(17) = 0
             '-Point 18 
-            BaseX(18) = -Abd
+            BaseX(18) = Abd
             BaseY(18) = -AbDepth
             '-Point 19
             BaseX(19) = -Abd
@@ -646,6 +646,8 @@ Module modLeotardStyles
 
             BChest = ChestCir / 4
             Fb = Cb + 1
+            BSw = BackShwd / 2
+            Neck = ((NeckCir / 2) - 1) / 2
             Blade = BSw - 0.75
             ' Unlike the leotard back, this blade level is the midpoint between Depth and BShHt.
             ' With BShHt 16 and Depth 8 it is 12.
