@@ -515,7 +515,7 @@ Module modLeotardStylesClient
 
             'LEVEL FOUR
             'center of darts
-            ClientX(18) = -(Abd)
+            ClientX(18) = Abd
             ClientY(18) = -(AbDepth)
             ClientX(19) = -(Abd)
             ClientY(19) = -(AbDepth)
@@ -613,8 +613,9 @@ Module modLeotardStylesClient
 
             BChest = ChestCir / 4
             Fb = Cb + 1
-            ' BSw and Neck are not set in this sub. They hold the module values from the last sub
-            ' that set them, or 0.
+            ' BSw and Neck are set here the same way as in the leotard back.
+            BSw = BackShwd / 2
+            Neck = ((NeckCir / 2) - 1) / 2
             Blade = BSw - 0.75
             ' The blade level here is the midpoint of chest depth and back shoulder height: 16 and
             ' 6 give 11.
