@@ -128,7 +128,6 @@ Module modMTFMiscellaneous
                             bRet = gActiveCAD.SetSelected(glEHandle, True)
                         End If
                     End If
-                    glEHandle = iPieceIndex
                     bRet = gActiveCAD.Next(glEHandle)
                 End While
 
