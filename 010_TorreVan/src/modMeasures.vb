@@ -294,6 +294,7 @@ Module modMeasures
          End Select
       Catch ex As Exception
          Dim strProc = System.Reflection.MethodBase.GetCurrentMethod.Name
+         giStatus = CustomBox(gsErrorMessage, 1)
       End Try
 
    End Sub
@@ -955,7 +956,7 @@ Module modMeasures
          txtBMeasure(11).Text = Math.Round(udtMeas.Height * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
          If udtGlobal.BodyType = BodyTypes.Women Then
-            cmbBraSize.Text = udtMeas.BraCupSize
+            cboBBraSize.Text = udtMeas.BraCupSize
             txtBMeasure(12).Text = Math.Round(udtMeas.BustDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             txtBMeasure(13).Text = Math.Round(udtMeas.BustPoint * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             txtBMeasure(14).Text = Math.Round(udtMeas.BraBustCir * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
