@@ -60,7 +60,7 @@ Module modPatternsDBRecords
                             n = oldN + 1
                         End If
                         oldN = InStr(n, tempS, ",")
-                        If oldN > 0 Then tempT = Mid(tempS, n, oldN - n)
+                        If oldN > 0 Then tempT = Mid(tempS, n, oldN - n) Else oldN = Len(tempS) + 1
                         udtPatterns.PieceNames(i) = tempT
                     Next i
 
@@ -81,7 +81,7 @@ Module modPatternsDBRecords
                             n = oldN + 1
                         End If
                         oldN = InStr(n, tempS, ",")
-                        If oldN > 0 Then tempT = Mid(tempS, n, oldN - n)
+                        If oldN > 0 Then tempT = Mid(tempS, n, oldN - n) Else oldN = Len(tempS) + 1
                         udtPatterns.PieceTypes(i) = tempT
                     Next i
 
@@ -100,7 +100,7 @@ Module modPatternsDBRecords
                             n = oldN + 1
                         End If
                         oldN = InStr(n, tempS, ",")
-                        If oldN > 0 Then tempT = Mid(tempS, n, oldN - n)
+                        If oldN > 0 Then tempT = Mid(tempS, n, oldN - n) Else oldN = Len(tempS) + 1
                         udtPatterns.BodySide(i) = tempT
                     Next i
 
