@@ -153,9 +153,9 @@ Module modRaglanStyles
             Chest = FSW - 0.25
             BustPt.X = BustApex / 2
             BustPt.Y = Ff - BustDepth
+            FHip = HipCir / 4
             SideWaist.X = FHip - 0.75
             SideWaist.Y = 0
-            FHip = HipCir / 4
             Fhip4 = FHip / 4
             FWaist = WaistCir / 4
             ' Grain is the average of the quarter hip and its quarter. Example: FHip 10 gives
