@@ -715,7 +715,7 @@ Module modRaglanStylesClient
                 ClientY(19) = -Outseam
             Else
                 ClientX(18) = FHip
-                ClientY(18) = 0
+                ClientY(18) = -Outseam
 
                 ClientX(19) = -FHip
                 ClientY(19) = -Outseam
