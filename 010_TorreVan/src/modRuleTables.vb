@@ -34,6 +34,8 @@ Module modRuleTables
         Catch ex As Exception
             Dim sMethodName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sMethodName, ex)
+        Finally
+            Conn.Close()
         End Try
 
         'Update the listbox that is alphabetically sorted.
