@@ -482,6 +482,11 @@ End Try
                     SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 6, bVisible)
+                    Select Case udtStyle.SleeveSeam
+                        Case 3, 4, 5, 6
+                            udtStyle.SleeveSeam = 1
+                            udtStyleText.SleeveSeam = "Tapered"
+                    End Select
 
                 Case 18
 
