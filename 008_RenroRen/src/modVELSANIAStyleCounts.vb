@@ -2064,7 +2064,7 @@ Module modVELSANIAStyleCounts
 		
 	End Sub
 	''' <summary>
-	''' There is no error handler here. Only Mini looks at waist fit and skirt style; Knee and Tea
+	''' There is no error handler here. Only Mini and Hip look at waist fit and skirt style; Knee and Tea
 	''' switch both waist dart groups off, and other lengths leave them alone. The pleat reset at
 	''' the end runs for every length.
 	''' </summary>
@@ -2072,7 +2072,7 @@ Module modVELSANIAStyleCounts
 		
 		Select Case udtStyle.ULength
 				
-			Case gEnumDressULength.Mini
+			Case gEnumDressULength.Mini, gEnumDressULength.Hip
 				
 				'NORMAL
 				Select Case udtStyle.WaistFit
