@@ -408,10 +408,9 @@ Module modVELROVEXSetSkirtsVisible
                                         GalleryGrp.Items(iIndex).Checked = True
                                     End If
                             End Select
-                        ' These styles hide item 2, but the reset applies to sweep 3.
                         Case Is = "Trouser Pleats", "Gathered", "Jeans", "Hip Hugger"
                             SetGalleryItemVisible(GalleryGrp, 2, False)
-                            If udtStyle.HemlineSweep = 3 Then
+                            If udtStyle.HemlineSweep = 2 Then
                                 udtStyle.HemlineSweep = 1
                                 udtStyleText.HemlineSweep = "Straight"
                                 iIndex = GetGalleryItemIndex(GalleryGrp, udtStyle.HemlineSweep)
@@ -789,7 +788,7 @@ Module modVELROVEXSetSkirtsVisible
                     SetGalleryItemVisible(GalleryGrp, 0, False) 'METAL WAISTBAND
                     SetGalleryItemVisible(GalleryGrp, 9, False) 'BUTTONS
                     SetGalleryItemVisible(GalleryGrp, 10, False) 'BUTTONHOLES
-                    If udtStyle.LClosure = 0 Then
+                    If udtStyle.LClosure = 0 Or udtStyle.LClosure = 9 Or udtStyle.LClosure = 10 Then
                         udtStyle.LClosure = 4
                         udtStyleText.LClosure = "Back Zipper"
                     End If
