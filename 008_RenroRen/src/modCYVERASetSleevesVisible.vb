@@ -258,10 +258,14 @@ Module modCYVERASetSleevesVisible
                             udtStyle.SleeveSeam = 1
                             udtStyleText.SleeveSeam = "Tapered"
                     End Select
-                ' Style 44 hides seam items 3 and 6 without changing SleeveSeam.
                 Case 44
                     SetGalleryItemVisible(GalleryGrp, 3, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 6, bVisible)
+                    Select Case udtStyle.SleeveSeam
+                        Case 3, 6
+                            udtStyle.SleeveSeam = 1
+                            udtStyleText.SleeveSeam = "Tapered"
+                    End Select
             End Select
 
             ' Independent of the style check above. Either check alone is enough to hide seam 6.

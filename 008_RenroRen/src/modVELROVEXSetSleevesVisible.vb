@@ -576,6 +576,11 @@ Module modVELROVEXSetSleevesVisible
                     SetGalleryItemVisible(GalleryGrp, 4, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 5, bVisible)
                     SetGalleryItemVisible(GalleryGrp, 6, bVisible)
+                    Select Case udtStyle.SleeveSeam
+                        Case 3, 4, 5, 6
+                            udtStyle.SleeveSeam = 1
+                            udtStyleText.SleeveSeam = "Tapered"
+                    End Select
             End Select
             ' This reads SleeveLenOption, so a length reset by VELROVEXSetSleeveLengthVisible only
             ' counts here if that routine runs first. Lengths 1 to 3 hide seams 4 to 6 for every
