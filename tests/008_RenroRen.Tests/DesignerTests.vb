@@ -173,6 +173,40 @@ Public Class DesignerTests
     End Sub
 
     ''' <summary>
+    ''' Children, Tops, Peasant with a back yoke on a chest yoke seam: the back has no darts, so
+    ''' Next Option goes on without a Back Darts step.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenBackYokeOnChestSeamOffersNoBackDarts()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 3, "Peasant")
+        Forms.frmCDesigner.btnNext.PerformClick()
+        Dim Pick = Sub(gc As DevExpress.XtraBars.Ribbon.GalleryControl, iTag As Integer)
+                       Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = gc.Gallery.Groups(0)
+                       Dim i As DevExpress.XtraBars.Ribbon.GalleryItem = g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(x) CInt(x.Tag) = iTag)
+                       modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick(g.Caption, iTag, i.Caption)
+                   End Sub
+        Pick(Forms.frmCDesigner.galleryStyle, 2) ' the back yoke
+        Forms.frmCDesigner.btnNext.PerformClick()
+        Assert.Equal("Yoke Seam", modGlobals.gsCurrentNav)
+        Pick(Forms.frmCDesigner.galleryOptions1, 3) ' Chest
+        Dim sSteps As New List(Of String)
+        Do
+            Forms.frmCDesigner.btnNext.PerformClick()
+            If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+            sSteps.Add(modGlobals.gsCurrentNav)
+        Loop
+
+        Assert.DoesNotContain("Back Darts", sSteps)
+        Assert.Equal(0, modStructures.udtStyle.BDarts)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Tops, its third style, Next Option, Previous Option: the style step shows the styles again,
     ''' and the style picked there goes on to the same step as the first time.
     ''' </summary>
