@@ -103,7 +103,8 @@ Public Class DesignerTests
             Next
             Assert.True(iChanges > 0, modGlobals.gsCurrentNav & " leaves the sketch as it was")
         Loop
-        Assert.True(sSteps.Count >= 15, String.Join(",", sSteps))
+        ' The children's last yoke seam picked is Chest under a back yoke, which has no Back Darts step.
+        Assert.True(sSteps.Count >= If(iBody = 0, 15, 14), String.Join(",", sSteps))
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
     End Sub
