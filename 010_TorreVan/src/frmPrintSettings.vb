@@ -31,7 +31,6 @@ Public Class frmPrintSettings
             End If
             If udtText.TextHeight <> 0 Then
                 cboHeight.Text = (udtText.TextHeight * udtGlobal.dUnits)
-                cboHeight.Text = udtText.TextHeight.ToString
             Else
                 ' Units other than inch or millimetre leave the height box blank. Apply later
                 ' fills it with 0.5.
@@ -227,11 +226,16 @@ Public Class frmPrintSettings
         If cboHeight.Text = "" Then cboHeight.Text = "0.5"
         If txtRotation.Text = "" Then txtRotation.Text = "0"
         If cboFont.Text = "" Then cboFont.Text = "Arial"
-        udtText.TextColor = cboColorEdit.Color
-        udtText.FontName = cboFont.Text
-        udtText.TextHeight = CDbl(cboHeight.Text)
-        udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
-        UpdateMTFSettings()
+        Try
+            udtText.TextColor = cboColorEdit.Color
+            udtText.FontName = cboFont.Text
+            udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
+            udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
+            UpdateMTFSettings()
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
     End Sub
 
     Private Sub JustifyButtons_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optJustify0.Click, optJustify1.Click, optJustify2.Click
