@@ -538,4 +538,87 @@ Public Class LayoutTests
         StartTests.AssertNoErrors()
     End Sub
 
+    ''' <summary>
+    ''' J7: deleting a saved layout clears the saved flag of its style, so the style may be laid again.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletedLayoutFreesItsStyle()
+        Dim y As frmYardage = NewLayout("LAYOUT16", "S1600")
+        gbRetailMode = True
+        y.btnBack.PerformClick()
+        Assert.True(CBool(Scalar(gsStylesData, "SELECT LayoutSaved FROM Styles WHERE StyleNum = 'S1600'")))
+
+        Forms.frmLayoutSetup.Dispose()
+        StartTests.Click(Forms.frmWelcome.btnEdit)
+        Dim le As frmLayoutEdit = Forms.frmLayoutEdit
+        ClickNode(le.tvLayouts, "LAYOUT16")
+        le.btnDelete.PerformClick()
+
+        Assert.Contains("This command CANNOT be undone.  Delete layout LAYOUT16?", StartTests.Messages)
+        Assert.Equal(0, CInt(Scalar(gsStylesData, "SELECT COUNT(*) FROM Layouts WHERE LayoutName = 'LAYOUT16'")))
+        Assert.False(CBool(Scalar(gsStylesData, "SELECT LayoutSaved FROM Styles WHERE StyleNum = 'S1600'")))
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J6: Change Setup of a faced layout of 100 in, applied twice under new names, keeps the length.
+    ''' </summary>
+    <Fact>
+    Public Sub ChangeSetupKeepsTheLengthOfAFacedSpread()
+        Dim y As frmYardage = NewLayout("LAYOUT17", "S1700", "Faced")
+        Assert.Equal(50.0, udtLayout.FLength)
+        Dim sShown As String = ""
+        For Each sName As String In {"LAYOUT17B", "LAYOUT17C"}
+            StartTests.OnDialog = Sub(f)
+                                      Dim cs As frmChangeSetup = CType(f, frmChangeSetup)
+                                      sShown &= cs.txtFLength.Text & " "
+                                      cs.txtLayoutName.Text = sName
+                                      cs.btnApply.PerformClick()
+                                  End Sub
+            y.btnChange.PerformClick()
+        Next
+
+        Assert.Equal("100 100 ", sShown)
+        Assert.Equal(50.0, udtLayout.FLength)
+        Assert.Equal("Current Length: 100 Inches / 2.78 yds", y.lblCurrLengthIns.Caption)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J2: of two styles added, the first deleted and a third added, the layout lays the second and third.
+    ''' </summary>
+    <Fact>
+    Public Sub StyleAddedAfterADeleteKeepsTheOthers()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        For Each sStyle As String In {"S1800", "S1801", "S1802"}
+            AddStyle(sStyle)
+        Next
+        StartTests.Click(Forms.frmWelcome.btnCreate)
+        Dim ls As frmLayoutSetup = Forms.frmLayoutSetup
+        ls.txtLayoutName.Text = "LAYOUT18"
+        For Each sStyle As String In {"S1800", "S1801"}
+            ClickNode(ls.tvStyles, sStyle)
+            ls.chkSelectAll.Checked = True
+            ls.btnAdd.PerformClick()
+        Next
+        ls.lstSelectedStyles.SelectedIndex = 0
+        ls.btnDelete.PerformClick()
+        ClickNode(ls.tvStyles, "S1802")
+        ls.chkSelectAll.Checked = True
+        ls.btnAdd.PerformClick()
+        ls.btnNext.PerformClick()
+        Dim ms As frmMaterialSetup = Forms.frmMaterialSetup
+        ms.cboGroup.SelectedIndex = ms.cboGroup.Properties.Items.IndexOf("Cotton")
+        ClickNode(ms.tvMaterials, "DENIM")
+        ms.btnNext.PerformClick()
+        Dim mk As frmMarkerSetup = Forms.frmMarkerSetup
+        mk.chkLayAll.Checked = True
+        mk.btnNext.PerformClick()
+
+        Dim y As frmYardage = Forms.frmYardage
+        Assert.Equal("S1801 S1802", String.Join(" ", y.tvPatterns.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text)))
+        StartTests.AssertNoErrors()
+    End Sub
+
 End Class
