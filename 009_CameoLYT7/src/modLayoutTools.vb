@@ -183,6 +183,7 @@ Module modLayoutTools
         Dim bRetVal As Boolean = False
         Dim dpCenter As New Point2d
         Dim dpPointTo As New Point2d
+        Dim lSymbols As New System.Collections.Generic.List(Of Long)
 
         Try
             bRetVal = gActiveCAD.First(lEHandle)
@@ -190,15 +191,19 @@ Module modLayoutTools
 
             Do While bRetVal
                 iKind = gActiveCAD.GetKind(lEHandle)
-                If (iKind = 14) Then
-                    gActiveCAD.SetSelected(lEHandle, True)
-                    bRetVal = gActiveCAD.ComputeCenter(lEHandle, dpCenter.X, dpCenter.Y)
-                    dpPointTo.X = dpCenter.X + 5.0#
-                    dpPointTo.Y = dpCenter.Y
-                    CopySelectedBP(dpCenter, dpPointTo, 1)
-                End If
+                If (iKind = 14) Then lSymbols.Add(lEHandle)
                 bRetVal = gActiveCAD.NextSelected(lEHandle)
             Loop
+
+            bRetVal = gActiveCAD.DeSelectAll()
+            For Each lEHandle In lSymbols
+                gActiveCAD.SetSelected(lEHandle, True)
+                bRetVal = gActiveCAD.ComputeCenter(lEHandle, dpCenter.X, dpCenter.Y)
+                dpPointTo.X = dpCenter.X + 5.0#
+                dpPointTo.Y = dpCenter.Y
+                CopySelectedBP(dpCenter, dpPointTo, 1)
+                bRetVal = gActiveCAD.DeSelectAll()
+            Next
 
             gActiveCAD.RedrawTool()
             glCurrUserTool = 0
@@ -298,7 +303,8 @@ Module modLayoutTools
                 If (iKind = 14) Then
                     lRetVal = gActiveCAD.GetXData(lEHandle, 0)
                     ' The base angle is read from XData slot 1 only when slot 0 returns -1.
-                    ' Otherwise dOldAng is not updated.
+                    ' Otherwise the base angle is 0.
+                    dOldAng = 0
                     If (lRetVal = -1) Then
                         dOldAng = gActiveCAD.GetXData(lEHandle, 1)
                     End If
@@ -349,6 +355,7 @@ Module modLayoutTools
                 iKind = gActiveCAD.GetKind(lEHandle)
                 If (iKind = 14) Then
                     lRetVal = gActiveCAD.GetXData(lEHandle, 0)
+                    dOldAng = 0
                     If (lRetVal = -1) Then
                         dOldAng = gActiveCAD.GetXData(lEHandle, 1)
                     End If
