@@ -550,6 +550,7 @@ Partial Public Class frmYardage
             iResponse = modUtilities.CustomBox(sMsg, 2)
             If iResponse = 2 Then
                 SaveLayout()
+                If gbRetailMode And gbLayoutSaved = False Then Exit Sub
             End If
         End If
 
