@@ -415,6 +415,55 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
+    ''' Delete Guides with a guide and a piece selected erases the guide only.
+    ''' </summary>
+    <Fact>
+    Public Sub DeleteGuidesKeepsTheSelectedPiece()
+        Dim y As frmYardage = NewLayout("LAYOUT16", "S1600")
+        StartTests.OnDialog = Sub(f)
+                                  Dim mg As frmMarkerGuides = CType(f, frmMarkerGuides)
+                                  mg.txtXGuide.Text = "12"
+                                  mg.txtYGuide.Text = "0"
+                                  StartTests.Click(mg.btnApplyGuide)
+                                  StartTests.Click(mg.btnDone)
+                              End Sub
+        y.btnGuides.PerformClick()
+        Dim h As Long = 0
+        Dim bMore As Boolean = y.CAD1.First(h)
+        Do While bMore
+            If y.CAD1.GetLayer(h) = 22 Then y.CAD1.SetSelected(h, True)
+            bMore = y.CAD1.Next(h)
+        Loop
+        y.CAD1.SetSelected(Piece(y, "FRONT_1"), True)
+        y.btnDeleteGuides.PerformClick()
+
+        Assert.False(y.CAD1.GetLayerHasData(22))
+        Assert.True(Piece(y, "FRONT_1") <> -1)
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
+    ''' J8, behind the licence check: Back, Yes to the save prompt, when the layout file cannot be
+    ''' written: the user is told and stays on the layout.
+    ''' </summary>
+    <Fact>
+    Public Sub FailedSaveOnLeavingKeepsTheLayout()
+        Dim y As frmYardage = NewLayout("LAYOUT17", "S1700")
+        gbRetailMode = True
+        Dim sBlocked As String = Path.Combine(gsSystemPath, "Styles", "Layouts", "Women", "LAYOUT17.lyt")
+        Directory.CreateDirectory(sBlocked)
+        y.btnBack.PerformClick()
+        gbRetailMode = False
+        Directory.Delete(sBlocked)
+
+        Assert.Contains("Layout LAYOUT17 could not be saved.", StartTests.Messages)
+        Assert.DoesNotContain("Layout LAYOUT17 has been saved.", StartTests.Messages)
+        Assert.False(y.IsDisposed)
+        Assert.Null(Scalar(gsStylesData, "SELECT LayoutName FROM Layouts WHERE LayoutName = 'LAYOUT17'"))
+        StartTests.AssertNoErrors()
+    End Sub
+
+    ''' <summary>
     ''' J2/J5 client: the client's made-to-fit file of the style lays each piece once for her.
     ''' </summary>
     <Fact>
