@@ -709,8 +709,8 @@ Module modCameoCommands
 
                     'Does the symbol have defined dimensions?
                     bRetVal = gActiveCAD.GetEntityExtents(lEHandle, ptPoint0.X, ptPoint0.Y, ptPoint1.X, ptPoint1.Y)
-                    'If the X AND Y extents are identical
-                    If Abs(ptPoint0.X) = Abs(ptPoint1.X) And Abs(ptPoint0.Y) = Abs(ptPoint1.Y) Then
+                    'If the X AND Y extents have no size (equal corners, or the inverted box of an empty symbol)
+                    If ptPoint0.X >= ptPoint1.X And ptPoint0.Y >= ptPoint1.Y Then
 
                         'Erase the symbol definition
                         bReturnVal = gActiveCAD.SetSelected(lEHandle, True)
