@@ -139,4 +139,35 @@ Public Class TagsTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>A protected drill mark centred on the front's waist corner (0, 0) is kept when frmTags opens.</summary>
+    <Fact>
+    Public Sub SymbolCentredOnOriginIsNotErasedAsEmpty()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.MarkUntagged()
+        Dim sDrill As String = "DEF 0 0 1 Drill" & vbLf & "E 1 1 -16777216 0 0 0 0 0 0 0 1 1 2 -0.25 -0.25 0.25 0.25" & vbLf & "ENDDEF" & vbLf &
+                               "E 14 1 -16777216 0 0 0 0 0 0 76 1 1 1 0 0" & vbLf & "S Drill" & vbLf
+        File.AppendAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Base/Women/SK100.gst"), sDrill)
+        File.AppendAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), sDrill)
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnAttach.PerformClick()
+        Dim f As frmTagsSetup = Forms.frmTagsSetup
+        f.chkShowTags1.Checked = True
+        For Each n As TreeNode In f.tvStyles.Nodes
+            If CStr(n.Tag) = "SK100" Then Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Next
+        Using Sample.AnswerDialogs(0)
+            f.btnNext.PerformClick()
+        End Using
+
+        Dim lHandle As Long, iSymbols As Integer
+        Dim bMore As Boolean = modGlobals.gActiveCAD.First(lHandle)
+        Do While bMore
+            If modGlobals.gActiveCAD.GetKind(lHandle) = 14 Then iSymbols += 1
+            bMore = modGlobals.gActiveCAD.Next(lHandle)
+        Loop
+        Assert.Equal(1, iSymbols)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class
