@@ -746,7 +746,7 @@ Module modCameoCommands
                         bReturnVal = gActiveCAD.GetEntityExtents(lEHandle, pdP0.X, pdP0.Y, pdP1.X, pdP1.Y)
                         ' This is a plain And, so both comparisons are always evaluated. A symbol
                         ' is selected only when both the X and Y comparisons match.
-                        If Math.Abs(pdP0.X) = Math.Abs(pdP1.X) And Math.Abs(pdP0.Y) = Math.Abs(pdP1.Y) Then
+                        If pdP0.X >= pdP1.X And pdP0.Y >= pdP1.Y Then
                             bOK = gActiveCAD.SetSelected(lEHandle, True)
                             iCount = iCount + 1
                         End If
