@@ -1085,9 +1085,9 @@ Module modEditorCommands
                 Select Case lType
                     Case 14
                         bReturnCode = gActiveCAD.GetEntityExtents(lEHandle, udtP0.X, udtP0.Y, udtP1.X, udtP1.Y)
-                        ' A symbol counts as empty when its extent corners match in absolute
-                        ' value, as with (5, 5) to (5, 5).
-                        If System.Math.Abs(udtP0.X) = System.Math.Abs(udtP1.X) And System.Math.Abs(udtP0.Y) = System.Math.Abs(udtP1.Y) Then
+                        ' A symbol counts as empty when its extents have no size, as with
+                        ' (5, 5) to (5, 5).
+                        If udtP0.X >= udtP1.X And udtP0.Y >= udtP1.Y Then
 
                             bIsitem = gActiveCAD.SetSelected(lEHandle, True)
                             iDelCount = iDelCount + 1
