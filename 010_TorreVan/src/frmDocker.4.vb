@@ -689,7 +689,7 @@ Partial Public Class frmDocker
    End Sub
    Private Sub cmdYPDelete_Click(sender As System.Object, e As System.EventArgs) Handles cmdYPDelete.Click
 
-      Dim sSymbolToDelete As String = gsSystemPath & "\Patterns\Symbols" & Me.cboYP.Text & ".sym"
+      Dim sSymbolToDelete As String = gsSystemPath & "\Patterns\Symbols\" & Me.cboYP.Text & ".sym"
 
       sMsg = "This command cannot be undone.  Delete the symbol " & Me.cboYP.Text & "?"
       iResponse = CustomBox(sMsg, 2)
