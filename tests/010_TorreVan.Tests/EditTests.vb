@@ -83,6 +83,30 @@ Public Class EditTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>On the print screen Style Text opens the print settings; toggling the registration marks does not.</summary>
+    <Fact>
+    Public Sub PrintScreenStyleTextOpensSettingsMarksOnlyToggle()
+        OpenEditSetup()
+        modStructures.udtPrint.PrintMarks = True
+        Forms.frmEditSetup.btnPrint.PerformClick()
+        Dim iShown As Integer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmPrintSettings.Visible Then
+                                   iShown += 1
+                                   Forms.frmPrintSettings.btnDone.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Forms.frmPrint.btnPrintMarks.PerformClick()
+        Assert.Equal({"Print Registration Marks - OFF", "0"}, {Forms.frmPrint.btnPrintMarks.Caption, CStr(iShown)})
+        Forms.frmPrint.btnStyleText.PerformClick()
+        t.Stop()
+
+        Assert.Equal(1, iShown)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     ''' <summary>The client pattern as the alteration saves it (the front a symbol of its outline lines), edited, the front opened from the tree.</summary>
     Private Shared Function OpenFront() As frmEdit
         OpenEditSetup()
