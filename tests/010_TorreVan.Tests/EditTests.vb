@@ -83,6 +83,27 @@ Public Class EditTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>A saved symbol Pocket picked in the place-symbol docker and placed on the opened front is drawn from its file.</summary>
+    <Fact>
+    Public Sub SavedSymbolIsPlacedFromItsFile()
+        Dim f As frmEdit = OpenFront()
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Patterns/Symbols/Pocket.sym"), "CADLAS 1" & vbLf & "E 1 1 -16777216 0 0 0 0 0 0 0 1 1 2 0 0 2 1" & vbLf)
+        f.btnSymbols.PerformClick()
+        Dim d As frmDocker = Forms.frmDocker
+        d.cboYP.Text = "Pocket"
+        d.txtYPCopies.Text = "1"
+        Raise(d, "optYPDirectionButtons", d.optYPDirection0, EventArgs.Empty)
+        d.cmdYPApply.PerformClick()
+        f.CAD1.ClickAt(3, 30)
+        d.Close()
+
+        Dim lHandle As Long, dEx(3) As Double
+        modGlobals.gActiveCAD.Last(lHandle)
+        modGlobals.gActiveCAD.GetEntityExtents(lHandle, dEx(0), dEx(1), dEx(2), dEx(3))
+        Assert.Equal({"Pocket", "3 30 5 31"}, {modGlobals.gActiveCAD.GetSymbolName(lHandle), String.Join(" ", dEx)})
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     ''' <summary>On the print screen Style Text opens the print settings; toggling the registration marks does not.</summary>
     <Fact>
     Public Sub PrintScreenStyleTextOpensSettingsMarksOnlyToggle()
