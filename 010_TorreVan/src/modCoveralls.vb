@@ -377,8 +377,8 @@ Module modCoveralls
             BaseX(27) = Fhip4 : BaseY(27) = -Crotch
 
             '   locate the inseam
-            BaseX(28) = Fhem / 2 : BaseY(28) = -Crotch
-            BaseX(29) = -(Fhem / 2) : BaseY(29) = -Crotch
+            BaseX(28) = -Fhip4 + 0.75 : BaseY(28) = -Crotch - Fhip4
+            BaseX(29) = -(-Fhip4 + 0.75) : BaseY(29) = -Crotch - Fhip4
 
             '   locate the inseam below the crotch
             BaseX(30) = -(Fhem / 2) : BaseY(30) = -Outseam
