@@ -2056,12 +2056,12 @@ Module modCoveralls
             dpP1.Y = -0.375
             SideLength = LINELENGTH(dpP0, dpP1)
             ' This reads the same count as iNumBelowDarts. With no below-waist dart, the side
-            ' point sits at Depth - CbWaist. Otherwise it is placed SideLength from the lower side
+            ' point sits at Depth. Otherwise it is placed SideLength from the lower side
             ' point toward (BChest, SideLength), keeping the side seam as long as the line
             ' measured just above.
             If udtPatterns.BelowWaistDart(giPieceCounter) = 0 Then
                 ArmAtSide.X = BChest
-                ArmAtSide.Y = Depth - CbWaist
+                ArmAtSide.Y = Depth
             Else
                 PtA.X = BWaist + BWaistDart
                 PtA.Y = -0.375
