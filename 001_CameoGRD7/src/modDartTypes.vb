@@ -51,10 +51,11 @@ Module modDartTypes
         Try
 
             sSql = "SELECT * FROM Styles WHERE StyleNum = @StyleNum AND BodyType = @BodyType"
-            Dim da As New SqlCeDataAdapter(sSql, cnMTM)
-            da.SelectCommand.Parameters.AddWithValue("@StyleNum", udtStyle.StyleNum)
-            da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            da.Fill(dt)
+            Using da As New SqlCeDataAdapter(sSql, cnMTM)
+                da.SelectCommand.Parameters.AddWithValue("@StyleNum", udtStyle.StyleNum)
+                da.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+                da.Fill(dt)
+            End Using
 
             If dt.Rows.Count Then
 
@@ -385,6 +386,7 @@ Module modDartTypes
         Finally
             ' dt is released whether or not the read succeeded.
             dt.Dispose()
+            cnMTM.Dispose()
 
         End Try
 
