@@ -19,13 +19,14 @@ Module modDartTypes
         Try
             sql = "SELECT * FROM Styles " &
                   "WHERE StyleNum = @StyleNum AND BodyType = @BodyType"
-            Dim dad As New SqlServerCe.SqlCeDataAdapter(sql, cnx)
-            ' A Nothing style number is sent as an empty string so the parameter always has a
-            ' value.
-            dad.SelectCommand.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
-            dad.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            ' Fill opens and closes the connection itself, so it is never opened here.
-            dad.Fill(dtStyles)
+            Using dad As New SqlServerCe.SqlCeDataAdapter(sql, cnx)
+                ' A Nothing style number is sent as an empty string so the parameter always has a
+                ' value.
+                dad.SelectCommand.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
+                dad.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+                ' Fill opens and closes the connection itself, so it is never opened here.
+                dad.Fill(dtStyles)
+            End Using
 
             ' Leaving here keeps the default result of False.
             If dtStyles.Rows.Count = 0 Then Exit Function
@@ -38,6 +39,7 @@ Module modDartTypes
             GeneralError(sProcName, ex)
         Finally
             dtStyles.Dispose()
+            cnx.Dispose()
         End Try
 
     End Function
@@ -217,10 +219,11 @@ Module modDartTypes
         Try
             sql = "SELECT * FROM Styles " &
                   "WHERE StyleNum = @StyleNum AND BodyType = @BodyType"
-            Dim dad As New SqlServerCe.SqlCeDataAdapter(sql, cnx)
-            dad.SelectCommand.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
-            dad.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
-            dad.Fill(dt)
+            Using dad As New SqlServerCe.SqlCeDataAdapter(sql, cnx)
+                dad.SelectCommand.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
+                dad.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+                dad.Fill(dt)
+            End Using
 
             ' With no matching row the arrays are left as they were and are not resized.
             If dt.Rows.Count = 0 Then Exit Sub
@@ -391,6 +394,7 @@ Module modDartTypes
             GeneralError(sProcName, ex)
         Finally
             dt.Dispose()
+            cnx.Dispose()
         End Try
 
     End Sub
