@@ -8,14 +8,19 @@ Imports TorreVan
 Public Class AlterTests
 
     Private Shared Sub OpenAlterSetup(ParamArray sClients() As String)
+        OpenAlterSetupFor("SK100", sClients)
+    End Sub
+
+    Private Shared Sub OpenAlterSetupFor(ByVal sStyle As String, ByVal sClients() As String)
         StartTests.StartUp()
         Sample.AddSample()
+        If sStyle = "CV100" Then Sample.AddCoverall()
         modLicense.StartProgram()
         Forms.frmWelcome.btnGrade.PerformClick()
         Dim f As frmAlterSetup = Forms.frmAlterSetup
         Dim oNode As TreeNode = Nothing
         For Each n As TreeNode In AllNodes(f.tvStyles.Nodes)
-            If CStr(n.Tag) = "SK100" Then oNode = n
+            If CStr(n.Tag) = sStyle Then oNode = n
         Next
         Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(oNode, MouseButtons.Left, 1, 0, 0))
         For Each sClient As String In sClients
@@ -45,6 +50,23 @@ Public Class AlterTests
         Assert.Contains("0,58 10.25,58", oLines)
         Assert.Contains("10.25,58 10.25,48.84", oLines)
         Assert.Contains("0,58 -10.25,58", oLines)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub AlterCoverallMovesKneeAndInseamByClientDifference()
+        OpenAlterSetupFor("CV100", {"Jane"})
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane: Hip 41 against 38, Height 66 against 64, the rest as the base size.
+        Dim oLines As List(Of String) = Sample.LinesOnLayer(43)
+        ' Back knee: Bhem/2 grows 0.28 a side, KneeDepth 1; the back is drafted before any front.
+        Assert.Contains("-3.75,29 3.75,29", oLines)
+        ' Back armhole at the side: chest and Cb unchanged, so it stays.
+        Assert.Contains("-9,9 9,9", oLines)
+        ' Front inseam at the crotch: Fhip4 grows 0.19 a side; -Crotch - Fhip4 stays.
+        Assert.Contains("-1.82,13 1.82,13", oLines)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 

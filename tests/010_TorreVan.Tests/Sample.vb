@@ -63,6 +63,23 @@ Friend Module Sample
         File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), SkirtLas(True))
     End Sub
 
+    ''' <summary>
+    ''' Coverall CV100: the back (piece 0) has one line from knee slot 32 to 33 at Y 28 and one from
+    ''' armhole slot 16 to 17 at Y 9; the front (piece 1, a side dart) one from inseam slot 28 to 29.
+    ''' </summary>
+    Friend Sub AddCoverall()
+        Exec("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, Season, DateCreated, StyleActive, GarmentType, TagsDone, NumPieces, NumDarts, PieceNames, PieceTypes, BodySide, MTFDone, Upgraded, " &
+             "CenterDart, NeckDart, ShoulderDart, ArmscyeDart, SideDart, AboveWaistDart, BelowWaistDart) " &
+             "VALUES ('CV100', 0, 2, 'Coverall', 'Spring', '12/14/2026', 1, 'Coverall', 2, 2, '0,1,', 'Back,Front,', 'Back,Front,', '2,2,', 0, 1, '0,0,', '0,0,', '0,0,', '0,0,', '0,1,', '0,0,', '0,0,')")
+        Dim sLas As String = "CADLAS 1" & vbLf
+        For Each sLine As String In {"-3.47 28 3.47 28 1001 32 33", "-9 9 9 9 1001 16 17", "-1.63 13 1.63 13 1101 28 29"}
+            Dim s() As String = sLine.Split(" "c)
+            sLas &= "E 1 1 -16777216 0 0 0 0 0 0 0 1 1 2 " & String.Join(" ", s, 0, 4) & vbLf & "X 0 " & s(4) & vbLf & "X 1 " & s(5) & vbLf & "X 2 " & s(6) & vbLf
+        Next
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Base/Women/CV100.gst"), sLas)
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/CV100.tag"), sLas)
+    End Sub
+
     ''' <summary>Marks SK100 altered and its pattern sheet made, as the edit/print list asks.</summary>
     Friend Sub MarkAltered()
         Exec("UPDATE Styles SET MTFDone = 1, PatternSheet = 1 WHERE StyleNum = 'SK100'")
