@@ -371,8 +371,8 @@ Module modCoveralls
             '   locate points at Outseam and Crotch
             BaseX(22) = Fhem / 2 : BaseY(22) = -Outseam
             BaseX(23) = -(Fhem / 2) : BaseY(23) = -Outseam
-            BaseX(24) = Fhip4 / 4 : BaseY(24) = -Crotch
-            BaseX(25) = -(Fhip4 / 4) : BaseY(25) = -Crotch
+            BaseX(24) = Fhip4 / 4 : BaseY(24) = -Crotch + (Fhip4 / 4)
+            BaseX(25) = -(Fhip4 / 4) : BaseY(25) = -Crotch + (Fhip4 / 4)
             BaseX(26) = -Fhip4 : BaseY(26) = -Crotch
             BaseX(27) = Fhip4 : BaseY(27) = -Crotch
 

@@ -1703,11 +1703,10 @@ Module modCoverallsClient
             ClientY(22) = -Outseam
             ClientX(23) = -(Fhem / 2.0#)
             ClientY(23) = -Outseam
-            ' In this variant, slots 24/25 sit at crotch level without the Fhip4/4 lift.
             ClientX(24) = (Fhip4 / 4.0#)
-            ClientY(24) = -Crotch
+            ClientY(24) = -Crotch + (Fhip4 / 4.0#)
             ClientX(25) = -(Fhip4 / 4.0#)
-            ClientY(25) = -Crotch
+            ClientY(25) = -Crotch + (Fhip4 / 4.0#)
             ClientX(26) = -Fhip4
             ClientY(26) = -Crotch
             ClientX(27) = Fhip4
