@@ -1662,11 +1662,11 @@ Module modKimonoStyles
             BaseX(17) = MidBUnderarm.X
             BaseY(17) = MidBUnderarm.Y
 
-            ' Indices 18 to 21 all hold the side waist point.
-            BaseX(18) = -SideWaist.X
-            BaseY(18) = SideWaist.Y
-            BaseX(19) = SideWaist.X
-            BaseY(19) = SideWaist.Y
+            ' Indices 18 and 19 hold the side seam midpoint, 20 and 21 the side waist point.
+            BaseX(18) = -MidBSideseam.X
+            BaseY(18) = MidBSideseam.Y
+            BaseX(19) = MidBSideseam.X
+            BaseY(19) = MidBSideseam.Y
 
             BaseX(20) = -SideWaist.X
             BaseY(20) = SideWaist.Y
