@@ -686,11 +686,11 @@ Module modKimonoStylesClient
             ' source point after LinePt, so both ends of the neck dart come from one point.
             ClientX(54) = FShrise - 0.6875
             ClientY(54) = (Cf + 0.8125)
-            ClientX(55) = -FShrise - 0.6875
+            ClientX(55) = -(FShrise - 0.6875)
             ClientY(55) = Cf + 0.8125
             ClientX(56) = FShrise - 0.6875
             ClientY(56) = (Cf + 0.8125)
-            ClientX(57) = -FShrise - 0.6875
+            ClientX(57) = -(FShrise - 0.6875)
             ClientY(57) = Cf + 0.8125
 
             dpP1.X = FShrise - 0.6875
@@ -1021,7 +1021,7 @@ Module modKimonoStylesClient
 
             ClientX(8) = FShrise - 0.6875
             ClientY(8) = Cf + 0.8125
-            ClientX(9) = -FShrise - 0.6875
+            ClientX(9) = -(FShrise - 0.6875)
             ClientY(9) = Cf + 0.8125
 
             ClientX(10) = MidShoulder.X : ClientY(10) = MidShoulder.Y
