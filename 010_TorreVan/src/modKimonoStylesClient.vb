@@ -365,8 +365,8 @@ Module modKimonoStylesClient
 
             ClientX(42) = WaistDartCenter.X : ClientY(42) = WaistDartCenter.Y
             ClientX(43) = -WaistDartCenter.X : ClientY(43) = WaistDartCenter.Y
-            ClientX(44) = -WaistLeft.X : ClientY(44) = WaistLeft.Y
-            ClientX(45) = WaistLeft.X : ClientY(45) = WaistLeft.Y
+            ClientX(44) = WaistLeft.X : ClientY(44) = WaistLeft.Y
+            ClientX(45) = -WaistLeft.X : ClientY(45) = WaistLeft.Y
 
             ' Points 46 to 51 all get the same rotated shoulder point. The call below repeats
             ' identical inputs, so 50/51 equal 46/47.
@@ -653,8 +653,8 @@ Module modKimonoStylesClient
             ClientX(41) = -WaistRight.X : ClientY(41) = WaistRight.Y
             ClientX(42) = WaistDartCenter.X : ClientY(42) = WaistDartCenter.Y
             ClientX(43) = -WaistDartCenter.X : ClientY(43) = WaistDartCenter.Y
-            ClientX(44) = -WaistLeft.X : ClientY(44) = WaistLeft.Y
-            ClientX(45) = WaistLeft.X : ClientY(45) = WaistLeft.Y
+            ClientX(44) = WaistLeft.X : ClientY(44) = WaistLeft.Y
+            ClientX(45) = -WaistLeft.X : ClientY(45) = WaistLeft.Y
 
             dpP1.X = MidShoulder.X
             dpP1.Y = MidShoulder.Y
@@ -902,8 +902,8 @@ Module modKimonoStylesClient
             ClientX(41) = -WaistRight.X : ClientY(41) = WaistRight.Y
             ClientX(42) = WaistDartCenter.X : ClientY(42) = WaistDartCenter.Y
             ClientX(43) = -WaistDartCenter.X : ClientY(43) = WaistDartCenter.Y
-            ClientX(44) = -WaistLeft.X : ClientY(44) = WaistLeft.Y
-            ClientX(45) = WaistLeft.X : ClientY(45) = WaistLeft.Y
+            ClientX(44) = WaistLeft.X : ClientY(44) = WaistLeft.Y
+            ClientX(45) = -WaistLeft.X : ClientY(45) = WaistLeft.Y
 
             ' Points 46 to 49 all start at MidShoulder, the midpoint of the front shoulder line.
             ClientX(46) = MidShoulder.X : ClientY(46) = MidShoulder.Y
