@@ -1143,6 +1143,7 @@ Module modKimonoStylesClient
 
             modCalculations.LocateMid(ShldNeck, ShldArm, MidShlth)
 
+            BodyWid = ChestCir / 2
             dpP0.X = BodyWid
             dpP0.Y = 0
             ' The fixed 3 is passed as the distance for BShoulderDtPt, starting from MidShlth.
