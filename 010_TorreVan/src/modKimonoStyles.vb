@@ -346,9 +346,9 @@ Module modKimonoStyles
             dpP1.X = 0              'Top Center Line (Center Dart)
             dpP1.Y = Cf
 
-            ' dpP0 still holds (FShrise, Ff) from the front dart block. The points in this routine
-            ' are placed relative to it, not to BustPt as in KimonoNeckDarts.
-            LinePt(dpP0, dpP1, CfNeckLength, DartAngle, DartLeg)
+            ' The points in this routine are turned about BustPt, as in KimonoNeckDarts and in
+            ' KimonoCenterDartsClient.
+            LinePt(BustPt, dpP1, CfNeckLength, DartAngle, DartLeg)
             BaseX(4) = DartLeg.X
             BaseY(4) = DartLeg.Y
             BaseX(5) = -DartLeg.X
@@ -360,7 +360,7 @@ Module modKimonoStyles
             dpP1.X = FShrise
             dpP1.Y = Ff
 
-            LinePt(dpP0, dpP1, ShoulderNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, ShoulderNeckLength, DartAngle, DartLeg)
             BaseX(6) = DartLeg.X                'Back Neck Point
             BaseY(6) = DartLeg.Y
             BaseX(7) = -DartLeg.X
@@ -371,7 +371,7 @@ Module modKimonoStyles
             dpP1.X = FShrise - 0.6875
             dpP1.Y = Cf + 0.8125
 
-            LinePt(dpP0, dpP1, MidNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidNeckLength, DartAngle, DartLeg)
             BaseX(8) = DartLeg.X                'Mid Neck Dart Pt
             BaseY(8) = DartLeg.Y
             BaseX(9) = -DartLeg.X
@@ -491,7 +491,7 @@ Module modKimonoStyles
             '
             dpP1.X = MidShoulder.X                  'Center Back Bust Pt (Ending Pt) .375 BDt
             dpP1.Y = MidShoulder.Y
-            LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             BaseX(46) = DartLeg.X
             BaseY(46) = DartLeg.Y
             BaseX(47) = -DartLeg.X
@@ -504,7 +504,7 @@ Module modKimonoStyles
 
             dpP1.X = MidShoulder.X                  'Center Back Bust Pt (Ending Pt) .375 BDt
             dpP1.Y = MidShoulder.Y
-            LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             BaseX(50) = DartLeg.X
             BaseY(50) = DartLeg.Y
             BaseX(51) = -DartLeg.X
@@ -522,7 +522,7 @@ Module modKimonoStyles
             BaseY(53) = 0
             dpP1.X = FShrise - 0.6875
             dpP1.Y = Cf + 0.8125
-            LinePt(dpP0, dpP1, MidNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidNeckLength, DartAngle, DartLeg)
 
             BaseX(54) = DartLeg.X
             BaseY(54) = DartLeg.Y
@@ -536,7 +536,7 @@ Module modKimonoStyles
 
             dpP1.X = FShrise - 0.6875
             dpP1.Y = Cf + 0.8125
-            LinePt(dpP0, dpP1, MidNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidNeckLength, DartAngle, DartLeg)
 
             BaseX(58) = DartLeg.X
             BaseY(58) = DartLeg.Y               'Left Leg of Bust pt
@@ -548,7 +548,7 @@ Module modKimonoStyles
             '
             dpP1.X = MidCenter.X
             dpP1.Y = MidCenter.Y
-            LinePt(dpP0, dpP1, MidCfLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidCfLength, DartAngle, DartLeg)
             BaseX(60) = DartLeg.X
             BaseY(60) = DartLeg.Y
             BaseX(61) = -DartLeg.X
@@ -1238,8 +1238,7 @@ Module modKimonoStyles
             '
             dpP1.X = MidShoulder.X                  'Left leg of Bust Pt
             dpP1.Y = MidShoulder.Y
-            ' dpP0 is still (FShrise, Ff) from the front dart block when this call runs.
-            LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             BaseX(50) = DartLeg.X
             BaseY(50) = DartLeg.Y
             BaseX(51) = -DartLeg.X
