@@ -259,10 +259,8 @@ Module modBraSlopers
             ' The arc mid point lies on the chord, 1/4 from WaistLeft.
             Call Locate(WaistLeft, FSSBottom, 1 / 4, MidLtWireCurve)
             CurveLength2 = LENGTHOFARC(WaistLeft, MidLtWireCurve, FSSMid)
-            Call AddArcBP(WaistLeft, MidLtWireCurve, FSSMid)
             Call Locate(WaistRight, CFBottom, 1 / 4, MidRtWireCurve)
             CurveLength3 = LENGTHOFARC(WaistRight, MidRtWireCurve, CFLowerMid)
-            Call AddArcBP(WaistRight, MidRtWireCurve, CFLowerMid)
             ' CurveLength4 adds the side seam segment, both wire arcs and the centre front height.
             ' The result is compared with the measured BustCurve.
             CurveLength4 = CurveLength1 + CurveLength2 + CurveLength3 + udtSetting.BraCfHeight
@@ -300,6 +298,9 @@ Module modBraSlopers
                 Call Locate(FUDartPoint, WaistRight, udtMeas.BustRadius, WaistRight)
 
             End If
+
+            Call AddArcBP(WaistLeft, MidLtWireCurve, FSSMid)
+            Call AddArcBP(WaistRight, MidRtWireCurve, CFLowerMid)
 
             Call AddLineBP(CfTop, CFBottom)
             Call AddLineBP(CfTop, ShoulderRight)
