@@ -8,13 +8,12 @@ Imports TorreVan
 Public Class AlterTests
 
     Private Shared Sub OpenAlterSetup(ParamArray sClients() As String)
-        OpenAlterSetupFor("SK100", sClients)
-    End Sub
-
-    Private Shared Sub OpenAlterSetupFor(ByVal sStyle As String, ByVal sClients() As String)
         StartTests.StartUp()
         Sample.AddSample()
-        If sStyle = "CV100" Then Sample.AddCoverall()
+        PickStyle("SK100", sClients)
+    End Sub
+
+    Private Shared Sub PickStyle(ByVal sStyle As String, ParamArray sClients() As String)
         modLicense.StartProgram()
         Forms.frmWelcome.btnGrade.PerformClick()
         Dim f As frmAlterSetup = Forms.frmAlterSetup
@@ -55,7 +54,10 @@ Public Class AlterTests
 
     <Fact>
     Public Sub AlterCoverallMovesKneeAndInseamByClientDifference()
-        OpenAlterSetupFor("CV100", {"Jane"})
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddCoverall()
+        PickStyle("CV100", "Jane")
         Forms.frmAlterSetup.btnNext.PerformClick()
         Forms.frmAlter.btnGrade.PerformClick()
 
@@ -67,6 +69,50 @@ Public Class AlterTests
         Assert.Contains("-9,9 9,9", oLines)
         ' Front inseam at the crotch: Fhip4 grows 0.19 a side; -Crotch - Fhip4 stays.
         Assert.Contains("-1.82,13 1.82,13", oLines)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub KimonoBackMidSideseamMovesAsTheSideSeamMidpoint()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("KB100", "Kimono Back", "-9 30 -8.75 20", 18, 20)
+        PickStyle("KB100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane: hip 41 against 38, chest and back length alike. The side waist (tag 20) moves out
+        ' 0.75, the midpoint of armhole side and side waist (tag 18) half of that, 0.375.
+        Assert.Equal({"-9.38,30 -9.5,20"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub KimonoCenterDartLeftLegMovesAgainstItsRightLeg()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("KF100", "Kimono Front", "3 20 5 20", 40, 44)
+        PickStyle("KF100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane's waist 30 against 28 takes CWDart from 2.625 to 2.75: the right leg of the waist
+        ' dart (tag 40) moves out 0.125 and its left leg on the same side (tag 44) in as much.
+        Assert.Equal({"3.12,20 4.88,20"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub RaglanCenterDartFrontSideWaistMovesByTheHip()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("RF100", "Raglan Front", "9 30 8.75 0", 0, 14)
+        PickStyle("RF100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane's hip 41 against 38 moves the side waist (tag 14) out by a quarter of 3; tag 0 stays.
+        Assert.Equal({"9,30 9.5,0"}, Sample.LinesOnLayer(43))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 

@@ -80,6 +80,18 @@ Friend Module Sample
         File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/CV100.tag"), sLas)
     End Sub
 
+    ''' <summary>
+    ''' A women's sheath style of one piece with a center dart, its pattern one line from
+    ''' (x1, y1) tagged iTag1 to (x2, y2) tagged iTag2, given as "x1 y1 x2 y2".
+    ''' </summary>
+    Friend Sub AddSheathPiece(ByVal sStyle As String, ByVal sPieceType As String, ByVal sLine As String, ByVal iTag1 As Integer, ByVal iTag2 As Integer)
+        Exec("INSERT INTO Styles (StyleNum, BodyType, StyleType, StyleName, Season, DateCreated, StyleActive, GarmentType, TagsDone, NumPieces, NumDarts, CenterDart, PieceNames, PieceTypes, BodySide, MTFDone, Upgraded) " &
+             "VALUES (@p0, 0, 2, 'Sheath', 'Spring', '12/14/2026', 1, 'Sheath', 1, 1, '1,', '1,', @p1, @p1, '2,', 0, 1)", sStyle, sPieceType & ",")
+        Dim sLas As String = "CADLAS 1" & vbLf & "E 1 1 -16777216 0 0 0 0 0 0 0 1 1 2 " & sLine & vbLf & "X 0 1001" & vbLf
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Base/Women/" & sStyle & ".gst"), sLas)
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/" & sStyle & ".tag"), sLas & "X 1 " & iTag1 & vbLf & "X 2 " & iTag2 & vbLf)
+    End Sub
+
     ''' <summary>Marks SK100 altered and its pattern sheet made, as the edit/print list asks.</summary>
     Friend Sub MarkAltered()
         Exec("UPDATE Styles SET MTFDone = 1, PatternSheet = 1 WHERE StyleNum = 'SK100'")
