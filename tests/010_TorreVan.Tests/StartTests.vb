@@ -54,4 +54,17 @@ Public Class StartTests
         Global.TorreVan.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SavedTextColorIsLoadedAtTheNextStart()
+        StartUp()
+        modLicense.StartProgram()
+        modStructures.udtText.TextColor = System.Drawing.Color.Red
+        modSettings.UpdateMTFSettings()
+        modStructures.udtText.TextColor = System.Drawing.Color.Empty
+
+        modSettings.LoadSettings()
+        Assert.Equal(System.Drawing.Color.Red.ToArgb, modStructures.udtText.TextColor.ToArgb)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class
