@@ -173,4 +173,21 @@ Public Class AlterTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub MeasurementsTabShowsClientAndBaseBraSizes()
+        OpenAlterSetup("Jane")
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Using cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Charts SET BraSize = CASE ChartName WHEN 'Jane' THEN 'C' ELSE 'B' END", cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.tabAll.SelectedTabPage = Forms.frmAlter.tabAll.TabPages(1)
+
+        Assert.Equal("C", Forms.frmAlter.cmbBraSize.Text)
+        Assert.Equal("B", Forms.frmAlter.cmbBBraSize.Text)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class
