@@ -335,7 +335,7 @@ Module modSettings
                 End If
             End If
 
-            udtText.TextColor = Color.Black
+            If udtText.TextColor.ToArgb = 0 Then udtText.TextColor = Color.Black
 
             ' A zero is treated as unset and replaced. A window saved exactly at X = 0 or Y = 0
             ' therefore reopens at 100 or 50. Docker and text positions get no default and stay 0.
