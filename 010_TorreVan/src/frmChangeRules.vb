@@ -368,8 +368,8 @@ Public Class frmChangeRules
             'Default is Inches
             Case 1
                 ' Centimetre choices are mapped back to the inch list: 0.6 to 0.25, 1.25 to 0.5, 2
-                ' to 0.75, 2.5 to 1. Any other value passes through unchanged, and inch values are
-                ' never converted.
+                ' to 0.75, 2.5 to 1. Any other value is divided by the unit factor, and inch values
+                ' are never converted.
                 Select Case dTextHeight
                     Case 0.6
                         dTextHeight = 0.25
@@ -379,6 +379,8 @@ Public Class frmChangeRules
                         dTextHeight = 0.75
                     Case 2.5
                         dTextHeight = 1.0
+                    Case Else
+                        dTextHeight = dTextHeight / udtGlobal.dUnits
                 End Select
         End Select
         ChangeRuleTextHeight(dTextHeight)
