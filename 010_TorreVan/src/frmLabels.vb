@@ -49,7 +49,7 @@ Public Class frmLabels
                 udtText.TextHeight = 0.5
             End If
 
-            txtRotation.Text = udtText.TextAngle
+            txtRotation.Text = RAD2DEG(udtText.TextAngle).ToString
 
             If udtText.TextColor = Color.Empty Then
                 udtText.TextColor = Color.Black
@@ -242,9 +242,8 @@ Public Class frmLabels
 
         If cboHeight.Text <> "" Then udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
 
-        ' This converts udtText.TextAngle in place, so after this line the stored angle is in
-        ' radians.
-        udtText.TextAngle = gActiveCAD.ToRadians(udtText.TextAngle)
+        ' The typed angle in degrees is stored in radians, as the print settings keep it.
+        If txtRotation.Text <> "" Then udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
 
         gActiveCAD.SetTextFont(-1, udtText.FontName)
         gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
@@ -296,8 +295,14 @@ Public Class frmLabels
 
                     udtText.TextColor = cboColorEdit.Color
                     udtText.FontName = cboFont.Text
+                    If Not IsNumeric(cboHeight.Text) OrElse Not IsNumeric(txtRotation.Text) Then
+                        sMsg = "Please enter numeric values for height and rotation"
+                        iResponse = CustomBox(sMsg, 1)
+                        Exit Sub
+                    End If
+
                     udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
-                    udtText.TextAngle = txtRotation.Text
+                    udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
 
                     Call UpdateMTFSettings()
 
