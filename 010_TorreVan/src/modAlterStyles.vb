@@ -82,6 +82,9 @@ Module modAlterStyles
 					' Labels added by AddLabels are already in the drawing at this point, so they
 					' are saved into the client's file.
 					bSuccess = gActiveCAD.SaveLAS(gsSaveFile)
+					If Not bSuccess Then
+						Throw New System.IO.IOException("Could not save pattern file " & gsSaveFile)
+					End If
 
 					'open cameo again to base patterns, clean out new
 					' pattern.  If the last client, don't open base size
@@ -324,7 +327,6 @@ Module modAlterStyles
                     'draw line given startpt and end pt
                     If dLineLength > 0 Then
                         AddLineBP(StartPoint, EndPoint)
-                    End If
 
                     'get layer number of line
                     'UPGRADE_WARNING: Couldn't resolve default property of object gActiveCAD.Last(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
@@ -351,6 +353,7 @@ Module modAlterStyles
                     ' above 0. Arcs, circles, points, symbols and text do not carry it.
                     If lHandleXData > 0 Then
                         bSuccess = gActiveCAD.SetXData(lHandle, 5, lHandleXData)
+                    End If
                     End If
                 ElseIf glEntityType = 8 Then 'line segment
 
@@ -663,7 +666,7 @@ Module modAlterStyles
             adoCommand.Connection = adoConnection
             adoConnection.Open()
 
-            strsql = "DELETE FROM Charts WHERE ChartName = @ChartName AND BodyType = " & udtGlobal.BodyType & " AND ChartType = " & udtMeas.ChartType
+            strsql = "DELETE FROM Charts WHERE ChartName = @ChartName AND BodyType = " & udtGlobal.BodyType & " AND ChartType = 1"
 
             adoCommand.CommandText = strsql
             adoCommand.Parameters.AddWithValue("@ChartName", If(gsClientNames(giClientCounter), ""))
