@@ -566,7 +566,7 @@ Partial Public Class frmAlter
 
     ''' <summary>
     ''' In metric the list values 0.6, 1.25, 2 and 2.5 map back in order to 0.25, 0.5, 0.75 and 1,
-    ''' the inch list in FillHeightCombo. Any other value passes on unchanged.
+    ''' the inch list in FillHeightCombo. Any other value is divided by dUnits.
     ''' </summary>
     Private Sub cboTextHeight_ItemClick(sender As Object, e As EventArgs) Handles cboTextHeight.EditValueChanged
         Dim dVal As Double
@@ -585,6 +585,8 @@ Partial Public Class frmAlter
                         dVal = 0.75
                     Case 2.5
                         dVal = 1
+                    Case Else
+                        dVal = dVal / udtGlobal.dUnits
                 End Select
         End Select
 

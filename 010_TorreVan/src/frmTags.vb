@@ -558,7 +558,7 @@ Public Class frmTags
         Dim dHeight As Double
         If Not Double.TryParse(Convert.ToString(Me.cboTextHeight.EditValue), dHeight) Then Exit Sub
         ' In centimetres the chosen item maps back to its inch size by the same table, so 1.25
-        ' becomes 0.5. A typed value that is not one of the four items is passed on unchanged. In
+        ' becomes 0.5. A typed value that is not one of the four items is divided by dUnits. In
         ' inches the value is used as it is.
         Select Case udtGlobal.iUnits
             Case 1       'centimeters
@@ -571,6 +571,8 @@ Public Class frmTags
                         dHeight = 0.75
                     Case 2.5
                         dHeight = 1
+                    Case Else
+                        dHeight = dHeight / udtGlobal.dUnits
                 End Select
         End Select
 
