@@ -190,4 +190,55 @@ Public Class AlterTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub NextStopsAtTheLastClient()
+        OpenAlterSetup("Jane", "Mary")
+        Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch0, EventArgs.Empty)
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnGrade.PerformClick()
+            ' Next pressed twice without grading in between goes no further than Mary.
+            Forms.frmAlter.btnNext.PerformClick()
+            Forms.frmAlter.btnNext.PerformClick()
+            Forms.frmAlter.btnGrade.PerformClick()
+        End Using
+
+        Assert.Contains("9,54 9,45.47", Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub LabelsTakeTheTypedRotation()
+        OpenAlterSetup("Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        ' The user types 90 degrees and applies twice before closing the labels dialog.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmLabels.Visible Then
+                                   t.Stop()
+                                   Forms.frmLabels.lstPatterns.SetSelected(0, True)
+                                   Forms.frmLabels.txtLabel0.Text = "FRONT - CUT 1"
+                                   Forms.frmLabels.txtRotation.Text = "90"
+                                   Forms.frmLabels.btnApply.PerformClick()
+                                   Forms.frmLabels.btnApply.PerformClick()
+                                   Forms.frmLabels.btnDone.PerformClick()
+                               End If
+                           End Sub
+        Using Sample.AnswerDialogs(0)
+            t.Start()
+            Forms.frmAlter.btnLabels.PerformClick()
+        End Using
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        Dim lHandle As Long
+        Dim bMore As Boolean = modGlobals.gActiveCAD.First(lHandle)
+        Dim dAngle As Double = -1
+        Do While bMore
+            If modGlobals.gActiveCAD.GetKind(lHandle) = 7 AndAlso modGlobals.gActiveCAD.GetTextString(lHandle) = "FRONT - CUT 1" Then dAngle = modGlobals.gActiveCAD.GetTextAngle(lHandle)
+            bMore = modGlobals.gActiveCAD.Next(lHandle)
+        Loop
+        Assert.Equal(Math.PI / 2, dAngle, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class

@@ -34,6 +34,34 @@ Public Class TagsTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub SaveAgainAfterMoreTagsWritesThem()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.MarkUntagged()
+        File.Delete(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"))
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnAttach.PerformClick()
+        Dim f As frmTagsSetup = Forms.frmTagsSetup
+        f.chkShowTags1.Checked = True
+        For Each n As TreeNode In f.tvStyles.Nodes
+            If CStr(n.Tag) = "SK100" Then Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Next
+        f.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(2)
+            ' Saved once on opening, then both pieces are tagged and saved again.
+            Forms.frmTags.btnSave.PerformClick()
+            Forms.frmTags.btnSkip.PerformClick()
+            Forms.frmTags.btnSkip.PerformClick()
+            Forms.frmTags.btnSave.PerformClick()
+        End Using
+
+        ' The zero tags' labels are in the saved file.
+        Dim sTag As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"))
+        Assert.Contains(vbLf & "S 0" & vbLf, sTag)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     ''' <summary>
     ''' J3b: frmChangeTags on tagged SK100, whose tag file holds the label frmTags writes at the
     ''' front's side-hip point (and the labels given); the user picks the front, the right side and
