@@ -390,6 +390,8 @@ Public Class frmChangeRules
                         dTextHeight = 0.75
                     Case 2.5
                         dTextHeight = 1.0
+                    Case Else
+                        dTextHeight = dTextHeight / udtGlobal.dUnits
                 End Select
         End Select
         ChangeRuleTextHeight(dTextHeight)

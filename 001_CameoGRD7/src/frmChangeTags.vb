@@ -512,6 +512,8 @@ Public Class frmChangeTags
                         dNewValue = 0.75
                     Case 2.5
                         dNewValue = 1.0
+                    Case Else
+                        dNewValue = dNewValue / udtGlobal.dUnits
                 End Select
         End Select
 

@@ -916,6 +916,8 @@ Public Class frmGradeStyle
                         dValue = 0.75
                     Case 2.5
                         dValue = 1
+                    Case Else
+                        dValue = dValue / udtGlobal.dUnits
                 End Select
         End Select
 

@@ -862,6 +862,8 @@ Public Class frmRules
                     Case 2.5
                         dNewHeight = 1
 
+                    Case Else
+                        dNewHeight = dNewHeight / udtGlobal.dUnits
                 End Select
 
             Case 0

@@ -565,6 +565,8 @@ Public Class frmTags
                         dHeight = 0.75
                     Case 2.5
                         dHeight = 1
+                    Case Else
+                        dHeight = dHeight / udtGlobal.dUnits
                 End Select
         End Select
 
