@@ -438,6 +438,7 @@ Public Class frmChangeTags
             optBodySide1.Checked = False
             optBodySide0.Enabled = True
             optBodySide1.Enabled = True
+            bSideClickedFlag = False
 
             'CHANGE STATUS BAR LABELS
             sbPatternName.Caption = "Pattern Name: " & udtPatterns.PieceNames(giPieceCounter)

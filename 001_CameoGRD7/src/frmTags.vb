@@ -88,6 +88,7 @@ Public Class frmTags
                 iResponse = CustomBox(sMsg, 1)
                 Me.Dispose()
                 frmTagsSetup.Show()
+                Exit Sub
             End If
 
             gActiveCAD.PurgeErased()
@@ -205,6 +206,7 @@ Public Class frmTags
             ' nothing is attached and no message is shown.
             If bSideClickedFlag Then
                 AddNewTag(bSideClickedFlag)       'add the new tag, passing the flag as ByRef because the value is changed in the tags form.
+                bSavedFlag = False
             End If
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
@@ -257,6 +259,7 @@ Public Class frmTags
         ' does not check gbAttach.
         If bSideClickedFlag Then
             AddNewTag(bSideClickedFlag)
+            bSavedFlag = False
         Else
             sMsg = "Please select left side or right side."
             iResponse = CustomBox(sMsg, 1)
@@ -286,6 +289,7 @@ Public Class frmTags
                     For j As Integer = 0 To iPieceEntityCount + 3
                         AddNewTag(bSideClickedFlag)
                     Next
+                    bSavedFlag = False
             End Select
         End If
     End Sub
@@ -312,7 +316,7 @@ Public Class frmTags
         gActiveCAD.RedrawTool()
     End Sub
     Private Sub btnSave_ItemClick(sender As Object, e As EventArgs) Handles btnSave.ItemClick
-        ' Only the first click saves; bSavedFlag is never reset in this form.
+        ' Only the first click saves; attaching tags resets bSavedFlag so a later save runs.
         If Not bSavedFlag Then
             udtPatterns.TagsDone = giPieceCounter + 1
             UpdateTagsDone()
@@ -334,9 +338,8 @@ Public Class frmTags
 
     End Sub
     Private Sub btnDone_ItemClick(sender As Object, e As EventArgs) Handles btnDone.ItemClick
-        ' The piece counter is reset before the prompt, so it is 0 even when the user chooses to
-        ' stay.
-        giPieceCounter = 0
+        ' The piece counter is reset only when the form is left, so it is kept when the user
+        ' chooses to stay.
         Try
             If Not bSavedFlag Then
                 sMsg = "Exit without saving?"
@@ -349,6 +352,7 @@ Public Class frmTags
                 gbGrade = False
                 gbLabels = False
                 gbSkip = False
+                giPieceCounter = 0
                 Me.Dispose()
                 gsFormFlag = "frmWelcome"
                 ShowForm()
@@ -362,6 +366,7 @@ Public Class frmTags
                 gbGrade = False
                 gbLabels = False
                 gbSkip = False
+                giPieceCounter = 0
                 Me.Dispose()
                 gsFormFlag = "frmWelcome"
                 ShowForm()
@@ -508,6 +513,7 @@ Public Class frmTags
 
         ' The combo shows the height times dUnits, rounded, so dividing by dUnits turns it back
         ' into the stored height.
+        If Not IsNumeric(sbTextHeight.EditValue) Then Exit Sub
         dTextHeight = CDbl(sbTextHeight.EditValue) / udtGlobal.dUnits
         udtText.TextHeight = dTextHeight
 
