@@ -590,6 +590,7 @@ Public Class frmRules
 
         ' This undoes the dUnits scaling applied in FillHeightCombo, so udtText.TextHeight and the
         ' drawing always get the value in base units. CDbl throws if the entry is not numeric.
+        If Not IsNumeric(sbTextHeight.EditValue) Then Exit Sub
         dTextHeight = CDbl(sbTextHeight.EditValue) / udtGlobal.dUnits
 
         udtText.TextHeight = dTextHeight
