@@ -469,7 +469,7 @@ Public Class frmAlterSetup
                 iResponse = CustomBox(sMsg, 2)
                 ' On No, unchecking raises this event again with False, which only sets the flag
                 ' to False once more.
-                If iResponse = vbYes Then
+                If iResponse = 2 Then
                     gbDeleteCharts = True
                 Else
                     gbDeleteCharts = False
