@@ -133,6 +133,27 @@ Public Class AlterTests
     End Sub
 
     <Fact>
+    Public Sub BatchAlterationDeletesTheClientChartsWhenAsked()
+        OpenAlterSetup("Jane", "Mary")
+        Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
+        Using Sample.AnswerDialogs(2)
+            Forms.frmAlterSetup.chkDeleteCharts.Checked = True
+        End Using
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnGrade.PerformClick()
+        End Using
+
+        ' Yes on the warning deletes the client charts altered; the base size stays.
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Using cmd As New System.Data.SqlServerCe.SqlCeCommand("SELECT COUNT(*) FROM Charts WHERE ChartName IN ('Jane', 'Mary', 'Size 10')", cn)
+                Assert.Equal(1, CInt(cmd.ExecuteScalar()))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LicensedSaveWritesClientPatternAndPicture()
         OpenAlterSetup("Jane")
         modGlobals.gbRetailMode = True
