@@ -75,9 +75,10 @@ Public Class frmAlterSetup
             End Select
 
             ' Setting Checked from code does not raise Click, so glEWidth is set here to match
-            ' Width0.
+            ' Width0, and gbDeleteCharts to match the unticked delete box.
             giBatchType = -1
             glEWidth = 0
+            gbDeleteCharts = False
             Width0.Checked = True
             lstCharts.SelectedIndex = -1
 
