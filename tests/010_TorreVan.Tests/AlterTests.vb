@@ -145,13 +145,26 @@ Public Class AlterTests
         End Using
 
         ' Yes on the warning deletes the client charts altered; the base size stays.
+        Assert.Equal(1, ChartCount())
+
+        ' The next alteration, the box left unticked, deletes none.
+        OpenAlterSetup("Jane", "Mary")
+        Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnGrade.PerformClick()
+        End Using
+        Assert.Equal(3, ChartCount())
+    End Sub
+
+    Private Shared Function ChartCount() As Integer
         Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
             cn.Open()
             Using cmd As New System.Data.SqlServerCe.SqlCeCommand("SELECT COUNT(*) FROM Charts WHERE ChartName IN ('Jane', 'Mary', 'Size 10')", cn)
-                Assert.Equal(1, CInt(cmd.ExecuteScalar()))
+                Return CInt(cmd.ExecuteScalar())
             End Using
         End Using
-    End Sub
+    End Function
 
     <Fact>
     Public Sub LicensedSaveWritesClientPatternAndPicture()
