@@ -438,6 +438,7 @@ Public Class frmChangeTags
             optBodySide1.Checked = False
             optBodySide0.Enabled = True
             optBodySide1.Enabled = True
+            bSideClickedFlag = False
 
             'CHANGE STATUS BAR LABELS
             sbPatternName.Caption = "Pattern Name: " & udtPatterns.PieceNames(giPieceCounter)
@@ -512,6 +513,8 @@ Public Class frmChangeTags
                         dNewValue = 0.75
                     Case 2.5
                         dNewValue = 1.0
+                    Case Else
+                        dNewValue = dNewValue / udtGlobal.dUnits
                 End Select
         End Select
 

@@ -1354,6 +1354,10 @@ Module modCoverallsClient
             MidLowerArmscye.X = ArmAtSide.X - 0.25
             MidLowerArmscye.Y = ArmAtSide.Y
 
+            ' Top of the centre front, written to slots 4/5.
+            CenterAtNeck.X = 0.0#
+            CenterAtNeck.Y = Cf
+
             SideWaist.X = FHip - 0.75
             SideWaist.Y = 0.0#
 
@@ -1699,18 +1703,17 @@ Module modCoverallsClient
             ClientY(22) = -Outseam
             ClientX(23) = -(Fhem / 2.0#)
             ClientY(23) = -Outseam
-            ' In this variant, slots 24/25 sit at crotch level without the Fhip4/4 lift.
             ClientX(24) = (Fhip4 / 4.0#)
-            ClientY(24) = -Crotch
+            ClientY(24) = -Crotch + (Fhip4 / 4.0#)
             ClientX(25) = -(Fhip4 / 4.0#)
-            ClientY(25) = -Crotch
+            ClientY(25) = -Crotch + (Fhip4 / 4.0#)
             ClientX(26) = -Fhip4
             ClientY(26) = -Crotch
             ClientX(27) = Fhip4
             ClientY(27) = -Crotch
-            ClientX(28) = (Fhem / 2.0#)
-            ClientY(28) = -Crotch
-            ClientX(29) = -(Fhem / 2.0#)
+            ClientX(28) = -Fhip4 + 0.75
+            ClientY(28) = -Crotch - Fhip4
+            ClientX(29) = -(-Fhip4 + 0.75)
             ClientY(29) = -Crotch - Fhip4
             ClientX(30) = -(Fhem / 2.0#)
             ClientY(30) = -Outseam
@@ -2226,7 +2229,7 @@ Module modCoverallsClient
             ' Locate the depth of the armscye on the Side seam
             If iNumBelowDarts = 0 Then
                 ArmAtSide.X = BChest
-                ArmAtSide.Y = Depth - CbWaist
+                ArmAtSide.Y = Depth
             Else
                 PtA.X = BWaist + BWaistDart
                 PtA.Y = -0.375
@@ -2314,9 +2317,9 @@ Module modCoverallsClient
             ClientY(30) = -Outseam
             ClientX(31) = -(Bhem / 2.0#)
             ClientY(31) = -Outseam
-            ClientX(32) = -(Fhem / 2.0#)
+            ClientX(32) = -(Bhem / 2.0#)
             ClientY(32) = KneeDepth
-            ClientX(33) = (Fhem / 2.0#)
+            ClientX(33) = (Bhem / 2.0#)
             ClientY(33) = KneeDepth
 
             ' Slots 34/35 put the top of the back waist dart line at the dart centre's X, one unit

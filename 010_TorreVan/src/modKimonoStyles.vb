@@ -207,8 +207,7 @@ Module modKimonoStyles
             Cwd = CWDart(WaistCir)
             Dart = BackDartWidth(ChestCir, WaistCir)     'Back Dart Width Calc
 
-            ' BodyWid is set here and in the other front routines. KimonoBack reads it without
-            ' assigning it.
+            ' BodyWid is set here, in the other front routines and in KimonoBack.
             BodyWid = ChestCir / 2
             FChest = ChestCir / 4
 
@@ -347,9 +346,9 @@ Module modKimonoStyles
             dpP1.X = 0              'Top Center Line (Center Dart)
             dpP1.Y = Cf
 
-            ' dpP0 still holds (FShrise, Ff) from the front dart block. The points in this routine
-            ' are placed relative to it, not to BustPt as in KimonoNeckDarts.
-            LinePt(dpP0, dpP1, CfNeckLength, DartAngle, DartLeg)
+            ' The points in this routine are turned about BustPt, as in KimonoNeckDarts and in
+            ' KimonoCenterDartsClient.
+            LinePt(BustPt, dpP1, CfNeckLength, DartAngle, DartLeg)
             BaseX(4) = DartLeg.X
             BaseY(4) = DartLeg.Y
             BaseX(5) = -DartLeg.X
@@ -361,7 +360,7 @@ Module modKimonoStyles
             dpP1.X = FShrise
             dpP1.Y = Ff
 
-            LinePt(dpP0, dpP1, ShoulderNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, ShoulderNeckLength, DartAngle, DartLeg)
             BaseX(6) = DartLeg.X                'Back Neck Point
             BaseY(6) = DartLeg.Y
             BaseX(7) = -DartLeg.X
@@ -372,7 +371,7 @@ Module modKimonoStyles
             dpP1.X = FShrise - 0.6875
             dpP1.Y = Cf + 0.8125
 
-            LinePt(dpP0, dpP1, MidNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidNeckLength, DartAngle, DartLeg)
             BaseX(8) = DartLeg.X                'Mid Neck Dart Pt
             BaseY(8) = DartLeg.Y
             BaseX(9) = -DartLeg.X
@@ -482,9 +481,9 @@ Module modKimonoStyles
             BaseX(43) = -WaistDartCenter.X
             BaseY(43) = WaistDartCenter.Y
 
-            BaseX(44) = -WaistLeft.X            'Left of Waist Dart
+            BaseX(44) = WaistLeft.X            'Left of Waist Dart
             BaseY(44) = WaistLeft.Y
-            BaseX(45) = WaistLeft.X
+            BaseX(45) = -WaistLeft.X
             BaseY(45) = WaistLeft.Y
 
             '
@@ -492,7 +491,7 @@ Module modKimonoStyles
             '
             dpP1.X = MidShoulder.X                  'Center Back Bust Pt (Ending Pt) .375 BDt
             dpP1.Y = MidShoulder.Y
-            LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             BaseX(46) = DartLeg.X
             BaseY(46) = DartLeg.Y
             BaseX(47) = -DartLeg.X
@@ -505,7 +504,7 @@ Module modKimonoStyles
 
             dpP1.X = MidShoulder.X                  'Center Back Bust Pt (Ending Pt) .375 BDt
             dpP1.Y = MidShoulder.Y
-            LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             BaseX(50) = DartLeg.X
             BaseY(50) = DartLeg.Y
             BaseX(51) = -DartLeg.X
@@ -523,7 +522,7 @@ Module modKimonoStyles
             BaseY(53) = 0
             dpP1.X = FShrise - 0.6875
             dpP1.Y = Cf + 0.8125
-            LinePt(dpP0, dpP1, MidNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidNeckLength, DartAngle, DartLeg)
 
             BaseX(54) = DartLeg.X
             BaseY(54) = DartLeg.Y
@@ -537,7 +536,7 @@ Module modKimonoStyles
 
             dpP1.X = FShrise - 0.6875
             dpP1.Y = Cf + 0.8125
-            LinePt(dpP0, dpP1, MidNeckLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidNeckLength, DartAngle, DartLeg)
 
             BaseX(58) = DartLeg.X
             BaseY(58) = DartLeg.Y               'Left Leg of Bust pt
@@ -549,7 +548,7 @@ Module modKimonoStyles
             '
             dpP1.X = MidCenter.X
             dpP1.Y = MidCenter.Y
-            LinePt(dpP0, dpP1, MidCfLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidCfLength, DartAngle, DartLeg)
             BaseX(60) = DartLeg.X
             BaseY(60) = DartLeg.Y
             BaseX(61) = -DartLeg.X
@@ -1239,8 +1238,7 @@ Module modKimonoStyles
             '
             dpP1.X = MidShoulder.X                  'Left leg of Bust Pt
             dpP1.Y = MidShoulder.Y
-            ' dpP0 is still (FShrise, Ff) from the front dart block when this call runs.
-            LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             BaseX(50) = DartLeg.X
             BaseY(50) = DartLeg.Y
             BaseX(51) = -DartLeg.X
@@ -1559,8 +1557,8 @@ Module modKimonoStyles
 
             LocateMid(ShldNeck, ShldArm, MidShlth)
 
-            ' BodyWid is not assigned in this routine. It holds ChestCir / 2 only if a front
-            ' routine ran earlier; otherwise it is 0.
+            ' BodyWid is set to ChestCir / 2 here, as in the front routines.
+            BodyWid = ChestCir / 2
             dpP0.X = BodyWid
             dpP0.Y = 0
             ' Passes 3 as the distance from MidShlth toward (BodyWid, 0) to find the shoulder dart
@@ -1663,11 +1661,11 @@ Module modKimonoStyles
             BaseX(17) = MidBUnderarm.X
             BaseY(17) = MidBUnderarm.Y
 
-            ' Indices 18 to 21 all hold the side waist point.
-            BaseX(18) = -SideWaist.X
-            BaseY(18) = SideWaist.Y
-            BaseX(19) = SideWaist.X
-            BaseY(19) = SideWaist.Y
+            ' Indices 18 and 19 hold the side seam midpoint, 20 and 21 the side waist point.
+            BaseX(18) = -MidBSideseam.X
+            BaseY(18) = MidBSideseam.Y
+            BaseX(19) = MidBSideseam.X
+            BaseY(19) = MidBSideseam.Y
 
             BaseX(20) = -SideWaist.X
             BaseY(20) = SideWaist.Y

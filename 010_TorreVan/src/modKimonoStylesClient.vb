@@ -365,8 +365,8 @@ Module modKimonoStylesClient
 
             ClientX(42) = WaistDartCenter.X : ClientY(42) = WaistDartCenter.Y
             ClientX(43) = -WaistDartCenter.X : ClientY(43) = WaistDartCenter.Y
-            ClientX(44) = -WaistLeft.X : ClientY(44) = WaistLeft.Y
-            ClientX(45) = WaistLeft.X : ClientY(45) = WaistLeft.Y
+            ClientX(44) = WaistLeft.X : ClientY(44) = WaistLeft.Y
+            ClientX(45) = -WaistLeft.X : ClientY(45) = WaistLeft.Y
 
             ' Points 46 to 51 all get the same rotated shoulder point. The call below repeats
             ' identical inputs, so 50/51 equal 46/47.
@@ -653,8 +653,8 @@ Module modKimonoStylesClient
             ClientX(41) = -WaistRight.X : ClientY(41) = WaistRight.Y
             ClientX(42) = WaistDartCenter.X : ClientY(42) = WaistDartCenter.Y
             ClientX(43) = -WaistDartCenter.X : ClientY(43) = WaistDartCenter.Y
-            ClientX(44) = -WaistLeft.X : ClientY(44) = WaistLeft.Y
-            ClientX(45) = WaistLeft.X : ClientY(45) = WaistLeft.Y
+            ClientX(44) = WaistLeft.X : ClientY(44) = WaistLeft.Y
+            ClientX(45) = -WaistLeft.X : ClientY(45) = WaistLeft.Y
 
             dpP1.X = MidShoulder.X
             dpP1.Y = MidShoulder.Y
@@ -686,11 +686,11 @@ Module modKimonoStylesClient
             ' source point after LinePt, so both ends of the neck dart come from one point.
             ClientX(54) = FShrise - 0.6875
             ClientY(54) = (Cf + 0.8125)
-            ClientX(55) = -FShrise - 0.6875
+            ClientX(55) = -(FShrise - 0.6875)
             ClientY(55) = Cf + 0.8125
             ClientX(56) = FShrise - 0.6875
             ClientY(56) = (Cf + 0.8125)
-            ClientX(57) = -FShrise - 0.6875
+            ClientX(57) = -(FShrise - 0.6875)
             ClientY(57) = Cf + 0.8125
 
             dpP1.X = FShrise - 0.6875
@@ -850,7 +850,7 @@ Module modKimonoStylesClient
 
             ClientX(8) = FShrise - 0.6875
             ClientY(8) = Cf + 0.8125
-            ClientX(9) = -FShrise - 0.6875
+            ClientX(9) = -(FShrise - 0.6875)
             ClientY(9) = Cf + 0.8125
 
             ClientX(10) = MidShoulder.X : ClientY(10) = MidShoulder.Y
@@ -902,8 +902,8 @@ Module modKimonoStylesClient
             ClientX(41) = -WaistRight.X : ClientY(41) = WaistRight.Y
             ClientX(42) = WaistDartCenter.X : ClientY(42) = WaistDartCenter.Y
             ClientX(43) = -WaistDartCenter.X : ClientY(43) = WaistDartCenter.Y
-            ClientX(44) = -WaistLeft.X : ClientY(44) = WaistLeft.Y
-            ClientX(45) = WaistLeft.X : ClientY(45) = WaistLeft.Y
+            ClientX(44) = WaistLeft.X : ClientY(44) = WaistLeft.Y
+            ClientX(45) = -WaistLeft.X : ClientY(45) = WaistLeft.Y
 
             ' Points 46 to 49 all start at MidShoulder, the midpoint of the front shoulder line.
             ClientX(46) = MidShoulder.X : ClientY(46) = MidShoulder.Y
@@ -913,7 +913,7 @@ Module modKimonoStylesClient
 
             dpP1.X = MidShoulder.X
             dpP1.Y = MidShoulder.Y
-            modCalculations.LinePt(dpP0, dpP1, MidShoulderLength, DartAngle, DartLeg)
+            modCalculations.LinePt(BustPt, dpP1, MidShoulderLength, DartAngle, DartLeg)
             ClientX(50) = DartLeg.X
             ClientY(50) = DartLeg.Y
             ClientX(51) = -DartLeg.X
@@ -1021,7 +1021,7 @@ Module modKimonoStylesClient
 
             ClientX(8) = FShrise - 0.6875
             ClientY(8) = Cf + 0.8125
-            ClientX(9) = -FShrise - 0.6875
+            ClientX(9) = -(FShrise - 0.6875)
             ClientY(9) = Cf + 0.8125
 
             ClientX(10) = MidShoulder.X : ClientY(10) = MidShoulder.Y
@@ -1143,6 +1143,7 @@ Module modKimonoStylesClient
 
             modCalculations.LocateMid(ShldNeck, ShldArm, MidShlth)
 
+            BodyWid = ChestCir / 2
             dpP0.X = BodyWid
             dpP0.Y = 0
             ' The fixed 3 is passed as the distance for BShoulderDtPt, starting from MidShlth.
@@ -1215,8 +1216,8 @@ Module modKimonoStylesClient
             ClientX(15) = BWristPoint.X : ClientY(15) = BWristPoint.Y
             ClientX(16) = -MidBUnderarm.X : ClientY(16) = MidBUnderarm.Y
             ClientX(17) = MidBUnderarm.X : ClientY(17) = MidBUnderarm.Y
-            ClientX(18) = -SideWaist.X : ClientY(18) = SideWaist.Y
-            ClientX(19) = SideWaist.X : ClientY(19) = SideWaist.Y
+            ClientX(18) = -MidBSideseam.X : ClientY(18) = MidBSideseam.Y
+            ClientX(19) = MidBSideseam.X : ClientY(19) = MidBSideseam.Y
             ClientX(20) = -SideWaist.X : ClientY(20) = SideWaist.Y
             ClientX(21) = SideWaist.X : ClientY(21) = SideWaist.Y
 

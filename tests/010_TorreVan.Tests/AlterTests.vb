@@ -10,12 +10,16 @@ Public Class AlterTests
     Private Shared Sub OpenAlterSetup(ParamArray sClients() As String)
         StartTests.StartUp()
         Sample.AddSample()
+        PickStyle("SK100", sClients)
+    End Sub
+
+    Private Shared Sub PickStyle(ByVal sStyle As String, ParamArray sClients() As String)
         modLicense.StartProgram()
         Forms.frmWelcome.btnGrade.PerformClick()
         Dim f As frmAlterSetup = Forms.frmAlterSetup
         Dim oNode As TreeNode = Nothing
         For Each n As TreeNode In AllNodes(f.tvStyles.Nodes)
-            If CStr(n.Tag) = "SK100" Then oNode = n
+            If CStr(n.Tag) = sStyle Then oNode = n
         Next
         Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(oNode, MouseButtons.Left, 1, 0, 0))
         For Each sClient As String In sClients
@@ -49,6 +53,70 @@ Public Class AlterTests
     End Sub
 
     <Fact>
+    Public Sub AlterCoverallMovesKneeAndInseamByClientDifference()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddCoverall()
+        PickStyle("CV100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane: Hip 41 against 38, Height 66 against 64, the rest as the base size.
+        Dim oLines As List(Of String) = Sample.LinesOnLayer(43)
+        ' Back knee: Bhem/2 grows 0.28 a side, KneeDepth 1; the back is drafted before any front.
+        Assert.Contains("-3.75,29 3.75,29", oLines)
+        ' Back armhole at the side: chest and Cb unchanged, so it stays.
+        Assert.Contains("-9,9 9,9", oLines)
+        ' Front inseam at the crotch: Fhip4 grows 0.19 a side; -Crotch - Fhip4 stays.
+        Assert.Contains("-1.82,13 1.82,13", oLines)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub KimonoBackMidSideseamMovesAsTheSideSeamMidpoint()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("KB100", "Kimono Back", "-9 30 -8.75 20", 18, 20)
+        PickStyle("KB100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane: hip 41 against 38, chest and back length alike. The side waist (tag 20) moves out
+        ' 0.75, the midpoint of armhole side and side waist (tag 18) half of that, 0.375.
+        Assert.Equal({"-9.38,30 -9.5,20"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub KimonoCenterDartLeftLegMovesAgainstItsRightLeg()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("KF100", "Kimono Front", "3 20 5 20", 40, 44)
+        PickStyle("KF100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane's waist 30 against 28 takes CWDart from 2.625 to 2.75: the right leg of the waist
+        ' dart (tag 40) moves out 0.125 and its left leg on the same side (tag 44) in as much.
+        Assert.Equal({"3.12,20 4.88,20"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub RaglanCenterDartFrontSideWaistMovesByTheHip()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("RF100", "Raglan Front", "9 30 8.75 0", 0, 14)
+        PickStyle("RF100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane's hip 41 against 38 moves the side waist (tag 14) out by a quarter of 3; tag 0 stays.
+        Assert.Equal({"9,30 9.5,0"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
     Public Sub BatchAlterationSavesEachClientFile()
         OpenAlterSetup("Jane", "Mary")
         Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
@@ -63,6 +131,40 @@ Public Class AlterTests
         Assert.Contains(" 9 54 9 45.47" & vbLf, File.ReadAllText(sClients & "SK100_Mary.mtf"))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
+
+    <Fact>
+    Public Sub BatchAlterationDeletesTheClientChartsWhenAsked()
+        OpenAlterSetup("Jane", "Mary")
+        Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
+        Using Sample.AnswerDialogs(2)
+            Forms.frmAlterSetup.chkDeleteCharts.Checked = True
+        End Using
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnGrade.PerformClick()
+        End Using
+
+        ' Yes on the warning deletes the client charts altered; the base size stays.
+        Assert.Equal(1, ChartCount())
+
+        ' The next alteration, the box left unticked, deletes none.
+        OpenAlterSetup("Jane", "Mary")
+        Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnGrade.PerformClick()
+        End Using
+        Assert.Equal(3, ChartCount())
+    End Sub
+
+    Private Shared Function ChartCount() As Integer
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Using cmd As New System.Data.SqlServerCe.SqlCeCommand("SELECT COUNT(*) FROM Charts WHERE ChartName IN ('Jane', 'Mary', 'Size 10')", cn)
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
 
     <Fact>
     Public Sub LicensedSaveWritesClientPatternAndPicture()
@@ -102,6 +204,74 @@ Public Class AlterTests
         Forms.frmAlter.btnGrade.PerformClick()
 
         Assert.Contains("FRONT - CUT 1", Sample.Texts())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub MeasurementsTabShowsClientAndBaseBraSizes()
+        OpenAlterSetup("Jane")
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Using cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Charts SET BraSize = CASE ChartName WHEN 'Jane' THEN 'C' ELSE 'B' END", cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.tabAll.SelectedTabPage = Forms.frmAlter.tabAll.TabPages(1)
+
+        Assert.Equal("C", Forms.frmAlter.cmbBraSize.Text)
+        Assert.Equal("B", Forms.frmAlter.cmbBBraSize.Text)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub NextStopsAtTheLastClient()
+        OpenAlterSetup("Jane", "Mary")
+        Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch0, EventArgs.Empty)
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(0)
+            Forms.frmAlter.btnGrade.PerformClick()
+            ' Next pressed twice without grading in between goes no further than Mary.
+            Forms.frmAlter.btnNext.PerformClick()
+            Forms.frmAlter.btnNext.PerformClick()
+            Forms.frmAlter.btnGrade.PerformClick()
+        End Using
+
+        Assert.Contains("9,54 9,45.47", Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub LabelsTakeTheTypedRotation()
+        OpenAlterSetup("Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        ' The user types 90 degrees and applies twice before closing the labels dialog.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmLabels.Visible Then
+                                   t.Stop()
+                                   Forms.frmLabels.lstPatterns.SetSelected(0, True)
+                                   Forms.frmLabels.txtLabel0.Text = "FRONT - CUT 1"
+                                   Forms.frmLabels.txtRotation.Text = "90"
+                                   Forms.frmLabels.btnApply.PerformClick()
+                                   Forms.frmLabels.btnApply.PerformClick()
+                                   Forms.frmLabels.btnDone.PerformClick()
+                               End If
+                           End Sub
+        Using Sample.AnswerDialogs(0)
+            t.Start()
+            Forms.frmAlter.btnLabels.PerformClick()
+        End Using
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        Dim lHandle As Long
+        Dim bMore As Boolean = modGlobals.gActiveCAD.First(lHandle)
+        Dim dAngle As Double = -1
+        Do While bMore
+            If modGlobals.gActiveCAD.GetKind(lHandle) = 7 AndAlso modGlobals.gActiveCAD.GetTextString(lHandle) = "FRONT - CUT 1" Then dAngle = modGlobals.gActiveCAD.GetTextAngle(lHandle)
+            bMore = modGlobals.gActiveCAD.Next(lHandle)
+        Loop
+        Assert.Equal(Math.PI / 2, dAngle, 6)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 

@@ -83,6 +83,51 @@ Public Class EditTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>A saved symbol Pocket picked in the place-symbol docker and placed on the opened front is drawn from its file.</summary>
+    <Fact>
+    Public Sub SavedSymbolIsPlacedFromItsFile()
+        Dim f As frmEdit = OpenFront()
+        File.WriteAllText(Path.Combine(modGlobals.gsSystemPath, "Patterns/Symbols/Pocket.sym"), "CADLAS 1" & vbLf & "E 1 1 -16777216 0 0 0 0 0 0 0 1 1 2 0 0 2 1" & vbLf)
+        f.btnSymbols.PerformClick()
+        Dim d As frmDocker = Forms.frmDocker
+        d.cboYP.Text = "Pocket"
+        d.txtYPCopies.Text = "1"
+        Raise(d, "optYPDirectionButtons", d.optYPDirection0, EventArgs.Empty)
+        d.cmdYPApply.PerformClick()
+        f.CAD1.ClickAt(3, 30)
+        d.Close()
+
+        Dim lHandle As Long, dEx(3) As Double
+        modGlobals.gActiveCAD.Last(lHandle)
+        modGlobals.gActiveCAD.GetEntityExtents(lHandle, dEx(0), dEx(1), dEx(2), dEx(3))
+        Assert.Equal({"Pocket", "3 30 5 31"}, {modGlobals.gActiveCAD.GetSymbolName(lHandle), String.Join(" ", dEx)})
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    ''' <summary>On the print screen Style Text opens the print settings; toggling the registration marks does not.</summary>
+    <Fact>
+    Public Sub PrintScreenStyleTextOpensSettingsMarksOnlyToggle()
+        OpenEditSetup()
+        modStructures.udtPrint.PrintMarks = True
+        Forms.frmEditSetup.btnPrint.PerformClick()
+        Dim iShown As Integer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Forms.frmPrintSettings.Visible Then
+                                   iShown += 1
+                                   Forms.frmPrintSettings.btnDone.PerformClick()
+                               End If
+                           End Sub
+        t.Start()
+        Forms.frmPrint.btnPrintMarks.PerformClick()
+        Assert.Equal({"Print Registration Marks - OFF", "0"}, {Forms.frmPrint.btnPrintMarks.Caption, CStr(iShown)})
+        Forms.frmPrint.btnStyleText.PerformClick()
+        t.Stop()
+
+        Assert.Equal(1, iShown)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     ''' <summary>The client pattern as the alteration saves it (the front a symbol of its outline lines), edited, the front opened from the tree.</summary>
     Private Shared Function OpenFront() As frmEdit
         OpenEditSetup()

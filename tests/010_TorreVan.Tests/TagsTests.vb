@@ -34,6 +34,34 @@ Public Class TagsTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub SaveAgainAfterMoreTagsWritesThem()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.MarkUntagged()
+        File.Delete(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"))
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnAttach.PerformClick()
+        Dim f As frmTagsSetup = Forms.frmTagsSetup
+        f.chkShowTags1.Checked = True
+        For Each n As TreeNode In f.tvStyles.Nodes
+            If CStr(n.Tag) = "SK100" Then Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Next
+        f.btnNext.PerformClick()
+        Using Sample.AnswerDialogs(2)
+            ' Saved once on opening, then both pieces are tagged and saved again.
+            Forms.frmTags.btnSave.PerformClick()
+            Forms.frmTags.btnSkip.PerformClick()
+            Forms.frmTags.btnSkip.PerformClick()
+            Forms.frmTags.btnSave.PerformClick()
+        End Using
+
+        ' The zero tags' labels are in the saved file.
+        Dim sTag As String = File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"))
+        Assert.Contains(vbLf & "S 0" & vbLf, sTag)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     ''' <summary>
     ''' J3b: frmChangeTags on tagged SK100, whose tag file holds the label frmTags writes at the
     ''' front's side-hip point (and the labels given); the user picks the front, the right side and
@@ -136,6 +164,37 @@ Public Class TagsTests
         Assert.Contains("Object: " & vbTab & "Text", sInfo)
         Assert.Contains("Layer: " & vbTab & vbTab & "47" & vbCrLf, sInfo)
         Assert.Contains("Text: " & vbTab & vbTab & "13" & vbCrLf, sInfo)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    ''' <summary>A protected drill mark centred on the front's waist corner (0, 0) is kept when frmTags opens.</summary>
+    <Fact>
+    Public Sub SymbolCentredOnOriginIsNotErasedAsEmpty()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.MarkUntagged()
+        Dim sDrill As String = "DEF 0 0 1 Drill" & vbLf & "E 1 1 -16777216 0 0 0 0 0 0 0 1 1 2 -0.25 -0.25 0.25 0.25" & vbLf & "ENDDEF" & vbLf &
+                               "E 14 1 -16777216 0 0 0 0 0 0 76 1 1 1 0 0" & vbLf & "S Drill" & vbLf
+        File.AppendAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Base/Women/SK100.gst"), sDrill)
+        File.AppendAllText(Path.Combine(modGlobals.gsSystemPath, "Styles/Patterns/Tags/Women/SK100.tag"), sDrill)
+        modLicense.StartProgram()
+        Forms.frmWelcome.btnAttach.PerformClick()
+        Dim f As frmTagsSetup = Forms.frmTagsSetup
+        f.chkShowTags1.Checked = True
+        For Each n As TreeNode In f.tvStyles.Nodes
+            If CStr(n.Tag) = "SK100" Then Raise(f, "tvStyles_NodeMouseClick", f.tvStyles, New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Next
+        Using Sample.AnswerDialogs(0)
+            f.btnNext.PerformClick()
+        End Using
+
+        Dim lHandle As Long, iSymbols As Integer
+        Dim bMore As Boolean = modGlobals.gActiveCAD.First(lHandle)
+        Do While bMore
+            If modGlobals.gActiveCAD.GetKind(lHandle) = 14 Then iSymbols += 1
+            bMore = modGlobals.gActiveCAD.Next(lHandle)
+        Loop
+        Assert.Equal(1, iSymbols)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
