@@ -1575,7 +1575,7 @@ Module modSheathStyles
 			BaseY(10) = Bladelvl
 			BaseX(11) = Blade
 			BaseY(11) = Bladelvl
-			BaseX(12) = -ArmAtSide.X - 0.25
+			BaseX(12) = -ArmAtSide.X + 0.25
 			BaseY(12) = ArmAtSide.Y
 			BaseX(13) = ArmAtSide.X - 0.25
 			BaseY(13) = ArmAtSide.Y
