@@ -1963,7 +1963,7 @@ Module modSheathStylesClient
 			ClientX(11) = Blade
 			ClientY(11) = Bladelvl
 			'*** Arm To Side
-			ClientX(12) = -ArmAtSide.X - 0.25
+			ClientX(12) = -(ArmAtSide.X - 0.25)
 			ClientY(12) = ArmAtSide.Y
 			ClientX(13) = ArmAtSide.X - 0.25
 			ClientY(13) = ArmAtSide.Y
