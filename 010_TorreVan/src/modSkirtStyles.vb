@@ -47,6 +47,7 @@ Module modSkirtStyles
 
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0.0
+                SDart = 0.0
             Else
                 Call CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -272,29 +273,29 @@ Module modSkirtStyles
             BaseY(1) = 0
             BaseX(2) = 0
             BaseY(2) = Outseam
-            BaseX(3) = FWaist / udtPatterns.NumDarts(giPieceCounter)
+            BaseX(3) = FWaist / Math.Max(udtPatterns.NumDarts(giPieceCounter), 1)
             BaseY(3) = Outseam
-            BaseX(4) = -(FWaist / udtPatterns.NumDarts(giPieceCounter))
+            BaseX(4) = -(FWaist / Math.Max(udtPatterns.NumDarts(giPieceCounter), 1))
             BaseY(4) = Outseam
             BaseX(5) = Cwd + FDart / 2
             BaseY(5) = Outseam
             BaseX(6) = -(Cwd + FDart / 2)
             BaseY(6) = Outseam
-            BaseX(7) = FWaist / udtPatterns.NumDarts(giPieceCounter)
+            BaseX(7) = FWaist / Math.Max(udtPatterns.NumDarts(giPieceCounter), 1)
             BaseY(7) = Outseam
-            BaseX(8) = -(FWaist / udtPatterns.NumDarts(giPieceCounter))
+            BaseX(8) = -(FWaist / Math.Max(udtPatterns.NumDarts(giPieceCounter), 1))
             BaseY(8) = Outseam
             BaseX(9) = (Cwd + FDart / 2)
             BaseY(9) = Outseam - HipDepth
             BaseX(10) = -(Cwd + FDart / 2)
             BaseY(10) = Outseam - HipDepth
-            BaseX(11) = FHip + SDart
+            BaseX(11) = FHip - SDart
             BaseY(11) = Outseam
             BaseX(12) = -(FHip - SDart)
             BaseY(12) = Outseam
-            BaseX(13) = FHip / udtPatterns.NumDarts(giPieceCounter)
+            BaseX(13) = FHip / Math.Max(udtPatterns.NumDarts(giPieceCounter), 1)
             BaseY(13) = Outseam - HipDepth
-            BaseX(14) = -(FHip / udtPatterns.NumDarts(giPieceCounter))
+            BaseX(14) = -(FHip / Math.Max(udtPatterns.NumDarts(giPieceCounter), 1))
             BaseY(14) = Outseam - HipDepth
             BaseX(15) = FHip
             BaseY(15) = 0
