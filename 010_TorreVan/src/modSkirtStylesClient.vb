@@ -123,10 +123,10 @@ Module modSkirtStylesClient
             ' Points at Y = Outseam lie on the top line, Outseam away from the Y = 0 line.
             ClientY(2) = Outseam
 
-            ClientX(3) = FWaist / udtPatterns.NumDarts(giPieceCounter)
+            ClientX(3) = FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter))
             ClientY(3) = Outseam
 
-            ClientX(4) = -(FWaist / udtPatterns.NumDarts(giPieceCounter))
+            ClientX(4) = -(FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter)))
             ClientY(4) = Outseam
 
             ' The dart legs sit half the dart on either side of the Cwd position, mirrored about X
@@ -137,10 +137,10 @@ Module modSkirtStylesClient
             ClientX(6) = -(Cwd + (FDart / 2))
             ClientY(6) = Outseam
 
-            ClientX(7) = FWaist / udtPatterns.NumDarts(giPieceCounter)
+            ClientX(7) = FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter))
             ClientY(7) = Outseam
 
-            ClientX(8) = -(FWaist / udtPatterns.NumDarts(giPieceCounter))
+            ClientX(8) = -(FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter)))
             ClientY(8) = Outseam
 
             ClientX(9) = Cwd + (FDart / 2)
@@ -151,16 +151,16 @@ Module modSkirtStylesClient
             ClientX(10) = -(Cwd + (FDart / 2))
             ClientY(10) = Outseam - HipDepth
 
-            ClientX(11) = FHip + SDart
+            ClientX(11) = FHip - SDart
             ClientY(11) = Outseam
 
             ClientX(12) = -(FHip - SDart)
             ClientY(12) = Outseam
 
-            ClientX(13) = FHip / udtPatterns.NumDarts(giPieceCounter)
+            ClientX(13) = FHip / Math.Max(1, udtPatterns.NumDarts(giPieceCounter))
             ClientY(13) = Outseam - HipDepth
 
-            ClientX(14) = -(FHip / udtPatterns.NumDarts(giPieceCounter))
+            ClientX(14) = -(FHip / Math.Max(1, udtPatterns.NumDarts(giPieceCounter)))
             ClientY(14) = Outseam - HipDepth
 
             ' Points 15 to 18 repeat the hip and dart positions on the Y = 0 line.
@@ -494,7 +494,7 @@ Module modSkirtStylesClient
             ClientX(2) = 0
             ClientY(2) = Outseam
 
-            ClientX(3) = -Cwd + BDart
+            ClientX(3) = -(Cwd + BDart)
             ClientY(3) = Outseam
 
             ClientX(4) = Cwd + BDart
