@@ -358,28 +358,28 @@ Module modSleeveStyles
             BaseX(3) = Cap4.X : BaseY(3) = Cap4.Y
             BaseX(4) = -Cap2.X : BaseY(4) = Cap2.Y
             BaseX(5) = Cap2.X : BaseY(5) = Cap2.Y
-            BaseX(6) = -FBicep : BaseY(6) = Uarmlgth
-            BaseX(7) = FBicep : BaseY(7) = Uarmlgth
-            BaseX(8) = BBicep : BaseY(8) = Uarmlgth
-            BaseX(9) = -BBicep : BaseY(9) = Uarmlgth
+            BaseX(6) = -FBicep : BaseY(6) = UArmLength
+            BaseX(7) = FBicep : BaseY(7) = UArmLength
+            BaseX(8) = BBicep : BaseY(8) = UArmLength
+            BaseX(9) = -BBicep : BaseY(9) = UArmLength
             BaseX(10) = -BicepCir / 2 : BaseY(10) = 0
             BaseX(11) = BicepCir / 2 : BaseY(11) = 0
 
             BaseX(12) = BicepCir / 2 : BaseY(12) = 0
             BaseX(13) = -BicepCir / 2 : BaseY(13) = 0
 
-            BaseX(14) = -FElbowPt.X : BaseY(14) = Shelbow
-            BaseX(15) = FElbowPt.X : BaseY(15) = Shelbow
-            BaseX(16) = -BElbowPt.X : BaseY(16) = Shelbow
-            BaseX(17) = BElbowPt.X : BaseY(17) = Shelbow
-            BaseX(18) = -BElbowPt.X : BaseY(18) = Shelbow
-            BaseX(19) = BElbowPt.X : BaseY(19) = Shelbow
-            BaseX(20) = -BElbowPt.X : BaseY(20) = Shelbow
-            BaseX(21) = BElbowPt.X : BaseY(21) = Shelbow
-            BaseX(22) = -BElbowPt.X : BaseY(22) = BDartLegY
-            BaseX(23) = BElbowPt.X : BaseY(23) = BDartLegY
-            BaseX(24) = 0 : BaseY(24) = Shelbow
-            BaseX(25) = 0 : BaseY(25) = Shelbow
+            BaseX(14) = -FElbowPt.X : BaseY(14) = ShldElbow
+            BaseX(15) = FElbowPt.X : BaseY(15) = ShldElbow
+            BaseX(16) = -BElbowPt.X : BaseY(16) = ShldElbow
+            BaseX(17) = BElbowPt.X : BaseY(17) = ShldElbow
+            BaseX(18) = -BElbowPt.X : BaseY(18) = ShldElbow
+            BaseX(19) = BElbowPt.X : BaseY(19) = ShldElbow
+            BaseX(20) = -BElbowPt.X : BaseY(20) = ShldElbow
+            BaseX(21) = BElbowPt.X : BaseY(21) = ShldElbow
+            BaseX(22) = -BElbowPt.X : BaseY(22) = ShldElbow
+            BaseX(23) = BElbowPt.X : BaseY(23) = ShldElbow
+            BaseX(24) = 0 : BaseY(24) = ShldElbow
+            BaseX(25) = 0 : BaseY(25) = ShldElbow
 
 
             BaseX(26) = -FWristPt.X : BaseY(26) = FWristPt.Y
