@@ -291,9 +291,9 @@ Module modSariPrincess
         If udtStyle.FDartShape = DartShapeType.NippleDartShape And _
           udtStyle.FDarts = FDartType.TwoDarts Or _
           giGarmentType = 4 Then
-            Locate(BNeckPt, ShoulderPt, 0.5, P1)
+            Locate(NeckPt, ShoulderPt, 0.5, P1)
             FilledEaseCircleMarking(P1)
-            Locate(ShoulderPt, BNeckPt, 0.5, P1)
+            Locate(ShoulderPt, NeckPt, 0.5, P1)
             FilledEaseCircleMarking(P1)
         End If
 
@@ -582,7 +582,7 @@ Module modSariPrincess
         If udtStyle.FDartShape = DartShapeType.NippleDartShape And _
           udtStyle.FDarts = FDartType.TwoDarts Or _
           giGarmentType = 4 Then
-            Locate(BNeckPt, gdpLeftBackDt, 0.5, P1)
+            Locate(NeckPt, gdpLeftBackDt, 0.5, P1)
             FilledEaseCircleMarking(P1)
         End If
 
@@ -610,7 +610,7 @@ Module modSariPrincess
 
             Case Is = ArmType.PrincessSeamArmhole
 
-                DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+                DrawBackArmhole(NeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
 
             Case Else
 
