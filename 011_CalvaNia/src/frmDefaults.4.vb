@@ -241,6 +241,7 @@ Partial Public Class frmDefaults
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.ItemClick
         'any toolbar buttons checked? 
+        bGarmentSelected = False
         For Each ctl As Control In scrollGarments.Controls
             ' Only CheckEdits placed directly in scrollGarments are counted. Controls nested
             ' inside other containers are not seen.
