@@ -318,19 +318,20 @@ Partial Public Class frmDefaults
                 Call webDefault.Navigate(sSettingsHTML)
             End If
 
-            ' Each Tag picks its length box: 0 mini, 1 knee, 2 midi, 3 maxi, 4 floor. Six buttons
-            ' are wired to this handler, but only Tags 0 to 4 set a length. Any other Tag stores
-            ' the option and name and keeps the previous SheathFinLength.
+            ' Each Tag picks its length box: 1 short, 2 mini, 3 knee, 4 midi, 5 maxi, 6 floor.
+            ' Any other Tag stores the option and name and keeps the previous SheathFinLength.
             Select Case udtDefault.SheathLenOption
-                Case 0
-                    udtDefault.SheathFinLength = CInt(cmbSheathMini.Text) / udtGlobal.dUnits
                 Case 1
-                    udtDefault.SheathFinLength = CInt(cmbSheathKnee.Text) / udtGlobal.dUnits
+                    udtDefault.SheathFinLength = CInt(cmbSheathShort.Text) / udtGlobal.dUnits
                 Case 2
-                    udtDefault.SheathFinLength = CInt(cmbSheathMidi.Text) / udtGlobal.dUnits
+                    udtDefault.SheathFinLength = CInt(cmbSheathMini.Text) / udtGlobal.dUnits
                 Case 3
-                    udtDefault.SheathFinLength = CInt(cmbSheathMaxi.Text) / udtGlobal.dUnits
+                    udtDefault.SheathFinLength = CInt(cmbSheathKnee.Text) / udtGlobal.dUnits
                 Case 4
+                    udtDefault.SheathFinLength = CInt(cmbSheathMidi.Text) / udtGlobal.dUnits
+                Case 5
+                    udtDefault.SheathFinLength = CInt(cmbSheathMaxi.Text) / udtGlobal.dUnits
+                Case 6
                     udtDefault.SheathFinLength = CInt(cmbSheathFloor.Text) / udtGlobal.dUnits
             End Select
         End If
