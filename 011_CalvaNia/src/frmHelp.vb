@@ -698,7 +698,7 @@ Public Class frmHelp
             chkWMP.Enabled = False
             chkBrowser.Enabled = False
             ' iTabSelected stays 0 on the Center, Contents, Videos and RTF pages. The Print
-            ' handler acts only when this is 4 or 5.
+            ' handler acts only when this is 4, 5 or 6.
             iTabSelected = 0
             If e.Page Is tabAll.TabPages(0) Then
                 sHTMLName = sHelpCenterPath & "helpcenter.htm"
@@ -803,7 +803,7 @@ Public Class frmHelp
             ' always matches sArticleName, with fresh page style and footer, whatever rtfEdit
             ' showed before.
             Select Case iTabSelected
-                Case 4, 5
+                Case 4, 5, 6
                     If File.Exists(sArticleName) Then
                         Call RTFLoadDocument(sArticleName)
                         SetRTFPageStyle()
