@@ -353,9 +353,9 @@ Partial Public Class frmHistoric
     '-- Length/Gather combo boxes
     Private Sub cmbBodiceLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBodiceLength.SelectedIndexChanged
         If Not bIsLoading Then
-            ' Bodice length is stored less udtMeas.Cb, and the subtraction comes before the unit
+            ' Bodice length is stored less udtMeas.Cb, and the subtraction comes after the unit
             ' division. For example, text 20, Cb 16 and dUnits 1 store 4.
-            udtSetting.FinLength = CInt((CInt(Me.cmbBodiceLength.Text) - udtMeas.Cb) / udtGlobal.dUnits)
+            udtSetting.FinLength = CInt(CInt(Me.cmbBodiceLength.Text) / udtGlobal.dUnits - udtMeas.Cb)
             EnableHistoricSettingsByStyle("ComboLength")
         End If
     End Sub
