@@ -1302,7 +1302,7 @@ Module modAncientStyles
             dpP0.Y = BArmDepth.Y
             gsPieceName = "Back"
             Call DrawText(dpP0, 104)
-            ' Only SleeveSeam 7 with styles 1 to 4 draws a sleeve on the back layer.
+            ' Only SleeveSeam 7 with styles 1 to 5 draws a sleeve on the back layer.
             Select Case udtStyle.SleeveSeam
                 Case 7
                     Select Case udtStyle.DolmanSleeveStyle
@@ -1314,6 +1314,8 @@ Module modAncientStyles
                             DolmanSleeve3(FShldArmPt, TopWristPt, BArmDepth, 104, colUBack)
                         Case 4
                             DolmanSleeve4(FShldArmPt, TopWristPt, BArmDepth, 104, colUBack)
+                        Case 5
+                            DolmanSleeve5(FShldArmPt, TopWristPt, BArmDepth, 104, colUBack)
                     End Select
             End Select
 
