@@ -490,7 +490,7 @@ Module modAsymmetrical
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
             CircleMarking(FUDartPoint)
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, gdpFArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, BustAdj, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             gdpCfHem.X = 0
             gdpCfHem.Y = FrontFinLength
