@@ -168,6 +168,7 @@ Module modCADCommands
             ' The view ends at full extents, not where it was before the flip.
             CADAll.ZoomAllTool()
         Catch ex As Exception
+            CADAll.Visible = True
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -193,6 +194,7 @@ Module modCADCommands
             CADAll.Visible = True
             CADAll.ZoomAllTool()
         Catch ex As Exception
+            CADAll.Visible = True
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
