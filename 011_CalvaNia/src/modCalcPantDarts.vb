@@ -605,8 +605,8 @@ Module modCalcPantDarts
 
 
         'Pant grainline
-		FGrain = ((FHip + FCrotchExt) / 2) * udtSetting.StretchReduction
-        BGrain = ((gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2) * udtSetting.StretchReduction
+		FGrain = ((FHip + FCrotchExt) / 2)
+        BGrain = ((gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2)
 		
 		Select Case giGarmentType
 			Case 1, 6
