@@ -86,7 +86,7 @@ Module modCalcRightSideSkirtDarts
 
         ' Style code 5 is a high waist and 11 a faced waist; both get markings at the waist
         ' instead of a drawn waist line.
-        If udtStyle.LWaist = 5 Then     ' High Waist
+        If udtStyle.LWaist = 5 Or udtStyle.LWaist = 11 Then     ' High Waist or Faced Waist
             Call DrawMarkings(CfWaistPt, RDart1)
         Else
             Call AddLineBP(CfWaistPt, RDart1)
@@ -260,7 +260,7 @@ Module modCalcRightSideSkirtDarts
         Locate(MidDart3, LDart2, udtSetting.LFDartLength - 0.5, DartPt3)
         LinePt(MidDart3, DartPt3, udtSetting.LFDartLength - 0.5, -gdRAngle, DartPt3)
 
-        DartPt3.Y = CfWaistPt.Y - (udtSetting.LFDartLength - 0.25)
+        DartPt3.Y = CfWaistPt.Y - (udtSetting.LFDartLength - 0.5)
 
         If udtStyle.LWaist = 11 Then    ' Faced Waist
             Call DrawMarkings(CfWaistPt, RDart1)
@@ -395,6 +395,7 @@ Module modCalcRightSideSkirtDarts
 
 
         Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        Call CalcSkirtDartUptake((FDart), (BDart), SDart)
 
         BSideWaist.X = -(gdBodyWidth + BWaist + SDart)
 
@@ -482,6 +483,7 @@ Module modCalcRightSideSkirtDarts
     Friend Sub DrawRightThreeBackSkirtDarts()
 
         Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        Call CalcSkirtDartUptake((FDart), (BDart), SDart)
 
         BSideWaist.X = -(gdBodyWidth + BWaist + SDart)
 
