@@ -38,7 +38,7 @@ Module modCloakStyles
         CalcNeckShoulderPoints(0)
         GetExtensions(FExtension, 0.0#)
         CalcNeckLength(CfNeckPt, CbNeckPt)
-        CfHem.X = 15
+        CfHem.X = CfNeckPt.X
         CfHem.Y = FrontFinLength
         dpP1.X = -0.25
         dpP1.Y = CfNeckPt.Y
