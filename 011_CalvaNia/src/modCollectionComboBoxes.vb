@@ -16,11 +16,14 @@ Module modCollectionComboBoxes
         ' on entry.
         Dim sglComboValue As Double = 0
         Try
-            ' Both godet values are overwritten on every call. A godet height or width saved
-            ' earlier is replaced by half the side seam and by 3 before the lists show them.
+            ' Both godet values are reset only when no style is being loaded. They are then set
+            ' to half the side seam and to 3 before the lists show them, and a loaded style keeps
+            ' its saved godet height and width.
             ' Example: a side seam of 40 gives a height of 20.
-            udtSetting.GodetHeight = gdSideseam / 2
-            udtSetting.GodetWidth = 3
+            If gbLoadStyle = False Then
+                udtSetting.GodetHeight = gdSideseam / 2
+                udtSetting.GodetWidth = 3
+            End If
 
             With cmbButton
                 Call .Properties.Items.Clear()
@@ -771,7 +774,7 @@ Module modCollectionComboBoxes
                         If udtSetting.FinLength > CInt((gdSideseam + 4)) Then
                             udtSetting.FinLength = CInt(Math.Round(gdSideseam))
                         End If
-                        .Text = CInt(Math.Round(udtMeas.Cb + udtSetting.FinLength)).ToString
+                        .Text = CInt(Math.Round(udtSetting.FinLength)).ToString
                     Case 1 'Metric
                         Dim LBound As Double = CInt(Math.Round(dLBoundLength * udtGlobal.dUnits))
                         Dim UBound As Double = CInt(Math.Round(dUBoundLength * udtGlobal.dUnits))
@@ -781,7 +784,7 @@ Module modCollectionComboBoxes
                         If udtSetting.FinLength > CInt(Math.Round(gdSideseam + 4)) Then
                             udtSetting.FinLength = CInt(Math.Round(gdSideseam))
                         End If
-                        .Text = CInt(Math.Round((udtMeas.Cb + udtSetting.FinLength) * udtGlobal.dUnits)).ToString
+                        .Text = CInt(Math.Round(udtSetting.FinLength * udtGlobal.dUnits)).ToString
                 End Select
             End With
 
