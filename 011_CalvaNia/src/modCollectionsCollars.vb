@@ -313,10 +313,10 @@ Module modCollectionsCollars
         dAngle = DEG2RAD(180) + Math.Abs(FAngle) + Math.Abs(BAngle) + OverlapAngle
 
         AddLineBP(ShldNeckPt, CfNeckPt)
-        DrawDiamondMarking(CfNeckPt)
 
         bReturnVal = gActiveCAD.Last(glEHandle0)
         SetNumCopiesXData(glEHandle0, 3)
+        DrawDiamondMarking(CfNeckPt)
 
         FilledRectangleMarking(ShldNeckPt)
 
@@ -420,10 +420,10 @@ Module modCollectionsCollars
 
         LocatePtArc(CbNeckPt, ShldNeckPt, CfNeck, gdFNeckLength + gdBNeckLength, CfNeck)
         AddArcBP(CbNeckPt, ShldNeckPt, CfNeck)
-        DrawDiamondMarking(CfNeck)
 
         bReturnVal = gActiveCAD.Last(glEHandle0)
         SetNumCopiesXData(glEHandle0, 3)
+        DrawDiamondMarking(CfNeck)
 
         FilledRectangleMarking(ShldNeckPt)
 
