@@ -115,7 +115,7 @@ Module modCollectionsControlArrays
         tbZoomWin = frmHistoric.tbZoomWin
         tbFullScreen = frmHistoric.tbFullScreen
         tbEase = frmHistoric.tbEase
-        tbDecimal = frmHistoric.tbEase
+        tbDecimal = frmHistoric.tbDecimal
 
         ' The three drawing canvases. Shared drawing code reaches them only through CAD1 to CAD3,
         ' so this must run before any drawing starts.
