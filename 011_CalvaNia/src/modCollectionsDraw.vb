@@ -163,7 +163,7 @@ Module modCollectionsDraw
                                     While bArmholeError = True And udtSetting.Armdrop <= 4
                                         udtSetting.Armdrop = udtSetting.Armdrop + CDbl(0.125)
                                         gdBicepArmDrop = udtSetting.Armdrop
-                                        DrawPMB05()
+                                        DrawPMB07()
                                         CalcArmhole(bArmholeError)
                                     End While
                             End Select
@@ -191,7 +191,7 @@ Module modCollectionsDraw
                                     While bArmholeError = True And udtSetting.Armdrop <= 4
                                         udtSetting.Armdrop = udtSetting.Armdrop + CDbl(0.125)
                                         gdBicepArmDrop = udtSetting.Armdrop
-                                        DrawPMB05()
+                                        DrawPMB08()
                                         CalcArmhole(bArmholeError)
                                     End While
                             End Select
