@@ -46,6 +46,7 @@ Module modCollectionsEnableFormSettings
                             udtStyle.UClosure = 0
                             udtStyleText.UClosure = "No Closure"
                             UClosureBtns(udtStyle.UClosure).Checked = True
+                            cmbButton.Enabled = False
                     End Select
 
                 ' These necklines rule out closure 2, and a stored 2 is moved to 3, the front
@@ -57,6 +58,7 @@ Module modCollectionsEnableFormSettings
                             udtStyle.UClosure = 3
                             udtStyleText.UClosure = "Front Zipper"
                             UClosureBtns(udtStyle.UClosure).Checked = True
+                            cmbButton.Enabled = False
                     End Select
             End Select
         Catch excep As Exception
