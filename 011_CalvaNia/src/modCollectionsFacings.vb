@@ -38,6 +38,8 @@ Module modCollectionsFacings
 
             ' P0.X becomes the centre edge of the facing, and the hem point, inner edge and label
             ' below are all placed from it.
+            CfHem.X = CfNeckPt.X
+            CfHem.Y = -udtSetting.FinLength
             Call FindInt(gdpFNeckPt, P4, CfNeckPt, CfHem, P0) 'Find P0
 
             ' CfHem shares P0.X, so the centre edge runs straight down to the finished length;
