@@ -204,6 +204,8 @@ Module modCollectionsHemTreatments
             giFBodySide = 0
 
             Call GetLayer(iLayerNum, colLayerColor, FrontPieceConstant.UCFrontNum)
+            Call GetCfNeckPoint(CfNeckPt)
+            CfNeckPt.X = 0
             ' The top point is 1 below CfNeckPt, the shoulders are 4 below it at X -2 and 2, and
             ' the tip is 8 below it at X 0. With CfNeckPt.Y 20, that gives top 19, shoulders 16
             ' and tip 12.
@@ -465,7 +467,7 @@ Module modCollectionsHemTreatments
 
         LegLength = LINELENGTH(CenterPt1, CenterHemPt0)
         ' The leg takes its length from CenterPt1 to CenterHemPt0 and turns by -dAngle.
-        Call LinePt(CenterPt0, CenterHemPt0, LegLength, -dAngle, P0)
+        Call LinePt(CenterPt1, CenterHemPt0, LegLength, -dAngle, P0)
         Call AddLineBP(CenterPt1, P0)
 
         ' The hem arc runs from CfHem through a point QUARTER_INCH left of it to P0.
