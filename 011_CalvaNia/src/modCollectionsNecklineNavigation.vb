@@ -14,11 +14,11 @@ Module modCollectionsNecklineNavigation
         Try
             gbSetFrontNeck = True
 
-            ' Back necklines 4, 13, 16 and 47 are ones the front neckline cases below can force.
+            ' Back necklines 4, 13, 16, 17 and 47 are ones the front neckline cases below can force.
             ' They go back to Jewel first, so a pairing left by the previous front neckline does
             ' not stick after the front changes.
             Select Case udtStyle.BNeckline
-                Case 4, 13, 16, 33, 47
+                Case 4, 13, 16, 17, 47
                     udtStyle.BNeckline = 1              'Jewel
                     udtStyleText.BNeckline = "Jewel"
                     lstBNeckStyles.SelectedItem = udtStyleText.BNeckline
@@ -734,8 +734,8 @@ Module modCollectionsNecklineNavigation
 
                             End Select
 
-                            ' Reads as "not loading and depth below 3". Any such depth becomes 2.
-                            If Not (gbLoadStyle Or (udtSetting.FNeckDepth >= 3)) Then
+                            ' Reads as "not loading and depth above 2". Any such depth becomes 2.
+                            If Not (gbLoadStyle Or (udtSetting.FNeckDepth <= 2)) Then
                                 udtSetting.FNeckDepth = 2
                             End If
 
@@ -911,7 +911,7 @@ Module modCollectionsNecklineNavigation
 
                                 Case 1
 
-                                    For iLoop = 0 To 5 Step 0.5
+                                    For iLoop = 0 To 2.5 Step 0.5
                                         cmbBNeckDepth.Properties.Items.Add(iLoop)
                                     Next iLoop
 
@@ -1017,7 +1017,7 @@ Module modCollectionsNecklineNavigation
                         Case 1
 
                             'centimeters
-                            For iLoop = 2.5 To 5 Step 1
+                            For iLoop = 2.5 To 5 Step 1.25
                                 cmbCollar.Properties.Items.Add(Math.Round(iLoop, 1))
                             Next iLoop
 
