@@ -41,6 +41,8 @@ Module modCollectionsShowAllPatterns
 
       If CADTorso.IsDrawingEmpty = False Then
         ReturnVal = CADTorso.SaveLAS(gsSystemPath & "\Contents\torso" & ".las")
+      Else
+        ReturnVal = False
       End If
 
       gbTorsoFile = ReturnVal
