@@ -176,7 +176,7 @@ SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
 
             DrawFrontArmhole(RNeckPt, RShoulderPt, _
-            FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
             AddLineBP(RFArmDepth, P1RT)
             dpP1.X = P0RT.X
