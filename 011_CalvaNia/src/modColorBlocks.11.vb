@@ -214,7 +214,7 @@ Partial Module modColorBlocks
             LocatePtArc(CfNeckPt, dpP1, RNeckPt, dBandWidth / 2 + 0.25, dpP1)
             AddArcBP(P0RT, dpP1, RNeckPt)
             DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
-            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
             AddLineBP(RFArmDepth, P1RT)
             dpP1.X = P0RT.X : dpP1.Y = P1RT.Y
             AddLineBP(P0RT, dpP1)
