@@ -164,7 +164,7 @@ Partial Module modColorBlocks
             LocatePtArc(CfNeckPt, dpP1, RNeckPt, dBandWidth / 2 + 0.25, dpP1)
             AddArcBP(P0RT, dpP1, RNeckPt)
 
-            DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+            DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
 
             DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj,
                     RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
