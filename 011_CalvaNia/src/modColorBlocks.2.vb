@@ -58,6 +58,8 @@ Partial Module modColorBlocks
             ' line. It is split there between the Upper Right Back and Right Back layers.
             LocateMid(BNeckPt, ShoulderPt, dpRightBDart)
             Locate(dpLeftBDart, ptLine, 3, gdpBShoulderDtPt)
+            dpBShoulderDtPt.X = gdpBShoulderDtPt.X
+            dpBShoulderDtPt.Y = gdpBShoulderDtPt.Y
         End If
 
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
