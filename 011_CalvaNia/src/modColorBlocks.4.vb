@@ -71,8 +71,10 @@ Partial Module modColorBlocks
             If udtStyle.HemlineSweep = 2 Or udtStyle.WaistFit = 2 Then AddLineBP(FSideWaist, FSideHem) _
                                                                                         Else AddArcBP(FSideWaist, FMidHip, FSideHip) : AddLineBP(FSideHip, FSideHem)
             dpP0.X = CfNeckPt.X - 4 : dpP0.Y = CfNeckPt.Y - 2 : dpP1.X = dpP0.X : dpP1.Y = 1
+            DrawGrainline(dpP0, dpP1)
             dpP0.X = CfNeckPt.X - 2 : dpP0.Y = CfNeckPt.Y - 3
             gsPieceName = "Left Front"
+            DrawStyleText(dpP0, 200)
             gActiveCAD.SetLayer(-1, 201) : gActiveCAD.SetColor(-1, colBlock2)
             ' The second DrawNecklineFront call below is identical to the first, so this flag
             ' alone decides which side it works on.
@@ -111,6 +113,7 @@ Partial Module modColorBlocks
             dpP0.X = RFArmDepth.X - 4
             dpP0.Y = RFArmDepth.Y
             gsPieceName = "Right Front"
+            DrawText(dpP0, 201)
             gActiveCAD.SetLayer(-1, 202) : gActiveCAD.SetColor(-1, colBlock3)
             ' Each layer gets its seam allowance only when SeamAll is positive.
             If udtSetting.SeamAll > 0 Then AddSeams(200, colBlock1, True)
@@ -118,8 +121,10 @@ Partial Module modColorBlocks
             If udtSetting.SeamAll > 0 Then AddSeams(202, colBlock3, True)
             dpP0.X = 6
             dpP0.Y = 0
+            SeparatePieces(201, dpP0)
             dpP0.X = RFSideHem.X + 18 + udtSetting.HemFlare
             dpP0.Y = 0
+            SeparatePieces(202, dpP0)
         Catch ex As Exception
             ' Errors are reported under this procedure's name and not rethrown, so anything
             ' already drawn stays on the layers.
