@@ -284,6 +284,7 @@ Partial Module modColorBlocks
 
             GetCfNeckPoint(CfNeckPt)
 
+            Depth = udtMeas.Cf / 3 * 2
             Select Case udtStyle.FDarts
 
                 Case Is <> 0
