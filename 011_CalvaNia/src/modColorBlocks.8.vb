@@ -485,6 +485,7 @@ Partial Module modColorBlocks
             dpP0.X = -3
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
+            Call DrawText(dpP0, 200)
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
