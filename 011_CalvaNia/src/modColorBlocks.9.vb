@@ -185,7 +185,7 @@ Partial Module modColorBlocks
 			LocatePtArc(CfNeckPt, dpP1, RNeckPt, dBandWidth / 2 + 0.25, dpP1)
 			AddArcBP(P0RT, dpP1, RNeckPt)
 			modDrawShoulderlines.DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
-			modArmholeCalculations.DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+			modArmholeCalculations.DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 			AddLineBP(RFArmDepth, P1RT)
 
 			dpP1.X = P0RT.X
