@@ -289,7 +289,7 @@ Partial Module modColorBlocks
             Call DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
             '-----------------------------------------------------------------
             'Draw Front Armhole (Right)
-            Call DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            Call DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
             '------------------------------------------------------------------
             dpP0.X = CfNeckPt.X
             ' The grainline runs from 1 to 5 below the center front neck, 4 units long, on the
@@ -342,7 +342,7 @@ Partial Module modColorBlocks
             '-----------------------------------------------------------------
             'Draw Front Darts (MDU/LDU/BDU/NDD)
             '-----------------------------------------------------------------
-            Call DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeTop, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
+            Call DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
             '-----------------------------------------------------
             'Draw Front Side Seam
             '-----------------------------------------------------
