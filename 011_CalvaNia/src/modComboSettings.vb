@@ -167,8 +167,8 @@ Module modComboSettings
                         Case 3
                             udtSetting.CfDrop = udtSetting.SsDrop
                             udtSetting.CbDrop = udtSetting.SsDrop
-                            cmbCfDrop.Text = udtSetting.SsDrop.ToString
-                            cmbCbDrop.Text = udtSetting.SsDrop.ToString
+                            cmbCfDrop.Text = Math.Round(udtSetting.SsDrop * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+                            cmbCbDrop.Text = Math.Round(udtSetting.SsDrop * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                     End Select
             End Select
         End If
