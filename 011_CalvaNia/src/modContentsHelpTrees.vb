@@ -59,11 +59,10 @@ Module modContentsHelpTrees
                 SetMeasurementsHelpTree()
                 SetPrintHelpTree()
             End If
-            ' These two checks run whatever the Libraries check above decided. The Measurements
-            ' and Print branches are built here when chosen on their own or when All is set, in
-            ' addition to the Libraries path.
-            If (udtContents.Meas = True) Or (udtContents.All = True) Then SetMeasurementsHelpTree()
-            If (udtContents.Print = True) Or (udtContents.All = True) Then SetPrintHelpTree()
+            ' These two checks build the Measurements and Print branches only when chosen without
+            ' Libraries or All, since the Libraries check above already builds them in that case.
+            If (udtContents.Meas = True) And Not ((udtContents.Libraries = True) Or (udtContents.All = True)) Then SetMeasurementsHelpTree()
+            If (udtContents.Print = True) And Not ((udtContents.Libraries = True) Or (udtContents.All = True)) Then SetPrintHelpTree()
         Catch ex As Exception
             ' Reflection supplies this routine's name, so GeneralError reports SetContentsHelpTree
             ' rather than the builder that threw.
