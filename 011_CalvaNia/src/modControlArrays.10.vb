@@ -28,7 +28,7 @@ Partial Module modControlArrays
         tbEase = frmSkirts.tbEase
 
         '--- for decimal or fractional sized patterns
-        tbDecimal = frmSkirts.tbEase
+        tbDecimal = frmSkirts.tbDecimal
 
         webSummary = frmSkirts.webSummary
         webDimensions = frmSkirts.webDimensions
