@@ -19,7 +19,7 @@ Partial Module modControlArrays
         tbZoomWin = frmBlouses.tbZoomWin
         tbFullScreen = frmBlouses.tbFullScreen
         tbEase = frmBlouses.tbEase
-        tbDecimal = frmBlouses.tbEase
+        tbDecimal = frmBlouses.tbDecimal
         CAD1 = frmBlouses.CAD1
         CAD2 = frmBlouses.CAD2
         CAD3 = frmBlouses.CAD3
