@@ -36,7 +36,7 @@ Partial Module modControlArrays
         tbZoomWin = frmDresses.tbZoomWin
         tbFullScreen = frmDresses.tbFullScreen
         tbEase = frmDresses.tbEase
-        tbDecimal = frmDresses.tbEase
+        tbDecimal = frmDresses.tbDecimal
 
         webSummary = frmDresses.webSummary
         webDimensions = frmDresses.webDimensions
