@@ -20,7 +20,7 @@ Partial Module modControlArrays
         tbZoomWin = frmJumpsuits.tbZoomWin
         tbFullScreen = frmJumpsuits.tbFullScreen
         tbEase = frmJumpsuits.tbEase
-        tbDecimal = frmJumpsuits.tbEase
+        tbDecimal = frmJumpsuits.tbDecimal
 
         webSummary = frmJumpsuits.webSummary
         webDimensions = frmJumpsuits.webDimensions
