@@ -19,7 +19,7 @@ Partial Module modControlArrays
         tbZoomWin = frmPants.tbZoomWin
         tbFullScreen = frmPants.tbFullScreen
         tbEase = frmPants.tbEase
-        tbDecimal = frmPants.tbEase
+        tbDecimal = frmPants.tbDecimal
         webSummary = frmPants.webSummary
         webDimensions = frmPants.webDimensions
 
