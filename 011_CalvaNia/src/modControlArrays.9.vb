@@ -22,7 +22,7 @@ Partial Module modControlArrays
         tbZoomWin = frmSheaths.tbZoomWin
         tbFullScreen = frmSheaths.tbFullScreen
         tbEase = frmSheaths.tbEase
-        tbDecimal = frmSheaths.tbEase
+        tbDecimal = frmSheaths.tbDecimal
 
         webSummary = frmSheaths.webSummary
         webDimensions = frmSheaths.webDimensions
