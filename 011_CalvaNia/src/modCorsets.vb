@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' All points and lengths live at module level, and every routine overwrites them. Back routines
 ''' read values their Front routine leaves behind: gdFSideseamLength, CfNeckPt and Cwd. In this
-''' module only Corset4Front sets Cwd. Call each Front before its Back, and never run two routines
+''' module Corset1Front, Corset2Front and Corset4Front set Cwd. Call each Front before its Back, and never run two routines
 ''' at once.
 ''' </summary>
 Module modCorsets
@@ -71,8 +71,9 @@ Module modCorsets
         ' the two triangle marks is therefore one strap width long.
         LocatePtArc(TmpPt, dpP0, CfNeckPt, udtSetting.StrapWidth, FUDartPoint)
         dpP0.x = FSideWaist.x + 0.25 : dpP0.y = FSideWaist.y
-        ' FWaistRightDt sits Cwd + CfWaistDepth along the waist curve from CfHem. Cwd is module
-        ' state, so its value comes from whichever routine last set it.
+        ' FWaistRightDt sits Cwd + CfWaistDepth along the waist curve from CfHem. Cwd takes the
+        ' same front share that Corset4Front derives from FChest and FWaist.
+        Cwd = FWaist - FChest * 0.5
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
         gActiveCAD.SetLayer(-1, 101)
         gActiveCAD.SetColor(-1, colUCFront)
@@ -229,6 +230,7 @@ Module modCorsets
         dpP0.x = CfNeckPt.x - 0.25 : dpP0.y = CfNeckPt.y
         LocatePtArc(TmpPt, dpP0, CfNeckPt, udtSetting.StrapWidth, FUDartPoint)
         dpP0.x = FSideWaist.x + 0.25 : dpP0.y = FSideWaist.y
+        Cwd = FWaist - FChest * 0.5
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
         gActiveCAD.SetLayer(-1, 101)
         gActiveCAD.SetColor(-1, colUCFront)
