@@ -453,7 +453,6 @@ Module modCulottes
             dpP0.Y = CfWaistPt.Y
             dpP1.X = CfWaistPt.X + 5 + udtSetting.FCrotchWidth
             dpP1.Y = CfWaistPt.Y - Crotch / 2 + udtSetting.FCrotchHeight
-            AddLineBP(dpP0, dpP1)
             Select Case udtStyle.LClosure
                 Case 9
                     Call DrawMarkings(dpP0, dpP1)
@@ -527,6 +526,11 @@ Module modCulottes
         dpP1.X = 0
         dpP1.Y = 0
         dAngle = INCHtoRAD(dpP0, dpP1, udtSetting.PantFlare)
+
+        CenterHem.X = CbWaistPt.X - BCrotchExt
+        CenterHem.Y = 0
+        InseamDiff = LINELENGTH(CenterHem, BCrotchPt)
+        Locate(CenterHem, BCrotchPt, InseamDiff - udtSetting.PantsFinLength, CenterHem)
 
         'Draw Waist Pleat Point on Back
         dpP0.X = CbWaistPt.X
