@@ -2496,7 +2496,7 @@ Module modDartCalculations
                     Case 2, 7
                         BSideWaist.X = -(gdBodyWidth - (BHip - 3 / 4))
                     Case Else
-                        If udtStyle.FDarts > 0 Then
+                        If udtStyle.NumBTorsoDarts > 0 Then
                             BSideWaist.x = -(gdBodyWidth - (BHip - 3 / 4))
                         Else
                             BSideWaist.x = -(gdBodyWidth - BWaist)
