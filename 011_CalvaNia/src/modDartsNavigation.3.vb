@@ -32,7 +32,7 @@ Partial Module modDartsNavigation
                     ' A value listed with an empty Case is still valid and is kept. Any other
                     ' value is reset, so this list must follow the buttons enabled just above.
                     Select Case udtStyle.FDarts
-                        Case 0, 1, 2, 9
+                        Case 0, 1, 2, 4, 5, 9
                         Case Else : Call ResetFrontDartOption()
                     End Select
 
@@ -236,7 +236,7 @@ Partial Module modDartsNavigation
                     UFDartBtns(11).Enabled = True 'Full dart
                     UFDartBtns(3).Enabled = True
                     Select Case udtStyle.FDarts
-                        Case 1, 2, 16
+                        Case 1, 2, 3, 11, 16
                         Case Else : Call ResetFrontDartOption()
                     End Select
 
@@ -281,6 +281,7 @@ Partial Module modDartsNavigation
                     End Select
                     Select Case udtStyle.FDarts
                         Case 0, 1, 2
+                        Case 3 : If giGarmentType = eGarments.gtJSuit Then Call ResetFrontDartOption()
                         Case Else : Call ResetFrontDartOption()
 
                     End Select
@@ -314,7 +315,7 @@ Partial Module modDartsNavigation
                     ' not one of the buttons left enabled here.
                     If Not gbLoadStyle Then
                         Select Case udtStyle.FDarts
-                            Case 1, 2, 3, 9, 11
+                            Case 1, 2, 3, 5, 9, 11
                             Case Else : Call ResetFrontDartOption()
                         End Select
                     End If
