@@ -79,11 +79,14 @@ Partial Module modDartsNavigation
                             If udtStyle.BNeckline <> 16 Then
                                 EnableBackDarts(True)
                             End If
-                            ' Button 8 is disabled for garment type 5 at length 0 or 3, but the
-                            ' reset below does not clear a choice of 8.
+                            ' Button 8 is disabled for garment type 5 at length 0 or 3, and a
+                            ' choice of 8 is cleared there.
                             Select Case udtStyle.ULength
                                 Case 0, 3
                                     UBDartBtns(8).Enabled = False
+                                    If udtStyle.BDarts = 8 Then
+                                        ResetBackDartOption()
+                                    End If
                             End Select
                         Case Else
                             If udtStyle.BNeckline <> 16 Then
@@ -158,10 +161,13 @@ Partial Module modDartsNavigation
                     Select Case giGarmentType
                         Case 5
                             Select Case udtStyle.ULength
-                                ' Button 5 is disabled for garment type 5 at length 3, yet the
-                                ' reset below still keeps a choice of 5.
+                                ' Button 5 is disabled for garment type 5 at length 3, and a
+                                ' choice of 5 is cleared there.
                                 Case 3
                                     UBDartBtns(5).Enabled = False
+                                    If udtStyle.BDarts = 5 Then
+                                        ResetBackDartOption()
+                                    End If
                                 Case Else
                                     UBDartBtns(5).Enabled = True
                             End Select
