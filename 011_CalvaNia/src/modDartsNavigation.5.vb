@@ -190,7 +190,7 @@ Partial Module modDartsNavigation
                     UFDartBtns(10).Enabled = False
 
                   Select Case udtStyle.FDarts
-                        Case 4, 6, 8, 9, 10, 12, 13
+                        Case 4, 6, 8, 10, 12, 13
                             ResetFrontDartOption()
 
                     End Select
@@ -306,8 +306,8 @@ Partial Module modDartsNavigation
         Try
             Select Case udtStyle.FNeckline
 
-                ' The reset here depends on the back neckline, not the back dart option. Any back
-                ' neckline other than 0 or 6 resets the choice.
+                ' The reset here depends on the back dart option. Any back dart option other than
+                ' 0 or 6 resets the choice.
                 Case 22 '   Crossover Surplice - for back neckline, available to center back and none
 
                     UBDartBtns(1).Enabled = False
@@ -323,7 +323,7 @@ Partial Module modDartsNavigation
                     UBDartBtns(6).Enabled = True
 
 
-                    Select Case udtStyle.BNeckline
+                    Select Case udtStyle.BDarts
                         Case 0, 6
                             'nop
                         Case Else
@@ -364,7 +364,7 @@ Partial Module modDartsNavigation
                     UBDartBtns(0).Enabled = bEnabled
                     UBDartBtns(5).Enabled = bEnabled
                     UBDartBtns(6).Enabled = bEnabled
-                    UBDartBtns(7).Enabled = bEnabled
+                    UBDartBtns(9).Enabled = bEnabled
                     UBDartBtns(8).Enabled = bEnabled
 
                     Select Case udtStyle.BDarts
