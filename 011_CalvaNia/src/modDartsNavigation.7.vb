@@ -196,18 +196,25 @@ Partial Module modDartsNavigation
                         UFDartBtns(0).Enabled = False
                 End Select
                 UFDartBtns(16).Enabled = False
-                ' Options 16, 2 and 10 are never offered at these lengths. A current choice of 0,
-                ' 2, 10 or 16 goes to ResetFrontDartOption.
+                ' Options 16, 2 and 10 are never offered at these lengths. A current choice of
+                ' 2, 10 or 16, or of 0 while 0 is disabled, goes to ResetFrontDartOption.
                 UFDartBtns(2).Enabled = False
                 UFDartBtns(10).Enabled = False
                 Select Case udtStyle.FDarts
-                    Case 0, 2, 10, 16
+                    Case 0
+                        If Not UFDartBtns(0).Enabled Then
+                            ResetFrontDartOption()
+                        End If
+                    Case 2, 10, 16
                         ResetFrontDartOption()
                 End Select
             Case 4 'long
                 Select Case udtStyleText.UStyle
                     Case "Asian", "Off Shoulder", "Criss Cross", "Strapless", "One Shoulder", "Jumper", "Tie Top" 'changed Tie Back to Tie Top
                         UFDartBtns(16).Enabled = False
+                        If udtStyle.FDarts = 16 Then
+                            ResetFrontDartOption()
+                        End If
                     Case Else
                         UFDartBtns(16).Enabled = True
                 End Select
