@@ -177,12 +177,12 @@ Module modDecoDolmanStyles
         ' -FChest directly.
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth - 2 - udtSetting.Armdrop
+        DrawNecklineBack(BackFinLength, 104, colUBack)
+        GetLayer(iLayerNum, colLayerColor, 2)
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        DrawNecklineBack(BackFinLength, 104, colUBack)
-        GetLayer(iLayerNum, colLayerColor, 2)
 
         ' ** Get end of sleeve lengths
         Locate(NeckPt, ShoulderPt, udtSetting.SleeveLength + 6 + gdFShLth, TopWristPt)
