@@ -147,7 +147,6 @@ Module modDecoDressSkirts
             Call AddLineBP(SsYokePt, FCenterHem)
             FMidHip.X = FSideHip.X
             FMidHip.Y = FSideHip.Y + 0.25
-            Call AddArcBP(FSideWaist, FMidHip, FSideHip)
             Call FilledRectangleMarking(FSideHip)
             Call AddLineBP(FSideHip, FSideHem)
             Call AddLineBP(FCenterHem, FSideHem)
@@ -326,7 +325,7 @@ Module modDecoDressSkirts
             dpP0.X = -4
             dpP0.Y = LeftBot.Y - 2
             gsPieceName = "Yoke Front"
-            Call DrawText(dpP0, 102)
+            Call DrawText(dpP0, 101)
 
             dpP0.X = -4
             dpP0.Y = P0R.Y - 2
@@ -1052,13 +1051,13 @@ Module modDecoDressSkirts
         D1.X = C1.X + BHip / 4
         D1.Y = BSideHem.Y
         E1.X = D1.X
-        E1.Y = FSideHip.Y
+        E1.Y = BSideHip.Y
 
         'Center Back
         Call GetLayer(iLayerNum, colLayerColor, udtPView.BWaist)
         dpP0.X = CbWaistPt.X
         dpP0.Y = CbWaistPt.Y - dShift
-        Call DrawCF(CbWaistPt, dpP0)
+        Call DrawCB(CbWaistPt, dpP0)
         Call AddLineBP(gdpBSideWaist, BSideWaist)
         dpP0.X = CbWaistPt.X
         dpP0.Y = BSideWaist.Y
@@ -1677,7 +1676,7 @@ Module modDecoDressSkirts
         If udtSetting.SeamAll > 0 Then Call AddSeams(102, colUSFront, True)
 
         dpP0.X = CfWaistPt.X - 2
-        dpP0.Y = CbYokePt.Y - 4
+        dpP0.Y = CfYokePt.Y - 4
         gsPieceName = "Skirt Train Front"
         Call DrawText(dpP0, 102)
         dpP0.X = 0
