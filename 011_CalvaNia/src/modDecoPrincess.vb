@@ -328,11 +328,11 @@ Module modDecoPrincess
             'ease in back shoulder
             If udtStyle.FDartShape = 2 And udtStyle.FDarts = 4 Or giGarmentType = 4 Then 'Every Other Seam
                 ' And binds tighter than Or, so the ease marks appear for FDartShape 2 with FDarts
-                ' 4, or for any garment type 4. The marks sit 0.5 in from each end of the BNeckPt
+                ' 4, or for any garment type 4. The marks sit 0.5 in from each end of the NeckPt
                 ' to ShoulderPt line.
-                modCalculations.Locate(BNeckPt, ShoulderPt, 0.5, P1)
+                modCalculations.Locate(NeckPt, ShoulderPt, 0.5, P1)
                 modMarkings.FilledEaseCircleMarking(P1)
-                modCalculations.Locate(ShoulderPt, BNeckPt, 0.5, P1)
+                modCalculations.Locate(ShoulderPt, NeckPt, 0.5, P1)
                 modMarkings.FilledEaseCircleMarking(P1)
             End If
 
