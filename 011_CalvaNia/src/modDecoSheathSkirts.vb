@@ -183,6 +183,7 @@ Module modDecoSheathSkirts
             FSideHip.X = FSideWaist.X
             FSideHip.Y = -udtSetting.HipDepth
             gdBeltLength = LINELENGTH(FLDartPoint, FSideHip)
+            LegLength = gdBeltLength
 
             ' dGather is SkirtGathers divided by 1.5, so a SkirtGathers of 3 puts P0 two
             ' LegLengths out from the dart point (3 / 1.5 = 2). LegLength here is the module
@@ -258,6 +259,7 @@ Module modDecoSheathSkirts
             FSideHip.X = FSideWaist.X
             FSideHip.Y = -udtSetting.HipDepth
             gdBeltLength = LINELENGTH(FLDartPoint, FSideHip)
+            LegLength = gdBeltLength
 
             ' P0 moves outward from the dart by LegLength x dGather, using the LegLength field's
             ' current value.
@@ -373,8 +375,8 @@ Module modDecoSheathSkirts
             FYokeMid.X = FSideHip.X
             FYokeMid.Y = FYokeSide.Y
 
-            ' gdFYokeLength is set here and read by both yoke helpers for their scallop spacing.
-            ' This method must run before SheathDecoDoubleYokeFront and SheathDecoDoubleYokeBack.
+            ' gdFYokeLength is set here and read by the front yoke helper for its scallop spacing.
+            ' This method must run before SheathDecoDoubleYokeFront.
             gdFYokeLength = LINELENGTH(FYokeSide, FYokeMid)
 
             DrawCF(FYokeSide, CfHem)
@@ -559,7 +561,7 @@ Module modDecoSheathSkirts
         BYokeMid.X = BSideHip.X
         BYokeMid.Y = BYokeSide.Y
 
-        gdBYokeLength = LINELENGTH(BYokeSide, BSideHip)
+        gdBYokeLength = LINELENGTH(BYokeSide, BYokeMid)
 
         dDivisor = gdBYokeLength * 0.33
 
@@ -568,6 +570,8 @@ Module modDecoSheathSkirts
                 dOType = 2
             Case Is = 2
                 dOType = 1
+            Case Else
+                dOType = 2
         End Select
 
         Locate(BYokeSide, BYokeMid, dDivisor, P0)
@@ -919,8 +923,8 @@ Module modDecoSheathSkirts
 
         RectangleMarking(BSideHip)
 
-        ' The back also spaces its points from gdFYokeLength, which is the front yoke length.
-        dDivisor = gdFYokeLength * 0.33
+        ' The back spaces its points from gdBYokeLength, which is the back yoke length.
+        dDivisor = gdBYokeLength * 0.33
         Select Case udtStyle.PanelStyle
             Case Is = 2
                 dOType = 1
