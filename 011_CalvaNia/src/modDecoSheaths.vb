@@ -1208,11 +1208,11 @@ Friend Module modDecoSheaths
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
-        ' The armhole curve is calculated from BArmDepth at Depth, and CalcBackArmDepth then moves
-        ' the underarm before the armhole is drawn. Swapping these calls changes which underarm
-        ' the curve is built from.
-        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
+        ' CalcBackArmDepth moves the underarm first, and the armhole curve is then calculated
+        ' from the moved underarm. Swapping these calls changes which underarm the curve is built
+        ' from.
         CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
+        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
         gdpBShldPt.X = ShoulderPt.X
         gdpBShldPt.Y = ShoulderPt.Y
@@ -2219,7 +2219,10 @@ Friend Module modDecoSheaths
             GetWaist(FWaist, BWaist)
             GetHip(FHip, BHip)
             GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
+            CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             Depth = CDbl(udtMeas.Cf / 3) * 2
+            SideDartAngle = 0.0
+            FArmDepth.Y += (BustAdj * 2)
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, iLayerNum, colLayerColor)
 
             GetLayer(iLayerNum, colLayerColor, 1)
