@@ -449,7 +449,7 @@ Partial Module modDecoSkirts
 		LegLength = LINELENGTH(CenterPt1, CenterHemPt0)
 		' The angle is negated here because this leg sits on the opposite side from the other
 		' flared legs.
-		LinePt(CenterPt0, CenterHemPt0, LegLength, -dAngle, P0)
+		LinePt(CenterPt1, CenterHemPt0, LegLength, -dAngle, P0)
 
 		AddLineBP(CenterPt1, P0)
 		dpP0.X = CfHem.X - 0.25
