@@ -188,8 +188,7 @@ Partial Module modDecoSkirts
             ' belong to one piece.
             DrawStyleText(dpP0, 108)
 
-            ' The yoke routines, front and back, take their pleat spacing from the gdFYokeLength
-            ' set above.
+            ' The front yoke routine takes its pleat spacing from the gdFYokeLength set above.
             DecoDoubleYokeFront(dYokeDepth)
 
         Catch ex As System.Exception
@@ -221,7 +220,7 @@ Partial Module modDecoSkirts
 
         ' Draw back side seam and hemline....
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
-        gdBYokeLength = LINELENGTH(dpOrigin, BSideHip)
+        gdBYokeLength = LINELENGTH(dpOrigin, SsYokePt)
 
         dPointWidth = gdBYokeLength * 0.33
         ' Only styles 1 and 2 set the height here; any other style keeps whatever value the module
@@ -651,8 +650,8 @@ Partial Module modDecoSkirts
         RectangleMarking(BSideHip)
 
         '*************Marking sides of pleats arms on the back yoke ********************
-        ' Measure length of front yoke
-        dPointWidth = gdFYokeLength * 0.33
+        ' Measure length of back yoke
+        dPointWidth = gdBYokeLength * 0.33
         ' Measure height of points on pleat
 
         Select Case udtStyle.PanelStyle
@@ -663,7 +662,7 @@ Partial Module modDecoSkirts
         End Select
         ' Calculate pleat points
         Locate(dpFwrPt, dpFUpwrPt, dPointWidth, P0)
-        ' Spacing uses the front yoke length, gdFYokeLength, as set by DecoDoubleYokeSkirtFront.
+        ' Spacing uses the back yoke length, gdBYokeLength, as set by DecoDoubleYokeSkirtBack.
         Locate(dpFwrPt, dpFUpwrPt, dPointWidth * 2.0#, P1)
         Locate(dpFwrPt, dpFUpwrPt, dPointWidth / 2.0#, P0Center)
         Locate(dpFwrPt, dpFUpwrPt, (dPointWidth * 2.0#) - (dPointWidth / 2.0#), P1Center)
