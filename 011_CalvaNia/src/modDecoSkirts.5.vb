@@ -214,6 +214,7 @@ Friend Sub DecoFlaredHipYokeFront()
                                 FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, _
                                 FDart, BDart)
         Call CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
+        Call GetHip(FHip, BHip)
 
         ' The yoke on this style drops only half the yoke depth.
         dYDepth = udtSetting.LYokeDepth / 2
