@@ -505,7 +505,7 @@ Partial Module modDecoSkirts
 
             dpP0.X = P6.X + 1
             dpP0.Y = P6.Y + 1
-            gsPieceName = "Section 6"
+            gsPieceName = "Section 5"
             DrawText(dpP0, 112)
 
             dpP0.X = 0
