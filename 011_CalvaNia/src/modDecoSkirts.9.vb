@@ -132,6 +132,7 @@ Partial Module modDecoSkirts
                 If udtStyle.LWaist = 11 Then
                     CfWaistPt.Y = CfWaistPt.Y - udtSetting.WaistbandWidth
                     FSideWaist.Y = CfWaistPt.Y
+                    dpP1.Y = CfWaistPt.Y
                     DrawMarkings(CfWaistPt, FSideWaist)
                 Else
                     'We never want a elipse, so use arc
@@ -291,7 +292,7 @@ Partial Module modDecoSkirts
 
             '*** Get length of side seam from waist to hip.
             LegLength = LINELENGTH(BSideWaist, BSideHip)
-            Locate(BSidePivot, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
+            Locate(BSideHip, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
 
             '*** Draw the flared line below the hip at an angle.
             AddLineBP(BSideHip, BSideHem)
@@ -309,7 +310,7 @@ Partial Module modDecoSkirts
 
             '*** Draw flare angle.
             dpP1.X = BSidePivot.X
-            dpP1.Y = SideBackHem.Y
+            dpP1.Y = BSideHem.Y
 
             '*** Length of skirt at pivot.
             dAngle = INCHtoRAD(BSidePivot, dpP1, udtSetting.HemFlare)
