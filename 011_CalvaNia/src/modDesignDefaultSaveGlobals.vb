@@ -129,12 +129,12 @@ Module modDesignDefaultSaveGlobals
             udtDefault.FinLength = frmDefaults.cmbSkirtKnee.Text / udtGlobal.dUnits
 
             'Sheath Lengths
-            udtDefault.SheathShortLen = frmDefaults.cmbSheathShort.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathMiniLen = frmDefaults.cmbSheathMini.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathKneeLen = frmDefaults.cmbSheathKnee.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathMidiLen = frmDefaults.cmbSheathMidi.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathMaxiLen = frmDefaults.cmbSheathMaxi.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathFloorLen = frmDefaults.cmbSheathFloor.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
+            udtDefault.SheathShortLen = frmDefaults.cmbSheathShort.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathMiniLen = frmDefaults.cmbSheathMini.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathKneeLen = frmDefaults.cmbSheathKnee.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathMidiLen = frmDefaults.cmbSheathMidi.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathMaxiLen = frmDefaults.cmbSheathMaxi.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathFloorLen = frmDefaults.cmbSheathFloor.Text / udtGlobal.dUnits - udtMeas.Cb
 
             'Sheath to hip line
             Select Case giGarmentType
