@@ -182,6 +182,10 @@ Module modDesignDefaultSettings
         ' are taken from it.
         Call LoadSleeveFactoryDefaultSettings()
         Call LoadFactorySettings()
+        ' LoadFactorySettings sets GodetHeight to 5; the godet design keeps half the side seam.
+        If giGarmentType = 14 Then
+            udtSetting.GodetHeight = gdSideseam / 2
+        End If
 
         ' Both read udtSetting.KneeDepth and gdSideseam, and the FinLength switch below reads
         ' their results, so they must stay between the two.
