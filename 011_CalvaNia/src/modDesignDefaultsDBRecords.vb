@@ -931,6 +931,9 @@ Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(sProc, ex)
+        Finally
+            ' close connection
+            dbConnection.Close()
         End Try
     End Sub
     Friend Sub DeleteTempDesignDefaultsRecord()
@@ -956,6 +959,9 @@ Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(sProc, ex)
+        Finally
+            ' close connection
+            dbConnection.Close()
         End Try
     End Sub
 
