@@ -14,7 +14,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt=""""" & """ /></div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
