@@ -36,7 +36,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<div class=""textLabel"">Style:</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "<td>" & vbCrLf
-        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
