@@ -150,7 +150,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div class=""textLabel"">" + "Skort Panel:</div>" + vbNewLine
             sBodyText = sBodyText + "</td>" + vbNewLine
             sBodyText = sBodyText + "<td>" + vbNewLine
-            sBodyText = sBodyText + "<div class=""textData"">" + "Yes</div>" + vbNewLine + "</div>" + vbNewLine
+            sBodyText = sBodyText + "<div class=""textData"">" + "Yes</div>" + vbNewLine
             sBodyText = sBodyText + "</td>" + vbNewLine
             sBodyText = sBodyText + "</tr>" + vbNewLine
             sBodyText = sBodyText + "<tr>" + vbNewLine
@@ -158,7 +158,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<div class=""textLabel"">" + "Skort Shape:</div>" + vbNewLine
             sBodyText = sBodyText + "</td>" + vbNewLine
             sBodyText = sBodyText + "<td>" + vbNewLine
-            sBodyText = sBodyText + "<div class=""textData"">" + udtStyleText.SkirtWrapShape + "</div>" + vbNewLine + "</div>" + vbNewLine
+            sBodyText = sBodyText + "<div class=""textData"">" + udtStyleText.SkirtWrapShape + "</div>" + vbNewLine
             sBodyText = sBodyText + "</td>" + vbNewLine
             sBodyText = sBodyText + "</tr>" + vbNewLine
         End If
