@@ -26,7 +26,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<tr>" & vbCrLf
         ' Chr(34) is the double-quote character, used here to quote the attribute values.
         sBodyText = sBodyText + "<td colspan=" + Chr(34) + "2" + Chr(34) + ">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) + Chr(34) + Chr(34) + " /></div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) + Chr(34) + " /></div>" & vbCrLf
         sBodyText = sBodyText + "</td>" & vbCrLf
         sBodyText = sBodyText + "</tr>" & vbCrLf
         sBodyText = sBodyText + "<tr>" & vbCrLf
@@ -48,7 +48,6 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText + "</td>" & vbCrLf
         sBodyText = sBodyText + "<td>" & vbCrLf
         sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + modStructures.udtStyleText.UStyle + "</div>" & vbCrLf
-        sBodyText = sBodyText + "</div>" & vbCrLf
         sBodyText = sBodyText + "</td>" & vbCrLf
         sBodyText = sBodyText + "</tr>" & vbCrLf
         sBodyText = sBodyText + "<tr>" & vbCrLf
@@ -100,7 +99,6 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "</td>" & vbCrLf
             sBodyText = sBodyText + "<td>" & vbCrLf
             sBodyText = sBodyText + "<div class=" + Chr(34) + "textData" + Chr(34) + ">" + modStructures.udtStyleText.KimonoStyle + "</div>" & vbCrLf
-            sBodyText = sBodyText + "</div>" & vbCrLf
             sBodyText = sBodyText + "</td>" & vbCrLf
             sBodyText = sBodyText + "</tr>" & vbCrLf
         End If
