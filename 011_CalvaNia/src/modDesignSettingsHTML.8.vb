@@ -34,8 +34,8 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<tr>" + vbCrLf
         sBodyText &= "<td colspan=" & chr(34) & "2" & chr(34) & ">" + vbCrLf
         sBodyText &= "<div><img src=" + chr(34) & sBorderImage & chr(34) & _
-                     "class=" & chr(34) & "center" & chr(34) & "alt=" & Chr(34) & Chr(34) & _
-                     chr(34) & " />" + "</div>" + vbCrLf
+                     " class=" & chr(34) & "center" & chr(34) & " alt=" & Chr(34) & Chr(34) & _
+                     " />" + "</div>" + vbCrLf
         sBodyText &= "</td>" + vbCrLf
         sBodyText &= "</tr>" + vbCrLf
 
@@ -118,7 +118,7 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "<td>" + vbCrLf
             sBodyText &= "<div class=" & chr(34) & "textData" & chr(34) & ">" & _
-                         udtStyleText.SkirtWrapShape & "</div>" + vbCrLf & "</div>" + vbCrLf
+                         udtStyleText.SkirtWrapShape & "</div>" + vbCrLf
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "</tr>" + vbCrLf
         End If
@@ -220,7 +220,7 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "<td>" + vbCrLf
             sBodyText &= "<div class=" & chr(34) & "textData" & chr(34) & ">" & _
-                        udtStyleText.SkirtFlounce & "</div>" + vbCrLf & "</div>" + vbCrLf
+                        udtStyleText.SkirtFlounce & "</div>" + vbCrLf
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "</tr>" + vbCrLf
         End If
@@ -325,8 +325,8 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<tr>" + vbCrLf
         sBodyText &= "<td colspan=" & chr(34) & "2" & chr(34) & ">" + vbCrLf
         sBodyText &= "<div><img src=" + chr(34) & sBorderImage & chr(34) & _
-                     "class=" & chr(34) & "center" & chr(34) & "alt=" & Chr(34) & Chr(34) & _
-                     chr(34) & " />" + "</div>" + vbCrLf
+                     " class=" & chr(34) & "center" & chr(34) & " alt=" & Chr(34) & Chr(34) & _
+                     " />" + "</div>" + vbCrLf
         sBodyText &= "</td>" + vbCrLf
         sBodyText &= "</tr>" + vbCrLf
 
@@ -555,8 +555,8 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "<tr>" + vbCrLf
             sBodyText &= "<td colspan=" & chr(34) & "2" & chr(34) & ">" + vbCrLf
             sBodyText &= "<div><img src=" + chr(34) & sBorderImage & chr(34) & _
-                         "class=" & chr(34) & "center" & chr(34) & "alt=" & Chr(34) & Chr(34) & _
-                         chr(34) & " />" + "</div>" + vbCrLf
+                         " class=" & chr(34) & "center" & chr(34) & " alt=" & Chr(34) & Chr(34) & _
+                         " />" + "</div>" + vbCrLf
             sBodyText &= "</td>" + vbCrLf
             sBodyText &= "</tr>" + vbCrLf
 
