@@ -12,7 +12,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<td colspan=""2"">" & vbNewLine
         ' Full-width divider row that opens the section, spanning both columns like the heading
         ' row below.
-        sBodyText += "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText += "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText += "</td>" & vbNewLine
         sBodyText += "</tr>" & vbNewLine
 
