@@ -202,7 +202,7 @@ Partial Module modDesignSettingsHTML
             Select Case giGarmentType
                 Case Is = 14
                     Select Case udtStyle.CollectionName
-                        Case "PMB01-C", "PMB02-C", "PMB0-03"
+                        Case "PMB01-C", "PMB02-C", "PMB03-C"
                             PrintSummaryMeasurementsHTML()
                     End Select
                 Case Else
@@ -232,7 +232,7 @@ Partial Module modDesignSettingsHTML
                             modGarmentMeasurementsHTML.PrintSkirtGarmentMeasurementsHTML(sBodyText)
                         Case Is = 14
                             Select Case udtStyle.CollectionName
-                                Case "PMB01-C", "PMB02-C", "PMB0-3"
+                                Case "PMB01-C", "PMB02-C", "PMB03-C"
                                     modGarmentMeasurementsHTML.PrintGarmentMeasurementsHTML(sBodyText)
                             End Select
                         Case Else
