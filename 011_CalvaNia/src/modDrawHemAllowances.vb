@@ -1038,7 +1038,8 @@ DrawCFSeam:
                         dpP1.X = -3
                         dpP1.Y = FinLength - HemAllowance - udtSetting.CfExtension
 
-                        DrawHemlineSeamCurve(dpP0, dpP1, FBArmDepthInt)
+                        DrawHemlineSeamCurve(dpP0, dpP1, FBSideHemInt)
+                        DrawHemline(FBSideHemInt, FBArmDepthInt)
 
                     ' The opposed side places the reference at +3 and flips every gdRAngle sign
                     ' relative to the dart side.
