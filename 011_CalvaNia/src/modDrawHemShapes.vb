@@ -1759,7 +1759,7 @@ Module modDrawHemShapes
                 ' Box pleat marking and cutting lines.
                 Call DrawMarkings(BSideHip, BSideHem)
 
-                Call DrawMarkings(BSideHip, BSideHem)
+                Call FilledRectangleMarking(BSideHip)
 
                 dpP0.X = BSideHip.X - udtSetting.PleatWidth
                 dpP0.Y = BSideHip.Y
@@ -1954,9 +1954,9 @@ Module modDrawHemShapes
         dpP1.Y = BackFinLength - udtSetting.CbExtension
         Call AddLineBP(dpP0, dpP1)
         dpP0.X = -(gdBodyWidth - BHip / 3)
-        dpP0.Y = BackFinLength - udtSetting.CfExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
         dpP1.X = -(gdBodyWidth - BHip / 3 - 0.25)
-        dpP1.Y = BackFinLength - udtSetting.CfExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
         dpP2.X = -(gdBodyWidth - BHip * 0.67)
         dpP2.Y = BackFinLength + 1.5
         Call AddArcBP(dpP0, dpP1, dpP2)
@@ -2325,9 +2325,9 @@ Module modDrawHemShapes
         dpP1.Y = BackFinLength - udtSetting.CbExtension
         Call AddLineBP(dpP0, dpP1)
         dpP0.X = -(gdBodyWidth + BHip / 3)
-        dpP0.Y = BackFinLength - udtSetting.CfExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
         dpP1.X = -(gdBodyWidth + BHip / 3 + 0.25)
-        dpP1.Y = BackFinLength - udtSetting.CfExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
         dpP2.X = -(gdBodyWidth + BHip * 0.67)
         dpP2.Y = BackFinLength + 1.5
         Call AddArcBP(dpP0, dpP1, dpP2)
