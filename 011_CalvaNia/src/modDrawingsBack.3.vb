@@ -482,9 +482,6 @@ Partial Module modDrawingsBack
 
                     Select Case iLength
                         Case 1
-                            SymbolName = "UnfittedFlaredLowerSide"
-                            PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-
                             SymbolName = "FlaredShortHem"
                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                         Case 2
@@ -544,7 +541,7 @@ Partial Module modDrawingsBack
         End If
 
         ' Poncho never gets sleeve drawings, even when SleeveStyle is set.
-        If udtStyle.SleeveStyle > 0 And (udtStyleText.UStyle <> "Poncho") Then
+        If udtStyle.SleeveStyle > 0 And (udtStyleText.UStyle <> "Poncho") And (udtStyleText.UStyle <> "Hooded Wrap") Then
             GetSleeveBackDrawing()
         End If
 
