@@ -683,11 +683,11 @@ Module modDressBodices
 
         dpP0.X = -gdBodyWidth
 
-        dpP0.Y = FrontFinLength - udtSetting.CbExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
 
         dpP1.X = -gdBodyWidth + 0.25
 
-        dpP1.Y = FrontFinLength - udtSetting.CbExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
 
         AddArcBP(dpP0, dpP1, BSideWaist)
 
@@ -917,7 +917,7 @@ Module modDressBodices
 
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
 
-        DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+        DrawBackArmhole(NeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
 
         If udtStyle.WaistFit = 2 Then
             BSideWaist.X = BArmDepth.X
@@ -1189,11 +1189,11 @@ Module modDressBodices
             AddLineBP(FArmDepth, FSideWaist)
 
             ' Garment type 2 puts marks 1 and half the side seam plus 1.25 from the waist toward
-            ' the arm. gdFSideseamLength still holds its earlier value here, since it is only set
-            ' on the next line.
+            ' the arm. The side seam is measured here, since gdFSideseamLength is only set after
+            ' the marks.
             If giGarmentType = 2 Then
                 Locate(FSideWaist, FArmDepth, 1, P0)
-                Locate(FSideWaist, FArmDepth, gdFSideseamLength / 2 + 1.25, P1)
+                Locate(FSideWaist, FArmDepth, LINELENGTH(FArmDepth, FSideWaist) / 2 + 1.25, P1)
                 CircleMarking(P0)
                 CircleMarking(P1)
             End If
@@ -1666,8 +1666,6 @@ Module modDressBodices
             DrawText(dpP0, 131)
 
             If udtSetting.SeamAll > 0# Then
-                AddSeams(100, colUFront, True)
-
                 AddSeams(131, colYFront, True)
 
             End If
