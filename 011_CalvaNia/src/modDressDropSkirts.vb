@@ -479,7 +479,7 @@ Module modDressDropSkirts
 
                         ' In the front routine, a kick pleat is drawn only for this closure group.
                         If udtStyle.FKickPleat = True Then
-                            DrawFrontKickPleat(CbHem.Y)
+                            DrawFrontKickPleat(CfHem.Y)
                         End If
                     Case 13
                         'Side zipper
@@ -1333,6 +1333,7 @@ Module modDressDropSkirts
 
         Call GetLayer(iLayerNum, colLayerColor, 1)
         Call GetHip(FHip, BHip)
+        Call GetDropFrontWaistHip(FSideWaist, FSideHip)
         Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
         Call DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
         ' The gathered width is SkirtGathers times the front hip. For example, gathers 2 and FHip
@@ -1377,7 +1378,6 @@ Module modDressDropSkirts
         BSideWaist.X = -(gdBodyWidth - (udtSetting.SkirtGathers * BHip))
         BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * BHip))
         BSideHem.Y = CbHem.Y
-        Call DropSkirtBackSeams(CbWaistPt, CbHem, iLayerNum, colLayerColor)
 
         AddLineBP(BSideWaist, CbWaistPt)
         FilledRectangleMarking(BSideWaist)
@@ -1818,6 +1818,7 @@ Module modDressDropSkirts
                 Select Case udtStyle.ULength
                     Case 3
                         FrontFinLength = -udtSetting.FinLength
+                        CfWaistPt.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         FSideWaist.X = -(udtSetting.SkirtGathers * FHip)
                         FSideWaist.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         Select Case udtStyle.NumTiers
@@ -2524,7 +2525,7 @@ Module modDressDropSkirts
 
         Call SkirtBackHemShapes(CbHem, BSideHem)
 
-        gdFHemline = LINELENGTH(CbHem, BSideHem) + gdFHemlineExt
+        gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
         PPivot.X = -(gdBodyWidth - BHip)
         PPivot.Y = BSideHip.Y
         FilledRectangleMarking(PPivot)
@@ -2655,9 +2656,9 @@ Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength -= (udtSetting.BTorsoDartPosition / 2)
+            LegLength -= udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
         BCenterHem.X = WaistLeftDart.X
         BCenterHem.Y = BSideHem.Y
@@ -2799,9 +2800,9 @@ Module modDressDropSkirts
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
             Else
-                FSidePivot.X = FSideWaist.X
+                FSidePivot.X = WaistLeftDart.X
                 FSidePivot.Y = CenterPivot.Y
-                AddLineBP(FSideWaist, FSidePivot)
+                AddLineBP(WaistLeftDart, FSidePivot)
                 LegLength = LINELENGTH(FSidePivot, FPanelHem)
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
@@ -2897,6 +2898,7 @@ Module modDressDropSkirts
 
         Dim PPivot As Point2d = Nothing
 
+        Call GetLayer(iLayerNum, colLayerColor, 2)
         Call GetHip(FHip, BHip)
         Call GetDropBackWaistHip(BSideWaist, BSideHip)
         Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
@@ -2910,7 +2912,7 @@ Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength -= udtSetting.BTorsoDartPosition / 2
+            LegLength -= udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
             WaistRightDart.Y = CfWaistPt.Y
         End If
@@ -2945,7 +2947,7 @@ Module modDressDropSkirts
 
         Call GetLayer(iLayerNum, colLayerColor, 8)
         SideBackHem.X = WaistLeftDart.X
-        SideBackHem.Y = CfHem.Y
+        SideBackHem.Y = CbHem.Y
         AddLineBP(WaistRightDart, WaistLeftDart)
         If udtSetting.FlareDepth = 0 Then
             BSidePivot.X = WaistLeftDart.X
@@ -2986,7 +2988,7 @@ Module modDressDropSkirts
 
         Call GetLayer(iLayerNum, colLayerColor, 6)
         PPivot.X = WaistRightDart.X
-        PPivot.Y = CfHem.Y
+        PPivot.Y = CbHem.Y
         AddLineBP(WaistRightDart, BSideWaist)
         If udtSetting.FlareDepth = 0 Then
             BSidePivot.X = WaistRightDart.X
@@ -3021,7 +3023,7 @@ Module modDressDropSkirts
         dpP1.X = BSideHem.X - 3
         dpP1.Y = BSideHem.Y - 0.25
         DrawHemlineCurve(BSideHem, dpP1, PPivot)
-        gdBHemline = LENGTHOFARC(BSideHem, dpP1, PPivot) + gdHemLength + gdBHemlineExt
+        gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, PPivot)
 
         If udtSetting.SeamAll > 0 Then
             Call DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, PPivot, 0)
