@@ -185,9 +185,9 @@ Module modDressRaglan
         ' example, width 20 and chest 9 give -11.
         BArmDepth.X = - (gdBodyWidth - BChest)
         BArmDepth.Y = Depth
-        Locate(BArmDepth, BSideWaist, udtSetting.Armdrop, BArmDepth)
         BSideWaist.X = - (gdBodyWidth - (BHip - 0.75))
         BSideWaist.Y = 0
+        Locate(BArmDepth, BSideWaist, udtSetting.Armdrop, BArmDepth)
         ' This sets the back side seam to the front side seam length so the two seams match. X is
         ' reset on the next line.
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
@@ -393,10 +393,10 @@ Module modDressRaglan
         ' next line.
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BArmDepth.X = - (gdBodyWidth - BChest)
-        gdpBArmDepth.X = BArmDepth.X
-        gdpBArmDepth.Y = BArmDepth.Y
         '***Create vertical side length so that end of full length arm can be determined
         If udtStyle.WaistFit = 2 Then BArmDepth.X = BSideWaist.X
+        gdpBArmDepth.X = BArmDepth.X
+        gdpBArmDepth.Y = BArmDepth.Y
         gdBArmLength = LENGTHOFARC(gdpBShldPt, UarmMid, BArmDepth)
         LocatePtArc(BArmDepth, UarmMid, gdpBShldPt, gdBArmLength / 2 - 1, gdpBMidArm)
         LocatePtArc(BArmDepth, UarmMid, gdpBShldPt, gdBArmLength / 2 - 1.25, gdpBLowerArm)
