@@ -529,7 +529,7 @@ Module modDressSheathsPrincess
         End If
         Select Case udtStyle.ArmholeType
             Case 3
-                DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+                DrawBackArmhole(NeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
             Case Else
                 DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
                 ' In this branch the lower back armhole starts from ArmscyeTop.
@@ -725,7 +725,7 @@ Module modDressSheathsPrincess
 
         Select Case udtStyle.ArmholeType
             Case 3
-                DrawBackArmhole(BNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+                DrawBackArmhole(gdpBNeckPt, ShoulderPt, BChest, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
             Case Else
                 DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
                 DrawLowerBackArmhole(ArmscyeTop, BArmDepth, LArmMid)
@@ -789,6 +789,7 @@ Module modDressSheathsPrincess
             FSideHip.X = -FHip
             FSideHip.Y = FrontFinLength
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             FArmDepth.Y = FArmDepth.Y + BustAdj * 2
 
             ' The side-seam length adds the parts above and below the side dart and leaves out the
@@ -951,7 +952,7 @@ Module modDressSheathsPrincess
             P1.X = -BHip
             P1.Y = BackFinLength
             dpP1.X = BUDartPoint.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistLeftDart, Int1)
             MidBStyleline.X = Int1.X
@@ -1114,7 +1115,7 @@ Module modDressSheathsPrincess
             P1.X = -BHip
             P1.Y = FrontFinLength
             dpP1.X = MidBStyleline.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistRightDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistRightDart, Int1)
             MidBStyleline.X = Int1.X
@@ -2387,6 +2388,8 @@ Module modDressSheathsPrincess
         AddLineBP(ShoulderPt, ArmscyeTop)
         ' The back armhole top is a straight line, so its length is a plain line length.
         gdBArmTop = LINELENGTH(ShoulderPt, ArmscyeTop)
+        LArmMid.X = ArmscyeTop.X
+        LArmMid.Y = ArmscyeTop.Y - 0.25
         DrawLowerBackArmhole(ArmscyeTop, BArmDepth, LArmMid)
 
         FilledCircleMarking(BUDartPoint)
