@@ -341,6 +341,7 @@ Module modDressSundresses
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
             GetChest(FChest, BChest)
             GetWaist(FWaist, BWaist)
+            GetHip(FHip, BHip)
 
             HemAllowance = udtSetting.SeamAll
 
@@ -474,6 +475,7 @@ Module modDressSundresses
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
             GetChest(FChest, BChest)
             GetWaist(FWaist, BWaist)
+            GetHip(FHip, BHip)
 
             GetBackDartPoint(BUDartPoint, BLDartPoint)
 
