@@ -1261,6 +1261,7 @@ Module modEmpireSkirts
 
         CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
         CbHem.Y = BSideHip.Y
+        BSideHem.Y = CbHem.Y
 
         EmpireBackSeams(CbWaistPt, CbHem, iLayerNum, colLayerColor)
 
@@ -1396,6 +1397,11 @@ Module modEmpireSkirts
         'Draws the front and back skirt for the Empire scarf hem skirt
         GetHip(FHip, BHip)
 
+        FSideHip.X = -FHip
+        FSideHip.Y = -udtSetting.HipDepth
+        FSideWaist.X = FSideHip.X + 0.75
+        FSideWaist.Y = 0
+
         CalcFrontSkirtHemline(SHemFront, FSideHip, SHemFinFront)
         EmpireFrontSeams(CfWaistPt, SHemFront, iLayerNum, colLayerColor)
 
@@ -1462,6 +1468,11 @@ Module modEmpireSkirts
         GetWaist(FWaist, BWaist)
 
         GetHip(FHip, BHip)
+
+        BSideHip.X = -(gdBodyWidth - BHip)
+        BSideHip.Y = -udtSetting.HipDepth
+        BSideWaist.X = BSideHip.X - 0.75
+        BSideWaist.Y = 0
 
         CalcBackSkirtHemline(SHemPosition, BSideHip, SHemFinBack)
         ' The back scarf hem takes its width from gdFHemline, which EmpireScarfHemFront sets just
