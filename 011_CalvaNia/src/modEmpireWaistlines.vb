@@ -755,6 +755,7 @@ Module modEmpireWaistlines
                     gdEmpireFWaistLength = LINELENGTH(CfWaistPt, FRDartPt)
                     AddLineBP(FLDartPt, FMidSideWaist)
                     gdEmpireFWaistLength += LINELENGTH(FLDartPt, FMidSideWaist)
+                    gdFWaistLength = gdEmpireFWaistLength
                     AddLineBP(FLDartPt, FRDartPt)
                 End If
             Case 2
@@ -777,6 +778,7 @@ Module modEmpireWaistlines
                     ' The curved part is measured along the arc with LENGTHOFARC, not as a chord.
                     gdEmpireFWaistLength = LINELENGTH(FMidSideWaist, FLDartPt) + _
                                            LENGTHOFARC(FRDartPt, dpP0, CfWaistPt)
+                    gdFWaistLength = gdEmpireFWaistLength
                 End If
         End Select
         gdFStWaistLen = gdFWaistLength
