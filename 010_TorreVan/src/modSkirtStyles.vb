@@ -157,6 +157,7 @@ Module modSkirtStyles
 
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 BDart = 0.0
+                SDart = 0.0
             Else
                 Call CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -177,7 +178,7 @@ Module modSkirtStyles
             BaseY(1) = 0
             BaseX(2) = 0
             BaseY(2) = Outseam
-            BaseX(3) = -Cwd + BDart
+            BaseX(3) = -(Cwd + BDart)
             BaseY(3) = Outseam
             BaseX(4) = Cwd + BDart
             BaseY(4) = Outseam
@@ -257,6 +258,7 @@ Module modSkirtStyles
 
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0.0
+                SDart = 0.0
             Else
                 Call CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If

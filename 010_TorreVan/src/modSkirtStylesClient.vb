@@ -100,6 +100,7 @@ Module modSkirtStylesClient
             'Does the garment have any darts
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0
+                SDart = 0
             Else
                 ' Dart uptake is worked out from the full circumferences, so it does not change
                 ' when the side-panel split below halves FWaist and FHip.
@@ -331,6 +332,7 @@ Module modSkirtStylesClient
             'Does the garment have any darts
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0
+                SDart = 0
             Else
                 Call CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -464,10 +466,11 @@ Module modSkirtStylesClient
             BWaist = WaistCir / 4
             Cwd = CWDart(WaistCir)
 
-            ' With no darts, only BDart is zeroed. SDart keeps its last value, and FDart is left
+            ' With no darts, BDart and SDart are zeroed, and FDart is left
             ' as it was.
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 BDart = 0
+                SDart = 0
             Else
                 Call CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
