@@ -275,4 +275,65 @@ Public Class AlterTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub OnePieceSkirtWithoutDartsMovesWaistAndHipByTheQuarterDifference()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("OS100", "Skirt Front", "7 56 9.5 47.16", 3, 13)
+        Exec("UPDATE Styles SET NumDarts = '0,' WHERE StyleNum = 'OS100'")
+        PickStyle("OS100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' A one-piece skirt whose piece has no darts: Jane's waist 30 against 28 moves the waist
+        ' point (tag 3) out 0.5, her hip 41 against 38 the hip point (tag 13) out 0.75.
+        Assert.Equal({"7.5,58 10.25,48.84"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub BackSkirtOuterDartLegsMoveApartAlike()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("SB100", "Skirt Back", "-3 56 3 56", 3, 4)
+        PickStyle("SB100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Tags 3 and 4 are the outer legs of the back darts, Cwd + BDart either side of centre
+        ' back; Jane's larger waist dart and dart uptake move both out by the same amount.
+        Dim s() As String = Sample.LinesOnLayer(43).Single().Split(" "c, ","c)
+        Dim dX3 As Double = Double.Parse(s(0), Globalization.CultureInfo.InvariantCulture)
+        Dim dX4 As Double = Double.Parse(s(2), Globalization.CultureInfo.InvariantCulture)
+        Assert.True(dX4 > 3.2)
+        Assert.Equal(-dX4, dX3, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub OnePieceSleeveBicepAndElbowMoveByTheLongerArm()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("SL100", "One Piece Sleeve", "-5 10 -5 5", 6, 14)
+        ' Jane as the base size but for an arm 1 longer from shoulder to wrist.
+        Exec("UPDATE Charts SET Waist = 28, Hip = 38, Height = 64, ShWrist = 24 WHERE ChartName = 'Jane'")
+        PickStyle("SL100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' The cap stays, so the bicep line (tag 6) moves the whole 1 and the elbow line (tag 14),
+        ' halfway along the upper arm, half of it.
+        Assert.Equal({"-5,11 -5,5.5"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    Private Shared Sub Exec(ByVal sSQL As String)
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
+            cn.Open()
+            Using cmd As New System.Data.SqlServerCe.SqlCeCommand(sSQL, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
 End Class
