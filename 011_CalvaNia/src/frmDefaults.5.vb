@@ -358,17 +358,17 @@ Partial Public Class frmDefaults
         End If
 
         ' The skirt's finished length goes into udtDefault.FinLength, not a skirt-named field.
-        ' Tags map 0 mini, 1 knee, 2 midi, 3 maxi, 4 floor.
+        ' Tags map 1 mini, 2 knee, 3 midi, 4 maxi, 5 floor.
         Select Case udtDefault.SkirtLenOption
-            Case 0
-                udtDefault.FinLength = CInt(cmbSkirtMini.Text) / udtGlobal.dUnits
             Case 1
-                udtDefault.FinLength = CInt(cmbSkirtKnee.Text) / udtGlobal.dUnits
+                udtDefault.FinLength = CInt(cmbSkirtMini.Text) / udtGlobal.dUnits
             Case 2
-                udtDefault.FinLength = CInt(cmbSkirtMidi.Text) / udtGlobal.dUnits
+                udtDefault.FinLength = CInt(cmbSkirtKnee.Text) / udtGlobal.dUnits
             Case 3
-                udtDefault.FinLength = CInt(cmbSkirtMaxi.Text) / udtGlobal.dUnits
+                udtDefault.FinLength = CInt(cmbSkirtMidi.Text) / udtGlobal.dUnits
             Case 4
+                udtDefault.FinLength = CInt(cmbSkirtMaxi.Text) / udtGlobal.dUnits
+            Case 5
                 udtDefault.FinLength = CInt(cmbSkirtFloor.Text) / udtGlobal.dUnits
         End Select
     End Sub
