@@ -222,8 +222,8 @@ Partial Public Class frmAccessories
 
 		' The Tag is used as an index into the control arrays filled by
 		' LoadAccessoriesControlArrays, so it must be a valid slot there.
-		cmbPocketHeight(iItemIndex).Text = dHeight.ToString
-		cmbPocketWidth(iItemIndex).Text = dWidth.ToString
+		cmbPocketHeight(iItemIndex).Text = Math.Round(dHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+		cmbPocketWidth(iItemIndex).Text = Math.Round(dWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
 		' The pocket and flap values are both re-read whichever box changed, so the two stay in
 		' step.
@@ -267,8 +267,8 @@ Partial Public Class frmAccessories
 		udtSetting.UFLapHeight = dHeight
 		udtSetting.UFlapWidth = dWidth
 
-		cmbPocketHeight(iItemIndex).Text = dHeight.ToString
-		cmbPocketWidth(iItemIndex).Text = dWidth.ToString
+		cmbPocketHeight(iItemIndex).Text = Math.Round(dHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+		cmbPocketWidth(iItemIndex).Text = Math.Round(dWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
 		udtSetting.PktHeight1 = CDbl(cmbPocketHeight(1).Text) / udtGlobal.dUnits
 		udtSetting.PktHeight5 = CDbl(cmbPocketHeight(5).Text) / udtGlobal.dUnits
