@@ -871,7 +871,7 @@ Module modChangeSettings
                             Loop
                         Case eUnits.eCentimeters
                             dMin = 0
-                            Do While dMin <= 5
+                            Do While dMin <= 2.5
                                 cmbBNeckDepth.Properties.Items.Add(dMin)
                                 dMin += 0.5
                             Loop
