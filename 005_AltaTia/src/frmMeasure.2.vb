@@ -341,7 +341,7 @@ Partial Public Class frmMeasure
         Handles txtHip.Leave, txtWaist.Leave, txtHeight.Leave, txtNeck.Leave, txtChest.Leave, _
             txtCrotchLength.Leave, txtBicep.Leave, txtCb.Leave, txtBustRadius.Leave, txtBustPt.Leave, _
             txtBustCurve.Leave, txtBustMound.Leave, txtBustDepth.Leave, txtBraBustPt.Leave, _
-            txtBraBustCir.Leave, txtBWidth.Leave, txtShWrist.Leave
+            txtBraBustCir.Leave, txtBWidth.Leave, txtShWrist.Leave, txtBSlope.Leave
 
         Dim bSkip As Boolean = False
 
@@ -458,7 +458,7 @@ Partial Public Class frmMeasure
 
         If (udtGlobal.iUnits = 0) Then
             udtGlobal.iUnits = 1
-            udtGlobal.dUnits = 2.5
+            udtGlobal.dUnits = 2.54
             btnUnits.Text = "CM"
         Else
             udtGlobal.iUnits = 0
