@@ -556,7 +556,7 @@ Partial Module modChangeSettings
                             Loop
                         Case eUnits.eCentimeters
                             dMin = 0
-                            Do While dMin <= 5
+                            Do While dMin <= 2.5
                                 cmbBNeckDepth.Properties.Items.Add(dMin)
                                 dMin += 0.5
                             Loop
