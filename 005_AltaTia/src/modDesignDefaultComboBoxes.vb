@@ -715,8 +715,8 @@ Partial Module modDesignDefaultComboBoxes
             Select Case modStructures.udtGlobal.iUnits
                 Case modEnumerators.eUnits.Imperial
                     dValue = 0
-                    ' Both unit branches use gdSideseam as the bound and a step of 1. Only the
-                    ' shown default is converted.
+                    ' Both unit branches use gdSideseam as the bound and a step of 1. The Metric
+                    ' bound and the shown default are converted with dUnits.
                     Do While dValue <= gdSideseam
                         modControlArrays.cmbFlareDepth.Properties.Items.Add(dValue)
                         dValue += 1
@@ -724,7 +724,7 @@ Partial Module modDesignDefaultComboBoxes
                     modControlArrays.cmbFlareDepth.Text = modDefaultsStructures.udtDefault.FlareDepth.ToString()
                 Case modEnumerators.eUnits.Metric
                     dValue = 0
-                    Do While dValue <= gdSideseam
+                    Do While dValue <= CInt(gdSideseam * modStructures.udtGlobal.dUnits)
                         modControlArrays.cmbFlareDepth.Properties.Items.Add(dValue)
                         dValue += 1
                     Loop
