@@ -680,6 +680,9 @@ Partial Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(sProc, ex)
+        Finally
+            ' close connection
+            dbConnection.Close()
         End Try
     End Sub
 
@@ -706,6 +709,9 @@ Partial Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim sProc As String = Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(sProc, ex)
+        Finally
+            ' close connection
+            dbConnection.Close()
         End Try
     End Sub
 
