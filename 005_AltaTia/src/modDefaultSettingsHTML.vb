@@ -220,11 +220,10 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
+        sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td>"
         sBodyText &= "&nbsp;"
         sBodyText &= "</td>" & vbNewLine
-        sBodyText &= "</tr>" & vbNewLine
-
         sBodyText &= "</tr>" & vbNewLine
 
         sBodyText &= "<tr>" & vbNewLine
@@ -540,7 +539,7 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "<td>" & vbNewLine
         ' The dart counts are whole numbers shown as stored. They are not multiplied by dUnits
         ' because they are counts, not lengths.
-        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumFTorsoDarts)
+        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumFTorsoDarts) + "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -549,7 +548,7 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Num Back Torso Darts:</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
-        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumBTorsoDarts)
+        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumBTorsoDarts) + "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -558,7 +557,7 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Num Skirt/Pant Front Darts:</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
-        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumFWaistDarts)
+        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumFWaistDarts) + "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -567,7 +566,7 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Num Skirt/Pant Back Darts:</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
-        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumBWaistDarts)
+        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + CStr(udtDefault.NumBWaistDarts) + "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -580,8 +579,9 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Upper Back Dart:</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
-        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + udtDefault.BackShoulderDartName
+        sBodyText &= "<div class=" & Chr(34) & "textData" & Chr(34) & ">" + udtDefault.BackShoulderDartName + "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
+        sBodyText &= "</tr>" & vbNewLine
 
         'PANTS
         sBorderImage = "images/grdRed.png"
@@ -739,6 +739,7 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
+        sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
         sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">Flare:</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
@@ -1210,7 +1211,6 @@ Partial Module modDefaultSettingsHTML
         sBodyText &= "</tr>" & vbNewLine
 
         sBodyText &= "<tr>" & vbNewLine
-        sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td>"
         sBodyText &= "&nbsp;"
         sBodyText &= "</td>" & vbNewLine
@@ -1413,9 +1413,9 @@ Partial Module modDefaultSettingsHTML
             sBodyText &= "<div><img src=" & Chr(34) & "images/grdGreenLg.png" & Chr(34) + "class=" & Chr(34) & "center" & Chr(34) & "alt=" & Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbNewLine
             sBodyText &= "<div class=" & Chr(34) & "textLabel" & Chr(34) & ">&nbsp;Notes:</div>" & vbNewLine
             sBodyText &= "<br />"
-            ' The note text is placed into the cell as it is. Line breaks inside the notes are not
+            ' The note text is placed into the cell with markup characters encoded. Line breaks inside the notes are not
             ' turned into breaks, so they show as spaces in the rendered page.
-            sBodyText &= "&nbsp;&nbsp;" + udtDefault.FitNotes & "<br />"
+            sBodyText &= "&nbsp;&nbsp;" + System.Net.WebUtility.HtmlEncode(udtDefault.FitNotes) & "<br />"
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "</tr>" & vbNewLine
         End If
