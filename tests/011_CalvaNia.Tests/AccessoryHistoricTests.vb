@@ -193,4 +193,32 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A pocket picked on the accessories screen while the units are centimetres: its size boxes show
+    ''' the pocket's default size in centimetres, so the pocket is drafted at that default size in
+    ''' inches, not 2.54 times smaller.
+    ''' </summary>
+    <Fact>
+    Public Sub PocketPickedInCentimetresKeepsItsDefaultSize()
+        Dim oForms = Open(modGlobals.Garment.eAccessory)
+        Dim frm = oForms.frmAccessories
+        With modStructures.udtGlobal
+            .iUnits = 1
+            .dUnits = 2.54
+            .RoundUnits = 1
+        End With
+        ' The flap boxes as an earlier flap pick left them (the pick reads both slots' boxes).
+        frm.cmbPktHeight5.Text = "6.4"
+        frm.cmbPktWidth5.Text = "15.2"
+        frm.cmbPocket1.SelectedIndex = frm.cmbPocket1.Properties.Items.IndexOf("Jeans")
+        Assert.Equal("Jeans", frm.cmbPocket1.Text)
+        ' Jeans pockets are 6 by 5.5 inches: 15.2 by 14 in the boxes.
+        Assert.Equal("15.2", frm.cmbPktHeight1.Text)
+        Assert.Equal(6.0, modStructures.udtSetting.PktHeight1, 1)
+        Assert.Equal(5.5, modStructures.udtSetting.PktWidth1, 1)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
