@@ -255,4 +255,31 @@ Public Class ViewTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A sheath length option picked on the defaults screen takes the length of the box it names:
+    ''' Floor the floor box, Short the short box.
+    ''' </summary>
+    <Fact>
+    Public Sub DefaultsSheathLengthOptionTakesItsOwnLengthBox()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.giInseam = 0
+        ' Done asks whether to leave unsaved settings: YES.
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub() If oForms.frmDialog.Visible Then oForms.frmDialog.btn2.PerformClick()
+        t.Start()
+        oForms.frmWelcome.btnDefaults.PerformClick()
+        Dim frm = oForms.frmDefaults
+        Dim onClick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        onClick.Invoke(frm.optSheathLength6, New Object() {EventArgs.Empty})
+        Assert.Equal(6, modDefaultsStructures.udtDefault.SheathLenOption)
+        Assert.Equal(CInt(frm.cmbSheathFloor.Text), modDefaultsStructures.udtDefault.SheathFinLength)
+        onClick.Invoke(frm.optSheathLength1, New Object() {EventArgs.Empty})
+        Assert.Equal(CInt(frm.cmbSheathShort.Text), modDefaultsStructures.udtDefault.SheathFinLength)
+        frm.btnDone.PerformClick()
+        t.Stop()
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmWelcome.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
