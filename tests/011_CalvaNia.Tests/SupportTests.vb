@@ -42,4 +42,25 @@ Public Class SupportTests
         oForms.frmDialog.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The help centre's contents with all topics picked: each branch is there once, Measurements
+    ''' and the print branches too.
+    ''' </summary>
+    <Fact>
+    Public Sub HelpContentsWithAllTopicsListEachBranchOnce()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+        StartTests.StartUp()
+        modLicense.StartProgram()
+        Dim oForms = Global.CalvaNia.My.MyProject.Forms
+        oForms.frmHelp.Show()
+        ' The help centre opens on this program's library topics; the user picks all topics.
+        oForms.frmHelp.cmbContents.SelectedIndex = oForms.frmHelp.cmbContents.Properties.Items.IndexOf("View All Topics")
+        Dim roots = oForms.frmHelp.tvContents.Nodes.Cast(Of System.Windows.Forms.TreeNode).Select(Function(o) o.Text).ToList()
+        Assert.Equal(1, roots.Where(Function(s) s = "Measurements").Count)
+        Assert.Equal(1, roots.Where(Function(s) s = "Print Reports").Count)
+        Assert.Equal(roots.Count, roots.Distinct().Count)
+        oForms.frmHelp.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
