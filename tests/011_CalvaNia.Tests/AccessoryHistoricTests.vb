@@ -57,6 +57,27 @@ Public Class AccessoryHistoricTests
     End Sub
 
     ''' <summary>
+    ''' The Style Summary of the undergarments collection (PMB-03) lists the body measurements, as the
+    ''' first two collections' summaries do.
+    ''' </summary>
+    <Fact>
+    Public Sub UndergarmentsSummaryListsTheBodyMeasurements()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        Dim frm = oForms.frmHistoric
+        Dim sCollection = modStructures.udtStyle.CollectionName
+        frm.btnPMB03.PerformClick()
+        Assert.Equal("Classic Chemise", modStructures.udtStyleText.UStyle)
+        frm.tabPatterns.SelectedTabPage = frm.tabPatterns.TabPages(1)
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Summary.htm")), "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains(" Body Measurements ", sText)
+        ' The next screens open on the collection they start with.
+        modStructures.udtStyle.CollectionName = sCollection : modGlobals.gsCollection = sCollection
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Historic design settings of a style with a ruffled hem: the Skirt Length row shows the skirt
     ''' finish length plus the ruffle, not the bodice finish length plus the ruffle.
     ''' </summary>

@@ -176,6 +176,30 @@ Public Class DesignTests
     End Sub
 
     ''' <summary>
+    ''' Dresses, an Empire Waist bodice with a Pointed Down back waist and a Straight front waist: the Style
+    ''' Summary's Back Waist Style row shows the back waist picked, not the front's.
+    ''' </summary>
+    <Fact>
+    Public Sub DressSummaryShowsTheBackWaistStylePicked()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmDresses
+        Pick(frm, "optBodLength3")
+        Assert.True(frm.optBWaistStyle3.Enabled)
+        Pick(frm, "optFWaistStyle1")
+        Pick(frm, "optBWaistStyle3")
+        Pick(frm, "tabSummary")
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Summary.htm")), "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains("Front Waist Style: Straight ", sText)
+        Assert.Contains("Back Waist Style: Pointed Down ", sText)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' A Classic front cut on the fold: the Dresses front, and the Skirts front, whose outline ends with its centre-front
     ''' hem drop back up along the fold (its allowance ran 0.625 past the fold there, from the drop to the hem).
     ''' </summary>
