@@ -24,7 +24,7 @@ Partial Module modDesignSettingsHTML
 		sBodyText &= "<td colspan=""2"">" & ControlChars.NewLine
 		' The image tag is built from several literal pieces. Any change to its attributes must
 		' keep the quote pairs balanced, or the rest of the row will be parsed as attribute text.
-		sBodyText &= "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""" & """ /></div>" & ControlChars.NewLine
+		sBodyText &= "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & ControlChars.NewLine
 		sBodyText &= "</td>" & ControlChars.NewLine
 		sBodyText &= "</tr>" & ControlChars.NewLine
 
