@@ -2361,7 +2361,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<div class=""textLabel"">Back Waist Style:</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.FWaistStyle & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.BWaistStyle & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
         'end of dress
