@@ -93,7 +93,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<div class=""textLabel"">Kimono/Dolman Style:</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
-            sBodyText += "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+            sBodyText += "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "</tr>" & vbCrLf
         End If
@@ -171,7 +171,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<div class=""textLabel"">Style:</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "<td>" & vbCrLf
-        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 

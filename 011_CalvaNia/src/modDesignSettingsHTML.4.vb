@@ -65,7 +65,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<div class=""textLabel"">Style:</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -169,7 +169,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "<div class=""textLabel"">Kimono/Dolman Style:</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
-            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -393,7 +393,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
             sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtFlounce & "</div>" &
-                    vbCrLf & "</div>" & vbCrLf
+                    vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -408,7 +408,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
             sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtWrapShape & "</div>" &
-                    vbCrLf & "</div>" & vbCrLf
+                    vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
         End If 'Wrap

@@ -52,7 +52,6 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
         sBodyText &= "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbNewLine
-        sBodyText &= "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -134,7 +133,6 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "<td>" & vbNewLine
             sBodyText &= "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbNewLine
-            sBodyText &= "</div>" & vbNewLine
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "</tr>" & vbNewLine
         End If
@@ -297,7 +295,6 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "<td>" & vbNewLine
             sBodyText &= "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbNewLine
-            sBodyText &= "</div>" & vbNewLine
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "</tr>" & vbNewLine
         End If
