@@ -14,7 +14,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<td colspan=""2"">" & vbNewLine
         ' sBorderImage is assigned just before this line on every call, so a path stored by
         ' another part of the module never reaches this row.
-        sBodyText += "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt="""""" />" & "</div>" & vbNewLine
+        sBodyText += "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt="""" />" & "</div>" & vbNewLine
         sBodyText += "</td>" & vbNewLine
         sBodyText += "</tr>" & vbNewLine
         sBodyText += "<tr>" & vbNewLine

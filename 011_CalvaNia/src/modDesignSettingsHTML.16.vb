@@ -16,7 +16,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt="""""" />" & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" />" & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -381,9 +381,9 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<td>" & vbCrLf
                         ' Uses the fixed gold border, not sBorderImage, so this header looks the
                         ' same whichever routine ran before.
-                        sBodyText = sBodyText & "<div><img src=""images/grdGold.png""class=""center""alt="""""" />" & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "<div><img src=""images/grdGold.png"" class=""center"" alt="""" />" & "</div>" & vbCrLf
                         sBodyText = sBodyText & "<div class=""textHeader"">Style Sketches</div>" & vbCrLf
-                        sBodyText = sBodyText & "<div><img src=""images/grdGold.png""class=""center""alt="""""" />" & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "<div><img src=""images/grdGold.png"" class=""center"" alt="""" />" & "</div>" & vbCrLf
 
                         sBodyText = sBodyText & "</td>" & vbCrLf
                         sBodyText = sBodyText & "</tr>" & vbCrLf
@@ -396,7 +396,7 @@ Partial Module modDesignSettingsHTML
                         sBodyText = sBodyText & "<tr>" & vbCrLf
                         bRowOpen = True
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
-                        sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & k.Width / d & """ height=""" & k.Height / d & """ /></div>" & vbCrLf
+                        sBodyText = sBodyText & "<div><img src=""" & sImageName & """ alt="""" width=""" & k.Width / d & """ height=""" & k.Height / d & """ /></div>" & vbCrLf
                         k.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
@@ -416,7 +416,7 @@ Partial Module modDesignSettingsHTML
                             bRowOpen = True
                         End If
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
-                        sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & t.Width / d & """ height=""" & t.Height / d & """ /></div>" & vbCrLf
+                        sBodyText = sBodyText & "<div><img src=""" & sImageName & """ alt="""" width=""" & t.Width / d & """ height=""" & t.Height / d & """ /></div>" & vbCrLf
                         t.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
@@ -450,7 +450,7 @@ Partial Module modDesignSettingsHTML
             If udtStyle.FrontView <> "" Or udtStyle.BackView <> "" Or udtStyle.SideView <> "" Then
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td>" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""images/grdGold.png""class=""center""alt="""""" />" & "</div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""images/grdGold.png"" class=""center"" alt="""" />" & "</div>" & vbCrLf
                 sBodyText = sBodyText & "<div class=""textHeader"">Style Images</div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
@@ -498,9 +498,9 @@ Partial Module modDesignSettingsHTML
                 sImagePath = gsSystemPath & "\Charts\Photos\"
                 sBodyText = sBodyText & "<tr>" & vbCrLf
                 sBodyText = sBodyText & "<td>" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt="""""" />" & "</div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" />" & "</div>" & vbCrLf
                 sBodyText = sBodyText & "<div class=""textHeader"">Body Photos</div>" & vbCrLf
-                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """class=""center""alt="""""" />" & "</div>" & vbCrLf
+                sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" />" & "</div>" & vbCrLf
                 sBodyText = sBodyText & "</td>" & vbCrLf
                 sBodyText = sBodyText & "</tr>" & vbCrLf
 

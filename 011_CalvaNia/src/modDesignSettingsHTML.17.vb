@@ -30,7 +30,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText + "<div>&nbsp;</div>" + vbCrLf
         sBodyText = sBodyText + "<div class=" + Chr(34) + "textHeader" + Chr(34) + ">Style Summary: " & udtStyleText.UStyle & "</div>" + vbCrLf
         sBodyText = sBodyText + "<div>&nbsp;</div>" + vbCrLf
-        sBodyText = sBodyText + "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+        sBodyText = sBodyText + "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) & Chr(34) & " /></div>" & vbCrLf
         sBodyText = sBodyText + "</td>" + vbCrLf
         sBodyText = sBodyText + "</tr>" + vbCrLf
         sBodyText = sBodyText + "<tr>" + vbCrLf
@@ -115,7 +115,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText + "<table>" + vbCrLf
         sBodyText = sBodyText + "<tr>" + vbCrLf
         sBodyText = sBodyText + "<td colspan=" + Chr(34) + "2" + Chr(34) + ">" + vbCrLf
-        sBodyText = sBodyText + "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+        sBodyText = sBodyText + "<div><img src=" + Chr(34) + sBorderImage + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) & Chr(34) & " /></div>" & vbCrLf
         sBodyText = sBodyText + "<div class=" + Chr(34) + "textFooter" + Chr(34) + ">Copyright: 1995-Present Contoso Ltd.</div>" + vbCrLf
         sBodyText = sBodyText + "</td>" + vbCrLf
         sBodyText = sBodyText + "</tr>" + vbCrLf
@@ -315,7 +315,7 @@ Partial Module modDesignSettingsHTML
             ImgPnt = New Bitmap(sImageName)
             sBodyText = sBodyText + "<tr>" + vbCrLf
             sBodyText = sBodyText + "<td colspan=" + Chr(34) + "3" + Chr(34) + ">" + vbCrLf
-            sBodyText = sBodyText + "<div><img src=" + Chr(34) + "images/grdGreen.png" + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+            sBodyText = sBodyText + "<div><img src=" + Chr(34) + "images/grdGreen.png" + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) & Chr(34) & " /></div>" & vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" & vbCrLf
             sBodyText = sBodyText + "<tr>" + vbCrLf
@@ -329,7 +329,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText + "<td align=" + Chr(34) + "center" + Chr(34) + ">" + vbCrLf
             ' Width and height are both divided by the same ratio, so the aspect ratio is kept.
             ' CInt rounds the result to a whole pixel count for the attributes.
-            sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & " width=" + Chr(34) & CStr(CInt(ImgPnt.Width / iRatio)) & Chr(34) & " height=" + Chr(34) & CStr(CInt(ImgPnt.Height / iRatio)) & Chr(34) + " /></div>" & vbCrLf
+            sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) & Chr(34) & " width=" + Chr(34) & CStr(CInt(ImgPnt.Width / iRatio)) & Chr(34) & " height=" + Chr(34) & CStr(CInt(ImgPnt.Height / iRatio)) & Chr(34) + " /></div>" & vbCrLf
             sBodyText = sBodyText + "</td>" + vbCrLf
             sBodyText = sBodyText + "</tr>" + vbCrLf
             ImgPnt.Dispose()
@@ -384,7 +384,7 @@ Partial Module modDesignSettingsHTML
     Private Sub PlaceBorderImage(ByVal sImageName As String)
         sBodyText = sBodyText + "<tr>" + vbCrLf
         sBodyText = sBodyText + "<td colspan=" + Chr(34) + "4" + Chr(34) + ">" + vbCrLf
-        sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + "class=" + Chr(34) + "center" + Chr(34) + "alt=" + Chr(34) & Chr(34) & Chr(34) & " /></div>" & vbCrLf
+        sBodyText = sBodyText + "<div><img src=" + Chr(34) + sImageName + Chr(34) + " class=" + Chr(34) + "center" + Chr(34) + " alt=" + Chr(34) & Chr(34) & " /></div>" & vbCrLf
         sBodyText = sBodyText + "</td>" + vbCrLf
         sBodyText = sBodyText + "</tr>" + vbCrLf
     End Sub

@@ -14,7 +14,7 @@ Partial Module modDesignSettingsHTML
         ' Divider row spanning both columns. sBorderImage is not local to this sub, so it is
         ' assigned just before each divider that reads it. That keeps every divider independent of
         ' whatever value other calls left in the variable.
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -105,7 +105,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 
@@ -328,7 +328,7 @@ Partial Module modDesignSettingsHTML
                 ' every dart value below is zero.
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 
@@ -492,7 +492,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 
@@ -548,7 +548,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 
@@ -658,7 +658,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 
@@ -744,7 +744,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 
@@ -856,7 +856,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 
@@ -998,7 +998,7 @@ Partial Module modDesignSettingsHTML
 
                 sBodyText &= "<tr>" & vbNewLine
                 sBodyText &= "<td colspan=""2"">" & vbNewLine
-                sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+                sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
                 sBodyText &= "</td>" & vbNewLine
                 sBodyText &= "</tr>" & vbNewLine
 

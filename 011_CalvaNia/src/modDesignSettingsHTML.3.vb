@@ -12,7 +12,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=""2"">" & vbCrLf
-        sBodyText += "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""" & """ /></div>" & vbCrLf
+        sBodyText += "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -147,7 +147,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=""2"">" & vbCrLf
-        sBodyText += "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""" & """ /></div>" & vbCrLf
+        sBodyText += "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -180,7 +180,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=""2"">" & vbCrLf
-        sBodyText += "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""" & """ /></div>" & vbCrLf
+        sBodyText += "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 

@@ -39,8 +39,8 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" &
-                "alt="""""" />" & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" &
+                " alt="""" />" & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -201,8 +201,8 @@ Partial Module modDesignSettingsHTML
         ' Every pocket field is tested, because VB's Or does not short-circuit.
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" &
-                "alt="""""" />" & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" &
+                " alt="""" />" & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 

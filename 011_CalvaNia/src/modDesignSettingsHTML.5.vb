@@ -27,7 +27,7 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td colspan=""2"">" & vbNewLine
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -184,7 +184,7 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td colspan=""2"">" & vbNewLine
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -322,7 +322,7 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td colspan=""2"">" & vbNewLine
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 

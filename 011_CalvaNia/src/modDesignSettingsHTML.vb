@@ -49,7 +49,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""2"">" & vbCrLf
         sBodyText &= "<div class=""textHeader"">Style Summary: " & udtStyle.StyleName & "</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt=""""" & """ /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -273,7 +273,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<table>" & vbCrLf
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td align=""center"">" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt=""""" & """ /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "<div class=""textFooter"">Copyright: 1995-Present Sample Pattern Company</div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
