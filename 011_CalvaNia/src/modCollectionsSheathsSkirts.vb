@@ -1822,8 +1822,6 @@ Module modCollectionsSheathsSkirts
 
                 AddLineBP(BDartPt1, BSideHem)
 
-                AddLineBP(WaistRightDart, BLDartPoint)
-
                 If udtSetting.FlareDepth >= udtSetting.LBDartLength Then
                     SideBDartPt.X = BLDartPoint.X : SideBDartPt.Y = BLDartPoint.Y
                     LegLength = LINELENGTH(SideBDartPt, SideBackHem)
@@ -1975,8 +1973,7 @@ Module modCollectionsSheathsSkirts
                     CbHem.X = -gdBodyWidth : CbHem.Y = BackFinLength
                     DrawHemline(CbHem, BCenterHem)
 
-                    ' dpP1 holds whatever the last flare step set.
-                    gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                    gdHemLength = LINELENGTH(CbHem, BCenterHem)
                     gdBHemline = gdBHemline + gdHemLength
 
                     If udtSetting.SeamAll > 0.0# Then
