@@ -679,7 +679,7 @@ Partial Module modSheathSkirts
                     CbHem.X = -gdBodyWidth
                     CbHem.Y = BackFinLength
                     DrawHemline(CbHem, BCenterHem)
-                    gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                    gdHemLength = LINELENGTH(CbHem, BCenterHem)
                     gdBHemline = gdBHemline + gdHemLength
 
                     ' As on the front, the hem allowance is drawn only when SeamAll is positive.
