@@ -1334,7 +1334,6 @@ Module modHistoricSheathSkirts
 				LegLength = LINELENGTH(Int1, dpP1)
 				Call LinePt(Int1, dpP1, LegLength, dAngle, BSideHem)
 				Call AddLineBP(Int1, BSideHem)
-				Call AddLineBP(WaistRightDart, BLDartPoint)
 				
 				If udtSetting.FlareDepth >= udtSetting.LBDartLength Then
 					SideDart1.X = BLDartPoint.X
