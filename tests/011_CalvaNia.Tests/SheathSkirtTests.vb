@@ -90,4 +90,48 @@ Public Class SheathSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The collections' princess flared skirt back, its flare starting above the back dart end and no train:
+    ''' the side panel's dart leg from the waist is drawn once, and the back hemline total is the length of
+    ''' both panels' hems as drawn (the side panel's and the centre back panel's).
+    ''' </summary>
+    <Fact>
+    Public Sub CollectionsPrincessFlaredSkirtBackDrawsItsDartLegOnceAndTotalsBothPanelHems()
+        Dim oForms = OpenSheaths()
+        modStructures.udtStyle.TrainStyle = 0
+        modStructures.udtSetting.HipDepth = 8
+        modStructures.udtSetting.LBDartLength = 6
+        modStructures.udtSetting.FlareDepth = 3
+        modStructures.udtSetting.FinLength = 24
+        modStructures.udtSetting.HemFlare = 2
+        modStructures.udtSetting.CbExtension = 0
+        modGlobals.gdBHemlineExt = 0
+        Dim dFHip, dBHip As Double
+        modDartCalculations.GetHip(dFHip, dBHip)
+        Dim side, dart, rightLeg, leftLeg As modStructures.Point2d
+        side.X = -(modGlobals.gdBodyWidth - dBHip) + 0.5 : side.Y = 0
+        dart.X = -(modGlobals.gdBodyWidth - 3) : dart.Y = -2
+        rightLeg.X = dart.X + 0.5 : leftLeg.X = dart.X - 0.5
+        modCollectionsSheathsSkirts.CollectionsSheathPrincessFlaredSkirtBack(dart, leftLeg, rightLeg, side, dBHip)
+        Dim cad = modGlobals.gActiveCAD
+        Assert.Single(LineEndsFrom(cad, rightLeg.X, 0).Where(Function(e) Math.Abs(e(0) - dart.X) < 0.001 AndAlso Math.Abs(e(1) + 6) < 0.001))
+        ' The hems: the lines lying along the lowest level drawn.
+        Dim lines As New List(Of Double())
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then lines.Add({x0, y0, x1, y1})
+            bMore = cad.Next(h)
+        Loop
+        Dim dHemY = lines.Min(Function(l) Math.Min(l(1), l(3)))
+        Dim dHems = lines.Where(Function(l) Math.Abs(l(1) - dHemY) < 0.001 AndAlso Math.Abs(l(3) - dHemY) < 0.001).
+            Sum(Function(l) Math.Abs(l(2) - l(0)))
+        Assert.True(dHems > 0)
+        Assert.Equal(dHems, modGlobals.gdBHemline, 3)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = modGlobals.gsFormFlag).Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
