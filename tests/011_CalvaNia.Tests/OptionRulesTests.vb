@@ -73,4 +73,36 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub HalterJumpsuitAtEmpireWaistClearsTheShoulderPrincessBackItTurnsOff()
+        Dim frm = OpenScreen(modGlobals.Garment.eJumpsuits, "frmJumpsuits")
+        Click(Opt(frm, "optStyle5"))
+        Assert.Equal("Halter", modStructures.udtStyleText.UStyle)
+        Click(Opt(frm, "optBodLength1"))
+        Click(Opt(frm, "optBDarts5"))
+        Assert.Equal(5, modStructures.udtStyle.BDarts)
+        ' Empire Waist takes the Shoulder Princess back off the Halter, and the choice with it.
+        Click(Opt(frm, "optBodLength3"))
+        Assert.False(Opt(frm, "optBDarts5").Enabled)
+        Assert.Equal(0, modStructures.udtStyle.BDarts)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StraightFrontNecklineKeepsTheArmscyePrincessBackItOffers()
+        Dim frm = OpenScreen(modGlobals.Garment.eBlouses, "frmBlouses")
+        ' The Straight front neckline offers No Darts and Armscye Princess at the back.
+        Click(Opt(frm, "optFNeck22"))
+        Assert.True(Opt(frm, "optBDarts6").Enabled)
+        Click(Opt(frm, "optBDarts6"))
+        Click(Opt(frm, "optFNeck22"))
+        Assert.Equal(6, modStructures.udtStyle.BDarts)
+        Assert.True(Opt(frm, "optBDarts6").Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
