@@ -992,9 +992,12 @@ Module modDrawingsNecklines
             ' The diagonal length piece is named through sClosure and placed once. Garment types 3
             ' and 5 choose by ULength, the others by iLength and style.
             Case 12
+                sClosure = ""
                 Select Case giGarmentType
                     Case 3, 5 'jumpsuit or drop dress
                         Select Case udtStyle.ULength
+                            Case 0
+                                sClosure = "DiagonalJumpsuit"
                             Case 1
                                 sClosure = "DiagonalWaist"
                             Case 2, 3
@@ -1391,7 +1394,7 @@ Module modDrawingsNecklines
                 SymbolName = "RaglanWrappedTieCollar"
             Case 26  'Lapel 
                 Select Case udtStyle.LapelStyle
-                    Case 1
+                    Case 1, Is < 1, Is > 3
                         Select Case udtStyle.NotchShape
                             Case 2
                                 SymbolName = "RaglanNotchClover"
