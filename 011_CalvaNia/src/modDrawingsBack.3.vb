@@ -518,7 +518,7 @@ Partial Module modDrawingsBack
 
             ' This empty Case deliberately gives the listed styles no back neckline. Every style
             ' not listed here, including ones never matched above, gets GetNecklineBackDrawing.
-            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap"
+            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap", "Warm Up"
 
             Case Else
                 GetNecklineBackDrawing()
@@ -541,7 +541,7 @@ Partial Module modDrawingsBack
         End If
 
         ' Poncho never gets sleeve drawings, even when SleeveStyle is set.
-        If udtStyle.SleeveStyle > 0 And (udtStyleText.UStyle <> "Poncho") And (udtStyleText.UStyle <> "Hooded Wrap") Then
+        If udtStyle.SleeveStyle > 0 And (udtStyleText.UStyle <> "Poncho") And (udtStyleText.UStyle <> "Hooded Wrap") And (udtStyleText.UStyle <> "Warm Up") Then
             GetSleeveBackDrawing()
         End If
 
