@@ -1273,7 +1273,7 @@ Partial Module modVELROVEXDrawings
 
                                     Case 1
 
-                                        SymbolName = "Chevron3InFittedLong"
+                                        SymbolName = "Chevron3UnFittedLong"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                                     Case 2

@@ -880,7 +880,7 @@ Partial Module modVELROVEXDrawings
                             Case 3
                                 Select Case udtStyle.NumTiers
                                     Case 1
-                                        SymbolName = "Chevron3InFittedLong"
+                                        SymbolName = "Chevron3UnFittedLong"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case 2
                                         SymbolName = "Chevron4UnFittedLong"

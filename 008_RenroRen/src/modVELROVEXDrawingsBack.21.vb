@@ -135,7 +135,7 @@ Partial Module modVELROVEXDrawingsBack
                                             SymbolName = "SemiFittedEmpireOvalTrain"
                                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                         Case Else
-                                            SymbolName = "SemiFittedOvalTrail"
+                                            SymbolName = "SemiFittedOvalTrain"
                                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     End Select
                                 Case 2

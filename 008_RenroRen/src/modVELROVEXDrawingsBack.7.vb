@@ -865,7 +865,7 @@ Partial Module modVELROVEXDrawingsBack
                                 Case 3
                                     Select Case udtStyle.NumTiers
                                         Case 1 'Chevron3InFittedLong()
-                                            SymbolName = "Chevron3InFittedLong"
+                                            SymbolName = "Chevron3UnFittedLong"
                                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                         Case 2 'Chevron4UnFittedLong()
                                             SymbolName = "Chevron4UnFittedLong"
