@@ -152,13 +152,13 @@ Partial Module modVELROVEXDrawingsBack
             Case "Corset 4"
                 Select Case (udtStyle.BClosure)
                     Case 1
-                        SymbolName = "Corset1BackZip"
+                        SymbolName = "Corset4BackZip"
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                     Case 16
-                        SymbolName = "Corset1BackLace"
+                        SymbolName = "Corset4BackLace"
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                     Case Else
-                        SymbolName = "Corset1Back"
+                        SymbolName = "Corset4Back"
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 End Select
             Case "Corset 5"
