@@ -1130,12 +1130,12 @@ Partial Module modVELROVEXDrawings
         ' VELROVEXGetSkirtWrapShapeDrawing once before this step.
         If udtStyle.LStyle = 18 Then 'Wrap
             ' EmpireWrapExt goes in only for ULength 3 with a wrap shape other than "Petal".
-            ' The wrap shape drawing below is placed for every wrap.
+            ' The wrap shape drawing below is placed for every wrap not already drawn under ULength 4.
             If udtStyle.ULength = 3 And udtStyleText.SkirtWrapShape <> "Petal" Then
                 SymbolName = "EmpireWrapExt"
                 modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
             End If
-            Call modVELROVEXDrawingsNecklines.VELROVEXGetSkirtWrapShapeDrawing()
+            If udtStyle.ULength <> 4 Then Call modVELROVEXDrawingsNecklines.VELROVEXGetSkirtWrapShapeDrawing()
         End If
 
         ' The side pleat is placed at every length, including 1, after the style branches for

@@ -527,7 +527,7 @@ Partial Module modVELROVEXDrawings
         ' These styles skip the general neckline pass. Every other style gets it, including those
         ' whose body symbol already includes a neckline.
         Select Case udtStyleText.UStyle
-            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Scarf Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap"
+            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Scarf Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap", "Warm Up"
             Case Else
                 Call VELROVEXGetNecklineDrawing()
         End Select
@@ -546,7 +546,7 @@ Partial Module modVELROVEXDrawings
         If udtStyle.HemlineTreatment > 0 Then Call VELROVEXGetHemlineTreatment()
 
         'Add Sleeve
-        If udtStyle.SleeveStyle > 0 And udtStyleText.UStyle <> "Poncho" Then Call VELROVEXGetSleeveDrawing()
+        If udtStyle.SleeveStyle > 0 And udtStyleText.UStyle <> "Poncho" And udtStyleText.UStyle <> "Warm Up" And udtStyleText.UStyle <> "Hooded Wrap" Then Call VELROVEXGetSleeveDrawing()
 
         'Add Pockets
         If udtStyle.Pocket1 > 0 Or udtStyle.Pocket2 > 0 Or udtStyle.Pocket3 > 0 Or

@@ -482,9 +482,6 @@ Partial Module modVELROVEXDrawingsBack
 
                     Select Case iLength
                         Case 1
-                            SymbolName = "UnfittedFlaredLowerSide"
-                            PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-
                             SymbolName = "FlaredShortHem"
                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                         Case 2
@@ -521,7 +518,7 @@ Partial Module modVELROVEXDrawingsBack
 
             ' This empty Case deliberately gives the listed styles no back neckline. Every style
             ' not listed here, including ones never matched above, gets VELROVEXGetNecklineBackDrawing.
-            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap"
+            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap", "Warm Up"
 
             Case Else
                 VELROVEXGetNecklineBackDrawing()
@@ -544,7 +541,7 @@ Partial Module modVELROVEXDrawingsBack
         End If
 
         ' Poncho never gets sleeve drawings, even when SleeveStyle is set.
-        If udtStyle.SleeveStyle > 0 And (udtStyleText.UStyle <> "Poncho") Then
+        If udtStyle.SleeveStyle > 0 And (udtStyleText.UStyle <> "Poncho") And (udtStyleText.UStyle <> "Hooded Wrap") And (udtStyleText.UStyle <> "Warm Up") Then
             VELROVEXGetSleeveBackDrawing()
         End If
 
