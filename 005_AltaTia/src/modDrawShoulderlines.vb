@@ -581,10 +581,9 @@ Partial Module modDrawShoulderlines
                     Case Else 'no placket
                         AddLineBP(NeckPt, ShoulderRight)
                 End Select
-                ' Math.Round with no digit count rounds to a whole number, half to even, so 5.45
-                ' gives 5. LegLength keeps three decimals, and the ease test below compares the
+                ' Rounded to three decimals, like LegLength, and the ease test below compares the
                 ' two.
-                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
                 If LegLength > gdFShLth And udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> 5 Then
                     Locate(NeckPt, ShoulderRight, 0.5, P1)
                     FilledEaseCircleMarking(P1)
@@ -638,7 +637,7 @@ Partial Module modDrawShoulderlines
                 Else
                     AddLineBP(NeckPt, ShoulderRight)
                     AddLineBP(ShoulderLeft, ShoulderPt)
-                    gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                    gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
                     If LegLength > gdFShLth And udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> 5 Then
                         Locate(ShoulderPt, ShoulderLeft, 0.5, P0)
                         Locate(NeckPt, ShoulderRight, 0.5, P1)
@@ -676,8 +675,7 @@ Partial Module modDrawShoulderlines
                     Case Else 'no placket
                         AddLineBP(NeckPt, ShoulderPt)
                 End Select
-                ' Rounded to three decimals here, unlike the whole-number rounding in the dart
-                ' cases.
+                ' Rounded to three decimals here, as in the dart cases.
                 gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderPt), 3)
                 If udtStyleText.UStyle <> "Dolman" Then
                     ' Dolman skips the ease marks, and so does any placket, since ShoulderPlacket
