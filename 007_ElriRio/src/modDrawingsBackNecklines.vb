@@ -688,7 +688,7 @@ Module modDrawingsBackNecklines
 
                 ' These are the same back features tested in GetNecklineBackDrawing, apart from
                 ' the train rule.
-                If udtStyle.BKickPleat Or udtStyle.CbBackStyle = 2 Or udtStyle.BClosure = 2 Or udtStyle.BDarts = 4 Then
+                If udtStyle.BKickPleat Or udtStyle.CbBackStyle = 2 Or udtStyle.BClosure = 2 Or udtStyle.BDarts = 4 Or udtStyle.CbBoxPleat Then
 
                     Select Case udtStyle.TrainStyle
                         Case 2
