@@ -1471,14 +1471,6 @@ Module modDressBodicesYoked
                     WaistLeftDart.Y = FrontFinLength
                 Case Else
                     udtStyle.BeltedFront = False
-
-                    ' These are copied from the shared empire dart points before
-                    ' CalcEmpireFrontDarts runs below, so they hold the values from the previous
-                    ' empire calculation.
-                    WaistRightDart.X = gdpEmpireFRDart.X
-                    WaistRightDart.Y = gdpEmpireFRDart.Y
-                    WaistLeftDart.X = gdpEmpireFLDart.X
-                    WaistLeftDart.Y = gdpEmpireFLDart.Y
             End Select
 
             'Draw Front Armscye and dart
@@ -1503,6 +1495,12 @@ Module modDressBodicesYoked
             ' FSideWaist is computed after the turn, from the turned armhole.
             CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
             GetEmpireFinLength(FrontFinLength, BackFinLength)
+            If udtStyle.ULength <> 2 Then
+                WaistRightDart.X = gdpEmpireFRDart.X
+                WaistRightDart.Y = gdpEmpireFRDart.Y
+                WaistLeftDart.X = gdpEmpireFLDart.X
+                WaistLeftDart.Y = gdpEmpireFLDart.Y
+            End If
             'Construct Front Neckline
             CfNeckPt.X = 0
             ' Center front starts at yoke level.
@@ -1707,7 +1705,6 @@ Module modDressBodicesYoked
         FilledCircleMarking(ArmscyeTop)
 
         'Draw the Back Princess bodice and side back bodice side seam/waist line
-        AddLineBP(BArmDepth, BSideWaist)
         AddLineBP(ShoulderLeft, BUDartPoint)
         FilledCircleMarking(BUDartPoint)
 
