@@ -80,6 +80,7 @@ Module modDressHalters
 
       'draw the front upper dart
       CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+      SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
       ' Raises arm depth by twice the cup adjustment; BustAdj 0.25 moves it by 0.5.
       FArmDepth.Y = FArmDepth.Y + BustAdj * 2
 
