@@ -2914,7 +2914,7 @@ Module modDressDropSkirts
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
             LegLength -= udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
         BCenterHem.X = WaistLeftDart.X
         BCenterHem.Y = BSideHem.Y
