@@ -706,9 +706,9 @@ Partial Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength -= (udtSetting.BTorsoDartPosition / 2)
+            LegLength -= udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
         BCenterHem.X = WaistLeftDart.X
         BCenterHem.Y = BSideHem.Y
@@ -853,9 +853,9 @@ Partial Module modDressDropSkirts
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
             Else
-                FSidePivot.X = FSideWaist.X
+                FSidePivot.X = WaistLeftDart.X
                 FSidePivot.Y = CenterPivot.Y
-                AddLineBP(FSideWaist, FSidePivot)
+                AddLineBP(WaistLeftDart, FSidePivot)
                 LegLength = LINELENGTH(FSidePivot, FPanelHem)
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
@@ -971,9 +971,9 @@ Partial Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength -= udtSetting.BTorsoDartPosition / 2
+            LegLength -= udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
         BCenterHem.X = WaistLeftDart.X
         BCenterHem.Y = BSideHem.Y
@@ -1008,7 +1008,7 @@ Partial Module modDressDropSkirts
         gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SIDE)
         gActiveCAD.SetColor(-1, colLSBack)
         SideBackHem.X = WaistLeftDart.X
-        SideBackHem.Y = CfHem.Y
+        SideBackHem.Y = CbHem.Y
         AddLineBP(WaistRightDart, WaistLeftDart)
         If udtSetting.FlareDepth = 0 Then
             BSidePivot.X = WaistLeftDart.X
@@ -1050,7 +1050,7 @@ Partial Module modDressDropSkirts
         gActiveCAD.SetLayer(-1, eaLayers.L_BACK_SUBSIDE)
         gActiveCAD.SetColor(-1, colLSSBack)
         PPivot.X = WaistRightDart.X
-        PPivot.Y = CfHem.Y
+        PPivot.Y = CbHem.Y
         AddLineBP(WaistRightDart, BSideWaist)
         If udtSetting.FlareDepth = 0 Then
             BSidePivot.X = WaistRightDart.X
@@ -1085,7 +1085,7 @@ Partial Module modDressDropSkirts
         dpP1.X = BSideHem.X - 3
         dpP1.Y = BSideHem.Y - 0.25
         DrawHemlineCurve(BSideHem, dpP1, PPivot)
-        gdBHemline = LENGTHOFARC(BSideHem, dpP1, PPivot) + gdHemLength + gdBHemlineExt
+        gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, PPivot)
 
         If udtSetting.SeamAll > 0 Then
             Call DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, PPivot, 0)
@@ -1137,6 +1137,7 @@ Partial Module modDressDropSkirts
                 Select Case udtStyle.ULength
                     Case 3
                         FrontFinLength = -udtSetting.FinLength
+                        CfWaistPt.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         FSideWaist.X = -(udtSetting.SkirtGathers * FHip)
                         FSideWaist.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         Select Case udtStyle.NumTiers

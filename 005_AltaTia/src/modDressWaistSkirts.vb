@@ -618,9 +618,9 @@ Partial Module modDressWaistSkirts
                 AddLineBP(FSidePivot, FPanelHem)
             Else
                 '--- Pivot at the flare depth up the side
-                FSidePivot.X = FSideWaist.X
+                FSidePivot.X = WaistLeftDart.X
                 FSidePivot.Y = CenterPivot.Y
-                AddLineBP(FSideWaist, FSidePivot)
+                AddLineBP(WaistLeftDart, FSidePivot)
                 LegLength = LINELENGTH(FSidePivot, FPanelHem)
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
@@ -1285,7 +1285,7 @@ Partial Module modDressWaistSkirts
             WaistLeftDart.Y = CbWaistPt.Y
             '--- Draw the right waist dart center toward the side
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - udtSetting.BTorsoDartPosition / 2.0
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - LegLength / 2.0
             ' CfWaistPt.Y equals FinLength, the same height as the back waist.
             WaistRightDart.Y = CfWaistPt.Y
@@ -1618,7 +1618,7 @@ Partial Module modDressWaistSkirts
             WaistLeftDart.Y = CbWaistPt.Y
             '--- Draw the right waist dart center toward the side
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - udtSetting.BTorsoDartPosition / 2.0
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - LegLength / 2.0
             WaistRightDart.Y = CfWaistPt.Y
         End If
