@@ -432,7 +432,7 @@ Module modDressBodices
         UarmMid.y = ShoulderPt.y - 0.75
         ArmscyeTop.x = UarmMid.x - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.y = ShoulderPt.y - ((ShoulderPt.y - BArmDepth.y) / 2) + udtSetting.BChestLevel
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        Call DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
 
         Select Case udtStyle.ULength
             Case 2
