@@ -856,6 +856,7 @@ Module modSheathPrincess
             FSideHip.Y = FrontFinLength
 
             modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = modCalculations.CalcAngle(FUDartPoint, SideTop, SideBottom)
 
             FArmDepth.Y = FArmDepth.Y + BustAdj * 2
             ' gdFSideseamLength is the side seam above the dart plus the part below it: 3 + 7 =
