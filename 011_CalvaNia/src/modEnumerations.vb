@@ -1016,9 +1016,10 @@ Partial Module modEnumerations
         Jumpsuit = 5
     End Enum
 
+    ' Compared with giGarmentType, so numbered as modConstants' gtJumpsuit and gtDress.
     Friend Enum eGarments
-        gtJSuit = 0
-        gtDress = 1
+        gtJSuit = 5
+        gtDress = 3
     End Enum
 
     Friend Enum eHem
