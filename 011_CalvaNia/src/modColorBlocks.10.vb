@@ -173,7 +173,7 @@ SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             AddArcBP(P0RT, dpP1, RNeckPt)
 
             'Shoulder Line
-            DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+            DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
 
             DrawFrontArmhole(RNeckPt, RShoulderPt, _
             FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)

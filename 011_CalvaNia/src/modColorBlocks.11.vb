@@ -213,7 +213,7 @@ Partial Module modColorBlocks
             dpP1.X = CfNeckPt.X + 0.25 : dpP1.Y = CfNeckPt.Y
             LocatePtArc(CfNeckPt, dpP1, RNeckPt, dBandWidth / 2 + 0.25, dpP1)
             AddArcBP(P0RT, dpP1, RNeckPt)
-            DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+            DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
             DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
             AddLineBP(RFArmDepth, P1RT)
             dpP1.X = P0RT.X : dpP1.Y = P1RT.Y

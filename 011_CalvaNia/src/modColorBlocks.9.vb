@@ -184,7 +184,7 @@ Partial Module modColorBlocks
 
 			LocatePtArc(CfNeckPt, dpP1, RNeckPt, dBandWidth / 2 + 0.25, dpP1)
 			AddArcBP(P0RT, dpP1, RNeckPt)
-			modDrawShoulderlines.DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+			modDrawShoulderlines.DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
 			modArmholeCalculations.DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 			AddLineBP(RFArmDepth, P1RT)
 

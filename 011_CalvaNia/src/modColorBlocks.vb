@@ -286,7 +286,7 @@ Partial Module modColorBlocks
             '-----------------------------------------------------------------
             'Draw Front Shoulderline (Right)
             '-----------------------------------------------------------------
-            Call DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+            Call DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
             '-----------------------------------------------------------------
             'Draw Front Armhole (Right)
             Call DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
@@ -342,7 +342,7 @@ Partial Module modColorBlocks
             '-----------------------------------------------------------------
             'Draw Front Darts (MDU/LDU/BDU/NDD)
             '-----------------------------------------------------------------
-            Call DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
+            Call DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, RShoulderLeft, RShoulderRight, RArmscyeTop, RArmscyeBottom, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
             '-----------------------------------------------------
             'Draw Front Side Seam
             '-----------------------------------------------------
