@@ -50,6 +50,7 @@ Partial Module modCollectionsSleeves
     '(123)-[(119)-(121)]-(120)-[(122)-(124)]-(125)
     '
     Friend Sub DrawSleeveTreatment(ByVal SlvLength As Double, ByVal FUArmPt As Point2d, ByVal BUArmPt As Point2d, ByVal XOffset As Double)
+        modCollectionsSleeves.XOffset = XOffset
 
         ' Most treatments draw their own grainlines. Only Angel, Stepped, Tie Opening and the
         ' default also call DrawSleeveTreatmentGrainlines.
@@ -490,6 +491,7 @@ Partial Module modCollectionsSleeves
 
             ' Any other treatment, here Dart Seam Ruffle, goes to TaperedRuffles.
             Case Else
+                gdRuffleLength = dDartLength
                 Call TaperedRuffles()
 
         End Select
