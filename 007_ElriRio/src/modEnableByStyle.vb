@@ -218,8 +218,8 @@ Module modEnableByStyle
 				End Select
 		End Select
 
-		' These checks come after every per-button enable, so they switch all hem shapes off
-		' whatever the style blocks allowed.
+		' These checks come after every per-button enable except the type-3 Wrap Dress block
+		' below, so they switch all hem shapes off whatever the other style blocks allowed.
 		If (udtStyle.FDarts = 13 Or udtStyle.BDarts = 8) Then
 			Call AllFormSettings.EnableHemShape(False)
 		End If
@@ -255,8 +255,8 @@ Module modEnableByStyle
 				HemSweepBtns(udtStyle.HemlineSweep).Checked = True
 			End If
 			Call AllFormSettings.EnableHemShape(False)
-			If giGarmentType <> 3 Then HemShapeBtns(1).Enabled = True
-			If giGarmentType <> 3 Then HemShapeBtns(6).Enabled = True
+			HemShapeBtns(1).Enabled = True
+			HemShapeBtns(6).Enabled = True
 			' Only shapes 1 and 6 are kept for this style; any other current choice falls back to
 			' Straight.
 			If udtStyle.HemShape <> 1 And _
