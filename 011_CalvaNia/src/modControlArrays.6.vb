@@ -30,9 +30,7 @@ Partial Module modControlArrays
         tbFullScreen = frmJackets.tbFullScreen
         tbEase = frmJackets.tbEase
 
-        ' tbDecimal is given the same control as tbEase, so anything done through tbDecimal acts
-        ' on the Ease button.
-        tbDecimal = frmJackets.tbEase
+        tbDecimal = frmJackets.tbDecimal
 
         ' The preview and drawing surfaces are shared as well, so drafting code can refresh the
         ' summary, dimensions, CAD views and style pictures without a reference to the form.
