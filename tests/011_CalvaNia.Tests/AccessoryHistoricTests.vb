@@ -242,4 +242,29 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A style opened from the catalogue keeps its godet height and width: the historic screen fills
+    ''' its lists without putting them back to half the side seam and 3.
+    ''' </summary>
+    <Fact>
+    Public Sub HistoricScreenKeepsAnOpenedStylesGodetSize()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eHistoric
+        modStructures.udtSetting.GodetHeight = 12
+        modStructures.udtSetting.GodetWidth = 5
+        ' Set by the catalogue's Open before the design screen loads.
+        modGlobals.gbLoadStyle = True
+        Try
+            modStartUp.ChangeGarmentType()
+        Finally
+            modGlobals.gbLoadStyle = False
+        End Try
+        Assert.Equal(12.0, modStructures.udtSetting.GodetHeight)
+        Assert.Equal(5.0, modStructures.udtSetting.GodetWidth)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
