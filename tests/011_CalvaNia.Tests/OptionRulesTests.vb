@@ -53,6 +53,23 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A Wrap Dress, like a wrap skirt, offers the Straight and the wrap hem shapes (1 and 6) and no
+    ''' other.
+    ''' </summary>
+    <Fact>
+    Public Sub WrapDressOffersTheStraightAndWrapHemShapes()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Click(Opt(frm, "optStyle17"))
+        Assert.Equal("Wrap Dress", modStructures.udtStyleText.UStyle)
+        Assert.True(Opt(frm, "optHemShape1").Enabled)
+        Assert.True(Opt(frm, "optHemShape6").Enabled)
+        Assert.False(Opt(frm, "optHemShape2").Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(modGlobals.Garment.eBlouses, "frmBlouses")>
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
