@@ -460,6 +460,12 @@ Partial Module modDecoSkirts
                         Call AddLineBP((CfWaistPt), (FSideWaist))
 
                     End If
+                ' No darts: the waist is eased in along a nearly straight arc, as the back does for 4.
+                Case 7
+                    dpP0.X = -FCwd
+                    dpP0.Y = CfWaistPt.Y - 0.01
+                    Call AddArcBP(CfWaistPt, dpP0, FSideWaist)
+                    gdFWaistLength = LENGTHOFARC((CfWaistPt), (dpP0), (FSideWaist))
                 ' Waist styles not listed above draw no waistline on the yoke.
                 Case Else
             End Select
