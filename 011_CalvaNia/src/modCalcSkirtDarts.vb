@@ -452,7 +452,7 @@ Module modCalcSkirtDarts
         dpP1.X = -FCwd
         dpP1.Y = CfWaistPt.Y
 
-        If udtStyle.LWaist = 5 Then
+        If udtStyle.LWaist = 5 Or udtStyle.LWaist = 11 Then
 
             DrawMarkings(dpP0, dpP1)
 
