@@ -184,10 +184,10 @@ Module modCalcPantDarts
         FCrotchExt = FCrotchExt * udtSetting.StretchReduction
         BCrotchExt = BCrotchExt * udtSetting.StretchReduction
 
-        FGrain = ((FHip + FCrotchExt) / 2) * udtSetting.StretchReduction
-        ' gdBodyWidth cancels out, leaving (BHip + BCrotchExt) / 2, scaled. Example: BHip 10 and
-        ' BCrotchExt 3 give 6.5 before reduction.
-        BGrain = ((gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2) * udtSetting.StretchReduction
+        FGrain = ((FHip + FCrotchExt) / 2)
+        ' gdBodyWidth cancels out, leaving (BHip + BCrotchExt) / 2. Example: BHip 10 and
+        ' BCrotchExt 3 give 6.5.
+        BGrain = ((gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2)
 
         Select Case giGarmentType
             Case 1, 6
