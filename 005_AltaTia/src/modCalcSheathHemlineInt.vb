@@ -26,7 +26,7 @@ Partial Module modCalcSheathHemlineInt
     End Sub
 
     'to find points for side hemline
-    Friend Sub CalcFrontSideHemInt(FSideWaist As Point2d, FSideHip As Point2d, FSideHem As Point2d)
+    Friend Sub CalcFrontSideHemInt(FSideWaist As Point2d, FSideHip As Point2d, ByRef FSideHem As Point2d)
         Dim FSideDrop As Double
 
         If giGarmentType = 3 And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
@@ -47,6 +47,7 @@ Partial Module modCalcSheathHemlineInt
     End Sub
 
     Friend Sub GetBackDartPointHemInt(WaistLeftDart As Point2d, BLDartPoint As Point2d, CbHem As Point2d, BSideHem As Point2d, ByRef BDartPtInt As Point2d)
+        gbBDartHemInt = False
 
         Select Case udtStyle.BWaistStyle
             Case 1
@@ -59,7 +60,7 @@ Partial Module modCalcSheathHemlineInt
     End Sub
 
     'to find points for back side hemline
-    Friend Sub CalcBackSideHemInt(BSideWaist As Point2d, BSideHip As Point2d, BSideHem As Point2d)
+    Friend Sub CalcBackSideHemInt(BSideWaist As Point2d, BSideHip As Point2d, ByRef BSideHem As Point2d)
         Dim BSideDrop As Double
         If giGarmentType = 3 And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
             BSideDrop = udtSetting.FYokeDepth
