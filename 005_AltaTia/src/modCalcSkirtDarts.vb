@@ -307,8 +307,9 @@ Module modCalcSkirtDarts
         DartPt1.X = -(FCwd + FDart / 2) : DartPt1.Y = CfWaistPt.Y - udtSetting.LFDartLength
         LDart1.X = -(FCwd + FDart) : LDart1.Y = CfWaistPt.Y
         Call LocateMid(RDart1, LDart1, MidDart1)
-        ' Style 5 (high waist) draws the waistline as markings rather than as a cutting line.
-        If udtStyle.LWaist = 5 Then
+        ' Styles 5 (high waist) and 11 (faced waist) draw the waistline as markings rather than as
+        ' a cutting line.
+        If udtStyle.LWaist = 5 Or udtStyle.LWaist = 11 Then
             'mark high waist line
             Call DrawMarkings(CfWaistPt, RDart1)
         Else
