@@ -516,6 +516,28 @@ Public Class DesignTests
     End Sub
 
     ''' <summary>
+    ''' Knit pants with the stretch reducing them to 0.9: each grainline lies midway between the side hip and the
+    ''' crotch point, whose widths are already reduced, not reduced a second time.
+    ''' </summary>
+    <Fact>
+    Public Sub KnitPantGrainlinesLieMidwayAcrossTheReducedPiece()
+        Dim oForms = SloperTests.OpenChart()
+        Dim dReduction = modStructures.udtSetting.StretchReduction
+        modStructures.udtSetting.StretchReduction = 0.9
+        modStructures.udtSetting.SSMove = 0
+        Dim cfWaist, cbWaist, fSideWaist, bSideWaist, fMidHip, bMidHip, fSideHip, bSideHip As modStructures.Point2d
+        Dim fCrotch, bCrotch, fMidCrotch, bMidCrotch As modStructures.Point2d
+        Dim dFWaist, dBWaist, dFGrain, dBGrain, dFHem, dBHem, dFExt, dBExt As Double
+        modCalcPantDarts.GetKnitPantDimensions(cfWaist, cbWaist, fSideWaist, bSideWaist, fMidHip, bMidHip, fSideHip, bSideHip,
+            fCrotch, bCrotch, fMidCrotch, bMidCrotch, dFWaist, dBWaist, dFGrain, dBGrain, dFHem, dBHem, dFExt, dBExt)
+        modStructures.udtSetting.StretchReduction = dReduction
+        Assert.Equal((fCrotch.X - fSideHip.X) / 2, dFGrain, 6)
+        Assert.Equal((bSideHip.X - bCrotch.X) / 2, dBGrain, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' The Casual shirt sheath with a waist fit other than fitted (1) or straight (2): its skirt hangs from each piece's own side,
     ''' so neither piece spans more than the half body width the two share (the hip width was taken negative, so the skirt's
     ''' side ran out past the centre front and past the centre back).

@@ -134,4 +134,46 @@ Public Class SheathSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The drop-waist flared hip yoke skirt back with a raised waist: the lower back's top edge runs level from its
+    ''' side hip to centre back, so every long upright edge of that piece starts at one height.
+    ''' </summary>
+    <Fact>
+    Public Sub FlaredHipYokeLowerBackTopEdgeIsLevel()
+        Dim oForms = OpenSheaths()
+        ' The drop skirts of the PMB05 collection (ULength 4).
+        Dim iULength = modStructures.udtStyle.ULength, dRaise = modStructures.udtSetting.RaiseWaist
+        modGlobals.giGarmentType = 16
+        modStructures.udtStyle.ULength = 4
+        modStructures.udtStyle.WaistFit = 1
+        modStructures.udtSetting.HipDepth = 8
+        modStructures.udtSetting.RaiseWaist = 1
+        modStructures.udtSetting.LYokeDepth = 4
+        modStructures.udtSetting.FinLength = 24
+        ' The front goes first, as the collection drafts it; only the back is looked at.
+        modDecoDressSkirts.DressFlaredHipYokeFront()
+        modGlobals.gActiveCAD.ClearDrawing()
+        modDecoDressSkirts.DressFlaredHipYokeBack()
+        modStructures.udtStyle.ULength = iULength : modStructures.udtSetting.RaiseWaist = dRaise
+        ' The upright edges that reach down to the hem are those of the lower back: centre back, side and the
+        ' edge at the flare.
+        Dim edges As New List(Of Double())
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) AndAlso
+                Math.Abs(x1 - x0) < 0.001 AndAlso Math.Abs(y1 - y0) > 1 Then edges.Add({Math.Min(y0, y1), Math.Max(y0, y1)})
+            bMore = cad.Next(h)
+        Loop
+        Dim dHem = edges.Min(Function(e) e(0))
+        Dim tops = edges.Where(Function(e) Math.Abs(e(0) - dHem) < 0.001).Select(Function(e) e(1)).ToList()
+        Assert.True(tops.Count >= 3, tops.Count & " upright edges reach the hem")
+        Assert.All(tops, Sub(y) Assert.Equal(tops(0), y, 3))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = modGlobals.gsFormFlag).Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
