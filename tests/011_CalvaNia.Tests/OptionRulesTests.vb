@@ -122,4 +122,19 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub WaistLengthDressKeepsItsSideWaistDartOffAfterABackDartPick()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Assert.Equal("Classic", modStructures.udtStyleText.UStyle)
+        ' Waist Length takes the Side/Waist front dart off; a back dart pick runs the front dart rules
+        ' again, the dress bodice-length pass last.
+        Click(Opt(frm, "optBodLength1"))
+        Assert.False(Opt(frm, "optFDarts16").Enabled)
+        Click(Opt(frm, "optBDarts2"))
+        Assert.False(Opt(frm, "optFDarts16").Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
