@@ -92,12 +92,12 @@ Module modDesignDefaultSaveGlobals
             udtDefault.SkirtFloorLen = CInt(frmDefaults.cmbSkirtFloor.Text) / udtGlobal.dUnits
 
             'Sheath Lengths: the boxes show the length from the centre back neck
-            udtDefault.SheathShortLen = frmDefaults.cmbSheathBlouse.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathMiniLen = frmDefaults.cmbSheathMini.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathKneeLen = frmDefaults.cmbSheathKnee.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathMidiLen = frmDefaults.cmbSheathMidi.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathMaxiLen = frmDefaults.cmbSheathMaxi.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
-            udtDefault.SheathFloorLen = frmDefaults.cmbSheathFloor.Text / udtGlobal.dUnits - CInt(udtMeas.Cb)
+            udtDefault.SheathShortLen = frmDefaults.cmbSheathBlouse.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathMiniLen = frmDefaults.cmbSheathMini.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathKneeLen = frmDefaults.cmbSheathKnee.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathMidiLen = frmDefaults.cmbSheathMidi.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathMaxiLen = frmDefaults.cmbSheathMaxi.Text / udtGlobal.dUnits - udtMeas.Cb
+            udtDefault.SheathFloorLen = frmDefaults.cmbSheathFloor.Text / udtGlobal.dUnits - udtMeas.Cb
 
             'Save to Current Design Settings in GLOBALS
             SetNewDesignGlobals()

@@ -121,12 +121,12 @@ Module modDesignDefaultSaveGlobals
             ' Sheath lengths are stored relative to the rounded Cb measurement, and the form reset
             ' adds Cb back. For example, with a text of 90, a dUnits of 1 and a Cb of 40.6, the
             ' stored value is 90 - 41 = 49, and the reset shows CInt(40.6 + 49) = 90 again.
-            udtDefault.SheathShortLen = CInt(CInt(frmDefaults.cmbSheathBlouse.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
-            udtDefault.SheathMiniLen = CInt(CInt(frmDefaults.cmbSheathMini.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
-            udtDefault.SheathKneeLen = CInt(CInt(frmDefaults.cmbSheathKnee.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
-            udtDefault.SheathMidiLen = CInt(CInt(frmDefaults.cmbSheathMidi.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
-            udtDefault.SheathMaxiLen = CInt(CInt(frmDefaults.cmbSheathMaxi.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
-            udtDefault.SheathFloorLen = CInt(CInt(frmDefaults.cmbSheathFloor.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+            udtDefault.SheathShortLen = CInt(CInt(frmDefaults.cmbSheathBlouse.Text) / udtGlobal.dUnits) - udtMeas.Cb
+            udtDefault.SheathMiniLen = CInt(CInt(frmDefaults.cmbSheathMini.Text) / udtGlobal.dUnits) - udtMeas.Cb
+            udtDefault.SheathKneeLen = CInt(CInt(frmDefaults.cmbSheathKnee.Text) / udtGlobal.dUnits) - udtMeas.Cb
+            udtDefault.SheathMidiLen = CInt(CInt(frmDefaults.cmbSheathMidi.Text) / udtGlobal.dUnits) - udtMeas.Cb
+            udtDefault.SheathMaxiLen = CInt(CInt(frmDefaults.cmbSheathMaxi.Text) / udtGlobal.dUnits) - udtMeas.Cb
+            udtDefault.SheathFloorLen = CInt(CInt(frmDefaults.cmbSheathFloor.Text) / udtGlobal.dUnits) - udtMeas.Cb
             ' Types 2, 13 and 14 take FinLength from the blouse length. Every other type takes
             ' SheathFinLength from the knee length and leaves FinLength at the skirt knee value
             ' set above.
