@@ -100,6 +100,7 @@ Module modSkirtStylesClient
             'Does the garment have any darts
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0
+                SDart = 0
             Else
                 ' Dart uptake is worked out from the full circumferences, so it does not change
                 ' when the side-panel split below halves FWaist and FHip.
@@ -123,10 +124,10 @@ Module modSkirtStylesClient
             ' Points at Y = Outseam lie on the top line, Outseam away from the Y = 0 line.
             ClientY(2) = Outseam
 
-            ClientX(3) = FWaist / udtPatterns.NumDarts(giPieceCounter)
+            ClientX(3) = FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter))
             ClientY(3) = Outseam
 
-            ClientX(4) = -(FWaist / udtPatterns.NumDarts(giPieceCounter))
+            ClientX(4) = -(FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter)))
             ClientY(4) = Outseam
 
             ' The dart legs sit half the dart on either side of the Cwd position, mirrored about X
@@ -137,10 +138,10 @@ Module modSkirtStylesClient
             ClientX(6) = -(Cwd + (FDart / 2))
             ClientY(6) = Outseam
 
-            ClientX(7) = FWaist / udtPatterns.NumDarts(giPieceCounter)
+            ClientX(7) = FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter))
             ClientY(7) = Outseam
 
-            ClientX(8) = -(FWaist / udtPatterns.NumDarts(giPieceCounter))
+            ClientX(8) = -(FWaist / Math.Max(1, udtPatterns.NumDarts(giPieceCounter)))
             ClientY(8) = Outseam
 
             ClientX(9) = Cwd + (FDart / 2)
@@ -151,16 +152,16 @@ Module modSkirtStylesClient
             ClientX(10) = -(Cwd + (FDart / 2))
             ClientY(10) = Outseam - HipDepth
 
-            ClientX(11) = FHip + SDart
+            ClientX(11) = FHip - SDart
             ClientY(11) = Outseam
 
             ClientX(12) = -(FHip - SDart)
             ClientY(12) = Outseam
 
-            ClientX(13) = FHip / udtPatterns.NumDarts(giPieceCounter)
+            ClientX(13) = FHip / Math.Max(1, udtPatterns.NumDarts(giPieceCounter))
             ClientY(13) = Outseam - HipDepth
 
-            ClientX(14) = -(FHip / udtPatterns.NumDarts(giPieceCounter))
+            ClientX(14) = -(FHip / Math.Max(1, udtPatterns.NumDarts(giPieceCounter)))
             ClientY(14) = Outseam - HipDepth
 
             ' Points 15 to 18 repeat the hip and dart positions on the Y = 0 line.
@@ -331,6 +332,7 @@ Module modSkirtStylesClient
             'Does the garment have any darts
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 FDart = 0
+                SDart = 0
             Else
                 Call CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -464,10 +466,11 @@ Module modSkirtStylesClient
             BWaist = WaistCir / 4
             Cwd = CWDart(WaistCir)
 
-            ' With no darts, only BDart is zeroed. SDart keeps its last value, and FDart is left
+            ' With no darts, BDart and SDart are zeroed, and FDart is left
             ' as it was.
             If udtPatterns.NumDarts(giPieceCounter) = 0 Then
                 BDart = 0
+                SDart = 0
             Else
                 Call CalcDartUptake(HipCir, WaistCir, FDart, BDart, SDart)
             End If
@@ -494,7 +497,7 @@ Module modSkirtStylesClient
             ClientX(2) = 0
             ClientY(2) = Outseam
 
-            ClientX(3) = -Cwd + BDart
+            ClientX(3) = -(Cwd + BDart)
             ClientY(3) = Outseam
 
             ClientX(4) = Cwd + BDart

@@ -173,10 +173,10 @@ SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             AddArcBP(P0RT, dpP1, RNeckPt)
 
             'Shoulder Line
-            DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+            DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
 
             DrawFrontArmhole(RNeckPt, RShoulderPt, _
-            FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            FChest, BustAdj, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
             AddLineBP(RFArmDepth, P1RT)
             dpP1.X = P0RT.X

@@ -12,7 +12,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=""2"">" & vbCrLf
-        sBodyText += "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""" & """ /></div>" & vbCrLf
+        sBodyText += "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -36,7 +36,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<div class=""textLabel"">Style:</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "<td>" & vbCrLf
-        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -93,7 +93,7 @@ Partial Module modDesignSettingsHTML
             sBodyText += "<div class=""textLabel"">Kimono/Dolman Style:</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "<td>" & vbCrLf
-            sBodyText += "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+            sBodyText += "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf
             sBodyText += "</td>" & vbCrLf
             sBodyText += "</tr>" & vbCrLf
         End If
@@ -147,7 +147,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=""2"">" & vbCrLf
-        sBodyText += "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""" & """ /></div>" & vbCrLf
+        sBodyText += "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -171,7 +171,7 @@ Partial Module modDesignSettingsHTML
         sBodyText += "<div class=""textLabel"">Style:</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "<td>" & vbCrLf
-        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+        sBodyText += "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 
@@ -180,7 +180,7 @@ Partial Module modDesignSettingsHTML
 
         sBodyText += "<tr>" & vbCrLf
         sBodyText += "<td colspan=""2"">" & vbCrLf
-        sBodyText += "<div><img src=""" & sBorderImage & """" & "class=""center""" & "alt=""""" & """ /></div>" & vbCrLf
+        sBodyText += "<div><img src=""" & sBorderImage & """" & " class=""center""" & " alt=""""" & " /></div>" & vbCrLf
         sBodyText += "</td>" & vbCrLf
         sBodyText += "</tr>" & vbCrLf
 

@@ -39,8 +39,8 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" &
-                "alt="""""" />" & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" &
+                " alt="""" />" & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -65,7 +65,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<div class=""textLabel"">Style:</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -154,7 +154,7 @@ Partial Module modDesignSettingsHTML
         sBodyText = sBodyText & "<div class=""textLabel"">Back Waist Style:</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.FWaistStyle & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.BWaistStyle & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
         'end of dress
@@ -169,7 +169,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "<div class=""textLabel"">Kimono/Dolman Style:</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
-            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf & "</div>" & vbCrLf
+            sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -201,8 +201,8 @@ Partial Module modDesignSettingsHTML
         ' Every pocket field is tested, because VB's Or does not short-circuit.
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td colspan=""2"">" & vbCrLf
-        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & "class=""center""" &
-                "alt="""""" />" & "</div>" & vbCrLf
+        sBodyText = sBodyText & "<div><img src=""" & sBorderImage & """" & " class=""center""" &
+                " alt="""" />" & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -393,7 +393,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
             sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtFlounce & "</div>" &
-                    vbCrLf & "</div>" & vbCrLf
+                    vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -408,7 +408,7 @@ Partial Module modDesignSettingsHTML
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "<td>" & vbCrLf
             sBodyText = sBodyText & "<div class=""textData"">" & udtStyleText.SkirtWrapShape & "</div>" &
-                    vbCrLf & "</div>" & vbCrLf
+                    vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
         End If 'Wrap

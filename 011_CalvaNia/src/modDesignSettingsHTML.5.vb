@@ -27,7 +27,7 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td colspan=""2"">" & vbNewLine
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -52,7 +52,6 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "<td>" & vbNewLine
         sBodyText &= "<div class=""textData"">" & udtStyleText.UStyle & "</div>" & vbNewLine
-        sBodyText &= "</div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -134,7 +133,6 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "<td>" & vbNewLine
             sBodyText &= "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbNewLine
-            sBodyText &= "</div>" & vbNewLine
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "</tr>" & vbNewLine
         End If
@@ -186,7 +184,7 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td colspan=""2"">" & vbNewLine
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 
@@ -297,7 +295,6 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "<td>" & vbNewLine
             sBodyText &= "<div class=""textData"">" & udtStyleText.KimonoStyle & "</div>" & vbNewLine
-            sBodyText &= "</div>" & vbNewLine
             sBodyText &= "</td>" & vbNewLine
             sBodyText &= "</tr>" & vbNewLine
         End If
@@ -325,7 +322,7 @@ Partial Module modDesignSettingsHTML
         sBorderImage = "images/grdGold.png"
         sBodyText &= "<tr>" & vbNewLine
         sBodyText &= "<td colspan=""2"">" & vbNewLine
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt="""""" /></div>" & vbNewLine
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt="""" /></div>" & vbNewLine
         sBodyText &= "</td>" & vbNewLine
         sBodyText &= "</tr>" & vbNewLine
 

@@ -49,7 +49,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td colspan=""2"">" & vbCrLf
         sBodyText &= "<div class=""textHeader"">Style Summary: " & udtStyle.StyleName & "</div>" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt=""""" & """ /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf
 
@@ -202,7 +202,7 @@ Partial Module modDesignSettingsHTML
             Select Case giGarmentType
                 Case Is = 14
                     Select Case udtStyle.CollectionName
-                        Case "PMB01-C", "PMB02-C", "PMB0-03"
+                        Case "PMB01-C", "PMB02-C", "PMB03-C"
                             PrintSummaryMeasurementsHTML()
                     End Select
                 Case Else
@@ -232,7 +232,7 @@ Partial Module modDesignSettingsHTML
                             modGarmentMeasurementsHTML.PrintSkirtGarmentMeasurementsHTML(sBodyText)
                         Case Is = 14
                             Select Case udtStyle.CollectionName
-                                Case "PMB01-C", "PMB02-C", "PMB0-3"
+                                Case "PMB01-C", "PMB02-C", "PMB03-C"
                                     modGarmentMeasurementsHTML.PrintGarmentMeasurementsHTML(sBodyText)
                             End Select
                         Case Else
@@ -273,7 +273,7 @@ Partial Module modDesignSettingsHTML
         sBodyText &= "<table>" & vbCrLf
         sBodyText &= "<tr>" & vbCrLf
         sBodyText &= "<td align=""center"">" & vbCrLf
-        sBodyText &= "<div><img src=""" & sBorderImage & """class=""center""alt=""""" & """ /></div>" & vbCrLf
+        sBodyText &= "<div><img src=""" & sBorderImage & """ class=""center"" alt=""""" & " /></div>" & vbCrLf
         sBodyText &= "<div class=""textFooter"">Copyright: 1995-Present Sample Pattern Company</div>" & vbCrLf
         sBodyText &= "</td>" & vbCrLf
         sBodyText &= "</tr>" & vbCrLf

@@ -57,6 +57,27 @@ Public Class AccessoryHistoricTests
     End Sub
 
     ''' <summary>
+    ''' The Style Summary of the undergarments collection (PMB-03) lists the body measurements, as the
+    ''' first two collections' summaries do.
+    ''' </summary>
+    <Fact>
+    Public Sub UndergarmentsSummaryListsTheBodyMeasurements()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        Dim frm = oForms.frmHistoric
+        Dim sCollection = modStructures.udtStyle.CollectionName
+        frm.btnPMB03.PerformClick()
+        Assert.Equal("Classic Chemise", modStructures.udtStyleText.UStyle)
+        frm.tabPatterns.SelectedTabPage = frm.tabPatterns.TabPages(1)
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Summary.htm")), "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains(" Body Measurements ", sText)
+        ' The next screens open on the collection they start with.
+        modStructures.udtStyle.CollectionName = sCollection : modGlobals.gsCollection = sCollection
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Historic design settings of a style with a ruffled hem: the Skirt Length row shows the skirt
     ''' finish length plus the ruffle, not the bodice finish length plus the ruffle.
     ''' </summary>
@@ -189,6 +210,59 @@ Public Class AccessoryHistoricTests
             Assert.True(ends.Count > 4)
             Assert.Empty(ends.Where(Function(o) o.Value < 2).Select(Function(o) iLayer & ": " & o.Key))
         Next
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A pocket picked on the accessories screen while the units are centimetres: its size boxes show
+    ''' the pocket's default size in centimetres, so the pocket is drafted at that default size in
+    ''' inches, not 2.54 times smaller.
+    ''' </summary>
+    <Fact>
+    Public Sub PocketPickedInCentimetresKeepsItsDefaultSize()
+        Dim oForms = Open(modGlobals.Garment.eAccessory)
+        Dim frm = oForms.frmAccessories
+        With modStructures.udtGlobal
+            .iUnits = 1
+            .dUnits = 2.54
+            .RoundUnits = 1
+        End With
+        ' The flap boxes as an earlier flap pick left them (the pick reads both slots' boxes).
+        frm.cmbPktHeight5.Text = "6.4"
+        frm.cmbPktWidth5.Text = "15.2"
+        frm.cmbPocket1.SelectedIndex = frm.cmbPocket1.Properties.Items.IndexOf("Jeans")
+        Assert.Equal("Jeans", frm.cmbPocket1.Text)
+        ' Jeans pockets are 6 by 5.5 inches: 15.2 by 14 in the boxes.
+        Assert.Equal("15.2", frm.cmbPktHeight1.Text)
+        Assert.Equal(6.0, modStructures.udtSetting.PktHeight1, 1)
+        Assert.Equal(5.5, modStructures.udtSetting.PktWidth1, 1)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A style opened from the catalogue keeps its godet height and width: the historic screen fills
+    ''' its lists without putting them back to half the side seam and 3.
+    ''' </summary>
+    <Fact>
+    Public Sub HistoricScreenKeepsAnOpenedStylesGodetSize()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eHistoric
+        modStructures.udtSetting.GodetHeight = 12
+        modStructures.udtSetting.GodetWidth = 5
+        ' Set by the catalogue's Open before the design screen loads.
+        modGlobals.gbLoadStyle = True
+        Try
+            modStartUp.ChangeGarmentType()
+        Finally
+            modGlobals.gbLoadStyle = False
+        End Try
+        Assert.Equal(12.0, modStructures.udtSetting.GodetHeight)
+        Assert.Equal(5.0, modStructures.udtSetting.GodetWidth)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         oForms.frmHistoric.Dispose()
         oForms.frmMain.Dispose()
     End Sub

@@ -176,6 +176,30 @@ Public Class DesignTests
     End Sub
 
     ''' <summary>
+    ''' Dresses, an Empire Waist bodice with a Pointed Down back waist and a Straight front waist: the Style
+    ''' Summary's Back Waist Style row shows the back waist picked, not the front's.
+    ''' </summary>
+    <Fact>
+    Public Sub DressSummaryShowsTheBackWaistStylePicked()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modStartUp.ChangeGarmentType()
+        Dim frm = oForms.frmDresses
+        Pick(frm, "optBodLength3")
+        Assert.True(frm.optBWaistStyle3.Enabled)
+        Pick(frm, "optFWaistStyle1")
+        Pick(frm, "optBWaistStyle3")
+        Pick(frm, "tabSummary")
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Summary.htm")), "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains("Front Waist Style: Straight ", sText)
+        Assert.Contains("Back Waist Style: Pointed Down ", sText)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' A Classic front cut on the fold: the Dresses front, and the Skirts front, whose outline ends with its centre-front
     ''' hem drop back up along the fold (its allowance ran 0.625 past the fold there, from the drop to the hem).
     ''' </summary>
@@ -489,6 +513,28 @@ Public Class DesignTests
         Loop
         Assert.Equal(1, hems)
         Assert.Equal(1, texts)
+    End Sub
+
+    ''' <summary>
+    ''' Knit pants with the stretch reducing them to 0.9: each grainline lies midway between the side hip and the
+    ''' crotch point, whose widths are already reduced, not reduced a second time.
+    ''' </summary>
+    <Fact>
+    Public Sub KnitPantGrainlinesLieMidwayAcrossTheReducedPiece()
+        Dim oForms = SloperTests.OpenChart()
+        Dim dReduction = modStructures.udtSetting.StretchReduction
+        modStructures.udtSetting.StretchReduction = 0.9
+        modStructures.udtSetting.SSMove = 0
+        Dim cfWaist, cbWaist, fSideWaist, bSideWaist, fMidHip, bMidHip, fSideHip, bSideHip As modStructures.Point2d
+        Dim fCrotch, bCrotch, fMidCrotch, bMidCrotch As modStructures.Point2d
+        Dim dFWaist, dBWaist, dFGrain, dBGrain, dFHem, dBHem, dFExt, dBExt As Double
+        modCalcPantDarts.GetKnitPantDimensions(cfWaist, cbWaist, fSideWaist, bSideWaist, fMidHip, bMidHip, fSideHip, bSideHip,
+            fCrotch, bCrotch, fMidCrotch, bMidCrotch, dFWaist, dBWaist, dFGrain, dBGrain, dFHem, dBHem, dFExt, dBExt)
+        modStructures.udtSetting.StretchReduction = dReduction
+        Assert.Equal((fCrotch.X - fSideHip.X) / 2, dFGrain, 6)
+        Assert.Equal((bSideHip.X - bCrotch.X) / 2, dBGrain, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.Dispose()
     End Sub
 
     ''' <summary>

@@ -53,6 +53,23 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A Wrap Dress, like a wrap skirt, offers the Straight and the wrap hem shapes (1 and 6) and no
+    ''' other.
+    ''' </summary>
+    <Fact>
+    Public Sub WrapDressOffersTheStraightAndWrapHemShapes()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Click(Opt(frm, "optStyle17"))
+        Assert.Equal("Wrap Dress", modStructures.udtStyleText.UStyle)
+        Assert.True(Opt(frm, "optHemShape1").Enabled)
+        Assert.True(Opt(frm, "optHemShape6").Enabled)
+        Assert.False(Opt(frm, "optHemShape2").Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(modGlobals.Garment.eBlouses, "frmBlouses")>
     <InlineData(modGlobals.Garment.eSheaths, "frmSheaths")>
@@ -68,6 +85,53 @@ Public Class OptionRulesTests
         Click(Opt(frm, "optFDarts2"))
         Assert.False(Opt(frm, "optFNeck5").Enabled)
         Assert.Equal(1, modStructures.udtStyle.FNeckline)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub HalterJumpsuitAtEmpireWaistClearsTheShoulderPrincessBackItTurnsOff()
+        Dim frm = OpenScreen(modGlobals.Garment.eJumpsuits, "frmJumpsuits")
+        Click(Opt(frm, "optStyle5"))
+        Assert.Equal("Halter", modStructures.udtStyleText.UStyle)
+        Click(Opt(frm, "optBodLength1"))
+        Click(Opt(frm, "optBDarts5"))
+        Assert.Equal(5, modStructures.udtStyle.BDarts)
+        ' Empire Waist takes the Shoulder Princess back off the Halter, and the choice with it.
+        Click(Opt(frm, "optBodLength3"))
+        Assert.False(Opt(frm, "optBDarts5").Enabled)
+        Assert.Equal(0, modStructures.udtStyle.BDarts)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StraightFrontNecklineKeepsTheArmscyePrincessBackItOffers()
+        Dim frm = OpenScreen(modGlobals.Garment.eBlouses, "frmBlouses")
+        ' The Straight front neckline offers No Darts and Armscye Princess at the back.
+        Click(Opt(frm, "optFNeck22"))
+        Assert.True(Opt(frm, "optBDarts6").Enabled)
+        Click(Opt(frm, "optBDarts6"))
+        Click(Opt(frm, "optFNeck22"))
+        Assert.Equal(6, modStructures.udtStyle.BDarts)
+        Assert.True(Opt(frm, "optBDarts6").Enabled)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub WaistLengthDressKeepsItsSideWaistDartOffAfterABackDartPick()
+        Dim frm = OpenScreen(modGlobals.Garment.eDresses, "frmDresses")
+        Assert.Equal("Classic", modStructures.udtStyleText.UStyle)
+        ' Waist Length takes the Side/Waist front dart off; a back dart pick runs the front dart rules
+        ' again, the dress bodice-length pass last.
+        Click(Opt(frm, "optBodLength1"))
+        Assert.False(Opt(frm, "optFDarts16").Enabled)
+        Click(Opt(frm, "optBDarts2"))
+        Assert.False(Opt(frm, "optFDarts16").Enabled)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
         frm.Dispose()
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
