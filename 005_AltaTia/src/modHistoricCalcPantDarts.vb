@@ -1,4 +1,4 @@
-' p005 added: members copied from sibling programs for callers in AltaTia
+' Members copied from sibling programs for callers in AltaTia
 Option Strict Off
 Option Explicit On
 

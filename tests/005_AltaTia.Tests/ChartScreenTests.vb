@@ -7,7 +7,7 @@ Public Class ChartScreenTests
 
     <Fact>
     Public Sub PrintAndHelpShowTheChart()
-        Dim sOut As String = Path.Combine(Path.GetTempPath(), "p005_chart_" & Guid.NewGuid().ToString("N"))
+        Dim sOut As String = Path.Combine(Path.GetTempPath(), "AltaTia_chart_" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
         Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
         ' Set with gsSystemPath when the program starts from its own folder.
@@ -49,7 +49,7 @@ Public Class ChartScreenTests
 
     <Fact>
     Public Sub NewThenPrintPrintsABlankChart()
-        Dim sOut As String = Path.Combine(Path.GetTempPath(), "p005_blank_" & Guid.NewGuid().ToString("N"))
+        Dim sOut As String = Path.Combine(Path.GetTempPath(), "AltaTia_blank_" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
         Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
         modGlobals.gsMeasHelpHTML = modGlobals.gsSystemPath & "\Contents\HTML\CameoMeasures.htm"

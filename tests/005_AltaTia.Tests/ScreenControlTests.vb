@@ -115,7 +115,7 @@ Public Class ScreenControlTests
             Click(Field(frm, sName))
         Next
         modMenuItems.GarmentToolbars("tbSave")
-        Dim sFile As String = Path.Combine(Path.GetTempPath(), "p005_facing_" & Guid.NewGuid().ToString("N") & ".las")
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "AltaTia_facing_" & Guid.NewGuid().ToString("N") & ".las")
         modControlArrays.CADFacing.SaveLAS(sFile)
         Global.AltaTia.My.MyProject.Forms.frmSave.btnSave.PerformClick()
         Dim lstLines As New List(Of String)

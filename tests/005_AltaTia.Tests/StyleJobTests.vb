@@ -59,7 +59,7 @@ Public Class StyleJobTests
 
     <Fact>
     Public Sub PrintIsRefusedInEvaluationModeAndPrintsWhenLicensed()
-        Dim sOut As String = Path.Combine(Path.GetTempPath(), "p005c_print_" & Guid.NewGuid().ToString("N"))
+        Dim sOut As String = Path.Combine(Path.GetTempPath(), "AltaTia_print_" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sOut)
         Dim oForms = OpenSwimwear()
         modStructures.udtReminders.PrintNoSeams = False

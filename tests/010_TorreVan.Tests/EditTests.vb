@@ -46,7 +46,7 @@ Public Class EditTests
 
     <Fact>
     Public Sub PrintWritesPagesOfClientPattern()
-        Dim sPages As String = Path.Combine(Path.GetTempPath(), "p010-" & Guid.NewGuid().ToString("N"))
+        Dim sPages As String = Path.Combine(Path.GetTempPath(), "TorreVan-" & Guid.NewGuid().ToString("N"))
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPages)
         OpenEditSetup()
         modStructures.udtPrint.PrintMarks = True
