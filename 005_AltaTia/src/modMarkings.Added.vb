@@ -17,7 +17,7 @@ Partial Module modMarkings
         ' an earlier case's value is taken by that earlier case. A combination with no assignment
         ' leaves the caller's iLayerNum and LayerColor as passed, and those are made current
         ' unchanged.
-        ' A dress's skirt (component flag 5) takes a skirt's lower layers, as the first-commit skirt
+        ' A dress's skirt (component flag 5) takes a skirt's lower layers, as the skirt
         ' drafts of a dress put it; the dress's bodice keeps the dress's upper layers.
         Dim iGarmentType As Integer = If(giGarmentType = eGarmentType.Dress And giComponentFlag = 5, eGarmentType.Skirt, giGarmentType)
         Select Case iPattern

@@ -87,7 +87,7 @@ Module modStyleConstants
     Friend Const YOK_NECK As Integer = 4
 
     ' modPatterns.vb, compared with udtStyle.FDarts and BDarts: the styleline options' Tags (No Styleline 0,
-    ' Shoulder Princess 1, Armscye Princess 2), as the jackets' and jumpsuits' first-commit drafts number them
+    ' Shoulder Princess 1, Armscye Princess 2), as the jackets' and jumpsuits' drafts number them
     Friend Const DRT_SHOULDER As Integer = 1
     Friend Const DRT_ARMSCYE As Integer = 2
     Friend Const DRT_FLAT_PATTERN As Integer = 0
