@@ -3,7 +3,7 @@ Option Explicit On
 
 Partial Module modGarmentLengths
 
-    ' udtStyle.ULength codes the princess sheaths test.
+    ' The udtStyle.ULength codes that the princess sheaths test for.
     Friend Const cCropped As Integer = 1
     Friend Const cMinidress As Integer = 2
 

@@ -1,4 +1,0 @@
-Partial Class frmFoundation
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class frmAccessories
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
