@@ -131,7 +131,7 @@ Module modStyleConstants
     Friend Const THREE_QUARTER_PANTS As Integer = 14
     Friend Const FOUR_FIFTHS_PANTS As Integer = 15
 
-    ' modSlackStyles.8.vb
+    ' modSlackStyles.NoSideseamSlacks.vb
 
     ' modJacketLinings.vb: the lining pieces take the facing layers their skirts and hems are drawn on.
     Friend Const Facing_F_LAYER As Integer = lyFacingFront
@@ -166,17 +166,17 @@ Module modStyleConstants
     Friend Const LAY_UNDERCOLLAR As Integer = lyLCollar
     Friend Const LAY_UFRONT As Integer = lyUFront
 
-    ' modSkirtStyles.4.vb: the skirt front and back, drawn in colLFront and colLBack.
+    ' modSkirtStyles.PullOnAndHipHugger.vb: the skirt front and back, drawn in colLFront and colLBack.
     Friend Const LNFrontLayer As Integer = lyLFront
     Friend Const LNBackLayer As Integer = lyLBack
 
     ' modStrapStyles.vb: the trench coat belt, drawn in colFBelt.
     Friend Const LayEx1 As Integer = lyFBelt
 
-    ' modSheathSkirts.7.vb
+    ' modSheathSkirts.PanelBackFrenchDartActionPleat.vb
     Friend Const POINTTWOFIVE As Double = 0.25
 
-    ' modSlackStyles.10.vb
+    ' modSlackStyles.SailorAndBoyfriend.vb
 
     ' modPantLengths.vb
     Friend Const Pant_Tapered As Integer = 2
@@ -191,7 +191,7 @@ Module modStyleConstants
     Friend Const brOvalNeck As Integer = 40 ' the back Oval code (BOvalNeck); 5 is Curved Vee
     Friend Const brTabBack As Integer = 21
 
-    ' modDesignSettingsHTML.10.vb
+    ' modDesignSettingsHTML.Collars.vb
     Friend Const cTuxedo As Integer = 1
     Friend Const cChinese As Integer = 2
     Friend Const cMandarin As Integer = 3
@@ -227,7 +227,7 @@ Module modStyleConstants
     Friend Const idFacingSideBack As Integer = 3
     Friend Const idFacingBack As Integer = 4
 
-    ' modSkirtStyles.9.vb
+    ' modSkirtStyles.SwirlAsymmetricalFacing.vb
     Friend Const sewLeftFront As Integer = lyLFront
     Friend Const layerFrontFacings As Integer = Sloper.FrontSide
     Friend Const sewRightFront As Integer = lyLSFront
