@@ -6,7 +6,7 @@ Option Explicit On
 
 Module modStyleConstants
 
-    ' modDrawingsBack.12.vb, compared with udtStyle.SleeveStyle (optSleeve tags)
+    ' modDrawingsBack.RightSleeves.vb, compared with udtStyle.SleeveStyle (optSleeve tags)
     Friend Const FlaredSeam As Integer = 100
     Friend Const Economy As Integer = 101
     Friend Const Economy2 As Integer = 102
@@ -92,7 +92,7 @@ Module modStyleConstants
     Friend Const DRT_ARMSCYE As Integer = 2
     Friend Const DRT_FLAT_PATTERN As Integer = 0
 
-    ' modPatterns.vb, compared with udtStyle.FNeckline (the Cowl option's Tag is 20, as modPatterns.2.vb and .6.vb draw it)
+    ' modPatterns.vb, compared with udtStyle.FNeckline (the Cowl option's Tag is 20, as modPatterns.DressBodices.vb and modPatterns.Jumpsuits.vb draw it)
     Friend Const NEK_HALTONE As Integer = 1
     Friend Const NEK_HALTTWO As Integer = 2
     Friend Const NEK_COWL As Integer = 20
