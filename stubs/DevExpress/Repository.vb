@@ -167,7 +167,6 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Delegate Sub ButtonPressedEventHandler(sender As Object, e As ButtonPressedEventArgs)
 
-    ''' <summary>The items of a combo box; where the combo box is on a form, its list shows them.</summary>
     ''' <summary>The items of a combo box; Changed tells the editor that shows them.</summary>
     Public Class ComboBoxItemCollection
         Inherits Collection(Of Object)
