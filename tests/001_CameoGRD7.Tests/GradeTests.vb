@@ -3,7 +3,7 @@ Imports System.Data.SqlServerCe
 Imports System.Windows.Forms
 
 ''' <summary>
-''' J8/J9 attach coordinate rules to a style, J11/J12 grade it, on a one-piece base pattern.
+''' Coordinate rules attached to a style and the style graded, on a one-piece base pattern.
 ''' </summary>
 Public Class GradeTests
 
@@ -102,7 +102,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J9: Skip puts the zero rule on every point, whatever rule is picked in the list.
+    ''' Skip puts the zero rule on every point, whatever rule is picked in the list.
     ''' </summary>
     <Fact>
     Public Sub SkipAttachesZeroRule()
@@ -123,7 +123,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J11/J12: Grade Patterns, Coordinate Grading, the ruled style and its table; Grade puts one
+    ''' Grade Patterns, Coordinate Grading, the ruled style and its table; Grade puts one
     ''' copy of the piece per size on the size layers 50+, Save writes the nest, its picture and
     ''' the style's grading flag.
     ''' </summary>
@@ -235,7 +235,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J15/J16: the graded nest opened from the welcome screen's Edit and Print buttons; Edit saves
+    ''' The graded nest opened from the welcome screen's Edit and Print buttons; Edit saves
     ''' it back as LAS and DXF, Print sends it to the printer (the stand-in writes a PNG page).
     ''' </summary>
     <Fact>
@@ -290,7 +290,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J14: Labels on the edit screen writes the label text on the piece once per size, each copy
+    ''' Labels on the edit screen writes the label text on the piece once per size, each copy
     ''' on its size layer.
     ''' </summary>
     <Fact>
@@ -335,7 +335,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 122: a label in the third box with the second box left empty is still written on
+    ''' A label in the third box with the second box left empty is still written on
     ''' every size.
     ''' </summary>
     <Fact>
@@ -381,7 +381,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 122: the print screen's Save writes the nest again on a second click.
+    ''' The print screen's Save writes the nest again on a second click.
     ''' </summary>
     <Fact>
     Public Sub PrintScreenSavesAgain()
@@ -438,7 +438,7 @@ Public Class GradeTests
     End Function
 
     ''' <summary>
-    ''' Issues 64, 68 and 74: Text with the FRONT of a size selected places two texts, both 0.5
+    ''' Text with the FRONT of a size selected places two texts, both 0.5
     ''' high, and leaves the piece whole; with Select on, the second text added to the piece's
     ''' selection and changed, the piece stays whole and the new text stands at the old one's
     ''' point; Select off, a click on the first text selects it alone, and Text changes it
@@ -484,7 +484,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 122: a text placed, its undo snapshot gone (temp files deleted), then Undo: the
+    ''' A text placed, its undo snapshot gone (temp files deleted), then Undo: the
     ''' drawing stays as it is instead of being cleared.
     ''' </summary>
     <Fact>
@@ -510,7 +510,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 68: Copy with the FRONT selected opens its panel; 2 copies, Apply and the offset's
+    ''' Copy with the FRONT selected opens its panel; 2 copies, Apply and the offset's
     ''' two picks give two more outlines.
     ''' </summary>
     <Fact>
@@ -534,7 +534,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 68: Notches with the FRONT selected: the end point picked opens its panel; without a
+    ''' Notches with the FRONT selected: the end point picked opens its panel; without a
     ''' type Apply gives the code's message, a T notch 2 along the outline adds its lines.
     ''' </summary>
     <Fact>
@@ -564,7 +564,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' Issue 74: on the opened FRONT, Symbols places a Circle and a Drill Hole, diameter 1, each a
+    ''' On the opened FRONT, Symbols places a Circle and a Drill Hole, diameter 1, each a
     ''' symbol of one circle round its pick, and two Vertical Buttonholes 1 long down from its pick, 1 apart, each on
     ''' its symbol layer; FRONT keeps its four lines and opens again from the tree.
     ''' </summary>
@@ -609,7 +609,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J13: Grade Patterns, Point Grading: one line of the base pattern picked, its offsets per
+    ''' Grade Patterns, Point Grading: one line of the base pattern picked, its offsets per
     ''' size typed in (X 0/0/0, Y -1/0/1), Attach, Grade and Save give a graded nest.
     ''' </summary>
     <Fact>
@@ -654,7 +654,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J10: Attach Tags/Rules, Measurement Grading: tag 1 (Center at Hem) on every point of a skirt
+    ''' Attach Tags/Rules, Measurement Grading: tag 1 (Center at Hem) on every point of a skirt
     ''' front, Save writes the tagged pattern and the style's TagsDone.
     ''' </summary>
     ''' <summary>
@@ -755,7 +755,7 @@ Public Class GradeTests
     End Function
 
     ''' <summary>
-    ''' J11/J12 by measurements: a pants front tagged at the side hip, graded with an MGR size table
+    ''' Grading by measurements: a pants front tagged at the side hip, graded with an MGR size table
     ''' made from the base chart (hip 36/38/40), moves out by a quarter of the hip growth per size.
     ''' </summary>
     <Fact>
@@ -776,7 +776,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J12 by measurements drafts skirts and bodices with 010's garment drafts: a skirt front and
+    ''' Grading by measurements drafts skirts and bodices with 010's garment drafts: a skirt front and
     ''' a blouse front tagged at the side hip each move out by a quarter of the hip growth per size.
     ''' </summary>
     <Fact>
@@ -795,7 +795,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J12 by measurements: a pants front without darts, graded after one with darts, tagged at
+    ''' Grading by measurements: a pants front without darts, graded after one with darts, tagged at
     ''' the side waist, moves out by a quarter of the hip growth per size, whatever the waist does.
     ''' </summary>
     <Fact>
@@ -816,7 +816,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J8: Attach Tags/Rules, Coordinate Grading, a style and no table picked: Next asks for a
+    ''' Attach Tags/Rules, Coordinate Grading, a style and no table picked: Next asks for a
     ''' table, whatever table an earlier screen of the run used, and opens no rules screen.
     ''' </summary>
     <Fact>
@@ -843,7 +843,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J8: a style picked, then the season filter changed so the style is no longer listed: Next
+    ''' A style picked, then the season filter changed so the style is no longer listed: Next
     ''' asks for a style and opens no rules screen on the hidden one.
     ''' </summary>
     <Fact>
@@ -896,7 +896,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J10 after a grading in the same run: Attach Tags/Rules on the tagged style opens
+    ''' After a grading in the same run: Attach Tags/Rules on the tagged style opens
     ''' frmChangeTags; the tag picked on the drawing is changed to tag 1 (Center at Waist) and saved.
     ''' </summary>
     <Fact>
@@ -946,7 +946,7 @@ Public Class GradeTests
     End Sub
 
     ''' <summary>
-    ''' J10 after a grading in the same run: on a style whose rules are all attached, Attach
+    ''' After a grading in the same run: on a style whose rules are all attached, Attach
     ''' Tags/Rules opens frmChangeRules; the rule number picked on the drawing is changed to rule 2
     ''' and saved.
     ''' </summary>

@@ -2,7 +2,7 @@ Imports CameoGRD7
 Imports System.Data.SqlServerCe
 
 ''' <summary>
-''' J5: an MGR size table made on frmCreateMGRTable from a base measurement chart.
+''' An MGR size table made on frmCreateMGRTable from a base measurement chart.
 ''' </summary>
 Public Class MGRTableTests
 
@@ -42,7 +42,7 @@ Public Class MGRTableTests
     End Sub
 
     ''' <summary>
-    ''' J6: Next opens the size table in frmGridMGR; an edited measurement is saved back and the
+    ''' Next opens the size table in frmGridMGR; an edited measurement is saved back and the
     ''' table exports as HTML.
     ''' </summary>
     <Fact>

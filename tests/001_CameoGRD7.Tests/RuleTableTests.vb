@@ -2,7 +2,7 @@ Imports CameoGRD7
 Imports System.Windows.Forms
 
 ''' <summary>
-''' J3: a CALRAFEN rule table created from a template on frmCreateCALRAFENTable.
+''' A CALRAFEN rule table created from a template on frmCreateCALRAFENTable.
 ''' </summary>
 Public Class RuleTableTests
 
@@ -82,7 +82,7 @@ Public Class RuleTableTests
     End Sub
 
     ''' <summary>
-    ''' J4: Next opens the table in frmGridCALRAFEN; the ASTM export writes the D6673 text file.
+    ''' Next opens the table in frmGridCALRAFEN; the ASTM export writes the D6673 text file.
     ''' </summary>
     <Fact>
     Public Sub GridExportsTableAsASTM()
@@ -112,7 +112,7 @@ Public Class RuleTableTests
     End Sub
 
     ''' <summary>
-    ''' J7: Import on the rule table screen reads an ASTM .rul table of five sizes (picked in the
+    ''' Import on the rule table screen reads an ASTM .rul table of five sizes (picked in the
     ''' file dialog): its size range joins the list with its increments, and Save makes the table
     ''' with the file's rules.
     ''' </summary>

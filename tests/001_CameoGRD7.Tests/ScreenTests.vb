@@ -1,12 +1,12 @@
 Imports CameoGRD7
 
 ''' <summary>
-''' J17 measurement charts and J18 report editor, opened from the welcome screen.
+''' The measurement charts and the report editor, opened from the welcome screen.
 ''' </summary>
 Public Class ScreenTests
 
     ''' <summary>
-    ''' J17: a base chart picked on Measurements, its hip changed and saved, reads back changed.
+    ''' A base chart picked on Measurements, its hip changed and saved, reads back changed.
     ''' </summary>
     <Fact>
     Public Sub MeasurementChartSavesAndReadsBack()
@@ -31,7 +31,7 @@ Public Class ScreenTests
     End Sub
 
     ''' <summary>
-    ''' J18: Report Editor in evaluation mode opens the sample report; Save Report writes it.
+    ''' Report Editor in evaluation mode opens the sample report; Save Report writes it.
     ''' </summary>
     <Fact>
     Public Sub ReportEditorSavesReport()

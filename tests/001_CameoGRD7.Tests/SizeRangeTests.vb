@@ -2,7 +2,7 @@ Imports CameoGRD7
 Imports System.Data.SqlServerCe
 
 ''' <summary>
-''' J2: a size range typed into frmSizeRanges and saved.
+''' A size range typed into frmSizeRanges and saved.
 ''' </summary>
 Public Class SizeRangeTests
 

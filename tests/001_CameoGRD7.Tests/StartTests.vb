@@ -105,7 +105,7 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' J1: each button of the welcome screen opens its screen inside frmMain.
+    ''' Each button of the welcome screen opens its screen inside frmMain.
     ''' </summary>
     <Fact>
     Public Sub WelcomeButtonsOpenTheirScreens()
