@@ -3,7 +3,7 @@ Imports System.Linq
 Imports TelroMex
 
 ''' <summary>
-''' J7: the charts screen opened from frmWelcome shows the loaded chart; a new chart typed in is
+''' The charts screen opened from frmWelcome shows the loaded chart; a new chart typed in is
 ''' saved with the bust measures it leaves to be derived, and Done goes back home.
 ''' </summary>
 Public Class MeasureTests

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports TelroMex
 
 ''' <summary>
-''' J2-J4: each sloper screen opens from frmWelcome on the sample chart of its body type, drafts the
+''' Each sloper screen opens from frmWelcome on the sample chart of its body type, drafts the
 ''' pieces into CAD1 and writes the summary; another style button redraws them.
 ''' </summary>
 Public Class SloperTests

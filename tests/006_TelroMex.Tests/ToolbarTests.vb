@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports TelroMex
 
 ''' <summary>
-''' J5/J8/J9: the women's sloper toolbar. Save is refused in evaluation mode; behind the licence
+''' The women's sloper toolbar. Save is refused in evaluation mode; behind the licence
 ''' check Save writes the pattern and its front/back views, and Print sends the pattern to the printer.
 ''' </summary>
 Public Class ToolbarTests
@@ -141,7 +141,7 @@ Public Class ToolbarTests
     End Sub
 
     ''' <summary>
-    ''' J9 reprint: the layout printed from the print screen is listed on the reprint screen its Reprint
+    ''' Reprint: the layout printed from the print screen is listed on the reprint screen its Reprint
     ''' button opens, and previews; Print is refused in evaluation mode and reprints it behind the licence
     ''' check; Done goes back to the slopers.
     ''' </summary>
