@@ -1,7 +1,7 @@
 Imports ElriRio
 
 ''' <summary>
-''' J2: Draft on frmMain drafts the chosen neckline, collar, closure and facings from the chart.
+''' Draft on frmMain drafts the chosen neckline, collar, closure and facings from the chart.
 ''' </summary>
 Public Class DraftTests
 

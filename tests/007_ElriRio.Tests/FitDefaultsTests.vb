@@ -1,7 +1,7 @@
 Imports ElriRio
 
 ''' <summary>
-''' J4: Fit Defaults on frmMain loads the factory fit defaults, worked out from the chart, into
+''' Fit Defaults on frmMain loads the factory fit defaults, worked out from the chart, into
 ''' the settings and shows them.
 ''' </summary>
 Public Class FitDefaultsTests

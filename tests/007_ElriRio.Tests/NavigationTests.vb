@@ -1,7 +1,7 @@
 Imports ElriRio
 
 ''' <summary>
-''' J1: choosing style options on frmMain keeps the others consistent, and the screen shows it.
+''' Choosing style options on frmMain keeps the others consistent, and the screen shows it.
 ''' </summary>
 Public Class NavigationTests
 

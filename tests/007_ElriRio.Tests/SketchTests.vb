@@ -1,7 +1,7 @@
 Imports ElriRio
 
 ''' <summary>
-''' J3: Sketch on frmMain places the chosen style's symbols in the sketch views.
+''' Sketch on frmMain places the chosen style's symbols in the sketch views.
 ''' </summary>
 Public Class SketchTests
 
