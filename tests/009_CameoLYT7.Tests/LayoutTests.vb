@@ -3,7 +3,7 @@ Imports System.Data.SqlServerCe
 Imports System.Windows.Forms
 
 ''' <summary>
-''' J2-J5: a new base layout of a two-piece style on a flat material, laid out and measured.
+''' A new base layout of a two-piece style on a flat material, laid out and measured.
 ''' </summary>
 Public Class LayoutTests
 
@@ -130,7 +130,7 @@ Public Class LayoutTests
     End Function
 
     ''' <summary>
-    ''' J5 tools through TrackUndo: Rotate turns the selected piece by the constraint's angle,
+    ''' The layout tools through TrackUndo: Rotate turns the selected piece by the constraint's angle,
     ''' Undo brings back the layout saved before it.
     ''' </summary>
     <Fact>
@@ -171,7 +171,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J9 and J10, behind the licence check: Save As writes the layout as DXF, Print sends it to
+    ''' Behind the licence check: Save As writes the layout as DXF, Print sends it to
     ''' the printer (a PNG per page in SUITE_PRINT_DIR).
     ''' </summary>
     <Fact>
@@ -194,7 +194,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J11 and J14, behind the licence check: a printed layout is kept for reprinting; Print
+    ''' Behind the licence check: a printed layout is kept for reprinting; Print
     ''' Markers, Reprint reminds of the marks turned off and of the PDF driver, then prints it again.
     ''' </summary>
     <Fact>
@@ -230,7 +230,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J6: Piece Constraints, flipping allowed (both ways) and applied: the editor's flip tools
+    ''' Piece Constraints, flipping allowed (both ways) and applied: the editor's flip tools
     ''' come on and the constraints are kept in LayoutSettings.
     ''' </summary>
     <Fact>
@@ -271,8 +271,8 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J2/J5 graded: a graded style in sizes S, M, L (one of each) lays six pieces, each named
-    ''' piece_size_style, from the style's nest file; J6 selects them by size.
+    ''' A graded style in sizes S, M, L (one of each) lays six pieces, each named
+    ''' piece_size_style, from the style's nest file; Select All by Size selects them.
     ''' </summary>
     <Fact>
     Public Sub GradedLayoutLaysEverySize()
@@ -313,7 +313,7 @@ Public Class LayoutTests
         GetSymbolCount()
         Assert.Equal(6, udtLayout.TotalPlaced)
 
-        ' J6 Select All by Size: size M selects its two pieces
+        ' Select All by Size: size M selects its two pieces
         StartTests.OnDialog = Sub(f)
                                   Dim ss As frmSizeSelect = CType(f, frmSizeSelect)
                                   ss.lstSizes.SelectedIndex = 1
@@ -333,7 +333,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J6: Layout Text with the layout data on writes the layout name onto the layout (layer 19);
+    ''' Layout Text with the layout data on writes the layout name onto the layout (layer 19);
     ''' the fabric rectangle turned off hides the fabric, not the pieces.
     ''' </summary>
     <Fact>
@@ -364,7 +364,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J6: Change Setup to a 45 in fabric under a new name redraws the fabric and the status bar.
+    ''' Change Setup to a 45 in fabric under a new name redraws the fabric and the status bar.
     ''' </summary>
     <Fact>
     Public Sub ChangeSetupRedrawsTheFabric()
@@ -384,7 +384,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J6: Marker Guides, a horizontal guide 12 in down: one line across the fabric on layer 22.
+    ''' Marker Guides, a horizontal guide 12 in down: one line across the fabric on layer 22.
     ''' </summary>
     <Fact>
     Public Sub MarkerGuideIsDrawn()
@@ -443,7 +443,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J8, behind the licence check: Back, Yes to the save prompt, when the layout file cannot be
+    ''' Behind the licence check: Back, Yes to the save prompt, when the layout file cannot be
     ''' written: the user is told and stays on the layout.
     ''' </summary>
     <Fact>
@@ -464,7 +464,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J2/J5 client: the client's made-to-fit file of the style lays each piece once for her.
+    ''' The client's made-to-fit file of the style lays each piece once for her.
     ''' </summary>
     <Fact>
     Public Sub ClientLayoutLaysTheClientsPieces()
@@ -508,7 +508,7 @@ Public Class LayoutTests
     End Function
 
     ''' <summary>
-    ''' J8, behind the licence check: Back, Yes to the save prompt; J7: Edit Markers reopens it.
+    ''' Behind the licence check: Back, Yes to the save prompt; Edit Markers reopens it.
     ''' </summary>
     <Fact>
     Public Sub SavedLayoutReopensForEditing()
@@ -588,7 +588,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J7: deleting a saved layout clears the saved flag of its style, so the style may be laid again.
+    ''' Deleting a saved layout clears the saved flag of its style, so the style may be laid again.
     ''' </summary>
     <Fact>
     Public Sub DeletedLayoutFreesItsStyle()
@@ -610,7 +610,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J6: Change Setup of a faced layout of 100 in, applied twice under new names, keeps the length.
+    ''' Change Setup of a faced layout of 100 in, applied twice under new names, keeps the length.
     ''' </summary>
     <Fact>
     Public Sub ChangeSetupKeepsTheLengthOfAFacedSpread()
@@ -634,7 +634,7 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' J2: of two styles added, the first deleted and a third added, the layout lays the second and third.
+    ''' Of two styles added, the first deleted and a third added, the layout lays the second and third.
     ''' </summary>
     <Fact>
     Public Sub StyleAddedAfterADeleteKeepsTheOthers()

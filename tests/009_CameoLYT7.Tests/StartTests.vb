@@ -95,7 +95,7 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' J1: each button of the home screen opens its screen inside frmMain.
+    ''' Each button of the home screen opens its screen inside frmMain.
     ''' </summary>
     <Fact>
     Public Sub HomeButtonsOpenTheirScreens()
