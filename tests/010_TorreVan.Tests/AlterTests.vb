@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports TorreVan
 
 ''' <summary>
-''' J4/J5: alter setup (style, client chart, base size), then the alteration of the tagged base
+''' Alter setup (style, client chart, base size), then the alteration of the tagged base
 ''' pattern to the client, through the forms as frmWelcome opens them.
 ''' </summary>
 Public Class AlterTests
@@ -186,7 +186,7 @@ Public Class AlterTests
     Public Sub LabelsAreAddedToAlteredPieces()
         OpenAlterSetup("Jane")
         Forms.frmAlterSetup.btnNext.PerformClick()
-        ' J7: in the labels dialog the user picks the front, types a label, applies and closes.
+        ' In the labels dialog the user picks the front, types a label, applies and closes.
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                If Forms.frmLabels.Visible Then

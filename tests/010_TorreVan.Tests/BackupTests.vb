@@ -1,7 +1,7 @@
 Imports TorreVan
 
 ''' <summary>
-''' J12: closing the main window saves the settings and backs up the styles database; the
+''' Closing the main window saves the settings and backs up the styles database; the
 ''' auto-backup timer copies the data folders into the backup folder.
 ''' </summary>
 Public Class BackupTests

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports TorreVan
 
 ''' <summary>
-''' J6/J6a/J6b: the altered client pattern chosen in the edit/print setup, edited (a line and a copy
+''' The altered client pattern chosen in the edit/print setup, edited (a line and a copy
 ''' drawn), saved and printed.
 ''' </summary>
 Public Class EditTests
@@ -63,7 +63,7 @@ Public Class EditTests
     Public Sub PrintSettingsAddLayoutText()
         OpenEditSetup()
         Forms.frmEditSetup.btnEdit.PerformClick()
-        ' J7b: in the print settings dialog the user ticks style data and style number, applies and closes.
+        ' In the print settings dialog the user ticks style data and style number, applies and closes.
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                If Forms.frmPrintSettings.Visible Then
@@ -165,7 +165,7 @@ Public Class EditTests
     End Sub
 
     ''' <summary>
-    ''' Issue 74: a text placed on the opened front; with Select on, the piece and the text
+    ''' A text placed on the opened front; with Select on, the piece and the text
     ''' selected, Text changes it: the piece keeps its lines, the new text stands at the old one's point.
     ''' </summary>
     <Fact>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports TorreVan
 
 ''' <summary>
-''' J9: the measurement charts screen opened from frmWelcome shows a client chart and saves a change,
+''' The measurement charts screen opened from frmWelcome shows a client chart and saves a change,
 ''' and makes a new chart.
 ''' </summary>
 Public Class MeasureTests

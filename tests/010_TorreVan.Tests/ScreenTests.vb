@@ -1,7 +1,7 @@
 Imports TorreVan
 
 ''' <summary>
-''' J10/J11: the report editor and the help screen open from frmWelcome; Done returns home.
+''' The report editor and the help screen open from frmWelcome; Done returns home.
 ''' </summary>
 Public Class ScreenTests
 

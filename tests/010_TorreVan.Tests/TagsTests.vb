@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports TorreVan
 
 ''' <summary>
-''' J2/J3a/J3b/J8: the tag setup lists the untagged style, frmTags attaches tags to its base pattern
+''' The tag setup lists the untagged style, frmTags attaches tags to its base pattern
 ''' and saves the tagged file.
 ''' </summary>
 Public Class TagsTests
@@ -63,7 +63,7 @@ Public Class TagsTests
     End Sub
 
     ''' <summary>
-    ''' J3b: frmChangeTags on tagged SK100, whose tag file holds the label frmTags writes at the
+    ''' frmChangeTags on tagged SK100, whose tag file holds the label frmTags writes at the
     ''' front's side-hip point (and the labels given); the user picks the front, the right side and
     ''' clicks that label.
     ''' </summary>
@@ -148,7 +148,7 @@ Public Class TagsTests
     <Fact>
     Public Sub ObjectInfoListsPickedLabelOnItsLayer()
         Dim c As frmChangeTags = OpenChangeTags()
-        ' J8: Object Info shows the picked label; the user reads it and closes the dialog.
+        ' Object Info shows the picked label; the user reads it and closes the dialog.
         Dim sInfo As String = ""
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
