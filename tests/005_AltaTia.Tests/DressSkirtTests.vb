@@ -116,7 +116,7 @@ Public Class DressSkirtTests
             Dim h As Long = -1
             Dim bMore As Boolean = frm.CAD1.First(h)
             Do While bMore
-                layers.Add(CInt(frm.CAD1.GetLayer(h)))
+                layers.Add(frm.CAD1.GetLayer(h))
                 bMore = frm.CAD1.Next(h)
             Loop
             nLayers.Add(layers.Count)

@@ -29,7 +29,7 @@ Public Class EnumNumbersTests
         Dim frm = oForms.frmSkirts
         Click(frm.optSkirtLength1)
         Assert.Equal("Mini", modStructures.udtStyleText.SkirtLenOption)
-        Assert.Equal(CDbl(modDefaultsStructures.udtDefault.SkirtMiniLen), CDbl(modStructures.udtSetting.SkirtFinLength))
+        Assert.Equal(CDbl(modDefaultsStructures.udtDefault.SkirtMiniLen), modStructures.udtSetting.SkirtFinLength)
         ' Shirt Tail (Tag 2) draws the curved hem from the side seam to centre front.
         modStructures.udtStyle.HemShape = CInt(frm.optHemShape2.Tag)
         modGlobals.gActiveCAD = frm.CAD1
