@@ -116,7 +116,7 @@ Public Class AccessoryHistoricTests
         Dim bMore As Boolean = cad.First(h)
         Do While bMore
             Dim x0, y0, x1, y1 As Double
-            If cad.GetLayer(h) = 116 AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
+            If cad.GetLayer(h) = lyUCollar AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
                 If Math.Abs(x0) + Math.Abs(x1) > 0.001 AndAlso Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) > 1 Then nLong += 1
             End If
             bMore = cad.Next(h)

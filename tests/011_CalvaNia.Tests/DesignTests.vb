@@ -395,7 +395,7 @@ Public Class DesignTests
             Dim x0, y0, x1, y1 As Double
             Dim r, g, b As Integer
             cad.GetColorRGB(h, r, g, b)
-            If cad.GetLayer(h) = 108 AndAlso cad.GetKind(h) = 1 AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colMarking.ToArgb() _
+            If cad.GetLayer(h) = lyLFront AndAlso cad.GetKind(h) = 1 AndAlso System.Drawing.Color.FromArgb(r, g, b).ToArgb() = colMarking.ToArgb() _
                 AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) AndAlso x1 - x0 < 0.001 AndAlso Math.Abs(y1 - y0 - 6) < 0.001 Then legs.Add(x0)
             bMore = cad.Next(h)
         Loop
@@ -479,7 +479,7 @@ Public Class DesignTests
         Dim h As Long = -1, bMore As Boolean = cad.First(h), iArcs As Integer
         Do While bMore
             Dim cx, cy, r, a0, span As Double
-            If cad.GetLayer(h) = 146 AndAlso cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) Then
+            If cad.GetLayer(h) = lyBTrain AndAlso cad.GetKind(h) = 8 AndAlso cad.GetArcData(h, cx, cy, r, a0, span) Then
                 iArcs += 1
                 Assert.Equal(30, r, 3)
             End If

@@ -51,7 +51,7 @@ Public Class DraftNecklinesTests
         For Each iStyle As Integer In {8, 22, 23, 24, 25, 26, 27, 28, 29, 30, 31, 32, 33, 34, 35, 36, 37, 38, 39, 40, 41, 42, 43, 44, 45, 46}
             SetUp()
             modStructures.udtStyle.BNeckline = iStyle
-            modNecklineShapesBack.DrawBackNeckline(0, 104, modLayerConstants.colUBack)
+            modNecklineShapesBack.DrawBackNeckline(0, modLayerConstants.lyUBack, modLayerConstants.colUBack)
             Dim s As String = Outline(modGlobals.gActiveCAD)
             Assert.True(seen.Add(s), "BNeckline " & iStyle & " repeats another shape")
             modNecklineCalculations.GetCbNeckPoint(dpCb)
@@ -70,7 +70,7 @@ Public Class DraftNecklinesTests
         modStructures.udtStyle.BNeckline = 13
         modGlobals.giBBodySide = 1
         Try
-            modNecklineShapesBack.DrawBackNeckline(0, 104, modLayerConstants.colUBack)
+            modNecklineShapesBack.DrawBackNeckline(0, modLayerConstants.lyUBack, modLayerConstants.colUBack)
         Finally
             modGlobals.giBBodySide = 0
         End Try
@@ -87,7 +87,7 @@ Public Class DraftNecklinesTests
         For Each iStyle As Integer In {40, 41, 42, 43, 44, 45, 46, 47, 48, 49, 50, 51, 52, 53, 54, 55, 56, 59}
             SetUp()
             modStructures.udtStyle.FNeckline = iStyle
-            modNecklineShapesFront.DrawFrontNeckline(0, 0, 0, 100, modLayerConstants.colUFront)
+            modNecklineShapesFront.DrawFrontNeckline(0, 0, 0, modLayerConstants.lyUFront, modLayerConstants.colUFront)
             Dim s As String = Outline(modGlobals.gActiveCAD)
             Assert.True(seen.Add(s), "FNeckline " & iStyle & " repeats another shape")
         Next
