@@ -499,11 +499,8 @@ Partial Public Class frmDocker
             ' The preset distance comes from the checkbox's own label, e.g. "2,5" or "2.5" gives
             ' 2.5 under a matching culture.
             Dim dOFDistance As Double = CDbl(CType(sender, CheckEdit).Text)
-            ' The preset only overwrites txtOF when it already holds text; an empty box stays
-            ' empty.
-            If txtOF.Text <> "" Then
-                txtOF.Text = CStr(dOFDistance)
-            End If
+            ' The preset overwrites txtOF whether or not it already holds text.
+            txtOF.Text = CStr(dOFDistance)
         Catch e1 As Exception
             Dim sCurrSub As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sCurrSub, e1)

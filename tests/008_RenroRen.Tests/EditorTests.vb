@@ -265,4 +265,16 @@ Public Class EditorTests
         StartTests.Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub OffsetPresetFillsTheEmptyDistanceBox()
+        OpenEditor()
+        Editor.btnOffset.PerformClick()
+        Dim dk As frmDocker = StartTests.Forms.frmDocker
+        dk.txtOF.Text = ""
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(dk.chkOF3, {EventArgs.Empty})
+        Assert.Equal(CStr(CDbl(dk.chkOF3.Text)), dk.txtOF.Text)
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
