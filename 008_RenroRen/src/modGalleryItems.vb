@@ -170,7 +170,7 @@ Module modGalleryItems
     End Function
 
     ''' <summary>
-    ''' Sets Visible on the first item with the tag. With no match, the group is unchanged.
+    ''' Sets Checked on the first item with the tag. With no match, the group is unchanged.
     ''' </summary>
     Friend Sub SetGalleryItemSelected(ByVal GalleryGrp As GalleryItemGroup, ByVal iItemTag As Integer, ByVal bSelected As Boolean)
         Dim i As Integer = 0
@@ -178,7 +178,7 @@ Module modGalleryItems
 
         For i = 0 To iTotal - 1
             If CInt(GalleryGrp.Items(i).Tag) = iItemTag Then
-                GalleryGrp.Items(i).Visible = bSelected
+                GalleryGrp.Items(i).Checked = bSelected
                 Exit For
             End If
         Next

@@ -50,6 +50,20 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SelectingAGalleryItemChecksItAndKeepsItShown()
+        OpenWomenDesigner()
+        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmWDesigner.galleryStyle.Gallery.Groups(0)
+        Dim peplum As DevExpress.XtraBars.Ribbon.GalleryItem = g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(i) i.Caption = "Peplum")
+        modGalleryItems.SetGalleryItemSelected(g, CInt(peplum.Tag), True)
+        Assert.True(peplum.Checked)
+        modGalleryItems.SetGalleryItemSelected(g, CInt(peplum.Tag), False)
+        Assert.False(peplum.Checked)
+        Assert.True(peplum.Visible)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     ''' <summary>
     ''' A top taken through every Next Option step: on each step, picking its shown options (the
     ''' gallery's ItemClick handler's call) changes the front or the back sketch.
