@@ -153,7 +153,7 @@ Module modResetComponentOptions
             udtStyleText.Pocket7 = "No Flap"
             udtStyleText.Pocket8 = "No Flap"
 
-            udtStyleText.ULength = "Waist Length"
+            udtStyleText.ULength = "No Waistline"
             udtStyleText.MidriffStyle = "Straight"
             udtStyleText.GodetStyle = "Triangle"
             udtStyleText.HemShape = "Straight"
@@ -298,7 +298,7 @@ Module modResetComponentOptions
                 udtStyleText.LClosure = "No Closure"
                 udtStyleText.FDarts = "No Style Line"
                 udtStyleText.WaistFit = "Unfitted"
-                udtStyleText.ULength = "Waist Length"
+                udtStyleText.ULength = "No Waistline"
                 udtStyleText.LStyle = "Gathered"
                 udtStyleText.InsetPleats = "Sideseam"
                 '

@@ -64,6 +64,18 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>Garment types whose reset keeps the upper length at no waistline: its name says so too.</summary>
+    <Theory>
+    <InlineData(GarmentTypes.PantStyle)>
+    <InlineData(GarmentTypes.BlouseStyle)>
+    Public Sub ResetGivesTheUpperLengthTheNameOfItsCode(ByVal iType As Integer)
+        StartTests.StartUp()
+        modGlobals.giGarmentType = iType
+        modResetComponentOptions.ResetStructures()
+        Assert.Equal(CInt(UpperLength.NO_WAISTLINE), CInt(modStructures.udtStyle.ULength))
+        Assert.Equal("No Waistline", modStructures.udtStyleText.ULength)
+    End Sub
+
     ''' <summary>
     ''' A top taken through every Next Option step: on each step, picking its shown options (the
     ''' gallery's ItemClick handler's call) changes the front or the back sketch.
