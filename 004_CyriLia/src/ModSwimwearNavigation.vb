@@ -654,9 +654,9 @@ Friend Module modSwimwearNavigation
 		PantyBtns(5).Enabled = bEnabled
 		PantyBtns(6).Enabled = bEnabled
 		If gbLoadStyle = False And bEnabled = False Then
-			udtStyle.LStyle = 1
-			udtStyleText.LStyle = "Briefs"
-			PantyBtns(udtStyle.LStyle).Checked = True
+			udtStyle.PantyStyle = 1
+			udtStyleText.PantyStyle = "Briefs"
+			PantyBtns(udtStyle.PantyStyle).Checked = True
 		End If
 	End Sub
 

@@ -653,6 +653,26 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub MaillotPutsThePantyBackToBriefs()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSwimwear)
+        Dim f = oForms.frmSwimwear
+        Click(f.optStyle2)
+        Click(f.optPanties4)
+        Assert.Equal("Shorty", modStructures.udtStyleText.PantyStyle)
+        ' A Maillot takes no panty choice: its panty goes back to Briefs and the skirt is its own.
+        Click(f.optStyle1)
+        Assert.Equal(1, modStructures.udtStyle.PantyStyle)
+        Assert.Equal("Briefs", modStructures.udtStyleText.PantyStyle)
+        Assert.True(f.optPanties1.Checked)
+        Assert.Equal("No Skirt", modStructures.udtStyleText.LStyle)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     ''' <summary>
     ''' The Handkerchief hem adds the handkerchief flounce, a quarter circle whose arc, cut twice,
     ''' is the garment's hem: its radius is the whole hem with seams over pi.
