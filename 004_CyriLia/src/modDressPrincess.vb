@@ -97,6 +97,8 @@ Module modDressPrincess
 		' routines keep what GetDressWaistLength gives.
 		HemAllowance = udtSetting.SeamAll
 		Depth = udtMeas.Cb / 2
+		' The bust adjustment goes into the arm depth, as on the plain front: no side dart turns.
+		SideDartAngle = 0
 		
 		' The front side at arm depth sits FChest from centre front.
 		FArmDepth.X = - FChest
@@ -379,6 +381,8 @@ Module modDressPrincess
 
         HemAllowance = udtSetting.SeamAll
         Depth = udtMeas.Cb / 2
+        ' The bust adjustment goes into the arm depth, as on the plain front: no side dart turns.
+        SideDartAngle = 0
 
         FArmDepth.X = - FChest
         FArmDepth.Y = Depth + (BustAdj * 2) - udtSetting.Armdrop
@@ -607,6 +611,8 @@ Module modDressPrincess
 
         HemAllowance = udtSetting.SeamAll
         Depth = udtMeas.Cb / 2
+        ' The bust adjustment goes into the arm depth, as on the plain front: no side dart turns.
+        SideDartAngle = 0
 
         FArmDepth.X = - FChest
         FArmDepth.Y = Depth + (BustAdj * 2) - udtSetting.Armdrop

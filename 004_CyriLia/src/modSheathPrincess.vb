@@ -103,6 +103,8 @@ Module modSheathPrincess
 		' routines keep what GetDressWaistLength gives.
 		HemAllowance = udtSetting.SeamAll
 		Depth = udtMeas.Cb / 2
+		' The bust adjustment goes into the arm depth, as on the plain front: no side dart turns.
+		SideDartAngle = 0
 		
 		' The front side at arm depth sits FChest from centre front.
 		FArmDepth.X = - FChest
@@ -395,6 +397,8 @@ Module modSheathPrincess
 
         HemAllowance = udtSetting.SeamAll
         Depth = udtMeas.Cb / 2
+        ' The bust adjustment goes into the arm depth, as on the plain front: no side dart turns.
+        SideDartAngle = 0
 
         FArmDepth.X = - FChest
         FArmDepth.Y = Depth + (BustAdj * 2) - udtSetting.Armdrop
@@ -632,6 +636,8 @@ Module modSheathPrincess
 
         HemAllowance = udtSetting.SeamAll
         Depth = udtMeas.Cb / 2
+        ' The bust adjustment goes into the arm depth, as on the plain front: no side dart turns.
+        SideDartAngle = 0
 
         FArmDepth.X = - FChest
         FArmDepth.Y = Depth + (BustAdj * 2) - udtSetting.Armdrop

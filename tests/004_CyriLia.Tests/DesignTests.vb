@@ -674,6 +674,39 @@ Public Class DesignTests
     End Sub
 
     ''' <summary>
+    ''' The Classic princess fronts take the bust in the arm depth as the plain front does, so their
+    ''' side seam, which the back matches, is the plain front's: also after a bandeau princess, whose
+    ''' armhole is turned by its side dart.
+    ''' </summary>
+    <Theory>
+    <InlineData("optBodLength1", "optFDarts1")>
+    <InlineData("optBodLength1", "optFDarts2")>
+    <InlineData("optBodLength1", "optFDarts3")>
+    <InlineData("optBodLength0", "optFDarts1")>
+    <InlineData("optBodLength0", "optFDarts2")>
+    <InlineData("optBodLength0", "optFDarts3")>
+    Public Sub PrincessFrontKeepsThePlainSideSeamAfterABandeau(sLength As String, sDarts As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Click(f.Controls.Find(sLength, True)(0))
+        Click(f.optFDarts0)
+        Assert.Equal("Classic", modStructures.udtStyleText.BodiceStyle)
+        Dim dSideSeam As Double = modGlobals.gdFSideseamLength
+        Click(f.optBodiceStyle3)
+        Click(f.optFDarts1)
+        Click(f.optBodiceStyle1)
+        Click(f.Controls.Find(sLength, True)(0))
+        Click(f.Controls.Find(sDarts, True)(0))
+        Assert.Equal(CInt(f.Controls.Find(sDarts, True)(0).Tag), modStructures.udtStyle.FDarts)
+        Assert.Equal(dSideSeam, modGlobals.gdFSideseamLength, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' The Handkerchief hem adds the handkerchief flounce, a quarter circle whose arc, cut twice,
     ''' is the garment's hem: its radius is the whole hem with seams over pi.
     ''' </summary>
