@@ -507,6 +507,8 @@ Module modSkirtNavigation
 		' If they have selects Wrap as a style, the closure has to be a wrap closure:
 		If udtStyleText.LStyle = "Wrap" Then '9 Then
 			udtStyle.LClosure = 4
+			udtStyleText.LClosure = "Wrap Front"
+			LClosureBtns(udtStyle.LClosure).Checked = True
 		Else
 			If udtStyle.LClosure = 4 Then
 				udtStyle.LClosure = 0 '(0,0)
