@@ -1553,13 +1553,13 @@ Friend Module modSleevesNavigation
                     SleeveBtns(1).Enabled = True        'facing
                     SleeveBtns(2).Enabled = True        'set
 
-                    ' Styles 0, 1, 2 and 43 are kept as they are. Any other style gets the
-                    ' no-sleeve button and text, while udtStyle.SleeveStyle keeps its number.
+                    ' Styles 0, 1, 2 and 43 are kept as they are. Any other style falls back to 0
+                    ' ("No Sleeve").
                     Select Case udtStyle.SleeveStyle
                         Case 0, 1, 2, 43
                             'don't change
                         Case Else
-                            SleeveBtns(0).Checked = True
+                            udtStyle.SleeveStyle = 0
                             udtStyleText.SleeveStyle = "No Sleeve"
                             SleeveBtns(udtStyle.SleeveStyle).Checked = True
 
@@ -1587,13 +1587,13 @@ Friend Module modSleevesNavigation
                     SleeveBtns(0).Enabled = True        'no sleeve
                     SleeveBtns(41).Enabled = True
 
-                    ' Only 0 and 41 are kept. The final check reads udtStyle.SleeveStyle, which
-                    ' this block does not change.
+                    ' Only 0 and 41 are kept. Any other style falls back to 0 ("No Sleeve"), which
+                    ' the final check then shows.
                     Select Case udtStyle.SleeveStyle
                         Case 0, 41
                             'ok
                         Case Else
-                            SleeveBtns(0).Checked = True
+                            udtStyle.SleeveStyle = 0
                             udtStyleText.SleeveStyle = "No Sleeve"
                     End Select
 
