@@ -90,4 +90,36 @@ Public Class NavigationTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A style that takes away the chosen closure or sleeve moves the stored number, its text and
+    ''' its button together: the Wrap skirt to its wrap closure (4), the Shoulder Cut Out and Off
+    ''' Shoulder bodies from a Bell sleeve to No Sleeve.
+    ''' </summary>
+    <Fact>
+    Public Sub AStyleThatForcesAClosureOrSleeveKeepsNumberTextAndButtonTogether()
+        StartTests.StartUp()
+        Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
+        f.Show()
+
+        modStructures.udtStyleText.LStyle = "Wrap"
+        modSkirtNavigation.EnableSkirtClosuresByStyle()
+        Assert.Equal(4, modStructures.udtStyle.LClosure)
+        Assert.Equal("Wrap Front", modStructures.udtStyleText.LClosure)
+        Assert.True(modControlArrays.LClosureBtns(4).Checked)
+        Assert.False(modControlArrays.LClosureBtns(0).Checked)
+
+        For Each sBody As String In {"Shoulder Cut Out", "Off Shoulder"}
+            modStructures.udtStyleText.UStyle = sBody
+            modStructures.udtStyle.SleeveStyle = 5
+            modStructures.udtStyleText.SleeveStyle = "Bell"
+            modSleevesNavigation.EnableSleeveStyles()
+            Assert.Equal(0, modStructures.udtStyle.SleeveStyle)
+            Assert.Equal("No Sleeve", modStructures.udtStyleText.SleeveStyle)
+            Assert.True(modControlArrays.SleeveBtns(0).Checked, sBody)
+            Assert.False(modControlArrays.SleeveBtns(5).Checked, sBody)
+        Next
+        StartTests.AssertNoErrors()
+        f.Dispose()
+    End Sub
+
 End Class
