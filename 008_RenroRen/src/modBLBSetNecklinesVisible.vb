@@ -79,7 +79,7 @@ Module modBLBSetNecklinesVisible
                 ' These three counters are refreshed from the option counts only in this branch.
                 ' For the listed fronts they keep the value they already held, unless a case above
                 ' sets them False.
-                udtCount.UClosure = modBLBStyleCounts.BLBGetOptionCount("FNeck")
+                udtCount.UClosure = modBLBStyleCounts.BLBGetOptionCount("Closure")
                 udtCount.BNeck = modBLBStyleCounts.BLBGetOptionCount("BNeck")
                 udtCount.SleeveStyle = modBLBStyleCounts.BLBGetOptionCount("SleeveStyle")
 

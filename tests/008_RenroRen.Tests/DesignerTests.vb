@@ -1,3 +1,4 @@
+Imports System.Data.SqlServerCe
 Imports RenroRen
 
 ''' <summary>
@@ -428,6 +429,34 @@ Public Class DesignerTests
         Assert.Equal("Foundation" & modStructures.udtStyleText.UStyle.Replace(" ", ""), Symbols(Forms.frmWDesigner.CAD2)(0))
         ' A style the foundation navigation lists offers its option steps.
         Assert.True(Forms.frmWDesigner.btnNext.Enabled)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Activewear, Tank, whose option counts offer no closure: picking front neckline 1 on the
+    ''' way leaves the Closure step out.
+    ''' </summary>
+    <Fact>
+    Public Sub ActivewearFrontNecklineKeepsTheClosureCount()
+        OpenWomenDesigner()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Using cn As New SqlCeConnection(modGlobals.gsVDesignerData)
+            cn.Open()
+            Call New SqlCeCommand("UPDATE ActivewearOptionCounts SET Closure = 0 WHERE Tag = 2", cn).ExecuteNonQuery()
+        End Using
+        Forms.frmWDesigner.btnActivewear.PerformClick()
+        modBLBDesignerForm.BLBDesignerGalleryItemClick("Style", 2, "Tank")
+        Dim sSteps As New List(Of String)
+        Do
+            Forms.frmWDesigner.btnNext.PerformClick()
+            If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+            sSteps.Add(modGlobals.gsCurrentNav)
+            If modGlobals.gsCurrentNav = "Front Neckline" Then modBLBDesignerForm.BLBDesignerGalleryItemClick("Front Neckline", 1, "FNeck 1")
+        Loop
+
+        Assert.Contains("Front Neckline", sSteps)
+        Assert.DoesNotContain("Closure", sSteps)
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
     End Sub
