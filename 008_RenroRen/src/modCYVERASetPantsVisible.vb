@@ -246,11 +246,11 @@ Module modCYVERASetPantsVisible
             SetGalleryItemVisible(GalleryGrp, 4, bVisible)
 
             Select Case udtStyle.LWaist
-               ' Code 1 is listed so that its text is rewritten to "Waistband". Codes 3 and 5
+               ' Every code hidden above goes to 3, the full elastic waist. Codes 3 and 5
                ' match no reset and keep their value.
                Case 1, 2, 4, 6, 7, 13
-                  udtStyle.LWaist = 1
-                  udtStyleText.LWaistline = "Waistband"
+                  udtStyle.LWaist = 3
+                  udtStyleText.LWaistline = "Full Elastic"
                Case 3
                Case 5
             End Select

@@ -320,6 +320,33 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Men, Pants, Panel, then Next Option to the Waistline step: the waist checked is one the
+    ''' step shows, the full elastic waist.
+    ''' </summary>
+    <Fact>
+    Public Sub MenPanelPantsCheckAShownWaist()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnMen.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmMDesigner.btnPants.PerformClick()
+        modCYVERADesignerForm.CYVERADesignerGalleryItemClick("Style", 2, "Panel")
+        Do Until modGlobals.gsCurrentNav = "Waistline"
+            Dim sStep As String = modGlobals.gsCurrentNav
+            Forms.frmMDesigner.btnNext.PerformClick()
+            Assert.NotEqual(sStep, modGlobals.gsCurrentNav)
+        Loop
+
+        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmMDesigner.galleryStyle.Gallery.Groups(0)
+        Dim i As DevExpress.XtraBars.Ribbon.GalleryItem = g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Single(Function(x) x.Checked)
+        Assert.True(i.Visible)
+        Assert.Equal(3, modStructures.udtStyle.LWaist)
+        Assert.Equal("Full Elastic", modStructures.udtStyleText.LWaistline)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(1, "Classic,Dress Shirt,Tee Shirt")>
     <InlineData(2, "Classic,Tee Shirt,Peasant")>
