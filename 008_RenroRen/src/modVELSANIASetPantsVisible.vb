@@ -478,6 +478,16 @@ Module modVELSANIASetPantsVisible
                 SetGalleryItemVisible(GalleryGrp, 9, bVisible)  'slim
                 SetGalleryItemVisible(GalleryGrp, 11, bVisible) 'low rise
 
+                ' The waistband is hidden here too, so a hidden waist goes to the full elastic
+                ' waist that the style starts with.
+                Select Case udtStyle.LWaist
+
+                    Case 1, 2, 4, 5, 6, 7, 9, 11
+                        udtStyle.LWaist = 3
+                        udtStyleText.LWaistline = "Full Elastic"
+
+                End Select
+
             Case "Culottes"
 
                 ' Culottes with soft pleats hide the same waist items as Hip Huggers. All other
