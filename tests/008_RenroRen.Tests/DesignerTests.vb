@@ -321,25 +321,36 @@ Public Class DesignerTests
     End Sub
 
     ''' <summary>
-    ''' Men, Pants, Panel, then Next Option to the Waistline step: the waist checked is one the
-    ''' step shows, the full elastic waist.
+    ''' Men's Panel and children's Running Shorts pants on the waistband, then Next Option to the
+    ''' Waistline step: the waist checked is one the step shows, the full elastic waist.
     ''' </summary>
-    <Fact>
-    Public Sub MenPanelPantsCheckAShownWaist()
+    <Theory>
+    <InlineData(1, "Panel")>
+    <InlineData(2, "Running Shorts")>
+    Public Sub PantsThatHideTheWaistbandCheckAShownWaist(ByVal iBody As Integer, ByVal sStyle As String)
         StartTests.StartUp()
         Forms.frmMain.Show()
-        Forms.frmWelcome.btnMen.PerformClick()
+        Dim btnNext As DevExpress.XtraBars.BarItem, gc As DevExpress.XtraBars.Ribbon.GalleryControl
+        If iBody = 1 Then
+            Forms.frmWelcome.btnMen.PerformClick()
+            Forms.frmMDesigner.btnPants.PerformClick()
+            modCYVERADesignerForm.CYVERADesignerGalleryItemClick("Style", 2, sStyle)
+            btnNext = Forms.frmMDesigner.btnNext : gc = Forms.frmMDesigner.galleryStyle
+        Else
+            Forms.frmWelcome.btnChildren.PerformClick()
+            Forms.frmCDesigner.btnPants.PerformClick()
+            modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 2, sStyle)
+            btnNext = Forms.frmCDesigner.btnNext : gc = Forms.frmCDesigner.galleryStyle
+        End If
         Forms.frmMain.Hide() ' so an error shows modeless
-        Forms.frmMDesigner.btnPants.PerformClick()
-        modCYVERADesignerForm.CYVERADesignerGalleryItemClick("Style", 2, "Panel")
+        modStructures.udtStyle.LWaist = 1 ' the waistband, which both styles hide
         Do Until modGlobals.gsCurrentNav = "Waistline"
             Dim sStep As String = modGlobals.gsCurrentNav
-            Forms.frmMDesigner.btnNext.PerformClick()
+            btnNext.PerformClick()
             Assert.NotEqual(sStep, modGlobals.gsCurrentNav)
         Loop
 
-        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmMDesigner.galleryStyle.Gallery.Groups(0)
-        Dim i As DevExpress.XtraBars.Ribbon.GalleryItem = g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Single(Function(x) x.Checked)
+        Dim i As DevExpress.XtraBars.Ribbon.GalleryItem = gc.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Single(Function(x) x.Checked)
         Assert.True(i.Visible)
         Assert.Equal(3, modStructures.udtStyle.LWaist)
         Assert.Equal("Full Elastic", modStructures.udtStyleText.LWaistline)
