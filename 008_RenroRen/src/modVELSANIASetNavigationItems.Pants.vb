@@ -45,9 +45,16 @@ Partial Module modVELSANIASetNavigationItems
                     ElseIf udtCount.PantsHemline = True Then
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtStyle.PantsHemline = 3 Then
-                        ' Exit Select leaves gsCurrentNav as "Style", and the lines after End
-                        ' Select still record "Style" in the history.
-                        Exit Select
+                        ' Hemline 3 with no hemline step goes on as from the hemline step.
+                        If (udtCount.SkortPanel = True) And (udtStyle.LWaist <> 3) Then
+                            gsCurrentNav = "Skort Panel"
+                        ElseIf udtCount.PantLenOption = True Then
+                            gsCurrentNav = "Pant Length"
+                        Else
+                            gsCurrentNav = "Integrated Pocket"
+                            navNext.Enabled = False
+                            navDraft.Enabled = True
+                        End If
                     ElseIf (udtCount.SkortPanel = True) And (udtStyle.LWaist <> 3) Then
                         gsCurrentNav = "Skort Panel"
                     ElseIf udtCount.PantLenOption = True Then
@@ -237,8 +244,8 @@ Partial Module modVELSANIASetNavigationItems
                         navDraft.Enabled = True
                     End If
             End Select
-            ' This runs for every case, including the Exit Select path, so the history always gets
-            ' the value gsCurrentNav holds at this point.
+            ' This runs for every case, so the history always gets the value gsCurrentNav holds at
+            ' this point.
             gsPreviousNav = gsCurrentNav
             ' giNavFlag is not changed here. The caller has to set it first, and this overwrites
             ' whatever that slot already held.

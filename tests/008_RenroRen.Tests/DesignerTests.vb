@@ -321,6 +321,30 @@ Public Class DesignerTests
     End Sub
 
     ''' <summary>
+    ''' Children, Pants, Classic with hemline 3 kept and no step before the skort panel offered:
+    ''' Next Option on the Style step goes on to the Skort Panel step.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenPantsWithHemlineThreeGoOnFromTheStyleStep()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmCDesigner.btnPants.PerformClick()
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 1, "Classic")
+        With modStructures.udtCount
+            .DartStyle = False : .LWaist = False : .LClosure = False : .PantLegStyle = False
+            .NumFWaistDarts = False : .NumBWaistDarts = False : .PantsHemline = False
+        End With
+        modStructures.udtStyle.PantsHemline = 3
+        Forms.frmCDesigner.btnNext.PerformClick()
+
+        Assert.Equal("Skort Panel", modGlobals.gsCurrentNav)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Men's Panel and children's Running Shorts pants on the waistband, then Next Option to the
     ''' Waistline step: the waist checked is one the step shows, the full elastic waist.
     ''' </summary>
