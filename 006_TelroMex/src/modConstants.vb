@@ -210,10 +210,10 @@ Module modConstants
     Friend Const ButtonPlacket = 8
     Friend Const ZipperFly = 9
     Friend Const ButtonFly = 10
-    Friend Const VeeFront = 10
-    Friend Const Diagonal = 11
-    Friend Const Surplice = 12
-    Friend Const WrapClosure = 13
+    Friend Const VeeFront = 11
+    Friend Const Diagonal = 12
+    Friend Const Surplice = 13
+    Friend Const WrapClosure = 14
 
     'Neck line classifications for Front, for back uses B constants 
     Friend Const JewelNeck = 1
