@@ -488,8 +488,8 @@ Module modDesignerEnums
     End Enum
 
     Friend Enum eLWaist
-        Waistband = 0
-        FullElastic = 1
+        Waistband = 1
+        FullElastic = 3
     End Enum
 
     Friend Enum WaistStyleType

@@ -345,6 +345,26 @@ Public Class DesignerTests
     End Sub
 
     ''' <summary>
+    ''' Men's pants, a style on the zipper waistband and one on the full elastic waist: the front
+    ''' sketch draws the waist each style starts with.
+    ''' </summary>
+    <Theory>
+    <InlineData(1, "Classic", "ZipperWaist")>
+    <InlineData(2, "Side Placket", "ElasticWaist")>
+    Public Sub MenPantsDrawTheWaistTheyStartWith(ByVal iTag As Integer, ByVal sStyle As String, ByVal sWaist As String)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnMen.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmMDesigner.btnPants.PerformClick()
+        modCYVERADesignerForm.CYVERADesignerGalleryItemClick("Style", iTag, sStyle)
+
+        Assert.Contains(sWaist, Symbols(Forms.frmMDesigner.CAD2))
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Men's Panel and children's Running Shorts pants on the waistband, then Next Option to the
     ''' Waistline step: the waist checked is one the step shows, the full elastic waist.
     ''' </summary>
