@@ -1,3 +1,4 @@
+Imports System.Data.SqlServerCe
 Imports RenroRen
 
 ''' <summary>
@@ -48,6 +49,32 @@ Public Class DesignerTests
         Assert.Contains("FittedWaistline", Symbols(Forms.frmWDesigner.CAD3))
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SelectingAGalleryItemChecksItAndKeepsItShown()
+        OpenWomenDesigner()
+        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmWDesigner.galleryStyle.Gallery.Groups(0)
+        Dim peplum As DevExpress.XtraBars.Ribbon.GalleryItem = g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).First(Function(i) i.Caption = "Peplum")
+        modGalleryItems.SetGalleryItemSelected(g, CInt(peplum.Tag), True)
+        Assert.True(peplum.Checked)
+        modGalleryItems.SetGalleryItemSelected(g, CInt(peplum.Tag), False)
+        Assert.False(peplum.Checked)
+        Assert.True(peplum.Visible)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>Garment types whose reset keeps the upper length at no waistline: its name says so too.</summary>
+    <Theory>
+    <InlineData(GarmentTypes.PantStyle)>
+    <InlineData(GarmentTypes.BlouseStyle)>
+    Public Sub ResetGivesTheUpperLengthTheNameOfItsCode(ByVal iType As Integer)
+        StartTests.StartUp()
+        modGlobals.giGarmentType = iType
+        modResetComponentOptions.ResetStructures()
+        Assert.Equal(CInt(UpperLength.NO_WAISTLINE), CInt(modStructures.udtStyle.ULength))
+        Assert.Equal("No Waistline", modStructures.udtStyleText.ULength)
     End Sub
 
     ''' <summary>
@@ -293,6 +320,88 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Children, Pants, Classic with hemline 3 kept and no step before the skort panel offered:
+    ''' Next Option on the Style step goes on to the Skort Panel step.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenPantsWithHemlineThreeGoOnFromTheStyleStep()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmCDesigner.btnPants.PerformClick()
+        modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 1, "Classic")
+        With modStructures.udtCount
+            .DartStyle = False : .LWaist = False : .LClosure = False : .PantLegStyle = False
+            .NumFWaistDarts = False : .NumBWaistDarts = False : .PantsHemline = False
+        End With
+        modStructures.udtStyle.PantsHemline = 3
+        Forms.frmCDesigner.btnNext.PerformClick()
+
+        Assert.Equal("Skort Panel", modGlobals.gsCurrentNav)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Men's pants, a style on the zipper waistband and one on the full elastic waist: the front
+    ''' sketch draws the waist each style starts with.
+    ''' </summary>
+    <Theory>
+    <InlineData(1, "Classic", "ZipperWaist")>
+    <InlineData(2, "Side Placket", "ElasticWaist")>
+    Public Sub MenPantsDrawTheWaistTheyStartWith(ByVal iTag As Integer, ByVal sStyle As String, ByVal sWaist As String)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnMen.PerformClick()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Forms.frmMDesigner.btnPants.PerformClick()
+        modCYVERADesignerForm.CYVERADesignerGalleryItemClick("Style", iTag, sStyle)
+
+        Assert.Contains(sWaist, Symbols(Forms.frmMDesigner.CAD2))
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Men's Panel and children's Running Shorts pants on the waistband, then Next Option to the
+    ''' Waistline step: the waist checked is one the step shows, the full elastic waist.
+    ''' </summary>
+    <Theory>
+    <InlineData(1, "Panel")>
+    <InlineData(2, "Running Shorts")>
+    Public Sub PantsThatHideTheWaistbandCheckAShownWaist(ByVal iBody As Integer, ByVal sStyle As String)
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Dim btnNext As DevExpress.XtraBars.BarItem, gc As DevExpress.XtraBars.Ribbon.GalleryControl
+        If iBody = 1 Then
+            Forms.frmWelcome.btnMen.PerformClick()
+            Forms.frmMDesigner.btnPants.PerformClick()
+            modCYVERADesignerForm.CYVERADesignerGalleryItemClick("Style", 2, sStyle)
+            btnNext = Forms.frmMDesigner.btnNext : gc = Forms.frmMDesigner.galleryStyle
+        Else
+            Forms.frmWelcome.btnChildren.PerformClick()
+            Forms.frmCDesigner.btnPants.PerformClick()
+            modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 2, sStyle)
+            btnNext = Forms.frmCDesigner.btnNext : gc = Forms.frmCDesigner.galleryStyle
+        End If
+        Forms.frmMain.Hide() ' so an error shows modeless
+        modStructures.udtStyle.LWaist = 1 ' the waistband, which both styles hide
+        Do Until modGlobals.gsCurrentNav = "Waistline"
+            Dim sStep As String = modGlobals.gsCurrentNav
+            btnNext.PerformClick()
+            Assert.NotEqual(sStep, modGlobals.gsCurrentNav)
+        Loop
+
+        Dim i As DevExpress.XtraBars.Ribbon.GalleryItem = gc.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Single(Function(x) x.Checked)
+        Assert.True(i.Visible)
+        Assert.Equal(3, modStructures.udtStyle.LWaist)
+        Assert.Equal("Full Elastic", modStructures.udtStyleText.LWaistline)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Theory>
     <InlineData(1, "Classic,Dress Shirt,Tee Shirt")>
     <InlineData(2, "Classic,Tee Shirt,Peasant")>
@@ -402,6 +511,34 @@ Public Class DesignerTests
         Assert.Equal("Foundation" & modStructures.udtStyleText.UStyle.Replace(" ", ""), Symbols(Forms.frmWDesigner.CAD2)(0))
         ' A style the foundation navigation lists offers its option steps.
         Assert.True(Forms.frmWDesigner.btnNext.Enabled)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Activewear, Tank, whose option counts offer no closure: picking front neckline 1 on the
+    ''' way leaves the Closure step out.
+    ''' </summary>
+    <Fact>
+    Public Sub ActivewearFrontNecklineKeepsTheClosureCount()
+        OpenWomenDesigner()
+        Forms.frmMain.Hide() ' so an error shows modeless
+        Using cn As New SqlCeConnection(modGlobals.gsVDesignerData)
+            cn.Open()
+            Call New SqlCeCommand("UPDATE ActivewearOptionCounts SET Closure = 0 WHERE Tag = 2", cn).ExecuteNonQuery()
+        End Using
+        Forms.frmWDesigner.btnActivewear.PerformClick()
+        modBLBDesignerForm.BLBDesignerGalleryItemClick("Style", 2, "Tank")
+        Dim sSteps As New List(Of String)
+        Do
+            Forms.frmWDesigner.btnNext.PerformClick()
+            If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+            sSteps.Add(modGlobals.gsCurrentNav)
+            If modGlobals.gsCurrentNav = "Front Neckline" Then modBLBDesignerForm.BLBDesignerGalleryItemClick("Front Neckline", 1, "FNeck 1")
+        Loop
+
+        Assert.Contains("Front Neckline", sSteps)
+        Assert.DoesNotContain("Closure", sSteps)
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()
     End Sub
