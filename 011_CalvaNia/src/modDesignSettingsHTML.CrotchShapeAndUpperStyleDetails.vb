@@ -541,7 +541,7 @@ Partial Module modDesignSettingsHTML
             sBodyText &= "<div class=""textLabel"">Belt Width:</div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "<td>" & vbCrLf
-            sBodyText &= "<div class=""textData"">" & Math.Round(CDbl(udtSetting.KickPleatHeight * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "<div class=""textData"">" & Math.Round(CDbl(udtSetting.BeltWidth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
 

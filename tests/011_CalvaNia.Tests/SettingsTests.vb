@@ -25,4 +25,24 @@ Public Class SettingsTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>
+    ''' A belted jacket's Style Summary: the Belt Width row shows the belt width, not the kick pleat height.
+    ''' </summary>
+    <Fact>
+    Public Sub BeltedJacketSummaryShowsTheBeltWidth()
+        Dim oForms = SloperTests.OpenChart()
+        modGlobals.gsPrevFormLoadedFlag = "frmWelcome"
+        modGlobals.giGarmentType = modGlobals.Garment.eJackets
+        modStartUp.ChangeGarmentType()
+        modStructures.udtStyle.BeltedFront = True
+        modStructures.udtSetting.BeltWidth = 1.5
+        modStructures.udtSetting.KickPleatHeight = 6
+        oForms.frmJackets.tabPatterns.SelectedTabPage = oForms.frmJackets.tabSummary
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents", "HTML", "Summary.htm")), "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains("Belt Width: 1.5 ", sText)
+        modStructures.udtStyle.BeltedFront = False
+        oForms.frmJackets.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
