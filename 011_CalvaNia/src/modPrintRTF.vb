@@ -61,9 +61,10 @@ Module modPrintRTF
             End Select
 
             ' Only left and right change for the viewer. Top and bottom keep the values set for
-            ' the unit system.
+            ' the unit system. 250 and 175 are documents (1/300 inch), taken into the unit set above.
             If gsFormFlag = "frmViewer" Then
-                rtfEdit.Document.Sections(0).Margins.Left = 250 : rtfEdit.Document.Sections(0).Margins.Right = 175
+                Dim sPerDoc As Single = If(rtfEdit.Document.Unit = DevExpress.Office.DocumentUnit.Inch, 1 / 300.0F, If(rtfEdit.Document.Unit = DevExpress.Office.DocumentUnit.Millimeter, 25.4F / 300, 1))
+                rtfEdit.Document.Sections(0).Margins.Left = 250 * sPerDoc : rtfEdit.Document.Sections(0).Margins.Right = 175 * sPerDoc
             End If
 
         Catch ex As Exception

@@ -32,4 +32,23 @@ Public Class PrintTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The report page style set while the viewer is the active screen: its wider left and right margins
+    ''' are taken into the unit chosen (inches on Letter, millimetres on A4) and leave the page room.
+    ''' </summary>
+    <Theory>
+    <InlineData(0, 0.833, 0.583)>
+    <InlineData(1, 21.167, 14.817)>
+    Public Sub ViewerReportMarginsAreInTheChosenUnit(iUnits As Integer, dLeft As Double, dRight As Double)
+        Dim iWas = modStructures.udtGlobal.iUnits, sWas = modGlobals.gsFormFlag
+        modControlArrays.rtfEdit = New DevExpress.XtraRichEdit.RichEditControl()
+        modStructures.udtGlobal.iUnits = iUnits
+        modGlobals.gsFormFlag = "frmViewer"
+        modPrintRTF.SetRTFPageStyle()
+        Dim m = modControlArrays.rtfEdit.Document.Sections(0).Margins
+        Assert.Equal({dLeft, dRight}, {Math.Round(m.Left, 3), Math.Round(m.Right, 3)})
+        modStructures.udtGlobal.iUnits = iWas : modGlobals.gsFormFlag = sWas
+        modControlArrays.rtfEdit.Dispose()
+    End Sub
+
 End Class
