@@ -127,10 +127,9 @@ Module modCalcSkirtLengths
                 ' runs to the full FinLength.
                 BackFinLength = -udtSetting.FinLength
             Case "Stepped Yoke"
-                ' This writes into the shared settings rather than a local copy. After a Stepped
-                ' Yoke calculation, every later reader of LYokeDepth sees 8 and no longer sees the
-                ' value held before.
-                udtSetting.LYokeDepth = 8
+                ' The Stepped Yoke takes a yoke depth of 8 of its own; the shared LYokeDepth is
+                ' left as it is.
+                Dim dYokeDepth As Double = 8
                 dpP0.X = 0
                 dpP0.Y = gdpFSideWaist.Y
                 ' Both points share gdpFSideWaist.Y, so they differ only in X. LegLength is
@@ -138,9 +137,9 @@ Module modCalcSkirtLengths
                 ' waist.
                 LegLength = LINELENGTH(dpP0, gdpFSideWaist)
                 dStepWidth = LegLength / 6
-                ' With LYokeDepth fixed at 8, this reduces to -4 + 4 × dStepWidth. For example, a
+                ' With a yoke depth of 8, this reduces to -4 + 4 × dStepWidth. For example, a
                 ' LegLength of 18 gives a step of 3 and a FrontFinLength of -4 + 12 = 8.
-                FrontFinLength = (-udtSetting.LYokeDepth) + (udtSetting.LYokeDepth / 2) + (dStepWidth * 4)
+                FrontFinLength = (-dYokeDepth) + (dYokeDepth / 2) + (dStepWidth * 4)
                 Select Case udtStyle.WaistFit
                     Case 1
                         ' With WaistFit 1 the side hip point sits 0.75 closer to the centre back,
@@ -158,7 +157,7 @@ Module modCalcSkirtLengths
                 ' 24 gives a step of 4 and a BackFinLength of -4 + 16 = 12.
                 LegLength = LINELENGTH(dpP0, dpSideHip)
                 dStepWidth = LegLength / 6
-                BackFinLength = (-udtSetting.LYokeDepth) + (udtSetting.LYokeDepth / 2) + (dStepWidth * 4)
+                BackFinLength = (-dYokeDepth) + (dYokeDepth / 2) + (dStepWidth * 4)
             Case "Eight Panel", "Yoked Eight Panel"
                 ' The yoke depth is reduced by a sixth of the hip measure for each face. For
                 ' example, LYokeDepth 10 and FHip 24 give -(10 - 4) = -6 at the front.

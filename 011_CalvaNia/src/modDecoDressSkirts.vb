@@ -203,9 +203,8 @@ Module modDecoDressSkirts
             Call CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
             Call GetHip(FHip, BHip)
 
-            ' Forces the yoke depth to 8 for this style. The value stays in udtSetting, so the
-            ' back stepped yoke and any later routine read 8 as well.
-            udtSetting.LYokeDepth = 1 * 8
+            ' This style takes a yoke depth of 8 of its own; the shared LYokeDepth is left as it is.
+            dYokeDepth = 1 * 8
             dpP0.X = 0
             dpP0.Y = gdpFSideWaist.Y
             ' Width from the CF line to the side waist at waist height. Each step is a sixth of
@@ -215,7 +214,7 @@ Module modDecoDressSkirts
 
             CfYokePt.X = 0
             ' With a depth of 8 this puts CfYokePt at Y = -4, half the yoke depth.
-            CfYokePt.Y = -udtSetting.LYokeDepth + udtSetting.LYokeDepth / 2
+            CfYokePt.Y = -dYokeDepth + dYokeDepth / 2
             LeftBot.X = CfYokePt.X
             ' The upper staircase starts 4 × dShift above CfYokePt and steps left and down by
             ' dShift three times. With dShift 1.5 it runs from (0, 2) to (-4.5, -2.5).
@@ -347,8 +346,8 @@ Module modDecoDressSkirts
     End Sub
 
     ''' <summary>
-    ''' Back stepped yoke, mirrored toward positive X from CB at -gdBodyWidth. It reads
-    ''' udtSetting.LYokeDepth, which DressSteppedSkirtYokeFront sets to 8.
+    ''' Back stepped yoke, mirrored toward positive X from CB at -gdBodyWidth, with the front's
+    ''' yoke depth of 8.
     ''' </summary>
     Friend Sub DressSteppedSkirtYokeBack()
         Dim dShift As Double = 0
@@ -360,6 +359,7 @@ Module modDecoDressSkirts
         Call GetDropBackWaistHip(BSideWaist, BSideHip)
         Call CalcBackDropSkirtHemline(CbHem, BSideHip, BSideHem)
         Call GetHip(FHip, BHip)
+        dYokeDepth = 8
 
         ' Width from the CB line to the back side waist. Each step is a sixth of it, as on the
         ' front.
@@ -369,7 +369,7 @@ Module modDecoDressSkirts
         dShift = LegLength / 6
 
         CbYokePt.X = -gdBodyWidth
-        CbYokePt.Y = -udtSetting.LYokeDepth + udtSetting.LYokeDepth / 2
+        CbYokePt.Y = -dYokeDepth + dYokeDepth / 2
         LeftBot.X = CbYokePt.X
         LeftBot.Y = CbYokePt.Y + 4 * dShift
         ' The steps run toward +X because the back side lies to the right of CB.

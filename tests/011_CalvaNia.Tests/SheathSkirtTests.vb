@@ -176,4 +176,30 @@ Public Class SheathSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Stepped Yoke lower style: its hem depths and its drop-waist dress yoke take a yoke depth of 8 of
+    ''' their own, and the yoke depth setting stays as the user set it for every later style.
+    ''' </summary>
+    <Fact>
+    Public Sub SteppedYokeLeavesTheYokeDepthSettingAsSet()
+        Dim oForms = OpenSheaths()
+        Dim sLStyle = modStructures.udtStyleText.LStyle, iULength = modStructures.udtStyle.ULength
+        modStructures.udtStyleText.LStyle = "Stepped Yoke"
+        modStructures.udtSetting.LYokeDepth = 5
+        Dim dFront, dBack As Double
+        modCalcSkirtLengths.GetFinLengthByStyle(dFront, dBack)
+        Assert.Equal(-4 + Math.Abs(modGlobals.gdpFSideWaist.X) / 6 * 4, dFront, 6)
+        Assert.Equal(5.0, modStructures.udtSetting.LYokeDepth)
+        ' The drop skirts of the PMB05 collection (ULength 4) draft the dress's stepped yoke.
+        modGlobals.giGarmentType = 16
+        modStructures.udtStyle.ULength = 4
+        modDecoDressSkirts.DressSteppedSkirtYokeFront()
+        modDecoDressSkirts.DressSteppedSkirtYokeBack()
+        modStructures.udtStyleText.LStyle = sLStyle : modStructures.udtStyle.ULength = iULength
+        Assert.Equal(5.0, modStructures.udtSetting.LYokeDepth)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = modGlobals.gsFormFlag).Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
