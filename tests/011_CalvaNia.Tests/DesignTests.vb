@@ -625,6 +625,35 @@ Public Class DesignTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>
+    ''' The yoked flared skirt back, drafted on its own: a hem flare of 2 swings the side seam's hem end 2
+    ''' out from where it ends with no flare.
+    ''' </summary>
+    <Fact>
+    Public Sub FlaredYokeBackFlaresItsSideSeamByTheHemFlare()
+        OpenSkirts()
+        Dim dSides As New List(Of Double)
+        For Each dFlare In {0.0, 2.0}
+            modStructures.udtSetting.HemFlare = dFlare
+            modSkirtsFlared.FlaredYokeSkirtBack()
+            ' The side seam ends at the hem's side end: the farthest line end near the hem line.
+            Dim cad = modGlobals.gActiveCAD, dSide = Double.MinValue, h As Long = -1
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
+                    If y0 < 1 Then dSide = Math.Max(dSide, x0)
+                    If y1 < 1 Then dSide = Math.Max(dSide, x1)
+                End If
+                bMore = cad.Next(h)
+            Loop
+            dSides.Add(dSide)
+            cad.ClearDrawing()
+        Next
+        Assert.InRange(dSides(1) - dSides(0), 1.9, 2.1)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     ''' <summary>The extents (left, bottom, right, top) of the entities on each layer.</summary>
     Private Shared Function LayerExtents() As Dictionary(Of Integer, Double())
         Dim cad = modGlobals.gActiveCAD
