@@ -610,7 +610,7 @@ Module modLeotardStyles
             Dim X As Integer
             ' Indices 26 to 29 are never assigned in this routine, so the ReDim leaves their base
             ' at zero and the loop copies ClientX and ClientY for them unchanged.
-            For X = 0 To 39
+            For X = 0 To 41
                 '-Calculate all points
                 XCoor(X) = ClientX(X) - BaseX(X)
                 YCoor(X) = ClientY(X) - BaseY(X)

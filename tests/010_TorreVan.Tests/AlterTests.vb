@@ -327,6 +327,20 @@ Public Class AlterTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub BodysuitFrontMovesBustPointsByHalfTheBustSpanDifference()
+        StartTests.StartUp()
+        modStructures.udtGlobal.BodyType = BodyTypes.Women
+        modGlobals.BaseValues(MainIdx.ConstBustPt) = 7
+        modGlobals.ClientValues(MainIdx.ConstBustPt) = 8
+        modLeotardStylesClient.BodysuitFrontClient()
+        modLeotardStyles.BodysuitFront()
+
+        ' Points 40 and 41 are the bust points, half the bust span either side of centre front.
+        Assert.Equal({0.5, -0.5}, {modGlobals.XCoor(40), modGlobals.XCoor(41)})
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     Private Shared Sub Exec(ByVal sSQL As String)
         Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
             cn.Open()
