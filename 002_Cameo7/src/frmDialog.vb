@@ -14,7 +14,7 @@ Public Class frmDialog
         intMsgReturn = intIndex
 
         ' Shown with ShowDialog, setting DialogResult closes the dialog and ends the modal loop;
-        ' shown with Show (frmMain hidden), the dialog is just hidden.
+        ' shown with Show, the dialog is just hidden.
         If Me.Modal Then
             Me.DialogResult = DialogResult.OK
         Else

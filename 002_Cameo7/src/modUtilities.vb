@@ -469,10 +469,10 @@ Module modUtilities
 
         ' ShowDialog fails on a form that is already visible, so it is hidden first.
         If frmDialog.Visible = True Then frmDialog.Visible = False
-        ' With frmMain hidden, the dialog opens modeless and Show returns at once. The value
-        ' returned is whatever intMsgReturn holds at that point.
+        ' ShowDialog blocks until a button closes the dialog, so intMsgReturn holds that button's
+        ' answer whether or not frmMain shows.
         If frmMain.Visible = False Then
-            frmDialog.Show()
+            frmDialog.ShowDialog()
         Else
             frmDialog.ShowDialog()
         End If

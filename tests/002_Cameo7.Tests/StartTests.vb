@@ -14,6 +14,11 @@ Public Class StartTests
     Friend Shared Sub StartUp()
         Dim sKey As String = ""
         Dim iActivationKey As Integer = 0
+        ' each message is answered No (OK where that is the only button) unless a test sets Answer
+        Answer = 1
+        If tmrAnswer IsNot Nothing Then tmrAnswer.Stop()
+        tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 50}
+        tmrAnswer.Start()
         modGlobals.gsSystemPath = FreshProgramFolder()
         modStructures.udtGlobal.Program = "Cameo7"
         modStructures.udtGlobal.CameoModule = ENUM_CAMEO_MODULE.CAMEO_DATABASE
@@ -26,6 +31,29 @@ Public Class StartTests
         modFieldUpdate.FieldUpdate()
         modUtilities.GetCurrentCulture()
         modSettings.LoadSettings()
+    End Sub
+
+    ''' <summary>The button (Tag 0 OK, 1 NO, 2 YES) the user presses on each CustomBox message.</summary>
+    Friend Shared Answer As Integer
+    Private Shared WithEvents tmrAnswer As System.Windows.Forms.Timer
+
+    Private Shared Sub tmrAnswer_Tick(sender As Object, e As EventArgs) Handles tmrAnswer.Tick
+        Dim dlg = Global.Cameo7.My.MyProject.Forms.frmDialog
+        If Not dlg.Visible Then Return
+        Dim b = {dlg.btn0, dlg.btn1, dlg.btn2}
+        b(If(b(Answer).Visible, Answer, 0)).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' A yes/no question asked while frmMain is hidden, as at the start, waits for the user and
+    ''' returns the button pressed, not the answer left from an earlier message.
+    ''' </summary>
+    <Fact>
+    Public Sub QuestionWithMainHiddenReturnsTheButtonPressed()
+        StartUp()
+        modGlobals.intMsgReturn = 1
+        Answer = 2
+        Assert.Equal(2, modUtilities.CustomBox("Continue?", 2))
     End Sub
 
     <Fact>
