@@ -204,14 +204,15 @@ Public Class frmGridCALRAFEN
                 ' the last row has Rules 12, the new rule is 13.
                 RowNum = CInt(GridView1.GetRowCellValue(GridView1.FocusedRowHandle, GridView1.Columns("Rules"))) + 1
                 AddCounter = RowNum
+                ' Add and Delete save right away without showing a message, because only
+                ' btnSave_ItemClick shows the saved notice. They save before changing rows
+                ' directly in the database, as the reload below drops the grid's edits.
+                SaveGrid()
                 AddNewCALRAFENRule(RowNum)
                 ' Rows were changed directly in the database, so the cached data is dropped and
-                ' reloaded before saving.
+                ' reloaded.
                 SourceDataSet.Clear()
                 BindDataSQL()
-                ' Add and Delete save right away without showing a message, because only
-                ' btnSave_ItemClick shows the saved notice.
-                SaveGrid()
             End If
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
@@ -228,10 +229,10 @@ Public Class frmGridCALRAFEN
             sMsg = "This command CANNOT be undone.  Delete grade rule " & iRule & "?"
             iResponse = CustomBox(sMsg, 2)
             If iResponse = 2 Then
+                SaveGrid()
                 DeleteRuleRecord(iRule)
                 SourceDataSet.Clear()
                 BindDataSQL()
-                SaveGrid()
             End If
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name

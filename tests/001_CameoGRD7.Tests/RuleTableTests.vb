@@ -112,6 +112,36 @@ Public Class RuleTableTests
     End Sub
 
     ''' <summary>
+    ''' A grade typed into the grid and not yet saved stays when the user then adds or deletes a
+    ''' rule, both of which reload the table from the database.
+    ''' </summary>
+    <Fact>
+    Public Sub AddAndDeleteRuleKeepUnsavedEdits()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        AddSizeRange()
+        StartTests.ShowMain()
+        Dim frm = CreateTable("EditedRules", "Skirt")
+        frm.btnNext.PerformClick()
+        Dim grid As frmGridCALRAFEN = Forms.frmGridCALRAFEN
+        Dim v = grid.GridView1
+        Dim sGrade As String = "SELECT [Size_8] FROM [EditedRules] WHERE Rules = 1 AND XY = '{0}'"
+        Dim RowOf = Function(sXY As String) Enumerable.Range(0, v.RowCount).First(Function(i) CInt(v.GetRowCellValue(i, "Rules")) = 1 AndAlso CStr(v.GetRowCellValue(i, "XY")) = sXY)
+
+        v.SetRowCellValue(RowOf("X"), "Size_8", 0.25)
+        grid.btnAddRule.PerformClick()
+        Assert.Equal(0.25, CDbl(SizeRangeTests.Scalar(gsGradingData, String.Format(sGrade, "X"))))
+
+        v.SetRowCellValue(RowOf("Y"), "Size_8", -0.5)
+        v.FocusedRowHandle = v.RowCount - 1
+        grid.btnDeleteRule.PerformClick()
+        Assert.Equal(-0.5, CDbl(SizeRangeTests.Scalar(gsGradingData, String.Format(sGrade, "Y"))))
+        Assert.Contains(StartTests.Messages, Function(m) m.StartsWith("This command CANNOT be undone.  Delete grade rule"))
+        StartTests.AssertNoErrors()
+        grid.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Import on the rule table screen reads an ASTM .rul table of five sizes (picked in the
     ''' file dialog): its size range joins the list with its increments, and Save makes the table
     ''' with the file's rules.
