@@ -7071,7 +7071,7 @@ EndOfProc:
             sBodyText &= "<div class=""textLabel"">Belt Width:</div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "<td>" & vbCrLf
-            sBodyText &= "<div class=""textData"">" & Math.Round(CDbl(udtSetting.KickPleatHeight * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf
+            sBodyText &= "<div class=""textData"">" & Math.Round(CDbl(udtSetting.BeltWidth * udtGlobal.dUnits), udtGlobal.RoundUnits) & "</div>" & vbCrLf
             sBodyText &= "</td>" & vbCrLf
             sBodyText &= "</tr>" & vbCrLf
 

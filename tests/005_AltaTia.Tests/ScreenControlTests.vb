@@ -645,6 +645,22 @@ Public Class ScreenControlTests
     ''' front and back run down to the dress's hem at -14, as its sides do (they stopped at the jumpsuit's
     ''' -HipDepth / 2, or at the waist on a fresh start: the lengths the last Sundress draft left).
     ''' </summary>
+    ''' <summary>A belted peplum blouse's Style Summary shows the belt width picked in its Belt Width row.</summary>
+    <Fact>
+    Public Sub BeltedPeplumSummaryShowsTheBeltWidth()
+        Dim frm = OpenScreen(2)
+        For Each sName In {"optStyle29", "chkBeltFront"}
+            Dim opt = CType(Field(frm, sName), DevExpress.XtraEditors.CheckEdit)
+            OpenTab(opt)
+            Click(opt)
+        Next
+        Dim cmb = CType(Field(frm, "cmbBeltWidth"), DevExpress.XtraEditors.ComboBoxEdit)
+        cmb.SelectedIndex = cmb.Properties.Items.IndexOf("2")
+        Dim sText = System.Text.RegularExpressions.Regex.Replace(Summary(frm), "(\s*<[^>]+>\s*)+", " ")
+        Assert.Contains("Belt Width: 2 ", sText)
+        CloseAll(frm)
+    End Sub
+
     <Fact>
     Public Sub SundressAtDropLengthRunsToItsHem()
         Dim frm = OpenScreen(5)
