@@ -174,13 +174,13 @@ Module modUtilities
         If frmDialog.Visible = True Then frmDialog.Visible = False
 
         If frmMain.Visible = False Then
-            frmDialog.Show()
+            frmDialog.ShowDialog()
         Else
             frmDialog.ShowDialog()
         End If
 
-        ' With frmMain hidden the dialog opens modeless and this returns at once, before any
-        ' button is pressed.
+        ' ShowDialog blocks until a button closes the dialog, so this returns that button's
+        ' answer whether or not frmMain shows.
         Return intMsgReturn
     End Function
 

@@ -29,7 +29,7 @@ Public Class MGRTableTests
         frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("Misses")
         frm.cboBaseChart.SelectedIndex = frm.cboBaseChart.Properties.Items.IndexOf("Base10")
         frm.txtTableName.Text = "MissesMGR"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
 
         ' chest 36 at the base size, one increment (2) less at size 8 and more at 12
@@ -57,7 +57,7 @@ Public Class MGRTableTests
         frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("Misses")
         frm.cboBaseChart.SelectedIndex = frm.cboBaseChart.Properties.Items.IndexOf("Base10")
         frm.txtTableName.Text = "GridMGR"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
         frm.btnNext.PerformClick()
 
@@ -87,7 +87,7 @@ Public Class MGRTableTests
         frm.cboSizeRange.SelectedIndex = frm.cboSizeRange.Properties.Items.IndexOf("Misses")
         frm.cboBaseChart.SelectedIndex = frm.cboBaseChart.Properties.Items.IndexOf("Base10")
         frm.txtTableName.Text = "GapMGR"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
         Dim sConn As String = modGlobals.gsGradingData
         SizeRangeTests.Scalar(sConn, "DELETE FROM [GapMGR] WHERE ID = 1")

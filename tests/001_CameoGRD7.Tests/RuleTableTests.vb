@@ -31,7 +31,7 @@ Public Class RuleTableTests
         StartTests.Click(frm.optTemplate1)
         frm.cboTableType.SelectedIndex = frm.cboTableType.Properties.Items.IndexOf(sType)
         frm.txtTableName.Text = sName
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
         Return frm
     End Function
@@ -70,7 +70,7 @@ Public Class RuleTableTests
         frm.cboInc0.Text = "2"
         frm.cboInc1.Text = "3"
         frm.txtTableName.Text = "PantsSteps"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
 
         Dim dSmaller As Double = CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_8] FROM [PantsSteps] WHERE Rules = 1 AND XY = 'Y'"))
@@ -232,7 +232,7 @@ Public Class RuleTableTests
         frm.cboInc2.Text = "2"
         frm.cboInc3.Text = "4"
         frm.txtTableName.Text = "PantsBands"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
 
         Dim dSize(4) As Double
@@ -259,7 +259,7 @@ Public Class RuleTableTests
         Dim nRows As Long = CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(*) FROM [DownRules]"))
         Assert.True(nRows > 2)
 
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnRenumber.PerformClick()
 
         Assert.Equal(nRows \ 2, CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(DISTINCT Rules) FROM [DownRules]")))
@@ -296,7 +296,7 @@ Public Class RuleTableTests
         StartTests.Click(frm.optTemplate1)
         frm.cboTableType.SelectedIndex = frm.cboTableType.Properties.Items.IndexOf("Skirt")
         frm.txtTableName.Text = "SameSizeRules"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
 
         Assert.Equal(0L, CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(*) FROM RuleTables WHERE TableName = 'SameSizeRules'")))

@@ -20,6 +20,10 @@ Public Class StartTests
             f.Dispose()
         Next
         Global.CameoGRD7.My.MyProject.Forms.frmMain.Dispose()
+        ' each message is answered No (OK where that is the only button) unless a test sets Answer
+        Answer = 1
+        tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 50}
+        tmrAnswer.Start()
         modStructures.udtShow = New modStructures.NewShowSetting()
         modStructures.udtPatterns = New modStructures.NewPattern()
         modStructures.udtStyle = New modStructures.NewStyle()
@@ -55,15 +59,17 @@ Public Class StartTests
     Friend Shared Messages As New List(Of String)
 
     ''' <summary>
-    ''' Shows frmMain as the start does, so screens open as its MDI children and CustomBox waits
-    ''' for an answer; the answer is given by pressing Yes (or OK) on each message.
+    ''' Shows frmMain as the start does, so screens open as its MDI children; from then on each
+    ''' message is answered Yes (or OK).
     ''' </summary>
     Friend Shared Sub ShowMain()
         Messages.Clear()
         Global.CameoGRD7.My.MyProject.Forms.frmMain.Show()
-        tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 50}
-        tmrAnswer.Start()
+        Answer = 2
     End Sub
+
+    ''' <summary>The button (Tag 0 OK, 1 NO, 2 YES, 3 CANCEL) the user presses on each message.</summary>
+    Friend Shared Answer As Integer
 
     ''' <summary>What the user does on the next modal screen (other than a message) that opens.</summary>
     Friend Shared OnDialog As Action(Of System.Windows.Forms.Form)
@@ -79,7 +85,8 @@ Public Class StartTests
             Dim dlg As frmDialog = TryCast(f, frmDialog)
             If dlg IsNot Nothing AndAlso dlg.Visible Then
                 Messages.Add(dlg.lblInfo.Text)
-                Click(If(dlg.btn2.Visible, dlg.btn2, dlg.btn0))
+                Dim b = {dlg.btn0, dlg.btn1, dlg.btn2, dlg.btn3}
+                Click(If(b(Answer).Visible, b(Answer), dlg.btn0))
                 Exit For
             End If
         Next
@@ -88,6 +95,18 @@ Public Class StartTests
     Friend Shared Sub AssertNoErrors()
         Dim sLog As String = Path.Combine(modGlobals.gsSystemPath, "error.txt")
         Assert.False(File.Exists(sLog), If(File.Exists(sLog), File.ReadAllText(sLog), ""))
+    End Sub
+
+    ''' <summary>
+    ''' A yes/no question asked while frmMain is hidden, as at the start, waits for the user and
+    ''' returns the button pressed, not the answer left from an earlier message.
+    ''' </summary>
+    <Fact>
+    Public Sub QuestionWithMainHiddenReturnsTheButtonPressed()
+        StartUp()
+        modGlobals.intMsgReturn = 1
+        Answer = 2
+        Assert.Equal(2, modUtilities.CustomBox("Continue?", 2))
     End Sub
 
     <Fact>
