@@ -47,7 +47,7 @@ Module modUtilities
             frmDialog.Visible = False
         End If
         If frmMain.Visible = False Then
-            frmDialog.Show()
+            frmDialog.ShowDialog()
         Else
             frmDialog.ShowDialog()
         End If

@@ -104,7 +104,6 @@ Public Class DesignerTests
                 btnNext = .btnNext : cadFront = .CAD2 : cadBack = .CAD3
             End With
         End If
-        Forms.frmMain.Hide() ' so an error shows modeless
         Dim Pick = Sub(g As String, i As DevExpress.XtraBars.Ribbon.GalleryItem)
                        If iBody = 0 Then
                            modVELROVEXDesignerForm.VELROVEXDesignerGalleryItemClick(g, CInt(i.Tag), i.Caption)
@@ -151,7 +150,6 @@ Public Class DesignerTests
         Dim frm As System.Windows.Forms.Form = {Forms.frmWDesigner, Forms.frmMDesigner, Forms.frmCDesigner}(iBody)
         Dim btnBody As System.Windows.Forms.Button = {Forms.frmWelcome.btnWomen, Forms.frmWelcome.btnMen, Forms.frmWelcome.btnChildren}(iBody)
         btnBody.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Dim Member = Function(s As String) frm.GetType().GetProperty(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
         Dim galleries() As DevExpress.XtraBars.Ribbon.GalleryControl = {"galleryStyle", "galleryOptions1", "galleryOptions2", "galleryOptions3"}.Select(Function(s) CType(Member(s), DevExpress.XtraBars.Ribbon.GalleryControl)).ToArray()
         Dim Click = Sub(gc As DevExpress.XtraBars.Ribbon.GalleryControl, i As DevExpress.XtraBars.Ribbon.GalleryItem)
@@ -189,7 +187,6 @@ Public Class DesignerTests
         StartTests.StartUp()
         Forms.frmMain.Show()
         Forms.frmWelcome.btnChildren.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 3, "Peasant")
         Forms.frmCDesigner.btnNext.PerformClick()
 
@@ -209,7 +206,6 @@ Public Class DesignerTests
         StartTests.StartUp()
         Forms.frmMain.Show()
         Forms.frmWelcome.btnChildren.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 3, "Peasant")
         Forms.frmCDesigner.btnNext.PerformClick()
         Dim Pick = Sub(gc As DevExpress.XtraBars.Ribbon.GalleryControl, iTag As Integer)
@@ -247,7 +243,6 @@ Public Class DesignerTests
         Forms.frmMain.Show()
         Dim btnBody As System.Windows.Forms.Button = {Forms.frmWelcome.btnWomen, Forms.frmWelcome.btnMen, Forms.frmWelcome.btnChildren}(iBody)
         btnBody.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Dim frm As System.Windows.Forms.Form = {Forms.frmWDesigner, Forms.frmMDesigner, Forms.frmCDesigner}(iBody)
         Dim Member = Function(s As String) frm.GetType().GetProperty(s, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)
         Dim gc As DevExpress.XtraBars.Ribbon.GalleryControl = CType(Member("galleryStyle"), DevExpress.XtraBars.Ribbon.GalleryControl)
@@ -297,7 +292,6 @@ Public Class DesignerTests
         StartTests.StartUp()
         Forms.frmMain.Show()
         Forms.frmWelcome.btnChildren.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Forms.frmCDesigner.btnPants.PerformClick()
         modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 1, "Classic")
         Assert.Equal("Classic", modStructures.udtStyleText.LStyle)
@@ -329,7 +323,6 @@ Public Class DesignerTests
         StartTests.StartUp()
         Forms.frmMain.Show()
         Forms.frmWelcome.btnChildren.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Forms.frmCDesigner.btnPants.PerformClick()
         modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 1, "Classic")
         With modStructures.udtCount
@@ -355,7 +348,6 @@ Public Class DesignerTests
         StartTests.StartUp()
         Forms.frmMain.Show()
         Forms.frmWelcome.btnMen.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Forms.frmMDesigner.btnPants.PerformClick()
         modCYVERADesignerForm.CYVERADesignerGalleryItemClick("Style", iTag, sStyle)
 
@@ -386,7 +378,6 @@ Public Class DesignerTests
             modVELSANIADesignerForm.VELSANIADesignerGalleryItemClick("Style", 2, sStyle)
             btnNext = Forms.frmCDesigner.btnNext : gc = Forms.frmCDesigner.galleryStyle
         End If
-        Forms.frmMain.Hide() ' so an error shows modeless
         modStructures.udtStyle.LWaist = 1 ' the waistband, which both styles hide
         Do Until modGlobals.gsCurrentNav = "Waistline"
             Dim sStep As String = modGlobals.gsCurrentNav
@@ -430,7 +421,6 @@ Public Class DesignerTests
         StartTests.StartUp()
         Forms.frmMain.Show()
         Forms.frmWelcome.btnMen.PerformClick()
-        Forms.frmMain.Hide() ' so an error shows modeless
         With Forms.frmMDesigner
             .btnJumpsuits.PerformClick()
             Dim Click = Sub(i As DevExpress.XtraBars.Ribbon.GalleryItem)
@@ -473,7 +463,6 @@ Public Class DesignerTests
     <Fact>
     Public Sub JacketGoesOnToCenterBackStyle()
         OpenWomenDesigner()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Forms.frmWDesigner.btnJackets.PerformClick()
         Forms.frmWDesigner.btnNext.PerformClick()
 
@@ -522,7 +511,6 @@ Public Class DesignerTests
     <Fact>
     Public Sub ActivewearFrontNecklineKeepsTheClosureCount()
         OpenWomenDesigner()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Using cn As New SqlCeConnection(modGlobals.gsVDesignerData)
             cn.Open()
             Call New SqlCeCommand("UPDATE ActivewearOptionCounts SET Closure = 0 WHERE Tag = 2", cn).ExecuteNonQuery()
@@ -550,7 +538,6 @@ Public Class DesignerTests
     <Fact>
     Public Sub SwimwearStepsFollowTheFirstStyleShown()
         OpenWomenDesigner()
-        Forms.frmMain.Hide() ' so an error shows modeless
         Forms.frmWDesigner.btnSwimwear.PerformClick()
         Assert.Equal("Maillot", modStructures.udtStyleText.UStyle)
         Do While Forms.frmWDesigner.btnNext.Enabled
@@ -564,10 +551,9 @@ Public Class DesignerTests
     <Fact>
     Public Sub EvaluationModeRefusesDesignerSave()
         OpenWomenDesigner()
-        Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         modMenuItems.GarmentToolbars("tbSave")
 
-        Assert.Contains("evaluation mode", Forms.frmDialog.lblInfo.Text)
+        Assert.Contains("evaluation mode", StartTests.Messages.Last())
         Assert.False(Forms.frmSave.Created)
         Assert.Empty(Directory.GetFiles(Path.Combine(modGlobals.gsSystemPath, "TechDrawings", "Women"), "*_FRONT.tdr"))
         Forms.frmMain.Dispose()
@@ -618,11 +604,10 @@ Public Class DesignerTests
         modGlobals.gbRetailMode = True   ' behind the licence check
         Directory.Delete(Path.Combine(modGlobals.gsSystemPath, "TechDrawings", "Women"), True)
         modMenuItems.GarmentToolbars("tbSave")
-        Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         Forms.frmSave.txtFileName.Text = "My Top"
         Forms.frmSave.btnSave.PerformClick()
 
-        Assert.Contains("could not be saved", Forms.frmDialog.lblInfo.Text)
+        Assert.Contains("could not be saved", StartTests.Messages.Last())
         Assert.False(Forms.frmSaveNext.Visible)
         StartTests.AssertNoErrors()
         Forms.frmMain.Dispose()

@@ -69,7 +69,6 @@ Public Class EditorTests
     <Fact>
     Public Sub SelectCrossingAndAdjoiningLeaveTheirObjectsSelectedForCopy()
         OpenEditor()
-        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         Editor.btnSelectCrossing.PerformClick()
         Editor.CAD1.ClickAt(-30, 11)
         Editor.CAD1.ClickAt(30, 13)
@@ -125,9 +124,7 @@ Public Class EditorTests
         StartTests.Forms.frmMain.Show()
         StartTests.Forms.frmWelcome.btnSettings.PerformClick()
         StartTests.Forms.frmSettings.txtRotation.Text = "15"
-        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         StartTests.Forms.frmSettings.btnSave.PerformClick()
-        StartTests.Forms.frmMain.Show()
         StartTests.Forms.frmSettings.btnDone.PerformClick()
         StartTests.Forms.frmWelcome.btnEditor.PerformClick()
         Editor.btnText.PerformClick()
@@ -226,10 +223,9 @@ Public Class EditorTests
     <Fact>
     Public Sub EvaluationModeRefusesEditorSave()
         OpenEditor()
-        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         Editor.btnSave.PerformClick()
 
-        Assert.Contains("evaluation mode", StartTests.Forms.frmDialog.lblInfo.Text)
+        Assert.Contains("evaluation mode", StartTests.Messages.Last())
         Assert.Equal({"Demo_Skirt.tdr"}, Directory.GetFiles(Path.Combine(modGlobals.gsSystemPath, "TechDrawings", "Women"), "*.tdr").Select(Function(s) Path.GetFileName(s)).ToArray())
         StartTests.Forms.frmMain.Dispose()
     End Sub
@@ -237,7 +233,6 @@ Public Class EditorTests
     <Fact>
     Public Sub OffsetDockerOpensAfterEscapeClosedTheCopyDocker()
         OpenEditor()
-        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         Editor.CAD1.ClickAt(0, 24)   ' the waist line
         Editor.btnCopy.PerformClick()
         Dim dk As frmDocker = StartTests.Forms.frmDocker

@@ -41,7 +41,8 @@ Public Class RotateAndMessageTests
     <Fact>
     Public Sub MessageBoxOpensAtItsOwnSizeEachTime()
         StartTests.StartUp()
-        StartTests.Forms.frmMain.Show() ' so CustomBox shows its message modal
+        StartTests.Forms.frmMain.Show()
+        StartTests.tmrAnswer.Stop() ' this test answers the messages itself
         Dim sizes As New List(Of Drawing.Size)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()

@@ -14,7 +14,6 @@ Public Class SettingsTests
         Dim f As frmSettings = StartTests.Forms.frmSettings
         Assert.True(f.Visible)
         Assert.Same(StartTests.Forms.frmMain, f.MdiParent)
-        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         Assert.Equal("Verdana", f.cboFont.Text)
 
         f.cboFont.Text = "Arial"
@@ -30,7 +29,7 @@ Public Class SettingsTests
             Assert.Equal(f.chkAllToBlack.Checked, CBool(dt.Rows(0)("AllToBlack")))
             Assert.Equal(0.25, CDbl(dt.Rows(0)("TextHeight")))
         End Using
-        Assert.Equal("Settings have been saved.", StartTests.Forms.frmDialog.lblInfo.Text)
+        Assert.Equal("Settings have been saved.", StartTests.Messages.Last())
         StartTests.AssertNoErrors()
         StartTests.Forms.frmMain.Dispose()
     End Sub
@@ -48,7 +47,6 @@ Public Class SettingsTests
         modSettings.LoadSettings()
         StartTests.Forms.frmMain.Show()
         StartTests.Forms.frmWelcome.btnSettings.PerformClick()
-        StartTests.Forms.frmMain.Hide() ' so CustomBox shows its message modeless
         StartTests.Forms.frmSettings.btnSave.PerformClick()
 
         Using cn As New SqlCeConnection(modGlobals.gsSettingsData)

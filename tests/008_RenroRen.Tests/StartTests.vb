@@ -18,6 +18,12 @@ Public Class StartTests
     Friend Shared Sub StartUp()
         Dim sPassword As String = ""
         Dim iCode As Integer = 0
+        ' each message is answered No (OK where that is the only button) unless a test sets Answer
+        Answer = 1
+        Messages.Clear()
+        If tmrAnswer IsNot Nothing Then tmrAnswer.Stop()
+        tmrAnswer = New System.Windows.Forms.Timer With {.Interval = 50}
+        tmrAnswer.Start()
         For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToList()
             f.Dispose()
         Next
@@ -50,6 +56,32 @@ Public Class StartTests
         modUtilities.GetCurrentCulture()
         modSettings.LoadSettings()
         modLicense.StartProgram()
+    End Sub
+
+    ''' <summary>The button (Tag 0 OK, 1 NO, 2 YES, 3 CANCEL) the user presses on each message.</summary>
+    Friend Shared Answer As Integer
+    ''' <summary>The texts of the messages answered.</summary>
+    Friend Shared Messages As New List(Of String)
+    Friend Shared WithEvents tmrAnswer As System.Windows.Forms.Timer
+
+    Private Shared Sub tmrAnswer_Tick(sender As Object, e As EventArgs) Handles tmrAnswer.Tick
+        For Each dlg As frmDialog In System.Windows.Forms.Application.OpenForms.OfType(Of frmDialog)().Where(Function(x) x.Visible).ToList()
+            Messages.Add(dlg.lblInfo.Text)
+            Dim b = {dlg.btn0, dlg.btn1, dlg.btn2, dlg.btn3}
+            If b(Answer).Visible Then b(Answer).PerformClick() Else dlg.btn0.PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A yes/no question asked while frmMain is hidden, as at the start, waits for the user and
+    ''' returns the button pressed, not the answer left from an earlier message.
+    ''' </summary>
+    <Fact>
+    Public Sub QuestionWithMainHiddenReturnsTheButtonPressed()
+        StartUp()
+        modGlobals.intMsgReturn = 1
+        Answer = 2
+        Assert.Equal(2, modUtilities.CustomBox("Continue?", 2))
     End Sub
 
     Friend Shared Sub AssertNoErrors()
