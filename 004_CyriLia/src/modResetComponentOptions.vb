@@ -84,8 +84,7 @@ Module modResetComponentOptions
         Select Case udtStyleText.BodiceStyle
 
             Case "Spaghetti Strap"
-                ' Both branches give value 1; only the text differs.
-                udtStyle.BNeckline = 1
+                udtStyle.BNeckline = 2
                 udtStyleText.BNeckline = "Scoop"
 
             Case Else
