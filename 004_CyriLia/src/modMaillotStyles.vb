@@ -884,7 +884,7 @@ Module modMaillotStyles
 
             Call DrawFrontShoulderLine(NeckPt, ShoulderPt, pP2, pP1)
 
-            Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UArmMid, ArmscyeTop, pP0)
+            Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UArmMid, ArmscyeTop, ArmscyeTop)
 
             ' FSideWaist is reused as the lower side corner, 2 beyond the chest width at neckline
             ' height.
