@@ -776,4 +776,38 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>The Spaghetti Strap bodice resets the back neckline to Scoop: its number, text and button agree.</summary>
+    <Fact>
+    Public Sub SpaghettiStrapBackNecklineIsScoopByNumberAndButton()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        Click(f.optBodiceStyle6)
+        Assert.Equal("Scoop", modStructures.udtStyleText.BNeckline)
+        Assert.Equal(CInt(f.optBNeck2.Tag), modStructures.udtStyle.BNeckline)
+        Assert.True(f.optBNeck2.Checked)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>The tank shelf bra's lower armhole starts at the armscye point whatever the front darts.</summary>
+    <Fact>
+    Public Sub TankShelfBraLowerArmholeIsTheSameWithPrincessSeams()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        modStructures.udtStyle.ArmholeType = ArmholeTypes.Straight
+        modStructures.udtStyle.FDarts = FrontDartTypes.None
+        modMaillotStyles.TankShelfBra()
+        Dim dArmBot As Double = modGlobals.gdFArmBot
+        modStructures.udtStyle.FDarts = FrontDartTypes.PrincessSeam
+        modMaillotStyles.TankShelfBra()
+        Assert.Equal(dArmBot, modGlobals.gdFArmBot, 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmActivewear.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
