@@ -275,10 +275,9 @@ Module modShowAllPatterns
                 End If
               End If
             Case 14
-              ' This check runs before BandNeckFacing draws, so it tests CADFacing as it stood
-              ' before this branch.
+              BandNeckFacing()
+              ' An empty band neck facing is neither blocked nor saved.
               If Not gActiveCAD.IsDrawingEmpty Then
-                BandNeckFacing()
                 CreateBlocks(gActiveCAD)
                 bRet = CADFacing.SaveLAS(gsSystemPath & "\Contents\Facing.las")
                 If bRet Then
