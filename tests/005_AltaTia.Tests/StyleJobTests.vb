@@ -2,7 +2,7 @@ Imports AltaTia
 
 ''' <summary>
 ''' Jobs on a drafted style: its summary, defaults and dimensions pages, save, print, full screen,
-''' the toolbar's overlay and zoom, a clicked line's length, defaults, and exit. Each starts from the swimwear screen on the
+''' the toolbar's overlay and zoom, a clicked line's length, defaults, and exit. Each starts from the swimwear screen (a band neck facing from the dress screen) on the
 ''' child chart, as the home screen opens it.
 ''' </summary>
 Public Class StyleJobTests
@@ -379,6 +379,22 @@ Public Class StyleJobTests
         For Each frm As System.Windows.Forms.Form In oForms.frmMain.MdiChildren
             frm.Dispose()
         Next
+        oForms.frmMain.Dispose()
+    End Sub
+
+    ''' <summary>A dress with the Band front neckline lays out its band neck facing in full screen.</summary>
+    <Fact>
+    Public Sub FullScreenLaysOutTheBandNeckFacingOfADress()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        Dim opt = oForms.frmDresses.optFNeck14
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+        Assert.Equal(14, modStructures.udtStyle.FNeckline)
+        modMenuItems.GarmentToolbars("tbFullScreen")
+        Assert.True(oForms.frmFullScreen.CADAll.GetLayerHasData(129))
+        oForms.frmFullScreen.btnDone.PerformClick()
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmDresses.Dispose()
         oForms.frmMain.Dispose()
     End Sub
 
