@@ -31,7 +31,7 @@ Public Class RuleTableTests
         StartTests.Click(frm.optTemplate1)
         frm.cboTableType.SelectedIndex = frm.cboTableType.Properties.Items.IndexOf(sType)
         frm.txtTableName.Text = sName
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
         Return frm
     End Function
@@ -70,7 +70,7 @@ Public Class RuleTableTests
         frm.cboInc0.Text = "2"
         frm.cboInc1.Text = "3"
         frm.txtTableName.Text = "PantsSteps"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
 
         Dim dSmaller As Double = CDbl(SizeRangeTests.Scalar(gsGradingData, "SELECT [Size_8] FROM [PantsSteps] WHERE Rules = 1 AND XY = 'Y'"))
@@ -108,6 +108,36 @@ Public Class RuleTableTests
         Environment.SetEnvironmentVariable("SUITE_PRINT_DIR", sPrintDir)
         grid.btnPrint.PerformClick()
         Assert.NotEmpty(Directory.GetFiles(sPrintDir, "*.png"))
+        grid.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A grade typed into the grid and not yet saved stays when the user then adds or deletes a
+    ''' rule, both of which reload the table from the database.
+    ''' </summary>
+    <Fact>
+    Public Sub AddAndDeleteRuleKeepUnsavedEdits()
+        StartTests.StartUp()
+        modGlobals.gbRetailMode = True
+        AddSizeRange()
+        StartTests.ShowMain()
+        Dim frm = CreateTable("EditedRules", "Skirt")
+        frm.btnNext.PerformClick()
+        Dim grid As frmGridCALRAFEN = Forms.frmGridCALRAFEN
+        Dim v = grid.GridView1
+        Dim sGrade As String = "SELECT [Size_8] FROM [EditedRules] WHERE Rules = 1 AND XY = '{0}'"
+        Dim RowOf = Function(sXY As String) Enumerable.Range(0, v.RowCount).First(Function(i) CInt(v.GetRowCellValue(i, "Rules")) = 1 AndAlso CStr(v.GetRowCellValue(i, "XY")) = sXY)
+
+        v.SetRowCellValue(RowOf("X"), "Size_8", 0.25)
+        grid.btnAddRule.PerformClick()
+        Assert.Equal(0.25, CDbl(SizeRangeTests.Scalar(gsGradingData, String.Format(sGrade, "X"))))
+
+        v.SetRowCellValue(RowOf("Y"), "Size_8", -0.5)
+        v.FocusedRowHandle = v.RowCount - 1
+        grid.btnDeleteRule.PerformClick()
+        Assert.Equal(-0.5, CDbl(SizeRangeTests.Scalar(gsGradingData, String.Format(sGrade, "Y"))))
+        Assert.Contains(StartTests.Messages, Function(m) m.StartsWith("This command CANNOT be undone.  Delete grade rule"))
+        StartTests.AssertNoErrors()
         grid.Dispose()
     End Sub
 
@@ -202,7 +232,7 @@ Public Class RuleTableTests
         frm.cboInc2.Text = "2"
         frm.cboInc3.Text = "4"
         frm.txtTableName.Text = "PantsBands"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
 
         Dim dSize(4) As Double
@@ -229,7 +259,7 @@ Public Class RuleTableTests
         Dim nRows As Long = CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(*) FROM [DownRules]"))
         Assert.True(nRows > 2)
 
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnRenumber.PerformClick()
 
         Assert.Equal(nRows \ 2, CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(DISTINCT Rules) FROM [DownRules]")))
@@ -266,7 +296,7 @@ Public Class RuleTableTests
         StartTests.Click(frm.optTemplate1)
         frm.cboTableType.SelectedIndex = frm.cboTableType.Properties.Items.IndexOf("Skirt")
         frm.txtTableName.Text = "SameSizeRules"
-        modGlobals.intMsgReturn = 2
+        StartTests.Answer = 2
         frm.btnSave.PerformClick()
 
         Assert.Equal(0L, CLng(SizeRangeTests.Scalar(gsGradingData, "SELECT COUNT(*) FROM RuleTables WHERE TableName = 'SameSizeRules'")))
