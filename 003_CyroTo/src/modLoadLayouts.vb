@@ -26,14 +26,20 @@ Module modLoadLayouts
             For Each drLayouts In dtLayouts.Rows
                 Try
                 With drLayouts
-                    ' Each field is set only when its column is not DBNull, so a null column keeps
-                    ' what udtLayout already held, which can be the previous row's value.
+                    ' Each row starts from an empty udtLayout and empty global lists, so a null
+                    ' column leaves its field empty instead of keeping the previous row's value.
+                    udtLayout = New NewLayout
+                    Array.Clear(giClientCount, 0, giClientCount.Length)
+                    Array.Clear(gsClientList, 0, gsClientList.Length)
+                    Array.Clear(giPatternCount, 0, giPatternCount.Length)
+                    Array.Clear(gbPatternList, 0, gbPatternList.Length)
+                    Array.Clear(giSizesCount, 0, giSizesCount.Length)
+                    Array.Clear(giSizesQty, 0, giSizesQty.Length)
                     If Not System.DBNull.Value.Equals(drLayouts.Item("LayoutName")) Then _
                        udtLayout.Name = CStr(drLayouts.Item("LayoutName"))
-                    ' This goes to udtGlobal, not udtLayout, so after the loop it holds the value
-                    ' from the last row where the column was not null.
+                    ' This goes to udtGlobal, not udtLayout, so a null column clears it here.
                     If Not System.DBNull.Value.Equals(drLayouts.Item("BodyType")) Then _
-                      udtGlobal.BodyType = CInt(drLayouts.Item("BodyType"))
+                      udtGlobal.BodyType = CInt(drLayouts.Item("BodyType")) Else udtGlobal.BodyType = Nothing
                     If Not System.DBNull.Value.Equals(drLayouts.Item("Active")) Then _
                        udtLayout.LayoutActive = CBool(drLayouts.Item("Active"))
                     If Not System.DBNull.Value.Equals(drLayouts.Item("DateSaved")) Then _
