@@ -200,13 +200,11 @@ Module modSaveLayouts
 
             'SizesList(50)
             sData = ""
-            ' Empty sizes add no comma, so they leave no slot. For example, "S", "", "L" give
-            ' "S,L,", and positions no longer line up with styles.
+            ' Empty sizes keep their slot, so positions line up with styles. For example, "S",
+            ' "", "L" give "S,,L,".
             For J = 0 To udtLayout.StyleCount - 1
                 sData &= udtLayout.SizesList(J)
-                If udtLayout.SizesList(J) <> "" Then
-                    sData &= ","
-                End If
+                sData &= ","
             Next
 
             sql = "UPDATE Layouts " &

@@ -228,12 +228,11 @@ Module modLayoutsDBRecords
 
             'SizesList
             sTempList = ""
-            ' An empty size range adds neither text nor a comma, so the stored string holds only
-            ' the non-empty ranges in order. For "S-L", "", "XS-M" it is "S-L,XS-M,". Reading back
-            ' fills the slots by position.
+            ' An empty size range keeps its slot, as reading back fills the slots by position.
+            ' For "S-L", "", "XS-M" it is "S-L,,XS-M,".
             For x = 0 To udtLayout.StyleCount - 1
                 sTempList = sTempList & udtLayout.SizesList(x)
-                If udtLayout.SizesList(x) <> "" Then sTempList = sTempList & ","
+                sTempList = sTempList & ","
             Next x
             sSQL = "UPDATE Layouts SET SizesList = @List " & _
                     "WHERE LayoutName = @LayoutName AND BodyType = " & udtGlobal.BodyType
