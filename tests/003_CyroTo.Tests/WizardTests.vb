@@ -313,4 +313,36 @@ Public Class WizardTests
         Assert.Equal("", If(Query("CameoStyles", "SELECT Description FROM Styles WHERE StyleNum = 'S400'"), "").ToString())
     End Sub
 
+    <Fact>
+    Public Sub LayoutsKeepEachLayoutsOwnValues()
+        modGlobals.gsSystemPath = sV7
+        modGlobals.gsStylesData = "Data Source=" & sV7 & "\Databases\CameoStyles.sdf"
+        Dim sSource As String = V6StylesWith("layouts",
+            "INSERT INTO Layouts (LayoutName, BodyType, StyleCount, StylesList, ModulesList, ClientCount, ClientsList, Notes) VALUES ('L2', 0, 1, 'S100,', '5,', '1,', 'Ann Lee,', 'Lined')",
+            "INSERT INTO Layouts (LayoutName, BodyType, StyleCount, StylesList, ModulesList) VALUES ('L3', 0, 1, 'S200,', '4,')")
+
+        Dim seen As List(Of String) = Answering(Sub() modLoadLayouts.LoadLayouts(sSource))
+
+        Assert.Empty(seen)
+        Assert.Equal("Lined", Query("CameoStyles", "SELECT Notes FROM Layouts WHERE LayoutName = 'L2'"))
+        ' L3 has no notes and no clients of its own.
+        Assert.Equal("", If(Query("CameoStyles", "SELECT Notes FROM Layouts WHERE LayoutName = 'L3'"), "").ToString())
+        Assert.Equal("0,", Query("CameoStyles", "SELECT ClientCount FROM Layouts WHERE LayoutName = 'L3'"))
+        Assert.Equal("", If(Query("CameoStyles", "SELECT ClientsList FROM Layouts WHERE LayoutName = 'L3'"), "").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub LayoutSizesKeepASlotForAStyleWithoutSizes()
+        modGlobals.gsSystemPath = sV7
+        modGlobals.gsStylesData = "Data Source=" & sV7 & "\Databases\CameoStyles.sdf"
+        Dim sSource As String = V6StylesWith("sizes",
+            "INSERT INTO Layouts (LayoutName, BodyType, StyleCount, StylesList, ModulesList, SizesList) VALUES ('L4', 0, 3, 'S100,S200,S300,', '4,5,4,', '8,,10,')")
+
+        Dim seen As List(Of String) = Answering(Sub() modLoadLayouts.LoadLayouts(sSource))
+
+        Assert.Empty(seen)
+        ' The second style, a client one, has no size range; the third keeps its own slot.
+        Assert.Equal("8,,10,", Query("CameoStyles", "SELECT SizesList FROM Layouts WHERE LayoutName = 'L4'"))
+    End Sub
+
 End Class
