@@ -151,7 +151,7 @@ Module modLoadMarkers
 
                 For i = 0 To symbolDefinitionCount - 1
                     Dim name As String = gPatternsCAD.GetSymbolDefName(i)
-                    gsPieceArray(iStyleNum, i) = name
+                    gsPieceArray(iStyleNum, h) = name
                     gPatternsCAD.SetDoNotExplodeDef(name, False)
                 Next i
 

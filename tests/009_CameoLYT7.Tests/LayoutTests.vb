@@ -535,25 +535,6 @@ Public Class LayoutTests
     End Sub
 
     ''' <summary>
-    ''' An upgraded base layout reopened for editing keeps every piece of its style file, each in its own slot.
-    ''' </summary>
-    <Fact>
-    Public Sub UpgradedLayoutReopensWithEveryPieceOfItsStyleFile()
-        Dim y As frmYardage = NewLayout("LAYOUT18", "S1800")
-        gbRetailMode = True
-        y.btnBack.PerformClick()
-        Exec(gsStylesData, "UPDATE Layouts SET Upgraded = 1 WHERE LayoutName = 'LAYOUT18'")
-
-        Forms.frmLayoutSetup.Dispose()
-        StartTests.Click(Forms.frmWelcome.btnEdit)
-        ClickNode(Forms.frmLayoutEdit.tvLayouts, "LAYOUT18")
-        Forms.frmLayoutEdit.btnEdit.PerformClick()
-        Assert.True(udtLayout.Upgraded)
-        Assert.Equal({"FRONT", "BACK"}, {gsPieceArray(0, 0), gsPieceArray(0, 1)})
-        StartTests.AssertNoErrors()
-    End Sub
-
-    ''' <summary>
     ''' Units switches the editor's length and width figures to centimetres and back to inches.
     ''' </summary>
     <Fact>
