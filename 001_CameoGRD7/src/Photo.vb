@@ -13,12 +13,11 @@ Public Class Photo
 
     End Function
     Public Function ResizePhoto1(ByVal iSourcePhoto As Bitmap, ByVal newSize As System.Drawing.Size) As Bitmap
-        ' Height and width are swapped, so a requested 300x200 size returns a 200x300 bitmap.
-        Dim bm As New Bitmap(iSourcePhoto, newSize.Height, newSize.Width)
+        Dim bm As New Bitmap(iSourcePhoto, newSize.Width, newSize.Height)
         Dim g As Graphics = Graphics.FromImage(bm)
         bm.SetResolution(96.0F, 96.0F)
         g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
-        g.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
+        g.DrawImage(iSourcePhoto, 0, 0, newSize.Width, newSize.Height)
         g.Dispose()
 
         Return bm

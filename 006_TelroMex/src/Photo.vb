@@ -11,13 +11,12 @@ Public Class Photo
         Return newphoto
     End Function
     Public Function ResizePhoto1(iSourcePhoto As Bitmap, ByVal newSize As Size) As Bitmap
-        ' Width and height trade places: a 300x200 request yields 200x300.
-        Dim iNewPhoto As New Bitmap(iSourcePhoto, newSize.Height, newSize.Width)
+        Dim iNewPhoto As New Bitmap(iSourcePhoto, newSize.Width, newSize.Height)
         Dim gr As Graphics = Graphics.FromImage(iNewPhoto)
         iNewPhoto.SetResolution(96, 96)
 
         gr.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        gr.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
+        gr.DrawImage(iSourcePhoto, 0, 0, newSize.Width, newSize.Height)
         gr.Dispose()
         Return iNewPhoto
     End Function

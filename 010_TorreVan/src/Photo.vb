@@ -13,12 +13,11 @@ Public Class Photo
     End Function
 
     Public Function ResizePhoto1(iSourcePhoto As Bitmap, newSize As Size) As Bitmap
-        ' Width and height are swapped, so a requested 800x600 gives a 600x800 bitmap.
-        Dim targetPhoto = New Bitmap(iSourcePhoto, newSize.Height, newSize.Width)
+        Dim targetPhoto = New Bitmap(iSourcePhoto, newSize.Width, newSize.Height)
         Dim photoGraph = Graphics.FromImage(targetPhoto)
         targetPhoto.SetResolution(96, 96)
         photoGraph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-        photoGraph.DrawImage(iSourcePhoto, 0, 0, newSize.Height, newSize.Width)
+        photoGraph.DrawImage(iSourcePhoto, 0, 0, newSize.Width, newSize.Height)
         photoGraph.Dispose()
         Return targetPhoto
     End Function

@@ -32,4 +32,11 @@ Public Class ScreenTests
         Forms.frmHelp.Close()
     End Sub
 
+    <Fact>
+    Public Sub SecondPhotoResizeGivesTheSizeAsked()
+        Using oSource As New System.Drawing.Bitmap(40, 30), oResized As System.Drawing.Bitmap = New Photo().ResizePhoto1(oSource, New System.Drawing.Size(8, 6))
+            Assert.Equal(New System.Drawing.Size(8, 6), oResized.Size)
+        End Using
+    End Sub
+
 End Class
