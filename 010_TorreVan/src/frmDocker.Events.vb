@@ -261,9 +261,9 @@ Partial Public Class frmDocker
    End Sub
    Private Sub cmdSZDown0_Click(sender As Object, e As System.EventArgs) Handles cmdSZDown0.Click
 
+      If IsNumeric(txtSZ0.Text) Then j = CDbl(txtSZ0.Text)
       If j = 0 Then
       Else
-         j = CDbl(txtSZ0.Text)
          j = j - 1
       End If
 
@@ -274,9 +274,9 @@ Partial Public Class frmDocker
    Private Sub cmdSZDown1_Click(sender As Object, e As System.EventArgs) Handles cmdSZDown1.Click
 
 
+      If IsNumeric(txtSZ1.Text) Then k = CDbl(txtSZ1.Text)
       If k = 0 Then
       Else
-         k = CDbl(txtSZ1.Text)
          k = k - 1
       End If
 

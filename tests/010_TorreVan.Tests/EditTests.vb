@@ -190,4 +190,20 @@ Public Class EditTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>In the scale docker each down arrow lowers its typed percentage by one.</summary>
+    <Fact>
+    Public Sub ScaleDownArrowsLowerTheTypedPercent()
+        StartTests.StartUp()
+        modGlobals.glCurrUserTool = SCALE_TOOL
+        modCADMouseEvents.ShowDocker()
+        Dim d As frmDocker = Forms.frmDocker
+        d.txtSZ0.Text = "5"
+        d.txtSZ1.Text = "3"
+        d.cmdSZDown0.PerformClick()
+        d.cmdSZDown1.PerformClick()
+        d.Close()
+
+        Assert.Equal({"4", "2"}, {d.txtSZ0.Text, d.txtSZ1.Text})
+    End Sub
+
 End Class
