@@ -1327,6 +1327,7 @@ Module modAlterStyles
         WristCir = BicepCir / 2
         Cf = Cb - 1.5
         BSlope = Cb + 1
+        FSlope = Cf + 3
         FWidth = BWidth - 0.5
         ShLth = Math.Round((FWidth - NeckCir / 3.14159265358979) / 2 - 0.625, 2)
         BustDepth = Math.Round(Cf * 0.7, 2)
@@ -1390,6 +1391,7 @@ Module modAlterStyles
         WristCir = BicepCir / 2
         Cf = Cb - 1.5
         BSlope = Cb + 1
+        FSlope = Cf + 3
         FWidth = BWidth - 0.5
         ShLth = Math.Round((FWidth - NeckCir / 3.14159265358979) / 2 - 0.625, 2)
         BustDepth = Math.Round(Cf * 0.7, 2)

@@ -341,6 +341,24 @@ Public Class AlterTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub ChildBodysuitFrontShoulderHeightMovesByTheLongerCentreBack()
+        StartTests.StartUp()
+        modStructures.udtGlobal.BodyType = BodyTypes.Children
+        For Each dValues() As Double In {modGlobals.BaseValues, modGlobals.ClientValues}
+            dValues(MainIdx.ConstCB) = 12
+            dValues(MainIdx.ConstBWidth) = 11
+        Next
+        modGlobals.ClientValues(MainIdx.ConstCB) = 13
+        modLeotardStylesClient.BodysuitFrontClient()
+        modLeotardStyles.BodysuitFront()
+
+        ' Point 8 is the front shoulder height, from a front slope of Cf + 3 and half the front
+        ' width 5.25: Sqrt(14.5^2 - 5.25^2) = 13.52 for the client, Sqrt(13.5^2 - 5.25^2) = 12.44 for the base.
+        Assert.Equal(1.08, modGlobals.YCoor(8), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     Private Shared Sub Exec(ByVal sSQL As String)
         Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
             cn.Open()
