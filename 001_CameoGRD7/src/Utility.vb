@@ -252,11 +252,11 @@ Module modPantStyles
             modGlobals.BaseX(6) = -BCrotchExt
             modGlobals.BaseY(6) = Outseam - Crotch
             modGlobals.BaseX(7) = BCrotchExt / 2                              'Outseam Line
-            ' Simplifies to Outseam - Crotch + (Outseam - KneeDepth) / 2. Outseam 42, Crotch 10
-            ' and KneeDepth 22 give 42.
-            modGlobals.BaseY(7) = Outseam - Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            ' The crotch line less half the knee-to-waist distance. Outseam 42, Crotch 10 and
+            ' KneeDepth 22 give 22.
+            modGlobals.BaseY(7) = Outseam - Crotch - (Outseam - KneeDepth) / 2
             modGlobals.BaseX(8) = -BCrotchExt / 2
-            modGlobals.BaseY(8) = Outseam - Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            modGlobals.BaseY(8) = Outseam - Crotch - (Outseam - KneeDepth) / 2
             modGlobals.BaseX(9) = Bhem / 2  'KneeDepth  'Side KneeWidth'
             modGlobals.BaseY(9) = KneeDepth
             modGlobals.BaseX(10) = -Bhem / 2

@@ -1703,11 +1703,11 @@ Module modKimonoStyles
             BaseY(29) = -Crotch
 
             BaseX(30) = -(BHip2 / 2)
-            ' Simplifies to -Crotch + (Outseam - KneeDepth) / 2. With Crotch 10, Outseam 40 and
-            ' KneeDepth 22 that is -1.
-            BaseY(30) = -Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            ' Half the knee-to-waist distance below the crotch line. With Crotch 10, Outseam 40
+            ' and KneeDepth 22 that is -19.
+            BaseY(30) = -Crotch - (Outseam - KneeDepth) / 2
             BaseX(31) = BHip2 / 2
-            BaseY(31) = -Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            BaseY(31) = -Crotch - (Outseam - KneeDepth) / 2
 
             BaseX(32) = -BHem / 2
             BaseY(32) = -Outseam

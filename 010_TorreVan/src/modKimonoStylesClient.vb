@@ -1240,9 +1240,9 @@ Module modKimonoStylesClient
             ClientX(27) = (BHip2 / 5) : ClientY(27) = -Crotch + (BHip2 / 2)
             ClientX(28) = (BHip2) : ClientY(28) = -Crotch
             ClientX(29) = (-BHip2) : ClientY(29) = -Crotch
-            ' This reduces to -Crotch + (Outseam - KneeDepth) / 2.
-            ClientX(30) = -(BHip2 / 2) : ClientY(30) = -Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
-            ClientX(31) = (BHip2 / 2) : ClientY(31) = -Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            ' Half the knee-to-waist distance below the crotch line.
+            ClientX(30) = -(BHip2 / 2) : ClientY(30) = -Crotch - (Outseam - KneeDepth) / 2
+            ClientX(31) = (BHip2 / 2) : ClientY(31) = -Crotch - (Outseam - KneeDepth) / 2
 
             ClientX(32) = -(BHem / 2) : ClientY(32) = -Outseam
             ClientX(33) = (BHem / 2) : ClientY(33) = -Outseam

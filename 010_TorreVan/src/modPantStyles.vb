@@ -210,10 +210,10 @@ Module modPantStyles
             BaseX(4) = -BCrotchExt / 5 : BaseY(4) = Outseam - Crotch + BCrotchExt / 2
             BaseX(5) = BCrotchExt : BaseY(5) = Outseam - Crotch
             BaseX(6) = -BCrotchExt : BaseY(6) = Outseam - Crotch
-            ' This equals Outseam - Crotch + (Outseam - KneeDepth) / 2. Example: Outseam 40,
-            ' Crotch 10 and KneeDepth 20 give 40.
-            BaseX(7) = BCrotchExt / 2 : BaseY(7) = Outseam - Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
-            BaseX(8) = -BCrotchExt / 2 : BaseY(8) = Outseam - Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            ' The crotch line less half the knee-to-waist distance, between crotch line and knee.
+            ' Example: Outseam 56, Crotch 11.41 and KneeDepth 28 give 30.59.
+            BaseX(7) = BCrotchExt / 2 : BaseY(7) = Outseam - Crotch - (Outseam - KneeDepth) / 2
+            BaseX(8) = -BCrotchExt / 2 : BaseY(8) = Outseam - Crotch - (Outseam - KneeDepth) / 2
             BaseX(9) = Bhem / 2 : BaseY(9) = KneeDepth
             BaseX(10) = -Bhem / 2 : BaseY(10) = KneeDepth
             BaseX(11) = Bhem / 2 : BaseY(11) = 0

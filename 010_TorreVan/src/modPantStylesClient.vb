@@ -190,10 +190,10 @@ Module modPantStylesClient
             ClientX(4) = -BCrotchExt / 5 : ClientY(4) = Outseam - Crotch + BCrotchExt / 2
             ClientX(5) = BCrotchExt : ClientY(5) = Outseam - Crotch
             ClientX(6) = -BCrotchExt : ClientY(6) = Outseam - Crotch
-            ' This reduces to the crotch line plus half the knee-to-waist distance. Example:
-            ' Outseam 38, Crotch 9 and KneeDepth 18 give 29 + 10 = 39.
-            ClientX(7) = BCrotchExt / 2 : ClientY(7) = Outseam - Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
-            ClientX(8) = -BCrotchExt / 2 : ClientY(8) = Outseam - Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            ' This is the crotch line less half the knee-to-waist distance. Example: Outseam 38,
+            ' Crotch 9 and KneeDepth 18 give 29 - 10 = 19.
+            ClientX(7) = BCrotchExt / 2 : ClientY(7) = Outseam - Crotch - (Outseam - KneeDepth) / 2
+            ClientX(8) = -BCrotchExt / 2 : ClientY(8) = Outseam - Crotch - (Outseam - KneeDepth) / 2
             ClientX(9) = Bhem / 2 : ClientY(9) = KneeDepth
             ClientX(10) = -Bhem / 2 : ClientY(10) = KneeDepth
             ClientX(11) = Bhem / 2 : ClientY(11) = 0

@@ -1139,10 +1139,10 @@ Module modRaglanStyles
             BaseX(23) = -Bhip2
             BaseY(23) = -Crotch
             BaseX(24) = -(Bhip2 / 2)
-            ' This reduces to -Crotch + (Outseam - KneeDepth) / 2.
-            BaseY(24) = -Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            ' Half the knee-to-waist distance below the crotch line.
+            BaseY(24) = -Crotch - (Outseam - KneeDepth) / 2
             BaseX(25) = Bhip2 / 2
-            BaseY(25) = -Crotch - (Outseam - KneeDepth) / 2 + (Outseam - KneeDepth)
+            BaseY(25) = -Crotch - (Outseam - KneeDepth) / 2
             BaseX(26) = -(Bhem / 2)
             BaseY(26) = -Outseam
             BaseX(27) = (Bhem / 2)

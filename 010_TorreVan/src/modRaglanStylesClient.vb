@@ -1303,12 +1303,12 @@ Module modRaglanStylesClient
             ClientY(23) = -Crotch
 
             ClientX(24) = -(Bhip2 / 2)
-            ' This simplifies to -Crotch + (Outseam - KneeDepth) / 2. For example, Crotch =
-            ' 10, Outseam = 40 and KneeDepth = 22 give -1.
-            ClientY(24) = -Crotch - ((Outseam - KneeDepth) / 2) + (Outseam - KneeDepth)
+            ' Half the knee-to-waist distance below the crotch line. For example, Crotch = 10,
+            ' Outseam = 40 and KneeDepth = 22 give -19.
+            ClientY(24) = -Crotch - ((Outseam - KneeDepth) / 2)
 
             ClientX(25) = (Bhip2 / 2)
-            ClientY(25) = -Crotch - ((Outseam - KneeDepth) / 2) + (Outseam - KneeDepth)
+            ClientY(25) = -Crotch - ((Outseam - KneeDepth) / 2)
 
             ClientX(26) = -(Bhem / 2)
             ClientY(26) = -Outseam

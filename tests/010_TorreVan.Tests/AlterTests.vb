@@ -359,6 +359,22 @@ Public Class AlterTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub PantBackInseamPointMovesBetweenCrotchLineAndKnee()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("PB100", "Pant Back", "4 31 0 0", 7, 0)
+        PickStyle("PB100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Point 7 lies half the knee-to-waist distance below the crotch line: 56 - 11.41 - 14 for
+        ' the base size, 58 - 11.22 - 14.5 for Jane, so it rises 1.69; half the crotch extension
+        ' takes it out 0.375.
+        Assert.Equal({"4.38,32.69 0,0"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     Private Shared Sub Exec(ByVal sSQL As String)
         Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
             cn.Open()
