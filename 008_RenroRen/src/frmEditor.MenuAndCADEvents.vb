@@ -669,7 +669,7 @@ Partial Friend Class frmEditor
             iResponse = CustomBox(sMsg, 3)
 
             ' For CustomBox type 3, a response of 2 saves before leaving and 1 leaves without
-            ' saving. Any other response keeps the editor open.
+            ' saving. Any other response, or a save that fails, keeps the editor open.
             Select Case iResponse
 
                 Case 2
@@ -687,6 +687,12 @@ Partial Friend Class frmEditor
                         ' gbDrawingHasChanged is cleared only when SaveLAS reports success.
                         bReturnVal = gActiveCAD.SaveLAS(udtGlobal.CurrPath & gsDrawingName)
                         If bReturnVal Then gbDrawingHasChanged = False
+                    End If
+                    ' A drawing still marked as changed was not saved (the save failed or Save As
+                    ' was cancelled), so the editor stays open.
+                    If gbDrawingHasChanged Then
+                        glCurrUserTool = 0
+                        Exit Sub
                     End If
 
                     frmWelcome.MdiParent = frmMain
