@@ -220,6 +220,25 @@ Public Class EditorTests
         StartTests.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>Home, Yes to saving: a save that fails (its folder is gone) keeps the editor and its drawing open.</summary>
+    <Fact>
+    Public Sub HomeKeepsEditorOpenWhenTheSaveFails()
+        OpenEditor()
+        Dim ed As frmEditor = Editor
+        ed.btnLine.PerformClick()
+        ed.CAD1.ClickAt(0, 0)
+        ed.CAD1.ClickAt(4, 2)
+        modStructures.udtGlobal.CurrPath = modGlobals.gsSystemPath & "\NoSuchFolder\"
+        StartTests.Answer = 2
+        ed.btnHome.PerformClick()
+
+        Assert.False(ed.IsDisposed)
+        Assert.True(modGlobals.gbDrawingHasChanged)
+        Assert.Equal({0.0, 0.0, 4.0, 2.0}, LinePoints(True))
+        StartTests.AssertNoErrors()
+        StartTests.Forms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub EvaluationModeRefusesEditorSave()
         OpenEditor()
