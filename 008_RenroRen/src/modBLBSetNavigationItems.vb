@@ -1480,6 +1480,16 @@ Module modBLBSetNavigationItems
                                 gsCurrentNav = "Hemline Treatment"
                             ElseIf udtStyle.HemlineTreatment = 3 Then
                                 'could be swimwear with hemline
+                                ' Hemline 3 with no hemline step goes on as from the hemline step.
+                                If udtCount.SkortPanel = True And udtStyle.LWaist <> 3 Then
+                                    gsCurrentNav = "Skort Panel"
+                                ElseIf udtCount.PantLenOption = True Then
+                                    gsCurrentNav = "Pant Length"
+                                Else
+                                    gsCurrentNav = "Integrated Pocket"
+                                    navNext.Enabled = False
+                                    navDraft.Enabled = True
+                                End If
                             ElseIf udtStyle.SkortPanel = True And udtStyle.LWaist <> 3 Then
                                 ' Style and Waist Fit test the chosen value udtStyle.SkortPanel,
                                 ' while the later cases test the flag udtCount.SkortPanel. In
@@ -1502,7 +1512,16 @@ Module modBLBSetNavigationItems
                             ElseIf udtCount.PantsHemline = True Then
                                 gsCurrentNav = "Hemline Treatment"
                             ElseIf udtStyle.HemlineTreatment = 3 Then
-
+                                ' Hemline 3 with no hemline step goes on as from the hemline step.
+                                If udtCount.SkortPanel = True And udtStyle.LWaist <> 3 Then
+                                    gsCurrentNav = "Skort Panel"
+                                ElseIf udtCount.PantLenOption = True Then
+                                    gsCurrentNav = "Pant Length"
+                                Else
+                                    gsCurrentNav = "Integrated Pocket"
+                                    navNext.Enabled = False
+                                    navDraft.Enabled = True
+                                End If
                             ElseIf udtStyle.SkortPanel = True And udtStyle.LWaist <> 3 Then
                                 gsCurrentNav = "Skort Panel"
                             ElseIf udtCount.PantLenOption = True Then
