@@ -548,6 +548,29 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Bodywear pants navigation, on the Style or Waist Fit step with hemline 3 and no step before
+    ''' the pant length offered: Next goes on to the Pant Length step.
+    ''' </summary>
+    <Theory>
+    <InlineData("Style")>
+    <InlineData("Waist Fit")>
+    Public Sub BodywearPantsWithHemlineThreeGoOnToPantLength(ByVal sStep As String)
+        OpenWomenDesigner()
+        modStructures.udtStyleText.LStyle = "Classic"
+        With modStructures.udtCount
+            .WaistFit = False : .LWaist = False : .LClosure = False : .PantLegStyle = False
+            .PantsHemline = False : .SkortPanel = False : .PantLenOption = True
+        End With
+        modStructures.udtStyle.HemlineTreatment = 3
+        modGlobals.gsCurrentNav = sStep
+        modBLBSetNavigationItems.BLBGetPantsCurrentNavItem()
+
+        Assert.Equal("Pant Length", modGlobals.gsCurrentNav)
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub EvaluationModeRefusesDesignerSave()
         OpenWomenDesigner()
