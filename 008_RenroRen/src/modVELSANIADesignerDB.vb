@@ -518,9 +518,9 @@ Module modVELSANIADesignerDB
                 iItem = udtStyle.FDarts
             Case Is = "BDarts"
                 iItem = udtStyle.BDarts
-            Case Is = "NumFWaistDarts"
+            Case Is = "NumFWaistDarts", "FWaistDarts"
                 iItem = udtStyle.NumFWaistDarts
-            Case Is = "NumBWaistDarts"
+            Case Is = "NumBWaistDarts", "BWaistDarts"
                 iItem = udtStyle.NumBWaistDarts
             Case Is = "NumFTorsoDarts"
                 iItem = udtStyle.NumFTorsoDarts
