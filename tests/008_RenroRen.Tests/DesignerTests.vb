@@ -571,6 +571,26 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Children fit garment dart options with two front torso darts stored: the Two Darts item is
+    ''' the one checked.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenFitGarmentDartOptionsCheckTheStoredDartCount()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        modStructures.udtStyle.NumFWaistDarts = 2
+        modGlobals.gsCurrentNav = "Number Front Waist Darts"
+        modVELSANIADesignerDB.VELSANIALoadFitGarmentDartOptions(Forms.frmCDesigner.galleryStyle, "FWaistDarts")
+
+        Dim g As DevExpress.XtraBars.Ribbon.GalleryItemGroup = Forms.frmCDesigner.galleryStyle.Gallery.Groups.Last()
+        Assert.Equal("Number Front Torso Darts", g.Caption)
+        Assert.Equal({"Two Darts"}, g.Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem).Where(Function(i) i.Checked).Select(Function(i) i.Caption).ToArray())
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     <Fact>
     Public Sub EvaluationModeRefusesDesignerSave()
         OpenWomenDesigner()
