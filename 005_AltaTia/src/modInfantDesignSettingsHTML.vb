@@ -2924,6 +2924,7 @@ Module modInfantDesignSettingsHTML
                         ' dImageRatio stays at 1.0 here, so the sketch is sized to its own pixel
                         ' dimensions. The 500 pixel cap in PlaceImageBelow does not apply.
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & imgFront.Width / dImageRatio & """ height=""" & imgFront.Height / dImageRatio & """ /></div>" & vbCrLf
+                        imgFront.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
 
@@ -2963,6 +2964,7 @@ Module modInfantDesignSettingsHTML
 
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & imgBack.Width / dImageRatio & """ height=""" & imgBack.Height / dImageRatio & """ /></div>" & vbCrLf
+                        imgBack.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
 
                     End If
@@ -3224,6 +3226,7 @@ Module modInfantDesignSettingsHTML
             ' CInt rounds half to even, so a scaled size ending in .5 can go down. A 1000 x 333
             ' image gives a ratio of 2 and a height of 166.5, which is written as 166.
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & CInt(img.Width / dImageRatio) & """ height=""" & CInt(img.Height / dImageRatio) & """ /></div>" & vbCrLf
+            img.Dispose()
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 
