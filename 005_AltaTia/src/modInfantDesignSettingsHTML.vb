@@ -3073,10 +3073,9 @@ Module modInfantDesignSettingsHTML
 
     ''' <summary>
     ''' Appends the Style Images heading and one image row per named view whose file exists.
-    ''' sImagePath is set here only for wild styles. Otherwise it keeps the value last stored in the
-    ''' module, which LoadTechDrawings and LoadMeasPics both assign, so the call order in
-    ''' InfantHTMLDesignSettings decides which folder is searched. A name with no file on disk is
-    ''' skipped without a message.
+    ''' Wild styles read their images from the wild style folder, other styles from the garment
+    ''' type's Photos folder under the summary reports path, as the other garments' summaries do.
+    ''' A name with no file on disk is skipped without a message.
     ''' </summary>
     Private Sub LoadStylePics()
         '-----------------------------------------------------------------------------------------------------------------
@@ -3094,6 +3093,12 @@ Module modInfantDesignSettingsHTML
         If gbWildStyle Then
 
             sImagePath = udtImagePath.WildStyle
+
+        Else
+
+            Dim sReportPath As String = ""
+            Call GetReportsFilePath("Summary", sReportPath, sImagePath)
+            sImagePath = sReportPath & GetGarmentTypeForSave(giGarmentType) & "\Photos\"
 
         End If
 
