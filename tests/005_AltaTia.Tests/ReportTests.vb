@@ -70,4 +70,27 @@ Public Class ReportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An infant style's front view is looked up for its Summary page in the Infants Photos folder
+    ''' under the summary reports path, whatever folder an earlier page read.
+    ''' </summary>
+    <Fact>
+    Public Sub InfantSummaryLooksUpTheStyleImageInItsPhotosFolder()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Infant")
+        oForms.frmWelcome.btnInfants.PerformClick()
+        modStructures.udtStyle.FrontView = "Infant_Front.png"
+        Try
+            oForms.frmInfants.tabPatterns.SelectedTabPage = oForms.frmInfants.tabSummary
+            Assert.Contains("Style Images", File.ReadAllText(Path.Combine(modGlobals.gsSystemPath, "Contents\HTML\Summary.htm")))
+            ' The name last looked up; the chart has no body photos to look up after it.
+            Dim sLookedUp = GetType(frmInfants).Assembly.GetType("AltaTia.modInfantDesignSettingsHTML") _
+                .GetField("sImageName", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+            Assert.Equal(modGlobals.gsSystemPath & "\Styles\Summaries\Children\Infants\Photos\Infant_Front.png", sLookedUp)
+        Finally
+            modStructures.udtStyle.FrontView = ""
+            oForms.frmInfants.Dispose()
+            oForms.frmMain.Dispose()
+        End Try
+    End Sub
+
 End Class
