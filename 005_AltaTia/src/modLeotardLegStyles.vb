@@ -796,8 +796,9 @@ Module modLeotardLegStyles
                     Call SeparatePieces(lLSFRONT, dpP0)
                 Case 5
                     dpP0.X = 0 : dpP0.Y = 0
-                    ' FrontPrincessLegCut never assigns MidHip. This line therefore ends wherever
-                    ' the last plunge-style draw in this module left that field.
+                    ' MidHip is set as MaillotFrontLegCut sets it for style 5: on centre front,
+                    ' half the crotch extension below the crotch line, raised 3.
+                    MidHip.X = 0 : MidHip.Y = -(Crotch + (FHip * gdFCrotch - 0.5) / 2) + 3
                     AddLineBP(dpP0, MidHip)
                 Case Else
                     Select Case giGarmentType
