@@ -2,7 +2,7 @@ Imports AltaTia
 
 ''' <summary>
 ''' Jobs on a drafted style: its summary, defaults and dimensions pages, save, print, full screen,
-''' the toolbar's overlay and zoom, a clicked line's length, defaults, and exit. Each starts from the swimwear screen (a band neck facing from the dress screen) on the
+''' the toolbar's overlay and zoom, a clicked line's length, defaults, exit, and a princess Little Boy redraft. Each starts from the swimwear screen (a band neck facing from the dress screen) on the
 ''' child chart, as the home screen opens it.
 ''' </summary>
 Public Class StyleJobTests
@@ -397,5 +397,43 @@ Public Class StyleJobTests
         oForms.frmDresses.Dispose()
         oForms.frmMain.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' A princess Maillot given the Little Boy leg (clicking Maillot again offers it) ends the
+    ''' centre front line its leg cut draws where the plain Little Boy front's ends, not at a point
+    ''' of the back drafted before.
+    ''' </summary>
+    <Fact>
+    Public Sub PrincessLittleBoyCentreFrontEndsWhereThePlainOnesDoes()
+        Dim oForms = OpenSwimwear()
+        Dim f = oForms.frmSwimwear
+        Dim mClick = GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        mClick.Invoke(f.optLegCut5, New Object() {EventArgs.Empty})
+        Dim lPlain = WaistLineEnds(f.CAD1)
+        For Each opt In {f.optStyleline2, f.optStyle1, f.optLegCut5}
+            mClick.Invoke(opt, New Object() {EventArgs.Empty})
+        Next
+        Assert.Equal("Princess", modStructures.udtStyleText.Styleline)
+        Assert.Equal(5, modStructures.udtStyle.LeotardLegStyle)
+        Dim lPrincess = WaistLineEnds(f.CAD1)
+        Assert.All(lPrincess, Sub(p) Assert.Equal(0, p.X, 4))
+        Assert.Contains(lPrincess, Function(p) Math.Abs(p.Y - lPlain(0).Y) < 0.0001)
+        CloseAll(oForms)
+    End Sub
+
+    ''' <summary>The ends of the front's lines (layer 100) that start at the centre front waist.</summary>
+    Private Shared Function WaistLineEnds(cad As CADEngine.NET.CADControl) As List(Of Drawing.PointF)
+        Dim l As New List(Of Drawing.PointF)
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            If cad.GetLayer(h) = 100 AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso x0 = 0 AndAlso y0 = 0 Then
+                cad.GetPoint(h, 1, x1, y1)
+                l.Add(New Drawing.PointF(CSng(x1), CSng(y1)))
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Return l
+    End Function
 
 End Class
