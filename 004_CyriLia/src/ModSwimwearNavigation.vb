@@ -234,6 +234,9 @@ Friend Module modSwimwearNavigation
 						LDartBtns(0).Enabled = False
 						LDartBtns(1).Enabled = False
 						LDartBtns(2).Enabled = False
+						udtStyle.LDarts = 0
+						udtStyleText.LDarts = "None"
+						LDartBtns(udtStyle.LDarts).Checked = True
 						SkirtBtns(0).Enabled = False
 						udtStyle.LStyle = 1
 						udtStyleText.LStyle = "Classic"
