@@ -673,6 +673,27 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub TankiniWaistlineResetsTheLowerDartsItDisables()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnSwimwear)
+        Dim f = oForms.frmSwimwear
+        Click(f.optStyle3)
+        Click(f.optPanties1)
+        Click(f.optLDarts1)
+        Assert.Equal(1, modStructures.udtStyle.LDarts)
+        ' A Tankini with a waistline has no lower darts: the princess choice goes back to None.
+        Click(f.optBodLength1)
+        Assert.False(f.optLDarts1.Enabled)
+        Assert.Equal(0, modStructures.udtStyle.LDarts)
+        Assert.Equal("None", modStructures.udtStyleText.LDarts)
+        Assert.True(f.optLDarts0.Checked)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     ''' <summary>
     ''' The Classic princess fronts take the bust in the arm depth as the plain front does, so their
     ''' side seam, which the back matches, is the plain front's: also after a bandeau princess, whose
