@@ -14,8 +14,7 @@ Module modCorsets
     ''' <summary>
     ''' These fields are private to the module and keep their values between calls. Routines
     ''' overwrite them freely, and several read what an earlier routine left: back routines read
-    ''' CfNeckPt and gdFSideseamLength from the front, and the early fronts read Cwd. Draw the
-    ''' matching front before its back.
+    ''' CfNeckPt and gdFSideseamLength from the front. Draw the matching front before its back.
     ''' </summary>
     Dim bReturnVal As Boolean = False
     Dim dAngle As Double = 0
@@ -160,8 +159,9 @@ Module modCorsets
         dpP0.X = FSideWaist.X + 0.25
         dpP0.Y = FSideWaist.Y
 
-        ' Cwd is set only by SeventeenCorsetFront in this module. Here it holds whatever that call
-        ' left, or 0 if it has not run, and that value shifts FWaistRightDt.
+        ' Cwd takes the same front share that SeventeenCorsetFront derives from FChest and FWaist,
+        ' and that share shifts FWaistRightDt.
+        Cwd = FWaist - FChest * 0.5
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
 
         gActiveCAD.SetLayer(-1, 101)
@@ -478,6 +478,7 @@ Module modCorsets
         dpP0.X = FSideWaist.X + 0.25
         dpP0.Y = FSideWaist.Y
 
+        Cwd = FWaist - FChest * 0.5
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
 
         gActiveCAD.SetLayer(-1, 101)
