@@ -694,6 +694,38 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>The early and tabbed corset fronts draft the same centre front piece before and after a 17th century front.</summary>
+    <Theory>
+    <InlineData("optStyle15")>
+    <InlineData("optStyle21")>
+    Public Sub EarlyCorsetFrontIsTheSameAfterASeventeenthCenturyFront(sOption As String)
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnFoundation)
+        Dim f = oForms.frmFoundation
+        Dim Piece = Function() As String
+                        Dim sLines As String = "", h As Long, x0, y0, x1, y1 As Double
+                        Dim bMore As Boolean = f.CAD1.First(h)
+                        While bMore
+                            If f.CAD1.GetLayer(h) = 101 AndAlso f.CAD1.GetEntityExtents(h, x0, y0, x1, y1) Then sLines &= String.Format("{0:F4},{1:F4},{2:F4},{3:F4};", x0, y0, x1, y1)
+                            bMore = f.CAD1.Next(h)
+                        End While
+                        Return sLines
+                    End Function
+        ' The corset module's front share as the program starts, whatever an earlier test drafted.
+        GetType(modCorsets).GetField("Cwd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, 0.0)
+        Click(f.Controls.Find(sOption, True)(0))
+        Dim sFirst As String = Piece()
+        Assert.NotEqual("", sFirst)
+        Click(f.optStyle17)
+        Assert.Equal("17th Corset 1", modStructures.udtStyleText.UStyle)
+        Click(f.Controls.Find(sOption, True)(0))
+        Assert.Equal(sFirst, Piece())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
     ''' <summary>
     ''' The Classic princess fronts take the bust in the arm depth as the plain front does, so their
     ''' side seam, which the back matches, is the plain front's: also after a bandeau princess, whose
