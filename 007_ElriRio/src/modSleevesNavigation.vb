@@ -1494,8 +1494,8 @@ Friend Module modSleevesNavigation
                     udtStyleText.SleeveStyle = "Facing"
                     SleeveBtns(udtStyle.SleeveStyle).Checked = True
 
-                ' Both branches end here. Whatever the "Pleated Tunic" check chose, the stored
-                ' style is left at 0 ("No Sleeve") and button 0 is checked.
+                ' The "Pleated Tunic" starts at 0 ("No Sleeve") with its four styles to pick; any
+                ' other body style takes the caftan sleeve (20), its only button.
                 Case 5  ' Sulu
                     Select Case udtStyleText.UStyle
                         Case "Pleated Tunic"
@@ -1503,14 +1503,15 @@ Friend Module modSleevesNavigation
                             SleeveBtns(1).Enabled = True
                             SleeveBtns(20).Enabled = True
                             SleeveBtns(43).Enabled = True
+                            udtStyle.SleeveStyle = 0
+                            udtStyleText.SleeveStyle = "No Sleeve"
+                            SleeveBtns(udtStyle.SleeveStyle).Checked = True
                         Case Else
                             SleeveBtns(20).Enabled = True           'caftan
                             SleeveBtns(20).Checked = True
                             udtStyle.SleeveStyle = 20
+                            udtStyleText.SleeveStyle = "Oversized"
                     End Select
-                    udtStyle.SleeveStyle = 0
-                    udtStyleText.SleeveStyle = "No Sleeve"
-                    SleeveBtns(udtStyle.SleeveStyle).Checked = True
 
                 ' Armhole types 6 to 9 each force one fixed sleeve style and enable no button for
                 ' it. These forced styles come after the body-style checks above and are not
