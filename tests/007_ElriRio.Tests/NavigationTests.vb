@@ -122,4 +122,34 @@ Public Class NavigationTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Armhole type 5 gives the Pleated Tunic No Sleeve with its styles to pick, and any other
+    ''' body the caftan sleeve (20), its only button: number, text and button agree.
+    ''' </summary>
+    <Fact>
+    Public Sub ArmholeTypeFiveGivesOtherBodiesTheCaftanSleeve()
+        StartTests.StartUp()
+        Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
+        f.Show()
+
+        modStructures.udtStyle.ArmholeType = 5
+        modStructures.udtStyleText.UStyle = "Caftan"
+        modStructures.udtStyle.SleeveStyle = 0
+        modSleevesNavigation.EnableSleeveStyles()
+        Assert.Equal(20, modStructures.udtStyle.SleeveStyle)
+        Assert.Equal(modControlArrays.SleeveBtns(20).Text, modStructures.udtStyleText.SleeveStyle)
+        Assert.True(modControlArrays.SleeveBtns(20).Enabled)
+        Assert.True(modControlArrays.SleeveBtns(20).Checked)
+
+        modStructures.udtStyleText.UStyle = "Pleated Tunic"
+        modSleevesNavigation.EnableSleeveStyles()
+        Assert.Equal(0, modStructures.udtStyle.SleeveStyle)
+        Assert.Equal("No Sleeve", modStructures.udtStyleText.SleeveStyle)
+        Assert.True(modControlArrays.SleeveBtns(0).Checked)
+        Assert.True(modControlArrays.SleeveBtns(1).Enabled)
+        modStructures.udtStyle.ArmholeType = 0
+        StartTests.AssertNoErrors()
+        f.Dispose()
+    End Sub
+
 End Class
