@@ -306,7 +306,7 @@ Module modLeotardLegStyles
                 P0.Y = -Crotch
                 FindInt(dpP0, dpP1, dpP2, P0, CrotchInt)
                 ' MidHip is then raised 3. It stays in the module field, and the style-5
-                ' centre-front line ends on it here and in both princess front subs.
+                ' centre-front line ends on it here; both princess front subs set it the same way.
                 LocateMid(dpP1, CrotchInt, MidHip)
                 LocateMid(dpP2, CrotchInt, MidCrotch)
                 MidHip.Y = MidHip.Y + 3
@@ -1296,12 +1296,14 @@ Module modLeotardLegStyles
             End Select
 
             ' As in FrontPanelLegCut, style 5 draws only a centre-front line to MidHip and exits
-            ' early. This sub does not set MidHip, so it holds what an earlier style-5 call
-            ' stored.
+            ' early. MidHip is set here as FrontPanelLegCut sets it for style 5: on centre front,
+            ' half the crotch extension below crotch depth, raised 3.
             Select Case udtStyle.LeotardLegStyle
                 Case Is <> 5
                     'LEOTARD 1 (false) Render everything in all other styles, (true) include only line for APP style 5
                 Case Else
+                    MidHip.X = 0
+                    MidHip.Y = -(Crotch + ((FHip * gdFCrotch) - 0.5) / 2) + 3
                     Select Case udtStyleText.UStyle
                         Case "One Shoulder", "Ballerina"
 
@@ -1972,7 +1974,9 @@ Module modLeotardLegStyles
                 'LEOTARD 1 (false) Render everything in all other styles, (true) include only line for APP style 5
             Case Else
                 ' For style 5 only garment type 12 checks the bodice style. Other types always
-                ' start the line at the waist origin, and no type sets MidHip in this sub.
+                ' start the line at the waist origin. MidHip is set as FrontPanelLegCut sets it.
+                MidHip.X = 0
+                MidHip.Y = -(Crotch + ((FHip * gdFCrotch) - 0.5) / 2) + 3
                 If (giGarmentType = 12) Then
                     Select Case (udtStyleText.BodiceStyle)
                         Case "One Shoulder", "Ballerina"
