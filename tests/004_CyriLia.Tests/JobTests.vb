@@ -110,6 +110,63 @@ Public Class JobTests
         Done()
     End Sub
 
+    ''' <summary>
+    ''' A Little Boy leotard with a waistline: the princess panty front's centre front runs down the
+    ''' centre front as far as the plain panty front's, not to a point an earlier draft left.
+    ''' </summary>
+    <Fact>
+    Public Sub LittleBoyPrincessPantyFrontEndsItsCentreFrontWhereThePlainOneDoes()
+        Dim f = Activewear()
+        Click(f.optStyle11)
+        Click(f.optLeotardLegStyle5)
+        Click(f.optBodLength1)
+        Dim dPlain As Double = CentreFrontLength(f.CAD1)
+        Assert.True(dPlain > 0)
+        Assert.True(f.optLDarts1.Enabled)
+        Click(f.optLDarts1)
+        Assert.Equal("Little Boy", modStructures.udtStyleText.LeotardLegStyle)
+        Assert.Equal("Princess", modStructures.udtStyleText.LDarts)
+        Assert.Equal(dPlain, CentreFrontLength(f.CAD1), 6)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    ''' <summary>
+    ''' The same on Swimwear, where a Maillot keeps a crotch panel ticked before Little Boy, so its
+    ''' princess panty front is drafted with the panel.
+    ''' </summary>
+    <Fact>
+    Public Sub LittleBoyMaillotPrincessPantyFrontWithAPanelEndsItsCentreFrontWhereThePlainOneDoes()
+        Click(Home().btnSwimwear)
+        Dim f = Global.CyriLia.My.MyProject.Forms.frmSwimwear
+        Click(f.optStyle1)
+        f.chkCrotchPanel.Checked = True
+        Click(f.optLeotardLegStyle5)
+        Click(f.optBodLength1)
+        Dim dPlain As Double = CentreFrontLength(f.CAD1)
+        Assert.True(dPlain > 0)
+        Click(f.optLDarts1)
+        Assert.True(modStructures.udtStyle.CrotchPanel)
+        Assert.Equal("Princess", modStructures.udtStyleText.LDarts)
+        Assert.Equal(dPlain, CentreFrontLength(f.CAD1), 6)
+        Assert.False(File.Exists(ErrorLog()))
+        Done()
+    End Sub
+
+    ''' <summary>The length of the panty front's lines on its centre front (layer 131, X = 0).</summary>
+    Private Shared Function CentreFrontLength(cad As CADEngine.NET.CADControl) As Double
+        Dim h As Long, dSum As Double
+        Dim bOK As Boolean = cad.First(h)
+        While bOK
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetLayer(h) = 131 AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then
+                If Math.Abs(x0) < 0.000001 And Math.Abs(x1) < 0.000001 Then dSum += Math.Abs(y1 - y0)
+            End If
+            bOK = cad.Next(h)
+        End While
+        Return dSum
+    End Function
+
     Private Shared Function Home() As frmWelcome
         StartTests.StartUp()
         modLicense.StartProgram()
