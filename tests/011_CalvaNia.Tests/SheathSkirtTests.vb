@@ -202,4 +202,35 @@ Public Class SheathSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A dress's skirt (the Skirt tab) with a V-Front hem, at Empire Waist and at Drop Waist: its back and
+    ''' side back hem depths are the finished length, as at the other lengths, not the Fish Tail hem's depths
+    ''' worked out just before.
+    ''' </summary>
+    <Fact>
+    Public Sub VFrontHemSetsItsBackHemDepthsAfterAFishTailHem()
+        Dim oForms = OpenSheaths()
+        Dim iGarment = modGlobals.giGarmentType, iULength = modStructures.udtStyle.ULength
+        Dim iHemShape = modStructures.udtStyle.HemShape, iComponent = modGlobals.giComponentFlag
+        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modGlobals.giComponentFlag = 5
+        modStructures.udtSetting.FinLength = 20
+        modStructures.udtSetting.KneeDepth = 22
+        For Each iLength In {3, 4}
+            modStructures.udtStyle.ULength = iLength
+            Dim dFront, dBack, dSideFront, dSideBack As Double
+            modStructures.udtStyle.HemShape = 8
+            modCalcSkirtLengths.GetSkirtFinLength(dFront, dBack, dSideFront, dSideBack)
+            modStructures.udtStyle.HemShape = 3
+            modCalcSkirtLengths.GetSkirtFinLength(dFront, dBack, dSideFront, dSideBack)
+            Assert.Equal(-20.0, dBack)
+            Assert.Equal(-20.0, dSideBack)
+        Next
+        modGlobals.giGarmentType = iGarment : modStructures.udtStyle.ULength = iULength
+        modStructures.udtStyle.HemShape = iHemShape : modGlobals.giComponentFlag = iComponent
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = modGlobals.gsFormFlag).Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
