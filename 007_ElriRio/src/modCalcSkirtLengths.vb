@@ -364,11 +364,10 @@ Module modCalcSkirtLengths
                             Case Else
                                 Select Case udtStyle.HemShape
                                     Case 3 ' flare
-                                        ' This branch does not set SideBackFinLength, so the side
-                                        ' back keeps the value it was passed.
                                         FrontFinLength = -(udtSetting.FinLength + udtSetting.FrontHemDepth)
                                         BackFinLength = -udtSetting.FinLength
                                         SideFrontFinLength = -udtSetting.FinLength
+                                        SideBackFinLength = -udtSetting.FinLength
                                     Case 10 ' asymmetrical at front
                                         FrontFinLength = -(udtSetting.FinLength + udtSetting.FrontHemDepth)
                                         BackFinLength = -(udtSetting.FinLength + udtSetting.FrontHemDepth)
@@ -438,11 +437,11 @@ Module modCalcSkirtLengths
                                 End If
                             Case 5 ' godet insert
                                 Select Case udtStyle.HemShape
-                                    ' Only the front and side front are set for this godet hem
-                                    ' shape. The back values keep what they were passed.
                                     Case 3
                                         FrontFinLength = -(udtSetting.FinLength + udtSetting.FrontHemDepth)
                                         SideFrontFinLength = -udtSetting.FinLength
+                                        BackFinLength = -udtSetting.FinLength
+                                        SideBackFinLength = -udtSetting.FinLength
                                     Case 10
                                         FrontFinLength = -(udtSetting.FinLength + udtSetting.FrontHemDepth)
                                         BackFinLength = -(udtSetting.FinLength + udtSetting.FrontHemDepth)

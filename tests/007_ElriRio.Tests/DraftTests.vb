@@ -110,4 +110,30 @@ Public Class DraftTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The skirt hem depths shared with the dress programs: a dress skirt's V-Front hem (shape 3) at
+    ''' lengths 3 and 4 sets its back and side back depths to the finished length, not the Fish Tail
+    ''' hem's (shape 8) depths worked out just before.
+    ''' </summary>
+    <Fact>
+    Public Sub VFrontHemSetsItsBackHemDepthsAfterAFishTailHem()
+        StartTests.StartUp()
+        modGlobals.giGarmentType = 3
+        modGlobals.giComponentFlag = 5
+        modStructures.udtSetting.FinLength = 20
+        modStructures.udtSetting.KneeDepth = 22
+        For Each iLength In {3, 4}
+            modStructures.udtStyle.ULength = iLength
+            Dim dFront, dBack, dSideFront, dSideBack As Double
+            modStructures.udtStyle.HemShape = 8
+            modCalcSkirtLengths.GetSkirtFinLength(dFront, dBack, dSideFront, dSideBack)
+            modStructures.udtStyle.HemShape = 3
+            modCalcSkirtLengths.GetSkirtFinLength(dFront, dBack, dSideFront, dSideBack)
+            Assert.Equal(-20.0, dBack)
+            Assert.Equal(-20.0, dSideBack)
+        Next
+        modGlobals.giGarmentType = 0 : modGlobals.giComponentFlag = 0
+        StartTests.AssertNoErrors()
+    End Sub
+
 End Class
