@@ -137,4 +137,25 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Defaults screen's fourth pant cut (Culotte Cut), which the Jumpsuits screen does not offer: the
+    ''' screen loads it without checking a pant style button, so the style the jumpsuit drafts stays checked.
+    ''' </summary>
+    <Fact>
+    Public Sub CulotteCutDefaultLeavesTheJumpsuitPantStyleChecked()
+        Dim frm = OpenScreen(modGlobals.Garment.eJumpsuits, "frmJumpsuits")
+        Dim iCut = modDefaultsStructures.udtDefault.PantCrotchCut
+        Click(Opt(frm, "optPStyle1"))
+        modDefaultsStructures.udtDefault.PantCrotchCut = 4
+        modDesignDefaultSaveGlobals.SetNewDesignGlobals()
+        modLoadControls.LoadJumpsuitControls()
+        modDefaultsStructures.udtDefault.PantCrotchCut = iCut
+        Assert.Equal(1, modStructures.udtStyle.LStyle)
+        Assert.True(Opt(frm, "optPStyle1").Checked)
+        Assert.False(Opt(frm, "optPStyle4").Checked)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
