@@ -528,7 +528,8 @@ Partial Module modControlArrays
             CrotchCutBtns(1) = frmJumpsuits.optPantCut1
             CrotchCutBtns(2) = frmJumpsuits.optPantCut2
             CrotchCutBtns(3) = frmJumpsuits.optPantCut3
-            CrotchCutBtns(4) = frmJumpsuits.optPStyle4
+            ' The screen offers no fourth cut (the Defaults' Culotte Cut), so none is checked for it.
+            CrotchCutBtns(4) = Nothing
             'Pant Gusset
             chkPantGusset = frmJumpsuits.chkPantGusset
             'Box pleats

@@ -204,7 +204,8 @@ Partial Module modControlArrays
             CrotchCutBtns(1) = frmPants.optPantCut1
             CrotchCutBtns(2) = frmPants.optPantCut2
             CrotchCutBtns(3) = frmPants.optPantCut3
-            CrotchCutBtns(4) = frmPants.optStyle24
+            ' The screen offers no fourth cut (the Defaults' Culotte Cut), so none is checked for it.
+            CrotchCutBtns(4) = Nothing
             PantLengthBtns(1) = frmPants.optPantLength1
             PantLengthBtns(2) = frmPants.optPantLength2
             PantLengthBtns(3) = frmPants.optPantLength3

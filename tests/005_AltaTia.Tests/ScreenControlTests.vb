@@ -1340,4 +1340,25 @@ Public Class ScreenControlTests
         CloseAll(frm)
     End Sub
 
+    ''' <summary>
+    ''' The Defaults screen's fourth pant cut (Culotte Cut), which neither the Jumpsuits nor the Pants screen
+    ''' offers: the screen loads it without checking its Culottes style button, so the style it drafts stays
+    ''' checked.
+    ''' </summary>
+    <Theory>
+    <InlineData(5, "optPStyle1", "optPStyle4")>
+    <InlineData(6, "optStyle1", "optStyle24")>
+    Public Sub CulotteCutDefaultLeavesThePantStyleChecked(iGarment As Integer, sStyle As String, sCulottes As String)
+        Dim frm = OpenScreen(iGarment)
+        Dim iCut = modDefaultsStructures.udtDefault.PantCrotchCut
+        Click(Field(frm, sStyle))
+        modDefaultsStructures.udtDefault.PantCrotchCut = 4
+        modDesignDefaultSaveGlobals.SetNewDesignGlobals()
+        If iGarment = 5 Then modLoadControls.LoadJumpsuitControls() Else modLoadControls.LoadPantControls()
+        modDefaultsStructures.udtDefault.PantCrotchCut = iCut
+        Assert.True(CType(Field(frm, sStyle), DevExpress.XtraEditors.CheckEdit).Checked)
+        Assert.False(CType(Field(frm, sCulottes), DevExpress.XtraEditors.CheckEdit).Checked)
+        CloseAll(frm)
+    End Sub
+
 End Class
