@@ -3224,6 +3224,10 @@ Partial Module modSkirtsFlared
         dpP1.X = BSideHip.X
         dpP1.Y = BSideHip.Y + 0.25
         Call LocatePtArc(BSideWaist, dpP1, BSideHip, YokeDepth, BSideWaist)
+        ' As on the front, the flare angle is taken from the new side point down to the hem line.
+        dpP1.X = BSideWaist.X
+        dpP1.Y = 0.0#
+        dAngle = INCHtoRAD(BSideWaist, dpP1, udtSetting.HemFlare)
         dpP0.X = CbWaistPt.X
         dpP0.Y = CbWaistPt.Y - YokeDepth
         Call AddLineBP(dpP0, BSideWaist)
