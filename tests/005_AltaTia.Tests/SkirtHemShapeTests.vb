@@ -48,4 +48,38 @@ Public Class SkirtHemShapeTests
         Assert.Equal({counts(0), counts(0), counts(0)}, counts.ToArray)
     End Sub
 
+    ''' <summary>
+    ''' The yoked flared skirt back, drafted on its own from the skirts screen: a hem flare of 2 swings the
+    ''' side seam's hem end 2 out from where it ends with no flare.
+    ''' </summary>
+    <Fact>
+    Public Sub FlaredYokeBackFlaresItsSideSeamByTheHemFlare()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnSkirts.PerformClick()
+        Dim cad = modGlobals.gActiveCAD
+        Dim dSides As New List(Of Double)
+        For Each dFlare In {0.0, 2.0}
+            cad.ClearDrawing()
+            modStructures.udtSetting.HemFlare = dFlare
+            modSkirtsFlared.FlaredYokeSkirtBack()
+            ' The side seam ends at the hem's side end: the farthest end near the hem line of the seams
+            ' running down from the hip.
+            Dim dSide = Double.MinValue, h As Long = -1
+            Dim bMore As Boolean = cad.First(h)
+            Do While bMore
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) AndAlso Math.Abs(y0 - y1) > 5 Then
+                    If y0 < 1 Then dSide = Math.Max(dSide, x0)
+                    If y1 < 1 Then dSide = Math.Max(dSide, x1)
+                End If
+                bMore = cad.Next(h)
+            Loop
+            dSides.Add(dSide)
+        Next
+        Assert.InRange(dSides(1) - dSides(0), 1.9, 2.1)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmSkirts.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
