@@ -2924,6 +2924,7 @@ Module modInfantDesignSettingsHTML
                         ' dImageRatio stays at 1.0 here, so the sketch is sized to its own pixel
                         ' dimensions. The 500 pixel cap in PlaceImageBelow does not apply.
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & imgFront.Width / dImageRatio & """ height=""" & imgFront.Height / dImageRatio & """ /></div>" & vbCrLf
+                        imgFront.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
                         sBodyText = sBodyText & "</td>" & vbCrLf
 
@@ -2963,6 +2964,7 @@ Module modInfantDesignSettingsHTML
 
                         sBodyText = sBodyText & "<td colspan=""1"">" & vbCrLf
                         sBodyText = sBodyText & "<div><img src=""" & sImageName & """alt="""" width=""" & imgBack.Width / dImageRatio & """ height=""" & imgBack.Height / dImageRatio & """ /></div>" & vbCrLf
+                        imgBack.Dispose()
                         sBodyText = sBodyText & "<div class=""textImage"">" & sImageTitle & "</div>" & vbCrLf
 
                     End If
@@ -3071,10 +3073,9 @@ Module modInfantDesignSettingsHTML
 
     ''' <summary>
     ''' Appends the Style Images heading and one image row per named view whose file exists.
-    ''' sImagePath is set here only for wild styles. Otherwise it keeps the value last stored in the
-    ''' module, which LoadTechDrawings and LoadMeasPics both assign, so the call order in
-    ''' InfantHTMLDesignSettings decides which folder is searched. A name with no file on disk is
-    ''' skipped without a message.
+    ''' Wild styles read their images from the wild style folder, other styles from the garment
+    ''' type's Photos folder under the summary reports path, as the other garments' summaries do.
+    ''' A name with no file on disk is skipped without a message.
     ''' </summary>
     Private Sub LoadStylePics()
         '-----------------------------------------------------------------------------------------------------------------
@@ -3092,6 +3093,12 @@ Module modInfantDesignSettingsHTML
         If gbWildStyle Then
 
             sImagePath = udtImagePath.WildStyle
+
+        Else
+
+            Dim sReportPath As String = ""
+            Call GetReportsFilePath("Summary", sReportPath, sImagePath)
+            sImagePath = sReportPath & GetGarmentTypeForSave(giGarmentType) & "\Photos\"
 
         End If
 
@@ -3224,6 +3231,7 @@ Module modInfantDesignSettingsHTML
             ' CInt rounds half to even, so a scaled size ending in .5 can go down. A 1000 x 333
             ' image gives a ratio of 2 and a height of 166.5, which is written as 166.
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """class=""center""alt="""" width=""" & CInt(img.Width / dImageRatio) & """ height=""" & CInt(img.Height / dImageRatio) & """ /></div>" & vbCrLf
+            img.Dispose()
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 

@@ -341,6 +341,40 @@ Public Class AlterTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    <Fact>
+    Public Sub ChildBodysuitFrontShoulderHeightMovesByTheLongerCentreBack()
+        StartTests.StartUp()
+        modStructures.udtGlobal.BodyType = BodyTypes.Children
+        For Each dValues() As Double In {modGlobals.BaseValues, modGlobals.ClientValues}
+            dValues(MainIdx.ConstCB) = 12
+            dValues(MainIdx.ConstBWidth) = 11
+        Next
+        modGlobals.ClientValues(MainIdx.ConstCB) = 13
+        modLeotardStylesClient.BodysuitFrontClient()
+        modLeotardStyles.BodysuitFront()
+
+        ' Point 8 is the front shoulder height, from a front slope of Cf + 3 and half the front
+        ' width 5.25: Sqrt(14.5^2 - 5.25^2) = 13.52 for the client, Sqrt(13.5^2 - 5.25^2) = 12.44 for the base.
+        Assert.Equal(1.08, modGlobals.YCoor(8), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub PantBackInseamPointMovesBetweenCrotchLineAndKnee()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("PB100", "Pant Back", "4 31 0 0", 7, 0)
+        PickStyle("PB100", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Point 7 lies half the knee-to-waist distance below the crotch line: 56 - 11.41 - 14 for
+        ' the base size, 58 - 11.22 - 14.5 for Jane, so it rises 1.69; half the crotch extension
+        ' takes it out 0.375.
+        Assert.Equal({"4.38,32.69 0,0"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     Private Shared Sub Exec(ByVal sSQL As String)
         Using cn As New System.Data.SqlServerCe.SqlCeConnection(modGlobals.gsStylesData)
             cn.Open()
