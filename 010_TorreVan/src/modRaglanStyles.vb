@@ -404,11 +404,11 @@ Module modRaglanStyles
             dpP1.X = MidSide.X
             dpP1.Y = MidSide.Y
             LinePt(BustPt, dpP1, MidSideLength, DartAngle, DartLeg)
-            BaseX(38) = DartLeg.X
-            BaseY(38) = DartLeg.Y
+            BaseX(40) = DartLeg.X
+            BaseY(40) = DartLeg.Y
 
-            BaseX(39) = -DartLeg.X
-            BaseY(39) = DartLeg.Y
+            BaseX(41) = -DartLeg.X
+            BaseY(41) = DartLeg.Y
 
 
             'Side waist to top of dart

@@ -117,6 +117,21 @@ Public Class AlterTests
     End Sub
 
     <Fact>
+    Public Sub RaglanCenterDartFrontWaistDartLegsMoveTogether()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("RF101", "Raglan Front", "3 0 5 0", 34, 38)
+        PickStyle("RF101", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane's waist 30 against 28 takes CWDart from 2.625 to 2.75: the right leg of the waist
+        ' dart (tag 34) moves out 0.125 and its left leg (tag 38) in as much.
+        Assert.Equal({"3.12,0 4.88,0"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
     Public Sub BatchAlterationSavesEachClientFile()
         OpenAlterSetup("Jane", "Mary")
         Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
