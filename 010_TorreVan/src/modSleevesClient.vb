@@ -470,7 +470,7 @@ Module modSleevesClient
             PtB.X = 10 + FBicep8
             PtB.Y = ShWrist
             Distance = FBicep8
-            Locate(PtA, PtB, Distance, Cap4)
+            Locate(PtB, PtA, Distance, Cap4)
 
             PtA.X = 9.75 - BBicep + BBicep16
             PtA.Y = Uarmlgth

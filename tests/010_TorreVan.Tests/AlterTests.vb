@@ -343,6 +343,24 @@ Public Class AlterTests
     End Sub
 
     <Fact>
+    Public Sub TwoPieceSleeveFrontCapPointMovesWithTheCapTop()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("SL102", "Two Piece Sleeve", "12 20 10 23", 3, 1)
+        ' Jane as the base size but for a chest 2 larger.
+        Exec("UPDATE Charts SET Waist = 28, Hip = 38, Height = 64, Chest = 38 WHERE ChartName = 'Jane'")
+        PickStyle("SL102", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' The larger chest widens the front bicep (4.73 to 5.05) and deepens the cap (6.23 to 6.37).
+        ' The front cap point (tag 3) lies a quarter of the front bicep from the cap top down the
+        ' front cap line: (11.6, 21.89) for the base, (11.73, 21.83) for Jane.
+        Assert.Equal({"12.12,19.93 10,23"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
     Public Sub BodysuitFrontMovesBustPointsByHalfTheBustSpanDifference()
         StartTests.StartUp()
         modStructures.udtGlobal.BodyType = BodyTypes.Women
