@@ -556,7 +556,7 @@ Module modSymbolTools
                                 gActiveCAD.Last(lCEHandle)
                                 gActiveCAD.SetCurrentEntity(lCEHandle)
                                 bRet = gActiveCAD.SetSelected(lCEHandle, True)
-                                dpSymPt.X = dpSymPt2.X + dSymOffset
+                                dpSymPt.X = dpSymPt.X + (dSymLength + dSymOffset)
                                 dpSymPt2.X = dpSymPt2.X + (dSymLength + dSymOffset)
                         End Select
                 End Select

@@ -104,6 +104,34 @@ Public Class EditTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>Two Horizontal Buttonholes 1 long, offset 0.5, placed to the right: the second follows the first by the offset.</summary>
+    <Fact>
+    Public Sub HorizontalButtonholeCopiesFollowToTheRight()
+        Dim f As frmEdit = OpenFront()
+        f.btnSymbols.PerformClick()
+        Dim d As frmDocker = Forms.frmDocker
+        d.cboYP.Text = "Horizontal Buttonhole"
+        d.txtYPLength.Text = "1"
+        d.txtYPOffset.Text = "0.5"
+        d.txtYPCopies.Text = "2"
+        d.optYPDirection1.Checked = True
+        Raise(d, "optYPDirectionButtons", d.optYPDirection1, EventArgs.Empty)
+        d.cmdYPApply.PerformClick()
+        f.CAD1.ClickAt(3, 30)
+        d.Close()
+
+        ' The first slit runs 1 left of the pick, the next starts 0.5 right of it.
+        Dim lHandle As Long, dEx(3) As Double, sSlits As New List(Of String)
+        Dim bMore As Boolean = modGlobals.gActiveCAD.First(lHandle)
+        Do While bMore
+            modGlobals.gActiveCAD.GetEntityExtents(lHandle, dEx(0), dEx(1), dEx(2), dEx(3))
+            If modGlobals.gActiveCAD.GetKind(lHandle) = 14 AndAlso modGlobals.gActiveCAD.GetSymbolName(lHandle).StartsWith("HButtonhole") Then sSlits.Add(dEx(0) & " " & dEx(2))
+            bMore = modGlobals.gActiveCAD.Next(lHandle)
+        Loop
+        Assert.Equal({"2 3", "3.5 4.5"}, sSlits)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
     ''' <summary>On the print screen Style Text opens the print settings; toggling the registration marks does not.</summary>
     <Fact>
     Public Sub PrintScreenStyleTextOpensSettingsMarksOnlyToggle()
