@@ -3,7 +3,7 @@ Imports CalvaNia
 
 ''' <summary>
 ''' Dress pieces drafted from the sample chart: the gathered sundress back, the gathered and the
-''' ten-gore drop-skirt backs.
+''' ten-gore drop-skirt backs, the box-pleated skirt back.
 ''' </summary>
 Public Class DressDraftTests
 
@@ -82,6 +82,20 @@ Public Class DressDraftTests
         Assert.NotEmpty(centre)
         Assert.NotEmpty(side)
         Assert.Equal(centre.Max(), side.Max(), 6)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub BoxPleatedBackWaistMeasuresTheBackWaist()
+        OpenDresses()
+        modSkirtsFlared.FlaredPleatedSkirtBack()
+        ' The back waist runs from centre back to the dart, and on from the pleat beside it to the side.
+        Dim fld = Function(s As String) GetType(modSkirtsFlared).GetField(s, BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim dCwd = CDbl(fld("BCwd")), dFCwd = CDbl(fld("FCwd")), rDart = CType(fld("RDart1"), modStructures.Point2d)
+        Assert.True(Math.Abs(dCwd - dFCwd) > 0.1, "the front and back darts sit alike")
+        Dim waist = Lines(modGlobals.gActiveCAD, CInt(fld("iLayerNum"))).Where(Function(l) Math.Abs(l(0) - rDart.X - 6) < 0.0001 AndAlso Math.Abs(l(1) - rDart.Y) < 0.0001).ToList()
+        Assert.Single(waist)
+        Assert.Equal(modGlobals.gdBWaistLength, dCwd + Math.Sqrt((waist(0)(2) - waist(0)(0)) ^ 2 + (waist(0)(3) - waist(0)(1)) ^ 2), 4)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
