@@ -997,8 +997,7 @@ Module modCalcSkirtLengths
 
     ''' <summary>
     ''' Places the centre back and side back hem points for dropped-waist garments, with the centre
-    ''' back at X = -gdBodyWidth. For garment type 3, only ULength 1 to 4 are handled, so ULength 0
-    ''' leaves CbHem and BSideHem as passed in.
+    ''' back at X = -gdBodyWidth. For garment type 3, ULength 0 to 4 are handled, as on the front.
     ''' </summary>
     Friend Sub CalcBackDropSkirtHemline(ByRef CbHem As Point2d, ByVal BSideHip As Point2d, _
                                         ByRef BSideHem As Point2d)
@@ -1013,7 +1012,7 @@ Module modCalcSkirtLengths
                 BSideHem.Y = -udtSetting.FinLength
             Case 3
                 Select Case udtStyle.ULength
-                    Case 1, 2
+                    Case 0, 1, 2
                         CbHem.X = -gdBodyWidth
                         CbHem.Y = -udtSetting.CbExtension
                         Select Case udtStyle.HemShape

@@ -233,4 +233,37 @@ Public Class SheathSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A drop-waist dress's flapper skirt at ankle length, drafted after one at skirt length: its back hem
+    ''' lies level with its front hem, not where the skirt-length back left it.
+    ''' </summary>
+    <Fact>
+    Public Sub FlapperSkirtBackAtAnkleLengthHemsLevelWithItsFront()
+        Dim oForms = OpenSheaths()
+        Dim iGarment = modGlobals.giGarmentType, iULength = modStructures.udtStyle.ULength
+        Dim iHemShape = modStructures.udtStyle.HemShape, iComponent = modGlobals.giComponentFlag
+        modGlobals.giGarmentType = modGlobals.Garment.eDresses
+        modGlobals.giComponentFlag = 5
+        modStructures.udtStyle.HemShape = 1
+        modStructures.udtSetting.FinLength = 20
+        modStructures.udtSetting.CfExtension = 0
+        modStructures.udtSetting.CbExtension = 0
+        modStructures.udtStyle.ULength = 4
+        modDecoSheathSkirts.DressFlapperSkirtBack()
+        modGlobals.gActiveCAD.ClearDrawing()
+        modStructures.udtStyle.ULength = 0
+        modDecoSheathSkirts.DressFlapperSkirtFront()
+        modDecoSheathSkirts.DressFlapperSkirtBack()
+        modGlobals.giGarmentType = iGarment : modStructures.udtStyle.ULength = iULength
+        modStructures.udtStyle.HemShape = iHemShape : modGlobals.giComponentFlag = iComponent
+        ' The centre front hem starts at X = 0 and the centre back hem at X = -gdBodyWidth.
+        Dim cad = modGlobals.gActiveCAD
+        Dim hemY = Function(x As Double) LineEndsFrom(cad, x, 0).Concat(LineEndsFrom(cad, x, -20)).
+            Where(Function(e) e(1) = 0 OrElse e(1) = -20).Select(Function(e) e(1)).Distinct().ToList()
+        Assert.Equal(hemY(0.0), hemY(-modGlobals.gdBodyWidth))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.MdiChildren.Single(Function(f) f.Name = modGlobals.gsFormFlag).Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
