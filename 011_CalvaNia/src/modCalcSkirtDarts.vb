@@ -38,11 +38,16 @@ Module modCalcSkirtDarts
     Private RDart3 As Point2d = Nothing
     Private LDart3 As Point2d = Nothing
     Private DartPt3 As Point2d = Nothing
+    Private RDart4 As Point2d = Nothing
+    Private LDart4 As Point2d = Nothing
+    Private DartPt4 As Point2d = Nothing
     Private MidDart1 As Point2d = Nothing
     Private MidDart2 As Point2d = Nothing
     Private MidDart3 As Point2d = Nothing
+    Private MidDart4 As Point2d = Nothing
     Private Waist1 As Double = 0
     Private Waist2 As Double = 0
+    Private Waist3 As Double = 0
     Private FWaistLen As Double = 0
     Private BWaistLen As Double = 0
     Private CenterWaist As Point2d = Nothing
@@ -758,19 +763,26 @@ Module modCalcSkirtDarts
         MidDart1.X = DartPt1.X
         MidDart1.Y = LDart1.Y
         LegLength = LINELENGTH(MidDart1, FSideWaist)
-        Locate(MidDart1, FSideWaist, LegLength / 3, MidDart2)
+        Locate(MidDart1, FSideWaist, LegLength / 4, MidDart2)
 
         Locate(MidDart2, LDart1, FDart / 2, RDart2)
         Locate(MidDart2, LDart1, -(FDart / 2), LDart2)
         Locate(MidDart2, LDart1, udtSetting.LFDartLength - 0.25, DartPt2)
         LinePt(MidDart2, DartPt2, udtSetting.LFDartLength - 0.25, -gdRAngle, DartPt2)
 
-        Locate(MidDart2, FSideWaist, LegLength / 3, MidDart3)
+        Locate(MidDart2, FSideWaist, LegLength / 4, MidDart3)
 
         Locate(MidDart3, LDart2, FDart / 2, RDart3)
         Locate(MidDart3, LDart2, -(FDart / 2), LDart3)
         Locate(MidDart3, LDart2, udtSetting.LFDartLength - 0.5, DartPt3)
         LinePt(MidDart3, DartPt3, udtSetting.LFDartLength - 0.5, -gdRAngle, DartPt3)
+
+        Locate(MidDart3, FSideWaist, LegLength / 4, MidDart4)
+
+        Locate(MidDart4, LDart3, FDart / 2, RDart4)
+        Locate(MidDart4, LDart3, -(FDart / 2), LDart4)
+        Locate(MidDart4, LDart3, udtSetting.LFDartLength - 0.75, DartPt4)
+        LinePt(MidDart4, DartPt4, udtSetting.LFDartLength - 0.75, -gdRAngle, DartPt4)
 
         dpP0.X = 0
         dpP0.Y = CfWaistPt.Y
@@ -796,8 +808,14 @@ Module modCalcSkirtDarts
         DrawDartLeg(RDart3, DartPt3)
         DrawDartLeg(LDart3, DartPt3)
 
-        AddLineBP(LDart3, FSideWaist)
-        gdFWaistLength = FCwd + Waist1 + Waist2 + LINELENGTH(LDart3, FSideWaist)
+        AddLineBP(LDart3, RDart4)
+        Waist3 = LINELENGTH(LDart3, RDart4)
+
+        DrawDartLeg(RDart4, DartPt4)
+        DrawDartLeg(LDart4, DartPt4)
+
+        AddLineBP(LDart4, FSideWaist)
+        gdFWaistLength = FCwd + Waist1 + Waist2 + Waist3 + LINELENGTH(LDart4, FSideWaist)
 
         If udtStyle.LWaist = 11 Then
 
@@ -818,6 +836,7 @@ Module modCalcSkirtDarts
             TrueFirstFrontDart(RDart1, LDart1, MidDart2, DartPt1)
             TrueSecondFrontDart(RDart2, LDart2, MidDart2, DartPt2)
             TrueSecondFrontDart(RDart3, LDart3, MidDart3, DartPt3)
+            TrueSecondFrontDart(RDart4, LDart4, MidDart4, DartPt4)
 
         End If
 

@@ -22,8 +22,9 @@ Module modHistoricCalcSkirtDarts
     Dim RDart1, LDart1, DartPt1 As Point2d
     Dim RDart2, LDart2, DartPt2 As Point2d
     Dim RDart3, LDart3, DartPt3 As Point2d
-    Dim MidDart1, MidDart2, MidDart3 As Point2d
-    Dim Waist1, Waist2, FWaistLen, BWaistLen As Double
+    Dim RDart4, LDart4, DartPt4 As Point2d
+    Dim MidDart1, MidDart2, MidDart3, MidDart4 As Point2d
+    Dim Waist1, Waist2, Waist3, FWaistLen, BWaistLen As Double
     Dim CenterWaist As Point2d
     Dim LegLength As Double
 
@@ -528,7 +529,7 @@ Module modHistoricCalcSkirtDarts
 
         LegLength = LINELENGTH(MidDart1, FSideWaist)
 
-        Locate(MidDart1, FSideWaist, LegLength / 3, MidDart2)
+        Locate(MidDart1, FSideWaist, LegLength / 4, MidDart2)
 
         Locate(MidDart2, LDart1, (FDart / 2), RDart2)
         Locate(MidDart2, LDart1, -(FDart / 2), LDart2)
@@ -536,13 +537,21 @@ Module modHistoricCalcSkirtDarts
         Locate(MidDart2, LDart1, udtSetting.LFDartLength - 0.25, DartPt2)
         LinePt(MidDart2, DartPt2, udtSetting.LFDartLength - 0.25, -gdRAngle, DartPt2)
 
-        Locate(MidDart2, FSideWaist, LegLength / 3, MidDart3)
+        Locate(MidDart2, FSideWaist, LegLength / 4, MidDart3)
 
         Locate(MidDart3, LDart2, (FDart / 2), RDart3)
         Locate(MidDart3, LDart2, -(FDart / 2), LDart3)
 
         Locate(MidDart3, LDart2, udtSetting.LFDartLength - 0.5, DartPt3)
         LinePt(MidDart3, DartPt3, udtSetting.LFDartLength - 0.5, -gdRAngle, DartPt3)
+
+        Locate(MidDart3, FSideWaist, LegLength / 4, MidDart4)
+
+        Locate(MidDart4, LDart3, (FDart / 2), RDart4)
+        Locate(MidDart4, LDart3, -(FDart / 2), LDart4)
+
+        Locate(MidDart4, LDart3, udtSetting.LFDartLength - 0.75, DartPt4)
+        LinePt(MidDart4, DartPt4, udtSetting.LFDartLength - 0.75, -gdRAngle, DartPt4)
 
         dpP0.X = 0
         dpP0.Y = CfWaistPt.Y
@@ -567,12 +576,19 @@ Module modHistoricCalcSkirtDarts
         DrawDartLeg(RDart3, DartPt3)
         DrawDartLeg(LDart3, DartPt3)
 
-        AddLineBP(LDart3, FSideWaist)
-        gdFWaistLength = FCwd + Waist1 + Waist2 + LINELENGTH(LDart3, FSideWaist)
+        AddLineBP(LDart3, RDart4)
+        Waist3 = LINELENGTH(LDart3, RDart4)
+
+        DrawDartLeg(RDart4, DartPt4)
+        DrawDartLeg(LDart4, DartPt4)
+
+        AddLineBP(LDart4, FSideWaist)
+        gdFWaistLength = FCwd + Waist1 + Waist2 + Waist3 + LINELENGTH(LDart4, FSideWaist)
 
         TrueFirstFrontDart(RDart1, LDart1, MidDart2, DartPt1)
         TrueSecondFrontDart(RDart2, LDart2, MidDart2, DartPt2)
         TrueSecondFrontDart(RDart3, LDart3, MidDart3, DartPt3)
+        TrueSecondFrontDart(RDart4, LDart4, MidDart4, DartPt4)
     End Sub
     ''' <summary>
     ''' The ByRef dart points shadow the module fields, so results go to the caller. Nothing is

@@ -3,7 +3,7 @@ Imports CalvaNia
 
 ''' <summary>
 ''' Dress pieces drafted from the sample chart: the gathered sundress back, the gathered and the
-''' ten-gore drop-skirt backs, the box-pleated skirt back.
+''' ten-gore drop-skirt backs, the box-pleated skirt back, a skirt front with four darts.
 ''' </summary>
 Public Class DressDraftTests
 
@@ -96,6 +96,24 @@ Public Class DressDraftTests
         Dim waist = Lines(modGlobals.gActiveCAD, CInt(fld("iLayerNum"))).Where(Function(l) Math.Abs(l(0) - rDart.X - 6) < 0.0001 AndAlso Math.Abs(l(1) - rDart.Y) < 0.0001).ToList()
         Assert.Single(waist)
         Assert.Equal(modGlobals.gdBWaistLength, dCwd + Math.Sqrt((waist(0)(2) - waist(0)(0)) ^ 2 + (waist(0)(3) - waist(0)(1)) ^ 2), 4)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub FourFrontSkirtDartsTakeTheWaistInToTheFrontWaist()
+        OpenDresses()
+        Dim iDarts = modStructures.udtStyle.NumFWaistDarts, dBustPoint = modStructures.udtMeas.BustPoint
+        modStructures.udtStyle.NumFWaistDarts = 4
+        modStructures.udtMeas.BustPoint = 3.5 ' room between the first dart and the side for four
+        Dim dFWaist, dBWaist As Double
+        modDartCalculations.GetWaist(dFWaist, dBWaist)
+        ' Four darts, each a quarter of the intake, leave the front waist at its measure.
+        modHistoricCalcSkirtDarts.HistoricDrawFourFrontSkirtDarts()
+        Dim dHistoric = modGlobals.gdFWaistLength
+        modCalcSkirtDarts.DrawFourFrontSkirtDarts()
+        modStructures.udtStyle.NumFWaistDarts = iDarts : modStructures.udtMeas.BustPoint = dBustPoint
+        Assert.Equal(dFWaist, dHistoric, 6)
+        Assert.Equal(dFWaist, modGlobals.gdFWaistLength, 6)
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
