@@ -359,7 +359,7 @@ Friend Module modPocketNavigation
                         '   Verify the Setting.PktWidth and Setting.BagDepth is within max range for pocket type
                         '   If the max is exceeded, assign to an acceptable minimum
                         If udtSetting.PktOpen < 5 Then udtSetting.PktOpen = 5
-                        If udtSetting.BagDepth > 2 Then udtSetting.BagDepth = 6
+                        If udtSetting.BagDepth < 2 Then udtSetting.BagDepth = 6
 
                     End If
 

@@ -158,4 +158,19 @@ Public Class OptionRulesTests
         Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Inset (front slanted) pocket keeps a stored bag depth that its list holds; only a depth
+    ''' below the list is raised.
+    ''' </summary>
+    <Fact>
+    Public Sub InsetPocketKeepsAStoredBagDepthFromItsList()
+        Dim frm = OpenScreen(modGlobals.Garment.ePants, "frmPants")
+        modStructures.udtSetting.BagDepth = 7
+        Click(Opt(frm, "optLPocket11"))
+        Assert.Equal(7.0, modStructures.udtSetting.BagDepth)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        Global.CalvaNia.My.MyProject.Forms.frmMain.Dispose()
+    End Sub
+
 End Class
