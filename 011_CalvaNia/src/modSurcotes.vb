@@ -802,6 +802,9 @@ Module modSurcotes
         'CALCULATE HEMS
         BSideHem.X = BArmDepth.X
         BSideHem.Y = BackFinLength
+        ' The back side seam takes the front's length, stored by Surcote3Front, before the
+        ' armhole is drawn down to its top.
+        Locate(BSideHem, BArmDepth, gdFSideseamLength, BArmDepth)
         CbHem.X = -gdBodyWidth
         CbHem.Y = BackFinLength
         ShoulderPt.X = gdpBShldPt.X

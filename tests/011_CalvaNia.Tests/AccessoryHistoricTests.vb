@@ -267,4 +267,31 @@ Public Class AccessoryHistoricTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Surcote 3 with a bust adjustment, which lifts the front arm depth: the back side seam is as
+    ''' long as the front's, as the lining's is.
+    ''' </summary>
+    <Fact>
+    Public Sub SurcoteThreeBackSideSeamMatchesTheFront()
+        Dim oForms = Open(modGlobals.Garment.eHistoric)
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        modStructures.udtSetting.SeamAll = 0
+        modStructures.udtSetting.BustCupAdj = 0.5
+        modSurcotes.Surcote3Front()
+        modSurcotes.Surcote3Back()
+        Dim lengths As New List(Of Double)
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetLayer(h) = lyUBack AndAlso cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then lengths.Add(Math.Round(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2), 6))
+            bMore = cad.Next(h)
+        Loop
+        Assert.Contains(Math.Round(modGlobals.gdFSideseamLength, 6), lengths)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmHistoric.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
