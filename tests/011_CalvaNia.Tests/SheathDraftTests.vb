@@ -64,4 +64,28 @@ Public Class SheathDraftTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>
+    ''' The halter sheath's armscye princess front with 0 torso darts: its princess waist takes no
+    ''' intake, and every point drawn is finite.
+    ''' </summary>
+    <Fact>
+    Public Sub HalterArmscyePrincessFrontDraftsWithNoTorsoDarts()
+        OpenSheaths()
+        modStructures.udtStyle.NumFTorsoDarts = 0
+        modSheathHalters.HalterSheathArmscyePrincessFront()
+        Dim cad = modGlobals.gActiveCAD
+        Dim h As Long = -1, n As Integer = 0
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                n += 1
+                Assert.True({x0, y0, x1, y1}.All(Function(d) Not Double.IsNaN(d) AndAlso Not Double.IsInfinity(d)))
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.True(n > 10)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class
