@@ -471,6 +471,8 @@ Module modCalcSkirtDarts
 
     End Sub
     Friend Sub DrawFourFrontSkirtDarts()
+        Dim RDart4, LDart4, DartPt4, MidDart4 As Point2d
+        Dim Waist3 As Double
 
         Select Case giGarmentType
             Case 3 'Dress
@@ -485,16 +487,21 @@ Module modCalcSkirtDarts
         MidDart1.X = DartPt1.X : MidDart1.Y = LDart1.Y
 
         LegLength = LINELENGTH(MidDart1, FSideWaist) 'next legs
-        Call Locate(MidDart1, FSideWaist, LegLength / 3, MidDart2)
+        Call Locate(MidDart1, FSideWaist, LegLength / 4, MidDart2)
         Call Locate(MidDart2, LDart1, FDart / 2, RDart2)
         Call Locate(MidDart2, LDart1, -(FDart / 2), LDart2)
         Call Locate(MidDart2, LDart1, udtSetting.LFDartLength - 0.25, DartPt2)
         Call LinePt(MidDart2, DartPt2, udtSetting.LFDartLength - 0.25, -gdRAngle, DartPt2)
-        Call Locate(MidDart2, FSideWaist, LegLength / 3, MidDart3)
+        Call Locate(MidDart2, FSideWaist, LegLength / 4, MidDart3)
         Call Locate(MidDart3, LDart2, FDart / 2, RDart3)
         Call Locate(MidDart3, LDart2, -(FDart / 2), LDart3)
         Call Locate(MidDart3, LDart2, udtSetting.LFDartLength - 0.5, DartPt3)
         Call LinePt(MidDart3, DartPt3, udtSetting.LFDartLength - 0.5, -gdRAngle, DartPt3)
+        Call Locate(MidDart3, FSideWaist, LegLength / 4, MidDart4)
+        Call Locate(MidDart4, LDart3, FDart / 2, RDart4)
+        Call Locate(MidDart4, LDart3, -(FDart / 2), LDart4)
+        Call Locate(MidDart4, LDart3, udtSetting.LFDartLength - 0.75, DartPt4)
+        Call LinePt(MidDart4, DartPt4, udtSetting.LFDartLength - 0.75, -gdRAngle, DartPt4)
 
         dpP0.X = 0 : dpP0.Y = CfWaistPt.Y
         dpP1.X = -FCwd : dpP1.Y = CfWaistPt.Y
@@ -509,8 +516,12 @@ Module modCalcSkirtDarts
         Waist2 = LINELENGTH(LDart2, RDart3)
         Call DrawDartLeg(RDart3, DartPt3)
         Call DrawDartLeg(LDart3, DartPt3)
-        Call AddLineBP(LDart3, FSideWaist)
-        gdFWaistLength = FCwd + Waist1 + Waist2 + LINELENGTH(LDart3, FSideWaist)
+        Call AddLineBP(LDart3, RDart4)
+        Waist3 = LINELENGTH(LDart3, RDart4)
+        Call DrawDartLeg(RDart4, DartPt4)
+        Call DrawDartLeg(LDart4, DartPt4)
+        Call AddLineBP(LDart4, FSideWaist)
+        gdFWaistLength = FCwd + Waist1 + Waist2 + Waist3 + LINELENGTH(LDart4, FSideWaist)
         If udtStyle.LWaist = 11 Then
             'top left point
             LeftTop.X = FSideWaist.X : LeftTop.Y = FSideWaist.Y
@@ -524,6 +535,7 @@ Module modCalcSkirtDarts
             Call TrueFirstFrontDart(RDart1, LDart1, MidDart2, DartPt1) '(llegp1, llegp2, dartpt)
             Call TrueSecondFrontDart(RDart2, LDart2, MidDart2, DartPt2)
             Call TrueSecondFrontDart(RDart3, LDart3, MidDart3, DartPt3)
+            Call TrueSecondFrontDart(RDart4, LDart4, MidDart4, DartPt4)
         End If
 
     End Sub

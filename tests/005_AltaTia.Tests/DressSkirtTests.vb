@@ -127,4 +127,23 @@ Public Class DressSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' A dress skirt front with four waist darts, each a quarter of the front's waist-to-hip difference, draws
+    ''' four: its sewn waist is the dress's front waist (it drew three and kept one dart's width).
+    ''' </summary>
+    <Fact>
+    Public Sub FourFrontWaistDartsTakeInTheWholeFrontWaist()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        modStructures.udtStyle.NumFWaistDarts = 4
+        modGlobals.gActiveCAD.ClearDrawing()
+        modCalcSkirtDarts.DrawFourFrontSkirtDarts()
+        Dim dFWaist, dBWaist As Double
+        modDartCalculations.GetWaist(dFWaist, dBWaist)
+        Assert.Equal(dFWaist, modGlobals.gdFWaistLength, 3)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmDresses.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
