@@ -276,6 +276,8 @@ Friend Module modDressHalters
             Call GetHip(FHip, BHip)
 
             Call GetFrontDartPoint(FUDartPoint, dpP0)
+            Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             Call GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
 
             HemAllowance = udtSetting.SeamAll

@@ -127,6 +127,8 @@ Module modJacketLinings
             GetChest(FChest, BChest)
             GetWaist(FWaist, BWaist)
             GetHip(FHip, BHip)
+            CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
             FWDart = GetFrontDartWidth(FWaist, FHip)
             HemAllowance = udtSetting.SeamAll

@@ -65,4 +65,41 @@ Public Class DressDartTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Princess fronts that close the side bust dart into their seam, the Halter dress's armscye princess and
+    ''' the jacket's shoulder princess lining, turn the side front's seam off the front's by the side dart: the
+    ''' side front's seam line, 2 short of the bust point, no longer runs parallel to the front's (the angle was
+    ''' left at zero, so the dart never opened).
+    ''' </summary>
+    <Theory>
+    <InlineData(3, 2, 100, 102)>
+    <InlineData(4, 1, 129, 177)>
+    Public Sub PrincessFrontsOpenTheSideDartIntoTheirSeam(iGarment As Integer, iFDarts As Integer, iFront As Integer, iSide As Integer)
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        If iGarment = 3 Then oForms.frmWelcome.btnDresses.PerformClick() Else oForms.frmWelcome.btnJackets.PerformClick()
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        modStructures.udtStyle.FDarts = iFDarts
+        If iGarment = 3 Then modDressHalters.DressHalterArmscyePrincessFront() Else modJacketLinings.JacketLiningShoulderPrincessFront()
+        Dim dp, dpLower As modStructures.Point2d
+        modDartCalculations.GetFrontDartPoint(dp, dpLower)
+        Dim lstLines As New List(Of Double())
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetKind(h) = 1 AndAlso cad.GetPoint(h, 0, x0, y0) AndAlso cad.GetPoint(h, 1, x1, y1) Then lstLines.Add({cad.GetLayer(h), x0, y0, x1, y1})
+            bMore = cad.Next(h)
+        Loop
+        ' The front's seam runs down into the bust point; the side front's runs as far, less 2, toward it.
+        Dim f = lstLines.Single(Function(l) l(0) = iFront AndAlso Math.Abs(l(3) - dp.X) < 0.001 AndAlso Math.Abs(l(4) - dp.Y) < 0.001 AndAlso l(2) > dp.Y)
+        Dim dLength As Double = Math.Sqrt((f(3) - f(1)) ^ 2 + (f(4) - f(2)) ^ 2)
+        Dim angles = lstLines.Where(Function(l) l(0) = iSide AndAlso Math.Abs(Math.Sqrt((l(3) - l(1)) ^ 2 + (l(4) - l(2)) ^ 2) - (dLength - 2)) < 0.005).
+            Select(Function(l) Math.Abs(Math.Atan2(l(4) - l(2), l(3) - l(1)) - Math.Atan2(f(4) - f(2), f(3) - f(1)))).ToList()
+        Assert.NotEmpty(angles)
+        Assert.True(angles.Min() > 0.05, "side front seam turned by " & angles.Min())
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
