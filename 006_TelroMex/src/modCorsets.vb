@@ -666,13 +666,16 @@ Module modCorsets
 
 
             ' Sweep 2 moves pieces further out by the hem flare; any other value than 1, 2 or 3
-            ' leaves dpP0 at the label position set above.
+            ' takes the gap of 1 and 3.
             Select Case udtStyle.HemlineSweep
                 Case 1, 3
                     dpP0.X = -4
                     dpP0.Y = 0
                 Case 2
                     dpP0.X = -(5 + udtSetting.HemFlare)
+                    dpP0.Y = 0
+                Case Else
+                    dpP0.X = -4
                     dpP0.Y = 0
             End Select
             SeparatePieces(2, dpP0)

@@ -302,8 +302,8 @@ Module modSheathStyles
         DrawText(dpP0, 1)
 
         ' The gap used to separate the back depends on the hem. A flared sweep moves 5 per
-        ' HemFlare unit (HemFlare 2 gives -10), and darts 3 or 13 add 5 beyond the hip. For any
-        ' other sweep, dpP0 still holds the label position set above.
+        ' HemFlare unit (HemFlare 2 gives -10), and darts 3 or 13 add 5 beyond the hip. Any
+        ' other sweep takes the hip gap.
         Select Case udtStyle.HemlineSweep
             Case 1, 3
                 If udtStyle.FDarts = 3 Then
@@ -315,6 +315,8 @@ Module modSheathStyles
                 End If
             Case 2
                 dpP0.X = -(udtSetting.HemFlare * 5) : dpP0.Y = 0
+            Case Else
+                dpP0.X = -FHip : dpP0.Y = 0
         End Select
         SeparatePieces(1, dpP0)
         'store offset for future reference in subroutine DoFacing

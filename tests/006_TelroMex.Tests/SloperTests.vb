@@ -131,6 +131,39 @@ Public Class SloperTests
         End Try
     End Sub
 
+    ''' <summary>The lower left corner of the pieces on a layer.</summary>
+    Private Shared Function Corner(ByVal cad As CADEngine.NET.CADControl, ByVal iLayer As Integer) As String
+        Dim x0, y0, x1, y1 As Double, dX As Double = Double.MaxValue, dY As Double = Double.MaxValue
+        For h As Integer = 1 To cad.GetLastHandle()
+            If cad.IsValid(h) AndAlso cad.GetLayer(h) = iLayer AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dX = Math.Min(dX, x0) : dY = Math.Min(dY, y0)
+        Next
+        Return dX.ToString("0.00") & ", " & dY.ToString("0.00")
+    End Function
+
+    ''' <summary>A hem sweep other than 1, 2 or 3 (a new style's 0) moves the Sheath back and the Corset side front where the straight sweep does, not by their label positions.</summary>
+    <Fact>
+    Public Sub AnotherSweepSeparatesPiecesAsTheStraightOne()
+        StartTests.StartUp()
+        Dim oDialogs As New List(Of String)
+        Dim t As Timer = AnswerDialogs(oDialogs)
+        Try
+            Forms.frmWelcome.btnWFitGarments.PerformClick()
+            For Each oPiece In {Tuple.Create("Sheath", 1), Tuple.Create("Corset", 4)}
+                modStructures.udtStyleText.UStyle = oPiece.Item1
+                modStructures.udtStyle.HemlineSweep = 1
+                modPatterns.DrawWomenSlopers()
+                Dim sStraight As String = Corner(modGlobals.gActiveCAD, oPiece.Item2)
+                modStructures.udtStyle.HemlineSweep = 0
+                modPatterns.DrawWomenSlopers()
+                Assert.Equal(sStraight, Corner(modGlobals.gActiveCAD, oPiece.Item2))
+            Next
+            Assert.Equal("", String.Join(vbLf, oDialogs))
+        Finally
+            t.Dispose()
+            Forms.frmMain.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>In centimetres, a Sheath length picked from the list is drafted that long: Cb plus the stored finished length is the pick in inches, to the nearest inch.</summary>
     <Fact>
     Public Sub WomenMetricLengthDraftsThePickedLength()
