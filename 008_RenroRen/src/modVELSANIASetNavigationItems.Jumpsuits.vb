@@ -564,8 +564,8 @@ Partial Module modVELSANIASetNavigationItems
                         navDraft.Enabled = True
                     End If
                 Case "Collar Style"
-                    ' The collar details follow in the order roll type, shawl, lapel. Pant Style
-                    ' is the only lower-body step tested after them in this case.
+                    ' The collar details follow in the order roll type, shawl, lapel, then the
+                    ' pant steps.
                     If udtCount.CollarRollType = True Then
                         gsCurrentNav = "Collar Roll Type"
                     ElseIf udtCount.CollarShawlType = True Then
@@ -574,6 +574,16 @@ Partial Module modVELSANIASetNavigationItems
                         gsCurrentNav = "Lapel Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Pant Style"
+                    ElseIf udtCount.PantLegStyle = True And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Pant Leg Style"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemlineTreatment = True Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.PantLenOption = True Then
+                        gsCurrentNav = "Pant Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False

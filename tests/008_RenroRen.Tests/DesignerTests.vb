@@ -440,6 +440,33 @@ Public Class DesignerTests
         Forms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Children, Jumpsuits, a style whose option counts offer no pant style
+    ''' (JumpsuitOptionCounts.LStyle 0): Next Option from the Collar Style step goes on to the pant
+    ''' steps still offered, up to Pant Length.
+    ''' </summary>
+    <Fact>
+    Public Sub ChildrenJumpsuitWithoutPantStyleGoesOnFromCollarToPantLength()
+        StartTests.StartUp()
+        Forms.frmMain.Show()
+        Forms.frmWelcome.btnChildren.PerformClick()
+        Using cn As New SqlCeConnection(modGlobals.gsCDesignerData)
+            cn.Open()
+            Call New SqlCeCommand("UPDATE JumpsuitOptionCounts SET LStyle = 0", cn).ExecuteNonQuery()
+        End Using
+        Forms.frmCDesigner.btnJumpsuits.PerformClick()
+        Dim sSteps As New List(Of String)
+        Do
+            Forms.frmCDesigner.btnNext.PerformClick()
+            If sSteps.Contains(modGlobals.gsCurrentNav) Then Exit Do
+            sSteps.Add(modGlobals.gsCurrentNav)
+        Loop
+
+        Assert.True(sSteps.IndexOf("Collar Style") >= 0 And sSteps.IndexOf("Pant Length") > sSteps.IndexOf("Collar Style"), String.Join(",", sSteps))
+        StartTests.AssertNoErrors()
+        Forms.frmMain.Dispose()
+    End Sub
+
     ''' <summary>Men, Accessories, then Shirts: the back sketch is shown again.</summary>
     <Fact>
     Public Sub MenShirtsAfterAccessoriesShowTheBackSketch()
