@@ -1417,6 +1417,7 @@ Module modSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, 1).ToString()
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             chkDetachableSleeve.Enabled = False
@@ -1451,6 +1452,7 @@ Module modSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, 1).ToString()
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1477,6 +1479,7 @@ Module modSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, 1).ToString()
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False

@@ -1977,8 +1977,7 @@ Friend Module modSleevesNavigation
                             udtStyleText.SleeveCuff = "No Cuff"
                             SleeveCuffBtns(udtStyle.SleeveCuff).Checked = True
 
-                            ' The length is set to the wrist default and the field is locked.
-                            ' cmbSleeveLength.Text is not updated here.
+                            ' The length is set to the wrist default and shown; the field is locked.
                             cmbSleeveLength.Enabled = False
                             cmbSleeveHemCir.Enabled = True          'always enable hem
                             cmbSleeveElbowDepth.Enabled = True
@@ -1989,7 +1988,7 @@ Friend Module modSleevesNavigation
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False     'capsleeve
                             SleeveLengthBtns(2).Enabled = False    'raglan
 
@@ -2029,7 +2028,7 @@ Friend Module modSleevesNavigation
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False     'capsleeve
                             SleeveLengthBtns(2).Enabled = False    'raglan
                             ' Seam 5 also blocks length option 3, which seam 4 leaves open.
@@ -2059,7 +2058,7 @@ Friend Module modSleevesNavigation
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             SleeveLengthBtns(1).Enabled = False     'capsleeve
                             SleeveLengthBtns(2).Enabled = False    'raglan
                             SleeveLengthBtns(3).Enabled = False     'driven

@@ -863,4 +863,29 @@ Public Class DesignTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The wrist dart, elbow dart and flared seams of the activewear Set In sleeve set it to the
+    ''' wrist length: the length box shows it, not the length typed before.
+    ''' </summary>
+    <Fact>
+    Public Sub ActivewearWristSeamsShowTheWristLengthTheySet()
+        Home()
+        Dim oForms = Global.CyriLia.My.MyProject.Forms
+        Click(oForms.frmWelcome.btnActivewear)
+        Dim f = oForms.frmActivewear
+        f.tabAll.SelectedTabPage = f.tabAll.TabPages(2)
+        Click(f.optSleeve2)
+        For Each opt As Control In {f.optUnderarmSeam4, f.optUnderarmSeam5, f.optUnderarmSeam6}
+            Click(f.optUnderarmSeam1)
+            f.cmbSleeveLength.Text = "20"
+            Assert.Equal(20.0, modStructures.udtSetting.SleeveLength)
+            Assert.True(opt.Enabled, opt.Name)
+            Click(opt)
+            Assert.Equal(Math.Round(modStructures.udtSetting.SleeveLength * modStructures.udtGlobal.dUnits, 1).ToString, f.cmbSleeveLength.Text)
+        Next
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        f.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
