@@ -1543,6 +1543,7 @@ Module modSleevesNavigation
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                     udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                    cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, 1).ToString()
                 Case 5, 6
                     EnableSleeveCuffs(False)
                     cmbSleeveHemCir.Enabled = False

@@ -2112,7 +2112,7 @@ Friend Module modSleevesNavigation
             Select Case udtStyle.SleeveHemShape
 
                 ' Shape 8 closes cuffs, placket, hem circumference and length options 1 to 3, and
-                ' sets the length to the wrist default. cmbSleeveLength.Text is not updated here.
+                ' sets the length to the wrist default, which the box shows.
                 Case 8      'driven
                     EnableSleeveCuffs(False)
                     EnableSleevePlacket(False)
@@ -2126,7 +2126,7 @@ Friend Module modSleevesNavigation
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
 
                     udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                    Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                    cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                 ' Shapes 5 and 6 clear the cuff and placket directly, so they are cleared even
                 ' while loading.
                 Case 5, 6    'thrust/pleated

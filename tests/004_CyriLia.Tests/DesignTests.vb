@@ -864,18 +864,19 @@ Public Class DesignTests
     End Sub
 
     ''' <summary>
-    ''' The wrist dart, elbow dart and flared seams of the activewear Set In sleeve set it to the
-    ''' wrist length: the length box shows it, not the length typed before.
+    ''' The wrist dart, elbow dart and flared seams of the activewear Set In sleeve, and its Wing
+    ''' Tip hem, set the sleeve to the wrist length: the length box shows it, not the length
+    ''' typed before.
     ''' </summary>
     <Fact>
-    Public Sub ActivewearWristSeamsShowTheWristLengthTheySet()
+    Public Sub ActivewearWristSeamsAndWingTipHemShowTheWristLengthTheySet()
         Home()
         Dim oForms = Global.CyriLia.My.MyProject.Forms
         Click(oForms.frmWelcome.btnActivewear)
         Dim f = oForms.frmActivewear
         f.tabAll.SelectedTabPage = f.tabAll.TabPages(2)
         Click(f.optSleeve2)
-        For Each opt As Control In {f.optUnderarmSeam4, f.optUnderarmSeam5, f.optUnderarmSeam6}
+        For Each opt As Control In {f.optUnderarmSeam4, f.optUnderarmSeam5, f.optUnderarmSeam6, f.optSleeveHemShape8}
             Click(f.optUnderarmSeam1)
             f.cmbSleeveLength.Text = "20"
             Assert.Equal(20.0, modStructures.udtSetting.SleeveLength)

@@ -177,4 +177,27 @@ Public Class NavigationTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Wing Tip hem (8) on a tapered Set In sleeve sets its length to the wrist default, and
+    ''' the length box shows the length the sleeve now has, not the one typed before.
+    ''' </summary>
+    <Fact>
+    Public Sub WingTipHemShowsTheWristLengthItSets()
+        StartTests.StartUp()
+        Dim f As frmMain = Global.ElriRio.My.MyProject.Forms.frmMain
+        f.Show()
+        StartTests.Click(StartTests.Opt(f, "GarmentType", "Blouses"))
+        StartTests.Click(StartTests.Opt(f, "UStyle", "Classic"))
+        StartTests.Click(StartTests.Opt(f, "SleeveStyle", "Set In"))
+        StartTests.Click(StartTests.Opt(f, "SleeveSeam", "Tapered"))
+        modControlArrays.cmbSleeveLength.Text = "12"
+        modStructures.udtSetting.SleeveLength = 12
+
+        StartTests.Click(StartTests.Opt(f, "SleeveHemShape", "Wing Tip"))
+        Assert.Equal(modStructures.udtDefault.SleeveWristLen, modStructures.udtSetting.SleeveLength)
+        Assert.Equal(Math.Round(modStructures.udtSetting.SleeveLength * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits).ToString, modControlArrays.cmbSleeveLength.Text)
+        StartTests.AssertNoErrors()
+        f.Dispose()
+    End Sub
+
 End Class
