@@ -26,6 +26,7 @@ Module modDesignDefaultSettings
         udtSetting.SleeveElbowDepth = CInt(gdShWrist / 3)
         udtSetting.SleeveCapHeight = 0
         udtStyle.SleeveLenOption = 4
+        udtDefault.SleeveWristLen = gdShWrist - 6
         'collar width top collar
         udtSetting.CollarWidth = 2
         udtSetting.CollarBandWidth = 1

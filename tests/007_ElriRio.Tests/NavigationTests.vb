@@ -154,7 +154,8 @@ Public Class NavigationTests
 
     ''' <summary>
     ''' The wrist dart, elbow dart and flared seams of a Set In sleeve set its length to the wrist
-    ''' default, and the length box shows the length the sleeve now has, not the one typed before.
+    ''' length (the shoulder-to-wrist length less 6), and the length box shows the length the sleeve
+    ''' now has, not the one typed before.
     ''' </summary>
     <Fact>
     Public Sub SeamsFourToSixShowTheWristLengthTheySet()
@@ -170,7 +171,7 @@ Public Class NavigationTests
             modControlArrays.cmbSleeveLength.Text = "12"
             modStructures.udtSetting.SleeveLength = 12
             StartTests.Click(StartTests.Opt(f, "SleeveSeam", sSeam))
-            Assert.Equal(modStructures.udtDefault.SleeveWristLen, modStructures.udtSetting.SleeveLength)
+            Assert.Equal(modGlobals.gdShWrist - 6, modStructures.udtSetting.SleeveLength)
             Assert.Equal(Math.Round(modStructures.udtSetting.SleeveLength * modStructures.udtGlobal.dUnits, modStructures.udtGlobal.RoundUnits).ToString, modControlArrays.cmbSleeveLength.Text)
         Next
         StartTests.AssertNoErrors()
