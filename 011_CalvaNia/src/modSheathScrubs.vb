@@ -1070,13 +1070,13 @@ Module modSheathScrubs
                 AddSeams(102, modLayerConstants.colUSFront, True)
             End If
 
-            ' Any HemlineSweep other than 1, 2 or 3 leaves dpP0 at the hem marking point last
-            ' written above. With HemFlare = 2, case 2 gives X = -7.
+            ' Any HemlineSweep other than 1 or 3 takes the gap of 2, as the princess skirt draws it
+            ' flared. With HemFlare = 2 that gives X = -7.
             Select Case udtStyle.HemlineSweep
                 Case 1, 3
                     dpP0.X = -4
                     dpP0.Y = 0
-                Case 2
+                Case Else
                     dpP0.X = 0 - (5 + udtSetting.HemFlare)
                     dpP0.Y = 0
             End Select
@@ -1275,13 +1275,13 @@ Module modSheathScrubs
         If udtSetting.SeamAll > 0 Then AddSeams(105, modLayerConstants.colUSBack, True)
         If udtSetting.SeamAll > 0 Then AddSeams(106, modLayerConstants.colUSSBack, True)
 
-        ' Any HemlineSweep other than 1, 2 or 3 leaves dpP0 at the label position last written
-        ' above.
+        ' Any HemlineSweep other than 1 or 3 takes the gap of 2, as the princess skirt draws it
+        ' flared.
         Select Case udtStyle.HemlineSweep
             Case 1, 3
                 dpP0.X = -8
                 dpP0.Y = 0
-            Case 2
+            Case Else
                 dpP0.X = (0 - udtSetting.HemFlare) * 2.5
                 dpP0.Y = 0
         End Select

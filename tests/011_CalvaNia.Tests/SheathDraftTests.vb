@@ -88,4 +88,36 @@ Public Class SheathDraftTests
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
+    ''' <summary>
+    ''' A hem sweep other than 1, 2 or 3 (a new style's 0) draws the cross panel side front and the
+    ''' vented side back flared, and moves them where the flared sweep does, not by their label
+    ''' positions.
+    ''' </summary>
+    <Fact>
+    Public Sub ScrubsAnotherSweepSeparatesPiecesAsTheFlaredOne()
+        OpenSheaths()
+        Dim sFlared As String = "", sOther As String = ""
+        For Each iSweep As Integer In {2, 0}
+            modStructures.udtStyle.HemlineSweep = iSweep
+            modGlobals.gActiveCAD = New CADEngine.NET.CADControl()
+            modSheathScrubs.SheathCrossPanelFront()
+            modSheathScrubs.SheathVentBack()
+            Dim cad = modGlobals.gActiveCAD
+            Dim s As String = modGlobals.gdSideBackXOffset & ";" & modGlobals.gdBackXOffset
+            For Each iLayer As Integer In {102, 105}
+                Dim h As Long = -1, dX As Double = Double.MaxValue, dY As Double = Double.MaxValue
+                Dim bMore As Boolean = cad.First(h)
+                Do While bMore
+                    Dim x0, y0, x1, y1 As Double
+                    If cad.GetLayer(h) = iLayer AndAlso cad.GetEntityExtents(h, x0, y0, x1, y1) Then dX = Math.Min(dX, x0) : dY = Math.Min(dY, y0)
+                    bMore = cad.Next(h)
+                Loop
+                s &= ";" & dX.ToString("0.00") & "," & dY.ToString("0.00")
+            Next
+            If iSweep = 2 Then sFlared = s Else sOther = s
+        Next
+        Assert.Equal(sFlared, sOther)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
 End Class
