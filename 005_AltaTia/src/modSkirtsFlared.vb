@@ -770,7 +770,7 @@ Partial Module modSkirtsFlared
 
     ''' <summary>
     ''' Draws the pleated back, mirroring the front with +ShiftX and positive angles. The waist
-    ''' beyond the pleat is set to BWaist - FCwd. There is no Try block here.
+    ''' beyond the pleat is set to BWaist - BCwd. There is no Try block here.
     ''' </summary>
     Friend Sub FlaredPleatedSkirtBack()
 
@@ -868,7 +868,7 @@ Partial Module modSkirtsFlared
         ' draw the fake pleat
         dpP0.X = RDart1.X + ShiftX
         dpP0.Y = RDart1.Y
-        Call Locate(dpP0, BSideWaist, (BWaist - FCwd), BSideWaist)
+        Call Locate(dpP0, BSideWaist, (BWaist - BCwd), BSideWaist)
         Call AddLineBP(dpP0, BSideWaist)
 
         ' draw the side seam and hem

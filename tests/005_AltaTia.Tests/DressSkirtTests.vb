@@ -146,4 +146,41 @@ Public Class DressSkirtTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The Box Pleats dress skirt back: its waist from centre back to the dart and on from the pleat beside it
+    ''' to the side is the back waist (it took off the front's dart position, not the back's).
+    ''' </summary>
+    <Fact>
+    Public Sub BoxPleatedBackWaistMeasuresTheBackWaist()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        Dim frm = oForms.frmDresses
+        For Each sName In {"optBodLength1", "optWaistFit1", "optDressSkirt20"}
+            Dim opt = CType(frm.GetType().GetField("_" & sName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DevExpress.XtraEditors.CheckEdit)
+            Dim page = opt.Parent
+            Do Until TypeOf page Is DevExpress.XtraTab.XtraTabPage
+                page = page.Parent
+            Loop
+            CType(page.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(page, DevExpress.XtraTab.XtraTabPage)
+            GetType(System.Windows.Forms.Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(opt, New Object() {EventArgs.Empty})
+        Next
+        Assert.Equal("Box Pleats", modStructures.udtStyleText.LStyle)
+        Dim fld = Function(s As String) GetType(modSkirtsFlared).GetField(s, BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        ' The back (layer 112) was moved aside by the offset left in dpP0.
+        Dim dCwd = CDbl(fld("BCwd")), rDart = CType(fld("RDart1"), modStructures.Point2d), dpOff = CType(fld("dpP0"), modStructures.Point2d)
+        Assert.True(Math.Abs(dCwd - CDbl(fld("FCwd"))) > 0.1, "the front and back darts sit alike")
+        Dim dWaist As Double = Double.NaN
+        Dim h As Long = -1, x0, y0, x1, y1 As Double
+        Dim bMore As Boolean = frm.CAD1.First(h)
+        Do While bMore
+            If frm.CAD1.GetLayer(h) = 112 AndAlso frm.CAD1.GetKind(h) = 1 AndAlso frm.CAD1.GetPoint(h, 0, x0, y0) AndAlso frm.CAD1.GetPoint(h, 1, x1, y1) AndAlso
+                Math.Abs(x0 - rDart.X - 6 - dpOff.X) < 0.0001 AndAlso Math.Abs(y0 - rDart.Y - dpOff.Y) < 0.0001 Then dWaist = Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2)
+            bMore = frm.CAD1.Next(h)
+        Loop
+        Assert.Equal(modGlobals.gdBWaistLength, dCwd + dWaist, 4)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        frm.Dispose()
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
