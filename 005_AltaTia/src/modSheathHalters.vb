@@ -118,8 +118,8 @@ Partial Module modSheathHalters
 
             ' The front hip, less 0.75 ease, minus the front waist is split evenly among the torso
             ' darts. For example, FHip 10, FWaist 7 and 2 darts give (9.25 - 7) / 2 = 1.125.
-            ' NumFTorsoDarts must be above zero.
-            FWDart = ((FHip - 0.75) - FWaist) / udtStyle.NumFTorsoDarts
+            ' With no torso darts the waist takes no intake, as GetFrontDartWidth gives.
+            FWDart = If(udtStyle.NumFTorsoDarts > 0, ((FHip - 0.75) - FWaist) / udtStyle.NumFTorsoDarts, 0)
 
             Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 

@@ -102,4 +102,32 @@ Public Class DressDartTests
         oForms.frmMain.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' The halter sheath's armscye princess front with no front torso darts (a count it checks for itself)
+    ''' takes no waist intake: every point drawn is finite (it divided by the 0 darts).
+    ''' </summary>
+    <Fact>
+    Public Sub HalterArmscyePrincessFrontDraftsWithNoTorsoDarts()
+        Dim oForms = JobTests.OpenChart("Cameo_Sample_Client_Child")
+        oForms.frmWelcome.btnDresses.PerformClick()
+        Dim cad = modGlobals.gActiveCAD
+        cad.ClearDrawing()
+        modStructures.udtStyle.NumFTorsoDarts = 0
+        modSheathHalters.HalterSheathArmscyePrincessFront()
+        Dim n As Integer = 0
+        Dim h As Long = -1
+        Dim bMore As Boolean = cad.First(h)
+        Do While bMore
+            Dim x0, y0, x1, y1 As Double
+            If cad.GetEntityExtents(h, x0, y0, x1, y1) Then
+                n += 1
+                Assert.True({x0, y0, x1, y1}.All(Function(d) Not Double.IsNaN(d) AndAlso Not Double.IsInfinity(d)))
+            End If
+            bMore = cad.Next(h)
+        Loop
+        Assert.True(n > 10)
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+        oForms.frmMain.Dispose()
+    End Sub
+
 End Class
