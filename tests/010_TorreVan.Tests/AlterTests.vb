@@ -117,6 +117,21 @@ Public Class AlterTests
     End Sub
 
     <Fact>
+    Public Sub RaglanCenterDartFrontWaistDartLegsMoveTogether()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("RF101", "Raglan Front", "3 0 5 0", 34, 38)
+        PickStyle("RF101", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' Jane's waist 30 against 28 takes CWDart from 2.625 to 2.75: the right leg of the waist
+        ' dart (tag 34) moves out 0.125 and its left leg (tag 38) in as much.
+        Assert.Equal({"3.12,0 4.88,0"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
     Public Sub BatchAlterationSavesEachClientFile()
         OpenAlterSetup("Jane", "Mary")
         Raise(Forms.frmAlterSetup, "optBatch0_CheckedChanged", Forms.frmAlterSetup.optBatch1, EventArgs.Empty)
@@ -324,6 +339,24 @@ Public Class AlterTests
         ' The cap stays, so the bicep line (tag 6) moves the whole 1 and the elbow line (tag 14),
         ' halfway along the upper arm, half of it.
         Assert.Equal({"-5,11 -5,5.5"}, Sample.LinesOnLayer(43))
+        Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub TwoPieceSleeveFrontCapPointMovesWithTheCapTop()
+        StartTests.StartUp()
+        Sample.AddSample()
+        Sample.AddSheathPiece("SL102", "Two Piece Sleeve", "12 20 10 23", 3, 1)
+        ' Jane as the base size but for a chest 2 larger.
+        Exec("UPDATE Charts SET Waist = 28, Hip = 38, Height = 64, Chest = 38 WHERE ChartName = 'Jane'")
+        PickStyle("SL102", "Jane")
+        Forms.frmAlterSetup.btnNext.PerformClick()
+        Forms.frmAlter.btnGrade.PerformClick()
+
+        ' The larger chest widens the front bicep (4.73 to 5.05) and deepens the cap (6.23 to 6.37).
+        ' The front cap point (tag 3) lies a quarter of the front bicep from the cap top down the
+        ' front cap line: (11.6, 21.89) for the base, (11.73, 21.83) for Jane.
+        Assert.Equal({"12.12,19.93 10,23"}, Sample.LinesOnLayer(43))
         Assert.False(File.Exists(Path.Combine(modGlobals.gsSystemPath, "error.txt")))
     End Sub
 
